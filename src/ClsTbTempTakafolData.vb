@@ -1,0 +1,3 @@
+Partial Public Class ClsTbTempTakafolData
+    Inherits DataTable
+End Class

@@ -1,0 +1,5 @@
+Option Strict Off
+Option Explicit On
+
+Partial Public Class DSMasolOkBedehiOKosor
+End Class

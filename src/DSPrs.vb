@@ -1,0 +1,3 @@
+Partial Class DSPrs
+
+End Class

@@ -1,0 +1,6 @@
+Partial Class DSTakafolOut
+    Partial Class TbTakafolOutDataTable
+
+    End Class
+
+End Class

@@ -1,0 +1,9 @@
+Partial Public Class DsFiveAndOne
+
+    Partial Class TbFiveAndOneDataTable
+
+
+    End Class
+
+
+End Class

@@ -1,0 +1,2 @@
+Partial Class DsHBedehiOKosor
+End Class

@@ -1,0 +1,2 @@
+Partial Class DsHdrThree
+End Class

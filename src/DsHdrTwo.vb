@@ -1,0 +1,2 @@
+Partial Class DsHdrTwo
+End Class

@@ -1,0 +1,7 @@
+Partial Class DsTbThree
+
+    Partial Public Class TbThreeDataTable
+
+    End Class
+
+End Class

@@ -1,0 +1,2 @@
+Partial Class Ds_Hokm_BedehiKosorErfaghiEstesnaii
+End Class

@@ -1,0 +1,55 @@
+Partial Class FrmAllOption
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Ckb_Form580_Tadil_Or_BandAlef_Max_Fi As Janus.Windows.EditControls.UICheckBox
+    Friend WithEvents Ckb_Form580_Tadil_Or_BandAlef_Subract_5000 As Janus.Windows.EditControls.UICheckBox
+    Friend WithEvents Lbl_Form580_Tadil_Or_BandAlef_Zarib_Table_RoundType As Label
+    Friend WithEvents Cmb_Form580_Tadil_Or_BandAlef_Zarib_RoundType As Janus.Windows.EditControls.UIComboBox
+    Friend WithEvents Cmb_Form580_Tadil_Or_BandAlef_Zarib_Table_RoundType As Janus.Windows.EditControls.UIComboBox
+    Friend WithEvents Lbl_Form580_Tadil_Or_BandAlef_Zarib_RoundType As Label
+    Friend WithEvents Num_Form580_Tadil_Or_BandAlef_Zarib_Round_Digit As Janus.Windows.GridEX.EditControls.IntegerUpDown
+    Friend WithEvents Lbl_Form580_Tadil_Or_BandAlef_Zarib_Round_Digit As Label
+    Friend WithEvents Ckb_Form580_TafavotBandYe98_Calc_By_TafavotTatbigh As Janus.Windows.EditControls.UICheckBox
+    Friend WithEvents Ckb_Form580_TafavotBandYe98_Calc_BadiAbohava As Janus.Windows.EditControls.UICheckBox
+    Friend WithEvents Ckb_Form580_TafavotBandYe98_Calc_ToseaYafteh As Janus.Windows.EditControls.UICheckBox
+    Friend WithEvents Ckb_Form580_TafavotBandYe98_Calc_Olad As Janus.Windows.EditControls.UICheckBox
+    Friend WithEvents Ckb_Form580_TafavotBandYe98_Calc_Aelemandi As Janus.Windows.EditControls.UICheckBox
+    Friend WithEvents Ckb_Form580_TafavotBandYe98_Calc_By_LastHokm97_And_18_Darsad_By_LastZaribBazneshastegi As Janus.Windows.EditControls.UICheckBox
+    Friend WithEvents Ckb_Form580_TafavotBandYe98_Calc_Sayer As Janus.Windows.EditControls.UICheckBox
+    Friend WithEvents Ckb_Form580_TafavotBandYe98_Max_Fi As Janus.Windows.EditControls.UICheckBox
+    Friend WithEvents Ckb_Form580_Shaghel_Olaviate_By_Fi As Janus.Windows.EditControls.UICheckBox
+    Friend WithEvents Lbl_Form580_FogholAdeIsargari_RoundType As Label
+    Friend WithEvents Cmb_Form580_FogholAdeIsargari_RoundType As Janus.Windows.EditControls.UIComboBox
+    Friend WithEvents Ckb_Form580_Calc_All_By_Amozeshi As Janus.Windows.EditControls.UICheckBox
+    Friend WithEvents Ckb_Form580_FogholadeModiriat_Defined As Janus.Windows.EditControls.UICheckBox
+    Friend WithEvents Ckb_Form580_Vige_For_Education_By_Max_Score As Janus.Windows.EditControls.UICheckBox
+    Friend WithEvents TbpCalrorio As Janus.Windows.UI.Tab.UITabPage
+    Friend WithEvents TbpFogholadeHemayatGhazaei As Janus.Windows.UI.Tab.UITabPage
+    Friend WithEvents Ckb_Form580_FogholadeHemayatGhazaei_Show As Janus.Windows.EditControls.UICheckBox
+    Friend WithEvents Ckb_Form580_FogholadeHemayatGhazaei_Calc As Janus.Windows.EditControls.UICheckBox
+    Friend WithEvents Lbl_Form580_FogholadeHemayatGhazaei_From_Date As Label
+    Friend WithEvents Label20 As Label
+    Friend WithEvents Txt_Form580_FogholadeHemayatGhazaei_From_Date As MaskedTextBox
+    Friend WithEvents Label21 As System.Windows.Forms.Label
+    Friend WithEvents Txt_Form580_FogholadeTakhassosi_From_Date As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents Label22 As System.Windows.Forms.Label
+    Friend WithEvents Label23 As System.Windows.Forms.Label
+    Friend WithEvents Txt_Form580_Tarmim_From_Date As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents Label24 As System.Windows.Forms.Label
+    Friend WithEvents Err As System.Windows.Forms.ErrorProvider
+    Friend WithEvents Ckb_Form580_Calc_Sanavat_InForm2_By_Bime_36 As Janus.Windows.EditControls.UICheckBox
+    Friend WithEvents Ckb_Form580_TafavotTatbigh_J_1_B_Alef_T_12_14010701_To_14020101_ByTarmim_Other As Janus.Windows.EditControls.UICheckBox
+    Friend WithEvents Ckb_Form580_TafavotTatbigh_J_1_B_Alef_T_12_14010701_To_14020101_ByTarmim As Janus.Windows.EditControls.UICheckBox
+    Friend WithEvents Ckb_Form580_TafavotBandYe98_Show As Janus.Windows.EditControls.UICheckBox
+    Friend WithEvents Ckb_Form580_Vige_Calc_By_Tarmim As Janus.Windows.EditControls.UICheckBox
+    Friend WithEvents Ckb_Form580_Vige_Calc_By_Tarmim_Other As Janus.Windows.EditControls.UICheckBox
+    Friend WithEvents Label25 As System.Windows.Forms.Label
+    Friend WithEvents Txt_Form580_Vige_Calc_By_Tarmim_From_Date_Other As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents Label26 As System.Windows.Forms.Label
+    Friend WithEvents Label27 As System.Windows.Forms.Label
+    Friend WithEvents Txt_Form580_Vige_Calc_By_Tarmim_From_Date As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents Label28 As System.Windows.Forms.Label
+    Friend WithEvents GrpSayer As Janus.Windows.EditControls.UIGroupBox
+    Friend WithEvents Cmb_Calrorio_CodePardakht_Sayer1 As Janus.Windows.EditControls.UIComboBox
+    Friend WithEvents Lbl_Calrorio_CodePardakht_Sayer4 As System.Windows.Forms.Label
+End Class

@@ -1,0 +1,53 @@
+Partial Class FrmAllOption
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Lbl_Calrorio_CodePardakht_Sayer3 As System.Windows.Forms.Label
+    Friend WithEvents Lbl_Calrorio_CodePardakht_Sayer2 As System.Windows.Forms.Label
+    Friend WithEvents Cmb_Calrorio_CodePardakht_Sayer4 As Janus.Windows.EditControls.UIComboBox
+    Friend WithEvents Cmb_Calrorio_CodePardakht_Sayer3 As Janus.Windows.EditControls.UIComboBox
+    Friend WithEvents Cmb_Calrorio_CodePardakht_Sayer2 As Janus.Windows.EditControls.UIComboBox
+    Friend WithEvents TbpFogholadeKhas As Janus.Windows.UI.Tab.UITabPage
+    Friend WithEvents Ckb_Form580_Tadil_Or_BandAlef_Calc_By_Score_Defined_In_Hokm As Janus.Windows.EditControls.UICheckBox
+    Friend WithEvents Ckb_Form580_TafavotBandYe98_Calc_By_Score_Defined_In_Hokm As Janus.Windows.EditControls.UICheckBox
+    Friend WithEvents Ckb_Form580_FogholadeKhas_Show As Janus.Windows.EditControls.UICheckBox
+    Friend WithEvents Txt_Form580_FogholadeKhas_From_Date As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents Label33 As System.Windows.Forms.Label
+    Friend WithEvents Label34 As System.Windows.Forms.Label
+    Friend WithEvents Ckb_Form580_FogholadeKhas_Calc As Janus.Windows.EditControls.UICheckBox
+    Friend WithEvents TbpFogholadeMashaghelKhadamati As Janus.Windows.UI.Tab.UITabPage
+    Friend WithEvents Txt_Form580_FogholadeMashaghelKhadamati_From_Date As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents Label35 As System.Windows.Forms.Label
+    Friend WithEvents Ckb_Form580_FogholadeMashaghelKhadamati_Calc As Janus.Windows.EditControls.UICheckBox
+    Friend WithEvents Label36 As System.Windows.Forms.Label
+    Friend WithEvents Ckb_Form580_FogholadeMashaghelKhadamati_Show As Janus.Windows.EditControls.UICheckBox
+    Friend WithEvents Ckb_BedehiKosor_Show_Sn_Dt_Form As Janus.Windows.EditControls.UICheckBox
+    Friend WithEvents TbpFormFiveOne As Janus.Windows.UI.Tab.UITabPage
+    Friend WithEvents Ckb_Form_580_Fit_Item_Info_By_Last_Hokm_In As Janus.Windows.EditControls.UICheckBox
+    Friend WithEvents Lbl_Calrorio_CodePardakht_Sayer1 As System.Windows.Forms.Label
+    Friend WithEvents Ckb_Form580_TafavotBandYe98_Only_For_Khadamat As Janus.Windows.EditControls.UICheckBox
+    Friend WithEvents UiCommand1 As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents Cntmnu As Janus.Windows.UI.CommandBars.UIContextMenu
+    Friend WithEvents BtnNew2 As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents BtnEdit2 As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents BtnDelete2 As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents TbpMoafiatAzBedediKosor As Janus.Windows.UI.Tab.UITabPage
+    Friend WithEvents GrdInfo_NoskheMoafiatAzKosor As Janus.Windows.GridEX.GridEX
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents Cmb_BedehiKosor_Set_Type_Fi_For_Razmandegan As Janus.Windows.EditControls.UIComboBox
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents Cmb_BedehiKosor_Set_Type_Fi_For_Estesnaii As Janus.Windows.EditControls.UIComboBox
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents Cmb_BedehiKosor_Set_Type_Fi_For_Janbazan As Janus.Windows.EditControls.UIComboBox
+    Friend WithEvents Lbl_Set_Location_Report_Prs As System.Windows.Forms.Label
+    Friend WithEvents Btn_Set_Location_Report_Prs As Janus.Windows.EditControls.UIButton
+    Friend WithEvents Txt_Set_Location_Report_Prs As Janus.Windows.GridEX.EditControls.EditBox
+    Friend WithEvents Ckb_Form580_TafavotTatbigh_J_1_B_Alef_T_12_No_Subract_MashmolNoKosor As Janus.Windows.EditControls.UICheckBox
+    Friend WithEvents TbpFormPadash As Janus.Windows.UI.Tab.UITabPage
+    Friend WithEvents GrdInfo_PadashPaianKhedmatVaZakhireMorkhasi_CodePardakht As Janus.Windows.GridEX.GridEX
+    Friend WithEvents GrdInfo_PadashPaianKhedmatVaZakhireMorkhasi_Type_Savabegh As Janus.Windows.GridEX.GridEX
+    Friend WithEvents SptPadashZakhire As System.Windows.Forms.SplitContainer
+    Friend WithEvents Ckb_MoafiatAzKosor_Print_Pish As Janus.Windows.EditControls.UICheckBox
+    Friend WithEvents Ckb_MoafiatAzKosor_Print_OK As Janus.Windows.EditControls.UICheckBox
+    Friend WithEvents Ckb_PadashPaianKhedmatVaZakhireMorkhasi_Print_Ok As Janus.Windows.EditControls.UICheckBox
+    Friend WithEvents Ckb_PadashPaianKhedmatVaZakhireMorkhasi_Print_Pish As Janus.Windows.EditControls.UICheckBox
+End Class

@@ -1,0 +1,57 @@
+Partial Class FrmHokm
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents CmbReshtehShoghliKh As Janus.Windows.EditControls.UIComboBox
+    Friend WithEvents numSalDol As Janus.Windows.GridEX.EditControls.IntegerUpDown
+    Friend WithEvents GrpSanavatDolKh As Janus.Windows.EditControls.UIGroupBox
+    Friend WithEvents NumRozDol As Janus.Windows.GridEX.EditControls.IntegerUpDown
+    Friend WithEvents NumMahDol As Janus.Windows.GridEX.EditControls.IntegerUpDown
+    Friend WithEvents GrpSanavatTagrobiKh As Janus.Windows.EditControls.UIGroupBox
+    Friend WithEvents Label173 As System.Windows.Forms.Label
+    Friend WithEvents Label186 As System.Windows.Forms.Label
+    Friend WithEvents Label188 As System.Windows.Forms.Label
+    Friend WithEvents NumRozExp As Janus.Windows.GridEX.EditControls.IntegerUpDown
+    Friend WithEvents NumMahExp As Janus.Windows.GridEX.EditControls.IntegerUpDown
+    Friend WithEvents NumSalExp As Janus.Windows.GridEX.EditControls.IntegerUpDown
+    Friend WithEvents numDarsadJanbaziKH As Janus.Windows.GridEX.EditControls.IntegerUpDown
+    Friend WithEvents TxtMahalKhedmatKh As Janus.Windows.GridEX.EditControls.EditBox
+    Friend WithEvents CmbMaghtaKh As Janus.Windows.EditControls.UIComboBox
+    Friend WithEvents CmbStatusIsargari As Janus.Windows.EditControls.UIComboBox
+    Friend WithEvents CmbTypeNesbatIsargarKh As Janus.Windows.EditControls.UIComboBox
+    Friend WithEvents cmbTypeEsteKhdamKh As Janus.Windows.EditControls.UIComboBox
+    Friend WithEvents NumHJebhe As Janus.Windows.GridEX.EditControls.IntegerUpDown
+    Friend WithEvents NumAzadegi As Janus.Windows.GridEX.EditControls.IntegerUpDown
+    Friend WithEvents NumEmtiazHaghShoghlOld As Janus.Windows.GridEX.EditControls.NumericEditBox
+    Friend WithEvents NumEmtiazHaghShoghlNew As Janus.Windows.GridEX.EditControls.NumericEditBox
+    Friend WithEvents NumHaghShoghlOld As Janus.Windows.GridEX.EditControls.NumericEditBox
+    Friend WithEvents NumEMtiazModiriatOld As Janus.Windows.GridEX.EditControls.NumericEditBox
+    Friend WithEvents NumHaghShoghlNew As Janus.Windows.GridEX.EditControls.NumericEditBox
+    Friend WithEvents NumEMtiazModiriatNew As Janus.Windows.GridEX.EditControls.NumericEditBox
+    Friend WithEvents NumModiriatOld As Janus.Windows.GridEX.EditControls.NumericEditBox
+    Friend WithEvents NumEmtiazHaghShaghelOld As Janus.Windows.GridEX.EditControls.NumericEditBox
+    Friend WithEvents NumModiriatNew As Janus.Windows.GridEX.EditControls.NumericEditBox
+    Friend WithEvents NumEmtiazHaghShaghelNew As Janus.Windows.GridEX.EditControls.NumericEditBox
+    Friend WithEvents NumHaghShaghelOld As Janus.Windows.GridEX.EditControls.NumericEditBox
+    Friend WithEvents NumEmtiazTatbighOld As Janus.Windows.GridEX.EditControls.NumericEditBox
+    Friend WithEvents NumTatbighOld As Janus.Windows.GridEX.EditControls.NumericEditBox
+    Friend WithEvents NumEmtiazIsargariOld As Janus.Windows.GridEX.EditControls.NumericEditBox
+    Friend WithEvents NumHaghShaghelNew As Janus.Windows.GridEX.EditControls.NumericEditBox
+    Friend WithEvents NumEmtiazTatbighNew As Janus.Windows.GridEX.EditControls.NumericEditBox
+    Friend WithEvents NumTatbighNew As Janus.Windows.GridEX.EditControls.NumericEditBox
+    Friend WithEvents NumEmtiazIsargariNew As Janus.Windows.GridEX.EditControls.NumericEditBox
+    Friend WithEvents NumIsargariOld As Janus.Windows.GridEX.EditControls.NumericEditBox
+    Friend WithEvents NumIsargariNew As Janus.Windows.GridEX.EditControls.NumericEditBox
+    Friend WithEvents NumEmtiazMabeoTefavoteT2BandZM87IsaragranOld As Janus.Windows.GridEX.EditControls.NumericEditBox
+    Friend WithEvents NumEmtiazMabeoTefavoteT2BandZM87IsaragranNew As Janus.Windows.GridEX.EditControls.NumericEditBox
+    Friend WithEvents NumMabeoTefavoteT2BandZM87IsaragranOld As Janus.Windows.GridEX.EditControls.NumericEditBox
+    Friend WithEvents NumEmtiazNeshanDolatiOld As Janus.Windows.GridEX.EditControls.NumericEditBox
+    Friend WithEvents NumMabeoTefavoteT2BandZM87IsaragranNew As Janus.Windows.GridEX.EditControls.NumericEditBox
+    Friend WithEvents NumEmtiazNeshanDolatiNew As Janus.Windows.GridEX.EditControls.NumericEditBox
+    Friend WithEvents NumNeshanDolatiOld As Janus.Windows.GridEX.EditControls.NumericEditBox
+    Friend WithEvents NumNeshanDolatiNew As Janus.Windows.GridEX.EditControls.NumericEditBox
+    Friend WithEvents NumEmtiazKhGangOld As Janus.Windows.GridEX.EditControls.NumericEditBox
+    Friend WithEvents NumEmtiazKhGangNew As Janus.Windows.GridEX.EditControls.NumericEditBox
+    Friend WithEvents NumKhGangOld As Janus.Windows.GridEX.EditControls.NumericEditBox
+    Friend WithEvents NumEmtiazSaKhtiKarOld As Janus.Windows.GridEX.EditControls.NumericEditBox
+    Friend WithEvents NumKhGangNew As Janus.Windows.GridEX.EditControls.NumericEditBox
+End Class

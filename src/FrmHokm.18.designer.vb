@@ -1,0 +1,55 @@
+Partial Class FrmHokm
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents NumEmtiazSaKhtiKarNew As Janus.Windows.GridEX.EditControls.NumericEditBox
+    Friend WithEvents NumSaKhtiKarKhOld As Janus.Windows.GridEX.EditControls.NumericEditBox
+    Friend WithEvents NumScore_VigeOld As Janus.Windows.GridEX.EditControls.NumericEditBox
+    Friend WithEvents NumSaKhtiKarKhNew As Janus.Windows.GridEX.EditControls.NumericEditBox
+    Friend WithEvents NumScore_VigeNew As Janus.Windows.GridEX.EditControls.NumericEditBox
+    Friend WithEvents NumVigeOld As Janus.Windows.GridEX.EditControls.NumericEditBox
+    Friend WithEvents NumEmtiazFogholAdeShoghlKHOld As Janus.Windows.GridEX.EditControls.NumericEditBox
+    Friend WithEvents NumVigeNew As Janus.Windows.GridEX.EditControls.NumericEditBox
+    Friend WithEvents NumEmtiazFogholAdeShoghlKhNew As Janus.Windows.GridEX.EditControls.NumericEditBox
+    Friend WithEvents NumFogholAdeShoghlKhOld As Janus.Windows.GridEX.EditControls.NumericEditBox
+    Friend WithEvents NumFogholAdeShoghlKhNew As Janus.Windows.GridEX.EditControls.NumericEditBox
+    Friend WithEvents NumScore_RotbeBandiNew As Janus.Windows.GridEX.EditControls.NumericEditBox
+    Friend WithEvents NumFogholadeRotbeBandiOld As Janus.Windows.GridEX.EditControls.NumericEditBox
+    Friend WithEvents NumScore_RotbeBandiOld As Janus.Windows.GridEX.EditControls.NumericEditBox
+    Friend WithEvents NumFogholadeRotbeBandiNew As Janus.Windows.GridEX.EditControls.NumericEditBox
+    Friend WithEvents NumEmtiazIsargari51Old As Janus.Windows.GridEX.EditControls.NumericEditBox
+    Friend WithEvents NumIsargari51Old As Janus.Windows.GridEX.EditControls.NumericEditBox
+    Friend WithEvents NumEmtiazTafavotBandYe98Old As Janus.Windows.GridEX.EditControls.NumericEditBox
+    Friend WithEvents NumEmtiazIsargari51New As Janus.Windows.GridEX.EditControls.NumericEditBox
+    Friend WithEvents NumIsargari51New As Janus.Windows.GridEX.EditControls.NumericEditBox
+    Friend WithEvents NumEmtiazTafavotBandYe98New As Janus.Windows.GridEX.EditControls.NumericEditBox
+    Friend WithEvents NumTafavotBandYe98Old As Janus.Windows.GridEX.EditControls.NumericEditBox
+    Friend WithEvents NumTafavotBandYe98New As Janus.Windows.GridEX.EditControls.NumericEditBox
+    Friend WithEvents NumEmtiazTadilOld As Janus.Windows.GridEX.EditControls.NumericEditBox
+    Friend WithEvents NumEmtiazTadilNew As Janus.Windows.GridEX.EditControls.NumericEditBox
+    Friend WithEvents NumTadilKhOld As Janus.Windows.GridEX.EditControls.NumericEditBox
+    Friend WithEvents NumEmtiazHadeaghalDaryaftiOld As Janus.Windows.GridEX.EditControls.NumericEditBox
+    Friend WithEvents NumEmtiazKaheshNashiazAjraie_J_1_B_Alef_T_12_1400Old As Janus.Windows.GridEX.EditControls.NumericEditBox
+    Friend WithEvents NumHadeaghalDaryaftiOld As Janus.Windows.GridEX.EditControls.NumericEditBox
+    Friend WithEvents NumKaheshNashiazAjraie_J_1_B_Alef_T_12_1400Old As Janus.Windows.GridEX.EditControls.NumericEditBox
+    Friend WithEvents NumTadilKhNew As Janus.Windows.GridEX.EditControls.NumericEditBox
+    Friend WithEvents NumEmtiazHadeaghalDaryaftiNew As Janus.Windows.GridEX.EditControls.NumericEditBox
+    Friend WithEvents NumEmtiazKaheshNashiazAjraie_J_1_B_Alef_T_12_1400New As Janus.Windows.GridEX.EditControls.NumericEditBox
+    Friend WithEvents NumHadeaghalDaryaftiNew As Janus.Windows.GridEX.EditControls.NumericEditBox
+    Friend WithEvents NumKaheshNashiazAjraie_J_1_B_Alef_T_12_1400New As Janus.Windows.GridEX.EditControls.NumericEditBox
+    Friend WithEvents NumAeleMandiOld As Janus.Windows.GridEX.EditControls.NumericEditBox
+    Friend WithEvents NumAeleMandiNew As Janus.Windows.GridEX.EditControls.NumericEditBox
+    Friend WithEvents NumOladOld As Janus.Windows.GridEX.EditControls.NumericEditBox
+    Friend WithEvents NumEmtiazOladOld As Janus.Windows.GridEX.EditControls.NumericEditBox
+    Friend WithEvents NumOladNew As Janus.Windows.GridEX.EditControls.NumericEditBox
+    Friend WithEvents NumEmtiazOladNew As Janus.Windows.GridEX.EditControls.NumericEditBox
+    Friend WithEvents NumEmtiazBadiAboHavaOld As Janus.Windows.GridEX.EditControls.NumericEditBox
+    Friend WithEvents NumBadiAboHavaOld As Janus.Windows.GridEX.EditControls.NumericEditBox
+    Friend WithEvents NumEmtiazToseaNew As Janus.Windows.GridEX.EditControls.NumericEditBox
+    Friend WithEvents NumEmtiazBadiAboHavaNew As Janus.Windows.GridEX.EditControls.NumericEditBox
+    Friend WithEvents NumBadiAboHavaNew As Janus.Windows.GridEX.EditControls.NumericEditBox
+    Friend WithEvents NumTarmimOld As Janus.Windows.GridEX.EditControls.NumericEditBox
+    Friend WithEvents NumEmtiazTafavotTatbigh_MaghamatOld As Janus.Windows.GridEX.EditControls.NumericEditBox
+    Friend WithEvents NumEmtiazToseaOld As Janus.Windows.GridEX.EditControls.NumericEditBox
+    Friend WithEvents NumTafavotTatbigh_MaghamatOld As Janus.Windows.GridEX.EditControls.NumericEditBox
+    Friend WithEvents NumToseaOld As Janus.Windows.GridEX.EditControls.NumericEditBox
+End Class

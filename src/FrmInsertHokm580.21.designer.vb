@@ -1,0 +1,54 @@
+Partial Class FrmInsertHokm580
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Ckb_Form580_TafavotTatbigh_J_1_B_Alef_T_12_14010701_To_14020101_ScoreAelemandiOlad_By_14010101_Source As System.Windows.Forms.CheckBox
+    Friend WithEvents Ckb_Form580_TafavotTatbigh_J_1_B_Alef_T_12_14010701_To_14020101_ScoreAelemandiOlad_By_14010101_Calculated As System.Windows.Forms.CheckBox
+    Friend WithEvents NumEmtiazFogholAdeNeshanhaiDolai As System.Windows.Forms.NumericUpDown
+    Friend WithEvents cmbNamePost_Calrorio As Janus.Windows.EditControls.UIComboBox
+    Friend WithEvents cmbCodePostCalrorio As Janus.Windows.EditControls.UIComboBox
+    Friend WithEvents CmbCodePost As Janus.Windows.EditControls.UIComboBox
+    Friend WithEvents CmbNamePost As Janus.Windows.EditControls.UIComboBox
+    Friend WithEvents Ckb_Form580_RotbeBandi_14010101_View_Hokm_14000631_Calculated As System.Windows.Forms.CheckBox
+    Friend WithEvents Ckb_Form580_RotbeBandi_14010101_View_Hokm_14000701_Calculated As CheckBox
+    Friend WithEvents Ckb_Form580_RotbeBandi_RoundType_Calculated As CheckBox
+    Friend WithEvents Ckb_Form580_RotbeBandi_From_14010101_Calculated As CheckBox
+    Friend WithEvents Ckb_Form580_RotbeBandi_14000701_Calculated As CheckBox
+    Friend WithEvents Ckb_Form580_Vige_Calc_By_Shoghl_Mutiply_1_1_For_Exist_RotbeBandi_Other_Calculated As CheckBox
+    Friend WithEvents Ckb_Form580_Shoghl_Calc_By_Mutiply_1_1_For_Exist_RotbeBandi_Other_Calculated As CheckBox
+    Friend WithEvents Ckb_Form580_RotbeBandi_Calc_Calculated As CheckBox
+    Friend WithEvents Ckb_Form580_RotbeBandi_Show_Calculated As CheckBox
+    Friend WithEvents Ckb_Form580_RotbeBandi_14010101_View_Hokm_14000631_Current As CheckBox
+    Friend WithEvents Ckb_Form580_RotbeBandi_14010101_View_Hokm_14000701_Current As CheckBox
+    Friend WithEvents Ckb_Form580_RotbeBandi_RoundType_Current As CheckBox
+    Friend WithEvents Ckb_Form580_RotbeBandi_From_14010101_Current As CheckBox
+    Friend WithEvents Ckb_Form580_RotbeBandi_14000701_Current As CheckBox
+    Friend WithEvents Ckb_Form580_Vige_Calc_By_Shoghl_Mutiply_1_1_For_Exist_RotbeBandi_Other_Current As CheckBox
+    Friend WithEvents Ckb_Form580_Shoghl_Calc_By_Mutiply_1_1_For_Exist_RotbeBandi_other_Current As CheckBox
+    Friend WithEvents Ckb_Form580_RotbeBandi_Calc_Current As CheckBox
+    Friend WithEvents Ckb_Form580_RotbeBandi_Show_Current As CheckBox
+    Friend WithEvents Ckb_Form580_RotbeBandi_14010101_View_Hokm_14000631_Source As CheckBox
+    Friend WithEvents Ckb_Form580_RotbeBandi_14010101_View_Hokm_14000701_Source As CheckBox
+    Friend WithEvents Ckb_Form580_RotbeBandi_RoundType_Source As CheckBox
+    Friend WithEvents Ckb_Form580_RotbeBandi_From_14010101_Source As CheckBox
+    Friend WithEvents Ckb_Form580_RotbeBandi_14000701_Source As CheckBox
+    Friend WithEvents Ckb_Form580_Vige_Calc_By_Shoghl_Mutiply_1_1_For_Exist_RotbeBandi_Other_Source As CheckBox
+    Friend WithEvents Ckb_Form580_Shoghl_Calc_By_Mutiply_1_1_For_Exist_RotbeBandi_Other_Source As CheckBox
+    Friend WithEvents Ckb_Form580_RotbeBandi_Calc_Source As CheckBox
+    Friend WithEvents Ckb_Form580_RotbeBandi_Show_Source As CheckBox
+    Friend WithEvents Label45 As System.Windows.Forms.Label
+    Friend WithEvents BtnSelectXPost As Janus.Windows.EditControls.UIButton
+    Friend WithEvents BtnSelectPost As Janus.Windows.EditControls.UIButton
+    Friend WithEvents Label40 As System.Windows.Forms.Label
+    Friend WithEvents CmbPerfectTalent As Janus.Windows.EditControls.UIComboBox
+    Friend WithEvents Label55 As System.Windows.Forms.Label
+    Friend WithEvents CmbPerfectTalent_Hokm As Janus.Windows.EditControls.UIComboBox
+    Friend WithEvents Label52 As System.Windows.Forms.Label
+    Friend WithEvents NumEmtiazFogholadeTakhassosi_Hokm As System.Windows.Forms.NumericUpDown
+    Friend WithEvents NumFogholadeTakhassosi As System.Windows.Forms.NumericUpDown
+    Friend WithEvents NumEmtiazFogholadeTakhassosi As System.Windows.Forms.NumericUpDown
+    Friend WithEvents NumFogholadeTakhassosi_Hokm As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Lbl_FogholadeTakhassosi As System.Windows.Forms.Label
+    Friend WithEvents Ckb_Form580_Shoghl_Khadamat_Calc_By_Mutiply_1_1_Calculated As System.Windows.Forms.CheckBox
+    Friend WithEvents Ckb_Form580_Shoghl_Khadamat_Calc_By_Mutiply_1_1_Current As System.Windows.Forms.CheckBox
+    Friend WithEvents Ckb_Form580_Shoghl_Khadamat_Calc_By_Mutiply_1_1_Source As System.Windows.Forms.CheckBox
+End Class

@@ -1,0 +1,55 @@
+Partial Class FrmInsertHokm580
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents LblFogholadeModiriat_BandZ As System.Windows.Forms.Label
+    Friend WithEvents Ckb_Form580_Shoghl_Score_RoundType_Calculated As System.Windows.Forms.CheckBox
+    Friend WithEvents Ckb_Form580_Shoghl_Score_RoundType_Current As System.Windows.Forms.CheckBox
+    Friend WithEvents Ckb_Form580_Shoghl_Score_RoundType_Source As System.Windows.Forms.CheckBox
+    Friend WithEvents Ckb_Form580_HadeaghlDaryafti_By_Last_Year_Calculated As System.Windows.Forms.CheckBox
+    Friend WithEvents Ckb_Form580_HadeaghlDaryafti_By_Last_Year_Current As System.Windows.Forms.CheckBox
+    Friend WithEvents Ckb_Form580_HadeaghlDaryafti_By_Last_Year_Source As System.Windows.Forms.CheckBox
+    Friend WithEvents TbpFogholadeTakhassosi_Calculated As Janus.Windows.UI.Tab.UITabPage
+    Friend WithEvents Ckb_FogholadeTakhassosi_Calculated As System.Windows.Forms.CheckBox
+    Friend WithEvents TbpFogholadeTakhassosi_Current As Janus.Windows.UI.Tab.UITabPage
+    Friend WithEvents Ckb_FogholadeTakhassosi_Current As System.Windows.Forms.CheckBox
+    Friend WithEvents TbpFogholadeTakhassosi_Source As Janus.Windows.UI.Tab.UITabPage
+    Friend WithEvents Ckb_FogholadeTakhassosi_Source As System.Windows.Forms.CheckBox
+    Friend WithEvents Ckb_Form580_Tadil_Or_BandAlef_Subract_5000_Calculated As System.Windows.Forms.CheckBox
+    Friend WithEvents Ckb_Form580_Tadil_Or_BandAlef_Subract_5000_Current As System.Windows.Forms.CheckBox
+    Friend WithEvents Ckb_Form580_Tadil_Or_BandAlef_Subract_5000_Source As System.Windows.Forms.CheckBox
+    Friend WithEvents Ckb_Form580_Tadil_Or_BandAlef_Plus_Score_0_5_Calculated As System.Windows.Forms.CheckBox
+    Friend WithEvents Ckb_Form580_Tadil_Or_BandAlef_Plus_Score_0_5_Current As System.Windows.Forms.CheckBox
+    Friend WithEvents Ckb_Form580_Tadil_Or_BandAlef_Plus_Score_0_5_Source As System.Windows.Forms.CheckBox
+    Friend WithEvents Ckb_Form580_Tadil_Or_BandAlef_Max_Fi_Calculated As System.Windows.Forms.CheckBox
+    Friend WithEvents Ckb_Form580_Tadil_Or_BandAlef_Max_Fi_Current As System.Windows.Forms.CheckBox
+    Friend WithEvents Ckb_Form580_Tadil_Or_BandAlef_Max_Fi_Source As System.Windows.Forms.CheckBox
+    Friend WithEvents Ckb_Form580_TafavotBandYe98_Calc_By_TafavotTatbigh_Calculated As System.Windows.Forms.CheckBox
+    Friend WithEvents Ckb_Form580_TafavotBandYe98_Calc_By_TafavotTatbigh_Current As System.Windows.Forms.CheckBox
+    Friend WithEvents Ckb_Form580_TafavotBandYe98_Calc_By_TafavotTatbigh_Source As System.Windows.Forms.CheckBox
+    Friend WithEvents Ckb_Form580_TafavotBandYe98_Calc_BadiAbohava_Source As System.Windows.Forms.CheckBox
+    Friend WithEvents Ckb_Form580_TafavotBandYe98_Calc_ToseaYafteh_Source As System.Windows.Forms.CheckBox
+    Friend WithEvents Ckb_Form580_TafavotBandYe98_Calc_Olad_Source As System.Windows.Forms.CheckBox
+    Friend WithEvents Ckb_Form580_TafavotBandYe98_Calc_Aelemandi_Source As System.Windows.Forms.CheckBox
+    Friend WithEvents Ckb_Form580_TafavotBandYe98_Calc_BadiAbohava_Current As System.Windows.Forms.CheckBox
+    Friend WithEvents Ckb_Form580_TafavotBandYe98_Calc_ToseaYafteh_Current As System.Windows.Forms.CheckBox
+    Friend WithEvents Ckb_Form580_TafavotBandYe98_Calc_Olad_Current As System.Windows.Forms.CheckBox
+    Friend WithEvents Ckb_Form580_TafavotBandYe98_Calc_Aelemandi_Current As System.Windows.Forms.CheckBox
+    Friend WithEvents Ckb_Form580_TafavotBandYe98_Calc_BadiAbohava_Calculated As System.Windows.Forms.CheckBox
+    Friend WithEvents Ckb_Form580_TafavotBandYe98_Calc_ToseaYafteh_Calculated As System.Windows.Forms.CheckBox
+    Friend WithEvents Ckb_Form580_TafavotBandYe98_Calc_Olad_Calculated As System.Windows.Forms.CheckBox
+    Friend WithEvents Ckb_Form580_TafavotBandYe98_Calc_Aelemandi_Calculated As System.Windows.Forms.CheckBox
+    Friend WithEvents Ckb_Form580_TafavotBandYe98_Calc_By_LastHokm97_And_18_Darsad_By_LastZaribBazneshastegi_Calculated As System.Windows.Forms.CheckBox
+    Friend WithEvents Ckb_Form580_TafavotBandYe98_Calc_By_LastHokm97_And_18_Darsad_By_LastZaribBazneshastegi_Current As System.Windows.Forms.CheckBox
+    Friend WithEvents Ckb_Form580_TafavotBandYe98_Calc_By_LastHokm97_And_18_Darsad_By_LastZaribBazneshastegi_Source As System.Windows.Forms.CheckBox
+    Friend WithEvents Ckb_Form580_TafavotBandYe98_Calc_Sayer_Calculated As System.Windows.Forms.CheckBox
+    Friend WithEvents Ckb_Form580_TafavotBandYe98_Calc_Sayer_Current As System.Windows.Forms.CheckBox
+    Friend WithEvents Ckb_Form580_TafavotBandYe98_Calc_Sayer_Source As System.Windows.Forms.CheckBox
+    Friend WithEvents Ckb_Form580_TafavotBandYe98_Max_Fi_Calculated As System.Windows.Forms.CheckBox
+    Friend WithEvents Ckb_Form580_TafavotBandYe98_Max_Fi_Current As System.Windows.Forms.CheckBox
+    Friend WithEvents Ckb_Form580_TafavotBandYe98_Max_Fi_Source As System.Windows.Forms.CheckBox
+    Friend WithEvents NumFogholadeModiriat_BandZ As System.Windows.Forms.NumericUpDown
+    Friend WithEvents NumEmtiazFogholadeModiriat_BandZ As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Ckb_BandZ As Janus.Windows.EditControls.UICheckBox
+    Friend WithEvents NumFogholAdeShoghl_BandZ As System.Windows.Forms.NumericUpDown
+    Friend WithEvents NumEmtiazFogholAdeShoghl_BandZ As System.Windows.Forms.NumericUpDown
+End Class

@@ -1,0 +1,4 @@
+Partial Class FrmInsertHokmBedehiKosorErfaghiEstesnaii
+    Inherits System.Windows.Forms.Form
+
+End Class

@@ -1,0 +1,52 @@
+Partial Class FrmInsertLicenseKey_For_Site
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents TxtEncryptFamilyRiasat As Janus.Windows.GridEX.EditControls.EditBox
+    Friend WithEvents LblReferenceFamilyRiasat As System.Windows.Forms.Label
+    Friend WithEvents TxtReferenceFamilyRiasat As Janus.Windows.GridEX.EditControls.EditBox
+    Friend WithEvents UiGroupBox9 As Janus.Windows.EditControls.UIGroupBox
+    Friend WithEvents LblDecryptNameRiasat As System.Windows.Forms.Label
+    Friend WithEvents LblEncryptNameRiasat As System.Windows.Forms.Label
+    Friend WithEvents TxtDecryptNameRiasat As Janus.Windows.GridEX.EditControls.EditBox
+    Friend WithEvents TxtEncryptNameRiasat As Janus.Windows.GridEX.EditControls.EditBox
+    Friend WithEvents LblReferenceNameRiasat As System.Windows.Forms.Label
+    Friend WithEvents TxtReferenceNameRiasat As Janus.Windows.GridEX.EditControls.EditBox
+    Friend WithEvents GrpAddressDownloadSoftwareOne As Janus.Windows.EditControls.UIGroupBox
+    Friend WithEvents TxtReferenceAddressDownloadSoftwareOne As Janus.Windows.GridEX.EditControls.EditBox
+    Friend WithEvents LblDecryptAddressDownloadSoftwareOne As System.Windows.Forms.Label
+    Friend WithEvents LblReferenceAddressDownloadSoftwareOne As System.Windows.Forms.Label
+    Friend WithEvents LblEncryptAddressDownloadSoftwareOne As System.Windows.Forms.Label
+    Friend WithEvents TxtDecryptAddressDownloadSoftwareOne As Janus.Windows.GridEX.EditControls.EditBox
+    Friend WithEvents TxtEncryptAddressDownloadSoftwareOne As Janus.Windows.GridEX.EditControls.EditBox
+    Friend WithEvents GrpCaptionVersionSoftware As Janus.Windows.EditControls.UIGroupBox
+    Friend WithEvents LblDecryptCaptionVersionSoftware As System.Windows.Forms.Label
+    Friend WithEvents LblReferenceCaptionVersionSoftware As System.Windows.Forms.Label
+    Friend WithEvents LblEncryptCaptionVersionSoftware As System.Windows.Forms.Label
+    Friend WithEvents TxtReferenceCaptionVersionSoftware As Janus.Windows.GridEX.EditControls.EditBox
+    Friend WithEvents TxtEncryptCaptionVersionSoftware As Janus.Windows.GridEX.EditControls.EditBox
+    Friend WithEvents TxtDecryptCaptionVersionSoftware As Janus.Windows.GridEX.EditControls.EditBox
+    Friend WithEvents GrpAddressDownloadReportOne As Janus.Windows.EditControls.UIGroupBox
+    Friend WithEvents LblDecryptAddressDownloadReportOne As System.Windows.Forms.Label
+    Friend WithEvents LblReferenceAddressDownloadReportOne As System.Windows.Forms.Label
+    Friend WithEvents LblEncryptAddressDownloadReportOne As System.Windows.Forms.Label
+    Friend WithEvents TxtDecryptAddressDownloadReportOne As Janus.Windows.GridEX.EditControls.EditBox
+    Friend WithEvents TxtEncryptAddressDownloadReportOne As Janus.Windows.GridEX.EditControls.EditBox
+    Friend WithEvents TxtReferenceAddressDownloadReportOne As Janus.Windows.GridEX.EditControls.EditBox
+    Friend WithEvents UiGroupBox11 As Janus.Windows.EditControls.UIGroupBox
+    Friend WithEvents TxtDecryptAddressDownloadReportTwo As Janus.Windows.GridEX.EditControls.EditBox
+    Friend WithEvents TxtEncryptAddressDownloadReportTwo As Janus.Windows.GridEX.EditControls.EditBox
+    Friend WithEvents TxtReferenceAddressDownloadReportTwo As Janus.Windows.GridEX.EditControls.EditBox
+    Friend WithEvents LblDecryptAddressDownloadReportTwo As System.Windows.Forms.Label
+    Friend WithEvents LblReferenceAddressDownloadReportTwo As System.Windows.Forms.Label
+    Friend WithEvents LblEncryptAddressDownloadReportTwo As System.Windows.Forms.Label
+    Friend WithEvents GrpAddressDownloadSoftwareُصخ As Janus.Windows.EditControls.UIGroupBox
+    Friend WithEvents TxtDecryptAddressDownloadSoftwareTwo As Janus.Windows.GridEX.EditControls.EditBox
+    Friend WithEvents TxtEncryptAddressDownloadSoftwareTwo As Janus.Windows.GridEX.EditControls.EditBox
+    Friend WithEvents TxtReferenceAddressDownloadSoftwareTwo As Janus.Windows.GridEX.EditControls.EditBox
+    Friend WithEvents LblDecryptAddressDownloadSoftwareTwo As System.Windows.Forms.Label
+    Friend WithEvents LblReferenceAddressDownloadSoftwareTwo As System.Windows.Forms.Label
+    Friend WithEvents LblEncryptAddressDownloadSoftwareTwo As System.Windows.Forms.Label
+    Friend WithEvents GrpDirectFromAddressDownload As Janus.Windows.EditControls.UIGroupBox
+    Friend WithEvents TxtEncryptDirectFromAddressDownload As Janus.Windows.GridEX.EditControls.EditBox
+    Friend WithEvents LblEncryptDirectFromAddressDownload As System.Windows.Forms.Label
+End Class

@@ -1,0 +1,54 @@
+Partial Class FrmLicenseKey
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents TxtOstanhogh As System.Windows.Forms.TextBox
+    Friend WithEvents GrpBack As Janus.Windows.EditControls.UIGroupBox
+    Friend WithEvents grdinfo As Janus.Windows.GridEX.GridEX
+    Friend WithEvents OfCMain As Janus.Windows.Ribbon.OfficeFormAdorner
+    Friend WithEvents LeftRebar1 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents CmMain As Janus.Windows.UI.CommandBars.UICommandManager
+    Friend WithEvents BottomRebar1 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents RightRebar1 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents TopRebar1 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents CntMain As Janus.Windows.UI.CommandBars.UIContextMenu
+    Friend WithEvents BtnConfrimMainDataBaseByThisFile As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents BtnEdit As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents BtnNew As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents BtnRegisterCurrntVersionForAll As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents BtnDelete As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents BtnLoadFromFile As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents BtnUpdate As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents BtnClearDupcicate As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents BtnDescryptAll As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents BtnNew1 As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents BtnDelete1 As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents splOther As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents BtnLoadFromFile1 As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents BtnClearDupcicate1 As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents BtnConfrimMainDataBaseByThisFile1 As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents BtnRegisterCurrntVersionForAll1 As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents BtnUpdate1 As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents BtnDescryptAll_Asc1 As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents BtnEdit1 As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents LblTypeCodiing As System.Windows.Forms.Label
+    Friend WithEvents cmbCodiing As Janus.Windows.EditControls.UIComboBox
+    Friend WithEvents BtnRegisterFullItemForAllSelected As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents BtnRegisterFullItemForAllSelected1 As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents BtnCreateLicenseFile As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents BtnCreateLicenseFile1 As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents splDescrypt As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents splSite As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents CntExportTextFileLicense As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents CntBlogskyLicense As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents BtnDescryptAscBlogSkyLicense As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents BtnDescryptAscWBlogSkyLicense As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents CntBlogixLicense As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents BtnDescryptAscBlogixLicense As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents BtnDescryptAscWBlogixLicense As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents CntKgsoftirLicense As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents BtnDescryptAscKgsoftirLicense As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents BtnDescryptAscWKgsoftirLicense As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents BtnDescryptAscBlogSkyLicense1 As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents BtnDescryptAscWBlogSkyLicense1 As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents BtnDescryptAscBlogixLicense1 As Janus.Windows.UI.CommandBars.UICommand
+End Class

@@ -1,0 +1,53 @@
+Partial Class FrmPadashPaianKhedmatVaZakhireMorkhasi
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents OffMain As Janus.Windows.Ribbon.OfficeFormAdorner
+    Friend WithEvents GrpBack As Janus.Windows.EditControls.UIGroupBox
+    Friend WithEvents TbMain As Janus.Windows.UI.Tab.UITab
+    Friend WithEvents TbpSanavat As Janus.Windows.UI.Tab.UITabPage
+    Friend WithEvents GrdInfo_Savabegh As Janus.Windows.GridEX.GridEX
+    Friend WithEvents TbpPadashPaianKhedmat As Janus.Windows.UI.Tab.UITabPage
+    Friend WithEvents GrdInfo_Hokm As Janus.Windows.GridEX.GridEX
+    Friend WithEvents GrpSumOk_By_Misarel_TbHPadashPaianKhedmatVaZakhireMorkhasi As Janus.Windows.EditControls.UIGroupBox
+    Friend WithEvents LblSumDay_Final_TbHPadashPaianKhedmatVaZakhireMorkhasi As System.Windows.Forms.Label
+    Friend WithEvents LblSumMonth_Final_TbHPadashPaianKhedmatVaZakhireMorkhasi As System.Windows.Forms.Label
+    Friend WithEvents LblSumYear_Final_TbHPadashPaianKhedmatVaZakhireMorkhasi As System.Windows.Forms.Label
+    Friend WithEvents SptSanavat As System.Windows.Forms.SplitContainer
+    Friend WithEvents LeftRebar1 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents CmdMng As Janus.Windows.UI.CommandBars.UICommandManager
+    Friend WithEvents BottomRebar1 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents RightRebar1 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents TopRebar1 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents BtnBefore As Janus.Windows.EditControls.UIButton
+    Friend WithEvents BtnNext As Janus.Windows.EditControls.UIButton
+    Friend WithEvents CntMnu As Janus.Windows.UI.CommandBars.UIContextMenu
+    Friend WithEvents NumSumDay_Final_TbHPadashPaianKhedmatVaZakhireMorkhasi As Janus.Windows.GridEX.EditControls.IntegerUpDown
+    Friend WithEvents NumSumMonth_Final_TbHPadashPaianKhedmatVaZakhireMorkhasi As Janus.Windows.GridEX.EditControls.IntegerUpDown
+    Friend WithEvents NumSumYear_Final_TbHPadashPaianKhedmatVaZakhireMorkhasi As Janus.Windows.GridEX.EditControls.IntegerUpDown
+    Friend WithEvents TxtZarib_By_Misarel_TbHPadashPaianKhedmatVaZakhireMorkhasi As Janus.Windows.GridEX.EditControls.NumericEditBox
+    Friend WithEvents BtnReload As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents BtnReceiveHokm As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents BtnReload1 As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents BtnReceiveHokm1 As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents TxtFamily As Janus.Windows.GridEX.EditControls.EditBox
+    Friend WithEvents TxtName As Janus.Windows.GridEX.EditControls.EditBox
+    Friend WithEvents TxtCode As Janus.Windows.GridEX.EditControls.EditBox
+    Friend WithEvents GrdInfoCalcSavabegh As Janus.Windows.GridEX.GridEX
+    Friend WithEvents BtnCancel As Janus.Windows.EditControls.UIButton
+    Friend WithEvents GrdInfoCalcPadash As Janus.Windows.GridEX.GridEX
+    Friend WithEvents LblSumYearOk_By_Misarel_TbHPadashPaianKhedmatVaZakhireMorkhasi As System.Windows.Forms.Label
+    Friend WithEvents SpltHokm As System.Windows.Forms.SplitContainer
+    Friend WithEvents SpltHeaderHokm As System.Windows.Forms.SplitContainer
+    Friend WithEvents TxtZarib_By_OptionsSoftware_TbHPadashPaianKhedmatVaZakhireMorkhasi As Janus.Windows.GridEX.EditControls.NumericEditBox
+    Friend WithEvents TxtZarib_By_Ghavanin_TbHPadashPaianKhedmatVaZakhireMorkhasi As Janus.Windows.GridEX.EditControls.NumericEditBox
+    Friend WithEvents LblZarib_By_Ghavanin_TbHPadashPaianKhedmatVaZakhireMorkhasi As System.Windows.Forms.Label
+    Friend WithEvents TxtShHesab_TbHPadashPaianKhedmatVaZakhireMorkhasi As Janus.Windows.GridEX.EditControls.EditBox
+    Friend WithEvents CmbNbank_TbHPadashPaianKhedmatVaZakhireMorkhasi As Janus.Windows.EditControls.UIComboBox
+    Friend WithEvents LblShHesab_TbHPadashPaianKhedmatVaZakhireMorkhasi As System.Windows.Forms.Label
+    Friend WithEvents LblNbank_TbHPadashPaianKhedmatVaZakhireMorkhasi As System.Windows.Forms.Label
+    Friend WithEvents GrpSum_Morakhasi_TbHPadashPaianKhedmatVaZakhireMorkhasi As Janus.Windows.EditControls.UIGroupBox
+    Friend WithEvents NumSumHour_Final_Morakhasi_TbHPadashPaianKhedmatVaZakhireMorkhasi As Janus.Windows.GridEX.EditControls.IntegerUpDown
+End Class

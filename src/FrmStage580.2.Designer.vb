@@ -1,0 +1,55 @@
+Partial Class FrmStage580
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents FName As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents TbMain As Janus.Windows.UI.Tab.UITab
+    Friend WithEvents TbpOne As Janus.Windows.UI.Tab.UITabPage
+    Friend WithEvents TbpTwo As Janus.Windows.UI.Tab.UITabPage
+    Friend WithEvents grdinfo As Janus.Windows.GridEX.GridEX
+    Friend WithEvents GrdinfoFour As Janus.Windows.GridEX.GridEX
+    Friend WithEvents GrdinfoThree As Janus.Windows.GridEX.GridEX
+    Friend WithEvents GrdinfoTwo As Janus.Windows.GridEX.GridEX
+    Friend WithEvents grdInfoOne As Janus.Windows.GridEX.GridEX
+    Friend WithEvents TbpThree As Janus.Windows.UI.Tab.UITabPage
+    Friend WithEvents GrdVares As Janus.Windows.GridEX.GridEX
+    Friend WithEvents CmdMng As Janus.Windows.UI.CommandBars.UICommandManager
+    Friend WithEvents BottomRebar1 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents BtnNew As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents BtnEdit As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents BtnDelete As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents TopRebar1 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents CntMnu As Janus.Windows.UI.CommandBars.UIContextMenu
+    Friend WithEvents BtnNew1 As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents BtnEdit1 As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents BtnDelete1 As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents Separator1 As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents LeftRebar1 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents RightRebar1 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents BtnInsertExcelHokm As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents BtnInsertExcelHokm1 As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents GrpBack As Janus.Windows.EditControls.UIGroupBox
+    Friend WithEvents BtnBefore As Janus.Windows.EditControls.UIButton
+    Friend WithEvents BtnNext As Janus.Windows.EditControls.UIButton
+    Friend WithEvents TbpInfo As Janus.Windows.UI.Tab.UITabPage
+    Friend WithEvents TxtAveHogh As System.Windows.Forms.TextBox
+    Friend WithEvents LblHoghogh As System.Windows.Forms.Label
+    Friend WithEvents TxtHoghogh As System.Windows.Forms.TextBox
+    Friend WithEvents TxtHoghogh109 As System.Windows.Forms.TextBox
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents LblAddress As System.Windows.Forms.Label
+    Friend WithEvents LblTel As System.Windows.Forms.Label
+    Friend WithEvents LblMob As System.Windows.Forms.Label
+    Friend WithEvents LblKPosti As System.Windows.Forms.Label
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents CkbDarman As System.Windows.Forms.CheckBox
+    Friend WithEvents txtDtMadrak As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents LblMadrakCalrorio As System.Windows.Forms.Label
+    Friend WithEvents LblDtMadrak As System.Windows.Forms.Label
+    Friend WithEvents LblReshteMadrak As System.Windows.Forms.Label
+    Friend WithEvents txtShHesab As System.Windows.Forms.TextBox
+    Friend WithEvents LblShHesab As System.Windows.Forms.Label
+    Friend WithEvents LblcodeShobe As System.Windows.Forms.Label
+End Class

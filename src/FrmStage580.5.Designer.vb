@@ -1,0 +1,51 @@
+Partial Class FrmStage580
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents LblReshteMadrakCalrorio As System.Windows.Forms.Label
+    Friend WithEvents TxtCshobe As System.Windows.Forms.TextBox
+    Friend WithEvents GrpHeader As Janus.Windows.EditControls.UIGroupBox
+    Friend WithEvents LblDtBorn As System.Windows.Forms.Label
+    Friend WithEvents CmbTaahol As System.Windows.Forms.ComboBox
+    Friend WithEvents LblTaahol As System.Windows.Forms.Label
+    Friend WithEvents LblMborn As System.Windows.Forms.Label
+    Friend WithEvents LblJensiat As System.Windows.Forms.Label
+    Friend WithEvents LblMsodor As System.Windows.Forms.Label
+    Friend WithEvents TxtMborn As System.Windows.Forms.TextBox
+    Friend WithEvents txtDtBorn As System.Windows.Forms.TextBox
+    Friend WithEvents TxtMsodor As System.Windows.Forms.TextBox
+    Friend WithEvents CmbJensiat As System.Windows.Forms.ComboBox
+    Friend WithEvents LblCode As System.Windows.Forms.Label
+    Friend WithEvents TxtCode As System.Windows.Forms.TextBox
+    Friend WithEvents LblName As System.Windows.Forms.Label
+    Friend WithEvents LblshMostakhdem As System.Windows.Forms.Label
+    Friend WithEvents LblFamily As System.Windows.Forms.Label
+    Friend WithEvents TxtNFather As System.Windows.Forms.TextBox
+    Friend WithEvents LblShShenas As System.Windows.Forms.Label
+    Friend WithEvents TxtShMostakhdem As System.Windows.Forms.TextBox
+    Friend WithEvents TxtFamily As System.Windows.Forms.TextBox
+    Friend WithEvents LblNFather As System.Windows.Forms.Label
+    Friend WithEvents TxtName As System.Windows.Forms.TextBox
+    Friend WithEvents TxtCmeli As System.Windows.Forms.TextBox
+    Friend WithEvents LblCMeli As System.Windows.Forms.Label
+    Friend WithEvents TxtShShenasname As System.Windows.Forms.TextBox
+    Friend WithEvents CmbPostCalrorio As Janus.Windows.EditControls.UIComboBox
+    Friend WithEvents CmbReshteMadrakCalrorio As Janus.Windows.EditControls.UIComboBox
+    Friend WithEvents CmbMadrakCalrorio As Janus.Windows.EditControls.UIComboBox
+    Friend WithEvents CmbMsodorCalrorio As Janus.Windows.EditControls.UIComboBox
+    Friend WithEvents CmbCodeMadrakCalrorio As Janus.Windows.EditControls.UIComboBox
+    Friend WithEvents CmbCodePostCalrorio As Janus.Windows.EditControls.UIComboBox
+    Friend WithEvents CmbCodeMsodorCalrorio As Janus.Windows.EditControls.UIComboBox
+    Friend WithEvents CmbCodeReshteMadrakCalrorio As Janus.Windows.EditControls.UIComboBox
+    Friend WithEvents NumGorohErfaghi As Janus.Windows.GridEX.EditControls.IntegerUpDown
+    Friend WithEvents NumGorohTashvighi As Janus.Windows.GridEX.EditControls.IntegerUpDown
+    Friend WithEvents NumTabagheTashvighi As Janus.Windows.GridEX.EditControls.IntegerUpDown
+    Friend WithEvents NumChildNo As Janus.Windows.GridEX.EditControls.IntegerUpDown
+    Friend WithEvents NumRozTajil As Janus.Windows.GridEX.EditControls.IntegerUpDown
+    Friend WithEvents NumMahTajil As Janus.Windows.GridEX.EditControls.IntegerUpDown
+    Friend WithEvents NumSalTajil As Janus.Windows.GridEX.EditControls.IntegerUpDown
+    Friend WithEvents CmbNamePost As Janus.Windows.EditControls.UIComboBox
+    Friend WithEvents CmbCodePost As Janus.Windows.EditControls.UIComboBox
+    Friend WithEvents BtnSelectXPost As Janus.Windows.EditControls.UIButton
+    Friend WithEvents BtnSelectPost As Janus.Windows.EditControls.UIButton
+    Friend WithEvents BtnSelectXCity As Janus.Windows.EditControls.UIButton
+End Class

@@ -1,0 +1,50 @@
+Partial Class FrmStage580
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents BtnMsBargharari As Janus.Windows.EditControls.UIButton
+    Friend WithEvents BtnMadrak As Janus.Windows.EditControls.UIButton
+    Friend WithEvents BtnSelectXEduField As Janus.Windows.EditControls.UIButton
+    Friend WithEvents BtnSelectXMadrak As Janus.Windows.EditControls.UIButton
+    Friend WithEvents BtnEstekhdam As Janus.Windows.EditControls.UIButton
+    Friend WithEvents BtnTypeEstekhdam As Janus.Windows.EditControls.UIButton
+    Friend WithEvents BtnNbank As Janus.Windows.EditControls.UIButton
+    Friend WithEvents BtnRetryReceiveHokmFile_UpdateHistory As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents BtnRetryReceiveForm502File As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents BtnRetryReceiveForm502File1 As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents BtnRetryReceiveHokmFile1 As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents BtnRetryReceiveHokmFile_DeleteHistory As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents BtnRetryReceiveHokmFile_DeleteHistory1 As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents LblPerfectTalent As System.Windows.Forms.Label
+    Friend WithEvents CmbPerfectTalent As Janus.Windows.EditControls.UIComboBox
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents EditBox1 As Janus.Windows.GridEX.EditControls.EditBox
+    Friend WithEvents EditBox2 As Janus.Windows.GridEX.EditControls.EditBox
+    Friend WithEvents EditBox3 As Janus.Windows.GridEX.EditControls.EditBox
+    Friend WithEvents EditBox9 As Janus.Windows.GridEX.EditControls.EditBox
+    Friend WithEvents EditBox8 As Janus.Windows.GridEX.EditControls.EditBox
+    Friend WithEvents EditBox7 As Janus.Windows.GridEX.EditControls.EditBox
+    Friend WithEvents EditBox6 As Janus.Windows.GridEX.EditControls.EditBox
+    Friend WithEvents EditBox5 As Janus.Windows.GridEX.EditControls.EditBox
+    Friend WithEvents EditBox4 As Janus.Windows.GridEX.EditControls.EditBox
+    Friend WithEvents GrpBedehiJanbazan As Janus.Windows.EditControls.UIGroupBox
+    Friend WithEvents TxtSumBedehiHoghogh As Janus.Windows.GridEX.EditControls.EditBox
+    Friend WithEvents TxtBedehiHoghogh As Janus.Windows.GridEX.EditControls.EditBox
+    Friend WithEvents TxtBedehiKosor As Janus.Windows.GridEX.EditControls.EditBox
+    Friend WithEvents Label36 As System.Windows.Forms.Label
+    Friend WithEvents Label35 As System.Windows.Forms.Label
+    Friend WithEvents TxtMabnaBedehiHoghogh As Janus.Windows.GridEX.EditControls.EditBox
+    Friend WithEvents Label33 As System.Windows.Forms.Label
+    Friend WithEvents Label39 As System.Windows.Forms.Label
+    Friend WithEvents Label34 As System.Windows.Forms.Label
+    Friend WithEvents TxtMabnaBedehi As Janus.Windows.GridEX.EditControls.EditBox
+    Friend WithEvents Label17 As System.Windows.Forms.Label
+    Friend WithEvents Label16 As System.Windows.Forms.Label
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents TxtYearErfaghi As Janus.Windows.GridEX.EditControls.EditBox
+    Friend WithEvents TxtMonthErfaghi As Janus.Windows.GridEX.EditControls.EditBox
+    Friend WithEvents TxtDayErfaghi As Janus.Windows.GridEX.EditControls.EditBox
+    Friend WithEvents BtnRetyRecieveTakafol_File As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents BtnRetyRecieveTakafol_File1 As Janus.Windows.UI.CommandBars.UICommand
+End Class

@@ -1,0 +1,57 @@
+Partial Class FrmStageFormFiveOne
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents GrpBAck As Janus.Windows.EditControls.UIGroupBox
+    Friend WithEvents TbMain As Janus.Windows.UI.Tab.UITab
+    Friend WithEvents BtnBefore As Janus.Windows.EditControls.UIButton
+    Friend WithEvents BtnNext As Janus.Windows.EditControls.UIButton
+    Friend WithEvents BtnCancel As Janus.Windows.EditControls.UIButton
+    Friend WithEvents OfficeFormAdorner1 As Janus.Windows.Ribbon.OfficeFormAdorner
+    Friend WithEvents TbpHokm As Janus.Windows.UI.Tab.UITabPage
+    Friend WithEvents TbpRizKosor As Janus.Windows.UI.Tab.UITabPage
+    Friend WithEvents TbpFormFiveOne As Janus.Windows.UI.Tab.UITabPage
+    Friend WithEvents GrdInfoHokm As Janus.Windows.GridEX.GridEX
+    Friend WithEvents GrdInfoHokmItem As Janus.Windows.GridEX.GridEX
+    Friend WithEvents GrdInfoRizKosor As Janus.Windows.GridEX.GridEX
+    Friend WithEvents GrdinfoFormFiveOne As Janus.Windows.GridEX.GridEX
+    Friend WithEvents LblDtEnd As System.Windows.Forms.Label
+    Friend WithEvents LblDtEjra As System.Windows.Forms.Label
+    Friend WithEvents LeftRebar1 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents CmdmMain As Janus.Windows.UI.CommandBars.UICommandManager
+    Friend WithEvents BottomRebar1 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents BtnNew As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents BtnEdit As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents BtnDelete As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents RightRebar1 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents TopRebar1 As Janus.Windows.UI.CommandBars.UIRebar
+    Friend WithEvents CnmMain As Janus.Windows.UI.CommandBars.UIContextMenu
+    Friend WithEvents BtnNew1 As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents BtnEdit1 As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents BtnDelete1 As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents UiGroupBox1 As Janus.Windows.EditControls.UIGroupBox
+    Friend WithEvents LblPerseneli As System.Windows.Forms.Label
+    Friend WithEvents TxtCode As System.Windows.Forms.TextBox
+    Friend WithEvents LblName As System.Windows.Forms.Label
+    Friend WithEvents LblFamily As System.Windows.Forms.Label
+    Friend WithEvents TxtNFather As System.Windows.Forms.TextBox
+    Friend WithEvents TxtFamily As System.Windows.Forms.TextBox
+    Friend WithEvents LblFather As System.Windows.Forms.Label
+    Friend WithEvents TxtName As System.Windows.Forms.TextBox
+    Friend WithEvents TxtDtEnd As Janus.Windows.GridEX.EditControls.EditBox
+    Friend WithEvents TxtDtStart As Janus.Windows.GridEX.EditControls.EditBox
+    Friend WithEvents ErrMain As System.Windows.Forms.ErrorProvider
+    Friend WithEvents TxtDt As Janus.Windows.GridEX.EditControls.EditBox
+    Friend WithEvents TxtSn As Janus.Windows.GridEX.EditControls.EditBox
+    Friend WithEvents LblDt As System.Windows.Forms.Label
+    Friend WithEvents LblSn As System.Windows.Forms.Label
+    Friend WithEvents BtnCalcRetry As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents Separator1 As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents BtnCalcRetry1 As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents TxtDtMoafiatKosor As Janus.Windows.GridEX.EditControls.EditBox
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents TbpBedehiKosor As Janus.Windows.UI.Tab.UITabPage
+    Friend WithEvents BtnRetryHokm As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents BtnRetryHokm1 As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents GrdInfoFiBedehiKosor As Janus.Windows.GridEX.GridEX
+    Friend WithEvents GrdInfoBedehiKosor As Janus.Windows.GridEX.GridEX
+End Class
