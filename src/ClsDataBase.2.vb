@@ -20,7 +20,7 @@ Partial Public Class ClsDataBase
             Dim _Str_Ascii As String = String.Empty
             For i = 0 To _Str_Out.Length - 1 Step 2
                 Try
-                    _Str_Ascii = CType(_Str_Out.Item(i).ToString, Integer) * 128 + Asc(_Str_Out.Item(i + 1))
+                    _Str_Ascii = CType(_Str_Out.Chars(i).ToString, Integer) * 128 + Asc(_Str_Out.Chars(i + 1))
                     If _Str_Ascii.Length = 1 Then
                         _Str_Ascii = "00" & _Str_Ascii
                     ElseIf _Str_Ascii.Length = 2 Then
@@ -36,14 +36,14 @@ Partial Public Class ClsDataBase
             For j = 0 To _Str_Out.Length - 1 Step 3
                 _Str_Ascii = String.Empty
                 For q = 0 To 2
-                    If CType(_Str_Out.Item(j + q).ToString, Integer) - _List_Primes.Item((j - 1) / 3) < 0 Then
-                        If CType(_Str_Out.Item(j + q).ToString, Integer) - _List_Primes.Item((j - 1) / 3) Mod 10 < 0 Then
-                            _Str_Ascii = _Str_Ascii & CType(_Str_Out.Item(j + q).ToString, Integer) - _List_Primes.Item((j - 1) / 3) Mod 10 + 10
+                    If CType(_Str_Out.Chars(j + q).ToString, Integer) - _List_Primes.Item((j - 1) / 3) < 0 Then
+                        If CType(_Str_Out.Chars(j + q).ToString, Integer) - _List_Primes.Item((j - 1) / 3) Mod 10 < 0 Then
+                            _Str_Ascii = _Str_Ascii & CType(_Str_Out.Chars(j + q).ToString, Integer) - _List_Primes.Item((j - 1) / 3) Mod 10 + 10
                         Else
-                            _Str_Ascii = _Str_Ascii & CType(_Str_Out.Item(j + q).ToString, Integer) - _List_Primes.Item((j - 1) / 3) Mod 10
+                            _Str_Ascii = _Str_Ascii & CType(_Str_Out.Chars(j + q).ToString, Integer) - _List_Primes.Item((j - 1) / 3) Mod 10
                         End If
                     Else
-                        _Str_Ascii = _Str_Ascii & CType(_Str_Out.Item(j + q).ToString, Integer) - _List_Primes.Item((j - 1) / 3)
+                        _Str_Ascii = _Str_Ascii & CType(_Str_Out.Chars(j + q).ToString, Integer) - _List_Primes.Item((j - 1) / 3)
                     End If
                 Next
                 If _Str_Ascii.Length = 1 Then
@@ -144,14 +144,14 @@ Partial Public Class ClsDataBase
             For i = 0 To _Str_Out.Length - 1 Step 4
                 _Str_Sub1 = String.Empty
                 For j = 0 To 3
-                    If CType(_Str_Out.Item(i + j).ToString, Integer) - _List_Primes.Item(i / 4) < 0 Then
-                        If CType(_Str_Out.Item(i + j).ToString, Integer) - _List_Primes.Item(i / 4) Mod 10 < 0 Then
-                            _Str_Sub1 = _Str_Sub1 & CType(_Str_Out.Item(i + j).ToString, Integer) - _List_Primes.Item(i / 4) Mod 10 + 10
+                    If CType(_Str_Out.Chars(i + j).ToString, Integer) - _List_Primes.Item(i / 4) < 0 Then
+                        If CType(_Str_Out.Chars(i + j).ToString, Integer) - _List_Primes.Item(i / 4) Mod 10 < 0 Then
+                            _Str_Sub1 = _Str_Sub1 & CType(_Str_Out.Chars(i + j).ToString, Integer) - _List_Primes.Item(i / 4) Mod 10 + 10
                         Else
-                            _Str_Sub1 = _Str_Sub1 & CType(_Str_Out.Item(i + j).ToString, Integer) - _List_Primes.Item(i / 4) Mod 10
+                            _Str_Sub1 = _Str_Sub1 & CType(_Str_Out.Chars(i + j).ToString, Integer) - _List_Primes.Item(i / 4) Mod 10
                         End If
                     Else
-                        _Str_Sub1 = _Str_Sub1 & CType(_Str_Out.Item(i + j).ToString, Integer) - _List_Primes.Item(i / 4)
+                        _Str_Sub1 = _Str_Sub1 & CType(_Str_Out.Chars(i + j).ToString, Integer) - _List_Primes.Item(i / 4)
                     End If
                 Next
                 If _Str_Sub1.Length = 1 Then

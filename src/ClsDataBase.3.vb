@@ -125,6 +125,12 @@ Partial Public Class ClsDataBase
     ''' Fills objDataTable from _StrSql using the parameter lists and returns the same instance.
     ''' _lstParameterName must not be Nothing.
     ''' </summary>
+    ''' <summary>
+    ''' The same read as _ReadData, returned as the type of the table passed in.
+    ''' </summary>
+    Public Function _ReadData(Of T As DataTable)(ByVal objDataTable As T, Optional ByVal _var_TypeDataBase As ClsGlobal._TypeDataBase = ClsGlobal._TypeDataBase.None, Optional ByVal _Var_Path As String = "", Optional ByVal _Var_IntegratedSecurity As Boolean = False) As T
+        Return CType(_ReadData(CType(objDataTable, DataTable), _var_TypeDataBase, _Var_Path, _Var_IntegratedSecurity), T)
+    End Function
     Public Function _ReadData(ByVal objDataTable As DataTable _
                               , Optional ByVal _var_TypeDataBase As ClsGlobal._TypeDataBase = ClsGlobal._TypeDataBase.None _
                               , Optional ByVal _Var_Path As String = "" _

@@ -30,7 +30,6 @@ Partial Public Class ClsDataBase
 
     Public _IP As String = "10.30.170.6"
     Private _Key As String = "00000000"
-    Private Const _Str_Refrence As String = "REFERENCE_PLACEHOLDER"
     Public Shared _Keys As String = String.Empty
 
 #End Region

@@ -845,6 +845,10 @@ Partial Public Class ClsGlobal
         _Form580_Vige_Calc_230Edari_By_School
 
 
+        lstParametr = 257
+        Olad = 258
+        RRotbe = 259
+        Sal_Tahsili = 260
     End Enum
 
     ''' <summary>
@@ -1058,6 +1062,39 @@ Partial Public Class ClsGlobal
         FogholadeKhas = 129
 
 
+        _None = 0
+        [Nothing] = 0
+        All = 0
+        Cancel = 0
+        _No_Value = 0
+        _Jari = 0
+        _Eydi_Pardakht = 0
+        _TypeNotZeroCodePardakht_Tb05 = 0
+        _22 = 22
+        _23 = 23
+        _90 = 90
+        _115 = 115
+        _116 = 116
+        Shoghl = 86
+        Shaghel = 88
+        KhGang = 24
+        TafavvotBandYe98 = 115
+        Vige_Ahadi = 66
+        Vige_Ahadi_Tadil = 116
+        Tafavvot_Tatbigh_Maghamat = 93
+        FogholIsargari51 = 27
+        Fogholadeh_Rotbebandi = 125
+        Fogholade_Takhassosi = 112
+        Fogholade_Khas = 129
+        HaghShoghl_Year = 86
+        MaxHaghShoghl_Year = 130
+        SumFi_Hoghogh = 131
+        TarminBime = 132
+        Saftype_Fi_Minus = 133
+        _KosoratImal_Code = 134
+        _EzafeKar_Code = 135
+        _EyabZahab_Code = 136
+        _P_1388 = 13880101
     End Enum
 
 

@@ -413,6 +413,36 @@ Partial Public Class ClsGlobal
         _header_without_DtRegister = 10000
         _BedehiKosor_GhirRasmi_Sarbazi_After_14030501 = 10001
 
+        _BedehiKosor = 4
+        _HazineSafarTransfer = 24
+        _HistoryModiriat = 18
+        _History_FogholadeModiriat = 18
+        _History_Management = 18
+        _Form51 = 14
+        _For_CurrentHokom = 15
+        _For_BedehiKosor = 16
+        _Hokom_Vaghfeh = 13
+        _BazneshastegiGhirPezeshki_Pezeshkan = 26
+        _BazneshastegiGhirparastari = 27
+        _BazneshastegiGhirparastari_Parastar = 28
+        _BazneshastegiGhirpezeshki = 29
+        _BazneshastegiNatavani = 30
+        _Bazneshastegi_SanavataErfaghiyan = 31
+        _BedehiKosor_Bazdasht = 32
+        _BedehiKosor_GhirParastari = 33
+        _BedehiKosor_Moghababl = 34
+        _Form51_Odvat = 35
+        _Hokom_Moafiat_AZ_Pardakht_Bazneshastegi = 36
+        _Hokom_Moafiat_AZ_Pardakht_SanavateErfaghian = 37
+        _InsuranceBazneshastegi = 38
+        _MoafiatAZPardakh_Ejbari = 39
+        _MoafiatAZPardakh_TaminAjtemai = 40
+        _Sanavat_ByFormType = 41
+        _Shart2_Khedmat_Moadel = 42
+        _Taminieh_Khadamat = 43
+        _Taminieh_Takmili = 44
+        _Test2 = 45
+        _Test3 = 46
     End Enum
 
     ''' <summary>
@@ -472,6 +502,30 @@ Partial Public Class ClsGlobal
         MotevaseteDorAvalPishHerfeiiEstesnaii = 49
 
 
+        _Arshad = 50
+        _Arshad_Sepah = 51
+        _Grohban_Darjehdar = 52
+        _Modir_Arshad = 53
+        _Modir_Arshad_Sepah = 54
+        _Modir_Daraje_Do = 55
+        _Modir_Daraje_Do_Daften = 56
+        _Modir_Daraje_Do_Sepah = 57
+        _Modir_Daraje_Se = 58
+        _Modir_Daraje_Se_Sepah = 59
+        _Modir_Daraje_Yek = 60
+        _Modir_Daraje_Yek_Sepah = 61
+        _Mutakhaselin_Arshad = 62
+        _Mutakhaselin_Grohban_Darjehdar = 63
+        _Mutakhaselin_Modir_Arshad = 64
+        _Mutakhaselin_Modir_Daraje_Do = 65
+        _Mutakhaselin_Modir_Daraje_Do_Daften = 66
+        _Mutakhaselin_Modir_Daraje_Do_Sepah = 67
+        _Mutakhaselin_Modir_Daraje_Se = 68
+        _Mutakhaselin_Modir_Daraje_Se_Sepah = 69
+        _Mutakhaselin_Modir_Daraje_Yek = 70
+        _Mutakhaselin_Modir_Daraje_Yek_Sepah = 71
+        _Mutakhaselin_Padegan_Mavaradlar = 72
+        _Padegan_Mavaradlar = 73
     End Enum
 
     ''' <summary>

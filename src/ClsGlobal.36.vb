@@ -408,6 +408,7 @@ Partial Public Class ClsGlobal
     Enum _Selection
         _By_Prs
         _By_Header
+      _By_Transfer
   End Enum
 
   ''' <summary>
@@ -631,6 +632,7 @@ Partial Public Class ClsGlobal
         _Pishnad = 1
         _Erja
         _OK
+       Nothing_Status = 0
    End Enum
 
 
@@ -663,6 +665,14 @@ Partial Public Class ClsGlobal
         Erfaghi_Esarat = 10
 
 
+        _Sud = 11
+        _Mahkcom = 12
+        _Elam = 13
+        _Dargozar = 14
+        _Hokm = 15
+        _ConqueredAsset = 16
+        _MovableAsset = 17
+        _Modiriat = 18
     End Enum
 
     ''' <summary>
@@ -784,6 +794,7 @@ Partial Public Class ClsGlobal
         Moail
         Motakafel
         Motallaghe
+        _None = 0
     End Enum
 
     ''' <summary>
@@ -824,6 +835,10 @@ Partial Public Class ClsGlobal
         _Last_Hokm
         _Last_Hokm_Berfore_Request
 
+      _Selected_None = 0
+      _First_Hokm = 1
+      _Hokm_Peimani = 5
+      _Last_Hokm_Taghirat_Inja = 6
   End Enum
 
 
@@ -832,6 +847,7 @@ Partial Public Class ClsGlobal
         _Bazneshastegi = 1
         _Fot         
         _Change
+      _None = 0
   End Enum
 
     ''' <summary>

@@ -63,6 +63,16 @@ Partial Public Class ClsGlobal
         _insert_Value = 6
         _insert_Value_By_DecryptByPassPhrase = 7
         _Copy = 8
+        _Tadil = 9
+        _Bazneshastegi = 10
+        _Sanavat = 11
+        _Ejra = 12
+        _Akhz_Ragham = 13
+        _Ersal_Rozamad = 14
+        _Ghest_Bedehi = 15
+        _Ghest_Bedehi_For_Fe_Bedehi = 16
+        _Ujra = 17
+        _Vagozari = 18
     End Enum
     Public Enum _Type_Descrypt
         _Asc = 1
@@ -224,6 +234,9 @@ Partial Public Class ClsGlobal
         _For_VaghfehKhedmati = 1
         _For_CurrentHokm = 2
         _For_BedehiKosor = 3
+        _Form580_1 = 4
+        _Form580_9 = 5
+        _Form583 = 6
     End Enum
     ''' <summary>
     ''' _LastHokm is 0, so it is the value when nothing has been set.
@@ -485,6 +498,8 @@ Partial Public Class ClsGlobal
         ErteghaeGoroh_Past = 1092
         EetaieTabagheShoghli_past = 1093
 
+        None = 0
+        _None = 0
     End Enum
     ''' <summary>
     ''' Only the first member is fixed at 1. The rest count up from it, so _GhateAele is 2 and

@@ -249,10 +249,6 @@ Partial Public Class ClsGlobal
     Public Shared _Form580_FogholadeTakhassosi_Show As Boolean = False
     Public Shared _Form580_FogholadeTakhassosi_From_Date As Int64 = 19991230
 #Region "نوع ورودی داده های آماری"
-    Public Enum InputDataTwo
-        _ByForm1
-        _ByForm580
-    End Enum
 
     ''' <summary>
     ''' Forms read the statistical input from Form 580 unless this is switched to _ByForm1.
@@ -388,7 +384,7 @@ Partial Public Class ClsGlobal
     ''' ClsDataBase._Keys, the same one _GetString_EncryptByPassPhrase uses. A column written under
     ''' a different phrase decrypts to NULL.
     ''' </summary>
-    Public Shared Function _GetString_DecryptByPassPhrase(ByVal _Var_ColumnName As String, ByVal _Var_ColumnCaption As String, ByVal _Var_TypeItem As _TypeItem, Optional ByVal _Var_Is_Coalesce_IN As Boolean = False, Optional ByVal _Var_DataType As String = "", Optional ByVal _Var_ColumnCaption_is_value As Boolean = False) As String
+    Public Shared Function _GetString_DecryptByPassPhrase(ByVal _Var_ColumnName As String, ByVal _Var_ColumnCaption As String, Optional ByVal _Var_TypeItem As _TypeItem = _TypeItem._Select_Condition, Optional ByVal _Var_Is_Coalesce_IN As Boolean = False, Optional ByVal _Var_DataType As String = "", Optional ByVal _Var_ColumnCaption_is_value As Boolean = False) As String
         Dim _Result As String = String.Empty
         Select Case _Var_TypeItem
             Case _TypeItem._Join_Condition

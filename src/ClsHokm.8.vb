@@ -376,6 +376,7 @@ Partial Public Class ClsHokm
         LastHokm_Find_By_Exist_Fi
         _For_Calrorio
         _tempHokm_Not_ID_TbH580
+        NotHokm
     End Enum
 #End Region
 

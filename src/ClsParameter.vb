@@ -225,6 +225,66 @@ Public Class ClsParameter
         _FormAzKarOftadegiOptions = 27
         _Form_Five_One_Options = 28
     End Enum
+    ''' <summary>
+    ''' Type_TbPara of the licence rows; the values are those of ClsGlobal.Parameter.
+    ''' </summary>
+    Public Enum _Type
+        Region = 5
+        NameMisarel = 8
+        FamilyMisarel = 9
+        PostMisarel = 10
+        NameRiasat = 14
+        FamilyRiasat = 15
+        PostRiasat = 16
+        Form580_PostOne = 30
+        Form580_PostTwo = 31
+        Form580_NameOne = 32
+        Form580_NameTwo = 33
+        Form580_FamilyOne = 34
+        Form580_FamilyTwo = 35
+        NameComputer = 37
+        IP = 38
+        VersionSoftware = 39
+        EndDateLicense = 141
+        MaxValue = 181
+        Counter_Not_Identify_License = 182
+        TypeDataBase = 183
+        Is_Main = 184
+        Date_Max = 185
+        Date_Max_For_Edition = 186
+        AddressDownloadSoftwareOne = 202
+        CaptionVersionSoftware = 203
+        AddressDownloadReportOne = 208
+        AddressDownloadReportTwo = 219
+        AddressDownloadSoftwareTwo = 220
+        DirectFromAddressDownload = 221
+    End Enum
+    ''' <summary>
+    ''' Which part of the end-of-service print (_Print_SelectedPrs' _Selection_Two).
+    ''' </summary>
+    Public Enum Type_Khedmat
+        PadashPaianKhedmat = 1
+        ZakhireMorkhasi = 2
+        PadashPaianKhedmatVaZakhireMorkhasi = 3
+    End Enum
+    ''' <summary>
+    ''' Type_TbPara of single settings read by their own key (ClsGlobal.Parameter values).
+    ''' </summary>
+    Public Enum Type_TbPara
+        Tanzimat_Norm_Afzar_Masir_Poshe_Infolders = 207
+    End Enum
+    ''' <summary>
+    ''' _Options is the Tb20 type of the travel-cost pay codes (Parameter._HazineSafar_CodePardakht); the
+    ''' _None codes mark travel-cost items that carry no pay code and are summed apart.
+    ''' </summary>
+    Public Enum _Type_Proccess_Mali_TbHazineSafarTransfer
+        _Options = 217
+        _NoneCodePardakht = 0
+        _NoneCodePardakhtMostamadInCardex = -1
+        _NoneCodePardakhtMostamadOutCardex = -2
+        _NoneCodePardakhtMostamadInFactor = -3
+        _NoneCodePardakhtMostamadOutFactor = -4
+    End Enum
 
 
 #End Region

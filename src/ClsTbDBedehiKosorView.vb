@@ -423,6 +423,19 @@ Public Class ClsTbDBedehiKosorView : Inherits DataTable
         Public _Selected As _Selected = _Selected.None
 
     End Class
+    ''' <summary>
+    ''' Period types of Tb31 (Col302); the values are those of ClsGlobal._TypeGovahiBedehiKosor, Tajmi and
+    ''' Mostamari come after them.
+    ''' </summary>
+    Public Enum Type
+        HaghTadris = 1
+        Nezam = 2
+        Nehzat = 3
+        Tahsil = 4
+        Sayer = 8
+        Tajmi = 16
+        Mostamari = 17
+    End Enum
     Public Enum Selection
         None
         Logged

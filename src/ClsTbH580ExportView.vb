@@ -364,7 +364,7 @@ Public Class ClsTbH580ExportView : Inherits DataTable
     ''' A new record starts with no decree state.
     ''' </summary>
     Public _Status_TbH580 As _StateHokm = _StateHokm._None
-    Public _Type_TbH580 As _TypeBazneshastegi = _TypeBazneshastegi.ـBazneshastegi
+    Public _Type_TbH580 As _TypeBazneshastegi = _TypeBazneshastegi._Bazneshastegi
     Public _TimeRegister_TbH580 As String = String.Empty
     Public _Sal_Tajil_TbH580 As Integer = 0
     Public _Mah_Tajil_TbH580 As Integer = 0

@@ -17,6 +17,16 @@ Public Class ClsTbHeaderHistoryModiriatData
     Public Const _Serial_TbHeaderHistoryModiriat As String = "Serial_TbHeaderHistoryModiriat"
 
     Public Const _ID_TbHeaderHistoryModiriat_Transfer As String = "ID_TbHeaderHistoryModiriat_Transfer"
+    ' The same names as the access class spells them.
+    Public Const _TableName As String = _TablesName
+    Public Const _Field_ID_Log_TbHeaderHistoryModiriat As String = _ID_Log_TbHeaderHistoryModiriat
+    Public Const _Field_ID_TbPrs As String = _ID_TbPrs
+    Public Const _Field_ID_TbUser_TbHeaderHistoryModiriat As String = _ID_TbUser_TbHeaderHistoryModiriat
+    Public Const _Field_Type_TbHeaderHistoryModiriat As String = _Type_TbHeaderHistoryModiriat
+    Public Const _Field_Status_TbHeaderHistoryModiriat As String = _Status_TbHeaderHistoryModiriat
+    Public Const _Field_DateModified_TbHeaderHistoryModiriat As String = _DateModified_TbHeaderHistoryModiriat
+    Public Const _Field_Serial_TbHeaderHistoryModiriat As String = _Serial_TbHeaderHistoryModiriat
+    Public Const _Field_ID_TbHeaderHistoryModiriat_Transfer As String = _ID_TbHeaderHistoryModiriat_Transfer
 
     ''' <summary>
     ''' These are the storage column names. Several GetSqlCommand branches spell them out as

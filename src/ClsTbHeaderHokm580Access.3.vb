@@ -1019,6 +1019,9 @@ Partial Public Class ClsTbHeaderHokm580Access
                     ._lstParameterValue.Add(._Id_TbHeaderHokm580)
 
                 End With
+                ._StrSql &= InfoClsTbHeaderHokm580Data._StrSql
+                ._lstParameterName.AddRange(InfoClsTbHeaderHokm580Data._lstParameterName)
+                ._lstParameterValue.AddRange(InfoClsTbHeaderHokm580Data._lstParameterValue)
 
                 ' The arguments are fixed. The caller's _Var_TypeDataBase only chooses the
                 ' fragment form above and is not passed on here.

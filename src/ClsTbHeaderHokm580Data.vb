@@ -1156,6 +1156,10 @@ Public Class ClsTbHeaderHokm580Data
     ''' _ID_TbHeaderHokm580. Qualify with ClsTbHeaderHokm580Data to reach a constant from here.
     ''' </summary>
     Public Class InfoTable
+        ' The update text that ClsTbHeaderHokm580Access._Update builds inside With on this object.
+        Public _StrSql As String = String.Empty
+        Public _lstParameterName As New List(Of String)
+        Public _lstParameterValue As New List(Of String)
 
 
         Public _DtStart_TbHeaderHokm580 As String = String.Empty

@@ -241,7 +241,7 @@ Partial Public Class ClsTbHokmsAccess
                     DB._lstParameterValue.Add(._Serial)
                 End If
                 'TypeHokm
-                If ._TypeHokm <> _TypeHokm._None Or ._Update_TypeHokm = _Updated._Yes Then
+                If ._TypeHokm <> ClsGlobal._TypeHokm._None Or ._Update_TypeHokm = _Updated._Yes Then
                     If _IsUpdate = True Then
                         DB._StrSql &= ","
                     End If
@@ -283,7 +283,7 @@ Partial Public Class ClsTbHokmsAccess
                     DB._lstParameterValue.Add(._SnPost)
                 End If
                 'Taahol
-                If ._Taahol <> _Taahol._None And ._Update_Taahol = _Updated._Yes Then
+                If ._Taahol <> ClsGlobal._Taahol._None And ._Update_Taahol = _Updated._Yes Then
                     If _IsUpdate = True Then
                         DB._StrSql &= ","
                     End If
@@ -789,7 +789,7 @@ Partial Public Class ClsTbHokmsAccess
                     DB._lstParameterValue.Add(._Serial)
                 End If
                 'TypeHokm
-                If ._TypeHokm <> _TypeHokm._None Or ._Update_TypeHokm = _Updated._Yes Then
+                If ._TypeHokm <> ClsGlobal._TypeHokm._None Or ._Update_TypeHokm = _Updated._Yes Then
                     If _IsUpdate = True Then
                         DB._StrSql &= ","
                     End If
@@ -829,7 +829,7 @@ Partial Public Class ClsTbHokmsAccess
                     DB._lstParameterValue.Add(._SnPost)
                 End If
                 'Taahol
-                If ._Taahol <> _Taahol._None And ._Update_Taahol = _Updated._Yes Then
+                If ._Taahol <> ClsGlobal._Taahol._None And ._Update_Taahol = _Updated._Yes Then
                     If _IsUpdate = True Then
                         DB._StrSql &= ","
                     End If

@@ -95,7 +95,7 @@ Partial Public Class ClsTbHokmsAccess
                 _Where += IIf(_Where <> String.Empty, " and ", "")
                 ' Col345 is stored encrypted, so it is decrypted with the same key before being
                 ' compared with 999.
-                _Where = _Where & "convert(nvarchar(max),DecryptByPassPhrase('" & _Keys & "',Col345))<>" & 999
+                _Where = _Where & "convert(nvarchar(max),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Col345))<>" & 999
                 cmd._StrSql += IIf(_Where <> String.Empty, " where ", "") + _Where
                 _Where = String.Empty
                 ' The inner join returns only people who have at least one order passing the order

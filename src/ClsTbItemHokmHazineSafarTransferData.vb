@@ -23,6 +23,20 @@ Public Class ClsTbItemHokmHazineSafarTransferData
     Public Const _IsOptions_TbItemHokmHazineSafarTransfer As String = "IsOptions_TbItemHokmHazineSafarTransfer"
     Public Const _IsMisarel_TbItemHokmHazineSafarTransfer As String = "IsMisarel_TbItemHokmHazineSafarTransfer"
     Public Const _ID_TbUser_TbItemHokmHazineSafarTransfer As String = "Id_TbUser_TbItemHokmHazineSafarTransfer"
+    ' The same names, as the access class spells them.
+    Public Const StrCodePardakht_TbItemHokmHazineSafarTransfer As String = _CodePardakht_TbItemHokmHazineSafarTransfer
+    Public Const StrFiNew_TbItemHokmHazineSafarTransfer As String = _FiNew_TbItemHokmHazineSafarTransfer
+    Public Const StrFiOld_TbItemHokmHazineSafarTransfer As String = _FiOld_TbItemHokmHazineSafarTransfer
+    Public Const StrScoreNew_TbItemHokmHazineSafarTransfer As String = _ScoreNew_TbItemHokmHazineSafarTransfer
+    Public Const StrScoreOld_TbItemHokmHazineSafarTransfer As String = _ScoreOld_TbItemHokmHazineSafarTransfer
+    Public Const StrID_TbItemHokmHazineSafarTransfer_Transfer As String = _ID_TbItemHokmHazineSafarTransfer_Transfer
+    Public Const StrID_TbItemHokmHazineSafarTransfer As String = _ID_TbItemHokmHazineSafarTransfer
+    Public Const StrSharh_TbItemHokmHazineSafarTransfer As String = _Sharh_TbItemHokmHazineSafarTransfer
+    Public Const StrIsGhanon_TbItemHokmHazineSafarTransfer As String = _IsGhanon_TbItemHokmHazineSafarTransfer
+    Public Const StrIsOptions_TbItemHokmHazineSafarTransfer As String = _IsOptions_TbItemHokmHazineSafarTransfer
+    Public Const StrIsMisarel_TbItemHokmHazineSafarTransfer As String = _IsMisarel_TbItemHokmHazineSafarTransfer
+    Public Const StrID_TbUser_TbItemHokmHazineSafarTransfer As String = _ID_TbUser_TbItemHokmHazineSafarTransfer
+    Public Const StrID_TbHHazineSafarTransfer As String = _ID_TbHHazineSafarTransfer
 
     '=========================
 

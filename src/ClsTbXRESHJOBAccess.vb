@@ -206,7 +206,7 @@ Public Class ClsTbXRESHJOBAccess
             Dim StrIns As String = String.Empty
             StrIns &= " Insert into Tb106"
             StrIns &= " ( " & StrField & " ) values ( " & StrValue & " )"
-            objDB._StrSql() = StrIns
+            objDB._StrSql = StrIns
             Return objDB._InsertData(_Var_TypeDataBase, IIf(_Var_TypeDataBase = _TypeDataBase.None, "", _StrPath), False)
 
         Catch ex As Exception
@@ -301,7 +301,7 @@ Public Class ClsTbXRESHJOBAccess
                 objDB._lstParameterName.Add("@Col2088")
                 objDB._lstParameterValue.Add(._ID_TbXRESHJOB)
             End With
-            objDB._StrSql() = StrUpdate
+            objDB._StrSql = StrUpdate
             Return objDB._ExecuteData(_Var_TypeDataBase, IIf(_Var_TypeDataBase = _TypeDataBase.None, "", _StrPath), False)
         Catch ex As Exception
             ' Any failure shows a message and returns False. The Boolean result is whatever
@@ -317,7 +317,7 @@ Public Class ClsTbXRESHJOBAccess
     Public Function _Delete(ByVal NSerial As Long, Optional ByVal _Var_TypeDataBase As _TypeDataBase = _TypeDataBase.None, Optional ByVal _StrPath As String = "") As Boolean
         Try
             Dim objDB As New ClsDataBase
-            objDB._StrSql() = " Delete From Tb106 Where Col2088  =  " & NSerial
+            objDB._StrSql = " Delete From Tb106 Where Col2088  =  " & NSerial
             ' Unlike the other methods, _StrPath is passed on unchanged even when
             ' _Var_TypeDataBase is None.
             Return objDB._ExecuteData(_Var_TypeDataBase, _StrPath, False)

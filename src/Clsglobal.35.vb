@@ -253,6 +253,8 @@ Partial Public Class ClsGlobal
     Public Enum _Jensiat
         Mard = 1
         Zan = 2
+        _Mard = 1
+        _Zan = 2
     End Enum
 
     ''' <summary>
@@ -423,6 +425,23 @@ Partial Public Class ClsGlobal
         daneshvari = 17
         DiplomEftekhari = 14
         FoghdiplomEftekhari = 15
+        _1 = 1
+        _2 = 1
+        _3 = 1
+        _4 = 1
+        _5 = 1
+        _6 = 7
+        Avval_Motevaseteh = 8
+        Dovom_Motevaseteh = 8
+        Sevom_Motevaseteh = 8
+        Chadom_Motevaseteh = 14
+        Dovom_Dabirestan = 7
+        Sevom_Dabirestan = 8
+        Chadom_Dabirestan = 8
+        Panjom_Dabirestan = 8
+        Kardan_of_Kordanesh = 15
+        Kardani_Fanni_Herfei = 15
+        Karshenasi_Arshad = 17
     End Enum
 
     ''' <summary>
@@ -610,6 +629,9 @@ Partial Public Class ClsGlobal
         _Edari = 1
         _Ebtedai = 2
         _Motavaseteh = 3
+        DeyhQablMoamaelKharej = 4
+        Khalaj_Sanavate_Bare_Moien = 5
+        Zarib_Pardakht_Be_KarKhaneh = 6
     End Enum
 
 #End Region

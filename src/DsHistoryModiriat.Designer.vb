@@ -5,7 +5,7 @@
  Global.System.ComponentModel.DesignerCategoryAttribute("code"),  _
  Global.System.ComponentModel.ToolboxItem(true),  _
  Global.System.Xml.Serialization.XmlSchemaProviderAttribute("GetTypedDataSetSchema"),  _
- Global.System.Xml.Serialization.XmlRootAttributeAttribute("DsHistoryModiriat"),  _
+ Global.System.Xml.Serialization.XmlRootAttribute("DsHistoryModiriat"),  _
  Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.DataSet"),  _
  Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "2.0.0.0")>  _
 Public Class DsHistoryModiriat

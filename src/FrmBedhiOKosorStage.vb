@@ -37,6 +37,10 @@ Partial Public Class FrmBedhiOKosorStage
     ''' The calculation runs in stages and always starts from the first stage when the form is
     ''' created.
     ''' </summary>
+    Private Enum _Stage
+        One
+        Two
+    End Enum
     Private _Var_Stage As _Stage = _Stage.One
     ''' <summary>
     ''' By default the calculation uses the _Last_Hokm choice of appointment order.

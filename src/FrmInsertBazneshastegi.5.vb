@@ -19,42 +19,42 @@ Partial Public Class FrmInsertBazneshastegi
             If objClsPrs.Rows.Count = 1 Then
                 ' _Nserial_Prs is assigned again further down in this block, with 0 used when the
                 ' id is DBNull.
-                objFrmFormAzKarOftadegi._Nserial_Prs = CLng(objClsPrs.Rows(0).Item(ClsPrs.Fields.ID_TbPrs.ToString))
+                objFrmFormAzKarOftadegi._Nserial_Prs = CLng(objClsPrs.Rows(0).Item(ClsPrs._ID_TbPrs))
                 ' IIf evaluates both of its arguments, so each column is read twice. That is
                 ' harmless because Item only reads the row.
-                objFrmFormAzKarOftadegi.TxtCode.Text = IIf(IsDBNull(objClsPrs.Rows(0).Item(ClsPrs.Fields.Code.ToString)),
+                objFrmFormAzKarOftadegi.TxtCode.Text = IIf(IsDBNull(objClsPrs.Rows(0).Item(ClsPrs._Code)),
                                                            System.String.Empty,
-                                                           objClsPrs.Rows(0).Item(ClsPrs.Fields.Code.ToString))
-                objFrmFormAzKarOftadegi.TxtName.Text = IIf(IsDBNull(objClsPrs.Rows(0).Item(ClsPrs.Fields.Name.ToString)),
+                                                           objClsPrs.Rows(0).Item(ClsPrs._Code))
+                objFrmFormAzKarOftadegi.TxtName.Text = IIf(IsDBNull(objClsPrs.Rows(0).Item(ClsPrs._Name)),
                                                            System.String.Empty,
-                                                           objClsPrs.Rows(0).Item(ClsPrs.Fields.Name.ToString))
+                                                           objClsPrs.Rows(0).Item(ClsPrs._Name))
                 ' From here on, a DBNull field shows as the text "0", while Code and Name show as
                 ' empty.
-                objFrmFormAzKarOftadegi.TxtFamily.Text = IIf(IsDBNull(objClsPrs.Rows(0).Item(ClsPrs.Fields.Family.ToString)),
+                objFrmFormAzKarOftadegi.TxtFamily.Text = IIf(IsDBNull(objClsPrs.Rows(0).Item(ClsPrs._Family)),
                                                             0,
-                                                            objClsPrs.Rows(0).Item(ClsPrs.Fields.Family.ToString))
-                objFrmFormAzKarOftadegi.TxtNFather.Text = IIf(IsDBNull(objClsPrs.Rows(0).Item(ClsPrs.Fields.NFather.ToString)),
+                                                            objClsPrs.Rows(0).Item(ClsPrs._Family))
+                objFrmFormAzKarOftadegi.TxtNFather.Text = IIf(IsDBNull(objClsPrs.Rows(0).Item(ClsPrs._NFather)),
                                                            0,
-                                                              objClsPrs.Rows(0).Item(ClsPrs.Fields.NFather.ToString))
-                objFrmFormAzKarOftadegi.TxtCmeli.Text = IIf(IsDBNull(objClsPrs.Rows(0).Item(ClsPrs.Fields.CMeli.ToString)),
+                                                              objClsPrs.Rows(0).Item(ClsPrs._NFather))
+                objFrmFormAzKarOftadegi.TxtCmeli.Text = IIf(IsDBNull(objClsPrs.Rows(0).Item(ClsPrs._CMeli)),
                                                            0,
-                                                            objClsPrs.Rows(0).Item(ClsPrs.Fields.CMeli.ToString))
-                objFrmFormAzKarOftadegi.TxtDtBorn.Text = IIf(IsDBNull(objClsPrs.Rows(0).Item(ClsPrs.Fields.DtBorn.ToString)),
+                                                            objClsPrs.Rows(0).Item(ClsPrs._CMeli))
+                objFrmFormAzKarOftadegi.TxtDtBorn.Text = IIf(IsDBNull(objClsPrs.Rows(0).Item(ClsPrs._DtBorn)),
                                                             0,
-                                                             objClsPrs.Rows(0).Item(ClsPrs.Fields.DtBorn.ToString))
-                objFrmFormAzKarOftadegi.TxtMBorn.Text = IIf(IsDBNull(objClsPrs.Rows(0).Item(ClsPrs.Fields.Mborn.ToString)),
+                                                             objClsPrs.Rows(0).Item(ClsPrs._DtBorn))
+                objFrmFormAzKarOftadegi.TxtMBorn.Text = IIf(IsDBNull(objClsPrs.Rows(0).Item(ClsPrs._Mborn)),
                                                             0,
-                                                            objClsPrs.Rows(0).Item(ClsPrs.Fields.Mborn.ToString))
-                objFrmFormAzKarOftadegi.TxtShSh.Text = IIf(IsDBNull(objClsPrs.Rows(0).Item(ClsPrs.Fields.ShSh.ToString)),
+                                                            objClsPrs.Rows(0).Item(ClsPrs._Mborn))
+                objFrmFormAzKarOftadegi.TxtShSh.Text = IIf(IsDBNull(objClsPrs.Rows(0).Item(ClsPrs._ShSh)),
                                                            0,
-                                                           objClsPrs.Rows(0).Item(ClsPrs.Fields.ShSh.ToString))
+                                                           objClsPrs.Rows(0).Item(ClsPrs._ShSh))
                 'وضعیت_تاهل
-                If IIf(IsDBNull(objClsPrs.Rows(0).Item(ClsPrs.Fields.Status_Taahol.ToString)),
+                If IIf(IsDBNull(objClsPrs.Rows(0).Item(ClsPrs._Status_Taahol)),
                        0,
-                       objClsPrs.Rows(0).Item(ClsPrs.Fields.Status_Taahol.ToString)) = _Taahol.Moteaahel Or
-                       IIf(IsDBNull(objClsPrs.Rows(0).Item(ClsPrs.Fields.Status_Taahol.ToString)),
+                       objClsPrs.Rows(0).Item(ClsPrs._Status_Taahol)) = _Taahol.Moteaahel Or
+                       IIf(IsDBNull(objClsPrs.Rows(0).Item(ClsPrs._Status_Taahol)),
                        0,
-                       objClsPrs.Rows(0).Item(ClsPrs.Fields.Status_Taahol.ToString)) = _Taahol.Motakafel Then
+                       objClsPrs.Rows(0).Item(ClsPrs._Status_Taahol)) = _Taahol.Motakafel Then
                     ' Married is checked only for _Taahol.Moteaahel or _Taahol.Motakafel. Any
                     ' other value, including DBNull (read as 0), checks RdoMojarrad.
                     objFrmFormAzKarOftadegi.RdoMotahel.Checked = True
@@ -62,138 +62,138 @@ Partial Public Class FrmInsertBazneshastegi
                     objFrmFormAzKarOftadegi.RdoMojarrad.Checked = True
                 End If
                 ' A DBNull child count becomes 0.
-                objFrmFormAzKarOftadegi.NumTedadOlad.Value = CInt(IIf(IsDBNull(objClsPrs.Rows(0).Item(ClsPrs.Fields.ChildNo.ToString)),
+                objFrmFormAzKarOftadegi.NumTedadOlad.Value = CInt(IIf(IsDBNull(objClsPrs.Rows(0).Item(ClsPrs._ChildNo)),
                            0,
-                           objClsPrs.Rows(0).Item(ClsPrs.Fields.ChildNo.ToString)))
-                objFrmFormAzKarOftadegi._Nserial_Prs = IIf(IsDBNull(objClsPrs.Rows(0).Item(ClsPrs.Fields.ID_TbPrs.ToString)),
+                           objClsPrs.Rows(0).Item(ClsPrs._ChildNo)))
+                objFrmFormAzKarOftadegi._Nserial_Prs = IIf(IsDBNull(objClsPrs.Rows(0).Item(ClsPrs._ID_TbPrs)),
                                                              0,
-                                                           objClsPrs.Rows(0).Item(ClsPrs.Fields.ID_TbPrs.ToString))
+                                                           objClsPrs.Rows(0).Item(ClsPrs._ID_TbPrs))
                 ' A record without a post asks the combo for the value 0.
-                objFrmFormAzKarOftadegi.CmbCodePost.SelectedValue = IIf(IsDBNull(objClsPrs.Rows(0).Item(ClsPrs.Fields.ID_TbPost.ToString)),
+                objFrmFormAzKarOftadegi.CmbCodePost.SelectedValue = IIf(IsDBNull(objClsPrs.Rows(0).Item(ClsPrs._ID_TbPost)),
                                                                         0,
-                                                                        objClsPrs.Rows(0).Item(ClsPrs.Fields.ID_TbPost.ToString))
-                objFrmFormAzKarOftadegi.TxtAddress.Text = IIf(IsDBNull(objClsPrs.Rows(0).Item(ClsPrs.Fields.Address.ToString)),
+                                                                        objClsPrs.Rows(0).Item(ClsPrs._ID_TbPost))
+                objFrmFormAzKarOftadegi.TxtAddress.Text = IIf(IsDBNull(objClsPrs.Rows(0).Item(ClsPrs._Adress)),
                                                                        0,
-                                                              objClsPrs.Rows(0).Item(ClsPrs.Fields.Address.ToString))
+                                                              objClsPrs.Rows(0).Item(ClsPrs._Adress))
             End If
 
         Else
             'اگر پرسنل از فرم 580 به فرم آن پس از کارافتادگی ورود وجود دارد
-            If Not IsDBNull(ObjView.Item(0).Item(TbHFormAzKarOftadegiClass.Fields.ID_TbHFormAzKarOftadegi.ToString)) Then
+            If Not IsDBNull(ObjView.Item(0).Item(ClsTbHFormAzKarOftadegiData._ID_TbHFormAzKarOftadegi)) Then
                 ' A DBNull status counts as _StateHokm._Pish. A pending case is reopened for
                 ' editing under its own id, while a case in any other state only becomes the
                 ' source for a new one.
-                If IIf(IsDBNull(ObjView.Item(0).Item(TbHFormAzKarOftadegiClass.Fields.Status_TbHFormAzKarOftadegi.ToString)), _StateHokm._Pish,
-                                ObjView.Item(0).Item(TbHFormAzKarOftadegiClass.Fields.Status_TbHFormAzKarOftadegi.ToString)) = _StateHokm._Pish Then
+                If IIf(IsDBNull(ObjView.Item(0).Item(ClsTbHFormAzKarOftadegiData._Status_TbHFormAzKarOftadegi)), _StateHokm._Pish,
+                                ObjView.Item(0).Item(ClsTbHFormAzKarOftadegiData._Status_TbHFormAzKarOftadegi)) = _StateHokm._Pish Then
 
-                    objFrmFormAzKarOftadegi._Nserial_TbHFormAzKarOftadegi = CLng(ObjView.Item(0).Item(TbHFormAzKarOftadegiClass.Fields.ID_TbHFormAzKarOftadegi.ToString))
+                    objFrmFormAzKarOftadegi._Nserial_TbHFormAzKarOftadegi = CLng(ObjView.Item(0).Item(ClsTbHFormAzKarOftadegiData._ID_TbHFormAzKarOftadegi))
 
                 Else
                     ' Only the source id is recorded here. _Nserial_TbHFormAzKarOftadegi keeps the
                     ' value it had, so the block below can register a new pending case when that
                     ' value is -1. If the case id itself is DBNull, neither id is set, but the
                     ' fields below are still copied.
-                    objFrmFormAzKarOftadegi._Nserial_TbHFormAzKarOftadegi_Old = CLng(ObjView.Item(0).Item(TbHFormAzKarOftadegiClass.Fields.ID_TbHFormAzKarOftadegi.ToString))
+                    objFrmFormAzKarOftadegi._Nserial_TbHFormAzKarOftadegi_Old = CLng(ObjView.Item(0).Item(ClsTbHFormAzKarOftadegiData._ID_TbHFormAzKarOftadegi))
                 End If
             End If
 
             ' Only the first row of ObjView is read, so the view must hold at least one row in
             ' this branch.
-            objFrmFormAzKarOftadegi.TxtCode.Text = IIf(IsDBNull(ObjView.Item(0).Item(TbHFormAzKarOftadegiClass.Fields.Code_TbHFormAzKarOftadegi.ToString)),
-                              System.String.Empty, ObjView.Item(0).Item(TbHFormAzKarOftadegiClass.Fields.Code_TbHFormAzKarOftadegi.ToString))
-            objFrmFormAzKarOftadegi.TxtName.Text = IIf(IsDBNull(ObjView.Item(0).Item(TbHFormAzKarOftadegiClass.Fields.Name_TbHFormAzKarOftadegi.ToString)),
+            objFrmFormAzKarOftadegi.TxtCode.Text = IIf(IsDBNull(ObjView.Item(0).Item(ClsTbHFormAzKarOftadegiData._Code_TbHFormAzKarOftadegi)),
+                              System.String.Empty, ObjView.Item(0).Item(ClsTbHFormAzKarOftadegiData._Code_TbHFormAzKarOftadegi))
+            objFrmFormAzKarOftadegi.TxtName.Text = IIf(IsDBNull(ObjView.Item(0).Item(ClsTbHFormAzKarOftadegiData._Name_TbHFormAzKarOftadegi)),
                                                            System.String.Empty,
-                                                           ObjView.Item(0).Item(TbHFormAzKarOftadegiClass.Fields.Name_TbHFormAzKarOftadegi.ToString))
-            objFrmFormAzKarOftadegi.TxtFamily.Text = IIf(IsDBNull(ObjView.Item(0).Item(TbHFormAzKarOftadegiClass.Fields.Family_TbHFormAzKarOftadegi.ToString)),
+                                                           ObjView.Item(0).Item(ClsTbHFormAzKarOftadegiData._Name_TbHFormAzKarOftadegi))
+            objFrmFormAzKarOftadegi.TxtFamily.Text = IIf(IsDBNull(ObjView.Item(0).Item(ClsTbHFormAzKarOftadegiData._Family_TbHFormAzKarOftadegi)),
                                                                  System.String.Empty,
-                                                                  ObjView.Item(0).Item(TbHFormAzKarOftadegiClass.Fields.Family_TbHFormAzKarOftadegi.ToString))
-            objFrmFormAzKarOftadegi.TxtCmeli.Text = IIf(IsDBNull(ObjView.Item(0).Item(TbHFormAzKarOftadegiClass.Fields.Cmeli_TbHFormAzKarOftadegi.ToString)),
+                                                                  ObjView.Item(0).Item(ClsTbHFormAzKarOftadegiData._Family_TbHFormAzKarOftadegi))
+            objFrmFormAzKarOftadegi.TxtCmeli.Text = IIf(IsDBNull(ObjView.Item(0).Item(ClsTbHFormAzKarOftadegiData._Cmeli_TbHFormAzKarOftadegi)),
                                                                   System.String.Empty,
-                                                                  ObjView.Item(0).Item(TbHFormAzKarOftadegiClass.Fields.Cmeli_TbHFormAzKarOftadegi.ToString))
-            objFrmFormAzKarOftadegi.TxtShSh.Text = IIf(IsDBNull(ObjView.Item(0).Item(TbHFormAzKarOftadegiClass.Fields.ShSh_TbHFormAzKarOftadegi.ToString)),
+                                                                  ObjView.Item(0).Item(ClsTbHFormAzKarOftadegiData._Cmeli_TbHFormAzKarOftadegi))
+            objFrmFormAzKarOftadegi.TxtShSh.Text = IIf(IsDBNull(ObjView.Item(0).Item(ClsTbHFormAzKarOftadegiData._ShSh_TbHFormAzKarOftadegi)),
                                                                   System.String.Empty,
-                                                                  ObjView.Item(0).Item(TbHFormAzKarOftadegiClass.Fields.ShSh_TbHFormAzKarOftadegi.ToString))
+                                                                  ObjView.Item(0).Item(ClsTbHFormAzKarOftadegiData._ShSh_TbHFormAzKarOftadegi))
 
-            objFrmFormAzKarOftadegi.TxtDtBorn.Text = IIf(IsDBNull(ObjView.Item(0).Item(TbHFormAzKarOftadegiClass.Fields.DtBorn_TbHFormAzKarOftadegi.ToString)),
+            objFrmFormAzKarOftadegi.TxtDtBorn.Text = IIf(IsDBNull(ObjView.Item(0).Item(ClsTbHFormAzKarOftadegiData._DtBorn_TbHFormAzKarOftadegi)),
                                                                  System.String.Empty,
-                           ObjView.Item(0).Item(TbHFormAzKarOftadegiClass.Fields.DtBorn_TbHFormAzKarOftadegi.ToString))
-            objFrmFormAzKarOftadegi.TxtNFather.Text = IIf(IsDBNull(ObjView.Item(0).Item(TbHFormAzKarOftadegiClass.Fields.NFather_TbHFormAzKarOftadegi.ToString)),
+                           ObjView.Item(0).Item(ClsTbHFormAzKarOftadegiData._DtBorn_TbHFormAzKarOftadegi))
+            objFrmFormAzKarOftadegi.TxtNFather.Text = IIf(IsDBNull(ObjView.Item(0).Item(ClsTbHFormAzKarOftadegiData._NFather_TbHFormAzKarOftadegi)),
                          System.String.Empty,
-                         ObjView.Item(0).Item(TbHFormAzKarOftadegiClass.Fields.NFather_TbHFormAzKarOftadegi.ToString))
+                         ObjView.Item(0).Item(ClsTbHFormAzKarOftadegiData._NFather_TbHFormAzKarOftadegi))
             ' Birth place comes from objClsPrs, not from ObjView, so objClsPrs needs a row in this
             ' branch too.
-            objFrmFormAzKarOftadegi.TxtMBorn.Text = IIf(IsDBNull(objClsPrs.Rows(0).Item(ClsPrs.Fields.Mborn.ToString)),
+            objFrmFormAzKarOftadegi.TxtMBorn.Text = IIf(IsDBNull(objClsPrs.Rows(0).Item(ClsPrs._Mborn)),
             System.String.Empty,
-            objClsPrs.Rows(0).Item(ClsPrs.Fields.Mborn.ToString))
+            objClsPrs.Rows(0).Item(ClsPrs._Mborn))
             ' Here marital status is compared with the literal codes 2 and 4 rather than the
             ' _Taahol names. DBNull counts as 0 and checks RdoMojarrad.
-            If IIf(IsDBNull(ObjView.Item(0).Item(TbHFormAzKarOftadegiClass.Fields.StatusTaahol_TbHFormAzKarOftadegi.ToString)), 0,
-                   ObjView.Item(0).Item(TbHFormAzKarOftadegiClass.Fields.StatusTaahol_TbHFormAzKarOftadegi.ToString)) = 2 Or
-                   IIf(IsDBNull(ObjView.Item(0).Item(TbHFormAzKarOftadegiClass.Fields.StatusTaahol_TbHFormAzKarOftadegi.ToString)), 0,
-                   ObjView.Item(0).Item(TbHFormAzKarOftadegiClass.Fields.StatusTaahol_TbHFormAzKarOftadegi.ToString)) = 4 Then
+            If IIf(IsDBNull(ObjView.Item(0).Item(ClsTbHFormAzKarOftadegiData._StatusTaahol_TbHFormAzKarOftadegi)), 0,
+                   ObjView.Item(0).Item(ClsTbHFormAzKarOftadegiData._StatusTaahol_TbHFormAzKarOftadegi)) = 2 Or
+                   IIf(IsDBNull(ObjView.Item(0).Item(ClsTbHFormAzKarOftadegiData._StatusTaahol_TbHFormAzKarOftadegi)), 0,
+                   ObjView.Item(0).Item(ClsTbHFormAzKarOftadegiData._StatusTaahol_TbHFormAzKarOftadegi)) = 4 Then
                 objFrmFormAzKarOftadegi.RdoMotahel.Checked = True
             Else
                 objFrmFormAzKarOftadegi.RdoMojarrad.Checked = True
             End If
             ' DBNull becomes 0 children.
-            objFrmFormAzKarOftadegi.NumTedadOlad.Value = CInt(IIf(IsDBNull(ObjView.Item(0).Item(TbHFormAzKarOftadegiClass.Fields.TedadOlad_TbHFormAzKarOftadegi.ToString)),
+            objFrmFormAzKarOftadegi.NumTedadOlad.Value = CInt(IIf(IsDBNull(ObjView.Item(0).Item(ClsTbHFormAzKarOftadegiData._TedadOlad_TbHFormAzKarOftadegi)),
                                                              0,
-                           ObjView.Item(0).Item(TbHFormAzKarOftadegiClass.Fields.TedadOlad_TbHFormAzKarOftadegi.ToString)))
-            objFrmFormAzKarOftadegi.TxtNazarMahalKhedmat.Text = IIf(IsDBNull(ObjView.Item(0).Item(TbHFormAzKarOftadegiClass.Fields.Name_TypeNazarMahalKhedmat_TbHFormAzKarOftadegi.ToString)),
+                           ObjView.Item(0).Item(ClsTbHFormAzKarOftadegiData._TedadOlad_TbHFormAzKarOftadegi)))
+            objFrmFormAzKarOftadegi.TxtNazarMahalKhedmat.Text = IIf(IsDBNull(ObjView.Item(0).Item(ClsTbHFormAzKarOftadegiData._Name_TypeNazarMahalKhedmat_TbHFormAzKarOftadegi)),
                                                                     System.String.Empty,
-                          ObjView.Item(0).Item(TbHFormAzKarOftadegiClass.Fields.Name_TypeNazarMahalKhedmat_TbHFormAzKarOftadegi.ToString))
-            objFrmFormAzKarOftadegi.TxtNazarShora.Text = IIf(IsDBNull(ObjView.Item(0).Item(TbHFormAzKarOftadegiClass.Fields.Name_TypeNazarShoraieOstan_TbHFormAzKarOftadegi.ToString)),
+                          ObjView.Item(0).Item(ClsTbHFormAzKarOftadegiData._Name_TypeNazarMahalKhedmat_TbHFormAzKarOftadegi))
+            objFrmFormAzKarOftadegi.TxtNazarShora.Text = IIf(IsDBNull(ObjView.Item(0).Item(ClsTbHFormAzKarOftadegiData._Name_TypeNazarShoraieOstan_TbHFormAzKarOftadegi)),
                                                                     System.String.Empty,
-                         ObjView.Item(0).Item(TbHFormAzKarOftadegiClass.Fields.Name_TypeNazarShoraieOstan_TbHFormAzKarOftadegi.ToString))
-            objFrmFormAzKarOftadegi.TxtTypeBimari.Text = IIf(IsDBNull(ObjView.Item(0).Item(TbHFormAzKarOftadegiClass.Fields.Name_TypeBimari_TbHFormAzKarOftadegi.ToString)),
+                         ObjView.Item(0).Item(ClsTbHFormAzKarOftadegiData._Name_TypeNazarShoraieOstan_TbHFormAzKarOftadegi))
+            objFrmFormAzKarOftadegi.TxtTypeBimari.Text = IIf(IsDBNull(ObjView.Item(0).Item(ClsTbHFormAzKarOftadegiData._Name_TypeBimari_TbHFormAzKarOftadegi)),
                                                              System.String.Empty,
-                         ObjView.Item(0).Item(TbHFormAzKarOftadegiClass.Fields.Name_TypeBimari_TbHFormAzKarOftadegi.ToString))
-            objFrmFormAzKarOftadegi.TxtDtBimari.Text = IIf(IsDBNull(ObjView.Item(0).Item(TbHFormAzKarOftadegiClass.Fields.DtBimari_TbHFormAzKarOftadegi.ToString)),
+                         ObjView.Item(0).Item(ClsTbHFormAzKarOftadegiData._Name_TypeBimari_TbHFormAzKarOftadegi))
+            objFrmFormAzKarOftadegi.TxtDtBimari.Text = IIf(IsDBNull(ObjView.Item(0).Item(ClsTbHFormAzKarOftadegiData._DtBimari_TbHFormAzKarOftadegi)),
                                                            System.String.Empty,
-                         ObjView.Item(0).Item(TbHFormAzKarOftadegiClass.Fields.DtBimari_TbHFormAzKarOftadegi.ToString))
-            objFrmFormAzKarOftadegi.TxtAddress.Text = IIf(IsDBNull(ObjView.Item(0).Item(TbHFormAzKarOftadegiClass.Fields.Address_TbHFormAzKarOftadegi.ToString)),
+                         ObjView.Item(0).Item(ClsTbHFormAzKarOftadegiData._DtBimari_TbHFormAzKarOftadegi))
+            objFrmFormAzKarOftadegi.TxtAddress.Text = IIf(IsDBNull(ObjView.Item(0).Item(ClsTbHFormAzKarOftadegiData._Address_TbHFormAzKarOftadegi)),
                                                           System.String.Empty,
-                         ObjView.Item(0).Item(TbHFormAzKarOftadegiClass.Fields.Address_TbHFormAzKarOftadegi.ToString))
+                         ObjView.Item(0).Item(ClsTbHFormAzKarOftadegiData._Address_TbHFormAzKarOftadegi))
             ' A missing post falls back to 0, while the three opinion and illness combos below
             ' fall back to -1.
-            objFrmFormAzKarOftadegi.CmbCodePost.SelectedValue = IIf(IsDBNull(ObjView.Item(0).Item(TbHFormAzKarOftadegiClass.Fields.ID_TbPost.ToString)),
+            objFrmFormAzKarOftadegi.CmbCodePost.SelectedValue = IIf(IsDBNull(ObjView.Item(0).Item(ClsTbHFormAzKarOftadegiData._ID_TbPost)),
                                                                                      0,
-                           ObjView.Item(0).Item(TbHFormAzKarOftadegiClass.Fields.ID_TbPost.ToString))
-            objFrmFormAzKarOftadegi.CmbNazarMahalKhedmat.SelectedValue = IIf(IsDBNull(ObjView.Item(0).Item(TbHFormAzKarOftadegiClass.Fields.TypeNazarMahalKhedmat_TbHFormAzKarOftadegi.ToString)),
+                           ObjView.Item(0).Item(ClsTbHFormAzKarOftadegiData._ID_TbPost))
+            objFrmFormAzKarOftadegi.CmbNazarMahalKhedmat.SelectedValue = IIf(IsDBNull(ObjView.Item(0).Item(ClsTbHFormAzKarOftadegiData._TypeNazarMahalKhedmat_TbHFormAzKarOftadegi)),
                                                                      -1,
-                           ObjView.Item(0).Item(TbHFormAzKarOftadegiClass.Fields.TypeNazarMahalKhedmat_TbHFormAzKarOftadegi.ToString))
-            objFrmFormAzKarOftadegi.CmbNazarShora.SelectedValue = IIf(IsDBNull(ObjView.Item(0).Item(TbHFormAzKarOftadegiClass.Fields.TypeNazarShoraieOstan_TbHFormAzKarOftadegi.ToString)),
+                           ObjView.Item(0).Item(ClsTbHFormAzKarOftadegiData._TypeNazarMahalKhedmat_TbHFormAzKarOftadegi))
+            objFrmFormAzKarOftadegi.CmbNazarShora.SelectedValue = IIf(IsDBNull(ObjView.Item(0).Item(ClsTbHFormAzKarOftadegiData._TypeNazarShoraieOstan_TbHFormAzKarOftadegi)),
                                                                      -1,
-                           ObjView.Item(0).Item(TbHFormAzKarOftadegiClass.Fields.TypeNazarShoraieOstan_TbHFormAzKarOftadegi.ToString))
-            objFrmFormAzKarOftadegi.CmbTypeBimari.SelectedValue = IIf(IsDBNull(ObjView.Item(0).Item(TbHFormAzKarOftadegiClass.Fields.TypeBimari_TbHFormAzKarOftadegi.ToString)),
+                           ObjView.Item(0).Item(ClsTbHFormAzKarOftadegiData._TypeNazarShoraieOstan_TbHFormAzKarOftadegi))
+            objFrmFormAzKarOftadegi.CmbTypeBimari.SelectedValue = IIf(IsDBNull(ObjView.Item(0).Item(ClsTbHFormAzKarOftadegiData._TypeBimari_TbHFormAzKarOftadegi)),
                                                                      -1,
-                           ObjView.Item(0).Item(TbHFormAzKarOftadegiClass.Fields.TypeBimari_TbHFormAzKarOftadegi.ToString))
+                           ObjView.Item(0).Item(ClsTbHFormAzKarOftadegiData._TypeBimari_TbHFormAzKarOftadegi))
             ' Every numeric field below treats DBNull as 0.
-            objFrmFormAzKarOftadegi.NumBedonHoghogh.Value = CInt(IIf(IsDBNull(ObjView.Item(0).Item(TbHFormAzKarOftadegiClass.Fields.BedonHoghogh_TbHFormAzKarOftadegi.ToString)),
+            objFrmFormAzKarOftadegi.NumBedonHoghogh.Value = CInt(IIf(IsDBNull(ObjView.Item(0).Item(ClsTbHFormAzKarOftadegiData._BedonHoghogh_TbHFormAzKarOftadegi)),
                                                                     0,
-                          ObjView.Item(0).Item(TbHFormAzKarOftadegiClass.Fields.BedonHoghogh_TbHFormAzKarOftadegi.ToString)))
+                          ObjView.Item(0).Item(ClsTbHFormAzKarOftadegiData._BedonHoghogh_TbHFormAzKarOftadegi)))
             ' Service length is kept as separate year, month and day values, each copied as it is
             ' stored.
-            objFrmFormAzKarOftadegi.NumDay.Value = CInt(IIf(IsDBNull(ObjView.Item(0).Item(TbHFormAzKarOftadegiClass.Fields.DayKhedmat_TbHFormAzKarOftadegi.ToString)),
+            objFrmFormAzKarOftadegi.NumDay.Value = CInt(IIf(IsDBNull(ObjView.Item(0).Item(ClsTbHFormAzKarOftadegiData._DayKhedmat_TbHFormAzKarOftadegi)),
                                                                 0,
-                          ObjView.Item(0).Item(TbHFormAzKarOftadegiClass.Fields.DayKhedmat_TbHFormAzKarOftadegi.ToString)))
-            objFrmFormAzKarOftadegi.NumEstehghaghi.Value = CInt(IIf(IsDBNull(ObjView.Item(0).Item(TbHFormAzKarOftadegiClass.Fields.Estehghaghi_TbHFormAzKarOftadegi.ToString)),
+                          ObjView.Item(0).Item(ClsTbHFormAzKarOftadegiData._DayKhedmat_TbHFormAzKarOftadegi)))
+            objFrmFormAzKarOftadegi.NumEstehghaghi.Value = CInt(IIf(IsDBNull(ObjView.Item(0).Item(ClsTbHFormAzKarOftadegiData._Estehghaghi_TbHFormAzKarOftadegi)),
                                                                        0,
-                          ObjView.Item(0).Item(TbHFormAzKarOftadegiClass.Fields.Estehghaghi_TbHFormAzKarOftadegi.ToString)))
-            objFrmFormAzKarOftadegi.NumEstelagi.Value = CInt(IIf(IsDBNull(ObjView.Item(0).Item(TbHFormAzKarOftadegiClass.Fields.Estelagi_TbHFormAzKarOftadegi.ToString)),
+                          ObjView.Item(0).Item(ClsTbHFormAzKarOftadegiData._Estehghaghi_TbHFormAzKarOftadegi)))
+            objFrmFormAzKarOftadegi.NumEstelagi.Value = CInt(IIf(IsDBNull(ObjView.Item(0).Item(ClsTbHFormAzKarOftadegiData._Estelagi_TbHFormAzKarOftadegi)),
                                                                 0,
-                          ObjView.Item(0).Item(TbHFormAzKarOftadegiClass.Fields.Estelagi_TbHFormAzKarOftadegi.ToString)))
+                          ObjView.Item(0).Item(ClsTbHFormAzKarOftadegiData._Estelagi_TbHFormAzKarOftadegi)))
 
-            objFrmFormAzKarOftadegi.NumMonth.Value = CInt(IIf(IsDBNull(ObjView.Item(0).Item(TbHFormAzKarOftadegiClass.Fields.MonthKhedmat_TbHFormAzKarOftadegi.ToString)),
+            objFrmFormAzKarOftadegi.NumMonth.Value = CInt(IIf(IsDBNull(ObjView.Item(0).Item(ClsTbHFormAzKarOftadegiData._MonthKhedmat_TbHFormAzKarOftadegi)),
                                                                 0,
-                          ObjView.Item(0).Item(TbHFormAzKarOftadegiClass.Fields.MonthKhedmat_TbHFormAzKarOftadegi.ToString)))
-            objFrmFormAzKarOftadegi.NumYear.Value = CInt(IIf(IsDBNull(ObjView.Item(0).Item(TbHFormAzKarOftadegiClass.Fields.YearKhedmat_TbHFormAzKarOftadegi.ToString)),
+                          ObjView.Item(0).Item(ClsTbHFormAzKarOftadegiData._MonthKhedmat_TbHFormAzKarOftadegi)))
+            objFrmFormAzKarOftadegi.NumYear.Value = CInt(IIf(IsDBNull(ObjView.Item(0).Item(ClsTbHFormAzKarOftadegiData._YearKhedmat_TbHFormAzKarOftadegi)),
                                                                 0,
-                          ObjView.Item(0).Item(TbHFormAzKarOftadegiClass.Fields.YearKhedmat_TbHFormAzKarOftadegi.ToString)))
+                          ObjView.Item(0).Item(ClsTbHFormAzKarOftadegiData._YearKhedmat_TbHFormAzKarOftadegi)))
             'نوع فرم
-            If IIf(IsDBNull(ObjView.Item(0).Item(TbHFormAzKarOftadegiClass.Fields.TypeMade_TbHFormAzKarOftadegi.ToString)),
+            If IIf(IsDBNull(ObjView.Item(0).Item(ClsTbHFormAzKarOftadegiData._TypeMade_TbHFormAzKarOftadegi)),
                     0,
-                    ObjView.Item(0).Item(TbHFormAzKarOftadegiClass.Fields.TypeMade_TbHFormAzKarOftadegi.ToString)) = 79 Then
+                    ObjView.Item(0).Item(ClsTbHFormAzKarOftadegiData._TypeMade_TbHFormAzKarOftadegi)) = 79 Then
                 ' Only a TypeMade of 79 checks Rdo79. Any other value, including DBNull, checks
                 ' Rdo80.
                 objFrmFormAzKarOftadegi.Rdo79.Checked = True
@@ -202,9 +202,9 @@ Partial Public Class FrmInsertBazneshastegi
             End If
             ' This replaces the employee id with the one stored on the case, and uses 0 when the
             ' case has none.
-            objFrmFormAzKarOftadegi._Nserial_Prs = IIf(IsDBNull(ObjView.Item(0).Item(TbHFormAzKarOftadegiClass.Fields.ID_TbPrs.ToString)),
+            objFrmFormAzKarOftadegi._Nserial_Prs = IIf(IsDBNull(ObjView.Item(0).Item(ClsTbHFormAzKarOftadegiData._ID_TbPrs)),
                                                             0,
-                          ObjView.Item(0).Item(TbHFormAzKarOftadegiClass.Fields.ID_TbPrs.ToString))
+                          ObjView.Item(0).Item(ClsTbHFormAzKarOftadegiData._ID_TbPrs))
             '-----------------
             'اگر گام فرم اول باشد که ردیفی در جدول نباشد اضافه میشود
 
@@ -224,14 +224,14 @@ Partial Public Class FrmInsertBazneshastegi
                 UpdateInfo._DtEjra_TbHFormAzKarOftadegi = txtDtEjra.Text
                 ' The employee id comes from objClsPrs row 0, not from the ObjView row that
                 ' supplied the fields above.
-                UpdateInfo._ID_TbPrs = objClsPrs.Rows(0).Item(ClsPrs.Fields.ID_TbPrs.ToString)
+                UpdateInfo._ID_TbPrs = objClsPrs.Rows(0).Item(ClsPrs._ID_TbPrs)
                 UpdateInfo._ID_TbUser_TbHFormAzKarOftadegi = _CurrentUser
                 UpdateInfo._DtRegister_TbHFormAzKarOftadegi = _CurrentDate
 
                 ' The search criteria are this employee's id together with the state
                 ' _StateHokm._New.
                 _New_ClsTbHFormAzKarOftadegi = New ClsTbHFormAzKarOftadegiData.InfoTable
-                _New_ClsTbHFormAzKarOftadegi._ID_TbPrs = objClsPrs.Rows(0).Item(ClsPrs.Fields.ID_TbPrs.ToString)
+                _New_ClsTbHFormAzKarOftadegi._ID_TbPrs = objClsPrs.Rows(0).Item(ClsPrs._ID_TbPrs)
                 _New_ClsTbHFormAzKarOftadegi._Status_TbHFormAzKarOftadegi = _StateHokm._New
 
                 Dim _New_ObjClsTbHFormAzKarOftadegi As ClsTbHFormAzKarOftadegiData = New ClsTbHFormAzKarOftadegiAccess()._Search(_New_ClsTbHFormAzKarOftadegi, Nothing, Nothing, _TypeDataBase.None, "")
@@ -250,14 +250,14 @@ Partial Public Class FrmInsertBazneshastegi
             If objFrmFormAzKarOftadegi._Nserial_TbHFormAzKarOftadegi_Old <> -1 Then
 
                 ''   مازاد را در جدول جدید میریزد
-                If New ClsTbItemHokmFormAzKarOftadegiAccess()._Insert_All(CLng(ObjView.Item(0).Item(TbHFormAzKarOftadegiClass.Fields.ID_TbHFormAzKarOftadegi.ToString)),
+                If New ClsTbItemHokmFormAzKarOftadegiAccess()._Insert_All(CLng(ObjView.Item(0).Item(ClsTbHFormAzKarOftadegiData._ID_TbHFormAzKarOftadegi)),
                                                                  objFrmFormAzKarOftadegi._Nserial_TbHFormAzKarOftadegi,
                                                                  _TypeDataBase.None, "", _Type_For_Form._Form580) Then
 
 
                 End If
                 '   معادله را در جدول جدید میریزد
-                Call New ClsTbSavabeghForCalcPadashPaianKhedmatAccess()._Insert_All(CLng(ObjView.Item(0).Item(TbHFormAzKarOftadegiClass.Fields.ID_TbHFormAzKarOftadegi.ToString)),
+                Call New ClsTbSavabeghForCalcPadashPaianKhedmatAccess()._Insert_All(CLng(ObjView.Item(0).Item(ClsTbHFormAzKarOftadegiData._ID_TbHFormAzKarOftadegi)),
                                                                             objFrmFormAzKarOftadegi._Nserial_TbHFormAzKarOftadegi)
 
 

@@ -29,4 +29,13 @@ Partial Class FrmLicenseKey
     Friend WithEvents BtnDescryptAscWDravalioModiran As Janus.Windows.UI.CommandBars.UICommand
     Friend WithEvents CntExportTextFileLicense1 As Janus.Windows.UI.CommandBars.UICommand
     Friend WithEvents CntExportTextFileModiran1 As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents BtnDescryptAscKgsoftirLicense1 As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents BtnDescryptAscWKgsoftirLicense1 As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents CntKgsoftirModiran As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents BtnDescryptAscKgsoftirModiran As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents BtnDescryptAscKgsoftirModiran1 As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents BtnDescryptAscWKgsoftirModiran As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents BtnDescryptAscWKgsoftirModiran1 As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents CntKgsoftirModiran1 As Janus.Windows.UI.CommandBars.UICommand
+    Friend WithEvents CntKgsoftirLicense1 As Janus.Windows.UI.CommandBars.UICommand
 End Class

@@ -494,7 +494,7 @@ Partial Friend Class FrmMain
                                         RbgPrintForms.Enabled = 1
 
                                         BtnPrintTajamoeiForms_History_FogholadeModiriat.Enabled = 1
-                                        BtnPrintTajamoeiForms_History_Beltano.Enabled = 1
+                                        BtnPrintTajamoeiForms_History_Gangzade.Enabled = 1
 
 
                                     ' Codes 145/147 enable every five-one variant. Codes 136/138,

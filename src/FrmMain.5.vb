@@ -95,11 +95,11 @@ Partial Class FrmMain
             ElseIf _dt.Rows(_i)("Type_TbPara") = Parameter._ServerName Then
                 ' Connection values fall back to String.Empty on null rather than keeping DBNull.
                 ' A type with no row at all leaves its field untouched.
-                _DataSource_read = IIf(IsDBNull(_dt.Rows(_i)("Value_TbPara")), String.Empty, _dt.Rows(_i)("Value_TbPara"))
+                ClsDataBase._DataSource_read = IIf(IsDBNull(_dt.Rows(_i)("Value_TbPara")), String.Empty, _dt.Rows(_i)("Value_TbPara"))
             ElseIf _dt.Rows(_i)("Type_TbPara") = Parameter._UserName Then
-                _User_Read = IIf(IsDBNull(_dt.Rows(_i)("Value_TbPara")), String.Empty, _dt.Rows(_i)("Value_TbPara"))
+                ClsDataBase._User_Read = IIf(IsDBNull(_dt.Rows(_i)("Value_TbPara")), String.Empty, _dt.Rows(_i)("Value_TbPara"))
             ElseIf _dt.Rows(_i)("Type_TbPara") = Parameter._Password Then
-                _Password_Read = IIf(IsDBNull(_dt.Rows(_i)("Value_TbPara")), String.Empty, _dt.Rows(_i)("Value_TbPara"))
+                ClsDataBase._Password_Read = IIf(IsDBNull(_dt.Rows(_i)("Value_TbPara")), String.Empty, _dt.Rows(_i)("Value_TbPara"))
             ElseIf _dt.Rows(_i)("Type_TbPara") = Parameter._Calrorio_IsConnect Then
                 ' Null becomes False here, like every flag in this chain that has no null test in
                 ' its condition.

@@ -8,16 +8,5 @@ Partial Public Class FrmPrintHokm
     End Sub
 #End Region
 
-    ''' <summary>
-    ''' Values 1 to 4 select what to print; 5 and 6 mark deleting preliminary or valid decrees.
-    ''' </summary>
-    Public Enum _State As Integer
-        PrintHokmPish = 1
-        PrintHokmValid = 2
-        PrintHokmVaghfe = 3
-        PrintHokmAll = 4
-        DeleteHokmPish = 5
-        DeleteHokmValid = 6
-    End Enum
 
 End Class

@@ -1,4 +1,3 @@
-Imports Janus
 Public Class FrmSetRegion
 
     Public Sub _Intialize()

@@ -217,7 +217,8 @@ Partial Public Class FrmUpdateDataBase
     End Function
 
     Function _Alter_ClsTbFaraiandData(Optional ByVal _Var_Type_DataBase As _TypeDataBase = _TypeDataBase.None, Optional ByVal _strPath As String = "") As Boolean
-            Return True
+            Return _Alter_Table(ClsTbFaraiandData._TablesName, ClsTbFaraiandData._Col_ID_TbFaraiand, {ClsTbFaraiandData._Col_Name & _Sql_Text, ClsTbFaraiandData._Col_Type & _Sql_Number},
+                                _Var_Type_DataBase, _strPath, "خطا در به روزرسانی فرآیندها")
     End Function
     Shared Sub _alter_Parameter()
         Dim _Co_DataBase As New ClsDataBase

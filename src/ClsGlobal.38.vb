@@ -1,0 +1,590 @@
+﻿Imports System.ComponentModel
+
+Partial Public Class ClsGlobal
+    ''' <summary>
+    ''' Type of the zero rows that the debt rate computation adds to Tb31 (no period type).
+    ''' </summary>
+    Public Enum _enTypeCodingTb31
+        System_Zero_Item_For_Computing_Of_Rate = 0
+    End Enum
+    ''' <summary>
+    ''' Status of a debt header (Tb32.Col612): Active is _StateHokm._New.
+    ''' </summary>
+    Public Enum enuTb32Col612
+        Active = 1
+    End Enum
+
+    ''' <summary>
+    ''' Tb20 type ids (Type_TbPara, Col106) as ClsParameterAccess lists them. The values are those of Parameter:
+    ''' _Form580_ColN is N and _X_ColNNN1 is NNN; ids above 237 are not written by any form yet.
+    ''' </summary>
+    Public Enum _Type_Parameter
+        _colSHenoorMashmool = 17
+        _colShteb = 18
+        _colShemame = 19
+        _colSMamoor = 20
+        _colSHazineSafar = 21
+        _colSPadashTolid = 22
+        _colSMaliatBarandomadKol = 23
+        _Form580_Col24 = 24
+        _Form580_Col25 = 25
+        _Form580_Col28 = 28
+        _Form580_Col29 = 29
+        _Form580_Col30 = 30
+        _Form580_Col31 = 31
+        _Form580_Col32 = 32
+        _Form580_Col33 = 33
+        _Form580_Col34 = 34
+        _Form580_Col35 = 35
+        _Form580_Col36 = 36
+        _Software_ID = 39
+        _colDabirKhane_Address = 43
+        _colDabirKhane_NameMediriat = 44
+        _colDabirKhane_NameSherkat = 45
+        _colDabirKhane_SherkatZaminKhamood = 46
+        _Form580_Col47 = 47
+        _Form580_Col48 = 48
+        _colPreFormatURL = 49
+        _Form580_Col50 = 50
+        _colRahname = 51
+        _Form580_Col53 = 53
+        _Form580_Col54 = 54
+        _Form580_Col55 = 55
+        _Form580_Col56 = 56
+        _Form580_Col57 = 57
+        _Form580_Col58 = 58
+        _Form580_Col59 = 59
+        _Form580_Col61 = 61
+        _Form580_Col62 = 62
+        _Form580_Col63 = 63
+        _Form580_Col64 = 64
+        _Form580_Col65 = 65
+        _Form580_Col66 = 66
+        _Form580_Col67 = 67
+        _Form580_Col68 = 68
+        _Form580_Col69 = 69
+        _Form580_Col70 = 70
+        _Form580_Col71 = 71
+        _Form580_Col72 = 72
+        _Form580_Col73 = 73
+        _Form580_Col74 = 74
+        _Form580_Col75 = 75
+        _Form580_Col76 = 76
+        _Form580_Col77 = 77
+        _Form580_Col78 = 78
+        _Form580_Col79 = 79
+        _Form580_Col80 = 80
+        _Form580_Col81 = 81
+        _Form580_Col82 = 82
+        _Form580_Col83 = 83
+        _Form580_Col84 = 84
+        _Form580_Col85 = 85
+        _Form580_Col86 = 86
+        _Form580_Col87 = 87
+        _Form580_Col88 = 88
+        _Form580_Col89 = 89
+        _Form580_Col90 = 90
+        _Form580_Col91 = 91
+        _Form580_Col92 = 92
+        _Form580_Col93 = 93
+        _Form580_Col94 = 94
+        _Form580_Col95 = 95
+        _Form580_Col96 = 96
+        _Form580_Col97 = 97
+        _Form580_Col98 = 98
+        _Form580_Col99 = 99
+        _Form580_Col100 = 100
+        _Form580_Col101 = 101
+        _Form580_Col102 = 102
+        _Form580_Col103 = 103
+        _Form580_Col104 = 104
+        _Form580_Col105 = 105
+        _Form580_Col106 = 106
+        _Form580_Col107 = 107
+        _Form580_Col108 = 108
+        _Form580_Col111 = 111
+        _Form580_Col112 = 112
+        _Form580_Col113 = 113
+        _Form580_Col114 = 114
+        _Form580_Col115 = 115
+        _Form580_Col116 = 116
+        _Form580_Col117 = 117
+        _Form580_Col118 = 118
+        _Form580_Col119 = 119
+        _Form580_Col120 = 120
+        _Form580_Col121 = 121
+        _Form580_Col122 = 122
+        _Form580_Col123 = 123
+        _Form580_Col124 = 124
+        _Form580_Col125 = 125
+        _Form580_Col126 = 126
+        _Form580_Col127 = 127
+        _Form580_Col128 = 128
+        _Form580_Col129 = 129
+        _Form580_Col130 = 130
+        _Form580_Col131 = 131
+        _Form580_Col132 = 132
+        _Form580_Col133 = 133
+        _Form580_Col134 = 134
+        _Form580_Col135 = 135
+        _Form580_Col136 = 136
+        _Form580_Col137 = 137
+        _Form580_Col138 = 138
+        _Form580_Col139 = 139
+        _Form580_Col140 = 140
+        _LisansTaimin_Tarikh = 141
+        _Form580_Col142 = 142
+        _Form580_Col143 = 143
+        _Form580_Col144 = 144
+        _Form580_Col145 = 145
+        _Form580_Col146 = 146
+        _Form580_Col147 = 147
+        _Form580_Col148 = 148
+        _Form580_Col149 = 149
+        _Form580_Col150 = 150
+        _Form580_Col151 = 151
+        _Form580_Col152 = 152
+        _Form580_Col153 = 153
+        _Form580_Col154 = 154
+        _Form580_Col155 = 155
+        _Form580_Col156 = 156
+        _Form580_Col157 = 157
+        _Form580_Col158 = 158
+        _Form580_Col159 = 159
+        _Form580_Col160 = 160
+        _Form580_Col161 = 161
+        _Form580_Col162 = 162
+        _Form580_Col163 = 163
+        _Form580_Col164 = 164
+        _Form580_Col165 = 165
+        _Form580_Col167 = 167
+        _Form580_Col168 = 168
+        _Form580_Col169 = 169
+        _Form580_Col170 = 170
+        _Form580_Col171 = 171
+        _Form580_Col172 = 172
+        _Form580_Col173 = 173
+        _Form580_Col174 = 174
+        _Form580_Col175 = 175
+        _Form580_Col176 = 176
+        _Calrorio_TarikhShorou = 177
+        _Calrorio_TedadHoze = 178
+        _Calrorio_TedadOsstan = 179
+        _Calrorio_Mablagh = 180
+        _LisansTahnsel_Tarikh = 181
+        _LisansBehAfzar_Tarikh = 182
+        _LisansBehAfzar_Version = 183
+        _LisansMaliat_Tarikh = 184
+        _LisansMaliat_Version = 185
+        _LisansTarh_Version = 186
+        _Form580_Col187 = 187
+        _Form580_Col188 = 188
+        _Form580_Col189 = 189
+        _Form580_Col190 = 190
+        _Form580_Col191 = 191
+        _Form580_Col192 = 192
+        _Form580_Col193 = 193
+        _Form580_Col194 = 194
+        _colLoginPassword = 195
+        _colLoginName = 196
+        _Form580_Col197 = 197
+        _Form580_Col199 = 199
+        _colRahnameChapi = 201
+        _LisansModiriat_Tarikh = 202
+        _LisansTarh_Tarikh = 203
+        _BedehiKosor_NerkhMokarar = 204
+        _BedehiKosor_Modat = 205
+        _BedehiKosor_NerkhGheirMokarar = 206
+        _Form580_Col207 = 207
+        _LisansHogogh_Tarikh = 208
+        _Form580_Col209 = 209
+        _PadashPaianKhedmatVaZakhireMorkhasi_Type_Savabegh = 210
+        _PadashPaianKhedmatVaZakhireMorkhasi_CodePardakht = 211
+        _colRahnameKarbaran = 212
+        _MoafiatAzKosor_Col2131 = 213
+        _MoafiatAzKosor_Col2141 = 214
+        _PadashPaianKhedmatVaZakhireMorkhasi_Col2151 = 215
+        _PadashPaianKhedmatVaZakhireMorkhasi_Col2161 = 216
+        _HazineSafar_CodePardakht = 217
+        _BedehiKosor_CodePardakht = 218
+        _LisansHoghogh_Tarikh = 219
+        _LisansKarpardazi_Tarikh = 220
+        _LisansSepordan_Tarikh = 221
+        _colServer = 222
+        _HazineSafar_Col2231 = 223
+        _HazineSafar_Col2241 = 224
+        _colLoginTimeout = 225
+        _colSoftVersion = 226
+        _FormAzKarOftadegiCol2271 = 227
+        _colShomareHesaabe = 228
+        _colAghlamKhamood = 229
+        _colAghlamMashood = 230
+        _colAghlamMokatea = 231
+        _colTarazname = 235
+        _Form580_Col236 = 236
+        _Form580_Col237 = 237
+        _colTarazNameShart = 245
+        _colUpdateMajazOnline = 246
+        _colVersionClient = 247
+        _colAghlamHazine = 248
+        _colAghlamNagd = 249
+        _colEtebarat = 250
+        _colTahrokat = 251
+        _colTarazNamehOmoomi = 252
+        _colScheduleDarayiha = 253
+        _colTedadKarkonan = 254
+        _colMofasalZakhayer = 255
+        _colLettersZero = 256
+    End Enum
+    ''' <summary>
+    ''' Tb20 type ids of the licence rows (values of Parameter; the _Modiran rows have no Parameter key yet).
+    ''' </summary>
+    Public Enum _TypeParameterList
+        _Region = 5
+        _NamEmisarel = 8
+        _FamilyMisarel = 9
+        _PostMisarel = 10
+        _NameERiasat = 14
+        _FamilyRiasat = 15
+        _PostRiasat = 16
+        _ComputerName = 37
+        _IpType = 38
+        _SoftVersion = 39
+        _EndDateLicense = 141
+        _MaxValue = 181
+        _Counter_Not_Identify_License = 182
+        _TypeDataBase = 183
+        _IS_Main = 184
+        _Date_Max = 185
+        _Date_Max_For_Edition = 186
+        _Address_Download_softwareOne = 202
+        _CaptionVersionSoftware = 203
+        _AddressDownloadReportOne = 208
+        _AddressDownloadReportTwo = 219
+        _Address_Download_softwareTwo = 220
+        _DirectFromAddressDownload = 221
+        _NameMisarel_Modiran = 238
+        _Family_Misarel_Modiran = 239
+        _Post_Misarel_Modiran = 240
+        _Name_Riasat_Modiran = 241
+        _Family_Riasat_Modiran = 242
+        _Post_Riasat_Modiran = 243
+    End Enum
+    ''' <summary>
+    ''' Tb20 type ids fetched for the licence key (values of Parameter).
+    ''' </summary>
+    Public Enum TypeFechParameter
+        Region = 5
+        NameMisarel = 8
+        FamilyMisarel = 9
+        PostMisarel = 10
+        NameRiasat = 14
+        FamilyRiasat = 15
+        PostRiasat = 16
+        PostOne = 30
+        PostTwo = 31
+        NameOne = 32
+        NameTwo = 33
+        FamilyOne = 34
+        FamilyTwo = 35
+        NameComputer = 37
+        IP = 38
+        VersionSoftware = 39
+        EndDateLicense = 141
+        MaxValue = 181
+        TypeDataBase = 183
+        IS_Main = 184
+        Date_Max = 185
+        Date_Max_For_Edition = 186
+        AddressDownloadSoftwareOne = 202
+        CaptionVersionSoftware = 203
+        AddressDownloadReportOne = 208
+        AddressDownloadReportTwo = 219
+        AddressDownloadSoftwareTwo = 220
+        DirectFromAddressDownload = 221
+    End Enum
+    ''' <summary>
+    ''' Tb20 type ids of the TbEncryptDecrypt reference rows (values of Parameter).
+    ''' </summary>
+    Public Enum _TypeTable
+        _Reference_Region_TbEncryptDecrypt = 5
+        _Reference_NameMisarel_TbEncryptDecrypt = 8
+        _Reference_FamilyMisarel_TbEncryptDecrypt = 9
+        _Reference_PostMisarel_TbEncryptDecrypt = 10
+        _Reference_NameRiasat_TbEncryptDecrypt = 14
+        _Reference_FamilyRiasat_TbEncryptDecrypt = 15
+        _Reference_PostRiasat_TbEncryptDecrypt = 16
+        _Reference_Form580_PostOne_TbEncryptDecrypt = 30
+        _Reference_Form580_PostTwo_TbEncryptDecrypt = 31
+        _Reference_Form580_NameOne_TbEncryptDecrypt = 32
+        _Reference_Form580_NameTwo_TbEncryptDecrypt = 33
+        _Reference_Form580_FamilyOne_TbEncryptDecrypt = 34
+        _Reference_Form580_FamilyTwo_TbEncryptDecrypt = 35
+        _Reference_NameComputer_TbEncryptDecrypt = 37
+        _Reference_IP_TbEncryptDecrypt = 38
+        _Reference_VersionSoftware_TbEncryptDecrypt = 39
+        _Reference_EndDateLicense_TbEncryptDecrypt = 141
+        _Reference_MaxValue_TbEncryptDecrypt = 181
+        _Reference_TypeDataBase_TbEncryptDecrypt = 183
+        _Reference_IS_Main_TbEncryptDecrypt = 184
+        _Reference_Date_Max_TbEncryptDecrypt = 185
+        _Reference_Date_Max_For_Edition_TbEncryptDecrypt = 186
+        _Reference_AddressDownloadSoftwareOne_TbEncryptDecrypt = 202
+        _Reference_CaptionVersionSoftware_TbEncryptDecrypt = 203
+        _Reference_AddressDownloadReportOne_TbEncryptDecrypt = 208
+        _Reference_AddressDownloadReportTwo_TbEncryptDecrypt = 219
+        _Reference_AddressDownloadSoftwareTwo_TbEncryptDecrypt = 220
+        _Reference_DirectFromAddressDownload_TbEncryptDecrypt = 221
+    End Enum
+    ''' <summary>
+    ''' Tb20 type ids of the site licence table (values of Parameter).
+    ''' </summary>
+    Public Enum _TypeParameterTable
+        _VersionSoftware = 39
+        _EndDateLicense = 141
+        _MaxValue = 181
+        _IS_Main = 184
+        _Date_Max = 185
+        _Date_Max_For_Edition = 186
+        _AddressDownloadSoftwareOne = 202
+        _CaptionVersionSoftware = 203
+        _AddressDownloadReportOne_TbPara = 208
+        _AddressDownloadReportTwo_TbPara = 219
+        _AddressDownloadSoftwareTwo = 220
+        _DirectFromAddressDownload = 221
+    End Enum
+    ''' <summary>
+    ''' Tb20 type id of the software version (Parameter._SoftVersion).
+    ''' </summary>
+    Public Enum _Type_TbParameter
+        _VersionSoftware = 39
+    End Enum
+    ''' <summary>
+    ''' Tb20 type ids of the pay-code option rows (Parameter._PadashPaianKhedmatVaZakhireMorkhasi_CodePardakht; 244 is new).
+    ''' </summary>
+    Public Enum _TypeParameter
+        _TbHPadashPaianKhedmatVaZakhireMorkhasi = 211
+        _Parameter_Domain_MisarelByCalculation = 244
+    End Enum
+    ''' <summary>
+    ''' Event codes of the salary-slip and addition rows in the input header table (Tb37.EventCode). They lie above every
+    ''' _TypeHokm code, so decrees never match them.
+    ''' </summary>
+    Public Enum _TypeEventOfHokm
+        _Kashf_Hoghogh_Dolati = 1101
+        _Kashf_Hoghogh_SajamKarmandan = 1102
+        _Kashf_Hoghogh_Jadid = 1103
+        _Ezafat_En_Haghogh = 1104
+        _Ezafat_En_Preorder = 1105
+        _Ezafat_En_ProvissionalHukm = 1106
+        _Ezafat_De_Formal = 1107
+    End Enum
+    ''' <summary>
+    ''' Record types of Tb31.Col302 that are no debt period; they lie above every _TypeGovahiBedehiKosor value.
+    ''' </summary>
+    Public Enum _TypeRecord
+        _HHokm_Pensioner = 101
+        _HHokm_Qazaii = 102
+        _HHokm_Shahid = 103
+        _HHokm_Obahhah = 104
+        _HHokm_TadilQaraTrTabdilNahadTarh = 105
+        _HHokm_Result = 106
+    End Enum
+    ''' <summary>
+    ''' Event type of a debt header (Type_Event), one for each _TypeBedehiKosor kind.
+    ''' </summary>
+    Public Enum _TypeEvent
+        _CalcBedehiKosor = 1
+        _Mahkout = 2
+        _Elam = 3
+        _Mokatb = 4
+        _Hokm = 5
+        _KartabelConq_Fotolocat = 6
+        _KartabelConq_Fotomovabl = 7
+        _Modiriat = 8
+        _Sayer = 9
+    End Enum
+    ''' <summary>
+    ''' Input header types (Type_TbInputHeaderAllHokm, Col2130) left out of the decree input.
+    ''' </summary>
+    Public Enum TypeHokm
+        RamzaniUse = 1101
+    End Enum
+    ''' <summary>
+    ''' Kinds of pay code that the bonus pay-code list leaves out.
+    ''' </summary>
+    Public Enum _TypeType_CodePardakht
+        _Sayer = 1101
+        _Maliat_Bar_Arzesheafzoode = 1102
+        _aaa = 1103
+        _dayer_bar = 1104
+        _Hagh_Bime = 1105
+    End Enum
+    ''' <summary>
+    ''' Event codes (Col1063) of input headers that match no decree. They lie above every _TypeHokm code.
+    ''' </summary>
+    Public Enum MatchHokm
+        SazHokm_HokmNiroyKarmand = 1111
+        Edam_In_Halat_TaEmin_Shoghl = 1112
+        Estelam_SgdShoghl = 1113
+        Estelam_SgdShoghl_Hoghogh = 1114
+        Sanavat_Motamam = 1115
+        VorodDarIrane = 1116
+    End Enum
+    ''' <summary>
+    ''' Event codes (Col1063) of input headers; the decree ones equal _TypeHokm (Fot, Bazneshastegi, AzkarOftade,
+    ''' BazneshastegiGhablAzMoed).
+    ''' </summary>
+    Public Enum EventCode
+        Vafat = 14
+        BazNeshastegi = 5
+        Azkar = 6
+        BazNeshastegiGovahiPz = 221
+        SayerAstandar = 1121
+    End Enum
+    ''' <summary>
+    ''' Event code of the end-of-service certificate rows.
+    ''' </summary>
+    Public Enum TypeDate
+        GovahiPayan = 1131
+    End Enum
+    ''' <summary>
+    ''' Input kind of a detail row (Col2129): the main input and its later updates.
+    ''' </summary>
+    Public Enum _InputType
+        _MainInputType = 1
+        _Update = 2
+    End Enum
+    ''' <summary>
+    ''' Input kind of a detail row (Col2129) that cancels an earlier one; 1 and 2 are _InputType.
+    ''' </summary>
+    Public Enum TypeCodePardakht
+        Cancel = 3
+    End Enum
+    ''' <summary>
+    ''' Event codes (Col1063) of input headers that the 84-86 input reads; they lie above every _TypeHokm code.
+    ''' </summary>
+    Public Enum _EventCode
+        _Jadid = 1141
+        _Barg_Estefa = 1142
+        _Barg_Tatilat = 1143
+        _Mazad = 1144
+        _Daim_Kar = 1145
+        _Keshidan_Vozife = 1146
+        _Mamoriyat = 1147
+        _S_Baz_Khedmati = 1148
+        _Tatil = 1149
+    End Enum
+    ''' <summary>
+    ''' Pay-code groups of the 84-86 input (Tb77).
+    ''' </summary>
+    Public Enum _CodePardakht
+        _Jari = 1
+        _Sanavat = 2
+        _MinuseMashmool = 3
+        _Pasandaz = 4
+        _Prim = 5
+    End Enum
+
+    ''' <summary>
+    ''' Caption of an enum value for the domain lists: the member name without its leading
+    ''' underscore, the other underscores as spaces. Values without a member give their number.
+    ''' </summary>
+    Public Shared Function _GetString_Enum(ByVal _Var As [Enum]) As String
+        Return _Var.ToString.Trim("_"c).Replace("_", " ")
+    End Function
+    Public Shared Function GetString_Type_Calc_PadashPaianKhedmat(ByVal _Var As _Type_Calc_PadashPaianKhedmat) As String
+        Return _GetString_Enum(_Var)
+    End Function
+    Public Shared Function GetString_TypeSazman(ByVal _Var As _TypeSazman) As String
+        Return _GetString_Enum(_Var)
+    End Function
+    Public Shared Function GetString_TypePadashPaianKhedmat(ByVal _Var As _TypePadashPaianKhedmat) As String
+        Return _GetString_Enum(_Var)
+    End Function
+    Public Shared Function GetString_TypeHokm(ByVal _Var As _TypeHokm) As String
+        Return _GetString_Enum(_Var)
+    End Function
+    Public Shared Function GetString_TypeGhanon(ByVal _Var As _TypeGhanon) As String
+        Return _GetString_Enum(_Var)
+    End Function
+    Public Shared Function GetString_TypeBedehiKosor(ByVal _Var As _TypeBedehiKosor) As String
+        Return _GetString_Enum(_Var)
+    End Function
+    Public Shared Function GetString_TypeBazneshastegi(ByVal _Var As _TypeBazneshastegi) As String
+        Return _GetString_Enum(_Var)
+    End Function
+    Public Shared Function GetString_Taahol(ByVal _Var As _Taahol) As String
+        Return _GetString_Enum(_Var)
+    End Function
+    Public Shared Function GetString_Status_Wife(ByVal _Var As _Status_Wife) As String
+        Return _GetString_Enum(_Var)
+    End Function
+    Public Shared Function GetString_Status_Tashvigh(ByVal _Var As _Status_Tashvigh) As String
+        Return _GetString_Enum(_Var)
+    End Function
+    Public Shared Function GetString_Status_Faraiand(ByVal _Var As _Status_Faraiand) As String
+        Return _GetString_Enum(_Var)
+    End Function
+    Public Shared Function GetString_StateHokm(ByVal _Var As _StateHokm) As String
+        Return _GetString_Enum(_Var)
+    End Function
+    Public Shared Function GetString_Seri_Shenasname(ByVal _Var As _Seri) As String
+        Return _GetString_Enum(_Var)
+    End Function
+    Public Shared Function GetString_RotbeHerfei_Hokm(ByVal _Var As _RotbeHerfei_hokm) As String
+        Return _GetString_Enum(_Var)
+    End Function
+    Public Shared Function GetString_RotbeHerfei(ByVal _Var As _RotbeHerfei) As String
+        Return _GetString_Enum(_Var)
+    End Function
+    Public Shared Function GetString_RelationShip(ByVal _Var As _RelationShip) As String
+        Return _GetString_Enum(_Var)
+    End Function
+    Public Shared Function GetString_Radif(ByVal _Var As _RadifHamtarazi) As String
+        Return _GetString_Enum(_Var)
+    End Function
+    Public Shared Function GetString_Post(ByVal _Var As _Post) As String
+        Return _GetString_Enum(_Var)
+    End Function
+    Public Shared Function GetString_OccupationState(ByVal _Var As _OccupationState) As String
+        Return _GetString_Enum(_Var)
+    End Function
+    Public Shared Function GetString_Madrak_View(ByVal _Var As _Madrak_View) As String
+        Return _GetString_Enum(_Var)
+    End Function
+    Public Shared Function GetString_Isargari(ByVal _Var As _Isargari) As String
+        Return _GetString_Enum(_Var)
+    End Function
+    Public Shared Function GetString_Faraiand(ByVal _Var As _Faraiand) As String
+        Return _GetString_Enum(_Var)
+    End Function
+    Public Shared Function GetString_Emza(ByVal _Var As _Emza) As String
+        Return _GetString_Enum(_Var)
+    End Function
+    Public Shared Function GetString_AllTypeHokm(ByVal _Var As _AllTypeHokm) As String
+        Return _GetString_Enum(_Var)
+    End Function
+    Public Shared Function GetString_Item_FormFiveOne(ByVal _Var As _Item_FormFiveOne) As String
+        Return _GetString_Enum(_Var)
+    End Function
+    Public Shared Function GetString_Jensiat(ByVal _Var As _Jensiat) As String
+        Return If(_Var = _Jensiat.Mard, "مرد", If(_Var = _Jensiat.Zan, "زن", ""))
+    End Function
+    Public Shared Function GetString_Month_Shamsi(ByVal _Var As _Month_Shamsi) As String
+        If _Var < _Month_Shamsi._farvardin Or _Var > _Month_Shamsi._Esfand Then Return ""
+        Return "فروردین,اردیبهشت,خرداد,تیر,مرداد,شهریور,مهر,آبان,آذر,دی,بهمن,اسفند".Split(","c)(_Var - 1)
+    End Function
+    ''' <summary>
+    ''' The stored value (Value_TbPara) of one setting for one region, or an empty string when
+    ''' nothing is stored for it.
+    ''' </summary>
+    Public Shared Function _Set_Parameter(ByVal _Var_Parameter As Parameter, ByVal _Var_Mantaghe As Long) As String
+        Dim _Info As New ClsParameter.InfoTable
+        _Info._Type_TbPara = _Var_Parameter
+        _Info._Id_TbMantaghe = _Var_Mantaghe
+        Dim _Tb As ClsParameter = New ClsParameterAccess()._Search(_Info, _TypeDataBase.None, "")
+        If _Tb Is Nothing OrElse _Tb.Rows.Count = 0 OrElse IsDBNull(_Tb.Rows(0)(ClsParameter._Value_TbPara)) Then Return String.Empty
+        Return CStr(_Tb.Rows(0)(ClsParameter._Value_TbPara))
+    End Function
+End Class

@@ -1,0 +1,163 @@
+' Stand-in for Janus UI.Tab (not the vendor's code): UITab on TabControl, UITabPage on TabPage; hidden pages leave the strip.
+Imports System.ComponentModel
+
+Namespace Janus.Windows.UI.Tab
+
+    Public Class TabEventArgs
+        Inherits EventArgs
+    End Class
+
+    Public Class UITab
+        Inherits TabControl
+        Implements ISupportInitialize
+        Friend ReadOnly Pages As New List(Of UITabPage)
+        Private ReadOnly _tabPages As UITabPageCollection
+        Private _sync As Boolean, _init As Boolean, _showTabs As Boolean = True
+        Public Event SelectedTabChanged(sender As Object, e As TabEventArgs)
+        Public Property VisualStyle As TabVisualStyle
+        Public Property TabDisplay As TabDisplay
+        Public Property TextOrientation As TextOrientation
+        Public Property PageBorder As PageBorder
+        Public Property TabStripAlignment As TabStripAlignment
+        Public Property TabStripOffset As Integer
+        Public Property FirstTabOffset As Integer
+
+        Public Sub New()
+            _tabPages = New UITabPageCollection(Me)
+        End Sub
+
+        Public Shadows ReadOnly Property TabPages As UITabPageCollection
+            Get
+                Return _tabPages
+            End Get
+        End Property
+
+        ''' <summary>False hides the tab strip (the pages are switched by code).</summary>
+        Public Property ShowTabs As Boolean
+            Get
+                Return _showTabs
+            End Get
+            Set(v As Boolean)
+                _showTabs = v
+                If Not v Then
+                    Appearance = TabAppearance.FlatButtons
+                    ItemSize = New Size(0, 1)
+                    SizeMode = TabSizeMode.Fixed
+                End If
+            End Set
+        End Property
+
+        Protected Overrides Sub OnControlAdded(e As ControlEventArgs)
+            MyBase.OnControlAdded(e)
+            Dim p = TryCast(e.Control, UITabPage)
+            If p IsNot Nothing AndAlso Not Pages.Contains(p) Then
+                Pages.Add(p)
+                p.Owner = Me
+            End If
+        End Sub
+
+        ''' <summary>Puts the pages whose TabVisible is True on the strip, in their order.</summary>
+        Friend Sub SyncPages()
+            Dim want = Pages.FindAll(Function(p) p.TabVisible)
+            Dim have = MyBase.TabPages
+            Dim same = have.Count = want.Count
+            For i = 0 To want.Count - 1
+                If Not same Then Exit For
+                same = have(i) Is want(i)
+            Next
+            If same Then Return
+            Dim sel = SelectedTab
+            _sync = True
+            Try
+                SuspendLayout()
+                have.Clear()
+                For Each p In want
+                    have.Add(p)
+                Next
+                If sel IsNot Nothing AndAlso want.Contains(CType(sel, UITabPage)) Then SelectedTab = sel
+                ResumeLayout()
+            Finally
+                _sync = False
+            End Try
+            If SelectedTab IsNot sel AndAlso Not _init Then RaiseEvent SelectedTabChanged(Me, New TabEventArgs())
+        End Sub
+
+        Protected Overrides Sub OnSelectedIndexChanged(e As EventArgs)
+            MyBase.OnSelectedIndexChanged(e)
+            If Not _sync AndAlso Not _init Then RaiseEvent SelectedTabChanged(Me, New TabEventArgs())
+        End Sub
+
+        Private Sub BeginInit() Implements ISupportInitialize.BeginInit
+            _init = True
+        End Sub
+        Private Sub EndInit() Implements ISupportInitialize.EndInit
+            SyncPages()
+            _init = False
+        End Sub
+    End Class
+
+    Public Class UITabPageCollection
+        Private ReadOnly _owner As UITab
+        Friend Sub New(owner As UITab)
+            _owner = owner
+        End Sub
+        Public Sub AddRange(pages As UITabPage())
+            For Each p In pages
+                If Not _owner.Pages.Contains(p) Then _owner.Pages.Add(p)
+                p.Owner = _owner
+            Next
+            _owner.SyncPages()
+        End Sub
+    End Class
+
+    Public Class UITabPage
+        Inherits TabPage
+        Friend Owner As UITab
+        Private _tabVisible As Boolean = True
+        Private _active As Control
+        Public Property Key As String
+
+        Public Property TabVisible As Boolean
+            Get
+                Return _tabVisible
+            End Get
+            Set(v As Boolean)
+                If v = _tabVisible Then Return
+                _tabVisible = v
+                If Owner IsNot Nothing Then Owner.SyncPages()
+            End Set
+        End Property
+
+        Public Property Selected As Boolean
+            Get
+                Return Owner IsNot Nothing AndAlso Owner.SelectedTab Is Me
+            End Get
+            Set(v As Boolean)
+                If v AndAlso Owner IsNot Nothing AndAlso _tabVisible Then Owner.SelectedTab = Me
+            End Set
+        End Property
+
+        ''' <summary>The control inside the page that last had the focus (looking through plain containers).</summary>
+        Public ReadOnly Property ActiveControl As Control
+            Get
+                Return _active
+            End Get
+        End Property
+
+        Protected Overrides Sub OnControlAdded(e As ControlEventArgs)
+            MyBase.OnControlAdded(e)
+            Track(e.Control)
+        End Sub
+
+        Private Sub Track(c As Control)
+            AddHandler c.Enter, Sub() _active = c
+            If TypeOf c Is Janus.Windows.EditControls.UIGroupBox OrElse c.GetType() Is GetType(Panel) OrElse c.GetType() Is GetType(GroupBox) Then
+                AddHandler c.ControlAdded, Sub(s, e) Track(e.Control)
+                For Each ch As Control In c.Controls
+                    Track(ch)
+                Next
+            End If
+        End Sub
+    End Class
+
+End Namespace
