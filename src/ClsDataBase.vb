@@ -421,8 +421,8 @@ Partial Public Class ClsDataBase
         Return _Var_Out
     End Function
 
-    Public Shared Function _Set_ValueDecrypt(ByVal _Var_in As String, ByVal _Var_Region As Integer, ByVal _Var_Msg As String, _
-                                             ByVal _Var_For_Web As Boolean, ByVal _Var_Type_Descrypt As ClsGlobal._Type_Descrypt, ByVal _For_WebPage As ClsGlobal._Type_WebPage) As String
+    Public Shared Function _Set_ValueDecrypt(ByVal _Var_in As String, ByVal _Var_Region As Integer, Optional ByVal _Var_Msg As String = "", _
+                                             Optional ByVal _Var_For_Web As Boolean = True, Optional ByVal _Var_Type_Descrypt As ClsGlobal._Type_Descrypt = ClsGlobal._Type_Descrypt._AscW, Optional ByVal _For_WebPage As ClsGlobal._Type_WebPage = ClsGlobal._Type_WebPage._BlogSky) As String
         If _Var_Type_Descrypt = ClsGlobal._Type_Descrypt._Asc Then
             Return _CreateFileTableForSite_DecryptByPassPhrase_By_Asc(_Var_in, _Var_Region, _Var_Msg, _Var_For_Web, _For_WebPage)
         Else
@@ -430,8 +430,8 @@ Partial Public Class ClsDataBase
         End If
 
     End Function
-    Public Shared Function _Set_ValueEncrypt(ByVal _Var_in As String, ByVal _Var_Region As Integer, ByVal _Var_Msg As String, _
-                                             ByVal _Var_For_Web As Boolean, ByVal _Var_Type_Descrypt As ClsGlobal._Type_Descrypt, ByVal _For_WebPage As ClsGlobal._Type_WebPage) As String
+    Public Shared Function _Set_ValueEncrypt(ByVal _Var_in As String, ByVal _Var_Region As Integer, Optional ByVal _Var_Msg As String = "", _
+                                             Optional ByVal _Var_For_Web As Boolean = True, Optional ByVal _Var_Type_Descrypt As ClsGlobal._Type_Descrypt = ClsGlobal._Type_Descrypt._AscW, Optional ByVal _For_WebPage As ClsGlobal._Type_WebPage = ClsGlobal._Type_WebPage._BlogSky) As String
         If _Var_Type_Descrypt = ClsGlobal._Type_Descrypt._Asc Then
             Return _CreateFileTableForSite_EncryptByPassPhrase_By_Asc(_Var_in, _Var_Region, _Var_Msg, _Var_For_Web, _For_WebPage)
         Else

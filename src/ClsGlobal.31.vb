@@ -849,6 +849,9 @@ Partial Public Class ClsGlobal
         Olad = 258
         RRotbe = 259
         Sal_Tahsili = 260
+        _Type_TbPara = 0
+        _TypeNazarShoraieOstan = _FormAzKarOftadegi_NazarShora
+        _TypeNazarMahalKhedmat = _FormAzKarOftadegi_NazarMahalKhedmat
     End Enum
 
     ''' <summary>
@@ -1095,6 +1098,10 @@ Partial Public Class ClsGlobal
         _EzafeKar_Code = 135
         _EyabZahab_Code = 136
         _P_1388 = 13880101
+        None = 0
+        _NULL = 0
+        Bedehi_Be_Sayer_Moredi_Az_Ghanon = 0
+        _508 = 508
     End Enum
 
 

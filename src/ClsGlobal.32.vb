@@ -577,6 +577,8 @@ Partial Public Class ClsGlobal
         _XDastgah = 28
         _Post = 29
         _ReshteShoghli = 30
+        GroookoCore = 0
+        Customer = 31
     End Enum
 
 End Class

@@ -342,6 +342,13 @@ Partial Public Class ClsGlobal
         Hamahang
         Khadamat
         Sayer
+        Before40 = 4
+        Before52 = 5
+        Before54 = 6
+        Bazneshastegi = 7
+        HeysetGhazayi = 8
+        _None = _state._None
+        _insert = _state._insert
     End Enum
     ''' <summary>
     ''' Numbering is implicit from 0, so _None is 0 and _GhirHeiatElmiDaneshgah is 6. Add new
@@ -392,6 +399,9 @@ Partial Public Class ClsGlobal
         _Sayer_Nahadha_GhavaninPardakht_Sayer = 97
         _Sayer_Nahadha_GhavaninPardakht_MKK = 98
         _Maghamat = 99
+        _Bazneshasteh = _TypeBazneshastegi._Bazneshastegi
+        _Fot = _TypeBazneshastegi._Fot
+        _tgvras = _TypeBazneshastegi._Change
     End Enum
     Public Enum _TypeGovahiBedehiKosor
 
@@ -417,6 +427,9 @@ Partial Public Class ClsGlobal
         _Erfaghi_Jebhe_27 = 19
         _Esarat = 20
         _Erfaghi_Esarat = 21
+        Na_Mo_in = 0
+        ozvGheyrKholaseh = 0
+        Joze_Zamanbandi = 0
     End Enum
     ''' <summary>
     ''' Members are not declared in value order and the numbers have gaps. A loop or range check
@@ -531,5 +544,10 @@ Partial Public Class ClsGlobal
         _Ghanon = 2
         _By_Select_Options = 3
         _By_Select_User = 4
+        _All_Bedehi = _TypeBedehiKosor.None
+        _Erfagci_Estesnaii_Type5 = _TypeBedehiKosor.Erfaghi_Estesnaii
+        _All_Prs_14030501 = _TypeBedehiKosor.GhirRasmi_Sarbazi_After_14030501
+        PadashPaianKhedmat_After_1402 = _TypeBedehiKosor.GhirRasmi_Nehzat_After_1402
+        ErfaghiEsarat = _TypeBedehiKosor.Erfaghi_Esarat
     End Enum
 End Class

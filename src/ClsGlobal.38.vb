@@ -485,6 +485,29 @@ Partial Public Class ClsGlobal
         _Pasandaz = 4
         _Prim = 5
     End Enum
+    ''' <summary>
+    ''' Pay codes of the Hamahang debt decree (FrmInsertHokmBedehiHamahang): codes of _Item_CodePardakht_MashmolKosor.
+    ''' </summary>
+    Public Enum _Item_CodePardakht
+        Hoghugh = _Item_CodePardakht_MashmolKosor._HoghoghMabna
+        FogholadeShoghl = _Item_CodePardakht_MashmolKosor._FogholadeShoghl
+        MozayaEstesaghamatShoghli = _Item_CodePardakht_MashmolKosor._TafavotTabiigh
+        MozayaSanavati = _Item_CodePardakht_MashmolKosor._AfzayeshSanavati
+        MozayaTahsilaat = _Item_CodePardakht_MashmolKosor._FogholAdeBarjestegi
+        Taavin = _Item_CodePardakht_MashmolKosor._HadeaghlDaryafti
+    End Enum
+    Public Enum _Type_Bedehi
+        Erfaghi_Type7 = _TypeBedehiKosor.Erfaghi_Janbazan_FarzandShahid
+    End Enum
+    Public Enum _ScoreType_TbSakhtiKarPost
+        _SakhtiKarPost = _Type_Paramrter_Score_Hokm._FogholadeSakhtikar
+    End Enum
+    ''' <summary>
+    ''' Given where _Calc_Hadeaghal_Daryafti_Base takes the marital state (FrmBedhiOKosorall.3).
+    ''' </summary>
+    Public Enum _Type_Keshavarzi
+        _Tamin_Ejtemaei = _Taahol._None
+    End Enum
 
     ''' <summary>
     ''' Caption of an enum value for the domain lists: the member name without its leading
@@ -492,6 +515,44 @@ Partial Public Class ClsGlobal
     ''' </summary>
     Public Shared Function _GetString_Enum(ByVal _Var As [Enum]) As String
         Return _Var.ToString.Trim("_"c).Replace("_", " ")
+    End Function
+    ''' <summary>
+    ''' The number in Persian words (1250 gives "یک هزار و دویست و پنجاه"), for amounts and row numbers.
+    ''' </summary>
+    Public Shared Function GetString_Numeric(ByVal _Var_Number As Long) As String
+        If _Var_Number = 0 Then Return "صفر"
+        If _Var_Number < 0 Then Return "منفی " & GetString_Numeric(-_Var_Number)
+        Dim _Yekan() As String = {"", "یک", "دو", "سه", "چهار", "پنج", "شش", "هفت", "هشت", "نه", "ده", "یازده", "دوازده", "سیزده", "چهارده", "پانزده", "شانزده", "هفده", "هجده", "نوزده"}
+        Dim _Dahgan() As String = {"", "", "بیست", "سی", "چهل", "پنجاه", "شصت", "هفتاد", "هشتاد", "نود"}
+        Dim _Sadgan() As String = {"", "یکصد", "دویست", "سیصد", "چهارصد", "پانصد", "ششصد", "هفتصد", "هشتصد", "نهصد"}
+        Dim _Scale() As String = {"", " هزار", " میلیون", " میلیارد", " هزار میلیارد", " میلیون میلیارد", " میلیارد میلیارد"}
+        Dim _Parts As New List(Of String)
+        Dim _Level As Integer = 0
+        Do While _Var_Number > 0
+            Dim _Three As Integer = CInt(_Var_Number Mod 1000)
+            If _Three > 0 Then
+                Dim _Words As New List(Of String)
+                If _Three >= 100 Then _Words.Add(_Sadgan(_Three \ 100))
+                If _Three Mod 100 >= 20 Then
+                    _Words.Add(_Dahgan((_Three Mod 100) \ 10))
+                    If _Three Mod 10 > 0 Then _Words.Add(_Yekan(_Three Mod 10))
+                ElseIf _Three Mod 100 > 0 Then
+                    _Words.Add(_Yekan(_Three Mod 100))
+                End If
+                _Parts.Insert(0, String.Join(" و ", _Words) & _Scale(_Level))
+            End If
+            _Var_Number \= 1000
+            _Level += 1
+        Loop
+        Return String.Join(" و ", _Parts)
+    End Function
+    ''' <summary>
+    ''' The letter that names clause number _Var_Number (1 is "الف", 2 is "ب"); past the alphabet, the number itself.
+    ''' </summary>
+    Public Shared Function GetString_Horof(ByVal _Var_Number As Integer) As String
+        Dim _Horof() As String = {"الف", "ب", "پ", "ت", "ث", "ج", "چ", "ح", "خ", "د", "ذ", "ر", "ز", "ژ", "س", "ش", "ص", "ض", "ط", "ظ", "ع", "غ", "ف", "ق", "ک", "گ", "ل", "م", "ن", "و", "ه", "ی"}
+        If _Var_Number >= 1 And _Var_Number <= _Horof.Length Then Return _Horof(_Var_Number - 1)
+        Return CStr(_Var_Number)
     End Function
     Public Shared Function GetString_Type_Calc_PadashPaianKhedmat(ByVal _Var As _Type_Calc_PadashPaianKhedmat) As String
         Return _GetString_Enum(_Var)

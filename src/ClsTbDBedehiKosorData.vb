@@ -440,6 +440,16 @@ Public Class ClsTbDBedehiKosorData
         NotLogged = 2
         Sorted = 3
     End Enum
+    ''' <summary>
+    ''' Type (Col302) values that the debt-period screens treat specially; they are
+    ''' ClsGlobal._TypeGovahiBedehiKosor codes.
+    ''' </summary>
+    Public Enum _TypeBedehiKosor
+        HozorJabhe = ClsGlobal._TypeGovahiBedehiKosor._Jebhe_27
+        Harf_Yek = ClsGlobal._TypeGovahiBedehiKosor._Erfaghi_Estesnaii
+        Assarat = ClsGlobal._TypeGovahiBedehiKosor._Esarat
+        Asareti = ClsGlobal._TypeGovahiBedehiKosor._Erfaghi_Esarat
+    End Enum
 
 #End Region
 

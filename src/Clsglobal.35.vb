@@ -213,6 +213,11 @@ Partial Public Class ClsGlobal
         Transfer = 5
         BedehiOKoaor = 6
         Demo = 7
+        Official = 8
+        Investor = Bazneshastegi
+        Hameyedani = Bazneshastegi
+        Forghani = Bazneshastegi
+        Cres = Bazneshastegi
     End Enum
 
     ''' <summary>
@@ -255,6 +260,9 @@ Partial Public Class ClsGlobal
         Zan = 2
         _Mard = 1
         _Zan = 2
+        Man = 1
+        None = 0
+        Blank = 0
     End Enum
 
     ''' <summary>
@@ -272,6 +280,7 @@ Partial Public Class ClsGlobal
         ghaiem = 10
         Child_Alil = 14
         navade_Alil = 15
+        Blank = 0
     End Enum
 
     ''' <summary>
@@ -351,6 +360,7 @@ Partial Public Class ClsGlobal
         daneshvari = 78
         DiplomEftekhari = 90
         FoghdiplomEftekhari = 91
+        Nadarad = 0
     End Enum
     ''' <summary>
     ''' Many members share a value, so this enum groups the levels of _Madrak_View into nine values:
@@ -623,6 +633,7 @@ Partial Public Class ClsGlobal
         rahnamiiEstesnaii = 9
         motevaseteEstesnaii = 10
         Pishdaneshgahi = 11
+        Kardani = 12
     End Enum
 
     Public Enum _Course
@@ -839,6 +850,10 @@ Partial Public Class ClsGlobal
         _KhorasanJonobi_EdareKol = 2200
         _KhorasanJonobi_Birjand = 2201
         _KhorasanJonobi_SarBishe = 2221
+        _1100_MantagheHa = 1100
+        _1199_MantagheHa = 1199
+        _Tehran_Shahr_22 = 1122
+        _Setad_Majles = 1023
     End Enum
 
     ''' <summary>

@@ -93,7 +93,7 @@ Partial Public Class FrmBedhiOKosorStage
                     Dim Faraiand As Integer = 4
                     Dim Mohasebat_FogholAdeh_Shoghl As Long = 0
 
-                    Mohasebat_FogholAdeh_Shoghl = _calc_FogholadeShoghl(Sal_Ejra, Mah_Ejra, Roz_Ejra, Madrak_View, Maghta, MahNoorud, _Status, Rasteh, _ForProcessStatus, Faraiand, Error_Message1)
+                    Mohasebat_FogholAdeh_Shoghl = ClsGlobal._calc_FogholadeShoghl(Sal_Ejra, Mah_Ejra, Roz_Ejra, Madrak_View, Maghta, MahNoorud, _Status, Rasteh, _ForProcessStatus, Faraiand, Error_Message1)
 
                     View_Mabna.RowFilter = "CodePardakht=" & 2
                     If View_Mabna.Count = 1 Then
@@ -159,7 +159,7 @@ Partial Public Class FrmBedhiOKosorStage
                                         ' Unlike the call above, this passes the raw CmbMadrak
                                         ' value without the zero-to-Bisavad substitution, and a
                                         ' status of 0 instead of 1.
-                                        New_KasrMabna += _calc_FogholadeShoghl(Sal_Ejra, Mah_Ejra, Roz_Ejra, CInt(CmbMadrak.SelectedValue), CInt(CmbMaghta.SelectedValue), NumGoroh.Value, 0, CInt(CmbRasteh.SelectedValue), 0, 4, "")
+                                        New_KasrMabna += ClsGlobal._calc_FogholadeShoghl(Sal_Ejra, Mah_Ejra, Roz_Ejra, CInt(CmbMadrak.SelectedValue), CInt(CmbMaghta.SelectedValue), NumGoroh.Value, 0, CInt(CmbRasteh.SelectedValue), 0, 4, "")
                                     Case 26
 
                                     Case 50

@@ -98,7 +98,7 @@ Partial Public Class FrmInsertDataExcel
             ' including .csv, files with no extension, and paths like "D:\my.dir\file", whose last
             ' element is "dir\file".
             If Not (TxtFile.Text.Split(".").Length = 0) Then
-                If TxtFile.Text.Split(".").Item(TxtFile.Text.Split(".").Length - 1).ToLower = "txt" Then
+                If TxtFile.Text.Split(".")(TxtFile.Text.Split(".").Length - 1).ToLower = "txt" Then
                     _Type = TypeData.Text
                 Else
                     _Type = TypeData.Excel

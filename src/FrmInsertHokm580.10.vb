@@ -24,7 +24,7 @@ Partial Public Class FrmInsertHokm580
             ' (GrpForm580) or the statement side (GrpHokm). Neither group is disabled here, so
             ' a group keeps any earlier True state. Every per-field Enabled/ReadOnly pair
             ' below copies these group states, so this choice must be made before them.
-            If info._Show_None_Calc > 1000 And _Form_State <> _state._insert Then
+            If info._Show_None_Calc > 1000 And _Form_State <> ClsGlobal._state._insert Then
                 GrpForm580.Enabled = True
             Else
                 GrpHokm.Enabled = True

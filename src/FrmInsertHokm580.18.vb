@@ -172,7 +172,7 @@ Partial Public Class FrmInsertHokm580
                         ' For the _Edari course, the Rank rate is applied to the whole form total.
                         ' The candidate is built only when some component differs or recalculation
                         ' is enabled.
-                        If (IIf(IsDBNull(_Var_Row("Course")), 0, _Var_Row("Course")) = _Course._Edari And _Form580_RotbeBandi_Show) Then
+                        If (IIf(IsDBNull(_Var_Row("Course")), 0, _Var_Row("Course")) = ClsGlobal._Course._Edari And _Form580_RotbeBandi_Show) Then
                             If Not (_list.Count = 0) Or _Form580_RotbeBandi_Calc Then
                                 _DataRow = _Table.NewRow()
                                 _DataRow("TypeError") = 1

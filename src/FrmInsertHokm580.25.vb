@@ -21,7 +21,7 @@ Partial Public Class FrmInsertHokm580
         NumFogholadeModiriat_BandZ.Enabled = False
         ' Nothing runs before the form is initialized, while it is in the None state, or when the
         ' type has no usable value. And evaluates every operand here.
-        If cmbTypeHokm.SelectedIndex <> -1 And Not IsDBNull(cmbTypeHokm.SelectedValue) And Not IsNothing(cmbTypeHokm.SelectedValue) And _Intialized And _Form_State <> _state._None Then
+        If cmbTypeHokm.SelectedIndex <> -1 And Not IsDBNull(cmbTypeHokm.SelectedValue) And Not IsNothing(cmbTypeHokm.SelectedValue) And _Intialized And _Form_State <> ClsGlobal._state._None Then
             ' This stays False while values are copied and is set True just before each _Calc_All
             ' call.
             _Calc_Item = False
@@ -29,10 +29,10 @@ Partial Public Class FrmInsertHokm580
                 ' Unless the type is _Maghamat, the post selection is cleared when the group is
                 ' enabled, on insert, or when _Show_None_Calc is below 1000. Otherwise the current
                 ' selection is kept.
-                .CmbPost_Maghamat.SelectedIndex = IIf((GrpForm580.Enabled = True Or _Form_State = _state._insert Or .info._Show_None_Calc < 1000) And cmbTypeHokm.SelectedValue <> ClsGlobal._TypeHokm_Bazneshastehi580._Maghamat, -1, Me.CmbPost_Maghamat.SelectedIndex)
+                .CmbPost_Maghamat.SelectedIndex = IIf((GrpForm580.Enabled = True Or _Form_State = ClsGlobal._state._insert Or .info._Show_None_Calc < 1000) And cmbTypeHokm.SelectedValue <> ClsGlobal._TypeHokm_Bazneshastehi580._Maghamat, -1, Me.CmbPost_Maghamat.SelectedIndex)
                 ' The decree-side post uses the same rule as above, but without the GrpForm580
                 ' test.
-                .CmbPost_Maghamat_Hokm.SelectedIndex = IIf((_Form_State = _state._insert Or .info._Show_None_Calc < 1000) And cmbTypeHokm.SelectedValue <> ClsGlobal._TypeHokm_Bazneshastehi580._Maghamat, -1, Me.CmbPost_Maghamat_Hokm.SelectedIndex)
+                .CmbPost_Maghamat_Hokm.SelectedIndex = IIf((_Form_State = ClsGlobal._state._insert Or .info._Show_None_Calc < 1000) And cmbTypeHokm.SelectedValue <> ClsGlobal._TypeHokm_Bazneshastehi580._Maghamat, -1, Me.CmbPost_Maghamat_Hokm.SelectedIndex)
                 ' The whole form is copied into info before anything is recalculated or zeroed.
                 ' The rescaling and score restoration below read these copies, not the controls,
                 ' so this step must come before the type branches.
@@ -276,7 +276,7 @@ Partial Public Class FrmInsertHokm580
 
                     ' Decree-side items are zeroed only on insert with GrpHokm enabled. Otherwise
                     ' they keep their values.
-                    If _Form_State = _state._insert And Me.GrpHokm.Enabled Then
+                    If _Form_State = ClsGlobal._state._insert And Me.GrpHokm.Enabled Then
                         .NumShaghel_Hokm.Value = 0
                         .NumFogholadeModiriat_Hokm.Value = 0
                         .NumFogholAdeShoghl_Hokm.Value = 0
@@ -370,7 +370,7 @@ Partial Public Class FrmInsertHokm580
                 ' The decree-side items only have the previous Zarib_Hokm divided out and are not
                 ' multiplied by the new factor. For example, 600 under type 12 (0.75) becomes 800.
                 ' This happens only on insert with GrpHokm enabled.
-                If _Form_State = _state._insert And Me.GrpHokm.Enabled Then
+                If _Form_State = ClsGlobal._state._insert And Me.GrpHokm.Enabled Then
                     .NumKaheshNashiazAjraie_J_1_B_Alef_T_12_1400_Hokm.Value = Math.Floor(.info._KaheshNashiazAjraie_J_1_B_Alef_T_12_1400_Hokm / IIf(Zarib_Hokm = 0, 1, Zarib_Hokm))
                     .NumTafavotTatbigh_Hokm.Value = Math.Floor(.info._TafavotTatbigh_Hokm / IIf(Zarib_Hokm = 0, 1, Zarib_Hokm))
                     .NumIsargari51_Hokm.Value = Math.Floor(.info._FogholadeIsargari51_Hokm / IIf(Zarib_Hokm = 0, 1, Zarib_Hokm))
@@ -429,7 +429,7 @@ Partial Public Class FrmInsertHokm580
                     ' Under the same first condition, the post was cleared at the top for every
                     ' type except _Maghamat. So this recomputation of the job score is reached for
                     ' _Maghamat with a post chosen.
-                    If (GrpForm580.Enabled = True Or _Form_State = _state._insert Or .info._Show_None_Calc < 1000) And CmbPost_Maghamat.SelectedIndex <> -1 And Not IsDBNull(CmbPost_Maghamat.SelectedValue) And Not IsNothing(CmbPost_Maghamat.SelectedValue) Then
+                    If (GrpForm580.Enabled = True Or _Form_State = ClsGlobal._state._insert Or .info._Show_None_Calc < 1000) And CmbPost_Maghamat.SelectedIndex <> -1 And Not IsDBNull(CmbPost_Maghamat.SelectedValue) And Not IsNothing(CmbPost_Maghamat.SelectedValue) Then
                         ' This runs before the new job score is assigned to NumEmtiazShoghl.
                         _Intialize_Maximum()
 

@@ -71,7 +71,7 @@ Partial Public Class FrmInsertHokm580
         ' Decree values are copied into the calculated fields only when inserting or when
         ' info._Show_None_Calc is below 1000. Otherwise the calculated fields keep their own
         ' values. Or evaluates both sides, so info must exist even when inserting.
-        If _Form_State = _state._insert Or info._Show_None_Calc < 1000 Then
+        If _Form_State = ClsGlobal._state._insert Or info._Show_None_Calc < 1000 Then
             NumEmtiazOlad.Value = NumEmtiazOlad_Hokm.Value
 
             ' The decree amount uses the start-year coefficient only, without
@@ -80,7 +80,7 @@ Partial Public Class FrmInsertHokm580
         End If
     End Sub
     Private Sub NumBadiAboHava_Hokm_ValueChanged(sender As Object, e As System.EventArgs)
-        If _Form_State = _state._insert Or info._Show_None_Calc < 1000 Then
+        If _Form_State = ClsGlobal._state._insert Or info._Show_None_Calc < 1000 Then
             NumBadiAboHava.Value = NumBadiAboHava_Hokm.Value
 
         End If
@@ -88,7 +88,7 @@ Partial Public Class FrmInsertHokm580
         _Calc_All()
     End Sub
     Private Sub Numtosea_Hokm_ValueChanged(sender As Object, e As System.EventArgs)
-        If _Form_State = _state._insert Or info._Show_None_Calc < 1000 Then
+        If _Form_State = ClsGlobal._state._insert Or info._Show_None_Calc < 1000 Then
             NumTosea.Value = NumTosea_Hokm.Value
 
         End If
@@ -146,7 +146,7 @@ Partial Public Class FrmInsertHokm580
             ' Reads the Value column of the first row. This throws if _Calc_RotbeBandi returns no
             ' rows.
             NumFogholadeRotbeBandi_Hokm.Value = _Calc_RotbeBandi(False, _Fill_Var_Row(0, Nothing)).Rows(0)("Value")
-            If _Form_State = _state._insert Or info._Show_None_Calc < 1000 Then
+            If _Form_State = ClsGlobal._state._insert Or info._Show_None_Calc < 1000 Then
                 CmbRank.SelectedValue = CmbRank_Hokm.SelectedValue
                 NumEmtiazFogholadeRotbeBandi.Value = NumEmtiazFogholadeRotbeBandi_Hokm.Value
 
@@ -175,7 +175,7 @@ Partial Public Class FrmInsertHokm580
         NumTarmim.Value = CLng(CDbl(NumEmtiazTarmim.Value * NumDefaultZarib.Value) * _Zarib_For_Calc_Hoghogh_Form580)
     End Sub
     Private Sub NumEmtiazTarmim_Hokm_ValueChanged(sender As Object, e As EventArgs)
-        If _Form_State = _state._insert Or info._Show_None_Calc < 1000 Then
+        If _Form_State = ClsGlobal._state._insert Or info._Show_None_Calc < 1000 Then
             NumEmtiazTarmim.Value = NumEmtiazTarmim_Hokm.Value
 
             NumTarmim_Hokm.Value = NumEmtiazTarmim_Hokm.Value * Calc_Zarib(TxtDtStart.Text.Substring(0, 4), 0)
@@ -196,21 +196,21 @@ Partial Public Class FrmInsertHokm580
         NumFogholadeMashaghelKhadamati_Hokm.Value = CLng(CDbl(NumEmtiazFogholadeMashaghelKhadamati.Value * NumDefaultZarib.Value) * _Zarib_For_Calc_Hoghogh_Form580)
     End Sub
     Private Sub NumEmtiazFogholadeTakhassosi_Hokm_ValueChanged(sender As Object, e As EventArgs) Handles NumEmtiazFogholadeTakhassosi_Hokm.ValueChanged
-        If _Form_State = _state._insert Or info._Show_None_Calc < 1000 Then
+        If _Form_State = ClsGlobal._state._insert Or info._Show_None_Calc < 1000 Then
             NumEmtiazFogholadeTakhassosi.Value = NumEmtiazFogholadeTakhassosi_Hokm.Value
 
             NumFogholadeTakhassosi_Hokm.Value = NumEmtiazFogholadeTakhassosi_Hokm.Value * Calc_Zarib(TxtDtStart.Text.Substring(0, 4), 0)
         End If
     End Sub
     Private Sub NumEmtiazFogholadeKhas_Hokm_ValueChanged(sender As Object, e As EventArgs) Handles NumEmtiazFogholadeKhas_Hokm.ValueChanged
-        If _Form_State = _state._insert Or info._Show_None_Calc < 1000 Then
+        If _Form_State = ClsGlobal._state._insert Or info._Show_None_Calc < 1000 Then
             NumEmtiazFogholadeKhas.Value = NumEmtiazFogholadeKhas_Hokm.Value
 
             NumFogholadeKhas_Hokm.Value = NumEmtiazFogholadeKhas_Hokm.Value * Calc_Zarib(TxtDtStart.Text.Substring(0, 4), 0)
         End If
     End Sub
     Private Sub NumEmtiazFogholadeMashaghelKhadamati_Hokm_ValueChanged(sender As Object, e As EventArgs) Handles NumEmtiazFogholadeMashaghelKhadamati_Hokm.ValueChanged
-        If _Form_State = _state._insert Or info._Show_None_Calc < 1000 Then
+        If _Form_State = ClsGlobal._state._insert Or info._Show_None_Calc < 1000 Then
             NumEmtiazFogholadeMashaghelKhadamati.Value = NumEmtiazFogholadeMashaghelKhadamati_Hokm.Value
 
             NumFogholadeMashaghelKhadamati_Hokm.Value = NumEmtiazFogholadeMashaghelKhadamati_Hokm.Value * Calc_Zarib(TxtDtStart.Text.Substring(0, 4), 0)

@@ -10,7 +10,7 @@ Partial Public Class FrmInsertHokm580
         ' VB's And does not short-circuit, so Validate_Date runs even when the length check fails.
         ' The Substring(0, 4) year reads below are safe only because this whole condition has
         ' passed.
-        If _Form_State <> _state._None And _Calc_Item = True And _Form_Loaded = True And _Form_Closed = False And TxtDtStart.Text.Length = 10 And Validate_Date(TxtDtStart) = ClsGlobal.ValidationResult.Valid Then
+        If _Form_State <> ClsGlobal._state._None And _Calc_Item = True And _Form_Loaded = True And _Form_Closed = False And TxtDtStart.Text.Length = 10 And Validate_Date(TxtDtStart) = ClsGlobal.ValidationResult.Valid Then
             ' For a 1397 start year the score is worked back from the decree's own job amount. For
             ' example, an amount of 2,000,000 with 2000 score points gives a score of 1000.
             If TxtDtStart.Text.Substring(0, 4) = 1397 And GrpHokm.Enabled = True And NumEmtiazShoghl_Hokm.Value <> 0 Then

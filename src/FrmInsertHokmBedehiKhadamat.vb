@@ -254,15 +254,15 @@ Public Class FrmInsertHokmBedehiKhadamat
                         ' FiOld keeps the raw score and FiNew is the score times the year's
                         ' coefficient. For example, a score of 2,000 with a coefficient of 500
                         ' gives 1,000,000.
-                        f1 = Calc_Emtiaz_Shoghl(NumGoroh.Value, CmbRotbe.SelectedValue, CmbRotbeHerfei.SelectedValue, CmbRasteh.SelectedValue, NumRotbe.Value, TxtDtEjra.Text, CmbMaghta.SelectedValue, False) * Calc_Zarib(TxtDtEjra.Text.Substring(0, 4))
-                        Rowm.Item("FiOld") = Calc_Emtiaz_Shoghl(NumGoroh.Value, CmbRotbe.SelectedValue, CmbRotbeHerfei.SelectedValue, CmbRasteh.SelectedValue, NumRotbe.Value, TxtDtEjra.Text, CmbMaghta.SelectedValue, False)
+                        f1 = Calc_Emtiaz_Shoghl(NumGoroh.Value, CmbRotbe.SelectedValue, CmbRotbeHerfei.SelectedValue, CmbRasteh.SelectedValue, NumRotbe.Value, TxtDtEjra.Text, CmbMaghta.SelectedValue, False, 0, 0, Nothing, False) * Calc_Zarib(TxtDtEjra.Text.Substring(0, 4))
+                        Rowm.Item("FiOld") = Calc_Emtiaz_Shoghl(NumGoroh.Value, CmbRotbe.SelectedValue, CmbRotbeHerfei.SelectedValue, CmbRasteh.SelectedValue, NumRotbe.Value, TxtDtEjra.Text, CmbMaghta.SelectedValue, False, 0, 0, Nothing, False)
                     Case Else
-                        f1 = Calc_Emtiaz_Shoghl(NumGoroh.Value, CmbRotbe.SelectedValue, CmbRotbeHerfei.SelectedValue, CmbRasteh.SelectedValue, NumRotbe.Value, TxtDtEjra.Text, CmbMaghta.SelectedValue, True) * Calc_Zarib(TxtDtEjra.Text.Substring(0, 4))
-                        Rowm.Item("FiOld") = Calc_Emtiaz_Shoghl(NumGoroh.Value, CmbRotbe.SelectedValue, CmbRotbeHerfei.SelectedValue, CmbRasteh.SelectedValue, NumRotbe.Value, TxtDtEjra.Text, CmbMaghta.SelectedValue, True)
+                        f1 = Calc_Emtiaz_Shoghl(NumGoroh.Value, CmbRotbe.SelectedValue, CmbRotbeHerfei.SelectedValue, CmbRasteh.SelectedValue, NumRotbe.Value, TxtDtEjra.Text, CmbMaghta.SelectedValue, True, 0, 0, Nothing, False) * Calc_Zarib(TxtDtEjra.Text.Substring(0, 4))
+                        Rowm.Item("FiOld") = Calc_Emtiaz_Shoghl(NumGoroh.Value, CmbRotbe.SelectedValue, CmbRotbeHerfei.SelectedValue, CmbRasteh.SelectedValue, NumRotbe.Value, TxtDtEjra.Text, CmbMaghta.SelectedValue, True, 0, 0, Nothing, False)
                 End Select
             Else
-                f1 = Calc_Emtiaz_Shoghl(NumGoroh.Value, CmbRotbe.SelectedValue, CmbRotbeHerfei.SelectedValue, CmbRasteh.SelectedValue, NumRotbe.Value, TxtDtEjra.Text, CmbMaghta.SelectedValue, True) * Calc_Zarib(TxtDtEjra.Text.Substring(0, 4))
-                Rowm.Item("FiOld") = Calc_Emtiaz_Shoghl(NumGoroh.Value, CmbRotbe.SelectedValue, CmbRotbeHerfei.SelectedValue, CmbRasteh.SelectedValue, NumRotbe.Value, TxtDtEjra.Text, CmbMaghta.SelectedValue, True)
+                f1 = Calc_Emtiaz_Shoghl(NumGoroh.Value, CmbRotbe.SelectedValue, CmbRotbeHerfei.SelectedValue, CmbRasteh.SelectedValue, NumRotbe.Value, TxtDtEjra.Text, CmbMaghta.SelectedValue, True, 0, 0, Nothing, False) * Calc_Zarib(TxtDtEjra.Text.Substring(0, 4))
+                Rowm.Item("FiOld") = Calc_Emtiaz_Shoghl(NumGoroh.Value, CmbRotbe.SelectedValue, CmbRotbeHerfei.SelectedValue, CmbRasteh.SelectedValue, NumRotbe.Value, TxtDtEjra.Text, CmbMaghta.SelectedValue, True, 0, 0, Nothing, False)
             End If
 
             Rowm.Item("FiNew") = f1
@@ -284,11 +284,11 @@ Public Class FrmInsertHokmBedehiKhadamat
                 ' and day. Any other layout shifts the parts.
                 HaghShoghl = ClsGlobal._calc_FogholadeShoghl(CLng(TxtDtEjra.Text.Substring(0, 4)), CInt(TxtDtEjra.Text.Substring(5, 2)) _
                                                 , CInt(TxtDtEjra.Text.Substring(8, 2)), CmbMadrak.SelectedValue, CmbMaghta.SelectedValue, NumGoroh.Value _
-                                                          , CmbPost.SelectedValue, CmbRasteh.SelectedValue, 0, _Faraiand.Hameyedani)
+                                                          , CmbPost.SelectedValue, CmbRasteh.SelectedValue, 0, _Faraiand.Hameyedani, "")
             Else
                 ' With no Post selected, 0 is passed in place of the post.
                 HaghShoghl = ClsGlobal._calc_FogholadeShoghl(CLng(TxtDtEjra.Text.Substring(0, 4)), CInt(TxtDtEjra.Text.Substring(5, 2)), CInt(TxtDtEjra.Text.Substring(8, 2)) _
-                                                                            , CmbMadrak.SelectedValue, CmbMaghta.SelectedValue, NumGoroh.Value, 0, CmbRasteh.SelectedValue, 0, _Faraiand.Hameyedani)
+                                                                            , CmbMadrak.SelectedValue, CmbMaghta.SelectedValue, NumGoroh.Value, 0, CmbRasteh.SelectedValue, 0, _Faraiand.Hameyedani, "")
 
             End If
 

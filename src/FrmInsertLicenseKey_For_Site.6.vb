@@ -1,3 +1,5 @@
+Imports misarel.ClsDataBase
+
 Partial Public Class FrmInsertLicenseKey_For_Site
     Inherits System.Windows.Forms.Form
 

@@ -43,7 +43,7 @@ Partial Public Class FrmPadashPaianKhedmatVaZakhireMorkhasi
                 _Row("Field") = "تاریخ صدور"
                 _table.Rows.Add(_Row)
                 _bool = False
-            ElseIf ClsGlobal.Validate_Date(TxtDt.Text, "", _TypeHokm_Bazneshastehi._Shaghel) <> ValidationResult.Valid Then
+            ElseIf ClsGlobal.Validate_Date(TxtDt.Text, "", _TypeHokm_Bazneshastehi580._Shaghel) <> ValidationResult.Valid Then
                 _bool = False
                 _Row = _table.NewRow
                 _Row("Type") = 2

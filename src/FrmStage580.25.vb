@@ -1075,7 +1075,7 @@ Partial Public Class FrmStage580
                                             Next
                                             ' Only _MoafiatAzKosor attaches GrdinfoFour rows. The
                                             ' _BedehiKosor path above stops after the third grid.
-                                            For Each GrdInfoFour As GridEXRow In GrdinfoFour.GetRows
+                                            For Each GrdInfoFour As GridEXRow In Me.GrdinfoFour.GetRows
                                                 If IIf(IsDBNull(GrdInfoFour.Cells("ID_TbFour").Value), 0, GrdInfoFour.Cells("ID_TbFour").Value) <> 0 Then
                                                     Dim InfoTbFour As New ClsTbFour.InfoTable
                                                     InfoTbFour._ID_TbFour = GrdInfoFour.Cells("ID_TbFour").Value

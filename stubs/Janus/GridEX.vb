@@ -348,6 +348,7 @@ Namespace Janus.Windows.GridEX
                 If c.Selector Then Continue For
                 Dim f As DataColumnInfo = Nothing
                 If _fields.TryGetValue(c.Member, f) Then
+                    If c.ByName AndAlso Not c.VisibleSet AndAlso Not c.Visible Then c.Visible = True : c.VisibleSet = False
                     c.Fld = f.Name
                     c.FldType = f.Type
                     used(f.Name) = True
@@ -570,6 +571,12 @@ Namespace Janus.Windows.GridEX
                     _newVals(c.Key) = v
                 Case Else
                     PutVal(r.Item, c, v)
+                    If TypeOf v Is Boolean AndAlso c.Fld Is Nothing AndAlso c.FldType Is Nothing AndAlso c.ByName Then
+                        ' a layout check-box column the code fills: show it as one
+                        c.FldType = GetType(Boolean)
+                        If Not c.VisibleSet Then c.Visible = True : c.VisibleSet = False
+                        ColsChanged()
+                    End If
             End Select
             Redraw()
         End Sub
@@ -656,6 +663,10 @@ Namespace Janus.Windows.GridEX
                 Return ContainsFocus
             End Get
         End Property
+
+        Public Shadows Function Focus() As Boolean
+            Return Dgv.Focus()
+        End Function
 
         Public Overrides Sub Refresh()
             _stale = True
@@ -809,16 +820,25 @@ Namespace Janus.Windows.GridEX
 
         ''' <summary>Brings the DataGridView up to date, at once or (inside its own events) a little later.</summary>
         Private Sub Later()
-            If IsHandleCreated Then
-                If Not _later Then
-                    _later = True
-                    BeginInvoke(New MethodInvoker(Sub()
-                                                      _later = False
-                                                      Later()
-                                                  End Sub))
-                End If
-            Else
+            If Not IsHandleCreated OrElse _evt > 0 Then
                 _pending = True
+            ElseIf Not _later Then
+                _later = True
+                BeginInvoke(New MethodInvoker(AddressOf DoSync))
+            End If
+        End Sub
+
+        Private Sub DoSync()
+            _later = False
+            If _evt > 0 OrElse _inSync Then _pending = True Else Sync()
+        End Sub
+
+        ''' <summary>Ends a DataGridView callback; a sync asked for inside it is posted now.</summary>
+        Private Sub Done()
+            _evt -= 1
+            If _evt = 0 AndAlso _pending Then
+                _pending = False
+                Later()
             End If
         End Sub
 
@@ -848,10 +868,10 @@ Namespace Janus.Windows.GridEX
             _inSync = True
             Try
                 Fresh()
-                If Dgv.IsCurrentCellInEditMode Then Dgv.CancelEdit() : Dgv.EndEdit()
+                Dim n = Items.Count + If(AddOn, 1, 0) + If(TotalOn, 1, 0)
+                If (_colsDirty OrElse Dgv.RowCount <> n) AndAlso Dgv.IsCurrentCellInEditMode Then Dgv.CancelEdit() : Dgv.EndEdit()
                 If _colsDirty Then BuildCols()
                 If Dgv.Columns.Count = 0 Then Return
-                Dim n = Items.Count + If(AddOn, 1, 0) + If(TotalOn, 1, 0)
                 If Dgv.RowCount <> n Then
                     Dgv.Rows.Clear()
                     If n > 0 Then Dgv.RowCount = n
@@ -910,12 +930,13 @@ Namespace Janus.Windows.GridEX
                 d.HeaderText = c.Caption
                 d.Tag = c
                 d.Visible = c.Visible
-                d.ReadOnly = Not ed
+                d.ReadOnly = Not ed OrElse c.IsBool
                 d.SortMode = If(c.Selector, DataGridViewColumnSortMode.NotSortable, DataGridViewColumnSortMode.Programmatic)
                 d.MinimumWidth = 20
                 If c.Width > 0 Then d.Width = c.Width : d.FillWeight = c.Width
                 If c.Selector Then d.Width = 24 : d.AutoSizeMode = DataGridViewAutoSizeColumnMode.None
                 f.Tag = c
+                f.Name = c.Key
                 f.Visible = c.Visible
                 f.ReadOnly = c.Selector
                 f.SortMode = DataGridViewColumnSortMode.NotSortable
@@ -994,22 +1015,52 @@ Namespace Janus.Windows.GridEX
             Return s
         End Function
 
-        ''' <summary>The user's edit of a cell: UpdatingCell (cancelable, may change the value), CellUpdated, CellEdited.</summary>
         Private Sub Dgv_CellValuePushed(sender As Object, e As DataGridViewCellValueEventArgs) Handles Dgv.CellValuePushed
             Dim c = ColOf(Dgv, e.ColumnIndex)
-            If c Is Nothing OrElse _inSync Then Return
-            Dim isNew = e.RowIndex = Items.Count AndAlso AddOn
-            If Not isNew AndAlso e.RowIndex >= Items.Count Then Return
-            Dim item = If(isNew, Nothing, Items(e.RowIndex))
-            Dim nv = FromEditor(c, e.Value)
+            If c Is Nothing OrElse c.IsBool OrElse _inSync Then Return
+            UserSet(e.RowIndex, c, FromEditor(c, e.Value))
+        End Sub
+
+        ''' <summary>Check boxes are toggled here (their DataGridView columns are read-only): the selector checks
+        ''' the row; a Boolean cell goes through EditingCell and UpdatingCell like a typed edit.</summary>
+        Private Sub Dgv_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles Dgv.CellClick
+            Dim c = ColOf(Dgv, e.ColumnIndex)
+            If c IsNot Nothing AndAlso c.IsBool AndAlso e.RowIndex >= 0 Then Toggle(e.RowIndex, c)
+        End Sub
+
+        Private Sub Toggle(i As Integer, c As GridEXColumn)
+            Dim isNew = i = Items.Count AndAlso AddOn
+            If (Not isNew AndAlso i >= Items.Count) OrElse Not Editable(c, isNew) Then Return
+            If c.Selector Then
+                If isNew Then Return
+                If Checked.ContainsKey(Items(i)) Then Checked.Remove(Items(i)) Else Checked(Items(i)) = True
+                Redraw()
+                Return
+            End If
+            Dim old = CellValue(RowAt(i), c)
+            Dim b = old IsNot Nothing AndAlso Not TypeOf old Is DBNull AndAlso CBool(old)
             _evt += 1
             Try
-                If c.Selector Then
-                    If item IsNot Nothing Then PutVal(item, c, nv)
-                    Return
-                End If
-                _cur = e.RowIndex
+                _cur = i
+                Dim x As New EditingCellEventArgs(c, b)
+                RaiseEvent EditingCell(Me, x)
+                If x.Cancel Then Return
+            Finally
+                Done()
+            End Try
+            UserSet(i, c, Not b)
+        End Sub
+
+        ''' <summary>The user's edit of a cell: UpdatingCell (cancelable, may change the value), CellUpdated, CellEdited.</summary>
+        Private Sub UserSet(i As Integer, c As GridEXColumn, nv As Object)
+            Dim isNew = i = Items.Count AndAlso AddOn
+            If Not isNew AndAlso i >= Items.Count Then Return
+            Dim item = If(isNew, Nothing, Items(i))
+            _evt += 1
+            Try
+                _cur = i
                 Dim old = If(isNew, CellValue(New GridEXRow(Me, Nothing, -1, RowType.NewRecord), c), GetVal(item, c))
+                If SameValue(old, nv) OrElse (old Is Nothing AndAlso TypeOf nv Is DBNull) Then Return
                 Dim u As New UpdatingCellEventArgs(c, nv, old)
                 RaiseEvent UpdatingCell(Me, u)
                 If u.Cancel Then Return
@@ -1027,7 +1078,7 @@ Namespace Janus.Windows.GridEX
             Catch ex As Exception When TypeOf ex Is ArgumentException OrElse TypeOf ex Is FormatException OrElse TypeOf ex Is InvalidCastException
                 Console.Error.WriteLine("GridEX: value not accepted: " & ex.Message)
             Finally
-                _evt -= 1
+                Done()
                 Redraw()
             End Try
         End Sub
@@ -1047,12 +1098,8 @@ Namespace Janus.Windows.GridEX
                 RaiseEvent EditingCell(Me, x)
                 e.Cancel = x.Cancel
             Finally
-                _evt -= 1
+                Done()
             End Try
-        End Sub
-
-        Private Sub Dgv_CurrentCellDirtyStateChanged(sender As Object, e As EventArgs) Handles Dgv.CurrentCellDirtyStateChanged
-            If Dgv.IsCurrentCellDirty AndAlso TypeOf Dgv.CurrentCell Is DataGridViewCheckBoxCell Then Dgv.CommitEdit(DataGridViewDataErrorContexts.Commit)
         End Sub
 
         Private Sub Dgv_DataError(sender As Object, e As DataGridViewDataErrorEventArgs) Handles Dgv.DataError, Flt.DataError
@@ -1066,7 +1113,7 @@ Namespace Janus.Windows.GridEX
             Try
                 If Not LeaveRow(e.RowIndex) Then e.Cancel = True
             Finally
-                _evt -= 1
+                Done()
             End Try
         End Sub
 
@@ -1095,19 +1142,27 @@ Namespace Janus.Windows.GridEX
                 _cur = y
                 NotifySel()
             Finally
-                _evt -= 1
+                Done()
             End Try
         End Sub
 
         Private Sub Dgv_KeyDown(sender As Object, e As KeyEventArgs) Handles Dgv.KeyDown
-            If e.KeyCode <> Keys.Delete OrElse Not DeleteOn OrElse Dgv.IsCurrentCellInEditMode Then Return
+            If Dgv.IsCurrentCellInEditMode Then Return
+            If e.KeyCode = Keys.Space AndAlso Dgv.CurrentCell IsNot Nothing Then
+                Dim c = ColOf(Dgv, Dgv.CurrentCell.ColumnIndex)
+                If c IsNot Nothing AndAlso c.IsBool Then
+                    e.Handled = True
+                    Toggle(Dgv.CurrentCell.RowIndex, c)
+                End If
+            End If
+            If e.KeyCode <> Keys.Delete OrElse Not DeleteOn Then Return
             If _cur < 0 OrElse _cur >= Items.Count Then Return
             e.Handled = True
             _evt += 1
             Try
                 DeleteItems(New List(Of Object) From {Items(_cur)})
             Finally
-                _evt -= 1
+                Done()
             End Try
         End Sub
 
@@ -1116,7 +1171,7 @@ Namespace Janus.Windows.GridEX
             Try
                 OnKeyPress(e)
             Finally
-                _evt -= 1
+                Done()
             End Try
         End Sub
 
@@ -1126,7 +1181,7 @@ Namespace Janus.Windows.GridEX
             Try
                 OnDoubleClick(EventArgs.Empty)
             Finally
-                _evt -= 1
+                Done()
             End Try
         End Sub
 
@@ -1140,7 +1195,7 @@ Namespace Janus.Windows.GridEX
                 Reload(True)
                 NotifySel()
             Finally
-                _evt -= 1
+                Done()
             End Try
             Later()
         End Sub
@@ -1165,7 +1220,26 @@ Namespace Janus.Windows.GridEX
             Try
                 ApplyFilterRow()
             Finally
-                _evt -= 1
+                Done()
+            End Try
+            Later()
+        End Sub
+
+        Private Sub Flt_EditingControlShowing(sender As Object, e As DataGridViewEditingControlShowingEventArgs) Handles Flt.EditingControlShowing
+            RemoveHandler e.Control.TextChanged, AddressOf FltTyping
+            AddHandler e.Control.TextChanged, AddressOf FltTyping
+        End Sub
+
+        ''' <summary>FilterRowUpdateMode.WhileTyping: the filter follows each key.</summary>
+        Private Sub FltTyping(sender As Object, e As EventArgs)
+            Dim c = If(Flt.CurrentCell Is Nothing, Nothing, ColOf(Flt, Flt.CurrentCell.ColumnIndex))
+            If FilterRowUpdateMode <> FilterRowUpdateMode.WhileTyping OrElse c Is Nothing OrElse Not Flt.IsCurrentCellInEditMode Then Return
+            _fvals(c.Key) = DirectCast(sender, Control).Text
+            _evt += 1
+            Try
+                ApplyFilterRow()
+            Finally
+                Done()
             End Try
             Later()
         End Sub

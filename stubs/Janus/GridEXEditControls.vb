@@ -56,8 +56,21 @@ Namespace Janus.Windows.GridEX.EditControls
         Public Property FormatMask As NumericEditFormatMask
         Public Property ButtonEnabled As Boolean
 
+        Private _last As Decimal
+
+        Public Event ValueChanged As EventHandler
+
         Public Sub New()
             Text = "0"
+        End Sub
+
+        Protected Overrides Sub OnTextChanged(e As EventArgs)
+            MyBase.OnTextChanged(e)
+            Dim d = Parse(Text)
+            If d <> _last Then
+                _last = d
+                RaiseEvent ValueChanged(Me, EventArgs.Empty)
+            End If
         End Sub
 
         Public Property Value As Object
@@ -179,7 +192,7 @@ Namespace Janus.Windows.GridEX.EditControls
 
         Protected Overrides Sub OnSelectedValueChanged(e As EventArgs)
             MyBase.OnSelectedValueChanged(e)
-            RaiseEvent ValueChanged(Me, e)
+            If DataSource Is Nothing OrElse Not String.IsNullOrEmpty(ValueMember) Then RaiseEvent ValueChanged(Me, e)
         End Sub
 
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit

@@ -85,22 +85,10 @@ Namespace Janus.Windows.GridEX
             _r = r
         End Sub
 
-        ''' <summary>Cell by column key. A key no column has gets a hidden unbound column (the layout's).</summary>
+        ''' <summary>Cell by column key (see GridEXColumnCollection.Item).</summary>
         Default Public ReadOnly Property Item(key As String) As GridEXCell
             Get
-                Dim t = _r.G.RootTable
-                Dim c = t.Columns.Find(key)
-                If c Is Nothing Then
-                    c = t.Columns(key)
-                    If c Is Nothing Then
-                        c = New GridEXColumn(key, ColumnType.Text, EditType.Default)
-                        c.ByName = True
-                        c.Visible = False
-                        t.Columns.Insert(c)
-                        _r.G.Rebind()
-                    End If
-                End If
-                Return New GridEXCell(_r, c)
+                Return New GridEXCell(_r, _r.G.RootTable.Columns(key))
             End Get
         End Property
 

@@ -110,7 +110,7 @@ Namespace Janus.Windows.GridEX
             End Get
             Set(value As String)
                 _key = value
-                Changed()
+                If Table IsNot Nothing AndAlso Table.Grid IsNot Nothing Then Table.Grid.Rebind()
             End Set
         End Property
 
@@ -233,13 +233,13 @@ Namespace Janus.Windows.GridEX
         End Function
 
         ''' <summary>
-        ''' Column by key, or Nothing. Before any data is bound (when the empty design-time layout would have
-        ''' defined it) a named column is created on first use; "ColSelect" (the row check box) always is.
+        ''' Column by key. A key no column has names a column of the (empty) design-time layout: it is created,
+        ''' shown while no data is bound yet, hidden and unbound after. "ColSelect" is the row check box.
         ''' </summary>
         Default Public ReadOnly Property Item(key As String) As GridEXColumn
             Get
                 Dim c = Find(key)
-                If c Is Nothing AndAlso key IsNot Nothing AndAlso (Not _t.Grid.Bound OrElse String.Equals(key, GridEX.SelKey, StringComparison.OrdinalIgnoreCase)) Then
+                If c Is Nothing AndAlso key IsNot Nothing Then
                     c = New GridEXColumn(key, ColumnType.Text, EditType.Default)
                     c.ByName = True
                     If String.Equals(key, GridEX.SelKey, StringComparison.OrdinalIgnoreCase) Then
@@ -249,6 +249,7 @@ Namespace Janus.Windows.GridEX
                         c.Table = _t
                         _t.Grid.ColsChanged()
                     Else
+                        If _t.Grid.Bound Then c.Visible = False : c.VisibleSet = False
                         Insert(c)
                         _t.Grid.Rebind()
                     End If
@@ -277,6 +278,8 @@ Namespace Janus.Windows.GridEX
         End Sub
 
         Public Function Add(column As GridEXColumn) As GridEXColumn
+            Dim old = Find(column.Key)
+            If old IsNot Nothing AndAlso old IsNot column AndAlso old.ByName Then _l.Remove(old)
             column.ByCode = True
             Insert(column)
             _t.Grid.Rebind()

@@ -118,6 +118,7 @@ Namespace System.Data.SqlServerCe
                     ' TOP(n) / TOP n becomes LIMIT n at the end of the same SELECT (its statement or subquery)
                     Dim cnt = If(L(i + 1).K = "g"c, Emit(L(i + 1).Kids).Trim(), L(i + 1).T)
                     L.RemoveRange(i, 2)
+                    If i < L.Count Then L(i).Sp = True
                     Dim e = L.FindIndex(i, Function(x) x.T = ";")
                     L.InsertRange(If(e < 0, L.Count, e), {W("LIMIT"), W(cnt)})
                     Continue While
