@@ -68,7 +68,7 @@ Partial Public Class ClsDataBase
             End If
         ElseIf _var_TypeDataBase = ClsGlobal._TypeDataBase.FromTemp Then
             If _Var_Path = "" Then
-                _Str_Path = My.Application.Info.DirectoryPath & "\misareleTemp"
+                _Str_Path = My.Application.Info.DirectoryPath & "\Misarele"
             Else
                 _Str_Path = _Var_Path.Remove(_Var_Path.Length - 4, 4)
             End If
@@ -82,7 +82,7 @@ Partial Public Class ClsDataBase
             End If
         ElseIf _var_TypeDataBase = ClsGlobal._TypeDataBase.Local Or _var_TypeDataBase = ClsGlobal._TypeDataBase.Parameter Then
             If _Var_Path = "" Then
-                _Str_Path = My.Application.Info.DirectoryPath & "\misarele"
+                _Str_Path = My.Application.Info.DirectoryPath & "\Misarele"
             Else
                 _Str_Path = _Var_Path.Remove(_Var_Path.Length - 4, 4)
             End If
@@ -229,17 +229,17 @@ Partial Public Class ClsDataBase
         Dim _Var_Out As Boolean = True
         Select Case _Var_TypeDataBase
             Case ClsGlobal._TypeDataBase.Local
-                If Not File.Exists(CStr(IIf(_var_Path = "", My.Application.Info.DirectoryPath & "\Misarele.Kdb", _var_Path))) Then
+                If Not File.Exists(CStr(IIf(_var_Path = "", My.Application.Info.DirectoryPath & "\Misarele.kdb", _var_Path))) Then
                     MsgBox("فایل بانک اطلاعات نرم افزار وجود ندارد", MsgBoxStyle.Critical, "خطا")
                     _Var_Out = False
                 End If
             Case ClsGlobal._TypeDataBase.Parameter
-                If Not File.Exists(CStr(IIf(_var_Path = "", My.Application.Info.DirectoryPath & "\Misarele.Kdb", _var_Path))) Then
+                If Not File.Exists(CStr(IIf(_var_Path = "", My.Application.Info.DirectoryPath & "\Misarele.kdb", _var_Path))) Then
                     MsgBox("فایل اطلاعات نرم افزار وجود ندارد", MsgBoxStyle.Critical, "خطا")
                     _Var_Out = False
                 End If
             Case ClsGlobal._TypeDataBase.FromTemp
-                If Not File.Exists(CStr(IIf(_var_Path = "", My.Application.Info.DirectoryPath & "\MisareleTemp.Kdb", _var_Path))) Then
+                If Not File.Exists(CStr(IIf(_var_Path = "", My.Application.Info.DirectoryPath & "\MisareleTemp.kdb", _var_Path))) Then
                     MsgBox("فایل بانک اطلاعات ورودی موقت نرم افزار وجود ندارد", MsgBoxStyle.Critical, "خطا")
                     _Var_Out = False
                 End If
@@ -249,7 +249,7 @@ Partial Public Class ClsDataBase
                     _Var_Out = False
                 End If
             Case ClsGlobal._TypeDataBase.Key
-                If Not File.Exists(CStr(IIf(_var_Path = "", My.Application.Info.DirectoryPath & "\Keys.Kgk", _var_Path))) Then
+                If Not File.Exists(CStr(IIf(_var_Path = "", My.Application.Info.DirectoryPath & "\Keys.kgk", _var_Path))) Then
                     MsgBox("فایل ثبت اطلاعات نرم افزار وجود ندارد", MsgBoxStyle.Critical, "خطا")
                     _Var_Out = False
                 End If

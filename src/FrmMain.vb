@@ -33,7 +33,7 @@ Partial Friend Class FrmMain
     ''' A class-level Boolean starts as False, so any logic that reads it before it is set treats it
     ''' as False.
     ''' </summary>
-    Private _objLoad As Boolean
+    Friend _objLoad As Boolean
     ''' <summary>
     ''' At class level, Dim declares a Private field. This counter starts at zero, and Integer
     ''' arithmetic on it raises OverflowException once it passes Integer.MaxValue, unless overflow
