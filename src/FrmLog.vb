@@ -72,6 +72,25 @@ Public Class FrmLog
         End If
         TxtUserName.Text = String.Empty
         TxtPassword.Text = String.Empty
+        ' A new database holds no user yet: the first one is defined here, as FrmUser defines one.
+        Dim _Info_All As New ClsTbUserData.InfoTable
+        _Info_All._Selection = ClsTbUserData._Selection._NoLogged
+        If New ClsTbUserAccess()._Search(_Info_All).Rows.Count = 0 Then
+            Dim _Frm_User As New FrmInsertUser
+            If _Frm_User.ShowDialog() = Windows.Forms.DialogResult.OK Then
+                Dim _Info_User As New ClsTbUserData.InfoTable
+                _Info_User._Family_TbUser = _Frm_User.TxtFamily.Text
+                _Info_User._Name_TbUser = _Frm_User.TxtName.Text
+                _Info_User._Namek = _Frm_User.TxtNamek.Text
+                _Info_User._Pass = _Frm_User.TxtPass.Text
+                _Info_User._Post = _Frm_User.TxtPost.Text
+                _Info_User._ID_Group = ClsGlobal._Current_Software
+                If New ClsTbUserAccess()._Insert(_Info_User) = -1 Then
+                    MsgBox("خطا در درج اطلاعات كاربر حدید")
+                End If
+                TxtUserName.Text = _Info_User._Namek
+            End If
+        End If
     End Sub
 
     Private Sub BtnOk_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnOk.Click
