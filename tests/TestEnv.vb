@@ -47,12 +47,62 @@ Public Module TestEnv
     Private Sub _Closer_Tick(sender As Object, e As EventArgs) Handles _Closer.Tick
         For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
             If f.GetType().Name = "MessageBoxForm" Then
-                Messages.Add(String.Join(" ", f.Controls.Cast(Of Control).Select(Function(c) c.Text)) & " " & f.Text)
+                ' The message box draws its text itself: its string fields hold it.
+                Messages.Add(String.Join(" ", f.GetType().GetFields(Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).
+                    Where(Function(x) x.FieldType Is GetType(String)).Select(Function(x) x.GetValue(f))) & " " & f.Text)
                 Dim b = f.Controls.OfType(Of Button).OrderBy(Function(x) x.TabIndex).FirstOrDefault()
                 If b IsNot Nothing Then b.PerformClick() Else f.Close()
             End If
         Next
     End Sub
+
+    ' The main window as a licensed start opens it: the region stored, the log-in and licence
+    ' check passed (_objLoad).
+    Friend Function OpenMain() As FrmMain
+        Dim p As New ClsParameter.InfoTable
+        p._Type_TbPara = 36
+        p._Id_TbMantaghe = CInt(ClsGlobal._CurrentMantaghe)
+        p._Value_TbPara = CInt(ClsGlobal._CurrentMantaghe)
+        Call New ClsParameterAccess()._Insert(p, ClsGlobal._TypeDataBase.None, "")
+        Dim f As New FrmMain
+        f._objLoad = True
+        f.Show()
+        Application.DoEvents()
+        Return f
+    End Function
+
+    ' Clicks a ribbon or menu command of a form as the user does: its tool strip item.
+    Public Sub Click(f As Form, name As String)
+        Dim item = FindItem(f.Controls, name)
+        Assert.True(item IsNot Nothing, "no command " & name)
+        item.PerformClick()
+        Application.DoEvents()
+    End Sub
+
+    Private Function FindItem(cs As Control.ControlCollection, name As String) As ToolStripItem
+        For Each c As Control In cs
+            Dim ts = TryCast(c, ToolStrip)
+            If ts IsNot Nothing Then
+                Dim i = FindIn(ts.Items, name)
+                If i IsNot Nothing Then Return i
+            End If
+            Dim r = FindItem(c.Controls, name)
+            If r IsNot Nothing Then Return r
+        Next
+        Return Nothing
+    End Function
+
+    Private Function FindIn(items As ToolStripItemCollection, name As String) As ToolStripItem
+        For Each i As ToolStripItem In items
+            If i.Name = name Then Return i
+            Dim dd = TryCast(i, ToolStripDropDownItem)
+            If dd IsNot Nothing Then
+                Dim r = FindIn(dd.DropDownItems, name)
+                If r IsNot Nothing Then Return r
+            End If
+        Next
+        Return Nothing
+    End Function
 
     ' Rows of a table of the Local database, read through the program's own ClsDataBase.
     Public Function Rows(sql As String, Optional db As ClsGlobal._TypeDataBase = ClsGlobal._TypeDataBase.Local) As DataTable
