@@ -39,6 +39,9 @@ Public Class ClsDomain : Inherits DataTable
 
         Me.Columns.Add(_Name_Domain)
 
+        ' An enum member is kept as its number (a String column would keep its name).
+        AddHandler ColumnChanging, Sub(s, e) If TypeOf e.ProposedValue Is [Enum] Then e.ProposedValue = Convert.ToInt64(e.ProposedValue)
+
         _Initialize(_Var_Enum)
 
         ' The sort stays on the view after this constructor. Rows added by a later _Initialize

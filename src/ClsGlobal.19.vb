@@ -471,64 +471,20 @@ Partial Public Class ClsGlobal
         _Month = _Var_Date.Substring(5, 2)
         _Day = _Var_Date.Substring(8, 2)
 
-        _Max_Day_Of_Month = 0
-
-        _Year += IIf(_Var_Add_Days Mod 1461 = 0, _Var_Add_Days / 1461, 0)
-        _Var_Add_Days -= IIf(_Var_Add_Days > 1461, Math.Floor(_Var_Add_Days / 1461) * 1461, 0)
-
-        ' A year with Mod 4 = 3 is treated as the leap year. The first six months have 31 days,
-        ' the next five 30, and the last 30 in a leap year or 29 otherwise.
-        If (_Year Mod 4) = 3 Then
-            ' Days left in the year after the given date. Example: month 1, day 1 gives 179 + 155
-            ' + 30 = 364 in a normal year, or 365 in a leap year.
-            _Max_Day_Of_Month = IIf(_Month < 7, 180 + ((6 - _Month) * 31) + (31 - _Day), ((12 - _Month) * 30) + (30 - _Day))
-        Else
-            _Max_Day_Of_Month = IIf(_Month < 7, 179 + ((6 - _Month) * 31) + (31 - _Day), IIf(_Month < 12, 29 + ((11 - _Month) * 30) + (30 - _Day), 29 - _Day))
-        End If
-
-        If _Var_Add_Days > _Max_Day_Of_Month Then
-            _Var_Add_Days -= _Max_Day_Of_Month
-            _Year += 1
-            _Month = 1
-            _Day = 1
-
-            _Year += IIf(_Var_Add_Days < (3 - (_Year Mod 4) * 366 + 365), 0, Math.Floor((_Var_Add_Days - (3 - (_Year Mod 4) * 366 + 365)) / 365) + 1)
-            _Var_Add_Days -= IIf(_Var_Add_Days < (3 - (_Year Mod 4) * 366 + 365), 0, (Math.Floor((_Var_Add_Days - (3 - (_Year Mod 4) * 366 + 365)) / 365) + 1) * 365 + (3 - (_Year Mod 4) * 366 + 365))
-        End If
-
-        If _Month < 7 Then
-            If _Var_Add_Days < (31 - _Day) Then
-                _Day = _Var_Add_Days + _Day
-            ElseIf ((6 - _Month) * 31) + (31 - _Day) > _Var_Add_Days Then
-                _Day += _Var_Add_Days Mod 31
-                _Month += (Math.Floor(_Var_Add_Days / 31))
-            Else
-                _Var_Add_Days -= ((6 - _Month) * 31) + (31 - _Day)
-                If (_Year Mod 4) = 3 Then
-                    _Day += _Var_Add_Days Mod 30
-                    _Month += (Math.Floor(_Var_Add_Days / 30))
-                ElseIf _Month < 12 Then
-                    _Var_Add_Days -= ((12 - _Month) * 30) + (30 - _Day)
-                    _Day += _Var_Add_Days Mod 30
-                    _Month += (Math.Floor(_Var_Add_Days / 30))
-                Else
-                    _Day = _Var_Add_Days + _Day
+        ' Day by day. A year with Mod 4 = 3 is treated as the leap year. The first six months have
+        ' 31 days, the next five 30, and the last 30 in a leap year or 29 otherwise.
+        For i As Integer = 1 To _Var_Add_Days
+            _Max_Day_Of_Month = IIf(_Month < 7, 31, IIf(_Month < 12 Or (_Year Mod 4) = 3, 30, 29))
+            _Day += 1
+            If _Day > _Max_Day_Of_Month Then
+                _Day = 1
+                _Month += 1
+                If _Month > 12 Then
+                    _Month = 1
+                    _Year += 1
                 End If
             End If
-        ElseIf _Month < 12 Then
-            If _Var_Add_Days < (31 - _Day) Then
-                _Day += 1
-            Else
-                _Var_Add_Days -= ((12 - _Month) * 30) + (30 - _Day)
-                _Day += _Var_Add_Days Mod 30
-                _Month += (Math.Floor(_Var_Add_Days / 30))
-            End If
-        ElseIf (_Year Mod 4) = 3 Then
-            _Day += _Var_Add_Days Mod 30
-            _Month += (Math.Floor(_Var_Add_Days / 30))
-        Else
-            _Day = _Var_Add_Days + _Day
-        End If
+        Next
 
         ' Month and day below 10 get a leading zero, e.g. 1402, 5, 9 become 1402/05/09 when the
         ' separator is "/".

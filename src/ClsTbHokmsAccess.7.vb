@@ -145,6 +145,10 @@ Partial Public Class ClsTbHokmsAccess
             Else
                 ' This branch compares stored column values directly with the parameters. Unlike
                 ' the branch above, it also filters by _CMeli and by the decree fields of _info.
+                ' ClsHokmPrintView's own columns: the person's from Tb22, the decree's from Tb34.
+                _Class_DataBase._StrSql = " Select Tb22.Code,Tb22.Name,Tb22.Family,Tb22.NFather,Tb22.CMeli,Tb22.ShSh,Tb22.ShMostakhdem,Tb22.MSodor,Tb22.DtBorn,Tb22.Mborn" &
+                    ",Tb34.Madrak,Tb34.Reshte_Madrak,Tb34.Post,Tb34.SnPost,Tb34.Reshteh_Shoghli,Tb34.RASTEH,Tb34.RotbeShoghli,Tb34.Sal,Tb34.Mah,Tb34.Roz,Tb34.TypeEstekhdam,Tb34.Vahed,Tb34.Mantagheh,Tb34.Ostan,Tb34.TypeIsar,Tb34.HozorJebhe,Tb34.JanbAZI,Tb34.Azaadegi,Tb34.olad,Tb34.Sharh" &
+                    ",Tb34.Goroh,Tb34.Goroh_Past,Tb34.TypeHokm,Tb34.Maghta,Tb34.Taahol,Tb34.DtEjra,Tb34.DtSodor,Tb34.SnHokm,Tb34.Zarib_Sanavati,Tb34.Id_TbHokms,Tb34.Id_TbPrs,Tb34.State,Tb34.Serial From "
                 _Class_DataBase._StrSql &= "( Select " & ClsPrs._GetSqlCommand(_Type_Value_Return._Select_Source_By_Caption, _AllTypeHokm._Test, _StateHokm._None) & " From Tb22"
 
                 If ._Id_TbPrs <> 0 Then

@@ -6,7 +6,7 @@ Partial Public Class FrmHokm
     ''' shows the review tab. Step 3 saves a pending ruling with its pay items, first updating or
     ''' replacing any pending rulings of the same person.
     ''' </summary>
-    Private Sub BtnOk_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub BtnOk_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BtnOk.Click
         ' When validation fails, nothing changes and the step does not advance.
         If _Validation() Then
             If _NumberState = 1 Then

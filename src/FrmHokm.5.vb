@@ -12,7 +12,7 @@ Partial Public Class FrmHokm
     ''' TxtDtNew, then set _Loaded last. An empty date skips the year check, so Ckb_Tadil keeps
     ''' whatever state initialization gave it.
     ''' </summary>
-    Private Sub FrmHamHokm_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub FrmHamHokm_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         _Initialize_Fi()
         If TxtDtNew.Text <> String.Empty Then
             ' The adjustment checkbox unlocks only for decree years from 1386 onward. CInt throws
@@ -50,7 +50,7 @@ Partial Public Class FrmHokm
     ''' Reverse conversion from an entered old amount to a percentage. It runs only when the
     ''' old-amount box is active and non-zero.
     ''' </summary>
-    Private Sub NumMasoliatOld_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub NumMasoliatOld_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles NumHaghMasoliatold.GotFocus
         Dim x As Integer
         If IsNothing(ActiveControl.Name) OrElse NumHaghMasoliatold.Value = 0 Then
             x = 0
@@ -72,15 +72,15 @@ Partial Public Class FrmHokm
     Private Sub CkbAfzayeshSanavatSet_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CkbAfzayeshSanavati.CheckedChanged
         GrpAfzayeshSanavati.Enabled = CkbAfzayeshSanavati.Checked
     End Sub
-    Private Sub CkbAfzayeshBasijiSet_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub CkbAfzayeshBasijiSet_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CkbAfzayeshBasiji.CheckedChanged
         NumAfzayeshSanavatibasijiNew.ReadOnly = Not CkbAfzayeshBasiji.Checked
         NumAfzayeshSanavatibasijiOld.ReadOnly = Not CkbAfzayeshBasiji.Checked
     End Sub
-    Private Sub CkbMasoliatSet_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub CkbMasoliatSet_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CkbMasoliat.CheckedChanged
         NumHaghMasoliatNew.ReadOnly = Not CkbMasoliat.Checked
         NumHaghMasoliatold.ReadOnly = Not CkbMasoliat.Checked
     End Sub
-    Private Sub CkbRostaSet_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub CkbRostaSet_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CkbMahromiatRosta.CheckedChanged
         NumMahromiatRostaNew.ReadOnly = Not CkbMahromiatRosta.Checked
         NumMahromiatRostaold.ReadOnly = Not CkbMahromiatRosta.Checked
     End Sub
@@ -89,7 +89,7 @@ Partial Public Class FrmHokm
     ''' The ActiveControl test limits this to edits made in the village-percentage box itself, not
     ''' values set from code.
     ''' </summary>
-    Private Sub NumDarsadRosta_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub NumDarsadRosta_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles NumDarsadMahromiatRosta.ValueChanged
 
         If Not IsNothing(ActiveControl) Then
             If Not NumDarsadMahromiatRosta.Value = 0 And ActiveControl.Name = NumDarsadMahromiatRosta.Name Then
@@ -103,7 +103,7 @@ Partial Public Class FrmHokm
     ''' Mirror of the percentage handler: it turns an old village amount into a percentage and, when
     ''' needed, the new amount.
     ''' </summary>
-    Private Sub NumRostaOld_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub NumRostaOld_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles NumMahromiatRostaold.ValueChanged
 
         Dim x As Integer
         If IsNothing(ActiveControl.Name) OrElse NumMahromiatRostaold.Value = 0 Then
@@ -126,7 +126,7 @@ Partial Public Class FrmHokm
     ''' Opens the person form modally, prefilled with the serial, name, family name, code and
     ''' father's name shown here.
     ''' </summary>
-    Private Sub Cit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Cit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cit.Click
         Dim N As New FrmPrs()
         N.nserial = _Nserial_Prs
         N.TxtFamily.Text = TxtFamily.Text
@@ -140,7 +140,7 @@ Partial Public Class FrmHokm
     ''' Both ReadOnly and Enabled follow the checkbox, so an unticked allowance leaves its amounts
     ''' neither editable nor focusable.
     ''' </summary>
-    Private Sub CkbManateghMahromSet_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub CkbManateghMahromSet_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CkbManateghMahrom.CheckedChanged
         NumManateghNew.ReadOnly = Not CkbManateghMahrom.Checked
         NumManateghold.ReadOnly = Not CkbManateghMahrom.Checked
         NumManateghNew.Enabled = CkbManateghMahrom.Checked
@@ -151,7 +151,7 @@ Partial Public Class FrmHokm
     ''' Equivalence is offered only for an education code above 16 and only when _SelectHokm is
     ''' _None. Every other case, including no selection or a DBNull value, disables it.
     ''' </summary>
-    Private Sub CmbMadrak_SelectedValueChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub CmbMadrak_SelectedValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CmbMadrak.SelectedValueChanged
         If CmbMadrak.SelectedIndex <> -1 Then
             If Not IsDBNull(CmbMadrak.SelectedValue) Then
                 ' AndAlso skips CInt when ValueMember is empty. In that case SelectedValue is the

@@ -269,7 +269,7 @@ Partial Friend Class FrmMain
         _Print_All_Form_BedehiKosor(_Type_Calc_PadashPaianKhedmat.PadashPaianKhedmat_After_1402)
 
     End Sub
-    Private Sub BtnPrintTajamoeiMoafiatAzKosor_Click(sender As Object, e As Janus.Windows.Ribbon.CommandEventArgs)
+    Private Sub BtnPrintTajamoeiMoafiatAzKosor_Click(sender As Object, e As Janus.Windows.Ribbon.CommandEventArgs) Handles BtnPrintTajamoeiMoafiatAzKosor.Click
 
         _Print_SelectedPrs(ClsPrintAllFormView.Selection.MoafiatAzKosor, True)
 
@@ -282,7 +282,7 @@ Partial Friend Class FrmMain
     Private Sub BtnPrintTajamoeiPadashPaianKhedmat_Click(sender As Object, e As Janus.Windows.Ribbon.CommandEventArgs) Handles BtnPrintTajamoeiPadashPaianKhedmat.Click
         _Print_SelectedPrs(ClsPrintAllFormView.Selection.PadashPaianKhedmatVaZakhireMorkhasi, True, ClsParameter.Type_Khedmat.PadashPaianKhedmat)
     End Sub
-    Private Sub BtnPrintTajamoeiPadashPaianKhedmatVaZakhireMorkhasi_Both_Click(sender As Object, e As Janus.Windows.Ribbon.CommandEventArgs)
+    Private Sub BtnPrintTajamoeiPadashPaianKhedmatVaZakhireMorkhasi_Both_Click(sender As Object, e As Janus.Windows.Ribbon.CommandEventArgs) Handles BtnPrintTajamoeiPadashPaianKhedmatVaZakhireMorkhasi_Both.Click
         _Print_SelectedPrs(ClsPrintAllFormView.Selection.PadashPaianKhedmatVaZakhireMorkhasi, True, ClsParameter.Type_Khedmat.PadashPaianKhedmatVaZakhireMorkhasi)
 
     End Sub
@@ -342,16 +342,16 @@ Partial Friend Class FrmMain
     End Sub
 
 
-    Private Sub BtnPrintTajamoeiFormHazineSafar_Click(sender As Object, e As Janus.Windows.Ribbon.CommandEventArgs)
+    Private Sub BtnPrintTajamoeiFormHazineSafar_Click(sender As Object, e As Janus.Windows.Ribbon.CommandEventArgs) Handles BtnPrintTajamoeiFormHazineSafar.Click
         _Print_SelectedPrs(ClsPrintAllFormView.Selection.HazineSafar, True)
 
     End Sub
 
-    Private Sub BtnReportPadashPaianKhedmat_Click(sender As Object, e As Janus.Windows.Ribbon.CommandEventArgs)
+    Private Sub BtnReportPadashPaianKhedmat_Click(sender As Object, e As Janus.Windows.Ribbon.CommandEventArgs) Handles BtnReportPadashPaianKhedmat.Click
         _Export_Prs(ClsPrintAllFormView.Selection.PadashPaianKhedmatVaZakhireMorkhasi_Export)
     End Sub
 
-    Private Sub BtnReport_MorkhasiBedoneHoghogh_KhishFarmaei_Click(sender As Object, e As Janus.Windows.Ribbon.CommandEventArgs)
+    Private Sub BtnReport_MorkhasiBedoneHoghogh_KhishFarmaei_Click(sender As Object, e As Janus.Windows.Ribbon.CommandEventArgs) Handles BtnReport_MorkhasiBedoneHoghogh_KhishFarmaei.Click
         _Export_Prs(ClsPrintAllFormView.Selection.MorkhasiBedoneHoghoghKhishFarmaei_Export)
     End Sub
 
@@ -360,7 +360,7 @@ Partial Friend Class FrmMain
 
     End Sub
 
-    Private Sub BtnReportVige_1400_1401_Click(sender As Object, e As Janus.Windows.Ribbon.CommandEventArgs)
+    Private Sub BtnReportVige_1400_1401_Click(sender As Object, e As Janus.Windows.Ribbon.CommandEventArgs) Handles BtnReportVige_1400_1401.Click
         _Export_Prs(ClsPrintAllFormView.Selection.ReportVige_1400_1401)
 
     End Sub

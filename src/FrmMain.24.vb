@@ -80,12 +80,15 @@ Partial Friend Class FrmMain
     End Function
 
     ''' <summary>
-    ''' Lets the user tick the latest forms of one kind, as the siblings in FrmMain.9 do. Only
-    ''' forms within the licence limits go into the lists. False when the dialog is not confirmed.
+    ''' Lets the user tick the latest forms of one kind, as the siblings in FrmMain.9 do (or the
+    ''' forms of _View when given). Only forms within the licence limits go into the lists. False
+    ''' when the dialog is not confirmed.
     ''' </summary>
     Private Function _Select_Forms_For_Print(ByVal _Selection As ClsPrintAllFormView.Selection, ByVal _Text As String,
-                                             ByRef _lst_in As List(Of Long), ByRef _lst_Prs As List(Of Long)) As Boolean
+                                             ByRef _lst_in As List(Of Long), ByRef _lst_Prs As List(Of Long),
+                                             Optional ByVal _View As DataView = Nothing) As Boolean
         Dim _Frm As New FrmSelectViewAllForm
+        _Frm._DataView_Called = _View
         _Frm._Form_State = ClsGlobal._state._PrintAll
         _Frm._Type_Select_Status = ClsGlobal._StateHokm._New
         _Frm._Selection = _Selection
@@ -103,7 +106,8 @@ Partial Friend Class FrmMain
                 If Not IsDBNull(_Row.Cells("ID_TbPrs").Value) Then _lst_Prs.Add(CLng(_Row.Cells("ID_TbPrs").Value))
             End If
         Next
-        Return True
+        ' Every ticked form beyond the limits: nothing to print (an empty list would read all).
+        Return _lst_in.Count <> 0
     End Function
 
     ''' <summary>
@@ -162,6 +166,17 @@ Partial Friend Class FrmMain
         _FrmPrint.ShowDialog()
     End Sub
 
+    ''' <summary>
+    ''' True, with the program's message, when a caller passes an empty list of forms
+    ''' (_Print_SelectedPrs does when every ticked form is beyond the licence limits): the
+    ''' searches would read every form then.
+    ''' </summary>
+    Private Shared Function _No_Forms(ByVal _lst As List(Of Long)) As Boolean
+        If IsNothing(_lst) OrElse _lst.Count <> 0 Then Return False
+        MsgBox("اطلاعاتی جهت فرآیند مد نظر در نرم افزار ثبت نگردیده است", MsgBoxStyle.Information, "عدم وجود اطلاعات برای فرآیند")
+        Return True
+    End Function
+
     Private Shared Sub _Report_Error(ByVal ex As Exception)
         If ex.Message = "The type initializer for 'CrystalDecisions.CrystalReports.Engine.ReportDocument' threw an exception." Then
             MsgBox("نرم افزار بررسی چاپ فرم های نرم افزار به درستی بر روی رایانه شما نصب نشده است", MsgBoxStyle.Critical, "")
@@ -179,6 +194,10 @@ Partial Friend Class FrmMain
     Public Sub _Print_All_Form_BedehiKosor(ByVal _Var_TypeBedehiKosor As ClsGlobal._TypeBedehiKosor, Optional ByVal _lst_in As List(Of Long) = Nothing, Optional ByVal _lst_Prs As List(Of Long) = Nothing)
         Try
             Tmr_CheckDate.Stop()
+            If _No_Forms(_lst_in) Then
+                Tmr_CheckDate.Start()
+                Exit Sub
+            End If
             If IsNothing(_lst_in) Then
                 Dim _Selection As ClsPrintAllFormView.Selection
                 Select Case _Var_TypeBedehiKosor
@@ -206,6 +225,12 @@ Partial Friend Class FrmMain
             For Each _Row As DataRow In _Data.Rows
                 If Not IsDBNull(_Row("ID_TbHBedehiKosor")) Then _lst_H.Add(CLng(_Row("ID_TbHBedehiKosor")))
             Next
+            ' Nothing chosen or found: an empty list would read every form below.
+            If _lst_H.Count = 0 Then
+                MsgBox("اطلاعاتی جهت فرآیند مد نظر در نرم افزار ثبت نگردیده است", MsgBoxStyle.Information, "عدم وجود اطلاعات برای فرآیند")
+                Tmr_CheckDate.Start()
+                Exit Sub
+            End If
 
             Dim _Fi As ClsTbFiBedehiKosorData = New ClsTbFiBedehiKosorAccess()._Search(New ClsTbFiBedehiKosorData.infoTable, _lst_H, ClsGlobal._TypeDataBase.None, "")
             _Intialize_TbFIBedehiKosorData(_Data, _Fi)
@@ -222,9 +247,19 @@ Partial Friend Class FrmMain
                         _Rpt.Subreports("RptDetailBedhiIsar.rpt").SetDataSource(_Fi)
                         _Rpt.SetDataSource(_Data)
                     Case ClsGlobal._TypeBedehiKosor.Erfaghi_Janbazan_FarzandShahid
+                        ' As BtnPrintTajamoeiForms_Bedehi_Erfaghi_Janbazan prints them: the veterans'
+                        ' view of the forms and their decrees (Tb34 by header) as the subreport.
+                        Dim _Info_J As New ClsTbHBedehiKosor_JanbazanView.infoTable
+                        _Info_J._Selection = ClsTbHBedehiKosor_JanbazanView.Selection.NotLogged
+                        _Info_J._Type_Bedhi = ClsGlobal._Type_Bedehi.Erfaghi_Type7
+                        Dim _Data_J As ClsTbHBedehiKosor_JanbazanView = New ClsTbHBedehiKosorAccess()._SearchViewـClsTbHBedehiKosor_JanbazanView(_Info_J, _lst_H, _lst_Prs)
+                        Dim _Info_Hokm As New ClsHokm.InfoTable
+                        _Info_Hokm._Type_For_Form_Hokm = 2
+                        _Info_Hokm._selected = ClsGlobal._Selection._By_Header
+                        _Data_J.DefaultView.Sort = "ID_TbHBedehiKosor"
                         _Rpt = New RptBedehiKosor_Erfaghi_Janbazan_FarzanShahid
-                        _Rpt.Subreports("RptHokmErfaghiShahed.rpt").SetDataSource(_Hokm)
-                        _Rpt.SetDataSource(_DataSet_For_Print(_Data, _Fi, _Masol))
+                        _Rpt.Subreports("RptHokmErfaghiShahed.rpt").SetDataSource(_Fill_TBHokmBedehiShahedView(New ClsHokmAccess()._Search(_Info_Hokm, _lst_H, ClsGlobal._TypeDataBase.None, "")))
+                        _Rpt.SetDataSource(_Data_J)
                     Case ClsGlobal._TypeBedehiKosor.Erfaghi_Estesnaii
                         _Rpt = New Rpt_BedehiFi_BedehiKosorErfaghiEstesnaii
                         _Rpt.SetDataSource(_DataSet_For_Print(_Data, _Fi, _Hokm, _Masol))
@@ -249,14 +284,25 @@ Partial Friend Class FrmMain
     ''' </summary>
     Public Sub _Print_Form_HistoryModiriat_Gangzade(ByVal _lst As List(Of Long), ByVal _Nserial_Prs As Long, ByVal _Name_Button As String)
         Try
+            If _Nserial_Prs = 0 AndAlso _No_Forms(_lst) Then Exit Sub
             Dim _Info As New ClsTbHeaderHistoryModiriatView.InfoTable
             _Info._ID_TbPrs = _Nserial_Prs
-            _Info._Type_TbHeaderHistoryModiriat = IIf(_Name_Button = BtnPrintTajamoeiForms_History_Gangzade.Name, ClsGlobal._AllTypeHokm._Register_History_Gangzadeh, ClsGlobal._AllTypeHokm._Register_History_FogholadeModiriat)
+            ' Tb81.Col1100 holds the kind as _Type_History (1 management, 2 war zone), as
+            ' FrmHistoryModiriat stores it.
+            _Info._Type_TbHeaderHistoryModiriat = IIf(_Name_Button = BtnPrintTajamoeiForms_History_Gangzade.Name, ClsGlobal._Type_History._Gangzade, ClsGlobal._Type_History._FogholadeModiriat)
             Dim _Header As ClsTbHeaderHistoryModiriatView = New ClsTbHeaderHistoryModiriatAccess().Search_ClsTbHeaderHistoryModiriatView(_Info, IIf(IsNothing(_lst) OrElse _lst.Count = 0, Nothing, _lst))
+            If _Header.Rows.Count = 0 Then
+                MsgBox("اطلاعاتی جهت فرآیند مد نظر در نرم افزار ثبت نگردیده است", MsgBoxStyle.Information, "عدم وجود اطلاعات برای فرآیند")
+                Exit Sub
+            End If
 
+            ' The header view repeats a header on each of its detail rows: each header's details
+            ' are read once.
             Dim _Detail As ClsTbDetailHistoryModiriatData = Nothing
+            Dim _Done As New List(Of Long)
             For Each _Row As DataRow In _Header.Rows
-                If IsDBNull(_Row("ID_TbHeaderHistoryModiriat")) Then Continue For
+                If IsDBNull(_Row("ID_TbHeaderHistoryModiriat")) OrElse _Done.Contains(CLng(_Row("ID_TbHeaderHistoryModiriat"))) Then Continue For
+                _Done.Add(CLng(_Row("ID_TbHeaderHistoryModiriat")))
                 Dim _Info_Detail As New ClsTbDetailHistoryModiriatData.InfoTable
                 _Info_Detail._ID_TbHeaderHistoryModiriat = CLng(_Row("ID_TbHeaderHistoryModiriat"))
                 Dim _Part As ClsTbDetailHistoryModiriatData = New ClsTbDetailHistoryModiriatAccess().Search_ClsTbDetailHistoryModiriatData(_Info_Detail)
@@ -279,6 +325,7 @@ Partial Friend Class FrmMain
     ''' </summary>
     Public Sub _Print_HazineSafarTransfer_All(Optional ByVal _lst_in As List(Of Long) = Nothing, Optional ByVal _lst_Prs As List(Of Long) = Nothing)
         Try
+            If _No_Forms(_lst_in) Then Exit Sub
             If IsNothing(_lst_in) Then
                 If Not _Select_Forms_For_Print(ClsPrintAllFormView.Selection.HazineSafar, " چاپ تجمعی آخرین فرم های هزینه سفر ", _lst_in, _lst_Prs) Then Exit Sub
             End If
@@ -305,7 +352,10 @@ Partial Friend Class FrmMain
         Try
             Dim _lst As New List(Of Long)
             _lst.Add(_Nserial_ID_TbPrs)
-            Dim _Data As DataTable = New ClsTbInsuranceAccess().Search_ClsTbPrsInsuranceView(New ClsTbPrsInsuranceView.InfoTable, True, _lst)
+            ' The person with the insurance rows (the True mode lists people, without them).
+            Dim _Info As New ClsTbPrsInsuranceView.InfoTable
+            _Info._Id_TbPrs = _Nserial_ID_TbPrs
+            Dim _Data As DataTable = New ClsTbInsuranceAccess().Search_ClsTbPrsInsuranceView(_Info, False, _lst)
             Dim _Rpt As New RptInsurance
             _Rpt.SetDataSource(_Data)
             _Rpt.SetParameterValue("Title", IIf(_Name_Button = BtnPrintInsuranceLive.Name, BtnPrintInsuranceLive.Text, BtnPrintInsurance.Text))
@@ -323,7 +373,10 @@ Partial Friend Class FrmMain
         Try
             Dim _lst As New List(Of Long)
             _lst.Add(_Nserial_ID_TbPrs)
-            Dim _Data As DataTable = New ClsTbTakafolAccess()._Search_PrsTakafolView(New ClsTbPrsTakafolView.InfoTable, True, _lst)
+            ' The person with the dependants' rows (the True mode lists people, without them).
+            Dim _Info As New ClsTbPrsTakafolView.InfoTable
+            _Info._Id_TbPrs = _Nserial_ID_TbPrs
+            Dim _Data As DataTable = New ClsTbTakafolAccess()._Search_PrsTakafolView(_Info, False, _lst)
             Dim _Rpt As New RptTakafol
             _Rpt.SetDataSource(_Data)
             Dim _StatusWife As Object = String.Empty
@@ -338,17 +391,18 @@ Partial Friend Class FrmMain
     ''' <summary>
     ''' "History of the issued forms": lists every form (ticked or the current one when
     ''' _Is_Tajamoi is False) and prints the chosen ones with the print routine of their kind.
-    ''' Forms beyond the licence limits are left out.
+    ''' Forms beyond the licence limits are left out. _Status _Pish lists and prints the draft
+    ''' forms (BtnPrintPishForms).
     ''' </summary>
-    Public Sub _Print_FormAll(ByVal _Is_Tajamoi As Boolean)
+    Public Sub _Print_FormAll(ByVal _Is_Tajamoi As Boolean, Optional ByVal _Status As ClsGlobal._StateHokm = ClsGlobal._StateHokm._New)
         Try
             Tmr_CheckDate.Stop()
             Dim _Frm As New FrmSelectViewAllForm
             _Frm._Selection = ClsPrintAllFormView.Selection.History
-            _Frm._Type_Select_Status = ClsGlobal._StateHokm._New
+            _Frm._Type_Select_Status = _Status
             _Frm._Form_State = IIf(_Is_Tajamoi, ClsGlobal._state._PrintAll, ClsGlobal._state._insert)
             _Frm._ShowCheck = _Is_Tajamoi
-            _Frm.Text = BtnPrintHistoryForms.Text
+            _Frm.Text = IIf(_Status = ClsGlobal._StateHokm._Pish, BtnPrintPishForms.Text, BtnPrintHistoryForms.Text)
             _Frm.StartPosition = FormStartPosition.Manual
             _Frm.Location = New Point(0, 0)
             If _Frm.ShowDialog() = Windows.Forms.DialogResult.OK Then
@@ -373,7 +427,7 @@ Partial Friend Class FrmMain
                     If Not IsDBNull(_Row.Cells("ID_TbPrs").Value) Then _Prs(_Kind).Add(CLng(_Row.Cells("ID_TbPrs").Value))
                 Next
                 For Each _Kind As Integer In _Kinds.Keys
-                    _Print_Form_By_Kind(_Kind, _Kinds(_Kind), _Prs(_Kind))
+                    _Print_Form_By_Kind(_Kind, _Kinds(_Kind), _Prs(_Kind), _Status)
                 Next
             End If
             Tmr_CheckDate.Start()
@@ -385,21 +439,24 @@ Partial Friend Class FrmMain
 
     ''' <summary>
     ''' Sends the ids of one kind of form (a _AllTypeHokm value) to its print routine, with the
-    ''' same searches as _Print_SelectedPrs.
+    ''' same searches as _Print_SelectedPrs, for forms of status _Status.
     ''' </summary>
-    Private Sub _Print_Form_By_Kind(ByVal _Kind As Integer, ByVal _lst As List(Of Long), ByVal _lst_Prs As List(Of Long))
+    Private Sub _Print_Form_By_Kind(ByVal _Kind As Integer, ByVal _lst As List(Of Long), ByVal _lst_Prs As List(Of Long),
+                                    Optional ByVal _Status As ClsGlobal._StateHokm = ClsGlobal._StateHokm._New)
         Select Case _Kind
             Case ClsGlobal._AllTypeHokm._Bazneshastegi, ClsGlobal._AllTypeHokm._Fot, ClsGlobal._AllTypeHokm._Change
                 Dim _Info_Table580 As New ClsTbH580View.InfoTable
-                _Info_Table580._Status_TbH580 = ClsGlobal._StateHokm._New
+                _Info_Table580._Status_TbH580 = _Status
                 Dim _ClsTbH580View As ClsTbH580View = New ClsTbH580Access()._SearchView(_Info_Table580, _lst, _lst_Prs)
-                If _Kind = ClsGlobal._AllTypeHokm._Change Then
+                Dim _Info_TableHokm_580 As New ClstbH580HokmView.infoTable
+                _Info_TableHokm_580._Status_TbH580 = _Status
+                _Info_TableHokm_580._Type_For_Form_Hokm = ClsGlobal._Type_For_Form._Form580
+                Dim _ClsTbH580HokmView As ClstbH580HokmView = New ClsTbH580Access()._SearchView(_Info_TableHokm_580, _lst, _lst_Prs)
+                ' As _Print_SelectedPrs: a change of heirs, and a death after retirement (a death
+                ' form without decrees, Fot_Bazneshasteh), print part three alone.
+                If _Kind = ClsGlobal._AllTypeHokm._Change OrElse (_Kind = ClsGlobal._AllTypeHokm._Fot AndAlso _ClsTbH580HokmView.Rows.Count = 0) Then
                     _Print_Form580_Three(_lst, _ClsTbH580View)
                 Else
-                    Dim _Info_TableHokm_580 As New ClstbH580HokmView.infoTable
-                    _Info_TableHokm_580._Status_TbH580 = ClsGlobal._StateHokm._New
-                    _Info_TableHokm_580._Type_For_Form_Hokm = ClsGlobal._Type_For_Form._Form580
-                    Dim _ClsTbH580HokmView As ClstbH580HokmView = New ClsTbH580Access()._SearchView(_Info_TableHokm_580, _lst, _lst_Prs)
                     _Print_Form580(_lst, _ClsTbH580HokmView, _ClsTbH580View, IIf(_Kind = ClsGlobal._AllTypeHokm._Fot, ClsGlobal._TypeBazneshastegi._Fot, ClsGlobal._TypeBazneshastegi._Bazneshastegi))
                 End If
             Case ClsGlobal._AllTypeHokm._BedehiKosor_All : _Print_All_Form_BedehiKosor(ClsGlobal._TypeBedehiKosor.None, _lst, _lst_Prs)
@@ -413,7 +470,7 @@ Partial Friend Class FrmMain
             Case ClsGlobal._AllTypeHokm._BedehiKosor_Erfaghi_Esarat : _Print_All_Form_BedehiKosor(ClsGlobal._TypeBedehiKosor.Erfaghi_Esarat, _lst, _lst_Prs)
             Case ClsGlobal._AllTypeHokm._MoafiatAzKosor
                 Dim _Info As New ClsTbHMoafiatAzKosorView.infoTable
-                _Info._Status_TbHMoafiatAzKosor = ClsGlobal._StateHokm._New
+                _Info._Status_TbHMoafiatAzKosor = _Status
                 _Print_Form_MoafiatAzKosor(_lst, New ClsTbHMoafiatAzKosorAccess()._SearchView(_Info, _lst, Nothing))
             Case ClsGlobal._AllTypeHokm._Sodor_Form_Five_One_VaghfeKhedmati, ClsGlobal._AllTypeHokm._Sodor_Form_Five_One_CurrentHokm, ClsGlobal._AllTypeHokm._Sodor_Form_Five_One_BedehiKosor
                 _Print_Form_Five_One_VaghfeKhedmati(_lst)

@@ -450,18 +450,94 @@ Partial Public Class FrmStage580
     End Sub
 
     ''' <summary>
-    ''' Adds a decree when the decree page is active: the decree dialog opens empty for insertion
-    ''' and is saved like an edited one.
+    ''' Adds a row on the open page, as BtnEdit edits one: a decree on the decree page (the decree
+    ''' dialog, saved like an edited one), a service period on the second page to the grid that had
+    ''' the focus there (the dialog of its table, checked by _Validation), an heir on the third.
+    ''' The grid is reloaded.
     ''' </summary>
     Private Sub BtnNew_Click(ByVal sender As Object, ByVal e As Janus.Windows.UI.CommandBars.CommandEventArgs) Handles BtnNew.Click
         If _Form_State = ClsGlobal._state._None Or _Form_State = ClsGlobal._state._OK Then Exit Sub
-        If Me.ActiveControl Is Nothing OrElse Me.ActiveControl.Name <> TbpOne.Name Then Exit Sub
-        Dim frm As New FrmInsertHokm580
-        frm.StartPosition = FormStartPosition.Manual
-        frm._DtEjra_Global = _DtEjra_Global
-        frm._Form_State = ClsGlobal._state._insert
-        _Fill_Frm_Hokm(frm, -1)
-        _Show_Frm_Hokm(frm)
+        If TbMain.SelectedTab Is Nothing Then Exit Sub
+        Select Case TbMain.SelectedTab.Name
+            Case TbpOne.Name
+                Dim frm As New FrmInsertHokm580
+                frm.StartPosition = FormStartPosition.Manual
+                frm._DtEjra_Global = _DtEjra_Global
+                frm._Form_State = ClsGlobal._state._insert
+                _Fill_Frm_Hokm(frm, -1)
+                _Show_Frm_Hokm(frm)
+            Case TbpTwo.Name
+                If TbpTwo.ActiveControl Is Nothing Then Exit Sub
+                Select Case TbpTwo.ActiveControl.Name
+                    Case grdInfoOne.Name
+                        Dim frm As New FrmInsert580One With {.StartPosition = FormStartPosition.Manual}
+                        frm._Var_Type_For_Form = _Var_Type_For_Form
+                        frm.Info._Id_TbPrs = _Nserial
+                        frm.Info._ID_TbH580 = _Nserial_TbH580
+                        frm._Form_State = ClsGlobal._state._insert
+                        frm._Initializ()
+                        frm._dt_Ejra = _DtEjra_Global
+                        While frm.ShowDialog() = DialogResult.OK
+                            If _Validation(frm.TxtStartDate.Text, frm.TxtEndDate.Text, _Fill_Var_Row_ClsTbOne(frm.Info, _Nserial_TbH580, _Nserial), ClsGlobal._TypeHokm_Bazneshastehi580._Shaghel, frm.CmbSharhe.Text) Then
+                                frm.Info._By_Sanavat_Bime_TbOne = IIf(ClsGlobal._Form580_Calc_Sanavat_InForm2_By_Bime_36, 1, 0)
+                                _Inserted(New ClsTbOneAccess()._Insert(frm.Info, ClsGlobal._TypeDataBase.None, ""), 1)
+                                Exit While
+                            End If
+                        End While
+                    Case GrdinfoTwo.Name, GrdinfoThree.Name
+                        Dim _Two As Boolean = TbpTwo.ActiveControl.Name = GrdinfoTwo.Name
+                        Dim frm As New FrmInsert580TwoThree With {.StartPosition = FormStartPosition.Manual}
+                        frm._FormType = IIf(_Two, FrmInsert580TwoThree._Type.Two, FrmInsert580TwoThree._Type.Three)
+                        frm._Form_State = ClsGlobal._state._insert
+                        frm._Var_Type_For_Form = _Var_Type_For_Form
+                        frm.infoClsTbTwo._Id_TbPrs = _Nserial
+                        frm.infoClsTbTwo._ID_TbH580 = _Nserial_TbH580
+                        frm.infoClsTbThree._Id_TbPrs = _Nserial
+                        frm.infoClsTbThree._ID_TbH580 = _Nserial_TbH580
+                        frm._Intialize()
+                        While frm.ShowDialog() = DialogResult.OK
+                            If _Validation(frm.TxtStartDate.Text, frm.TxtEndDate.Text, If(_Two, _Fill_Var_Row_ClsTbTwo(frm.infoClsTbTwo, _Nserial_TbH580, _Nserial), _Fill_Var_Row_ClsTbThree(frm.infoClsTbThree, _Nserial_TbH580, _Nserial)), ClsGlobal._TypeHokm_Bazneshastehi580._Shaghel, "") Then
+                                If _Two Then
+                                    _Inserted(New ClsTbTwoAccess()._Insert(frm.infoClsTbTwo, ClsGlobal._TypeDataBase.None, ""), 2)
+                                Else
+                                    _Inserted(New ClsTbThreeAccess()._Insert(frm.infoClsTbThree, ClsGlobal._TypeDataBase.None, ""), 3)
+                                End If
+                                Exit While
+                            End If
+                        End While
+                    Case GrdinfoFour.Name
+                        Dim frm As New FrmInsert580Four With {.StartPosition = FormStartPosition.Manual}
+                        frm.info._Id_TbPrs = _Nserial
+                        frm.info._ID_TbH580 = _Nserial_TbH580
+                        frm._Var_Type_For_Form = _Var_Type_For_Form
+                        frm._Form_State = ClsGlobal._state._insert
+                        frm._intialize()
+                        While frm.ShowDialog() = DialogResult.OK
+                            If _Validation(frm.TxtStartDate.Text, frm.TxtEndDate.Text, _Fill_Var_Row_ClsTbFour(frm.info, _Nserial_TbH580, _Nserial), ClsGlobal._TypeHokm_Bazneshastehi580._Shaghel, frm.CmbSharhe.Text) Then
+                                _Inserted(New ClsTbFourAccess()._Insert(frm.info, ClsGlobal._TypeDataBase.None, ""), 4)
+                                Exit While
+                            End If
+                        End While
+                End Select
+            Case TbpThree.Name
+                Dim frm As New FrmInsertVares With {.StartPosition = FormStartPosition.Manual}
+                frm.info._Id_TbPrs = _Nserial
+                frm.info._ID_TbH580 = _Nserial_TbH580
+                frm._NameFather = TxtName.Text
+                If IsNumeric(CmbJensiat.SelectedValue) Then frm._Gender = CmbJensiat.SelectedValue
+                frm._intialize()
+                frm._Form_State = ClsGlobal._state._insert
+                If frm.ShowDialog() = DialogResult.OK Then _Inserted(New ClsTbVaresAccess()._Insert(frm.info, ClsGlobal._TypeDataBase.None, ""), 5)
+        End Select
+    End Sub
+
+    ' A row added by BtnNew: a failed insert is reported, otherwise its grid is reloaded.
+    Private Sub _Inserted(ByVal _Id As Long, ByVal _Index As Integer)
+        If _Id = -1 Then
+            MsgBox("درج اطلاعات با مشكل مواجه شد", MsgBoxStyle.Critical, "خطا در درج")
+        Else
+            LoadData(_Index, True)
+        End If
     End Sub
 
     ' Shows the decree dialog until _Validation accepts it or the user leaves it, then saves it

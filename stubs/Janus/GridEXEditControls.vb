@@ -162,7 +162,8 @@ Namespace Janus.Windows.GridEX.EditControls
             End Get
             Set(value As String)
                 Dim i As Integer
-                If Integer.TryParse(value, i) Then Me.Value = i Else MyBase.Text = value
+                MyBase.Text = value
+                If Integer.TryParse(value, i) Then Me.Value = i
             End Set
         End Property
     End Class

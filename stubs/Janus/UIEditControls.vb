@@ -140,7 +140,7 @@ Namespace Janus.Windows.EditControls
         Private Function ItemValue(i As Integer) As Object
             Dim it = MyBase.Items(i)
             If TypeOf it Is UIComboBoxItem Then Return DirectCast(it, UIComboBoxItem).Value
-            If String.IsNullOrEmpty(ValueMember) Then Return it
+            If String.IsNullOrEmpty(ValueMember) Then Return If(TypeOf it Is DataRowView, Nothing, it)
             Return FilterItemOnProperty(it, ValueMember)
         End Function
 

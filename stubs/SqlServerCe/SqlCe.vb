@@ -84,7 +84,7 @@ Namespace System.Data.SqlServerCe
             If Connection Is Nothing OrElse Connection.Db Is Nothing Then Throw New InvalidOperationException("ExecuteReader requires an open and available Connection. The connection's current state is Closed.")
             Using c = Connection.Db.CreateCommand()
                 For Each p In Parameters
-                    Dim n = If(p.ParameterName.StartsWith("@"), "", "@") & p.ParameterName
+                    Dim n = (If(p.ParameterName.StartsWith("@"), "", "@") & p.ParameterName).ToLowerInvariant()
                     If Not c.Parameters.Contains(n) Then c.Parameters.Add(New SqliteParameter(n, Dialect.Bind(p.Value)))
                 Next
                 Try

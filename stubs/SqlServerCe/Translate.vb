@@ -134,6 +134,8 @@ Namespace System.Data.SqlServerCe
                     End If
                 ElseIf n = "@@identity" Then
                     t.T = "last_insert_rowid()"
+                ElseIf t.K = "w"c AndAlso n.StartsWith("@") Then
+                    t.T = n ' parameter names match whatever their case, as in SQL Server Compact (bound in lower case)
                 ElseIf n = "delete" AndAlso i + 1 < L.Count AndAlso L(i + 1).K = "w"c AndAlso Not Wd(L, i + 1, "from") Then
                     L.Insert(i + 1, W("FROM"))
                 End If

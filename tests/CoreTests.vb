@@ -1,0 +1,102 @@
+Imports misarel.ClsGlobal
+
+Public Class CoreTests
+
+    Private Shared Function Db(sql As String, ParamArray nameValue() As String) As ClsDataBase
+        Dim d As New ClsDataBase With {._StrSql = sql}
+        For i = 0 To nameValue.Length - 1 Step 2
+            d._lstParameterName.Add(nameValue(i))
+            d._lstParameterValue.Add(nameValue(i + 1))
+        Next
+        Return d
+    End Function
+
+    ' ClsDataBase on a Local file: a table made by FrmUpdateDataBase, rows inserted (with their new
+    ' id), updated, read (table and data set) and deleted.
+    <Fact>
+    Public Sub LocalDatabaseRoundTrip()
+        TestEnv.Fresh(False)
+        Assert.True(FrmUpdateDataBase._Alter_ClsTbHeaderHistoryModiriatData(_TypeDataBase.Local, ""))
+        Const ins = "Insert Into Tb81 (Col1102,Col1098,Col1099,Col1103,Col1101,Col1100) Values (@Dt,@Prs,1,@Sn,0,1)"
+        Assert.Equal(1L, Db(ins, "@Dt", "1402/01/01", "@Prs", "7", "@Sn", "10")._InsertData(_TypeDataBase.Local))
+        Assert.Equal(2L, Db(ins, "@Dt", "1402/02/01", "@Prs", "7", "@Sn", "11")._InsertData(_TypeDataBase.Local))
+        Assert.True(Db("Update Tb81 Set Col1101=@St Where Col1096=@Id", "@St", "3", "@Id", "2")._ExecuteData(_TypeDataBase.Local))
+
+        Dim t = Db("Select Col1096, Col1102, Col1101 From Tb81 Where Col1098=@Prs Order By Col1096", "@Prs", "7")._ReadData(New DataTable, _TypeDataBase.Local)
+        Assert.Equal(2, t.Rows.Count)
+        Assert.Equal("1402/02/01", t.Rows(1)("Col1102"))
+        Assert.Equal(3L, CLng(t.Rows(1)("Col1101")))
+        Assert.Equal(0L, CLng(t.Rows(0)("Col1101")))
+
+        Assert.True(Db("Delete From Tb81 Where Col1096=@Id", "@Id", "1")._ExecuteDatabase(_TypeDataBase.Local))
+        Dim ds = Db("Select Col1103 From Tb81")._ReadData_DataSet(New DataSet, New DataTable("Tb81"), _TypeDataBase.Local)
+        Assert.Equal(1, ds.Tables("Tb81").Rows.Count)
+        Assert.Equal(11L, CLng(ds.Tables("Tb81").Rows(0)(0)))
+        Assert.Empty(TestEnv.Messages)
+    End Sub
+
+    ' A settings read on a file that lacks the table takes _ReadData's repair path: FrmUpdateDataBase
+    ' builds Tb20 (the read itself returns no rows).
+    <Fact>
+    Public Sub ReadOfMissingSettingsTableBuildsIt()
+        TestEnv.Fresh(False)
+        Dim probe = Db("Select Col106, Col107, Col453 From Tb20")
+        Assert.False(probe._ExecuteDatabase(_TypeDataBase.Local))
+        Assert.Equal("", _Set_Parameter(Parameter._Mantaghe, 1001))
+        Assert.True(probe._ExecuteDatabase(_TypeDataBase.Local))
+    End Sub
+
+    ' A setting is stored for a region, found for that region only, changed and removed.
+    <Fact>
+    Public Sub SettingIsStoredFoundChangedAndDeleted()
+        TestEnv.Fresh()
+        Dim acc As New ClsParameterAccess
+        Dim id = acc._Insert(New ClsParameter.InfoTable With {._Type_TbPara = Parameter._NameRiasat, ._Id_TbMantaghe = 1001, ._Value_TbPara = "Karimi"})
+        Assert.True(id > 0)
+        Assert.Equal("Karimi", _Set_Parameter(Parameter._NameRiasat, 1001))
+        Assert.Equal("", _Set_Parameter(Parameter._NameRiasat, 1002))
+        Assert.Equal("", _Set_Parameter(Parameter._FamilyRiasat, 1001))
+        Assert.True(acc._Update(New ClsParameter.InfoTable With {._Id_TbPara = id, ._Value_TbPara = "Rahimi"}))
+        Assert.Equal("Rahimi", _Set_Parameter(Parameter._NameRiasat, 1001))
+        Assert.True(acc._Delete(id))
+        Assert.Equal("", _Set_Parameter(Parameter._NameRiasat, 1001))
+    End Sub
+
+    ' The users' search: its Selection picks logged-in users, the others, or all but Admin.
+    <Fact>
+    Public Sub UserSearchSelections()
+        TestEnv.Fresh()
+        Dim acc As New ClsTbUserAccess
+        acc._Insert(New ClsTbUserData.InfoTable With {._Namek = "Admin", ._Pass = "a", ._ID_Group = 4})
+        acc._Insert(New ClsTbUserData.InfoTable With {._Namek = "ali", ._Pass = "b", ._ID_Group = 4, ._ID_Log_TbUser = 9})
+        Dim names = Function(s As ClsTbUserData._Selection) String.Join(",", acc._Search(New ClsTbUserData.InfoTable With {._ID_Group = 4, ._Selection = s}).Rows.Cast(Of DataRow).Select(Function(r) r(ClsTbUserData._Namek)))
+        Assert.Equal("Admin,ali", names(ClsTbUserData._Selection._None))
+        Assert.Equal("ali", names(ClsTbUserData._Selection._Logged))
+        Assert.Equal("Admin", names(ClsTbUserData._Selection._NoLogged))
+        Assert.Equal("ali", names(ClsTbUserData._Selection._NoAdmin))
+    End Sub
+
+    ' Persian dates: a Gregorian day as yyyy/mm/dd, and the day after a period's end as FrmStage580
+    ' dates a deposit (month and year ends, the leap Esfand 30 of a year with Mod 4 = 3).
+    <Fact>
+    Public Sub PersianDates()
+        Dim s = _Dt_Seplator
+        Dim d = Function(y As String, m As String, dd As String) y & s & m & s & dd
+        Assert.Equal(d("1402", "01", "01"), _Set_String_PersianDate(#3/21/2023#))
+        Assert.Equal(d("1402", "10", "09"), _Set_String_PersianDate(#12/30/2023#))
+        Assert.Equal(d("1402", "01", "15"), _GetDate_After_Add_Day(d("1402", "01", "10"), 5))
+        Assert.Equal(d("1402", "04", "01"), _GetDate_After_Add_Day(d("1402", "03", "31"), 1))
+        Assert.Equal(d("1402", "07", "01"), _GetDate_After_Add_Day(d("1402", "06", "31"), 1))
+        Assert.Equal(d("1402", "08", "01"), _GetDate_After_Add_Day(d("1402", "07", "30"), 1))
+        Assert.Equal(d("1403", "01", "01"), _GetDate_After_Add_Day(d("1402", "12", "29"), 1))
+        Assert.Equal(d("1403", "12", "30"), _GetDate_After_Add_Day(d("1403", "12", "29"), 1))
+    End Sub
+
+    ' Amounts in Persian words, as decrees print them.
+    <Fact>
+    Public Sub AmountsInWords()
+        Assert.Equal("یک هزار و دویست و پنجاه", GetString_Numeric(1250))
+        Assert.Equal("دو میلیون و پانصد هزار", GetString_Numeric(2500000))
+        Assert.Equal("سیصد و هفده میلیون و چهل هزار و نه", GetString_Numeric(317040009))
+    End Sub
+End Class

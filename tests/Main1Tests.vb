@@ -1,0 +1,229 @@
+Imports System.Windows.Forms
+
+' FrmMain's decree, settings, user and licence-screen commands (FrmMain.25), clicked as a user
+' whose permissions show them.
+Public Class Main1Tests
+
+    ' A user of the current software with the given permission rows (software 4), signed in.
+    Private Shared Sub SignIn(name As String, ParamArray perms() As Integer)
+        Dim u As New ClsTbUserData.InfoTable
+        u._Namek = name
+        u._Pass = "p"
+        u._ID_Group = ClsGlobal._Current_Software
+        ClsGlobal._CurrentUser = New ClsTbUserAccess()._Insert(u)
+        For Each p In perms
+            Dim r As New ClsTbUserPermissionData.InfoTable
+            r._ID_TbUser = ClsGlobal._CurrentUser
+            r._Software = 4
+            r._TypePermission = p
+            Call New ClsTbUserPermissionAccess()._Insert(r)
+        Next
+    End Sub
+
+    ' Runs click; when a modal form T shows, act sees it (and must close it). True if it showed.
+    Private Shared Function Opens(Of T As Form)(click As Action, act As Action(Of T)) As Boolean
+        Dim seen = False
+        Dim tm As New Timer With {.Interval = 100}
+        AddHandler tm.Tick, Sub()
+                                Dim f = Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(x) x.Visible)
+                                ' Messages the form shows while it opens are answered first.
+                                If f Is Nothing OrElse seen OrElse Application.OpenForms.Cast(Of Form).Any(Function(x) x.GetType().Name = "MessageBoxForm") Then Return
+                                seen = True
+                                tm.Stop()
+                                act(f)
+                            End Sub
+        tm.Start()
+        click()
+        tm.Stop()
+        Return seen
+    End Function
+
+    Private Shared Function Person(code As String) As Long
+        Dim p As New ClsPrs.InfoTable
+        p._Code = code
+        p._Name = "Ali"
+        p._Family = "Karimi" & code
+        Return New ClsPrsAccess()._Insert(p)
+    End Function
+
+    ' Decree buttons: each opens the person search in its mode, or the print form of the approved
+    ' decrees (A4/A5); a draft decree is deleted through BtnDeletePishHokms, then its person
+    ' through BtnDeleteInfoPrs.
+    <Fact>
+    Public Sub DecreeButtonsOpenTheirModesAndDelete()
+        TestEnv.Fresh()
+        ClsGlobal._CurrentMantaghe = ClsGlobal._Manategh._Setad_MadaresGhir
+        SignIn("clerk", 108)
+        ' A draft decree of one person, an approved one of another.
+        Dim id = Person("11112222")
+        For Each st In {ClsGlobal._StateHokm._Pish, ClsGlobal._StateHokm._New}
+            Dim h As New ClsTbHokms.InfoTable
+            h._Id_TbPrs = If(st = ClsGlobal._StateHokm._Pish, id, Person("33334444"))
+            h._State = st
+            h._DtEjra = "1402/01/01"
+            h._Serial = 1
+            Assert.True(New ClsTbHokmsAccess()._Insert(h) > 0)
+        Next
+        Dim m = TestEnv.OpenMain()
+        Try
+            ' Off in the designer and turned on by no permission.
+            m.BtnPrintTajamoeiHokm.Enabled = True
+            Dim modes = New Dictionary(Of String, ClsPrs._SelectedType) From {
+                {"BtnDeleteOkHokms", ClsPrs._SelectedType.DeleteHokmValid}, {"BtnPishEditHokm", ClsPrs._SelectedType.HokmEdit},
+                {"BtnPrintOKHokm", ClsPrs._SelectedType.PrintHokmValid}, {"BtnPrintTajamoeiHokm", ClsPrs._SelectedType.PrintHokmAll},
+                {"BtnPrintHesabdari", ClsPrs._SelectedType.FormPrintHesabVaghfe}}
+            For Each b In modes.Keys
+                Dim mode = ClsPrs._SelectedType.None
+                Assert.True(Opens(Of FrmSelectPrsJanus)(Sub() TestEnv.Click(m, b), Sub(s)
+                                                                                        mode = s._SelectedType
+                                                                                        s.Close()
+                                                                                    End Sub), b)
+                Assert.Equal(modes(b), mode)
+            Next
+            For Each a4 In {True, False}
+                Dim got As FrmPrintHokm = Nothing, rows = 0
+                Assert.True(Opens(Of FrmPrintHokm)(Sub() TestEnv.Click(m, If(a4, "BtnPrintHokmAFour", "BtnPrintHokmAFive")), Sub(p)
+                                                                                                                       got = p
+                                                                                                                       rows = p.GrdInfo.RecordCount
+                                                                                                                       p.Close()
+                                                                                                                   End Sub))
+                Assert.Equal(a4, got._IS_AFour)
+                Assert.Equal(FrmPrintHokm._State.PrintHokmValid, got._TypePrint)
+                Assert.Equal(1, rows)
+            Next
+
+            ' The draft: the search lists its person, its print form deletes it.
+            Dim listed = 0, shown = 0
+            Assert.True(Opens(Of FrmSelectPrsJanus)(Sub() TestEnv.Click(m, "BtnDeletePishHokms"),
+                Sub(s)
+                    listed = s.GrdInfo.RecordCount
+                    s.GrdInfo.Row = 0
+                    Opens(Of FrmPrintHokm)(Sub() s.BtnOk.PerformClick(),
+                        Sub(p)
+                            shown = p.GrdInfo.RecordCount
+                            p.GrdInfo.Row = 0
+                            p.BtnOk.PerformClick()
+                            p.Close()
+                        End Sub)
+                    s.Close()
+                End Sub))
+            Assert.Equal(1, listed)
+            Assert.True(shown = 1, String.Join(" | ", TestEnv.Messages))
+            Assert.Equal(0, TestEnv.Rows("Select * From Tb34 Where Col365=" & id).Rows.Count)
+
+            Assert.True(Opens(Of FrmSelectPrsJanus)(Sub() TestEnv.Click(m, "BtnDeleteInfoPrs"),
+                Sub(s)
+                    s.GrdInfo.Row = Array.FindIndex(s.GrdInfo.GetRows(), Function(r) CLng(r.Cells("ID_TbPrs").Value) = id)
+                    s.BtnOk.PerformClick()
+                End Sub))
+            Assert.Equal(0, TestEnv.Rows("Select * From Tb22 Where Col170=" & id).Rows.Count)
+            Assert.Equal(1, TestEnv.Rows("Select * From Tb22").Rows.Count)
+        Finally
+            m.Close()
+        End Try
+    End Sub
+
+    ' Settings buttons open their forms: the options in the part of each, the list editors as
+    ' children of the main window with their rows, the dialogs in their mode.
+    <Fact>
+    Public Sub SettingsButtonsOpenTheirForms()
+        TestEnv.Fresh()
+        SignIn("clerk", 61, 62, 184, 63, 59, 60, 66, 111, 67, 70)
+        Dim post As New ClsTbPostData.InfoTable
+        post._Code_TbPost = 7
+        post._Name_TbPost = "Manager"
+        Call New ClsTbPostAccess()._Insert(post)
+        Dim m = TestEnv.OpenMain()
+        Try
+            Dim views = New Dictionary(Of String, FrmAllOption._ViewItemForm) From {
+                {"Btn_Form580_Options", FrmAllOption._ViewItemForm._Form580}, {"Btn_BedehiKosor_Options", FrmAllOption._ViewItemForm._BedehiKosor},
+                {"BtnOption_Calrorio", FrmAllOption._ViewItemForm._Calrorio}}
+            For Each b In views.Keys
+                Dim view = FrmAllOption._ViewItemForm._All
+                Assert.True(Opens(Of FrmAllOption)(Sub() TestEnv.Click(m, b), Sub(f)
+                                                                                   view = f._Var_ViewItemForm
+                                                                                   f.Close()
+                                                                               End Sub), b)
+                Assert.Equal(views(b), view)
+            Next
+            ' What FrmAllOption's own loading says is its job's; the forms below say nothing.
+            TestEnv.Messages.Clear()
+            Dim scores = New Dictionary(Of String, ClsGlobal._Type_Paramrter_Score_Hokm) From {
+                {"BtnSakhtiKarPost", ClsGlobal._Type_Paramrter_Score_Hokm._FogholadeSakhtikar}, {"BtnFoghadeModiriatPost", ClsGlobal._Type_Paramrter_Score_Hokm._FogholadeModiriat}}
+            For Each b In scores.Keys
+                Dim type = ClsGlobal._Type_Paramrter_Score_Hokm._FogholadeSakhtikar, posts = 0
+                Assert.True(Opens(Of FrmInsertSakhtiKarPost)(Sub() TestEnv.Click(m, b), Sub(f)
+                                                                                             type = f._Type_Paramrter_Score_Hokm
+                                                                                             posts = CType(f.CmbCodePost.DataSource, DataTable).Rows.Count
+                                                                                             f.Close()
+                                                                                         End Sub), b)
+                Assert.Equal(scores(b), type)
+                Assert.Equal(1, posts)
+            Next
+            Assert.True(Opens(Of FrmOptionsDabirkhane)(Sub() TestEnv.Click(m, "BtnOptionsDabirkhane"), Sub(f) f.Close()))
+            Assert.True(Opens(Of FrmConnectPajohesh)(Sub() TestEnv.Click(m, "BtnConnectPrsPajohesh"), Sub(f) f.Close()))
+            For Each c In {({"BtnOKBedehi", "FrmMasolOkBedehiOKosor"}), ({"BtnViewPost", "FrmPost"}), ({"BtnViewReshtehShoghli", "FrmReshteShoghli"})}
+                TestEnv.Click(m, c(0))
+                Assert.True(m.ActiveMdiChild IsNot Nothing AndAlso m.ActiveMdiChild.Visible, c(0))
+                Assert.Equal(c(1), m.ActiveMdiChild.GetType().Name)
+                If c(1) = "FrmPost" Then Assert.Equal(1, CType(m.ActiveMdiChild, FrmPost).GrdInfo.RecordCount)
+                m.ActiveMdiChild.Close()
+            Next
+            Assert.Empty(TestEnv.Messages)
+        Finally
+            m.Close()
+        End Try
+    End Sub
+
+    ' BtnEditUser: the signed-in administrator changes his password; his name and software stay.
+    <Fact>
+    Public Sub EditUserChangesThePassword()
+        TestEnv.Fresh()
+        SignIn("admin")
+        Dim m = TestEnv.OpenMain()
+        Try
+            Dim name = ""
+            Assert.True(Opens(Of FrmInsertUser)(Sub() TestEnv.Click(m, "BtnEditUser"),
+                Sub(f)
+                    name = f.TxtNamek.Text
+                    f.TxtPass.Text = "New1"
+                    f.TxtPassRepeat.Text = "New1"
+                    f.BtnOk.PerformClick()
+                End Sub))
+            Assert.Equal("admin", name)
+            Dim u = TestEnv.Rows("Select * From Tb17").Rows(0)
+            Assert.Equal("New1", u("Col88").ToString())
+            Assert.Equal("admin", u("Col87").ToString())
+        Finally
+            m.Close()
+        End Try
+    End Sub
+
+    ' The four licence-screen buttons (test region) open FrmLicenseKey in their mode with its data.
+    <Fact>
+    Public Sub LicenceScreensOpenInTheirMode()
+        TestEnv.Fresh()
+        ClsGlobal._CurrentMantaghe = ClsGlobal._Manategh._Test
+        SignIn("clerk")
+        Dim m = TestEnv.OpenMain()
+        Try
+            Dim modes = New Dictionary(Of String, ClsGlobal._TypeData_Proccess) From {
+                {"BtnKey", ClsGlobal._TypeData_Proccess._Key}, {"BtnLicense", ClsGlobal._TypeData_Proccess._License},
+                {"BtnLicenseFromSite", ClsGlobal._TypeData_Proccess._License_For_Site}, {"BtnMainDataBaseLocal", ClsGlobal._TypeData_Proccess._MainDataBaseLocal}}
+            For Each b In modes.Keys
+                Dim mode = ClsGlobal._TypeData_Proccess._Key, rows = -1
+                Assert.True(Opens(Of FrmLicenseKey)(Sub() TestEnv.Click(m, b), Sub(f)
+                                                                                    mode = f._Type_Data_Proccess
+                                                                                    rows = f.grdinfo.RecordCount
+                                                                                    f.Close()
+                                                                                End Sub), b)
+                Assert.Equal(modes(b), mode)
+                ' The files list a row per region; the site licences' table is empty.
+                Assert.True(rows > 0 Or b = "BtnLicenseFromSite", b)
+            Next
+            Assert.Empty(TestEnv.Messages)
+        Finally
+            m.Close()
+        End Try
+    End Sub
+End Class
