@@ -222,17 +222,17 @@ Partial Friend Class FrmMain
             _NewRow_TbRizKosor("ID_TbPrs") = _Data_View(0)("ID_TbPrs")
             _NewRow_TbRizKosor("Year_TbRizKosor") = _Data_View(0)("Year_TbRizKosor")
             _NewRow_TbRizKosor("Month_TbRizKosor") = index
-            _Data_View(0)("Hoghogh_TbRizKosor") = 0
-            _Data_View(0)("Mazaya_TbRizKosor") = 0
-            _Data_View(0)("SumRowHoghoghMazaya_TbRizKosor") = 0
-            _Data_View(0)("MostakhdemKosorCurrent_TbRizKosor") = 0
+            _NewRow_TbRizKosor("Hoghogh_TbRizKosor") = 0
+            _NewRow_TbRizKosor("Mazaya_TbRizKosor") = 0
+            _NewRow_TbRizKosor("SumRowHoghoghMazaya_TbRizKosor") = 0
+            _NewRow_TbRizKosor("MostakhdemKosorCurrent_TbRizKosor") = 0
             _NewRow_TbRizKosor("MostakhdemKosorLast_TbRizKosor") = 0
-            _Data_View(0)("KarfarmaKosorCurrent_TbRizKosor") = 0
+            _NewRow_TbRizKosor("KarfarmaKosorCurrent_TbRizKosor") = 0
             _NewRow_TbRizKosor("KarfarmaKosorLast_TbRizKosor") = 0
-            _Data_View(0)("SumMashmolKosor_TbRizKosor") = 0
+            _NewRow_TbRizKosor("SumMashmolKosor_TbRizKosor") = 0
             _NewRow_TbRizKosor("TOneM72Current_TbRizKosor") = 0
             _NewRow_TbRizKosor("TOneM72KosorLast_TbRizKosor") = 0
-            _Data_View(0)("SumAllRow_TbRizKosor") = 0
+            _NewRow_TbRizKosor("SumAllRow_TbRizKosor") = 0
 
             '-----------------------------------------------------------------------------------------
             _Var_objClsTbRizKosorView.Rows.Add(_NewRow_TbRizKosor)
@@ -248,17 +248,17 @@ Partial Friend Class FrmMain
             _NewRow_TbRizKosor("ID_TbHeaderFormFiveOne") = _Data_View(0)("ID_TbHeaderFormFiveOne")
             _NewRow_TbRizKosor("ID_TbPrs") = _Data_View(0)("ID_TbPrs")
             _NewRow_TbRizKosor("Month_TbRizKosor") = index
-            _Data_View(0)("Hoghogh_TbRizKosor") = 0
-            _Data_View(0)("Mazaya_TbRizKosor") = 0
-            _Data_View(0)("SumRowHoghoghMazaya_TbRizKosor") = 0
-            _Data_View(0)("MostakhdemKosorCurrent_TbRizKosor") = 0
+            _NewRow_TbRizKosor("Hoghogh_TbRizKosor") = 0
+            _NewRow_TbRizKosor("Mazaya_TbRizKosor") = 0
+            _NewRow_TbRizKosor("SumRowHoghoghMazaya_TbRizKosor") = 0
+            _NewRow_TbRizKosor("MostakhdemKosorCurrent_TbRizKosor") = 0
             _NewRow_TbRizKosor("MostakhdemKosorLast_TbRizKosor") = 0
-            _Data_View(0)("KarfarmaKosorCurrent_TbRizKosor") = 0
+            _NewRow_TbRizKosor("KarfarmaKosorCurrent_TbRizKosor") = 0
             _NewRow_TbRizKosor("KarfarmaKosorLast_TbRizKosor") = 0
-            _Data_View(0)("SumMashmolKosor_TbRizKosor") = 0
+            _NewRow_TbRizKosor("SumMashmolKosor_TbRizKosor") = 0
             _NewRow_TbRizKosor("TOneM72Current_TbRizKosor") = 0
             _NewRow_TbRizKosor("TOneM72KosorLast_TbRizKosor") = 0
-            _Data_View(0)("SumAllRow_TbRizKosor") = 0
+            _NewRow_TbRizKosor("SumAllRow_TbRizKosor") = 0
 
             '-----------------------------------------------------------------------------------------
             _Var_objClsTbRizKosorView.Rows.Add(_NewRow_TbRizKosor)
