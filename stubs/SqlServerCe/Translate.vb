@@ -1,7 +1,7 @@
 ' Stand-in for Microsoft SQL Server Compact (not the vendor's code): turns the SQL Server Compact dialect that the
 ' program sends into SQLite's. A small tokenizer keeps string literals whole; only these forms change:
 ' identity keys, column types, ALTER TABLE ... ALTER/ADD COLUMN, @@IDENTITY, TOP, CONVERT/CAST, isnull, len,
-' "Delete T" without FROM, N'..' literals, string "+" and numeric "/".
+' "Delete T" without FROM, N'..' literals, string "+", numeric "/" and ORDER BY a select-list name.
 Imports System.Text.RegularExpressions
 Imports Mono.Data.Sqlite
 
@@ -143,6 +143,16 @@ Namespace System.Data.SqlServerCe
             End While
             If Wd(L, 0, "create") AndAlso Wd(L, 1, "table") AndAlso L.Count > 3 AndAlso L(3).K = "g"c Then
                 L(3).Kids = Lex(String.Join(",", Split(L(3).Kids, ",").Select(Function(d) Item(Emit(d)))))
+            End If
+            ' ORDER BY a bare name means the select list's column of that name (X.name) before any other.
+            Dim kw = Function(w As String) L.FindIndex(Function(x) x.K = "w"c AndAlso x.T.Equals(w, StringComparison.OrdinalIgnoreCase))
+            Dim fr = kw("from"), ob = kw("order")
+            If Wd(L, 0, "select") AndAlso fr > 0 AndAlso ob > fr AndAlso Wd(L, ob + 1, "by") AndAlso kw("union") < 0 Then
+                For Each it In Split(L.GetRange(1, fr - 1), ",").Where(Function(x) x.Count = 3 AndAlso x(1).T = ".")
+                    For k = ob + 2 To L.Count - 1
+                        If L(k).K = "w"c AndAlso L(k).T.Equals(it(2).T, StringComparison.OrdinalIgnoreCase) AndAlso L(k - 1).T <> "." AndAlso (k + 1 = L.Count OrElse L(k + 1).T <> ".") Then L(k).T = it(0).T & "." & it(2).T
+                    Next
+                Next
             End If
             Ops(L, db)
         End Sub
