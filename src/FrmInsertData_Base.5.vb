@@ -21,9 +21,10 @@ Partial Public Class FrmInsertData_Base
 
     Private Sub BtnOk_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnOk.Click
         If IO.File.Exists(TxtFile.Text) Then
-            ' Without rows in grdinfo, the import goes ahead only for the Customer table;
-            ' otherwise the click does nothing and shows no message.
-            If grdinfo.RowCount > 0 Or _Current_Tables = ClsGlobal._BaseTables.Customer Then
+            ' Without rows in grdinfo, the import goes ahead only for the Customer table and for
+            ' GroookoCore, the empty stage the chain starts from (the grid is filled from the next
+            ' stage on); otherwise the click does nothing and shows no message.
+            If grdinfo.RowCount > 0 Or _Current_Tables = ClsGlobal._BaseTables.Customer Or _Current_Tables = ClsGlobal._BaseTables.GroookoCore Then
                 Dim Sheets_List As New System.Collections.Generic.List(Of String)
                 _FindSheets(Sheets_List)
                 If BgwRec.IsBusy Then

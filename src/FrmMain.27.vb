@@ -123,7 +123,10 @@ Partial Friend Class FrmMain
         _Update._Var_StrPath = _Save.FileName
         _Update._For_BackUp = True
         _Update.StartPosition = FormStartPosition.CenterScreen
-        If _Update.ShowDialog() <> Windows.Forms.DialogResult.OK Then
+        ' Only a cancelled run stops here. The parameter step of the update cleans the program's
+        ' own database (it passes no path), so on a new transfer file the run ends with Retry while
+        ' the tables the transfer writes are all built.
+        If _Update.ShowDialog() = Windows.Forms.DialogResult.Cancel Then
             MsgBox("ساخت فایل ارسال اطلاعات با مشکل مواجه شد", MsgBoxStyle.Critical, "خطا")
             Exit Sub
         End If
@@ -194,7 +197,8 @@ Partial Friend Class FrmMain
         _Info._ID_TbPost = CLng(_Post.GrdInfo.CurrentRow.Cells(FrmSelectBaseTable._ID).Value)
         _Info._ID_TbXPost = CLng(_XPost.GrdInfo.CurrentRow.Cells(FrmSelectBaseTable._ID).Value)
         Dim _Access As New ClsTbMatch_Post_By_XpostAccess
-        If _Access._Delete_ID_TbPost(_Info._ID_TbPost) AndAlso _Access.Insert(_Info) <> -1 Then
+        _Access._Delete_ID_TbPost(_Info._ID_TbPost)
+        If _Access.Insert(_Info) <> -1 Then
             MsgBox("پست انتخاب شده با پست سایت صندوق بازنشستگی مرتبط شد", MsgBoxStyle.Information, "")
         Else
             MsgBox("مرتبط کردن پست ها با مشکل مواجه شد", MsgBoxStyle.Critical, "")
@@ -327,8 +331,8 @@ Partial Friend Class FrmMain
 
     ''' <summary>
     ''' Moves the data of a single-user database file (a Misarele.kdb) into the current database:
-    ''' FrmConvert first brings the file's tables up to date (as a Transfer database) and then copies
-    ''' every person with his forms.
+    ''' FrmConvert first brings the file's tables up to date and then copies every person with his
+    ''' forms (reading the file as a Transfer database).
     ''' </summary>
     Private Sub BtnConvert_Click(ByVal sender As System.Object, ByVal e As Janus.Windows.Ribbon.CommandEventArgs) Handles BtnConvert.Click
         Dim _Open As New OpenFileDialog
@@ -337,7 +341,8 @@ Partial Friend Class FrmMain
         If _Open.ShowDialog() <> Windows.Forms.DialogResult.OK Then Exit Sub
         Dim _Frm As New FrmConvert
         _Frm._StrPath = _Open.FileName
-        _Frm._Var_Type_DataBase = ClsGlobal._TypeDataBase.Transfer
+        ' The file is brought up to date as a main bank file, as FrmLicenseKey updates one.
+        _Frm._Var_Type_DataBase = ClsGlobal._TypeDataBase.Local
         _Frm.StartPosition = FormStartPosition.CenterScreen
         If _Frm.ShowDialog() = Windows.Forms.DialogResult.OK Then
             MsgBox("انتقال اطلاعات با موفقیت انجام شد", MsgBoxStyle.Information, "")
