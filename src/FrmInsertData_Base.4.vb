@@ -125,7 +125,8 @@ Partial Public Class FrmInsertData_Base
         ' adding a call to every list above and a member to the enum; otherwise the totals never
         ' match. And does not short-circuit, so _FileNames is inspected here in every mode, Send
         ' included.
-        Return Result = [Enum].GetValues(GetType(ClsGlobal._BaseTables)).LongLength * IIf(_VAR_TypeDataBase = ClsGlobal._TypeDataBase.Calrorio_Receive And My.Computer.FileSystem.GetFileInfo(_FileNames).Extension.ToUpper = ".kdf".ToUpper, 2, 1)
+        ' GroookoCore and Customer are stages without a table of their own, so they are not counted.
+        Return Result = ([Enum].GetValues(GetType(ClsGlobal._BaseTables)).LongLength - 2) * IIf(_VAR_TypeDataBase = ClsGlobal._TypeDataBase.Calrorio_Receive And My.Computer.FileSystem.GetFileInfo(_FileNames).Extension.ToUpper = ".kdf".ToUpper, 2, 1)
     End Function
 
 

@@ -123,9 +123,9 @@ Partial Friend Class FrmMain
         _Update._Var_StrPath = _Save.FileName
         _Update._For_BackUp = True
         _Update.StartPosition = FormStartPosition.CenterScreen
-        ' Only a cancelled run stops here. The parameter step of the update cleans the program's
-        ' own database (it passes no path), so on a new transfer file the run ends with Retry while
-        ' the tables the transfer writes are all built.
+        ' Only a cancelled run stops here. The parameter step of the update runs its clean-up
+        ' statements without the file's path, so on a transfer file that step fails and the run
+        ' ends with Retry; the tables the transfer writes are built all the same.
         If _Update.ShowDialog() = Windows.Forms.DialogResult.Cancel Then
             MsgBox("ساخت فایل ارسال اطلاعات با مشکل مواجه شد", MsgBoxStyle.Critical, "خطا")
             Exit Sub

@@ -53,7 +53,9 @@ Partial Friend Class FrmMain
         ' Writes and deletes a probe file to prove write access before copying. On failure the
         ' user is told, and the function returns False.
         My.Computer.FileSystem.WriteAllText(Selected_Path + "\test.bak", "test", False)
-        My.Computer.FileSystem.DeleteFile(Selected_Path + "\test.bak", FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.DeletePermanently)
+        ' Mono's My.Computer.FileSystem.DeleteFile with UI options removes a directory of that
+        ' name instead, so the FileIO form (the same call) is used.
+        FileIO.FileSystem.DeleteFile(Selected_Path + "\test.bak", FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.DeletePermanently)
       Catch ex As Exception
         MsgBox("شما دسترسی لازم به مسیر انتخاب شده را ندارید . لطفاً مسیر دیگری انتخاب نمایید", MsgBoxStyle.Critical, "")
         _BackUp = False
@@ -72,7 +74,7 @@ Partial Friend Class FrmMain
         Dim DBChk As Boolean = True
         Try
           My.Computer.FileSystem.WriteAllText(Selected_Path + "\test.bak", "test", False)
-          My.Computer.FileSystem.DeleteFile(Selected_Path + "\test.bak", FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.DeletePermanently)
+          FileIO.FileSystem.DeleteFile(Selected_Path + "\test.bak", FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.DeletePermanently)
         Catch ex As Exception
           MsgBox("شما دسترسی لازم به مسیر انتخاب شده را ندارید . لطفاً مسیر دیگری انتخاب نمایید", MsgBoxStyle.Critical, "")
           _BackUp = False
