@@ -18,7 +18,7 @@ Public Module TestEnv
     ' Empty data files, as they ship, and the state a licensed start leaves.
     Public Sub Fresh(Optional buildTables As Boolean = True)
         SqlConnectionPools()
-        For Each f In {"Misarele.kdb", "MisareleTemp.kdb", "Keys.kgk", "License.kgl"}
+        For Each f In {"Misarele.kdb", "MisareleTemp.kdb", "Keys.kgk", "License.kgl", "Base.kdf"}
             File.WriteAllBytes(Path.Combine(ProgramDir, f), New Byte() {})
         Next
         ClsGlobal._MyComputerName = Environment.MachineName

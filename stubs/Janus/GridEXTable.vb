@@ -95,8 +95,10 @@ Namespace Janus.Windows.GridEX
         Public Sub New()
         End Sub
 
+        ''' <summary>The key names the data field too; a later Key keeps reading that field.</summary>
         Public Sub New(key As String, columnType As ColumnType, editType As EditType)
             _key = key
+            _dm = key
             Me.EditType = editType
         End Sub
 
