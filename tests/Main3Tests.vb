@@ -78,7 +78,7 @@ Public Class Main3Tests
     ' Each receive button opens the import form in its mode; a decree import that ends with OK is
     ' cleaned by FrmProccessInputTable (a repeated received decree row in MisareleTemp.kdb is
     ' dropped), the full decree rows go on to FrmPrepaeAhkam. (The import form is closed with OK
-    ' here: it has no worker body yet to read a file.)
+    ' here: reading its Excel file needs the Jet or ACE OLE DB provider, which is not here.)
     <Fact>
     Public Sub ReceiveButtonsOpenTheirImportModes()
         TestEnv.Fresh()
