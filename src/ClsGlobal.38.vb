@@ -240,29 +240,29 @@ Partial Public Class ClsGlobal
     ''' Tb20 type ids of the licence rows (values of Parameter; the _Modiran rows have no Parameter key yet).
     ''' </summary>
     Public Enum _TypeParameterList
-        _Region = 5
-        _NamEmisarel = 8
-        _FamilyMisarel = 9
-        _PostMisarel = 10
-        _NameERiasat = 14
-        _FamilyRiasat = 15
-        _PostRiasat = 16
-        _ComputerName = 37
-        _IpType = 38
-        _SoftVersion = 39
-        _EndDateLicense = 141
-        _MaxValue = 181
-        _Counter_Not_Identify_License = 182
-        _TypeDataBase = 183
-        _IS_Main = 184
-        _Date_Max = 185
-        _Date_Max_For_Edition = 186
-        _Address_Download_softwareOne = 202
-        _CaptionVersionSoftware = 203
-        _AddressDownloadReportOne = 208
-        _AddressDownloadReportTwo = 219
-        _Address_Download_softwareTwo = 220
-        _DirectFromAddressDownload = 221
+        _Region = Parameter._Mantaghe
+        _NamEmisarel = Parameter._NameMisarel
+        _FamilyMisarel = Parameter._FamilyMisarel
+        _PostMisarel = Parameter._PostMisarel
+        _NameERiasat = Parameter._NameRiasat
+        _FamilyRiasat = Parameter._FamilyRiasat
+        _PostRiasat = Parameter._PostRiasat
+        _ComputerName = Parameter._ComputerName
+        _IpType = Parameter._Computer_IP
+        _SoftVersion = Parameter._SoftVersion
+        _EndDateLicense = Parameter._EndDateLicense
+        _MaxValue = Parameter._MaxValue_For_Sodor_Form
+        _Counter_Not_Identify_License = Parameter._Counter_Not_Identify_License
+        _TypeDataBase = Parameter._TypeDataBase
+        _IS_Main = Parameter._IS_Main
+        _Date_Max = Parameter._Date_Max
+        _Date_Max_For_Edition = Parameter._Date_Max_For_Edition
+        _Address_Download_softwareOne = Parameter._AddressDownloadSoftwareOne
+        _CaptionVersionSoftware = Parameter._CaptionVersionSoftware
+        _AddressDownloadReportOne = Parameter._AddressDownloadReportOne
+        _AddressDownloadReportTwo = Parameter._AddressDownloadReportTwo
+        _Address_Download_softwareTwo = Parameter._AddressDownloadSoftwareTwo
+        _DirectFromAddressDownload = Parameter._DirectFromAddressDownload
         _NameMisarel_Modiran = 238
         _Family_Misarel_Modiran = 239
         _Post_Misarel_Modiran = 240
@@ -274,96 +274,96 @@ Partial Public Class ClsGlobal
     ''' Tb20 type ids fetched for the licence key (values of Parameter).
     ''' </summary>
     Public Enum TypeFechParameter
-        Region = 5
-        NameMisarel = 8
-        FamilyMisarel = 9
-        PostMisarel = 10
-        NameRiasat = 14
-        FamilyRiasat = 15
-        PostRiasat = 16
-        PostOne = 30
-        PostTwo = 31
-        NameOne = 32
-        NameTwo = 33
-        FamilyOne = 34
-        FamilyTwo = 35
-        NameComputer = 37
-        IP = 38
-        VersionSoftware = 39
-        EndDateLicense = 141
-        MaxValue = 181
-        TypeDataBase = 183
-        IS_Main = 184
-        Date_Max = 185
-        Date_Max_For_Edition = 186
-        AddressDownloadSoftwareOne = 202
-        CaptionVersionSoftware = 203
-        AddressDownloadReportOne = 208
-        AddressDownloadReportTwo = 219
-        AddressDownloadSoftwareTwo = 220
-        DirectFromAddressDownload = 221
+        Region = Parameter._Mantaghe
+        NameMisarel = Parameter._NameMisarel
+        FamilyMisarel = Parameter._FamilyMisarel
+        PostMisarel = Parameter._PostMisarel
+        NameRiasat = Parameter._NameRiasat
+        FamilyRiasat = Parameter._FamilyRiasat
+        PostRiasat = Parameter._PostRiasat
+        PostOne = Parameter._Form580_PostOne
+        PostTwo = Parameter._Form580_PostTwo
+        NameOne = Parameter._Form580_NameOne
+        NameTwo = Parameter._Form580_NameTwo
+        FamilyOne = Parameter._Form580_FamilyOne
+        FamilyTwo = Parameter._Form580_FamilyTwo
+        NameComputer = Parameter._ComputerName
+        IP = Parameter._Computer_IP
+        VersionSoftware = Parameter._SoftVersion
+        EndDateLicense = Parameter._EndDateLicense
+        MaxValue = Parameter._MaxValue_For_Sodor_Form
+        TypeDataBase = Parameter._TypeDataBase
+        IS_Main = Parameter._IS_Main
+        Date_Max = Parameter._Date_Max
+        Date_Max_For_Edition = Parameter._Date_Max_For_Edition
+        AddressDownloadSoftwareOne = Parameter._AddressDownloadSoftwareOne
+        CaptionVersionSoftware = Parameter._CaptionVersionSoftware
+        AddressDownloadReportOne = Parameter._AddressDownloadReportOne
+        AddressDownloadReportTwo = Parameter._AddressDownloadReportTwo
+        AddressDownloadSoftwareTwo = Parameter._AddressDownloadSoftwareTwo
+        DirectFromAddressDownload = Parameter._DirectFromAddressDownload
     End Enum
     ''' <summary>
     ''' Tb20 type ids of the TbEncryptDecrypt reference rows (values of Parameter).
     ''' </summary>
     Public Enum _TypeTable
-        _Reference_Region_TbEncryptDecrypt = 5
-        _Reference_NameMisarel_TbEncryptDecrypt = 8
-        _Reference_FamilyMisarel_TbEncryptDecrypt = 9
-        _Reference_PostMisarel_TbEncryptDecrypt = 10
-        _Reference_NameRiasat_TbEncryptDecrypt = 14
-        _Reference_FamilyRiasat_TbEncryptDecrypt = 15
-        _Reference_PostRiasat_TbEncryptDecrypt = 16
-        _Reference_Form580_PostOne_TbEncryptDecrypt = 30
-        _Reference_Form580_PostTwo_TbEncryptDecrypt = 31
-        _Reference_Form580_NameOne_TbEncryptDecrypt = 32
-        _Reference_Form580_NameTwo_TbEncryptDecrypt = 33
-        _Reference_Form580_FamilyOne_TbEncryptDecrypt = 34
-        _Reference_Form580_FamilyTwo_TbEncryptDecrypt = 35
-        _Reference_NameComputer_TbEncryptDecrypt = 37
-        _Reference_IP_TbEncryptDecrypt = 38
-        _Reference_VersionSoftware_TbEncryptDecrypt = 39
-        _Reference_EndDateLicense_TbEncryptDecrypt = 141
-        _Reference_MaxValue_TbEncryptDecrypt = 181
-        _Reference_TypeDataBase_TbEncryptDecrypt = 183
-        _Reference_IS_Main_TbEncryptDecrypt = 184
-        _Reference_Date_Max_TbEncryptDecrypt = 185
-        _Reference_Date_Max_For_Edition_TbEncryptDecrypt = 186
-        _Reference_AddressDownloadSoftwareOne_TbEncryptDecrypt = 202
-        _Reference_CaptionVersionSoftware_TbEncryptDecrypt = 203
-        _Reference_AddressDownloadReportOne_TbEncryptDecrypt = 208
-        _Reference_AddressDownloadReportTwo_TbEncryptDecrypt = 219
-        _Reference_AddressDownloadSoftwareTwo_TbEncryptDecrypt = 220
-        _Reference_DirectFromAddressDownload_TbEncryptDecrypt = 221
+        _Reference_Region_TbEncryptDecrypt = Parameter._Mantaghe
+        _Reference_NameMisarel_TbEncryptDecrypt = Parameter._NameMisarel
+        _Reference_FamilyMisarel_TbEncryptDecrypt = Parameter._FamilyMisarel
+        _Reference_PostMisarel_TbEncryptDecrypt = Parameter._PostMisarel
+        _Reference_NameRiasat_TbEncryptDecrypt = Parameter._NameRiasat
+        _Reference_FamilyRiasat_TbEncryptDecrypt = Parameter._FamilyRiasat
+        _Reference_PostRiasat_TbEncryptDecrypt = Parameter._PostRiasat
+        _Reference_Form580_PostOne_TbEncryptDecrypt = Parameter._Form580_PostOne
+        _Reference_Form580_PostTwo_TbEncryptDecrypt = Parameter._Form580_PostTwo
+        _Reference_Form580_NameOne_TbEncryptDecrypt = Parameter._Form580_NameOne
+        _Reference_Form580_NameTwo_TbEncryptDecrypt = Parameter._Form580_NameTwo
+        _Reference_Form580_FamilyOne_TbEncryptDecrypt = Parameter._Form580_FamilyOne
+        _Reference_Form580_FamilyTwo_TbEncryptDecrypt = Parameter._Form580_FamilyTwo
+        _Reference_NameComputer_TbEncryptDecrypt = Parameter._ComputerName
+        _Reference_IP_TbEncryptDecrypt = Parameter._Computer_IP
+        _Reference_VersionSoftware_TbEncryptDecrypt = Parameter._SoftVersion
+        _Reference_EndDateLicense_TbEncryptDecrypt = Parameter._EndDateLicense
+        _Reference_MaxValue_TbEncryptDecrypt = Parameter._MaxValue_For_Sodor_Form
+        _Reference_TypeDataBase_TbEncryptDecrypt = Parameter._TypeDataBase
+        _Reference_IS_Main_TbEncryptDecrypt = Parameter._IS_Main
+        _Reference_Date_Max_TbEncryptDecrypt = Parameter._Date_Max
+        _Reference_Date_Max_For_Edition_TbEncryptDecrypt = Parameter._Date_Max_For_Edition
+        _Reference_AddressDownloadSoftwareOne_TbEncryptDecrypt = Parameter._AddressDownloadSoftwareOne
+        _Reference_CaptionVersionSoftware_TbEncryptDecrypt = Parameter._CaptionVersionSoftware
+        _Reference_AddressDownloadReportOne_TbEncryptDecrypt = Parameter._AddressDownloadReportOne
+        _Reference_AddressDownloadReportTwo_TbEncryptDecrypt = Parameter._AddressDownloadReportTwo
+        _Reference_AddressDownloadSoftwareTwo_TbEncryptDecrypt = Parameter._AddressDownloadSoftwareTwo
+        _Reference_DirectFromAddressDownload_TbEncryptDecrypt = Parameter._DirectFromAddressDownload
     End Enum
     ''' <summary>
     ''' Tb20 type ids of the site licence table (values of Parameter).
     ''' </summary>
     Public Enum _TypeParameterTable
-        _VersionSoftware = 39
-        _EndDateLicense = 141
-        _MaxValue = 181
-        _IS_Main = 184
-        _Date_Max = 185
-        _Date_Max_For_Edition = 186
-        _AddressDownloadSoftwareOne = 202
-        _CaptionVersionSoftware = 203
-        _AddressDownloadReportOne_TbPara = 208
-        _AddressDownloadReportTwo_TbPara = 219
-        _AddressDownloadSoftwareTwo = 220
-        _DirectFromAddressDownload = 221
+        _VersionSoftware = Parameter._SoftVersion
+        _EndDateLicense = Parameter._EndDateLicense
+        _MaxValue = Parameter._MaxValue_For_Sodor_Form
+        _IS_Main = Parameter._IS_Main
+        _Date_Max = Parameter._Date_Max
+        _Date_Max_For_Edition = Parameter._Date_Max_For_Edition
+        _AddressDownloadSoftwareOne = Parameter._AddressDownloadSoftwareOne
+        _CaptionVersionSoftware = Parameter._CaptionVersionSoftware
+        _AddressDownloadReportOne_TbPara = Parameter._AddressDownloadReportOne
+        _AddressDownloadReportTwo_TbPara = Parameter._AddressDownloadReportTwo
+        _AddressDownloadSoftwareTwo = Parameter._AddressDownloadSoftwareTwo
+        _DirectFromAddressDownload = Parameter._DirectFromAddressDownload
     End Enum
     ''' <summary>
     ''' Tb20 type id of the software version (Parameter._SoftVersion).
     ''' </summary>
     Public Enum _Type_TbParameter
-        _VersionSoftware = 39
+        _VersionSoftware = Parameter._SoftVersion
     End Enum
     ''' <summary>
     ''' Tb20 type ids of the pay-code option rows (Parameter._PadashPaianKhedmatVaZakhireMorkhasi_CodePardakht; 244 is new).
     ''' </summary>
     Public Enum _TypeParameter
-        _TbHPadashPaianKhedmatVaZakhireMorkhasi = 211
+        _TbHPadashPaianKhedmatVaZakhireMorkhasi = Parameter._PadashPaianKhedmatVaZakhireMorkhasi_CodePardakht
         _Parameter_Domain_MisarelByCalculation = 244
     End Enum
     ''' <summary>

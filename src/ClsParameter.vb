@@ -229,35 +229,35 @@ Public Class ClsParameter
     ''' Type_TbPara of the licence rows; the values are those of ClsGlobal.Parameter.
     ''' </summary>
     Public Enum _Type
-        Region = 5
-        NameMisarel = 8
-        FamilyMisarel = 9
-        PostMisarel = 10
-        NameRiasat = 14
-        FamilyRiasat = 15
-        PostRiasat = 16
-        Form580_PostOne = 30
-        Form580_PostTwo = 31
-        Form580_NameOne = 32
-        Form580_NameTwo = 33
-        Form580_FamilyOne = 34
-        Form580_FamilyTwo = 35
-        NameComputer = 37
-        IP = 38
-        VersionSoftware = 39
-        EndDateLicense = 141
-        MaxValue = 181
-        Counter_Not_Identify_License = 182
-        TypeDataBase = 183
-        Is_Main = 184
-        Date_Max = 185
-        Date_Max_For_Edition = 186
-        AddressDownloadSoftwareOne = 202
-        CaptionVersionSoftware = 203
-        AddressDownloadReportOne = 208
-        AddressDownloadReportTwo = 219
-        AddressDownloadSoftwareTwo = 220
-        DirectFromAddressDownload = 221
+        Region = Parameter._Mantaghe
+        NameMisarel = Parameter._NameMisarel
+        FamilyMisarel = Parameter._FamilyMisarel
+        PostMisarel = Parameter._PostMisarel
+        NameRiasat = Parameter._NameRiasat
+        FamilyRiasat = Parameter._FamilyRiasat
+        PostRiasat = Parameter._PostRiasat
+        Form580_PostOne = Parameter._Form580_PostOne
+        Form580_PostTwo = Parameter._Form580_PostTwo
+        Form580_NameOne = Parameter._Form580_NameOne
+        Form580_NameTwo = Parameter._Form580_NameTwo
+        Form580_FamilyOne = Parameter._Form580_FamilyOne
+        Form580_FamilyTwo = Parameter._Form580_FamilyTwo
+        NameComputer = Parameter._ComputerName
+        IP = Parameter._Computer_IP
+        VersionSoftware = Parameter._SoftVersion
+        EndDateLicense = Parameter._EndDateLicense
+        MaxValue = Parameter._MaxValue_For_Sodor_Form
+        Counter_Not_Identify_License = Parameter._Counter_Not_Identify_License
+        TypeDataBase = Parameter._TypeDataBase
+        Is_Main = Parameter._IS_Main
+        Date_Max = Parameter._Date_Max
+        Date_Max_For_Edition = Parameter._Date_Max_For_Edition
+        AddressDownloadSoftwareOne = Parameter._AddressDownloadSoftwareOne
+        CaptionVersionSoftware = Parameter._CaptionVersionSoftware
+        AddressDownloadReportOne = Parameter._AddressDownloadReportOne
+        AddressDownloadReportTwo = Parameter._AddressDownloadReportTwo
+        AddressDownloadSoftwareTwo = Parameter._AddressDownloadSoftwareTwo
+        DirectFromAddressDownload = Parameter._DirectFromAddressDownload
     End Enum
     ''' <summary>
     ''' Which part of the end-of-service print (_Print_SelectedPrs' _Selection_Two).
@@ -271,14 +271,14 @@ Public Class ClsParameter
     ''' Type_TbPara of single settings read by their own key (ClsGlobal.Parameter values).
     ''' </summary>
     Public Enum Type_TbPara
-        Tanzimat_Norm_Afzar_Masir_Poshe_Infolders = 207
+        Tanzimat_Norm_Afzar_Masir_Poshe_Infolders = Parameter._Set_Location_Report_Prs
     End Enum
     ''' <summary>
     ''' _Options is the Tb20 type of the travel-cost pay codes (Parameter._HazineSafar_CodePardakht); the
     ''' _None codes mark travel-cost items that carry no pay code and are summed apart.
     ''' </summary>
     Public Enum _Type_Proccess_Mali_TbHazineSafarTransfer
-        _Options = 217
+        _Options = Parameter._HazineSafar_CodePardakht
         _NoneCodePardakht = 0
         _NoneCodePardakhtMostamadInCardex = -1
         _NoneCodePardakhtMostamadOutCardex = -2
