@@ -1916,7 +1916,7 @@ Partial Class FrmMain
         'FrmMain
         '
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
-        Me.AutoSize = True
+        Me.AutoSize = False
         Me.ClientSize = New System.Drawing.Size(1142, 750)
         Me.Controls.Add(Me.WbrUpdateSoftware)
         Me.Controls.Add(Me.WbrDateTime)
