@@ -850,8 +850,6 @@ Partial Public Class ClsGlobal
         RRotbe = 259
         Sal_Tahsili = 260
         _Type_TbPara = 0
-        _TypeNazarShoraieOstan = _FormAzKarOftadegi_NazarShora
-        _TypeNazarMahalKhedmat = _FormAzKarOftadegi_NazarMahalKhedmat
     End Enum
 
     ''' <summary>
@@ -1066,30 +1064,6 @@ Partial Public Class ClsGlobal
 
 
         _None = 0
-        [Nothing] = 0
-        All = 0
-        Cancel = 0
-        _No_Value = 0
-        _Jari = 0
-        _Eydi_Pardakht = 0
-        _TypeNotZeroCodePardakht_Tb05 = 0
-        _22 = 22
-        _23 = 23
-        _90 = 90
-        _115 = 115
-        _116 = 116
-        Shoghl = 86
-        Shaghel = 88
-        KhGang = 24
-        TafavvotBandYe98 = 115
-        Vige_Ahadi = 66
-        Vige_Ahadi_Tadil = 116
-        Tafavvot_Tatbigh_Maghamat = 93
-        FogholIsargari51 = 27
-        Fogholadeh_Rotbebandi = 125
-        Fogholade_Takhassosi = 112
-        Fogholade_Khas = 129
-        HaghShoghl_Year = 86
         MaxHaghShoghl_Year = 130
         SumFi_Hoghogh = 131
         TarminBime = 132
@@ -1098,9 +1072,6 @@ Partial Public Class ClsGlobal
         _EzafeKar_Code = 135
         _EyabZahab_Code = 136
         _P_1388 = 13880101
-        None = 0
-        _NULL = 0
-        Bedehi_Be_Sayer_Moredi_Az_Ghanon = 0
         _508 = 508
     End Enum
 

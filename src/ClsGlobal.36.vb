@@ -300,55 +300,6 @@ Partial Public Class ClsGlobal
 
         _Report_PadashPaianKhedmatVaZakhireMorkhasi
         _Report_MorkhasiBedoneHoghogh_KhishFarmaei
-        _Sodor_Register_Misarel = _Register_Hagh_Tadris
-        _Sodor_Register_Hokm = _Sodor_BedehiKosor_All
-        _Ostan_Register_Hokm = _Sodor_BedehiKosor_All_Pish
-        _Sodor_MoavenatHoghughiVaKosor_GhirRasmi = _Sodor_BedehiKosor_GhirRasmi_TamamVaght_All
-        _Ostan_MoavenatHoghughiVaKosor_GhirRasmi = _Sodor_BedehiKosor_GhirRasmi_TamamVaght_Pish
-        _Sodor_ModeratTakafol = _Sodor_BedehiKosor_Hagh_Tadris_ParehVaght_All
-        _Ostan_ModeratTakafol = _Sodor_BedehiKosor_Hagh_Tadris_ParehVaght_Pish
-        _Sodor_Endam = _Sodor_BedehiKosor_SanavatErfaghi_Estesnaii_All
-        _Ostan_Endam = _Sodor_BedehiKosor_SanavatErfaghi_Estesnaii_Pish
-        _Sodor_Natayej = _Sodor_BedehiKosor_SanavatErfaghi_Esarat_All
-        _Ostan_Natayej = _Sodor_BedehiKosor_SanavatErfaghi_Esarat_Pish
-        _Sodor_Noavari = _Sodor_BedehiKosor_SanavatErfaghi_Razmandegan_All
-        _Ostan_Noavari = _Sodor_BedehiKosor_SanavatErfaghi_Razmandegan_Pish
-        _Sodor_GhatEmkanRahgiri_Nehzat = _Sodor_BedehiKosor_Nehzat_All
-        _Ostan_GhatEmkanRahgiri_Nehzat = _Sodor_BedehiKosor_Nehzat_Pish
-        _Sodor_Register_VaghfeHokm = _Sodor_BedehiKosor_SanavatErfaghi_Janbazan_All
-        _Ostan_Register_VaghfeHokm = _Sodor_BedehiKosor_SanavatErfaghi_Janbazan_Pish
-        _Sodor_MoavenatCodeEstekhdami = _Sodor_Form580_Bazneshastegi_All
-        _Ostan_MoavenatCodeEstekhdami = _Sodor_Form580_Bazneshastegi_Pish
-        _Sodor_Register_Taqir = _Sodor_Form580_Fot_All
-        _Ostan_Register_Taqir = _Sodor_Form580_Fot_Pish
-        _Sodor_MoavenatKhedmat = _Sodor_Form580_Vares_All
-        _Ostan_MoavenatKhedmat = _Sodor_Form580_Vares_Pish
-        _Sodor_MoavenatBazGasht = _Sodor_Form580_All
-        _Ostan_MoavenatBazgasht = _Sodor_Form580_All_Pish
-        _Sodor_Register_Takafol = _Register_Takafol
-        _Sodor_Register_FogholadeModiriat = _Register_HistoryModiriat_Gangzade
-        _Sodor_Hazine_Estelam = _SodorHokmVaghfeKhedmati_All
-        _Ostan_Hazine_Estelam = _SodorHokmVaghfeKhedmati_Pish
-        _Sodor_Padash_PaianKhedmat = _Sodor_Form_Five_One_All
-        _Ostan_Padash_PaianKhedmat = _Sodor_Form_Five_One_All_Pish
-        _Sodor_Register_FogholadeKhedmat = _Sodor_Form_Five_One_VaghfeKhedmati_All
-        _Ostan_Register_FogholadeKhedmat = _Sodor_Form_Five_One_VaghfeKhedmati_Pish
-        _Sodor_Form_5Ye_2Aval = _Sodor_Form_Five_One_BedehiKosor_All
-        _Ostan_Form_5Ye_2Aval = _Sodor_Form_Five_One_BedehiKosor_Pish
-        _Sodor_Form_5Ye_Rahbary = _Sodor_Form_Five_One_CurrentHokm_All
-        _Ostan_Form_5Ye_Rahbary = _Sodor_Form_Five_One_CurrentHokm_Pish
-        _Sodor_Hokm = _SodorHokm_All
-        _Ostan_Hokm = _SodorHokm_Pish
-        _Sodor_Register_MoafiatAzKosor = _Sodor_MoafiatAzKosor_All
-        _Ostan_Register_MoafiatAzKosor = _Sodor_MoafiatAzKosor_Pish
-        _Sodor_Modiriat_PadashPaianKhedmatVaZakhireMorkhasi = _Sodor_PadashPaianKhedmatVaZakhireMorkhasi_All
-        _Ostan_Modiriat_PadashPaianKhedmatVaZakhireMorkhasi = _Sodor_PadashPaianKhedmatVaZakhireMorkhasi_Pish
-        _Sodor_Modiriat_Form5AzKarOftadegi = _Sodor_FormAzKarOftadegi_All
-        _Ostan_Modiriat_Form5AzKarOftadegi = _Sodor_FormAzKarOftadegi_Pish
-        _Sodor_Modiriat_HazineSafar = _Sodor_HazineSafar_All
-        _Ostan_Modiriat_HazineSafar = _Sodor_HazineSafar_Pish
-        _Sodor_Register_Tatbigh = _Sodor_MadeTen_All
-        _Ostan_Register_Tatbigh = _Sodor_MadeTen_Pish
      End Enum
 
     ''' <summary>
@@ -451,7 +402,6 @@ Partial Public Class ClsGlobal
         _Edit
         _Edited
         _Delete
-        _Deleted = _Delete
   End Enum
   
 
@@ -483,7 +433,6 @@ Partial Public Class ClsGlobal
     Parameter
     License
     Backup_Restore
-        Server = Network
   End Enum
 
 
@@ -590,7 +539,6 @@ Partial Public Class ClsGlobal
         ''' This value is set explicitly; without it, _OstadKar would be 1452.
         ''' </summary>
         _OstadKar = 1466
-        _p37_karfarmayk2 = _Seraiedar
         Omlyat_Kharej_az_Set = 1467
     End Enum
 
@@ -727,7 +675,6 @@ Partial Public Class ClsGlobal
         _ConqueredAsset = 16
         _MovableAsset = 17
         _Modiriat = 18
-    SanavatErfaghi_Janbazan = Erfaghi_Janbazan_FarzandShahid
     End Enum
 
     ''' <summary>
@@ -850,10 +797,6 @@ Partial Public Class ClsGlobal
         Motakafel
         Motallaghe
         _None = 0
-        Mojarad = 1
-        Motahel = 2
-        NoTaahol = 0
-        Saal = 0
     End Enum
 
     ''' <summary>
@@ -895,7 +838,6 @@ Partial Public Class ClsGlobal
         _Last_Hokm_Berfore_Request
 
       _Selected_None = 0
-      _First_Hokm = 1
       _Hokm_Peimani = 5
       _Last_Hokm_Taghirat_Inja = 6
   End Enum

@@ -347,8 +347,6 @@ Partial Public Class ClsGlobal
         Before54 = 6
         Bazneshastegi = 7
         HeysetGhazayi = 8
-        _None = _state._None
-        _insert = _state._insert
     End Enum
     ''' <summary>
     ''' Numbering is implicit from 0, so _None is 0 and _GhirHeiatElmiDaneshgah is 6. Add new
@@ -399,9 +397,6 @@ Partial Public Class ClsGlobal
         _Sayer_Nahadha_GhavaninPardakht_Sayer = 97
         _Sayer_Nahadha_GhavaninPardakht_MKK = 98
         _Maghamat = 99
-        _Bazneshasteh = _TypeBazneshastegi._Bazneshastegi
-        _Fot = _TypeBazneshastegi._Fot
-        _tgvras = _TypeBazneshastegi._Change
     End Enum
     Public Enum _TypeGovahiBedehiKosor
 
@@ -428,8 +423,6 @@ Partial Public Class ClsGlobal
         _Esarat = 20
         _Erfaghi_Esarat = 21
         Na_Mo_in = 0
-        ozvGheyrKholaseh = 0
-        Joze_Zamanbandi = 0
     End Enum
     ''' <summary>
     ''' Members are not declared in value order and the numbers have gaps. A loop or range check
@@ -512,7 +505,6 @@ Partial Public Class ClsGlobal
         EetaieTabagheShoghli_past = 1093
 
         None = 0
-        _None = 0
     End Enum
     ''' <summary>
     ''' Only the first member is fixed at 1. The rest count up from it, so _GhateAele is 2 and

@@ -77,7 +77,7 @@ Public Class ClsTbDetailHokm580Access
         ' no columns. The names come from _GetNamesItem_For_Position, and the Update passes below
         ' build the same names, so both places must stay in step. For example, position 3 adds its
         ' Fi and Score names, the same two with _Hokm appended, and ID_TbDetailHokm580_3.
-        For I = 1 To ClsGlobal._GetPosition_For_CodePardakht_All(CodePardakht._TypeNotZeroCodePardakht_Tb05) - 1
+        For I = 1 To ClsGlobal._GetPosition_For_CodePardakht_All(CodePardakht._None) - 1
             Dim FiName As String = ClsGlobal._GetNamesItem_For_Position(I, "TablesName", False)
             Dim Fi As String = ClsGlobal._GetNamesItem_For_Position(I, "Fi", False)
             Dim Score As String = ClsGlobal._GetNamesItem_For_Position(I, "Score", True)
@@ -219,7 +219,7 @@ Public Class ClsTbDetailHokm580Access
         ' position. For example, with positions 1 to 12, J takes the values 1, 6 and 11, and the
         ' last pass covers only positions 11 and 12.
         Dim i1 As Integer = 5
-        For J As Integer = 1 To ClsGlobal._GetPosition_For_CodePardakht_All(CodePardakht._TypeNotZeroCodePardakht_Tb05) - 1 Step i1
+        For J As Integer = 1 To ClsGlobal._GetPosition_For_CodePardakht_All(CodePardakht._None) - 1 Step i1
             strWhere = String.Empty
             Dim str_update_Field As String = String.Empty
             Dim str_Field_Select As String = String.Empty
@@ -227,7 +227,7 @@ Public Class ClsTbDetailHokm580Access
             str_Select &= " From @Temp_Tb85 as Tb85"
             str_Field_Select = "Tb85.ID_TbHeaderHokm580 as Col1454"
             I = 1
-            While I + J - 1 < ClsGlobal._GetPosition_For_CodePardakht_All(CodePardakht._TypeNotZeroCodePardakht_Tb05) And Not (I Mod (i1 + 1) = 0)
+            While I + J - 1 < ClsGlobal._GetPosition_For_CodePardakht_All(CodePardakht._None) And Not (I Mod (i1 + 1) = 0)
                 Dim TB05_Name As String = ""
                 Dim FiName As String = ""
                 Dim Score As String = ""
@@ -602,7 +602,7 @@ Public Class ClsTbDetailHokm580Access
         ' position 3.
         intStep = 5
 
-        For J = 1 To ClsGlobal._GetPosition_For_CodePardakht_All(CodePardakht._TypeNotZeroCodePardakht_Tb05) - 1 Step intStep
+        For J = 1 To ClsGlobal._GetPosition_For_CodePardakht_All(CodePardakht._None) - 1 Step intStep
             ' The table name depends on J, so positions 1 to 12 give Temp_Tb051, Temp_Tb056 and
             ' Temp_Tb0511.
             strCreate = " Create Table Temp_Tb05" & J & "("
@@ -633,7 +633,7 @@ Public Class ClsTbDetailHokm580Access
             I1 = 1
             ' Same bounds as the server loop: I1 runs from 1 to 5 and never passes the last
             ' position.
-            While I1 + J - 1 < ClsGlobal._GetPosition_For_CodePardakht_All(CodePardakht._TypeNotZeroCodePardakht_Tb05) And Not (I1 Mod (intStep + 1) = 0)
+            While I1 + J - 1 < ClsGlobal._GetPosition_For_CodePardakht_All(CodePardakht._None) And Not (I1 Mod (intStep + 1) = 0)
                 Tb05_Name = ClsGlobal._GetNamesItem_For_Position(J + I1 - 1, "TablesName", False)
                 FiName = ClsGlobal._GetNamesItem_For_Position(J + I1 - 1, "Fi", False)
                 Score = ClsGlobal._GetNamesItem_For_Position(J + I1 - 1, "Score", False)
@@ -1117,7 +1117,7 @@ Public Class ClsTbDetailHokm580Access
         Dim Tb05_Name As String
         Dim FiName As String
         Dim Score As String
-        For I = 1 To ClsGlobal._GetPosition_For_CodePardakht_All(CodePardakht._TypeNotZeroCodePardakht_Tb05) - 1
+        For I = 1 To ClsGlobal._GetPosition_For_CodePardakht_All(CodePardakht._None) - 1
             Tb05_Name = ClsGlobal._GetNamesItem_For_Position(I, "TablesName", False)
             FiName = ClsGlobal._GetNamesItem_For_Position(I, "Fi", False)
             Score = ClsGlobal._GetNamesItem_For_Position(I, "Score", True)

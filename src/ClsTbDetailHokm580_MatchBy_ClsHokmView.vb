@@ -273,7 +273,7 @@ Public Class ClsTbDetailHokm580_MatchBy_ClsHokmView
 
         '************************************************************************************************************
 
-        For i As Integer = 1 To (ClsGlobal._GetPosition_For_CodePardakht_All(ClsGlobal.CodePardakht.All) - 1)
+        For i As Integer = 1 To (ClsGlobal._GetPosition_For_CodePardakht_All(ClsGlobal.CodePardakht._None) - 1)
             ' The Fi name and the score name for a position come from the same lookup. They differ
             ' only in the key requested, "Fi" or "Score".
             Dim _Fi As String = ClsGlobal._GetNamesItem_For_Position(i, "Fi", False)
@@ -400,7 +400,7 @@ Public Class ClsTbDetailHokm580_MatchBy_ClsHokmView
                 ' loaded through any of the three variants.
                 _SqlCommand &= " 0 as MSum_Hokm, "
 
-                For i As Integer = 1 To (ClsGlobal._GetPosition_For_CodePardakht_All(ClsGlobal.CodePardakht.All) - 1)
+                For i As Integer = 1 To (ClsGlobal._GetPosition_For_CodePardakht_All(ClsGlobal.CodePardakht._None) - 1)
                     TablesName = ClsGlobal._GetNamesItem_For_Position(i, "TablesName", False)
                     NamesItem = ClsGlobal._GetNamesItem_For_Position(i, "Fi", False)
                     CaptionItem_Hokam_Detail_Score = ClsGlobal._GetNamesItem_For_Position(i, _Score_TbHeaderHokm580, True)
@@ -502,7 +502,7 @@ Public Class ClsTbDetailHokm580_MatchBy_ClsHokmView
 
                 ' Same position range and same skip rule for a missing Fi name as in _BuildTable,
                 ' so each alias has a table column.
-                For i As Integer = 1 To (ClsGlobal._GetPosition_For_CodePardakht_All(ClsGlobal.CodePardakht.All) - 1)
+                For i As Integer = 1 To (ClsGlobal._GetPosition_For_CodePardakht_All(ClsGlobal.CodePardakht._None) - 1)
 
                     TablesName_Detail_Hokm = ClsGlobal._GetNamesItem_For_Position(i, "TablesName", False)
                     CaptionItem_Detail_Hokm = ClsGlobal._GetNamesItem_For_Position(i, "Fi", False)
@@ -584,7 +584,7 @@ Public Class ClsTbDetailHokm580_MatchBy_ClsHokmView
                 _SqlCommand &= " 0 as MSum_Hokm,"
 
                 ' Same position range and same skip rule for a missing Fi name as in _BuildTable.
-                For i As Integer = 1 To (ClsGlobal._GetPosition_For_CodePardakht_All(ClsGlobal.CodePardakht.All) - 1)
+                For i As Integer = 1 To (ClsGlobal._GetPosition_For_CodePardakht_All(ClsGlobal.CodePardakht._None) - 1)
 
                     TablesName_Detail_Hokm = ClsGlobal._GetNamesItem_For_Position(i, "TablesName", False)
                     CaptionItem_Detail_Hokm = ClsGlobal._GetNamesItem_For_Position(i, "Fi", False)

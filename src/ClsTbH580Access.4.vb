@@ -611,9 +611,9 @@ Partial Public Class ClsTbH580Access
                 If ._Status_TbH580 = ClsGlobal._StateHokm._Edited Then
                     If _And Then _Where &= " And "
                     _And = True
-                    ' _StateHokm._Deleted is joined into the SQL text as its underlying
+                    ' _StateHokm._Delete is joined into the SQL text as its underlying
                     ' number, so the comparison is against a number and not the member name.
-                    _Where = "convert(nvarchar(MAX),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Tb69.Col798))<>" & ClsGlobal._StateHokm._Deleted
+                    _Where = "convert(nvarchar(MAX),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Tb69.Col798))<>" & ClsGlobal._StateHokm._Delete
                     _Where &= " and "
                     ' With _ID_TbPrs left at 0 this condition compares the person column to 0.
                     ' The Edited search expects a person id to be set.
@@ -1258,7 +1258,7 @@ Partial Public Class ClsTbH580Access
                 If ._Status_TbH580 = ClsGlobal._StateHokm._Edited Then
                     If _And Then _Where &= " And "
                     _And = True
-                    _Where = "Tb69.Col798<>" & ClsGlobal._StateHokm._Deleted
+                    _Where = "Tb69.Col798<>" & ClsGlobal._StateHokm._Delete
                     _Where &= " and "
                     _Where &= "Tb69.Col746=@ID_TbPrs"
 

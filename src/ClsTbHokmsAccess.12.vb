@@ -241,7 +241,7 @@ Partial Public Class ClsTbHokmsAccess
                     DB._lstParameterValue.Add(._Serial)
                 End If
                 'TypeHokm
-                If ._TypeHokm <> ClsGlobal._TypeHokm._None Or ._Update_TypeHokm = _Updated._Yes Then
+                If ._TypeHokm <> ClsGlobal._TypeHokm.None Or ._Update_TypeHokm = _Updated._Yes Then
                     If _IsUpdate = True Then
                         DB._StrSql &= ","
                     End If
@@ -789,7 +789,7 @@ Partial Public Class ClsTbHokmsAccess
                     DB._lstParameterValue.Add(._Serial)
                 End If
                 'TypeHokm
-                If ._TypeHokm <> ClsGlobal._TypeHokm._None Or ._Update_TypeHokm = _Updated._Yes Then
+                If ._TypeHokm <> ClsGlobal._TypeHokm.None Or ._Update_TypeHokm = _Updated._Yes Then
                     If _IsUpdate = True Then
                         DB._StrSql &= ","
                     End If

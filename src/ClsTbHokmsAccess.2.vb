@@ -114,7 +114,7 @@ Partial Public Class ClsTbHokmsAccess
         ' Positions run from 1 to one less than the position returned for _No_Value. A position
         ' whose Fi name is Nothing gets no columns. Every other position gets six nvarchar(max)
         ' columns, and their names must match the ones written in the update loop.
-        For i = 1 To ClsGlobal._GetPosition_For_CodePardakht_All(ClsGlobal.CodePardakht._No_Value) - 1
+        For i = 1 To ClsGlobal._GetPosition_For_CodePardakht_All(ClsGlobal.CodePardakht._None) - 1
             _TablesName = ClsGlobal._GetNamesItem_For_Position(i, "TablesName", False)
             _Fi = ClsGlobal._GetNamesItem_For_Position(i, "Fi", True)
             _Score = ClsGlobal._GetNamesItem_For_Position(i, "Score", True)
@@ -225,7 +225,7 @@ Partial Public Class ClsTbHokmsAccess
         Dim _coun_End As Integer = 5
         '-----------------------------------------------
         'Update Tables Hokm From Tb35
-        For i = 1 To ClsGlobal._GetPosition_For_CodePardakht_All(ClsGlobal.CodePardakht._No_Value) - 1 Step _coun_End
+        For i = 1 To ClsGlobal._GetPosition_For_CodePardakht_All(ClsGlobal.CodePardakht._None) - 1 Step _coun_End
             ' Only these are reset for each chunk. The three debt condition strings and the four
             ' sum strings are never reset, so they collect every position across all chunks.
             _Str_Condition = String.Empty
@@ -241,7 +241,7 @@ Partial Public Class ClsTbHokmsAccess
             j = 1
             ' j runs from 1 to 5 and also stops at the last position. With positions 1 to 12,
             ' chunks start at 1, 6 and 11, and the last chunk covers only 11 and 12.
-            Do While j + i - 1 < ClsGlobal._GetPosition_For_CodePardakht_All(ClsGlobal.CodePardakht._No_Value) And Not (j Mod (_coun_End + 1) = 0)
+            Do While j + i - 1 < ClsGlobal._GetPosition_For_CodePardakht_All(ClsGlobal.CodePardakht._None) And Not (j Mod (_coun_End + 1) = 0)
 
                 _TablesName = ClsGlobal._GetNamesItem_For_Position(i + j - 1, "TablesName", False)
                 _Fi = ClsGlobal._GetNamesItem_For_Position(i + j - 1, "Fi", True)
@@ -288,7 +288,7 @@ Partial Public Class ClsTbHokmsAccess
 
                 'For Add to Params Col2286
                 _Var_Str_Condition_Bedehi &= ClsGlobal._GetPosition_For_CodePardakht_Contain_bedehi(ClsGlobal._GetCodePardakht_For_Position_Contain_All(i + j - 1, 1388), 1388) &
-                "<>" & ClsGlobal._GetPosition_For_CodePardakht_Contain_bedehi(ClsGlobal.CodePardakht._No_Value, 0)
+                "<>" & ClsGlobal._GetPosition_For_CodePardakht_Contain_bedehi(ClsGlobal.CodePardakht._None, 0)
                 'For Add to Params Col2286
 
                 _Var_Str_Condition_Bedehi &= " and "
@@ -304,7 +304,7 @@ Partial Public Class ClsTbHokmsAccess
 
                 'For Add to Params Col2286
                 _Var_Str_Condition_Bedehi &= ClsGlobal._GetPosition_For_CodePardakht_Contain_bedehi(ClsGlobal._GetCodePardakht_For_Position_Contain_All(i + j - 1, 1370), 1370) &
-                "<>" & ClsGlobal._GetPosition_For_CodePardakht_Contain_bedehi(ClsGlobal.CodePardakht._No_Value, 0)
+                "<>" & ClsGlobal._GetPosition_For_CodePardakht_Contain_bedehi(ClsGlobal.CodePardakht._None, 0)
                 'For Add to Params Col2286
 
                 _Var_Str_Condition_Bedehi &= " and "
@@ -324,7 +324,7 @@ Partial Public Class ClsTbHokmsAccess
 
                     'For Add to Params Col2286
                     _Var_Str_Condition_Bedehi_Not_View &= ClsGlobal._GetPosition_For_CodePardakht_Contain_bedehi(ClsGlobal._GetCodePardakht_For_Position_Contain_All(i + j - 1, 1388), 1388) &
-                    "<>" & ClsGlobal._GetPosition_For_CodePardakht_Contain_bedehi(ClsGlobal.CodePardakht._No_Value, 0)
+                    "<>" & ClsGlobal._GetPosition_For_CodePardakht_Contain_bedehi(ClsGlobal.CodePardakht._None, 0)
                     'For Add to Params Col2286
 
                     _Var_Str_Condition_Bedehi_Not_View &= " and "
@@ -339,7 +339,7 @@ Partial Public Class ClsTbHokmsAccess
 
                     'For Add to Params Col2286
                     _Var_Str_Condition_Bedehi_Not_View &= ClsGlobal._GetPosition_For_CodePardakht_Contain_bedehi(ClsGlobal._GetCodePardakht_For_Position_Contain_All(i + j - 1, 1370), 1370) &
-                    "<>" & ClsGlobal._GetPosition_For_CodePardakht_Contain_bedehi(ClsGlobal.CodePardakht._No_Value, 0)
+                    "<>" & ClsGlobal._GetPosition_For_CodePardakht_Contain_bedehi(ClsGlobal.CodePardakht._None, 0)
                     'For Add to Params Col2286
 
                     _Var_Str_Condition_Bedehi_Not_View &= " and "
@@ -359,7 +359,7 @@ Partial Public Class ClsTbHokmsAccess
 
                 'For Add to Params Col2286
                 _Var_Str_Condition_Bedehi_Not_Calc &= ClsGlobal._GetPosition_For_CodePardakht_Contain_bedehi(ClsGlobal._GetCodePardakht_For_Position_Contain_All(i + j - 1, 1388), 1388) &
-                "=" & ClsGlobal._GetPosition_For_CodePardakht_Contain_bedehi(ClsGlobal.CodePardakht._No_Value, 0)
+                "=" & ClsGlobal._GetPosition_For_CodePardakht_Contain_bedehi(ClsGlobal.CodePardakht._None, 0)
                 'For Add to Params Col2286
 
                 _Var_Str_Condition_Bedehi_Not_Calc &= " and "
@@ -375,7 +375,7 @@ Partial Public Class ClsTbHokmsAccess
 
                 'For Add to Params Col2286
                 _Var_Str_Condition_Bedehi_Not_Calc &= ClsGlobal._GetPosition_For_CodePardakht_Contain_bedehi(ClsGlobal._GetCodePardakht_For_Position_Contain_All(i + j - 1, 1370), 1370) &
-                "=" & ClsGlobal._GetPosition_For_CodePardakht_Contain_bedehi(ClsGlobal.CodePardakht._No_Value, 0)
+                "=" & ClsGlobal._GetPosition_For_CodePardakht_Contain_bedehi(ClsGlobal.CodePardakht._None, 0)
                 'For Add to Params Col2286
 
                 _Var_Str_Condition_Bedehi_Not_Calc &= " and "

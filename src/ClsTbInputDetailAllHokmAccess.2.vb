@@ -122,7 +122,7 @@ Partial Public Class ClsTbInputDetailAllHokmAccess
         _str_Create += "Year_Last_Fi_Tadil nvarchar(max) Null,"
 
 
-        For i As Integer = 1 To ClsGlobal._GetPosition_For_CodePardakht_All(ClsGlobal.CodePardakht.All) - 1
+        For i As Integer = 1 To ClsGlobal._GetPosition_For_CodePardakht_All(ClsGlobal.CodePardakht._None) - 1
             _TablesName = ClsGlobal._GetNamesItem_For_Position(i, "TablesName", False)
             _Name_Fi = ClsGlobal._GetNamesItem_For_Position(i, "Fi", True)
             _Name_Score = ClsGlobal._GetNamesItem_For_Position(i, "Score", True)
@@ -557,12 +557,12 @@ Partial Public Class ClsTbInputDetailAllHokmAccess
         _str_Create += " Tab1.ID_TbPrs=@ID_TbPrs"
         _str_Create += " AND Tab1.Type_TbInputDetailAllHokm<>" + CType(2, String)
         _str_Create += " AND convert(numeric(18,0),Tab1.CodePardakht) in ("
-        _str_Create += CType(ClsGlobal.CodePardakht._90, String) + "," + CType(ClsGlobal.CodePardakht._23, String) + "," + CType(ClsGlobal.CodePardakht._22, String) + ")"
+        _str_Create += CType(ClsGlobal.CodePardakht.TafavotTatbigh, String) + "," + CType(ClsGlobal.CodePardakht.TafavotTatbighHedeaghlAfzayesh, String) + "," + CType(ClsGlobal.CodePardakht.AfzayeshJezeBBand11, String) + ")"
         _str_Create += " AND coalesce(Tab1.Fi,0)<>0 )"
         _str_Create += "))"
 
         Dim _qty As Integer = 5
-        For j As Integer = 1 To ClsGlobal._GetPosition_For_CodePardakht_All(ClsGlobal.CodePardakht.All) - 1 Step _qty
+        For j As Integer = 1 To ClsGlobal._GetPosition_For_CodePardakht_All(ClsGlobal.CodePardakht._None) - 1 Step _qty
             _str_Where = String.Empty
             Dim _Select_Field As String = String.Empty
             Dim _Select_From As String
@@ -576,7 +576,7 @@ Partial Public Class ClsTbInputDetailAllHokmAccess
             _Select_Field = "Tb37.ID_TbPrs" + " as " + "Col381"
             _Select_Field += ",Tb37." + "Serial" + " as " + "Col606"
             Dim i As Integer = 1
-            Do While (i + j - 1) < ClsGlobal._GetPosition_For_CodePardakht_All(ClsGlobal.CodePardakht.All) _
+            Do While (i + j - 1) < ClsGlobal._GetPosition_For_CodePardakht_All(ClsGlobal.CodePardakht._None) _
                 And (i Mod (_qty + 1) <> 0)
                 _TablesName = ClsGlobal._GetNamesItem_For_Position(j + i - 1, "TablesName", False)
                 _Name_Fi = ClsGlobal._GetNamesItem_For_Position(j + i - 1, "Fi", True)
@@ -689,9 +689,9 @@ Partial Public Class ClsTbInputDetailAllHokmAccess
         _str_Create += "Type_TbInputDetailAllHokm<>" + CType(2, String)
         _str_Create += " and Tab77."
         _str_Create += "CodePardakht in ( "
-        _str_Create += CType(ClsGlobal.CodePardakht._90, String)
-        _str_Create += "," + CType(ClsGlobal.CodePardakht._22, String)
-        _str_Create += "," + CType(ClsGlobal.CodePardakht._23, String) + ")"
+        _str_Create += CType(ClsGlobal.CodePardakht.TafavotTatbigh, String)
+        _str_Create += "," + CType(ClsGlobal.CodePardakht.AfzayeshJezeBBand11, String)
+        _str_Create += "," + CType(ClsGlobal.CodePardakht.TafavotTatbighHedeaghlAfzayesh, String) + ")"
         _str_Create += " )))  as Tb37"
         _str_Create += " left outer join "
         _str_Create += "( Select sum(Fi) as Fi"
@@ -715,9 +715,9 @@ Partial Public Class ClsTbInputDetailAllHokmAccess
         _str_Create += "Type_TbInputDetailAllHokm<>" + CType(2, String)
         _str_Create += " and "
         _str_Create += "CodePardakht in ( "
-        _str_Create += CType(ClsGlobal.CodePardakht._90, String)
-        _str_Create += "," + CType(ClsGlobal.CodePardakht._22, String)
-        _str_Create += "," + CType(ClsGlobal.CodePardakht._23, String) + ")"
+        _str_Create += CType(ClsGlobal.CodePardakht.TafavotTatbigh, String)
+        _str_Create += "," + CType(ClsGlobal.CodePardakht.AfzayeshJezeBBand11, String)
+        _str_Create += "," + CType(ClsGlobal.CodePardakht.TafavotTatbighHedeaghlAfzayesh, String) + ")"
         _str_Create += ")as tab "
         _str_Create += " group by "
         _str_Create += "ID_TbPrs"
@@ -763,7 +763,7 @@ Partial Public Class ClsTbInputDetailAllHokmAccess
         _str_Create += " group by ID_TbPrs"
         _str_Create += ",CodePardakht"
         _str_Create += " having "
-        _str_Create += "CodePardakht=" + CType(ClsGlobal.CodePardakht._116, String)
+        _str_Create += "CodePardakht=" + CType(ClsGlobal.CodePardakht.Tadil, String)
         If (objClsDataBase._lstParameterName.Contains("@ID_TbPrs")) Then
             _str_Create += " and ID_TbPrs=@ID_TbPrs"
         End If
@@ -779,7 +779,7 @@ Partial Public Class ClsTbInputDetailAllHokmAccess
         _str_Create += ",Serial"
         _str_Create += ",Sal_TbInputDetailAllHokm"
         _str_Create += " having "
-        _str_Create += "CodePardakht=" + CType(ClsGlobal.CodePardakht._116, String)
+        _str_Create += "CodePardakht=" + CType(ClsGlobal.CodePardakht.Tadil, String)
         If (objClsDataBase._lstParameterName.Contains("@ID_TbPrs")) Then
             _str_Create += " and ID_TbPrs=@ID_TbPrs"
         End If
@@ -794,7 +794,7 @@ Partial Public Class ClsTbInputDetailAllHokmAccess
         _str_Create += "=Tb77.ID_TbPrs"
         _str_Create += " and coalesce(max(convert(numeric(18,0),CodePardakht)),0) <> 0  "
         _str_Create += " and coalesce(max(convert(numeric(18,0),Fi)),0) <> 0  "
-        _str_Create += " and coalesce(max(convert(numeric(18,0),CodePardakht)),0) = " + CType(ClsGlobal.CodePardakht._116, String)
+        _str_Create += " and coalesce(max(convert(numeric(18,0),CodePardakht)),0) = " + CType(ClsGlobal.CodePardakht.Tadil, String)
         If (objClsDataBase._lstParameterName.Contains("@ID_TbPrs")) Then
             _str_Create += " and _Temp.ID_TbPrs=@ID_TbPrs"
         End If
@@ -832,7 +832,7 @@ Partial Public Class ClsTbInputDetailAllHokmAccess
         _str_Create += " group by ID_TbPrs"
         _str_Create += ",CodePardakht"
         _str_Create += " having "
-        _str_Create += "CodePardakht=" + CType(ClsGlobal.CodePardakht._115, String)
+        _str_Create += "CodePardakht=" + CType(ClsGlobal.CodePardakht.TafavotBandYe98, String)
         If (objClsDataBase._lstParameterName.Contains("@ID_TbPrs")) Then
             _str_Create += " and ID_TbPrs=@ID_TbPrs"
         End If
@@ -848,7 +848,7 @@ Partial Public Class ClsTbInputDetailAllHokmAccess
         _str_Create += ",Serial"
         _str_Create += ",Sal_TbInputDetailAllHokm"
         _str_Create += " having "
-        _str_Create += "CodePardakht=" + CType(ClsGlobal.CodePardakht._115, String)
+        _str_Create += "CodePardakht=" + CType(ClsGlobal.CodePardakht.TafavotBandYe98, String)
         If (objClsDataBase._lstParameterName.Contains("@ID_TbPrs")) Then
             _str_Create += " and ID_TbPrs=@ID_TbPrs"
         End If
@@ -863,7 +863,7 @@ Partial Public Class ClsTbInputDetailAllHokmAccess
         _str_Create += "=Tb77.ID_TbPrs"
         _str_Create += " and coalesce(max(convert(numeric(18,0),CodePardakht)),0) <> 0  "
         _str_Create += " and coalesce(max(convert(numeric(18,0),Fi)),0) <> 0  "
-        _str_Create += " and coalesce(max(convert(numeric(18,0),CodePardakht)),0) = " + CType(ClsGlobal.CodePardakht._115, String)
+        _str_Create += " and coalesce(max(convert(numeric(18,0),CodePardakht)),0) = " + CType(ClsGlobal.CodePardakht.TafavotBandYe98, String)
         If (objClsDataBase._lstParameterName.Contains("@ID_TbPrs")) Then
             _str_Create += " and _Temp.ID_TbPrs=@ID_TbPrs"
         End If

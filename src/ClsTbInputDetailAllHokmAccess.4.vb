@@ -1244,7 +1244,7 @@ Partial Public Class ClsTbInputDetailAllHokmAccess
         objClsDataBase._StrSql &= " = Tb_Shoghl.Serial"
         objClsDataBase._StrSql &= " and Tab.Type_TbInputHeaderAllHokm"
         objClsDataBase._StrSql &= " = Tb_Shoghl.Type_TbInputDetailAllHokm"
-        objClsDataBase._StrSql &= " and Tb_Shoghl.CodePardakht=" & ClsGlobal.CodePardakht.HaghShoghl_Year
+        objClsDataBase._StrSql &= " and Tb_Shoghl.CodePardakht=" & ClsGlobal.CodePardakht.HaghShoghl
 
         objClsDataBase._StrSql &= " left outer join (  "
 

@@ -366,7 +366,7 @@ Partial Public Class ClsTbInputDetailAllHokmAccess
         intPosition = _intFirstPos
         ' Positions run from 1 up to one before the position of _Eydi_Pardakht, so that item and
         ' everything after it get no columns here.
-        For i = 1 To ClsGlobal._GetPosition_For_CodePardakht_All(ClsGlobal.CodePardakht._Eydi_Pardakht) - 1
+        For i = 1 To ClsGlobal._GetPosition_For_CodePardakht_All(ClsGlobal.CodePardakht._None) - 1
             _strJoinPrs = String.Empty
             _strSelectRowKeshvari = String.Empty
             _strSelectCodePardakht = ClsGlobal._GetNamesItem_For_Position(i, "TablesName", False)

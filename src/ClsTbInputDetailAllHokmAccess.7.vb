@@ -126,7 +126,7 @@ Partial Public Class ClsTbInputDetailAllHokmAccess
                       "Year_Last_Fi_TafavotBandYe98 nvarchar(max) Null," &
                       "Year_Last_Fi_Tadil nvarchar(max) Null,"
 
-        For i = 1 To ClsGlobal._GetPosition_For_CodePardakht_All(ClsGlobal.CodePardakht._Jari) - 1
+        For i = 1 To ClsGlobal._GetPosition_For_CodePardakht_All(ClsGlobal.CodePardakht._None) - 1
             strTb = ClsGlobal._GetNamesItem_For_Position(i, "TablesName", False)
             strFi = ClsGlobal._GetNamesItem_For_Position(i, "Fi", True)
             strScore = ClsGlobal._GetNamesItem_For_Position(i, "Score", True)
@@ -390,7 +390,7 @@ Partial Public Class ClsTbInputDetailAllHokmAccess
 
         _k = 5
 
-        For k = 1 To ClsGlobal._GetPosition_For_CodePardakht_All(ClsGlobal.CodePardakht._Jari) - 1 Step _k
+        For k = 1 To ClsGlobal._GetPosition_For_CodePardakht_All(ClsGlobal.CodePardakht._None) - 1 Step _k
 
             _CmndSelectValueTemp = String.Empty
             TempScore = String.Empty
@@ -403,7 +403,7 @@ Partial Public Class ClsTbInputDetailAllHokmAccess
             TempFi = "Tb37.ID_TbPrs as Col381"
             TempFi &= ",Tb37.Serial as Col606"
             j = 1
-            Do While (j + k - 1 < ClsGlobal._GetPosition_For_CodePardakht_All(ClsGlobal.CodePardakht._Jari)) And Not (j Mod (_k + 1) = 0)
+            Do While (j + k - 1 < ClsGlobal._GetPosition_For_CodePardakht_All(ClsGlobal.CodePardakht._None)) And Not (j Mod (_k + 1) = 0)
 
                 strTb = ClsGlobal._GetNamesItem_For_Position(k + j - 1, "TablesName", False)
 

@@ -1392,7 +1392,7 @@ Partial Public Class ClsTbInputDetailAllHokmAccess
             ' position number appended.
             Dim _Count_Code As Integer = 5
             Dim _st As Integer = 1
-            Dim _nd As Integer = (_GetPosition_For_CodePardakht_All(CodePardakht.Cancel) - 1)
+            Dim _nd As Integer = (_GetPosition_For_CodePardakht_All(CodePardakht._None) - 1)
             For I = _st To _nd Step _Count_Code
                 _lst_Tables_Temp.Add("Temp_" & _Nserial & "_" & _MyComputerName.Replace("-", "_") & "_Tb77" & I)
 
@@ -1432,7 +1432,7 @@ Partial Public Class ClsTbInputDetailAllHokmAccess
                 ' J runs from 1 to 5, because J Mod 6 reaches 0 at J = 6, and the position check
                 ' can stop the last batch earlier. Example: with the Cancel position at 13, the
                 ' batches cover positions 1-5, 6-10 and 11-12.
-                While (J + (I - 1)) < _GetPosition_For_CodePardakht_All(CodePardakht.Cancel) And Not (J Mod (_Count_Code + 1) = 0)
+                While (J + (I - 1)) < _GetPosition_For_CodePardakht_All(CodePardakht._None) And Not (J Mod (_Count_Code + 1) = 0)
 
                     _TablesName = _GetNamesItem_For_Position((I + (J - 1)), "TablesName", False)
                     _Fi = _GetNamesItem_For_Position((I + (J - 1)), "Fi", True)
@@ -1725,7 +1725,7 @@ Partial Public Class ClsTbInputDetailAllHokmAccess
 
             ' Adds one zero Fi and Score pair per named pay position to match the first part's pay
             ' columns; positions without a Fi name add nothing.
-            For Ri = 1 To (_GetPosition_For_CodePardakht_All(CodePardakht.Cancel) - 1)
+            For Ri = 1 To (_GetPosition_For_CodePardakht_All(CodePardakht._None) - 1)
                 _Fi = _GetNamesItem_For_Position(Ri, "Fi", True)
                 _Score = _GetNamesItem_For_Position(Ri, "Score", True)
 

@@ -367,7 +367,7 @@ Public Class ClsTbItemHokmAccess
                 ObjectClsDataBase._StrSql += ", ScoreOld"
                 ObjectClsDataBase._StrSql += ", Id_TbHokm"
                 ObjectClsDataBase._StrSql += " From @Temp__" & StrNameList & "_" & ClsGlobal._MyComputerName.Replace("-", "_") & "_Tb35"
-                ObjectClsDataBase._StrSql += " where CodePardakht=" & ClsGlobal.CodePardakht.Shoghl
+                ObjectClsDataBase._StrSql += " where CodePardakht=" & ClsGlobal.CodePardakht.HaghShoghl
                 ' When one decree is asked for, each join subquery is also limited to it, which
                 ' keeps the rows scanned small.
                 If ._ID_TbHokm <> 0 Then
@@ -384,7 +384,7 @@ Public Class ClsTbItemHokmAccess
                 ObjectClsDataBase._StrSql += ", ScoreOld"
                 ObjectClsDataBase._StrSql += ", Id_TbHokm"
                 ObjectClsDataBase._StrSql += " From @Temp__" & StrNameList & "_" & ClsGlobal._MyComputerName.Replace("-", "_") & "_Tb35"
-                ObjectClsDataBase._StrSql += " where CodePardakht=" & ClsGlobal.CodePardakht.Shaghel
+                ObjectClsDataBase._StrSql += " where CodePardakht=" & ClsGlobal.CodePardakht.HaghShaghel
                 If ._ID_TbHokm <> 0 Then
                     ObjectClsDataBase._StrSql += " and Id_TbHokm=" & ._ID_TbHokm
                 End If
@@ -534,7 +534,7 @@ Public Class ClsTbItemHokmAccess
                 ObjectClsDataBase._StrSql += ", ScoreOld"
                 ObjectClsDataBase._StrSql += ", Id_TbHokm"
                 ObjectClsDataBase._StrSql += " From @Temp__" & StrNameList & "_" & ClsGlobal._MyComputerName.Replace("-", "_") & "_Tb35"
-                ObjectClsDataBase._StrSql += " where CodePardakht=" & ClsGlobal.CodePardakht.KhGang
+                ObjectClsDataBase._StrSql += " where CodePardakht=" & ClsGlobal.CodePardakht.KhadamatDarManateghJangZadeh
                 If ._ID_TbHokm <> 0 Then
                     ObjectClsDataBase._StrSql += " and Id_TbHokm=" & ._ID_TbHokm
                 End If
@@ -564,7 +564,7 @@ Public Class ClsTbItemHokmAccess
                 ObjectClsDataBase._StrSql += ", ScoreOld"
                 ObjectClsDataBase._StrSql += ", Id_TbHokm"
                 ObjectClsDataBase._StrSql += " From @Temp__" & StrNameList & "_" & ClsGlobal._MyComputerName.Replace("-", "_") & "_Tb35"
-                ObjectClsDataBase._StrSql += " where CodePardakht=" & ClsGlobal.CodePardakht.TafavvotBandYe98
+                ObjectClsDataBase._StrSql += " where CodePardakht=" & ClsGlobal.CodePardakht.TafavotBandYe98
                 If ._ID_TbHokm <> 0 Then
                     ObjectClsDataBase._StrSql += " and Id_TbHokm=" & ._ID_TbHokm
                 End If
@@ -579,7 +579,7 @@ Public Class ClsTbItemHokmAccess
                 ObjectClsDataBase._StrSql += ", ScoreOld"
                 ObjectClsDataBase._StrSql += ", Id_TbHokm"
                 ObjectClsDataBase._StrSql += " From @Temp__" & StrNameList & "_" & ClsGlobal._MyComputerName.Replace("-", "_") & "_Tb35"
-                ObjectClsDataBase._StrSql += " where CodePardakht=" & ClsGlobal.CodePardakht.Vige_Ahadi
+                ObjectClsDataBase._StrSql += " where CodePardakht=" & ClsGlobal.CodePardakht.FogholAdeVizheh
                 If ._ID_TbHokm <> 0 Then
                     ObjectClsDataBase._StrSql += " and Id_TbHokm=" & ._ID_TbHokm
                 End If
@@ -594,7 +594,7 @@ Public Class ClsTbItemHokmAccess
                 ObjectClsDataBase._StrSql += ", ScoreOld"
                 ObjectClsDataBase._StrSql += ", Id_TbHokm"
                 ObjectClsDataBase._StrSql += " From @Temp__" & StrNameList & "_" & ClsGlobal._MyComputerName.Replace("-", "_") & "_Tb35"
-                ObjectClsDataBase._StrSql += " where CodePardakht=" & ClsGlobal.CodePardakht.Vige_Ahadi_Tadil
+                ObjectClsDataBase._StrSql += " where CodePardakht=" & ClsGlobal.CodePardakht.Tadil
                 If ._ID_TbHokm <> 0 Then
                     ObjectClsDataBase._StrSql += " and Id_TbHokm=" & ._ID_TbHokm
                 End If
@@ -654,7 +654,7 @@ Public Class ClsTbItemHokmAccess
                 ObjectClsDataBase._StrSql += ", ScoreOld"
                 ObjectClsDataBase._StrSql += ", Id_TbHokm"
                 ObjectClsDataBase._StrSql += " From @Temp__" & StrNameList & "_" & ClsGlobal._MyComputerName.Replace("-", "_") & "_Tb35"
-                ObjectClsDataBase._StrSql += " where CodePardakht=" & ClsGlobal.CodePardakht.Tafavvot_Tatbigh_Maghamat
+                ObjectClsDataBase._StrSql += " where CodePardakht=" & ClsGlobal.CodePardakht.TafavotTatbighMaghamat
                 If ._ID_TbHokm <> 0 Then
                     ObjectClsDataBase._StrSql += " and Id_TbHokm=" & ._ID_TbHokm
                 End If
@@ -669,7 +669,7 @@ Public Class ClsTbItemHokmAccess
                 ObjectClsDataBase._StrSql += ", ScoreOld"
                 ObjectClsDataBase._StrSql += ", Id_TbHokm"
                 ObjectClsDataBase._StrSql += " From @Temp__" & StrNameList & "_" & ClsGlobal._MyComputerName.Replace("-", "_") & "_Tb35"
-                ObjectClsDataBase._StrSql += " where CodePardakht=" & ClsGlobal.CodePardakht.FogholIsargari51
+                ObjectClsDataBase._StrSql += " where CodePardakht=" & ClsGlobal.CodePardakht.FogholadeIsargariMade51
                 If ._ID_TbHokm <> 0 Then
                     ObjectClsDataBase._StrSql += " and Id_TbHokm=" & ._ID_TbHokm
                 End If
@@ -684,7 +684,7 @@ Public Class ClsTbItemHokmAccess
                 ObjectClsDataBase._StrSql += ", ScoreOld"
                 ObjectClsDataBase._StrSql += ", Id_TbHokm"
                 ObjectClsDataBase._StrSql += " From @Temp__" & StrNameList & "_" & ClsGlobal._MyComputerName.Replace("-", "_") & "_Tb35"
-                ObjectClsDataBase._StrSql += " where CodePardakht=" & ClsGlobal.CodePardakht.Fogholadeh_Rotbebandi
+                ObjectClsDataBase._StrSql += " where CodePardakht=" & ClsGlobal.CodePardakht.FogholadeRotbeBandi
                 If ._ID_TbHokm <> 0 Then
                     ObjectClsDataBase._StrSql += " and Id_TbHokm=" & ._ID_TbHokm
                 End If
@@ -714,7 +714,7 @@ Public Class ClsTbItemHokmAccess
                 ObjectClsDataBase._StrSql += ", ScoreOld"
                 ObjectClsDataBase._StrSql += ", Id_TbHokm"
                 ObjectClsDataBase._StrSql += " From @Temp__" & StrNameList & "_" & ClsGlobal._MyComputerName.Replace("-", "_") & "_Tb35"
-                ObjectClsDataBase._StrSql += " where CodePardakht=" & ClsGlobal.CodePardakht.Fogholade_Takhassosi
+                ObjectClsDataBase._StrSql += " where CodePardakht=" & ClsGlobal.CodePardakht.FogholadeTakhassosi
                 If ._ID_TbHokm <> 0 Then
                     ObjectClsDataBase._StrSql += " and Id_TbHokm=" & ._ID_TbHokm
                 End If
@@ -729,7 +729,7 @@ Public Class ClsTbItemHokmAccess
                 ObjectClsDataBase._StrSql += ", ScoreOld"
                 ObjectClsDataBase._StrSql += ", Id_TbHokm"
                 ObjectClsDataBase._StrSql += " From @Temp__" & StrNameList & "_" & ClsGlobal._MyComputerName.Replace("-", "_") & "_Tb35"
-                ObjectClsDataBase._StrSql += " where CodePardakht=" & ClsGlobal.CodePardakht.Fogholade_Khas
+                ObjectClsDataBase._StrSql += " where CodePardakht=" & ClsGlobal.CodePardakht.FogholadeKhas
                 If ._ID_TbHokm <> 0 Then
                     ObjectClsDataBase._StrSql += " and Id_TbHokm=" & ._ID_TbHokm
                 End If
@@ -880,7 +880,7 @@ Public Class ClsTbItemHokmAccess
                 ObjectClsDataBase._StrSql += ",ScoreOld"
                 ObjectClsDataBase._StrSql += ",Id_TbHokm"
                 ObjectClsDataBase._StrSql += " From Temp__" & StrNameList & "_" & ClsGlobal._MyComputerName.Replace("-", "_") & "_Tb35"
-                ObjectClsDataBase._StrSql += " where CodePardakht=" & ClsGlobal.CodePardakht.Shoghl
+                ObjectClsDataBase._StrSql += " where CodePardakht=" & ClsGlobal.CodePardakht.HaghShoghl
                 If ._ID_TbHokm <> 0 Then
                     ObjectClsDataBase._StrSql += " and Id_TbHokm=" & ._ID_TbHokm
                 End If
@@ -896,7 +896,7 @@ Public Class ClsTbItemHokmAccess
                 ObjectClsDataBase._StrSql += ",ScoreOld"
                 ObjectClsDataBase._StrSql += ",Id_TbHokm"
                 ObjectClsDataBase._StrSql += " From Temp__" & StrNameList & "_" & ClsGlobal._MyComputerName.Replace("-", "_") & "_Tb35"
-                ObjectClsDataBase._StrSql += " where CodePardakht=" & ClsGlobal.CodePardakht.Shaghel
+                ObjectClsDataBase._StrSql += " where CodePardakht=" & ClsGlobal.CodePardakht.HaghShaghel
                 If ._ID_TbHokm <> 0 Then
                     ObjectClsDataBase._StrSql += " and Id_TbHokm=" & ._ID_TbHokm
                 End If
@@ -1047,7 +1047,7 @@ Public Class ClsTbItemHokmAccess
                 ObjectClsDataBase._StrSql += ",ScoreOld"
                 ObjectClsDataBase._StrSql += ",Id_TbHokm"
                 ObjectClsDataBase._StrSql += " From Temp__" & StrNameList & "_" & ClsGlobal._MyComputerName.Replace("-", "_") & "_Tb35"
-                ObjectClsDataBase._StrSql += " where CodePardakht=" & ClsGlobal.CodePardakht.KhGang
+                ObjectClsDataBase._StrSql += " where CodePardakht=" & ClsGlobal.CodePardakht.KhadamatDarManateghJangZadeh
                 If ._ID_TbHokm <> 0 Then
                     ObjectClsDataBase._StrSql += " and Id_TbHokm=" & ._ID_TbHokm
                 End If
@@ -1079,7 +1079,7 @@ Public Class ClsTbItemHokmAccess
                 ObjectClsDataBase._StrSql += ",ScoreOld"
                 ObjectClsDataBase._StrSql += ",Id_TbHokm"
                 ObjectClsDataBase._StrSql += " From Temp__" & StrNameList & "_" & ClsGlobal._MyComputerName.Replace("-", "_") & "_Tb35"
-                ObjectClsDataBase._StrSql += " where CodePardakht=" & ClsGlobal.CodePardakht.TafavvotBandYe98
+                ObjectClsDataBase._StrSql += " where CodePardakht=" & ClsGlobal.CodePardakht.TafavotBandYe98
                 If ._ID_TbHokm <> 0 Then
                     ObjectClsDataBase._StrSql += " and Id_TbHokm=" & ._ID_TbHokm
                 End If
@@ -1095,7 +1095,7 @@ Public Class ClsTbItemHokmAccess
                 ObjectClsDataBase._StrSql += ",ScoreOld"
                 ObjectClsDataBase._StrSql += ",Id_TbHokm"
                 ObjectClsDataBase._StrSql += " From Temp__" & StrNameList & "_" & ClsGlobal._MyComputerName.Replace("-", "_") & "_Tb35"
-                ObjectClsDataBase._StrSql += " where CodePardakht=" & ClsGlobal.CodePardakht.Vige_Ahadi
+                ObjectClsDataBase._StrSql += " where CodePardakht=" & ClsGlobal.CodePardakht.FogholAdeVizheh
                 If ._ID_TbHokm <> 0 Then
                     ObjectClsDataBase._StrSql += " and Id_TbHokm=" & ._ID_TbHokm
                 End If
@@ -1111,7 +1111,7 @@ Public Class ClsTbItemHokmAccess
                 ObjectClsDataBase._StrSql += ",ScoreOld"
                 ObjectClsDataBase._StrSql += ",Id_TbHokm"
                 ObjectClsDataBase._StrSql += " From Temp__" & StrNameList & "_" & ClsGlobal._MyComputerName.Replace("-", "_") & "_Tb35"
-                ObjectClsDataBase._StrSql += " where CodePardakht=" & ClsGlobal.CodePardakht.Vige_Ahadi_Tadil
+                ObjectClsDataBase._StrSql += " where CodePardakht=" & ClsGlobal.CodePardakht.Tadil
                 If ._ID_TbHokm <> 0 Then
                     ObjectClsDataBase._StrSql += " and Id_TbHokm=" & ._ID_TbHokm
                 End If
@@ -1174,7 +1174,7 @@ Public Class ClsTbItemHokmAccess
                 ObjectClsDataBase._StrSql += ",ScoreOld"
                 ObjectClsDataBase._StrSql += ",Id_TbHokm"
                 ObjectClsDataBase._StrSql += " From Temp__" & StrNameList & "_" & ClsGlobal._MyComputerName.Replace("-", "_") & "_Tb35"
-                ObjectClsDataBase._StrSql += " where CodePardakht=" & ClsGlobal.CodePardakht.Tafavvot_Tatbigh_Maghamat
+                ObjectClsDataBase._StrSql += " where CodePardakht=" & ClsGlobal.CodePardakht.TafavotTatbighMaghamat
                 If ._ID_TbHokm <> 0 Then
                     ObjectClsDataBase._StrSql += " and Id_TbHokm=" & ._ID_TbHokm
                 End If
@@ -1190,7 +1190,7 @@ Public Class ClsTbItemHokmAccess
                 ObjectClsDataBase._StrSql += ",ScoreOld"
                 ObjectClsDataBase._StrSql += ",Id_TbHokm"
                 ObjectClsDataBase._StrSql += " From Temp__" & StrNameList & "_" & ClsGlobal._MyComputerName.Replace("-", "_") & "_Tb35"
-                ObjectClsDataBase._StrSql += " where CodePardakht=" & ClsGlobal.CodePardakht.FogholIsargari51
+                ObjectClsDataBase._StrSql += " where CodePardakht=" & ClsGlobal.CodePardakht.FogholadeIsargariMade51
                 If ._ID_TbHokm <> 0 Then
                     ObjectClsDataBase._StrSql += " and Id_TbHokm=" & ._ID_TbHokm
                 End If
@@ -1206,7 +1206,7 @@ Public Class ClsTbItemHokmAccess
                 ObjectClsDataBase._StrSql += ",ScoreOld"
                 ObjectClsDataBase._StrSql += ",Id_TbHokm"
                 ObjectClsDataBase._StrSql += " From Temp__" & StrNameList & "_" & ClsGlobal._MyComputerName.Replace("-", "_") & "_Tb35"
-                ObjectClsDataBase._StrSql += " where CodePardakht=" & ClsGlobal.CodePardakht.Fogholadeh_Rotbebandi
+                ObjectClsDataBase._StrSql += " where CodePardakht=" & ClsGlobal.CodePardakht.FogholadeRotbeBandi
                 If ._ID_TbHokm <> 0 Then
                     ObjectClsDataBase._StrSql += " and Id_TbHokm=" & ._ID_TbHokm
                 End If
@@ -1237,7 +1237,7 @@ Public Class ClsTbItemHokmAccess
                 ObjectClsDataBase._StrSql += ",ScoreOld"
                 ObjectClsDataBase._StrSql += ",Id_TbHokm"
                 ObjectClsDataBase._StrSql += " From Temp__" & StrNameList & "_" & ClsGlobal._MyComputerName.Replace("-", "_") & "_Tb35"
-                ObjectClsDataBase._StrSql += " where CodePardakht=" & ClsGlobal.CodePardakht.Fogholade_Takhassosi
+                ObjectClsDataBase._StrSql += " where CodePardakht=" & ClsGlobal.CodePardakht.FogholadeTakhassosi
                 If ._ID_TbHokm <> 0 Then
                     ObjectClsDataBase._StrSql += " and Id_TbHokm=" & ._ID_TbHokm
                 End If
@@ -1253,7 +1253,7 @@ Public Class ClsTbItemHokmAccess
                 ObjectClsDataBase._StrSql += ",ScoreOld"
                 ObjectClsDataBase._StrSql += ",Id_TbHokm"
                 ObjectClsDataBase._StrSql += " From Temp__" & StrNameList & "_" & ClsGlobal._MyComputerName.Replace("-", "_") & "_Tb35"
-                ObjectClsDataBase._StrSql += " where CodePardakht=" & ClsGlobal.CodePardakht.Fogholade_Khas
+                ObjectClsDataBase._StrSql += " where CodePardakht=" & ClsGlobal.CodePardakht.FogholadeKhas
                 If ._ID_TbHokm <> 0 Then
                     ObjectClsDataBase._StrSql += " and Id_TbHokm=" & ._ID_TbHokm
                 End If
@@ -1307,8 +1307,8 @@ Public Class ClsTbItemHokmAccess
             ObjectClsDataBase._StrSql += "  Select " & ClsTbHokms._GetSqlCommand(ClsGlobal._Type_Value_Return._Select_Source_By_DecryptByPassPhrase)
 
             ' Positions run from 1 up to one less than the position reported for
-            ' CodePardakht.Nothing.
-            For i = 1 To ClsGlobal._GetPosition_For_CodePardakht_Contain_bedehi(ClsGlobal.CodePardakht.Nothing, 0) - 1
+            ' CodePardakht._None.
+            For i = 1 To ClsGlobal._GetPosition_For_CodePardakht_Contain_bedehi(ClsGlobal.CodePardakht._None, 0) - 1
                 _Str = "Tb34.Col364="
                 _Str += "convert(nvarchar(MAX),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Tb35.Col371"
                 _Str += ")) and "
@@ -1459,7 +1459,7 @@ Public Class ClsTbItemHokmAccess
                 _StrSum_Fi_Other_Not_Calc_For_Bedehi += " AND Tb34.Col365=" & _info._ID_TbPrs
             End If
             _StrSum_Fi_Other_Not_Calc_For_Bedehi += ") as Tb34"
-            For i = 1 To ClsGlobal._GetPosition_For_CodePardakht_Contain_bedehi(ClsGlobal.CodePardakht.Nothing, 0) - 1
+            For i = 1 To ClsGlobal._GetPosition_For_CodePardakht_Contain_bedehi(ClsGlobal.CodePardakht._None, 0) - 1
                 ' Here Sum_Fi_For_Bedehi adds every position's amount, with coalesce turning a
                 ' missing item into 0.
                 _Str += "coalesce(Tb35" & ClsGlobal._GetCodePardakht_For_Position_Contain_bedehi(i, 1388) & ".Col369,0)+"

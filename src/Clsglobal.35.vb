@@ -214,10 +214,6 @@ Partial Public Class ClsGlobal
         BedehiOKoaor = 6
         Demo = 7
         Official = 8
-        Investor = Bazneshastegi
-        Hameyedani = Bazneshastegi
-        Forghani = Bazneshastegi
-        Cres = Bazneshastegi
     End Enum
 
     ''' <summary>
@@ -258,11 +254,6 @@ Partial Public Class ClsGlobal
     Public Enum _Jensiat
         Mard = 1
         Zan = 2
-        _Mard = 1
-        _Zan = 2
-        Man = 1
-        None = 0
-        Blank = 0
     End Enum
 
     ''' <summary>
@@ -850,8 +841,6 @@ Partial Public Class ClsGlobal
         _KhorasanJonobi_EdareKol = 2200
         _KhorasanJonobi_Birjand = 2201
         _KhorasanJonobi_SarBishe = 2221
-        _1100_MantagheHa = 1100
-        _1199_MantagheHa = 1199
         _Tehran_Shahr_22 = 1122
         _Setad_Majles = 1023
     End Enum

@@ -646,7 +646,7 @@ Partial Public Class Frm580ForRegisterCalrorio
                 ' Same mapping for Jens_TbVares: Blank, null and unknown values all give empty
                 ' text.
                 If Not IsDBNull(gh(_Var_Index)("Jens_TbVares")) Then
-                    If gh(_Var_Index)("Jens_TbVares") = ClsGlobal._Jensiat.Blank Then
+                    If gh(_Var_Index)("Jens_TbVares") = 0 Then
                         _Var_Jens = ""
                     ElseIf gh(_Var_Index)("Jens_TbVares") = ClsGlobal._Jensiat.Mard Then
                         _Var_Jens = _FixFarsi_For_Calrorio("مرد")

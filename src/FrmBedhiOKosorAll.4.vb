@@ -479,7 +479,7 @@ Partial Public Class FrmBedhiOKosorAll
                         Else
                             If IIf(IsDBNull(_GrowBedehi.Cells("Priority").Value), 0, _GrowBedehi.Cells("Priority").Value) = 2 Then
                                 Dim _deserveition As Long
-                                _deserveition = _Calc_Hadeaghal_Daryafti_Base(_DtEjra.Substring(0, 4), 0, _Jensiat.None, _Taahol.Mojarad, "", True)
+                                _deserveition = _Calc_Hadeaghal_Daryafti_Base(_DtEjra.Substring(0, 4), 0, 0, _Taahol.mojarrad, "", True)
                                 If IIf(IsDBNull(_GrowBedehi.Cells("Mabna").Value), 0, _GrowBedehi.Cells("Mabna").Value) <> _deserveition Then
                                     _Dr = TbOutErrors.NewRow
                                     _Dr("Radif") = I + 1
@@ -493,10 +493,10 @@ Partial Public Class FrmBedhiOKosorAll
                             ElseIf IIf(IsDBNull(_GrowBedehi.Cells("Priority").Value), 0, _GrowBedehi.Cells("Priority").Value) = 3 Then
                                 ' Example: Sum_Fi_For_Bedehi 12,000,000 and a base of 8,000,000
                                 ' require a Mabna of 4,000,000.
-                                If Not IIf(IsDBNull(_GrowBedehi.Cells("Mabna").Value), 0, _GrowBedehi.Cells("Mabna").Value) = IIf(IsDBNull(_DvHokm(0)("Sum_Fi_For_Bedehi")), 0, _DvHokm(0)("Sum_Fi_For_Bedehi")) - _Calc_Hadeaghal_Daryafti_Base(_DtEjra.Substring(0, 4), 0, _Jensiat.None, _Taahol.Mojarad, "", True) Then
+                                If Not IIf(IsDBNull(_GrowBedehi.Cells("Mabna").Value), 0, _GrowBedehi.Cells("Mabna").Value) = IIf(IsDBNull(_DvHokm(0)("Sum_Fi_For_Bedehi")), 0, _DvHokm(0)("Sum_Fi_For_Bedehi")) - _Calc_Hadeaghal_Daryafti_Base(_DtEjra.Substring(0, 4), 0, 0, _Taahol.mojarrad, "", True) Then
                                     _Dr = TbOutErrors.NewRow
                                     _Dr("Radif") = I + 1
-                                    _Dr("Msg") = "مبنای قابل قبول جهت محاسبه بدهی کسور مبلغ " & CStr(IIf(IsDBNull(_DvHokm(0)("Sum_Fi_For_Bedehi")), 0, _DvHokm(0)("Sum_Fi_For_Bedehi")) - _Calc_Hadeaghal_Daryafti_Base(_DtEjra.Substring(0, 4), 0, _Jensiat.None, _Taahol.Mojarad, "", True)) & " می باشد در حالی که محاسبه بدهی کسور این ردیف با مبنای " & IIf(IsDBNull(_GrowBedehi.Cells("Mabna").Value), 0, _GrowBedehi.Cells("Mabna").Value) & " محاسبه گردیده است "
+                                    _Dr("Msg") = "مبنای قابل قبول جهت محاسبه بدهی کسور مبلغ " & CStr(IIf(IsDBNull(_DvHokm(0)("Sum_Fi_For_Bedehi")), 0, _DvHokm(0)("Sum_Fi_For_Bedehi")) - _Calc_Hadeaghal_Daryafti_Base(_DtEjra.Substring(0, 4), 0, 0, _Taahol.mojarrad, "", True)) & " می باشد در حالی که محاسبه بدهی کسور این ردیف با مبنای " & IIf(IsDBNull(_GrowBedehi.Cells("Mabna").Value), 0, _GrowBedehi.Cells("Mabna").Value) & " محاسبه گردیده است "
                                     _Dr("Type") = "2"
                                     _Dr("Field") = " ردیف " & I + 1 & " جدول حکم "
                                     TbOutErrors.Rows.Add(_Dr)

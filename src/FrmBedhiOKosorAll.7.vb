@@ -24,7 +24,7 @@ Partial Public Class FrmBedhiOKosorAll
 
                             ' Initialization runs before the row's values are copied into the
                             ' dialog's fields.
-                            FrmInsertDaramd._Intialize(ClsGlobal._TypeGovahiBedehiKosor.ozvGheyrKholaseh)
+                            FrmInsertDaramd._Intialize(ClsGlobal._TypeGovahiBedehiKosor.Na_Mo_in)
                             If ((Not IsDBNull(GrdInfo_History.CurrentRow.Cells("ID_TbHBedehiKosor").Value)) And (Not IsNothing(GrdInfo_History.CurrentRow.Cells("ID_TbHBedehiKosor").Value))) Then
                                 FrmInsertDaramd._Nserial_HBedehiKosor = GrdInfo_History.CurrentRow.Cells("ID_TbHBedehiKosor").Value
                             End If

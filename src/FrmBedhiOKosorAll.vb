@@ -15,7 +15,7 @@ Partial Public Class FrmBedhiOKosorAll
         ' Positions start at 1 and stop just before the position of
         ' Bedehi_Be_Sayer_Moredi_Az_Ghanon, so that item and any after it are never included. If
         ' that position is 1 or less, the loop does not run and an empty table is returned.
-        For x As Integer = _Start To ClsGlobal._GetPosition_For_CodePardakht_All(ClsGlobal.CodePardakht.Bedehi_Be_Sayer_Moredi_Az_Ghanon) - 1
+        For x As Integer = _Start To ClsGlobal._GetPosition_For_CodePardakht_All(ClsGlobal.CodePardakht._None) - 1
             Dim _Var_Datarow As DataRow = _ClsTbItemHokm.NewRow
             _Var_New_Fi = ClsGlobal._GetNamesItem_For_Position(x, "Fi", True)
             _Var_New_Score = ClsGlobal._GetNamesItem_For_Position(x, "Score", True)

@@ -316,7 +316,7 @@ Partial Public Class FrmBedhiOKosorStage
         _FrmInsertDBedehiKosor._Var_TypeBedehiKosor = _Var_TypeBedehiKosor
         ' The entry dialog opens in Joze_Zamanbandi mode, with the debt type of this screen and
         ' the header id this period will belong to.
-        _FrmInsertDBedehiKosor._Intialize(ClsGlobal._TypeGovahiBedehiKosor.Joze_Zamanbandi)
+        _FrmInsertDBedehiKosor._Intialize(ClsGlobal._TypeGovahiBedehiKosor.Na_Mo_in)
         _FrmInsertDBedehiKosor._Nserial_HBedehiKosor = _Nserial
         _FrmInsertDBedehiKosor._Nserial_prs = _Id_Prs
         If _FrmInsertDBedehiKosor.ShowDialog = Windows.Forms.DialogResult.OK Then

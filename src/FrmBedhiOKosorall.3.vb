@@ -96,7 +96,7 @@ Partial Public Class FrmBedhiOKosorAll
                         End If
 
                         Dim _var_TypeKosor As Integer = ClsGlobal._Type_Keshavarzi._Tamin_Ejtemaei
-                        Dim _var_Jensiat As Integer = ClsGlobal._Jensiat._Mard
+                        Dim _var_Jensiat As Integer = ClsGlobal._Jensiat.Mard
                         Dim _Var_Msg As String = ""
 
                         ' In this branch the base comes only from _Calc_Hadeaghal_Daryafti_Base
@@ -183,7 +183,7 @@ Partial Public Class FrmBedhiOKosorAll
 
                         ElseIf GrdInfo_History.GetRow(I).Cells("Type").Value = ClsGlobal._TypeGovahiBedehiKosor._Estesna_AdamEnteghal_Tamin_22_5_FirstHokm Then
 
-                            DV_Hokm_For_Bedehi.RowFilter = "For_TypeBedehi=" & ClsGlobal._Selected_Hokm_For_Bedehi._First_Hokm
+                            DV_Hokm_For_Bedehi.RowFilter = "For_TypeBedehi=" & ClsGlobal._Selected_Hokm_For_Bedehi._First
 
                         ElseIf CInt(_DtEjra.Substring(0, 4)) < CInt(ClsGlobal._CurrentDate.Substring(0, 4)) Then
 
@@ -467,7 +467,7 @@ Partial Public Class FrmBedhiOKosorAll
                             If GrdInfo_History.GetRow(I).Cells("DtStart").Value.ToString.Substring(0, 4) < 1375 Then
 
 
-                                DV_Hokm_For_Bedehi.RowFilter = "For_TypeBedehi=" & ClsGlobal._Selected_Hokm_For_Bedehi._First_Hokm
+                                DV_Hokm_For_Bedehi.RowFilter = "For_TypeBedehi=" & ClsGlobal._Selected_Hokm_For_Bedehi._First
 
 
                             Else
@@ -575,7 +575,7 @@ Partial Public Class FrmBedhiOKosorAll
                         ' in yyyy/mm/dd form with at least 10 characters, or Substring throws.
                         If _DtEjra.Substring(0, 4) < 1403 Or (_DtEjra.Substring(0, 4) = 1403 And _DtEjra.Substring(5, 2) < 5 Or (_DtEjra.Substring(0, 4) = 1403 And _DtEjra.Substring(5, 2) = 5 And _DtEjra.Substring(8, 2) < 3)) Then
 
-                            DV_Hokm_For_Bedehi.RowFilter = "For_TypeBedehi=" & ClsGlobal._Selected_Hokm_For_Bedehi._First_Hokm
+                            DV_Hokm_For_Bedehi.RowFilter = "For_TypeBedehi=" & ClsGlobal._Selected_Hokm_For_Bedehi._First
                             If DV_Hokm_For_Bedehi.Count = 0 And Grdinfo_Hokm.RecordCount <> 0 Then
 
                                 DV_Hokm_For_Bedehi.RowFilter = "For_TypeBedehi=" & ClsGlobal._Selected_Hokm_For_Bedehi._Last_Hokm
@@ -652,7 +652,7 @@ Partial Public Class FrmBedhiOKosorAll
                                 ' gender and type values, not from the employee's order. It feeds
                                 ' both the employer line (Priority 2) and the difference line
                                 ' (Priority 3).
-                                Dim _var_Hadeaghal As Long = ClsGlobal._Calc_Hadeaghal_Daryafti_Base(_DtEjra.Substring(0, 4), 0, ClsGlobal._Jensiat._Mard, 1, "", True)
+                                Dim _var_Hadeaghal As Long = ClsGlobal._Calc_Hadeaghal_Daryafti_Base(_DtEjra.Substring(0, 4), 0, ClsGlobal._Jensiat.Mard, 1, "", True)
 
                                 ' Employer share is 13.5% of this base over the service days,
                                 ' while SumBimeGhest is 13.5% of the order's Sum_Fi_For_Bedehi.
@@ -948,7 +948,7 @@ Partial Public Class FrmBedhiOKosorAll
 
 
                         Else
-                            DV_Hokm_For_Bedehi.RowFilter = "For_TypeBedehi=" & ClsGlobal._Selected_Hokm_For_Bedehi._First_Hokm
+                            DV_Hokm_For_Bedehi.RowFilter = "For_TypeBedehi=" & ClsGlobal._Selected_Hokm_For_Bedehi._First
 
                         End If
                         ' This is the same fallback to the last order as in the Nehzat and Nezam

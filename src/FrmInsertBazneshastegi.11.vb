@@ -180,14 +180,14 @@ Partial Public Class FrmInsertBazneshastegi
                                 Dim Data__TbH580 = New ClsTbH580Access()._Search(objInfo__TbH580, Nothing, ClsGlobal._TypeDataBase.None, "")
                                 Dim dv As New DataView()
                                 dv.Table = Data__TbH580
-                                dv.RowFilter = "Type_TbH580=" & ClsGlobal._TypeHokm_Bazneshastehi580._Fot & " and Status_TbH580=" & ClsGlobal._StateHokm._New
+                                dv.RowFilter = "Type_TbH580=" & ClsGlobal._TypeBazneshastegi._Fot & " and Status_TbH580=" & ClsGlobal._StateHokm._New
                                 If dv.Count <> 0 Then
                                     Err.SetError(TxtCode, " با توجه به صدور فرم فوت براي پرسنل موردنظر ، لذا صدور رويداد " & CmbTypeHokm.Text & " مجاز نمي باشد ")
                                     flgIsOK = False
                                 End If
 
 
-                                dv.RowFilter = "Type_TbH580=" & ClsGlobal._TypeHokm_Bazneshastehi580._tgvras & " and Status_TbH580=" & ClsGlobal._StateHokm._New
+                                dv.RowFilter = "Type_TbH580=" & ClsGlobal._TypeBazneshastegi._Change & " and Status_TbH580=" & ClsGlobal._StateHokm._New
                                 If dv.Count <> 0 Then
                                     Err.SetError(TxtCode, " با توجه به صدور فرم تغییر وارث براي پرسنل موردنظر ، لذا صدور رويداد " & CmbTypeHokm.Text & " مجاز نمي باشد ")
                                     flgIsOK = False
@@ -231,11 +231,11 @@ Partial Public Class FrmInsertBazneshastegi
                                     If _View_Khata Then
                                         Dim dv As New DataView()
                                         dv.Table = Data__TbH580
-                                        dv.RowFilter = "Type_TbH580=" & ClsGlobal._TypeHokm_Bazneshastehi580._tgvras & " and Status_TbH580=" & ClsGlobal._StateHokm._New
+                                        dv.RowFilter = "Type_TbH580=" & ClsGlobal._TypeBazneshastegi._Change & " and Status_TbH580=" & ClsGlobal._StateHokm._New
 
                                         Dim dvf As New DataView()
                                         dvf.Table = Data__TbH580
-                                        dvf.RowFilter = "Type_TbH580=" & ClsGlobal._TypeHokm_Bazneshastehi580._Fot & " and Status_TbH580=" & ClsGlobal._StateHokm._New
+                                        dvf.RowFilter = "Type_TbH580=" & ClsGlobal._TypeBazneshastegi._Fot & " and Status_TbH580=" & ClsGlobal._StateHokm._New
                                         If dvf.Count = 0 Then
                                             If dv.Count > 0 Then
                                                 Dim msg As MsgBoxResult = MsgBox("آیا مطمئن هستید که می خواهید فرم پرسنل مورد نظر را دوباره صادر فرمایید؟", MsgBoxStyle.YesNo, "")
@@ -302,7 +302,7 @@ Partial Public Class FrmInsertBazneshastegi
                                 ' three warnings repeat for event codes 7, 22, 8 and 10.
                                 Dim dv As New DataView()
                                 dv.Table = Data__TbH580
-                                dv.RowFilter = "Type_TbH580=" & ClsGlobal._TypeHokm_Bazneshastehi580._Bazneshasteh & " and Status_TbH580=" & ClsGlobal._StateHokm._New
+                                dv.RowFilter = "Type_TbH580=" & ClsGlobal._TypeBazneshastegi._Bazneshastegi & " and Status_TbH580=" & ClsGlobal._StateHokm._New
                                 If dv.Count <> 0 Then
                                     MsgBox(" با توجه به صدور فرم بازنشستگی براي پرسنل موردنظر ، لذا صدور رويداد " & CmbTypeHokm.Text & " صحیح به نظر نمی رسد ", MsgBoxStyle.OkOnly, "هشدار")
                                     Err.SetError(TxtCode, " با توجه به صدور فرم بازنشستگی براي پرسنل موردنظر ، لذا صدور رويداد " & CmbTypeHokm.Text & " صحیح به نظر نمی رسد ")
@@ -310,7 +310,7 @@ Partial Public Class FrmInsertBazneshastegi
                                 End If
 
 
-                                dv.RowFilter = "Type_TbH580=" & ClsGlobal._TypeHokm_Bazneshastehi580._Fot & " and Status_TbH580=" & ClsGlobal._StateHokm._New
+                                dv.RowFilter = "Type_TbH580=" & ClsGlobal._TypeBazneshastegi._Fot & " and Status_TbH580=" & ClsGlobal._StateHokm._New
                                 If dv.Count <> 0 Then
                                     MsgBox(" با توجه به صدور فرم فوت براي پرسنل موردنظر ، لذا صدور رويداد " & CmbTypeHokm.Text & " صحیح به نظر نمی رسد ", MsgBoxStyle.OkOnly)
                                     Err.SetError(TxtCode, " با توجه به صدور فرم فوت براي پرسنل موردنظر ، لذا صدور رويداد " & CmbTypeHokm.Text & " صحیح به نظر نمی رسد ")
@@ -318,7 +318,7 @@ Partial Public Class FrmInsertBazneshastegi
                                 End If
 
 
-                                dv.RowFilter = "Type_TbH580=" & ClsGlobal._TypeHokm_Bazneshastehi580._tgvras & " and Status_TbH580=" & ClsGlobal._StateHokm._New
+                                dv.RowFilter = "Type_TbH580=" & ClsGlobal._TypeBazneshastegi._Change & " and Status_TbH580=" & ClsGlobal._StateHokm._New
                                 If dv.Count <> 0 Then
                                     MsgBox(" با توجه به صدور فرم تغییر وارث  براي پرسنل موردنظر ، لذا صدور رويداد " & CmbTypeHokm.Text & " صحیح به نظر نمی رسد ", MsgBoxStyle.OkOnly)
                                     Err.SetError(TxtCode, " با توجه به صدور فرم تغییر وارث براي پرسنل موردنظر ، لذا صدور رويداد " & CmbTypeHokm.Text & " مجاز نمي باشد ")
@@ -346,7 +346,7 @@ Partial Public Class FrmInsertBazneshastegi
                                 ' not changed.
                                 Dim dv As New DataView()
                                 dv.Table = Data__TbH580
-                                dv.RowFilter = "Type_TbH580=" & ClsGlobal._TypeHokm_Bazneshastehi580._Bazneshasteh & " and Status_TbH580=" & ClsGlobal._StateHokm._New
+                                dv.RowFilter = "Type_TbH580=" & ClsGlobal._TypeBazneshastegi._Bazneshastegi & " and Status_TbH580=" & ClsGlobal._StateHokm._New
                                 If dv.Count <> 0 Then
                                     MsgBox(" با توجه به صدور فرم بازنشستگی براي پرسنل موردنظر ، لذا صدور رويداد " & CmbTypeHokm.Text & " صحیح به نظر نمی رسد ", MsgBoxStyle.OkOnly, "هشدار")
                                     Err.SetError(TxtCode, " با توجه به صدور فرم بازنشستگی براي پرسنل موردنظر ، لذا صدور رويداد " & CmbTypeHokm.Text & " صحیح به نظر نمی رسد ")
@@ -354,7 +354,7 @@ Partial Public Class FrmInsertBazneshastegi
                                 End If
 
 
-                                dv.RowFilter = "Type_TbH580=" & ClsGlobal._TypeHokm_Bazneshastehi580._Fot & " and Status_TbH580=" & ClsGlobal._StateHokm._New
+                                dv.RowFilter = "Type_TbH580=" & ClsGlobal._TypeBazneshastegi._Fot & " and Status_TbH580=" & ClsGlobal._StateHokm._New
                                 If dv.Count <> 0 Then
                                     MsgBox(" با توجه به صدور فرم فوت براي پرسنل موردنظر ، لذا صدور رويداد " & CmbTypeHokm.Text & " صحیح به نظر نمی رسد ", MsgBoxStyle.OkOnly)
                                     Err.SetError(TxtCode, " با توجه به صدور فرم فوت براي پرسنل موردنظر ، لذا صدور رويداد " & CmbTypeHokm.Text & " صحیح به نظر نمی رسد ")
@@ -362,7 +362,7 @@ Partial Public Class FrmInsertBazneshastegi
                                 End If
 
 
-                                dv.RowFilter = "Type_TbH580=" & ClsGlobal._TypeHokm_Bazneshastehi580._tgvras & " and Status_TbH580=" & ClsGlobal._StateHokm._New
+                                dv.RowFilter = "Type_TbH580=" & ClsGlobal._TypeBazneshastegi._Change & " and Status_TbH580=" & ClsGlobal._StateHokm._New
                                 If dv.Count <> 0 Then
                                     MsgBox(" با توجه به صدور فرم تغییر وارث  براي پرسنل موردنظر ، لذا صدور رويداد " & CmbTypeHokm.Text & " صحیح به نظر نمی رسد ", MsgBoxStyle.OkOnly)
                                     Err.SetError(TxtCode, " با توجه به صدور فرم تغییر وارث براي پرسنل موردنظر ، لذا صدور رويداد " & CmbTypeHokm.Text & " مجاز نمي باشد ")
@@ -392,7 +392,7 @@ Partial Public Class FrmInsertBazneshastegi
                                 ' not changed.
                                 Dim dv As New DataView()
                                 dv.Table = Data__TbH580
-                                dv.RowFilter = "Type_TbH580=" & ClsGlobal._TypeHokm_Bazneshastehi580._Bazneshasteh & " and Status_TbH580=" & ClsGlobal._StateHokm._New
+                                dv.RowFilter = "Type_TbH580=" & ClsGlobal._TypeBazneshastegi._Bazneshastegi & " and Status_TbH580=" & ClsGlobal._StateHokm._New
                                 If dv.Count <> 0 Then
                                     MsgBox(" با توجه به صدور فرم بازنشستگی براي پرسنل موردنظر ، لذا صدور رويداد " & CmbTypeHokm.Text & " صحیح به نظر نمی رسد ", MsgBoxStyle.OkOnly, "هشدار")
                                     Err.SetError(TxtCode, " با توجه به صدور فرم بازنشستگی براي پرسنل موردنظر ، لذا صدور رويداد " & CmbTypeHokm.Text & " صحیح به نظر نمی رسد ")
@@ -400,7 +400,7 @@ Partial Public Class FrmInsertBazneshastegi
                                 End If
 
 
-                                dv.RowFilter = "Type_TbH580=" & ClsGlobal._TypeHokm_Bazneshastehi580._Fot & " and Status_TbH580=" & ClsGlobal._StateHokm._New
+                                dv.RowFilter = "Type_TbH580=" & ClsGlobal._TypeBazneshastegi._Fot & " and Status_TbH580=" & ClsGlobal._StateHokm._New
                                 If dv.Count <> 0 Then
                                     MsgBox(" با توجه به صدور فرم فوت براي پرسنل موردنظر ، لذا صدور رويداد " & CmbTypeHokm.Text & " صحیح به نظر نمی رسد ", MsgBoxStyle.OkOnly)
                                     Err.SetError(TxtCode, " با توجه به صدور فرم فوت براي پرسنل موردنظر ، لذا صدور رويداد " & CmbTypeHokm.Text & " صحیح به نظر نمی رسد ")
@@ -408,7 +408,7 @@ Partial Public Class FrmInsertBazneshastegi
                                 End If
 
 
-                                dv.RowFilter = "Type_TbH580=" & ClsGlobal._TypeHokm_Bazneshastehi580._tgvras & " and Status_TbH580=" & ClsGlobal._StateHokm._New
+                                dv.RowFilter = "Type_TbH580=" & ClsGlobal._TypeBazneshastegi._Change & " and Status_TbH580=" & ClsGlobal._StateHokm._New
                                 If dv.Count <> 0 Then
                                     MsgBox(" با توجه به صدور فرم تغییر وارث  براي پرسنل موردنظر ، لذا صدور رويداد " & CmbTypeHokm.Text & " صحیح به نظر نمی رسد ", MsgBoxStyle.OkOnly)
                                     Err.SetError(TxtCode, " با توجه به صدور فرم تغییر وارث براي پرسنل موردنظر ، لذا صدور رويداد " & CmbTypeHokm.Text & " مجاز نمي باشد ")
@@ -438,7 +438,7 @@ Partial Public Class FrmInsertBazneshastegi
                                 ' not changed.
                                 Dim dv As New DataView()
                                 dv.Table = Data__TbH580
-                                dv.RowFilter = "Type_TbH580=" & ClsGlobal._TypeHokm_Bazneshastehi580._Bazneshasteh & " and Status_TbH580=" & ClsGlobal._StateHokm._New
+                                dv.RowFilter = "Type_TbH580=" & ClsGlobal._TypeBazneshastegi._Bazneshastegi & " and Status_TbH580=" & ClsGlobal._StateHokm._New
                                 If dv.Count <> 0 Then
                                     MsgBox(" با توجه به صدور فرم بازنشستگی براي پرسنل موردنظر ، لذا صدور رويداد " & CmbTypeHokm.Text & " صحیح به نظر نمی رسد ", MsgBoxStyle.OkOnly, "هشدار")
                                     Err.SetError(TxtCode, " با توجه به صدور فرم بازنشستگی براي پرسنل موردنظر ، لذا صدور رويداد " & CmbTypeHokm.Text & " صحیح به نظر نمی رسد ")
@@ -446,7 +446,7 @@ Partial Public Class FrmInsertBazneshastegi
                                 End If
 
 
-                                dv.RowFilter = "Type_TbH580=" & ClsGlobal._TypeHokm_Bazneshastehi580._Fot & " and Status_TbH580=" & ClsGlobal._StateHokm._New
+                                dv.RowFilter = "Type_TbH580=" & ClsGlobal._TypeBazneshastegi._Fot & " and Status_TbH580=" & ClsGlobal._StateHokm._New
                                 If dv.Count <> 0 Then
                                     MsgBox(" با توجه به صدور فرم فوت براي پرسنل موردنظر ، لذا صدور رويداد " & CmbTypeHokm.Text & " صحیح به نظر نمی رسد ", MsgBoxStyle.OkOnly)
                                     Err.SetError(TxtCode, " با توجه به صدور فرم فوت براي پرسنل موردنظر ، لذا صدور رويداد " & CmbTypeHokm.Text & " صحیح به نظر نمی رسد ")
@@ -454,7 +454,7 @@ Partial Public Class FrmInsertBazneshastegi
                                 End If
 
 
-                                dv.RowFilter = "Type_TbH580=" & ClsGlobal._TypeHokm_Bazneshastehi580._tgvras & " and Status_TbH580=" & ClsGlobal._StateHokm._New
+                                dv.RowFilter = "Type_TbH580=" & ClsGlobal._TypeBazneshastegi._Change & " and Status_TbH580=" & ClsGlobal._StateHokm._New
                                 If dv.Count <> 0 Then
                                     MsgBox(" با توجه به صدور فرم تغییر وارث  براي پرسنل موردنظر ، لذا صدور رويداد " & CmbTypeHokm.Text & " صحیح به نظر نمی رسد ", MsgBoxStyle.OkOnly)
                                     Err.SetError(TxtCode, " با توجه به صدور فرم تغییر وارث براي پرسنل موردنظر ، لذا صدور رويداد " & CmbTypeHokm.Text & " مجاز نمي باشد ")
@@ -507,7 +507,7 @@ Partial Public Class FrmInsertBazneshastegi
                                 ' not changed.
                                 Dim dv As New DataView()
                                 dv.Table = Data__TbH580
-                                dv.RowFilter = "Type_TbH580=" & ClsGlobal._TypeHokm_Bazneshastehi580._Bazneshasteh & " and Status_TbH580=" & ClsGlobal._StateHokm._New
+                                dv.RowFilter = "Type_TbH580=" & ClsGlobal._TypeBazneshastegi._Bazneshastegi & " and Status_TbH580=" & ClsGlobal._StateHokm._New
                                 If dv.Count <> 0 Then
                                     MsgBox(" با توجه به صدور فرم بازنشستگی براي پرسنل موردنظر ، لذا صدور رويداد " & CmbTypeHokm.Text & " صحیح به نظر نمی رسد ", MsgBoxStyle.OkOnly, "هشدار")
                                     Err.SetError(TxtCode, " با توجه به صدور فرم بازنشستگی براي پرسنل موردنظر ، لذا صدور رويداد " & CmbTypeHokm.Text & " صحیح به نظر نمی رسد ")
@@ -515,7 +515,7 @@ Partial Public Class FrmInsertBazneshastegi
                                 End If
 
 
-                                dv.RowFilter = "Type_TbH580=" & ClsGlobal._TypeHokm_Bazneshastehi580._Fot & " and Status_TbH580=" & ClsGlobal._StateHokm._New
+                                dv.RowFilter = "Type_TbH580=" & ClsGlobal._TypeBazneshastegi._Fot & " and Status_TbH580=" & ClsGlobal._StateHokm._New
                                 If dv.Count <> 0 Then
                                     MsgBox(" با توجه به صدور فرم فوت براي پرسنل موردنظر ، لذا صدور رويداد " & CmbTypeHokm.Text & " صحیح به نظر نمی رسد ", MsgBoxStyle.OkOnly)
                                     Err.SetError(TxtCode, " با توجه به صدور فرم فوت براي پرسنل موردنظر ، لذا صدور رويداد " & CmbTypeHokm.Text & " صحیح به نظر نمی رسد ")
@@ -523,7 +523,7 @@ Partial Public Class FrmInsertBazneshastegi
                                 End If
 
 
-                                dv.RowFilter = "Type_TbH580=" & ClsGlobal._TypeHokm_Bazneshastehi580._tgvras & " and Status_TbH580=" & ClsGlobal._StateHokm._New
+                                dv.RowFilter = "Type_TbH580=" & ClsGlobal._TypeBazneshastegi._Change & " and Status_TbH580=" & ClsGlobal._StateHokm._New
                                 If dv.Count <> 0 Then
                                     MsgBox(" با توجه به صدور فرم تغییر وارث  براي پرسنل موردنظر ، لذا صدور رويداد " & CmbTypeHokm.Text & " صحیح به نظر نمی رسد ", MsgBoxStyle.OkOnly)
                                     Err.SetError(TxtCode, " با توجه به صدور فرم تغییر وارث براي پرسنل موردنظر ، لذا صدور رويداد " & CmbTypeHokm.Text & " مجاز نمي باشد ")

@@ -1243,8 +1243,8 @@ Partial Public Class FrmInsertBazneshastegi
                             If Not IsDBNull(objClsPrs.Rows(0).Item("RegionShahrdari_TbPrs")) Then
                                 ' The region range is exclusive at both ends: codes equal to
                                 ' _1100_MantagheHa or _1199_MantagheHa fall outside it.
-                                If ClsGlobal._CurrentMantaghe > ClsGlobal._Manategh._1100_MantagheHa _
-                                 And ClsGlobal._CurrentMantaghe < ClsGlobal._Manategh._1199_MantagheHa And
+                                If ClsGlobal._CurrentMantaghe > ClsGlobal._Manategh._Tehran_Shahr_EdarehKol _
+                                 And ClsGlobal._CurrentMantaghe < ClsGlobal._Manategh._Tehran_Shahr_Bazneshastegi And
                                          IIf(IsDBNull(objClsPrs.Rows(0).Item("RegionShahrdari_TbPrs")), 0, objClsPrs.Rows(0).Item("RegionShahrdari_TbPrs")) = 0 Then
                                     ' Inside the region range, the personnel region comes from
                                     ' the current region code itself. ToString.Substring(2, 2)
@@ -1257,8 +1257,8 @@ Partial Public Class FrmInsertBazneshastegi
                                 End If
 
                             Else
-                                If ClsGlobal._CurrentMantaghe > ClsGlobal._Manategh._1100_MantagheHa _
-                                 And ClsGlobal._CurrentMantaghe < ClsGlobal._Manategh._1199_MantagheHa Then
+                                If ClsGlobal._CurrentMantaghe > ClsGlobal._Manategh._Tehran_Shahr_EdarehKol _
+                                 And ClsGlobal._CurrentMantaghe < ClsGlobal._Manategh._Tehran_Shahr_Bazneshastegi Then
                                     ' No stored region. Inside the region range the value is
                                     ' derived from the current region code as above; outside
                                     ' it the combo is cleared.
@@ -1458,7 +1458,7 @@ Partial Public Class FrmInsertBazneshastegi
                             Dim In_Info As New ClsTbHBedehiKosor_JanbazanView.infoTable
                             In_Info._ID_TBPrs = IIf(IsDBNull(objClsPrs.Rows(0).Item("ID_TbPrs")), String.Empty, objClsPrs.Rows(0).Item("ID_TbPrs"))
                             In_Info._Selection = ClsTbHBedehiKosor_JanbazanView.Selection.None
-                            In_Info._Type_Bedhi = ClsGlobal._TypeBedehiKosor.SanavatErfaghi_Janbazan
+                            In_Info._Type_Bedhi = ClsGlobal._TypeBedehiKosor.Erfaghi_Janbazan_FarzandShahid
                             Dim Out_Info As ClsTbHBedehiKosor_JanbazanView = New ClsTbHBedehiKosorAccess()._SearchViewـClsTbHBedehiKosor_JanbazanView(In_Info, Nothing, Nothing)
                             Dim DV As New DataView
                             DV.Table = Out_Info
@@ -1675,7 +1675,7 @@ Partial Public Class FrmInsertBazneshastegi
                         ElseIf CmbTypeHokm.SelectedValue = ClsGlobal._AllTypeHokm._BedehiKosor_Erfaghi_Esarat Then
                             DV.RowFilter &= " And Type_Bedhi=" & ClsGlobal._TypeBedehiKosor.Erfaghi_Esarat
                         ElseIf CmbTypeHokm.SelectedValue = ClsGlobal._AllTypeHokm._BedehiKosor_SanavatErfaghi_Janbazan Then
-                            DV.RowFilter &= " And Type_Bedhi=" & ClsGlobal._TypeBedehiKosor.SanavatErfaghi_Janbazan
+                            DV.RowFilter &= " And Type_Bedhi=" & ClsGlobal._TypeBedehiKosor.Erfaghi_Janbazan_FarzandShahid
                         End If
                         Dim Action_Add_BedehiKosor As Boolean = True
                         ' Declining skips the debt form, but the common close at the end of

@@ -29,59 +29,59 @@ Partial Public Class FrmInsertBazneshastegi
         Dim ObjInfoTable_UserPermissionData As New InfoTable
         ' These are the permission types passed to the search below. Each Case in the loop handles
         ' one of them or a Sodor/Ostan pair.
-        ObjInfoTable_UserPermissionData._Lst_TypePermission.Add(_Permission_Bazneshastegi._Sodor_Register_Misarel)
-        ObjInfoTable_UserPermissionData._Lst_TypePermission.Add(_Permission_Bazneshastegi._Sodor_Register_Hokm)
-        ObjInfoTable_UserPermissionData._Lst_TypePermission.Add(_Permission_Bazneshastegi._Sodor_MoavenatHoghughiVaKosor_GhirRasmi)
-        ObjInfoTable_UserPermissionData._Lst_TypePermission.Add(_Permission_Bazneshastegi._Sodor_ModeratTakafol)
-        ObjInfoTable_UserPermissionData._Lst_TypePermission.Add(_Permission_Bazneshastegi._Sodor_Endam)
-        ObjInfoTable_UserPermissionData._Lst_TypePermission.Add(_Permission_Bazneshastegi._Sodor_Natayej)
-        ObjInfoTable_UserPermissionData._Lst_TypePermission.Add(_Permission_Bazneshastegi._Sodor_Register_VaghfeHokm)
-        ObjInfoTable_UserPermissionData._Lst_TypePermission.Add(_Permission_Bazneshastegi._Sodor_Noavari)
-        ObjInfoTable_UserPermissionData._Lst_TypePermission.Add(_Permission_Bazneshastegi._Sodor_GhatEmkanRahgiri_Nehzat)
+        ObjInfoTable_UserPermissionData._Lst_TypePermission.Add(_Permission_Bazneshastegi._Register_Hagh_Tadris)
+        ObjInfoTable_UserPermissionData._Lst_TypePermission.Add(_Permission_Bazneshastegi._Sodor_BedehiKosor_All)
+        ObjInfoTable_UserPermissionData._Lst_TypePermission.Add(_Permission_Bazneshastegi._Sodor_BedehiKosor_GhirRasmi_TamamVaght_All)
+        ObjInfoTable_UserPermissionData._Lst_TypePermission.Add(_Permission_Bazneshastegi._Sodor_BedehiKosor_Hagh_Tadris_ParehVaght_All)
+        ObjInfoTable_UserPermissionData._Lst_TypePermission.Add(_Permission_Bazneshastegi._Sodor_BedehiKosor_SanavatErfaghi_Estesnaii_All)
+        ObjInfoTable_UserPermissionData._Lst_TypePermission.Add(_Permission_Bazneshastegi._Sodor_BedehiKosor_SanavatErfaghi_Esarat_All)
+        ObjInfoTable_UserPermissionData._Lst_TypePermission.Add(_Permission_Bazneshastegi._Sodor_BedehiKosor_SanavatErfaghi_Janbazan_All)
+        ObjInfoTable_UserPermissionData._Lst_TypePermission.Add(_Permission_Bazneshastegi._Sodor_BedehiKosor_SanavatErfaghi_Razmandegan_All)
+        ObjInfoTable_UserPermissionData._Lst_TypePermission.Add(_Permission_Bazneshastegi._Sodor_BedehiKosor_Nehzat_All)
 
-        ObjInfoTable_UserPermissionData._Lst_TypePermission.Add(_Permission_Bazneshastegi._Ostan_Register_Hokm)
-        ObjInfoTable_UserPermissionData._Lst_TypePermission.Add(_Permission_Bazneshastegi._Ostan_MoavenatHoghughiVaKosor_GhirRasmi)
-        ObjInfoTable_UserPermissionData._Lst_TypePermission.Add(_Permission_Bazneshastegi._Ostan_ModeratTakafol)
-        ObjInfoTable_UserPermissionData._Lst_TypePermission.Add(_Permission_Bazneshastegi._Ostan_Endam)
-        ObjInfoTable_UserPermissionData._Lst_TypePermission.Add(_Permission_Bazneshastegi._Ostan_Natayej)
-        ObjInfoTable_UserPermissionData._Lst_TypePermission.Add(_Permission_Bazneshastegi._Ostan_Register_VaghfeHokm)
-        ObjInfoTable_UserPermissionData._Lst_TypePermission.Add(_Permission_Bazneshastegi._Ostan_Noavari)
-        ObjInfoTable_UserPermissionData._Lst_TypePermission.Add(_Permission_Bazneshastegi._Ostan_GhatEmkanRahgiri_Nehzat)
+        ObjInfoTable_UserPermissionData._Lst_TypePermission.Add(_Permission_Bazneshastegi._Sodor_BedehiKosor_All_Pish)
+        ObjInfoTable_UserPermissionData._Lst_TypePermission.Add(_Permission_Bazneshastegi._Sodor_BedehiKosor_GhirRasmi_TamamVaght_Pish)
+        ObjInfoTable_UserPermissionData._Lst_TypePermission.Add(_Permission_Bazneshastegi._Sodor_BedehiKosor_Hagh_Tadris_ParehVaght_Pish)
+        ObjInfoTable_UserPermissionData._Lst_TypePermission.Add(_Permission_Bazneshastegi._Sodor_BedehiKosor_SanavatErfaghi_Estesnaii_Pish)
+        ObjInfoTable_UserPermissionData._Lst_TypePermission.Add(_Permission_Bazneshastegi._Sodor_BedehiKosor_SanavatErfaghi_Esarat_Pish)
+        ObjInfoTable_UserPermissionData._Lst_TypePermission.Add(_Permission_Bazneshastegi._Sodor_BedehiKosor_SanavatErfaghi_Janbazan_Pish)
+        ObjInfoTable_UserPermissionData._Lst_TypePermission.Add(_Permission_Bazneshastegi._Sodor_BedehiKosor_SanavatErfaghi_Razmandegan_Pish)
+        ObjInfoTable_UserPermissionData._Lst_TypePermission.Add(_Permission_Bazneshastegi._Sodor_BedehiKosor_Nehzat_Pish)
 
-        ObjInfoTable_UserPermissionData._Lst_TypePermission.Add(_Permission_Bazneshastegi._Sodor_MoavenatCodeEstekhdami)
-        ObjInfoTable_UserPermissionData._Lst_TypePermission.Add(_Permission_Bazneshastegi._Ostan_MoavenatCodeEstekhdami)
-        ObjInfoTable_UserPermissionData._Lst_TypePermission.Add(_Permission_Bazneshastegi._Sodor_Register_Taqir)
-        ObjInfoTable_UserPermissionData._Lst_TypePermission.Add(_Permission_Bazneshastegi._Ostan_Register_Taqir)
-        ObjInfoTable_UserPermissionData._Lst_TypePermission.Add(_Permission_Bazneshastegi._Sodor_MoavenatKhedmat)
-        ObjInfoTable_UserPermissionData._Lst_TypePermission.Add(_Permission_Bazneshastegi._Ostan_MoavenatKhedmat)
-        ObjInfoTable_UserPermissionData._Lst_TypePermission.Add(_Permission_Bazneshastegi._Sodor_MoavenatBazGasht)
-        ObjInfoTable_UserPermissionData._Lst_TypePermission.Add(_Permission_Bazneshastegi._Ostan_MoavenatBazgasht)
-        ObjInfoTable_UserPermissionData._Lst_TypePermission.Add(_Permission_Bazneshastegi._Sodor_Register_Tatbigh)
-        ObjInfoTable_UserPermissionData._Lst_TypePermission.Add(_Permission_Bazneshastegi._Ostan_Register_Tatbigh)
-        ObjInfoTable_UserPermissionData._Lst_TypePermission.Add(_Permission_Bazneshastegi._Sodor_Register_VaghfeHokm)
-        ObjInfoTable_UserPermissionData._Lst_TypePermission.Add(_Permission_Bazneshastegi._Ostan_Register_VaghfeHokm)
-        ObjInfoTable_UserPermissionData._Lst_TypePermission.Add(_Permission_Bazneshastegi._Sodor_Register_Takafol)
-        ObjInfoTable_UserPermissionData._Lst_TypePermission.Add(_Permission_Bazneshastegi._Sodor_Register_FogholadeModiriat)
-        ObjInfoTable_UserPermissionData._Lst_TypePermission.Add(_Permission_Bazneshastegi._Sodor_Hazine_Estelam)
-        ObjInfoTable_UserPermissionData._Lst_TypePermission.Add(_Permission_Bazneshastegi._Ostan_Hazine_Estelam)
-        ObjInfoTable_UserPermissionData._Lst_TypePermission.Add(_Permission_Bazneshastegi._Sodor_Register_FogholadeKhedmat)
-        ObjInfoTable_UserPermissionData._Lst_TypePermission.Add(_Permission_Bazneshastegi._Ostan_Register_FogholadeKhedmat)
-        ObjInfoTable_UserPermissionData._Lst_TypePermission.Add(_Permission_Bazneshastegi._Sodor_Form_5Ye_Rahbary)
-        ObjInfoTable_UserPermissionData._Lst_TypePermission.Add(_Permission_Bazneshastegi._Ostan_Form_5Ye_Rahbary)
-        ObjInfoTable_UserPermissionData._Lst_TypePermission.Add(_Permission_Bazneshastegi._Sodor_Form_5Ye_2Aval)
-        ObjInfoTable_UserPermissionData._Lst_TypePermission.Add(_Permission_Bazneshastegi._Ostan_Form_5Ye_2Aval)
-        ObjInfoTable_UserPermissionData._Lst_TypePermission.Add(_Permission_Bazneshastegi._Sodor_Padash_PaianKhedmat)
-        ObjInfoTable_UserPermissionData._Lst_TypePermission.Add(_Permission_Bazneshastegi._Ostan_Padash_PaianKhedmat)
-        ObjInfoTable_UserPermissionData._Lst_TypePermission.Add(_Permission_Bazneshastegi._Sodor_Hokm)
-        ObjInfoTable_UserPermissionData._Lst_TypePermission.Add(_Permission_Bazneshastegi._Ostan_Hokm)
-        ObjInfoTable_UserPermissionData._Lst_TypePermission.Add(_Permission_Bazneshastegi._Sodor_Register_MoafiatAzKosor)
-        ObjInfoTable_UserPermissionData._Lst_TypePermission.Add(_Permission_Bazneshastegi._Ostan_Register_MoafiatAzKosor)
-        ObjInfoTable_UserPermissionData._Lst_TypePermission.Add(_Permission_Bazneshastegi._Sodor_Modiriat_PadashPaianKhedmatVaZakhireMorkhasi)
-        ObjInfoTable_UserPermissionData._Lst_TypePermission.Add(_Permission_Bazneshastegi._Ostan_Modiriat_PadashPaianKhedmatVaZakhireMorkhasi)
-        ObjInfoTable_UserPermissionData._Lst_TypePermission.Add(_Permission_Bazneshastegi._Sodor_Modiriat_Form5AzKarOftadegi)
-        ObjInfoTable_UserPermissionData._Lst_TypePermission.Add(_Permission_Bazneshastegi._Ostan_Modiriat_Form5AzKarOftadegi)
-        ObjInfoTable_UserPermissionData._Lst_TypePermission.Add(_Permission_Bazneshastegi._Sodor_Modiriat_HazineSafar)
-        ObjInfoTable_UserPermissionData._Lst_TypePermission.Add(_Permission_Bazneshastegi._Ostan_Modiriat_HazineSafar)
+        ObjInfoTable_UserPermissionData._Lst_TypePermission.Add(_Permission_Bazneshastegi._Sodor_Form580_Bazneshastegi_All)
+        ObjInfoTable_UserPermissionData._Lst_TypePermission.Add(_Permission_Bazneshastegi._Sodor_Form580_Bazneshastegi_Pish)
+        ObjInfoTable_UserPermissionData._Lst_TypePermission.Add(_Permission_Bazneshastegi._Sodor_Form580_Fot_All)
+        ObjInfoTable_UserPermissionData._Lst_TypePermission.Add(_Permission_Bazneshastegi._Sodor_Form580_Fot_Pish)
+        ObjInfoTable_UserPermissionData._Lst_TypePermission.Add(_Permission_Bazneshastegi._Sodor_Form580_Vares_All)
+        ObjInfoTable_UserPermissionData._Lst_TypePermission.Add(_Permission_Bazneshastegi._Sodor_Form580_Vares_Pish)
+        ObjInfoTable_UserPermissionData._Lst_TypePermission.Add(_Permission_Bazneshastegi._Sodor_Form580_All)
+        ObjInfoTable_UserPermissionData._Lst_TypePermission.Add(_Permission_Bazneshastegi._Sodor_Form580_All_Pish)
+        ObjInfoTable_UserPermissionData._Lst_TypePermission.Add(_Permission_Bazneshastegi._Sodor_MadeTen_All)
+        ObjInfoTable_UserPermissionData._Lst_TypePermission.Add(_Permission_Bazneshastegi._Sodor_MadeTen_Pish)
+        ObjInfoTable_UserPermissionData._Lst_TypePermission.Add(_Permission_Bazneshastegi._Sodor_BedehiKosor_SanavatErfaghi_Janbazan_All)
+        ObjInfoTable_UserPermissionData._Lst_TypePermission.Add(_Permission_Bazneshastegi._Sodor_BedehiKosor_SanavatErfaghi_Janbazan_Pish)
+        ObjInfoTable_UserPermissionData._Lst_TypePermission.Add(_Permission_Bazneshastegi._Register_Takafol)
+        ObjInfoTable_UserPermissionData._Lst_TypePermission.Add(_Permission_Bazneshastegi._Register_HistoryModiriat_Gangzade)
+        ObjInfoTable_UserPermissionData._Lst_TypePermission.Add(_Permission_Bazneshastegi._SodorHokmVaghfeKhedmati_All)
+        ObjInfoTable_UserPermissionData._Lst_TypePermission.Add(_Permission_Bazneshastegi._SodorHokmVaghfeKhedmati_Pish)
+        ObjInfoTable_UserPermissionData._Lst_TypePermission.Add(_Permission_Bazneshastegi._Sodor_Form_Five_One_VaghfeKhedmati_All)
+        ObjInfoTable_UserPermissionData._Lst_TypePermission.Add(_Permission_Bazneshastegi._Sodor_Form_Five_One_VaghfeKhedmati_Pish)
+        ObjInfoTable_UserPermissionData._Lst_TypePermission.Add(_Permission_Bazneshastegi._Sodor_Form_Five_One_CurrentHokm_All)
+        ObjInfoTable_UserPermissionData._Lst_TypePermission.Add(_Permission_Bazneshastegi._Sodor_Form_Five_One_CurrentHokm_Pish)
+        ObjInfoTable_UserPermissionData._Lst_TypePermission.Add(_Permission_Bazneshastegi._Sodor_Form_Five_One_BedehiKosor_All)
+        ObjInfoTable_UserPermissionData._Lst_TypePermission.Add(_Permission_Bazneshastegi._Sodor_Form_Five_One_BedehiKosor_Pish)
+        ObjInfoTable_UserPermissionData._Lst_TypePermission.Add(_Permission_Bazneshastegi._Sodor_Form_Five_One_All)
+        ObjInfoTable_UserPermissionData._Lst_TypePermission.Add(_Permission_Bazneshastegi._Sodor_Form_Five_One_All_Pish)
+        ObjInfoTable_UserPermissionData._Lst_TypePermission.Add(_Permission_Bazneshastegi._SodorHokm_All)
+        ObjInfoTable_UserPermissionData._Lst_TypePermission.Add(_Permission_Bazneshastegi._SodorHokm_Pish)
+        ObjInfoTable_UserPermissionData._Lst_TypePermission.Add(_Permission_Bazneshastegi._Sodor_MoafiatAzKosor_All)
+        ObjInfoTable_UserPermissionData._Lst_TypePermission.Add(_Permission_Bazneshastegi._Sodor_MoafiatAzKosor_Pish)
+        ObjInfoTable_UserPermissionData._Lst_TypePermission.Add(_Permission_Bazneshastegi._Sodor_PadashPaianKhedmatVaZakhireMorkhasi_All)
+        ObjInfoTable_UserPermissionData._Lst_TypePermission.Add(_Permission_Bazneshastegi._Sodor_PadashPaianKhedmatVaZakhireMorkhasi_Pish)
+        ObjInfoTable_UserPermissionData._Lst_TypePermission.Add(_Permission_Bazneshastegi._Sodor_FormAzKarOftadegi_All)
+        ObjInfoTable_UserPermissionData._Lst_TypePermission.Add(_Permission_Bazneshastegi._Sodor_FormAzKarOftadegi_Pish)
+        ObjInfoTable_UserPermissionData._Lst_TypePermission.Add(_Permission_Bazneshastegi._Sodor_HazineSafar_All)
+        ObjInfoTable_UserPermissionData._Lst_TypePermission.Add(_Permission_Bazneshastegi._Sodor_HazineSafar_Pish)
 
         ' Permissions are looked up for _CurrentUser only.
         ObjInfoTable_UserPermissionData._ID_TbUser = _CurrentUser
@@ -96,7 +96,7 @@ Partial Public Class FrmInsertBazneshastegi
             ' Cases gets the earlier Case's entries. A TypePermission that matches no Case adds
             ' nothing. A DBNull TypePermission throws on the cast to Integer.
             Select Case CType(ObjRow_UserPermissionData("TypePermission"), Integer)
-                Case _Permission_Bazneshastegi._Sodor_Register_Misarel
+                Case _Permission_Bazneshastegi._Register_Hagh_Tadris
                     If ObjTable_CmbTypeHokm.Rows.Count <> 0 Then
                         ObjView.Table = ObjTable_CmbTypeHokm
                     End If
@@ -115,7 +115,7 @@ Partial Public Class FrmInsertBazneshastegi
                     End If
                 ' Register_Hokm grants the whole BedehiKosor family, which overlaps the narrower
                 ' permissions handled below. The view check keeps each id once.
-                Case _Permission_Bazneshastegi._Sodor_Register_Hokm, _Permission_Bazneshastegi._Ostan_Register_Hokm
+                Case _Permission_Bazneshastegi._Sodor_BedehiKosor_All, _Permission_Bazneshastegi._Sodor_BedehiKosor_All_Pish
                     If ObjTable_CmbTypeHokm.Rows.Count <> 0 Then
                         ObjView.Table = ObjTable_CmbTypeHokm
                     End If
@@ -180,7 +180,7 @@ Partial Public Class FrmInsertBazneshastegi
                     End If
 
 
-                Case _Permission_Bazneshastegi._Sodor_MoavenatHoghughiVaKosor_GhirRasmi, _Permission_Bazneshastegi._Ostan_MoavenatHoghughiVaKosor_GhirRasmi
+                Case _Permission_Bazneshastegi._Sodor_BedehiKosor_GhirRasmi_TamamVaght_All, _Permission_Bazneshastegi._Sodor_BedehiKosor_GhirRasmi_TamamVaght_Pish
                     If ObjTable_CmbTypeHokm.Rows.Count <> 0 Then
                         ObjView.Table = ObjTable_CmbTypeHokm
                     End If
@@ -191,7 +191,7 @@ Partial Public Class FrmInsertBazneshastegi
                         ObjRow_TypeAccsess("Name_Domain") = GetString_AllTypeHokm(_AllTypeHokm._BedehiKosor_GhirRasmi)
                         ObjTable_CmbTypeHokm.Rows.Add(ObjRow_TypeAccsess)
                     End If
-                Case _Permission_Bazneshastegi._Sodor_ModeratTakafol, _Permission_Bazneshastegi._Ostan_ModeratTakafol
+                Case _Permission_Bazneshastegi._Sodor_BedehiKosor_Hagh_Tadris_ParehVaght_All, _Permission_Bazneshastegi._Sodor_BedehiKosor_Hagh_Tadris_ParehVaght_Pish
 
 
                     ObjView.RowFilter = "Id_Domain=" & _AllTypeHokm._BedehiKosor_Hagh_Tadris
@@ -201,7 +201,7 @@ Partial Public Class FrmInsertBazneshastegi
                         ObjRow_TypeAccsess("Name_Domain") = GetString_AllTypeHokm(_AllTypeHokm._BedehiKosor_Hagh_Tadris)
                         ObjTable_CmbTypeHokm.Rows.Add(ObjRow_TypeAccsess)
                     End If
-                Case _Permission_Bazneshastegi._Sodor_Endam, _Permission_Bazneshastegi._Ostan_Endam
+                Case _Permission_Bazneshastegi._Sodor_BedehiKosor_SanavatErfaghi_Estesnaii_All, _Permission_Bazneshastegi._Sodor_BedehiKosor_SanavatErfaghi_Estesnaii_Pish
                     ObjView.RowFilter = "Id_Domain=" & _AllTypeHokm._BedehiKosor_Erfaghi_Estesnaii
                     If ObjView.Count = 0 Then
                         ObjRow_TypeAccsess = ObjTable_CmbTypeHokm.NewRow
@@ -209,7 +209,7 @@ Partial Public Class FrmInsertBazneshastegi
                         ObjRow_TypeAccsess("Name_Domain") = GetString_AllTypeHokm(_AllTypeHokm._BedehiKosor_Erfaghi_Estesnaii)
                         ObjTable_CmbTypeHokm.Rows.Add(ObjRow_TypeAccsess)
                     End If
-                Case _Permission_Bazneshastegi._Sodor_Natayej, _Permission_Bazneshastegi._Ostan_Natayej
+                Case _Permission_Bazneshastegi._Sodor_BedehiKosor_SanavatErfaghi_Esarat_All, _Permission_Bazneshastegi._Sodor_BedehiKosor_SanavatErfaghi_Esarat_Pish
                     ObjView.RowFilter = "Id_Domain=" & _AllTypeHokm._BedehiKosor_Erfaghi_Estesnaii
                     If ObjView.Count = 0 Then
                         ObjRow_TypeAccsess = ObjTable_CmbTypeHokm.NewRow
@@ -217,7 +217,7 @@ Partial Public Class FrmInsertBazneshastegi
                         ObjRow_TypeAccsess("Name_Domain") = GetString_AllTypeHokm(_AllTypeHokm._BedehiKosor_Erfaghi_Estesnaii)
                         ObjTable_CmbTypeHokm.Rows.Add(ObjRow_TypeAccsess)
                     End If
-                Case _Permission_Bazneshastegi._Sodor_Noavari, _Permission_Bazneshastegi._Ostan_Noavari
+                Case _Permission_Bazneshastegi._Sodor_BedehiKosor_SanavatErfaghi_Razmandegan_All, _Permission_Bazneshastegi._Sodor_BedehiKosor_SanavatErfaghi_Razmandegan_Pish
                     ObjView.RowFilter = "Id_Domain=" & _AllTypeHokm._BedehiKosor_Erfaghi_Razmande
                     If ObjView.Count = 0 Then
                         ObjRow_TypeAccsess = ObjTable_CmbTypeHokm.NewRow
@@ -225,7 +225,7 @@ Partial Public Class FrmInsertBazneshastegi
                         ObjRow_TypeAccsess("Name_Domain") = GetString_AllTypeHokm(_AllTypeHokm._BedehiKosor_Erfaghi_Razmande)
                         ObjTable_CmbTypeHokm.Rows.Add(ObjRow_TypeAccsess)
                     End If
-                Case _Permission_Bazneshastegi._Sodor_GhatEmkanRahgiri_Nehzat, _Permission_Bazneshastegi._Ostan_GhatEmkanRahgiri_Nehzat
+                Case _Permission_Bazneshastegi._Sodor_BedehiKosor_Nehzat_All, _Permission_Bazneshastegi._Sodor_BedehiKosor_Nehzat_Pish
 
                     ObjView.RowFilter = "Id_Domain=" & _AllTypeHokm._BedehiKosor_GhirRasmi_Nehzat_After_1402
                     If ObjView.Count = 0 Then
@@ -234,7 +234,7 @@ Partial Public Class FrmInsertBazneshastegi
                         ObjRow_TypeAccsess("Name_Domain") = GetString_AllTypeHokm(_AllTypeHokm._BedehiKosor_GhirRasmi_Nehzat_After_1402)
                         ObjTable_CmbTypeHokm.Rows.Add(ObjRow_TypeAccsess)
                     End If
-                Case _Permission_Bazneshastegi._Sodor_Register_VaghfeHokm, _Permission_Bazneshastegi._Ostan_Register_VaghfeHokm
+                Case _Permission_Bazneshastegi._Sodor_BedehiKosor_SanavatErfaghi_Janbazan_All, _Permission_Bazneshastegi._Sodor_BedehiKosor_SanavatErfaghi_Janbazan_Pish
                     ObjView.RowFilter = "Id_Domain=" & _AllTypeHokm._BedehiKosor_SanavatErfaghi_Janbazan
                     If ObjView.Count = 0 Then
                         ObjRow_TypeAccsess = ObjTable_CmbTypeHokm.NewRow
@@ -242,7 +242,7 @@ Partial Public Class FrmInsertBazneshastegi
                         ObjRow_TypeAccsess("Name_Domain") = GetString_AllTypeHokm(_AllTypeHokm._BedehiKosor_SanavatErfaghi_Janbazan)
                         ObjTable_CmbTypeHokm.Rows.Add(ObjRow_TypeAccsess)
                     End If
-                Case _Permission_Bazneshastegi._Sodor_MoavenatCodeEstekhdami, _Permission_Bazneshastegi._Ostan_MoavenatCodeEstekhdami
+                Case _Permission_Bazneshastegi._Sodor_Form580_Bazneshastegi_All, _Permission_Bazneshastegi._Sodor_Form580_Bazneshastegi_Pish
 
                     If ObjTable_CmbTypeHokm.Rows.Count <> 0 Then
                         ObjView.Table = ObjTable_CmbTypeHokm
@@ -255,7 +255,7 @@ Partial Public Class FrmInsertBazneshastegi
                         ObjTable_CmbTypeHokm.Rows.Add(ObjRow_TypeAccsess)
                     End If
 
-                Case _Permission_Bazneshastegi._Sodor_Register_Taqir, _Permission_Bazneshastegi._Ostan_Register_Taqir
+                Case _Permission_Bazneshastegi._Sodor_Form580_Fot_All, _Permission_Bazneshastegi._Sodor_Form580_Fot_Pish
                     If ObjTable_CmbTypeHokm.Rows.Count <> 0 Then
                         ObjView.Table = ObjTable_CmbTypeHokm
                     End If
@@ -266,7 +266,7 @@ Partial Public Class FrmInsertBazneshastegi
                         ObjRow_TypeAccsess("Name_Domain") = GetString_AllTypeHokm(_AllTypeHokm._Fot)
                         ObjTable_CmbTypeHokm.Rows.Add(ObjRow_TypeAccsess)
                     End If
-                Case _Permission_Bazneshastegi._Sodor_MoavenatKhedmat, _Permission_Bazneshastegi._Ostan_MoavenatKhedmat
+                Case _Permission_Bazneshastegi._Sodor_Form580_Vares_All, _Permission_Bazneshastegi._Sodor_Form580_Vares_Pish
                     If ObjTable_CmbTypeHokm.Rows.Count <> 0 Then
                         ObjView.Table = ObjTable_CmbTypeHokm
                     End If
@@ -280,7 +280,7 @@ Partial Public Class FrmInsertBazneshastegi
 
                 ' BazGasht grants the union of what CodeEstekhdami, Taqir and Khedmat grant:
                 ' _Bazneshastegi, _Fot and _Change.
-                Case _Permission_Bazneshastegi._Sodor_MoavenatBazGasht, _Permission_Bazneshastegi._Ostan_MoavenatBazgasht
+                Case _Permission_Bazneshastegi._Sodor_Form580_All, _Permission_Bazneshastegi._Sodor_Form580_All_Pish
                     ObjRow_TypeAccsess = ObjTable_CmbTypeHokm.NewRow
                     If ObjTable_CmbTypeHokm.Rows.Count <> 0 Then
                         ObjView.Table = ObjTable_CmbTypeHokm
@@ -327,7 +327,7 @@ Partial Public Class FrmInsertBazneshastegi
                         ObjRow_TypeAccsess("Name_Domain") = GetString_AllTypeHokm(_AllTypeHokm._MadeTen)
                         ObjTable_CmbTypeHokm.Rows.Add(ObjRow_TypeAccsess)
                     End If
-                Case _Permission_Bazneshastegi._Sodor_Register_VaghfeHokm, _Permission_Bazneshastegi._Ostan_Register_VaghfeHokm
+                Case _Permission_Bazneshastegi._Sodor_BedehiKosor_SanavatErfaghi_Janbazan_All, _Permission_Bazneshastegi._Sodor_BedehiKosor_SanavatErfaghi_Janbazan_Pish
 
                     ObjView.RowFilter = "Id_Domain=" & _AllTypeHokm._BedehiKosor_SanavatErfaghi_Janbazan
                     If ObjView.Count = 0 Then
@@ -336,7 +336,7 @@ Partial Public Class FrmInsertBazneshastegi
                         ObjRow_TypeAccsess("Name_Domain") = GetString_AllTypeHokm(_AllTypeHokm._BedehiKosor_SanavatErfaghi_Janbazan)
                         ObjTable_CmbTypeHokm.Rows.Add(ObjRow_TypeAccsess)
                     End If
-                Case _Permission_Bazneshastegi._Sodor_Register_Takafol
+                Case _Permission_Bazneshastegi._Register_Takafol
                     ObjView.RowFilter = "Id_Domain=" & _AllTypeHokm._Register_Takafol
                     If ObjView.Count = 0 Then
                         ObjRow_TypeAccsess = ObjTable_CmbTypeHokm.NewRow
@@ -344,7 +344,7 @@ Partial Public Class FrmInsertBazneshastegi
                         ObjRow_TypeAccsess("Name_Domain") = GetString_AllTypeHokm(_AllTypeHokm._Register_Takafol)
                         ObjTable_CmbTypeHokm.Rows.Add(ObjRow_TypeAccsess)
                     End If
-                Case _Permission_Bazneshastegi._Sodor_Register_FogholadeModiriat
+                Case _Permission_Bazneshastegi._Register_HistoryModiriat_Gangzade
                     ' The OR skips the add when either history id is already listed. Only
                     ' _Register_History_FogholadeModiriat is ever added in this method.
                     ObjView.RowFilter = "Id_Domain=" & _AllTypeHokm._Register_History_FogholadeModiriat & " or Id_Domain=" & _AllTypeHokm._History_FogholadeModiriat
@@ -354,7 +354,7 @@ Partial Public Class FrmInsertBazneshastegi
                         ObjRow_TypeAccsess("Name_Domain") = GetString_AllTypeHokm(_AllTypeHokm._Register_History_FogholadeModiriat)
                         ObjTable_CmbTypeHokm.Rows.Add(ObjRow_TypeAccsess)
                     End If
-                Case _Permission_Bazneshastegi._Sodor_Hazine_Estelam, _Permission_Bazneshastegi._Ostan_Hazine_Estelam
+                Case _Permission_Bazneshastegi._SodorHokmVaghfeKhedmati_All, _Permission_Bazneshastegi._SodorHokmVaghfeKhedmati_Pish
                     ObjView.RowFilter = "Id_Domain=" & _AllTypeHokm._Sodor_HokmVaghfeKhedmati
                     If ObjView.Count = 0 Then
                         ObjRow_TypeAccsess = ObjTable_CmbTypeHokm.NewRow
@@ -364,7 +364,7 @@ Partial Public Class FrmInsertBazneshastegi
                     End If
                 ' One permission opens all three Form Five One types. FogholadeKhedmat,
                 ' Form_5Ye_2Aval and Form_5Ye_Rahbary below each open one of them.
-                Case _Permission_Bazneshastegi._Sodor_Padash_PaianKhedmat, _Permission_Bazneshastegi._Ostan_Padash_PaianKhedmat
+                Case _Permission_Bazneshastegi._Sodor_Form_Five_One_All, _Permission_Bazneshastegi._Sodor_Form_Five_One_All_Pish
                     ObjView.RowFilter = "Id_Domain=" & _AllTypeHokm._Sodor_Form_Five_One_VaghfeKhedmati
                     If ObjView.Count = 0 Then
                         ObjRow_TypeAccsess = ObjTable_CmbTypeHokm.NewRow
@@ -387,8 +387,8 @@ Partial Public Class FrmInsertBazneshastegi
                         ObjRow_TypeAccsess("Name_Domain") = GetString_AllTypeHokm(_AllTypeHokm._Sodor_Form_Five_One_CurrentHokm)
                         ObjTable_CmbTypeHokm.Rows.Add(ObjRow_TypeAccsess)
                     End If
-                Case _Permission_Bazneshastegi._Sodor_Register_FogholadeKhedmat,
-                    _Permission_Bazneshastegi._Ostan_Register_FogholadeKhedmat
+                Case _Permission_Bazneshastegi._Sodor_Form_Five_One_VaghfeKhedmati_All,
+                    _Permission_Bazneshastegi._Sodor_Form_Five_One_VaghfeKhedmati_Pish
                     ObjView.RowFilter = "Id_Domain=" & _AllTypeHokm._Sodor_Form_Five_One_VaghfeKhedmati
                     If ObjView.Count = 0 Then
                         ObjRow_TypeAccsess = ObjTable_CmbTypeHokm.NewRow
@@ -396,8 +396,8 @@ Partial Public Class FrmInsertBazneshastegi
                         ObjRow_TypeAccsess("Name_Domain") = GetString_AllTypeHokm(_AllTypeHokm._Sodor_Form_Five_One_VaghfeKhedmati)
                         ObjTable_CmbTypeHokm.Rows.Add(ObjRow_TypeAccsess)
                     End If
-                Case _Permission_Bazneshastegi._Sodor_Form_5Ye_2Aval,
-                    _Permission_Bazneshastegi._Ostan_Form_5Ye_2Aval
+                Case _Permission_Bazneshastegi._Sodor_Form_Five_One_BedehiKosor_All,
+                    _Permission_Bazneshastegi._Sodor_Form_Five_One_BedehiKosor_Pish
                     ObjView.RowFilter = "Id_Domain=" & _AllTypeHokm._Sodor_Form_Five_One_BedehiKosor
                     If ObjView.Count = 0 Then
                         ObjRow_TypeAccsess = ObjTable_CmbTypeHokm.NewRow
@@ -405,8 +405,8 @@ Partial Public Class FrmInsertBazneshastegi
                         ObjRow_TypeAccsess("Name_Domain") = GetString_AllTypeHokm(_AllTypeHokm._Sodor_Form_Five_One_BedehiKosor)
                         ObjTable_CmbTypeHokm.Rows.Add(ObjRow_TypeAccsess)
                     End If
-                Case _Permission_Bazneshastegi._Sodor_Form_5Ye_Rahbary,
-                    _Permission_Bazneshastegi._Ostan_Form_5Ye_Rahbary
+                Case _Permission_Bazneshastegi._Sodor_Form_Five_One_CurrentHokm_All,
+                    _Permission_Bazneshastegi._Sodor_Form_Five_One_CurrentHokm_Pish
                     ObjView.RowFilter = "Id_Domain=" & _AllTypeHokm._Sodor_Form_Five_One_CurrentHokm
                     If ObjView.Count = 0 Then
                         ObjRow_TypeAccsess = ObjTable_CmbTypeHokm.NewRow
@@ -414,8 +414,8 @@ Partial Public Class FrmInsertBazneshastegi
                         ObjRow_TypeAccsess("Name_Domain") = GetString_AllTypeHokm(_AllTypeHokm._Sodor_Form_Five_One_CurrentHokm)
                         ObjTable_CmbTypeHokm.Rows.Add(ObjRow_TypeAccsess)
                     End If
-                Case _Permission_Bazneshastegi._Sodor_Hokm,
-                    _Permission_Bazneshastegi._Ostan_Hokm
+                Case _Permission_Bazneshastegi._SodorHokm_All,
+                    _Permission_Bazneshastegi._SodorHokm_Pish
                     ObjView.RowFilter = "Id_Domain=" & _AllTypeHokm._Sodor_Hokm
                     If ObjView.Count = 0 Then
                         ObjRow_TypeAccsess = ObjTable_CmbTypeHokm.NewRow
@@ -423,7 +423,7 @@ Partial Public Class FrmInsertBazneshastegi
                         ObjRow_TypeAccsess("Name_Domain") = GetString_AllTypeHokm(_AllTypeHokm._Sodor_Hokm)
                         ObjTable_CmbTypeHokm.Rows.Add(ObjRow_TypeAccsess)
                     End If
-                Case _Permission_Bazneshastegi._Sodor_Register_MoafiatAzKosor, _Permission_Bazneshastegi._Ostan_Register_MoafiatAzKosor
+                Case _Permission_Bazneshastegi._Sodor_MoafiatAzKosor_All, _Permission_Bazneshastegi._Sodor_MoafiatAzKosor_Pish
 
                     ObjView.RowFilter = "Id_Domain=" & _AllTypeHokm._MoafiatAzKosor
                     If ObjView.Count = 0 Then
@@ -432,8 +432,8 @@ Partial Public Class FrmInsertBazneshastegi
                         ObjRow_TypeAccsess("Name_Domain") = GetString_AllTypeHokm(_AllTypeHokm._MoafiatAzKosor)
                         ObjTable_CmbTypeHokm.Rows.Add(ObjRow_TypeAccsess)
                     End If
-                Case _Permission_Bazneshastegi._Sodor_Modiriat_PadashPaianKhedmatVaZakhireMorkhasi,
-                    _Permission_Bazneshastegi._Ostan_Modiriat_PadashPaianKhedmatVaZakhireMorkhasi
+                Case _Permission_Bazneshastegi._Sodor_PadashPaianKhedmatVaZakhireMorkhasi_All,
+                    _Permission_Bazneshastegi._Sodor_PadashPaianKhedmatVaZakhireMorkhasi_Pish
 
                     ObjView.RowFilter = "Id_Domain=" & _AllTypeHokm._PadashPaianKhedmatVaZakhireMorkhasi
                     If ObjView.Count = 0 Then
@@ -442,8 +442,8 @@ Partial Public Class FrmInsertBazneshastegi
                         ObjRow_TypeAccsess("Name_Domain") = GetString_AllTypeHokm(_AllTypeHokm._PadashPaianKhedmatVaZakhireMorkhasi)
                         ObjTable_CmbTypeHokm.Rows.Add(ObjRow_TypeAccsess)
                     End If
-                Case _Permission_Bazneshastegi._Sodor_Modiriat_Form5AzKarOftadegi,
-                    _Permission_Bazneshastegi._Ostan_Modiriat_Form5AzKarOftadegi
+                Case _Permission_Bazneshastegi._Sodor_FormAzKarOftadegi_All,
+                    _Permission_Bazneshastegi._Sodor_FormAzKarOftadegi_Pish
                     ObjView.RowFilter = "Id_Domain=" & _AllTypeHokm._FormAzKarOftadegi
                     If ObjView.Count = 0 Then
                         ObjRow_TypeAccsess = ObjTable_CmbTypeHokm.NewRow
@@ -451,8 +451,8 @@ Partial Public Class FrmInsertBazneshastegi
                         ObjRow_TypeAccsess("Name_Domain") = GetString_AllTypeHokm(_AllTypeHokm._FormAzKarOftadegi)
                         ObjTable_CmbTypeHokm.Rows.Add(ObjRow_TypeAccsess)
                     End If
-                Case _Permission_Bazneshastegi._Sodor_Modiriat_HazineSafar,
-                    _Permission_Bazneshastegi._Ostan_Modiriat_HazineSafar
+                Case _Permission_Bazneshastegi._Sodor_HazineSafar_All,
+                    _Permission_Bazneshastegi._Sodor_HazineSafar_Pish
                     ObjView.RowFilter = "Id_Domain=" & _AllTypeHokm._HazineSafar
                     If ObjView.Count = 0 Then
                         ObjRow_TypeAccsess = ObjTable_CmbTypeHokm.NewRow

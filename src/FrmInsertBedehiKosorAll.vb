@@ -36,7 +36,7 @@ Public Class FrmInsertBedehiKosorAll
         Dim tablename As String, columnPardakht As String, columnFi As String, columnScore As String
         ' Walks every payment position before the _NULL one. Each position supplies its table,
         ' amount, score and code column names.
-        For i As Integer = 1 To ClsGlobal._GetPosition_For_CodePardakht_All(ClsGlobal.CodePardakht._NULL) - 1
+        For i As Integer = 1 To ClsGlobal._GetPosition_For_CodePardakht_All(ClsGlobal.CodePardakht._None) - 1
             tablename = ClsGlobal._GetNamesItem_For_Position(i, "TablesName", False)
             columnFi = ClsGlobal._GetNamesItem_For_Position(i, "Fi", True)
             columnScore = ClsGlobal._GetNamesItem_For_Position(i, "Score", True)

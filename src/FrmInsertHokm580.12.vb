@@ -105,7 +105,7 @@ Partial Public Class FrmInsertHokm580
             NumMabnaHesab.Value = ClsGlobal._Calc_Mabna(NumGoroh.Value, NumSal.Value)
             'calculate Fogholadeh Sakhti Kar and Fogholadeh Barjastegi 26-01-1400
             Dim Darsad_FogholSakhtiKar As Double = 0.01 * ClsGlobal._calc_FogholadeShoghl(TxtDtStart.Text.Split("/"c)(0), TxtDtStart.Text.Split("/"c)(1), TxtDtStart.Text.Split("/"c)(2),
-                                        CmbMadrak.SelectedValue, CmbMaghta.SelectedValue, NumGoroh.Value, CmbPostHam.SelectedValue, CmbRastehHam.SelectedValue, 0, ClsGlobal._Faraiand.Forghani, "")
+                                        CmbMadrak.SelectedValue, CmbMaghta.SelectedValue, NumGoroh.Value, CmbPostHam.SelectedValue, CmbRastehHam.SelectedValue, 0, ClsGlobal._Faraiand.Bazneshastegi, "")
             NumFogholadeShoghlHam.Value = Darsad_FogholSakhtiKar * NumMabna.Value
             NumFogholadeShoghlHesab.Value = Darsad_FogholSakhtiKar * NumMabnaHesab.Value
             If Ckbbarjestegi.Checked Then

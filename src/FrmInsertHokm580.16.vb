@@ -213,9 +213,9 @@ Partial Public Class FrmInsertHokm580
                             ' 20,000,000. The Delete switch decides which total receives it.
                             If IIf(IsDBNull(_Var_Row("FogholadeIsarGari51_Hokm")), 0, _Var_Row("FogholadeIsarGari51_Hokm")) <> 0 Then
                                 If ClsGlobal._Form580_FogholadeIsargari51_Delete Then
-                                    _Var_TafavotTatbigh_Maghamat += CLng(Math.Round(ClsGlobal._Calc_Hadeaghal_Hoghogh(IIf(IsDBNull(_Var_Row("Sal")), 0, _Var_Row("Sal")), ClsGlobal._Taahol.Saal, True) * 0.25))
+                                    _Var_TafavotTatbigh_Maghamat += CLng(Math.Round(ClsGlobal._Calc_Hadeaghal_Hoghogh(IIf(IsDBNull(_Var_Row("Sal")), 0, _Var_Row("Sal")), ClsGlobal._Taahol._None, True) * 0.25))
                                 Else
-                                    _Var_FogholadeSakhtKar_Shoghl_FogholAdenDolai += CLng(Math.Round(ClsGlobal._Calc_Hadeaghal_Hoghogh(IIf(IsDBNull(_Var_Row("Sal")), 0, _Var_Row("Sal")), ClsGlobal._Taahol.Saal, True) * 0.25))
+                                    _Var_FogholadeSakhtKar_Shoghl_FogholAdenDolai += CLng(Math.Round(ClsGlobal._Calc_Hadeaghal_Hoghogh(IIf(IsDBNull(_Var_Row("Sal")), 0, _Var_Row("Sal")), ClsGlobal._Taahol._None, True) * 0.25))
                                 End If
 
                             End If
@@ -278,20 +278,20 @@ Partial Public Class FrmInsertHokm580
                                 ' both totals together. In this mode the whole gap is returned.
                                 ' For example, a minimum of 100,000,000 against totals of
                                 ' 60,000,000 and 20,000,000 gives 20,000,000.
-                                If CLng(ClsGlobal._Calc_TafavotTatbigh_J_1_B_Alef_T_12(IIf(IsDBNull(_Var_Row("Sal")), 0, _Var_Row("Sal")), ClsGlobal._Taahol.Saal, True) * TafavotTatbigh_J_1_B_Alef_T_12) > _Var_FogholadeSakhtKar_Shoghl_FogholAdenDolai + _Var_TafavotTatbigh_Maghamat Then
-                                    row("Value") = (CLng(ClsGlobal._Calc_TafavotTatbigh_J_1_B_Alef_T_12(IIf(IsDBNull(_Var_Row("Sal")), 0, _Var_Row("Sal")), ClsGlobal._Taahol.Saal, True) * TafavotTatbigh_J_1_B_Alef_T_12) - _Var_FogholadeSakhtKar_Shoghl_FogholAdenDolai - _Var_TafavotTatbigh_Maghamat)
+                                If CLng(ClsGlobal._Calc_TafavotTatbigh_J_1_B_Alef_T_12(IIf(IsDBNull(_Var_Row("Sal")), 0, _Var_Row("Sal")), ClsGlobal._Taahol._None, True) * TafavotTatbigh_J_1_B_Alef_T_12) > _Var_FogholadeSakhtKar_Shoghl_FogholAdenDolai + _Var_TafavotTatbigh_Maghamat Then
+                                    row("Value") = (CLng(ClsGlobal._Calc_TafavotTatbigh_J_1_B_Alef_T_12(IIf(IsDBNull(_Var_Row("Sal")), 0, _Var_Row("Sal")), ClsGlobal._Taahol._None, True) * TafavotTatbigh_J_1_B_Alef_T_12) - _Var_FogholadeSakhtKar_Shoghl_FogholAdenDolai - _Var_TafavotTatbigh_Maghamat)
                                 End If
 
                             Else
 
 
-                                If CLng(ClsGlobal._Calc_TafavotTatbigh_J_1_B_Alef_T_12(IIf(IsDBNull(_Var_Row("Sal")), 0, _Var_Row("Sal")), ClsGlobal._Taahol.Saal, True) * TafavotTatbigh_J_1_B_Alef_T_12) > _Var_FogholadeSakhtKar_Shoghl_FogholAdenDolai + _Var_TafavotTatbigh_Maghamat Then
+                                If CLng(ClsGlobal._Calc_TafavotTatbigh_J_1_B_Alef_T_12(IIf(IsDBNull(_Var_Row("Sal")), 0, _Var_Row("Sal")), ClsGlobal._Taahol._None, True) * TafavotTatbigh_J_1_B_Alef_T_12) > _Var_FogholadeSakhtKar_Shoghl_FogholAdenDolai + _Var_TafavotTatbigh_Maghamat Then
                                     ' Here only the first total's share of the gap is returned.
                                     ' With the same figures, 60,000,000 / 80,000,000 × 20,000,000
                                     ' = 15,000,000. When both totals are zero the share is 0/0,
                                     ' CLng cannot convert the result, and the exception ends in
                                     ' the catch block below.
-                                    row("Value") = CLng(_Var_FogholadeSakhtKar_Shoghl_FogholAdenDolai / (_Var_FogholadeSakhtKar_Shoghl_FogholAdenDolai + _Var_TafavotTatbigh_Maghamat) * (CLng(ClsGlobal._Calc_TafavotTatbigh_J_1_B_Alef_T_12(IIf(IsDBNull(_Var_Row("Sal")), 0, _Var_Row("Sal")), ClsGlobal._Taahol.Saal, True) * TafavotTatbigh_J_1_B_Alef_T_12) - _Var_FogholadeSakhtKar_Shoghl_FogholAdenDolai - _Var_TafavotTatbigh_Maghamat))
+                                    row("Value") = CLng(_Var_FogholadeSakhtKar_Shoghl_FogholAdenDolai / (_Var_FogholadeSakhtKar_Shoghl_FogholAdenDolai + _Var_TafavotTatbigh_Maghamat) * (CLng(ClsGlobal._Calc_TafavotTatbigh_J_1_B_Alef_T_12(IIf(IsDBNull(_Var_Row("Sal")), 0, _Var_Row("Sal")), ClsGlobal._Taahol._None, True) * TafavotTatbigh_J_1_B_Alef_T_12) - _Var_FogholadeSakhtKar_Shoghl_FogholAdenDolai - _Var_TafavotTatbigh_Maghamat))
                                 End If
 
                             End If
@@ -375,15 +375,15 @@ Partial Public Class FrmInsertHokm580
 
                                 ' In this mode the minimum is looked up by the four-digit start
                                 ' year instead of Sal.
-                                If CLng(ClsGlobal._Calc_TafavotTatbigh_J_1_B_Alef_T_12(IIf(IsDBNull(_Var_Row("Dtstart")), "1388/01/01", _Var_Row("Dtstart")).ToString.Substring(0, 4), ClsGlobal._Taahol.Saal, True) * TafavotTatbigh_J_1_B_Alef_T_12) > _Var_FogholadeSakhtKar_Shoghl_FogholAdenDolai + _Var_TafavotTatbigh_Maghamat Then
-                                    row("Value") = (CLng(ClsGlobal._Calc_TafavotTatbigh_J_1_B_Alef_T_12(IIf(IsDBNull(_Var_Row("Dtstart")), "1388/01/01", _Var_Row("Dtstart")).ToString.Substring(0, 4), ClsGlobal._Taahol.Saal, True) * TafavotTatbigh_J_1_B_Alef_T_12) - _Var_FogholadeSakhtKar_Shoghl_FogholAdenDolai - _Var_TafavotTatbigh_Maghamat)
+                                If CLng(ClsGlobal._Calc_TafavotTatbigh_J_1_B_Alef_T_12(IIf(IsDBNull(_Var_Row("Dtstart")), "1388/01/01", _Var_Row("Dtstart")).ToString.Substring(0, 4), ClsGlobal._Taahol._None, True) * TafavotTatbigh_J_1_B_Alef_T_12) > _Var_FogholadeSakhtKar_Shoghl_FogholAdenDolai + _Var_TafavotTatbigh_Maghamat Then
+                                    row("Value") = (CLng(ClsGlobal._Calc_TafavotTatbigh_J_1_B_Alef_T_12(IIf(IsDBNull(_Var_Row("Dtstart")), "1388/01/01", _Var_Row("Dtstart")).ToString.Substring(0, 4), ClsGlobal._Taahol._None, True) * TafavotTatbigh_J_1_B_Alef_T_12) - _Var_FogholadeSakhtKar_Shoghl_FogholAdenDolai - _Var_TafavotTatbigh_Maghamat)
                                 End If
 
                             Else
 
 
-                                If CLng(ClsGlobal._Calc_TafavotTatbigh_J_1_B_Alef_T_12(IIf(IsDBNull(_Var_Row("Dtstart")), "1388/01/01", _Var_Row("Dtstart")).ToString.Substring(0, 4), ClsGlobal._Taahol.Saal, True) * TafavotTatbigh_J_1_B_Alef_T_12) > _Var_FogholadeSakhtKar_Shoghl_FogholAdenDolai + _Var_TafavotTatbigh_Maghamat Then
-                                    row("Value") = CLng(_Var_FogholadeSakhtKar_Shoghl_FogholAdenDolai / (_Var_FogholadeSakhtKar_Shoghl_FogholAdenDolai + _Var_TafavotTatbigh_Maghamat) * (CLng(ClsGlobal._Calc_TafavotTatbigh_J_1_B_Alef_T_12(IIf(IsDBNull(_Var_Row("Dtstart")), "1388/01/01", _Var_Row("Dtstart")).ToString.Substring(0, 4), ClsGlobal._Taahol.Saal, True) * TafavotTatbigh_J_1_B_Alef_T_12) - _Var_FogholadeSakhtKar_Shoghl_FogholAdenDolai - _Var_TafavotTatbigh_Maghamat))
+                                If CLng(ClsGlobal._Calc_TafavotTatbigh_J_1_B_Alef_T_12(IIf(IsDBNull(_Var_Row("Dtstart")), "1388/01/01", _Var_Row("Dtstart")).ToString.Substring(0, 4), ClsGlobal._Taahol._None, True) * TafavotTatbigh_J_1_B_Alef_T_12) > _Var_FogholadeSakhtKar_Shoghl_FogholAdenDolai + _Var_TafavotTatbigh_Maghamat Then
+                                    row("Value") = CLng(_Var_FogholadeSakhtKar_Shoghl_FogholAdenDolai / (_Var_FogholadeSakhtKar_Shoghl_FogholAdenDolai + _Var_TafavotTatbigh_Maghamat) * (CLng(ClsGlobal._Calc_TafavotTatbigh_J_1_B_Alef_T_12(IIf(IsDBNull(_Var_Row("Dtstart")), "1388/01/01", _Var_Row("Dtstart")).ToString.Substring(0, 4), ClsGlobal._Taahol._None, True) * TafavotTatbigh_J_1_B_Alef_T_12) - _Var_FogholadeSakhtKar_Shoghl_FogholAdenDolai - _Var_TafavotTatbigh_Maghamat))
                                 End If
 
                             End If
@@ -487,15 +487,15 @@ Partial Public Class FrmInsertHokm580
 
                                 If ClsGlobal._Form580_TafavotTatbigh_J_1_B_Alef_T_12_No_Subract_MashmolNoKosor Then
 
-                                    If CLng(ClsGlobal._Calc_TafavotTatbigh_J_1_B_Alef_T_12(IIf(IsDBNull(_Var_Row("Sal")), 0, _Var_Row("Sal")), ClsGlobal._Taahol.Saal, True) * TafavotTatbigh_J_1_B_Alef_T_12) > sum1 + sum2 Then
-                                        row("Value") = (CLng(ClsGlobal._Calc_TafavotTatbigh_J_1_B_Alef_T_12(IIf(IsDBNull(_Var_Row("Sal")), 0, _Var_Row("Sal")), ClsGlobal._Taahol.Saal, True) * TafavotTatbigh_J_1_B_Alef_T_12) - sum1 - sum2)
+                                    If CLng(ClsGlobal._Calc_TafavotTatbigh_J_1_B_Alef_T_12(IIf(IsDBNull(_Var_Row("Sal")), 0, _Var_Row("Sal")), ClsGlobal._Taahol._None, True) * TafavotTatbigh_J_1_B_Alef_T_12) > sum1 + sum2 Then
+                                        row("Value") = (CLng(ClsGlobal._Calc_TafavotTatbigh_J_1_B_Alef_T_12(IIf(IsDBNull(_Var_Row("Sal")), 0, _Var_Row("Sal")), ClsGlobal._Taahol._None, True) * TafavotTatbigh_J_1_B_Alef_T_12) - sum1 - sum2)
                                     End If
 
                                 Else
 
 
-                                    If CLng(ClsGlobal._Calc_TafavotTatbigh_J_1_B_Alef_T_12(IIf(IsDBNull(_Var_Row("Sal")), 0, _Var_Row("Sal")), ClsGlobal._Taahol.Saal, True) * TafavotTatbigh_J_1_B_Alef_T_12) > sum1 + sum2 Then
-                                        row("Value") = CLng(sum1 / (sum1 + sum2) * (CLng(ClsGlobal._Calc_TafavotTatbigh_J_1_B_Alef_T_12(IIf(IsDBNull(_Var_Row("Sal")), 0, _Var_Row("Sal")), ClsGlobal._Taahol.Saal, True) * TafavotTatbigh_J_1_B_Alef_T_12) - sum1 - sum2))
+                                    If CLng(ClsGlobal._Calc_TafavotTatbigh_J_1_B_Alef_T_12(IIf(IsDBNull(_Var_Row("Sal")), 0, _Var_Row("Sal")), ClsGlobal._Taahol._None, True) * TafavotTatbigh_J_1_B_Alef_T_12) > sum1 + sum2 Then
+                                        row("Value") = CLng(sum1 / (sum1 + sum2) * (CLng(ClsGlobal._Calc_TafavotTatbigh_J_1_B_Alef_T_12(IIf(IsDBNull(_Var_Row("Sal")), 0, _Var_Row("Sal")), ClsGlobal._Taahol._None, True) * TafavotTatbigh_J_1_B_Alef_T_12) - sum1 - sum2))
                                     End If
 
                                 End If
@@ -551,7 +551,7 @@ Partial Public Class FrmInsertHokm580
                                 ' goes to sum1.
                                 If IIf(IsDBNull(_Var_Row("FogholadeIsarGari51")), 0, _Var_Row("FogholadeIsarGari51")) <> 0 Then
                                     If ClsGlobal._Form580_FogholadeIsargari51_Delete Then
-                                        sum2 += CLng(Math.Round(ClsGlobal._Calc_Hadeaghal_Hoghogh(IIf(IsDBNull(_Var_Row("Dtstart")), "1388/01/01", _Var_Row("Dtstart")), ClsGlobal._Taahol.Saal, True) * 0.25))
+                                        sum2 += CLng(Math.Round(ClsGlobal._Calc_Hadeaghal_Hoghogh(IIf(IsDBNull(_Var_Row("Dtstart")), "1388/01/01", _Var_Row("Dtstart")), ClsGlobal._Taahol._None, True) * 0.25))
                                     Else
                                         sum1 += CLng(IIf(IsDBNull(_Var_Row("FogholadeIsarGari51")), 0, _Var_Row("FogholadeIsarGari51")) * 0.25)
                                     End If
@@ -597,8 +597,8 @@ Partial Public Class FrmInsertHokm580
 
                                     ' Here the whole Dtstart string is passed to the minimum
                                     ' lookup.
-                                    If CLng(ClsGlobal._Calc_TafavotTatbigh_J_1_B_Alef_T_12(IIf(IsDBNull(_Var_Row("Dtstart")), "1388/01/01", _Var_Row("Dtstart")), ClsGlobal._Taahol.Saal, True) * TafavotTatbigh_J_1_B_Alef_T_12) > sum1 + sum2 Then
-                                        row("Value") = (CLng(ClsGlobal._Calc_TafavotTatbigh_J_1_B_Alef_T_12(IIf(IsDBNull(_Var_Row("Dtstart")), "1388/01/01", _Var_Row("Dtstart")), ClsGlobal._Taahol.Saal, True) * TafavotTatbigh_J_1_B_Alef_T_12) - sum1 - sum2)
+                                    If CLng(ClsGlobal._Calc_TafavotTatbigh_J_1_B_Alef_T_12(IIf(IsDBNull(_Var_Row("Dtstart")), "1388/01/01", _Var_Row("Dtstart")), ClsGlobal._Taahol._None, True) * TafavotTatbigh_J_1_B_Alef_T_12) > sum1 + sum2 Then
+                                        row("Value") = (CLng(ClsGlobal._Calc_TafavotTatbigh_J_1_B_Alef_T_12(IIf(IsDBNull(_Var_Row("Dtstart")), "1388/01/01", _Var_Row("Dtstart")), ClsGlobal._Taahol._None, True) * TafavotTatbigh_J_1_B_Alef_T_12) - sum1 - sum2)
                                     Else
                                         ' Unlike the other comparisons, this branch writes an
                                         ' explicit zero when the totals reach the minimum.
@@ -607,8 +607,8 @@ Partial Public Class FrmInsertHokm580
                                 Else
 
 
-                                    If CLng(ClsGlobal._Calc_TafavotTatbigh_J_1_B_Alef_T_12(IIf(IsDBNull(_Var_Row("Dtstart")), "1388/01/01", _Var_Row("Dtstart")), ClsGlobal._Taahol.Saal, True) * TafavotTatbigh_J_1_B_Alef_T_12) > sum1 + sum2 Then
-                                        row("Value") = CLng(sum1 / (sum1 + sum2) * (CLng(ClsGlobal._Calc_TafavotTatbigh_J_1_B_Alef_T_12(IIf(IsDBNull(_Var_Row("Dtstart")), "1388/01/01", _Var_Row("Dtstart")), ClsGlobal._Taahol.Saal, True) * TafavotTatbigh_J_1_B_Alef_T_12) - sum1 - sum2))
+                                    If CLng(ClsGlobal._Calc_TafavotTatbigh_J_1_B_Alef_T_12(IIf(IsDBNull(_Var_Row("Dtstart")), "1388/01/01", _Var_Row("Dtstart")), ClsGlobal._Taahol._None, True) * TafavotTatbigh_J_1_B_Alef_T_12) > sum1 + sum2 Then
+                                        row("Value") = CLng(sum1 / (sum1 + sum2) * (CLng(ClsGlobal._Calc_TafavotTatbigh_J_1_B_Alef_T_12(IIf(IsDBNull(_Var_Row("Dtstart")), "1388/01/01", _Var_Row("Dtstart")), ClsGlobal._Taahol._None, True) * TafavotTatbigh_J_1_B_Alef_T_12) - sum1 - sum2))
                                     Else
                                         row("Value") = 0
                                     End If

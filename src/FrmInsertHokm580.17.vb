@@ -76,7 +76,7 @@ Partial Public Class FrmInsertHokm580
                             _Var_SumOther += IIf(IsDBNull(_Var_Row("TafavotTatbigh_Maghamat_Hokm")), 0, _Var_Row("TafavotTatbigh_Maghamat_Hokm"))
                             ' A fixed 25% of the Sal minimum is added. Example: a minimum of
                             ' 10,000,000 adds 2,500,000.
-                            _Var_SumOther += CLng(_Calc_Hadeaghal_Hoghogh(IIf(IsDBNull(_Var_Row("Sal")), 0, _Var_Row("Sal")), ClsGlobal._Taahol.NoTaahol, True) * 25 / 100)
+                            _Var_SumOther += CLng(_Calc_Hadeaghal_Hoghogh(IIf(IsDBNull(_Var_Row("Sal")), 0, _Var_Row("Sal")), ClsGlobal._Taahol._None, True) * 25 / 100)
                             ' This guards the divisions below. When all four base decree amounts
                             ' are 0, the BadiAbohava and ToseaYafteh shares are left out entirely.
                             If IIf(IsDBNull(_Var_Row("Shoghl_Hokm")), 0, _Var_Row("Shoghl_Hokm")) + IIf(IsDBNull(_Var_Row("FogholadeModiriat_Hokm")), 0, _Var_Row("FogholadeModiriat_Hokm")) + IIf(IsDBNull(_Var_Row("Shaghel_Hokm")), 0, _Var_Row("Shaghel_Hokm")) + IIf(IsDBNull(_Var_Row("TafavotTatbigh_Hokm")), 0, _Var_Row("TafavotTatbigh_Hokm")) <> 0 Then
@@ -92,8 +92,8 @@ Partial Public Class FrmInsertHokm580
                             _Var_SumOther += CLng(IIf(IsDBNull(_Var_Row("FogholadeHemayatGhazai_Hokm")), 0, _Var_Row("FogholadeHemayatGhazai_Hokm")) / Calc_Zarib(IIf(IsDBNull(_Var_Row("Dtstart")), "1388/01/01", _Var_Row("Dtstart")).ToString.Substring(0, 4), 0) * _Zarib)
                             ' Value is assigned only when the scaled minimum exceeds the sum.
                             ' Otherwise it is left unassigned on this row.
-                            If CLng(_Calc_Hadeaghal_Hoghogh(IIf(IsDBNull(_Var_Row("Sal")), 0, _Var_Row("Sal")), ClsGlobal._Taahol.NoTaahol, True) * _Var_Frozen) > _Var_SumOther Then
-                                _Row_Item("Value") = _Calc_Hadeaghal_Hoghogh(IIf(IsDBNull(_Var_Row("Sal")), 0, _Var_Row("Sal")), ClsGlobal._Taahol.NoTaahol, True) - (_Var_SumOther)
+                            If CLng(_Calc_Hadeaghal_Hoghogh(IIf(IsDBNull(_Var_Row("Sal")), 0, _Var_Row("Sal")), ClsGlobal._Taahol._None, True) * _Var_Frozen) > _Var_SumOther Then
+                                _Row_Item("Value") = _Calc_Hadeaghal_Hoghogh(IIf(IsDBNull(_Var_Row("Sal")), 0, _Var_Row("Sal")), ClsGlobal._Taahol._None, True) - (_Var_SumOther)
                             End If
                         Else
                             ' Decree amounts are summed as stored, with no coefficient rescaling.
@@ -123,8 +123,8 @@ Partial Public Class FrmInsertHokm580
                             _Var_SumOther += IIf(IsDBNull(_Var_Row("FogholadeHemayatGhazai_Hokm")), 0, _Var_Row("FogholadeHemayatGhazai_Hokm"))
                             ' This branch passes the Dtstart year to the minimum lookup instead of
                             ' Sal.
-                            If CLng(_Calc_Hadeaghal_Hoghogh(IIf(IsDBNull(_Var_Row("Dtstart")), "1388/01/01", _Var_Row("Dtstart")).ToString.Substring(0, 4), ClsGlobal._Taahol.NoTaahol, True) * _Var_Frozen) > _Var_SumOther Then
-                                _Row_Item("Value") = _Calc_Hadeaghal_Hoghogh(IIf(IsDBNull(_Var_Row("Dtstart")), "1388/01/01", _Var_Row("Dtstart")).ToString.Substring(0, 4), ClsGlobal._Taahol.NoTaahol, True) - (_Var_SumOther)
+                            If CLng(_Calc_Hadeaghal_Hoghogh(IIf(IsDBNull(_Var_Row("Dtstart")), "1388/01/01", _Var_Row("Dtstart")).ToString.Substring(0, 4), ClsGlobal._Taahol._None, True) * _Var_Frozen) > _Var_SumOther Then
+                                _Row_Item("Value") = _Calc_Hadeaghal_Hoghogh(IIf(IsDBNull(_Var_Row("Dtstart")), "1388/01/01", _Var_Row("Dtstart")).ToString.Substring(0, 4), ClsGlobal._Taahol._None, True) - (_Var_SumOther)
                             End If
                         End If
                         ' The decree-amount row is added on both branches, even when Value was
@@ -168,8 +168,8 @@ Partial Public Class FrmInsertHokm580
                             _Sum_HadeaghalDaryafti += CLng(IIf(IsDBNull(_Var_Row("FogholadeHemayatGhazai_Hokm")), 0, _Var_Row("FogholadeHemayatGhazai_Hokm")) / Calc_Zarib(IIf(IsDBNull(_Var_Row("Dtstart")), "1388/01/01", _Var_Row("Dtstart")).ToString.Substring(0, 4), 0) * _Zarib)
                             ' The form side is compared with the Sal minimum, scaled by the same
                             ' factor as the decree side.
-                            If CLng(_Calc_Hadeaghal_Hoghogh(IIf(IsDBNull(_Var_Row("Sal")), 0, _Var_Row("Sal")), ClsGlobal._Taahol.NoTaahol, True) * _Var_Frozen) > _Sum_HadeaghalDaryafti Then
-                                _Row_Item("Value") = _Calc_Hadeaghal_Hoghogh(IIf(IsDBNull(_Var_Row("Sal")), 0, _Var_Row("Sal")), ClsGlobal._Taahol.NoTaahol, True) - (_Sum_HadeaghalDaryafti)
+                            If CLng(_Calc_Hadeaghal_Hoghogh(IIf(IsDBNull(_Var_Row("Sal")), 0, _Var_Row("Sal")), ClsGlobal._Taahol._None, True) * _Var_Frozen) > _Sum_HadeaghalDaryafti Then
+                                _Row_Item("Value") = _Calc_Hadeaghal_Hoghogh(IIf(IsDBNull(_Var_Row("Sal")), 0, _Var_Row("Sal")), ClsGlobal._Taahol._None, True) - (_Sum_HadeaghalDaryafti)
                             End If
                         Else
                             ' Form scores are priced at the Dtstart-year coefficient, not at
@@ -215,8 +215,8 @@ Partial Public Class FrmInsertHokm580
                             _Sum_HadeaghalDaryafti += CLng(IIf(IsDBNull(_Var_Row("Score_FogholadeHemayatGhazai_Hokm")), 0, _Var_Row("Score_FogholadeHemayatGhazai_Hokm")) / Calc_Zarib(IIf(IsDBNull(_Var_Row("Dtstart")), "1388/01/01", _Var_Row("Dtstart")).ToString.Substring(0, 4), 0) * _Zarib)
                             ' Unlike the other branches, Value is set to 0 explicitly when the
                             ' minimum is already met.
-                            If CLng(_Calc_Hadeaghal_Hoghogh(IIf(IsDBNull(_Var_Row("Dtstart")), "1388/01/01", _Var_Row("Dtstart")), ClsGlobal._Taahol.NoTaahol, True) * _Var_Frozen) > _Sum_HadeaghalDaryafti Then
-                                _Row_Item("Value") = _Calc_Hadeaghal_Hoghogh(IIf(IsDBNull(_Var_Row("Dtstart")), "1388/01/01", _Var_Row("Dtstart")), ClsGlobal._Taahol.NoTaahol, True) - (_Sum_HadeaghalDaryafti)
+                            If CLng(_Calc_Hadeaghal_Hoghogh(IIf(IsDBNull(_Var_Row("Dtstart")), "1388/01/01", _Var_Row("Dtstart")), ClsGlobal._Taahol._None, True) * _Var_Frozen) > _Sum_HadeaghalDaryafti Then
+                                _Row_Item("Value") = _Calc_Hadeaghal_Hoghogh(IIf(IsDBNull(_Var_Row("Dtstart")), "1388/01/01", _Var_Row("Dtstart")), ClsGlobal._Taahol._None, True) - (_Sum_HadeaghalDaryafti)
                             Else
                                 _Row_Item("Value") = 0
                             End If

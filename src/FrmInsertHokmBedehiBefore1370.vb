@@ -130,7 +130,7 @@ Public Class FrmInsertHokmBedehiBefore1370
             Dim _Post As Integer = ClsGlobal._Post.Omlyat_Kharej_az_Set
             Dim _Rasteh As Integer = ClsGlobal._Rasteh.intact
             Dim _Khar_Baradar As Integer = 0 '"0 = Nadarad"
-            Dim _Faraiand As Integer = ClsGlobal._Faraiand.Cres
+            Dim _Faraiand As Integer = ClsGlobal._Faraiand.Bazneshastegi
 
             Dim Description As String = ""
 

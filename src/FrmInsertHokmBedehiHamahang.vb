@@ -145,9 +145,9 @@ Public Class FrmInsertHokmBedehiHamahang
             ' When no post is selected from the list, typed post text is not used for the
             ' calculation. The fixed _p37_karfarmayk2 post stands in for it.
             If CmbPost.SelectedIndex <> -1 Then
-                _FogholadeShoghl = ClsGlobal._calc_FogholadeShoghl(TxtDtEjra.Text.Substring(0, 4), TxtDtEjra.Text.Substring(5, 2), TxtDtEjra.Text.Substring(8, 2), CmbMadrak.SelectedValue, CmbMaghta.SelectedValue, NumGoroh.Value, CmbPost.SelectedValue, CmbRasteh.SelectedValue, 0, ClsGlobal._Faraiand.Investor, "")
+                _FogholadeShoghl = ClsGlobal._calc_FogholadeShoghl(TxtDtEjra.Text.Substring(0, 4), TxtDtEjra.Text.Substring(5, 2), TxtDtEjra.Text.Substring(8, 2), CmbMadrak.SelectedValue, CmbMaghta.SelectedValue, NumGoroh.Value, CmbPost.SelectedValue, CmbRasteh.SelectedValue, 0, ClsGlobal._Faraiand.Bazneshastegi, "")
             Else
-                _FogholadeShoghl = ClsGlobal._calc_FogholadeShoghl(TxtDtEjra.Text.Substring(0, 4), TxtDtEjra.Text.Substring(5, 2), TxtDtEjra.Text.Substring(8, 2), CmbMadrak.SelectedValue, CmbMaghta.SelectedValue, NumGoroh.Value, ClsGlobal._Post._p37_karfarmayk2, CmbRasteh.SelectedValue, 0, ClsGlobal._Faraiand.Investor, "")
+                _FogholadeShoghl = ClsGlobal._calc_FogholadeShoghl(TxtDtEjra.Text.Substring(0, 4), TxtDtEjra.Text.Substring(5, 2), TxtDtEjra.Text.Substring(8, 2), CmbMadrak.SelectedValue, CmbMaghta.SelectedValue, NumGoroh.Value, ClsGlobal._Post._Seraiedar, CmbRasteh.SelectedValue, 0, ClsGlobal._Faraiand.Bazneshastegi, "")
 
             End If
             ' The row is prepared first, but it joins the table only when the allowance is
@@ -195,9 +195,9 @@ Public Class FrmInsertHokmBedehiHamahang
 
                         Case ClsGlobal._Item_CodePardakht.FogholadeShoghl
                             If CmbPost.SelectedIndex <> -1 Then
-                                _Jam += ClsGlobal._calc_FogholadeShoghl(TxtDtEjra.Text.Substring(0, 4), TxtDtEjra.Text.Substring(5, 2), TxtDtEjra.Text.Substring(8, 2), CmbMadrak.SelectedValue, CmbMaghta.SelectedValue, NumGoroh.Value, CmbPost.SelectedValue, CmbRasteh.SelectedValue, 0, ClsGlobal._Faraiand.Investor, "")
+                                _Jam += ClsGlobal._calc_FogholadeShoghl(TxtDtEjra.Text.Substring(0, 4), TxtDtEjra.Text.Substring(5, 2), TxtDtEjra.Text.Substring(8, 2), CmbMadrak.SelectedValue, CmbMaghta.SelectedValue, NumGoroh.Value, CmbPost.SelectedValue, CmbRasteh.SelectedValue, 0, ClsGlobal._Faraiand.Bazneshastegi, "")
                             Else
-                                _Jam += ClsGlobal._calc_FogholadeShoghl(TxtDtEjra.Text.Substring(0, 4), TxtDtEjra.Text.Substring(5, 2), TxtDtEjra.Text.Substring(8, 2), CmbMadrak.SelectedValue, CmbMaghta.SelectedValue, NumGoroh.Value, ClsGlobal._Post._p37_karfarmayk2, CmbRasteh.SelectedValue, 0, ClsGlobal._Faraiand.Investor, "")
+                                _Jam += ClsGlobal._calc_FogholadeShoghl(TxtDtEjra.Text.Substring(0, 4), TxtDtEjra.Text.Substring(5, 2), TxtDtEjra.Text.Substring(8, 2), CmbMadrak.SelectedValue, CmbMaghta.SelectedValue, NumGoroh.Value, ClsGlobal._Post._Seraiedar, CmbRasteh.SelectedValue, 0, ClsGlobal._Faraiand.Bazneshastegi, "")
 
                             End If
                         ' VB Select Case never falls through, so this empty case adds nothing to

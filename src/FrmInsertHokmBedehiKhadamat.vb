@@ -284,11 +284,11 @@ Public Class FrmInsertHokmBedehiKhadamat
                 ' and day. Any other layout shifts the parts.
                 HaghShoghl = ClsGlobal._calc_FogholadeShoghl(CLng(TxtDtEjra.Text.Substring(0, 4)), CInt(TxtDtEjra.Text.Substring(5, 2)) _
                                                 , CInt(TxtDtEjra.Text.Substring(8, 2)), CmbMadrak.SelectedValue, CmbMaghta.SelectedValue, NumGoroh.Value _
-                                                          , CmbPost.SelectedValue, CmbRasteh.SelectedValue, 0, _Faraiand.Hameyedani, "")
+                                                          , CmbPost.SelectedValue, CmbRasteh.SelectedValue, 0, _Faraiand.Bazneshastegi, "")
             Else
                 ' With no Post selected, 0 is passed in place of the post.
                 HaghShoghl = ClsGlobal._calc_FogholadeShoghl(CLng(TxtDtEjra.Text.Substring(0, 4)), CInt(TxtDtEjra.Text.Substring(5, 2)), CInt(TxtDtEjra.Text.Substring(8, 2)) _
-                                                                            , CmbMadrak.SelectedValue, CmbMaghta.SelectedValue, NumGoroh.Value, 0, CmbRasteh.SelectedValue, 0, _Faraiand.Hameyedani, "")
+                                                                            , CmbMadrak.SelectedValue, CmbMaghta.SelectedValue, NumGoroh.Value, 0, CmbRasteh.SelectedValue, 0, _Faraiand.Bazneshastegi, "")
 
             End If
 

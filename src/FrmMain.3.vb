@@ -87,7 +87,7 @@ Partial Friend Class FrmMain
             FrmLog._UpdateDataBase(True)
           End If
           Dim _Db As New ClsDataBase
-          If _Db._BackUp(ClsGlobal._TypeDataBase.Server, Selected_Path + "\BackUp_" & ClsGlobal._CurrentMantaghe & "_" + Date.Now.ToString.Replace(ClsGlobal._Dt_Seplator, "_").Replace(":", "_").Replace(" ", "_").Replace(".", "_") + ".Bak", False) Then
+          If _Db._BackUp(ClsGlobal._TypeDataBase.Network, Selected_Path + "\BackUp_" & ClsGlobal._CurrentMantaghe & "_" + Date.Now.ToString.Replace(ClsGlobal._Dt_Seplator, "_").Replace(":", "_").Replace(" ", "_").Replace(".", "_") + ".Bak", False) Then
             MsgBox("تهیه فایل پشتیبان با موفقیت انجام شد" & vbNewLine & Selected_Path + "\BackUp_" & ClsGlobal._CurrentMantaghe & "_" + Date.Now.ToString.Replace(ClsGlobal._Dt_Seplator, "_").Replace(":", "_").Replace(" ", "_").Replace(".", "_") + ".Bak", MsgBoxStyle.Information, "")
           Else
             MsgBox("تهیه فایل پشتیبان با مشکل مواجه شد", MsgBoxStyle.Critical, "")

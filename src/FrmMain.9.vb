@@ -247,12 +247,12 @@ Partial Friend Class FrmMain
         Dim _Access_ParaView As New ClsParameterAccess
 
         Dim _Info_ParaView_NazarMahalKhedmat As New ClsParameter.InfoTable
-        _Info_ParaView_NazarMahalKhedmat._Type_TbPara = ClsGlobal.Parameter._Type_TbPara._TypeNazarMahalKhedmat
+        _Info_ParaView_NazarMahalKhedmat._Type_TbPara = ClsGlobal.Parameter._Type_TbPara._FormAzKarOftadegi_NazarMahalKhedmat
         ' Both lookup tables are loaded once, before the loop, and then filtered in memory.
         Dim _ParaView_NazarMahalKhedmat As New DataView With {.Table = _Access_ParaView._Search(_Info_ParaView_NazarMahalKhedmat, ClsGlobal._TypeDataBase.None, "")}
 
         Dim _Info_ParaView_NazarShoraieOstan As New ClsParameter.InfoTable
-        _Info_ParaView_NazarShoraieOstan._Type_TbPara = ClsGlobal.Parameter._Type_TbPara._TypeNazarShoraieOstan
+        _Info_ParaView_NazarShoraieOstan._Type_TbPara = ClsGlobal.Parameter._Type_TbPara._FormAzKarOftadegi_NazarShora
         Dim _ParaView_NazarShoraieOstan As New DataView With {.Table = New ClsParameterAccess()._Search(_Info_ParaView_NazarShoraieOstan, ClsGlobal._TypeDataBase.None, "")}
 
         For Each _row As DataRow In _Data.Rows

@@ -188,7 +188,7 @@ Public Class FrmOKBedhiOKosor
                         ' months. For example, a base of 30,000,000 gives 1,000,000 a day; 1 year,
                         ' 2 months and 10 days is 430 days; 430 × 1,000,000 × 0.225 = 96,750,000.
                         ' The Double result is rounded to the nearest Long each time it is added.
-                        Fi_Shaghel = Fi_Shaghel + _Calc_Hadeaghal_Daryafti_Base("1396", 0, _Jensiat.Man, _Taahol.Motahel, "", True) / 30 * (sal_BedehiKosor_22_5_9 * 360 + mah_BedehiKosor_22_5_9 * 30 + roz_BedehiKosor_22_5_9) * (22.5 / 100)
+                        Fi_Shaghel = Fi_Shaghel + _Calc_Hadeaghal_Daryafti_Base("1396", 0, _Jensiat.Mard, _Taahol.Moteaahel, "", True) / 30 * (sal_BedehiKosor_22_5_9 * 360 + mah_BedehiKosor_22_5_9 * 30 + roz_BedehiKosor_22_5_9) * (22.5 / 100)
                     Case _TypeGovahiBedehiKosor._BedoneHoghogh, _TypeGovahiBedehiKosor._Jebhe, _TypeGovahiBedehiKosor._Change_Peimani, _TypeGovahiBedehiKosor._Peimani_22_5, _TypeGovahiBedehiKosor._Estesna_AdamEnteghal_Tamin_22_5_LastHokm, _TypeGovahiBedehiKosor._Estesna_AdamEnteghal_Tamin_22_5_FirstHokm
                         If Not IsDBNull(GrdInfo.GetRow(index).Cells("sal_TbDBedehiKosor").Value) And Not IsNothing(GrdInfo.GetRow(index).Cells("sal_TbDBedehiKosor").Value) Then
                             sal_BedehiKosor_22_5_13_5 = CInt(GrdInfo.GetRow(index).Cells("sal_TbDBedehiKosor").Value)
@@ -278,7 +278,7 @@ Public Class FrmOKBedhiOKosor
                             ' execution year, unmarried rate. Mabna_Tafavot is taken from it
                             ' before it is turned into the 13.5 percent amount, so these three
                             ' lines must stay in this order.
-                            Fi_FogholadeShoghl = _Calc_Hadeaghal_Daryafti_Base(_DtEjra.Substring(0, 4), 0, _Jensiat.Man, _Taahol.Mojarad, "", True)
+                            Fi_FogholadeShoghl = _Calc_Hadeaghal_Daryafti_Base(_DtEjra.Substring(0, 4), 0, _Jensiat.Mard, _Taahol.mojarrad, "", True)
                             Mabna_Tafavot = _Mabna - Fi_FogholadeShoghl
                             Fi_FogholadeShoghl = Fi_FogholadeShoghl / 30 * (sal_BedehiKosor_27 * 360 + mah_BedehiKosor_27 * 30 + roz_BedehiKosor_27) * (13.5 / 100)
                             Fi_Tafavot = Mabna_Tafavot / 30 * (sal_BedehiKosor_27 * 360 + mah_BedehiKosor_27 * 30 + roz_BedehiKosor_27) * (13.5 / 100)
@@ -364,7 +364,7 @@ Public Class FrmOKBedhiOKosor
                 Dim row As DataRow
 
                 row = tb.NewRow()
-                row("Mabna") = _Calc_Hadeaghal_Daryafti_Base(_DtEjra.Substring(0, 4), 0, _Jensiat.Man, _Taahol.Mojarad, "", True)
+                row("Mabna") = _Calc_Hadeaghal_Daryafti_Base(_DtEjra.Substring(0, 4), 0, _Jensiat.Mard, _Taahol.mojarrad, "", True)
                 row("Nerkh") = 13.5
                 row("Sahm_Mostakhdem") = Fi_FogholadeShoghl
                 row("Sahm_Mostakhdem_H") = GetString_Numeric(Fi_FogholadeShoghl)

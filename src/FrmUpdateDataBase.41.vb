@@ -51,7 +51,7 @@ Partial Public Class FrmUpdateDataBase
             _db._StrSql &= "Col1206 numeric(18,0) null,"
             _db._StrSql &= "Col1198 numeric(18,0) null,"
             _db._StrSql &= "Col1215 numeric(18,0) null,"
-            For I As Integer = 1 To ClsGlobal._GetPosition_For_CodePardakht_All(ClsGlobal.CodePardakht.None) - 1
+            For I As Integer = 1 To ClsGlobal._GetPosition_For_CodePardakht_All(ClsGlobal.CodePardakht._None) - 1
                 _db._StrSql &= ClsTbHokmBazneshastegiConfirmed_FullItemData._AddColumns("Fi_" & I) & " numeric(18,0) null,"
                 _db._StrSql &= ClsTbHokmBazneshastegiConfirmed_FullItemData._AddColumns("Code_" & I) & " numeric(18,0) null,"
                 _db._StrSql &= ClsTbHokmBazneshastegiConfirmed_FullItemData._AddColumns("Score_" & I) & " numeric(18,11) Null,"
