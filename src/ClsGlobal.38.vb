@@ -510,7 +510,7 @@ Partial Public Class ClsGlobal
     End Enum
 
     ''' <summary>
-    ''' Caption of an enum value for the domain lists: the member name without its leading
+    ''' Caption of an enum value that has no Persian title: the member name without its leading
     ''' underscore, the other underscores as spaces. Values without a member give their number.
     ''' </summary>
     Public Shared Function _GetString_Enum(ByVal _Var As [Enum]) As String
@@ -555,79 +555,993 @@ Partial Public Class ClsGlobal
         Return CStr(_Var_Number)
     End Function
     Public Shared Function GetString_Type_Calc_PadashPaianKhedmat(ByVal _Var As _Type_Calc_PadashPaianKhedmat) As String
-        Return _GetString_Enum(_Var)
+        Select Case _Var
+            Case _Type_Calc_PadashPaianKhedmat._All
+                Return "سنوات خام"
+            Case _Type_Calc_PadashPaianKhedmat._Ghanon
+                Return "سنوات بر حسب قانون"
+            Case _Type_Calc_PadashPaianKhedmat._By_Select_Options
+                Return "سنوات بر حسب تنظیمات تعیین شده در نرم افزار"
+            Case _Type_Calc_PadashPaianKhedmat._By_Select_User
+                Return "سنوات مورد تایید کارگزین"
+            Case _Type_Calc_PadashPaianKhedmat._All_Bedehi
+                Return "همه بدهی ها"
+            Case _Type_Calc_PadashPaianKhedmat._Erfagci_Estesnaii_Type5
+                Return "ارفاقی استثنائی نوع 5"
+            Case _Type_Calc_PadashPaianKhedmat._All_Prs_14030501
+                Return "همه پرسنل از 1403/05/01"
+            Case _Type_Calc_PadashPaianKhedmat.PadashPaianKhedmat_After_1402
+                Return "پاداش پایان خدمت بعد از 1402"
+            Case _Type_Calc_PadashPaianKhedmat.ErfaghiEsarat
+                Return "ارفاقی اسارت"
+            Case Else
+                Return _GetString_Enum(_Var)
+        End Select
     End Function
     Public Shared Function GetString_TypeSazman(ByVal _Var As _TypeSazman) As String
-        Return _GetString_Enum(_Var)
+        Select Case _Var
+            Case _TypeSazman._Nehzat
+                Return "نهضت سوادآموزی"
+            Case _TypeSazman._AmozeshOParvaresh
+                Return "آموزش و پرورش"
+            Case Else
+                Return _GetString_Enum(_Var)
+        End Select
     End Function
     Public Shared Function GetString_TypePadashPaianKhedmat(ByVal _Var As _TypePadashPaianKhedmat) As String
-        Return _GetString_Enum(_Var)
+        Select Case _Var
+            Case _TypePadashPaianKhedmat._Bazneshastegi
+                Return "بازنشستگی"
+            Case _TypePadashPaianKhedmat._Bazkharid
+                Return "بازخرید"
+            Case Else
+                Return _GetString_Enum(_Var)
+        End Select
     End Function
     Public Shared Function GetString_TypeHokm(ByVal _Var As _TypeHokm) As String
-        Return _GetString_Enum(_Var)
+        Select Case _Var
+            Case _TypeHokm.HokmMajaziTolidShodeTavasoteSystem
+                Return "حکم مجازی تولید شده توسط سیستم"
+            Case _TypeHokm.SabtAvalieh
+                Return "ثبت اولیه"
+            Case _TypeHokm.FaseleKhedmati
+                Return "فاصله خدمتی"
+            Case _TypeHokm.BedonHoghogh
+                Return "مرخصی بدون حقوق"
+            Case _TypeHokm.khedmatZirParcham
+                Return "خدمت زیر پرچم"
+            Case _TypeHokm.Bazneshastegi
+                Return "بازنشستگی"
+            Case _TypeHokm.AzkarOftade
+                Return "از کار افتادگی"
+            Case _TypeHokm.EnfesalMoaghat
+                Return "انفصال موقت"
+            Case _TypeHokm.Ekhrag
+                Return "اخراج"
+            Case _TypeHokm.Ghibat
+                Return "غیبت"
+            Case _TypeHokm.Fot
+                Return "فوت"
+            Case _TypeHokm.AmadeBeKhedmatTaSixMonth
+                Return "آماده به خدمت تا شش ماه"
+            Case _TypeHokm.AmadeBeKhedmatExtraSixMonth
+                Return "آماده به خدمت بیش از شش ماه"
+            Case _TypeHokm.EnteghalDaemKhoroji
+                Return "انتقال دائم خروجی"
+            Case _TypeHokm.GheibatMovagah
+                Return "غیبت موجه"
+            Case _TypeHokm.MaamoriatBedonHefzPostSazmsni
+                Return "مأموریت بدون حفظ پست سازمانی"
+            Case _TypeHokm.EnteghalmOVAGHATKhoroji
+                Return "انتقال موقت خروجی"
+            Case _TypeHokm.MamorTahsil
+                Return "مأمور به تحصیل"
+            Case _TypeHokm.EshteghalTamamVaght
+                Return "اشتغال تمام وقت"
+            Case _TypeHokm.NimeBanovanLess
+                Return "نیمه وقت بانوان (کمتر)"
+            Case _TypeHokm.NimeBanovanHigh
+                Return "نیمه وقت بانوان (بیشتر)"
+            Case _TypeHokm.EnteghalmOVAGHATVorodi
+                Return "انتقال موقت ورودی"
+            Case _TypeHokm.EnteghalDaemvORODI
+                Return "انتقال دائم ورودی"
+            Case _TypeHokm.HokmHoghoghi
+                Return "حکم حقوقی"
+            Case _TypeHokm.MamorTahsilNime
+                Return "مأمور به تحصیل نیمه وقت"
+            Case _TypeHokm.EstekhdamPeimani
+                Return "استخدام پیمانی"
+            Case _TypeHokm.EstekhdamAzmiyeshi
+                Return "استخدام آزمایشی"
+            Case _TypeHokm.EstekhdamGhatai
+                Return "استخدام قطعی"
+            Case _TypeHokm.EhtesabSanavat
+                Return "احتساب سنوات"
+            Case _TypeHokm.GheibatGhirMovagah
+                Return "غیبت غیر موجه"
+            Case _TypeHokm.bargharariKomakHazineOlad
+                Return "برقراری کمک هزینه اولاد"
+            Case _TypeHokm.ErteghaeGoroh
+                Return "ارتقاء گروه"
+            Case _TypeHokm.TaghirHoghoghVaMazaia
+                Return "تغییر حقوق و مزایا"
+            Case _TypeHokm.Entesab
+                Return "انتصاب"
+            Case _TypeHokm.bargharariHaghModiriat
+                Return "برقراری حق مدیریت"
+            Case _TypeHokm.erteghaGorohMadrak
+                Return "ارتقاء گروه بر اثر مدرک"
+            Case _TypeHokm.bargharariAaeleMandi
+                Return "برقراری کمک هزینه عائله مندی"
+            Case _TypeHokm.GhataeKomakHazineAalemandi
+                Return "قطع کمک هزینه عائله مندی"
+            Case _TypeHokm.AfzayeshKomakHazineOlad
+                Return "افزایش کمک هزینه اولاد"
+            Case _TypeHokm.kaheshKomakHazinehOlad
+                Return "کاهش کمک هزینه اولاد"
+            Case _TypeHokm.ghateFogholAdeMahromiatRosta
+                Return "قطع فوق العاده محرومیت روستا"
+            Case _TypeHokm.HamtaraziBaHeiatAelmi
+                Return "هم ترازی با هیئت علمی"
+            Case _TypeHokm.emalMadralkTahsili
+                Return "اعمال مدرک تحصیلی"
+            Case _TypeHokm.KaheshMahromiatRosta
+                Return "کاهش محرومیت روستا"
+            Case _TypeHokm.PayanMamoriat
+                Return "پایان مأموریت"
+            Case _TypeHokm.KhedmatTaThreeFourVaghtLess
+                Return "خدمت سه چهارم وقت (کمتر)"
+            Case _TypeHokm.KhedmatTaThreeFourVaghtHigh
+                Return "خدمت سه چهارم وقت (بیشتر)"
+            Case _TypeHokm.EslahiehHokm
+                Return "اصلاحیه حکم"
+            Case _TypeHokm.EetaieGorohTashvighi
+                Return "اعطای گروه تشویقی"
+            Case _TypeHokm.MaamoriatBaPardakhtHoghoghAzMabda
+                Return "مأموریت با پرداخت حقوق از مبدأ"
+            Case _TypeHokm.MaamorBeOrganYaSazman
+                Return "مأمور به ارگان یا سازمان"
+            Case _TypeHokm.EetaieGorohErfaghi
+                Return "اعطای گروه ارفاقی"
+            Case _TypeHokm.EataieSanavatErfaghi
+                Return "اعطای سنوات ارفاقی"
+            Case _TypeHokm.TaghirSandoghBazneshastegi
+                Return "تغییر صندوق بازنشستگی"
+            Case _TypeHokm.BazneshastegiGhablAzMoed
+                Return "بازنشستگی پیش از موعد"
+            Case _TypeHokm.EetaieTabagheShoghli
+                Return "اعطای طبقه شغلی"
+            Case _TypeHokm.EetaieRotbeShoghli
+                Return "اعطای رتبه شغلی"
+            Case _TypeHokm.EetaieTabagheShoghliTashvighi
+                Return "اعطای طبقه شغلی تشویقی"
+            Case _TypeHokm.kasrHoghoghMazaya_Band_J_Made_9_Takalofat
+                Return "کسر حقوق و مزایا بند ج ماده 9 قانون رسیدگی به تخلفات"
+            Case _TypeHokm.BargharaiFogholadeRotbebandi
+                Return "برقراری فوق العاده رتبه بندی"
+            Case _TypeHokm.BedehiBazneshastegi
+                Return "بدهی بازنشستگی"
+            Case _TypeHokm.PadashPaianKhedmat
+                Return "پاداش پایان خدمت"
+            Case _TypeHokm.ErteghaeGoroh_Past
+                Return "ارتقاء گروه (سال های گذشته)"
+            Case _TypeHokm.EetaieTabagheShoghli_past
+                Return "اعطای طبقه شغلی (سال های گذشته)"
+            Case _TypeHokm.None
+                Return "نامشخص"
+            Case Else
+                Return _GetString_Enum(_Var)
+        End Select
     End Function
     Public Shared Function GetString_TypeGhanon(ByVal _Var As _TypeGhanon) As String
-        Return _GetString_Enum(_Var)
+        Select Case _Var
+            Case _TypeGhanon.Before70
+                Return "قبل از سال 70"
+            Case _TypeGhanon.Hamahang
+                Return "نظام هماهنگ پرداخت"
+            Case _TypeGhanon.Khadamat
+                Return "مدیریت خدمات کشوری"
+            Case _TypeGhanon.Sayer
+                Return "سایر"
+            Case _TypeGhanon.Before40
+                Return "قبل از سال 40"
+            Case _TypeGhanon.Before52
+                Return "قبل از سال 52"
+            Case _TypeGhanon.Before54
+                Return "قبل از سال 54"
+            Case _TypeGhanon.Bazneshastegi
+                Return "بازنشستگی"
+            Case _TypeGhanon.HeysetGhazayi
+                Return "هیئت قضایی"
+            Case Else
+                Return _GetString_Enum(_Var)
+        End Select
     End Function
     Public Shared Function GetString_TypeBedehiKosor(ByVal _Var As _TypeBedehiKosor) As String
-        Return _GetString_Enum(_Var)
+        Select Case _Var
+            Case _TypeBedehiKosor.None
+                Return "نامشخص"
+            Case _TypeBedehiKosor.GhirRasmi_TamamVaght
+                Return "سنوات خدمت غیر رسمی تمام وقت"
+            Case _TypeBedehiKosor.Hagh_Tadris_ParehVaght
+                Return "سنوات خدمت غیر رسمی حق التدریس پاره وقت"
+            Case _TypeBedehiKosor.Erfaghi_Estesnaii
+                Return "سنوات ارفاقی خدمت رسمی استثنائی"
+            Case _TypeBedehiKosor.Erfaghi_Razmande
+                Return "سنوات ارفاقی رزمندگان"
+            Case _TypeBedehiKosor.Erfaghi_Janbazan_FarzandShahid
+                Return "سنوات ارفاقی جانبازان و فرزندان شهداء"
+            Case _TypeBedehiKosor.GhirRasmi_Sarbazi_After_14030501
+                Return "خدمت غیر رسمی سربازی بعد از 1403/05/01"
+            Case _TypeBedehiKosor.GhirRasmi_Nehzat_After_1402
+                Return "خدمت غیر رسمی نهضت بعد از 1402"
+            Case _TypeBedehiKosor.Erfaghi_Esarat
+                Return "سنوات ارفاقی اسارت"
+            Case _TypeBedehiKosor._Sud
+                Return "سود"
+            Case _TypeBedehiKosor._Mahkcom
+                Return "محکوم"
+            Case _TypeBedehiKosor._Elam
+                Return "اعلام"
+            Case _TypeBedehiKosor._Dargozar
+                Return "درگذر"
+            Case _TypeBedehiKosor._Hokm
+                Return "حکم"
+            Case _TypeBedehiKosor._ConqueredAsset
+                Return "دارایی تصرف شده"
+            Case _TypeBedehiKosor._MovableAsset
+                Return "دارایی منقول"
+            Case _TypeBedehiKosor._Modiriat
+                Return "مدیریت"
+            Case Else
+                Return _GetString_Enum(_Var)
+        End Select
     End Function
     Public Shared Function GetString_TypeBazneshastegi(ByVal _Var As _TypeBazneshastegi) As String
-        Return _GetString_Enum(_Var)
+        Select Case _Var
+            Case _TypeBazneshastegi._None
+                Return "نامشخص"
+            Case _TypeBazneshastegi._Bazneshastegi
+                Return "بازنشستگی"
+            Case _TypeBazneshastegi._Fot
+                Return "فوت"
+            Case _TypeBazneshastegi._Change
+                Return "تغییر وراث"
+            Case _TypeBazneshastegi.SanavateErfaghiyan
+                Return "سنوات ارفاقی"
+            Case Else
+                Return _GetString_Enum(_Var)
+        End Select
     End Function
     Public Shared Function GetString_Taahol(ByVal _Var As _Taahol) As String
-        Return _GetString_Enum(_Var)
+        Select Case _Var
+            Case _Taahol.mojarrad
+                Return "مجرد"
+            Case _Taahol.Moteaahel
+                Return "متاهل"
+            Case _Taahol.Moail
+                Return "معیل"
+            Case _Taahol.Motakafel
+                Return "متکفل"
+            Case _Taahol.Motallaghe
+                Return "مطلقه"
+            Case _Taahol._None
+                Return "نامشخص"
+            Case Else
+                Return _GetString_Enum(_Var)
+        End Select
     End Function
     Public Shared Function GetString_Status_Wife(ByVal _Var As _Status_Wife) As String
-        Return _GetString_Enum(_Var)
+        Select Case _Var
+            Case _Status_Wife._Fot
+                Return "فوت شده"
+            Case _Status_Wife._Malol
+                Return "معلول"
+            Case Else
+                Return _GetString_Enum(_Var)
+        End Select
     End Function
     Public Shared Function GetString_Status_Tashvigh(ByVal _Var As _Status_Tashvigh) As String
-        Return _GetString_Enum(_Var)
+        Select Case _Var
+            Case _Status_Tashvigh._Pishnad
+                Return "پیشنهاد"
+            Case _Status_Tashvigh._Erja
+                Return "ارجاع"
+            Case _Status_Tashvigh._OK
+                Return "تایید"
+            Case _Status_Tashvigh.Nothing_Status
+                Return "نامشخص"
+            Case Else
+                Return _GetString_Enum(_Var)
+        End Select
     End Function
     Public Shared Function GetString_Status_Faraiand(ByVal _Var As _Status_Faraiand) As String
-        Return _GetString_Enum(_Var)
+        Select Case _Var
+            Case _Status_Faraiand._Beginer
+                Return "آغاز کننده"
+            Case _Status_Faraiand._Ok
+                Return "تایید کننده"
+            Case _Status_Faraiand._Ender
+                Return "پایان دهنده"
+            Case Else
+                Return _GetString_Enum(_Var)
+        End Select
     End Function
     Public Shared Function GetString_StateHokm(ByVal _Var As _StateHokm) As String
-        Return _GetString_Enum(_Var)
+        Select Case _Var
+            Case _StateHokm._None
+                Return "نامشخص"
+            Case _StateHokm._Pish
+                Return "پیش نویس"
+            Case _StateHokm._New
+                Return "جدید"
+            Case _StateHokm._Edit
+                Return "ویرایش"
+            Case _StateHokm._Edited
+                Return "ویرایش شده"
+            Case _StateHokm._Delete
+                Return "حذف"
+            Case Else
+                Return _GetString_Enum(_Var)
+        End Select
     End Function
     Public Shared Function GetString_Seri_Shenasname(ByVal _Var As _Seri) As String
-        Return _GetString_Enum(_Var)
+        Select Case _Var
+            Case _Seri.alef
+                Return "الف"
+            Case _Seri.be
+                Return "ب"
+            Case _Seri.pe
+                Return "پ"
+            Case _Seri.te
+                Return "ت"
+            Case _Seri.se
+                Return "ث"
+            Case _Seri.je
+                Return "ج"
+            Case _Seri.che
+                Return "چ"
+            Case _Seri.he
+                Return "ح"
+            Case _Seri.khe
+                Return "خ"
+            Case _Seri.de
+                Return "د"
+            Case _Seri.ze
+                Return "ذ"
+            Case _Seri.re
+                Return "ر"
+            Case _Seri.zze
+                Return "ز"
+            Case _Seri.zhe
+                Return "ژ"
+            Case _Seri.sse
+                Return "س"
+            Case _Seri.she
+                Return "ش"
+            Case _Seri.ssse
+                Return "ص"
+            Case _Seri.zzze
+                Return "ض"
+            Case _Seri.tte
+                Return "ط"
+            Case _Seri.zzzze
+                Return "ظ"
+            Case _Seri.ain
+                Return "ع"
+            Case _Seri.ghin
+                Return "غ"
+            Case _Seri.fe
+                Return "ف"
+            Case _Seri.ghe
+                Return "ق"
+            Case _Seri.ke
+                Return "ک"
+            Case _Seri.ge
+                Return "گ"
+            Case _Seri.le
+                Return "ل"
+            Case _Seri.mee
+                Return "م"
+            Case _Seri.ne
+                Return "ن"
+            Case _Seri.ve
+                Return "و"
+            Case _Seri.hhe
+                Return "ه"
+            Case _Seri.ye
+                Return "ی"
+            Case _Seri.yek
+                Return "یک"
+            Case _Seri.doo
+                Return "دو"
+            Case _Seri.seh
+                Return "سه"
+            Case _Seri.chahar
+                Return "چهار"
+            Case _Seri.pang
+                Return "پنج"
+            Case _Seri.shish
+                Return "شش"
+            Case _Seri.haft
+                Return "هفت"
+            Case _Seri.hasht
+                Return "هشت"
+            Case _Seri.noh
+                Return "نه"
+            Case _Seri.dah
+                Return "ده"
+            Case _Seri.almosana
+                Return "المثنی"
+            Case _Seri.afghani
+                Return "افغانی"
+            Case _Seri.eraghi
+                Return "عراقی"
+            Case _Seri.sayer
+                Return "سایر"
+            Case Else
+                Return _GetString_Enum(_Var)
+        End Select
     End Function
     Public Shared Function GetString_RotbeHerfei_Hokm(ByVal _Var As _RotbeHerfei_hokm) As String
-        Return _GetString_Enum(_Var)
+        Select Case _Var
+            Case _RotbeHerfei_hokm.None
+                Return "مقدماتی"
+            Case _RotbeHerfei_hokm.Paye
+                Return "پایه"
+            Case _RotbeHerfei_hokm.Arshad
+                Return "ارشد"
+            Case _RotbeHerfei_hokm.Khobreh
+                Return "خبره"
+            Case _RotbeHerfei_hokm.Aali
+                Return "عالی"
+            Case Else
+                Return _GetString_Enum(_Var)
+        End Select
     End Function
     Public Shared Function GetString_RotbeHerfei(ByVal _Var As _RotbeHerfei) As String
-        Return _GetString_Enum(_Var)
+        Select Case _Var
+            Case _RotbeHerfei.None
+                Return "مقدماتی"
+            Case _RotbeHerfei.Paye
+                Return "پایه"
+            Case _RotbeHerfei.Arshad
+                Return "ارشد"
+            Case _RotbeHerfei.Khobreh
+                Return "خبره"
+            Case _RotbeHerfei.Aali
+                Return "عالی"
+            Case Else
+                Return _GetString_Enum(_Var)
+        End Select
     End Function
     Public Shared Function GetString_RelationShip(ByVal _Var As _RelationShip) As String
-        Return _GetString_Enum(_Var)
+        Select Case _Var
+            Case _RelationShip._Wife
+                Return "همسر"
+            Case _RelationShip._Child
+                Return "فرزند"
+            Case Else
+                Return _GetString_Enum(_Var)
+        End Select
     End Function
     Public Shared Function GetString_Radif(ByVal _Var As _RadifHamtarazi) As String
-        Return _GetString_Enum(_Var)
+        Select Case _Var
+            Case _RadifHamtarazi.MorabiAmozeshYar
+                Return "مربی آموزشیار"
+            Case _RadifHamtarazi.morabi
+                Return "مربی"
+            Case _RadifHamtarazi.OstadYar
+                Return "استادیار"
+            Case _RadifHamtarazi.DaneshYar
+                Return "دانشیار"
+            Case _RadifHamtarazi.Ostad
+                Return "استاد"
+            Case Else
+                Return _GetString_Enum(_Var)
+        End Select
     End Function
     Public Shared Function GetString_Post(ByVal _Var As _Post) As String
-        Return _GetString_Enum(_Var)
+        Select Case _Var
+            Case _Post._Amozegar
+                Return "آموزگار"
+            Case _Post._ModirMadreseh
+                Return "مدیر مدرسه"
+            Case _Post._MoaavenMadreseh
+                Return "معاون مدرسه"
+            Case _Post._ReisSazman
+                Return "رئیس سازمان"
+            Case _Post._ModirKol
+                Return "مدیر کل"
+            Case _Post._MoaavenModirKol
+                Return "معاون مدیر کل"
+            Case _Post._SarparastHastehGozinesh
+                Return "سرپرست هسته گزینش"
+            Case _Post._ReisEdarAmozeshVaParvaresh
+                Return "رئیس اداره آموزش و پرورش"
+            Case _Post._ReisEdarehBazresi
+                Return "رئیس اداره بازرسی"
+            Case _Post._ReisGhesmatBazresi
+                Return "رئیس قسمت بازرسی"
+            Case _Post._ReisGorohBazresi
+                Return "رئیس گروه بازرسی"
+            Case _Post._karshenasMasolKarshenasi
+                Return "کارشناس مسئول کارشناسی"
+            Case _Post._Bazresi
+                Return "بازرسی"
+            Case _Post._HesabResi
+                Return "حسابرسی"
+            Case _Post._MamorHerasat
+                Return "مأمور حراست"
+            Case _Post._MasolGozinesh
+                Return "مسئول گزینش"
+            Case _Post._MadadEjtema
+                Return "مددکار اجتماعی"
+            Case _Post._TahlilGarSyatem
+                Return "تحلیلگر سیستم"
+            Case _Post._BarnamehNevisSystem
+                Return "برنامه نویس سیستم"
+            Case _Post._karshenasMasol
+                Return "کارشناس مسئول"
+            Case _Post._karshenas
+                Return "کارشناس"
+            Case _Post._Misarel
+                Return "کارگزین"
+            Case _Post._Hesabdar
+                Return "حسابدار"
+            Case _Post._Motarjem
+                Return "مترجم"
+            Case _Post._Honarmand
+                Return "هنرمند"
+            Case _Post._BarnamehNevisKarbordi
+                Return "برنامه نویس کاربردی"
+            Case _Post._MasolChap
+                Return "مسئول چاپ"
+            Case _Post._Ketabdar
+                Return "کتابدار"
+            Case _Post._MorabiBehdashtMadares
+                Return "مربی بهداشت مدارس"
+            Case _Post._MorabiOmorHonari
+                Return "مربی امور هنری"
+            Case _Post._KomakKarshenas
+                Return "کمک کارشناس"
+            Case _Post._MotesadOmorDaftariSabat
+                Return "متصدی امور دفتری و ثبت"
+            Case _Post._MashinNevis
+                Return "ماشین نویس"
+            Case _Post._Baigan
+                Return "بایگان"
+            Case _Post._Khedmatgozar
+                Return "خدمتگزار"
+            Case _Post._Bahgban
+                Return "باغبان"
+            Case _Post._Seraiedar
+                Return "سرایدار"
+            Case _Post._ModirOmorMali
+                Return "مدیر امور مالی"
+            Case _Post._ModirOmorAmozesh
+                Return "مدیر امور آموزشی"
+            Case _Post._KarshenasMasolBazresi
+                Return "کارشناس مسئول بازرسی"
+            Case _Post._KarshenasMasolHesabresi
+                Return "کارشناس مسئول حسابرسی"
+            Case _Post._KarshenasMasolHerasat
+                Return "کارشناس مسئول حراست"
+            Case _Post._KarshenasMasolGozinesh
+                Return "کارشناس مسئول گزینش"
+            Case _Post._KarshenasMasolMadadkarEjtemaei
+                Return "کارشناس مسئول مددکاری اجتماعی"
+            Case _Post._KarshenasMasolTahlilgarSystem
+                Return "کارشناس مسئول تحلیلگر سیستم"
+            Case _Post._KarshenasMasolBarnamehnevisSystem
+                Return "کارشناس مسئول برنامه نویس سیستم"
+            Case _Post._MotesadianPosthaisazmaniMashmol12
+                Return "متصدیان پست های سازمانی مشمول 12"
+            Case _Post._ReisEdarehHesabresi
+                Return "رئیس اداره حسابرسی"
+            Case _Post._ReisGhesmatHesabresi
+                Return "رئیس قسمت حسابرسی"
+            Case _Post._ReisGorohHesabresi
+                Return "رئیس گروه حسابرسی"
+            Case _Post._ReisEdarehHerasat
+                Return "رئیس اداره حراست"
+            Case _Post._ReisGhesmatHerasat
+                Return "رئیس قسمت حراست"
+            Case _Post._ReisGorohHerasat
+                Return "رئیس گروه حراست"
+            Case _Post._ReisEdarehGozinesh
+                Return "رئیس اداره گزینش"
+            Case _Post._ReisGhesmatGozinesh
+                Return "رئیس قسمت گزینش"
+            Case _Post._ReisGorohGozinesh
+                Return "رئیس گروه گزینش"
+            Case _Post._ReisEdarehMadadkariEjtemaei
+                Return "رئیس اداره مددکاری اجتماعی"
+            Case _Post._ReisGhesmatMadadkariEjtemaei
+                Return "رئیس قسمت مددکاری اجتماعی"
+            Case _Post._ReisGorohMadadkariEjtemaei
+                Return "رئیس گروه مددکاری اجتماعی"
+            Case _Post._ReisEdarehTahlilSystem
+                Return "رئیس اداره تحلیل سیستم"
+            Case _Post._ReisGhesmatTahlilSystem
+                Return "رئیس قسمت تحلیل سیستم"
+            Case _Post._ReisGorohTahlilSystem
+                Return "رئیس گروه تحلیل سیستم"
+            Case _Post._ReisEdarehBarnameNevisi
+                Return "رئیس اداره برنامه نویسی"
+            Case _Post._ReisGhesmatBarnameNevisi
+                Return "رئیس قسمت برنامه نویسی"
+            Case _Post._ReisGorohBarnameNevisi
+                Return "رئیس گروه برنامه نویسی"
+            Case _Post._ReisEdareh
+                Return "رئیس اداره"
+            Case _Post._ReisGhesmat
+                Return "رئیس قسمت"
+            Case _Post._ReisGoroh
+                Return "رئیس گروه"
+            Case _Post._moavenEdareh
+                Return "معاون اداره"
+            Case _Post._DabirTarbiatBadani
+                Return "دبیر تربیت بدنی"
+            Case _Post._MotesadiOmorDaftariMadares
+                Return "متصدی امور دفتری مدارس"
+            Case _Post._MasolOmorDaftariVaEmtehanatMadares
+                Return "مسئول امور دفتری و امتحانات مدارس"
+            Case _Post._Dabir
+                Return "دبیر"
+            Case _Post._morabiTarbiati
+                Return "مربی امور تربیتی"
+            Case _Post._DaneshjoieMotaahedKhedmat
+                Return "دانشجوی متعهد خدمت"
+            Case _Post._SarparstOrdogah
+                Return "سرپرست اردوگاه"
+            Case _Post._MasolOrdogah
+                Return "مسئول اردوگاه"
+            Case _Post._KomakSarparastShabaneRozi
+                Return "کمک سرپرست شبانه روزی"
+            Case _Post._Modir_Amozegar
+                Return "مدیر آموزگار"
+            Case _Post._AmozegarEstesnaii
+                Return "آموزگار استثنائی"
+            Case _Post._DabirEstesnaii
+                Return "دبیر استثنائی"
+            Case _Post._KarshenasHerasat
+                Return "کارشناس حراست"
+            Case _Post._MasolEdariMali
+                Return "مسئول اداری و مالی"
+            Case _Post._HonarAmoz
+                Return "هنرآموز"
+            Case _Post._OstadKar
+                Return "استادکار"
+            Case _Post.Omlyat_Kharej_az_Set
+                Return "عملیات خارج از ست"
+            Case Else
+                Return _GetString_Enum(_Var)
+        End Select
     End Function
     Public Shared Function GetString_OccupationState(ByVal _Var As _OccupationState) As String
-        Return _GetString_Enum(_Var)
+        Select Case _Var
+            Case _OccupationState._Farhangi
+                Return "فرهنگی"
+            Case _OccupationState._ShaghelEdaratDolati
+                Return "شاغل در ادارات دولتی"
+            Case _OccupationState._ShaghelGhirDolati
+                Return "شاغل غیر دولتی"
+            Case _OccupationState._Azad
+                Return "آزاد"
+            Case _OccupationState._GhirShaghel
+                Return "غیر شاغل"
+            Case _OccupationState._Daneshjo
+                Return "دانشجو"
+            Case _OccupationState._DaneshAmoz
+                Return "دانش آموز"
+            Case Else
+                Return _GetString_Enum(_Var)
+        End Select
     End Function
     Public Shared Function GetString_Madrak_View(ByVal _Var As _Madrak_View) As String
-        Return _GetString_Enum(_Var)
+        Select Case _Var
+            Case _Madrak_View.Bisavad
+                Return "بيسواد"
+            Case _Madrak_View.TahsilatGhadime
+                Return "تحصيلات قديمه"
+            Case _Madrak_View.Nehzat_Moghadamati
+                Return "مقدماتي نهضت"
+            Case _Madrak_View.Nehzat_Takmili
+                Return "تكميلي نهضت"
+            Case _Madrak_View.Nehzat_Paiani
+                Return "پاياني نهضت"
+            Case _Madrak_View.Paiane_Ebtedai
+                Return "پايان ابتدايي"
+            Case _Madrak_View.Sicl
+                Return "سيكل /راهنمايي"
+            Case _Madrak_View.Diplom
+                Return "ديپلم"
+            Case _Madrak_View.FoghDiplom
+                Return "فوق ديپلم"
+            Case _Madrak_View.Licans
+                Return "ليسانس"
+            Case _Madrak_View.FoghLicans
+                Return "فوق ليسانس"
+            Case _Madrak_View.Doktora
+                Return "دكتري"
+            Case _Madrak_View.Foghe_Takhasos
+                Return "فوق تخصص"
+            Case _Madrak_View.Doktora_omomi
+                Return "دكتري عمومي"
+            Case _Madrak_View.Doktora_Takhasosi
+                Return "دكتري تخصصي"
+            Case _Madrak_View.Moadel_Fogh_Diplom
+                Return "معادل فوق ديپلم"
+            Case _Madrak_View.moadel_Lisans
+                Return "معادل ليسانس"
+            Case _Madrak_View.Moadel_FoghLicans
+                Return "معادل فوق ليسانس"
+            Case _Madrak_View.Moadel_Doktora
+                Return "معادل دكتري"
+            Case _Madrak_View.Tahsilat_Hozavi1
+                Return "تحصيلات حوزه اي سطح 1"
+            Case _Madrak_View.Tahsilat_Hozavi2
+                Return "تحصيلات حوزه اي سطح 2"
+            Case _Madrak_View.Tahsilat_Hozavi3
+                Return "تحصيلات حوزه اي سطح 3"
+            Case _Madrak_View.Tahsilat_Hozavi4
+                Return "تحصيلات حوزه اي سطح 4"
+            Case _Madrak_View.honari1
+                Return "درجه 1 هنري"
+            Case _Madrak_View.honari2
+                Return "درجه 2 هنري"
+            Case _Madrak_View.honari3
+                Return "درجه 3 هنري"
+            Case _Madrak_View.honari4
+                Return "درجه 4 هنري"
+            Case _Madrak_View.honari5
+                Return "درجه 5 هنري"
+            Case _Madrak_View.honari6
+                Return "درجه 6 هنري"
+            Case _Madrak_View.honari7
+                Return "درجه 7 هنري"
+            Case _Madrak_View.ebtedai1
+                Return "اول ابتدايي"
+            Case _Madrak_View.ebtedai2
+                Return "دوم ابتدايي"
+            Case _Madrak_View.ebtedai3
+                Return "سوم ابتدايي"
+            Case _Madrak_View.ebtedai4
+                Return "چهارم ابتدايي"
+            Case _Madrak_View.ebtedai5
+                Return "پنجم ابتدايي"
+            Case _Madrak_View.ebtedai6
+                Return "ششم ابتدايي"
+            Case _Madrak_View.motevasete_ghadim1
+                Return "اول متوسطه (نظام قديم )"
+            Case _Madrak_View.motevasete_ghadim2
+                Return "دوم متوسطه (نظام قديم )"
+            Case _Madrak_View.motevasete_ghadim3
+                Return "سوم متوسطه (نظام قديم )"
+            Case _Madrak_View.motevasete_ghadim4
+                Return "چهارم متوسطه (نظام قديم )"
+            Case _Madrak_View.motevasete_ghadim5
+                Return "پنجم متوسطه (نظام قديم )"
+            Case _Madrak_View.rahnamai1
+                Return "اول راهنمايي"
+            Case _Madrak_View.rahnamai2
+                Return "دوم راهنمايي"
+            Case _Madrak_View.motevasete_jadid1
+                Return "اول متوسطه نظام جديد"
+            Case _Madrak_View.motevasete_jadid2
+                Return "دوم متوسطه نظام جديد"
+            Case _Madrak_View.motevasete_jadid3
+                Return "سوم متوسطه نظام جديد"
+            Case _Madrak_View.dore_Talimat_omomi
+                Return "دوره تعليمات عمومي"
+            Case _Madrak_View.dore_Amozesh_Omomi_bozorg
+                Return "دوره آموزش عمومي بزرگسالان"
+            Case _Madrak_View.honarestan1
+                Return "اول هنرستان"
+            Case _Madrak_View.honarestan2
+                Return "دوم هنرستان"
+            Case _Madrak_View.honarestan3
+                Return "سوم هنرستان"
+            Case _Madrak_View.Doktora_Herfeai
+                Return "دكتري حرفه اي"
+            Case _Madrak_View.karshenasi
+                Return "كارشناسي"
+            Case _Madrak_View.karshenasiarshad
+                Return "كارشناسي ارشد"
+            Case _Madrak_View.kardani
+                Return "كارداني"
+            Case _Madrak_View.daneshvari
+                Return "دانشوري"
+            Case _Madrak_View.DiplomEftekhari
+                Return "ديپلم افتخاري"
+            Case _Madrak_View.FoghdiplomEftekhari
+                Return "فوق ديپلم افتخاري"
+            Case _Madrak_View.Nadarad
+                Return "ندارد"
+            Case Else
+                Return _GetString_Enum(_Var)
+        End Select
     End Function
     Public Shared Function GetString_Isargari(ByVal _Var As _Isargari) As String
-        Return _GetString_Enum(_Var)
+        Select Case _Var
+            Case _Isargari._None
+                Return "ندارد"
+            Case _Isargari.FarzandShahid
+                Return "فرزند شهید"
+            Case _Isargari.FarzandJanbazUp50
+                Return "فرزند جانباز بالای 50 درصد"
+            Case _Isargari.Janbaz
+                Return "جانباز"
+            Case _Isargari.Esart
+                Return "آزاده"
+            Case _Isargari.Razmande
+                Return "رزمنده"
+            Case _Isargari.Sayer
+                Return "سایر"
+            Case _Isargari.FarzandShahid_Janbaz
+                Return "فرزند شهید و جانباز"
+            Case _Isargari.FarzandShahid_Esart
+                Return "فرزند شهید و آزاده"
+            Case _Isargari.FarzandShahid_Razmande
+                Return "فرزند شهید و رزمنده"
+            Case _Isargari.FarzandJanbazUp50_Janbaz
+                Return "فرزند جانباز بالای 50 درصد و جانباز"
+            Case _Isargari.FarzandJanbazUp50_Esart
+                Return "فرزند جانباز بالای 50 درصد و آزاده"
+            Case _Isargari.FarzandJanbazUp50_Razmande
+                Return "فرزند جانباز بالای 50 درصد و رزمنده"
+            Case _Isargari.Janbaz_Esart
+                Return "جانباز و آزاده"
+            Case _Isargari.Janbaz_Razmande
+                Return "جانباز و رزمنده"
+            Case _Isargari.Razmande_Esarat
+                Return "رزمنده و آزاده"
+            Case _Isargari.HamasarShahihd
+                Return "همسر شهید"
+            Case Else
+                Return _GetString_Enum(_Var)
+        End Select
     End Function
     Public Shared Function GetString_Faraiand(ByVal _Var As _Faraiand) As String
-        Return _GetString_Enum(_Var)
+        Select Case _Var
+            Case _Faraiand.Tashvighat
+                Return "تشویقات"
+            Case _Faraiand.HoghoghOMazaya
+                Return "حقوق و مزایا"
+            Case _Faraiand.Tahavol
+                Return "تحول"
+            Case _Faraiand.Bazneshastegi
+                Return "بازنشستگی"
+            Case _Faraiand.Transfer
+                Return "نقل و انتقالات"
+            Case _Faraiand.BedehiOKoaor
+                Return "بدهی و کسور"
+            Case _Faraiand.Demo
+                Return "نسخه نمایشی"
+            Case _Faraiand.Official
+                Return "رسمی"
+            Case Else
+                Return _GetString_Enum(_Var)
+        End Select
     End Function
     Public Shared Function GetString_Emza(ByVal _Var As _Emza) As String
-        Return _GetString_Enum(_Var)
+        Select Case _Var
+            Case _Emza._ModirKol
+                Return "مدیر کل"
+            Case Else
+                Return _GetString_Enum(_Var)
+        End Select
     End Function
     Public Shared Function GetString_AllTypeHokm(ByVal _Var As _AllTypeHokm) As String
-        Return _GetString_Enum(_Var)
+        ' Titles for this version's kinds (0 to 25, 10000, 10001); any other value gives its name.
+        Select Case _Var
+            Case _AllTypeHokm._Test
+                Return "آزمایشی"
+            Case _AllTypeHokm._Bazneshastegi
+                Return "فرم برقراری حقوق بازنشستگی"
+            Case _AllTypeHokm._Fot
+                Return "فرم فوت"
+            Case _AllTypeHokm._Change
+                Return "فرم تغییر وراث"
+            Case _AllTypeHokm._BedehiKosor_All
+                Return "تعیین بدهی و كسور بازنشستگی"
+            Case _AllTypeHokm._BedehiKosor_GhirRasmi
+                Return "بدهی کسور بازنشستگی سنوات خدمت غیر رسمی تمام وقت"
+            Case _AllTypeHokm._BedehiKosor_Hagh_Tadris
+                Return "بدهی کسور بازنشستگی سنوات خدمت غیر رسمی حق التدریس پاره وقت"
+            Case _AllTypeHokm._BedehiKosor_Erfaghi_Estesnaii
+                Return "بدهی کسور بازنشستگی سنوات ارفاقی خدمت رسمی استثنائی"
+            Case _AllTypeHokm._BedehiKosor_Erfaghi_Razmande
+                Return "تعیین بدهی کسور سنوات ارفاقی رزمندگان"
+            Case _AllTypeHokm._BedehiKosor_SanavatErfaghi_Janbazan
+                Return "تعیین بدهی کسور سنوات ارفاقی جانبازان و فرزندان شهداء"
+            Case _AllTypeHokm._BedehiKosor_GhirRasmi_Nehzat_After_1402
+                Return "تعیین بدهی کسور نهضت"
+            Case _AllTypeHokm._MoafiatAzKosor
+                Return "اطلاعات موردنیاز برای بررسی تاریخ معافیت از کسور سهم کارمند"
+            Case _AllTypeHokm._Sodor_Hokm
+                Return "حکم"
+            Case _AllTypeHokm._Sodor_HokmVaghfeKhedmati
+                Return "حکم وقفه خدمتی"
+            Case _AllTypeHokm._Sodor_Form_Five_One_VaghfeKhedmati
+                Return "فرم 5/1 وقفه خدمتی"
+            Case _AllTypeHokm._Sodor_Form_Five_One_CurrentHokm
+                Return "فرم 5/1 احکام جاری"
+            Case _AllTypeHokm._Sodor_Form_Five_One_BedehiKosor
+                Return "فرم 5/1 بدهی کسور"
+            Case _AllTypeHokm._Register_Takafol
+                Return "ثبت اطلاعات افراد تحت تکفل"
+            Case _AllTypeHokm._Register_History_FogholadeModiriat
+                Return "ثبت اطلاعات سوابق مدیریت و سرپرستی"
+            Case _AllTypeHokm._Register_History_Gangzadeh
+                Return "ثبت سوابق خدمت در مناطق جنگ زده"
+            Case _AllTypeHokm._Register_Hagh_Tadris
+                Return "ثبت اطلاعات حق التدریس"
+            Case _AllTypeHokm._MadeTen
+                Return "فرم ماده 10"
+            Case _AllTypeHokm._BedehiKosor_Erfaghi_Esarat
+                Return "بدهی کسور بازنشستگی سنوات ارفاقی اسارت"
+            Case _AllTypeHokm._PadashPaianKhedmatVaZakhireMorkhasi
+                Return "فرم پاداش پایان خدمت و ذخیره مرخصی"
+            Case _AllTypeHokm._HazineSafar
+                Return "فرم هزینه سفر"
+            Case _AllTypeHokm._FormAzKarOftadegi
+                Return "فرم از کار افتادگی"
+            Case _AllTypeHokm._header_without_DtRegister
+                Return "سربرگ بدون تاریخ ثبت"
+            Case _AllTypeHokm._BedehiKosor_GhirRasmi_Sarbazi_After_14030501
+                Return "بدهی کسور سنوات خدمت غیر رسمی سربازی از 1403/05/01"
+            Case Else
+                Return _GetString_Enum(_Var)
+        End Select
     End Function
     Public Shared Function GetString_Item_FormFiveOne(ByVal _Var As _Item_FormFiveOne) As String
-        Return _GetString_Enum(_Var)
+        Select Case _Var
+            Case _Item_FormFiveOne._HoghoghSabet
+                Return "حقوق ثابت"
+            Case _Item_FormFiveOne._tafavoteTatbigh
+                Return "تفاوت تطبیق"
+            Case _Item_FormFiveOne._FogholAdeIsargari
+                Return "فوق العاده ایثارگری"
+            Case _Item_FormFiveOne._FogholAdeNeshanDolati
+                Return "فوق العاده نشان دولتی"
+            Case _Item_FormFiveOne._KhedmatDamanateghGangzade
+                Return "خدمت در مناطق جنگ زده"
+            Case _Item_FormFiveOne._FogholadeSakhtikar
+                Return "فوق العاده سختی کار"
+            Case _Item_FormFiveOne._FogholadeShoghl
+                Return "فوق العاده شغل"
+            Case _Item_FormFiveOne._FogholadeVige
+                Return "فوق العاده ویژه"
+            Case _Item_FormFiveOne._SayerMazayaieMashmolKosor
+                Return "سایر مزایای مشمول کسور"
+            Case _Item_FormFiveOne._SumHoghoghMazayaieMashmolKosor
+                Return "جمع حقوق و مزایای مشمول کسور"
+            Case _Item_FormFiveOne._Tafkik_HoghoghMazayaie_For_TypeMohasbeKosor
+                Return "تفکیک حقوق و مزایا بر حسب نوع محاسبه کسور"
+            Case _Item_FormFiveOne._HoghoghMazayaie_Mazad30
+                Return "حقوق و مزایای مازاد بر 30 سال"
+            Case _Item_FormFiveOne._HoghoghMazayaie_NimeVaght
+                Return "حقوق و مزایای نیمه وقت"
+            Case _Item_FormFiveOne._HoghoghMazayaie_SayerEmployee
+                Return "حقوق و مزایای سایر کارکنان"
+            Case _Item_FormFiveOne._KosorBazneshastegi
+                Return "کسور بازنشستگی"
+            Case _Item_FormFiveOne._MogharariMahAvval
+                Return "مقرری ماه اول"
+            Case _Item_FormFiveOne._KosorSahmMostakhdem
+                Return "کسور سهم مستخدم"
+            Case _Item_FormFiveOne._KosorSahmKarfarma
+                Return "کسور سهم کارفرما"
+            Case _Item_FormFiveOne._KosorKhedmatGhirRasmi
+                Return "کسور خدمت غیر رسمی"
+            Case _Item_FormFiveOne._Other
+                Return "سایر"
+            Case Else
+                Return _GetString_Enum(_Var)
+        End Select
     End Function
     Public Shared Function GetString_Jensiat(ByVal _Var As _Jensiat) As String
         Return If(_Var = _Jensiat.Mard, "مرد", If(_Var = _Jensiat.Zan, "زن", ""))
