@@ -143,7 +143,7 @@ Public Class FrmInsertHokmBedehiHamahang
 
 
             ' When no post is selected from the list, typed post text is not used for the
-            ' calculation. The fixed _p37_karfarmayk2 post stands in for it.
+            ' calculation. The fixed _Seraiedar post (37) stands in for it.
             If CmbPost.SelectedIndex <> -1 Then
                 _FogholadeShoghl = ClsGlobal._calc_FogholadeShoghl(TxtDtEjra.Text.Substring(0, 4), TxtDtEjra.Text.Substring(5, 2), TxtDtEjra.Text.Substring(8, 2), CmbMadrak.SelectedValue, CmbMaghta.SelectedValue, NumGoroh.Value, CmbPost.SelectedValue, CmbRasteh.SelectedValue, 0, ClsGlobal._Faraiand.Bazneshastegi, "")
             Else

@@ -1,0 +1,135 @@
+Imports System.Windows.Forms
+Imports System.Text.RegularExpressions
+
+' The lists the program builds from enums (issue 17, causes 3 and 4): each member once, under its
+' Persian title.
+Public Class EnumListTests
+
+    ' A title the user can read: not empty, no Latin letters.
+    Private Shared Sub AssertPersian(names As IEnumerable(Of String), what As String)
+        For Each n In names
+            Assert.False(String.IsNullOrWhiteSpace(n) OrElse Regex.IsMatch(n, "[A-Za-z]"), what & ": """ & n & """ in " & String.Join(" | ", names))
+        Next
+    End Sub
+
+    ' The rows of a list as the program binds it (Id_Domain, Name_Domain).
+    Private Shared Sub AssertEachOnceInPersian(t As DataTable, what As String)
+        Dim ids = t.Rows.Cast(Of DataRow).Select(Function(r) CLng(r("Id_Domain"))).ToList()
+        Assert.True(ids.Distinct().Count() = ids.Count, what & " repeats a value: " & String.Join(",", ids))
+        AssertPersian(t.Rows.Cast(Of DataRow).Select(Function(r) If(IsDBNull(r("Name_Domain")), "", CStr(r("Name_Domain")))).ToList(), what)
+    End Sub
+
+    ' The gender list, built as the program builds it (FrmPrs, FrmInsertVares, FrmInsertTakafol).
+    <Fact>
+    Public Sub GenderListHasEachMemberOnceInPersian()
+        Dim t As New ClsDomain(ClsGlobal._Enum._Jensiat)
+        AssertEachOnceInPersian(t, "gender list")
+        Assert.Equal({"مرد", "زن"}, t.Rows.Cast(Of DataRow).Select(Function(r) CStr(r("Name_Domain"))).ToArray())
+    End Sub
+
+    ' Every GetString_* function written for the build names every member of its enum in Persian;
+    ' for _AllTypeHokm, every kind of this version (0 to 25, 10000, 10001).
+    <Fact>
+    Public Sub EveryGetStringTitleIsPersian()
+        Dim names = {"Type_Calc_PadashPaianKhedmat", "TypeSazman", "TypePadashPaianKhedmat", "TypeHokm", "TypeGhanon", "TypeBedehiKosor",
+            "TypeBazneshastegi", "Taahol", "Status_Wife", "Status_Tashvigh", "Status_Faraiand", "StateHokm", "Seri_Shenasname", "RotbeHerfei_Hokm",
+            "RotbeHerfei", "RelationShip", "Radif", "Post", "OccupationState", "Madrak_View", "Isargari", "Faraiand", "Emza", "AllTypeHokm",
+            "Item_FormFiveOne", "Jensiat"}
+        For Each n In names
+            Dim m = GetType(ClsGlobal).GetMethod("GetString_" & n)
+            Dim e = m.GetParameters()(0).ParameterType
+            Dim titles As New List(Of String)
+            For Each v In [Enum].GetValues(e)
+                If e Is GetType(ClsGlobal._AllTypeHokm) AndAlso CInt(v) >= 26 AndAlso CInt(v) < 10000 Then Continue For
+                titles.Add(CStr(m.Invoke(Nothing, {v})))
+            Next
+            AssertPersian(titles, "GetString_" & n)
+        Next
+    End Sub
+
+    ' BtnEditUser opens FrmInsertUser: its software combo lists each software once, in Persian;
+    ' the list is saved as a screenshot while it is dropped down.
+    <Fact>
+    Public Sub UserSoftwareComboListsEachOnceInPersian()
+        TestEnv.Fresh()
+        ClsGlobal._CurrentUser = New ClsTbUserAccess()._Insert(New ClsTbUserData.InfoTable With {._Namek = "admin", ._Pass = "p", ._ID_Group = ClsGlobal._Current_Software})
+        Dim m = TestEnv.OpenMain()
+        Dim items As New List(Of String), ids As New List(Of Long), picked = ""
+        Try
+            Dim seen = False
+            Dim tm As New Timer With {.Interval = 100}
+            AddHandler tm.Tick, Sub()
+                                    Dim f = Application.OpenForms.OfType(Of FrmInsertUser)().FirstOrDefault(Function(x) x.Visible)
+                                    If f Is Nothing OrElse seen Then Return
+                                    seen = True
+                                    tm.Stop()
+                                    Dim c As ComboBox = f.CmbTypeUser
+                                    For i = 0 To c.Items.Count - 1
+                                        items.Add(c.GetItemText(c.Items(i)))
+                                    Next
+                                    ids.AddRange(CType(c.DataSource, DataView).Table.Rows.Cast(Of DataRow).Select(Function(r) CLng(r("Id_Domain"))))
+                                    picked = c.Text
+                                    c.DroppedDown = True
+                                    Application.DoEvents()
+                                    Shot(f, "FrmInsertUser_CmbTypeUser.png")
+                                    c.DroppedDown = False
+                                    f.Close()
+                                End Sub
+            tm.Start()
+            TestEnv.Click(m, "BtnEditUser")
+            tm.Stop()
+            Assert.True(seen, "FrmInsertUser did not open: " & String.Join(" | ", TestEnv.Messages))
+        Finally
+            m.Close()
+        End Try
+        Assert.True(ids.Distinct().Count() = ids.Count, "a software is listed twice: " & String.Join(" | ", items))
+        AssertPersian(items, "software combo")
+        Assert.Equal(ClsGlobal.GetString_Faraiand(ClsGlobal._Current_Software), picked)
+        Assert.Equal("بازنشستگی", picked)
+    End Sub
+
+    ' BtnPishForms opens the forms hub: a user allowed every debt form and every Form 580 finds
+    ' each kind once, under its Persian title.
+    <Fact>
+    Public Sub HubKindListHasEachKindOnceInPersian()
+        TestEnv.Fresh()
+        ClsGlobal._CurrentUser = New ClsTbUserAccess()._Insert(New ClsTbUserData.InfoTable With {._Namek = "clerk", ._Pass = "p", ._ID_Group = ClsGlobal._Current_Software})
+        For Each p In {ClsGlobal._Permission_Bazneshastegi._Sodor_BedehiKosor_All, ClsGlobal._Permission_Bazneshastegi._Sodor_Form580_All}
+            Call New ClsTbUserPermissionAccess()._Insert(New ClsTbUserPermissionData.InfoTable With {._ID_TbUser = ClsGlobal._CurrentUser, ._Software = 4, ._TypePermission = p})
+        Next
+        Dim m = TestEnv.OpenMain()
+        Dim kinds As DataTable = Nothing
+        Try
+            Dim tm As New Timer With {.Interval = 100}
+            AddHandler tm.Tick, Sub()
+                                    Dim f = Application.OpenForms.OfType(Of FrmInsertBazneshastegi)().FirstOrDefault(Function(x) x.Visible)
+                                    If f Is Nothing OrElse kinds IsNot Nothing Then Return
+                                    tm.Stop()
+                                    kinds = CType(f.CmbTypeHokm.DataSource, DataView).ToTable()
+                                    f.Close()
+                                End Sub
+            tm.Start()
+            TestEnv.Click(m, "BtnPishForms")
+            tm.Stop()
+        Finally
+            m.Close()
+        End Try
+        Assert.True(kinds IsNot Nothing, "the hub did not open: " & String.Join(" | ", TestEnv.Messages))
+        ' Form 580, death, heirs and the eight debt kinds.
+        Assert.Equal(11, kinds.Rows.Count)
+        AssertEachOnceInPersian(kinds, "hub kind list")
+    End Sub
+
+    ' The screen, as the user sees it, for the record (beside the program, in shots/).
+    Private Shared Sub Shot(f As Form, name As String)
+        Dim dir = IO.Path.Combine(TestEnv.ProgramDir, "shots")
+        IO.Directory.CreateDirectory(dir)
+        Dim b = Screen.PrimaryScreen.Bounds
+        Using bmp As New Drawing.Bitmap(b.Width, b.Height)
+            Using g = Drawing.Graphics.FromImage(bmp)
+                g.CopyFromScreen(b.Location, Drawing.Point.Empty, b.Size)
+            End Using
+            bmp.Save(IO.Path.Combine(dir, name), Drawing.Imaging.ImageFormat.Png)
+        End Using
+    End Sub
+End Class
