@@ -1375,7 +1375,7 @@ Partial Public Class ClsGlobal
             Case _Isargari.Janbaz
                 Return "جانباز"
             Case _Isargari.Esart
-                Return "آزاده"
+                Return "اسارت"
             Case _Isargari.Razmande
                 Return "رزمنده"
             Case _Isargari.Sayer
@@ -1383,21 +1383,21 @@ Partial Public Class ClsGlobal
             Case _Isargari.FarzandShahid_Janbaz
                 Return "فرزند شهید و جانباز"
             Case _Isargari.FarzandShahid_Esart
-                Return "فرزند شهید و آزاده"
+                Return "فرزند شهید و اسارت"
             Case _Isargari.FarzandShahid_Razmande
                 Return "فرزند شهید و رزمنده"
             Case _Isargari.FarzandJanbazUp50_Janbaz
                 Return "فرزند جانباز بالای 50 درصد و جانباز"
             Case _Isargari.FarzandJanbazUp50_Esart
-                Return "فرزند جانباز بالای 50 درصد و آزاده"
+                Return "فرزند جانباز بالای 50 درصد و اسارت"
             Case _Isargari.FarzandJanbazUp50_Razmande
                 Return "فرزند جانباز بالای 50 درصد و رزمنده"
             Case _Isargari.Janbaz_Esart
-                Return "جانباز و آزاده"
+                Return "جانباز و اسارت"
             Case _Isargari.Janbaz_Razmande
                 Return "جانباز و رزمنده"
             Case _Isargari.Razmande_Esarat
-                Return "رزمنده و آزاده"
+                Return "رزمنده و اسارت"
             Case _Isargari.HamasarShahihd
                 Return "همسر شهید"
             Case Else
