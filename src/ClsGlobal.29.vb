@@ -5,9 +5,9 @@ Imports CrystalDecisions.Shared
 Partial Public Class ClsGlobal
 
     ''' <summary>
-    ''' Chooses the limit named by the item for the current office and keeps it in the matching
-    ''' shared field. The selection runs only while that field is still zero, so once a limit is
-    ''' set, a later change of office does not alter it.
+    ''' Chooses the limit named by the item for the current office, keeps it in the matching
+    ''' shared field and returns it. The selection runs only while that field is still zero, so
+    ''' once a limit is set, a later change of office does not alter it.
     ''' </summary>
     Public Shared Function _Fill_Match_Item(ByVal _Var_Match_Item As _Match_Item) As Int64
 
@@ -278,7 +278,7 @@ Partial Public Class ClsGlobal
                     _Date_Max_For_Edition = _Date_Max_For_Edition
                 End If
         End Select
-
+        Return If(_Var_Match_Item = _Match_Item._Date_Max, _Date_Max, _Date_Max_For_Edition)
     End Function
 
     ''' <summary>

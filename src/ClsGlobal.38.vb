@@ -637,15 +637,22 @@ Partial Public Class ClsGlobal
         Return "فروردین,اردیبهشت,خرداد,تیر,مرداد,شهریور,مهر,آبان,آذر,دی,بهمن,اسفند".Split(","c)(_Var - 1)
     End Function
     ''' <summary>
-    ''' The stored value (Value_TbPara) of one setting for one region, or an empty string when
-    ''' nothing is stored for it.
+    ''' The stored value (Value_TbPara) of one setting for one region. For a setting nothing has
+    ''' stored, what its callers take it as: the region's name for _Mantaghe, Nothing for the
+    ''' office and city codes (0 as a number, empty in a text) and an empty string for the others.
     ''' </summary>
     Public Shared Function _Set_Parameter(ByVal _Var_Parameter As Parameter, ByVal _Var_Mantaghe As Long) As String
         Dim _Info As New ClsParameter.InfoTable
         _Info._Type_TbPara = _Var_Parameter
         _Info._Id_TbMantaghe = _Var_Mantaghe
         Dim _Tb As ClsParameter = New ClsParameterAccess()._Search(_Info, _TypeDataBase.None, "")
-        If _Tb Is Nothing OrElse _Tb.Rows.Count = 0 OrElse IsDBNull(_Tb.Rows(0)(ClsParameter._Value_TbPara)) Then Return String.Empty
+        If _Tb Is Nothing OrElse _Tb.Rows.Count = 0 OrElse IsDBNull(_Tb.Rows(0)(ClsParameter._Value_TbPara)) Then
+            Select Case _Var_Parameter
+                Case Parameter._Mantaghe : Return GetString_Manategh(_Var_Mantaghe)
+                Case Parameter._CodeDastgah, Parameter._Calrorio_CodeOstanMantaghe, Parameter._Calrorio_CodeShahrestanMantaghe : Return Nothing
+            End Select
+            Return String.Empty
+        End If
         Return CStr(_Tb.Rows(0)(ClsParameter._Value_TbPara))
     End Function
 End Class

@@ -3,9 +3,10 @@ Partial Public Class FrmConnectLicense
 
 #Region "Check License Offline"
     ''' <summary>
-    ''' Runs the offline licence check and returns None or khata. Only a missing region, a computer
-    ''' or server name mismatch or an exception returns khata. Expiry and yearly-limit failures show
-    ''' a warning and clear _Flag_Ok, but the returned value stays None.
+    ''' Runs the offline licence check and returns None or khata. Only a missing region, no licence
+    ''' row for the region, a computer or server name mismatch or an exception returns khata.
+    ''' Expiry and yearly-limit failures show a warning and clear _Flag_Ok, but the returned value
+    ''' stays None.
     ''' </summary>
     Public Shared Function _Return_Check_License_Offline() As ClsGlobal._Alert
         Dim _Alert_Khata As ClsGlobal._Alert = _Alert.None
@@ -170,8 +171,8 @@ Partial Public Class FrmConnectLicense
                 ' IsMain may have been replaced just above by the value from the other database,
                 ' so this can filter differently from the earlier License filter.
                 _ks_TypeData_Local.RowFilter = "Region=" & _CurrentMantaghe & " AND Relation=" & Relation & " AND IS_Main=" & IsMain
-                ' No matching row means the computer details changed. That shows the warning in
-                ' the Else branch and leaves _Alert_Khata unchanged.
+                ' No matching row means no licence for this region, which is refused.
+                If _ks_TypeData_Local.Count = 0 Then _Alert_Khata = _Alert.khata
                 If _ks_TypeData_Local.Count <> 0 Then
 
                     ' A local database is tied to this machine's name, and any other database to

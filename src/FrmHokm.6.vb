@@ -600,12 +600,13 @@ Partial Public Class FrmHokm
     End Sub
 
     ''' <summary>
-    ''' From 1388: every amount whose score is set (a decree filled from an earlier one carries
-    ''' either the score or the amount) is computed from its score at the year's coefficient, then
-    ''' the ranking allowances.
+    ''' From 1388: the children's and family scores from their inputs, then every amount whose
+    ''' score is set (a decree filled from an earlier one carries either the score or the amount)
+    ''' is computed from its score at the year's coefficient, then the ranking allowances.
     ''' </summary>
     Private Sub _Set_Fi_All()
         If Not _Valid_Date() OrElse _Sal_Ejra() < 1388 Then Return
+        NumOladKh_ValueChanged(NumOladKh, EventArgs.Empty)
         For Each _Emtiaz As NumericEditBox In _Get_Pairs_Kh.Keys
             If CDbl(_Emtiaz.Value) <> 0 Then _Set_Fi_From_Emtiaz(_Emtiaz)
         Next
@@ -682,15 +683,15 @@ Partial Public Class FrmHokm
 
     ''' <summary>
     ''' The number of children gives the children's score and, for a person who is not single, the
-    ''' family score.
+    ''' family score (0 for a single one); both follow the count, the marital status and the date,
+    ''' and are set when the form fills.
     ''' </summary>
-    Private Sub NumOladKh_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles NumOladKh.ValueChanged
+    Private Sub NumOladKh_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles NumOladKh.ValueChanged, CmbTaaholKh.SelectedValueChanged
         If Not (_intialized Or _Loaded) OrElse Not _Valid_Date() Then Return
         NumEmtiazOladNew.Value = ClsGlobal.Calc_Emtiaz_Olad_Sum(TxtDtNew.Text, NumOladKh.Value)
-        If _Num(CmbTaaholKh.SelectedValue) <> ClsGlobal._Taahol.mojarrad And _Num(CmbTaaholKh.SelectedValue) <> ClsGlobal._Taahol._None Then
-            NumEmtiazAeleMandiNew.Value = ClsGlobal.Calc_Emtiaz_Aelemandi(TxtDtNew.Text, NumOladKh.Value)
-            _Set_Fi_From_Emtiaz(NumEmtiazAeleMandiNew)
-        End If
+        NumEmtiazAeleMandiNew.Value = If(_Num(CmbTaaholKh.SelectedValue) <> ClsGlobal._Taahol.mojarrad And _Num(CmbTaaholKh.SelectedValue) <> ClsGlobal._Taahol._None,
+                                         ClsGlobal.Calc_Emtiaz_Aelemandi(TxtDtNew.Text, NumOladKh.Value), 0)
+        _Set_Fi_From_Emtiaz(NumEmtiazAeleMandiNew)
         _Refresh_Hokm()
     End Sub
 

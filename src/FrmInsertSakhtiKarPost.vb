@@ -87,6 +87,7 @@ Public Class FrmInsertSakhtiKarPost
 
             Dim _ClsTBSakhtiKarPostInfoTable1 As New ClsTBSakhtiKarPostData.InfoTable
             _ClsTBSakhtiKarPostInfoTable1._ID_TbPost = CmbCodePost.Value
+            _ClsTBSakhtiKarPostInfoTable1._Type_TbSakhtiKarPost = _Type_Paramrter_Score_Hokm
             ' The masked text is "yyyy/mm/dd" with the slashes kept, so it packs into one number:
             ' "1234/05/06" gives 1234*10000 + 5*100 + 6 = 12340506. The substring offsets depend
             ' on that layout.
@@ -127,6 +128,7 @@ Public Class FrmInsertSakhtiKarPost
             ' carried into this end date search.
             _ClsTBSakhtiKarPostInfoTable1 = New ClsTBSakhtiKarPostData.InfoTable
             _ClsTBSakhtiKarPostInfoTable1._ID_TbPost = CmbCodePost.Value
+            _ClsTBSakhtiKarPostInfoTable1._Type_TbSakhtiKarPost = _Type_Paramrter_Score_Hokm
             _ClsTBSakhtiKarPostInfoTable1._DateEnd_TbSakhtiKarPost = (CDbl(TxtDateEnd.Text.Substring(0, 4)) * 10000) + (CDbl(TxtDateEnd.Text.Substring(5, 2)) * 100) + CDbl(TxtDateEnd.Text.Substring(8, 2))
             Dim _ClsTBSakhtiKarPostAccess2 As New ClsTBSakhtiKarPostAccess
             ClsTBSakhtiKarPostDataTable1 = _ClsTBSakhtiKarPostAccess2.Search_ClsTBSakhtiKarPostData(_ClsTBSakhtiKarPostInfoTable1, ClsGlobal._TypeDataBase.None, "")
@@ -163,6 +165,7 @@ Public Class FrmInsertSakhtiKarPost
             Dim _ClsTBSakhtiKarPostInfoTable As New ClsTBSakhtiKarPostData.InfoTable()
             _ClsTBSakhtiKarPostInfoTable._ID_TbPost = CmbCodePost.Value
             _ClsTBSakhtiKarPostInfoTable._ID_TBSakhtiKarPost = _Nserial
+            _ClsTBSakhtiKarPostInfoTable._Type_TbSakhtiKarPost = _Type_Paramrter_Score_Hokm
             _ClsTBSakhtiKarPostInfoTable._Value_TbSakhtiKarPost = (NumValue.Value)
             _ClsTBSakhtiKarPostInfoTable._DateStart_TbSakhtiKarPost = (CDbl(TxtDateStart.Text.Substring(0, 4)) * 10000) + (CDbl(TxtDateStart.Text.Substring(5, 2)) * 100) + CDbl(TxtDateStart.Text.Substring(8, 2))
             _ClsTBSakhtiKarPostInfoTable._DateEnd_TbSakhtiKarPost = (CDbl(TxtDateEnd.Text.Substring(0, 4)) * 10000) + (CDbl(TxtDateEnd.Text.Substring(5, 2)) * 100) + CDbl(TxtDateEnd.Text.Substring(8, 2))

@@ -1,0 +1,195 @@
+Imports System.Windows.Forms
+
+' Issue 18: faults found by use, each driven as the user meets it on a Local database behind the
+' licence check.
+Public Class FaultsTests
+
+    ' A user of the current software with the given permission rows (software 4), signed in.
+    Private Shared Sub SignIn(ParamArray perms() As Integer)
+        ClsGlobal._CurrentUser = New ClsTbUserAccess()._Insert(New ClsTbUserData.InfoTable With {._Namek = "clerk", ._Pass = "p", ._ID_Group = ClsGlobal._Current_Software})
+        For Each p In perms
+            Call New ClsTbUserPermissionAccess()._Insert(New ClsTbUserPermissionData.InfoTable With {._ID_TbUser = ClsGlobal._CurrentUser, ._Software = 4, ._TypePermission = p})
+        Next
+    End Sub
+
+    ' Clicks a command of the main window; the first visible form T it opens (once its messages
+    ' are answered) is handed to act, which must close it. Returns whether T showed.
+    Private Shared Function Opens(Of T As Form)(m As Form, button As String, act As Action(Of T)) As Boolean
+        Dim seen = False
+        Dim tm As New Timer With {.Interval = 100}
+        AddHandler tm.Tick, Sub()
+                                Dim f = Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(x) x.Visible)
+                                If f Is Nothing OrElse seen OrElse Application.OpenForms.Cast(Of Form).Any(Function(x) x.GetType().Name = "MessageBoxForm") Then Return
+                                seen = True
+                                tm.Stop()
+                                act(f)
+                            End Sub
+        tm.Start()
+        TestEnv.Click(m, button)
+        tm.Stop()
+        Return seen
+    End Function
+
+    ' 1. A hardship and a management score entered for a post through their two buttons are kept
+    ' apart; Form 580's post-score reader finds the management score for a decree of that post in
+    ' the period, and nothing after it.
+    <Fact>
+    Public Sub PostScoresAreFoundByForm580()
+        TestEnv.Fresh()
+        SignIn(66, 111)
+        Call New ClsTbPostAccess()._Insert(New ClsTbPostData.InfoTable With {._Code_TbPost = 7, ._Name_TbPost = "مدیر"})
+        Dim m = TestEnv.OpenMain()
+        Try
+            For Each s In {({"BtnSakhtiKarPost", 30}), ({"BtnFoghadeModiriatPost", 50})}
+                Assert.True(Opens(Of FrmInsertSakhtiKarPost)(m, s(0), Sub(f)
+                                                                          f.CmbCodePost.SelectedIndex = 0
+                                                                          f.TxtDateStart.Text = "1402/01/01"
+                                                                          f.TxtDateEnd.Text = "1403/01/01"
+                                                                          f.NumValue.Value = s(1)
+                                                                          f.BtnOk.PerformClick()
+                                                                          If f.Visible Then f.Close()
+                                                                      End Sub), s(0))
+            Next
+        Finally
+            m.Close()
+        End Try
+        Assert.Equal(2, TestEnv.Rows("Select * From Tb72").Rows.Count)
+
+        ClsGlobal._Form580_FogholadeModiriat_Defined = True
+        ' A 580 form edited on its own side (GrpForm580), as FrmStage580 opens a stored one.
+        Dim h As New FrmInsertHokm580 With {._DtEjra_Global = "1402/08/15", ._Form_State = ClsGlobal._state._Edit}
+        h.info._Show_None_Calc = 1001
+        Try
+            h._initialize()
+            h.Show()
+            Application.DoEvents()
+            h.CmbNamePost.SelectedIndex = 0
+            h.TxtDtStart.Text = "1402/08/15"
+            h._ManageItemByDate(h.TxtDtStart)
+            h._Cal_FogholadeModiriat()
+            Assert.Equal(50D, h.NumEmtiazFogholadeModiriat.Value)
+            h.NumEmtiazFogholadeModiriat.Value = 0
+            h.TxtDtStart.Text = "1403/02/01"
+            h._Cal_FogholadeModiriat()
+            Assert.Equal(0D, h.NumEmtiazFogholadeModiriat.Value)
+        Finally
+            ClsGlobal._Form580_FogholadeModiriat_Defined = False
+            h.Close()
+        End Try
+    End Sub
+
+    ' 2. A licence without its own limits leaves the region's limits (as the licence check sets
+    ' them); the settings form's OK then stores with "all years" as the default year.
+    <Fact>
+    Public Sub SettingsOkUnderLicenceWithoutOwnLimits()
+        TestEnv.Fresh()
+        SignIn(36)
+        ClsGlobal._Date_Max = 0
+        ClsGlobal._Date_Max_For_Edition = 0
+        ' What FrmConnectLicense leaves when the licence row has no Date_Max / Date_Max_For_Edition.
+        ClsGlobal._Date_Max = ClsGlobal._Fill_Match_Item(ClsGlobal._Match_Item._Date_Max)
+        ClsGlobal._Date_Max_For_Edition = ClsGlobal._Fill_Match_Item(ClsGlobal._Match_Item._Date_Max_For_Edition)
+        Dim m = TestEnv.OpenMain()
+        Dim err As Exception = Nothing, closed = False
+        Try
+            Assert.True(Opens(Of FrmAllOption)(m, "BtnOptionAll", Sub(f)
+                                                                      f.Cmb_Default_Year.SelectedIndex = 0
+                                                                      Try
+                                                                          f.BtnOk.PerformClick()
+                                                                      Catch ex As Exception
+                                                                          err = ex
+                                                                      End Try
+                                                                      closed = Not f.Visible
+                                                                      If f.Visible Then f.Close()
+                                                                  End Sub))
+        Finally
+            m.Close()
+        End Try
+        Assert.Null(err)
+        Assert.True(closed, String.Join(" | ", TestEnv.Messages))
+        Assert.Equal(14041230L, ClsGlobal._Date_Max)
+    End Sub
+
+    ' 3. A decree for a married person with no children carries the family allowance score.
+    <Fact>
+    Public Sub DecreeOfMarriedPersonWithoutChildrenHasFamilyAllowance()
+        TestEnv.Fresh()
+        ClsGlobal._CurrentMantaghe = ClsGlobal._Manategh._Setad_MadaresGhir
+        ClsGlobal._Date_Max = 14041229
+        ClsGlobal._Date_Max_For_Edition = 14041229
+        ClsGlobal._End_Date_License = 14041229
+        SignIn(108)
+        Call New ClsPrsAccess()._Insert(New ClsPrs.InfoTable With {._Code = "12345678", ._Name = "Ali", ._Family = "Rezaei", ._NFather = "Reza", ._Jensiat = "1",
+                                                                   ._Status_Taahol = ClsGlobal._Taahol.Motahel, ._Update_Status_Taahol = ClsGlobal._Updated._Yes})
+        Dim m = TestEnv.OpenMain()
+        Dim score As Decimal = -1, shown = False
+        Try
+            Dim tm As New Timer With {.Interval = 100}
+            AddHandler tm.Tick, Sub()
+                                    Dim h = Application.OpenForms.OfType(Of FrmHokm)().FirstOrDefault(Function(x) x.Visible)
+                                    If h Is Nothing OrElse shown Then Return
+                                    shown = True
+                                    score = h.NumEmtiazAeleMandiNew.Value
+                                    h.Close()
+                                End Sub
+            tm.Start()
+            Assert.True(Opens(Of FrmInsertHokmJanus)(m, "BtnPishHokm", Sub(f)
+                                                                           f.TxtCode.Text = "12345678"
+                                                                           f.txtDtEjra.Text = "1401/07/01"
+                                                                           f.TxtCodeType.Text = CInt(ClsGlobal._TypeHokm.SabtAvalieh).ToString
+                                                                           f.BtnOk.PerformClick()
+                                                                           f.Close()
+                                                                       End Sub), "no FrmInsertHokmJanus")
+            tm.Stop()
+        Finally
+            m.Close()
+        End Try
+        Assert.True(shown, String.Join(" | ", TestEnv.Messages))
+        Assert.Equal(1822.5D, score)
+    End Sub
+
+    ' 4. Choosing a person to view on the pension fund's site runs up to the site with the office
+    ' codes unset and set; the support message names the region.
+    <Fact>
+    Public Sub PensionFundPersonChoiceWithSettingsUnsetAndSet()
+        TestEnv.Fresh()
+        SignIn(99)
+        ClsGlobal._Date_Max = 14041229
+        ClsGlobal._End_Date_License = 14041229
+        Dim prs = New ClsPrsAccess()._Insert(New ClsPrs.InfoTable With {._Code = "12345678", ._Name = "Ali", ._Family = "Rezaei", ._NFather = "Reza", ._Jensiat = "1"})
+        Call New ClsTbH580Access()._Insert(New ClsTbH580Data.InfoTable With {._ID_TbPrs = CStr(prs), ._Status_TbH580 = ClsGlobal._StateHokm._New, ._Type_TbH580 = ClsGlobal._TypeBazneshastegi._Bazneshastegi, ._dtEjra = "1402/01/01", ._Name = "Ali", ._Family = "Rezaei"})
+        Call New ClsParameterAccess()._Insert(New ClsParameter.InfoTable With {._Type_TbPara = ClsGlobal._Type_Parameter._Calrorio_TarikhShorou, ._Id_TbUser = ClsGlobal._CurrentUser, ._Value_TbPara = "1"})
+        Dim m = TestEnv.OpenMain()
+        Try
+            For Each code In {"", "21"}
+                If code <> "" Then Call New ClsParameterAccess()._Insert(New ClsParameter.InfoTable With {._Type_TbPara = ClsGlobal.Parameter._CodeDastgah, ._Id_TbMantaghe = ClsGlobal._CurrentMantaghe, ._Value_TbPara = code})
+                Dim err As Exception = Nothing, name = ""
+                Assert.True(Opens(Of Frm580ForRegisterCalrorio)(m, "BtnViewCalrorio", Sub(f)
+                                                                                         f.GrdInfoPrs.Row = 0
+                                                                                         Try
+                                                                                             f.BtnLevel.PerformClick()
+                                                                                         Catch ex As Exception
+                                                                                             err = ex
+                                                                                         End Try
+                                                                                         name = f.TxtName.Text
+                                                                                         f.Close()
+                                                                                     End Sub))
+                Assert.Null(err)
+                Assert.Equal("Ali", name)
+            Next
+            TestEnv.Messages.Clear()
+            m.BtnSupport.Enabled = True
+            TestEnv.Click(m, "BtnSupport")
+            Assert.Contains(ClsGlobal.GetString_Manategh(ClsGlobal._CurrentMantaghe), String.Join(" | ", TestEnv.Messages))
+        Finally
+            m.Close()
+        End Try
+    End Sub
+
+    ' 5. The offline licence check refuses an empty licence file.
+    <Fact>
+    Public Sub OfflineLicenceCheckRefusesEmptyLicenceFile()
+        TestEnv.Fresh()
+        Assert.Equal(ClsGlobal._Alert.khata, FrmConnectLicense._Return_Check_License_Offline())
+    End Sub
+End Class
