@@ -332,6 +332,8 @@ Partial Public Class FrmInsertHokm580
             Dim PostId As Int64 = FrmMain._Match_Item_By_Calrorio(ClsGlobal._MatchByCalrorio._Post, "Index_TbXPost", "ID_TbXPost", CmbNamePost.Text, New ClsTbXPostAccess()._Search_ClsTbXPostData(New ClsTbXPostData.InfoTable(), ClsGlobal._TypeDataBase.None, ""),
                                               "Rasteh_TbXPost", FrmMain._Match_Item_By_Calrorio(ClsGlobal._MatchByCalrorio._Rasteh, "Text_TbXRasteh", "Code_TbXRasteh", CmbRaste.Text, New ClsTbXRastehAccess()._Search_ClsTbXRastehData(New ClsTbXRastehData.InfoTable(), ClsGlobal._TypeDataBase.None, ""), String.Empty, 0, -1), CLng(IIf(IsNumeric(CmbNamePost.SelectedValue), CmbNamePost.SelectedValue, -1)))
             cmbCodePostCalrorio.SelectedValue = PostId
+            ' The post's own hardship and management scores for the start date are offered.
+            _Cal_FogholadeModiriat()
         End If
     End Sub
 

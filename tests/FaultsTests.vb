@@ -31,8 +31,7 @@ Public Class FaultsTests
     End Function
 
     ' 1. A hardship and a management score entered for a post through their two buttons are kept
-    ' apart; Form 580's post-score reader finds the management score for a decree of that post in
-    ' the period, and nothing after it.
+    ' apart; picking that post in Form 580 finds both for a decree in the period, and nothing after.
     <Fact>
     Public Sub PostScoresAreFoundByForm580()
         TestEnv.Fresh()
@@ -63,15 +62,18 @@ Public Class FaultsTests
             h._initialize()
             h.Show()
             Application.DoEvents()
-            h.CmbNamePost.SelectedIndex = 0
+            ' Picking the post offers its scores for the start date (the question answered Yes).
             h.TxtDtStart.Text = "1402/08/15"
             h._ManageItemByDate(h.TxtDtStart)
-            h._Cal_FogholadeModiriat()
-            Assert.Equal(50D, h.NumEmtiazFogholadeModiriat.Value)
+            h.CmbNamePost.SelectedIndex = -1
+            h.CmbNamePost.SelectedIndex = 0
+            Assert.Equal({30D, 50D}, {h.NumEmtiazFogholadeSakhtiKar.Value, h.NumEmtiazFogholadeModiriat.Value})
+            h.NumEmtiazFogholadeSakhtiKar.Value = 0
             h.NumEmtiazFogholadeModiriat.Value = 0
             h.TxtDtStart.Text = "1403/02/01"
-            h._Cal_FogholadeModiriat()
-            Assert.Equal(0D, h.NumEmtiazFogholadeModiriat.Value)
+            h.CmbNamePost.SelectedIndex = -1
+            h.CmbNamePost.SelectedIndex = 0
+            Assert.Equal({0D, 0D}, {h.NumEmtiazFogholadeSakhtiKar.Value, h.NumEmtiazFogholadeModiriat.Value})
         Finally
             ClsGlobal._Form580_FogholadeModiriat_Defined = False
             h.Close()
@@ -120,7 +122,7 @@ Public Class FaultsTests
         ClsGlobal._End_Date_License = 14041229
         SignIn(108)
         Call New ClsPrsAccess()._Insert(New ClsPrs.InfoTable With {._Code = "12345678", ._Name = "Ali", ._Family = "Rezaei", ._NFather = "Reza", ._Jensiat = "1",
-                                                                   ._Status_Taahol = ClsGlobal._Taahol.Motahel, ._Update_Status_Taahol = ClsGlobal._Updated._Yes})
+                                                                   ._Status_Taahol = ClsGlobal._Taahol.Moteaahel, ._Update_Status_Taahol = ClsGlobal._Updated._Yes})
         Dim m = TestEnv.OpenMain()
         Dim score As Decimal = -1, shown = False
         Try
