@@ -499,9 +499,6 @@ Partial Public Class ClsGlobal
     Public Enum _Type_Bedehi
         Erfaghi_Type7 = _TypeBedehiKosor.Erfaghi_Janbazan_FarzandShahid
     End Enum
-    Public Enum _ScoreType_TbSakhtiKarPost
-        _SakhtiKarPost = _Type_Paramrter_Score_Hokm._FogholadeSakhtikar
-    End Enum
     ''' <summary>
     ''' Given where _Calc_Hadeaghal_Daryafti_Base takes the marital state (FrmBedhiOKosorall.3).
     ''' </summary>
