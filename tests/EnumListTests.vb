@@ -47,8 +47,7 @@ Public Class EnumListTests
         Next
     End Sub
 
-    ' BtnEditUser opens FrmInsertUser: its software combo lists each software once, in Persian;
-    ' the list is saved as a screenshot while it is dropped down.
+    ' BtnEditUser opens FrmInsertUser: its software combo lists each software once, in Persian.
     <Fact>
     Public Sub UserSoftwareComboListsEachOnceInPersian()
         TestEnv.Fresh()
@@ -69,10 +68,6 @@ Public Class EnumListTests
                                     Next
                                     ids.AddRange(CType(c.DataSource, DataView).Table.Rows.Cast(Of DataRow).Select(Function(r) CLng(r("Id_Domain"))))
                                     picked = c.Text
-                                    c.DroppedDown = True
-                                    Application.DoEvents()
-                                    Shot(f, "FrmInsertUser_CmbTypeUser.png")
-                                    c.DroppedDown = False
                                     f.Close()
                                 End Sub
             tm.Start()
@@ -118,18 +113,5 @@ Public Class EnumListTests
         ' Form 580, death, heirs and the eight debt kinds.
         Assert.Equal(11, kinds.Rows.Count)
         AssertEachOnceInPersian(kinds, "hub kind list")
-    End Sub
-
-    ' The screen, as the user sees it, for the record (beside the program, in shots/).
-    Private Shared Sub Shot(f As Form, name As String)
-        Dim dir = IO.Path.Combine(TestEnv.ProgramDir, "shots")
-        IO.Directory.CreateDirectory(dir)
-        Dim b = Screen.PrimaryScreen.Bounds
-        Using bmp As New Drawing.Bitmap(b.Width, b.Height)
-            Using g = Drawing.Graphics.FromImage(bmp)
-                g.CopyFromScreen(b.Location, Drawing.Point.Empty, b.Size)
-            End Using
-            bmp.Save(IO.Path.Combine(dir, name), Drawing.Imaging.ImageFormat.Png)
-        End Using
     End Sub
 End Class
