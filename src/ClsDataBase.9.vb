@@ -99,13 +99,14 @@ Partial Public Class ClsDataBase
     End Function
 
     ''' <summary>
-    ''' "_Col in (@_lst0,@_lst1,...)" for the ids of _lst, with their parameters added.
+    ''' "_Col in (@_lst0,@_lst1,...)" for the ids of _lst, with their parameters added; the names
+    ''' go on from the parameters already added, so a second list in one statement keeps its own.
     ''' </summary>
     Public Function _Get_Where_In(ByVal _Col As String, ByVal _lst As List(Of Long)) As String
         Dim _In As New List(Of String)
         For n As Integer = 0 To _lst.Count - 1
-            _In.Add("@_lst" & n)
-            _lstParameterName.Add("@_lst" & n)
+            _In.Add("@_lst" & _lstParameterName.Count)
+            _lstParameterName.Add("@_lst" & _lstParameterName.Count)
             _lstParameterValue.Add(_lst(n))
         Next
         Return _Col & " in (" & String.Join(",", _In) & ")"

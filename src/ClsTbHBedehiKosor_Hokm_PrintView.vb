@@ -93,7 +93,8 @@ Public Class ClsTbHBedehiKosor_Hokm_PrintView
                 ' least one more column.
                 If _Var_Selected_BedehiKosor_For_Print = ClsGlobal._Selected_BedehiKosor_For_Print._BedehiKosor_GhirRasmi _
                 Or _Var_Selected_BedehiKosor_For_Print = ClsGlobal._Selected_BedehiKosor_For_Print._BedehiKosor_GhirRasmi_Nehzat _
-                Or _Var_Selected_BedehiKosor_For_Print = ClsGlobal._Selected_BedehiKosor_For_Print._BedehiKosor_GhirRasmi_Nezam Then
+                Or _Var_Selected_BedehiKosor_For_Print = ClsGlobal._Selected_BedehiKosor_For_Print._BedehiKosor_GhirRasmi_Nezam _
+                Or _Var_Selected_BedehiKosor_For_Print = ClsGlobal._Selected_BedehiKosor_For_Print._BedehiKosor_Jebhe_27 Then
                     ' Appends the bare column name from the constant, so the source under Tb34
                     ' must have a column called Sum_Fi_Hokm. Nothing follows it, so it takes no
                     ' comma.

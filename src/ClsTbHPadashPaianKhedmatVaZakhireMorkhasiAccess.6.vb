@@ -20,6 +20,17 @@ Partial Public Class ClsTbHPadashPaianKhedmatVaZakhireMorkhasiAccess
         If _Where.Count <> 0 Then _DB._StrSql &= " Where " & String.Join(" and ", _Where)
         _DB._StrSql &= " ) as  Tb117 inner join (Select " & ClsPrs._GetSqlCommand(_Type_Value_Return, ClsGlobal._AllTypeHokm._Test, ClsGlobal._StateHokm._None) & " from Tb22 ) as  Tb22"
         _DB._StrSql &= " on  Tb117.ID_TbPrs =  Tb22.ID_TbPrs"
+        ' The view's bank name, Coalesce(Name_Domain, ...), comes from the banks of ClsDomain
+        ' joined on the number of the form's bank or else the person's, as SearchView_Export joins
+        ' them.
+        Dim _Banks As New List(Of String)
+        For Each _Row As DataRow In New ClsDomain(ClsGlobal._Enum._Bank).Rows
+            Dim n As Integer = _Banks.Count
+            _Banks.Add(" Select @Id_Domain" & n & " as Id_Domain,@Name_Domain" & n & " as Name_Domain")
+            _DB._lstParameterName.Add("@Id_Domain" & n) : _DB._lstParameterValue.Add(_Row("Id_Domain"))
+            _DB._lstParameterName.Add("@Name_Domain" & n) : _DB._lstParameterValue.Add(_Row("Name_Domain"))
+        Next
+        _DB._StrSql &= " left outer join ( " & String.Join(" union ", _Banks) & " ) as Domain on Domain.Id_Domain=convert(int,coalesce(Tb117." & ClsTbHPadashPaianKhedmatVaZakhireMorkhasiView._Nbank_TbHPadashPaianKhedmatVaZakhireMorkhasi & ",Tb22." & ClsTbHPadashPaianKhedmatVaZakhireMorkhasiView._Nbank & ",-1))"
         Return _DB._ReadData(New ClsTbHPadashPaianKhedmatVaZakhireMorkhasiView, _Var_TypeDataBase, _StrPath)
     End Function
 End Class

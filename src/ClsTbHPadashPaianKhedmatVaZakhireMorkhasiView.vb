@@ -257,9 +257,10 @@ Public Class ClsTbHPadashPaianKhedmatVaZakhireMorkhasiView
 
         ' Msum is computed, not stored. Each amount falls back to '0' when NULL, so a record with
         ' only a service bonus still gets a total. For example, 12000000 and NULL give 12000000.
-        ' The table holds Msum as Int64, so the sum must come back numeric.
-        _myCommand += " Coalesce(" & "Tb117." & _PadashPaianKhedmat_Final_TbHPadashPaianKhedmatVaZakhireMorkhasi & "," & "'0')" & "+"
-        _myCommand += " Coalesce(" & "Tb117." & _PadashMorkhasi_TbHPadashPaianKhedmatVaZakhireMorkhasi & "," & "'0')" & " as " & _Msum & ","
+        ' The amounts are read as text, so each is converted before the sum: the table holds Msum
+        ' as Int64.
+        _myCommand += " convert(numeric(18,0),Coalesce(" & "Tb117." & _PadashPaianKhedmat_Final_TbHPadashPaianKhedmatVaZakhireMorkhasi & "," & "'0'))" & "+"
+        _myCommand += " convert(numeric(18,0),Coalesce(" & "Tb117." & _PadashMorkhasi_TbHPadashPaianKhedmatVaZakhireMorkhasi & "," & "'0'))" & " as " & _Msum & ","
         _myCommand += "Tb117." & _SumMonthAll_TbHPadashPaianKhedmatVaZakhireMorkhasi & ","
         _myCommand += "Tb117." & _TimeRegister_TbHPadashPaianKhedmatVaZakhireMorkhasi & ","
         _myCommand += "Tb117." & _Serial_TbHPadashPaianKhedmatVaZakhireMorkhasi & ","

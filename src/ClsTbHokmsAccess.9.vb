@@ -363,7 +363,7 @@ Partial Public Class ClsTbHokmsAccess
             ' This is the plain-column counterpart of the encrypted branch. It builds the same
             ' shape, but compares stored values directly, and the source select uses caption
             ' names.
-            If _info_X._Selected_BedehiKosor_For_Print = ClsGlobal._Selected_BedehiKosor_For_Print._BedehiKosor_GhirRasmi Or _info_X._Selected_BedehiKosor_For_Print = ClsGlobal._Selected_BedehiKosor_For_Print._BedehiKosor_GhirRasmi_Nehzat Or _info_X._Selected_BedehiKosor_For_Print = ClsGlobal._Selected_BedehiKosor_For_Print._BedehiKosor_GhirRasmi_Nezam Then
+            If _info_X._Selected_BedehiKosor_For_Print = ClsGlobal._Selected_BedehiKosor_For_Print._BedehiKosor_GhirRasmi Or _info_X._Selected_BedehiKosor_For_Print = ClsGlobal._Selected_BedehiKosor_For_Print._BedehiKosor_GhirRasmi_Nehzat Or _info_X._Selected_BedehiKosor_For_Print = ClsGlobal._Selected_BedehiKosor_For_Print._BedehiKosor_GhirRasmi_Nezam Or _info_X._Selected_BedehiKosor_For_Print = ClsGlobal._Selected_BedehiKosor_For_Print._BedehiKosor_Jebhe_27 Then
 
                 _Where_Class._StrSql &= " Select " & ClsTbHBedehiKosor_Hokm_PrintView._GetSqlCommand(ClsGlobal._Type_Value_Return._Select_Header, _info_X._Selected_BedehiKosor_For_Print) & " From "
 
@@ -467,7 +467,8 @@ Partial Public Class ClsTbHokmsAccess
                 _strWhere &= "Tb31 Where "
 
                 ' The Col302 rules match the encrypted branch: GhirRasmi excludes 14, 13, 19, 3
-                ' and 2, Nehzat keeps 3 and Nezam keeps 2.
+                ' and 2, Nehzat keeps 3 and Nezam keeps 2. Jebhe_27 (the combatants' forms) keeps
+                ' the war-zone rows, 13.
                 If _info_X._Selected_BedehiKosor_For_Print = ClsGlobal._Selected_BedehiKosor_For_Print._BedehiKosor_GhirRasmi Then
                     _strWhere &= "Col302<>" & 14
                     _strWhere &= " AND "
@@ -485,6 +486,10 @@ Partial Public Class ClsTbHokmsAccess
                 ElseIf _info_X._Selected_BedehiKosor_For_Print = ClsGlobal._Selected_BedehiKosor_For_Print._BedehiKosor_GhirRasmi_Nezam Then
                     _strWhere &= "Col302=" & 2
 
+                ElseIf _info_X._Selected_BedehiKosor_For_Print = ClsGlobal._Selected_BedehiKosor_For_Print._BedehiKosor_Jebhe_27 Then
+                    _strWhere &= "Col302=@Type_Jebhe_27"
+                    _Where_Class._lstParameterName.Add("@Type_Jebhe_27") : _Where_Class._lstParameterValue.Add(CInt(ClsGlobal._TypeGovahiBedehiKosor._Jebhe_27))
+
                 End If
 
                 ' The subquery already holds a Col302 condition here, so the connector always
@@ -499,7 +504,7 @@ Partial Public Class ClsTbHokmsAccess
                 End If
 
                 ' This relies on a Col302 condition having been written above, which the
-                ' three-variant check guarantees.
+                ' check of the four kinds guarantees.
                 _strWhere &= " and "
                 _strWhere &= "Col295="
                 _strWhere &= "Col845"
@@ -572,8 +577,6 @@ Partial Public Class ClsTbHokmsAccess
 
                 _Where_Class._StrSql &= "Tb34.Id_TbHokms="
                 _Where_Class._StrSql &= "Tb35.Id_TbHokms"
-
-            ElseIf _info_X._Selected_BedehiKosor_For_Print = ClsGlobal._Selected_BedehiKosor_For_Print._BedehiKosor_Jebhe_27 Then
 
             ElseIf _info_X._Selected_BedehiKosor_For_Print = ClsGlobal._Selected_BedehiKosor_For_Print._BedehiKosor_Estesnaii Then
 

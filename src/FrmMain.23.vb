@@ -291,6 +291,12 @@ Partial Friend Class FrmMain
 
         _Print_SelectedPrs(ClsPrintAllFormView.Selection.FormAzKarOftadegi, True)
     End Sub
+    Private Sub BtnPrintTajamoeiForms_History_Gangzade_Click(sender As Object, e As Janus.Windows.Ribbon.CommandEventArgs) Handles BtnPrintTajamoeiForms_History_Gangzade.Click
+        _Print_SelectedPrs(ClsPrintAllFormView.Selection.History_Gangzade, True)
+    End Sub
+    Private Sub BtnPrintTajamoeiForms_History_FogholadeModiriat_Click(sender As Object, e As Janus.Windows.Ribbon.CommandEventArgs) Handles BtnPrintTajamoeiForms_History_FogholadeModiriat.Click
+        _Print_SelectedPrs(ClsPrintAllFormView.Selection.History_FogholadeModiriat, True)
+    End Sub
     Private Sub BtnPrintTajamoeiForms_Bedehi_ErfaghiEsarat_Click(sender As Object, e As Janus.Windows.Ribbon.CommandEventArgs) Handles BtnPrintTajamoeiForms_Bedehi_ErfaghiEsarat.Click
         _Print_All_Form_BedehiKosor(_Type_Calc_PadashPaianKhedmat.ErfaghiEsarat)
 

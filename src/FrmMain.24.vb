@@ -234,7 +234,15 @@ Partial Friend Class FrmMain
 
             Dim _Fi As ClsTbFiBedehiKosorData = New ClsTbFiBedehiKosorAccess()._Search(New ClsTbFiBedehiKosorData.infoTable, _lst_H, ClsGlobal._TypeDataBase.None, "")
             _Intialize_TbFIBedehiKosorData(_Data, _Fi)
-            Dim _Hokm As ClsTbHBedehiKosor_Hokm_PrintView = New ClsTbHokmsAccess()._SearchView_Hokm_For_PrintBedehiKosor(New ClsTbHBedehiKosor_Hokm_PrintView.infoTable, _lst_H, _lst_Prs)
+            ' The decrees of the forms, read by ClsTbHokmsAccess in the print kind of each form's
+            ' debt kind (one read per kind when all kinds print together).
+            Dim _Hokm As New ClsTbHBedehiKosor_Hokm_PrintView
+            For Each _Group In _Data.Rows.Cast(Of DataRow)().Where(Function(r) Not IsDBNull(r("ID_TbHBedehiKosor"))).GroupBy(Function(r) _Get_Print_Kind(Val(Convert.ToString(r("Type_Bedhi")))))
+                If _Group.Key = ClsGlobal._Selected_BedehiKosor_For_Print._None Then Continue For
+                Dim _Info_Hokm As New ClsTbHBedehiKosor_Hokm_PrintView.infoTable
+                _Info_Hokm._Selected_BedehiKosor_For_Print = _Group.Key
+                _Hokm.Merge(New ClsTbHokmsAccess()._SearchView_Hokm_For_PrintBedehiKosor(_Info_Hokm, _Group.Select(Function(r) CLng(r("ID_TbHBedehiKosor"))).ToList(), _lst_Prs))
+            Next
             Dim _Masol As ClsTbMasolOkBedehiOKosorData = New ClsTbMasolOkBedehiOKosorAccess()._Search(New ClsTbMasolOkBedehiOKosorData.infoTable)
             _Intialize_TbMasolOkBedehiOKosorData(_Masol)
 
@@ -276,6 +284,24 @@ Partial Friend Class FrmMain
             Tmr_CheckDate.Start()
         End Try
     End Sub
+
+    ''' <summary>
+    ''' The print kind of ClsTbHokmsAccess._SearchView_Hokm_For_PrintBedehiKosor for the forms of a
+    ''' debt kind, by the certificate types (Tb31.Col302) FrmInsertDBedehiKosor offers for it: the
+    ''' war-zone rows of the combatants, military service after 1403/05/01, the movement after 1402,
+    ''' the exceptional rows, the other unofficial services. None for the veterans and prisoners of
+    ''' war, whose reports take no decrees of this view.
+    ''' </summary>
+    Private Shared Function _Get_Print_Kind(ByVal _Type_Bedhi As ClsGlobal._TypeBedehiKosor) As ClsGlobal._Selected_BedehiKosor_For_Print
+        Select Case _Type_Bedhi
+            Case ClsGlobal._TypeBedehiKosor.GhirRasmi_TamamVaght, ClsGlobal._TypeBedehiKosor.Hagh_Tadris_ParehVaght : Return ClsGlobal._Selected_BedehiKosor_For_Print._BedehiKosor_GhirRasmi
+            Case ClsGlobal._TypeBedehiKosor.Erfaghi_Estesnaii : Return ClsGlobal._Selected_BedehiKosor_For_Print._BedehiKosor_Estesnaii
+            Case ClsGlobal._TypeBedehiKosor.Erfaghi_Razmande : Return ClsGlobal._Selected_BedehiKosor_For_Print._BedehiKosor_Jebhe_27
+            Case ClsGlobal._TypeBedehiKosor.GhirRasmi_Sarbazi_After_14030501 : Return ClsGlobal._Selected_BedehiKosor_For_Print._BedehiKosor_GhirRasmi_Nezam
+            Case ClsGlobal._TypeBedehiKosor.GhirRasmi_Nehzat_After_1402 : Return ClsGlobal._Selected_BedehiKosor_For_Print._BedehiKosor_GhirRasmi_Nehzat
+        End Select
+        Return ClsGlobal._Selected_BedehiKosor_For_Print._None
+    End Function
 
     ''' <summary>
     ''' Prints the management-history or war-zone service forms whose ids are in _lst (or those of
