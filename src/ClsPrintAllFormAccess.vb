@@ -130,9 +130,14 @@ Public Class ClsPrintAllFormAccess
             _db._StrSql = " Select " & ClsPrintAllFormView._GetSqlCommand(ClsGlobal._AllTypeHokm._Test)
             If _info._Selection = ClsPrintAllFormView.Selection.RegisterToCalrorio Then
                 _db._StrSql &= ",Tab.Registered_Calrorio,Tab.Type_Event as Type_TbH580,Tab.Status as Status_TbH580"
+            ElseIf _info._Selection = ClsPrintAllFormView.Selection.MorkhasiBedoneHoghoghKhishFarmaei_Export Then
+                _db._StrSql &= ",Tb21.Dtstart,Tb21.DtEnd,Tb21.Per,Tb21.Type"
+            ElseIf _info._Selection = ClsPrintAllFormView.Selection.ReportVige_1400_1401 Then
+                _db._StrSql &= ",Tb21.Vige_1400,Tb21.Vige_1401"
             End If
             _db._StrSql &= " From ( Select " & ClsPrs._GetSqlCommand(IIf(_Encrypt, ClsGlobal._Type_Value_Return._Select_Source_By_DecryptByPassPhrase, ClsGlobal._Type_Value_Return._Select_Source_By_Caption), ClsGlobal._AllTypeHokm._Test, ClsGlobal._StateHokm._None) & " From Tb22 ) as Tb22"
             _db._StrSql &= " inner join ( " & _Forms & " ) as Tab on Tb22.ID_TbPrs=Tab.ID_TbPrs"
+            _db._StrSql &= _Get_Form580_Rows(_info._Selection, _Encrypt, _db)
             If _Is_Last(_info._Selection) Then
                 ' The latest form of each kind of each person: the highest serial among the forms
                 ' of the same status (a form without serial counts as 0).
@@ -162,7 +167,8 @@ Public Class ClsPrintAllFormAccess
         Select Case _Selection
             Case ClsPrintAllFormView.Selection.Bazneshastegi, ClsPrintAllFormView.Selection.Fot_Shaghel, ClsPrintAllFormView.Selection.Fot_Bazneshasteh,
                  ClsPrintAllFormView.Selection.ChangeVares, ClsPrintAllFormView.Selection.RegisterToCalrorio, ClsPrintAllFormView.Selection._ALLForm580,
-                 ClsPrintAllFormView.Selection.SendToSite, ClsPrintAllFormView.Selection.Form580_Export, ClsPrintAllFormView.Selection.ReportVige_1400_1401
+                 ClsPrintAllFormView.Selection.SendToSite, ClsPrintAllFormView.Selection.Form580_Export, ClsPrintAllFormView.Selection.ReportVige_1400_1401,
+                 ClsPrintAllFormView.Selection.MorkhasiBedoneHoghoghKhishFarmaei_Export
                 Return {ClsGlobal._AllTypeHokm._Bazneshastegi}
             Case ClsPrintAllFormView.Selection.BedehiKosor_All
                 Return Array.FindAll(_Kinds_All, Function(_Kind) _Kind = ClsGlobal._AllTypeHokm._BedehiKosor_All OrElse _Get_Type_Bedhi(_Kind) <> ClsGlobal._TypeBedehiKosor.None)
@@ -194,8 +200,7 @@ Public Class ClsPrintAllFormAccess
                 Return {ClsGlobal._AllTypeHokm._Sodor_Form_Five_One_BedehiKosor}
             Case ClsPrintAllFormView.Selection.MoafiatAzKosor
                 Return {ClsGlobal._AllTypeHokm._MoafiatAzKosor}
-            Case ClsPrintAllFormView.Selection.PadashPaianKhedmatVaZakhireMorkhasi, ClsPrintAllFormView.Selection.PadashPaianKhedmatVaZakhireMorkhasi_Export,
-                 ClsPrintAllFormView.Selection.MorkhasiBedoneHoghoghKhishFarmaei_Export
+            Case ClsPrintAllFormView.Selection.PadashPaianKhedmatVaZakhireMorkhasi, ClsPrintAllFormView.Selection.PadashPaianKhedmatVaZakhireMorkhasi_Export
                 Return {ClsGlobal._AllTypeHokm._PadashPaianKhedmatVaZakhireMorkhasi}
             Case ClsPrintAllFormView.Selection.FormAzKarOftadegi
                 Return {ClsGlobal._AllTypeHokm._FormAzKarOftadegi}
@@ -294,6 +299,34 @@ Public Class ClsPrintAllFormAccess
                 End If
         End Select
         Return _Sql
+    End Function
+
+    ''' <summary>
+    ''' The years of a 580 form (Tb21, Col813 the form) that the two 580 reports list with each form:
+    ''' its unpaid leave periods (Col723 one of the three unpaid kinds: start Col111, end Col112, days
+    ''' Col113) for the unpaid self-requested leave report, the special allowance (Col129) of its years
+    ''' (Col133) 1400 and 1401 for the special allowance report; nothing for other selections.
+    ''' </summary>
+    Private Shared Function _Get_Form580_Rows(ByVal _Selection As ClsPrintAllFormView.Selection, ByVal _Encrypt As Boolean, ByVal _db As ClsDataBase) As String
+        Dim _Form As String = ClsDataBase._Get_Column("Col813", _Encrypt)
+        Dim _Sql As String
+        Select Case _Selection
+            Case ClsPrintAllFormView.Selection.MorkhasiBedoneHoghoghKhishFarmaei_Export
+                _Sql = " Select " & _Form & " as ID_TbH580_Tb21," & ClsDataBase._Get_Column("Col111", _Encrypt) & " as Dtstart," & ClsDataBase._Get_Column("Col112", _Encrypt) & " as DtEnd,"
+                _Sql &= ClsDataBase._Get_Column("Col113", _Encrypt) & " as Per," & ClsDataBase._Get_Column("Col723", _Encrypt) & " as Type From Tb21 Where "
+                _Sql &= _db._Get_Where_In(ClsDataBase._Get_Column("Col723", _Encrypt), New List(Of Long) From {ClsGlobal._TypeHokm_Bazneshastehi580._BedoneHoghogh_Variz_Full_None_View_Fi,
+                    ClsGlobal._TypeHokm_Bazneshastehi580._BedoneHoghogh_Variz_No, ClsGlobal._TypeHokm_Bazneshastehi580._BedoneHoghogh_Variz_Full_By_View_Fi})
+            Case ClsPrintAllFormView.Selection.ReportVige_1400_1401
+                Dim _Sal As String = ClsDataBase._Get_Column("Col133", _Encrypt)
+                Dim _Vige As String = "convert(numeric(18,0),coalesce(" & ClsDataBase._Get_Column("Col129", _Encrypt) & ",'0'))"
+                _Sql = " Select " & _Form & " as ID_TbH580_Tb21,Sum(case when " & _Sal & "=@Sal_1400 then " & _Vige & " else 0 end) as Vige_1400,"
+                _Sql &= "Sum(case when " & _Sal & "=@Sal_1401 then " & _Vige & " else 0 end) as Vige_1401 From Tb21 Where " & _Sal & " in (@Sal_1400,@Sal_1401) Group By " & _Form
+                _db._lstParameterName.Add("@Sal_1400") : _db._lstParameterValue.Add(1400)
+                _db._lstParameterName.Add("@Sal_1401") : _db._lstParameterValue.Add(1401)
+            Case Else
+                Return String.Empty
+        End Select
+        Return " inner join ( " & _Sql & " ) as Tb21 on Tb21.ID_TbH580_Tb21=Tab.ID_ClsPrintAllForm"
     End Function
 
     ''' <summary>
