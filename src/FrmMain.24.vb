@@ -234,13 +234,14 @@ Partial Friend Class FrmMain
 
             Dim _Fi As ClsTbFiBedehiKosorData = New ClsTbFiBedehiKosorAccess()._Search(New ClsTbFiBedehiKosorData.infoTable, _lst_H, ClsGlobal._TypeDataBase.None, "")
             _Intialize_TbFIBedehiKosorData(_Data, _Fi)
-            ' The decrees of the forms, read by ClsTbHokmsAccess in the print kind of each form's
-            ' debt kind (one read per kind when all kinds print together).
+            ' The debt decrees of the forms, read by ClsTbHokmsAccess in the print kind of each
+            ' form's debt kind (one read per kind when all kinds print together).
             Dim _Hokm As New ClsTbHBedehiKosor_Hokm_PrintView
             For Each _Group In _Data.Rows.Cast(Of DataRow)().Where(Function(r) Not IsDBNull(r("ID_TbHBedehiKosor"))).GroupBy(Function(r) _Get_Print_Kind(Val(Convert.ToString(r("Type_Bedhi")))))
                 If _Group.Key = ClsGlobal._Selected_BedehiKosor_For_Print._None Then Continue For
                 Dim _Info_Hokm As New ClsTbHBedehiKosor_Hokm_PrintView.infoTable
                 _Info_Hokm._Selected_BedehiKosor_For_Print = _Group.Key
+                _Info_Hokm._TypeHokm = ClsGlobal._TypeHokm.BedehiBazneshastegi
                 _Hokm.Merge(New ClsTbHokmsAccess()._SearchView_Hokm_For_PrintBedehiKosor(_Info_Hokm, _Group.Select(Function(r) CLng(r("ID_TbHBedehiKosor"))).ToList(), _lst_Prs))
             Next
             Dim _Masol As ClsTbMasolOkBedehiOKosorData = New ClsTbMasolOkBedehiOKosorAccess()._Search(New ClsTbMasolOkBedehiOKosorData.infoTable)

@@ -81,23 +81,37 @@ Public Class PrintsTests
         Return IO.File.ReadAllText(_SaveAs)
     End Function
 
-    ' 1. A debt form whose service row is linked to a decree prints that decree with the form.
+    ' A debt form of person _Prs(i) whose service row of certificate type _Type is linked to a
+    ' debt decree numbered _Sn with one pay item.
+    Private Sub Debt(i As Integer, kind As ClsGlobal._TypeBedehiKosor, type As ClsGlobal._TypeGovahiBedehiKosor, sn As String)
+        Dim h = New ClsTbHBedehiKosorAccess()._Insert(New ClsTbHBedehiKosorData.infoTable With {._ID_TBPrs = _Prs(i), ._Type_Bedhi = kind,
+            ._Status = ClsGlobal._StateHokm._New, ._DtEjra_TbHBedehiKosor = "1402/01/01", ._DtSodor_HBedehiKosor = "1402/02/01", ._Serial = 1, ._Mabna = 1000, ._sal = 2, ._mah = 3, ._roz = 5})
+        Dim hokm = New ClsTbHokmsAccess()._Insert(New ClsTbHokms.InfoTable With {._Id_TbPrs = _Prs(i), ._ID_TbHBedehiKosor = h, ._TypeHokm = ClsGlobal._TypeHokm.BedehiBazneshastegi,
+            ._SnHokm = sn, ._DtEjra = "1380/01/01", ._For_TypeBedehi = ClsGlobal._Selected_Hokm_For_Bedehi._Last_Hokm})
+        Call New ClsTbItemHokmAccess()._Insert(New ClsTbItemHokm.InfoTable With {._ID_TbHokm = hokm, ._CodePardakht = 1, ._FiNew = 4300000 + i})
+        Call New ClsTbDBedehiKosorAccess()._Insert(New ClsTbDBedehiKosorData.infoTable With {._ID_TbHBedehiKosor = h, ._ID_TbHokms = hokm, ._Type = type,
+            ._DtStart = "1380/01/01", ._DtEnd = "1381/01/01", ._sal_TbDBedehiKosor = 1, ._For_TypeBedehi_TbDBedehiKosor = ClsGlobal._Selected_Hokm_For_Bedehi._Last_Hokm})
+    End Sub
+
+    ' 1. The debt prints carry the decrees linked to each form's service rows: one kind, and all
+    ' kinds together (each read in its own print kind).
     <Fact>
     Public Sub DebtPrintsCarryTheDecreesOfEachPerson()
         For i = 0 To 1
-            Dim h = New ClsTbHBedehiKosorAccess()._Insert(New ClsTbHBedehiKosorData.infoTable With {._ID_TBPrs = _Prs(i), ._Type_Bedhi = ClsGlobal._TypeBedehiKosor.GhirRasmi_TamamVaght,
-                ._Status = ClsGlobal._StateHokm._New, ._DtEjra_TbHBedehiKosor = "1402/01/01", ._DtSodor_HBedehiKosor = "1402/02/01", ._Serial = 1, ._Mabna = 1000, ._sal = 2, ._mah = 3, ._roz = 5})
-            Dim hokm = New ClsTbHokmsAccess()._Insert(New ClsTbHokms.InfoTable With {._Id_TbPrs = _Prs(i), ._ID_TbHBedehiKosor = h, ._TypeHokm = ClsGlobal._TypeHokm.BedehiBazneshastegi,
-                ._SnHokm = "SN-70" & i, ._DtEjra = "1380/01/01", ._For_TypeBedehi = ClsGlobal._Selected_Hokm_For_Bedehi._Last_Hokm})
-            Call New ClsTbItemHokmAccess()._Insert(New ClsTbItemHokm.InfoTable With {._ID_TbHokm = hokm, ._CodePardakht = 1, ._FiNew = 4300000 + i})
-            Call New ClsTbDBedehiKosorAccess()._Insert(New ClsTbDBedehiKosorData.infoTable With {._ID_TbHBedehiKosor = h, ._ID_TbHokms = hokm, ._Type = ClsGlobal._TypeGovahiBedehiKosor._Gharardadi,
-                ._DtStart = "1380/01/01", ._DtEnd = "1381/01/01", ._sal_TbDBedehiKosor = 1, ._For_TypeBedehi_TbDBedehiKosor = ClsGlobal._Selected_Hokm_For_Bedehi._Last_Hokm})
+            Debt(i, ClsGlobal._TypeBedehiKosor.GhirRasmi_TamamVaght, ClsGlobal._TypeGovahiBedehiKosor._Gharardadi, "SN-70" & i)
         Next
+        Debt(0, ClsGlobal._TypeBedehiKosor.Erfaghi_Razmande, ClsGlobal._TypeGovahiBedehiKosor._Jebhe_27, "SN-RAZ")
+        Debt(1, ClsGlobal._TypeBedehiKosor.Erfaghi_Estesnaii, ClsGlobal._TypeGovahiBedehiKosor._Erfaghi_Estesnaii, "SN-EST")
         Dim t = Print("BtnPrintTajamoeiForms_Bedehi_GhirRasmi", "RptBedehiKosor")
         Assert.DoesNotContain("Empty SQL", String.Join(" | ", TestEnv.Messages))
         For i = 0 To 1
             Assert.Contains("SN-70" & i, t)
             Assert.Contains(CStr(4300000 + i), t)
+        Next
+        Assert.DoesNotContain("SN-RAZ", t)
+        t = Print("BtnPrintTajamoeiForms_Bedehi_All", "RptBedehiKosor")
+        For Each sn In {"SN-700", "SN-701", "SN-RAZ", "SN-EST"}
+            Assert.Contains(sn, t)
         Next
     End Sub
 
