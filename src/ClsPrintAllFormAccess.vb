@@ -302,7 +302,7 @@ Public Class ClsPrintAllFormAccess
     End Function
 
     ''' <summary>
-    ''' The years of a 580 form (Tb21, Col813 the form) that the two 580 reports list with each form:
+    ''' The decree periods of a 580 form (Tb21, Col813 the form) that the two 580 reports list with it:
     ''' its unpaid leave periods (Col723 one of the three unpaid kinds: start Col111, end Col112, days
     ''' Col113) for the unpaid self-requested leave report, the special allowance (Col129) of its years
     ''' (Col133) 1400 and 1401 for the special allowance report; nothing for other selections.

@@ -288,10 +288,10 @@ Partial Friend Class FrmMain
 
     ''' <summary>
     ''' The print kind of ClsTbHokmsAccess._SearchView_Hokm_For_PrintBedehiKosor for the forms of a
-    ''' debt kind, by the certificate types (Tb31.Col302) FrmInsertDBedehiKosor offers for it: the
-    ''' war-zone rows of the combatants, military service after 1403/05/01, the movement after 1402,
-    ''' the exceptional rows, the other unofficial services. None for the veterans and prisoners of
-    ''' war, whose reports take no decrees of this view.
+    ''' debt kind, after the certificate types (Tb31.Col302) FrmInsertDBedehiKosor offers for it:
+    ''' war-zone service (13) for the combatants, military service (2), the movement (3), the
+    ''' exceptional years (14), the other unofficial services. None for the veterans' and the
+    ''' prisoners' forms, whose reports take no decrees of this view.
     ''' </summary>
     Private Shared Function _Get_Print_Kind(ByVal _Type_Bedhi As ClsGlobal._TypeBedehiKosor) As ClsGlobal._Selected_BedehiKosor_For_Print
         Select Case _Type_Bedhi
