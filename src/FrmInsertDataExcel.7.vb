@@ -144,7 +144,7 @@ Partial Public Class FrmInsertDataExcel
                 Dim _Field As FieldInfo = _Info_Type.GetField("_" & CStr(_Name), _Flags)
                 If IsNothing(_Field) Then Continue For
                 Try
-                    _Field.SetValue(_Info, IIf(_Field.FieldType.IsEnum, [Enum].ToObject(_Field.FieldType, CLng(Val(_Value))), Convert.ChangeType(_Value, _Field.FieldType)))
+                    _Field.SetValue(_Info, If(_Field.FieldType.IsEnum, [Enum].ToObject(_Field.FieldType, CLng(Val(_Value))), Convert.ChangeType(_Value, _Field.FieldType)))
                 Catch ex As Exception
                     Continue For
                 End Try

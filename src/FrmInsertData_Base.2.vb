@@ -1,7 +1,7 @@
 Imports System.IO
 Imports System.IO.Path
 Imports System.Data
-Imports System.Data.OleDb
+Imports OleDb
 Imports misarel.ClsGlobal
 Imports System.Data.SqlServerCe
 
