@@ -27,13 +27,13 @@ Partial Public Class FrmInsertDataExcel
             Case _Select.VahedSazmani
                 e.Result = _Import_Table(e, GetType(ClsTbVahedData), New ClsTbVahedAccess, "_Insert")
             Case _Select.Savabegh502
-                e.Result = _Import_Table(e, GetType(ClsTbSavabegh502Data), New ClsTbSavabegh502Access, "_Insert")
+                e.Result = _Import_Table(e, GetType(ClsTbSavabegh502Data), New ClsTbSavabegh502Access, "_Insert", True)
             Case _Select.SakhtiKar
                 e.Result = _Import_Table(e, GetType(ClsTbSakhtikarData), New ClsTbSakhtikarAccess, "_Insert")
             Case _Select.TempInsurance
-                e.Result = _Import_Table(e, GetType(ClsTbTempInsuranceData), New ClsTbTempInsuranceAccess, "Insert")
+                e.Result = _Import_Table(e, GetType(ClsTbTempInsuranceData), New ClsTbTempInsuranceAccess, "Insert", True)
             Case _Select.TempTakafol
-                e.Result = _Import_Table(e, GetType(ClsTbTempTakafolData), New ClsTbTempTakafolAccess, "_Insert")
+                e.Result = _Import_Table(e, GetType(ClsTbTempTakafolData), New ClsTbTempTakafolAccess, "_Insert", True)
             Case _Select.RowHokm_Khadamat
                 e.Result = _Import_Table(e, GetType(ClsTbInputRowHokm_ForForm580Data), New ClsTbInputRowHokm_ForForm580Access, "_Insert")
             Case _Select.RowHokm_Full
@@ -125,8 +125,10 @@ Partial Public Class FrmInsertDataExcel
     ''' Stores each row through the record class's access object: a column whose title the record
     ''' class knows (_GetStringName turns a title into the field's name) fills the InfoTable field of
     ''' that name and marks it for update. A person's record is found by its personnel code.
+    ''' _Temp: the table is one the program reads from the temporary database when Local (form 502
+    ''' records, insurance and dependants' rows in MisareleTemp.kdb), so the rows are written there.
     ''' </summary>
-    Private Function _Import_Table(ByVal e As DoWorkEventArgs, ByVal _Data As Type, ByVal _Access As Object, ByVal _Insert As String) As Boolean
+    Private Function _Import_Table(ByVal e As DoWorkEventArgs, ByVal _Data As Type, ByVal _Access As Object, ByVal _Insert As String, Optional ByVal _Temp As Boolean = False) As Boolean
         Dim _Info_Type As Type = Array.Find(_Data.GetNestedTypes(), Function(t) t.Name.ToLower = "infotable")
         Dim _Get_Name As MethodInfo = _Data.GetMethod("_GetStringName", BindingFlags.Public Or BindingFlags.Static)
         Dim _Flags As BindingFlags = BindingFlags.Public Or BindingFlags.Instance Or BindingFlags.IgnoreCase
@@ -156,7 +158,8 @@ Partial Public Class FrmInsertDataExcel
             If _Data IsNot GetType(ClsPrs) AndAlso Not IsNothing(_Prs) AndAlso Not IsNothing(_Code) AndAlso Val(_Prs.GetValue(_Info)) = 0 Then
                 _Prs.SetValue(_Info, Convert.ChangeType(_Find_Prs(CStr(_Code.GetValue(_Info))), _Prs.FieldType))
             End If
-            If CLng(CallByName(_Access, _Insert, CallType.Method, _Info)) = -1 Then _Ok = False
+            Dim _Args As Object() = If(_Temp, New Object() {_Info, IIf(ClsGlobal._Current_DataBase = ClsGlobal._TypeDataBase.Network Or ClsGlobal._Current_DataBase = ClsGlobal._TypeDataBase.Local_SqlExperss, ClsGlobal._TypeDataBase.None, ClsGlobal._TypeDataBase.FromTemp)}, New Object() {_Info})
+            If CLng(CallByName(_Access, _Insert, CallType.Method, _Args)) = -1 Then _Ok = False
             BgwRec.ReportProgress(objView.Count, _I + 1)
         Next
         Return _Ok
