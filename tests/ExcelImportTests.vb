@@ -71,9 +71,10 @@ Public Class ExcelImportTests
         Next
     End Sub
 
-    ' Clicks the command; each form the program opens meanwhile (message boxes aside) is handed to
-    ' act once, and closed when done says so or two minutes later. Returns the names of those forms.
-    Private Shared Function Run(m As Form, button As String, act As Action(Of Form), Optional done As Func(Of Form, Boolean) = Nothing) As List(Of String)
+    ' Clicks the command (of menuOf's context menu if given); each form the program opens meanwhile
+    ' (message boxes aside) is handed to act once, and closed when done says so or two minutes
+    ' later. Returns the names of those forms.
+    Private Shared Function Run(m As Form, button As String, act As Action(Of Form), Optional done As Func(Of Form, Boolean) = Nothing, Optional menuOf As Control = Nothing) As List(Of String)
         Dim seen As New Dictionary(Of Form, Integer), names As New List(Of String)
         Dim tm As New Timer With {.Interval = 100}
         AddHandler tm.Tick, Sub()
@@ -90,7 +91,15 @@ Public Class ExcelImportTests
                                 Next
                             End Sub
         tm.Start()
-        TestEnv.Click(m, button)
+        If menuOf Is Nothing Then
+            TestEnv.Click(m, button)
+        Else
+            menuOf.ContextMenuStrip.Show(menuOf, New Drawing.Point(1, 1))
+            Application.DoEvents()
+            Dim it = menuOf.ContextMenuStrip.Items.Cast(Of ToolStripItem).First(Function(i) i.Name = button)
+            menuOf.ContextMenuStrip.Close()
+            it.PerformClick()
+        End If
         tm.Stop()
         Return names
     End Function
@@ -155,7 +164,7 @@ Public Class ExcelImportTests
         Try
             For Each b In {"BtnReciveHokm_Form580_DeleteHistory", "BtnReciveHokm_Form580_UpdateHistory", "BtnReciveHokm_BedehiKosor_DeleteHistory", "BtnReciveHokm_BedehiKosor_UpdateAll", "BtnReciveTajmiHokmTatbigh"}
                 TestEnv.Messages.Clear()
-                Dim forms = Run(m, b, Sub(f) Import(f, file))
+                Run(m, b, Sub(f) Import(f, file))
                 Assert.Equal(1, TestEnv.Rows("Select * From Tb37", ClsGlobal._TypeDataBase.FromTemp).Rows.Count)
                 Assert.Equal({3000L, 5000L}, TestEnv.Rows("Select Col1059 As ID_TbPrs, Col379 As Fi From Tb77", ClsGlobal._TypeDataBase.FromTemp).Rows.Cast(Of DataRow).Where(Function(r) CLng(r("ID_TbPrs")) = prs).Select(Function(r) CLng(r("Fi"))).OrderBy(Function(v) v))
             Next
@@ -181,6 +190,41 @@ Public Class ExcelImportTests
             Assert.Equal(2, TestEnv.Rows("Select * From Tb84").Rows.Count)
         Finally
             m.Close()
+        End Try
+    End Sub
+
+    ' The retirement form's decree import reads the person's rows of a decree workbook.
+    <Fact>
+    Public Sub RetirementFormImportsThePersonsDecreeRows()
+        TestEnv.Fresh()
+        Dim prs = New ClsPrsAccess()._Insert(New ClsPrs.InfoTable With {._Code = "1001", ._Name = "Ali", ._Family = "Karimi", ._NFather = "Reza", ._Jensiat = "1"})
+        Call New ClsPrsAccess()._Insert(New ClsPrs.InfoTable With {._Code = "1002", ._Name = "Reza", ._Family = "Rahimi", ._NFather = "Ali", ._Jensiat = "1"})
+        Dim file = Book(Path.Combine(Dir, "hokm580.xlsx"), "Sheet1", Rows(GetType(ClsTbInputFiHokmBazneshastegiView),
+            Row("Code", 1001, "Serial", 7, "DtEjra", 13950101, "CodePardakht", 1, "Fi", 5000),
+            Row("Code", 1002, "Serial", 3, "DtEjra", 13950101, "CodePardakht", 1, "Fi", 4000),
+            Row("Code", 1001, "Serial", 7, "DtEjra", 13950101, "CodePardakht", 2, "Fi", 3000)))
+        Dim f As New FrmStage580 With {._Nserial = prs, ._Form_State = ClsGlobal._state._insert, ._Var_Type_For_Form = ClsGlobal._Type_For_Form._Form580}
+        Try
+            f._intialize()
+            f._DtEjra_Global = "1399/01/01"
+            f.TxtCode.Text = "1001"
+            f.Show()
+            Application.DoEvents()
+            f.TbpOne.TabVisible = True
+            f.TbMain.SelectedTab = f.TbpOne
+            f.grdinfo.Focus()
+            Application.DoEvents()
+            ' After the import the stage rebuilds the decrees (ProcessAhkam); where it offers the import
+            ' again, the user declines.
+            Dim opened = 0
+            Run(f, "BtnInsertExcelHokm1", Sub(x)
+                                              If TypeOf x Is FrmInsertDataExcel Then opened += 1
+                                              If opened > 1 Then x.Close() Else Import(x, file)
+                                          End Sub, menuOf:=f.grdinfo)
+            Assert.Equal({"1001/3000", "1001/5000"}, TestEnv.Rows("Select Col1059 As ID_TbPrs, Col379 As Fi From Tb77", ClsGlobal._TypeDataBase.FromTemp).Rows.Cast(Of DataRow).
+                Select(Function(r) If(CLng(r("ID_TbPrs")) = prs, "1001", "?") & "/" & CLng(r("Fi"))).OrderBy(Function(v) v))
+        Finally
+            f.Dispose() ' closing would ask to save the unfilled record
         End Try
     End Sub
 
