@@ -241,7 +241,7 @@ Public Class ExcelImportTests
         Dim m = TestEnv.OpenMain()
         Try
             Dim failed As String = Nothing
-            Dim forms = Run(m, "BtnRecieveCalrorio", Sub(f) Import(f, file), Function(f)
+            Run(m, "BtnRecieveCalrorio", Sub(f) Import(f, file), Function(f)
                                                                                 Dim b = TryCast(f, FrmInsertData_Base)
                                                                                 If b Is Nothing OrElse b.GrdInfoAbort.RowCount = 0 Then Return False
                                                                                 failed = b.GrdInfoAbort.GetRow(0).Cells(FrmInsertData_Base._Col_Name).Text
