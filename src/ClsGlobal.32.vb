@@ -413,34 +413,9 @@ Partial Public Class ClsGlobal
         _header_without_DtRegister = 10000
         _BedehiKosor_GhirRasmi_Sarbazi_After_14030501 = 10001
 
-        _BedehiKosor = 4
-        _HazineSafarTransfer = 24
-        _HistoryModiriat = 18
-        _History_FogholadeModiriat = 18
-        _History_Management = 18
-        _Form51 = 14
-        _For_CurrentHokom = 15
-        _For_BedehiKosor = 16
-        _Hokom_Vaghfeh = 13
-        _BazneshastegiGhirPezeshki_Pezeshkan = 26
-        _BazneshastegiGhirparastari = 27
-        _BazneshastegiGhirparastari_Parastar = 28
-        _BazneshastegiGhirpezeshki = 29
-        _BazneshastegiNatavani = 30
-        _Bazneshastegi_SanavataErfaghiyan = 31
-        _BedehiKosor_Bazdasht = 32
-        _BedehiKosor_GhirParastari = 33
-        _BedehiKosor_Moghababl = 34
-        _Form51_Odvat = 35
-        _Hokom_Moafiat_AZ_Pardakht_Bazneshastegi = 36
-        _Hokom_Moafiat_AZ_Pardakht_SanavateErfaghian = 37
-        _InsuranceBazneshastegi = 38
-        _MoafiatAZPardakh_Ejbari = 39
-        _MoafiatAZPardakh_TaminAjtemai = 40
+        ' Column lists that ClsPrintAllFormView._GetSqlCommand names; no form is of these kinds.
         _Sanavat_ByFormType = 41
         _Shart2_Khedmat_Moadel = 42
-        _Taminieh_Khadamat = 43
-        _Taminieh_Takmili = 44
         _Test2 = 45
         _Test3 = 46
     End Enum

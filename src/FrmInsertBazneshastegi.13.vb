@@ -14,7 +14,7 @@ Partial Public Class FrmInsertBazneshastegi
             ' CInt throws on non-numeric text, so TxtCodeType must hold a whole number. It is
             ' converted again in the checks further down.
             Select Case CInt(TxtCodeType.Text)
-                Case ClsGlobal._AllTypeHokm._Form51, ClsGlobal._AllTypeHokm._For_CurrentHokom, ClsGlobal._AllTypeHokm._For_BedehiKosor
+                Case ClsGlobal._AllTypeHokm._Sodor_Form_Five_One_VaghfeKhedmati, ClsGlobal._AllTypeHokm._Sodor_Form_Five_One_CurrentHokm, ClsGlobal._AllTypeHokm._Sodor_Form_Five_One_BedehiKosor
                     ' In this case the end date is tested against the licence limit, not the
                     ' execution date. Characters 0-3, 5-6 and 8-9 are combined into an
                     ' eight-digit number: 1234/56/78 gives 1234*10000 + 56*100 + 78 =
@@ -28,9 +28,9 @@ Partial Public Class FrmInsertBazneshastegi
                         ' Each of the three decree types maps to its own _Type_FormFiveOne.
                         ' Any code other than the first two is treated as a deduction-debt
                         ' form.
-                        If CInt(TxtCodeType.Text) = ClsGlobal._AllTypeHokm._Form51 Then
+                        If CInt(TxtCodeType.Text) = ClsGlobal._AllTypeHokm._Sodor_Form_Five_One_VaghfeKhedmati Then
                             Stage._Type_FormFiveOne = ClsGlobal._Type_FormFiveOne._For_VaghfehKhedmati
-                        ElseIf CInt(TxtCodeType.Text) = ClsGlobal._AllTypeHokm._For_CurrentHokom Then
+                        ElseIf CInt(TxtCodeType.Text) = ClsGlobal._AllTypeHokm._Sodor_Form_Five_One_CurrentHokm Then
                             Stage._Type_FormFiveOne = ClsGlobal._Type_FormFiveOne._For_CurrentHokm
                         Else
                             Stage._Type_FormFiveOne = ClsGlobal._Type_FormFiveOne._For_BedehiKosor
@@ -200,7 +200,7 @@ Partial Public Class FrmInsertBazneshastegi
                     Else
                         MsgBox("شما امکان دسترسی به این بخش را ندارید", MsgBoxStyle.Critical, "عدم امکان دسترسی")
                     End If
-                Case ClsGlobal._AllTypeHokm._Form51_Odvat
+                Case ClsGlobal._AllTypeHokm._Sodor_HokmVaghfeKhedmati
                     If ClsGlobal._IS_Vilad_Action(txtDtEjra.Text) And txtDtEjra.Text.Substring(0, 4) * 10000 + txtDtEjra.Text.Substring(5, 2) * 100 + txtDtEjra.Text.Substring(8, 2) <= ClsGlobal._End_Date_License Then
                         ' Opens the decree entry form with code, name and execution date
                         ' copied in and locked, and the CkbVaghfe box forced on.
@@ -227,7 +227,7 @@ Partial Public Class FrmInsertBazneshastegi
                     Else
                         MsgBox("شما امکان دسترسی به این بخش را ندارید", MsgBoxStyle.Critical, "عدم امکان دسترسی")
                     End If
-                Case ClsGlobal._AllTypeHokm._HistoryModiriat, ClsGlobal._AllTypeHokm._History_Management
+                Case ClsGlobal._AllTypeHokm._Register_History_FogholadeModiriat
                     ' _Form_State is set to insert before _Intialize, and the personnel fields
                     ' are written after it.
                     Dim HistoryModiriat As New FrmHistoryModiriat
@@ -329,7 +329,7 @@ Partial Public Class FrmInsertBazneshastegi
                         Me.Show()
                     End If
 
-                Case ClsGlobal._AllTypeHokm._InsuranceBazneshastegi
+                Case ClsGlobal._AllTypeHokm._Register_Takafol
                     Dim Insuranc As New FrmInsurance
                     ' _Type_Faraiand is set before _Intialize runs.
                     Insuranc._Type_Faraiand = ClsGlobal._Faraiand.Bazneshastegi
@@ -1050,19 +1050,15 @@ Partial Public Class FrmInsertBazneshastegi
                         End If
                     End If
 
-                Case ClsGlobal._AllTypeHokm._BazneshastegiGhirparastari, _
-                    ClsGlobal._AllTypeHokm._BazneshastegiGhirpezeshki, _
-                    ClsGlobal._AllTypeHokm._BazneshastegiNatavani, ClsGlobal._AllTypeHokm._Bazneshastegi_SanavataErfaghiyan, _
-                    ClsGlobal._AllTypeHokm._Taminieh_Khadamat, ClsGlobal._AllTypeHokm._Taminieh_Takmili, _
-                    ClsGlobal._AllTypeHokm._BazneshastegiGhirparastari_Parastar, _
-                    ClsGlobal._AllTypeHokm._BazneshastegiGhirPezeshki_Pezeshkan
+                Case ClsGlobal._AllTypeHokm._Bazneshastegi, ClsGlobal._AllTypeHokm._Fot, ClsGlobal._AllTypeHokm._Change, _
+                    ClsGlobal._AllTypeHokm._MoafiatAzKosor
                     If ClsGlobal._IS_Vilad_Action(txtDtEjra.Text) And txtDtEjra.Text.Substring(0, 4) * 10000 + txtDtEjra.Text.Substring(5, 2) * 100 + txtDtEjra.Text.Substring(8, 2) <= ClsGlobal._End_Date_License Then
 
                         ' Initialised only; nothing in this case reads it again.
                         Dim Variz_IT As Boolean = True
 
-                        ' The non-medical type skips the settings comparison.
-                        If CInt(TxtCodeType.Text) <> ClsGlobal._AllTypeHokm._BazneshastegiGhirpezeshki Then
+                        ' Form 580 itself skips the settings comparison.
+                        If CInt(TxtCodeType.Text) <> ClsGlobal._AllTypeHokm._Bazneshastegi Then
 
                             Dim ParameterUser As String
                             Dim ParameterAdmin As String
@@ -1088,16 +1084,16 @@ Partial Public Class FrmInsertBazneshastegi
                         ' before _intialize runs. The personnel values are written after it.
                         Dim Stage As New FrmStage580
                         Stage._Form_State = ClsGlobal._state._insert
-                        If CInt(TxtCodeType.Text) <> ClsGlobal._AllTypeHokm._BedehiKosor _
+                        If CInt(TxtCodeType.Text) <> ClsGlobal._AllTypeHokm._BedehiKosor_All _
                             And CInt(TxtCodeType.Text) <> ClsGlobal._AllTypeHokm._MoafiatAzKosor Then
-                            ' Every type in this case list takes this arm, because the two
-                            ' deduction codes are not among the case labels.
+                            ' Form 580, death and change take this arm; the exemption from
+                            ' deductions takes the other (the debt kinds open FrmBedhiOKosorAll).
                             Stage._Var_TypeBazneshastegi = CInt(TxtCodeType.Text)
                             Stage._Var_Type_For_Form = ClsGlobal._Type_For_Form._Form580
                         Else
 
 
-                            If CInt(TxtCodeType.Text) = ClsGlobal._AllTypeHokm._BedehiKosor Then
+                            If CInt(TxtCodeType.Text) = ClsGlobal._AllTypeHokm._BedehiKosor_All Then
                                 Stage._Var_TypeBazneshastegi = 0
                                 Stage._Var_Type_For_Form = ClsGlobal._Type_For_Form._BedehiKosor
                             Else
@@ -2049,11 +2045,10 @@ Partial Public Class FrmInsertBazneshastegi
                         If Frm_CalcPeriod.ShowDialog = Windows.Forms.DialogResult.OK Then
                         End If
                     End If
-                Case ClsGlobal._AllTypeHokm._Hokom_Moafiat_AZ_Pardakht_Bazneshastegi, _
-                    ClsGlobal._AllTypeHokm._Hokom_Moafiat_AZ_Pardakht_SanavateErfaghian, _
-                    ClsGlobal._AllTypeHokm._MoafiatAZPardakh_Ejbari, _
-                    ClsGlobal._AllTypeHokm._MoafiatAZPardakh_TaminAjtemai, ClsGlobal._AllTypeHokm._BedehiKosor_Bazdasht, _
-                    ClsGlobal._AllTypeHokm._BedehiKosor_Moghababl, ClsGlobal._AllTypeHokm._BedehiKosor_GhirParastari
+                Case ClsGlobal._AllTypeHokm._BedehiKosor_All, ClsGlobal._AllTypeHokm._BedehiKosor_GhirRasmi, _
+                    ClsGlobal._AllTypeHokm._BedehiKosor_Hagh_Tadris, ClsGlobal._AllTypeHokm._BedehiKosor_Erfaghi_Estesnaii, _
+                    ClsGlobal._AllTypeHokm._BedehiKosor_Erfaghi_Razmande, ClsGlobal._AllTypeHokm._BedehiKosor_SanavatErfaghi_Janbazan, _
+                    ClsGlobal._AllTypeHokm._BedehiKosor_GhirRasmi_Nehzat_After_1402, ClsGlobal._AllTypeHokm._BedehiKosor_Erfaghi_Esarat
                     ' Same eight-digit licence test on the execution date, with no message
                     ' when it fails.
                     If ClsGlobal._IS_Vilad_Action(txtDtEjra.Text) And txtDtEjra.Text.Substring(0, 4) * 10000 + txtDtEjra.Text.Substring(5, 2) * 100 + txtDtEjra.Text.Substring(8, 2) <= ClsGlobal._End_Date_License Then
@@ -2644,7 +2639,7 @@ Partial Public Class FrmInsertBazneshastegi
                             Me.Close()
                         End If
                     End If
-                Case CInt(ClsGlobal._AllTypeHokm._HazineSafarTransfer)
+                Case CInt(ClsGlobal._AllTypeHokm._HazineSafar)
                     If ClsGlobal._IS_Vilad_Action(txtDtEjra.Text) Then
                         ' Same two-step licence test as the end-of-service case. The date
                         ' arithmetic runs only after _IS_Vilad_Action has accepted the text.
@@ -3104,14 +3099,14 @@ Partial Public Class FrmInsertBazneshastegi
                         Me.Close()
                     End If
 
-                Case ClsGlobal._AllTypeHokm._Hokom_Vaghfeh
+                Case ClsGlobal._AllTypeHokm._Sodor_Hokm
                     ' Same eight-digit licence test. A failure shows the access message.
                     If ClsGlobal._IS_Vilad_Action(txtDtEjra.Text) And txtDtEjra.Text.Substring(0, 4) * 10000 + txtDtEjra.Text.Substring(5, 2) * 100 + txtDtEjra.Text.Substring(8, 2) <= ClsGlobal._End_Date_License Then
                         Dim Insert_Info As New FrmInsertHokmJanus
                         Insert_Info.TxtCode.Text = TxtCode.Text
                         Insert_Info.TxtName.Text = TxtName.Text
                         Insert_Info.txtDtEjra.Text = txtDtEjra.Text
-                        ' Same locked decree dialog as the Form51_Odvat case, but CkbVaghfe is
+                        ' Same locked decree dialog as the service-break decree case, but CkbVaghfe is
                         ' cleared and hidden.
                         Insert_Info.CkbVaghfe.Checked = False
                         Insert_Info.CkbVaghfe.Visible = False
@@ -3121,7 +3116,7 @@ Partial Public Class FrmInsertBazneshastegi
                         Insert_Info.CkbVaghfe.Enabled = False
                         Insert_Info._Initialize()
                         ' A _Sub_Event of -1 becomes code 0. It is set after _Initialize, as
-                        ' in the Form51_Odvat case.
+                        ' in the service-break decree case.
                         Insert_Info.TxtCodeType.Text = IIf(_Sub_Event = -1, 0, _Sub_Event)
                         If Insert_Info.ShowDialog = Windows.Forms.DialogResult.OK Then
                             Me.DialogResult = Windows.Forms.DialogResult.OK

@@ -71,9 +71,10 @@ Partial Public Class FrmInsertBazneshastegi
             Dim dv As New DataView
             dv.Table = New ClsDomain(ClsGlobal._Enum._AllTypeHokm, False)
             dv.RowFilter = "Id_Domain=" & TxtCodeType.Text
-            ' An unknown code, or a list not yet bound, leaves the selection as it is.
+            ' An unknown code, or a list not yet bound, leaves the selection as it is. The
+            ' domain's ids are text and the list's are Integer: the value is given as the list's.
             If dv.Count <> 0 AndAlso Not IsNothing(CmbTypeHokm.DataSource) Then
-                CmbTypeHokm.SelectedValue = dv.Item(0)("Id_Domain")
+                CmbTypeHokm.SelectedValue = CInt(dv.Item(0)("Id_Domain"))
             End If
         End If
     End Sub

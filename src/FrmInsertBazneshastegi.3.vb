@@ -345,9 +345,9 @@ Partial Public Class FrmInsertBazneshastegi
                         ObjTable_CmbTypeHokm.Rows.Add(ObjRow_TypeAccsess)
                     End If
                 Case _Permission_Bazneshastegi._Sodor_Register_FogholadeModiriat
-                    ' The OR skips the add when either history id is already listed. Only
-                    ' _Register_History_FogholadeModiriat is ever added in this method.
-                    ObjView.RowFilter = "Id_Domain=" & _AllTypeHokm._Register_History_FogholadeModiriat & " or Id_Domain=" & _AllTypeHokm._History_FogholadeModiriat
+                    ' Both halves of the OR name the same id, _Register_History_FogholadeModiriat,
+                    ' the only history id added in this method.
+                    ObjView.RowFilter = "Id_Domain=" & _AllTypeHokm._Register_History_FogholadeModiriat & " or Id_Domain=" & _AllTypeHokm._Register_History_FogholadeModiriat
                     If ObjView.Count = 0 Then
                         ObjRow_TypeAccsess = ObjTable_CmbTypeHokm.NewRow
                         ObjRow_TypeAccsess("Id_Domain") = _AllTypeHokm._Register_History_FogholadeModiriat

@@ -18,8 +18,8 @@ Partial Friend Class FrmMain
     End Sub
 
     ''' <summary>
-    ''' The drafts to correct: the user picks one draft form, and the hub opens on its person and
-    ''' kind, which load the draft as the hub's code box does.
+    ''' The drafts to correct: the user picks one draft form, and the hub opens on its person, kind
+    ''' and dates; its OK then loads the draft of that kind as the hub does.
     ''' </summary>
     Private Sub BtnPishEditHokmBaz_Click(ByVal sender As Object, ByVal e As Janus.Windows.Ribbon.CommandEventArgs) Handles BtnPishEditHokmBaz.Click
         Dim _Frm As FrmSelectViewAllForm = _New_SelectViewAllForm(ClsGlobal._state._Select, ClsPrintAllFormView.Selection.ExistAllTypeHokm, ClsGlobal._StateHokm._Pish, False, BtnPishEditHokmBaz.Text)
@@ -27,21 +27,23 @@ Partial Friend Class FrmMain
             Dim _Code As Object = _Frm.GrdInfo.CurrentRow.Cells("Code").Value
             Dim _Kind As Object = _Frm.GrdInfo.CurrentRow.Cells("Type_Event").Value
             If Not IsDBNull(_Code) AndAlso Not IsNothing(_Code) Then
-                _Show_Bazneshastegi(BtnPishEditHokmBaz.Text, IIf(IsDBNull(_Kind) OrElse IsNothing(_Kind), 0, _Kind), CStr(_Code))
+                _Show_Bazneshastegi(BtnPishEditHokmBaz.Text, IIf(IsDBNull(_Kind) OrElse IsNothing(_Kind), 0, _Kind), CStr(_Code), _Frm.GrdInfo.CurrentRow)
             End If
         End If
     End Sub
 
     ''' <summary>
     ''' Opens the retirement-forms hub; _Type_Event (a _AllTypeHokm value) preselects the kind and
-    ''' _Code the person (the kind first, so the person's draft of that kind is the one loaded).
+    ''' _Code the person (the kind first, so the person's draft of that kind is the one loaded),
+    ''' _Draft the draft's row, whose dates the hub takes.
     ''' </summary>
-    Private Sub _Show_Bazneshastegi(ByVal _Text As String, Optional ByVal _Type_Event As Integer = 0, Optional ByVal _Code As String = "")
+    Private Sub _Show_Bazneshastegi(ByVal _Text As String, Optional ByVal _Type_Event As Integer = 0, Optional ByVal _Code As String = "", Optional ByVal _Draft As GridEXRow = Nothing)
         Dim _Frm As New FrmInsertBazneshastegi
         _Frm._Initialize()
         _Frm.Text = _Text
         If _Type_Event <> 0 Then _Frm.TxtCodeType.Text = CStr(_Type_Event)
         If _Code <> String.Empty Then _Frm.TxtCode.Text = _Code
+        If _Draft IsNot Nothing Then _Frm.txtDtEjra.Text = Convert.ToString(_Draft.Cells("dtEjra").Value) : _Frm.TxtDtEnd.Text = Convert.ToString(_Draft.Cells("DtEnd").Value)
         _Frm.StartPosition = FormStartPosition.Manual
         _Frm.Location = New Point(0, 0)
         _Frm.ShowDialog()

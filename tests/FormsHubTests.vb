@@ -1,0 +1,107 @@
+Imports System.Windows.Forms
+
+' The retirement-forms hub (issue 17): BtnPishForms opens FrmInsertBazneshastegi, the user picks
+' a kind, a person and a date and presses OK, and the hub opens the stage form of that kind. On a
+' Local database with two persons, as a user of every retirement permission.
+Public Class FormsHubTests
+    Implements IDisposable
+
+    Private WithEvents _Tmr As New Timer With {.Interval = 100}
+    Private ReadOnly _Ticks As New Dictionary(Of Form, Integer)
+    Private ReadOnly Shown As New List(Of String)
+    Private _Kind As Integer
+    Private _Code As String = "11111111"
+    Private _Date As String = "1403/01/01"
+    Private _Picked As Object
+    ' What the user does in the stage form before it is closed.
+    Private _OnStage As Action(Of Form)
+    Private ReadOnly _Prs As New List(Of Long)
+
+    Public Sub New()
+        TestEnv.Fresh()
+        ClsGlobal._Date_Max = 14041229
+        ClsGlobal._Date_Max_For_Edition = 14041229
+        ClsGlobal._End_Date_License = 14041229
+        ClsGlobal._CurrentUser = New ClsTbUserAccess()._Insert(New ClsTbUserData.InfoTable With {._Namek = "misarel", ._Pass = "1", ._ID_Group = ClsGlobal._Current_Software})
+        For Each p As Integer In [Enum].GetValues(GetType(ClsGlobal._Permission_Bazneshastegi)).Cast(Of Integer).Distinct()
+            Call New ClsTbUserPermissionAccess()._Insert(New ClsTbUserPermissionData.InfoTable With {._ID_TbUser = ClsGlobal._CurrentUser, ._Software = 4, ._TypePermission = p})
+        Next
+        For Each c In {"11111111", "22222222"}
+            _Prs.Add(New ClsPrsAccess()._Insert(New ClsPrs.InfoTable With {._Code = c, ._Name = "Ali", ._Family = "Rezaei" & c.Substring(0, 1), ._NFather = "Reza",
+                ._Jensiat = "1", ._DtBorn = "1340/01/01", ._CMeli = c & "00", ._ShSh = "12", ._dtEstekhdam = "1370/01/01"}))
+        Next
+        _Tmr.Start()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        _Tmr.Stop()
+    End Sub
+
+    ' Answers the top modal window: the hub gets the kind, person and date and OK; any other
+    ' window is what the hub opened: it is recorded, worked by _OnStage, and closed a tick later,
+    ' once no window it opened is above it. Work is done from the message loop (BeginInvoke):
+    ' this timer doesn't tick while its handler runs.
+    Private Sub _Tmr_Tick(sender As Object, e As EventArgs) Handles _Tmr.Tick
+        Dim f = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(x) x.Visible AndAlso x.Modal AndAlso x.GetType().Name <> "MessageBoxForm")
+        If f Is Nothing Then Return
+        Dim n As Integer = 0
+        _Ticks.TryGetValue(f, n)
+        _Ticks(f) = n + 1
+        Dim hub = TryCast(f, FrmInsertBazneshastegi)
+        If n = 0 Then
+            Shown.Add(f.GetType().Name)
+            If hub IsNot Nothing Then
+                hub.CmbTypeHokm.SelectedValue = _Kind
+                _Picked = hub.CmbTypeHokm.SelectedValue
+                hub.TxtCode.Text = _Code
+                hub.txtDtEjra.Text = _Date
+                If hub.TxtDtEnd.Visible Then hub.TxtDtEnd.Text = "1403/06/31"
+                hub.BeginInvoke(New Action(AddressOf hub.BtnOk.PerformClick))
+            ElseIf _OnStage IsNot Nothing Then
+                f.BeginInvoke(New Action(Sub() _OnStage(f)))
+            End If
+        ElseIf (hub Is Nothing AndAlso n Mod 20 = 1) OrElse n = 100 Then
+            ' A hub still open after 10 s refused its OK: closed, the test says what it showed.
+            f.BeginInvoke(New Action(AddressOf f.Close))
+        End If
+    End Sub
+
+    Private Sub ClickMain(button As String)
+        Dim f = TestEnv.OpenMain()
+        Try
+            TestEnv.Click(f, button)
+        Finally
+            f.Close()
+        End Try
+    End Sub
+
+    ' Each kind the hub lists opens the stage form its case opens, and stays picked.
+    <Theory>
+    <InlineData(1, "FrmStage580")>
+    <InlineData(2, "FrmStage580")>
+    <InlineData(3, "FrmStage580")>
+    <InlineData(11, "FrmStage580")>
+    <InlineData(4, "FrmBedhiOKosorAll")>
+    <InlineData(5, "FrmBedhiOKosorAll")>
+    <InlineData(6, "FrmBedhiOKosorAll")>
+    <InlineData(7, "FrmBedhiOKosorAll")>
+    <InlineData(8, "FrmBedhiOKosorAll")>
+    <InlineData(9, "FrmBedhiOKosorAll")>
+    <InlineData(10, "FrmBedhiOKosorAll")>
+    <InlineData(22, "FrmBedhiOKosorAll")>
+    <InlineData(12, "FrmInsertHokmJanus")>
+    <InlineData(13, "FrmInsertHokmJanus")>
+    <InlineData(14, "FrmStageFormFiveOne")>
+    <InlineData(15, "FrmStageFormFiveOne")>
+    <InlineData(16, "FrmStageFormFiveOne")>
+    <InlineData(17, "FrmInsurance")>
+    <InlineData(18, "FrmHistoryModiriat")>
+    <InlineData(24, "FrmHazineSafarTransfer")>
+    <InlineData(25, "FrmFormAzKarOftadegi")>
+    Public Sub EachKindOpensItsStageForm(kind As Integer, form As String)
+        _Kind = kind
+        ClickMain("BtnPishForms")
+        Assert.Equal(kind, _Picked)
+        Assert.True(Shown.Contains(form), form & " not opened: " & String.Join(", ", Shown) & " | " & String.Join(" | ", TestEnv.Messages))
+    End Sub
+End Class
