@@ -262,14 +262,18 @@ Public Class ClsPrintAllFormAccess
                 _Sql &= " From Tb81 Where " & ClsDataBase._Get_Column("Tb81.Col1100", _Encrypt) & "=" & IIf(_Kind = ClsGlobal._AllTypeHokm._Register_History_FogholadeModiriat, 1, 2)
             Case ClsGlobal._AllTypeHokm._Sodor_Form_Five_One_VaghfeKhedmati, ClsGlobal._AllTypeHokm._Sodor_Form_Five_One_CurrentHokm, ClsGlobal._AllTypeHokm._Sodor_Form_Five_One_BedehiKosor
                 ' A 5-1 form (Tb73) belongs to the people of its rows in Tb76 (Col1031 the form,
-                ' Col1039 the person); Col1005 is its type: 1 service break, 2 current decree,
+                ' Col1039 the person) and, for a draft saved before its rows are worked out, to the
+                ' people of its decrees (Tb74: Col1010 the form, Col1011 the decree, Tb34.Col364,
+                ' whose person is Col365); Col1005 is its type: 1 service break, 2 current decree,
                 ' 3 debts.
                 Dim _Type As ClsGlobal._Type_FormFiveOne = ClsGlobal._Type_FormFiveOne._For_VaghfehKhedmati
                 If _Kind = ClsGlobal._AllTypeHokm._Sodor_Form_Five_One_CurrentHokm Then _Type = ClsGlobal._Type_FormFiveOne._For_CurrentHokm
                 If _Kind = ClsGlobal._AllTypeHokm._Sodor_Form_Five_One_BedehiKosor Then _Type = ClsGlobal._Type_FormFiveOne._For_BedehiKosor
                 _Sql &= " From ( Select " & ClsTbHeaderFormFiveOneData.GetSqlCommand(IIf(_Encrypt, ClsGlobal._Type_Value_Return._Select_Source_By_DecryptByPassPhrase, ClsGlobal._Type_Value_Return._Select_Source_By_Caption))
                 _Sql &= ",Tb76.ID_TbPrs," & CInt(_Kind) & " as Type_Event From Tb73 inner join"
-                _Sql &= " ( Select Distinct " & ClsDataBase._Get_Column("Col1031", _Encrypt) & " as ID_TbHeaderFormFiveOne_Tb76," & ClsDataBase._Get_Column("Col1039", _Encrypt) & " as ID_TbPrs From Tb76 ) as Tb76"
+                _Sql &= " ( Select " & ClsDataBase._Get_Column("Col1031", _Encrypt) & " as ID_TbHeaderFormFiveOne_Tb76," & ClsDataBase._Get_Column("Col1039", _Encrypt) & " as ID_TbPrs From Tb76"
+                _Sql &= " union Select " & ClsDataBase._Get_Column("Tb74.Col1010", _Encrypt) & "," & ClsDataBase._Get_Column("Tb34.Col365", _Encrypt) & " From Tb74 inner join Tb34"
+                _Sql &= " on " & ClsDataBase._Get_Column("Tb74.Col1011", _Encrypt) & "=" & ClsDataBase._Get_Column("Tb34.Col364", _Encrypt) & " ) as Tb76"
                 _Sql &= " on Tb76.ID_TbHeaderFormFiveOne_Tb76=Tb73.Col991"
                 _Sql &= " Where " & ClsDataBase._Get_Column("Tb73.Col1005", _Encrypt) & "=" & CInt(_Type) & " ) as Tb73"
             Case Else

@@ -13,9 +13,10 @@ Public Class FormsHubTests
     Private _Code As String = "11111111"
     Private _Date As String = "1403/01/01"
     Private _Picked As Object
+    Private _PickedDate As String
     ' What the user does in the stage form before it is closed.
     Private _OnStage As Action(Of Form)
-    Private ReadOnly _Prs As New List(Of Long)
+    Friend ReadOnly Prs As New List(Of Long)
 
     Public Sub New()
         TestEnv.Fresh()
@@ -27,7 +28,7 @@ Public Class FormsHubTests
             Call New ClsTbUserPermissionAccess()._Insert(New ClsTbUserPermissionData.InfoTable With {._ID_TbUser = ClsGlobal._CurrentUser, ._Software = 4, ._TypePermission = p})
         Next
         For Each c In {"11111111", "22222222"}
-            _Prs.Add(New ClsPrsAccess()._Insert(New ClsPrs.InfoTable With {._Code = c, ._Name = "Ali", ._Family = "Rezaei" & c.Substring(0, 1), ._NFather = "Reza",
+            Prs.Add(New ClsPrsAccess()._Insert(New ClsPrs.InfoTable With {._Code = c, ._Name = "Ali", ._Family = "Rezaei" & c.Substring(0, 1), ._NFather = "Reza",
                 ._Jensiat = "1", ._DtBorn = "1340/01/01", ._CMeli = c & "00", ._ShSh = "12", ._dtEstekhdam = "1370/01/01"}))
         Next
         _Tmr.Start()
@@ -51,11 +52,15 @@ Public Class FormsHubTests
         If n = 0 Then
             Shown.Add(f.GetType().Name)
             If hub IsNot Nothing Then
-                hub.CmbTypeHokm.SelectedValue = _Kind
+                ' _Kind 0: the hub is taken as it opened (a draft to correct).
+                If _Kind <> 0 Then
+                    hub.CmbTypeHokm.SelectedValue = _Kind
+                    hub.TxtCode.Text = _Code
+                    hub.txtDtEjra.Text = _Date
+                    If hub.TxtDtEnd.Visible Then hub.TxtDtEnd.Text = "1403/06/31"
+                End If
                 _Picked = hub.CmbTypeHokm.SelectedValue
-                hub.TxtCode.Text = _Code
-                hub.txtDtEjra.Text = _Date
-                If hub.TxtDtEnd.Visible Then hub.TxtDtEnd.Text = "1403/06/31"
+                _PickedDate = hub.txtDtEjra.Text
                 hub.BeginInvoke(New Action(AddressOf hub.BtnOk.PerformClick))
             ElseIf _OnStage IsNot Nothing Then
                 f.BeginInvoke(New Action(Sub() _OnStage(f)))
@@ -103,5 +108,42 @@ Public Class FormsHubTests
         ClickMain("BtnPishForms")
         Assert.Equal(kind, _Picked)
         Assert.True(Shown.Contains(form), form & " not opened: " & String.Join(", ", Shown) & " | " & String.Join(" | ", TestEnv.Messages))
+    End Sub
+
+    ' The kind and person code of each row of the forms list that BtnOkForms shows (the drafts).
+    Private Function DraftsListed() As List(Of String)
+        Dim l As List(Of String) = Nothing
+        _OnStage = Sub(f)
+                       If TypeOf f Is FrmSelectViewAllForm Then l = CType(f, FrmSelectViewAllForm).GrdInfo.GetRows().Select(Function(r) CStr(r.Cells("Type_Event").Value & " " & r.Cells("Code").Value)).ToList()
+                   End Sub
+        ClickMain("BtnOkForms")
+        Assert.True(l IsNot Nothing, "no forms list: " & String.Join(", ", Shown))
+        Return l
+    End Function
+
+    ' A 5-1 draft saved on closing its stage form is listed with its person under BtnOkForms.
+    <Fact>
+    Public Sub FiveOneDraftIsListedUnderBtnOkForms()
+        Call New ClsTbHokmsAccess()._Insert(New ClsTbHokms.InfoTable With {._Id_TbPrs = Prs(0), ._DtEjra = "1403/02/01", ._DtSodor = "1403/02/01", ._State = ClsGlobal._StateHokm._New, ._TypeHokm = 1, ._Serial = 1, ._SnHokm = "100"})
+        _Kind = ClsGlobal._AllTypeHokm._Sodor_Form_Five_One_VaghfeKhedmati
+        ClickMain("BtnPishForms")
+        Assert.Contains(TestEnv.Messages, Function(m) m.Contains("با موفقیت"))
+        Assert.Equal({CInt(_Kind) & " " & _Code}, DraftsListed())
+    End Sub
+
+    ' A draft opened to correct (BtnPishEditHokmBaz) brings its kind and date to the hub, whose OK
+    ' then opens the draft's stage form.
+    <Fact>
+    Public Sub DraftToCorrectOpensWithItsKindAndDate()
+        Call New ClsTbHBedehiKosorAccess()._Insert(New ClsTbHBedehiKosorData.infoTable With {._ID_TBPrs = Prs(1), ._Type_Bedhi = ClsGlobal._TypeBedehiKosor.Erfaghi_Razmande,
+            ._Status = ClsGlobal._StateHokm._Pish, ._DtEjra_TbHBedehiKosor = "1402/01/01", ._DtSodor_HBedehiKosor = "1402/02/01", ._Serial = 1, ._Mabna = 1000, ._sal = 2, ._mah = 3, ._roz = 5})
+        _Kind = 0
+        _OnStage = Sub(f)
+                       If TypeOf f Is FrmSelectViewAllForm Then CType(f, FrmSelectViewAllForm).BtnOk.PerformClick()
+                   End Sub
+        ClickMain("BtnPishEditHokmBaz")
+        Assert.Equal(CInt(ClsGlobal._AllTypeHokm._BedehiKosor_Erfaghi_Razmande), _Picked)
+        Assert.Equal("1402/01/01", _PickedDate)
+        Assert.True(Shown.Contains("FrmBedhiOKosorAll"), String.Join(", ", Shown) & " | " & String.Join(" | ", TestEnv.Messages))
     End Sub
 End Class
