@@ -52,8 +52,8 @@ Public Class FormsHubTests
         If n = 0 Then
             Shown.Add(f.GetType().Name)
             If hub IsNot Nothing Then
-                ' _Kind 0: the hub is taken as it opened (a draft to correct).
-                If _Kind <> 0 Then
+                ' _Kind -1: the hub is taken as it opened (a draft to correct).
+                If _Kind <> -1 Then
                     hub.CmbTypeHokm.SelectedValue = _Kind
                     hub.TxtCode.Text = _Code
                     hub.txtDtEjra.Text = _Date
@@ -82,6 +82,7 @@ Public Class FormsHubTests
 
     ' Each kind the hub lists opens the stage form its case opens, and stays picked.
     <Theory>
+    <InlineData(0, "FrmBedhiOKosorStage")>
     <InlineData(1, "FrmStage580")>
     <InlineData(2, "FrmStage580")>
     <InlineData(3, "FrmStage580")>
@@ -105,6 +106,8 @@ Public Class FormsHubTests
     <InlineData(25, "FrmFormAzKarOftadegi")>
     Public Sub EachKindOpensItsStageForm(kind As Integer, form As String)
         _Kind = kind
+        ' The test kind is listed in this region only.
+        If kind = ClsGlobal._AllTypeHokm._Test Then ClsGlobal._CurrentMantaghe = ClsGlobal._Manategh._Setad_MadaresGhir
         ClickMain("BtnPishForms")
         Assert.Equal(kind, _Picked)
         Assert.True(Shown.Contains(form), form & " not opened: " & String.Join(", ", Shown) & " | " & String.Join(" | ", TestEnv.Messages))
@@ -137,7 +140,7 @@ Public Class FormsHubTests
     Public Sub DraftToCorrectOpensWithItsKindAndDate()
         Call New ClsTbHBedehiKosorAccess()._Insert(New ClsTbHBedehiKosorData.infoTable With {._ID_TBPrs = Prs(1), ._Type_Bedhi = ClsGlobal._TypeBedehiKosor.Erfaghi_Razmande,
             ._Status = ClsGlobal._StateHokm._Pish, ._DtEjra_TbHBedehiKosor = "1402/01/01", ._DtSodor_HBedehiKosor = "1402/02/01", ._Serial = 1, ._Mabna = 1000, ._sal = 2, ._mah = 3, ._roz = 5})
-        _Kind = 0
+        _Kind = -1
         _OnStage = Sub(f)
                        If TypeOf f Is FrmSelectViewAllForm Then CType(f, FrmSelectViewAllForm).BtnOk.PerformClick()
                    End Sub
