@@ -3001,7 +3001,7 @@ Partial Class FrmStage580
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.AutoScroll = True
         Me.AutoSize = True
-        Me.AutoSizeMode = System.Windows.Forms.AutoSizeMode.GrowAndShrink
+        Me.AutoSizeMode = System.Windows.Forms.AutoSizeMode.GrowOnly
         Me.ClientSize = New System.Drawing.Size(950, 649)
         Me.Controls.Add(Me.GrpBack)
         Me.Controls.Add(Me.TopRebar1)

@@ -9,6 +9,7 @@ Public Class FormsHubTests
     Private WithEvents _Tmr As New Timer With {.Interval = 100}
     Private ReadOnly _Ticks As New Dictionary(Of Form, Integer)
     Private ReadOnly Shown As New List(Of String)
+    Private ReadOnly Sizes As New Dictionary(Of String, Drawing.Size)
     Private _Kind As Integer
     Private _Code As String = "11111111"
     Private _Date As String = "1403/01/01"
@@ -51,6 +52,7 @@ Public Class FormsHubTests
         Dim hub = TryCast(f, FrmInsertBazneshastegi)
         If n = 0 Then
             Shown.Add(f.GetType().Name)
+            Sizes(f.GetType().Name) = f.Size
             If hub IsNot Nothing Then
                 ' _Kind -1: the hub is taken as it opened (a draft to correct).
                 If _Kind <> -1 Then
@@ -111,6 +113,8 @@ Public Class FormsHubTests
         ClickMain("BtnPishForms")
         Assert.Equal(kind, _Picked)
         Assert.True(Shown.Contains(form), form & " not opened: " & String.Join(", ", Shown) & " | " & String.Join(" | ", TestEnv.Messages))
+        ' The user sees it: it keeps its designed size.
+        Assert.True(Sizes(form).Width > 300 AndAlso Sizes(form).Height > 100, form & " " & Sizes(form).ToString())
     End Sub
 
     ' The kind and person code of each row of the forms list that BtnOkForms shows (the drafts).
