@@ -80,7 +80,7 @@ Partial Public Class FrmInsertBazneshastegi
                             txtDtEjra.Text = IIf(Not IsDBNull(dv.Item(0)("dtEjra")), dv.Item(0)("dtEjra"), txtDtEjra.Text)
                             TxtCodeType.Text = IIf(Not IsDBNull(dv.Item(0)("Type_Event")), dv.Item(0)("Type_Event"), TxtCodeType.Text)
                             If TxtCodeType.Text.Trim <> String.Empty Then
-                                CmbTypeHokm.SelectedValue = IIf(Not IsDBNull(dv.Item(0)("Type_Event")), dv.Item(0)("Type_Event"), CmbTypeHokm.SelectedValue)
+                                CmbTypeHokm.SelectedValue = CInt(IIf(Not IsDBNull(dv.Item(0)("Type_Event")), dv.Item(0)("Type_Event"), CmbTypeHokm.SelectedValue))
                             End If
                         End If
                     Else
@@ -115,7 +115,7 @@ Partial Public Class FrmInsertBazneshastegi
                         TxtCode.Text = dv_Filter.Item(0)("Code")
                         TxtCodeType.Text = dv_Filter.Item(0)("Type_Event")
                         If TxtCodeType.Text.Trim <> String.Empty Then
-                            CmbTypeHokm.SelectedValue = IIf(Not IsDBNull(dv_Filter.Item(0)("Type_Event")), dv_Filter.Item(0)("Type_Event"), CmbTypeHokm.SelectedValue)
+                            CmbTypeHokm.SelectedValue = CInt(IIf(Not IsDBNull(dv_Filter.Item(0)("Type_Event")), dv_Filter.Item(0)("Type_Event"), CmbTypeHokm.SelectedValue))
                         End If
                         txtDtEjra.Text = IIf(IsDBNull(dv_Filter.Item(0)("dtEjra")), String.Empty, dv_Filter.Item(0)("dtEjra"))
                         TxtDtEnd.Text = IIf(IsDBNull(dv_Filter.Item(0)("DtEnd")), String.Empty, dv_Filter.Item(0)("DtEnd"))
@@ -133,7 +133,7 @@ Partial Public Class FrmInsertBazneshastegi
                             TxtCode.Text = dv_Filter.Item(0)("Code")
                             TxtCodeType.Text = dv_Filter.Item(0)("Type_Event")
                             If TxtCodeType.Text.Trim <> String.Empty Then
-                                CmbTypeHokm.SelectedValue = IIf(Not IsDBNull(dv_Filter.Item(0)("Type_Event")), dv_Filter.Item(0)("Type_Event"), CmbTypeHokm.SelectedValue)
+                                CmbTypeHokm.SelectedValue = CInt(IIf(Not IsDBNull(dv_Filter.Item(0)("Type_Event")), dv_Filter.Item(0)("Type_Event"), CmbTypeHokm.SelectedValue))
                             End If
                             txtDtEjra.Text = IIf(IsDBNull(dv_Filter.Item(0)("dtEjra")), String.Empty, dv_Filter.Item(0)("dtEjra"))
                             TxtDtEnd.Text = IIf(IsDBNull(dv_Filter.Item(0)("DtEnd")), String.Empty, dv_Filter.Item(0)("DtEnd"))
@@ -160,7 +160,7 @@ Partial Public Class FrmInsertBazneshastegi
                                     TxtCode.Text = Frm.GrdInfo.CurrentRow.Cells("Code").Value
                                     TxtCodeType.Text = Frm.GrdInfo.CurrentRow.Cells("Type_Event").Value
                                     If TxtCodeType.Text.Trim <> String.Empty Then
-                                        CmbTypeHokm.SelectedValue = IIf(Not IsDBNull(Frm.GrdInfo.CurrentRow.Cells("Type_Event").Value), Frm.GrdInfo.CurrentRow.Cells("Type_Event").Value, CmbTypeHokm.SelectedValue)
+                                        CmbTypeHokm.SelectedValue = CInt(IIf(Not IsDBNull(Frm.GrdInfo.CurrentRow.Cells("Type_Event").Value), Frm.GrdInfo.CurrentRow.Cells("Type_Event").Value, CmbTypeHokm.SelectedValue))
                                     End If
                                     txtDtEjra.Text = IIf(IsDBNull(Frm.GrdInfo.CurrentRow.Cells("dtEjra").Value), String.Empty, Frm.GrdInfo.CurrentRow.Cells("dtEjra").Value)
                                     TxtDtEnd.Text = IIf(IsDBNull(Frm.GrdInfo.CurrentRow.Cells("DtEnd").Value), String.Empty, Frm.GrdInfo.CurrentRow.Cells("DtEnd").Value)
@@ -182,7 +182,7 @@ Partial Public Class FrmInsertBazneshastegi
                                     txtDtEjra.Text = IIf(Not IsDBNull(dv.Item(0)("dtEjra")), dv.Item(0)("dtEjra"), txtDtEjra.Text)
                                     TxtCodeType.Text = IIf(Not IsDBNull(dv.Item(0)("Type_Event")), dv.Item(0)("Type_Event"), TxtCodeType.Text)
                                     If TxtCodeType.Text.Trim <> String.Empty Then
-                                        CmbTypeHokm.SelectedValue = IIf(Not IsDBNull(dv.Item(0)("Type_Event")), dv.Item(0)("Type_Event"), CmbTypeHokm.SelectedValue)
+                                        CmbTypeHokm.SelectedValue = CInt(IIf(Not IsDBNull(dv.Item(0)("Type_Event")), dv.Item(0)("Type_Event"), CmbTypeHokm.SelectedValue))
                                     End If
                                     _Sub_Event = IIf(IsDBNull(dv.Item(0)("Type_Sub")), -1, dv.Item(0)("Type_Sub"))
                                 End If
@@ -204,7 +204,7 @@ Partial Public Class FrmInsertBazneshastegi
                     txtDtEjra.Text = IIf(Not IsDBNull(dv.Item(0)("dtEjra")), dv.Item(0)("dtEjra"), txtDtEjra.Text)
                     TxtCodeType.Text = IIf(Not IsDBNull(dv.Item(0)("Type_Event")), dv.Item(0)("Type_Event"), TxtCodeType.Text)
                     If TxtCodeType.Text.Trim <> String.Empty Then
-                        CmbTypeHokm.SelectedValue = IIf(Not IsDBNull(dv.Item(0)("Type_Event")), dv.Item(0)("Type_Event"), CmbTypeHokm.SelectedValue)
+                        CmbTypeHokm.SelectedValue = CInt(IIf(Not IsDBNull(dv.Item(0)("Type_Event")), dv.Item(0)("Type_Event"), CmbTypeHokm.SelectedValue))
                     End If
                     ' -1 marks a ruling with no sub-type, as above.
                     _Sub_Event = IIf(IsDBNull(dv.Item(0)("Type_Sub")), -1, dv.Item(0)("Type_Sub"))

@@ -139,16 +139,24 @@ Public Class FormsHubTests
     End Sub
 
     ' A draft opened to correct (BtnPishEditHokmBaz) brings its kind and date to the hub, whose OK
-    ' then opens the draft's stage form.
-    <Fact>
-    Public Sub DraftToCorrectOpensWithItsKindAndDate()
+    ' then opens the draft's stage form; with the setting that shows the history of forms too.
+    <Theory>
+    <InlineData(False)>
+    <InlineData(True)>
+    Public Sub DraftToCorrectOpensWithItsKindAndDate(viewHistory As Boolean)
         Call New ClsTbHBedehiKosorAccess()._Insert(New ClsTbHBedehiKosorData.infoTable With {._ID_TBPrs = Prs(1), ._Type_Bedhi = ClsGlobal._TypeBedehiKosor.Erfaghi_Razmande,
             ._Status = ClsGlobal._StateHokm._Pish, ._DtEjra_TbHBedehiKosor = "1402/01/01", ._DtSodor_HBedehiKosor = "1402/02/01", ._Serial = 1, ._Mabna = 1000, ._sal = 2, ._mah = 3, ._roz = 5})
         _Kind = -1
         _OnStage = Sub(f)
                        If TypeOf f Is FrmSelectViewAllForm Then CType(f, FrmSelectViewAllForm).BtnOk.PerformClick()
                    End Sub
-        ClickMain("BtnPishEditHokmBaz")
+        Dim old = ClsGlobal._View_History
+        ClsGlobal._View_History = viewHistory
+        Try
+            ClickMain("BtnPishEditHokmBaz")
+        Finally
+            ClsGlobal._View_History = old
+        End Try
         Assert.Equal(CInt(ClsGlobal._AllTypeHokm._BedehiKosor_Erfaghi_Razmande), _Picked)
         Assert.Equal("1402/01/01", _PickedDate)
         Assert.True(Shown.Contains("FrmBedhiOKosorAll"), String.Join(", ", Shown) & " | " & String.Join(" | ", TestEnv.Messages))
