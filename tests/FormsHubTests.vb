@@ -161,4 +161,14 @@ Public Class FormsHubTests
         Assert.Equal("1402/01/01", _PickedDate)
         Assert.True(Shown.Contains("FrmBedhiOKosorAll"), String.Join(", ", Shown) & " | " & String.Join(" | ", TestEnv.Messages))
     End Sub
+    ' A debts form opened for each of the two persons leaves its draft, listed under BtnOkForms.
+    <Fact>
+    Public Sub DebtsFormDraftOfEachPersonIsListed()
+        _Kind = ClsGlobal._AllTypeHokm._BedehiKosor_GhirRasmi
+        For Each c In {"11111111", "22222222"}
+            _Code = c
+            ClickMain("BtnPishForms")
+        Next
+        Assert.Equal({_Kind & " 11111111", _Kind & " 22222222"}, DraftsListed())
+    End Sub
 End Class
