@@ -161,14 +161,40 @@ Public Class FormsHubTests
         Assert.Equal("1402/01/01", _PickedDate)
         Assert.True(Shown.Contains("FrmBedhiOKosorAll"), String.Join(", ", Shown) & " | " & String.Join(" | ", TestEnv.Messages))
     End Sub
-    ' A debts form opened for each of the two persons leaves its draft, listed under BtnOkForms.
+    ' A debts form issued for each of two persons: the service period the user enters
+    ' (1370/01/01 to 1371/01/01, a contract period) is stored with the draft, its length worked
+    ' out from the dates (one year), and the draft is listed under BtnOkForms.
     <Fact>
-    Public Sub DebtsFormDraftOfEachPersonIsListed()
+    Public Sub DebtsFormIsIssuedForEachPerson()
         _Kind = ClsGlobal._AllTypeHokm._BedehiKosor_GhirRasmi
+        _OnStage = AddressOf EnterPeriod
         For Each c In {"11111111", "22222222"}
             _Code = c
             ClickMain("BtnPishForms")
         Next
+        For Each p In Prs
+            Dim r = TestEnv.Rows("Select Tb31.Col296,Tb31.Col297,Tb31.Col299 From Tb31 inner join Tb32 on Tb31.Col295=Tb32.Col304 Where Tb32.Col305=" & p)
+            Assert.Equal(1, r.Rows.Count)
+            Assert.Equal("1370/01/01 1371/01/01 1", String.Join(" ", r.Rows(0).ItemArray.Select(Function(v) Convert.ToString(v))))
+        Next
         Assert.Equal({_Kind & " 11111111", _Kind & " 22222222"}, DraftsListed())
+    End Sub
+
+    ' In the debts form: New, a contract period in the period dialog, OK.
+    Private Sub EnterPeriod(f As Form)
+        If TypeOf f Is FrmBedhiOKosorAll Then
+            Dim all = CType(f, FrmBedhiOKosorAll)
+            all.BtnNew.GetType().GetMethod("RaiseClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(all.BtnNew, Nothing)
+        ElseIf TypeOf f Is FrmInsertDBedehiKosor Then
+            Dim d = CType(f, FrmInsertDBedehiKosor)
+            d.CmbTypeBedehi.SelectedIndex = CType(d.CmbTypeBedehi.DataSource, DataView).Cast(Of DataRowView).ToList().FindIndex(Function(r) CStr(r("Id_Domain")) = "5")
+            d.CmbFor_TypeBedehi.SelectedIndex = 0
+            d.TxtDtStart.Text = "1370/01/01"
+            d.TxtDtEnd.Text = "1371/01/01"
+            GetType(Control).GetMethod("OnValidated", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(d.TxtDtEnd, {EventArgs.Empty})
+            d.TxtSnGovahi.Text = "12"
+            d.TxtDtGovahi.Text = "1402/01/01"
+            d.BtnOk.PerformClick()
+        End If
     End Sub
 End Class
