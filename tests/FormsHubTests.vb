@@ -1,0 +1,200 @@
+Imports System.Windows.Forms
+
+' The retirement-forms hub (issue 17): BtnPishForms opens FrmInsertBazneshastegi, the user picks
+' a kind, a person and a date and presses OK, and the hub opens the stage form of that kind. On a
+' Local database with two persons, as a user of every retirement permission.
+Public Class FormsHubTests
+    Implements IDisposable
+
+    Private WithEvents _Tmr As New Timer With {.Interval = 100}
+    Private ReadOnly _Ticks As New Dictionary(Of Form, Integer)
+    Private ReadOnly Shown As New List(Of String)
+    Private ReadOnly Sizes As New Dictionary(Of String, Drawing.Size)
+    Private _Kind As Integer
+    Private _Code As String = "11111111"
+    Private _Date As String = "1403/01/01"
+    Private _Picked As Object
+    Private _PickedDate As String
+    ' What the user does in the stage form before it is closed.
+    Private _OnStage As Action(Of Form)
+    Private ReadOnly Prs As New List(Of Long)
+
+    Public Sub New()
+        TestEnv.Fresh()
+        ClsGlobal._Date_Max = 14041229
+        ClsGlobal._Date_Max_For_Edition = 14041229
+        ClsGlobal._End_Date_License = 14041229
+        ClsGlobal._CurrentUser = New ClsTbUserAccess()._Insert(New ClsTbUserData.InfoTable With {._Namek = "misarel", ._Pass = "1", ._ID_Group = ClsGlobal._Current_Software})
+        For Each p As Integer In [Enum].GetValues(GetType(ClsGlobal._Permission_Bazneshastegi)).Cast(Of Integer).Distinct()
+            Call New ClsTbUserPermissionAccess()._Insert(New ClsTbUserPermissionData.InfoTable With {._ID_TbUser = ClsGlobal._CurrentUser, ._Software = 4, ._TypePermission = p})
+        Next
+        For Each c In {"11111111", "22222222"}
+            Prs.Add(New ClsPrsAccess()._Insert(New ClsPrs.InfoTable With {._Code = c, ._Name = "Ali", ._Family = "Rezaei" & c.Substring(0, 1), ._NFather = "Reza",
+                ._Jensiat = "1", ._DtBorn = "1340/01/01", ._CMeli = c & "00", ._ShSh = "12", ._dtEstekhdam = "1370/01/01"}))
+        Next
+        _Tmr.Start()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        _Tmr.Stop()
+    End Sub
+
+    ' Answers the top modal window: the hub gets the kind, person and date and OK; any other
+    ' window is what the hub opened: it is recorded, worked by _OnStage, and closed a tick later,
+    ' once no window it opened is above it. Work is done from the message loop (BeginInvoke):
+    ' this timer doesn't tick while its handler runs.
+    Private Sub _Tmr_Tick(sender As Object, e As EventArgs) Handles _Tmr.Tick
+        Dim f = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(x) x.Visible AndAlso x.Modal AndAlso x.GetType().Name <> "MessageBoxForm")
+        If f Is Nothing Then Return
+        Dim n As Integer = 0
+        _Ticks.TryGetValue(f, n)
+        _Ticks(f) = n + 1
+        Dim hub = TryCast(f, FrmInsertBazneshastegi)
+        If n = 0 Then
+            Shown.Add(f.GetType().Name)
+            Sizes(f.GetType().Name) = f.Size
+            If hub IsNot Nothing Then
+                ' _Kind -1: the hub is taken as it opened (a draft to correct).
+                If _Kind <> -1 Then
+                    hub.CmbTypeHokm.SelectedValue = _Kind
+                    hub.TxtCode.Text = _Code
+                    hub.txtDtEjra.Text = _Date
+                    If hub.TxtDtEnd.Visible Then hub.TxtDtEnd.Text = "1403/06/31"
+                End If
+                _Picked = hub.CmbTypeHokm.SelectedValue
+                _PickedDate = hub.txtDtEjra.Text
+                hub.BeginInvoke(New Action(AddressOf hub.BtnOk.PerformClick))
+            ElseIf _OnStage IsNot Nothing Then
+                f.BeginInvoke(New Action(Sub() _OnStage(f)))
+            End If
+        ElseIf (hub Is Nothing AndAlso n Mod 20 = 1) OrElse n = 600 Then
+            ' A hub still open after 60 s refused its OK: closed, the test says what it showed.
+            f.BeginInvoke(New Action(AddressOf f.Close))
+        End If
+    End Sub
+
+    Private Sub ClickMain(button As String)
+        Dim f = TestEnv.OpenMain()
+        Try
+            TestEnv.Click(f, button)
+        Finally
+            f.Close()
+        End Try
+    End Sub
+
+    ' Each kind the hub lists opens the stage form its case opens, and stays picked.
+    <Theory>
+    <InlineData(0, "FrmBedhiOKosorStage")>
+    <InlineData(1, "FrmStage580")>
+    <InlineData(2, "FrmStage580")>
+    <InlineData(3, "FrmStage580")>
+    <InlineData(11, "FrmStage580")>
+    <InlineData(4, "FrmBedhiOKosorAll")>
+    <InlineData(5, "FrmBedhiOKosorAll")>
+    <InlineData(6, "FrmBedhiOKosorAll")>
+    <InlineData(7, "FrmBedhiOKosorAll")>
+    <InlineData(8, "FrmBedhiOKosorAll")>
+    <InlineData(9, "FrmBedhiOKosorAll")>
+    <InlineData(10, "FrmBedhiOKosorAll")>
+    <InlineData(22, "FrmBedhiOKosorAll")>
+    <InlineData(12, "FrmInsertHokmJanus")>
+    <InlineData(13, "FrmInsertHokmJanus")>
+    <InlineData(14, "FrmStageFormFiveOne")>
+    <InlineData(15, "FrmStageFormFiveOne")>
+    <InlineData(16, "FrmStageFormFiveOne")>
+    <InlineData(17, "FrmInsurance")>
+    <InlineData(18, "FrmHistoryModiriat")>
+    <InlineData(24, "FrmHazineSafarTransfer")>
+    <InlineData(25, "FrmFormAzKarOftadegi")>
+    Public Sub EachKindOpensItsStageForm(kind As Integer, form As String)
+        _Kind = kind
+        ' The test kind is listed in this region only.
+        If kind = ClsGlobal._AllTypeHokm._Test Then ClsGlobal._CurrentMantaghe = ClsGlobal._Manategh._Setad_MadaresGhir
+        ClickMain("BtnPishForms")
+        Assert.Equal(kind, _Picked)
+        Assert.True(Shown.Contains(form), form & " not opened: " & String.Join(", ", Shown) & " | " & String.Join(" | ", TestEnv.Messages))
+        ' The user sees it: it keeps its designed size.
+        Assert.True(Sizes(form).Width > 300 AndAlso Sizes(form).Height > 100, form & " " & Sizes(form).ToString())
+    End Sub
+
+    ' The kind and person code of each row of the forms list that BtnOkForms shows (the drafts).
+    Private Function DraftsListed() As List(Of String)
+        Dim l As List(Of String) = Nothing
+        _OnStage = Sub(f)
+                       If TypeOf f Is FrmSelectViewAllForm Then l = CType(f, FrmSelectViewAllForm).GrdInfo.GetRows().Select(Function(r) CStr(r.Cells("Type_Event").Value & " " & r.Cells("Code").Value)).ToList()
+                   End Sub
+        ClickMain("BtnOkForms")
+        Assert.True(l IsNot Nothing, "no forms list: " & String.Join(", ", Shown))
+        Return l
+    End Function
+
+    ' A 5-1 draft saved on closing its stage form is listed with its person under BtnOkForms.
+    <Fact>
+    Public Sub FiveOneDraftIsListedUnderBtnOkForms()
+        Call New ClsTbHokmsAccess()._Insert(New ClsTbHokms.InfoTable With {._Id_TbPrs = Prs(0), ._DtEjra = "1403/02/01", ._DtSodor = "1403/02/01", ._State = ClsGlobal._StateHokm._New, ._TypeHokm = 1, ._Serial = 1, ._SnHokm = "100"})
+        _Kind = ClsGlobal._AllTypeHokm._Sodor_Form_Five_One_VaghfeKhedmati
+        ClickMain("BtnPishForms")
+        Assert.Contains(TestEnv.Messages, Function(m) m.Contains("با موفقیت"))
+        Assert.Equal({CInt(_Kind) & " " & _Code}, DraftsListed())
+    End Sub
+
+    ' A draft opened to correct (BtnPishEditHokmBaz) brings its kind and date to the hub, whose OK
+    ' then opens the draft's stage form; with the setting that shows the history of forms too.
+    <Theory>
+    <InlineData(False)>
+    <InlineData(True)>
+    Public Sub DraftToCorrectOpensWithItsKindAndDate(viewHistory As Boolean)
+        Call New ClsTbHBedehiKosorAccess()._Insert(New ClsTbHBedehiKosorData.infoTable With {._ID_TBPrs = Prs(1), ._Type_Bedhi = ClsGlobal._TypeBedehiKosor.Erfaghi_Razmande,
+            ._Status = ClsGlobal._StateHokm._Pish, ._DtEjra_TbHBedehiKosor = "1402/01/01", ._DtSodor_HBedehiKosor = "1402/02/01", ._Serial = 1, ._Mabna = 1000, ._sal = 2, ._mah = 3, ._roz = 5})
+        _Kind = -1
+        _OnStage = Sub(f)
+                       If TypeOf f Is FrmSelectViewAllForm Then CType(f, FrmSelectViewAllForm).BtnOk.PerformClick()
+                   End Sub
+        Dim old = ClsGlobal._View_History
+        ClsGlobal._View_History = viewHistory
+        Try
+            ClickMain("BtnPishEditHokmBaz")
+        Finally
+            ClsGlobal._View_History = old
+        End Try
+        Assert.Equal(CInt(ClsGlobal._AllTypeHokm._BedehiKosor_Erfaghi_Razmande), _Picked)
+        Assert.Equal("1402/01/01", _PickedDate)
+        Assert.True(Shown.Contains("FrmBedhiOKosorAll"), String.Join(", ", Shown) & " | " & String.Join(" | ", TestEnv.Messages))
+    End Sub
+    ' A debts form issued for each of two persons: the service period the user enters
+    ' (1370/01/01 to 1371/01/01, a contract period) is stored with the draft, its length worked
+    ' out from the dates (one year), and the draft is listed under BtnOkForms.
+    <Fact>
+    Public Sub DebtsFormIsIssuedForEachPerson()
+        _Kind = ClsGlobal._AllTypeHokm._BedehiKosor_GhirRasmi
+        _OnStage = AddressOf EnterPeriod
+        For Each c In {"11111111", "22222222"}
+            _Code = c
+            ClickMain("BtnPishForms")
+        Next
+        For Each p In Prs
+            Dim r = TestEnv.Rows("Select Tb31.Col296,Tb31.Col297,Tb31.Col299 From Tb31 inner join Tb32 on Tb31.Col295=Tb32.Col304 Where Tb32.Col305=" & p)
+            Assert.Equal(1, r.Rows.Count)
+            Assert.Equal("1370/01/01 1371/01/01 1", String.Join(" ", r.Rows(0).ItemArray.Select(Function(v) Convert.ToString(v))))
+        Next
+        Assert.Equal({_Kind & " 11111111", _Kind & " 22222222"}, DraftsListed())
+    End Sub
+
+    ' In the debts form: New, a contract period in the period dialog, OK.
+    Private Sub EnterPeriod(f As Form)
+        If TypeOf f Is FrmBedhiOKosorAll Then
+            Dim all = CType(f, FrmBedhiOKosorAll)
+            all.BtnNew.GetType().GetMethod("RaiseClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(all.BtnNew, Nothing)
+        ElseIf TypeOf f Is FrmInsertDBedehiKosor Then
+            Dim d = CType(f, FrmInsertDBedehiKosor)
+            d.CmbTypeBedehi.SelectedIndex = CType(d.CmbTypeBedehi.DataSource, DataView).Cast(Of DataRowView).ToList().FindIndex(Function(r) CStr(r("Id_Domain")) = "5")
+            d.CmbFor_TypeBedehi.SelectedIndex = 0
+            d.TxtDtStart.Text = "1370/01/01"
+            d.TxtDtEnd.Text = "1371/01/01"
+            GetType(Control).GetMethod("OnValidated", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(d.TxtDtEnd, {EventArgs.Empty})
+            d.TxtSnGovahi.Text = "12"
+            d.TxtDtGovahi.Text = "1402/01/01"
+            d.BtnOk.PerformClick()
+        End If
+    End Sub
+End Class
