@@ -67,8 +67,8 @@ Public Class FormsHubTests
             ElseIf _OnStage IsNot Nothing Then
                 f.BeginInvoke(New Action(Sub() _OnStage(f)))
             End If
-        ElseIf (hub Is Nothing AndAlso n Mod 20 = 1) OrElse n = 600 Then
-            ' A hub still open after 60 s refused its OK: closed, the test says what it showed.
+        ElseIf (hub Is Nothing AndAlso n Mod 20 = 1) OrElse n = 100 Then
+            ' A hub still open after 10 s refused its OK: closed, the test says what it showed.
             f.BeginInvoke(New Action(AddressOf f.Close))
         End If
     End Sub
