@@ -27,7 +27,6 @@ Partial Public Class FrmStageFormFiveOne
                     ' needed because 23*100000000 does not fit in an Integer.
                     ._TimeRegister_TbHeaderFormFiveOne = CLng(Now.Hour) * 100000000 + Now.Minute * 1000000 + Now.Second * 10000 + Now.Millisecond
                     ._ID_TbRegion = ClsGlobal._CurrentMantaghe
-                    ._Type_TbHeaderFormFiveOne = ClsGlobal._Type_FormFiveOne._For_VaghfehKhedmati
                     ._Update_DtEnd_TbHeaderFormFiveOne = ClsGlobal._Updated._Yes
                     ._Update_DtStart_TbHeaderFormFiveOne = ClsGlobal._Updated._Yes
                     ._Update_DtRegister_TbHeaderFormFiveOne = ClsGlobal._Updated._Yes

@@ -128,11 +128,14 @@ Public Class FormsHubTests
         Return l
     End Function
 
-    ' A 5-1 draft saved on closing its stage form is listed with its person under BtnOkForms.
-    <Fact>
-    Public Sub FiveOneDraftIsListedUnderBtnOkForms()
+    ' A 5-1 draft saved on closing its stage form is listed with its person and kind under
+    ' BtnOkForms.
+    <Theory>
+    <InlineData(14)>
+    <InlineData(15)>
+    Public Sub FiveOneDraftIsListedUnderBtnOkForms(kind As Integer)
         Call New ClsTbHokmsAccess()._Insert(New ClsTbHokms.InfoTable With {._Id_TbPrs = Prs(0), ._DtEjra = "1403/02/01", ._DtSodor = "1403/02/01", ._State = ClsGlobal._StateHokm._New, ._TypeHokm = 1, ._Serial = 1, ._SnHokm = "100"})
-        _Kind = ClsGlobal._AllTypeHokm._Sodor_Form_Five_One_VaghfeKhedmati
+        _Kind = kind
         ClickMain("BtnPishForms")
         Assert.Contains(TestEnv.Messages, Function(m) m.Contains("با موفقیت"))
         Assert.Equal({CInt(_Kind) & " " & _Code}, DraftsListed())
