@@ -63,14 +63,6 @@ Public Class ExcelImportTests
         Return file
     End Function
 
-    ' A user of the current software with the given permission rows (software 4), signed in.
-    Private Shared Sub SignIn(ParamArray perms() As Integer)
-        ClsGlobal._CurrentUser = New ClsTbUserAccess()._Insert(New ClsTbUserData.InfoTable With {._Namek = "clerk", ._Pass = "p", ._ID_Group = ClsGlobal._Current_Software})
-        For Each p In perms
-            Call New ClsTbUserPermissionAccess()._Insert(New ClsTbUserPermissionData.InfoTable With {._ID_TbUser = ClsGlobal._CurrentUser, ._Software = 4, ._TypePermission = p})
-        Next
-    End Sub
-
     ' Clicks the command (of menuOf's context menu if given); each form the program opens meanwhile
     ' (message boxes aside) is handed to act once, and closed when done says so or two minutes
     ' later. Returns the names of those forms.
@@ -131,7 +123,7 @@ Public Class ExcelImportTests
     <Fact>
     Public Sub ReceiveCommandsStoreTheWorkbookRows()
         TestEnv.Fresh()
-        SignIn(37, 38, 39, 68)
+        TestEnv.SignIn(37, 38, 39, 68)
         Dim m = TestEnv.OpenMain()
         Try
             Dim cases = {("BtnReciveInfo", GetType(ClsPrs), "Tb22", Row("Code", 2001, "Name", "Ali", "Family", "Karimi"), Row("Code", 2002, "Name", "Reza", "Family", "Rahimi")),
@@ -155,7 +147,7 @@ Public Class ExcelImportTests
     <Fact>
     Public Sub DecreeCommandsStoreTheDecreeInTheTemporaryDatabase()
         TestEnv.Fresh()
-        SignIn(37, 38, 39, 68)
+        TestEnv.SignIn(37, 38, 39, 68)
         Dim prs = New ClsPrsAccess()._Insert(New ClsPrs.InfoTable With {._Code = "1001", ._Name = "Ali", ._Family = "Karimi", ._NFather = "Reza", ._Jensiat = "1"})
         Dim file = Book(Path.Combine(Dir, "hokm.xlsx"), "Sheet1", Rows(GetType(ClsTbInputFiHokmBazneshastegiView),
             Row("Code", 1001, "Serial", 7, "DtEjra", 13950101, "CodePardakht", 1, "Fi", 5000),
@@ -177,7 +169,7 @@ Public Class ExcelImportTests
     <Fact>
     Public Sub FullDecreeRowsGoOnToPreparation()
         TestEnv.Fresh()
-        SignIn(37, 38, 39, 68)
+        TestEnv.SignIn(37, 38, 39, 68)
         Dim file = Book(Path.Combine(Dir, "full.xlsx"), "Sheet1", Rows(GetType(ClsTbInputRowHokm_FullItemData),
             Row("ID_TbPrs", 1001, "Serial", 7, "DtEjra", 13950101, "EventCode", 1, "Fi_1", 5000),
             Row("ID_TbPrs", 1001, "Serial", 8, "DtEjra", 13960101, "EventCode", 2, "Fi_1", 6000)))
@@ -235,7 +227,7 @@ Public Class ExcelImportTests
     <Fact>
     Public Sub BaseTablesFromAWorkbookAndAMissingSheet()
         TestEnv.Fresh()
-        SignIn(100, 101, 37)
+        TestEnv.SignIn(100, 101, 37)
         Dim file = Book(Path.Combine(Dir, "base.xlsx"), "XCity", New List(Of Object()) From {
             New Object() {"code", "text", "index", "prov", "mali"}, New Object() {21, "Qom", "Qom", 1, 1}, New Object() {31, "Kashan", "Kashan", 2, 1}})
         Dim m = TestEnv.OpenMain()

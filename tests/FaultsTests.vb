@@ -4,14 +4,6 @@ Imports System.Windows.Forms
 ' licence check.
 Public Class FaultsTests
 
-    ' A user of the current software with the given permission rows (software 4), signed in.
-    Private Shared Sub SignIn(ParamArray perms() As Integer)
-        ClsGlobal._CurrentUser = New ClsTbUserAccess()._Insert(New ClsTbUserData.InfoTable With {._Namek = "clerk", ._Pass = "p", ._ID_Group = ClsGlobal._Current_Software})
-        For Each p In perms
-            Call New ClsTbUserPermissionAccess()._Insert(New ClsTbUserPermissionData.InfoTable With {._ID_TbUser = ClsGlobal._CurrentUser, ._Software = 4, ._TypePermission = p})
-        Next
-    End Sub
-
     ' Clicks a command of the main window; the first visible form T it opens (once its messages
     ' are answered) is handed to act, which must close it. Returns whether T showed.
     Private Shared Function Opens(Of T As Form)(m As Form, button As String, act As Action(Of T)) As Boolean
@@ -35,7 +27,7 @@ Public Class FaultsTests
     <Fact>
     Public Sub PostScoresAreFoundByForm580()
         TestEnv.Fresh()
-        SignIn(66, 111)
+        TestEnv.SignIn(66, 111)
         Call New ClsTbPostAccess()._Insert(New ClsTbPostData.InfoTable With {._Code_TbPost = 7, ._Name_TbPost = "مدیر"})
         Dim m = TestEnv.OpenMain()
         Try
@@ -85,7 +77,7 @@ Public Class FaultsTests
     <Fact>
     Public Sub SettingsOkUnderLicenceWithoutOwnLimits()
         TestEnv.Fresh()
-        SignIn(36)
+        TestEnv.SignIn(36)
         ClsGlobal._Date_Max = 0
         ClsGlobal._Date_Max_For_Edition = 0
         ' What FrmConnectLicense leaves when the licence row has no Date_Max / Date_Max_For_Edition.
@@ -120,7 +112,7 @@ Public Class FaultsTests
         ClsGlobal._Date_Max = 14041229
         ClsGlobal._Date_Max_For_Edition = 14041229
         ClsGlobal._End_Date_License = 14041229
-        SignIn(108)
+        TestEnv.SignIn(108)
         Call New ClsPrsAccess()._Insert(New ClsPrs.InfoTable With {._Code = "12345678", ._Name = "Ali", ._Family = "Rezaei", ._NFather = "Reza", ._Jensiat = "1",
                                                                    ._Status_Taahol = ClsGlobal._Taahol.Moteaahel, ._Update_Status_Taahol = ClsGlobal._Updated._Yes})
         Dim m = TestEnv.OpenMain()
@@ -155,7 +147,7 @@ Public Class FaultsTests
     <Fact>
     Public Sub PensionFundPersonChoiceWithSettingsUnsetAndSet()
         TestEnv.Fresh()
-        SignIn(99)
+        TestEnv.SignIn(99)
         ClsGlobal._Date_Max = 14041229
         ClsGlobal._End_Date_License = 14041229
         Dim prs = New ClsPrsAccess()._Insert(New ClsPrs.InfoTable With {._Code = "12345678", ._Name = "Ali", ._Family = "Rezaei", ._NFather = "Reza", ._Jensiat = "1"})

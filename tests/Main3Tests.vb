@@ -14,14 +14,6 @@ Public Class Main3Tests
         Directory.CreateDirectory(Dir)
     End Sub
 
-    ' A user of the current software with the given permission rows (software 4), signed in.
-    Private Shared Sub SignIn(ParamArray perms() As Integer)
-        ClsGlobal._CurrentUser = New ClsTbUserAccess()._Insert(New ClsTbUserData.InfoTable With {._Namek = "clerk", ._Pass = "p", ._ID_Group = ClsGlobal._Current_Software})
-        For Each p In perms
-            Call New ClsTbUserPermissionAccess()._Insert(New ClsTbUserPermissionData.InfoTable With {._ID_TbUser = ClsGlobal._CurrentUser, ._Software = 4, ._TypePermission = p})
-        Next
-    End Sub
-
     ' A person with a debt form in the given state, so the lists of forms show him.
     Private Shared Function Person(code As String, state As ClsGlobal._StateHokm) As Long
         Dim id = New ClsPrsAccess()._Insert(New ClsPrs.InfoTable With {._Code = code, ._Name = "Ali", ._Family = "Karimi" & code, ._NFather = "Reza", ._Jensiat = "1"})
@@ -82,7 +74,7 @@ Public Class Main3Tests
     <Fact>
     Public Sub ReceiveButtonsOpenTheirImportModes()
         TestEnv.Fresh()
-        SignIn(37, 38, 39, 68)
+        TestEnv.SignIn(37, 38, 39, 68)
         Dim m = TestEnv.OpenMain()
         Try
             m.BtnReciveTajmiHokmFull.Visible = True
@@ -122,7 +114,7 @@ Public Class Main3Tests
     <Fact>
     Public Sub SendWritesTheFileAndReceiveReadsIt()
         TestEnv.Fresh()
-        SignIn(42, 43)
+        TestEnv.SignIn(42, 43)
         Person("1001", ClsGlobal._StateHokm._New)
         Dim file = Path.Combine(Dir, "send.kdb")
         Dim m = TestEnv.OpenMain()
@@ -144,7 +136,7 @@ Public Class Main3Tests
         End Try
 
         TestEnv.Fresh()
-        SignIn(43)
+        TestEnv.SignIn(43)
         m = TestEnv.OpenMain()
         Try
             Run(m, "BtnRecive_Data_From_Lower", Sub(f) FileName(f, file))
@@ -159,7 +151,7 @@ Public Class Main3Tests
     <Fact>
     Public Sub ExportsWriteTheirFiles()
         TestEnv.Fresh()
-        SignIn(68)
+        TestEnv.SignIn(68)
         Person("1002", ClsGlobal._StateHokm._New)
         Dim m = TestEnv.OpenMain()
         Try
@@ -186,7 +178,7 @@ Public Class Main3Tests
     <Fact>
     Public Sub PensionFundCommands()
         TestEnv.Fresh()
-        SignIn(99)
+        TestEnv.SignIn(99)
         Call New ClsTbPostAccess()._Insert(New ClsTbPostData.InfoTable With {._Code_TbPost = 7, ._Name_TbPost = "Manager"})
         Call New ClsTbXPostAccess()._Insert(New ClsTbXPostData.InfoTable With {._Code_TbXPost = 5, ._Text_TbXPost = "Modir", ._Index_TbXPost = "Modir", ._Rasteh_TbXPost = 1})
         Call New ClsTbXRastehAccess()._Insert(New ClsTbXRastehData.InfoTable With {._Code_TbXRasteh = 1, ._Text_TbXRasteh = "Edari", ._Index_TbXRasteh = "Edari"})
@@ -216,7 +208,7 @@ Public Class Main3Tests
         End Try
 
         TestEnv.Fresh()
-        SignIn(100, 101)
+        TestEnv.SignIn(100, 101)
         m = TestEnv.OpenMain()
         Try
             Run(m, "BtnRecieveCalrorio", Sub(f) BaseFile(f, file))
@@ -239,7 +231,7 @@ Public Class Main3Tests
     <Fact>
     Public Sub BackUpRestoreAndDemo()
         TestEnv.Fresh()
-        SignIn(40, 41)
+        TestEnv.SignIn(40, 41)
         Call New ClsParameterAccess()._Insert(New ClsParameter.InfoTable With {._Type_TbPara = 236, ._Id_TbUser = ClsGlobal._CurrentUser, ._Id_TbMantaghe = CInt(ClsGlobal._CurrentMantaghe), ._Value_TbPara = Dir})
         Dim m = TestEnv.OpenMain()
         Try
@@ -269,7 +261,7 @@ Public Class Main3Tests
         GC.Collect()
         IO.File.Copy(Path.Combine(TestEnv.ProgramDir, "Misarele.kdb"), file)
         TestEnv.Fresh()
-        SignIn()
+        TestEnv.SignIn()
         Dim m = TestEnv.OpenMain()
         Try
             m.BtnConvert.Enabled = True

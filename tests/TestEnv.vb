@@ -56,6 +56,14 @@ Public Module TestEnv
         Next
     End Sub
 
+    ' A user of the current software with the given permission rows (software 4), signed in.
+    Public Sub SignIn(ParamArray perms() As Integer)
+        ClsGlobal._CurrentUser = New ClsTbUserAccess()._Insert(New ClsTbUserData.InfoTable With {._Namek = "clerk", ._Pass = "p", ._ID_Group = ClsGlobal._Current_Software})
+        For Each p In perms
+            Call New ClsTbUserPermissionAccess()._Insert(New ClsTbUserPermissionData.InfoTable With {._ID_TbUser = ClsGlobal._CurrentUser, ._Software = 4, ._TypePermission = p})
+        Next
+    End Sub
+
     ' The main window as a licensed start opens it: the region stored, the log-in and licence
     ' check passed (_objLoad).
     Friend Function OpenMain() As FrmMain
