@@ -164,40 +164,82 @@ Public Class FormsHubTests
         Assert.Equal("1402/01/01", _PickedDate)
         Assert.True(Shown.Contains("FrmBedhiOKosorAll"), String.Join(", ", Shown) & " | " & String.Join(" | ", TestEnv.Messages))
     End Sub
-    ' A debts form issued for each of two persons: the service period the user enters
-    ' (1370/01/01 to 1371/01/01, a contract period) is stored with the draft, its length worked
-    ' out from the dates (one year), and the draft is listed under BtnOkForms.
+    ' A debts form issued for each of two persons: the user enters a contract period
+    ' (New on the first step), then the person's first decree of that period with its pay items
+    ' (New on the decree step, after cancelling the offered import), and the debt step works out
+    ' the person's share: 9% of the decree's monthly pay for each month of the period. The
+    ' persons' periods and decree groups differ, and so do their stored lengths and amounts. The
+    ' drafts are listed under BtnOkForms.
     <Fact>
     Public Sub DebtsFormIsIssuedForEachPerson()
         _Kind = ClsGlobal._AllTypeHokm._BedehiKosor_GhirRasmi
-        _OnStage = AddressOf EnterPeriod
-        For Each c In {"11111111", "22222222"}
-            _Code = c
+        _OnStage = AddressOf IssueDebt
+        For Each d In {({"11111111", "1371/01/01", 1}), ({"22222222", "1370/07/01", 5})}
+            _Code = d(0) : _PeriodEnd = d(1) : _Goroh = d(2)
             ClickMain("BtnPishForms")
         Next
-        For Each p In Prs
-            Dim r = TestEnv.Rows("Select Tb31.Col296,Tb31.Col297,Tb31.Col299 From Tb31 inner join Tb32 on Tb31.Col295=Tb32.Col304 Where Tb32.Col305=" & p)
+        ' Monthly pay: the base pay of group 1 or 5 in 1370 (400 or 620 points times the year's
+        ' factor 100) and a job allowance of 20000 or 100000; 12 or 6 months.
+        For Each e In {({Prs(0), "1370/01/01 1371/01/01 1 0", "60000 64800"}), ({Prs(1), "1370/01/01 1370/07/01 0 6", "162000 87480"})}
+            Dim r = TestEnv.Rows("Select Tb31.Col296,Tb31.Col297,coalesce(Tb31.Col299,0),coalesce(Tb31.Col300,0),Tb31.Col294 From Tb31 inner join Tb32 on Tb31.Col295=Tb32.Col304 Where Tb32.Col305=" & e(0))
             Assert.Equal(1, r.Rows.Count)
-            Assert.Equal("1370/01/01 1371/01/01 1", String.Join(" ", r.Rows(0).ItemArray.Select(Function(v) Convert.ToString(v))))
+            Assert.Equal(e(1), String.Join(" ", r.Rows(0).ItemArray.Take(4).Select(Function(v) Convert.ToString(v))))
+            Dim a = String.Join(" | ", New ClsTbFiBedehiKosorAccess()._Search(New ClsTbFiBedehiKosorData.infoTable With {._ID_TbDBedehiKosor = r.Rows(0)(4)}).Rows.Cast(Of DataRow).Select(Function(x) x("Mabna") & " " & x("Sahm_Mostakhdem")))
+            Assert.True(a = e(2), a & " | " & String.Join(" | ", Refused))
         Next
         Assert.Equal({_Kind & " 11111111", _Kind & " 22222222"}, DraftsListed())
     End Sub
 
-    ' In the debts form: New, a contract period in the period dialog, OK.
-    Private Sub EnterPeriod(f As Form)
+    Private _PeriodEnd As String
+    Private _Goroh As Integer
+    Private ReadOnly Refused As New List(Of String)
+
+    ' In the debts form: New, the period; Next, the decree step: the import it offers is
+    ' cancelled and New enters the decree; Next, the debt worked out; Next, confirmed.
+    Private Sub IssueDebt(f As Form)
+        Dim click = Sub(c As Object) c.GetType().GetMethod("RaiseClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, Nothing)
         If TypeOf f Is FrmBedhiOKosorAll Then
             Dim all = CType(f, FrmBedhiOKosorAll)
-            all.BtnNew.GetType().GetMethod("RaiseClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(all.BtnNew, Nothing)
+            click(all.BtnNew)
+            all.BtnNext.PerformClick()
+            click(all.BtnNew)
+            all.BtnNext.PerformClick()
+            all.BtnNext.PerformClick()
         ElseIf TypeOf f Is FrmInsertDBedehiKosor Then
             Dim d = CType(f, FrmInsertDBedehiKosor)
             d.CmbTypeBedehi.SelectedIndex = CType(d.CmbTypeBedehi.DataSource, DataView).Cast(Of DataRowView).ToList().FindIndex(Function(r) CStr(r("Id_Domain")) = "5")
-            d.CmbFor_TypeBedehi.SelectedIndex = 0
+            d.CmbFor_TypeBedehi.SelectedIndex = CType(d.CmbFor_TypeBedehi.DataSource, DataView).Cast(Of DataRowView).ToList().FindIndex(Function(r) CStr(r("Id_Domain")) = "1")
             d.TxtDtStart.Text = "1370/01/01"
-            d.TxtDtEnd.Text = "1371/01/01"
+            d.TxtDtEnd.Text = _PeriodEnd
             GetType(Control).GetMethod("OnValidated", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(d.TxtDtEnd, {EventArgs.Empty})
             d.TxtSnGovahi.Text = "12"
             d.TxtDtGovahi.Text = "1402/01/01"
             d.BtnOk.PerformClick()
+        ElseIf TypeOf f Is FrmInsertHokmBedehiKosor Then
+            ' The decree: date, number, group, "first decree", then each pay item typed into the
+            ' new row of the items grid, stored when the grid is left for OK.
+            Dim h = CType(f, FrmInsertHokmBedehiKosor)
+            h.TxtDtEjra.Text = "1370/01/01"
+            h.TxtDtSodor.Text = "1370/01/01"
+            h.TxtSnHokm.Text = "70-" & _Goroh
+            h.NumTabaghe.Value = _Goroh
+            h.CmbSelected_Hokm_For_Bedehi.SelectedIndex = CType(h.CmbSelected_Hokm_For_Bedehi.DataSource, DataTable).Rows.Cast(Of DataRow).ToList().FindIndex(Function(r) CStr(r("Id_Domain")) = "1")
+            Dim g = h.Grdinfo_ItemHokm.Controls.OfType(Of DataGridView)().First()
+            For Each item In {({"1", ClsGlobal._Calc_Mabna(_Goroh, 1370)}), ({"2", _Goroh * 20000})}
+                g.Focus()
+                Dim n = h.Grdinfo_ItemHokm.RecordCount
+                g.CurrentCell = g.Rows(n).Cells("FiNew")
+                g.Rows(n).Cells("CodePardakht").Value = CStr(item(0))
+                g.Rows(n).Cells("FiNew").Value = CStr(item(1))
+                h.BtnOk.Focus()
+            Next
+            h.BtnOk.PerformClick()
+        ElseIf TypeOf f Is FrmKhata Then
+            ' The checks' list: warnings are passed over, errors recorded.
+            Dim k = CType(f, FrmKhata)
+            If k.BtnContinue.Visible Then k.BtnContinue.PerformClick() Else Refused.AddRange(k.Grdinfo.GetRows().Select(Function(r) CStr(r.Cells("Msg").Value))) : k.Close()
+        Else
+            f.Close()
         End If
     End Sub
 End Class

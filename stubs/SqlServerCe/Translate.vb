@@ -1,7 +1,8 @@
 ' Stand-in for Microsoft SQL Server Compact (not the vendor's code): turns the SQL Server Compact dialect that the
 ' program sends into SQLite's. A small tokenizer keeps string literals whole; only these forms change:
 ' identity keys, column types, ALTER TABLE ... ALTER/ADD COLUMN, @@IDENTITY, TOP, CONVERT/CAST, isnull, len,
-' "Delete T" without FROM, N'..' literals, string "+", numeric "/" and ORDER BY a select-list name.
+' "Delete T" without FROM, N'..' literals, string "+", numeric "/", ORDER BY a select-list name and coalesce/isnull
+' of text and a number.
 Imports System.Text.RegularExpressions
 Imports Mono.Data.Sqlite
 
@@ -127,6 +128,12 @@ Namespace System.Data.SqlServerCe
                     If (n = "convert" OrElse n = "cast") AndAlso a.Count >= 2 Then
                         r = If(n = "cast", CastTo(a(0), a(1)), CastTo(a(1), a(0)))
                         r.Sp = t.Sp : L(i) = r : L.RemoveAt(i + 1)
+                    ElseIf (n = "coalesce" OrElse n = "isnull") AndAlso {"s"c, "n"c}.All(Function(k) a.Exists(Function(x) Kind(x, db) = k)) Then
+                        ' Text and number together take the number's type (SQL Server's type precedence): text
+                        ' converted, so that it compares and adds as a number (SQLite would keep it text).
+                        If n = "isnull" Then t.T = "ifnull"
+                        L(i) = New Tok With {.K = "g"c, .Sp = t.Sp, .Typ = "r"c, .Kids = Lex("CAST(" & t.T & "(" & Emit(L(i + 1).Kids) & ") AS NUMERIC)")}
+                        L.RemoveAt(i + 1)
                     ElseIf n = "isnull" Then
                         t.T = "ifnull"
                     ElseIf n = "len" Then
