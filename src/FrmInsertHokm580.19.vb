@@ -18,7 +18,7 @@ Partial Public Class FrmInsertHokm580
 
 #End Region
 
-    Private Sub BtnOk_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnOk_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Btnok.Click
         ' The system parameters are reloaded before validation only for the Network and
         ' Local_SqlExperss database types.
         If _Current_DataBase = _TypeDataBase.Network _
@@ -268,7 +268,7 @@ Partial Public Class FrmInsertHokm580
             Me.Close()
         End If
     End Sub
-    Private Sub BtnCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnCancel.Click
         ' Cancel closes the dialog without validating or changing any field.
         Me.DialogResult = System.Windows.Forms.DialogResult.Cancel
         Me.Close()

@@ -2,7 +2,7 @@ Partial Public Class FrmInsertHokm580
     Inherits Form
 
 
-    Private Sub NumTabaghe_Hokm_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub NumTabaghe_Hokm_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles NumTabaghe_Hokm.ValueChanged
 
         '--------------------- Jabaee
         If ((_Form_State = ClsGlobal._state._insert Or Info._Show_None_Calc < 1000) And Me.CmbRotbe_Hokm.SelectedIndex <> -1 And
@@ -42,7 +42,7 @@ Partial Public Class FrmInsertHokm580
 
     End Sub
 
-    Private Sub NumGeradeRotbe_Hokm_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub NumGeradeRotbe_Hokm_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles NumGeradeRotbe_Hokm.ValueChanged
 
 
         ' The value is clamped to the control's range before any calculation. This means the range
@@ -81,7 +81,7 @@ Partial Public Class FrmInsertHokm580
 
     End Sub
 
-    Private Sub NumEmtiazShaghel_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub NumEmtiazShaghel_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles NumEmtiazShaghel.ValueChanged
 
 
         ' The working score is capped at 0.75 × the job score. For the
@@ -106,7 +106,7 @@ Partial Public Class FrmInsertHokm580
 
     End Sub
 
-    Private Sub NumEmtiazShaghel_Hokm_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub NumEmtiazShaghel_Hokm_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles NumEmtiazShaghel_Hokm.ValueChanged
 
 
         ' This is the same cap as the working score, but built from the decree-side job and
@@ -133,7 +133,7 @@ Partial Public Class FrmInsertHokm580
 
     End Sub
 
-    Private Sub NumEmtiazShakhtiKar_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub NumEmtiazShakhtiKar_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles NumEmtiazFogholadeSakhtiKar.ValueChanged
 
 
         ' No rounding is applied here, so the amount keeps any fraction the control allows.
@@ -143,7 +143,7 @@ Partial Public Class FrmInsertHokm580
 
     End Sub
 
-    Private Sub NumEmtiazShakhtiKar_Hokm_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub NumEmtiazShakhtiKar_Hokm_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles NumEmtiazFogholadeSakhtiKar_Hokm.ValueChanged
 
         ' This decree amount is score times the year coefficient, unrounded, unlike the rounded
         ' management and job amounts.
@@ -154,7 +154,7 @@ Partial Public Class FrmInsertHokm580
 
     End Sub
 
-    Private Sub NumEMtiazModiriat_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub NumEMtiazModiriat_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles NumEmtiazFogholadeModiriat.ValueChanged
 
         ' For the MKK type the maximum grows by 0.75 × the management score each time this handler
         ' runs. CLng rounds halves to even, so 0.75 × 42 = 31.5 adds 32 and 0.75 × 46 = 34.5 adds
@@ -174,7 +174,7 @@ Partial Public Class FrmInsertHokm580
 
     End Sub
 
-    Private Sub NumEMtiazModiriat_Hokm_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub NumEMtiazModiriat_Hokm_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles NumEmtiazFogholadeModiriat_Hokm.ValueChanged
 
 
         ' This uses the same half-up rounding as the decree job amount.
@@ -233,7 +233,7 @@ Partial Public Class FrmInsertHokm580
 
     End Sub
 
-    Private Sub NumEmtiazFogholAdeShoghl_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub NumEmtiazFogholAdeShoghl_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles NumEmtiazFogholAdeShoghl.ValueChanged
 
 
         ' This is unrounded, like the other working amounts that have no configured rule.
@@ -250,7 +250,7 @@ Partial Public Class FrmInsertHokm580
 
     End Sub
 
-    Private Sub NumEmtiazFogholAdeShoghl_Hokm_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub NumEmtiazFogholAdeShoghl_Hokm_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles NumEmtiazFogholAdeShoghl_Hokm.ValueChanged
 
         ' This uses the year-based coefficient, unrounded, and the working score follows it only
         ' under the insert or Info._Show_None_Calc rule.
@@ -268,14 +268,14 @@ Partial Public Class FrmInsertHokm580
         _Calc_All()
     End Sub
 
-    Private Sub NumEmtiazKhGang_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub NumEmtiazKhGang_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles NumEmtiazKhGang.ValueChanged
 
         Me.NumKhGang.Value = (Me.NumEmtiazKhGang.Value * NumDefaultZarib.Value) * _Zarib_For_Calc_Hoghogh_Form580
         _Calc_All()
 
     End Sub
 
-    Private Sub NumEmtiazkhgang_Hokm_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub NumEmtiazkhgang_Hokm_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles NumEmtiazKhGang_Hokm.ValueChanged
 
         ' The same pattern applies: the decree amount is computed, then the working score is
         ' copied under the state rule.

@@ -1,7 +1,7 @@
 Partial Public Class FrmInsertHokm580
     Inherits System.Windows.Forms.Form
 
-    Private Sub NumEmtiazShoghl_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub NumEmtiazShoghl_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NumEmtiazShoghl.ValueChanged
         If _Form580_Shoghl_RoundType = _TypeRound._Ceiling Then
             ' Allowance is points times the default coefficient times the form coefficient. Any
             ' round type other than ceiling or floor rounds half away from zero.
@@ -27,7 +27,7 @@ Partial Public Class FrmInsertHokm580
 
     End Sub
 
-    Private Sub NumEmtiazShoghl_Hokm_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub NumEmtiazShoghl_Hokm_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NumEmtiazShoghl_Hokm.ValueChanged
         ' Rounds half up: 121 points at 1.5 gives 181.5, which becomes 182. TxtDtStart must begin
         ' with a four-digit year, or Substring or CDbl throws. Year 1397 uses info._Score; other
         ' years use Calc_Zarib.
@@ -52,7 +52,7 @@ Partial Public Class FrmInsertHokm580
     Private Sub NumShoghl_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
     End Sub
 
-    Private Sub NumShoghl_Hokm_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub NumShoghl_Hokm_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NumShoghl_Hokm.ValueChanged
         ' Nothing is recomputed while either value is zero; the divisions by the points below rely
         ' on this.
         If Not NumShoghl_Hokm.Value = 0 And Not NumEmtiazShoghl_Hokm.Value = 0 Then

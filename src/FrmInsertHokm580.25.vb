@@ -10,7 +10,7 @@ Partial Public Class FrmInsertHokm580
     ''' payment factor of the new type. It then rescales the stored amounts, restores the scores,
     ''' and may recompute the job score.
     ''' </summary>
-    Private Sub cmbStatusHokm_SelectedValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmbStatusHokm_SelectedValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbTypeHokm.SelectedValueChanged
         ' Every optional control is disabled first, and only the matching branch below enables the
         ' ones its type allows. A type that does not re-enable a control leaves it locked.
         NumDarsadZarib.Enabled = False

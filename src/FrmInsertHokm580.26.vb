@@ -6,7 +6,7 @@ Imports CrystalDecisions.CrystalReports.Engine
 Partial Public Class FrmInsertHokm580
     Inherits System.Windows.Forms.Form
 
-    Private Sub CmbPost_Maghamat_Hokm_SelectedValueChanged(sender As Object, e As EventArgs)
+    Private Sub CmbPost_Maghamat_Hokm_SelectedValueChanged(sender As Object, e As EventArgs) Handles CmbPost_Maghamat_Hokm.SelectedValueChanged
 
         ' Does nothing before the form has loaded or after it has closed. It also runs only on
         ' insert, or when info._Show_None_Calc is below 1000, which is the same rule that allows
@@ -47,24 +47,24 @@ Partial Public Class FrmInsertHokm580
 
     End Sub
 
-    Private Sub NumAeleMandi_ValueChanged(sender As Object, e As EventArgs)
+    Private Sub NumAeleMandi_ValueChanged(sender As Object, e As EventArgs) Handles NumAeleMandi.ValueChanged
 
         _Calc_All()
 
     End Sub
 
-    Private Sub NumAeleMandi_Hokm_ValueChanged(sender As Object, e As EventArgs)
+    Private Sub NumAeleMandi_Hokm_ValueChanged(sender As Object, e As EventArgs) Handles NumAeleMandi_Hokm.ValueChanged
 
         _Calc_All()
 
     End Sub
 
-    Private Sub NumHadeaghalDaryafti_ValueChanged(sender As Object, e As EventArgs)
+    Private Sub NumHadeaghalDaryafti_ValueChanged(sender As Object, e As EventArgs) Handles NumHadeaghalDaryafti.ValueChanged
         _Calc_All()
 
     End Sub
 
-    Private Sub NumHadeaghalDaryafti_Hokm_ValueChanged(sender As Object, e As EventArgs)
+    Private Sub NumHadeaghalDaryafti_Hokm_ValueChanged(sender As Object, e As EventArgs) Handles NumHadeaghalDaryafti_Hokm.ValueChanged
 
 
         ' Totals are recalculated before the decree value is copied into the calculation field.
@@ -80,13 +80,13 @@ Partial Public Class FrmInsertHokm580
 
     End Sub
 
-    Private Sub NumKaheshNashiazAjraie_J_1_B_Alef_T_12_1400_ValueChanged(sender As Object, e As EventArgs)
+    Private Sub NumKaheshNashiazAjraie_J_1_B_Alef_T_12_1400_ValueChanged(sender As Object, e As EventArgs) Handles NumKaheshNashiazAjraie_J_1_B_Alef_T_12_1400.ValueChanged
 
         _Calc_All()
 
     End Sub
 
-    Private Sub NumKaheshNashiazAjraie_J_1_B_Alef_T_12_1400_Hokm_ValueChanged(sender As Object, e As EventArgs)
+    Private Sub NumKaheshNashiazAjraie_J_1_B_Alef_T_12_1400_Hokm_ValueChanged(sender As Object, e As EventArgs) Handles NumKaheshNashiazAjraie_J_1_B_Alef_T_12_1400_Hokm.ValueChanged
 
         _Calc_All()
 
@@ -98,13 +98,13 @@ Partial Public Class FrmInsertHokm580
 
     End Sub
 
-    Private Sub NumOlad_ValueChanged(sender As Object, e As EventArgs)
+    Private Sub NumOlad_ValueChanged(sender As Object, e As EventArgs) Handles NumOlad.ValueChanged
 
         _Calc_All()
 
     End Sub
 
-    Private Sub NumOlad_Hokm_ValueChanged(sender As Object, e As EventArgs)
+    Private Sub NumOlad_Hokm_ValueChanged(sender As Object, e As EventArgs) Handles NumOlad_Hokm.ValueChanged
 
         _Calc_All()
 
@@ -116,19 +116,19 @@ Partial Public Class FrmInsertHokm580
 
     End Sub
 
-    Private Sub numTafavotTatbigh_Maghamat_ValueChanged(sender As Object, e As EventArgs)
+    Private Sub numTafavotTatbigh_Maghamat_ValueChanged(sender As Object, e As EventArgs) Handles numTafavotTatbigh_Maghamat.ValueChanged
 
         _Calc_All()
 
     End Sub
 
-    Private Sub NumTafavotTatbigh_Maghamat_Hokm_ValueChanged(sender As Object, e As EventArgs)
+    Private Sub NumTafavotTatbigh_Maghamat_Hokm_ValueChanged(sender As Object, e As EventArgs) Handles NumTafavotTatbigh_Maghamat_Hokm.ValueChanged
 
         _Calc_All()
 
     End Sub
 
-    Private Sub NumTosea_ValueChanged(sender As Object, e As EventArgs)
+    Private Sub NumTosea_ValueChanged(sender As Object, e As EventArgs) Handles NumTosea.ValueChanged
 
         _Calc_All()
 
@@ -283,7 +283,7 @@ Partial Public Class FrmInsertHokm580
         End If
     End Sub
 
-    Private Sub NumEmtiazAeleMandi_ValueChanged(sender As Object, e As EventArgs)
+    Private Sub NumEmtiazAeleMandi_ValueChanged(sender As Object, e As EventArgs) Handles NumEmtiazAeleMandi.ValueChanged
 
         ' The amount is score × Calc_Zarib(year, 0) × _Zarib_For_Calc_Hoghogh_Form580. Worked
         ' example: a score of 2900, a Calc_Zarib of 10 and a multiplier of 1 give 29000.
@@ -293,7 +293,7 @@ Partial Public Class FrmInsertHokm580
 
     End Sub
 
-    Private Sub NumEmtiazAeleMandi_Hokm_ValueChanged(sender As Object, e As EventArgs)
+    Private Sub NumEmtiazAeleMandi_Hokm_ValueChanged(sender As Object, e As EventArgs) Handles NumEmtiazAeleMandi_Hokm.ValueChanged
 
         ' Decree values are pushed into the calculation fields only on insert or when
         ' info._Show_None_Calc is below 1000.

@@ -62,12 +62,12 @@ Partial Public Class FrmInsertHokm580
             End If
         End If
     End Sub
-    Private Sub NumEmtiazOlad_ValueChanged(sender As Object, e As System.EventArgs)
+    Private Sub NumEmtiazOlad_ValueChanged(sender As Object, e As System.EventArgs) Handles NumEmtiazOlad.ValueChanged
         ' The calculated amount applies both the start-year coefficient and
         ' _Zarib_For_Calc_Hoghogh_Form580.
         NumOlad.Value = CDbl(NumEmtiazOlad.Value * Calc_Zarib(TxtDtStart.Text.Substring(0, 4), 0)) * _Zarib_For_Calc_Hoghogh_Form580
     End Sub
-    Private Sub NumEmtiazolad_Hokm_ValueChanged(sender As Object, e As System.EventArgs)
+    Private Sub NumEmtiazolad_Hokm_ValueChanged(sender As Object, e As System.EventArgs) Handles NumEmtiazOlad_Hokm.ValueChanged
         ' Decree values are copied into the calculated fields only when inserting or when
         ' info._Show_None_Calc is below 1000. Otherwise the calculated fields keep their own
         ' values. Or evaluates both sides, so info must exist even when inserting.
@@ -79,7 +79,7 @@ Partial Public Class FrmInsertHokm580
             NumOlad_Hokm.Value = NumEmtiazOlad_Hokm.Value * Calc_Zarib(TxtDtStart.Text.Substring(0, 4), 0)
         End If
     End Sub
-    Private Sub NumBadiAboHava_Hokm_ValueChanged(sender As Object, e As System.EventArgs)
+    Private Sub NumBadiAboHava_Hokm_ValueChanged(sender As Object, e As System.EventArgs) Handles NumBadiAboHava_Hokm.ValueChanged
         If _Form_State = ClsGlobal._state._insert Or info._Show_None_Calc < 1000 Then
             NumBadiAboHava.Value = NumBadiAboHava_Hokm.Value
 
@@ -87,7 +87,7 @@ Partial Public Class FrmInsertHokm580
         ' Totals are recalculated whether or not the value was copied.
         _Calc_All()
     End Sub
-    Private Sub Numtosea_Hokm_ValueChanged(sender As Object, e As System.EventArgs)
+    Private Sub Numtosea_Hokm_ValueChanged(sender As Object, e As System.EventArgs) Handles NumTosea_Hokm.ValueChanged
         If _Form_State = ClsGlobal._state._insert Or info._Show_None_Calc < 1000 Then
             NumTosea.Value = NumTosea_Hokm.Value
 
@@ -100,7 +100,7 @@ Partial Public Class FrmInsertHokm580
 
     End Sub
 
-    Private Sub NumEmtiazTadil_ValueChanged(sender As Object, e As EventArgs)
+    Private Sub NumEmtiazTadil_ValueChanged(sender As Object, e As EventArgs) Handles NumEmtiazTadil.ValueChanged
 
 
         ' The maximum Tadil score is tracked only for start years after 1396.
@@ -118,7 +118,7 @@ Partial Public Class FrmInsertHokm580
             _Calc_All()
         End If
     End Sub
-    Private Sub NumEmtiazTafavotBandYe98_ValueChanged(sender As Object, e As EventArgs)
+    Private Sub NumEmtiazTafavotBandYe98_ValueChanged(sender As Object, e As EventArgs) Handles NumEmtiazTafavotBandYe98.ValueChanged
         ' The maximum score is tracked for start years after 1397 even when the field is hidden.
         If CDbl(TxtDtStart.Text.Substring(0, 4)) > 1397 Then _Max_Score_TafavotBandYe98 = NumEmtiazTafavotBandYe98.Value
         ' When the field is hidden, the amount is forced to 0 whatever the score.
@@ -135,7 +135,7 @@ Partial Public Class FrmInsertHokm580
         ' A rank box disabled after initialisation has its value reset to 0.
         If _Intialized And Not CmbRank_Hokm.Enabled Then CmbRank_Hokm.SelectedValue = 0
     End Sub
-    Private Sub CmbRank_Hokm_SelectedIndexChanged(sender As Object, e As EventArgs)
+    Private Sub CmbRank_Hokm_SelectedIndexChanged(sender As Object, e As EventArgs) Handles CmbRank_Hokm.SelectedIndexChanged
         ' The date must be ten characters and valid before the rank score is computed. AndAlso
         ' skips Validate_Date when the length check fails.
         If GrpHokm.Enabled And CmbRank_Hokm.SelectedIndex <> -1 And NumTabaghe.Value <> 0 _
@@ -156,7 +156,7 @@ Partial Public Class FrmInsertHokm580
     Private Sub CmbRank_EnabledChanged(sender As Object, e As EventArgs)
         If _Intialized And Not CmbRank.Enabled Then CmbRank.SelectedValue = 0
     End Sub
-    Private Sub CmbRank_SelectedValueChanged(sender As Object, e As EventArgs)
+    Private Sub CmbRank_SelectedValueChanged(sender As Object, e As EventArgs) Handles CmbRank.SelectedValueChanged
         ' Also requires the form to be loaded and not closed, so no calculation runs during load
         ' or close.
         If _Intialized And GrpForm580.Enabled And CmbRank.SelectedIndex <> -1 And _Form_Loaded And Not _Form_Closed And NumTabaghe.Value <> 0 _
@@ -169,12 +169,12 @@ Partial Public Class FrmInsertHokm580
 
         End If
     End Sub
-    Private Sub NumEmtiazTarmim_ValueChanged(sender As Object, e As EventArgs)
+    Private Sub NumEmtiazTarmim_ValueChanged(sender As Object, e As EventArgs) Handles NumEmtiazTarmim.ValueChanged
         ' Uses NumDefaultZarib, not the start-year coefficient. CLng rounds halves to even, so 2.5
         ' becomes 2.
         NumTarmim.Value = CLng(CDbl(NumEmtiazTarmim.Value * NumDefaultZarib.Value) * _Zarib_For_Calc_Hoghogh_Form580)
     End Sub
-    Private Sub NumEmtiazTarmim_Hokm_ValueChanged(sender As Object, e As EventArgs)
+    Private Sub NumEmtiazTarmim_Hokm_ValueChanged(sender As Object, e As EventArgs) Handles NumEmtiazTarmim_Hokm.ValueChanged
         If _Form_State = ClsGlobal._state._insert Or info._Show_None_Calc < 1000 Then
             NumEmtiazTarmim.Value = NumEmtiazTarmim_Hokm.Value
 

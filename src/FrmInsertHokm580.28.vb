@@ -234,7 +234,7 @@ Partial Public Class FrmInsertHokm580
     ''' Works out the ranking bonus for the decree fields from the chosen rank and the start date,
     ''' then copies it to the current-state fields when that is allowed.
     ''' </summary>
-    Private Sub CmbRank_Hokm_SelectedValueChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub CmbRank_Hokm_SelectedValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CmbRank_Hokm.SelectedValueChanged
         If _Intialized Then
             ' Nothing is replaced with 0 before the checks below. IIf evaluates both branches,
             ' which has no side effect here.
@@ -273,7 +273,7 @@ Partial Public Class FrmInsertHokm580
     ''' from CmbRaste's text and passed in to narrow the match. Both lookup tables are read again on
     ''' every text change.
     ''' </summary>
-    Private Sub CmbNamePost_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CmbNamePost_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmbNamePost.TextChanged
         If CmbNamePost.Text.Length <> 0 Then
             ' This matches on Text_TbXPost, while the SelectedValueChanged handlers below match on
             ' Index_TbXPost.
@@ -383,14 +383,14 @@ Partial Public Class FrmInsertHokm580
 #End Region
 
 #Region "Txt End Date Changes True"
-    Private Sub TxtDtEnd_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TxtDtEnd_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TxtDtEnd.TextChanged
         ' Nothing runs while the form has no state, so filling the end date during load does not
         ' trigger item management.
         If _Form_State = ClsGlobal._state._None Then Return
         _ManageItemByDate(TxtDtEnd)
     End Sub
 
-    Private Sub TxtDtEnd_Validated(sender As Object, e As EventArgs)
+    Private Sub TxtDtEnd_Validated(sender As Object, e As EventArgs) Handles TxtDtEnd.Validated
         Validate_Date(TxtDtEnd)
     End Sub
 #End Region

@@ -53,7 +53,7 @@ Partial Public Class FrmInsertHokm580
     ''' isargari points, with CLng rounding half to even. For example, 40 points raise it by 30.
     ''' Every other ruling type restores the maximums through _Intialize_Maximum.
     ''' </summary>
-    Private Sub NumEmtiazFogholadeIsargari_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub NumEmtiazFogholadeIsargari_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NumEmtiazFogholadeIsargari.ValueChanged
         If Me.cmbTypeHokm.SelectedIndex <> -1 AndAlso (Not IsDBNull(Me.cmbTypeHokm.SelectedValue) And Not (IsNothing(Me.cmbTypeHokm.SelectedValue))) Then
             If Me.cmbTypeHokm.SelectedValue = ClsGlobal._TypeHokm_Bazneshastehi580._Sayer_Nahadha_GhavaninPardakht_MKK Then
                 Me.NumEmtiazShaghel.Maximum += CLng(0.75 * NumEmtiazFogholadeIsargari.Value)
@@ -86,7 +86,7 @@ Partial Public Class FrmInsertHokm580
     ''' characters of TxtDtStart, which must hold at least four characters. Year 1397 uses
     ''' info._Score instead.
     ''' </summary>
-    Private Sub NumEmtiazFogholadeIsargari_Hokm_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub NumEmtiazFogholadeIsargari_Hokm_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NumEmtiazFogholadeIsargari_Hokm.ValueChanged
 
         ' A fraction of 0.5 or more rounds up and anything less rounds down, so 12.5 becomes 13
         ' and 12.4 becomes 12.
@@ -103,7 +103,7 @@ Partial Public Class FrmInsertHokm580
         End If
         _Calc_All()
     End Sub
-    Private Sub NumDarsadZarib_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub NumDarsadZarib_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NumDarsadZarib.ValueChanged
         _Intialize_Maximum()
 
         _Calc_Shoghl()

@@ -1,0 +1,146 @@
+Imports System.Windows.Forms
+
+' A decree row of Form 580 (issue 17): FrmStage580, opened through BtnPishForms and the hub for
+' a person, adds a decree through BtnNew on its decree page; the decree dialog FrmInsertHokm580
+' computes the amounts from the scores the user enters, and OK stores the row in the decree
+' table and lists it in the stage form's decree grid.
+Public Class Hokm580RowTests
+    Implements IDisposable
+
+    Private WithEvents _Tmr As New Timer With {.Interval = 100}
+    Private ReadOnly _Ticks As New Dictionary(Of Form, Integer)
+    Private ReadOnly Shown As New List(Of String)
+    Private _Prs As Long
+    ' What the user does in the decree dialog before OK; what the stage form's grid then lists.
+    Private _OnHokm As Action(Of FrmInsertHokm580)
+    Private _Listed As List(Of String)
+    Private _Error As Exception
+
+    Public Sub New()
+        TestEnv.Fresh()
+        ClsGlobal._Date_Max = 14041229
+        ClsGlobal._Date_Max_For_Edition = 14041229
+        ClsGlobal._End_Date_License = 14041229
+        TestEnv.SignIn([Enum].GetValues(GetType(ClsGlobal._Permission_Bazneshastegi)).Cast(Of Integer).Distinct().ToArray())
+        _Prs = New ClsPrsAccess()._Insert(New ClsPrs.InfoTable With {._Code = "11111111", ._Name = "Ali", ._Family = "Rezaei", ._NFather = "Reza",
+                ._Jensiat = "1", ._DtBorn = "1340/01/01", ._CMeli = "1111111100", ._ShSh = "12", ._dtEstekhdam = "1370/01/01"})
+        _Tmr.Start()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        _Tmr.Stop()
+    End Sub
+
+    ' Answers the top modal window: the hub gets Form 580, the person and the date; the stage
+    ' form adds a decree on its decree page (BtnNew), then, once the dialog has closed, its grid
+    ' is read and it is closed; the decree dialog is worked by _OnHokm and confirmed.
+    Private Sub _Tmr_Tick(sender As Object, e As EventArgs) Handles _Tmr.Tick
+        Dim f = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(x) x.Visible AndAlso x.Modal AndAlso x.GetType().Name <> "MessageBoxForm")
+        If f Is Nothing Then Return
+        Dim n As Integer = 0
+        _Ticks.TryGetValue(f, n)
+        _Ticks(f) = n + 1
+        If n = 0 Then Shown.Add(f.GetType().Name)
+        Try
+            Select Case True
+                Case TypeOf f Is FrmInsertBazneshastegi
+                    Dim hub = CType(f, FrmInsertBazneshastegi)
+                    If n = 0 Then
+                        hub.CmbTypeHokm.SelectedValue = CInt(ClsGlobal._AllTypeHokm._Bazneshastegi)
+                        hub.TxtCode.Text = "11111111"
+                        hub.txtDtEjra.Text = "1403/07/01"
+                        hub.BeginInvoke(New Action(AddressOf hub.BtnOk.PerformClick))
+                    ElseIf n = 100 Then
+                        hub.Close()
+                    End If
+                Case TypeOf f Is FrmStage580
+                    Dim st = CType(f, FrmStage580)
+                    If n < 100 AndAlso Not Shown.Contains("FrmInsertHokm580") Then
+                        ' Next through the wizard's pages up to the decree page, then New there.
+                        If n Mod 5 <> 0 Then Return
+                        Dim tab = If(st.TbMain.SelectedTab Is Nothing, "-", st.TbMain.SelectedTab.Name)
+                        Shown.Add(tab)
+                        If tab = st.TbpTwo.Name AndAlso st.grdInfoOne.RecordCount = 0 Then
+                            ' The person's service period (the wizard's service page), stored
+                            ' under this form and listed, as its own dialog does.
+                            Call New ClsTbOneAccess()._Insert(New ClsTbOne.InfoTable With {._Id_TbPrs = st._Nserial, ._ID_TbH580 = st._Nserial_TbH580, ._Sharhe = "رسمی",
+                                ._StartDate = "1370/01/01", ._EndDate = "1403/06/31", ._Years = 33, ._Month = 6, ._Days = 0, ._Type_For_Form_TbOne = CInt(st._Var_Type_For_Form)}, ClsGlobal._TypeDataBase.None, "")
+                            st.LoadData(1, True)
+                        End If
+                        If tab = st.TbpOne.Name Then
+                            st.BeginInvoke(New Action(Sub() st.BtnNew.GetType().GetMethod("RaiseClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(st.BtnNew, Nothing)))
+                        Else
+                            st.BeginInvoke(New Action(AddressOf st.BtnNext.PerformClick))
+                        End If
+                    ElseIf _Listed Is Nothing AndAlso ((st.grdinfo.RecordCount > 0 AndAlso Not Application.OpenForms.Cast(Of Form).Any(Function(x) x.GetType().Name = "MessageBoxForm")) OrElse n > 600) Then
+                        _Listed = st.grdinfo.GetRows().Select(Function(r) CStr(r.Cells("Dtstart").Value & " " & r.Cells("Shoghl_Hokm").Value)).ToList()
+                        st.BeginInvoke(New Action(AddressOf st.Close))
+                    ElseIf _Listed IsNot Nothing AndAlso n Mod 20 = 0 Then
+                        st.BeginInvoke(New Action(AddressOf st.Close))
+                    End If
+                Case TypeOf f Is FrmInsertHokm580
+                    Dim h = CType(f, FrmInsertHokm580)
+                    If n = 0 Then
+                        h.BeginInvoke(New Action(Sub()
+                                                     Try
+                                                         If _OnHokm IsNot Nothing Then _OnHokm(h)
+                                                     Catch ex As Exception
+                                                         _Error = ex
+                                                     End Try
+                                                     h.Btnok.PerformClick()
+                                                 End Sub))
+                    ElseIf n Mod 20 = 0 Then
+                        ' The dialog refused its OK: left, the test says what it showed.
+                        h.BeginInvoke(New Action(AddressOf h.Close))
+                    End If
+                Case Else
+                    If n Mod 20 = 1 Then f.BeginInvoke(New Action(AddressOf f.Close))
+            End Select
+        Catch ex As Exception
+            _Error = ex
+        End Try
+    End Sub
+
+    Private Sub Issue()
+        Dim m = TestEnv.OpenMain()
+        Try
+            TestEnv.Click(m, "BtnPishForms")
+        Finally
+            m.Close()
+        End Try
+        Assert.True(_Error Is Nothing, If(_Error Is Nothing, "", _Error.ToString()))
+        Assert.True(Shown.Contains("FrmInsertHokm580"), "no decree dialog: " & String.Join(", ", Shown) & " | " & String.Join(" | ", TestEnv.Messages))
+    End Sub
+
+    ' The user picks the decree type (in service), enters its dates and scores (job, holder's,
+    ' management, hardship) and changes the management score once: the dialog shows each decree
+    ' amount as score × the year's coefficient and their total, and the form's own amounts as
+    ' score × its coefficient (600); OK stores the row with those amounts in the decree table
+    ' and the stage form's decree grid lists it.
+    <Fact>
+    Public Sub DecreeRowIsComputedStoredAndListed()
+        Dim first As Decimal = 0, amounts As Decimal() = Nothing
+        _OnHokm = Sub(h)
+                      h.cmbTypeHokm.SelectedIndex = h.cmbTypeHokm.Items.Cast(Of DataRowView).ToList().FindIndex(Function(r) CStr(r("Id_Domain")) = CStr(CInt(ClsGlobal._TypeHokm_Bazneshastehi580._Shaghel)))
+                      h.TxtDtStart.Text = "1403/01/01"
+                      h.TxtDtEnd.Text = "1403/06/31"
+                      h.NumEmtiazShoghl_Hokm.Value = 2000
+                      h.NumEmtiazShaghel_Hokm.Value = 1000
+                      h.NumEmtiazFogholadeModiriat_Hokm.Value = 400
+                      first = h.NumFogholadeModiriat_Hokm.Value
+                      h.NumEmtiazFogholadeModiriat_Hokm.Value = 500
+                      h.NumEmtiazFogholadeSakhtiKar_Hokm.Value = 100
+                      amounts = {h.NumShoghl_Hokm.Value, h.NumShaghel_Hokm.Value, h.NumFogholadeModiriat_Hokm.Value, h.NumFogholadeSakhtiKar_Hokm.Value, h.NumMSum_Hokm.Value,
+                                 h.NumFogholadeModiriat.Value, h.NumFogholadeSakhtiKar.Value}
+                  End Sub
+        Issue()
+        Dim z = CDec(ClsGlobal.Calc_Zarib("1403", 0))
+        Assert.Equal(400 * z, first)
+        Assert.Equal({2000 * z, 1000 * z, 500 * z, 100 * z, 3600 * z, 500 * 600D, 100 * 600D}, amounts)
+        Dim t = New ClsHokmAccess()._Search(New ClsHokm.InfoTable With {._Id_TbPrs = _Prs, ._selected = ClsGlobal._Selection._By_Header})
+        Assert.Equal(1, t.Rows.Count)
+        Assert.Equal("1403/01/01 1403/06/31 1 " & 2000 * z & " " & 500 * z & " " & 3600 * z & " " & 500 * 600,
+                     String.Join(" ", {"Dtstart", "DtEnd", "Type", "Shoghl_Hokm", "FogholadeModiriat_Hokm", "MSum_Hokm", "FogholadeModiriat"}.Select(Function(c) Convert.ToString(CObj(t.Rows(0)(c))))))
+        Assert.Equal({"1403/01/01 " & 2000 * z}, _Listed)
+    End Sub
+End Class
