@@ -300,7 +300,7 @@ Partial Public Class FrmStage580
     End Sub
 
     Private Shared Sub _Set_Cmb(ByVal _Ctl As Object, ByVal _Row As DataRow, ByVal _Col As String)
-        If _Row.Table.Columns.Contains(_Col) AndAlso Not IsDBNull(_Row(_Col)) Then _Ctl.SelectedValue = _Row(_Col)
+        If _Row.Table.Columns.Contains(_Col) AndAlso Not IsDBNull(_Row(_Col)) Then _Ctl.SelectedValue = If(TypeOf _Ctl.DataSource Is ClsDomain, CStr(_Row(_Col)), _Row(_Col))
     End Sub
 
     ''' <summary>

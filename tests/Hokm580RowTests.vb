@@ -14,6 +14,10 @@ Public Class Hokm580RowTests
     ' What the user does in the decree dialog before OK; what the stage form's grid then lists.
     Private _OnHokm As Action(Of FrmInsertHokm580)
     Private _Listed As List(Of String)
+    ' What the user does when the stored decree is opened again (grid double-click); the grid then.
+    Private _Reopen As Action(Of FrmInsertHokm580)
+    Private _Reopened As Boolean
+    Private _Relisted As List(Of String)
     Private _Error As Exception
 
     Public Sub New()
@@ -73,9 +77,18 @@ Public Class Hokm580RowTests
                             st.BeginInvoke(New Action(AddressOf st.BtnNext.PerformClick))
                         End If
                     ElseIf _Listed Is Nothing AndAlso ((st.grdinfo.RecordCount > 0 AndAlso Not Application.OpenForms.Cast(Of Form).Any(Function(x) x.GetType().Name = "MessageBoxForm")) OrElse n > 600) Then
-                        _Listed = st.grdinfo.GetRows().Select(Function(r) CStr(r.Cells("Dtstart").Value & " " & r.Cells("Shoghl_Hokm").Value)).ToList()
+                        _Listed = Listed(st)
+                        If _Reopen Is Nothing Then
+                            st.BeginInvoke(New Action(AddressOf st.Close))
+                        Else
+                            ' The stored decree opened again by a double-click on its grid row.
+                            _Reopened = True
+                            st.BeginInvoke(New Action(Sub() GetType(Control).GetMethod("OnDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(st.grdinfo, {EventArgs.Empty})))
+                        End If
+                    ElseIf _Reopened AndAlso _Relisted Is Nothing AndAlso Shown.Where(Function(x) x = "FrmInsertHokm580").Count() = 2 AndAlso Not Application.OpenForms.Cast(Of Form).Any(Function(x) x.GetType().Name = "MessageBoxForm") Then
+                        _Relisted = Listed(st)
                         st.BeginInvoke(New Action(AddressOf st.Close))
-                    ElseIf _Listed IsNot Nothing AndAlso n Mod 20 = 0 Then
+                    ElseIf _Listed IsNot Nothing AndAlso (_Reopen Is Nothing OrElse _Relisted IsNot Nothing OrElse n > 600) AndAlso n Mod 20 = 0 Then
                         st.BeginInvoke(New Action(AddressOf st.Close))
                     End If
                 Case TypeOf f Is FrmInsertHokm580
@@ -83,7 +96,8 @@ Public Class Hokm580RowTests
                     If n = 0 Then
                         h.BeginInvoke(New Action(Sub()
                                                      Try
-                                                         If _OnHokm IsNot Nothing Then _OnHokm(h)
+                                                         Dim a = If(_Reopened, _Reopen, _OnHokm)
+                                                         If a IsNot Nothing Then a(h)
                                                      Catch ex As Exception
                                                          _Error = ex
                                                      End Try
@@ -100,6 +114,10 @@ Public Class Hokm580RowTests
             _Error = ex
         End Try
     End Sub
+
+    Private Function Listed(st As FrmStage580) As List(Of String)
+        Return st.grdinfo.GetRows().Select(Function(r) CStr(r.Cells("Dtstart").Value & " " & r.Cells("Type").Value & " " & r.Cells("Shoghl_Hokm").Value & " " & r.Cells("FogholadeModiriat").Value)).ToList()
+    End Function
 
     Private Sub Issue()
         Dim m = TestEnv.OpenMain()
@@ -142,6 +160,24 @@ Public Class Hokm580RowTests
         Assert.Equal(1, t.Rows.Count)
         Assert.Equal("1403/01/01 1403/06/31 1 5 " & 4800 * z & " " & 500 * z & " " & 6400 * z & " " & 4800 * 600 & " " & 500 * 600,
                      String.Join(" ", {"Dtstart", "DtEnd", "Type", "Tabaghe_Hokm", "Shoghl_Hokm", "FogholadeModiriat_Hokm", "MSum_Hokm", "Shoghl", "FogholadeModiriat"}.Select(Function(c) Convert.ToString(CObj(t.Rows(0)(c))))))
-        Assert.Equal({"1403/01/01 " & 4800 * z}, _Listed)
+        Assert.Equal({"1403/01/01 1 " & 4800 * z & " " & 500 * 600}, _Listed)
+    End Sub
+
+    ' The stored decree opened again from the stage form's grid (double-click) shows its type,
+    ' class and scores as stored, so its amounts stay; OK keeps the row as it was.
+    <Fact>
+    Public Sub StoredDecreeReopensWithItsValues()
+        Dim seen As Object() = Nothing
+        _OnHokm = Sub(h)
+                      h.cmbTypeHokm.SelectedIndex = h.cmbTypeHokm.Items.Cast(Of DataRowView).ToList().FindIndex(Function(r) CStr(r("Id_Domain")) = "1")
+                      h.TxtDtStart.Text = "1403/01/01"
+                      h.TxtDtEnd.Text = "1403/06/31"
+                      h.NumTabaghe_Hokm.Value = 5
+                      h.NumEmtiazFogholadeModiriat_Hokm.Value = 500
+                  End Sub
+        _Reopen = Sub(h) seen = {Convert.ToString(h.cmbTypeHokm.SelectedValue), h.NumTabaghe_Hokm.Value, h.NumEmtiazShoghl_Hokm.Value, h.NumEmtiazFogholadeModiriat_Hokm.Value, h.NumFogholadeModiriat.Value}
+        Issue()
+        Assert.Equal(New Object() {"1", 5D, 4800D, 500D, 300000D}, seen)
+        Assert.Equal(_Listed, _Relisted)
     End Sub
 End Class
