@@ -23,7 +23,8 @@ Partial Public Class ClsHokmAccess
     ''' <summary>
     ''' Tb21 rows equal to every field of _info that holds a value. _selected _By_Header keeps the
     ''' rows of forms (ID_TbH580 set), _By_Prs the person's own rows (ID_TbH580 empty); _lst limits
-    ''' them to those ID_TbH580 (with _By_Prs: those Id_TbPrs). Ordered by start date.
+    ''' them to those ID_TbH580 (with _By_Prs: those Id_TbPrs). Ordered by start date;
+    ''' _Selection LastHokm_Find_By_Exist_Fi: the rows before _DtStart, the latest first.
     ''' </summary>
     Public Function _Search(ByVal _info As ClsHokm.InfoTable, Optional ByVal _lst As List(Of Long) = Nothing, Optional ByVal _Var_TypeDataBase As ClsGlobal._TypeDataBase = ClsGlobal._TypeDataBase.None, Optional ByVal _StrPath As String = "") As ClsHokm
         Dim _Encrypt As Boolean = ClsDataBase._Is_Encrypt(_Var_TypeDataBase)
@@ -43,6 +44,10 @@ Partial Public Class ClsHokmAccess
         Dim X As New ClsDataBase
         Dim _Where As List(Of String) = X._Get_Where(_info, GetType(ClsHokm), "_Id_TbHokm", _Encrypt)
         Dim _Col_H580 As String = ClsDataBase._Get_Column("Tb21." & ClsHokm._Col_ID_TbH580, _Encrypt)
+        If _info._Selection = ClsHokm.Selection.LastHokm_Find_By_Exist_Fi Then
+            Dim _i As Integer = _Where.FindIndex(Function(w) w.EndsWith("=@" & ClsHokm._DtStart))
+            If _i <> -1 Then _Where(_i) = _Where(_i).Replace("=@", "<@")
+        End If
         Select Case _info._selected
             Case ClsGlobal._Selection._By_Header
                 _Where.Add(_Col_H580 & " IS Not NULL")
@@ -54,7 +59,7 @@ Partial Public Class ClsHokmAccess
         End If
         X._StrSql = " Select " & _Select & " From Tb21"
         If _Where.Count <> 0 Then X._StrSql &= " Where " & String.Join(" and ", _Where)
-        X._StrSql &= " order by Dtstart"
+        X._StrSql &= " order by Dtstart" & IIf(_info._Selection = ClsHokm.Selection.LastHokm_Find_By_Exist_Fi, " desc", "")
         Return X
     End Function
 End Class

@@ -52,11 +52,11 @@ Partial Public Class FrmInsertHokm580
                     If Not IsDBNull(dv(0)("Last_TafavotBandYe98_Hokm")) Then _Last_TafavotBandYe98_Hokm = dv(0)("Last_TafavotBandYe98_Hokm")
                     If Not IsDBNull(dv(0)("Last_Tadil_Hokm")) Then _Last_Tadil_Hokm = dv(0)("Last_Tadil_Hokm")
                     If Not IsDBNull(dv(0)("DarsadZarib")) Then NumDarsadZarib.Value = dv(0)("DarsadZarib")
-                    If Not IsDBNull(dv(0)("Type")) Then cmbTypeHokm.SelectedValue = dv(0)("Type")
-                    If Not IsDBNull(dv(0)("Course")) Then CmbCourse.SelectedValue = CLng(dv(0)("Course"))
-                    If Not IsDBNull(dv(0)("Course_Hokm")) Then CmbCourse_Hokm.SelectedValue = CLng(dv(0)("Course_Hokm"))
-                    If Not IsDBNull(dv(0)("RotbeShoghli")) Then CmbRotbe.SelectedValue = CLng(dv(0)("RotbeShoghli"))
-                    If Not IsDBNull(dv(0)("Rotbe_Hokm")) Then CmbRotbe_Hokm.SelectedValue = CLng(dv(0)("Rotbe_Hokm"))
+                    If Not IsDBNull(dv(0)("Type")) Then cmbTypeHokm.SelectedValue = CStr(dv(0)("Type"))
+                    If Not IsDBNull(dv(0)("Course")) Then CmbCourse.SelectedValue = CStr(dv(0)("Course"))
+                    If Not IsDBNull(dv(0)("Course_Hokm")) Then CmbCourse_Hokm.SelectedValue = CStr(dv(0)("Course_Hokm"))
+                    If Not IsDBNull(dv(0)("RotbeShoghli")) Then CmbRotbe.SelectedValue = CStr(dv(0)("RotbeShoghli"))
+                    If Not IsDBNull(dv(0)("Rotbe_Hokm")) Then CmbRotbe_Hokm.SelectedValue = CStr(dv(0)("Rotbe_Hokm"))
                     If Not IsDBNull(dv(0)("GradeRotbe")) Then NumGeradeRotbe.Value = dv(0)("GradeRotbe")
                     If Not IsDBNull(dv(0)("GradeRotbe_Hokm")) Then NumGeradeRotbe_Hokm.Value = dv(0)("GradeRotbe_Hokm")
                     If Not IsDBNull(dv(0)("ID_TbPost")) Then CmbCodePost.SelectedValue = dv(0)("ID_TbPost")
@@ -64,39 +64,39 @@ Partial Public Class FrmInsertHokm580
                     If Not IsDBNull(dv(0)("Post")) Then CmbNamePost.Text = dv(0)("Post")
                     If Not IsDBNull(dv(0)("Tabaghe")) Then NumTabaghe.Value = CLng(dv(0)("Tabaghe"))
                     If Not IsDBNull(dv(0)("Tabaghe_Hokm")) Then NumTabaghe_Hokm.Value = CLng(dv(0)("Tabaghe_Hokm"))
-                    If Not IsDBNull(dv(0)("Raste")) Then CmbRaste.SelectedValue = CLng(dv(0)("Raste"))
-                    If Not IsDBNull(dv(0)("Raste_Hokm")) Then CmbRaste_Hokm.SelectedValue = CLng(dv(0)("Raste_Hokm"))
-                    If Not IsDBNull(dv(0)("Post_Maghamat")) Then CmbPost_Maghamat.SelectedValue = CLng(dv(0)("Post_Maghamat"))
-                    If Not IsDBNull(dv(0)("Post_Maghamat_Hokm")) Then CmbPost_Maghamat_Hokm.SelectedValue = CLng(dv(0)("Post_Maghamat_Hokm"))
+                    If Not IsDBNull(dv(0)("Raste")) Then CmbRaste.SelectedValue = CStr(dv(0)("Raste"))
+                    If Not IsDBNull(dv(0)("Raste_Hokm")) Then CmbRaste_Hokm.SelectedValue = CStr(dv(0)("Raste_Hokm"))
+                    If Not IsDBNull(dv(0)("Post_Maghamat")) Then CmbPost_Maghamat.SelectedValue = CStr(dv(0)("Post_Maghamat"))
+                    If Not IsDBNull(dv(0)("Post_Maghamat_Hokm")) Then CmbPost_Maghamat_Hokm.SelectedValue = CStr(dv(0)("Post_Maghamat_Hokm"))
                     ' Three cases: null selects value 0, non-numeric text clears the selection,
                     ' and a number selects that value.
                     If IsDBNull(dv(0)("RotbeHerfei")) Then
-                        CmbRotbeHerfei.SelectedValue = 0
+                        CmbRotbeHerfei.SelectedValue = "0"
                     ElseIf Not IsNumeric(dv(0)("RotbeHerfei")) Then
                         CmbRotbeHerfei.SelectedIndex = -1
                     Else
-                        CmbRotbeHerfei.SelectedValue = dv(0)("RotbeHerfei")
+                        CmbRotbeHerfei.SelectedValue = CStr(dv(0)("RotbeHerfei"))
                     End If
                     If IsDBNull(dv(0)("RotbeHerfei_Hokm")) Then
-                        CmbRotbeHerfei_Hokm.SelectedValue = 0
+                        CmbRotbeHerfei_Hokm.SelectedValue = "0"
                     ElseIf Not IsNumeric(dv(0)("RotbeHerfei_Hokm")) Then
                         CmbRotbeHerfei_Hokm.SelectedIndex = -1
                     Else
-                        CmbRotbeHerfei_Hokm.SelectedValue = dv(0)("RotbeHerfei_Hokm")
+                        CmbRotbeHerfei_Hokm.SelectedValue = CStr(dv(0)("RotbeHerfei_Hokm"))
                     End If
                     If IsDBNull(dv(0)("Rank")) Then
-                        CmbRank.SelectedValue = 0
+                        CmbRank.SelectedValue = "0"
                     ElseIf Not IsNumeric(dv(0)("Rank")) Then
                         CmbRank.SelectedIndex = -1
                     Else
-                        CmbRank.SelectedValue = dv(0)("Rank")
+                        CmbRank.SelectedValue = CStr(dv(0)("Rank"))
                     End If
                     If IsDBNull(dv(0)("Rank_Hokm")) Then
-                        CmbRank_Hokm.SelectedValue = 0
+                        CmbRank_Hokm.SelectedValue = "0"
                     ElseIf Not IsNumeric(dv(0)("Rank_Hokm")) Then
                         CmbRank_Hokm.SelectedIndex = -1
                     Else
-                        CmbRank_Hokm.SelectedValue = dv(0)("Rank_Hokm")
+                        CmbRank_Hokm.SelectedValue = CStr(dv(0)("Rank_Hokm"))
                     End If
                     ' This repeats the GradeRotbe load above and overrides it, setting 0 for null
                     ' or non-numeric values.

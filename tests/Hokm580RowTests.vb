@@ -11,8 +11,9 @@ Public Class Hokm580RowTests
     Private ReadOnly _Ticks As New Dictionary(Of Form, Integer)
     Private ReadOnly Shown As New List(Of String)
     Private _Prs As Long
-    ' What the user does in the decree dialog before OK; what the stage form's grid then lists.
-    Private _OnHokm As Action(Of FrmInsertHokm580)
+    ' What the user does in each new decree's dialog before OK; what the stage form's grid then
+    ' lists.
+    Private ReadOnly _Rows As New List(Of Action(Of FrmInsertHokm580))
     Private _Listed As List(Of String)
     ' What the user does when the stored decree is opened again (grid double-click); the grid then.
     Private _Reopen As Action(Of FrmInsertHokm580)
@@ -59,10 +60,11 @@ Public Class Hokm580RowTests
                     End If
                 Case TypeOf f Is FrmStage580
                     Dim st = CType(f, FrmStage580)
-                    If n < 100 AndAlso Not Shown.Contains("FrmInsertHokm580") Then
-                        ' Next through the wizard's pages up to the decree page, then New there.
-                        If n Mod 5 <> 0 Then Return
-                        Dim tab = If(st.TbMain.SelectedTab Is Nothing, "-", st.TbMain.SelectedTab.Name)
+                    Dim opened = Shown.Where(Function(x) x = "FrmInsertHokm580").Count()
+                    Dim tab = If(st.TbMain.SelectedTab Is Nothing, "-", st.TbMain.SelectedTab.Name)
+                    If n Mod 5 <> 0 OrElse Application.OpenForms.Cast(Of Form).Any(Function(x) x.GetType().Name = "MessageBoxForm") Then Return
+                    If opened = 0 AndAlso tab <> st.TbpOne.Name AndAlso n < 300 Then
+                        ' Next through the wizard's pages up to the decree page.
                         Shown.Add(tab)
                         If tab = st.TbpTwo.Name AndAlso st.grdInfoOne.RecordCount = 0 Then
                             ' The person's service period (the wizard's service page), stored
@@ -71,32 +73,32 @@ Public Class Hokm580RowTests
                                 ._StartDate = "1370/01/01", ._EndDate = "1403/06/31", ._Years = 33, ._Month = 6, ._Days = 0, ._Type_For_Form_TbOne = CInt(st._Var_Type_For_Form)}, ClsGlobal._TypeDataBase.None, "")
                             st.LoadData(1, True)
                         End If
-                        If tab = st.TbpOne.Name Then
-                            st.BeginInvoke(New Action(Sub() st.BtnNew.GetType().GetMethod("RaiseClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(st.BtnNew, Nothing)))
-                        Else
-                            st.BeginInvoke(New Action(AddressOf st.BtnNext.PerformClick))
-                        End If
-                    ElseIf _Listed Is Nothing AndAlso ((st.grdinfo.RecordCount > 0 AndAlso Not Application.OpenForms.Cast(Of Form).Any(Function(x) x.GetType().Name = "MessageBoxForm")) OrElse n > 600) Then
+                        st.BeginInvoke(New Action(AddressOf st.BtnNext.PerformClick))
+                    ElseIf opened < _Rows.Count AndAlso st.grdinfo.RecordCount = opened AndAlso n < 600 Then
+                        ' New on the decree page, once the decree before is listed.
+                        st.BeginInvoke(New Action(Sub() st.BtnNew.GetType().GetMethod("RaiseClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(st.BtnNew, Nothing)))
+                    ElseIf _Listed Is Nothing AndAlso (st.grdinfo.RecordCount = _Rows.Count OrElse n >= 600) Then
                         _Listed = Listed(st)
-                        If _Reopen Is Nothing Then
-                            st.BeginInvoke(New Action(AddressOf st.Close))
-                        Else
-                            ' The stored decree opened again by a double-click on its grid row.
+                        If _Reopen IsNot Nothing Then
+                            ' The last stored decree opened again by a double-click on its row.
                             _Reopened = True
+                            st.grdinfo.Row = st.grdinfo.RecordCount - 1
                             st.BeginInvoke(New Action(Sub() GetType(Control).GetMethod("OnDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(st.grdinfo, {EventArgs.Empty})))
                         End If
-                    ElseIf _Reopened AndAlso _Relisted Is Nothing AndAlso Shown.Where(Function(x) x = "FrmInsertHokm580").Count() = 2 AndAlso Not Application.OpenForms.Cast(Of Form).Any(Function(x) x.GetType().Name = "MessageBoxForm") Then
+                    ElseIf _Reopened AndAlso _Relisted Is Nothing AndAlso opened > _Rows.Count Then
                         _Relisted = Listed(st)
+                    ElseIf _Listed IsNot Nothing AndAlso (Not _Reopened OrElse _Relisted IsNot Nothing OrElse n >= 900) AndAlso n Mod 20 = 0 Then
                         st.BeginInvoke(New Action(AddressOf st.Close))
-                    ElseIf _Listed IsNot Nothing AndAlso (_Reopen Is Nothing OrElse _Relisted IsNot Nothing OrElse n > 600) AndAlso n Mod 20 = 0 Then
+                    ElseIf n >= 900 Then
                         st.BeginInvoke(New Action(AddressOf st.Close))
                     End If
                 Case TypeOf f Is FrmInsertHokm580
                     Dim h = CType(f, FrmInsertHokm580)
                     If n = 0 Then
+                        Dim i = Shown.Where(Function(x) x = "FrmInsertHokm580").Count() - 1
+                        Dim a = If(i < _Rows.Count, _Rows(i), _Reopen)
                         h.BeginInvoke(New Action(Sub()
                                                      Try
-                                                         Dim a = If(_Reopened, _Reopen, _OnHokm)
                                                          If a IsNot Nothing Then a(h)
                                                      Catch ex As Exception
                                                          _Error = ex
@@ -139,7 +141,7 @@ Public Class Hokm580RowTests
     <Fact>
     Public Sub DecreeRowIsComputedStoredAndListed()
         Dim first As Decimal() = Nothing, amounts As Decimal() = Nothing
-        _OnHokm = Sub(h)
+        _Rows.Add(Sub(h)
                       h.cmbTypeHokm.SelectedIndex = h.cmbTypeHokm.Items.Cast(Of DataRowView).ToList().FindIndex(Function(r) CStr(r("Id_Domain")) = CStr(CInt(ClsGlobal._TypeHokm_Bazneshastehi580._Shaghel)))
                       h.TxtDtStart.Text = "1403/01/01"
                       h.TxtDtEnd.Text = "1403/06/31"
@@ -151,7 +153,7 @@ Public Class Hokm580RowTests
                       h.NumEmtiazFogholadeSakhtiKar_Hokm.Value = 100
                       amounts = {h.NumEmtiazShoghl_Hokm.Value, h.NumShoghl_Hokm.Value, h.NumShaghel_Hokm.Value, h.NumFogholadeModiriat_Hokm.Value, h.NumFogholadeSakhtiKar_Hokm.Value, h.NumMSum_Hokm.Value,
                                  h.NumEmtiazShoghl.Value, h.NumShoghl.Value, h.NumShaghel.Value, h.NumFogholadeModiriat.Value, h.NumFogholadeSakhtiKar.Value}
-                  End Sub
+                  End Sub)
         Issue()
         Dim z = CDec(ClsGlobal.Calc_Zarib("1403", 0))
         Assert.Equal({4500, 4500 * z}, first)
@@ -168,16 +170,42 @@ Public Class Hokm580RowTests
     <Fact>
     Public Sub StoredDecreeReopensWithItsValues()
         Dim seen As Object() = Nothing
-        _OnHokm = Sub(h)
+        _Rows.Add(Sub(h)
                       h.cmbTypeHokm.SelectedIndex = h.cmbTypeHokm.Items.Cast(Of DataRowView).ToList().FindIndex(Function(r) CStr(r("Id_Domain")) = "1")
                       h.TxtDtStart.Text = "1403/01/01"
                       h.TxtDtEnd.Text = "1403/06/31"
                       h.NumTabaghe_Hokm.Value = 5
                       h.NumEmtiazFogholadeModiriat_Hokm.Value = 500
-                  End Sub
+                  End Sub)
         _Reopen = Sub(h) seen = {Convert.ToString(h.cmbTypeHokm.SelectedValue), h.NumTabaghe_Hokm.Value, h.NumEmtiazShoghl_Hokm.Value, h.NumEmtiazFogholadeModiriat_Hokm.Value, h.NumFogholadeModiriat.Value}
         Issue()
         Assert.Equal(New Object() {"1", 5D, 4800D, 500D, 300000D}, seen)
         Assert.Equal(_Listed, _Relisted)
+    End Sub
+
+    ' A second decree of the form takes what the decree before its start date held (type, class,
+    ' ranks, scores) once its date is entered, works its amounts out with its own year's
+    ' coefficient, and is stored and listed beside the first.
+    <Fact>
+    Public Sub NextDecreeTakesThePreviousOne()
+        Dim seen As Object() = Nothing
+        _Rows.Add(Sub(h)
+                      h.cmbTypeHokm.SelectedIndex = h.cmbTypeHokm.Items.Cast(Of DataRowView).ToList().FindIndex(Function(r) CStr(r("Id_Domain")) = "1")
+                      h.TxtDtStart.Text = "1402/01/01"
+                      h.TxtDtEnd.Text = "1402/12/29"
+                      h.CmbRotbe_Hokm.SelectedIndex = h.CmbRotbe_Hokm.Items.Cast(Of DataRowView).ToList().FindIndex(Function(r) CStr(r("Id_Domain")) = "2")
+                      h.NumTabaghe_Hokm.Value = 5
+                      h.NumEmtiazFogholadeModiriat_Hokm.Value = 500
+                  End Sub)
+        _Rows.Add(Sub(h)
+                      h.TxtDtStart.Text = "1403/01/01"
+                      h.TxtDtEnd.Text = "1403/06/31"
+                      seen = {Convert.ToString(h.cmbTypeHokm.SelectedValue), Convert.ToString(h.CmbRotbe_Hokm.SelectedValue), Convert.ToString(h.CmbRotbe.SelectedValue), h.NumTabaghe_Hokm.Value, h.NumEmtiazShoghl_Hokm.Value, h.NumShoghl_Hokm.Value, h.NumEmtiazFogholadeModiriat_Hokm.Value, h.NumFogholadeModiriat_Hokm.Value, h.NumFogholadeModiriat.Value}
+                  End Sub)
+        Issue()
+        ' Class 5, rank Paye: (2400 + 4 × 200 + 250) × 1.5.
+        Dim z2 = CDec(ClsGlobal.Calc_Zarib("1402", 0)), z3 = CDec(ClsGlobal.Calc_Zarib("1403", 0))
+        Assert.Equal(New Object() {"1", "2", "1", 5D, 5175D, 5175 * z3, 500D, 500 * z3, 300000D}, seen)
+        Assert.Equal({"1402/01/01 1 " & 5175 * z2 & " 300000", "1403/01/01 1 " & 5175 * z3 & " 300000"}, _Listed)
     End Sub
 End Class
