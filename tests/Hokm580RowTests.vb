@@ -133,11 +133,11 @@ Public Class Hokm580RowTests
     End Sub
 
     ' The user picks the decree type (in service), enters its dates, the job class (4, then 5)
-    ' and the holder's, management and hardship scores: the dialog works out the job score from
-    ' the class ((2400 + 200 per class above 1) × 1.5 from 1399), shows each decree amount as
-    ' score × the year's coefficient with their total, and the form's own amounts as score × its
-    ' coefficient (600); OK stores the row with those amounts in the decree table and the stage
-    ' form's decree grid lists it.
+    ' and the holder's, management, hardship and family scores: the dialog works out the job
+    ' score from the class ((2400 + 200 per class above 1) × 1.5 from 1399), shows each decree
+    ' amount as score × the year's coefficient with their total (family apart), and the form's
+    ' own amounts as score × its coefficient (600; family by the year's); OK stores the row with
+    ' those amounts and its period in the decree table and the stage form's decree grid lists it.
     <Fact>
     Public Sub DecreeRowIsComputedStoredAndListed()
         Dim first As Decimal() = Nothing, amounts As Decimal() = Nothing
@@ -151,17 +151,18 @@ Public Class Hokm580RowTests
                       h.NumEmtiazShaghel_Hokm.Value = 1000
                       h.NumEmtiazFogholadeModiriat_Hokm.Value = 500
                       h.NumEmtiazFogholadeSakhtiKar_Hokm.Value = 100
-                      amounts = {h.NumEmtiazShoghl_Hokm.Value, h.NumShoghl_Hokm.Value, h.NumShaghel_Hokm.Value, h.NumFogholadeModiriat_Hokm.Value, h.NumFogholadeSakhtiKar_Hokm.Value, h.NumMSum_Hokm.Value,
-                                 h.NumEmtiazShoghl.Value, h.NumShoghl.Value, h.NumShaghel.Value, h.NumFogholadeModiriat.Value, h.NumFogholadeSakhtiKar.Value}
+                      h.NumEmtiazAeleMandi_Hokm.Value = 2900
+                      amounts = {h.NumEmtiazShoghl_Hokm.Value, h.NumShoghl_Hokm.Value, h.NumShaghel_Hokm.Value, h.NumFogholadeModiriat_Hokm.Value, h.NumFogholadeSakhtiKar_Hokm.Value, h.NumAeleMandi_Hokm.Value, h.NumMSum_Hokm.Value,
+                                 h.NumEmtiazShoghl.Value, h.NumShoghl.Value, h.NumShaghel.Value, h.NumFogholadeModiriat.Value, h.NumFogholadeSakhtiKar.Value, h.NumAeleMandi.Value}
                   End Sub)
         Issue()
         Dim z = CDec(ClsGlobal.Calc_Zarib("1403", 0))
         Assert.Equal({4500, 4500 * z}, first)
-        Assert.Equal({4800, 4800 * z, 1000 * z, 500 * z, 100 * z, 6400 * z, 4800, 4800 * 600D, 1000 * 600D, 500 * 600D, 100 * 600D}, amounts)
+        Assert.Equal({4800, 4800 * z, 1000 * z, 500 * z, 100 * z, 2900 * z, 6400 * z, 4800, 4800 * 600D, 1000 * 600D, 500 * 600D, 100 * 600D, 2900 * z}, amounts)
         Dim t = New ClsHokmAccess()._Search(New ClsHokm.InfoTable With {._Id_TbPrs = _Prs, ._selected = ClsGlobal._Selection._By_Header})
         Assert.Equal(1, t.Rows.Count)
-        Assert.Equal("1403/01/01 1403/06/31 1 5 " & 4800 * z & " " & 500 * z & " " & 6400 * z & " " & 4800 * 600 & " " & 500 * 600,
-                     String.Join(" ", {"Dtstart", "DtEnd", "Type", "Tabaghe_Hokm", "Shoghl_Hokm", "FogholadeModiriat_Hokm", "MSum_Hokm", "Shoghl", "FogholadeModiriat"}.Select(Function(c) Convert.ToString(CObj(t.Rows(0)(c))))))
+        Assert.Equal("1403/01/01 1403/06/31 " & ClsGlobal.Calc_Per_Bazneshastegi("1403/01/01", "1403/06/31", 0, 0, 0, False) & " 1 5 " & 4800 * z & " " & 500 * z & " " & 2900 * z & " " & 6400 * z & " " & 4800 * 600 & " " & 500 * 600,
+                     String.Join(" ", {"Dtstart", "DtEnd", "Per", "Type", "Tabaghe_Hokm", "Shoghl_Hokm", "FogholadeModiriat_Hokm", "Aelemandi_Hokm", "MSum_Hokm", "Shoghl", "FogholadeModiriat"}.Select(Function(c) Convert.ToString(CObj(t.Rows(0)(c))))))
         Assert.Equal({"1403/01/01 1 " & 4800 * z & " " & 500 * 600}, _Listed)
     End Sub
 
