@@ -1,0 +1,212 @@
+Imports System.Windows.Forms
+
+' A decree row of Form 580 (issue 17): FrmStage580, opened through BtnPishForms and the hub for
+' a person, adds a decree through BtnNew on its decree page; the decree dialog FrmInsertHokm580
+' computes the amounts from the scores the user enters, and OK stores the row in the decree
+' table and lists it in the stage form's decree grid.
+Public Class Hokm580RowTests
+    Implements IDisposable
+
+    Private WithEvents _Tmr As New Timer With {.Interval = 100}
+    Private ReadOnly _Ticks As New Dictionary(Of Form, Integer)
+    Private ReadOnly Shown As New List(Of String)
+    Private _Prs As Long
+    ' What the user does in each new decree's dialog before OK; what the stage form's grid then
+    ' lists.
+    Private ReadOnly _Rows As New List(Of Action(Of FrmInsertHokm580))
+    Private _Listed As List(Of String)
+    ' What the user does when the stored decree is opened again (grid double-click); the grid then.
+    Private _Reopen As Action(Of FrmInsertHokm580)
+    Private _Reopened As Boolean
+    Private _Relisted As List(Of String)
+    Private _Error As Exception
+
+    Public Sub New()
+        TestEnv.Fresh()
+        ClsGlobal._Date_Max = 14041229
+        ClsGlobal._Date_Max_For_Edition = 14041229
+        ClsGlobal._End_Date_License = 14041229
+        TestEnv.SignIn([Enum].GetValues(GetType(ClsGlobal._Permission_Bazneshastegi)).Cast(Of Integer).Distinct().ToArray())
+        _Prs = New ClsPrsAccess()._Insert(New ClsPrs.InfoTable With {._Code = "11111111", ._Name = "Ali", ._Family = "Rezaei", ._NFather = "Reza",
+                ._Jensiat = "1", ._DtBorn = "1340/01/01", ._CMeli = "1111111100", ._ShSh = "12", ._dtEstekhdam = "1370/01/01"})
+        _Tmr.Start()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        _Tmr.Stop()
+    End Sub
+
+    ' Answers the top modal window: the hub gets Form 580, the person and the date; the stage
+    ' form adds a decree on its decree page (BtnNew), then, once the dialog has closed, its grid
+    ' is read and it is closed; the decree dialog is worked by _OnHokm and confirmed.
+    Private Sub _Tmr_Tick(sender As Object, e As EventArgs) Handles _Tmr.Tick
+        Dim f = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(x) x.Visible AndAlso x.Modal AndAlso x.GetType().Name <> "MessageBoxForm")
+        If f Is Nothing Then Return
+        Dim n As Integer = 0
+        _Ticks.TryGetValue(f, n)
+        _Ticks(f) = n + 1
+        If n = 0 Then Shown.Add(f.GetType().Name)
+        Try
+            Select Case True
+                Case TypeOf f Is FrmInsertBazneshastegi
+                    Dim hub = CType(f, FrmInsertBazneshastegi)
+                    If n = 0 Then
+                        hub.CmbTypeHokm.SelectedValue = CInt(ClsGlobal._AllTypeHokm._Bazneshastegi)
+                        hub.TxtCode.Text = "11111111"
+                        hub.txtDtEjra.Text = "1403/07/01"
+                        hub.BeginInvoke(New Action(AddressOf hub.BtnOk.PerformClick))
+                    ElseIf n = 100 Then
+                        hub.Close()
+                    End If
+                Case TypeOf f Is FrmStage580
+                    Dim st = CType(f, FrmStage580)
+                    Dim opened = Shown.Where(Function(x) x = "FrmInsertHokm580").Count()
+                    Dim tab = If(st.TbMain.SelectedTab Is Nothing, "-", st.TbMain.SelectedTab.Name)
+                    If n Mod 5 <> 0 OrElse Application.OpenForms.Cast(Of Form).Any(Function(x) x.GetType().Name = "MessageBoxForm") Then Return
+                    If opened = 0 AndAlso tab <> st.TbpOne.Name AndAlso n < 300 Then
+                        ' Next through the wizard's pages up to the decree page.
+                        Shown.Add(tab)
+                        If tab = st.TbpTwo.Name AndAlso st.grdInfoOne.RecordCount = 0 Then
+                            ' The person's service period (the wizard's service page), stored
+                            ' under this form and listed, as its own dialog does.
+                            Call New ClsTbOneAccess()._Insert(New ClsTbOne.InfoTable With {._Id_TbPrs = st._Nserial, ._ID_TbH580 = st._Nserial_TbH580, ._Sharhe = "رسمی",
+                                ._StartDate = "1370/01/01", ._EndDate = "1403/06/31", ._Years = 33, ._Month = 6, ._Days = 0, ._Type_For_Form_TbOne = CInt(st._Var_Type_For_Form)}, ClsGlobal._TypeDataBase.None, "")
+                            st.LoadData(1, True)
+                        End If
+                        st.BeginInvoke(New Action(AddressOf st.BtnNext.PerformClick))
+                    ElseIf opened < _Rows.Count AndAlso st.grdinfo.RecordCount = opened AndAlso n < 600 Then
+                        ' New on the decree page, once the decree before is listed.
+                        st.BeginInvoke(New Action(Sub() st.BtnNew.GetType().GetMethod("RaiseClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(st.BtnNew, Nothing)))
+                    ElseIf _Listed Is Nothing AndAlso (st.grdinfo.RecordCount = _Rows.Count OrElse n >= 600) Then
+                        _Listed = Listed(st)
+                        If _Reopen IsNot Nothing Then
+                            ' The last stored decree opened again by a double-click on its row.
+                            _Reopened = True
+                            st.grdinfo.Row = st.grdinfo.RecordCount - 1
+                            st.BeginInvoke(New Action(Sub() GetType(Control).GetMethod("OnDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(st.grdinfo, {EventArgs.Empty})))
+                        End If
+                    ElseIf _Reopened AndAlso _Relisted Is Nothing AndAlso opened > _Rows.Count Then
+                        _Relisted = Listed(st)
+                    ElseIf _Listed IsNot Nothing AndAlso (Not _Reopened OrElse _Relisted IsNot Nothing OrElse n >= 900) AndAlso n Mod 20 = 0 Then
+                        st.BeginInvoke(New Action(AddressOf st.Close))
+                    ElseIf n >= 900 Then
+                        st.BeginInvoke(New Action(AddressOf st.Close))
+                    End If
+                Case TypeOf f Is FrmInsertHokm580
+                    Dim h = CType(f, FrmInsertHokm580)
+                    If n = 0 Then
+                        Dim i = Shown.Where(Function(x) x = "FrmInsertHokm580").Count() - 1
+                        Dim a = If(i < _Rows.Count, _Rows(i), _Reopen)
+                        h.BeginInvoke(New Action(Sub()
+                                                     Try
+                                                         If a IsNot Nothing Then a(h)
+                                                     Catch ex As Exception
+                                                         _Error = ex
+                                                     End Try
+                                                     h.Btnok.PerformClick()
+                                                 End Sub))
+                    ElseIf n Mod 20 = 0 Then
+                        ' The dialog refused its OK: left, the test says what it showed.
+                        h.BeginInvoke(New Action(AddressOf h.Close))
+                    End If
+                Case Else
+                    If n Mod 20 = 1 Then f.BeginInvoke(New Action(AddressOf f.Close))
+            End Select
+        Catch ex As Exception
+            _Error = ex
+        End Try
+    End Sub
+
+    Private Function Listed(st As FrmStage580) As List(Of String)
+        Return st.grdinfo.GetRows().Select(Function(r) CStr(r.Cells("Dtstart").Value & " " & r.Cells("Type").Value & " " & r.Cells("Shoghl_Hokm").Value & " " & r.Cells("FogholadeModiriat").Value)).ToList()
+    End Function
+
+    Private Sub Issue()
+        Dim m = TestEnv.OpenMain()
+        Try
+            TestEnv.Click(m, "BtnPishForms")
+        Finally
+            m.Close()
+        End Try
+        Assert.True(_Error Is Nothing, If(_Error Is Nothing, "", _Error.ToString()))
+        Assert.True(Shown.Contains("FrmInsertHokm580"), "no decree dialog: " & String.Join(", ", Shown) & " | " & String.Join(" | ", TestEnv.Messages))
+    End Sub
+
+    ' The user picks the decree type (in service), enters its dates, the job class (4, then 5)
+    ' and the holder's, management, hardship and family scores: the dialog works out the job
+    ' score from the class ((2400 + 200 per class above 1) × 1.5 from 1399), shows each decree
+    ' amount as score × the year's coefficient with their total (family apart), and the form's
+    ' own amounts as score × its coefficient (600; family by the year's); OK stores the row with
+    ' those amounts and its period in the decree table and the stage form's decree grid lists it.
+    <Fact>
+    Public Sub DecreeRowIsComputedStoredAndListed()
+        Dim first As Decimal() = Nothing, amounts As Decimal() = Nothing
+        _Rows.Add(Sub(h)
+                      h.cmbTypeHokm.SelectedIndex = h.cmbTypeHokm.Items.Cast(Of DataRowView).ToList().FindIndex(Function(r) CStr(r("Id_Domain")) = CStr(CInt(ClsGlobal._TypeHokm_Bazneshastehi580._Shaghel)))
+                      h.TxtDtStart.Text = "1403/01/01"
+                      h.TxtDtEnd.Text = "1403/06/31"
+                      h.NumTabaghe_Hokm.Value = 4
+                      first = {h.NumEmtiazShoghl_Hokm.Value, h.NumShoghl_Hokm.Value}
+                      h.NumTabaghe_Hokm.Value = 5
+                      h.NumEmtiazShaghel_Hokm.Value = 1000
+                      h.NumEmtiazFogholadeModiriat_Hokm.Value = 500
+                      h.NumEmtiazFogholadeSakhtiKar_Hokm.Value = 100
+                      h.NumEmtiazAeleMandi_Hokm.Value = 2900
+                      amounts = {h.NumEmtiazShoghl_Hokm.Value, h.NumShoghl_Hokm.Value, h.NumShaghel_Hokm.Value, h.NumFogholadeModiriat_Hokm.Value, h.NumFogholadeSakhtiKar_Hokm.Value, h.NumAeleMandi_Hokm.Value, h.NumMSum_Hokm.Value,
+                                 h.NumEmtiazShoghl.Value, h.NumShoghl.Value, h.NumShaghel.Value, h.NumFogholadeModiriat.Value, h.NumFogholadeSakhtiKar.Value, h.NumAeleMandi.Value}
+                  End Sub)
+        Issue()
+        Dim z = CDec(ClsGlobal.Calc_Zarib("1403", 0))
+        Assert.Equal({4500, 4500 * z}, first)
+        Assert.Equal({4800, 4800 * z, 1000 * z, 500 * z, 100 * z, 2900 * z, 6400 * z, 4800, 4800 * 600D, 1000 * 600D, 500 * 600D, 100 * 600D, 2900 * z}, amounts)
+        Dim t = New ClsHokmAccess()._Search(New ClsHokm.InfoTable With {._Id_TbPrs = _Prs, ._selected = ClsGlobal._Selection._By_Header})
+        Assert.Equal(1, t.Rows.Count)
+        Assert.Equal("1403/01/01 1403/06/31 " & ClsGlobal.Calc_Per_Bazneshastegi("1403/01/01", "1403/06/31", 0, 0, 0, False) & " 1 5 " & 4800 * z & " " & 500 * z & " " & 2900 * z & " " & 6400 * z & " " & 4800 * 600 & " " & 500 * 600,
+                     String.Join(" ", {"Dtstart", "DtEnd", "Per", "Type", "Tabaghe_Hokm", "Shoghl_Hokm", "FogholadeModiriat_Hokm", "Aelemandi_Hokm", "MSum_Hokm", "Shoghl", "FogholadeModiriat"}.Select(Function(c) Convert.ToString(CObj(t.Rows(0)(c))))))
+        Assert.Equal({"1403/01/01 1 " & 4800 * z & " " & 500 * 600}, _Listed)
+    End Sub
+
+    ' The stored decree opened again from the stage form's grid (double-click) shows its type,
+    ' class and scores as stored, so its amounts stay; OK keeps the row as it was.
+    <Fact>
+    Public Sub StoredDecreeReopensWithItsValues()
+        Dim seen As Object() = Nothing
+        _Rows.Add(Sub(h)
+                      h.cmbTypeHokm.SelectedIndex = h.cmbTypeHokm.Items.Cast(Of DataRowView).ToList().FindIndex(Function(r) CStr(r("Id_Domain")) = "1")
+                      h.TxtDtStart.Text = "1403/01/01"
+                      h.TxtDtEnd.Text = "1403/06/31"
+                      h.NumTabaghe_Hokm.Value = 5
+                      h.NumEmtiazFogholadeModiriat_Hokm.Value = 500
+                  End Sub)
+        _Reopen = Sub(h) seen = {Convert.ToString(h.cmbTypeHokm.SelectedValue), h.NumTabaghe_Hokm.Value, h.NumEmtiazShoghl_Hokm.Value, h.NumEmtiazFogholadeModiriat_Hokm.Value, h.NumFogholadeModiriat.Value}
+        Issue()
+        Assert.Equal(New Object() {"1", 5D, 4800D, 500D, 300000D}, seen)
+        Assert.Equal(_Listed, _Relisted)
+    End Sub
+
+    ' A second decree of the form takes what the decree before its start date held (type, class,
+    ' ranks, scores) once its date is entered, works its amounts out with its own year's
+    ' coefficient, and is stored and listed beside the first.
+    <Fact>
+    Public Sub NextDecreeTakesThePreviousOne()
+        Dim seen As Object() = Nothing
+        _Rows.Add(Sub(h)
+                      h.cmbTypeHokm.SelectedIndex = h.cmbTypeHokm.Items.Cast(Of DataRowView).ToList().FindIndex(Function(r) CStr(r("Id_Domain")) = "1")
+                      h.TxtDtStart.Text = "1402/01/01"
+                      h.TxtDtEnd.Text = "1402/12/29"
+                      h.CmbRotbe_Hokm.SelectedIndex = h.CmbRotbe_Hokm.Items.Cast(Of DataRowView).ToList().FindIndex(Function(r) CStr(r("Id_Domain")) = "2")
+                      h.NumTabaghe_Hokm.Value = 5
+                      h.NumEmtiazFogholadeModiriat_Hokm.Value = 500
+                  End Sub)
+        _Rows.Add(Sub(h)
+                      h.TxtDtStart.Text = "1403/01/01"
+                      h.TxtDtEnd.Text = "1403/06/31"
+                      seen = {Convert.ToString(h.cmbTypeHokm.SelectedValue), Convert.ToString(h.CmbRotbe_Hokm.SelectedValue), Convert.ToString(h.CmbRotbe.SelectedValue), h.NumTabaghe_Hokm.Value, h.NumEmtiazShoghl_Hokm.Value, h.NumShoghl_Hokm.Value, h.NumEmtiazFogholadeModiriat_Hokm.Value, h.NumFogholadeModiriat_Hokm.Value, h.NumFogholadeModiriat.Value}
+                  End Sub)
+        Issue()
+        ' Class 5, rank Paye: (2400 + 4 × 200 + 250) × 1.5.
+        Dim z2 = CDec(ClsGlobal.Calc_Zarib("1402", 0)), z3 = CDec(ClsGlobal.Calc_Zarib("1403", 0))
+        Assert.Equal(New Object() {"1", "2", "1", 5D, 5175D, 5175 * z3, 500D, 500 * z3, 300000D}, seen)
+        Assert.Equal({"1402/01/01 1 " & 5175 * z2 & " 300000", "1403/01/01 1 " & 5175 * z3 & " 300000"}, _Listed)
+    End Sub
+End Class
