@@ -732,6 +732,9 @@ Public Class ClsDomain : Inherits DataTable
 
                 For Each _TypeGovahiBedehiKosor As _TypeGovahiBedehiKosor In [Enum].GetValues(GetType(_TypeGovahiBedehiKosor))
 
+                    ' Na_Mo_in (0, no type chosen) has no title: it is not offered.
+                    If GetString_TypeGovahiBedehiKosor(_TypeGovahiBedehiKosor) Is Nothing Then Continue For
+
                     row = Me.NewRow
 
                     row(_Id_Domain) = _TypeGovahiBedehiKosor
@@ -1254,6 +1257,10 @@ Public Class ClsDomain : Inherits DataTable
             Case _Enum._Selected_Hokm_For_Bedehi
 
                 For Each _Selected_Hokm_For_Bedehi As _Selected_Hokm_For_Bedehi In [Enum].GetValues(GetType(_Selected_Hokm_For_Bedehi))
+
+                    ' Only the four bases this version names are offered; _Selected_None (0),
+                    ' _Hokm_Peimani (5) and _Last_Hokm_Taghirat_Inja (6) have no title.
+                    If GetString_Selected_Hokm_For_Bedehi(_Selected_Hokm_For_Bedehi) Is Nothing Then Continue For
 
                     row = Me.NewRow
 
