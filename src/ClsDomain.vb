@@ -1258,8 +1258,7 @@ Public Class ClsDomain : Inherits DataTable
 
                 For Each _Selected_Hokm_For_Bedehi As _Selected_Hokm_For_Bedehi In [Enum].GetValues(GetType(_Selected_Hokm_For_Bedehi))
 
-                    ' Only the four bases this version names are offered; _Selected_None (0),
-                    ' _Hokm_Peimani (5) and _Last_Hokm_Taghirat_Inja (6) have no title.
+                    ' Only the four bases this version names are offered; _Selected_None (0) has no title.
                     If GetString_Selected_Hokm_For_Bedehi(_Selected_Hokm_For_Bedehi) Is Nothing Then Continue For
 
                     row = Me.NewRow

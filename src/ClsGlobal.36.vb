@@ -838,8 +838,6 @@ Partial Public Class ClsGlobal
         _Last_Hokm_Berfore_Request
 
       _Selected_None = 0
-      _Hokm_Peimani = 5
-      _Last_Hokm_Taghirat_Inja = 6
   End Enum
 
 

@@ -173,13 +173,13 @@ Partial Public Class FrmBedhiOKosorAll
                         End If
 
                         ' The order is picked in this sequence: a contract change uses the
-                        ' contract order, and the first-order exception uses the first order.
+                        ' fund-change order, and the first-order exception uses the first order.
                         ' Otherwise, an execution year earlier than the current year uses
-                        ' Last_Hokm_taghirat_inja, and anything else uses the last order. Both
+                        ' the last order before the request, and anything else uses the last order. Both
                         ' date strings need at least 4 characters.
                         If GrdInfo_History.GetRow(I).Cells("Type").Value = ClsGlobal._TypeGovahiBedehiKosor._Change_Peimani Then
 
-                            DV_Hokm_For_Bedehi.RowFilter = "For_TypeBedehi=" & ClsGlobal._Selected_Hokm_For_Bedehi._Hokm_Peimani
+                            DV_Hokm_For_Bedehi.RowFilter = "For_TypeBedehi=" & ClsGlobal._Selected_Hokm_For_Bedehi._Change
 
                         ElseIf GrdInfo_History.GetRow(I).Cells("Type").Value = ClsGlobal._TypeGovahiBedehiKosor._Estesna_AdamEnteghal_Tamin_22_5_FirstHokm Then
 
@@ -187,7 +187,7 @@ Partial Public Class FrmBedhiOKosorAll
 
                         ElseIf CInt(_DtEjra.Substring(0, 4)) < CInt(ClsGlobal._CurrentDate.Substring(0, 4)) Then
 
-                            DV_Hokm_For_Bedehi.RowFilter = "For_TypeBedehi=" & ClsGlobal._Selected_Hokm_For_Bedehi._Last_Hokm_taghirat_inja
+                            DV_Hokm_For_Bedehi.RowFilter = "For_TypeBedehi=" & ClsGlobal._Selected_Hokm_For_Bedehi._Last_Hokm_Berfore_Request
 
                         Else
 
@@ -282,7 +282,7 @@ Partial Public Class FrmBedhiOKosorAll
                             ' The filter is switched before asking, so the Count test below asks
                             ' only when an order of that kind exists. If none exists, the
                             ' Last_Hokm filter is restored without a prompt.
-                            DV_Hokm_For_Bedehi.RowFilter = "For_TypeBedehi=" & ClsGlobal._Selected_Hokm_For_Bedehi._Last_Hokm_taghirat_inja
+                            DV_Hokm_For_Bedehi.RowFilter = "For_TypeBedehi=" & ClsGlobal._Selected_Hokm_For_Bedehi._Last_Hokm_Berfore_Request
 
                             If DV_Hokm_For_Bedehi.Count = 1 Then
 
@@ -291,7 +291,7 @@ Partial Public Class FrmBedhiOKosorAll
                                 ' the last order.
                                 If MsgBox("تاریخ اجرای فرم بدهی کسور به مقدار " & _DtEjra & " می باشد . در حالی که تاریخ آخرین حکم " & msg & " می باشد. آیا می خواهید آخرین حکم قبل از درخواست مبنای محاسبه بدهی کسور بازنشستگی قرار گیرد؟", MsgBoxStyle.YesNo, "") = MsgBoxResult.Yes Then
 
-                                    DV_Hokm_For_Bedehi.RowFilter = "For_TypeBedehi=" & ClsGlobal._Selected_Hokm_For_Bedehi._Last_Hokm_taghirat_inja
+                                    DV_Hokm_For_Bedehi.RowFilter = "For_TypeBedehi=" & ClsGlobal._Selected_Hokm_For_Bedehi._Last_Hokm_Berfore_Request
 
                                 Else
 
@@ -477,7 +477,7 @@ Partial Public Class FrmBedhiOKosorAll
                                 ' branch.
                                 If CInt(_DtEjra.Substring(0, 4)) < CInt(ClsGlobal._CurrentDate.Substring(0, 4)) Then
 
-                                    DV_Hokm_For_Bedehi.RowFilter = "For_TypeBedehi=" & ClsGlobal._Selected_Hokm_For_Bedehi._Last_Hokm_taghirat_inja
+                                    DV_Hokm_For_Bedehi.RowFilter = "For_TypeBedehi=" & ClsGlobal._Selected_Hokm_For_Bedehi._Last_Hokm_Berfore_Request
 
                                 Else
 
@@ -842,13 +842,13 @@ Partial Public Class FrmBedhiOKosorAll
 
                             Dim msg As String = IIf(IsDBNull(DV_Hokm_For_Bedehi(0).Item("DtEjra")), "1300/01/01", DV_Hokm_For_Bedehi(0).Item("DtEjra"))
 
-                            DV_Hokm_For_Bedehi.RowFilter = "For_TypeBedehi=" & ClsGlobal._Selected_Hokm_For_Bedehi._Last_Hokm_taghirat_inja
+                            DV_Hokm_For_Bedehi.RowFilter = "For_TypeBedehi=" & ClsGlobal._Selected_Hokm_For_Bedehi._Last_Hokm_Berfore_Request
 
                             If DV_Hokm_For_Bedehi.Count = 1 Then
 
                                 If MsgBox("تاریخ اجرای فرم بدهی کسور به مقدار " & _DtEjra & " می باشد . در حالی که تاریخ آخرین حکم " & msg & " می باشد. آیا می خواهید آخرین حکم قبل از درخواست مبنای محاسبه بدهی کسور بازنشستگی قرار گیرد؟", MsgBoxStyle.YesNo, "") = MsgBoxResult.Yes Then
 
-                                    DV_Hokm_For_Bedehi.RowFilter = "For_TypeBedehi=" & ClsGlobal._Selected_Hokm_For_Bedehi._Last_Hokm_taghirat_inja
+                                    DV_Hokm_For_Bedehi.RowFilter = "For_TypeBedehi=" & ClsGlobal._Selected_Hokm_For_Bedehi._Last_Hokm_Berfore_Request
 
                                 Else
 
@@ -938,7 +938,7 @@ Partial Public Class FrmBedhiOKosorAll
 
                             If CInt(_DtEjra.Substring(0, 4)) < CInt(ClsGlobal._CurrentDate.Substring(0, 4)) Then
 
-                                DV_Hokm_For_Bedehi.RowFilter = "For_TypeBedehi=" & ClsGlobal._Selected_Hokm_For_Bedehi._Last_Hokm_taghirat_inja
+                                DV_Hokm_For_Bedehi.RowFilter = "For_TypeBedehi=" & ClsGlobal._Selected_Hokm_For_Bedehi._Last_Hokm_Berfore_Request
 
                             Else
 
