@@ -6,8 +6,8 @@ Partial Public Class ClsDataBase
     ''' Statements of an access class built from its InfoTable and its Data class: field _X of the
     ''' InfoTable is the column _TypeData._Col_X, named _TypeData._X (the parameter @ plus that
     ''' name); the table is _TypeData._TablesName and _Key names the identity field. A field is
-    ''' taken when it holds a value (not 0, not empty) or, outside a search, when its _Update_ flag
-    ''' is _Yes. The key is compared in a search only, and never through DecryptByPassPhrase.
+    ''' taken when it holds a value (not 0, not empty, in a search not -1, the InfoTables' mark of an
+    ''' unset code) or, outside a search, when its _Update_ flag is _Yes. The key is compared in a search only, and never through DecryptByPassPhrase.
     ''' </summary>
     Public Shared Function _GetFields(ByVal _info As Object, ByVal _TypeData As Type, ByVal _Key As String, ByVal _Is_Search As Boolean) As List(Of FieldInfo)
         Dim _lst As New List(Of FieldInfo)
@@ -16,7 +16,7 @@ Partial Public Class ClsDataBase
             If _Field.Name = _Key And Not _Is_Search Then Continue For
             Dim _Value As Object = _Field.GetValue(_info)
             Dim _Flag As FieldInfo = _info.GetType().GetField("_Update" & _Field.Name)
-            If (Not IsNothing(_Value) AndAlso CStr(_Value) <> String.Empty AndAlso CStr(_Value) <> "0") _
+            If (Not IsNothing(_Value) AndAlso CStr(_Value) <> String.Empty AndAlso CStr(_Value) <> "0" AndAlso Not (_Is_Search AndAlso CStr(_Value) = "-1")) _
                OrElse (Not _Is_Search AndAlso Not IsNothing(_Flag) AndAlso CType(_Flag.GetValue(_info), ClsGlobal._Updated) = ClsGlobal._Updated._Yes) Then
                 _lst.Add(_Field)
             End If

@@ -18,7 +18,7 @@ Partial Public Class FrmInsertHokm580
 
 #End Region
 
-    Private Sub BtnOk_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnOk_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Btnok.Click
         ' The system parameters are reloaded before validation only for the Network and
         ' Local_SqlExperss database types.
         If _Current_DataBase = _TypeDataBase.Network _

@@ -4,7 +4,7 @@ Partial Public Class FrmInsertHokm580
     ''' Fills the form from the employee's previous decree once a complete, valid start date is
     ''' typed while inserting. Amounts are rescaled to the new year's coefficients.
     ''' </summary>
-    Private Sub TxtDtStart_TextChanged(sender As Object, e As System.EventArgs)
+    Private Sub TxtDtStart_TextChanged(sender As Object, e As System.EventArgs) Handles TxtDtStart.TextChanged
         ' And evaluates every operand, so Validate_Date runs on each change, not only once the
         ' text reaches 10 characters.
         If TxtDtStart.Text.Length = 10 And Validate_Date(TxtDtStart) = ClsGlobal.ValidationResult.Valid And _Form_State = ClsGlobal._state._insert And _Fill_Item = False Then

@@ -1,0 +1,122 @@
+Imports System.Windows.Forms
+
+' Form 580 (issue 17), issued as a user does: BtnPishForms → the hub (kind 1, person, date, OK) →
+' FrmStage580: the person's details, Next; a service period (New on the periods grid,
+' FrmInsert580One), Next; a decree row (New on the decree grid, FrmInsertHokm580), Next and
+' confirm. On a Local database, for two persons, as a user of every retirement permission.
+Public Class Form580Tests
+    Implements IDisposable
+
+    Private WithEvents _Tmr As New Timer With {.Interval = 100}
+    Private ReadOnly _Ticks As New Dictionary(Of Form, Integer)
+    ' A form whose step is running (a dialog it opened is then worked instead).
+    Private ReadOnly _Busy As New HashSet(Of Form)
+    Private ReadOnly Shown As New List(Of String)
+    Private _Code As String
+    Private _Listed As List(Of String)
+    Private ReadOnly Prs As New List(Of Long)
+
+    Public Sub New()
+        TestEnv.Fresh()
+        ClsGlobal._Date_Max = 14041229
+        ClsGlobal._Date_Max_For_Edition = 14041229
+        ClsGlobal._End_Date_License = 14041229
+        TestEnv.SignIn([Enum].GetValues(GetType(ClsGlobal._Permission_Bazneshastegi)).Cast(Of Integer).Distinct().ToArray())
+        For Each c In {"11111111", "22222222"}
+            Prs.Add(New ClsPrsAccess()._Insert(New ClsPrs.InfoTable With {._Code = c, ._Name = "Ali", ._Family = "Rezaei" & c.Substring(0, 1), ._NFather = "Reza",
+                ._Jensiat = "1", ._DtBorn = "1340/01/01", ._CMeli = c & "00", ._ShSh = "12", ._dtEstekhdam = "1370/01/01"}))
+        Next
+        _Tmr.Start()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        _Tmr.Stop()
+    End Sub
+
+    ' One step of the user on the top modal window a tick, run from the message loop; a window
+    ' that takes no step for 60 s is closed and the test says what was shown.
+    Private Sub _Tmr_Tick(sender As Object, e As EventArgs) Handles _Tmr.Tick
+        Dim f = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(x) x.Visible AndAlso x.Modal AndAlso x.GetType().Name <> "MessageBoxForm")
+        If f Is Nothing OrElse _Busy.Contains(f) Then Return
+        Dim n As Integer = 0
+        _Ticks.TryGetValue(f, n)
+        _Ticks(f) = n + 1
+        If n = 0 Then Shown.Add(f.GetType().Name)
+        If n = 600 Then f.Close() : Return
+        _Busy.Add(f)
+        f.BeginInvoke(New Action(Sub()
+                                     Try
+                                         Work(f)
+                                     Finally
+                                         _Busy.Remove(f)
+                                     End Try
+                                 End Sub))
+    End Sub
+
+    Private Sub Work(f As Form)
+        If TypeOf f Is FrmInsertBazneshastegi Then
+            Dim hub = CType(f, FrmInsertBazneshastegi)
+            hub.CmbTypeHokm.SelectedValue = CInt(ClsGlobal._AllTypeHokm._Bazneshastegi)
+            hub.TxtCode.Text = _Code
+            hub.txtDtEjra.Text = "1403/01/01"
+            hub.BtnOk.PerformClick()
+        ElseIf TypeOf f Is FrmStage580 Then
+            ' Next on the details; New on an empty grid, else Next (the last one confirmed).
+            Dim s = CType(f, FrmStage580)
+            Dim grid = If(s.TbMain.SelectedTab Is s.TbpTwo, s.grdInfoOne, If(s.TbMain.SelectedTab Is s.TbpOne, s.grdinfo, Nothing))
+            If s.TbMain.SelectedTab Is s.TbpInfo AndAlso s.cmbMostanad.SelectedIndex = -1 Then s.cmbMostanad.SelectedIndex = 0
+            If grid IsNot Nothing AndAlso grid.RecordCount = 0 Then
+                grid.Focus()
+                s.BtnNew.GetType().GetMethod("RaiseClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(s.BtnNew, Nothing)
+            ElseIf grid IsNot Nothing OrElse s.TbMain.SelectedTab Is s.TbpInfo Then
+                s.BtnNext.PerformClick()
+            End If
+        ElseIf TypeOf f Is FrmInsert580One Then
+            ' Official service up to the form's date: 30 years.
+            Dim d = CType(f, FrmInsert580One)
+            d.CmbSharhe.Text = "رسمی"
+            d.TxtStartDate.Text = "1373/01/01"
+            d.TxtEndDate.Text = "1403/01/01"
+            d.Btnok.PerformClick()
+        ElseIf TypeOf f Is FrmInsertHokm580 Then
+            ' A decree of the last year: leave without pay, its days counted.
+            Dim d = CType(f, FrmInsertHokm580)
+            d.TxtDtStart.Text = "1402/01/01"
+            d.TxtDtEnd.Text = "1402/12/29"
+            d.cmbTypeHokm.SelectedIndex = d.cmbTypeHokm.Items.Cast(Of DataRowView).ToList().FindIndex(Function(r) CStr(r("Id_Domain")) = CInt(ClsGlobal._TypeHokm_Bazneshastehi580._BedoneHoghogh_Variz_Full_None_View_Fi).ToString())
+            d.Btnok.PerformClick()
+        ElseIf TypeOf f Is FrmSelectViewAllForm Then
+            _Listed = CType(f, FrmSelectViewAllForm).GrdInfo.GetRows().Select(Function(r) CStr(r.Cells("Type_Event").Value & " " & r.Cells("Code").Value)).ToList()
+            f.Close()
+        End If
+    End Sub
+
+    Private Sub ClickMain(button As String)
+        Dim f = TestEnv.OpenMain()
+        Try
+            TestEnv.Click(f, button)
+        Finally
+            f.Close()
+        End Try
+    End Sub
+
+    ' Each person's form is stored (kind 1, a draft) with its 30 years of service worked out from
+    ' the period, the period and the decree row under it, the decree's days worked out from its
+    ' dates (11 months 28 days: the end day is not counted); both drafts are listed under
+    ' BtnOkForms.
+    <Fact>
+    Public Sub Form580IsIssuedForEachPerson()
+        For Each c In {"11111111", "22222222"}
+            _Code = c
+            ClickMain("BtnPishForms")
+        Next
+        For Each p In Prs
+            Dim r = TestEnv.Rows("Select Tb69.Col799,Tb69.Col798,Tb69.Col781,Tb23.Col180,Tb23.Col181,Tb23.Col184,Tb21.Col111,Tb21.Col112,Tb21.Col723,Tb21.Col113 From Tb69" &
+                " inner join Tb23 on Tb23.Col817=Tb69.Col744 inner join Tb21 on Tb21.Col813=Tb69.Col744 Where Tb69.Col746=" & p)
+            Assert.True(r.Rows.Count = 1, r.Rows.Count & " rows: " & String.Join(", ", Shown) & " | " & String.Join(" | ", TestEnv.Messages))
+            Assert.Equal("1 5 30 1373/01/01 1403/01/01 30 1402/01/01 1402/12/29 2 358", String.Join(" ", r.Rows(0).ItemArray.Select(Function(v) Convert.ToString(v))))
+        Next
+        ClickMain("BtnOkForms")
+        Assert.Equal({"1 11111111", "1 22222222"}, _Listed)
+    End Sub
+End Class
