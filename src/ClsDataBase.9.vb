@@ -7,7 +7,8 @@ Partial Public Class ClsDataBase
     ''' InfoTable is the column _TypeData._Col_X, named _TypeData._X (the parameter @ plus that
     ''' name); the table is _TypeData._TablesName and _Key names the identity field. A field is
     ''' taken when it holds a value (not 0, not empty, in a search not -1, the InfoTables' mark of an
-    ''' unset code) or, outside a search, when its _Update_ flag is _Yes. The key is compared in a search only, and never through DecryptByPassPhrase.
+    ''' unset code) or, outside a search, when its _Update_ flag is _Yes. The key is compared in a
+    ''' search only, and never through DecryptByPassPhrase.
     ''' </summary>
     Public Shared Function _GetFields(ByVal _info As Object, ByVal _TypeData As Type, ByVal _Key As String, ByVal _Is_Search As Boolean) As List(Of FieldInfo)
         Dim _lst As New List(Of FieldInfo)

@@ -8,7 +8,7 @@ Public Class Form580Tests
     Implements IDisposable
 
     Private WithEvents _Tmr As New Timer With {.Interval = 100}
-    Private ReadOnly _Ticks As New Dictionary(Of Form, Integer)
+    Private ReadOnly _Seen As New Dictionary(Of Form, Date)
     ' A form whose step is running (a dialog it opened is then worked instead).
     Private ReadOnly _Busy As New HashSet(Of Form)
     Private ReadOnly Shown As New List(Of String)
@@ -38,11 +38,8 @@ Public Class Form580Tests
     Private Sub _Tmr_Tick(sender As Object, e As EventArgs) Handles _Tmr.Tick
         Dim f = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(x) x.Visible AndAlso x.Modal AndAlso x.GetType().Name <> "MessageBoxForm")
         If f Is Nothing OrElse _Busy.Contains(f) Then Return
-        Dim n As Integer = 0
-        _Ticks.TryGetValue(f, n)
-        _Ticks(f) = n + 1
-        If n = 0 Then Shown.Add(f.GetType().Name)
-        If n = 600 Then f.Close() : Return
+        If Not _Seen.ContainsKey(f) Then _Seen(f) = Now : Shown.Add(f.GetType().Name)
+        If Now - _Seen(f) > TimeSpan.FromSeconds(60) Then f.Close() : Return
         _Busy.Add(f)
         f.BeginInvoke(New Action(Sub()
                                      Try
@@ -72,10 +69,10 @@ Public Class Form580Tests
                 s.BtnNext.PerformClick()
             End If
         ElseIf TypeOf f Is FrmInsert580One Then
-            ' Official service up to the form's date: 30 years.
+            ' Official service up to the form's date: 27 years 8 months 20 days.
             Dim d = CType(f, FrmInsert580One)
             d.CmbSharhe.Text = "رسمی"
-            d.TxtStartDate.Text = "1373/01/01"
+            d.TxtStartDate.Text = "1375/04/11"
             d.TxtEndDate.Text = "1403/01/01"
             d.Btnok.PerformClick()
         ElseIf TypeOf f Is FrmInsertHokm580 Then
@@ -100,8 +97,8 @@ Public Class Form580Tests
         End Try
     End Sub
 
-    ' Each person's form is stored (kind 1, a draft) with its 30 years of service worked out from
-    ' the period, the period and the decree row under it, the decree's days worked out from its
+    ' Each person's form is stored (kind 1, a draft) with its service (27 years 8 months 20 days)
+    ' worked out from the period, the period and the decree row under it, the decree's days worked out from its
     ' dates (11 months 28 days: the end day is not counted); both drafts are listed under
     ' BtnOkForms.
     <Fact>
@@ -111,10 +108,10 @@ Public Class Form580Tests
             ClickMain("BtnPishForms")
         Next
         For Each p In Prs
-            Dim r = TestEnv.Rows("Select Tb69.Col799,Tb69.Col798,Tb69.Col781,Tb23.Col180,Tb23.Col181,Tb23.Col184,Tb21.Col111,Tb21.Col112,Tb21.Col723,Tb21.Col113 From Tb69" &
+            Dim r = TestEnv.Rows("Select Tb69.Col799,Tb69.Col798,Tb69.Col781,Tb69.Col783,Tb69.Col784,Tb23.Col180,Tb23.Col181,Tb23.Col184,Tb21.Col111,Tb21.Col112,Tb21.Col723,Tb21.Col113 From Tb69" &
                 " inner join Tb23 on Tb23.Col817=Tb69.Col744 inner join Tb21 on Tb21.Col813=Tb69.Col744 Where Tb69.Col746=" & p)
             Assert.True(r.Rows.Count = 1, r.Rows.Count & " rows: " & String.Join(", ", Shown) & " | " & String.Join(" | ", TestEnv.Messages))
-            Assert.Equal("1 5 30 1373/01/01 1403/01/01 30 1402/01/01 1402/12/29 2 358", String.Join(" ", r.Rows(0).ItemArray.Select(Function(v) Convert.ToString(v))))
+            Assert.Equal("1 5 27 8 20 1375/04/11 1403/01/01 27 1402/01/01 1402/12/29 2 358", String.Join(" ", r.Rows(0).ItemArray.Select(Function(v) Convert.ToString(v))))
         Next
         ClickMain("BtnOkForms")
         Assert.Equal({"1 11111111", "1 22222222"}, _Listed)
