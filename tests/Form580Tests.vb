@@ -2,8 +2,9 @@ Imports System.Windows.Forms
 
 ' Form 580 (issue 17), issued as a user does: BtnPishForms → the hub (kind 1, person, date, OK) →
 ' FrmStage580: the person's details, Next; a service period (New on the periods grid,
-' FrmInsert580One), Next; a decree row (New on the decree grid, FrmInsertHokm580), Next and
-' confirm. On a Local database, for two persons, as a user of every retirement permission.
+' FrmInsert580One) and a leave without pay (New on the third grid, FrmInsert580TwoThree), Next;
+' a decree row (New on the decree grid, FrmInsertHokm580), Next and confirm. On a Local database,
+' for two persons, as a user of every retirement permission.
 Public Class Form580Tests
     Implements IDisposable
 
@@ -60,7 +61,7 @@ Public Class Form580Tests
         ElseIf TypeOf f Is FrmStage580 Then
             ' Next on the details; New on an empty grid, else Next (the last one confirmed).
             Dim s = CType(f, FrmStage580)
-            Dim grid = If(s.TbMain.SelectedTab Is s.TbpTwo, s.grdInfoOne, If(s.TbMain.SelectedTab Is s.TbpOne, s.grdinfo, Nothing))
+            Dim grid = If(s.TbMain.SelectedTab Is s.TbpTwo, If(s.grdInfoOne.RecordCount = 0, s.grdInfoOne, s.GrdinfoThree), If(s.TbMain.SelectedTab Is s.TbpOne, s.grdinfo, Nothing))
             If s.TbMain.SelectedTab Is s.TbpInfo AndAlso s.cmbMostanad.SelectedIndex = -1 Then s.cmbMostanad.SelectedIndex = 0
             If grid IsNot Nothing AndAlso grid.RecordCount = 0 Then
                 grid.Focus()
@@ -75,6 +76,13 @@ Public Class Form580Tests
             d.TxtStartDate.Text = "1375/04/11"
             d.TxtEndDate.Text = "1403/01/01"
             d.Btnok.PerformClick()
+        ElseIf TypeOf f Is FrmInsert580TwoThree Then
+            ' Three months of leave without pay.
+            Dim d = CType(f, FrmInsert580TwoThree)
+            d.CmbSharhe.SelectedValue = CInt(ClsGlobal._Type_Savabegh_Three._MorakhasiBedonHoghogh)
+            d.TxtStartDate.Text = "1380/01/01"
+            d.TxtEndDate.Text = "1380/04/01"
+            d.BtnOk.PerformClick()
         ElseIf TypeOf f Is FrmInsertHokm580 Then
             ' A decree of the last year: leave without pay, its days counted.
             Dim d = CType(f, FrmInsertHokm580)
@@ -98,9 +106,9 @@ Public Class Form580Tests
     End Sub
 
     ' Each person's form is stored (kind 1, a draft) with its service (27 years 8 months 20 days)
-    ' worked out from the period, the period and the decree row under it, the decree's days worked out from its
-    ' dates (11 months 28 days: the end day is not counted); both drafts are listed under
-    ' BtnOkForms.
+    ' worked out from the period, the period, the leave (its 3 months worked out from its dates) and
+    ' the decree row under it, the decree's days worked out from its dates (11 months 28 days: the
+    ' end day is not counted); both drafts are listed under BtnOkForms.
     <Fact>
     Public Sub Form580IsIssuedForEachPerson()
         For Each c In {"11111111", "22222222"}
@@ -108,10 +116,10 @@ Public Class Form580Tests
             ClickMain("BtnPishForms")
         Next
         For Each p In Prs
-            Dim r = TestEnv.Rows("Select Tb69.Col799,Tb69.Col798,Tb69.Col781,Tb69.Col783,Tb69.Col784,Tb23.Col180,Tb23.Col181,Tb23.Col184,Tb21.Col111,Tb21.Col112,Tb21.Col723,Tb21.Col113 From Tb69" &
-                " inner join Tb23 on Tb23.Col817=Tb69.Col744 inner join Tb21 on Tb21.Col813=Tb69.Col744 Where Tb69.Col746=" & p)
+            Dim r = TestEnv.Rows("Select Tb69.Col799,Tb69.Col798,Tb69.Col781,Tb69.Col783,Tb69.Col784,Tb23.Col180,Tb23.Col181,Tb23.Col184,Tb25.Col188,Tb25.Col189,Tb25.Col191,Tb21.Col111,Tb21.Col112,Tb21.Col723,Tb21.Col113 From Tb69" &
+                " inner join Tb23 on Tb23.Col817=Tb69.Col744 inner join Tb25 on Tb25.Col815=Tb69.Col744 inner join Tb21 on Tb21.Col813=Tb69.Col744 Where Tb69.Col746=" & p)
             Assert.True(r.Rows.Count = 1, r.Rows.Count & " rows: " & String.Join(", ", Shown) & " | " & String.Join(" | ", TestEnv.Messages))
-            Assert.Equal("1 5 27 8 20 1375/04/11 1403/01/01 27 1402/01/01 1402/12/29 2 358", String.Join(" ", r.Rows(0).ItemArray.Select(Function(v) Convert.ToString(v))))
+            Assert.Equal("1 5 27 8 20 1375/04/11 1403/01/01 27 1380/01/01 1380/04/01 3 1402/01/01 1402/12/29 2 358", String.Join(" ", r.Rows(0).ItemArray.Select(Function(v) Convert.ToString(v))))
         Next
         ClickMain("BtnOkForms")
         Assert.Equal({"1 11111111", "1 22222222"}, _Listed)
