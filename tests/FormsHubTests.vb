@@ -164,34 +164,36 @@ Public Class FormsHubTests
         Assert.Equal("1402/01/01", _PickedDate)
         Assert.True(Shown.Contains("FrmBedhiOKosorAll"), String.Join(", ", Shown) & " | " & String.Join(" | ", TestEnv.Messages))
     End Sub
-    ' A debts form issued for each of two persons: the user enters a contract period
-    ' (New on the first step), then the person's first decree of that period with its pay items
-    ' (New on the decree step, after cancelling the offered import), and the debt step works out
-    ' the person's share: 9% of the decree's monthly pay for each month of the period. The
-    ' persons' periods and decree groups differ, and so do their stored lengths and amounts. The
-    ' drafts are listed under BtnOkForms.
+    ' A debts form issued for each of two persons: the user enters a service period (New on the
+    ' first step), then the person's decree of that period with its pay items (New on the decree
+    ' step, after cancelling the offered import), and the debt step works out the person's share
+    ' of the decree's monthly pay for each month of the period: person 1 has a contract period on
+    ' the first decree (9%), person 2 a contract fund change on the fund-change decree (22.5%).
+    ' Their stored lengths and amounts differ. The drafts are listed under BtnOkForms.
     <Fact>
     Public Sub DebtsFormIsIssuedForEachPerson()
         _Kind = ClsGlobal._AllTypeHokm._BedehiKosor_GhirRasmi
         _OnStage = AddressOf IssueDebt
-        For Each d In {({"11111111", "1371/01/01", 1}), ({"22222222", "1370/07/01", 5})}
-            _Code = d(0) : _PeriodEnd = d(1) : _Goroh = d(2)
+        For Each d In {({"11111111", "1371/01/01", 1, ClsGlobal._TypeGovahiBedehiKosor._Gharardadi, ClsGlobal._Selected_Hokm_For_Bedehi._First}),
+                       ({"22222222", "1370/07/01", 5, ClsGlobal._TypeGovahiBedehiKosor._Change_Peimani, ClsGlobal._Selected_Hokm_For_Bedehi._Change})}
+            _Code = d(0) : _PeriodEnd = d(1) : _Goroh = d(2) : _Type = d(3) : _Basis = d(4)
             ClickMain("BtnPishForms")
         Next
         ' Monthly pay: the base pay of group 1 or 5 in 1370 (400 or 620 points times the year's
-        ' factor 100) and a job allowance of 20000 or 100000; 12 or 6 months.
-        For Each e In {({Prs(0), "1370/01/01 1371/01/01 1 0", "60000 64800"}), ({Prs(1), "1370/01/01 1370/07/01 0 6", "162000 87480"})}
+        ' factor 100) and a job allowance of 20000 or 100000; 12 months at 9% or 6 at 22.5%.
+        For Each e In {({Prs(0), "1370/01/01 1371/01/01 1 0", "60000 64800"}), ({Prs(1), "1370/01/01 1370/07/01 0 6", "162000 218700"})}
             Dim r = TestEnv.Rows("Select Tb31.Col296,Tb31.Col297,coalesce(Tb31.Col299,0),coalesce(Tb31.Col300,0),Tb31.Col294 From Tb31 inner join Tb32 on Tb31.Col295=Tb32.Col304 Where Tb32.Col305=" & e(0))
             Assert.Equal(1, r.Rows.Count)
             Assert.Equal(e(1), String.Join(" ", r.Rows(0).ItemArray.Take(4).Select(Function(v) Convert.ToString(v))))
             Dim a = String.Join(" | ", New ClsTbFiBedehiKosorAccess()._Search(New ClsTbFiBedehiKosorData.infoTable With {._ID_TbDBedehiKosor = r.Rows(0)(4)}).Rows.Cast(Of DataRow).Select(Function(x) x("Mabna") & " " & x("Sahm_Mostakhdem")))
-            Assert.True(a = e(2), a & " | " & String.Join(" | ", Refused))
+            Assert.True(a = e(2), "expected " & e(2) & ", stored " & a & " | " & String.Join(" | ", Refused))
         Next
         Assert.Equal({_Kind & " 11111111", _Kind & " 22222222"}, DraftsListed())
     End Sub
 
     Private _PeriodEnd As String
     Private _Goroh As Integer
+    Private _Type, _Basis As Integer
     Private ReadOnly Refused As New List(Of String)
 
     ' In the debts form: New, the period; Next, the decree step: the import it offers is
@@ -207,8 +209,8 @@ Public Class FormsHubTests
             all.BtnNext.PerformClick()
         ElseIf TypeOf f Is FrmInsertDBedehiKosor Then
             Dim d = CType(f, FrmInsertDBedehiKosor)
-            d.CmbTypeBedehi.SelectedIndex = CType(d.CmbTypeBedehi.DataSource, DataView).Cast(Of DataRowView).ToList().FindIndex(Function(r) CStr(r("Id_Domain")) = "5")
-            d.CmbFor_TypeBedehi.SelectedIndex = CType(d.CmbFor_TypeBedehi.DataSource, DataView).Cast(Of DataRowView).ToList().FindIndex(Function(r) CStr(r("Id_Domain")) = "1")
+            d.CmbTypeBedehi.SelectedIndex = CType(d.CmbTypeBedehi.DataSource, DataView).Cast(Of DataRowView).ToList().FindIndex(Function(r) CStr(r("Id_Domain")) = CStr(_Type))
+            d.CmbFor_TypeBedehi.SelectedIndex = CType(d.CmbFor_TypeBedehi.DataSource, DataView).Cast(Of DataRowView).ToList().FindIndex(Function(r) CStr(r("Id_Domain")) = CStr(_Basis))
             d.TxtDtStart.Text = "1370/01/01"
             d.TxtDtEnd.Text = _PeriodEnd
             GetType(Control).GetMethod("OnValidated", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(d.TxtDtEnd, {EventArgs.Empty})
@@ -216,14 +218,14 @@ Public Class FormsHubTests
             d.TxtDtGovahi.Text = "1402/01/01"
             d.BtnOk.PerformClick()
         ElseIf TypeOf f Is FrmInsertHokmBedehiKosor Then
-            ' The decree: date, number, group, "first decree", then each pay item typed into the
+            ' The decree: date, number, group, the period's basis, then each pay item typed into the
             ' new row of the items grid, stored when the grid is left for OK.
             Dim h = CType(f, FrmInsertHokmBedehiKosor)
             h.TxtDtEjra.Text = "1370/01/01"
             h.TxtDtSodor.Text = "1370/01/01"
             h.TxtSnHokm.Text = "70-" & _Goroh
             h.NumTabaghe.Value = _Goroh
-            h.CmbSelected_Hokm_For_Bedehi.SelectedIndex = CType(h.CmbSelected_Hokm_For_Bedehi.DataSource, DataTable).Rows.Cast(Of DataRow).ToList().FindIndex(Function(r) CStr(r("Id_Domain")) = "1")
+            h.CmbSelected_Hokm_For_Bedehi.SelectedIndex = CType(h.CmbSelected_Hokm_For_Bedehi.DataSource, DataTable).Rows.Cast(Of DataRow).ToList().FindIndex(Function(r) CStr(r("Id_Domain")) = CStr(_Basis))
             Dim g = h.Grdinfo_ItemHokm.Controls.OfType(Of DataGridView)().First()
             For Each item In {({"1", ClsGlobal._Calc_Mabna(_Goroh, 1370)}), ({"2", _Goroh * 20000})}
                 g.Focus()
