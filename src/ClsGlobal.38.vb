@@ -1490,6 +1490,14 @@ Partial Public Class ClsGlobal
                 Return "سربرگ بدون تاریخ ثبت"
             Case _AllTypeHokm._BedehiKosor_GhirRasmi_Sarbazi_After_14030501
                 Return "بدهی کسور سنوات خدمت غیر رسمی سربازی از 1403/05/01"
+            Case _AllTypeHokm._Sanavat_ByFormType
+                Return "سنوات بر اساس نوع فرم"
+            Case _AllTypeHokm._Shart2_Khedmat_Moadel
+                Return "شرط 2 خدمت معادل"
+            Case _AllTypeHokm._Test2
+                Return "آزمایشی 2"
+            Case _AllTypeHokm._Test3
+                Return "آزمایشی 3"
             Case Else
                 Return _GetString_Enum(_Var)
         End Select

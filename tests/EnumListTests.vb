@@ -40,7 +40,6 @@ Public Class EnumListTests
             Dim e = m.GetParameters()(0).ParameterType
             Dim titles As New List(Of String)
             For Each v In [Enum].GetValues(e)
-                If e Is GetType(ClsGlobal._AllTypeHokm) AndAlso CInt(v) >= 26 AndAlso CInt(v) < 10000 Then Continue For
                 titles.Add(CStr(m.Invoke(Nothing, {v})))
             Next
             AssertPersian(titles, "GetString_" & n)
