@@ -1,4 +1,4 @@
-Imports Janus.Windows.GridEX
+﻿Imports Janus.Windows.GridEX
 Partial Public Class FrmStage580
     Inherits System.Windows.Forms.Form
 
@@ -190,9 +190,11 @@ Partial Public Class FrmStage580
         If Not _Frm._Intialized Then _Frm._initialize()
 
         If IsNothing(_Row) Then
-            ' A new decree is computed for the execution year.
+            ' A new decree is computed for the execution year, its form amounts at that year's
+            ' coefficient.
             If ClsGlobal.Validate_Date(_DtEjra_Global, "", ClsGlobal._TypeHokm_Bazneshastehi580._Shaghel) = ClsGlobal.ValidationResult.Valid Then
                 _Set_Num(_Frm.NumSal, _DtEjra_Global.Substring(0, 4))
+                _Set_Num(_Frm.NumDefaultZarib, ClsGlobal.Calc_Zarib(_DtEjra_Global.Substring(0, 4), 0))
             End If
             Exit Sub
         End If

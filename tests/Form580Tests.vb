@@ -3,8 +3,9 @@ Imports System.Windows.Forms
 ' Form 580 (issue 17), issued as a user does: BtnPishForms → the hub (kind 1, person, date, OK) →
 ' FrmStage580: the person's details, Next; a service period (New on the periods grid,
 ' FrmInsert580One) and a leave without pay (New on the third grid, FrmInsert580TwoThree), Next;
-' a decree row (New on the decree grid, FrmInsertHokm580), Next and confirm. On a Local database,
-' for two persons, as a user of every retirement permission.
+' a paid decree row (New on the decree grid, FrmInsertHokm580: type, dates, job class and a
+' management score), Next and confirm. On a Local database, for two persons, as a user of every
+' retirement permission.
 Public Class Form580Tests
     Implements IDisposable
 
@@ -14,6 +15,7 @@ Public Class Form580Tests
     Private ReadOnly _Busy As New HashSet(Of Form)
     Private ReadOnly Shown As New List(Of String)
     Private _Code As String
+    Private _Class As Integer
     Private _Listed As List(Of String)
     Private ReadOnly Prs As New List(Of Long)
 
@@ -84,11 +86,14 @@ Public Class Form580Tests
             d.TxtEndDate.Text = "1380/04/01"
             d.BtnOk.PerformClick()
         ElseIf TypeOf f Is FrmInsertHokm580 Then
-            ' A decree of the last year: leave without pay, its days counted.
+            ' A decree in service of the last year: the person's job class and a management
+            ' score of 500; the dialog works out the amounts.
             Dim d = CType(f, FrmInsertHokm580)
+            d.cmbTypeHokm.SelectedIndex = d.cmbTypeHokm.Items.Cast(Of DataRowView).ToList().FindIndex(Function(r) CStr(r("Id_Domain")) = CStr(CInt(ClsGlobal._TypeHokm_Bazneshastehi580._Shaghel)))
             d.TxtDtStart.Text = "1402/01/01"
             d.TxtDtEnd.Text = "1402/12/29"
-            d.cmbTypeHokm.SelectedIndex = d.cmbTypeHokm.Items.Cast(Of DataRowView).ToList().FindIndex(Function(r) CStr(r("Id_Domain")) = CInt(ClsGlobal._TypeHokm_Bazneshastehi580._BedoneHoghogh_Variz_Full_None_View_Fi).ToString())
+            d.NumTabaghe_Hokm.Value = _Class
+            d.NumEmtiazFogholadeModiriat_Hokm.Value = 500
             d.Btnok.PerformClick()
         ElseIf TypeOf f Is FrmSelectViewAllForm Then
             _Listed = CType(f, FrmSelectViewAllForm).GrdInfo.GetRows().Select(Function(r) CStr(r.Cells("Type_Event").Value & " " & r.Cells("Code").Value)).ToList()
@@ -108,18 +113,27 @@ Public Class Form580Tests
     ' Each person's form is stored (kind 1, a draft) with its service (27 years 8 months 20 days)
     ' worked out from the period, the period, the leave (its 3 months worked out from its dates) and
     ' the decree row under it, the decree's days worked out from its dates (11 months 28 days: the
-    ' end day is not counted); both drafts are listed under BtnOkForms.
+    ' end day is not counted). The decree's form total is its job score ((2400 + 200 per class
+    ' above 1) × 1.5; class 4, then 5) plus the management score, at the execution year's
+    ' coefficient; the form stores the average pay (the totals weighted by their days over two
+    ' 360-day years, rounded) and the pension (the average, less 2.5% a year for the service short
+    ' of 30 years, per day). Both drafts are listed under BtnOkForms.
     <Fact>
     Public Sub Form580IsIssuedForEachPerson()
         For Each c In {"11111111", "22222222"}
             _Code = c
+            _Class = If(c = "11111111", 4, 5)
             ClickMain("BtnPishForms")
         Next
+        Dim z = ClsGlobal.Calc_Zarib("1403", 0)
         For Each p In Prs
-            Dim r = TestEnv.Rows("Select Tb69.Col799,Tb69.Col798,Tb69.Col781,Tb69.Col783,Tb69.Col784,Tb23.Col180,Tb23.Col181,Tb23.Col184,Tb25.Col188,Tb25.Col189,Tb25.Col191,Tb21.Col111,Tb21.Col112,Tb21.Col723,Tb21.Col113 From Tb69" &
+            Dim r = TestEnv.Rows("Select Tb69.Col799,Tb69.Col798,Tb69.Col781,Tb69.Col783,Tb69.Col784,Tb23.Col180,Tb23.Col181,Tb23.Col184,Tb25.Col188,Tb25.Col189,Tb25.Col191,Tb21.Col111,Tb21.Col112,Tb21.Col723,Tb21.Col113,Tb21.Col130,Tb69.Col823,Tb69.Col824 From Tb69" &
                 " inner join Tb23 on Tb23.Col817=Tb69.Col744 inner join Tb25 on Tb25.Col815=Tb69.Col744 inner join Tb21 on Tb21.Col813=Tb69.Col744 Where Tb69.Col746=" & p)
             Assert.True(r.Rows.Count = 1, r.Rows.Count & " rows: " & String.Join(", ", Shown) & " | " & String.Join(" | ", TestEnv.Messages))
-            Assert.Equal("1 5 27 8 20 1375/04/11 1403/01/01 27 1380/01/01 1380/04/01 3 1402/01/01 1402/12/29 2 358", String.Join(" ", r.Rows(0).ItemArray.Select(Function(v) Convert.ToString(v))))
+            Dim sum = ((2400 + 200 * (If(p = Prs(0), 4, 5) - 1)) * 1.5 + 500) * z
+            Dim ave = Math.Round(sum * 358 / 720, 0, MidpointRounding.AwayFromZero)
+            Dim pension = ave + Math.Round(ave * ((27 - 30) * 360 + 8 * 30 + 20) * 0.025 / 360, 0, MidpointRounding.AwayFromZero)
+            Assert.Equal("1 5 27 8 20 1375/04/11 1403/01/01 27 1380/01/01 1380/04/01 3 1402/01/01 1402/12/29 1 358 " & sum & " " & ave & " " & pension, String.Join(" ", r.Rows(0).ItemArray.Select(Function(v) Convert.ToString(v))))
         Next
         ClickMain("BtnOkForms")
         Assert.Equal({"1 11111111", "1 22222222"}, _Listed)

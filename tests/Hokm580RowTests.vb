@@ -136,8 +136,9 @@ Public Class Hokm580RowTests
     ' and the holder's, management, hardship and family scores: the dialog works out the job
     ' score from the class ((2400 + 200 per class above 1) × 1.5 from 1399), shows each decree
     ' amount as score × the year's coefficient with their total (family apart), and the form's
-    ' own amounts as score × its coefficient (600; family by the year's); OK stores the row with
-    ' those amounts and its period in the decree table and the stage form's decree grid lists it.
+    ' own amounts as score × the execution year's coefficient (family by the decree year's); OK
+    ' stores the row with those amounts and its period in the decree table and the stage form's
+    ' decree grid lists it.
     <Fact>
     Public Sub DecreeRowIsComputedStoredAndListed()
         Dim first As Decimal() = Nothing, amounts As Decimal() = Nothing
@@ -158,12 +159,12 @@ Public Class Hokm580RowTests
         Issue()
         Dim z = CDec(ClsGlobal.Calc_Zarib("1403", 0))
         Assert.Equal({4500, 4500 * z}, first)
-        Assert.Equal({4800, 4800 * z, 1000 * z, 500 * z, 100 * z, 2900 * z, 6400 * z, 4800, 4800 * 600D, 1000 * 600D, 500 * 600D, 100 * 600D, 2900 * z}, amounts)
+        Assert.Equal({4800, 4800 * z, 1000 * z, 500 * z, 100 * z, 2900 * z, 6400 * z, 4800, 4800 * z, 1000 * z, 500 * z, 100 * z, 2900 * z}, amounts)
         Dim t = New ClsHokmAccess()._Search(New ClsHokm.InfoTable With {._Id_TbPrs = _Prs, ._selected = ClsGlobal._Selection._By_Header})
         Assert.Equal(1, t.Rows.Count)
-        Assert.Equal("1403/01/01 1403/06/31 " & ClsGlobal.Calc_Per_Bazneshastegi("1403/01/01", "1403/06/31", 0, 0, 0, False) & " 1 5 " & 4800 * z & " " & 500 * z & " " & 2900 * z & " " & 6400 * z & " " & 4800 * 600 & " " & 500 * 600,
+        Assert.Equal("1403/01/01 1403/06/31 " & ClsGlobal.Calc_Per_Bazneshastegi("1403/01/01", "1403/06/31", 0, 0, 0, False) & " 1 5 " & 4800 * z & " " & 500 * z & " " & 2900 * z & " " & 6400 * z & " " & 4800 * z & " " & 500 * z,
                      String.Join(" ", {"Dtstart", "DtEnd", "Per", "Type", "Tabaghe_Hokm", "Shoghl_Hokm", "FogholadeModiriat_Hokm", "Aelemandi_Hokm", "MSum_Hokm", "Shoghl", "FogholadeModiriat"}.Select(Function(c) Convert.ToString(CObj(t.Rows(0)(c))))))
-        Assert.Equal({"1403/01/01 1 " & 4800 * z & " " & 500 * 600}, _Listed)
+        Assert.Equal({"1403/01/01 1 " & 4800 * z & " " & 500 * z}, _Listed)
     End Sub
 
     ' The stored decree opened again from the stage form's grid (double-click) shows its type,
@@ -180,7 +181,7 @@ Public Class Hokm580RowTests
                   End Sub)
         _Reopen = Sub(h) seen = {Convert.ToString(h.cmbTypeHokm.SelectedValue), h.NumTabaghe_Hokm.Value, h.NumEmtiazShoghl_Hokm.Value, h.NumEmtiazFogholadeModiriat_Hokm.Value, h.NumFogholadeModiriat.Value}
         Issue()
-        Assert.Equal(New Object() {"1", 5D, 4800D, 500D, 300000D}, seen)
+        Assert.Equal(New Object() {"1", 5D, 4800D, 500D, 500 * CDec(ClsGlobal.Calc_Zarib("1403", 0))}, seen)
         Assert.Equal(_Listed, _Relisted)
     End Sub
 
@@ -206,7 +207,7 @@ Public Class Hokm580RowTests
         Issue()
         ' Class 5, rank Paye: (2400 + 4 × 200 + 250) × 1.5.
         Dim z2 = CDec(ClsGlobal.Calc_Zarib("1402", 0)), z3 = CDec(ClsGlobal.Calc_Zarib("1403", 0))
-        Assert.Equal(New Object() {"1", "2", "1", 5D, 5175D, 5175 * z3, 500D, 500 * z3, 300000D}, seen)
-        Assert.Equal({"1402/01/01 1 " & 5175 * z2 & " 300000", "1403/01/01 1 " & 5175 * z3 & " 300000"}, _Listed)
+        Assert.Equal(New Object() {"1", "2", "1", 5D, 5175D, 5175 * z3, 500D, 500 * z3, 500 * z3}, seen)
+        Assert.Equal({"1402/01/01 1 " & 5175 * z2 & " " & 500 * z3, "1403/01/01 1 " & 5175 * z3 & " " & 500 * z3}, _Listed)
     End Sub
 End Class
