@@ -1,4 +1,4 @@
-﻿Imports Janus.Windows.GridEX
+Imports Janus.Windows.GridEX
 Partial Public Class FrmStage580
     Inherits System.Windows.Forms.Form
 
