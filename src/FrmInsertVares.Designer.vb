@@ -397,6 +397,7 @@ Partial Class FrmInsertVares
         Me.NumSahm.Name = "NumSahm"
         Me.NumSahm.Size = New System.Drawing.Size(57, 21)
         Me.NumSahm.TabIndex = 2
+        Me.NumSahm.RightToLeft = System.Windows.Forms.RightToLeft.No
         '
         'Label7
         '

@@ -1496,6 +1496,7 @@ Partial Class FrmStage580
         Me.NumThree_TbInsurance.Name = "NumThree_TbInsurance"
         Me.NumThree_TbInsurance.Size = New System.Drawing.Size(42, 21)
         Me.NumThree_TbInsurance.TabIndex = 3
+        Me.NumThree_TbInsurance.RightToLeft = System.Windows.Forms.RightToLeft.No
         '
         'NumTwo_TbInsurance
         '
@@ -1505,6 +1506,7 @@ Partial Class FrmStage580
         Me.NumTwo_TbInsurance.Name = "NumTwo_TbInsurance"
         Me.NumTwo_TbInsurance.Size = New System.Drawing.Size(43, 21)
         Me.NumTwo_TbInsurance.TabIndex = 2
+        Me.NumTwo_TbInsurance.RightToLeft = System.Windows.Forms.RightToLeft.No
         '
         'NumOne_TbInsurance
         '
@@ -1514,6 +1516,7 @@ Partial Class FrmStage580
         Me.NumOne_TbInsurance.Name = "NumOne_TbInsurance"
         Me.NumOne_TbInsurance.Size = New System.Drawing.Size(47, 21)
         Me.NumOne_TbInsurance.TabIndex = 1
+        Me.NumOne_TbInsurance.RightToLeft = System.Windows.Forms.RightToLeft.No
         '
         'NumPrimary_TbInsurance
         '
@@ -1523,6 +1526,7 @@ Partial Class FrmStage580
         Me.NumPrimary_TbInsurance.Name = "NumPrimary_TbInsurance"
         Me.NumPrimary_TbInsurance.Size = New System.Drawing.Size(44, 21)
         Me.NumPrimary_TbInsurance.TabIndex = 0
+        Me.NumPrimary_TbInsurance.RightToLeft = System.Windows.Forms.RightToLeft.No
         '
         'Label20
         '
@@ -2012,6 +2016,7 @@ Partial Class FrmStage580
         Me.NumSanavat.ReadOnly = True
         Me.NumSanavat.Size = New System.Drawing.Size(43, 21)
         Me.NumSanavat.TabIndex = 58
+        Me.NumSanavat.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.NumSanavat.Value = New Decimal(New Integer() {30, 0, 0, 0})
         '
         'TxtAveHogh
@@ -2069,6 +2074,7 @@ Partial Class FrmStage580
         Me.NumMah.ReadOnly = True
         Me.NumMah.Size = New System.Drawing.Size(43, 21)
         Me.NumMah.TabIndex = 59
+        Me.NumMah.RightToLeft = System.Windows.Forms.RightToLeft.No
         '
         'LblHoghogh
         '
@@ -2113,6 +2119,7 @@ Partial Class FrmStage580
         Me.NumRoz.ReadOnly = True
         Me.NumRoz.Size = New System.Drawing.Size(43, 21)
         Me.NumRoz.TabIndex = 60
+        Me.NumRoz.RightToLeft = System.Windows.Forms.RightToLeft.No
         '
         'TxtHoghogh
         '
