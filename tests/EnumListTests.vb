@@ -87,27 +87,19 @@ Public Class EnumListTests
     <Fact>
     Public Sub HubKindListHasEachKindOnceInPersian()
         TestEnv.Fresh()
-        ClsGlobal._CurrentUser = New ClsTbUserAccess()._Insert(New ClsTbUserData.InfoTable With {._Namek = "clerk", ._Pass = "p", ._ID_Group = ClsGlobal._Current_Software})
-        For Each p In {ClsGlobal._Permission_Bazneshastegi._Sodor_BedehiKosor_All, ClsGlobal._Permission_Bazneshastegi._Sodor_Form580_All}
-            Call New ClsTbUserPermissionAccess()._Insert(New ClsTbUserPermissionData.InfoTable With {._ID_TbUser = ClsGlobal._CurrentUser, ._Software = 4, ._TypePermission = p})
-        Next
-        Dim m = TestEnv.OpenMain()
+        TestEnv.SignIn(ClsGlobal._Permission_Bazneshastegi._Sodor_BedehiKosor_All, ClsGlobal._Permission_Bazneshastegi._Sodor_Form580_All)
         Dim kinds As DataTable = Nothing
-        Try
-            Dim tm As New Timer With {.Interval = 100}
-            AddHandler tm.Tick, Sub()
-                                    Dim f = Application.OpenForms.OfType(Of FrmInsertBazneshastegi)().FirstOrDefault(Function(x) x.Visible)
-                                    If f Is Nothing OrElse kinds IsNot Nothing Then Return
-                                    tm.Stop()
-                                    kinds = CType(f.CmbTypeHokm.DataSource, DataView).ToTable()
-                                    f.Close()
-                                End Sub
-            tm.Start()
-            TestEnv.Click(m, "BtnPishForms")
-            tm.Stop()
-        Finally
-            m.Close()
-        End Try
+        Dim tm As New Timer With {.Interval = 100}
+        AddHandler tm.Tick, Sub()
+                                Dim f = Application.OpenForms.OfType(Of FrmInsertBazneshastegi)().FirstOrDefault(Function(x) x.Visible)
+                                If f Is Nothing OrElse kinds IsNot Nothing Then Return
+                                tm.Stop()
+                                kinds = CType(f.CmbTypeHokm.DataSource, DataView).ToTable()
+                                f.Close()
+                            End Sub
+        tm.Start()
+        TestEnv.ClickMain("BtnPishForms")
+        tm.Stop()
         Assert.True(kinds IsNot Nothing, "the hub did not open: " & String.Join(" | ", TestEnv.Messages))
         ' Form 580, death, heirs and the eight debt kinds.
         Assert.Equal(11, kinds.Rows.Count)
@@ -125,49 +117,43 @@ Public Class EnumListTests
         ClsGlobal._Date_Max_For_Edition = 14041229
         ClsGlobal._End_Date_License = 14041229
         TestEnv.SignIn(ClsGlobal._Permission_Bazneshastegi._Sodor_BedehiKosor_All)
-        Call New ClsPrsAccess()._Insert(New ClsPrs.InfoTable With {._Code = "11111111", ._Name = "Ali", ._Family = "Rezaei", ._NFather = "Reza",
-            ._Jensiat = "1", ._DtBorn = "1340/01/01", ._CMeli = "1111111100", ._ShSh = "12", ._dtEstekhdam = "1370/01/01"})
-        Dim m = TestEnv.OpenMain()
+        TestEnv.TwoPersons()
         Dim seen = False, shown As New List(Of String), chosen As New List(Of String), lists As New List(Of DataTable)
-        Try
-            Dim ticks As New Dictionary(Of Form, Integer)
-            Dim tm As New Timer With {.Interval = 100}
-            ' The top window is worked once; once the dialog was seen, or after 10 s, it is closed.
-            AddHandler tm.Tick, Sub()
-                                    Dim f = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(x) x.Visible AndAlso x.Modal AndAlso x.GetType().Name <> "MessageBoxForm")
-                                    If f Is Nothing Then Return
-                                    Dim n = 0
-                                    ticks.TryGetValue(f, n)
-                                    ticks(f) = n + 1
-                                    If n > 0 Then
-                                        If seen OrElse n = 100 Then f.BeginInvoke(New Action(AddressOf f.Close))
-                                        Return
-                                    End If
-                                    shown.Add(f.GetType().Name)
-                                    If TypeOf f Is FrmInsertBazneshastegi Then
-                                        Dim hub = CType(f, FrmInsertBazneshastegi)
-                                        hub.CmbTypeHokm.SelectedValue = CInt(ClsGlobal._AllTypeHokm._BedehiKosor_GhirRasmi)
-                                        hub.TxtCode.Text = "11111111"
-                                        hub.txtDtEjra.Text = "1403/01/01"
-                                        hub.BeginInvoke(New Action(AddressOf hub.BtnOk.PerformClick))
-                                    ElseIf TypeOf f Is FrmBedhiOKosorAll Then
-                                        Dim all = CType(f, FrmBedhiOKosorAll)
-                                        all.BeginInvoke(New Action(Sub() all.BtnNew.GetType().GetMethod("RaiseClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(all.BtnNew, Nothing)))
-                                    ElseIf TypeOf f Is FrmInsertDBedehiKosor Then
-                                        Dim d = CType(f, FrmInsertDBedehiKosor)
-                                        For Each c As ComboBox In {d.CmbTypeBedehi, d.CmbFor_TypeBedehi}
-                                            chosen.Add(c.SelectedIndex & " " & c.Text)
-                                            lists.Add(CType(c.DataSource, DataView).ToTable())
-                                        Next
-                                        seen = True
-                                    End If
-                                End Sub
-            tm.Start()
-            TestEnv.Click(m, "BtnPishForms")
-            tm.Stop()
-        Finally
-            m.Close()
-        End Try
+        Dim ticks As New Dictionary(Of Form, Integer)
+        Dim tm As New Timer With {.Interval = 100}
+        ' The top window is worked once; once the dialog was seen, or after 10 s, it is closed.
+        AddHandler tm.Tick, Sub()
+                                Dim f = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(x) x.Visible AndAlso x.Modal AndAlso x.GetType().Name <> "MessageBoxForm")
+                                If f Is Nothing Then Return
+                                Dim n = 0
+                                ticks.TryGetValue(f, n)
+                                ticks(f) = n + 1
+                                If n > 0 Then
+                                    If seen OrElse n = 100 Then f.BeginInvoke(New Action(AddressOf f.Close))
+                                    Return
+                                End If
+                                shown.Add(f.GetType().Name)
+                                If TypeOf f Is FrmInsertBazneshastegi Then
+                                    Dim hub = CType(f, FrmInsertBazneshastegi)
+                                    hub.CmbTypeHokm.SelectedValue = CInt(ClsGlobal._AllTypeHokm._BedehiKosor_GhirRasmi)
+                                    hub.TxtCode.Text = "11111111"
+                                    hub.txtDtEjra.Text = "1403/01/01"
+                                    hub.BeginInvoke(New Action(AddressOf hub.BtnOk.PerformClick))
+                                ElseIf TypeOf f Is FrmBedhiOKosorAll Then
+                                    Dim all = CType(f, FrmBedhiOKosorAll)
+                                    all.BeginInvoke(New Action(Sub() all.BtnNew.GetType().GetMethod("RaiseClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(all.BtnNew, Nothing)))
+                                ElseIf TypeOf f Is FrmInsertDBedehiKosor Then
+                                    Dim d = CType(f, FrmInsertDBedehiKosor)
+                                    For Each c As ComboBox In {d.CmbTypeBedehi, d.CmbFor_TypeBedehi}
+                                        chosen.Add(c.SelectedIndex & " " & c.Text)
+                                        lists.Add(CType(c.DataSource, DataView).ToTable())
+                                    Next
+                                    seen = True
+                                End If
+                            End Sub
+        tm.Start()
+        TestEnv.ClickMain("BtnPishForms")
+        tm.Stop()
         Assert.True(seen, "the period dialog did not open: " & String.Join(", ", shown) & " | " & String.Join(" | ", TestEnv.Messages))
         Assert.Equal({"0 " & ClsGlobal.GetString_TypeGovahiBedehiKosor(ClsGlobal._TypeGovahiBedehiKosor._HagholTadris),
                       "0 " & ClsGlobal.GetString_Selected_Hokm_For_Bedehi(ClsGlobal._Selected_Hokm_For_Bedehi._First)}, chosen.ToArray())

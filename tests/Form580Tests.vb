@@ -25,10 +25,7 @@ Public Class Form580Tests
         ClsGlobal._Date_Max_For_Edition = 14041229
         ClsGlobal._End_Date_License = 14041229
         TestEnv.SignIn([Enum].GetValues(GetType(ClsGlobal._Permission_Bazneshastegi)).Cast(Of Integer).Distinct().ToArray())
-        For Each c In {"11111111", "22222222"}
-            Prs.Add(New ClsPrsAccess()._Insert(New ClsPrs.InfoTable With {._Code = c, ._Name = "Ali", ._Family = "Rezaei" & c.Substring(0, 1), ._NFather = "Reza",
-                ._Jensiat = "1", ._DtBorn = "1340/01/01", ._CMeli = c & "00", ._ShSh = "12", ._dtEstekhdam = "1370/01/01"}))
-        Next
+        Prs.AddRange(TestEnv.TwoPersons())
         _Tmr.Start()
     End Sub
 
@@ -101,15 +98,6 @@ Public Class Form580Tests
         End If
     End Sub
 
-    Private Sub ClickMain(button As String)
-        Dim f = TestEnv.OpenMain()
-        Try
-            TestEnv.Click(f, button)
-        Finally
-            f.Close()
-        End Try
-    End Sub
-
     ' Each person's form is stored (kind 1, a draft) with its service (27 years 8 months 20 days)
     ' worked out from the period, the period, the leave (its 3 months worked out from its dates) and
     ' the decree row under it, the decree's days worked out from its dates (11 months 28 days: the
@@ -123,7 +111,7 @@ Public Class Form580Tests
         For Each c In {"11111111", "22222222"}
             _Code = c
             _Class = If(c = "11111111", 4, 5)
-            ClickMain("BtnPishForms")
+            TestEnv.ClickMain("BtnPishForms")
         Next
         Dim z = ClsGlobal.Calc_Zarib("1403", 0)
         For Each p In Prs
@@ -135,7 +123,7 @@ Public Class Form580Tests
             Dim pension = ave + Math.Round(ave * ((27 - 30) * 360 + 8 * 30 + 20) * 0.025 / 360, 0, MidpointRounding.AwayFromZero)
             Assert.Equal("1 5 27 8 20 1375/04/11 1403/01/01 27 1380/01/01 1380/04/01 3 1402/01/01 1402/12/29 1 358 " & sum & " " & ave & " " & pension, String.Join(" ", r.Rows(0).ItemArray.Select(Function(v) Convert.ToString(v))))
         Next
-        ClickMain("BtnOkForms")
+        TestEnv.ClickMain("BtnOkForms")
         Assert.Equal({"1 11111111", "1 22222222"}, _Listed)
     End Sub
 End Class

@@ -24,14 +24,8 @@ Public Class FormsHubTests
         ClsGlobal._Date_Max = 14041229
         ClsGlobal._Date_Max_For_Edition = 14041229
         ClsGlobal._End_Date_License = 14041229
-        ClsGlobal._CurrentUser = New ClsTbUserAccess()._Insert(New ClsTbUserData.InfoTable With {._Namek = "misarel", ._Pass = "1", ._ID_Group = ClsGlobal._Current_Software})
-        For Each p As Integer In [Enum].GetValues(GetType(ClsGlobal._Permission_Bazneshastegi)).Cast(Of Integer).Distinct()
-            Call New ClsTbUserPermissionAccess()._Insert(New ClsTbUserPermissionData.InfoTable With {._ID_TbUser = ClsGlobal._CurrentUser, ._Software = 4, ._TypePermission = p})
-        Next
-        For Each c In {"11111111", "22222222"}
-            Prs.Add(New ClsPrsAccess()._Insert(New ClsPrs.InfoTable With {._Code = c, ._Name = "Ali", ._Family = "Rezaei" & c.Substring(0, 1), ._NFather = "Reza",
-                ._Jensiat = "1", ._DtBorn = "1340/01/01", ._CMeli = c & "00", ._ShSh = "12", ._dtEstekhdam = "1370/01/01"}))
-        Next
+        TestEnv.SignIn([Enum].GetValues(GetType(ClsGlobal._Permission_Bazneshastegi)).Cast(Of Integer).Distinct().ToArray())
+        Prs.AddRange(TestEnv.TwoPersons())
         _Tmr.Start()
     End Sub
 
@@ -73,15 +67,6 @@ Public Class FormsHubTests
         End If
     End Sub
 
-    Private Sub ClickMain(button As String)
-        Dim f = TestEnv.OpenMain()
-        Try
-            TestEnv.Click(f, button)
-        Finally
-            f.Close()
-        End Try
-    End Sub
-
     ' Each kind the hub lists opens the stage form its case opens, and stays picked.
     <Theory>
     <InlineData(0, "FrmBedhiOKosorStage")>
@@ -110,7 +95,7 @@ Public Class FormsHubTests
         _Kind = kind
         ' The test kind is listed in this region only.
         If kind = ClsGlobal._AllTypeHokm._Test Then ClsGlobal._CurrentMantaghe = ClsGlobal._Manategh._Setad_MadaresGhir
-        ClickMain("BtnPishForms")
+        TestEnv.ClickMain("BtnPishForms")
         Assert.Equal(kind, _Picked)
         Assert.True(Shown.Contains(form), form & " not opened: " & String.Join(", ", Shown) & " | " & String.Join(" | ", TestEnv.Messages))
         ' The user sees it: it keeps its designed size.
@@ -123,7 +108,7 @@ Public Class FormsHubTests
         _OnStage = Sub(f)
                        If TypeOf f Is FrmSelectViewAllForm Then l = CType(f, FrmSelectViewAllForm).GrdInfo.GetRows().Select(Function(r) CStr(r.Cells("Type_Event").Value & " " & r.Cells("Code").Value)).ToList()
                    End Sub
-        ClickMain("BtnOkForms")
+        TestEnv.ClickMain("BtnOkForms")
         Assert.True(l IsNot Nothing, "no forms list: " & String.Join(", ", Shown))
         Return l
     End Function
@@ -136,7 +121,7 @@ Public Class FormsHubTests
     Public Sub FiveOneDraftIsListedUnderBtnOkForms(kind As Integer)
         Call New ClsTbHokmsAccess()._Insert(New ClsTbHokms.InfoTable With {._Id_TbPrs = Prs(0), ._DtEjra = "1403/02/01", ._DtSodor = "1403/02/01", ._State = ClsGlobal._StateHokm._New, ._TypeHokm = 1, ._Serial = 1, ._SnHokm = "100"})
         _Kind = kind
-        ClickMain("BtnPishForms")
+        TestEnv.ClickMain("BtnPishForms")
         Assert.Contains(TestEnv.Messages, Function(m) m.Contains("با موفقیت"))
         Assert.Equal({CInt(_Kind) & " " & _Code}, DraftsListed())
     End Sub
@@ -156,7 +141,7 @@ Public Class FormsHubTests
         Dim old = ClsGlobal._View_History
         ClsGlobal._View_History = viewHistory
         Try
-            ClickMain("BtnPishEditHokmBaz")
+            TestEnv.ClickMain("BtnPishEditHokmBaz")
         Finally
             ClsGlobal._View_History = old
         End Try
@@ -177,7 +162,7 @@ Public Class FormsHubTests
         For Each d In {({"11111111", "1371/01/01", 1, ClsGlobal._TypeGovahiBedehiKosor._Gharardadi, ClsGlobal._Selected_Hokm_For_Bedehi._First}),
                        ({"22222222", "1370/07/01", 5, ClsGlobal._TypeGovahiBedehiKosor._Change_Peimani, ClsGlobal._Selected_Hokm_For_Bedehi._Change})}
             _Code = d(0) : _PeriodEnd = d(1) : _Goroh = d(2) : _Type = d(3) : _Basis = d(4)
-            ClickMain("BtnPishForms")
+            TestEnv.ClickMain("BtnPishForms")
         Next
         ' Monthly pay: the base pay of group 1 or 5 in 1370 (400 or 620 points times the year's
         ' factor 100) and a job allowance of 20000 or 100000; 12 months at 9% or 6 at 22.5%.

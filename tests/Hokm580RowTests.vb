@@ -27,8 +27,7 @@ Public Class Hokm580RowTests
         ClsGlobal._Date_Max_For_Edition = 14041229
         ClsGlobal._End_Date_License = 14041229
         TestEnv.SignIn([Enum].GetValues(GetType(ClsGlobal._Permission_Bazneshastegi)).Cast(Of Integer).Distinct().ToArray())
-        _Prs = New ClsPrsAccess()._Insert(New ClsPrs.InfoTable With {._Code = "11111111", ._Name = "Ali", ._Family = "Rezaei", ._NFather = "Reza",
-                ._Jensiat = "1", ._DtBorn = "1340/01/01", ._CMeli = "1111111100", ._ShSh = "12", ._dtEstekhdam = "1370/01/01"})
+        _Prs = TestEnv.TwoPersons()(0)
         _Tmr.Start()
     End Sub
 
@@ -122,12 +121,7 @@ Public Class Hokm580RowTests
     End Function
 
     Private Sub Issue()
-        Dim m = TestEnv.OpenMain()
-        Try
-            TestEnv.Click(m, "BtnPishForms")
-        Finally
-            m.Close()
-        End Try
+        TestEnv.ClickMain("BtnPishForms")
         Assert.True(_Error Is Nothing, If(_Error Is Nothing, "", _Error.ToString()))
         Assert.True(Shown.Contains("FrmInsertHokm580"), "no decree dialog: " & String.Join(", ", Shown) & " | " & String.Join(" | ", TestEnv.Messages))
     End Sub

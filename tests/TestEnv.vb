@@ -79,6 +79,22 @@ Public Module TestEnv
         Return f
     End Function
 
+    ' Clicks a command of the main window, opened as a licensed start opens it, and closes it.
+    Friend Sub ClickMain(button As String)
+        Dim f = OpenMain()
+        Try
+            Click(f, button)
+        Finally
+            f.Close()
+        End Try
+    End Sub
+
+    ' Two persons (11111111, 22222222) registered with what the retirement forms read.
+    Public Function TwoPersons() As List(Of Long)
+        Return {"11111111", "22222222"}.Select(Function(c) New ClsPrsAccess()._Insert(New ClsPrs.InfoTable With {._Code = c, ._Name = "Ali", ._Family = "Rezaei" & c.Substring(0, 1), ._NFather = "Reza",
+            ._Jensiat = "1", ._DtBorn = "1340/01/01", ._CMeli = c & "00", ._ShSh = "12", ._dtEstekhdam = "1370/01/01"})).ToList()
+    End Function
+
     ' Clicks a ribbon or menu command of a form as the user does: its tool strip item.
     Public Sub Click(f As Form, name As String)
         Dim item = FindItem(f.Controls, name)
