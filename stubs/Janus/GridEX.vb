@@ -869,7 +869,8 @@ Namespace Janus.Windows.GridEX
             Try
                 Fresh()
                 Dim n = Items.Count + If(AddOn, 1, 0) + If(TotalOn, 1, 0)
-                If (_colsDirty OrElse Dgv.RowCount <> n) AndAlso Dgv.IsCurrentCellInEditMode Then Dgv.CancelEdit() : Dgv.EndEdit()
+                Dim fit = _colsDirty OrElse Dgv.RowCount <> n
+                If fit AndAlso Dgv.IsCurrentCellInEditMode Then Dgv.CancelEdit() : Dgv.EndEdit()
                 If _colsDirty Then BuildCols()
                 If Dgv.Columns.Count = 0 Then Return
                 If Dgv.RowCount <> n Then
@@ -890,6 +891,17 @@ Namespace Janus.Windows.GridEX
                     Next
                 End If
                 If Flt.Columns.Count > 0 AndAlso Flt.RowCount <> 1 Then Flt.RowCount = 1
+                ' Filled columns keep their header and first values readable; the grid scrolls sideways.
+                If _autoResize AndAlso fit Then
+                    For Each d As DataGridViewColumn In Dgv.Columns
+                        If Not d.Visible OrElse d.AutoSizeMode = DataGridViewAutoSizeColumnMode.None Then Continue For
+                        Dim w = d.HeaderCell.PreferredSize.Width
+                        For i = 0 To Math.Min(n, 50) - 1
+                            w = Math.Max(w, Dgv.Rows(i).Cells(d.Index).PreferredSize.Width)
+                        Next
+                        d.MinimumWidth = Math.Max(20, w)
+                    Next
+                End If
                 Dgv.Invalidate()
                 Flt.Invalidate()
             Catch ex As Exception
