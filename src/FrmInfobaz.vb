@@ -160,11 +160,11 @@ Partial Public Class FrmInfobaz
     End Sub
     ''' <summary>
     ''' LoadData runs before _intialize, so the grids are bound before their value lists are filled.
-    ''' Both run on every load.
+    ''' A caller that filled the lists itself (FrmMain) keeps the values it chose in them.
     ''' </summary>
-    Private Sub Frm580_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Frm580_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         LoadData()
-        _intialize()
+        If IsNothing(CmbRank.DataSource) Then _intialize()
     End Sub
 
     Private Sub BtnCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnCancel.Click

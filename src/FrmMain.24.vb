@@ -532,6 +532,11 @@ Partial Friend Class FrmMain
             _Frm._ShowCheck = False
             _Frm.StartPosition = FormStartPosition.Manual
             _Frm.Location = New Point(0, 0)
+            If _Selection = ClsPrintAllFormView.Selection.Insurance_Export Then
+                _Frm._DataView_Called = New DataView(New ClsTbInsuranceAccess().Search_ClsTbPrsInsuranceView(New ClsTbPrsInsuranceView.InfoTable))
+            ElseIf _Selection = ClsPrintAllFormView.Selection.Takafol_Export Then
+                _Frm._DataView_Called = New DataView(New ClsTbTakafolAccess()._Search_PrsTakafolView(New ClsTbPrsTakafolView.InfoTable))
+            End If
             If _Frm.ShowDialog() <> Windows.Forms.DialogResult.OK Then Exit Sub
 
             Dim _Save As New SaveFileDialog

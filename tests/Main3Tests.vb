@@ -147,12 +147,15 @@ Public Class Main3Tests
         End Try
     End Sub
 
-    ' Both exports list the approved forms and write the chosen retiree to the file named.
+    ' Each export lists its own rows and writes them to the file named: the persons with their
+    ' insurance, the persons with their dependants.
     <Fact>
     Public Sub ExportsWriteTheirFiles()
         TestEnv.Fresh()
         TestEnv.SignIn(68)
-        Person("1002", ClsGlobal._StateHokm._New)
+        Dim id = Person("1002", ClsGlobal._StateHokm._New)
+        Call New ClsTbInsuranceAccess().Insert(New ClsTbInsuranceData.InfoTable With {._ID_TbPrs = id, ._Primary_TbInsurance = 1, ._One_TbInsurance = 2})
+        Call New ClsTbTakafolAccess()._Insert(New ClsTbTakafolData.InfoTable With {._Id_TbPrs = id, ._Name_TbTakafol = "Sara", ._Family_TbTakafol = "Karimi", ._Nesbat_TbTakafol = 1, ._Jensiat_TbTakafol = 2})
         Dim m = TestEnv.OpenMain()
         Try
             For Each b In {"BtnExportPrs", "BtnExportTakafol"}
@@ -165,7 +168,10 @@ Public Class Main3Tests
                               End If
                               FileName(f, file)
                           End Sub)
-                Assert.Contains("Karimi1002", IO.File.ReadAllText(file))
+                Dim t = IO.File.ReadAllText(file), own = If(b = "BtnExportPrs", "Primary_TbInsurance", "Sara")
+                Assert.Contains("Karimi1002", t)
+                Assert.Contains(own, t)
+                Assert.DoesNotContain(If(b = "BtnExportPrs", "Sara", "Primary_TbInsurance"), t)
             Next
         Finally
             m.Close()
