@@ -291,11 +291,11 @@ Partial Friend Class FrmMain
     End Sub
 
     Private Sub BtnReportBedehiKosor_Estesnai_InputData_Click(ByVal sender As Object, ByVal e As Janus.Windows.Ribbon.CommandEventArgs) Handles BtnReportBedehiKosor_Estesnai_InputData.Click
-        _Show_ReportOne(FrmReportOne.Type_Select._BedehiKosor_All, BtnReportBedehiKosor_Estesnai.Text & " - " & BtnReportBedehiKosor_Estesnai_InputData.Text)
+        _Show_ReportOne(FrmReportOne.Type_Select._BedehiKosor_Estesnaii_InputData, BtnReportBedehiKosor_Estesnai.Text & " - " & BtnReportBedehiKosor_Estesnai_InputData.Text)
     End Sub
 
     Private Sub BtnReportBedehiKosor_Estesnai_Form580Data_Click(ByVal sender As Object, ByVal e As Janus.Windows.Ribbon.CommandEventArgs) Handles BtnReportBedehiKosor_Estesnai_Form580Data.Click
-        _Show_ReportOne(FrmReportOne.Type_Select._Form580_All, BtnReportBedehiKosor_Estesnai.Text & " - " & BtnReportBedehiKosor_Estesnai_Form580Data.Text)
+        _Show_ReportOne(FrmReportOne.Type_Select._BedehiKosor_Estesnaii_Form580Data, BtnReportBedehiKosor_Estesnai.Text & " - " & BtnReportBedehiKosor_Estesnai_Form580Data.Text)
     End Sub
 
     ''' <summary>

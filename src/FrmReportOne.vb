@@ -15,6 +15,8 @@ Friend Class FrmReportOne
         _Form580_All = 1
         _Form580_By_Year = 2
         _BedehiKosor_All = 3
+        _BedehiKosor_Estesnaii_InputData = 4
+        _BedehiKosor_Estesnaii_Form580Data = 5
 
     End Enum
     ''' <summary>
@@ -34,7 +36,7 @@ Friend Class FrmReportOne
         Dim _CS As GridEXColumnSet
         Dim _c As GridEXColumn
         Select Case _Type_Select
-            Case Type_Select._BedehiKosor_All
+            Case Type_Select._BedehiKosor_All, Type_Select._BedehiKosor_Estesnaii_InputData
                 Grdinfo.RootTable.CellLayoutMode = Janus.Windows.GridEX.CellLayoutMode.UseColumnSets
                 _CS = New GridEXColumnSet
                 _CS.Key = "ClsTb22"
@@ -352,9 +354,11 @@ Friend Class FrmReportOne
     Private Sub FrmSelectOkBedehiKosor_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         _Initialize()
         Select Case _Type_Select
-            Case Type_Select._BedehiKosor_All
+            Case Type_Select._BedehiKosor_All, Type_Select._BedehiKosor_Estesnaii_InputData
                 Dim Cls As New ClsTbDBedehiKosorView.infoTable
                 Cls._Status = 1
+                ' The exceptional extra-years report lists those debts forms only, as entered.
+                If _Type_Select = Type_Select._BedehiKosor_Estesnaii_InputData Then Cls._Type_Bedhi = ClsGlobal._TypeBedehiKosor.Erfaghi_Estesnaii
                 Dim Cl580 As New ClsDomain(ClsGlobal._Enum._StateHokm, False)
                 Dim _Cls As New ClsDomain(ClsGlobal._Enum._TypeGovahiBedehiKosor, False)
                 ' Every domain name is overwritten with "*" before binding. Each service-type
@@ -373,10 +377,23 @@ Friend Class FrmReportOne
                 Grdinfo.RootTable.Columns("HagholTadris").ValueList.PopulateValueList(_Cls.DefaultView, "Id_Domain", "Name_Domain")
                 Grdinfo.RootTable.Columns("Sayer").ValueList.PopulateValueList(_Cls.DefaultView, "Id_Domain", "Name_Domain")
                 Grdinfo.DataSource = New ClsTbDBedehiKosorAccess()._Search_ReportOne(Cls, Nothing)
-            Case Type_Select._Form580_All
+            Case Type_Select._Form580_All, Type_Select._BedehiKosor_Estesnaii_Form580Data
                 Dim Cls As New ClsTbH580HistoryView.InfoTable
 
-                Grdinfo.DataSource = New ClsTbH580Access()._SearchView_ClsTbH580HistoryView(Cls, Nothing)
+                Dim _View As New DataView(New ClsTbH580Access()._SearchView_ClsTbH580HistoryView(Cls, Nothing))
+                If _Type_Select = Type_Select._BedehiKosor_Estesnaii_Form580Data Then
+                    ' The Form 580 forms whose service periods hold exceptional extra years.
+                    Dim _One As New ClsTbOne.InfoTable
+                    _One._Sharhe = ClsGlobal.GetString_Type_Savabegh_One(ClsGlobal._Type_Savabegh_One._Erfaghi_Estesnai)
+                    _One._Type_For_Form_TbOne = ClsGlobal._Type_For_Form._Form580
+                    _One._Selection = ClsGlobal._Selection._By_Header
+                    Dim _Ids As String = "0"
+                    For Each _Row As DataRow In New ClsTbOneAccess()._Search(_One).Rows
+                        _Ids &= "," & CLng(_Row(ClsTbOne._ID_TbH580))
+                    Next
+                    _View.RowFilter = "ID_TbH580 in (" & _Ids & ")"
+                End If
+                Grdinfo.DataSource = _View
         End Select
     End Sub
 
