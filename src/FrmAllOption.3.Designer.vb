@@ -85,10 +85,10 @@ Partial Class FrmAllOption
         'Ckb_Form580_FogholadeModiriat_Defined 
         Me.Ckb_Form580_FogholadeModiriat_Defined.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.Ckb_Form580_FogholadeModiriat_Defined.BackColor = System.Drawing.Color.Transparent
-        Me.Ckb_Form580_FogholadeModiriat_Defined.Location = New System.Drawing.Point(345, 182)
+        Me.Ckb_Form580_FogholadeModiriat_Defined.Location = New System.Drawing.Point(380, 182)
         Me.Ckb_Form580_FogholadeModiriat_Defined.Name = "Ckb_Form580_FogholadeModiriat_Defined"
         Me.Ckb_Form580_FogholadeModiriat_Defined.RightToLeft = System.Windows.Forms.RightToLeft.Yes
-        Me.Ckb_Form580_FogholadeModiriat_Defined.Size = New System.Drawing.Size(533, 18)
+        Me.Ckb_Form580_FogholadeModiriat_Defined.Size = New System.Drawing.Size(498, 18)
         Me.Ckb_Form580_FogholadeModiriat_Defined.TabIndex = 4
         Me.Ckb_Form580_FogholadeModiriat_Defined.Text = "محاسبه مجدد امتیاز فوق العاده مدیریت بر حسب مقادیر فرم تعیین فوق العاده مدیریت پس" & _
             "ت ها"
@@ -97,10 +97,10 @@ Partial Class FrmAllOption
         'Ckb_Form580_FogholadeSakhtiKar_Defined 
         Me.Ckb_Form580_FogholadeSakhtiKar_Defined.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.Ckb_Form580_FogholadeSakhtiKar_Defined.BackColor = System.Drawing.Color.Transparent
-        Me.Ckb_Form580_FogholadeSakhtiKar_Defined.Location = New System.Drawing.Point(315, 158)
+        Me.Ckb_Form580_FogholadeSakhtiKar_Defined.Location = New System.Drawing.Point(380, 158)
         Me.Ckb_Form580_FogholadeSakhtiKar_Defined.Name = "Ckb_Form580_FogholadeSakhtiKar_Defined"
         Me.Ckb_Form580_FogholadeSakhtiKar_Defined.RightToLeft = System.Windows.Forms.RightToLeft.Yes
-        Me.Ckb_Form580_FogholadeSakhtiKar_Defined.Size = New System.Drawing.Size(563, 18)
+        Me.Ckb_Form580_FogholadeSakhtiKar_Defined.Size = New System.Drawing.Size(498, 18)
         Me.Ckb_Form580_FogholadeSakhtiKar_Defined.TabIndex = 4
         Me.Ckb_Form580_FogholadeSakhtiKar_Defined.Text = "محاسبه مجدد امتیاز فوق العاده سختی کار بر حسب مقادیر فرم تعیین فوق العاده سختی ک" & _
             "ار پست ها"

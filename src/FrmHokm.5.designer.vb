@@ -306,6 +306,7 @@ Partial Class FrmHokm
         Me.NumRozExp.Name = "NumRozExp"
         Me.NumRozExp.Size = New System.Drawing.Size(53, 21)
         Me.NumRozExp.TabIndex = 86
+        Me.NumRozExp.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.NumRozExp.VisualStyle = Janus.Windows.GridEX.VisualStyle.Office2003
         '
         'NumMahExp
@@ -315,6 +316,7 @@ Partial Class FrmHokm
         Me.NumMahExp.Name = "NumMahExp"
         Me.NumMahExp.Size = New System.Drawing.Size(53, 21)
         Me.NumMahExp.TabIndex = 86
+        Me.NumMahExp.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.NumMahExp.VisualStyle = Janus.Windows.GridEX.VisualStyle.Office2003
         '
         'NumSalExp
@@ -324,6 +326,7 @@ Partial Class FrmHokm
         Me.NumSalExp.Name = "NumSalExp"
         Me.NumSalExp.Size = New System.Drawing.Size(53, 21)
         Me.NumSalExp.TabIndex = 86
+        Me.NumSalExp.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.NumSalExp.VisualStyle = Janus.Windows.GridEX.VisualStyle.Office2003
         '
         'GrpSanavatDolKh
@@ -384,6 +387,7 @@ Partial Class FrmHokm
         Me.NumRozDol.Name = "NumRozDol"
         Me.NumRozDol.Size = New System.Drawing.Size(53, 21)
         Me.NumRozDol.TabIndex = 86
+        Me.NumRozDol.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.NumRozDol.VisualStyle = Janus.Windows.GridEX.VisualStyle.Office2003
         '
         'NumMahDol
@@ -393,6 +397,7 @@ Partial Class FrmHokm
         Me.NumMahDol.Name = "NumMahDol"
         Me.NumMahDol.Size = New System.Drawing.Size(53, 21)
         Me.NumMahDol.TabIndex = 86
+        Me.NumMahDol.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.NumMahDol.VisualStyle = Janus.Windows.GridEX.VisualStyle.Office2003
         '
         'numSalDol
@@ -402,6 +407,7 @@ Partial Class FrmHokm
         Me.numSalDol.Name = "numSalDol"
         Me.numSalDol.Size = New System.Drawing.Size(53, 21)
         Me.numSalDol.TabIndex = 86
+        Me.numSalDol.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.numSalDol.VisualStyle = Janus.Windows.GridEX.VisualStyle.Office2003
         '
         'NumHJebhe
@@ -438,6 +444,7 @@ Partial Class FrmHokm
         Me.NumOladKh.Name = "NumOladKh"
         Me.NumOladKh.Size = New System.Drawing.Size(55, 21)
         Me.NumOladKh.TabIndex = 85
+        Me.NumOladKh.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.NumOladKh.VisualStyle = Janus.Windows.GridEX.VisualStyle.Office2003
         '
         'CmbReshtehShoghliKh
@@ -560,6 +567,7 @@ Partial Class FrmHokm
         Me.NumGradeKhOld.Name = "NumGradeKhOld"
         Me.NumGradeKhOld.Size = New System.Drawing.Size(54, 21)
         Me.NumGradeKhOld.TabIndex = 74
+        Me.NumGradeKhOld.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.NumGradeKhOld.VisualStyle = Janus.Windows.GridEX.VisualStyle.Office2003
         '
         'NumGradeKhNew
@@ -570,6 +578,7 @@ Partial Class FrmHokm
         Me.NumGradeKhNew.Name = "NumGradeKhNew"
         Me.NumGradeKhNew.Size = New System.Drawing.Size(52, 21)
         Me.NumGradeKhNew.TabIndex = 73
+        Me.NumGradeKhNew.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.NumGradeKhNew.VisualStyle = Janus.Windows.GridEX.VisualStyle.Office2003
         '
         'CmbRotbeHerfeiKhOld
@@ -624,6 +633,7 @@ Partial Class FrmHokm
         Me.NumTabagheOld.Name = "NumTabagheOld"
         Me.NumTabagheOld.Size = New System.Drawing.Size(52, 21)
         Me.NumTabagheOld.TabIndex = 68
+        Me.NumTabagheOld.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.NumTabagheOld.VisualStyle = Janus.Windows.GridEX.VisualStyle.Office2003
         '
         'NumTabagheNew
@@ -635,6 +645,7 @@ Partial Class FrmHokm
         Me.NumTabagheNew.Name = "NumTabagheNew"
         Me.NumTabagheNew.Size = New System.Drawing.Size(52, 21)
         Me.NumTabagheNew.TabIndex = 67
+        Me.NumTabagheNew.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.NumTabagheNew.Value = 1
         Me.NumTabagheNew.VisualStyle = Janus.Windows.GridEX.VisualStyle.Office2003
         '

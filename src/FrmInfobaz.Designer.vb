@@ -221,6 +221,7 @@ Partial Class FrmInfobaz
         Me.NumDarman.ReadOnly = True
         Me.NumDarman.Size = New System.Drawing.Size(44, 22)
         Me.NumDarman.TabIndex = 26
+        Me.NumDarman.RightToLeft = System.Windows.Forms.RightToLeft.No
         '
         'GrpShenasnameh
         '
@@ -919,6 +920,7 @@ Partial Class FrmInfobaz
         Me.NumGradeRotbe.ReadOnly = True
         Me.NumGradeRotbe.Size = New System.Drawing.Size(43, 22)
         Me.NumGradeRotbe.TabIndex = 4
+        Me.NumGradeRotbe.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.NumGradeRotbe.Value = New Decimal(New Integer() {1, 0, 0, 0})
         '
         'numTabagheh
@@ -932,6 +934,7 @@ Partial Class FrmInfobaz
         Me.numTabagheh.ReadOnly = True
         Me.numTabagheh.Size = New System.Drawing.Size(43, 22)
         Me.numTabagheh.TabIndex = 4
+        Me.numTabagheh.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.numTabagheh.Value = New Decimal(New Integer() {1, 0, 0, 0})
         '
         'LblPost
@@ -1197,6 +1200,7 @@ Partial Class FrmInfobaz
         Me.NumSanavat.ReadOnly = True
         Me.NumSanavat.Size = New System.Drawing.Size(43, 22)
         Me.NumSanavat.TabIndex = 24
+        Me.NumSanavat.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.NumSanavat.Value = New Decimal(New Integer() {30, 0, 0, 0})
         '
         'Label5
@@ -1231,6 +1235,7 @@ Partial Class FrmInfobaz
         Me.NumMah.ReadOnly = True
         Me.NumMah.Size = New System.Drawing.Size(43, 22)
         Me.NumMah.TabIndex = 25
+        Me.NumMah.RightToLeft = System.Windows.Forms.RightToLeft.No
         '
         'LblDtBazneshastegi
         '
@@ -1265,6 +1270,7 @@ Partial Class FrmInfobaz
         Me.NumRoz.ReadOnly = True
         Me.NumRoz.Size = New System.Drawing.Size(43, 22)
         Me.NumRoz.TabIndex = 27
+        Me.NumRoz.RightToLeft = System.Windows.Forms.RightToLeft.No
         '
         'Label3
         '

@@ -116,6 +116,7 @@ Partial Class FrmInsert580One
         Me.NumDay.Name = "NumDay"
         Me.NumDay.Size = New System.Drawing.Size(57, 21)
         Me.NumDay.TabIndex = 3
+        Me.NumDay.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.NumDay.VisualStyle = Janus.Windows.GridEX.VisualStyle.Office2003
         '
         'NumMonth
@@ -125,6 +126,7 @@ Partial Class FrmInsert580One
         Me.NumMonth.Name = "NumMonth"
         Me.NumMonth.Size = New System.Drawing.Size(57, 21)
         Me.NumMonth.TabIndex = 3
+        Me.NumMonth.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.NumMonth.VisualStyle = Janus.Windows.GridEX.VisualStyle.Office2003
         '
         'NumYear
@@ -133,6 +135,7 @@ Partial Class FrmInsert580One
         Me.NumYear.Name = "NumYear"
         Me.NumYear.Size = New System.Drawing.Size(57, 21)
         Me.NumYear.TabIndex = 3
+        Me.NumYear.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.NumYear.VisualStyle = Janus.Windows.GridEX.VisualStyle.Office2003
         '
         'Label6
@@ -235,6 +238,7 @@ Partial Class FrmInsert580One
         Me.NumDayBime.Name = "NumDayBime"
         Me.NumDayBime.Size = New System.Drawing.Size(57, 21)
         Me.NumDayBime.TabIndex = 3
+        Me.NumDayBime.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.NumDayBime.VisualStyle = Janus.Windows.GridEX.VisualStyle.Office2003
         '
         'NumMonthBime
@@ -244,6 +248,7 @@ Partial Class FrmInsert580One
         Me.NumMonthBime.Name = "NumMonthBime"
         Me.NumMonthBime.Size = New System.Drawing.Size(57, 21)
         Me.NumMonthBime.TabIndex = 3
+        Me.NumMonthBime.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.NumMonthBime.VisualStyle = Janus.Windows.GridEX.VisualStyle.Office2003
         '
         'NumYearBime
@@ -252,6 +257,7 @@ Partial Class FrmInsert580One
         Me.NumYearBime.Name = "NumYearBime"
         Me.NumYearBime.Size = New System.Drawing.Size(57, 21)
         Me.NumYearBime.TabIndex = 3
+        Me.NumYearBime.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.NumYearBime.VisualStyle = Janus.Windows.GridEX.VisualStyle.Office2003
         '
         'Label7

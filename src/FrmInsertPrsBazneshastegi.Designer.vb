@@ -615,6 +615,7 @@ Partial Class FrmInsertPrsBazneshastegi
         Me.numTabagheh.Name = "numTabagheh"
         Me.numTabagheh.Size = New System.Drawing.Size(43, 22)
         Me.numTabagheh.TabIndex = 5
+        Me.numTabagheh.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.numTabagheh.Value = New Decimal(New Integer() {1, 0, 0, 0})
         '
         'CmbBimebAZNESHASTEGI
@@ -976,6 +977,7 @@ Partial Class FrmInsertPrsBazneshastegi
         Me.NumGradeRotbe.Name = "NumGradeRotbe"
         Me.NumGradeRotbe.Size = New System.Drawing.Size(45, 22)
         Me.NumGradeRotbe.TabIndex = 9
+        Me.NumGradeRotbe.RightToLeft = System.Windows.Forms.RightToLeft.No
         '
         'Label8
         '

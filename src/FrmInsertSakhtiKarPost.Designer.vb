@@ -160,6 +160,7 @@ Partial Class FrmInsertSakhtiKarPost
         Me.NumValue.Name = "NumValue"
         Me.NumValue.Size = New System.Drawing.Size(74, 21)
         Me.NumValue.TabIndex = 1
+        Me.NumValue.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.NumValue.VisualStyle = Janus.Windows.GridEX.VisualStyle.Office2003
         '
         'Label1

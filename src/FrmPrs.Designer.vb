@@ -950,6 +950,7 @@ Partial Class FrmPrs
         Me.NumSanavat.ReadOnly = True
         Me.NumSanavat.Size = New System.Drawing.Size(43, 22)
         Me.NumSanavat.TabIndex = 11
+        Me.NumSanavat.RightToLeft = System.Windows.Forms.RightToLeft.No
         '
         'Label6
         '
@@ -971,6 +972,7 @@ Partial Class FrmPrs
         Me.NumMah.ReadOnly = True
         Me.NumMah.Size = New System.Drawing.Size(43, 22)
         Me.NumMah.TabIndex = 12
+        Me.NumMah.RightToLeft = System.Windows.Forms.RightToLeft.No
         '
         'Label3
         '
@@ -1003,6 +1005,7 @@ Partial Class FrmPrs
         Me.NumRoz.ReadOnly = True
         Me.NumRoz.Size = New System.Drawing.Size(43, 22)
         Me.NumRoz.TabIndex = 13
+        Me.NumRoz.RightToLeft = System.Windows.Forms.RightToLeft.No
         '
         'GrdInfoLast
         '
@@ -1098,6 +1101,7 @@ Partial Class FrmPrs
         Me.NumGorohErfaghi.ReadOnly = True
         Me.NumGorohErfaghi.Size = New System.Drawing.Size(43, 22)
         Me.NumGorohErfaghi.TabIndex = 4
+        Me.NumGorohErfaghi.RightToLeft = System.Windows.Forms.RightToLeft.No
         '
         'NumGorohTashvighi
         '
@@ -1108,6 +1112,7 @@ Partial Class FrmPrs
         Me.NumGorohTashvighi.ReadOnly = True
         Me.NumGorohTashvighi.Size = New System.Drawing.Size(43, 22)
         Me.NumGorohTashvighi.TabIndex = 4
+        Me.NumGorohTashvighi.RightToLeft = System.Windows.Forms.RightToLeft.No
         '
         'numTabagheh
         '
@@ -1119,6 +1124,7 @@ Partial Class FrmPrs
         Me.numTabagheh.ReadOnly = True
         Me.numTabagheh.Size = New System.Drawing.Size(43, 22)
         Me.numTabagheh.TabIndex = 4
+        Me.numTabagheh.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.numTabagheh.Value = New Decimal(New Integer() {1, 0, 0, 0})
         '
         'CmbIsar

@@ -328,6 +328,7 @@ Partial Class FrmPrsBazneshastegi
     Me.NumDarman.ReadOnly = True
     Me.NumDarman.Size = New System.Drawing.Size(44, 22)
     Me.NumDarman.TabIndex = 26
+    Me.NumDarman.RightToLeft = System.Windows.Forms.RightToLeft.No
     '
     'GrpShenasnameh
     '
@@ -947,6 +948,7 @@ Partial Class FrmPrsBazneshastegi
     Me.numTabagheh.ReadOnly = True
     Me.numTabagheh.Size = New System.Drawing.Size(43, 22)
     Me.numTabagheh.TabIndex = 4
+    Me.numTabagheh.RightToLeft = System.Windows.Forms.RightToLeft.No
     Me.numTabagheh.Value = New Decimal(New Integer() {1, 0, 0, 0})
     '
     'LblPost
@@ -1190,6 +1192,7 @@ Partial Class FrmPrsBazneshastegi
     Me.NumSanavat.ReadOnly = True
     Me.NumSanavat.Size = New System.Drawing.Size(43, 22)
     Me.NumSanavat.TabIndex = 24
+    Me.NumSanavat.RightToLeft = System.Windows.Forms.RightToLeft.No
     Me.NumSanavat.Value = New Decimal(New Integer() {30, 0, 0, 0})
     '
     'Label5
@@ -1224,6 +1227,7 @@ Partial Class FrmPrsBazneshastegi
     Me.NumMah.ReadOnly = True
     Me.NumMah.Size = New System.Drawing.Size(43, 22)
     Me.NumMah.TabIndex = 25
+    Me.NumMah.RightToLeft = System.Windows.Forms.RightToLeft.No
     '
     'LblDtBazneshastegi
     '
@@ -1258,6 +1262,7 @@ Partial Class FrmPrsBazneshastegi
     Me.NumRoz.ReadOnly = True
     Me.NumRoz.Size = New System.Drawing.Size(43, 22)
     Me.NumRoz.TabIndex = 27
+    Me.NumRoz.RightToLeft = System.Windows.Forms.RightToLeft.No
     '
     'Label3
     '

@@ -1,0 +1,121 @@
+Imports System.Windows.Forms
+
+' Issue 24 item 2, issue 28 items 3 and 4: number boxes and two settings the user could not read
+' under Mono in right-to-left forms.
+Public Class NumberBoxTests
+
+    ' Runs click; when form T shows, act sees it (and closes it). True if it showed.
+    Private Shared Function Opens(Of T As Form)(click As Action, act As Action(Of T)) As Boolean
+        Dim seen = False
+        Dim tm As New Timer With {.Interval = 100}
+        AddHandler tm.Tick, Sub()
+                                Dim f = Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(x) x.Visible)
+                                If f Is Nothing OrElse seen OrElse Application.OpenForms.Cast(Of Form).Any(Function(x) x.GetType().Name = "MessageBoxForm") Then Return
+                                seen = True
+                                tm.Stop()
+                                act(f)
+                            End Sub
+        tm.Start()
+        click()
+        tm.Stop()
+        Return seen
+    End Function
+
+    ' The boxes whose value is drawn under their spin buttons (which lie over the right end of
+    ' the box's text): a value aligned to the right, as right to left aligns it, can't be seen.
+    Private Shared Function Hidden(f As Form, ParamArray names() As String) As String()
+        Return names.Where(Function(n)
+                               Dim b = CType(f.GetType().GetProperty(n, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(f), NumericUpDown)
+                               Dim spin = b.Controls.Cast(Of Control).First(Function(c) Not TypeOf c Is TextBox)
+                               Dim box = b.Controls.OfType(Of TextBox)().First()
+                               Dim w = TextRenderer.MeasureText(b.Text, b.Font, Drawing.Size.Empty, TextFormatFlags.NoPadding).Width
+                               Dim right = (b.RightToLeft = RightToLeft.Yes) <> (b.TextAlign = HorizontalAlignment.Right)
+                               Return If(right, box.Right - w, box.Left) + w > spin.Left
+                           End Function).ToArray()
+    End Function
+
+    ' The decree form, opened as the program opens it, shows class, grade, children and the
+    ' service counters (a decree of 1401: the civil service tab).
+    <Fact>
+    Public Sub DecreeFormShowsClassGradeChildrenAndService()
+        TestEnv.Fresh()
+        ClsGlobal._CurrentMantaghe = ClsGlobal._Manategh._Setad_MadaresGhir
+        ClsGlobal._Date_Max = 14041229
+        ClsGlobal._Date_Max_For_Edition = 14041229
+        ClsGlobal._End_Date_License = 14041229
+        TestEnv.SignIn(108)
+        Call New ClsPrsAccess()._Insert(New ClsPrs.InfoTable With {._Code = "12345678", ._Name = "Ali", ._Family = "Rezaei", ._NFather = "Reza", ._Jensiat = "1"})
+        Dim m = TestEnv.OpenMain()
+        Dim unseen As String() = Nothing
+        Try
+            Dim tm As New Timer With {.Interval = 100}
+            AddHandler tm.Tick, Sub()
+                                    Dim h = Application.OpenForms.OfType(Of FrmHokm)().FirstOrDefault(Function(x) x.Visible)
+                                    If h Is Nothing Then Return
+                                    tm.Stop()
+                                    unseen = Hidden(h, "NumTabagheNew", "NumTabagheOld", "NumGradeKhNew", "NumGradeKhOld", "NumOladKh", "NumSalExp", "NumMahExp", "NumRozExp", "numSalDol", "NumMahDol", "NumRozDol")
+                                    h.Close()
+                                End Sub
+            tm.Start()
+            Assert.True(Opens(Of FrmInsertHokmJanus)(Sub() TestEnv.Click(m, "BtnPishHokm"), Sub(f)
+                                                                                               f.TxtCode.Text = "12345678"
+                                                                                               f.txtDtEjra.Text = "1401/07/01"
+                                                                                               f.TxtCodeType.Text = CInt(ClsGlobal._TypeHokm.SabtAvalieh).ToString
+                                                                                               f.BtnOk.PerformClick()
+                                                                                               f.Close()
+                                                                                           End Sub))
+            tm.Stop()
+        Finally
+            m.Close()
+        End Try
+        Assert.True(unseen IsNot Nothing, String.Join(" | ", TestEnv.Messages))
+        Assert.True(Not unseen.Any(), String.Join(", ", unseen))
+    End Sub
+
+    ' The person's views and entry forms, the post score dialog and Form 580's service step show
+    ' their number boxes' values.
+    <Fact>
+    Public Sub OtherNumberBoxesShowTheirValues()
+        TestEnv.Fresh()
+        Dim boxes As New Dictionary(Of Func(Of Form), String()) From {
+            {Function() New FrmInfobaz, {"NumDarman", "NumGradeRotbe", "numTabagheh", "NumSanavat", "NumMah", "NumRoz"}},
+            {Function() New FrmPrs, {"NumSanavat", "NumMah", "NumRoz", "NumGorohErfaghi", "NumGorohTashvighi", "numTabagheh"}},
+            {Function() New FrmPrsBazneshastegi, {"NumDarman", "numTabagheh", "NumSanavat", "NumMah", "NumRoz"}},
+            {Function() New FrmInsertPrsBazneshastegi, {"numTabagheh", "NumGradeRotbe"}},
+            {Function() New FrmInsertSakhtiKarPost, {"NumValue"}},
+            {Function() New FrmInsert580One, {"NumDay", "NumMonth", "NumYear", "NumDayBime", "NumMonthBime", "NumYearBime"}}}
+        Dim unseen As New List(Of String)
+        For Each b In boxes
+            Dim f = b.Key()()
+            f.Show()
+            Application.DoEvents()
+            unseen.AddRange(Hidden(f, b.Value).Select(Function(n) f.Name & "." & n))
+            f.Close()
+        Next
+        Assert.True(Not unseen.Any(), String.Join(", ", unseen))
+    End Sub
+
+    ' Form 580 settings: the two switches for using the posts' scores show their box and their
+    ' text beside the versions grid, not under it.
+    <Fact>
+    Public Sub Form580PostScoreSettingsShowTheirState()
+        TestEnv.Fresh()
+        TestEnv.SignIn(61)
+        Dim m = TestEnv.OpenMain()
+        Dim covered As New List(Of String)
+        Try
+            Assert.True(Opens(Of FrmAllOption)(Sub() TestEnv.Click(m, "Btn_Form580_Options"), Sub(f)
+                                                                                                 Dim grid = f.GrdInfo_NoskheForm580.Bounds
+                                                                                                 For Each c As CheckBox In {f.Ckb_Form580_FogholadeSakhtiKar_Defined, f.Ckb_Form580_FogholadeModiriat_Defined}
+                                                                                                     ' The box is drawn at the check box's left end, the text after it.
+                                                                                                     If c.Bounds.IntersectsWith(grid) OrElse Not c.Parent.ClientRectangle.Contains(c.Bounds) OrElse
+                                                                                                         16 + TextRenderer.MeasureText(c.Text, c.Font).Width > c.Width Then covered.Add(c.Name)
+                                                                                                 Next
+                                                                                                 f.Close()
+                                                                                             End Sub))
+        Finally
+            m.Close()
+        End Try
+        Assert.True(Not covered.Any(), String.Join(", ", covered))
+    End Sub
+End Class
