@@ -14,6 +14,7 @@ Partial Public Class FrmBedhiOKosorStage
         Dim _Row As GridEXRow = GrdInfo.CurrentRow
         Dim _Frm As New FrmInsertDBedehiKosor
         _Frm._Var_TypeBedehiKosor = _Var_TypeBedehiKosor
+        _Frm._DtEjra = _DtEjra
         _Frm._Intialize(ClsGlobal._TypeGovahiBedehiKosor.Na_Mo_in)
         _Frm._Nserial_HBedehiKosor = _Nserial
         _Frm._Nserial_prs = _Id_Prs

@@ -190,6 +190,9 @@ Partial Public Class FrmBedhiOKosorStage
             Dim _BedMos9 As Long = 0
             Dim _BedMos13_5 As Long = 0
             Dim _BedDol As Long = 0
+            ' Both debts start at 0, so with no period left none is shown.
+            NumBedhiMos.Text = 0
+            numBedhiDol.Text = 0
 
             ' Each row adds (base / 30) per day of service, with days counted as years * 360 +
             ' months * 30 + days. For example, a base of 30,000,000 and 1 year 2 months 5 days

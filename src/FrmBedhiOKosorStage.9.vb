@@ -314,6 +314,7 @@ Partial Public Class FrmBedhiOKosorStage
     Private Sub BtnNew_Click(ByVal sender As System.Object, ByVal e As Janus.Windows.UI.CommandBars.CommandEventArgs) Handles BtnNew.Click
         Dim _FrmInsertDBedehiKosor As New FrmInsertDBedehiKosor
         _FrmInsertDBedehiKosor._Var_TypeBedehiKosor = _Var_TypeBedehiKosor
+        _FrmInsertDBedehiKosor._DtEjra = _DtEjra
         ' The entry dialog opens in Joze_Zamanbandi mode, with the debt type of this screen and
         ' the header id this period will belong to.
         _FrmInsertDBedehiKosor._Intialize(ClsGlobal._TypeGovahiBedehiKosor.Na_Mo_in)

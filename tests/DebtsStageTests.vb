@@ -1,0 +1,88 @@
+Imports System.Windows.Forms
+
+' The debts stage form (issue 26, items 3 and 4): the hub's test kind, listed in the region
+' _Setad_MadaresGhir, opens FrmBedhiOKosorStage; its service periods are added, edited and
+' deleted through the period dialog, and the debt shown follows the periods left.
+Public Class DebtsStageTests
+    Implements IDisposable
+
+    Private WithEvents _Tmr As New Timer With {.Interval = 100}
+    Private ReadOnly _Seen As New HashSet(Of Form)
+    Private ReadOnly Debts As New List(Of String)
+    Private _End As String = "1369/01/01"
+
+    Public Sub New()
+        TestEnv.Fresh()
+        ClsGlobal._Date_Max = 14041229
+        ClsGlobal._Date_Max_For_Edition = 14041229
+        ClsGlobal._End_Date_License = 14041229
+        TestEnv.SignIn([Enum].GetValues(GetType(ClsGlobal._Permission_Bazneshastegi)).Cast(Of Integer).Distinct().ToArray())
+        TestEnv.TwoPersons()
+        ClsGlobal._CurrentMantaghe = ClsGlobal._Manategh._Setad_MadaresGhir
+        _Tmr.Start()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        _Tmr.Stop()
+    End Sub
+
+    ' Each new modal window is worked once, from the message loop: the hub gets the test kind, a
+    ' person and a date before 1370; the stage form is worked by Periods; the period dialog gets
+    ' a service period; any other window is closed.
+    Private Sub _Tmr_Tick(sender As Object, e As EventArgs) Handles _Tmr.Tick
+        Dim f = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(x) x.Visible AndAlso x.Modal AndAlso x.GetType().Name <> "MessageBoxForm")
+        If f Is Nothing OrElse Not _Seen.Add(f) Then Return
+        If TypeOf f Is FrmInsertBazneshastegi Then
+            Dim hub = CType(f, FrmInsertBazneshastegi)
+            hub.CmbTypeHokm.SelectedValue = CInt(ClsGlobal._AllTypeHokm._Test)
+            hub.TxtCode.Text = "11111111"
+            hub.txtDtEjra.Text = "1369/06/01"
+            hub.BeginInvoke(New Action(AddressOf hub.BtnOk.PerformClick))
+        ElseIf TypeOf f Is FrmBedhiOKosorStage Then
+            f.BeginInvoke(New Action(Sub() Periods(CType(f, FrmBedhiOKosorStage))))
+        ElseIf TypeOf f Is FrmInsertDBedehiKosor Then
+            f.BeginInvoke(New Action(Sub()
+                                         Dim d = CType(f, FrmInsertDBedehiKosor)
+                                         d.CmbTypeBedehi.SelectedValue = CInt(ClsGlobal._TypeGovahiBedehiKosor._Gharardadi)
+                                         d.CmbFor_TypeBedehi.SelectedValue = CInt(ClsGlobal._Selected_Hokm_For_Bedehi._Last_Hokm)
+                                         d.TxtDtStart.Text = "1368/01/01"
+                                         d.TxtDtEnd.Text = _End
+                                         GetType(Control).GetMethod("OnValidated", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(d.TxtDtEnd, {EventArgs.Empty})
+                                         d.TxtSnGovahi.Text = "12"
+                                         d.TxtDtGovahi.Text = "1369/01/01"
+                                         Try
+                                             d.BtnOk.PerformClick()
+                                         Catch ex As Exception
+                                             Debts.Add(ex.GetBaseException().Message)
+                                         End Try
+                                         If d.Visible Then d.Close()
+                                     End Sub))
+        Else
+            f.BeginInvoke(New Action(AddressOf f.Close))
+        End If
+    End Sub
+
+    ' The decree's group 5 (its pay before 1370 is worked out from group and step), then New (a
+    ' year), Edit (to half a year), Delete: the periods listed and the debt shown after each.
+    Private Sub Periods(s As FrmBedhiOKosorStage)
+        Dim click = Sub(c As Object) c.GetType().GetMethod("RaiseClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, Nothing)
+        Dim shown = Sub() Debts.Add(s.GrdInfo.RecordCount & " " & s.NumBedhiMos.Text)
+        s.NumGoroh.Value = 5
+        click(s.BtnNew)
+        shown()
+        _End = "1368/07/01"
+        click(s.BtnEdit)
+        shown()
+        click(s.BtnDelete)
+        shown()
+        s.Close()
+    End Sub
+
+    ' The pay of group 5 step 0 before 1370 is 143 points at the factor 100 (14300); the debt
+    ' shown is 9% of it for each month of the periods left: 12, then 6, then none.
+    <Fact>
+    Public Sub PeriodAddedEditedAndDeletedTheDebtFollows()
+        TestEnv.ClickMain("BtnPishForms")
+        Assert.Equal({"1 15444", "1 7722", "0 0"}, Debts)
+    End Sub
+End Class
