@@ -399,6 +399,11 @@ Partial Public Class FrmInsertBazneshastegi
             ObjFrmStage580.NumRozTajil.Value = 0
         End If
 
+        ' The stored service length goes to the service counters, which Next on the details saves.
+        If Not IsDBNull(ObjView.Item(0)("Sabghe")) Then ObjFrmStage580.NumSanavat.Value = ObjView.Item(0)("Sabghe")
+        If Not IsDBNull(ObjView.Item(0)("Month")) Then ObjFrmStage580.NumMah.Value = ObjView.Item(0)("Month")
+        If Not IsDBNull(ObjView.Item(0)("Day")) Then ObjFrmStage580.NumRoz.Value = ObjView.Item(0)("Day")
+
         If Not IsDBNull(ObjView.Item(0)("TabagheTashvighi")) Then
             ObjFrmStage580.NumTabagheTashvighi.Value = ObjView.Item(0)("TabagheTashvighi")
         Else

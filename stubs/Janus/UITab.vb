@@ -110,11 +110,21 @@ Namespace Janus.Windows.UI.Tab
         End Sub
     End Class
 
+    ''' <summary>
+    ''' As with Janus's pages, a page that holds the focus is what its form's ActiveControl gives (once a control
+    ''' inside has the focus, the form's active control is set to the page) and the page's ActiveControl gives the
+    ''' control inside. Windows Forms then starts its Leave walk at the page: the page raises Leave on the
+    ''' controls inside that it passes over, and gives the focus back inside when it gets it.
+    ''' </summary>
     Public Class UITabPage
         Inherits TabPage
         Friend Owner As UITab
         Private _tabVisible As Boolean = True
         Private _active As Control
+        ' The control inside that has the focus and has not been left.
+        Private _focused As Control
+        Private Shared ReadOnly FormActive As Reflection.FieldInfo = If(GetType(ContainerControl).GetField("active_control", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance), GetType(ContainerControl).GetField("activeControl", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance))
+        Private Shared ReadOnly LeaveMethod As Reflection.MethodInfo = GetType(Control).GetMethod("OnLeave", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
         Public Property Key As String
 
         Public Property TabVisible As Boolean
@@ -147,7 +157,50 @@ Namespace Janus.Windows.UI.Tab
         Protected Overrides Sub OnControlAdded(e As ControlEventArgs)
             MyBase.OnControlAdded(e)
             Track(e.Control)
+            Hook(e.Control)
         End Sub
+
+        ' Every control inside, at any depth: its focus makes the page its form's active control.
+        Private Sub Hook(c As Control)
+            AddHandler c.GotFocus, Sub()
+                                       _focused = c
+                                       Dim f = TryCast(Parent?.GetContainerControl(), ContainerControl)
+                                       If f IsNot Nothing AndAlso f.ActiveControl IsNot Nothing AndAlso Contains(f.ActiveControl) Then FormActive.SetValue(f, Me)
+                                   End Sub
+            AddHandler c.Leave, Sub() If _focused IsNot Nothing AndAlso (c Is _focused OrElse c.Contains(_focused)) Then _focused = Nothing
+            ' Entering another control of the page: the one left behind gets its Leave.
+            AddHandler c.Enter, Sub() If _focused IsNot Nothing AndAlso c IsNot _focused AndAlso Not c.Contains(_focused) Then LeaveTo(c)
+            AddHandler c.ControlAdded, Sub(s, e) Hook(e.Control)
+            For Each ch As Control In c.Controls
+                Hook(ch)
+            Next
+        End Sub
+
+        ' Raises Leave from the focused control up to the page, or up to the container of the control entered.
+        Private Sub LeaveTo(entered As Control)
+            Dim c = _focused
+            _focused = Nothing
+            While c IsNot Nothing AndAlso c IsNot Me AndAlso (entered Is Nothing OrElse Not c.Contains(entered))
+                LeaveMethod.Invoke(c, {EventArgs.Empty})
+                c = c.Parent
+            End While
+        End Sub
+
+        Protected Overrides Sub OnLeave(e As EventArgs)
+            If _focused IsNot Nothing Then LeaveTo(Nothing)
+            MyBase.OnLeave(e)
+        End Sub
+
+        Protected Overrides Sub OnGotFocus(e As EventArgs)
+            MyBase.OnGotFocus(e)
+            If _focused IsNot Nothing AndAlso _focused.CanFocus Then _focused.Focus()
+        End Sub
+
+        ' Tab moves among the controls of the page.
+        Protected Overrides Function ProcessDialogKey(keyData As Keys) As Boolean
+            If (keyData And Not Keys.Shift) = Keys.Tab AndAlso _focused IsNot Nothing AndAlso SelectNextControl(_focused, (keyData And Keys.Shift) = Keys.None, True, True, False) Then Return True
+            Return MyBase.ProcessDialogKey(keyData)
+        End Function
 
         Private Sub Track(c As Control)
             AddHandler c.Enter, Sub() _active = c
