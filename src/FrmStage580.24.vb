@@ -40,6 +40,9 @@ Partial Public Class FrmStage580
                     _Fh._Form_State = ClsGlobal._state._insert
                     _Fill_Frm_Hokm(_Fh, -1)
                 Else
+                    ' As with BtnEdit, the form turns to editing, so the decree's check passes over
+                    ' the decree itself.
+                    _Form_State = ClsGlobal._state._Edit
                     If ClsGlobal._CurrentMantaghe = ClsGlobal._Manategh._Setad_MadaresGhir Then
                         _Fh._Form_State = ClsGlobal._state._Edit
 
