@@ -105,9 +105,9 @@ Public Class Form580EditTests
         ElseIf TypeOf f Is FrmInsertHokm580 Then
             Dim d = CType(f, FrmInsertHokm580)
             If d._Form_State = ClsGlobal._state._Edit Then
-                ' The decree opened by Edit: what it shows, then a management score of 600.
-                Seen.Add("edit " & d.TxtDtStart.Text & " " & d.TxtDtEnd.Text & " " & d.NumTabaghe_Hokm.Value & " " & d.NumEmtiazFogholadeModiriat_Hokm.Value)
-                d.NumEmtiazFogholadeModiriat_Hokm.Value = 600
+                ' The decree opened by Edit: what it shows, then the form's management score 600.
+                Seen.Add("edit " & d.TxtDtStart.Text & " " & d.TxtDtEnd.Text & " " & d.NumTabaghe_Hokm.Value & " " & d.NumEmtiazFogholadeModiriat.Value)
+                d.NumEmtiazFogholadeModiriat.Value = 600
             Else
                 d.cmbTypeHokm.SelectedIndex = d.cmbTypeHokm.Items.Cast(Of DataRowView).ToList().FindIndex(Function(r) CStr(r("Id_Domain")) = CStr(CInt(ClsGlobal._TypeHokm_Bazneshastehi580._Shaghel)))
                 d.TxtDtStart.Text = "1402/01/01"
@@ -121,7 +121,9 @@ Public Class Form580EditTests
 
     ' On each person's form the period just added is deleted with Delete (the grid is empty, the
     ' period is added again) and the decree row opened with Edit shows its dates, class and
-    ' management score 500; the score changed to 600 is stored with the one decree.
+    ' management score 500; the form's score changed to 600 is stored with the one decree, and
+    ' its form total ((2400 + 200 per class above 1) × 1.5 + 600, at the execution year's
+    ' coefficient) with it.
     <Fact>
     Public Sub EditAndDeleteOnTheStageGrids()
         _EditDelete = True
@@ -133,8 +135,10 @@ Public Class Form580EditTests
             TestEnv.ClickMain("BtnPishForms")
         Next
         Assert.Equal({"periods 0", "edit 1402/01/01 1402/12/29 4 500", "periods 0", "edit 1402/01/01 1402/12/29 5 500"}, Seen)
+        Dim z = ClsGlobal.Calc_Zarib("1403", 0)
         For Each p In Prs
-            Assert.Equal("1 600", String.Join(" ", TestEnv.Rows("Select count(*),max(Tb21.Col384) From Tb21 inner join Tb69 on Tb21.Col813=Tb69.Col744 Where Tb69.Col746=" & p).Rows(0).ItemArray.Select(Function(v) Convert.ToString(v))))
+            Dim sum = ((2400 + 200 * (If(p = Prs(0), 4, 5) - 1)) * 1.5 + 600) * z
+            Assert.Equal("1 600 " & sum, String.Join(" ", TestEnv.Rows("Select count(*),max(Tb21.Col95),max(Tb21.Col130) From Tb21 inner join Tb69 on Tb21.Col813=Tb69.Col744 Where Tb69.Col746=" & p).Rows(0).ItemArray.Select(Function(v) Convert.ToString(v))))
             Assert.Equal(1, CInt(TestEnv.Rows("Select count(*) From Tb23 inner join Tb69 on Tb23.Col817=Tb69.Col744 Where Tb69.Col746=" & p).Rows(0)(0)))
         Next
     End Sub
