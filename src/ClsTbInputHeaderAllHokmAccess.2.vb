@@ -1281,6 +1281,11 @@ Partial Public Class ClsTbInputHeaderAllHokmAccess
             _ClsDataBase._StrSql += "TbTarmim.Col1059"
             _ClsDataBase._StrSql += " = " & _info._ID_TbPrs
         End If
+        ' The view's specialist, special and service-job items, joined as TbTarmim above.
+        For Each _Item As KeyValuePair(Of String, Integer) In New Dictionary(Of String, Integer) From {{ClsTbItemHokmBazneshastegiView._TablesName_FogholadeTakhassosi, ClsGlobal.CodePardakht.FogholadeTakhassosi}, {ClsTbItemHokmBazneshastegiView._TablesName_FogholadeKhas, ClsGlobal.CodePardakht.FogholadeKhas}, {ClsTbItemHokmBazneshastegiView._TablesName_FogholadeMashaghelKhadamati, ClsGlobal.CodePardakht.FogholadeMashaghelKhadamati}}
+            _ClsDataBase._StrSql += " left outer join Tb77 as " & _Item.Key & " on Tab.ID_TbPrs = " & _Item.Key & ".Col1059 and " & _Item.Key & ".Col377 = " & _Item.Value
+            _ClsDataBase._StrSql += " and Tab.Serial = " & _Item.Key & ".Col1061 and Tab.Type='Tb37' and " & _Item.Key & ".Col2129 = Tb37_main.Col2130"
+        Next
         '-----------------------------
         _ClsDataBase._StrSql += " left outer join "
         _ClsDataBase._StrSql += "Tb77 as TbTafavotTatbighKalanshahr"

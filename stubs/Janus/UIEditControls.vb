@@ -9,6 +9,10 @@ Namespace Janus.Windows.EditControls
         Public Property ButtonStyle As ButtonStyle
         Public Property ImageHorizontalAlignment As ImageHorizontalAlignment
         Public Property ImageSize As Size
+        ' Janus's button clicks when hidden too (FrmShowConfigureData's Load starts its run so).
+        Public Shadows Sub PerformClick()
+            If Enabled Then OnClick(EventArgs.Empty)
+        End Sub
     End Class
 
     Public Class UICheckBox
