@@ -395,6 +395,7 @@ Partial Public Class FrmStage580
     Private Sub BtnAutoHokm_Click(ByVal sender As Object, ByVal e As Janus.Windows.UI.CommandBars.CommandEventArgs) Handles BtnAutoHokm.Click
         If Me._Form_State = ClsGlobal._state._insert Or Me._Form_State = ClsGlobal._state._Edit Then
             ProcessAhkam(_Nserial)
+            _Insert_Received_Hokm()
         End If
         LoadData(0, True)
     End Sub

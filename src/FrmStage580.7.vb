@@ -66,6 +66,31 @@ Partial Public Class FrmStage580
 
     End Sub
     ''' <summary>
+    ''' The person's received decrees (stored by ProcessAhkam) of the two years before the form's
+    ''' date become this form's decree rows, as decrees taken from the personnel system are
+    ''' stored (_Modify_TbHokm): each runs to the next one's start, the last to the form's date,
+    ''' and each received amount Fi_X is the decree's X_Hokm and the form's X. A received date
+    ''' of eight digits (14020101) is the date 1402/01/01.
+    ''' </summary>
+    Sub _Insert_Received_Hokm()
+        Dim _Info As New ClsTbHokmBazneshastegiConfirmed_ForForm580Data.InfoTable With {._ID_TbPrs = _Nserial}
+        Dim _Dv As New DataView(New ClsTbHokmBazneshastegiConfirmedAccess()._Search(_Info, IIf(ClsGlobal._Current_DataBase = ClsGlobal._TypeDataBase.Network Or ClsGlobal._Current_DataBase = ClsGlobal._TypeDataBase.Local_SqlExperss, ClsGlobal._TypeDataBase.None, ClsGlobal._TypeDataBase.FromTemp), ""), "", "Dtstart", DataViewRowState.CurrentRows)
+        Dim _Dt = Function(i As Integer) If(i = _Dv.Count, _DtEjra_Global, If(CStr(_Dv(i)("Dtstart")).Length = 8, CStr(_Dv(i)("Dtstart")).Insert(6, "/").Insert(4, "/"), CStr(_Dv(i)("Dtstart"))))
+        For i As Integer = 0 To _Dv.Count - 1
+            If _Dt(i) < (CInt(_DtEjra_Global.Substring(0, 4)) - 2) & _DtEjra_Global.Substring(4) Or _Dt(i) >= _DtEjra_Global Then Continue For
+            Dim _Hokm As New ClsHokm.InfoTable With {._ID_TbH580 = _Nserial_TbH580, ._Id_TbPrs = _Nserial, ._ID_TbUser = ClsGlobal._CurrentUser, ._Type_For_Form_Hokm = _Var_Type_For_Form,
+                                                     ._Type = ClsGlobal._TypeHokm_Bazneshastehi580._Shaghel, ._Show_None_Calc = "1" & ClsGlobal._CurrentMantaghe, ._DtStart = _Dt(i), ._DtEnd = If(_Dt(i + 1) < _DtEjra_Global, _Dt(i + 1), _DtEjra_Global)}
+            _Hokm._Sal = _Hokm._DtStart.Substring(0, 4)
+            _Hokm._Per = ClsGlobal.Calc_Per_Bazneshastegi(_Hokm._DtStart, _Hokm._DtEnd, 0, 0, 0, False)
+            For Each _Col As DataColumn In _Dv.Table.Columns
+                For Each _Field In {GetType(ClsHokm.InfoTable).GetField(_Col.ColumnName.Replace("Fi_", "_") & "_Hokm"), GetType(ClsHokm.InfoTable).GetField(_Col.ColumnName.Replace("Fi_", "_"))}
+                    If _Col.ColumnName.StartsWith("Fi_") AndAlso _Field IsNot Nothing AndAlso Not IsDBNull(_Dv(i)(_Col.ColumnName)) Then _Field.SetValue(_Hokm, Convert.ChangeType(_Dv(i)(_Col.ColumnName), _Field.FieldType))
+                Next
+            Next
+            _Modify_TbHokm(_Hokm, _DtEjra_Global, _Nserial_TbH580, _Nserial, objClsHokm, 0)
+        Next
+    End Sub
+    ''' <summary>
     ''' Uses the instance field _Nserial as the person id, so it must be set before this is called.
     ''' It searches the database once for the person's form 502 records.
     ''' </summary>

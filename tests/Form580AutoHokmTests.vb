@@ -1,0 +1,107 @@
+Imports System.IO
+Imports System.Reflection
+Imports System.Windows.Forms
+
+' Form 580's decrees from the received decree file (issue 25, item 3): BtnPishForms → the hub →
+' FrmStage580, Next to the decree page; there BtnAutoHokm finds no received decree, offers the
+' import, takes a decree workbook in (FrmInsertDataExcel, as ExcelImportTests works it) and shows
+' the received decrees as the form's decree rows.
+Public Class Form580AutoHokmTests
+    Implements IDisposable
+
+    Private WithEvents _Tmr As New Timer With {.Interval = 100}
+    Private ReadOnly _Seen As New Dictionary(Of Form, Date)
+    Private ReadOnly _Busy As New HashSet(Of Form)
+    Private ReadOnly Shown As New List(Of String)
+    Private _File As String
+    Private _Decrees As List(Of String)
+    Private _Imports As Integer
+
+    Public Sub New()
+        TestEnv.Fresh()
+        ClsGlobal._Date_Max = 14041229
+        ClsGlobal._Date_Max_For_Edition = 14041229
+        ClsGlobal._End_Date_License = 14041229
+        TestEnv.SignIn([Enum].GetValues(GetType(ClsGlobal._Permission_Bazneshastegi)).Cast(Of Integer).Distinct().ToArray())
+        TestEnv.TwoPersons()
+        _Tmr.Start()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        _Tmr.Stop()
+    End Sub
+
+    ' ExcelImportTests' workbook and import helpers.
+    Private Shared Function Excel(name As String, ParamArray args() As Object) As Object
+        Return GetType(ExcelImportTests).GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Static).Invoke(Nothing, args)
+    End Function
+
+    Private Sub _Tmr_Tick(sender As Object, e As EventArgs) Handles _Tmr.Tick
+        Dim f = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(x) x.Visible AndAlso x.Modal AndAlso x.GetType().Name <> "MessageBoxForm")
+        If f Is Nothing OrElse _Busy.Contains(f) Then Return
+        If Not _Seen.ContainsKey(f) Then _Seen(f) = Now : Shown.Add(f.GetType().Name)
+        If Now - _Seen(f) > TimeSpan.FromSeconds(60) Then f.Close() : Return
+        _Busy.Add(f)
+        f.BeginInvoke(New Action(Sub()
+                                     Try
+                                         Work(f)
+                                     Finally
+                                         _Busy.Remove(f)
+                                     End Try
+                                 End Sub))
+    End Sub
+
+    Private Sub Work(f As Form)
+        If TypeOf f Is FrmInsertBazneshastegi Then
+            Dim hub = CType(f, FrmInsertBazneshastegi)
+            hub.CmbTypeHokm.SelectedValue = CInt(ClsGlobal._AllTypeHokm._Bazneshastegi)
+            hub.TxtCode.Text = "11111111"
+            hub.txtDtEjra.Text = "1403/01/01"
+            hub.BtnOk.PerformClick()
+        ElseIf TypeOf f Is FrmStage580 Then
+            ' Next to the decree page (a service period entered on the way), where BtnAutoHokm (the
+            ' decree grid's menu) is used once.
+            Dim s = CType(f, FrmStage580)
+            If s.TbMain.SelectedTab Is s.TbpInfo AndAlso s.cmbMostanad.SelectedIndex = -1 Then s.cmbMostanad.SelectedIndex = 0
+            If s.TbMain.SelectedTab Is s.TbpTwo AndAlso s.grdInfoOne.RecordCount = 0 Then
+                s.grdInfoOne.Focus()
+                s.BtnNew.GetType().GetMethod("RaiseClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(s.BtnNew, Nothing)
+            ElseIf s.TbMain.SelectedTab IsNot s.TbpOne Then
+                s.BtnNext.PerformClick()
+            End If
+            If s.TbMain.SelectedTab IsNot s.TbpOne Then Return
+            s.grdinfo.Focus()
+            s.grdinfo.ContextMenuStrip.Show(s.grdinfo, New Drawing.Point(1, 1))
+            Application.DoEvents()
+            Dim it = s.grdinfo.ContextMenuStrip.Items.Cast(Of ToolStripItem).First(Function(i) i.Name = "AutoHokm1")
+            s.grdinfo.ContextMenuStrip.Close()
+            it.PerformClick()
+            _Decrees = s.grdinfo.GetRows().Select(Function(r) CStr(r.Cells("Dtstart").Value & " " & r.Cells("Per").Value & " " & r.Cells("Shoghl_Hokm").Value)).ToList()
+            s.Dispose() ' closing would ask to save the unfinished form
+        ElseIf TypeOf f Is FrmInsert580One Then
+            Dim d = CType(f, FrmInsert580One)
+            d.CmbSharhe.Text = "رسمی"
+            d.TxtStartDate.Text = "1375/04/11"
+            d.TxtEndDate.Text = "1403/01/01"
+            d.Btnok.PerformClick()
+        ElseIf TypeOf f Is FrmInsertDataExcel AndAlso _Imports > 0 Then
+            f.Close() ' the import offered again: declined
+        ElseIf TypeOf f Is FrmInsertDataExcel OrElse f.GetType().Name = "DialogForm" Then
+            If TypeOf f Is FrmInsertDataExcel Then _Imports += 1
+            Excel("Import", f, _File)
+        End If
+    End Sub
+
+    ' A workbook of two decrees for 11111111 (job pay 5,000,000 from 1402/01/01 and 6,000,000 from
+    ' 1402/07/01) gives the 1403/01/01 form two decree rows of 180 days each with those amounts.
+    <Fact>
+    Public Sub AutoHokmTakesTheReceivedDecreesIn()
+        Dim dir = Path.Combine(Path.GetTempPath(), "autohokm")
+        Directory.CreateDirectory(dir)
+        Dim row = Function(serial As Integer, dt As Integer, fi As Integer) New Dictionary(Of String, Object) From {{"Code", 11111111}, {"Serial", serial}, {"DtEjra", dt}, {"CodePardakht", CInt(ClsGlobal.CodePardakht.HaghShoghl)}, {"Fi", fi}}
+        _File = Excel("Book", Path.Combine(dir, "hokm.xlsx"), "Sheet1", Excel("Rows", GetType(ClsTbInputFiHokmBazneshastegiView), {row(1, 14020101, 5000000), row(2, 14020701, 6000000)}))
+        TestEnv.ClickMain("BtnPishForms")
+        Assert.True(_Decrees IsNot Nothing, String.Join(", ", Shown) & " | " & String.Join(" | ", TestEnv.Messages))
+        Assert.Equal({"1402/01/01 180 5000000", "1402/07/01 180 6000000"}, _Decrees)
+    End Sub
+End Class
