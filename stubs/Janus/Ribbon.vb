@@ -343,7 +343,7 @@ Namespace Janus.Windows.Ribbon
         Inherits Control
         Implements ISupportInitialize
         Friend ReadOnly Pages As New TabControl With {.Dock = DockStyle.Fill}
-        Private _built As Boolean, _init As Boolean
+        Private _built As Boolean, _init As Boolean, _height As Integer
         Public ReadOnly Property Tabs As RibbonTabCollection
         Public ReadOnly Property SuperTipComponent As New SuperTipComponent
         Public ReadOnly Property HelpButton As New RibbonHelpButton
@@ -366,6 +366,18 @@ Namespace Janus.Windows.Ribbon
             Dock = DockStyle.Top
             Height = 110
             Controls.Add(Pages)
+            AddHandler Pages.SelectedIndexChanged, Sub() PerformLayout()
+        End Sub
+
+        ' The selected tab's commands flow into rows: where they need more rows than the designed
+        ' height holds, the ribbon grows to show them all (never lower than designed).
+        Protected Overrides Sub OnLayout(e As LayoutEventArgs)
+            Dim p = Pages.SelectedTab
+            If _height > 0 AndAlso p IsNot Nothing Then
+                Dim need = p.Controls.OfType(Of ToolStrip)().Sum(Function(ts) ts.GetPreferredSize(New Size(Pages.DisplayRectangle.Width, 0)).Height)
+                Height = Math.Max(_height, Height - Pages.DisplayRectangle.Height + need)
+            End If
+            MyBase.OnLayout(e)
         End Sub
 
         Friend Sub Changed(structural As Boolean)
@@ -443,6 +455,7 @@ Namespace Janus.Windows.Ribbon
         End Sub
         Private Sub EndInit() Implements ISupportInitialize.EndInit
             _init = False
+            _height = Height
             Build()
         End Sub
     End Class
