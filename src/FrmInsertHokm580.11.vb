@@ -5,8 +5,9 @@ Partial Public Class FrmInsertHokm580
         ' With no form state set, nothing is checked and no field is touched.
         If _Form_State <> ClsGlobal._state._None Then
             Dim i As ClsGlobal.ValidationResult = ClsGlobal.ValidationResult.Valid
-            ' A space anywhere in the text marks the date as empty rather than malformed.
-            If objControl.Text.Contains(" ") Then
+            ' A space or a prompt character (Mono's MaskedTextBox keeps its prompts while a date is
+            ' typed) anywhere in the text marks the date as empty rather than malformed.
+            If objControl.Text.Contains(" ") Or objControl.Text.Contains("_") Then
                 i = ClsGlobal.ValidationResult.IsNull
             End If
             ' The length test runs after the space test, so IsNull only survives for a
