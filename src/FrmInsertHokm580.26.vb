@@ -139,7 +139,7 @@ Partial Public Class FrmInsertHokm580
     ''' decree's start year. Branches go newest period first, so the first year that matches wins,
     ''' and a zero score is left as it is.
     ''' </summary>
-    Private Sub NumEmtiazAeleMandi_GotFocus(sender As Object, e As EventArgs)
+    Private Sub NumEmtiazAeleMandi_GotFocus(sender As Object, e As EventArgs) Handles NumEmtiazAeleMandi.GotFocus
         'Darsad zarib
 
 
@@ -219,7 +219,7 @@ Partial Public Class FrmInsertHokm580
 
     End Sub
 
-    Private Sub NumEmtiazAeleMandi_Hokm_GotFocus(sender As Object, e As EventArgs)
+    Private Sub NumEmtiazAeleMandi_Hokm_GotFocus(sender As Object, e As EventArgs) Handles NumEmtiazAeleMandi_Hokm.GotFocus
         'Darsad zarib
 
 
@@ -318,7 +318,7 @@ Partial Public Class FrmInsertHokm580
     ''' Rounds a nonzero child score up to the next step of the start year's rate. From 1403 on
     ''' there are two tiers: a base step, then a larger step above it.
     ''' </summary>
-    Private Sub NumEmtiazOlad_GotFocus(sender As Object, e As EventArgs)
+    Private Sub NumEmtiazOlad_GotFocus(sender As Object, e As EventArgs) Handles NumEmtiazOlad.GotFocus
 
 
         If cmbTypeHokm.SelectedValue <> ClsGlobal._TypeHokm_Bazneshastehi580._Sayer_Nahadha_GhavaninPardakht_MKK Or cmbTypeHokm.SelectedValue <> ClsGlobal._TypeHokm_Bazneshastehi580._Sayer_Nahadha_GhavaninPardakht_MKK Then

@@ -6,7 +6,7 @@ Partial Public Class FrmInsertHokm580
     ''' year. Zero is left as is and a value is never lowered. The control's Maximum must allow the
     ''' rounded-up value, because setting Value above it throws.
     ''' </summary>
-    Private Sub NumEmtiazOlad_Hokm_GotFocus(sender As Object, e As System.EventArgs)
+    Private Sub NumEmtiazOlad_Hokm_GotFocus(sender As Object, e As System.EventArgs) Handles NumEmtiazOlad_Hokm.GotFocus
         If (cmbTypeHokm.SelectedValue <> ClsGlobal._TypeHokm_Bazneshastehi580._Sayer_Nahadha_GhavaninPardakht_MKK Or cmbTypeHokm.SelectedValue <> ClsGlobal._TypeHokm_Bazneshastehi580._Sayer_Nahadha_GhavaninPardakht_MKK) AndAlso NumEmtiazOlad_Hokm.Value <> 0 Then
 
             ' Branches test later start years first, so each ElseIf only sees earlier dates. The
