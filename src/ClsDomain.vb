@@ -80,6 +80,10 @@ Public Class ClsDomain : Inherits DataTable
                 ' loop below follows this order.
                 For Each _Code_Pardakht As CodePardakht In [Enum].GetValues(GetType(CodePardakht))
 
+                    ' The build's _None (0) and its codes 130 to 136, 508 and 13880101 have no
+                    ' title: they are not offered.
+                    If GetString_CodePardakht(_Code_Pardakht) Is Nothing Then Continue For
+
                     ' NewRow gives a detached row with this table's two columns. It only joins
                     ' Rows at Me.Rows.Add, so a row that is built but not added, as in the
                     ' filtered cases, is simply dropped.
@@ -119,6 +123,10 @@ Public Class ClsDomain : Inherits DataTable
             Case _Enum.Parameter
 
                 For Each _Var As Parameter In [Enum].GetValues(GetType(Parameter))
+
+                    ' The build's _Type_TbPara (0) and lstParametr to Sal_Tahsili (257 to 260)
+                    ' have no title: they are not offered.
+                    If _Var = Parameter._Type_TbPara OrElse _Var >= Parameter.lstParametr Then Continue For
 
                     row = Me.NewRow
 
@@ -176,6 +184,9 @@ Public Class ClsDomain : Inherits DataTable
 
                 For Each _Raghm As _Maghta In [Enum].GetValues(GetType(_Maghta))
 
+                    ' The build's Kardani (12) has no title: it is not offered.
+                    If GetString_Maghta(_Raghm) Is Nothing Then Continue For
+
                     row = Me.NewRow
 
                     row(_Id_Domain) = _Raghm
@@ -217,6 +228,9 @@ Public Class ClsDomain : Inherits DataTable
             Case _Enum._Rasteh
 
                 For Each _Rasteh As _Rasteh In [Enum].GetValues(GetType(_Rasteh))
+
+                    ' The build's intact (0) has no title: it is not offered.
+                    If _Rasteh = _Rasteh.intact Then Continue For
 
                     row = Me.NewRow
 
@@ -563,6 +577,9 @@ Public Class ClsDomain : Inherits DataTable
             Case _Enum._Nesbat
 
                 For Each _Nesbat As _Nesbat In [Enum].GetValues(GetType(_Nesbat))
+
+                    ' The build's Blank (0) has no title: it is not offered.
+                    If GetString_Nesbat(_Nesbat) Is Nothing Then Continue For
 
                     row = Me.NewRow
 
@@ -1197,10 +1214,14 @@ Public Class ClsDomain : Inherits DataTable
                 Next
 
             ' Every member of _Manategh is added here whatever the current region, unlike the
-            ' _Test row of _AllTypeHokm.
+            ' _Test row of _AllTypeHokm, except the build's two that have no title.
             Case _Enum._Manategh
 
                 For Each _Manategh As _Manategh In [Enum].GetValues(GetType(_Manategh))
+
+                    ' The build's _Tehran_Shahr_22 (1122) and _Setad_Majles (1023) have no title:
+                    ' they are not offered.
+                    If _Manategh = _Manategh._Tehran_Shahr_22 OrElse _Manategh = _Manategh._Setad_Majles Then Continue For
 
                     row = Me.NewRow
 
@@ -1216,6 +1237,10 @@ Public Class ClsDomain : Inherits DataTable
 
                 For Each _Course As _Course In [Enum].GetValues(GetType(_Course))
 
+                    ' The build's DeyhQablMoamaelKharej to Zarib_Pardakht_Be_KarKhaneh (4 to 6)
+                    ' have no title: they are not offered.
+                    If GetString_Course(_Course) Is Nothing Then Continue For
+
                     row = Me.NewRow
 
                     row(_Id_Domain) = _Course
@@ -1229,6 +1254,10 @@ Public Class ClsDomain : Inherits DataTable
             Case _Enum._All_Course
 
                 For Each _All_Course As _All_Course In [Enum].GetValues(GetType(_All_Course))
+
+                    ' The build's _Arshad to _Padegan_Mavaradlar (50 to 73) have no title: they
+                    ' are not offered.
+                    If GetString_All_Course(_All_Course) Is Nothing Then Continue For
 
                     row = Me.NewRow
 
@@ -1288,6 +1317,10 @@ Public Class ClsDomain : Inherits DataTable
             Case _Enum._Type_FormFiveOne
 
                 For Each _Type_FormFiveOne As _Type_FormFiveOne In [Enum].GetValues(GetType(_Type_FormFiveOne))
+
+                    ' The build's _Form580_1, _Form580_9 and _Form583 (4 to 6) have no title:
+                    ' they are not offered.
+                    If GetString_Type_FormFiveOne(_Type_FormFiveOne) Is Nothing Then Continue For
 
                     row = Me.NewRow
 

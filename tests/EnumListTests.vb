@@ -160,4 +160,74 @@ Public Class EnumListTests
         AssertEachOnceInPersian(lists(0), "period type list")
         AssertEachOnceInPersian(lists(1), "decree basis list")
     End Sub
+
+    ' BtnPishHokm, a decree of 1401 for a person: the decree form's job class, school level and
+    ' relation lists (CmbRastehKh, CmbMaghtaKh, CmbTypeNesbatIsargarKh) have no blank row; the
+    ' build's _Rasteh.intact, _Maghta.Kardani and _Nesbat.Blank have no title and are not offered.
+    <Fact>
+    Public Sub DecreeFormListsHaveNoBlankRow()
+        TestEnv.Fresh()
+        ClsGlobal._CurrentMantaghe = ClsGlobal._Manategh._Setad_MadaresGhir
+        ClsGlobal._Date_Max = 14041229
+        ClsGlobal._Date_Max_For_Edition = 14041229
+        ClsGlobal._End_Date_License = 14041229
+        TestEnv.SignIn(108)
+        TestEnv.TwoPersons()
+        Dim lists As New Dictionary(Of String, List(Of String))
+        Dim tm As New Timer With {.Interval = 100}
+        AddHandler tm.Tick, Sub()
+                                If Application.OpenForms.Cast(Of Form).Any(Function(x) x.GetType().Name = "MessageBoxForm") Then Return
+                                Dim h = Application.OpenForms.OfType(Of FrmHokm)().FirstOrDefault(Function(x) x.Visible)
+                                If h IsNot Nothing Then
+                                    If lists.Count = 0 Then
+                                        For Each c As ComboBox In {h.CmbRastehKh, h.CmbMaghtaKh, h.CmbTypeNesbatIsargarKh}
+                                            lists(c.Name) = Enumerable.Range(0, c.Items.Count).Select(Function(i) c.GetItemText(c.Items(i))).ToList()
+                                        Next
+                                    End If
+                                    h.Close()
+                                    Return
+                                End If
+                                Dim f = Application.OpenForms.OfType(Of FrmInsertHokmJanus)().FirstOrDefault(Function(x) x.Visible)
+                                If f Is Nothing OrElse f.Tag IsNot Nothing Then Return
+                                f.Tag = "worked"
+                                f.TxtCode.Text = "11111111"
+                                f.txtDtEjra.Text = "1401/07/01"
+                                f.TxtCodeType.Text = CInt(ClsGlobal._TypeHokm.SabtAvalieh).ToString
+                                f.BeginInvoke(New Action(Sub()
+                                                             f.BtnOk.PerformClick()
+                                                             f.Close()
+                                                         End Sub))
+                            End Sub
+        tm.Start()
+        TestEnv.ClickMain("BtnPishHokm")
+        tm.Stop()
+        Assert.True(lists.Count = 3, "the decree form did not open: " & String.Join(" | ", TestEnv.Messages))
+        For Each l In lists
+            Assert.True(l.Value.Count > 0, l.Key & " is empty")
+            AssertPersian(l.Value, l.Key)
+        Next
+    End Sub
+
+    ' Every list the program builds from an enum offers a member added after the first commit
+    ' under its Persian title or not at all. Blank rows remain only for the first commit's own
+    ' untitled members (Parameter has no titles; _Columns_All few).
+    <Fact>
+    Public Sub NoListHasABlankRowForAnAddedMember()
+        Dim firstCommit As New Dictionary(Of ClsGlobal._Enum, Func(Of Long, Boolean)) From {
+            {ClsGlobal._Enum.Parameter, Function(i) i >= 1 AndAlso i <= 237},
+            {ClsGlobal._Enum._Columns_All, Function(i) i = 75 OrElse i >= 153},
+            {ClsGlobal._Enum._Manategh, Function(i) i = ClsGlobal._Manategh._Demo},
+            {ClsGlobal._Enum._GorohTadris, Function(i) i = ClsGlobal._GorohTadris._AolomVarzeshi},
+            {ClsGlobal._Enum._Type_User, Function(i) i = 0}, {ClsGlobal._Enum._TypeGhanonoBazneshtehi, Function(i) i = 0},
+            {ClsGlobal._Enum._MostanadBazneshastegi, Function(i) i = 0}, {ClsGlobal._Enum._StarField, Function(i) i = 0}}
+        Dim blank As New List(Of String)
+        For Each e As ClsGlobal._Enum In [Enum].GetValues(GetType(ClsGlobal._Enum))
+            For Each r As DataRow In New ClsDomain(e).Rows
+                Dim id = CLng(r(ClsDomain._Id_Domain))
+                If String.IsNullOrWhiteSpace(If(IsDBNull(r(ClsDomain._Name_Domain)), "", CStr(r(ClsDomain._Name_Domain)))) AndAlso
+                    Not (firstCommit.ContainsKey(e) AndAlso firstCommit(e)(id)) Then blank.Add(e.ToString() & " " & id)
+            Next
+        Next
+        Assert.True(blank.Count = 0, "blank rows: " & String.Join(", ", blank))
+    End Sub
 End Class
