@@ -83,12 +83,13 @@ Public Class Form580Tests
             d.TxtEndDate.Text = "1380/04/01"
             d.BtnOk.PerformClick()
         ElseIf TypeOf f Is FrmInsertHokm580 Then
-            ' A decree in service of the last year: the person's job class and a management
-            ' score of 500; the dialog works out the amounts.
+            ' A decree in service of the last year: the office and finance category, the person's
+            ' job class and a management score of 500; the dialog works out the amounts.
             Dim d = CType(f, FrmInsertHokm580)
             d.cmbTypeHokm.SelectedIndex = d.cmbTypeHokm.Items.Cast(Of DataRowView).ToList().FindIndex(Function(r) CStr(r("Id_Domain")) = CStr(CInt(ClsGlobal._TypeHokm_Bazneshastehi580._Shaghel)))
             d.TxtDtStart.Text = "1402/01/01"
             d.TxtDtEnd.Text = "1402/12/29"
+            d.CmbRaste_Hokm.SelectedValue = CInt(ClsGlobal._Rasteh.edari) : d.CmbRaste.SelectedValue = CInt(ClsGlobal._Rasteh.edari)
             d.NumTabaghe_Hokm.Value = _Class
             d.NumEmtiazFogholadeModiriat_Hokm.Value = 500
             d.Btnok.PerformClick()

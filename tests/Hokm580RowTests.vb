@@ -126,8 +126,9 @@ Public Class Hokm580RowTests
         Assert.True(Shown.Contains("FrmInsertHokm580"), "no decree dialog: " & String.Join(", ", Shown) & " | " & String.Join(" | ", TestEnv.Messages))
     End Sub
 
-    ' The user picks the decree type (in service), enters its dates, the job class (4, then 5)
-    ' and the holder's, management, hardship and family scores: the dialog works out the job
+    ' The user picks the decree type (in service), enters its dates, the job category (office and
+    ' finance: no 1.1 factor), the job class (4, then 5) and the holder's, management, hardship
+    ' and family scores: the dialog works out the job
     ' score from the class ((2400 + 200 per class above 1) × 1.5 from 1399), shows each decree
     ' amount as score × the year's coefficient with their total (family apart), and the form's
     ' own amounts as score × the execution year's coefficient (family by the decree year's); OK
@@ -140,6 +141,7 @@ Public Class Hokm580RowTests
                       h.cmbTypeHokm.SelectedIndex = h.cmbTypeHokm.Items.Cast(Of DataRowView).ToList().FindIndex(Function(r) CStr(r("Id_Domain")) = CStr(CInt(ClsGlobal._TypeHokm_Bazneshastehi580._Shaghel)))
                       h.TxtDtStart.Text = "1403/01/01"
                       h.TxtDtEnd.Text = "1403/06/31"
+                      h.CmbRaste_Hokm.SelectedValue = CInt(ClsGlobal._Rasteh.edari) : h.CmbRaste.SelectedValue = CInt(ClsGlobal._Rasteh.edari)
                       h.NumTabaghe_Hokm.Value = 4
                       first = {h.NumEmtiazShoghl_Hokm.Value, h.NumShoghl_Hokm.Value}
                       h.NumTabaghe_Hokm.Value = 5
@@ -170,6 +172,7 @@ Public Class Hokm580RowTests
                       h.cmbTypeHokm.SelectedIndex = h.cmbTypeHokm.Items.Cast(Of DataRowView).ToList().FindIndex(Function(r) CStr(r("Id_Domain")) = "1")
                       h.TxtDtStart.Text = "1403/01/01"
                       h.TxtDtEnd.Text = "1403/06/31"
+                      h.CmbRaste_Hokm.SelectedValue = CInt(ClsGlobal._Rasteh.edari) : h.CmbRaste.SelectedValue = CInt(ClsGlobal._Rasteh.edari)
                       h.NumTabaghe_Hokm.Value = 5
                       h.NumEmtiazFogholadeModiriat_Hokm.Value = 500
                   End Sub)
@@ -189,6 +192,7 @@ Public Class Hokm580RowTests
                       h.cmbTypeHokm.SelectedIndex = h.cmbTypeHokm.Items.Cast(Of DataRowView).ToList().FindIndex(Function(r) CStr(r("Id_Domain")) = "1")
                       h.TxtDtStart.Text = "1402/01/01"
                       h.TxtDtEnd.Text = "1402/12/29"
+                      h.CmbRaste_Hokm.SelectedValue = CInt(ClsGlobal._Rasteh.edari) : h.CmbRaste.SelectedValue = CInt(ClsGlobal._Rasteh.edari)
                       h.CmbRotbe_Hokm.SelectedIndex = h.CmbRotbe_Hokm.Items.Cast(Of DataRowView).ToList().FindIndex(Function(r) CStr(r("Id_Domain")) = "2")
                       h.NumTabaghe_Hokm.Value = 5
                       h.NumEmtiazFogholadeModiriat_Hokm.Value = 500
