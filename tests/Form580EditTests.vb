@@ -112,6 +112,7 @@ Public Class Form580EditTests
                 d.cmbTypeHokm.SelectedIndex = d.cmbTypeHokm.Items.Cast(Of DataRowView).ToList().FindIndex(Function(r) CStr(r("Id_Domain")) = CStr(CInt(ClsGlobal._TypeHokm_Bazneshastehi580._Shaghel)))
                 d.TxtDtStart.Text = "1402/01/01"
                 d.TxtDtEnd.Text = "1402/12/29"
+                d.CmbRaste_Hokm.SelectedValue = CInt(ClsGlobal._Rasteh.edari) : d.CmbRaste.SelectedValue = CInt(ClsGlobal._Rasteh.edari)
                 d.NumTabaghe_Hokm.Value = _Class
                 d.NumEmtiazFogholadeModiriat_Hokm.Value = 500
             End If
