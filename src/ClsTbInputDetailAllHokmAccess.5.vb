@@ -180,9 +180,9 @@ Partial Public Class ClsTbInputDetailAllHokmAccess
         objClsDataBase._StrSql &= " Select Distinct " & ClsTbInputHeaderAllHokmData._GetSqlCommand(ClsGlobal._Type_Value_Return._Select_Source_By_Caption)
         objClsDataBase._StrSql &= " From Tb37"
 
-        ' Only rulings of type _Tadil are staged. The @ID_TbPrs filter is added only when a
-        ' parameter of that name is registered.
-        _StrWhere &= "Tb37.Col2130=" & ClsGlobal._Type_Value_Return._Tadil
+        ' Only rulings received as main input (the type FrmInsertDataExcel stores) are staged. The
+        ' @ID_TbPrs filter is added only when a parameter of that name is registered.
+        _StrWhere &= "Tb37.Col2130=" & ClsGlobal._InputType._MainInputType
         If objClsDataBase._lstParameterName.Contains("@ID_TbPrs") = True Then
             _StrWhere &= " AND Tb37.Col381=@ID_TbPrs"
         End If
@@ -219,18 +219,19 @@ Partial Public Class ClsTbInputDetailAllHokmAccess
 
         objClsDataBase._StrSql &= " inner join "
         objClsDataBase._StrSql &= "("
-        ' _Ujra rule: the highest Serial per employee, regardless of date or event.
+        ' _Last_Hokm: the highest Serial per employee, regardless of date or event. The types are
+        ' the _Selected_Hokm_For_Bedehi kinds that FrmBedhiOKosorStage filters on, as on the network.
         objClsDataBase._StrSql &= " Select max(convert(numeric(18,0),Serial)) as Serial"
         objClsDataBase._StrSql &= " ,ID_TbPrs"
-        objClsDataBase._StrSql &= "," & ClsGlobal._Type_Value_Return._Ujra & " as Type From _Temp_" & _Nserial & "_" & ClsGlobal._MyComputerName.Replace("-", "_") & "_Tb37"
+        objClsDataBase._StrSql &= "," & ClsGlobal._Selected_Hokm_For_Bedehi._Last_Hokm & " as Type From _Temp_" & _Nserial & "_" & ClsGlobal._MyComputerName.Replace("-", "_") & "_Tb37"
 
         objClsDataBase._StrSql &= " group by ID_TbPrs"
         objClsDataBase._StrSql &= " union "
-        ' _Bazneshastegi rule: the highest Serial among rulings whose DtEjra is on or before the
+        ' _Last_Hokm_Berfore_Request: the highest Serial among rulings whose DtEjra is on or before the
         ' execution date.
         objClsDataBase._StrSql &= " Select max(convert(numeric(18,0),Serial)) as Serial"
         objClsDataBase._StrSql &= ",ID_TbPrs as ID_TbPrs"
-        objClsDataBase._StrSql &= "," & ClsGlobal._Type_Value_Return._Bazneshastegi & " as Type From ("
+        objClsDataBase._StrSql &= "," & ClsGlobal._Selected_Hokm_For_Bedehi._Last_Hokm_Berfore_Request & " as Type From ("
         objClsDataBase._StrSql &= " Select  max(convert(numeric(18,0),Serial)) as Serial"
         objClsDataBase._StrSql &= " ,ID_TbPrs From _Temp_" & _Nserial & "_" & ClsGlobal._MyComputerName.Replace("-", "_") & "_Tb37"
         objClsDataBase._StrSql &= " group by ID_TbPrs"
@@ -248,12 +249,12 @@ Partial Public Class ClsTbInputDetailAllHokmAccess
         objClsDataBase._StrSql &= ") as tab1 "
         objClsDataBase._StrSql &= " group by ID_TbPrs"
         objClsDataBase._StrSql &= " union "
-        ' _Sanavat rule: the smaller of two Serials, the latest ruling with event _Ersal_Rozamad
+        ' _First: the smaller of two Serials, the latest ruling with event _Ersal_Rozamad
         ' and the latest with event _Vagozari. An employee with only one of these events gets that
         ' one. An employee with neither gets no row of this type.
         objClsDataBase._StrSql &= " Select min(convert(numeric(18,0),Serial)) as Serial"
         objClsDataBase._StrSql &= ",ID_TbPrs"
-        objClsDataBase._StrSql &= "," & ClsGlobal._Type_Value_Return._Sanavat & " as Type From ("
+        objClsDataBase._StrSql &= "," & ClsGlobal._Selected_Hokm_For_Bedehi._First & " as Type From ("
         objClsDataBase._StrSql &= " Select  max(convert(numeric(18,0),Serial)) as Serial"
         objClsDataBase._StrSql &= " ,ID_TbPrs From _Temp_" & _Nserial & "_" & ClsGlobal._MyComputerName.Replace("-", "_") & "_Tb37"
         objClsDataBase._StrSql &= " group by ID_TbPrs"
@@ -268,10 +269,10 @@ Partial Public Class ClsTbInputDetailAllHokmAccess
         objClsDataBase._StrSql &= ") as tab2 "
         objClsDataBase._StrSql &= " group by ID_TbPrs"
         objClsDataBase._StrSql &= " union "
-        ' _Ejra rule: the highest Serial among rulings with event _Akhz_Ragham.
+        ' _Change: the highest Serial among rulings with event _Akhz_Ragham.
         objClsDataBase._StrSql &= " Select  max(convert(numeric(18,0),Serial)) as Serial"
         objClsDataBase._StrSql &= " ,ID_TbPrs"
-        objClsDataBase._StrSql &= "," & ClsGlobal._Type_Value_Return._Ejra & " as Type From _Temp_" & _Nserial & "_" & ClsGlobal._MyComputerName.Replace("-", "_") & "_Tb37"
+        objClsDataBase._StrSql &= "," & ClsGlobal._Selected_Hokm_For_Bedehi._Change & " as Type From _Temp_" & _Nserial & "_" & ClsGlobal._MyComputerName.Replace("-", "_") & "_Tb37"
         objClsDataBase._StrSql &= " group by ID_TbPrs"
         objClsDataBase._StrSql &= ",EventCode"
         objClsDataBase._StrSql &= " Having  EventCode=" & ClsGlobal._Type_Value_Return._Akhz_Ragham
@@ -282,9 +283,9 @@ Partial Public Class ClsTbInputDetailAllHokmAccess
         objClsDataBase._StrSql &= "tab.ID_TbPrs"
         objClsDataBase._StrSql &= "=Tb37.ID_TbPrs"
         ' This condition is always added, so @ID_TbPrs must be supplied for this insert. It also
-        ' keeps only rulings of type _Tadil.
+        ' keeps only rulings received as main input.
         objClsDataBase._StrSql &= " and Tb37.ID_TbPrs=@ID_TbPrs"
-        objClsDataBase._StrSql &= " and Tb37.Type_TbInputHeaderAllHokm=" & ClsGlobal._Type_Value_Return._Tadil
+        objClsDataBase._StrSql &= " and Tb37.Type_TbInputHeaderAllHokm=" & ClsGlobal._InputType._MainInputType
 
         '------------------------Zakhire Dar Hafezeh--------------
         _Blnresult = objClsDataBase._ExecuteData(ClsGlobal._TypeDataBase.FromTemp, "", False)
@@ -340,7 +341,7 @@ Partial Public Class ClsTbInputDetailAllHokmAccess
         _StrWhere &= " and "
         _StrWhere &= " Temp_" & _Nserial & "_" & ClsGlobal._MyComputerName.Replace("-", "_") & "_Tb37" & ".Type_TbInputHeaderAllHokm"
         _StrWhere &= "=Tb77.Col2129"
-        _StrWhere &= " and Tb77.Col2129=" & ClsGlobal._Type_Value_Return._Tadil
+        _StrWhere &= " and Tb77.Col2129=" & ClsGlobal._InputType._MainInputType
         If objClsDataBase._lstParameterName.Contains("@ID_TbPrs") = True Then
             _StrWhere &= " AND Tb77.Col1059=@ID_TbPrs"
         End If

@@ -13,7 +13,7 @@ Partial Public Class FrmBedhiOKosorAll
     ''' <summary>
     ''' The two "receive the decrees again" commands open the import dialog for this person's
     ''' decrees: one replaces every decree received before, the other updates them. After a
-    ''' confirmed import the decree list is read again.
+    ''' confirmed import the received decrees become this form's decrees, as with BtnReload.
     ''' </summary>
     Private Sub BtnRecive_By_Delete_Click(ByVal sender As Object, ByVal e As Janus.Windows.UI.CommandBars.CommandEventArgs) Handles BtnRecive_By_Delete.Click
         _Receive_Hokm(FrmInsertDataExcel._Select.Header_by_Item_Hokm_BedehiKosor_DeleteAll)
@@ -29,6 +29,7 @@ Partial Public Class FrmBedhiOKosorAll
         _Form._Type_Recall = FrmInsertDataExcel.Recall.Recalled
         _Form._Selection = _Var_Selection
         If _Form.ShowDialog() = Windows.Forms.DialogResult.OK Then
+            _Load_Received_Hokm()
             _LoadData_Hokm(_Nserial_HBedehiKosor, _Nserial_Prs)
         End If
     End Sub

@@ -197,7 +197,6 @@ Partial Public Class FrmBedhiOKosorStage
 
         If _Dv.Count <> 0 Then
 
-            Dim _Update_Hokm As Boolean
             Dim _Inf_TbHokms As New ClsTbHokms.InfoTable
 
             If Not IsDBNull(_Dv(0)("IssueDate")) Then
@@ -374,79 +373,8 @@ Partial Public Class FrmBedhiOKosorStage
             _Inf_TbHokms._Update_Paye = _Updated._Yes
 
 
-            _Inf_TbHokms._TypeHokm = _TypeHokm.BedehiBazneshastegi
-            _Inf_TbHokms._Id_TbUser = _CurrentUser
-            _Inf_TbHokms._ID_TbHBedehiKosor = _Nserial
-            Dim _Tb_Hokms As New ClsTbHokms.InfoTable
-            ' An _Id_Prs of -1 means no person is attached, so the search and the saved ruling are
-            ' not limited to a person.
-            If _Id_Prs <> -1 Then
-                _Inf_TbHokms._Id_TbPrs = _Id_Prs
-                _Tb_Hokms._Id_TbPrs = _Id_Prs
-            End If
-
-            _Tb_Hokms._ID_TbHBedehiKosor = _Nserial
-            _Tb_Hokms._TypeHokm = _TypeHokm.BedehiBazneshastegi
-
-            Dim _Dv_hokm As New DataView
-            _Dv_hokm.Table = New ClsTbHokmsAccess()._Search(_Tb_Hokms, _TypeDataBase.None, "", Nothing)
-
-            ' More than one saved ruling for this debt record is collapsed: all of them are
-            ' deleted and one fresh ruling is inserted. If the delete fails, nothing is inserted.
-            If _Dv_hokm.Count > 1 Then
-                If New ClsTbHokmsAccess()._Delete_All_TbHBedehiKosor(_Inf_TbHokms._ID_TbHBedehiKosor) Then
-                    _Inf_TbHokms._ID_TbHBedehiKosor = _Nserial
-                    _Inf_TbHokms._Id_TbHokms = New ClsTbHokmsAccess()._Insert(_Inf_TbHokms, _TypeDataBase.None, "")
-                End If
-            End If
-
-            If _Dv_hokm.Count = 0 Then
-                _Inf_TbHokms._ID_TbHBedehiKosor = _Nserial
-                _Inf_TbHokms._Id_TbHokms = New ClsTbHokmsAccess()._Insert(_Inf_TbHokms, _TypeDataBase.None, "")
-            ElseIf _Dv_hokm.Count = 1 And _Nserial_Temp = -1 Then
-                ' A null key from the database is treated as 0 before the update.
-                _Inf_TbHokms._Id_TbHokms = IIf(IsDBNull(_Dv_hokm(0)("Id_TbHokms")), 0, _Dv_hokm(0)("Id_TbHokms"))
-                If Not New ClsTbHokmsAccess()._Update(_Inf_TbHokms) Then
-                    ' -1 marks a failed update and stops the pay items from being rewritten below.
-                    _Inf_TbHokms._Id_TbHokms = -1
-                End If
-            ElseIf _Dv_hokm.Count = 1 Then
-                _Inf_TbHokms._Id_TbHokms = IIf(IsDBNull(_Dv_hokm(0)("Id_TbHokms")), 0, _Dv_hokm(0)("Id_TbHokms"))
-                If Not New ClsTbHokmsAccess()._Update(_Inf_TbHokms) Then
-                    _Inf_TbHokms._Id_TbHokms = -1
-
-                End If
-
-            End If
-
-            If _Inf_TbHokms._Id_TbHokms <> -1 Then
-                _Nserial_Hokm = _Inf_TbHokms._Id_TbHokms
-                ' The old pay items of this ruling are deleted before every row of _Dv is inserted
-                ' again. This keeps repeated loads from duplicating items. The ruling header
-                ' fields come from row 0 only.
-                _Update_Hokm = New ClsTbItemHokmAccess()._Delete_All(_Inf_TbHokms._Id_TbHokms)
-
-                Dim Srl_Err As Long = 0
-                Dim _InfTbItemHokm As New ClsTbItemHokm.InfoTable
-                For Each _Row As DataRowView In _Dv
-                    _InfTbItemHokm = New ClsTbItemHokm.InfoTable
-                    _InfTbItemHokm._CodePardakht = IIf(IsDBNull(_Row("CodePardakht")), 0, _Row("CodePardakht"))
-
-                    ' Rows with no payment code, or a null one, are not saved as pay items.
-                    If _InfTbItemHokm._CodePardakht = 0 Then
-                        Continue For
-                    End If
-
-                    _InfTbItemHokm._FiNew = IIf(IsDBNull(_Row("Fi")), 0, _Row("Fi"))
-                    _InfTbItemHokm._ScoreNew = IIf(IsDBNull(_Row("Score")), 0, _Row("Score"))
-                    _InfTbItemHokm._ID_TbHokm = _Nserial_Hokm
-
-                    If New ClsTbItemHokmAccess()._Insert(_InfTbItemHokm, _TypeDataBase.None, "") = -1 Then
-                        Srl_Err = -1
-                    End If
-                Next
-
-            End If
+            _Inf_TbHokms._Id_TbHokms = _Save_Hokm(_Inf_TbHokms, _Dv, _Id_Prs, _Nserial, _Nserial_Temp)
+            If _Inf_TbHokms._Id_TbHokms <> -1 Then _Nserial_Hokm = _Inf_TbHokms._Id_TbHokms
 
         End If
 
@@ -496,5 +424,90 @@ Partial Public Class FrmBedhiOKosorStage
 
     End Sub
 
+
+    ''' <summary>
+    ''' Stores _Inf_TbHokms, a decree read from the received rows, as the decree of the debt form
+    ''' _Nserial (of the kind _Inf_TbHokms._For_TypeBedehi, 0 for any) with the pay items of the rows
+    ''' in _Dv, and returns its id, -1 when it could not be stored. FrmBedhiOKosorAll stores the
+    ''' decrees it receives through it too.
+    ''' </summary>
+    Public Shared Function _Save_Hokm(ByVal _Inf_TbHokms As ClsTbHokms.InfoTable, ByVal _Dv As DataView, ByVal _Id_Prs As Long, ByVal _Nserial As Long, ByVal _Nserial_Temp As Long) As Long
+        Dim _Update_Hokm As Boolean
+        _Inf_TbHokms._TypeHokm = _TypeHokm.BedehiBazneshastegi
+        _Inf_TbHokms._Id_TbUser = _CurrentUser
+        _Inf_TbHokms._ID_TbHBedehiKosor = _Nserial
+        Dim _Tb_Hokms As New ClsTbHokms.InfoTable
+        ' An _Id_Prs of -1 means no person is attached, so the search and the saved ruling are
+        ' not limited to a person.
+        If _Id_Prs <> -1 Then
+            _Inf_TbHokms._Id_TbPrs = _Id_Prs
+            _Tb_Hokms._Id_TbPrs = _Id_Prs
+        End If
+
+        _Tb_Hokms._ID_TbHBedehiKosor = _Nserial
+        _Tb_Hokms._TypeHokm = _TypeHokm.BedehiBazneshastegi
+        _Tb_Hokms._For_TypeBedehi = _Inf_TbHokms._For_TypeBedehi
+
+        Dim _Dv_hokm As New DataView
+        _Dv_hokm.Table = New ClsTbHokmsAccess()._Search(_Tb_Hokms, _TypeDataBase.None, "", Nothing)
+
+        ' More than one saved ruling for this debt record is collapsed: all of them are
+        ' deleted and one fresh ruling is inserted. If the delete fails, nothing is inserted.
+        If _Dv_hokm.Count > 1 Then
+            If New ClsTbHokmsAccess()._Delete_All_TbHBedehiKosor(_Inf_TbHokms._ID_TbHBedehiKosor) Then
+                _Inf_TbHokms._ID_TbHBedehiKosor = _Nserial
+                _Inf_TbHokms._Id_TbHokms = New ClsTbHokmsAccess()._Insert(_Inf_TbHokms, _TypeDataBase.None, "")
+            End If
+        End If
+
+        If _Dv_hokm.Count = 0 Then
+            _Inf_TbHokms._ID_TbHBedehiKosor = _Nserial
+            _Inf_TbHokms._Id_TbHokms = New ClsTbHokmsAccess()._Insert(_Inf_TbHokms, _TypeDataBase.None, "")
+        ElseIf _Dv_hokm.Count = 1 And _Nserial_Temp = -1 Then
+            ' A null key from the database is treated as 0 before the update.
+            _Inf_TbHokms._Id_TbHokms = IIf(IsDBNull(_Dv_hokm(0)("Id_TbHokms")), 0, _Dv_hokm(0)("Id_TbHokms"))
+            If Not New ClsTbHokmsAccess()._Update(_Inf_TbHokms) Then
+                ' -1 marks a failed update and stops the pay items from being rewritten below.
+                _Inf_TbHokms._Id_TbHokms = -1
+            End If
+        ElseIf _Dv_hokm.Count = 1 Then
+            _Inf_TbHokms._Id_TbHokms = IIf(IsDBNull(_Dv_hokm(0)("Id_TbHokms")), 0, _Dv_hokm(0)("Id_TbHokms"))
+            If Not New ClsTbHokmsAccess()._Update(_Inf_TbHokms) Then
+                _Inf_TbHokms._Id_TbHokms = -1
+
+            End If
+
+        End If
+
+        If _Inf_TbHokms._Id_TbHokms <> -1 Then
+            ' The old pay items of this ruling are deleted before every row of _Dv is inserted
+            ' again. This keeps repeated loads from duplicating items. The ruling header
+            ' fields come from row 0 only.
+            _Update_Hokm = New ClsTbItemHokmAccess()._Delete_All(_Inf_TbHokms._Id_TbHokms)
+
+            Dim Srl_Err As Long = 0
+            Dim _InfTbItemHokm As New ClsTbItemHokm.InfoTable
+            For Each _Row As DataRowView In _Dv
+                _InfTbItemHokm = New ClsTbItemHokm.InfoTable
+                _InfTbItemHokm._CodePardakht = IIf(IsDBNull(_Row("CodePardakht")), 0, _Row("CodePardakht"))
+
+                ' Rows with no payment code, or a null one, are not saved as pay items.
+                If _InfTbItemHokm._CodePardakht = 0 Then
+                    Continue For
+                End If
+
+                _InfTbItemHokm._FiNew = IIf(IsDBNull(_Row("Fi")), 0, _Row("Fi"))
+                _InfTbItemHokm._ScoreNew = IIf(IsDBNull(_Row("Score")), 0, _Row("Score"))
+                _InfTbItemHokm._ID_TbHokm = _Inf_TbHokms._Id_TbHokms
+
+                If New ClsTbItemHokmAccess()._Insert(_InfTbItemHokm, _TypeDataBase.None, "") = -1 Then
+                    Srl_Err = -1
+                End If
+            Next
+
+        End If
+
+        Return _Inf_TbHokms._Id_TbHokms
+    End Function
 
 End Class
