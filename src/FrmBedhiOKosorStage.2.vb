@@ -197,6 +197,11 @@ Partial Public Class FrmBedhiOKosorStage
 
         If _Dv.Count <> 0 Then
 
+            ' A column an imported decree left empty holds empty text: it is read as missing.
+            For Each _Col As DataColumn In _Tb_HokmView.Columns
+                If TypeOf _Dv(0)(_Col.ColumnName) Is String AndAlso _Dv(0)(_Col.ColumnName) = String.Empty Then _Dv(0).Row(_Col) = DBNull.Value
+            Next
+
             Dim _Inf_TbHokms As New ClsTbHokms.InfoTable
 
             If Not IsDBNull(_Dv(0)("IssueDate")) Then

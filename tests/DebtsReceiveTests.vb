@@ -13,7 +13,8 @@ Public Class DebtsReceiveTests
     Private ReadOnly _Seen As New HashSet(Of Form)
     Private ReadOnly _File As String = Path.Combine(Path.GetTempPath(), "debts.xlsx")
     Private _Code, _PeriodEnd As String
-    Private _Type, _Basis, _Offers As Integer
+    Private _Type, _Basis, _Offers, _Ticks As Integer
+    Private _Kind As Integer = ClsGlobal._AllTypeHokm._BedehiKosor_GhirRasmi
     Private ReadOnly Listed As New List(Of String)
     Private ReadOnly Refused As New List(Of String)
     Private ReadOnly Prs As New List(Of Long)
@@ -51,12 +52,17 @@ Public Class DebtsReceiveTests
         If f Is Nothing OrElse Not _Seen.Add(f) Then Return
         If TypeOf f Is FrmInsertBazneshastegi Then
             Dim hub = CType(f, FrmInsertBazneshastegi)
-            hub.CmbTypeHokm.SelectedValue = CInt(ClsGlobal._AllTypeHokm._BedehiKosor_GhirRasmi)
+            hub.CmbTypeHokm.SelectedValue = _Kind
             hub.TxtCode.Text = _Code
             hub.txtDtEjra.Text = "1403/01/01"
             hub.BeginInvoke(New Action(AddressOf hub.BtnOk.PerformClick))
         ElseIf TypeOf f Is FrmBedhiOKosorAll Then
             f.BeginInvoke(New Action(Sub() Issue(CType(f, FrmBedhiOKosorAll))))
+        ElseIf TypeOf f Is FrmBedhiOKosorStage Then
+            ' Closed once the import it offers on loading is done; tried again while it stays open.
+            _Seen.Remove(f)
+            _Ticks += 1
+            If _Offers > 1 AndAlso Not Application.OpenForms.OfType(Of FrmInsertDataExcel).Any() AndAlso _Ticks Mod 10 = 1 Then f.BeginInvoke(New Action(AddressOf f.Close))
         ElseIf TypeOf f Is FrmInsertDBedehiKosor Then
             Dim d = CType(f, FrmInsertDBedehiKosor)
             d.CmbTypeBedehi.SelectedIndex = CType(d.CmbTypeBedehi.DataSource, DataView).Cast(Of DataRowView).ToList().FindIndex(Function(r) CStr(r("Id_Domain")) = CStr(_Type))
@@ -119,5 +125,19 @@ Public Class DebtsReceiveTests
             Dim a = String.Join(" | ", New ClsTbFiBedehiKosorAccess()._Search(New ClsTbFiBedehiKosorData.infoTable With {._ID_TbDBedehiKosor = r.Rows(0)(0)}).Rows.Cast(Of DataRow).Select(Function(x) x("Mabna") & " " & x("Sahm_Mostakhdem")))
             Assert.True(a = e(1), "expected " & e(1) & ", stored " & a & " | " & String.Join(" | ", Refused) & " | " & String.Join(" | ", TestEnv.Messages))
         Next
+    End Sub
+
+    ' FrmBedhiOKosorStage (its kind is listed in region _Setad_MadaresGhir) offers the decree import
+    ' when the person has no received decree (_Load_LastHokm): the workbook's decree is stored as
+    ' the draft's decree, with its number, group and pay items.
+    <Fact>
+    Public Sub StageFormStoresTheDecreeOfAWorkbookTakenIn()
+        Excel("Book", _File, "Sheet1", Excel("Rows", GetType(ClsTbInputFiHokmBazneshastegiView), New Dictionary(Of String, Object)() {Item(11111111, 3, 0, 1, 50000), Item(11111111, 3, 0, 2, 30000)}))
+        ClsGlobal._CurrentMantaghe = ClsGlobal._Manategh._Setad_MadaresGhir
+        _Kind = ClsGlobal._AllTypeHokm._Test : _Code = "11111111" : _Offers = 1
+        TestEnv.ClickMain("BtnPishForms")
+        Dim h = New ClsTbHokmsAccess()._Search(New ClsTbHokms.InfoTable With {._Id_TbPrs = Prs(0), ._TypeHokm = ClsGlobal._TypeHokm.BedehiBazneshastegi}).Rows.Cast(Of DataRow).Select(Function(r) r("SnHokm") & " " & r("Goroh") & ":" &
+            String.Join(" ", New ClsTbItemHokmAccess()._Search(New ClsTbItemHokm.InfoTable With {._ID_TbHokm = r("Id_TbHokms")}, ClsGlobal._TypeDataBase.None, "", Nothing).Rows.Cast(Of DataRow).Select(Function(i) CLng(i("FiNew")))))
+        Assert.Equal({"70-3 3:50000 30000"}, h)
     End Sub
 End Class
