@@ -227,8 +227,8 @@ Partial Public Class ClsTbInputDetailAllHokmAccess
 
         objClsDataBase._StrSql &= " group by ID_TbPrs"
         objClsDataBase._StrSql &= " union "
-        ' _Last_Hokm_Berfore_Request: the highest Serial among rulings whose DtEjra is on or before the
-        ' execution date.
+        ' _Last_Hokm_Berfore_Request: the highest Serial among rulings whose DtEjra is on or before
+        ' the execution date.
         objClsDataBase._StrSql &= " Select max(convert(numeric(18,0),Serial)) as Serial"
         objClsDataBase._StrSql &= ",ID_TbPrs as ID_TbPrs"
         objClsDataBase._StrSql &= "," & ClsGlobal._Selected_Hokm_For_Bedehi._Last_Hokm_Berfore_Request & " as Type From ("

@@ -26,7 +26,7 @@ Partial Public Class FrmBedhiOKosorAll
     ''' <summary>
     ''' The decrees received for this person become this form's decrees, as
     ''' FrmBedhiOKosorStage._Load_LastHokm takes its decree: for each kind of decree the periods ask
-    ''' for, the received decree of that kind, or else the latest one (3), is stored with its pay
+    ''' for, the received decree of that kind, or else the latest one, is stored with its pay
     ''' items under this form (FrmBedhiOKosorStage._Save_Hokm) as the decree of that kind.
     ''' </summary>
     Private Sub _Load_Received_Hokm()
@@ -39,7 +39,7 @@ Partial Public Class FrmBedhiOKosorAll
             If _Types.Contains(_Type) Then Continue For
             _Types.Add(_Type)
             _Dv.RowFilter = "Selected_Hokm_For_Bedehi=" & _Type
-            If _Dv.Count = 0 Then _Dv.RowFilter = "Selected_Hokm_For_Bedehi=" & 3
+            If _Dv.Count = 0 Then _Dv.RowFilter = "Selected_Hokm_For_Bedehi=" & ClsGlobal._Selected_Hokm_For_Bedehi._Last_Hokm
             If _Dv.Count = 0 Then Continue For
             ' The received dates are numbers of eight digits (yyyymmdd).
             Dim _Hokm As New ClsTbHokms.InfoTable

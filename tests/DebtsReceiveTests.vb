@@ -134,6 +134,7 @@ Public Class DebtsReceiveTests
     Public Sub StageFormStoresTheDecreeOfAWorkbookTakenIn()
         Excel("Book", _File, "Sheet1", Excel("Rows", GetType(ClsTbInputFiHokmBazneshastegiView), New Dictionary(Of String, Object)() {Item(11111111, 3, 0, 1, 50000), Item(11111111, 3, 0, 2, 30000)}))
         ClsGlobal._CurrentMantaghe = ClsGlobal._Manategh._Setad_MadaresGhir
+        ' The import offered on loading takes the workbook (_Offers from 1).
         _Kind = ClsGlobal._AllTypeHokm._Test : _Code = "11111111" : _Offers = 1
         TestEnv.ClickMain("BtnPishForms")
         Dim h = New ClsTbHokmsAccess()._Search(New ClsTbHokms.InfoTable With {._Id_TbPrs = Prs(0), ._TypeHokm = ClsGlobal._TypeHokm.BedehiBazneshastegi}).Rows.Cast(Of DataRow).Select(Function(r) r("SnHokm") & " " & r("Goroh") & ":" &
