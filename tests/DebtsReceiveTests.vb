@@ -33,11 +33,6 @@ Public Class DebtsReceiveTests
         _Tmr.Stop()
     End Sub
 
-    ' ExcelImportTests' workbook writer and import steps (the dialog, then Mono's file dialog).
-    Private Shared Function Excel(name As String, ParamArray args() As Object) As Object
-        Return GetType(ExcelImportTests).GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Static).Invoke(Nothing, args)
-    End Function
-
     ' A decree row of the workbook: person, group, event, pay item.
     Private Shared Function Item(code As Integer, goroh As Integer, eventCode As Integer, codePardakht As Integer, fi As Long) As Dictionary(Of String, Object)
         Return New Dictionary(Of String, Object) From {{"Code", code}, {"Serial", 7}, {"DtEjra", 13700101}, {"DtSodor", 13700101}, {"NoSodor", "70-" & goroh},
@@ -75,9 +70,9 @@ Public Class DebtsReceiveTests
             d.BeginInvoke(New Action(AddressOf d.BtnOk.PerformClick))
         ElseIf TypeOf f Is FrmInsertDataExcel Then
             _Offers += 1
-            If _Offers = 1 Then f.BeginInvoke(New Action(AddressOf f.Close)) Else Excel("Import", f, _File)
+            If _Offers = 1 Then f.BeginInvoke(New Action(AddressOf f.Close)) Else ExcelImportTests.Import(f, _File)
         ElseIf f.GetType().Name = "DialogForm" Then
-            Excel("Import", f, _File)
+            ExcelImportTests.Import(f, _File)
         ElseIf TypeOf f Is FrmKhata Then
             Dim k = CType(f, FrmKhata)
             If k.BtnContinue.Visible Then k.BtnContinue.PerformClick() Else Refused.AddRange(k.Grdinfo.GetRows().Select(Function(r) CStr(r.Cells("Msg").Value))) : k.Close()
@@ -110,7 +105,7 @@ Public Class DebtsReceiveTests
     ' decree entered by hand (FormsHubTests.DebtsFormIsIssuedForEachPerson).
     <Fact>
     Public Sub DecreeWorkbookTakenInThroughBtnReloadGivesTheDebt()
-        Excel("Book", _File, "Sheet1", Excel("Rows", GetType(ClsTbInputFiHokmBazneshastegiView), New Dictionary(Of String, Object)() {
+        ExcelImportTests.Book(_File, "Sheet1", ExcelImportTests.Rows(GetType(ClsTbInputFiHokmBazneshastegiView), New Dictionary(Of String, Object)() {
             Item(11111111, 1, 0, 1, ClsGlobal._Calc_Mabna(1, 1370)), Item(11111111, 1, 0, 2, 20000),
             Item(22222222, 5, ClsGlobal._Type_Value_Return._Akhz_Ragham, 1, ClsGlobal._Calc_Mabna(5, 1370)), Item(22222222, 5, ClsGlobal._Type_Value_Return._Akhz_Ragham, 2, 100000)}))
         For Each d In {({"11111111", "1371/01/01", ClsGlobal._TypeGovahiBedehiKosor._Gharardadi, ClsGlobal._Selected_Hokm_For_Bedehi._First}),
@@ -132,7 +127,7 @@ Public Class DebtsReceiveTests
     ' the draft's decree, with its number, group and pay items.
     <Fact>
     Public Sub StageFormStoresTheDecreeOfAWorkbookTakenIn()
-        Excel("Book", _File, "Sheet1", Excel("Rows", GetType(ClsTbInputFiHokmBazneshastegiView), New Dictionary(Of String, Object)() {Item(11111111, 3, 0, 1, 50000), Item(11111111, 3, 0, 2, 30000)}))
+        ExcelImportTests.Book(_File, "Sheet1", ExcelImportTests.Rows(GetType(ClsTbInputFiHokmBazneshastegiView), New Dictionary(Of String, Object)() {Item(11111111, 3, 0, 1, 50000), Item(11111111, 3, 0, 2, 30000)}))
         ClsGlobal._CurrentMantaghe = ClsGlobal._Manategh._Setad_MadaresGhir
         ' The import offered on loading takes the workbook (_Offers from 1).
         _Kind = ClsGlobal._AllTypeHokm._Test : _Code = "11111111" : _Offers = 1

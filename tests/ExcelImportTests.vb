@@ -42,7 +42,7 @@ Public Class ExcelImportTests
 
     ' The rows of a sheet for a record class: titles of every column the class names
     ' (_GetStringName), then one row per dictionary of field name -> value.
-    Private Shared Function Rows(data As Type, ParamArray values() As Dictionary(Of String, Object)) As List(Of Object())
+    Friend Shared Function Rows(data As Type, ParamArray values() As Dictionary(Of String, Object)) As List(Of Object())
         Dim title = data.GetMethod("_GetStringName", BindingFlags.Public Or BindingFlags.Static)
         Dim fields = CType(Activator.CreateInstance(data), DataTable).Columns.Cast(Of DataColumn).Select(Function(c) c.ColumnName).
             Where(Function(c) title.Invoke(Nothing, {c}) IsNot Nothing).ToList()
@@ -58,7 +58,7 @@ Public Class ExcelImportTests
         Return Enumerable.Range(0, kv.Length \ 2).ToDictionary(Function(i) CStr(kv(2 * i)), Function(i) kv(2 * i + 1))
     End Function
 
-    Private Shared Function Book(file As String, sheet As String, rows As List(Of Object())) As String
+    Friend Shared Function Book(file As String, sheet As String, rows As List(Of Object())) As String
         Xlsx(file, New Dictionary(Of String, List(Of Object())) From {{sheet, rows}})
         Return file
     End Function
@@ -99,7 +99,7 @@ Public Class ExcelImportTests
     ' The import forms as the user works them: "all columns" ticked where the form leaves it to
     ' the user, the file chosen in the open dialog (Mono's dialog form: the name typed, then Open),
     ' then OK.
-    Private Shared Sub Import(f As Form, file As String)
+    Friend Shared Sub Import(f As Form, file As String)
         Dim x = TryCast(f, FrmInsertDataExcel)
         If x IsNot Nothing Then x.BeginInvoke(New MethodInvoker(Sub()
                                                                    If x.CkbAllColumns.Enabled Then x.CkbAllColumns.Checked = True

@@ -31,11 +31,6 @@ Public Class Form580AutoHokmTests
         _Tmr.Stop()
     End Sub
 
-    ' ExcelImportTests' workbook and import helpers.
-    Private Shared Function Excel(name As String, ParamArray args() As Object) As Object
-        Return GetType(ExcelImportTests).GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Static).Invoke(Nothing, args)
-    End Function
-
     Private Sub _Tmr_Tick(sender As Object, e As EventArgs) Handles _Tmr.Tick
         Dim f = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(x) x.Visible AndAlso x.Modal AndAlso x.GetType().Name <> "MessageBoxForm")
         If f Is Nothing OrElse _Busy.Contains(f) Then Return
@@ -88,7 +83,7 @@ Public Class Form580AutoHokmTests
             f.Close() ' the import offered again: declined
         ElseIf TypeOf f Is FrmInsertDataExcel OrElse f.GetType().Name = "DialogForm" Then
             If TypeOf f Is FrmInsertDataExcel Then _Imports += 1
-            Excel("Import", f, _File)
+            ExcelImportTests.Import(f, _File)
         End If
     End Sub
 
@@ -99,7 +94,7 @@ Public Class Form580AutoHokmTests
         Dim dir = Path.Combine(Path.GetTempPath(), "autohokm")
         Directory.CreateDirectory(dir)
         Dim row = Function(serial As Integer, dt As Integer, fi As Integer) New Dictionary(Of String, Object) From {{"Code", 11111111}, {"Serial", serial}, {"DtEjra", dt}, {"CodePardakht", CInt(ClsGlobal.CodePardakht.HaghShoghl)}, {"Fi", fi}}
-        _File = Excel("Book", Path.Combine(dir, "hokm.xlsx"), "Sheet1", Excel("Rows", GetType(ClsTbInputFiHokmBazneshastegiView), {row(1, 14020101, 5000000), row(2, 14020701, 6000000)}))
+        _File = ExcelImportTests.Book(Path.Combine(dir, "hokm.xlsx"), "Sheet1", ExcelImportTests.Rows(GetType(ClsTbInputFiHokmBazneshastegiView), {row(1, 14020101, 5000000), row(2, 14020701, 6000000)}))
         TestEnv.ClickMain("BtnPishForms")
         Assert.True(_Decrees IsNot Nothing, String.Join(", ", Shown) & " | " & String.Join(" | ", TestEnv.Messages))
         Assert.Equal({"1402/01/01 180 5000000", "1402/07/01 180 6000000"}, _Decrees)
