@@ -20,12 +20,7 @@ Public Class DebtsReceiveTests
     Private ReadOnly Prs As New List(Of Long)
 
     Public Sub New()
-        TestEnv.Fresh()
-        ClsGlobal._Date_Max = 14041229
-        ClsGlobal._Date_Max_For_Edition = 14041229
-        ClsGlobal._End_Date_License = 14041229
-        TestEnv.SignIn([Enum].GetValues(GetType(ClsGlobal._Permission_Bazneshastegi)).Cast(Of Integer).Distinct().ToArray())
-        Prs.AddRange(TestEnv.TwoPersons())
+        Prs.AddRange(TestEnv.RetirementClerk())
         _Tmr.Start()
     End Sub
 
@@ -43,7 +38,7 @@ Public Class DebtsReceiveTests
     ' Issue; the period dialog gets the period; the decree import offered by the decree step is
     ' cancelled, the one BtnReload opens takes the workbook.
     Private Sub _Tmr_Tick(sender As Object, e As EventArgs) Handles _Tmr.Tick
-        Dim f = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(x) x.Visible AndAlso x.Modal AndAlso x.GetType().Name <> "MessageBoxForm")
+        Dim f = TestEnv.TopModal()
         If f Is Nothing OrElse Not _Seen.Add(f) Then Return
         If TypeOf f Is FrmInsertBazneshastegi Then
             Dim hub = CType(f, FrmInsertBazneshastegi)

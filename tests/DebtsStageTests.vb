@@ -12,12 +12,7 @@ Public Class DebtsStageTests
     Private _End As String = "1369/01/01"
 
     Public Sub New()
-        TestEnv.Fresh()
-        ClsGlobal._Date_Max = 14041229
-        ClsGlobal._Date_Max_For_Edition = 14041229
-        ClsGlobal._End_Date_License = 14041229
-        TestEnv.SignIn([Enum].GetValues(GetType(ClsGlobal._Permission_Bazneshastegi)).Cast(Of Integer).Distinct().ToArray())
-        TestEnv.TwoPersons()
+        TestEnv.RetirementClerk()
         ClsGlobal._CurrentMantaghe = ClsGlobal._Manategh._Setad_MadaresGhir
         _Tmr.Start()
     End Sub
@@ -30,7 +25,7 @@ Public Class DebtsStageTests
     ' person and a date before 1370; the stage form is worked by Periods; the period dialog gets
     ' a service period; any other window is closed.
     Private Sub _Tmr_Tick(sender As Object, e As EventArgs) Handles _Tmr.Tick
-        Dim f = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(x) x.Visible AndAlso x.Modal AndAlso x.GetType().Name <> "MessageBoxForm")
+        Dim f = TestEnv.TopModal()
         If f Is Nothing OrElse Not _Seen.Add(f) Then Return
         If TypeOf f Is FrmInsertBazneshastegi Then
             Dim hub = CType(f, FrmInsertBazneshastegi)

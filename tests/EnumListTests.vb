@@ -123,7 +123,7 @@ Public Class EnumListTests
         Dim tm As New Timer With {.Interval = 100}
         ' The top window is worked once; once the dialog was seen, or after 10 s, it is closed.
         AddHandler tm.Tick, Sub()
-                                Dim f = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(x) x.Visible AndAlso x.Modal AndAlso x.GetType().Name <> "MessageBoxForm")
+                                Dim f = TestEnv.TopModal()
                                 If f Is Nothing Then Return
                                 Dim n = 0
                                 ticks.TryGetValue(f, n)

@@ -18,12 +18,7 @@ Public Class Form580AutoHokmTests
     Private _Imports As Integer
 
     Public Sub New()
-        TestEnv.Fresh()
-        ClsGlobal._Date_Max = 14041229
-        ClsGlobal._Date_Max_For_Edition = 14041229
-        ClsGlobal._End_Date_License = 14041229
-        TestEnv.SignIn([Enum].GetValues(GetType(ClsGlobal._Permission_Bazneshastegi)).Cast(Of Integer).Distinct().ToArray())
-        TestEnv.TwoPersons()
+        TestEnv.RetirementClerk()
         _Tmr.Start()
     End Sub
 
@@ -32,7 +27,7 @@ Public Class Form580AutoHokmTests
     End Sub
 
     Private Sub _Tmr_Tick(sender As Object, e As EventArgs) Handles _Tmr.Tick
-        Dim f = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(x) x.Visible AndAlso x.Modal AndAlso x.GetType().Name <> "MessageBoxForm")
+        Dim f = TestEnv.TopModal()
         If f Is Nothing OrElse _Busy.Contains(f) Then Return
         If Not _Seen.ContainsKey(f) Then _Seen(f) = Now : Shown.Add(f.GetType().Name)
         If Now - _Seen(f) > TimeSpan.FromSeconds(60) Then f.Close() : Return

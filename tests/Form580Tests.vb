@@ -20,12 +20,7 @@ Public Class Form580Tests
     Private ReadOnly Prs As New List(Of Long)
 
     Public Sub New()
-        TestEnv.Fresh()
-        ClsGlobal._Date_Max = 14041229
-        ClsGlobal._Date_Max_For_Edition = 14041229
-        ClsGlobal._End_Date_License = 14041229
-        TestEnv.SignIn([Enum].GetValues(GetType(ClsGlobal._Permission_Bazneshastegi)).Cast(Of Integer).Distinct().ToArray())
-        Prs.AddRange(TestEnv.TwoPersons())
+        Prs.AddRange(TestEnv.RetirementClerk())
         _Tmr.Start()
     End Sub
 
@@ -36,7 +31,7 @@ Public Class Form580Tests
     ' One step of the user on the top modal window a tick, run from the message loop; a window
     ' that takes no step for 60 s is closed and the test says what was shown.
     Private Sub _Tmr_Tick(sender As Object, e As EventArgs) Handles _Tmr.Tick
-        Dim f = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(x) x.Visible AndAlso x.Modal AndAlso x.GetType().Name <> "MessageBoxForm")
+        Dim f = TestEnv.TopModal()
         If f Is Nothing OrElse _Busy.Contains(f) Then Return
         If Not _Seen.ContainsKey(f) Then _Seen(f) = Now : Shown.Add(f.GetType().Name)
         If Now - _Seen(f) > TimeSpan.FromSeconds(60) Then f.Close() : Return

@@ -20,12 +20,7 @@ Public Class FormsHubTests
     Private ReadOnly Prs As New List(Of Long)
 
     Public Sub New()
-        TestEnv.Fresh()
-        ClsGlobal._Date_Max = 14041229
-        ClsGlobal._Date_Max_For_Edition = 14041229
-        ClsGlobal._End_Date_License = 14041229
-        TestEnv.SignIn([Enum].GetValues(GetType(ClsGlobal._Permission_Bazneshastegi)).Cast(Of Integer).Distinct().ToArray())
-        Prs.AddRange(TestEnv.TwoPersons())
+        Prs.AddRange(TestEnv.RetirementClerk())
         _Tmr.Start()
     End Sub
 
@@ -38,7 +33,7 @@ Public Class FormsHubTests
     ' once no window it opened is above it. Work is done from the message loop (BeginInvoke):
     ' this timer doesn't tick while its handler runs.
     Private Sub _Tmr_Tick(sender As Object, e As EventArgs) Handles _Tmr.Tick
-        Dim f = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(x) x.Visible AndAlso x.Modal AndAlso x.GetType().Name <> "MessageBoxForm")
+        Dim f = TestEnv.TopModal()
         If f Is Nothing Then Return
         Dim n As Integer = 0
         _Ticks.TryGetValue(f, n)

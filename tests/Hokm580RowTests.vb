@@ -22,12 +22,7 @@ Public Class Hokm580RowTests
     Private _Error As Exception
 
     Public Sub New()
-        TestEnv.Fresh()
-        ClsGlobal._Date_Max = 14041229
-        ClsGlobal._Date_Max_For_Edition = 14041229
-        ClsGlobal._End_Date_License = 14041229
-        TestEnv.SignIn([Enum].GetValues(GetType(ClsGlobal._Permission_Bazneshastegi)).Cast(Of Integer).Distinct().ToArray())
-        _Prs = TestEnv.TwoPersons()(0)
+        _Prs = TestEnv.RetirementClerk()(0)
         _Tmr.Start()
     End Sub
 
@@ -39,7 +34,7 @@ Public Class Hokm580RowTests
     ' form adds a decree on its decree page (BtnNew), then, once the dialog has closed, its grid
     ' is read and it is closed; the decree dialog is worked by _OnHokm and confirmed.
     Private Sub _Tmr_Tick(sender As Object, e As EventArgs) Handles _Tmr.Tick
-        Dim f = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(x) x.Visible AndAlso x.Modal AndAlso x.GetType().Name <> "MessageBoxForm")
+        Dim f = TestEnv.TopModal()
         If f Is Nothing Then Return
         Dim n As Integer = 0
         _Ticks.TryGetValue(f, n)

@@ -15,12 +15,7 @@ Public Class InputTests
     Private _Error As Exception
 
     Public Sub New()
-        TestEnv.Fresh()
-        ClsGlobal._Date_Max = 14041229
-        ClsGlobal._Date_Max_For_Edition = 14041229
-        ClsGlobal._End_Date_License = 14041229
-        TestEnv.SignIn([Enum].GetValues(GetType(ClsGlobal._Permission_Bazneshastegi)).Cast(Of Integer).Distinct().ToArray())
-        TestEnv.TwoPersons()
+        TestEnv.RetirementClerk()
         _Tmr.Start()
     End Sub
 
@@ -54,7 +49,7 @@ Public Class InputTests
     ' page (with a service period) and opens a decree dialog by New for each step, then is
     ' closed; each decree dialog is worked by its step.
     Private Sub _Tmr_Tick(sender As Object, e As EventArgs) Handles _Tmr.Tick
-        Dim f = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(x) x.Visible AndAlso x.Modal AndAlso x.GetType().Name <> "MessageBoxForm")
+        Dim f = TestEnv.TopModal()
         If f Is Nothing Then Return
         Dim n As Integer = 0
         _Ticks.TryGetValue(f, n)

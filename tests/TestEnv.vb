@@ -95,6 +95,22 @@ Public Module TestEnv
             ._Jensiat = "1", ._DtBorn = "1340/01/01", ._CMeli = c & "00", ._ShSh = "12", ._dtEstekhdam = "1370/01/01"})).ToList()
     End Function
 
+    ' Fresh data, licensed to the end of 1404, a clerk of every retirement permission, and the
+    ' two persons (their ids).
+    Public Function RetirementClerk() As List(Of Long)
+        Fresh()
+        ClsGlobal._Date_Max = 14041229
+        ClsGlobal._Date_Max_For_Edition = 14041229
+        ClsGlobal._End_Date_License = 14041229
+        SignIn([Enum].GetValues(GetType(ClsGlobal._Permission_Bazneshastegi)).Cast(Of Integer).Distinct().ToArray())
+        Return TwoPersons()
+    End Function
+
+    ' The window the user works on: the top visible modal one, message boxes aside.
+    Public Function TopModal() As Form
+        Return Application.OpenForms.Cast(Of Form).LastOrDefault(Function(x) x.Visible AndAlso x.Modal AndAlso x.GetType().Name <> "MessageBoxForm")
+    End Function
+
     ' Clicks a ribbon or menu command of a form as the user does: its tool strip item.
     Public Sub Click(f As Form, name As String)
         Dim item = FindItem(f.Controls, name)
