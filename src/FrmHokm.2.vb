@@ -315,7 +315,7 @@ Partial Public Class FrmHokm
                     ClsGlobal.Calc_SanavatKhedmat(IIf(IsDBNull(objClsTbHokms.Rows(0)("DtEjra")), 0, objClsTbHokms.Rows(0)("DtEjra")), TxtDtNew.Text, YExp, MExp, DExp)
                 End If
 
-                NumMahExp.Value = YExp
+                NumSalExp.Value = YExp
                 NumRozExp.Value = DExp
                 NumMahExp.Value = MExp
 

@@ -175,7 +175,7 @@ Partial Public Class FrmHokm
                             objClsTbHokms_FiHokm._Roz = NumRozDol.Value
                             objClsTbHokms_FiHokm._Sal = numSalDol.Value
                             objClsTbHokms_FiHokm._RozExp = NumRozExp.Value
-                            objClsTbHokms_FiHokm._SalExp = NumMahExp.Value
+                            objClsTbHokms_FiHokm._SalExp = NumSalExp.Value
                             objClsTbHokms_FiHokm._Taahol = CType(CmbTaaholKh.SelectedValue, ClsGlobal._Taahol)
                             objClsTbHokms_FiHokm._olad = NumOladKh.Value
                             If _Type = ClsGlobal._TypeHokm.EetaieTabagheShoghliTashvighi Then
@@ -367,7 +367,7 @@ Partial Public Class FrmHokm
                                 objClsTbHokms_FiHokm._Roz = NumRozDol.Value
                                 objClsTbHokms_FiHokm._Sal = numSalDol.Value
                                 objClsTbHokms_FiHokm._RozExp = NumRozExp.Value
-                                objClsTbHokms_FiHokm._SalExp = NumMahExp.Value
+                                objClsTbHokms_FiHokm._SalExp = NumSalExp.Value
                                 objClsTbHokms_FiHokm._Taahol = CType(CmbTaaholKh.SelectedValue, ClsGlobal._Taahol)
                                 objClsTbHokms_FiHokm._olad = NumOladKh.Value
                                 If _Type = ClsGlobal._TypeHokm.EetaieTabagheShoghliTashvighi Then
@@ -523,7 +523,7 @@ Partial Public Class FrmHokm
                         objClsTbHokms_FiHokm._Roz = NumRozDol.Value
                         objClsTbHokms_FiHokm._Sal = numSalDol.Value
                         objClsTbHokms_FiHokm._RozExp = NumRozExp.Value
-                        objClsTbHokms_FiHokm._SalExp = NumMahExp.Value
+                        objClsTbHokms_FiHokm._SalExp = NumSalExp.Value
                         objClsTbHokms_FiHokm._Taahol = CType(CmbTaaholKh.SelectedValue, ClsGlobal._Taahol)
                         objClsTbHokms_FiHokm._olad = NumOladKh.Value
                         If _Type = ClsGlobal._TypeHokm.EetaieTabagheShoghliTashvighi Then

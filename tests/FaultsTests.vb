@@ -186,4 +186,69 @@ Public Class FaultsTests
         TestEnv.Fresh()
         Assert.Equal(ClsGlobal._Alert.khata, FrmConnectLicense._Return_Check_License_Offline())
     End Sub
+
+    ' 6. A decree saved with 12 years 4 months 10 days of experience keeps 12 years; approved, the
+    ' next decree a year later opens with 13 years (the year between added), 4 months, 10 days.
+    <Fact>
+    Public Sub DecreeKeepsYearsOfExperience()
+        TestEnv.Fresh()
+        ClsGlobal._CurrentMantaghe = ClsGlobal._Manategh._Setad_MadaresGhir
+        ClsGlobal._Date_Max = 14041229
+        ClsGlobal._Date_Max_For_Edition = 14041229
+        ClsGlobal._End_Date_License = 14041229
+        TestEnv.SignIn(108)
+        Dim prs = New ClsPrsAccess()._Insert(New ClsPrs.InfoTable With {._Code = "12345678", ._Name = "Ali", ._Family = "Rezaei", ._NFather = "Reza", ._Jensiat = "1"})
+        Dim m = TestEnv.OpenMain()
+        Dim shown As Decimal() = Nothing
+        ' Works the decree form (the first decree filled and saved, the next one read) and the
+        ' approval's view of the draft.
+        Dim tm As New Timer With {.Interval = 100}
+        AddHandler tm.Tick, Sub()
+                                If Application.OpenForms.Cast(Of Form).Any(Function(x) x.GetType().Name = "MessageBoxForm") Then Return
+                                Dim v = Application.OpenForms.OfType(Of FrmViewHokm)().FirstOrDefault(Function(x) x.Visible)
+                                If v IsNot Nothing Then v.BtnOk.PerformClick()
+                                Dim h = Application.OpenForms.OfType(Of FrmHokm)().FirstOrDefault(Function(x) x.Visible AndAlso x.Tag Is Nothing)
+                                If h Is Nothing Then Return
+                                h.Tag = "worked"
+                                If h.TxtDtNew.Text = "1402/07/01" Then
+                                    shown = {h.NumSalExp.Value, h.NumMahExp.Value, h.NumRozExp.Value}
+                                    h.Close()
+                                    Return
+                                End If
+                                For Each c In {h.CmbMadrakKh, h.CmbMaghtaKh, h.CmbRastehKh, h.CmbTaaholKh}
+                                    c.SelectedIndex = 0
+                                Next
+                                h.CmbPostKh.Text = "x"
+                                h.NumTabagheNew.Value = 5
+                                h.NumSalExp.Value = 12
+                                h.NumMahExp.Value = 4
+                                h.NumRozExp.Value = 10
+                                For i = 1 To 3
+                                    h.BtnOk.PerformClick()
+                                Next
+                            End Sub
+        tm.Start()
+        Try
+            For Each d In {"1401/07/01", "1402/07/01"}
+                Assert.True(Opens(Of FrmInsertHokmJanus)(m, "BtnPishHokm", Sub(f)
+                                                                               f.TxtCode.Text = "12345678"
+                                                                               f.txtDtEjra.Text = d
+                                                                               f.TxtCodeType.Text = CInt(ClsGlobal._TypeHokm.SabtAvalieh).ToString
+                                                                               f.BtnOk.PerformClick()
+                                                                               f.Close()
+                                                                           End Sub), d)
+                If shown IsNot Nothing Then Exit For
+                Assert.Equal(12, CInt(New ClsTbHokmsAccess()._Search(New ClsTbHokms.InfoTable With {._Id_TbPrs = prs}).Rows(0)("SalExp")))
+                Assert.True(Opens(Of FrmOkHokm)(m, "BtnOKHokm", Sub(f)
+                                                                    f.BtnOk.PerformClick()
+                                                                    If f.Visible Then f.Close()
+                                                                End Sub), "no FrmOkHokm")
+            Next
+        Finally
+            tm.Stop()
+            m.Close()
+        End Try
+        Assert.True(shown IsNot Nothing, String.Join(" | ", TestEnv.Messages))
+        Assert.Equal({13D, 4D, 10D}, shown)
+    End Sub
 End Class
