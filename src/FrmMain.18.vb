@@ -152,7 +152,9 @@ Partial Friend Class FrmMain
                         ' value leaves it unchecked.
                         If Not IsDBNull(Search.GrdInfo.CurrentRow.Cells("Bimeh").Value) And Not IsNothing(Search.GrdInfo.CurrentRow.Cells("Bimeh").Value) Then FrmInfobaz.CkbDarman.Checked = Search.GrdInfo.CurrentRow.Cells("Bimeh").Value Else FrmInfobaz.CkbDarman.Checked = False
                         ' Shown only after every field above has been assigned, so the form opens
-                        ' already filled.
+                        ' already filled. A window left open has loaded its lists already: they are
+                        ' read again for this person.
+                        If FrmInfobaz.Visible Then FrmInfobaz.LoadData()
                         FrmInfobaz.Show()
                     Else
                         MsgBox("خطا", MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "خطا")

@@ -124,29 +124,36 @@ Public Class Main1Tests
     End Sub
 
     ' BtnInfo: the picked person's record lists his own Form 580 forms, debts forms and dependants,
-    ' and keeps the fields the main window filled.
+    ' and keeps the fields the main window filled; the window left open, BtnInfo for the next
+    ' person shows his own lists.
     <Fact>
     Public Sub InfoListsThePersonsFormsDebtsAndDependants()
         TestEnv.Fresh()
         SignIn("clerk", 31)
         Dim ids = TestEnv.TwoPersons()
         ids.Add(New ClsPrsAccess()._Insert(New ClsPrs.InfoTable With {._Code = "33333333", ._Name = "Zahra", ._Family = "Rezaei3", ._Jensiat = "2"}))
-        For Each id In ids
+        For Each id In ids.Skip(1)
             Call New ClsTbH580Access()._Insert(New ClsTbH580Data.InfoTable With {._ID_TbPrs = id, ._Type_TbH580 = 1, ._Status_TbH580 = ClsGlobal._StateHokm._Pish, ._Serial_TbH580 = 1})
             Call New ClsTbHBedehiKosorAccess()._Insert(New ClsTbHBedehiKosorData.infoTable With {._ID_TBPrs = id, ._DtEjra_TbHBedehiKosor = "1402/01/01", ._Status = ClsGlobal._StateHokm._Pish, ._Type_Bedhi = ClsGlobal._TypeBedehiKosor.Erfaghi_Razmande})
             Call New ClsTbTakafolAccess()._Insert(New ClsTbTakafolData.InfoTable With {._Id_TbPrs = id, ._Name_TbTakafol = "Sara" & id, ._Family_TbTakafol = "Rezaei", ._Nesbat_TbTakafol = 1, ._Jensiat_TbTakafol = 2})
         Next
         Dim m = TestEnv.OpenMain()
         Try
-            Assert.True(Opens(Of FrmSelectPrsJanus)(Sub() TestEnv.Click(m, "BtnInfo"), Sub(s)
-                                                                                           s.GrdInfo.Row = Array.FindIndex(s.GrdInfo.GetRows(), Function(r) CLng(r.Cells("ID_TbPrs").Value) = ids(2))
-                                                                                           s.BtnOk.PerformClick()
-                                                                                       End Sub))
-            Dim f = Application.OpenForms.OfType(Of FrmInfobaz)().Single()
+            Dim info = Function(id As Long)
+                           Assert.True(Opens(Of FrmSelectPrsJanus)(Sub() TestEnv.Click(m, "BtnInfo"), Sub(s)
+                                                                                                          s.GrdInfo.Row = Array.FindIndex(s.GrdInfo.GetRows(), Function(r) CLng(r.Cells("ID_TbPrs").Value) = id)
+                                                                                                          s.BtnOk.PerformClick()
+                                                                                                      End Sub))
+                           Return Application.OpenForms.OfType(Of FrmInfobaz)().Single()
+                       End Function
+            Dim f = info(ids(2))
             Assert.Equal("33333333", f.TxtCode.Text)
             Assert.Equal("2", CStr(f.CmbJensiat.SelectedValue))
             Assert.Equal({1, 1, 1}, {f.grdinfo.RecordCount, f.GrdInfoBedehioKosor.RecordCount, f.GrdinfoTakafol.RecordCount})
             Assert.Equal("Sara" & ids(2), f.GrdinfoTakafol.GetRows()(0).Cells("Name_TbTakafol").Value)
+            f = info(ids(0))
+            Assert.Equal("11111111", f.TxtCode.Text)
+            Assert.Equal({0, 0, 0}, {f.grdinfo.RecordCount, f.GrdInfoBedehioKosor.RecordCount, f.GrdinfoTakafol.RecordCount})
         Finally
             m.Close()
         End Try
