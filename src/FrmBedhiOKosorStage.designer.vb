@@ -778,6 +778,7 @@ Partial Class FrmBedhiOKosorStage
         Me.numPaye.ReadOnly = True
         Me.numPaye.Size = New System.Drawing.Size(44, 21)
         Me.numPaye.TabIndex = 4
+        Me.numPaye.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.numPaye.VisualStyle = Janus.Windows.GridEX.VisualStyle.Office2003
         '
         'Label14
@@ -802,6 +803,7 @@ Partial Class FrmBedhiOKosorStage
         Me.NumRotbe.ReadOnly = True
         Me.NumRotbe.Size = New System.Drawing.Size(44, 21)
         Me.NumRotbe.TabIndex = 3
+        Me.NumRotbe.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.NumRotbe.VisualStyle = Janus.Windows.GridEX.VisualStyle.Office2003
         '
         'NumGoroh
@@ -814,6 +816,7 @@ Partial Class FrmBedhiOKosorStage
         Me.NumGoroh.ReadOnly = True
         Me.NumGoroh.Size = New System.Drawing.Size(44, 21)
         Me.NumGoroh.TabIndex = 3
+        Me.NumGoroh.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.NumGoroh.VisualStyle = Janus.Windows.GridEX.VisualStyle.Office2003
         '
         'UiGroupBox2

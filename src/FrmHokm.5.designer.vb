@@ -417,6 +417,7 @@ Partial Class FrmHokm
         Me.NumHJebhe.Name = "NumHJebhe"
         Me.NumHJebhe.Size = New System.Drawing.Size(55, 21)
         Me.NumHJebhe.TabIndex = 85
+        Me.NumHJebhe.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.NumHJebhe.VisualStyle = Janus.Windows.GridEX.VisualStyle.Office2003
         '
         'NumAzadegi
@@ -426,6 +427,7 @@ Partial Class FrmHokm
         Me.NumAzadegi.Name = "NumAzadegi"
         Me.NumAzadegi.Size = New System.Drawing.Size(55, 21)
         Me.NumAzadegi.TabIndex = 85
+        Me.NumAzadegi.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.NumAzadegi.VisualStyle = Janus.Windows.GridEX.VisualStyle.Office2003
         '
         'numDarsadJanbaziKH
@@ -435,6 +437,7 @@ Partial Class FrmHokm
         Me.numDarsadJanbaziKH.Name = "numDarsadJanbaziKH"
         Me.numDarsadJanbaziKH.Size = New System.Drawing.Size(55, 21)
         Me.numDarsadJanbaziKH.TabIndex = 85
+        Me.numDarsadJanbaziKH.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.numDarsadJanbaziKH.VisualStyle = Janus.Windows.GridEX.VisualStyle.Office2003
         '
         'NumOladKh
@@ -487,6 +490,7 @@ Partial Class FrmHokm
         Me.NumTabahgTashvighiKh.Name = "NumTabahgTashvighiKh"
         Me.NumTabahgTashvighiKh.Size = New System.Drawing.Size(53, 21)
         Me.NumTabahgTashvighiKh.TabIndex = 81
+        Me.NumTabahgTashvighiKh.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.NumTabahgTashvighiKh.VisualStyle = Janus.Windows.GridEX.VisualStyle.Office2003
         '
         'CmbReshteh_MadrakKh

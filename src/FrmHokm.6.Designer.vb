@@ -226,6 +226,7 @@ Partial Class FrmHokm
         Me.NumDarsadAfzayeshSanavati.Name = "NumDarsadAfzayeshSanavati"
         Me.NumDarsadAfzayeshSanavati.Size = New System.Drawing.Size(38, 21)
         Me.NumDarsadAfzayeshSanavati.TabIndex = 46
+        Me.NumDarsadAfzayeshSanavati.RightToLeft = System.Windows.Forms.RightToLeft.No
         '
         'Label15
         '
@@ -437,6 +438,7 @@ Partial Class FrmHokm
         Me.NumOlad.Name = "NumOlad"
         Me.NumOlad.Size = New System.Drawing.Size(51, 21)
         Me.NumOlad.TabIndex = 25
+        Me.NumOlad.RightToLeft = System.Windows.Forms.RightToLeft.No
         '
         'CmbRasteh
         '
@@ -487,6 +489,7 @@ Partial Class FrmHokm
         Me.NumGorohNew.Name = "NumGorohNew"
         Me.NumGorohNew.Size = New System.Drawing.Size(42, 21)
         Me.NumGorohNew.TabIndex = 40
+        Me.NumGorohNew.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.NumGorohNew.Value = New Decimal(New Integer() {1, 0, 0, 0})
         '
         'Ckbbarjestegi
@@ -575,6 +578,7 @@ Partial Class FrmHokm
         Me.numRoz.Name = "numRoz"
         Me.numRoz.Size = New System.Drawing.Size(51, 21)
         Me.numRoz.TabIndex = 1
+        Me.numRoz.RightToLeft = System.Windows.Forms.RightToLeft.No
         '
         'numMah
         '
@@ -584,6 +588,7 @@ Partial Class FrmHokm
         Me.numMah.Name = "numMah"
         Me.numMah.Size = New System.Drawing.Size(51, 21)
         Me.numMah.TabIndex = 1
+        Me.numMah.RightToLeft = System.Windows.Forms.RightToLeft.No
         '
         'numSal
         '
@@ -593,6 +598,7 @@ Partial Class FrmHokm
         Me.numSal.Name = "numSal"
         Me.numSal.Size = New System.Drawing.Size(51, 21)
         Me.numSal.TabIndex = 1
+        Me.numSal.RightToLeft = System.Windows.Forms.RightToLeft.No
         '
         'Label11
         '
@@ -664,6 +670,7 @@ Partial Class FrmHokm
         Me.NumGorohPast.Name = "NumGorohPast"
         Me.NumGorohPast.Size = New System.Drawing.Size(42, 21)
         Me.NumGorohPast.TabIndex = 39
+        Me.NumGorohPast.RightToLeft = System.Windows.Forms.RightToLeft.No
         '
         'TbpScoreHamahang
         '

@@ -201,6 +201,7 @@ Partial Class FrmInsertDBedehiKosor
         Me.NumRoz.Name = "NumRoz"
         Me.NumRoz.Size = New System.Drawing.Size(48, 21)
         Me.NumRoz.TabIndex = 2
+        Me.NumRoz.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.NumRoz.VisualStyle = Janus.Windows.GridEX.VisualStyle.Office2003
         '
         'NumMah
@@ -211,6 +212,7 @@ Partial Class FrmInsertDBedehiKosor
         Me.NumMah.Name = "NumMah"
         Me.NumMah.Size = New System.Drawing.Size(48, 21)
         Me.NumMah.TabIndex = 1
+        Me.NumMah.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.NumMah.VisualStyle = Janus.Windows.GridEX.VisualStyle.Office2003
         '
         'numSal
@@ -221,6 +223,7 @@ Partial Class FrmInsertDBedehiKosor
         Me.numSal.Name = "numSal"
         Me.numSal.Size = New System.Drawing.Size(48, 21)
         Me.numSal.TabIndex = 0
+        Me.numSal.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.numSal.VisualStyle = Janus.Windows.GridEX.VisualStyle.Office2003
         '
         'LblSal

@@ -1024,6 +1024,7 @@ Partial Class FrmStage580
         Me.numTabagheh.Name = "numTabagheh"
         Me.numTabagheh.Size = New System.Drawing.Size(53, 21)
         Me.numTabagheh.TabIndex = 7
+        Me.numTabagheh.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.numTabagheh.VisualStyle = Janus.Windows.GridEX.VisualStyle.Office2007
         '
         'CmbCodePostCalrorio

@@ -1,7 +1,7 @@
 Imports System.Windows.Forms
 
-' Issue 24 item 2, issue 28 items 3 and 4: number boxes and two settings the user could not read
-' under Mono in right-to-left forms.
+' Issue 24 item 2, issue 28 items 3 and 4, issue 33 item 1: number boxes and two settings the
+' user could not read under Mono in right-to-left forms.
 Public Class NumberBoxTests
 
     ' Runs click; when form T shows, act sees it (and closes it). True if it showed.
@@ -35,7 +35,8 @@ Public Class NumberBoxTests
     End Function
 
     ' The decree form, opened as the program opens it, shows class, grade, children and the
-    ' service counters (a decree of 1401: the civil service tab).
+    ' service counters: a decree of 1401 (the civil service tab) and one of 1387 (the
+    ' coordinated system's tab).
     <Fact>
     Public Sub DecreeFormShowsClassGradeChildrenAndService()
         TestEnv.Fresh()
@@ -44,39 +45,47 @@ Public Class NumberBoxTests
         ClsGlobal._Date_Max_For_Edition = 14041229
         ClsGlobal._End_Date_License = 14041229
         TestEnv.SignIn(108)
-        Call New ClsPrsAccess()._Insert(New ClsPrs.InfoTable With {._Code = "12345678", ._Name = "Ali", ._Family = "Rezaei", ._NFather = "Reza", ._Jensiat = "1"})
+        Call New ClsPrsAccess()._Insert(New ClsPrs.InfoTable With {._Code = "12345678", ._Name = "Ali", ._Family = "Rezaei", ._NFather = "Reza", ._Jensiat = "1", ._Status_Taahol = ClsGlobal._Taahol.Moteaahel})
+        Dim tabs As New Dictionary(Of String, String()) From {
+            {"1401/07/01", {"NumTabagheNew", "NumTabagheOld", "NumGradeKhNew", "NumGradeKhOld", "NumOladKh", "NumSalExp", "NumMahExp", "NumRozExp", "numSalDol", "NumMahDol", "NumRozDol",
+                "NumTabahgTashvighiKh", "numDarsadJanbaziKH", "NumAzadegi", "NumHJebhe"}},
+            {"1387/07/01", {"NumGorohNew", "NumGorohPast", "NumOlad", "numSal", "numMah", "numRoz", "NumDarsadAfzayeshSanavati"}}}
         Dim m = TestEnv.OpenMain()
-        Dim unseen As String() = Nothing
+        Dim unseen As New List(Of String), names As String() = Nothing, shown As New HashSet(Of Form)
         Try
             Dim tm As New Timer With {.Interval = 100}
             AddHandler tm.Tick, Sub()
                                     Dim h = Application.OpenForms.OfType(Of FrmHokm)().FirstOrDefault(Function(x) x.Visible)
-                                    If h Is Nothing Then Return
-                                    tm.Stop()
-                                    unseen = Hidden(h, "NumTabagheNew", "NumTabagheOld", "NumGradeKhNew", "NumGradeKhOld", "NumOladKh", "NumSalExp", "NumMahExp", "NumRozExp", "numSalDol", "NumMahDol", "NumRozDol")
+                                    If h Is Nothing OrElse Not shown.Add(h) Then Return
+                                    unseen.AddRange(Hidden(h, names))
                                     h.Close()
                                 End Sub
             tm.Start()
-            Assert.True(Opens(Of FrmInsertHokmJanus)(Sub() TestEnv.Click(m, "BtnPishHokm"), Sub(f)
-                                                                                               f.TxtCode.Text = "12345678"
-                                                                                               f.txtDtEjra.Text = "1401/07/01"
-                                                                                               f.TxtCodeType.Text = CInt(ClsGlobal._TypeHokm.SabtAvalieh).ToString
-                                                                                               f.BtnOk.PerformClick()
-                                                                                               f.Close()
-                                                                                           End Sub))
+            For Each t In tabs
+                names = t.Value
+                Assert.True(Opens(Of FrmInsertHokmJanus)(Sub() TestEnv.Click(m, "BtnPishHokm"), Sub(f)
+                                                                                                   f.TxtCode.Text = "12345678"
+                                                                                                   f.txtDtEjra.Text = t.Key
+                                                                                                   f.TxtCodeType.Text = CInt(ClsGlobal._TypeHokm.SabtAvalieh).ToString
+                                                                                                   f.BtnOk.PerformClick()
+                                                                                                   f.Close()
+                                                                                               End Sub))
+            Next
             tm.Stop()
         Finally
             m.Close()
         End Try
-        Assert.True(unseen IsNot Nothing, String.Join(" | ", TestEnv.Messages))
+        Assert.True(shown.Count = 2, String.Join(" | ", TestEnv.Messages))
         Assert.True(Not unseen.Any(), String.Join(", ", unseen))
     End Sub
 
     ' The person's views and entry forms, the post score dialog and Form 580's service step show
-    ' their number boxes' values.
+    ' their number boxes' values; so do the debts stage form, its period dialog and Form 580's
+    ' details, opened from the hub (BtnPishForms) as the program opens them.
     <Fact>
     Public Sub OtherNumberBoxesShowTheirValues()
-        TestEnv.Fresh()
+        TestEnv.RetirementClerk()
+        ClsGlobal._CurrentMantaghe = ClsGlobal._Manategh._Setad_MadaresGhir
         Dim boxes As New Dictionary(Of Func(Of Form), String()) From {
             {Function() New FrmInfobaz, {"NumDarman", "NumGradeRotbe", "numTabagheh", "NumSanavat", "NumMah", "NumRoz"}},
             {Function() New FrmPrs, {"NumSanavat", "NumMah", "NumRoz", "NumGorohErfaghi", "NumGorohTashvighi", "numTabagheh"}},
@@ -92,7 +101,38 @@ Public Class NumberBoxTests
             unseen.AddRange(Hidden(f, b.Value).Select(Function(n) f.Name & "." & n))
             f.Close()
         Next
-        Assert.True(Not unseen.Any(), String.Join(", ", unseen))
+        Dim staged As New Dictionary(Of Type, String()) From {
+            {GetType(FrmBedhiOKosorStage), {"NumGoroh", "numPaye", "NumRotbe"}},
+            {GetType(FrmInsertDBedehiKosor), {"numSal", "NumMah", "NumRoz"}},
+            {GetType(FrmStage580), {"numTabagheh"}}}
+        Dim worked As New HashSet(Of Form), kind = ClsGlobal._AllTypeHokm._Test, dt = "1369/06/01"
+        Dim tm As New Timer With {.Interval = 100}
+        AddHandler tm.Tick, Sub()
+                                Dim f = TestEnv.TopModal()
+                                If f Is Nothing OrElse Not worked.Add(f) Then Return
+                                f.BeginInvoke(New Action(Sub()
+                                                             Dim hub = TryCast(f, FrmInsertBazneshastegi)
+                                                             If hub IsNot Nothing Then
+                                                                 hub.CmbTypeHokm.SelectedValue = CInt(kind)
+                                                                 hub.TxtCode.Text = "11111111"
+                                                                 hub.txtDtEjra.Text = dt
+                                                                 hub.BtnOk.PerformClick()
+                                                                 Return
+                                                             End If
+                                                             If staged.ContainsKey(f.GetType()) Then unseen.AddRange(Hidden(f, staged(f.GetType())).Select(Function(n) f.Name & "." & n)) : staged.Remove(f.GetType())
+                                                             ' New on the stage form opens the period dialog.
+                                                             Dim stage = TryCast(f, FrmBedhiOKosorStage)
+                                                             If stage IsNot Nothing Then stage.BtnNew.GetType().GetMethod("RaiseClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(stage.BtnNew, Nothing)
+                                                             f.Close()
+                                                         End Sub))
+                            End Sub
+        tm.Start()
+        TestEnv.ClickMain("BtnPishForms")
+        kind = ClsGlobal._AllTypeHokm._Bazneshastegi
+        dt = "1403/01/01"
+        TestEnv.ClickMain("BtnPishForms")
+        tm.Stop()
+        Assert.True(Not unseen.Any() AndAlso Not staged.Any(), String.Join(", ", unseen.Concat(staged.Keys.Select(Function(t) t.Name))))
     End Sub
 
     ' Form 580 settings: the two switches for using the posts' scores show their box and their
