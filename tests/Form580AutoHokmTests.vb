@@ -5,7 +5,8 @@ Imports System.Windows.Forms
 ' Form 580's decrees from the received decree file (issue 25, item 3): BtnPishForms → the hub →
 ' FrmStage580, Next to the decree page; there BtnAutoHokm finds no received decree, offers the
 ' import, takes a decree workbook in (FrmInsertDataExcel, as ExcelImportTests works it) and shows
-' the received decrees as the form's decree rows.
+' the received decrees as the form's decree rows beside one typed by hand; pressed again, it adds
+' none (issue 31, item 1).
 Public Class Form580AutoHokmTests
     Implements IDisposable
 
@@ -49,30 +50,43 @@ Public Class Form580AutoHokmTests
             hub.txtDtEjra.Text = "1403/01/01"
             hub.BtnOk.PerformClick()
         ElseIf TypeOf f Is FrmStage580 Then
-            ' Next to the decree page (a service period entered on the way), where BtnAutoHokm (the
-            ' decree grid's menu) is used once.
+            ' Next to the decree page (a service period entered on the way), where a decree is typed
+            ' by hand and BtnAutoHokm (the decree grid's menu) is used twice: the rows, days and
+            ' average after each press.
             Dim s = CType(f, FrmStage580)
+            Dim grid = If(s.TbMain.SelectedTab Is s.TbpTwo, s.grdInfoOne, If(s.TbMain.SelectedTab Is s.TbpOne, s.grdinfo, Nothing))
             If s.TbMain.SelectedTab Is s.TbpInfo AndAlso s.cmbMostanad.SelectedIndex = -1 Then s.cmbMostanad.SelectedIndex = 0
-            If s.TbMain.SelectedTab Is s.TbpTwo AndAlso s.grdInfoOne.RecordCount = 0 Then
-                s.grdInfoOne.Focus()
+            If grid IsNot Nothing AndAlso grid.RecordCount = 0 Then
+                grid.Focus()
                 s.BtnNew.GetType().GetMethod("RaiseClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(s.BtnNew, Nothing)
             ElseIf s.TbMain.SelectedTab IsNot s.TbpOne Then
                 s.BtnNext.PerformClick()
             End If
-            If s.TbMain.SelectedTab IsNot s.TbpOne Then Return
-            s.grdinfo.Focus()
-            s.grdinfo.ContextMenuStrip.Show(s.grdinfo, New Drawing.Point(1, 1))
-            Application.DoEvents()
-            Dim it = s.grdinfo.ContextMenuStrip.Items.Cast(Of ToolStripItem).First(Function(i) i.Name = "AutoHokm1")
-            s.grdinfo.ContextMenuStrip.Close()
-            it.PerformClick()
-            _Decrees = s.grdinfo.GetRows().Select(Function(r) CStr(r.Cells("Dtstart").Value & " " & r.Cells("Per").Value & " " & r.Cells("Shoghl_Hokm").Value)).ToList()
+            If s.TbMain.SelectedTab IsNot s.TbpOne OrElse s.grdinfo.RecordCount = 0 Then Return
+            _Decrees = New List(Of String)
+            For press = 1 To 2
+                s.grdinfo.Focus()
+                s.grdinfo.ContextMenuStrip.Show(s.grdinfo, New Drawing.Point(1, 1))
+                Application.DoEvents()
+                Dim it = s.grdinfo.ContextMenuStrip.Items.Cast(Of ToolStripItem).First(Function(i) i.Name = "AutoHokm1")
+                s.grdinfo.ContextMenuStrip.Close()
+                it.PerformClick()
+                _Decrees.Add(String.Join(", ", s.grdinfo.GetRows().Select(Function(r) CStr(r.Cells("Dtstart").Value & " " & r.Cells("Per").Value & " " & r.Cells("Shoghl_Hokm").Value))) & " | " & s.TxtSumPer.Text & " " & s.TxtAveHogh.Text)
+            Next
             s.Dispose() ' closing would ask to save the unfinished form
         ElseIf TypeOf f Is FrmInsert580One Then
             Dim d = CType(f, FrmInsert580One)
             d.CmbSharhe.Text = "رسمی"
             d.TxtStartDate.Text = "1375/04/11"
             d.TxtEndDate.Text = "1403/01/01"
+            d.Btnok.PerformClick()
+        ElseIf TypeOf f Is FrmInsertHokm580 Then
+            Dim d = CType(f, FrmInsertHokm580)
+            d.cmbTypeHokm.SelectedIndex = d.cmbTypeHokm.Items.Cast(Of DataRowView).ToList().FindIndex(Function(r) CStr(r("Id_Domain")) = CStr(CInt(ClsGlobal._TypeHokm_Bazneshastehi580._Shaghel)))
+            d.TxtDtStart.Text = "1401/07/01"
+            d.TxtDtEnd.Text = "1402/01/01"
+            d.CmbRaste_Hokm.SelectedValue = CInt(ClsGlobal._Rasteh.edari) : d.CmbRaste.SelectedValue = CInt(ClsGlobal._Rasteh.edari)
+            d.NumTabaghe_Hokm.Value = 4
             d.Btnok.PerformClick()
         ElseIf TypeOf f Is FrmInsertDataExcel AndAlso _Imports > 0 Then
             f.Close() ' the import offered again: declined
@@ -83,7 +97,9 @@ Public Class Form580AutoHokmTests
     End Sub
 
     ' A workbook of two decrees for 11111111 (job pay 5,000,000 from 1402/01/01 and 6,000,000 from
-    ' 1402/07/01) gives the 1403/01/01 form two decree rows of 180 days each with those amounts.
+    ' 1402/07/01) gives the 1403/01/01 form two decree rows of 180 days each with those amounts,
+    ' beside the decree typed by hand (1401/07/01, its amounts the dialog's); a second press leaves
+    ' the rows, the days and the average as they are (issue 31, item 1).
     <Fact>
     Public Sub AutoHokmTakesTheReceivedDecreesIn()
         Dim dir = Path.Combine(Path.GetTempPath(), "autohokm")
@@ -92,6 +108,7 @@ Public Class Form580AutoHokmTests
         _File = ExcelImportTests.Book(Path.Combine(dir, "hokm.xlsx"), "Sheet1", ExcelImportTests.Rows(GetType(ClsTbInputFiHokmBazneshastegiView), {row(1, 14020101, 5000000), row(2, 14020701, 6000000)}))
         TestEnv.ClickMain("BtnPishForms")
         Assert.True(_Decrees IsNot Nothing, String.Join(", ", Shown) & " | " & String.Join(" | ", TestEnv.Messages))
-        Assert.Equal({"1402/01/01 180 5000000", "1402/07/01 180 6000000"}, _Decrees)
+        Assert.Matches("^1401/07/01 180 \d+, 1402/01/01 180 5000000, 1402/07/01 180 6000000 \| 540 \d+$", _Decrees(0))
+        Assert.Equal(_Decrees(0), _Decrees(1))
     End Sub
 End Class
