@@ -67,12 +67,16 @@ Partial Public Class FrmBedhiOKosorStage
     End Sub
 
     ''' <summary>
-    ''' Deletes the selected period through the grid (GrdInfo_DeletingRecord removes it from the
-    ''' database), then lists the periods and computes the debt again.
+    ''' Deletes the selected period through the grid, as the grid's own delete does
+    ''' (GrdInfo_DeletingRecord removes it from the database, GrdInfo_RecordsDeleted lists the
+    ''' periods and computes the debt again).
     ''' </summary>
     Private Sub BtnDelete_Click(ByVal sender As System.Object, ByVal e As Janus.Windows.UI.CommandBars.CommandEventArgs) Handles BtnDelete.Click
         If IsNothing(GrdInfo.CurrentRow) OrElse GrdInfo.CurrentRow.RowType <> RowType.Record Then Exit Sub
         GrdInfo.CurrentRow.Delete()
+    End Sub
+
+    Private Sub GrdInfo_RecordsDeleted(ByVal sender As Object, ByVal e As System.EventArgs) Handles GrdInfo.RecordsDeleted
         _LoadData_Detail()
         _Calc_Bedehi()
     End Sub

@@ -1,8 +1,9 @@
 Imports System.Windows.Forms
 
-' The debts stage form (issue 26, items 3 and 4): the hub's test kind, listed in the region
-' _Setad_MadaresGhir, opens FrmBedhiOKosorStage; its service periods are added, edited and
-' deleted through the period dialog, and the debt shown follows the periods left.
+' The debts stage form (issue 26, items 3 and 4; issue 32, item 3): the hub's test kind, listed
+' in the region _Setad_MadaresGhir, opens FrmBedhiOKosorStage; its service periods are added,
+' edited and deleted through the period dialog and the grid, and the debt shown follows the
+' periods left.
 Public Class DebtsStageTests
     Implements IDisposable
 
@@ -58,7 +59,8 @@ Public Class DebtsStageTests
     End Sub
 
     ' The decree's group 5 (its pay before 1370 is worked out from group and step), then New (a
-    ' year), Edit (to half a year), Delete: the periods listed and the debt shown after each.
+    ' year), Edit (to half a year), Delete, two New (half a year each) and the grid's own delete
+    ' of both: the periods listed and the debt shown after each.
     Private Sub Periods(s As FrmBedhiOKosorStage)
         Dim click = Sub(c As Object) c.GetType().GetMethod("RaiseClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, Nothing)
         Dim shown = Sub() Debts.Add(s.GrdInfo.RecordCount & " " & s.NumBedhiMos.Text)
@@ -70,14 +72,22 @@ Public Class DebtsStageTests
         shown()
         click(s.BtnDelete)
         shown()
+        ' Two periods, then the user's Delete key in the grid, once for each.
+        click(s.BtnNew)
+        click(s.BtnNew)
+        shown()
+        For i = 1 To 2
+            GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(s.GrdInfo.Controls.OfType(Of DataGridView).First(), {New KeyEventArgs(Keys.Delete)})
+            shown()
+        Next
         s.Close()
     End Sub
 
     ' The pay of group 5 step 0 before 1370 is 143 points at the factor 100 (14300); the debt
-    ' shown is 9% of it for each month of the periods left: 12, then 6, then none.
+    ' shown is 9% of it for each month of the periods left: 12, 6, none, 12, 6, none.
     <Fact>
     Public Sub PeriodAddedEditedAndDeletedTheDebtFollows()
         TestEnv.ClickMain("BtnPishForms")
-        Assert.Equal({"1 15444", "1 7722", "0 0"}, Debts)
+        Assert.Equal({"1 15444", "1 7722", "0 0", "2 15444", "1 7722", "0 0"}, Debts)
     End Sub
 End Class
