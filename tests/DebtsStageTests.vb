@@ -1,9 +1,9 @@
 Imports System.Windows.Forms
 
-' The debts stage form (issue 26, items 3 and 4; issue 32, item 3): the hub's test kind, listed
-' in the region _Setad_MadaresGhir, opens FrmBedhiOKosorStage; its service periods are added,
-' edited and deleted through the period dialog and the grid, and the debt shown follows the
-' periods left.
+' The debts stage form (issue 26, items 3 and 4; issue 32, items 2 and 3): the hub's test kind,
+' listed in the region _Setad_MadaresGhir, opens FrmBedhiOKosorStage; its service periods are
+' added, edited and deleted through the period dialog and the grid, and the debt shown follows
+' the periods left; a form saved and approved is listed in the debts report.
 Public Class DebtsStageTests
     Implements IDisposable
 
@@ -11,6 +11,8 @@ Public Class DebtsStageTests
     Private ReadOnly _Seen As New HashSet(Of Form)
     Private ReadOnly Debts As New List(Of String)
     Private _End As String = "1369/01/01"
+    Private _Work As Action(Of FrmBedhiOKosorStage) = AddressOf Periods
+    Private ReadOnly Listed As New List(Of String)
 
     Public Sub New()
         TestEnv.RetirementClerk()
@@ -23,8 +25,9 @@ Public Class DebtsStageTests
     End Sub
 
     ' Each new modal window is worked once, from the message loop: the hub gets the test kind, a
-    ' person and a date before 1370; the stage form is worked by Periods; the period dialog gets
-    ' a service period; any other window is closed.
+    ' person and a date before 1370; the stage form is worked by _Work; the period dialog gets a
+    ' service period; the forms list's drafts are all approved; the debts report's rows are kept;
+    ' any other window is closed.
     Private Sub _Tmr_Tick(sender As Object, e As EventArgs) Handles _Tmr.Tick
         Dim f = TestEnv.TopModal()
         If f Is Nothing OrElse Not _Seen.Add(f) Then Return
@@ -35,7 +38,19 @@ Public Class DebtsStageTests
             hub.txtDtEjra.Text = "1369/06/01"
             hub.BeginInvoke(New Action(AddressOf hub.BtnOk.PerformClick))
         ElseIf TypeOf f Is FrmBedhiOKosorStage Then
-            f.BeginInvoke(New Action(Sub() Periods(CType(f, FrmBedhiOKosorStage))))
+            f.BeginInvoke(New Action(Sub() _Work(CType(f, FrmBedhiOKosorStage))))
+        ElseIf TypeOf f Is FrmSelectViewAllForm Then
+            Dim v = CType(f, FrmSelectViewAllForm)
+            f.BeginInvoke(New Action(Sub()
+                                         For Each r In v.GrdInfo.GetRows()
+                                             r.IsChecked = True
+                                         Next
+                                         v.BtnOk.PerformClick()
+                                         If v.Visible Then v.Close()
+                                     End Sub))
+        ElseIf TypeOf f Is FrmReportOne Then
+            Listed.AddRange(CType(f, FrmReportOne).Grdinfo.GetRows().Select(Function(r) CStr(r.Cells("Code").Value & " " & r.Cells("Mabna").Value & " " & r.Cells("Sahm_Mostakhdem").Value)))
+            f.BeginInvoke(New Action(AddressOf f.Close))
         ElseIf TypeOf f Is FrmInsertDBedehiKosor Then
             f.BeginInvoke(New Action(Sub()
                                          Dim d = CType(f, FrmInsertDBedehiKosor)
@@ -62,7 +77,6 @@ Public Class DebtsStageTests
     ' year), Edit (to half a year), Delete, two New (half a year each) and the grid's own delete
     ' of both: the periods listed and the debt shown after each.
     Private Sub Periods(s As FrmBedhiOKosorStage)
-        Dim click = Sub(c As Object) c.GetType().GetMethod("RaiseClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, Nothing)
         Dim shown = Sub() Debts.Add(s.GrdInfo.RecordCount & " " & s.NumBedhiMos.Text)
         s.NumGoroh.Value = 5
         click(s.BtnNew)
@@ -83,11 +97,36 @@ Public Class DebtsStageTests
         s.Close()
     End Sub
 
+    Private Shared Sub Click(c As Object)
+        c.GetType().GetMethod("RaiseClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, Nothing)
+    End Sub
+
     ' The pay of group 5 step 0 before 1370 is 143 points at the factor 100 (14300); the debt
     ' shown is 9% of it for each month of the periods left: 12, 6, none, 12, 6, none.
     <Fact>
     Public Sub PeriodAddedEditedAndDeletedTheDebtFollows()
         TestEnv.ClickMain("BtnPishForms")
         Assert.Equal({"1 15444", "1 7722", "0 0", "2 15444", "1 7722", "0 0"}, Debts)
+    End Sub
+
+    ' A period of a year, then Next and the decree's date, number, degree and step 1 (the pay of
+    ' group 5 step 1 before 1370 is 15900), OK saves the form; it is approved under BtnOkForms,
+    ' and BtnAmalKardeBedehiKosor lists it with its base and its debt (12 months at 9%).
+    <Fact>
+    Public Sub ApprovedFormIsListedWithItsBaseAndDebt()
+        _Work = Sub(s)
+                    s.NumGoroh.Value = 5
+                    Click(s.BtnNew)
+                    s.BtnStage.PerformClick()
+                    s.TxtSodorHokm.Text = "1369/06/01"
+                    s.TxtSnHokm.Text = "100"
+                    s.CmbMadrak.SelectedIndex = 0
+                    s.numPaye.Value = 1
+                    s.BtnOk.PerformClick()
+                End Sub
+        TestEnv.ClickMain("BtnPishForms")
+        TestEnv.ClickMain("BtnOkForms")
+        TestEnv.ClickMain("BtnAmalKardeBedehiKosor")
+        Assert.Equal({"11111111 15900 17172"}, Listed)
     End Sub
 End Class
