@@ -242,7 +242,8 @@ Partial Public Class ClsTbDBedehiKosorAccess
 
     ''' <summary>
     ''' Works like _SearchView_Fill_Item_Detail but returns only the period rows with their
-    ''' zero-type items, and keeps all three periods even when none of them match.
+    ''' grace-day items (type _Erfaghi_Estesnaii, as FrmInsertDBedehiKosor's grid stores them),
+    ''' and keeps all three periods even when none of them match.
     ''' </summary>
     Public Function _SearchView_Estesnaei(_info As ClsTbDBedehiKosor_EstesnaeiView.infoTable _
                                  , Optional _lst As List(Of Long) = Nothing _
@@ -306,7 +307,7 @@ Partial Public Class ClsTbDBedehiKosorAccess
                 Where &= IIf(Where <> String.Empty, " and ", "")
                 Where &= "convert(nvarchar(MAX),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Tb31.Col302))=@Type"
                 db._lstParameterName.Add("@Type")
-                db._lstParameterValue.Add(_enTypeCodingTb31.System_Zero_Item_For_Computing_Of_Rate)
+                db._lstParameterValue.Add(_TypeGovahiBedehiKosor._Erfaghi_Estesnaii)
 
                 If Not IsNothing(_lst) Then
                     If _lst.Count Then
@@ -331,7 +332,7 @@ Partial Public Class ClsTbDBedehiKosorAccess
                 Where &= IIf(Where <> String.Empty, " and ", "")
                 Where &= "Tb31.Col302=@Type"
                 db._lstParameterName.Add("@Type")
-                db._lstParameterValue.Add(_enTypeCodingTb31.System_Zero_Item_For_Computing_Of_Rate)
+                db._lstParameterValue.Add(_TypeGovahiBedehiKosor._Erfaghi_Estesnaii)
 
                 If Not IsNothing(_lst) Then
                     If _lst.Count Then

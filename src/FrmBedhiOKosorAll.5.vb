@@ -185,6 +185,9 @@ Partial Public Class FrmBedhiOKosorAll
         objTbFiBedehiKosorInfo._Mabna = IIf(IsDBNull(_Var_DatarowClsTbFiBedehiKosorData("Mabna")), 0, _Var_DatarowClsTbFiBedehiKosorData("Mabna"))
         objTbFiBedehiKosorInfo._FiGhest = IIf(IsDBNull(_Var_DatarowClsTbFiBedehiKosorData("FiGhest")), 0, _Var_DatarowClsTbFiBedehiKosorData("FiGhest"))
         objTbFiBedehiKosorInfo._Sahm_Mostakhdem = IIf(IsDBNull(_Var_DatarowClsTbFiBedehiKosorData("Sahm_Mostakhdem")), 0, _Var_DatarowClsTbFiBedehiKosorData("Sahm_Mostakhdem"))
+        ' Flagged as the employer share is, so that a share of 0 (a range without days) is
+        ' written as 0 rather than left empty.
+        objTbFiBedehiKosorInfo._Update_Sahm_Mostakhdem = ClsGlobal._Updated._Yes
         objTbFiBedehiKosorInfo._TedadGhest = IIf(IsDBNull(_Var_DatarowClsTbFiBedehiKosorData("TedadGhest")), 0, _Var_DatarowClsTbFiBedehiKosorData("TedadGhest"))
         objTbFiBedehiKosorInfo._Sahm_Karfarma = IIf(IsDBNull(_Var_DatarowClsTbFiBedehiKosorData("Sahm_Karfarma")), 0, _Var_DatarowClsTbFiBedehiKosorData("Sahm_Karfarma"))
         objTbFiBedehiKosorInfo._Update_Sahm_Karfarma = ClsGlobal._Updated._Yes

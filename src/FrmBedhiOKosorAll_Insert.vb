@@ -19,6 +19,9 @@ Partial Public Class FrmBedhiOKosorAll
                 ' characters long, or Substring throws.
                 Frm._Is_Date_BedehiKosor_By_Pervios = IIf(_DtEjra.Substring(0, 4) = ClsGlobal._CurrentDate.Substring(0, 4), False, True)
                 Frm._Intialize(CType(0, ClsGlobal._TypeGovahiBedehiKosor))
+                ' As Edit does, the dialog is given the one type its list holds for the exceptional
+                ' kind, so that Load arranges it with the grace-day grid.
+                If _Var_TypeBedehiKosor = ClsGlobal._TypeBedehiKosor.Erfaghi_Estesnaii Then Frm._Var_TypeGovahiBedehiKosor = ClsGlobal._TypeGovahiBedehiKosor._Erfaghi_Estesnaii
                 Frm._Nserial_HBedehiKosor = _Nserial_HBedehiKosor
                 Frm._Nserial_prs = _Nserial_Prs
                 ' A cancelled dialog leaves the database untouched.

@@ -224,4 +224,61 @@ Public Class FormsHubTests
             f.Close()
         End If
     End Sub
+
+    ' The exceptional extra-years debts form (kind 7) for each of two persons: New opens the period
+    ' dialog on its three ranges; the grace days typed into a range are kept and shown again (a
+    ' count over the range's limit gets the code's message) and OK stores each range once; the
+    ' debt of a range is the last decree's monthly pay / 30 x its days at 9% (employer 13.5%).
+    ' Both forms, approved under BtnOkForms, print with those debts.
+    <Fact>
+    Public Sub ExceptionalDebtsFormKeepsItsGraceDays()
+        _Kind = ClsGlobal._AllTypeHokm._BedehiKosor_Erfaghi_Estesnaii
+        _Basis = ClsGlobal._Selected_Hokm_For_Bedehi._Last_Hokm
+        _OnStage = AddressOf IssueExceptional
+        ' Monthly pay 60000 (group 1) or 162000 (group 5), as in DebtsFormIsIssuedForEachPerson.
+        For Each d In {({"11111111", "1", "0:2000 0:100 2:50", "100 0 50", "1370/01/01 100 18000 27000 | 1388/01/01 0 0 0 | 1391/10/12 50 9000 13500"}),
+                       ({"22222222", "5", "1:200", "0 200 0", "1370/01/01 0 0 0 | 1388/01/01 200 97200 145800 | 1391/10/12 0 0 0"})}
+            _Code = d(0) : _Goroh = d(1)
+            _Typed = d(2).Split(" "c).Select(Function(t) t.Split(":"c).Select(AddressOf Integer.Parse).ToArray()).ToList()
+            TestEnv.ClickMain("BtnPishForms")
+            Assert.Equal(d(3), _Days)
+            Dim r = TestEnv.Rows("Select Tb31.Col296,coalesce(Tb31.Col301,0),coalesce(Tb58.Col620,0),coalesce(Tb58.Col1078,0) From Tb31 inner join Tb32 on Tb31.Col295=Tb32.Col304 left outer join Tb58 on Tb58.Col2288=Tb31.Col294 Where Tb32.Col305=" & Prs(If(_Code = "11111111", 0, 1)) & " order by Tb31.Col296")
+            Assert.Equal(d(4), String.Join(" | ", r.Rows.Cast(Of DataRow).Select(Function(x) String.Join(" ", x.ItemArray))))
+        Next
+        Assert.Contains(Khata, Function(m) m.Contains("حداکثر مدت ارفاقی از 1370/01/01 تا 1388/01/01 می تواند 1296 باشد"))
+        TestEnv.ClickMain("BtnOkForms")
+        Assert.Equal(2, TestEnv.Rows("Select Col304 From Tb32 Where Col612=1").Rows.Count)
+        TestEnv.ClickMain("BtnPrintTajamoeiForms_Bedehi_ErfaghiEstesnaii")
+        Assert.True({"18000", "13500", "145800"}.All(Function(a) If(_Report, "").Contains(a)), If(_Report, String.Join(" | ", TestEnv.Messages)))
+    End Sub
+
+    Private _Typed As List(Of Integer())
+    Private _Days, _Report As String
+    Private ReadOnly Khata As New List(Of String)
+
+    ' The exceptional form: in the period dialog the days are typed into the ranges' rows, each
+    ' stored when the row is left, then OK; the forms lists are ticked and confirmed; the print
+    ' is read. The rest as IssueDebt does.
+    Private Sub IssueExceptional(f As Form)
+        If TypeOf f Is FrmInsertDBedehiKosor Then
+            Dim d = CType(f, FrmInsertDBedehiKosor)
+            Dim g = d.GrdInfo_Estesnaei.Controls.OfType(Of DataGridView)().First()
+            For Each t In _Typed.Where(Function(x) x(0) < d.GrdInfo_Estesnaei.RecordCount)
+                g.Focus()
+                g.CurrentCell = g.Rows(t(0)).Cells("roz_TbDBedehiKosor")
+                g.CurrentCell.Value = CStr(t(1))
+                d.BtnOk.Focus()
+            Next
+            _Days = String.Join(" ", d.GrdInfo_Estesnaei.GetRows().Select(Function(r) r.Cells("roz_TbDBedehiKosor").Value))
+            d.BtnOk.PerformClick()
+        ElseIf TypeOf f Is FrmSelectViewAllForm OrElse TypeOf f Is FrmSelectNoskhe Then
+            CType(f.Controls.Find("GrdInfo", True)(0), Janus.Windows.GridEX.GridEX).GetRows().ToList().ForEach(Sub(r) r.IsChecked = True)
+            CType(f.Controls.Find("BtnOk", True)(0), Button).PerformClick()
+        ElseIf TypeOf f Is FrmPrint Then
+            _Report = CType(f, FrmPrint).CrsViw.Controls.OfType(Of TextBox)().First().Text
+        Else
+            If TypeOf f Is FrmKhata Then Khata.AddRange(CType(f, FrmKhata).Grdinfo.GetRows().Select(Function(r) CStr(r.Cells("Msg").Value)))
+            IssueDebt(f)
+        End If
+    End Sub
 End Class
