@@ -127,6 +127,21 @@ Friend Class FrmReportOne
                 _CS.Caption = "مدت"
                 Grdinfo.RootTable.ColumnSets.Add(_CS)
 
+                ' The exceptional forms are listed by their ranges: each range's dates first.
+                If _Type_Select = Type_Select._BedehiKosor_Estesnaii_InputData Then
+                    _c = New GridEXColumn("DtStart", ColumnType.Text, EditType.NoEdit)
+                    _c.Caption = "از تاریخ"
+                    Grdinfo.RootTable.Columns.Add(_c)
+                    _CS.ColumnCount += 1
+                    Grdinfo.RootTable.ColumnSets(_CS.Key).Add(_c, 0, _CS.ColumnCount - 1)
+
+                    _c = New GridEXColumn("DtEnd", ColumnType.Text, EditType.NoEdit)
+                    _c.Caption = "تا تاریخ"
+                    Grdinfo.RootTable.Columns.Add(_c)
+                    _CS.ColumnCount += 1
+                    Grdinfo.RootTable.ColumnSets(_CS.Key).Add(_c, 0, _CS.ColumnCount - 1)
+                End If
+
                 _c = New GridEXColumn("sal", ColumnType.Text, EditType.NoEdit)
                 _c.Caption = "سال"
                 Grdinfo.RootTable.Columns.Add(_c)
@@ -170,6 +185,16 @@ Friend Class FrmReportOne
                 Grdinfo.RootTable.Columns.Add(_c)
                 _CS.ColumnCount += 1
                 Grdinfo.RootTable.ColumnSets(_CS.Key).Add(_c, 0, _CS.ColumnCount - 1)
+
+                ' For the exceptional forms the length is the range's (its grace days), the base and the
+                ' debt (both shares) those of its debt line.
+                If _Type_Select = Type_Select._BedehiKosor_Estesnaii_InputData Then
+                    Grdinfo.RootTable.Columns("sal").DataMember = "sal_TbDBedehiKosor"
+                    Grdinfo.RootTable.Columns("Mah").DataMember = "mah_TbDBedehiKosor"
+                    Grdinfo.RootTable.Columns("Roz").DataMember = "roz_TbDBedehiKosor"
+                    Grdinfo.RootTable.Columns("Mabna").DataMember = "Mabna_TbFi"
+                    Grdinfo.RootTable.Columns("Sahm_Mostakhdem").DataMember = "Sum_Bedehi"
+                End If
 
 #End Region
 
@@ -376,7 +401,10 @@ Friend Class FrmReportOne
                 Grdinfo.RootTable.Columns("Tajmi").ValueList.PopulateValueList(_Cls.DefaultView, "Id_Domain", "Name_Domain")
                 Grdinfo.RootTable.Columns("HagholTadris").ValueList.PopulateValueList(_Cls.DefaultView, "Id_Domain", "Name_Domain")
                 Grdinfo.RootTable.Columns("Sayer").ValueList.PopulateValueList(_Cls.DefaultView, "Id_Domain", "Name_Domain")
-                Grdinfo.DataSource = New ClsTbDBedehiKosorAccess()._Search_ReportOne(Cls, Nothing)
+                ' The exceptional forms (FrmBedhiOKosorAll) link their decree to their ranges and keep
+                ' their debt in the ranges' debt lines, which _SearchView reads; the report's search
+                ' takes the decree and the debt from the form's header.
+                Grdinfo.DataSource = If(_Type_Select = Type_Select._BedehiKosor_Estesnaii_InputData, New ClsTbDBedehiKosorAccess()._SearchView(Cls), New ClsTbDBedehiKosorAccess()._Search_ReportOne(Cls, Nothing))
             Case Type_Select._Form580_All, Type_Select._BedehiKosor_Estesnaii_Form580Data
                 Dim Cls As New ClsTbH580HistoryView.InfoTable
 

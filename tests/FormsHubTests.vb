@@ -17,7 +17,7 @@ Public Class FormsHubTests
     Private _PickedDate As String
     ' What the user does in the stage form before it is closed.
     Private _OnStage As Action(Of Form)
-    Private ReadOnly Prs As New List(Of Long)
+    Friend ReadOnly Prs As New List(Of Long)
 
     Public Sub New()
         Prs.AddRange(TestEnv.RetirementClerk())
@@ -232,6 +232,13 @@ Public Class FormsHubTests
     ' Both forms, approved under BtnOkForms, print with those debts.
     <Fact>
     Public Sub ExceptionalDebtsFormKeepsItsGraceDays()
+        IssueExceptionalForms()
+        TestEnv.ClickMain("BtnPrintTajamoeiForms_Bedehi_ErfaghiEstesnaii")
+        Assert.True({"18000", "13500", "145800"}.All(Function(a) If(_Report, "").Contains(a)), If(_Report, String.Join(" | ", TestEnv.Messages)))
+    End Sub
+
+    ' The two persons' exceptional forms issued and approved (Main2Tests' report reads them).
+    Friend Sub IssueExceptionalForms()
         _Kind = ClsGlobal._AllTypeHokm._BedehiKosor_Erfaghi_Estesnaii
         _Basis = ClsGlobal._Selected_Hokm_For_Bedehi._Last_Hokm
         _OnStage = AddressOf IssueExceptional
@@ -248,8 +255,6 @@ Public Class FormsHubTests
         Assert.Contains(Khata, Function(m) m.Contains("حداکثر مدت ارفاقی از 1370/01/01 تا 1388/01/01 می تواند 1296 باشد"))
         TestEnv.ClickMain("BtnOkForms")
         Assert.Equal(2, TestEnv.Rows("Select Col304 From Tb32 Where Col612=1").Rows.Count)
-        TestEnv.ClickMain("BtnPrintTajamoeiForms_Bedehi_ErfaghiEstesnaii")
-        Assert.True({"18000", "13500", "145800"}.All(Function(a) If(_Report, "").Contains(a)), If(_Report, String.Join(" | ", TestEnv.Messages)))
     End Sub
 
     Private _Typed As List(Of Integer())

@@ -162,25 +162,34 @@ Public Class Main2Tests
         Assert.Contains("7654321", Print("BtnPrintRizKosor", "RptRizKosor"))
     End Sub
 
-    ' The exceptional extra-years debt reports open FrmReportOne on those only: one on the debts
-    ' forms of that kind, the other on the Form 580 forms that hold such extra years.
+    ' The exceptional extra-years debt reports open FrmReportOne on those only. The input-data report
+    ' lists the approved exceptional debts forms issued through the program (two persons, by
+    ' FormsHubTests' path) by their ranges, each with its grace days and its debt (both shares),
+    ' and no debts form of another kind; the other lists the Form 580 forms whose service periods
+    ' hold such extra years.
     <Fact>
     Public Sub ExceptionalDebtReports()
-        Dim hokm = New ClsTbHokmsAccess()._Insert(New ClsTbHokms.InfoTable With {._Id_TbPrs = _Prs, ._State = ClsGlobal._StateHokm._New, ._DtEjra = "1402/01/01", ._Serial = 1})
-        Dim debts = {ClsGlobal._TypeBedehiKosor.Erfaghi_Estesnaii, ClsGlobal._TypeBedehiKosor.Erfaghi_Razmande}.Select(Function(t) New ClsTbHBedehiKosorAccess()._Insert(New ClsTbHBedehiKosorData.infoTable With {._ID_TBPrs = _Prs,
-            ._Type_Bedhi = t, ._ID_TbHokms = hokm, ._Status = ClsGlobal._StateHokm._New, ._DtEjra_TbHBedehiKosor = "1402/01/01", ._Serial = 1})).ToList()
+        _Tmr.Stop()
+        Using h As New FormsHubTests
+            h.IssueExceptionalForms()
+            _Prs = h.Prs(1)
+        End Using
+        _Tmr.Start()
+        Debt(ClsGlobal._StateHokm._New)
+        ClickMain(False, "BtnReportBedehiKosor_Estesnai_InputData")
+        Assert.Equal({"11111111 1370/01/01 1388/01/01 100 45000", "11111111 1388/01/01 1391/10/12  0", "11111111 1391/10/12 1403/01/01 50 22500",
+                      "22222222 1370/01/01 1388/01/01  0", "22222222 1388/01/01 1391/10/12 200 243000", "22222222 1391/10/12 1403/01/01  0"},
+                     CType(Shown("FrmReportOne"), FrmReportOne).Grdinfo.GetRows().Select(Function(x) String.Join(" ", {"Code", "DtStart", "DtEnd", "Roz", "Sahm_Mostakhdem"}.Select(Function(k) x.Cells(k).Value))).OrderBy(Function(x) x))
         Dim forms = {2, 0}.Select(Function(years)
                                       Dim id = New ClsTbH580Access()._Insert(New ClsTbH580Data.InfoTable With {._ID_TbPrs = CStr(_Prs), ._Status_TbH580 = ClsGlobal._StateHokm._New, ._Type_TbH580 = ClsGlobal._TypeBazneshastegi._Bazneshastegi, ._dtEjra = "1402/01/01", ._Name = "Ali", ._Family = "Rezaei"})
                                       If years > 0 Then Call New ClsTbOneAccess()._Insert(New ClsTbOne.InfoTable With {._Id_TbPrs = _Prs, ._ID_TbH580 = id, ._Type_For_Form_TbOne = ClsGlobal._Type_For_Form._Form580,
                                           ._Sharhe = ClsGlobal.GetString_Type_Savabegh_One(ClsGlobal._Type_Savabegh_One._Erfaghi_Estesnai), ._Years = years})
                                       Return id
                                   End Function).ToList()
-        For Each r In {("BtnReportBedehiKosor_Estesnai_InputData", "ID_TbHBedehiKosor", debts(0)), ("BtnReportBedehiKosor_Estesnai_Form580Data", "ID_TbH580", forms(0))}
-            ClickMain(False, r.Item1)
-            Dim g = CType(Shown("FrmReportOne"), FrmReportOne).Grdinfo
-            Assert.Equal({r.Item3}, g.GetRows().Select(Function(x) CLng(x.Cells(r.Item2).Value)))
-            Assert.Equal("Rezaei", g.GetRows()(0).Cells("Family").Value)
-        Next
+        ClickMain(False, "BtnReportBedehiKosor_Estesnai_Form580Data")
+        Dim g = CType(Shown("FrmReportOne"), FrmReportOne).Grdinfo
+        Assert.Equal({forms(0)}, g.GetRows().Select(Function(x) CLng(x.Cells("ID_TbH580").Value)))
+        Assert.Equal("Rezaei", g.GetRows()(0).Cells("Family").Value)
     End Sub
 
     ' A report of the end-of-service forms goes to the Excel file the user names.
