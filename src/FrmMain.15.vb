@@ -35,18 +35,18 @@ Partial Friend Class FrmMain
             Dim Majmo_Karfarma As Long = 0
 
             For ii As Integer = 0 To objDataView.Count - 1
-                If Not IsDBNull(objClsTbFiBedehiKosorData.Rows(ii).Item("Sahm_Mostakhdem")) Then
+                If Not IsDBNull(objDataView.Item(ii).Item("Sahm_Mostakhdem")) Then
                     Majmo_Mostakhdem = Majmo_Mostakhdem + objDataView.Item(ii).Item("Sahm_Mostakhdem")
                 End If
                 If Not IsDBNull(objDataView.Item(ii).Item("Sahm_Mostakhdem")) Then
                     objDataView.Item(ii).Item("Sahm_Mostakhdem_H") = GetString_Numeric(objDataView.Item(ii).Item("Sahm_Mostakhdem"))
                 End If
-                Majmo_Karfarma = IIf(IsDBNull(objClsTbFiBedehiKosorData.Rows(ii).Item("Sahm_Mostakhdem")), 0, objClsTbFiBedehiKosorData.Rows(ii).Item("Sahm_Mostakhdem"))
+                Majmo_Karfarma = IIf(IsDBNull(objDataView.Item(ii).Item("Sahm_Mostakhdem")), 0, objDataView.Item(ii).Item("Sahm_Mostakhdem"))
 
-                Majmo_Karfarma = Majmo_Karfarma + IIf(IsDBNull(objClsTbFiBedehiKosorData.Rows(ii).Item("Sahm_Karfarma")), 0, objClsTbFiBedehiKosorData.Rows(ii).Item("Sahm_Karfarma"))
+                Majmo_Karfarma = Majmo_Karfarma + IIf(IsDBNull(objDataView.Item(ii).Item("Sahm_Karfarma")), 0, objDataView.Item(ii).Item("Sahm_Karfarma"))
                 ' Sumi is left as an empty string when the employee total is zero or negative, so
                 ' that line prints blank.
-                objClsTbFiBedehiKosorData.Rows(ii).Item("Sumi") = IIf(Majmo_Mostakhdem > 0, Majmo_Karfarma, "")
+                objDataView.Item(ii).Item("Sumi") = IIf(Majmo_Mostakhdem > 0, Majmo_Karfarma, "")
 
 
                 ' Only a non-empty numeric Sumi gets the formatted Sumi_H text.

@@ -229,12 +229,12 @@ Public Class FormsHubTests
     ' dialog on its three ranges; the grace days typed into a range are kept and shown again (a
     ' count over the range's limit gets the code's message) and OK stores each range once; the
     ' debt of a range is the last decree's monthly pay / 30 x its days at 9% (employer 13.5%).
-    ' Both forms, approved under BtnOkForms, print with those debts.
+    ' Both forms, approved under BtnOkForms, print with those debts and each line's sum of both shares.
     <Fact>
     Public Sub ExceptionalDebtsFormKeepsItsGraceDays()
         IssueExceptionalForms()
         TestEnv.ClickMain("BtnPrintTajamoeiForms_Bedehi_ErfaghiEstesnaii")
-        Assert.True({"18000", "13500", "145800"}.All(Function(a) If(_Report, "").Contains(a)), If(_Report, String.Join(" | ", TestEnv.Messages)))
+        Assert.True({"18000", "13500", "145800", "Sumi = 45000", "Sumi = 243000"}.All(Function(a) If(_Report, "").Contains(a)), If(_Report, String.Join(" | ", TestEnv.Messages)))
     End Sub
 
     ' The two persons' exceptional forms issued and approved (Main2Tests' report reads them).
