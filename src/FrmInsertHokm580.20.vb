@@ -11,6 +11,8 @@ Partial Public Class FrmInsertHokm580
             Dim dt As ClsHokm
             Dim dv As New DataView
             _ManageItemByDate(TxtDtStart)
+            ' The year's maxima hold from here, also on a first decree, which finds none before it.
+            _Intialize_Maximum()
             ' Both paths ask for the last decree before TxtDtStart. They differ only in the access
             ' class and the selection used.
             If ClsGlobal._InputDataTwo = ClsGlobal.InputDataTwo._ByCodepardakht Then

@@ -13,14 +13,20 @@ Public Class InputTests
     Private ReadOnly _Steps As New List(Of Action(Of FrmInsertHokm580))
     Private _Opened As Integer
     Private _Error As Exception
+    Private _Code As String = "11111111"
+    ' An exception an event of the forms throws, kept as the exception dialog shows it (without a
+    ' handler Mono here calls Application.Exit and the stage form's dialog loop never returns).
+    Private ReadOnly _OnError As Threading.ThreadExceptionEventHandler = Sub(s, e) _Error = e.Exception
 
     Public Sub New()
         TestEnv.RetirementClerk()
+        AddHandler Application.ThreadException, _OnError
         _Tmr.Start()
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
         _Tmr.Stop()
+        RemoveHandler Application.ThreadException, _OnError
     End Sub
 
     ' At the main window's designed width (1150) every command of every ribbon tab lies inside
@@ -59,7 +65,7 @@ Public Class InputTests
                 Dim hub = CType(f, FrmInsertBazneshastegi)
                 If n = 0 Then
                     hub.CmbTypeHokm.SelectedValue = CInt(ClsGlobal._AllTypeHokm._Bazneshastegi)
-                    hub.TxtCode.Text = "11111111"
+                    hub.TxtCode.Text = _Code
                     hub.txtDtEjra.Text = "1403/07/01"
                     hub.BeginInvoke(New Action(AddressOf hub.BtnOk.PerformClick))
                 ElseIf n = 100 Then
@@ -147,26 +153,39 @@ Public Class InputTests
         Assert.Equal(New Object() {"1", 5D}, seen)
     End Sub
 
-    ' On a 1403 decree the user enters a family score of 2000 and a child score of 500: on
-    ' entering each box again they are brought to the year's step (2900, and 1780 a child).
+    ' On a person's first decree, of 1403 (no management score, no post), the user types a family
+    ' score of 2000 and a child score of 500: the boxes hold the year's maxima from the start date,
+    ' and on entering each box again they are brought to the year's step (2900, and 1780 a child).
     <Fact>
     Public Sub FamilyAndChildScoresTakeTheYearsStep()
-        Dim seen As Decimal() = Nothing
+        Dim seen As New List(Of Decimal)
+        ' The user enters the box, selects its 0 and types each key (WM_CHAR, as from the keyboard).
+        Dim type = Sub(n As NumericUpDown, keys As String)
+                       n.Focus()
+                       Dim t = n.Controls.OfType(Of TextBox)().Single()
+                       t.SelectAll()
+                       For Each k In keys
+                           GetType(TextBox).GetMethod("WndProc", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(t, {Message.Create(t.Handle, &H102, New IntPtr(AscW(k)), IntPtr.Zero)})
+                       Next
+                   End Sub
         _Steps.Add(Sub(h)
                        h.cmbTypeHokm.SelectedIndex = h.cmbTypeHokm.Items.Cast(Of DataRowView).ToList().FindIndex(Function(r) CStr(r("Id_Domain")) = "1")
                        h.TxtDtStart.Text = "1403/01/01"
                        h.TxtDtEnd.Text = "1403/06/31"
                        h.NumTabaghe_Hokm.Value = 5
-                       h.NumEmtiazFogholadeModiriat_Hokm.Value = 500
-                       h.NumEmtiazAeleMandi_Hokm.Value = 2000
-                       h.NumEmtiazOlad_Hokm.Value = 500
+                       type(h.NumEmtiazAeleMandi_Hokm, "2000")
+                       type(h.NumEmtiazOlad_Hokm, "500")
                        h.NumEmtiazAeleMandi_Hokm.Focus()
                        h.NumEmtiazOlad_Hokm.Focus()
                        h.TxtDtEnd.Focus()
-                       seen = {h.NumEmtiazAeleMandi_Hokm.Value, h.NumEmtiazOlad_Hokm.Value}
+                       seen.AddRange({h.NumEmtiazAeleMandi_Hokm.Value, h.NumEmtiazOlad_Hokm.Value})
                        h.Close()
                    End Sub)
-        Issue()
-        Assert.Equal({2900D, 1780D}, seen)
+        For Each c In {"11111111", "22222222"}
+            _Code = c
+            _Opened = 0
+            Issue()
+        Next
+        Assert.Equal({2900D, 1780D, 2900D, 1780D}, seen)
     End Sub
 End Class
