@@ -166,12 +166,7 @@ Public Class EnumListTests
     ' build's _Rasteh.intact, _Maghta.Kardani and _Nesbat.Blank have no title and are not offered.
     <Fact>
     Public Sub DecreeFormListsHaveNoBlankRow()
-        TestEnv.Fresh()
-        ClsGlobal._CurrentMantaghe = ClsGlobal._Manategh._Setad_MadaresGhir
-        ClsGlobal._Date_Max = 14041229
-        ClsGlobal._Date_Max_For_Edition = 14041229
-        ClsGlobal._End_Date_License = 14041229
-        TestEnv.SignIn(108)
+        TestEnv.DecreeClerk()
         TestEnv.TwoPersons()
         Dim lists As New Dictionary(Of String, List(Of String))
         Dim tm As New Timer With {.Interval = 100}

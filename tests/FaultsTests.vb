@@ -107,12 +107,7 @@ Public Class FaultsTests
     ' 3. A decree for a married person with no children carries the family allowance score.
     <Fact>
     Public Sub DecreeOfMarriedPersonWithoutChildrenHasFamilyAllowance()
-        TestEnv.Fresh()
-        ClsGlobal._CurrentMantaghe = ClsGlobal._Manategh._Setad_MadaresGhir
-        ClsGlobal._Date_Max = 14041229
-        ClsGlobal._Date_Max_For_Edition = 14041229
-        ClsGlobal._End_Date_License = 14041229
-        TestEnv.SignIn(108)
+        TestEnv.DecreeClerk()
         Call New ClsPrsAccess()._Insert(New ClsPrs.InfoTable With {._Code = "12345678", ._Name = "Ali", ._Family = "Rezaei", ._NFather = "Reza", ._Jensiat = "1",
                                                                    ._Status_Taahol = ClsGlobal._Taahol.Moteaahel, ._Update_Status_Taahol = ClsGlobal._Updated._Yes})
         Dim m = TestEnv.OpenMain()
@@ -191,12 +186,7 @@ Public Class FaultsTests
     ' next decree a year later opens with 13 years (the year between added), 4 months, 10 days.
     <Fact>
     Public Sub DecreeKeepsYearsOfExperience()
-        TestEnv.Fresh()
-        ClsGlobal._CurrentMantaghe = ClsGlobal._Manategh._Setad_MadaresGhir
-        ClsGlobal._Date_Max = 14041229
-        ClsGlobal._Date_Max_For_Edition = 14041229
-        ClsGlobal._End_Date_License = 14041229
-        TestEnv.SignIn(108)
+        TestEnv.DecreeClerk()
         Dim prs = New ClsPrsAccess()._Insert(New ClsPrs.InfoTable With {._Code = "12345678", ._Name = "Ali", ._Family = "Rezaei", ._NFather = "Reza", ._Jensiat = "1"})
         Dim m = TestEnv.OpenMain()
         Dim shown As Decimal() = Nothing

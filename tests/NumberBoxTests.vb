@@ -39,12 +39,7 @@ Public Class NumberBoxTests
     ' coordinated system's tab).
     <Fact>
     Public Sub DecreeFormShowsClassGradeChildrenAndService()
-        TestEnv.Fresh()
-        ClsGlobal._CurrentMantaghe = ClsGlobal._Manategh._Setad_MadaresGhir
-        ClsGlobal._Date_Max = 14041229
-        ClsGlobal._Date_Max_For_Edition = 14041229
-        ClsGlobal._End_Date_License = 14041229
-        TestEnv.SignIn(108)
+        TestEnv.DecreeClerk()
         Call New ClsPrsAccess()._Insert(New ClsPrs.InfoTable With {._Code = "12345678", ._Name = "Ali", ._Family = "Rezaei", ._NFather = "Reza", ._Jensiat = "1", ._Status_Taahol = ClsGlobal._Taahol.Moteaahel})
         Dim tabs As New Dictionary(Of String, String()) From {
             {"1401/07/01", {"NumTabagheNew", "NumTabagheOld", "NumGradeKhNew", "NumGradeKhOld", "NumOladKh", "NumSalExp", "NumMahExp", "NumRozExp", "numSalDol", "NumMahDol", "NumRozDol",
@@ -105,7 +100,7 @@ Public Class NumberBoxTests
             {GetType(FrmBedhiOKosorStage), {"NumGoroh", "numPaye", "NumRotbe"}},
             {GetType(FrmInsertDBedehiKosor), {"numSal", "NumMah", "NumRoz"}},
             {GetType(FrmStage580), {"numTabagheh"}}}
-        Dim worked As New HashSet(Of Form), kind = ClsGlobal._AllTypeHokm._Test, dt = "1369/06/01"
+        Dim worked As New HashSet(Of Form), kind = ClsGlobal._AllTypeHokm._Test, dt = "1369/06/01", code = "11111111"
         Dim tm As New Timer With {.Interval = 100}
         AddHandler tm.Tick, Sub()
                                 Dim f = TestEnv.TopModal()
@@ -114,7 +109,7 @@ Public Class NumberBoxTests
                                                              Dim hub = TryCast(f, FrmInsertBazneshastegi)
                                                              If hub IsNot Nothing Then
                                                                  hub.CmbTypeHokm.SelectedValue = CInt(kind)
-                                                                 hub.TxtCode.Text = "11111111"
+                                                                 hub.TxtCode.Text = code
                                                                  hub.txtDtEjra.Text = dt
                                                                  hub.BtnOk.PerformClick()
                                                                  Return
@@ -128,8 +123,10 @@ Public Class NumberBoxTests
                             End Sub
         tm.Start()
         TestEnv.ClickMain("BtnPishForms")
+        ' Form 580 for the other person: the hub would take the first one's debts draft.
         kind = ClsGlobal._AllTypeHokm._Bazneshastegi
         dt = "1403/01/01"
+        code = "22222222"
         TestEnv.ClickMain("BtnPishForms")
         tm.Stop()
         Assert.True(Not unseen.Any() AndAlso Not staged.Any(), String.Join(", ", unseen.Concat(staged.Keys.Select(Function(t) t.Name))))

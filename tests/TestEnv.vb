@@ -106,6 +106,17 @@ Public Module TestEnv
         Return TwoPersons()
     End Function
 
+    ' Fresh data, region _Setad_MadaresGhir, licensed to the end of 1404, a clerk who drafts
+    ' decrees (permission 108).
+    Public Sub DecreeClerk()
+        Fresh()
+        ClsGlobal._CurrentMantaghe = ClsGlobal._Manategh._Setad_MadaresGhir
+        ClsGlobal._Date_Max = 14041229
+        ClsGlobal._Date_Max_For_Edition = 14041229
+        ClsGlobal._End_Date_License = 14041229
+        SignIn(108)
+    End Sub
+
     ' The window the user works on: the top visible modal one, message boxes aside.
     Public Function TopModal() As Form
         Return Application.OpenForms.Cast(Of Form).LastOrDefault(Function(x) x.Visible AndAlso x.Modal AndAlso x.GetType().Name <> "MessageBoxForm")
