@@ -4,24 +4,6 @@ Imports System.Windows.Forms
 ' licence check.
 Public Class FaultsTests
 
-    ' Clicks a command of the main window; the first visible form T it opens (once its messages
-    ' are answered) is handed to act, which must close it. Returns whether T showed.
-    Private Shared Function Opens(Of T As Form)(m As Form, button As String, act As Action(Of T)) As Boolean
-        Dim seen = False
-        Dim tm As New Timer With {.Interval = 100}
-        AddHandler tm.Tick, Sub()
-                                Dim f = Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(x) x.Visible)
-                                If f Is Nothing OrElse seen OrElse Application.OpenForms.Cast(Of Form).Any(Function(x) x.GetType().Name = "MessageBoxForm") Then Return
-                                seen = True
-                                tm.Stop()
-                                act(f)
-                            End Sub
-        tm.Start()
-        TestEnv.Click(m, button)
-        tm.Stop()
-        Return seen
-    End Function
-
     ' 1. A hardship and a management score entered for a post through their two buttons are kept
     ' apart; picking that post in Form 580 finds both for a decree in the period, and nothing after.
     <Fact>

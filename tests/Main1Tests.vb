@@ -20,24 +20,6 @@ Public Class Main1Tests
         Next
     End Sub
 
-    ' Runs click; when a modal form T shows, act sees it (and must close it). True if it showed.
-    Private Shared Function Opens(Of T As Form)(click As Action, act As Action(Of T)) As Boolean
-        Dim seen = False
-        Dim tm As New Timer With {.Interval = 100}
-        AddHandler tm.Tick, Sub()
-                                Dim f = Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(x) x.Visible)
-                                ' Messages the form shows while it opens are answered first.
-                                If f Is Nothing OrElse seen OrElse Application.OpenForms.Cast(Of Form).Any(Function(x) x.GetType().Name = "MessageBoxForm") Then Return
-                                seen = True
-                                tm.Stop()
-                                act(f)
-                            End Sub
-        tm.Start()
-        click()
-        tm.Stop()
-        Return seen
-    End Function
-
     Private Shared Function Person(code As String) As Long
         Dim p As New ClsPrs.InfoTable
         p._Code = code

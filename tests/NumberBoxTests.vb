@@ -4,23 +4,6 @@ Imports System.Windows.Forms
 ' user could not read under Mono in right-to-left forms.
 Public Class NumberBoxTests
 
-    ' Runs click; when form T shows, act sees it (and closes it). True if it showed.
-    Private Shared Function Opens(Of T As Form)(click As Action, act As Action(Of T)) As Boolean
-        Dim seen = False
-        Dim tm As New Timer With {.Interval = 100}
-        AddHandler tm.Tick, Sub()
-                                Dim f = Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(x) x.Visible)
-                                If f Is Nothing OrElse seen OrElse Application.OpenForms.Cast(Of Form).Any(Function(x) x.GetType().Name = "MessageBoxForm") Then Return
-                                seen = True
-                                tm.Stop()
-                                act(f)
-                            End Sub
-        tm.Start()
-        click()
-        tm.Stop()
-        Return seen
-    End Function
-
     ' The boxes whose value is drawn under their spin buttons (which lie over the right end of
     ' the box's text): a value aligned to the right, as right to left aligns it, can't be seen.
     Private Shared Function Hidden(f As Form, ParamArray names() As String) As String()

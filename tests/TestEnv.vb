@@ -122,6 +122,29 @@ Public Module TestEnv
         Return Application.OpenForms.Cast(Of Form).LastOrDefault(Function(x) x.Visible AndAlso x.Modal AndAlso x.GetType().Name <> "MessageBoxForm")
     End Function
 
+    ' Runs click; the first visible form T it opens (once the messages shown while it opens are
+    ' answered) is handed to act, which must close it. True if T showed.
+    Public Function Opens(Of T As Form)(click As Action, act As Action(Of T)) As Boolean
+        Dim seen = False
+        Dim tm As New Timer With {.Interval = 100}
+        AddHandler tm.Tick, Sub()
+                                Dim f = Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(x) x.Visible)
+                                If f Is Nothing OrElse seen OrElse Application.OpenForms.Cast(Of Form).Any(Function(x) x.GetType().Name = "MessageBoxForm") Then Return
+                                seen = True
+                                tm.Stop()
+                                act(f)
+                            End Sub
+        tm.Start()
+        click()
+        tm.Stop()
+        Return seen
+    End Function
+
+    ' The same for a command of the main window.
+    Public Function Opens(Of T As Form)(m As Form, button As String, act As Action(Of T)) As Boolean
+        Return Opens(Sub() Click(m, button), act)
+    End Function
+
     ' Clicks a ribbon or menu command of a form as the user does: its tool strip item.
     Public Sub Click(f As Form, name As String)
         Dim item = FindItem(f.Controls, name)
