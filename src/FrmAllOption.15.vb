@@ -38,6 +38,7 @@ Partial Public Class FrmAllOption
             Next
         Next
         _Settings(CkbConnectPrs) = Parameter._IsConnectPajohesh_baz
+        _Settings(Ckb_Tadil_Calc_By_Software) = Parameter._Form580_Tadil_Or_BandAlef_Calc_By_Software
         _Settings(NumDarsadBadiAboHava) = Parameter._Darsad_Badi_Ab_O_Hava
         _Settings(NumDarsadBarjastegi) = Parameter._Darsad_FogholadeBarjestegi
         _Settings(NumDarsadShakhtiKar) = Parameter._Darsad_FogholadeSakhtiKar

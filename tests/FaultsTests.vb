@@ -70,6 +70,8 @@ Public Class FaultsTests
         Try
             Assert.True(Opens(Of FrmAllOption)(m, "BtnOptionAll", Sub(f)
                                                                       f.Cmb_Default_Year.SelectedIndex = 0
+                                                                      f.Ckb_Tadil_Calc_By_Software.Checked = True
+                                                                      f.Num_Form580_Tadil_Or_BandAlef_Zarib_Round_Digit.Value = 4
                                                                       Try
                                                                           f.BtnOk.PerformClick()
                                                                       Catch ex As Exception
@@ -78,6 +80,18 @@ Public Class FaultsTests
                                                                       closed = Not f.Visible
                                                                       If f.Visible Then f.Close()
                                                                   End Sub))
+            ' The tick beside the rounding digit is kept, ticked and then unticked again.
+            For Each want In {"True True 4", "False False 4"}
+                Dim got = ""
+                Assert.True(Opens(Of FrmAllOption)(m, "BtnOptionAll", Sub(f)
+                                                                          Dim d = f.Num_Form580_Tadil_Or_BandAlef_Zarib_Round_Digit
+                                                                          got = f.Ckb_Tadil_Calc_By_Software.Checked & " " & d.Enabled & " " & d.Value
+                                                                          f.Ckb_Tadil_Calc_By_Software.Checked = False
+                                                                          f.BtnOk.PerformClick()
+                                                                          If f.Visible Then f.Close()
+                                                                      End Sub))
+                Assert.Equal(want, got)
+            Next
         Finally
             m.Close()
         End Try
