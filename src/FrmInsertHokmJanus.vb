@@ -227,9 +227,9 @@ Public Class FrmInsertHokmJanus
         End If
 
         If Not IsDBNull(ObjView(0)("SalExp")) Then
-            ObjFrmHamHokm.NumMahExp.Value = ObjView(0)("SalExp")
+            ObjFrmHamHokm.NumSalExp.Value = ObjView(0)("SalExp")
         Else
-            ObjFrmHamHokm.NumMahExp.Value = 0
+            ObjFrmHamHokm.NumSalExp.Value = 0
         End If
 
         If Not IsDBNull(ObjView(0)("MahExp")) Then

@@ -165,13 +165,14 @@ Public Class FaultsTests
     End Sub
 
     ' 6. A decree saved with 12 years 4 months 10 days of experience keeps 12 years; approved, the
-    ' next decree a year later opens with 13 years (the year between added), 4 months, 10 days.
+    ' next decree, a year or 1 year 2 months 5 days later, takes it over (the question answered
+    ' Yes) with 12 years, 4 months, 10 days.
     <Fact>
     Public Sub DecreeKeepsYearsOfExperience()
         TestEnv.DecreeClerk()
         Dim prs = New ClsPrsAccess()._Insert(New ClsPrs.InfoTable With {._Code = "12345678", ._Name = "Ali", ._Family = "Rezaei", ._NFather = "Reza", ._Jensiat = "1"})
         Dim m = TestEnv.OpenMain()
-        Dim shown As Decimal() = Nothing
+        Dim shown As New List(Of Decimal)
         ' Works the decree form (the first decree filled and saved, the next one read) and the
         ' approval's view of the draft.
         Dim tm As New Timer With {.Interval = 100}
@@ -182,8 +183,8 @@ Public Class FaultsTests
                                 Dim h = Application.OpenForms.OfType(Of FrmHokm)().FirstOrDefault(Function(x) x.Visible AndAlso x.Tag Is Nothing)
                                 If h Is Nothing Then Return
                                 h.Tag = "worked"
-                                If h.TxtDtNew.Text = "1402/07/01" Then
-                                    shown = {h.NumSalExp.Value, h.NumMahExp.Value, h.NumRozExp.Value}
+                                If h.TxtDtNew.Text <> "1401/07/01" Then
+                                    shown.AddRange({h.NumSalExp.Value, h.NumMahExp.Value, h.NumRozExp.Value})
                                     h.Close()
                                     Return
                                 End If
@@ -201,7 +202,7 @@ Public Class FaultsTests
                             End Sub
         tm.Start()
         Try
-            For Each d In {"1401/07/01", "1402/07/01"}
+            For Each d In {"1401/07/01", "1402/07/01", "1402/09/06"}
                 Assert.True(Opens(Of FrmInsertHokmJanus)(m, "BtnPishHokm", Sub(f)
                                                                                f.TxtCode.Text = "12345678"
                                                                                f.txtDtEjra.Text = d
@@ -209,7 +210,7 @@ Public Class FaultsTests
                                                                                f.BtnOk.PerformClick()
                                                                                f.Close()
                                                                            End Sub), d)
-                If shown IsNot Nothing Then Exit For
+                If d <> "1401/07/01" Then Continue For
                 Assert.Equal(12, CInt(New ClsTbHokmsAccess()._Search(New ClsTbHokms.InfoTable With {._Id_TbPrs = prs}).Rows(0)("SalExp")))
                 Assert.True(Opens(Of FrmOkHokm)(m, "BtnOKHokm", Sub(f)
                                                                     f.BtnOk.PerformClick()
@@ -220,7 +221,7 @@ Public Class FaultsTests
             tm.Stop()
             m.Close()
         End Try
-        Assert.True(shown IsNot Nothing, String.Join(" | ", TestEnv.Messages))
-        Assert.Equal({13D, 4D, 10D}, shown)
+        Assert.True(shown.Count = 6, String.Join(" | ", TestEnv.Messages))
+        Assert.Equal({12D, 4D, 10D, 12D, 4D, 10D}, shown)
     End Sub
 End Class
