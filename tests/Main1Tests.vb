@@ -128,14 +128,25 @@ Public Class Main1Tests
                                                                                                       End Sub))
                            Return Application.OpenForms.OfType(Of FrmInfobaz)().Single()
                        End Function
+            ' The Form 580 list, its tab shown, keeps each column at least its minimum width for every person.
+            Dim wide = Sub(x As FrmInfobaz)
+                           Dim g = x.grdinfo.Controls.OfType(Of DataGridView)().First(Function(d) d.ColumnHeadersVisible), t0 = Now
+                           Dim ok = Function() g.ColumnCount > 1 AndAlso g.Columns.Cast(Of DataGridViewColumn)().All(Function(c) c.Width >= c.MinimumWidth)
+                           While Not ok() AndAlso (Now - t0).TotalSeconds < 20 : Application.DoEvents() : End While
+                           Assert.True(ok(), String.Join(",", g.Columns.Cast(Of DataGridViewColumn)().Select(Function(c) c.Width)))
+                       End Sub
             Dim f = info(ids(2))
             Assert.Equal("33333333", f.TxtCode.Text)
             Assert.Equal("2", CStr(f.CmbJensiat.SelectedValue))
             Assert.Equal({1, 1, 1}, {f.grdinfo.RecordCount, f.GrdInfoBedehioKosor.RecordCount, f.GrdinfoTakafol.RecordCount})
             Assert.Equal("Sara" & ids(2), f.GrdinfoTakafol.GetRows()(0).Cells("Name_TbTakafol").Value)
+            f.TbMain.SelectedTab = f.TbForm580
+            wide(f)
+            wide(info(ids(1)))
             f = info(ids(0))
             Assert.Equal("11111111", f.TxtCode.Text)
             Assert.Equal({0, 0, 0}, {f.grdinfo.RecordCount, f.GrdInfoBedehioKosor.RecordCount, f.GrdinfoTakafol.RecordCount})
+            wide(f)
         Finally
             m.Close()
         End Try

@@ -901,6 +901,7 @@ Namespace Janus.Windows.GridEX
                         Next
                         d.MinimumWidth = Math.Max(20, w)
                     Next
+                    Dgv.PerformLayout()
                 End If
                 Dgv.Invalidate()
                 Flt.Invalidate()
