@@ -273,6 +273,7 @@ Partial Class Frm580ForRegisterCalrorio
         NumRozTajil.Name = "NumRozTajil"
         NumRozTajil.Size = New System.Drawing.Size(43, 21)
         NumRozTajil.TabIndex = 85
+        NumRozTajil.RightToLeft = System.Windows.Forms.RightToLeft.No
         NumRozTajil.Visible = False
         NumMahTajil.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         NumMahTajil.Location = New System.Drawing.Point(-3300, 428)
@@ -280,6 +281,7 @@ Partial Class Frm580ForRegisterCalrorio
         NumMahTajil.Name = "NumMahTajil"
         NumMahTajil.Size = New System.Drawing.Size(43, 21)
         NumMahTajil.TabIndex = 84
+        NumMahTajil.RightToLeft = System.Windows.Forms.RightToLeft.No
         NumMahTajil.Visible = False
         NumSalTajil.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         NumSalTajil.Location = New System.Drawing.Point(-3168, 430)
@@ -287,6 +289,7 @@ Partial Class Frm580ForRegisterCalrorio
         NumSalTajil.Name = "NumSalTajil"
         NumSalTajil.Size = New System.Drawing.Size(43, 21)
         NumSalTajil.TabIndex = 83
+        NumSalTajil.RightToLeft = System.Windows.Forms.RightToLeft.No
         NumSalTajil.Visible = False
         LblSalTajil.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         LblSalTajil.AutoSize = True

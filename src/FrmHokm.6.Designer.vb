@@ -219,6 +219,7 @@ Partial Class FrmHokm
         Me.NumDarsadAfzayeshSanavatibasiji.Name = "NumDarsadAfzayeshSanavatibasiji"
         Me.NumDarsadAfzayeshSanavatibasiji.Size = New System.Drawing.Size(38, 21)
         Me.NumDarsadAfzayeshSanavatibasiji.TabIndex = 48
+        Me.NumDarsadAfzayeshSanavatibasiji.RightToLeft = System.Windows.Forms.RightToLeft.No
         '
         'NumDarsadAfzayeshSanavati
         '
@@ -245,6 +246,7 @@ Partial Class FrmHokm
         Me.numDarajeMadreseh.Name = "numDarajeMadreseh"
         Me.numDarajeMadreseh.Size = New System.Drawing.Size(38, 21)
         Me.numDarajeMadreseh.TabIndex = 1
+        Me.numDarajeMadreseh.RightToLeft = System.Windows.Forms.RightToLeft.No
         '
         'NumDarajeRosta
         '
@@ -253,6 +255,7 @@ Partial Class FrmHokm
         Me.NumDarajeRosta.Name = "NumDarajeRosta"
         Me.NumDarajeRosta.Size = New System.Drawing.Size(38, 21)
         Me.NumDarajeRosta.TabIndex = 1
+        Me.NumDarajeRosta.RightToLeft = System.Windows.Forms.RightToLeft.No
         '
         'Label5
         '
@@ -271,6 +274,7 @@ Partial Class FrmHokm
         Me.NumDarajeManatghMahrom.Name = "NumDarajeManatghMahrom"
         Me.NumDarajeManatghMahrom.Size = New System.Drawing.Size(38, 21)
         Me.NumDarajeManatghMahrom.TabIndex = 1
+        Me.NumDarajeManatghMahrom.RightToLeft = System.Windows.Forms.RightToLeft.No
         '
         'Label28
         '
@@ -358,6 +362,7 @@ Partial Class FrmHokm
         Me.NumPayeHamtarazi.Name = "NumPayeHamtarazi"
         Me.NumPayeHamtarazi.Size = New System.Drawing.Size(51, 21)
         Me.NumPayeHamtarazi.TabIndex = 4
+        Me.NumPayeHamtarazi.RightToLeft = System.Windows.Forms.RightToLeft.No
         '
         'numRadifHamtarazi
         '
@@ -369,6 +374,7 @@ Partial Class FrmHokm
         Me.numRadifHamtarazi.ReadOnly = True
         Me.numRadifHamtarazi.Size = New System.Drawing.Size(51, 21)
         Me.numRadifHamtarazi.TabIndex = 1
+        Me.numRadifHamtarazi.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.numRadifHamtarazi.Value = New Decimal(New Integer() {1, 0, 0, 0})
         '
         'Label32

@@ -556,6 +556,7 @@ Partial Public Class FrmInsertHokm580
         Me.NumGeradeRotbe_Hokm.ReadOnly = True
         Me.NumGeradeRotbe_Hokm.Size = New System.Drawing.Size(50, 21)
         Me.NumGeradeRotbe_Hokm.TabIndex = 5
+        Me.NumGeradeRotbe_Hokm.RightToLeft = System.Windows.Forms.RightToLeft.No
         '
         'NumTabaghe_Hokm
         '
@@ -567,6 +568,7 @@ Partial Public Class FrmInsertHokm580
         Me.NumTabaghe_Hokm.ReadOnly = True
         Me.NumTabaghe_Hokm.Size = New System.Drawing.Size(50, 21)
         Me.NumTabaghe_Hokm.TabIndex = 3
+        Me.NumTabaghe_Hokm.RightToLeft = System.Windows.Forms.RightToLeft.No
         '
         'CmbRotbeHerfei_Hokm
         '

@@ -1,18 +1,19 @@
 Imports System.Windows.Forms
 
-' Issue 24 item 2, issue 28 items 3 and 4, issue 33 item 1: number boxes and two settings the
-' user could not read under Mono in right-to-left forms.
+' Issue 24 item 2, issue 28 items 3 and 4, issue 33 item 1, issue 38 item 1: number boxes and two
+' settings the user could not read under Mono in right-to-left forms.
 Public Class NumberBoxTests
 
     ' The boxes whose value is drawn under their spin buttons (which lie over the right end of
-    ' the box's text): a value aligned to the right, as right to left aligns it, can't be seen.
+    ' the box's text): a value aligned to the right, as its text box's right to left aligns it,
+    ' can't be seen, nor the part of a longer value that runs on under them.
     Private Shared Function Hidden(f As Form, ParamArray names() As String) As String()
         Return names.Where(Function(n)
                                Dim b = CType(f.GetType().GetProperty(n, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(f), NumericUpDown)
                                Dim spin = b.Controls.Cast(Of Control).First(Function(c) Not TypeOf c Is TextBox)
                                Dim box = b.Controls.OfType(Of TextBox)().First()
                                Dim w = TextRenderer.MeasureText(b.Text, b.Font, Drawing.Size.Empty, TextFormatFlags.NoPadding).Width
-                               Dim right = (b.RightToLeft = RightToLeft.Yes) <> (b.TextAlign = HorizontalAlignment.Right)
+                               Dim right = (box.RightToLeft = RightToLeft.Yes) <> (b.TextAlign = HorizontalAlignment.Right)
                                Return If(right, box.Right - w, box.Left) + w > spin.Left
                            End Function).ToArray()
     End Function
@@ -27,7 +28,8 @@ Public Class NumberBoxTests
         Dim tabs As New Dictionary(Of String, String()) From {
             {"1401/07/01", {"NumTabagheNew", "NumTabagheOld", "NumGradeKhNew", "NumGradeKhOld", "NumOladKh", "NumSalExp", "NumMahExp", "NumRozExp", "numSalDol", "NumMahDol", "NumRozDol",
                 "NumTabahgTashvighiKh", "numDarsadJanbaziKH", "NumAzadegi", "NumHJebhe"}},
-            {"1387/07/01", {"NumGorohNew", "NumGorohPast", "NumOlad", "numSal", "numMah", "numRoz", "NumDarsadAfzayeshSanavati"}}}
+            {"1387/07/01", {"NumGorohNew", "NumGorohPast", "NumOlad", "numSal", "numMah", "numRoz", "NumDarsadAfzayeshSanavati", "NumDarsadAfzayeshSanavatibasiji",
+                "numDarajeMadreseh", "NumDarajeRosta", "NumDarajeManatghMahrom", "NumPayeHamtarazi", "numRadifHamtarazi"}}}
         Dim m = TestEnv.OpenMain()
         Dim unseen As New List(Of String), names As String() = Nothing, shown As New HashSet(Of Form)
         Try
@@ -57,20 +59,29 @@ Public Class NumberBoxTests
         Assert.True(Not unseen.Any(), String.Join(", ", unseen))
     End Sub
 
-    ' The person's views and entry forms, the post score dialog and Form 580's service step show
-    ' their number boxes' values; so do the debts stage form, its period dialog and Form 580's
-    ' details, opened from the hub (BtnPishForms) as the program opens them.
+    ' The person's views and entry forms, the post score dialog, Form 580's service, leave and
+    ' debt steps and decree dialog, the debts period and first decree dialogs and the site's
+    ' register form show their number boxes' values; so do the debts stage form, its period
+    ' dialog and Form 580's details, opened from the hub (BtnPishForms) as the program opens them.
     <Fact>
     Public Sub OtherNumberBoxesShowTheirValues()
         TestEnv.RetirementClerk()
         ClsGlobal._CurrentMantaghe = ClsGlobal._Manategh._Setad_MadaresGhir
+        ' A payment code: without one the site's register form closes at once.
+        Call New ClsParameterAccess()._Insert(New ClsParameter.InfoTable With {._Type_TbPara = ClsGlobal._Type_Parameter._Calrorio_TarikhShorou, ._Id_TbUser = ClsGlobal._CurrentUser, ._Value_TbPara = "1"})
         Dim boxes As New Dictionary(Of Func(Of Form), String()) From {
             {Function() New FrmInfobaz, {"NumDarman", "NumGradeRotbe", "numTabagheh", "NumSanavat", "NumMah", "NumRoz"}},
             {Function() New FrmPrs, {"NumSanavat", "NumMah", "NumRoz", "NumGorohErfaghi", "NumGorohTashvighi", "numTabagheh"}},
             {Function() New FrmPrsBazneshastegi, {"NumDarman", "numTabagheh", "NumSanavat", "NumMah", "NumRoz"}},
             {Function() New FrmInsertPrsBazneshastegi, {"numTabagheh", "NumGradeRotbe"}},
             {Function() New FrmInsertSakhtiKarPost, {"NumValue"}},
-            {Function() New FrmInsert580One, {"NumDay", "NumMonth", "NumYear", "NumDayBime", "NumMonthBime", "NumYearBime"}}}
+            {Function() New FrmInsert580One, {"NumDay", "NumMonth", "NumYear", "NumDayBime", "NumMonthBime", "NumYearBime"}},
+            {Function() New FrmInsert580TwoThree, {"NumDay", "NumMonth", "NumYear"}},
+            {Function() New FrmInsert580Four, {"NumYear", "NumMonth", "NumDay", "NumDayToDay"}},
+            {Function() New FrmInsertBedehiKosorAll, {"NumRoz", "NumMah", "numSal"}},
+            {Function() New FrmOKBedhiOKosor With {._TypeForm = ClsGlobal._state._None}, {"NumGoroh", "NumPaye"}},
+            {Function() New FrmInsertHokm580 With {._DtEjra_Global = "1403/01/01"}, {"NumTabaghe_Hokm", "NumGeradeRotbe_Hokm"}},
+            {Function() New Frm580ForRegisterCalrorio, {"NumRozTajil", "NumMahTajil", "NumSalTajil"}}}
         Dim unseen As New List(Of String)
         For Each b In boxes
             Dim f = b.Key()()
@@ -82,7 +93,7 @@ Public Class NumberBoxTests
         Dim staged As New Dictionary(Of Type, String()) From {
             {GetType(FrmBedhiOKosorStage), {"NumGoroh", "numPaye", "NumRotbe"}},
             {GetType(FrmInsertDBedehiKosor), {"numSal", "NumMah", "NumRoz"}},
-            {GetType(FrmStage580), {"numTabagheh"}}}
+            {GetType(FrmStage580), {"numTabagheh", "NumGradeRotbe", "NumDarman", "NumChildNo"}}}
         Dim worked As New HashSet(Of Form), kind = ClsGlobal._AllTypeHokm._Test, dt = "1369/06/01", code = "11111111"
         Dim tm As New Timer With {.Interval = 100}
         AddHandler tm.Tick, Sub()
@@ -116,11 +127,12 @@ Public Class NumberBoxTests
     End Sub
 
     ' Form 580 settings: the two switches for using the posts' scores show their box and their
-    ' text beside the versions grid, not under it.
+    ' text beside the versions grid, not under it; its rounding digits and the general settings'
+    ' secretariat indicator (1000 to 5000) show their number boxes' values.
     <Fact>
     Public Sub Form580PostScoreSettingsShowTheirState()
         TestEnv.Fresh()
-        TestEnv.SignIn(61)
+        TestEnv.SignIn(61, 36)
         Dim m = TestEnv.OpenMain()
         Dim covered As New List(Of String)
         Try
@@ -131,8 +143,16 @@ Public Class NumberBoxTests
                                                                                                      If c.Bounds.IntersectsWith(grid) OrElse Not c.Parent.ClientRectangle.Contains(c.Bounds) OrElse
                                                                                                          16 + TextRenderer.MeasureText(c.Text, c.Font).Width > c.Width Then covered.Add(c.Name)
                                                                                                  Next
+                                                                                                 covered.AddRange(Hidden(f, "Num_Form580_Tadil_Or_BandAlef_Zarib_Round_Digit"))
                                                                                                  f.Close()
                                                                                              End Sub))
+            ' The general settings: the secretariat indicator's first and last numbers.
+            Assert.True(Opens(Of FrmAllOption)(m, "BtnOptionAll", Sub(f)
+                                                                      f.Num_StartSn.Value = 1000
+                                                                      f.Num_EndSn.Value = 5000
+                                                                      covered.AddRange(Hidden(f, "Num_StartSn", "Num_EndSn"))
+                                                                      f.Close()
+                                                                  End Sub))
         Finally
             m.Close()
         End Try

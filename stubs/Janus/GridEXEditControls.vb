@@ -127,6 +127,11 @@ Namespace Janus.Windows.GridEX.EditControls
 
         Public Sub New()
             MyBase.Maximum = Integer.MaxValue
+            ' Under Mono the text box runs on under the spin buttons, where right to left would put
+            ' the value out of sight: the text box stays left to right, the value at its left.
+            For Each c As Control In Controls
+                If TypeOf c Is TextBox Then c.RightToLeft = RightToLeft.No
+            Next
         End Sub
 
         Public Shadows Property Value As Integer
