@@ -69,10 +69,11 @@ Partial Public Class FrmStage580
     ''' The person's received decrees (stored by ProcessAhkam) of the two years before the form's
     ''' date become this form's decree rows, as decrees taken from the personnel system are
     ''' stored (_Modify_TbHokm): each runs to the next one's start, the last to the form's date,
-    ''' and each received amount Fi_X is the decree's X_Hokm and the form's X. A received date
-    ''' of eight digits (14020101) is the date 1402/01/01. A received decree whose start is
-    ''' already that of one of the form's decree rows (Show above 1000 or not set) is not stored
-    ''' again, so pressing the command twice adds nothing.
+    ''' at 100 %, and each received amount Fi_X is the decree's X_Hokm and the form's X. A received
+    ''' date of eight digits (14020101) is the date 1402/01/01. A received decree whose start is
+    ''' that of one of the form's decree rows (Show above 1000 or not set), or whose period
+    ''' overlaps one, is not stored, so no day counts twice and pressing the command twice adds
+    ''' nothing.
     ''' </summary>
     Sub _Insert_Received_Hokm()
         Dim _Info As New ClsTbHokmBazneshastegiConfirmed_ForForm580Data.InfoTable With {._ID_TbPrs = _Nserial}
@@ -80,9 +81,9 @@ Partial Public Class FrmStage580
         Dim _Dt = Function(i As Integer) If(i = _Dv.Count, _DtEjra_Global, If(CStr(_Dv(i)("Dtstart")).Length = 8, CStr(_Dv(i)("Dtstart")).Insert(6, "/").Insert(4, "/"), CStr(_Dv(i)("Dtstart"))))
         For i As Integer = 0 To _Dv.Count - 1
             If _Dt(i) < (CInt(_DtEjra_Global.Substring(0, 4)) - 2) & _DtEjra_Global.Substring(4) Or _Dt(i) >= _DtEjra_Global Then Continue For
-            If objClsHokm.Select("Dtstart='" & _Dt(i).Replace("'", "") & "' and (Show > 1000 or Show is null)").Length > 0 Then Continue For
             Dim _Hokm As New ClsHokm.InfoTable With {._ID_TbH580 = _Nserial_TbH580, ._Id_TbPrs = _Nserial, ._ID_TbUser = ClsGlobal._CurrentUser, ._Type_For_Form_Hokm = _Var_Type_For_Form,
-                                                     ._Type = ClsGlobal._TypeHokm_Bazneshastehi580._Shaghel, ._Show_None_Calc = "1" & ClsGlobal._CurrentMantaghe, ._DtStart = _Dt(i), ._DtEnd = If(_Dt(i + 1) < _DtEjra_Global, _Dt(i + 1), _DtEjra_Global)}
+                                                     ._Type = ClsGlobal._TypeHokm_Bazneshastehi580._Shaghel, ._Show_None_Calc = "1" & ClsGlobal._CurrentMantaghe, ._DtStart = _Dt(i), ._DtEnd = If(_Dt(i + 1) < _DtEjra_Global, _Dt(i + 1), _DtEjra_Global), ._DarsadZarib = 100}
+            If objClsHokm.Select("(Dtstart='" & _Hokm._DtStart.Replace("'", "") & "' or Dtstart<'" & _Hokm._DtEnd.Replace("'", "") & "' and DtEnd>'" & _Hokm._DtStart.Replace("'", "") & "') and (Show > 1000 or Show is null)").Length > 0 Then Continue For
             _Hokm._Sal = _Hokm._DtStart.Substring(0, 4)
             _Hokm._Per = ClsGlobal.Calc_Per_Bazneshastegi(_Hokm._DtStart, _Hokm._DtEnd, 0, 0, 0, False)
             For Each _Col As DataColumn In _Dv.Table.Columns
