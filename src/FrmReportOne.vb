@@ -168,7 +168,7 @@ Friend Class FrmReportOne
                 _CS.Caption = "محاسبات"
                 Grdinfo.RootTable.ColumnSets.Add(_CS)
 
-                _c = New GridEXColumn("DtEjra_TbHBedehiKosor", ColumnType.Text, EditType.NoEdit)
+                _c = New GridEXColumn("DtEjra", ColumnType.Text, EditType.NoEdit)
                 _c.Caption = "تاریخ مبنای محاسبه"
                 Grdinfo.RootTable.Columns.Add(_c)
                 _CS.ColumnCount += 1

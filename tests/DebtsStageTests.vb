@@ -49,7 +49,9 @@ Public Class DebtsStageTests
                                          If v.Visible Then v.Close()
                                      End Sub))
         ElseIf TypeOf f Is FrmReportOne Then
-            Listed.AddRange(CType(f, FrmReportOne).Grdinfo.GetRows().Select(Function(r) CStr(r.Cells("Code").Value & " " & r.Cells("Mabna").Value & " " & r.Cells("Sahm_Mostakhdem").Value)))
+            Dim g = CType(f, FrmReportOne).Grdinfo
+            Dim dt = g.RootTable.Columns.Cast(Of Janus.Windows.GridEX.GridEXColumn)().First(Function(c) c.Caption = "تاریخ مبنای محاسبه")
+            Listed.AddRange(g.GetRows().Select(Function(r) CStr(r.Cells("Code").Value & " " & r.Cells(dt).Text & " " & r.Cells("Mabna").Value & " " & r.Cells("Sahm_Mostakhdem").Value)))
             f.BeginInvoke(New Action(AddressOf f.Close))
         ElseIf TypeOf f Is FrmInsertDBedehiKosor Then
             f.BeginInvoke(New Action(Sub()
@@ -111,7 +113,7 @@ Public Class DebtsStageTests
 
     ' A period of a year, then Next and the decree's date, number, degree and step 1 (the pay of
     ' group 5 step 1 before 1370 is 15900), OK saves the form; it is approved under BtnOkForms,
-    ' and BtnAmalKardeBedehiKosor lists it with its base and its debt (12 months at 9%).
+    ' and BtnAmalKardeBedehiKosor lists it with its decree's date, its base and its debt (12 months at 9%).
     <Fact>
     Public Sub ApprovedFormIsListedWithItsBaseAndDebt()
         _Work = Sub(s)
@@ -127,6 +129,6 @@ Public Class DebtsStageTests
         TestEnv.ClickMain("BtnPishForms")
         TestEnv.ClickMain("BtnOkForms")
         TestEnv.ClickMain("BtnAmalKardeBedehiKosor")
-        Assert.Equal({"11111111 15900 17172"}, Listed)
+        Assert.Equal({"11111111 1369/06/01 15900 17172"}, Listed)
     End Sub
 End Class
