@@ -327,7 +327,7 @@ Public Class ClsTbDBedehiKosor_EstesnaeiView
             ' The number 3 is concatenated into the SQL text, so a row with no For_TypeBedehi
             ' value reports 3.
             Sql &= "Coalesce(Tb31.For_TypeBedehi_TbDBedehiKosor," & 3 & ") as For_TypeBedehi_TbDBedehiKosor,"
-            Sql &= "Coalesce(Tb31.Sn_Govahi,0) as Sn_Govahi,"
+            Sql &= "Coalesce(Tb31.Sn_Govahi,'0') as Sn_Govahi,"
             ' A missing Dt_Sodor_Govahi is reported as '1300/01/01', the same placeholder used for
             ' missing dates in the other branch.
             Sql &= "Coalesce(Tb31.Dt_Sodor_Govahi,'1300/01/01') as Dt_Sodor_Govahi"
