@@ -283,7 +283,7 @@ Public Class ClsTbXPostView
     Public Const _Code_TbXPost As String = "Code_TbXPost"
     Public Const _Text_TbXPost As String = "Text_TbXPost"
     Public Const _Index_TbXPost As String = "Index_TbXPost"
-    Public Const _Code_TbXRasteh As String = "Code_TbXRasteh "
+    Public Const _Code_TbXRasteh As String = "Code_TbXRasteh"
     Public Const _Text_TbXRasteh As String = "Text_TbXRasteh"
 #End Region
 
@@ -322,7 +322,7 @@ Public Class ClsTbXPostView
         objColumn.DefaultValue = 0
         Columns.Add(objColumn)
         objColumn = New DataColumn(_Text_TbXRasteh, GetType(String))
-        objColumn.DefaultValue = 0
+        objColumn.DefaultValue = ""
         Columns.Add(objColumn)
     End Sub
     ''' <summary>

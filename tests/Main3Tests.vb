@@ -220,11 +220,15 @@ Public Class Main3Tests
             Run(m, "BtnRecieveCalrorio", Sub(f) BaseFile(f, file))
             Assert.Equal("Qom", New ClsTbXCityAccess()._Search_ClsTbXCityData(New ClsTbXCityData.InfoTable, ClsGlobal._TypeDataBase.None, "").Rows(0)("Text_TbXCity"))
 
+            ' The site's posts show each post's category code (Tb105) in the view's own column.
+            Dim rasteh As Object = Nothing
             Run(m, "BtnMatch_Post_Xpost", Sub(f)
                                               Dim s = CType(f, FrmSelectBaseTable)
+                                              If s._Current_Tables = ClsGlobal._BaseTables._XPost Then rasteh = CType(s.GrdInfo.DataSource, DataTable).Rows(0)(ClsTbXPostView._Code_TbXRasteh)
                                               s.GrdInfo.Row = 0
                                               s.BtnOk.PerformClick()
                                           End Sub)
+            Assert.Equal(1L, CLng(rasteh))
             Assert.Equal(1, New ClsTbMatch_Post_By_XpostAccess().Search_ClsTbMatch_Post_By_XpostView(New ClsTbMatch_Post_By_XpostView.InfoTable).Rows.Count)
         Finally
             m.Close()
