@@ -319,6 +319,7 @@ Partial Public Class ClsDataBase
             End If
         Catch ex As Exception
             MsgBox(ex.Message)
+            _Return = False
         End Try
         Return _Return
     End Function
