@@ -196,9 +196,7 @@ Partial Public Class ClsDataBase
                             ' checks are reached.
                             If ex.Message.ToLower.Contains("TB17".ToLower) Then
                                 FrmUpdateDataBase._Alter_ClsTbUserdata(_var_TypeDataBase, _Var_Path)
-                            ElseIf ex.Message.ToLower.Contains("Tb20".ToLower) Then
-                                FrmUpdateDataBase._Alter_ClsTbParameter(_var_TypeDataBase, _Var_Path, False)
-                            ElseIf ex.Message = "Invalid object name 'Tb20'." Or ex.Message.ToUpper.Contains("column name = Col2211".ToUpper) Then
+                            ElseIf ex.Message = "Invalid object name 'Tb20'." Or ex.Message.ToUpper.Contains("column name = Col2211".ToUpper) Or ex.Message.ToUpper.Contains("table does not exist. [ Tb20 ]".ToUpper) Then
                                 Dim _Var_Result As Boolean = False
                                 _Var_Result = FrmUpdateDataBase._Alter_ClsTbParameter(_var_TypeDataBase, _Var_Path, False)
                                 If _Var_Result Then
@@ -206,6 +204,8 @@ Partial Public Class ClsDataBase
                                 Else
                                     _Var_Result = False
                                 End If
+                            ElseIf ex.Message.ToLower.Contains("Tb20".ToLower) Then
+                                FrmUpdateDataBase._Alter_ClsTbParameter(_var_TypeDataBase, _Var_Path, False)
                             ElseIf ex.Message.ToLower.Contains("Tb22".ToLower) Then
                                 ' Tb22 is not changed here. The update dialog is shown, and the
                                 ' read is retried with the same arguments only when the dialog
@@ -347,7 +347,7 @@ Partial Public Class ClsDataBase
                                 Dim _Var_Result As Boolean = False
                                 _Var_Result = FrmUpdateDataBase._Alter_ClsTbParameter(_var_TypeDataBase, "", False)
                                 If _Var_Result = True Then
-                                    _ReadData(objDataTable, _var_TypeDataBase, _Var_Path)
+                                    _ReadData(objDataTable, _var_TypeDataBase, _Var_Path, _Var_IntegratedSecurity)
                                 Else
                                     _Var_Result = False
                                 End If
