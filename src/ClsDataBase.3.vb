@@ -221,6 +221,7 @@ Partial Public Class ClsDataBase
                                 ' A corrupt file is repaired and the read retried. If the repair
                                 ' fails, the table is returned without rows from this query.
                                 If ex.Message.ToLower.Contains(("The database file may be corrupted. Run the repair utility to check the database file").ToLower) Then
+                                    cn.Close()
                                     If _RepairDataBaseLocal(_var_TypeDataBase, _Var_Path) Then
                                         Return _ReadData(objDataTable, _var_TypeDataBase, _Var_Path)
                                     Else
@@ -261,7 +262,8 @@ Partial Public Class ClsDataBase
                         End If
                     End Try
 
-                    ' Branches that return from the catch above do not reach this Close.
+                    ' Branches that return from the catch above do not reach this Close; the corruption
+                    ' branch closes the connection before its repair.
                     cn.Close()
                 End If
             Case ClsGlobal._TypeDataBase.Network, ClsGlobal._TypeDataBase.Network_Read, ClsGlobal._TypeDataBase.Network_Demo, ClsGlobal._TypeDataBase.Local_SqlExperss
@@ -276,9 +278,8 @@ Partial Public Class ClsDataBase
                         sqlcmd.CommandType = CommandType.Text
                         Dim i As Integer
                         For i = 0 To _lstParameterName.Count - 1
-                            ' When the type list is Nothing, no parameter is bound even if names
-                            ' are present. When it is empty, every value is bound by AddWithValue,
-                            ' which types the string values as text.
+                            ' When the type list is Nothing or empty, every value is bound by
+                            ' AddWithValue, which types the string values as text.
                             If Not IsNothing(_lstParameterValueType) Then
                                 If _lstParameterValueType.Count = 0 Then
                                     sqlcmd.Parameters.AddWithValue(_lstParameterName(i), _lstParameterValue(i))
@@ -304,6 +305,8 @@ Partial Public Class ClsDataBase
                                             sqlcmd.Parameters.AddWithValue(_lstParameterName(i), _lstParameterValue(i))
                                     End Select
                                 End If
+                            Else
+                                sqlcmd.Parameters.AddWithValue(_lstParameterName(i), _lstParameterValue(i))
                             End If
                         Next
                         sqlda = New SqlClient.SqlDataAdapter(sqlcmd)

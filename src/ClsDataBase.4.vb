@@ -60,6 +60,7 @@ Partial Public Class ClsDataBase
                     ' repair the same call runs again; after a failed repair no message is shown
                     ' and the data set comes back unfilled.
                     If ex.Message.ToLower.Contains("The database file may be corrupted. Run the repair utility to check the database file".ToLower) Then
+                        _Connection.Close()
                         If _RepairDataBaseLocal(_var_TypeDataBase, _Var_Path) Then
                             Return Me._ReadData_DataSet(objDataSet, objDataTable, _var_TypeDataBase, _Var_Path)
                         End If
@@ -128,6 +129,7 @@ Partial Public Class ClsDataBase
                     End If
                 Catch ex As Exception
                     If ex.Message.ToLower.Contains("The database file may be corrupted. Run the repair utility to check the database file".ToLower) Then
+                        _Connection.Close()
                         If _RepairDataBaseLocal(_var_TypeDataBase, _Var_Path) Then
                             x = Me._InsertData(_var_TypeDataBase, _Var_Path)
                         Else
@@ -216,6 +218,8 @@ Partial Public Class ClsDataBase
                                 Else
                                     CMD.Parameters.AddWithValue(_lstParameterName(i), _lstParameterValue(i))
                                 End If
+                            Else
+                                CMD.Parameters.AddWithValue(_lstParameterName(i), _lstParameterValue(i))
                             End If
                         Next
                         x = CMD.ExecuteScalar()
@@ -266,6 +270,7 @@ Partial Public Class ClsDataBase
                     ' A corrupted local file is repaired and the command run again. If the repair
                     ' fails, False is returned without a message.
                     If ex.Message.ToLower.Contains("The database file may be corrupted. Run the repair utility to check the database file".ToLower) Then
+                        _Connection.Close()
                         If _RepairDataBaseLocal(_var_TypeDataBase, _Var_Path) Then
                             x = Me._ExecuteData(_var_TypeDataBase, _Var_Path)
                         Else
@@ -316,6 +321,8 @@ Partial Public Class ClsDataBase
                                 Else
                                     CMD.Parameters.AddWithValue(_lstParameterName(i), _lstParameterValue(i))
                                 End If
+                            Else
+                                CMD.Parameters.AddWithValue(_lstParameterName(i), _lstParameterValue(i))
                             End If
                         Next
                         CMD.ExecuteNonQuery()

@@ -44,6 +44,7 @@ Partial Public Class ClsDataBase
                         ' Corruption is recognised only by this message text, compared
                         ' case-insensitively. Any other error is shown to the user.
                         If ex.Message.ToLower.Contains("The database file may be corrupted. Run the repair utility to check the database file".ToLower) Then
+                            _Cnn.Close()
                             If _RepairDataBaseLocal(_var_TypeDataBase, _Var_Path) = True Then
                                 ' After a successful repair, the result of this re-run becomes the
                                 ' method's result.

@@ -59,6 +59,7 @@ Partial Public Class ClsDataBase
                         ' compact-engine text, compared case-insensitively. Any other error is
                         ' shown in a message box and returns False.
                         If ex.Message.ToLower.Contains("The database file may be corrupted. Run the repair utility to check the database file".ToLower) Then
+                            SQLConnection.Close()
                             ' After a successful repair the command goes to _ExecuteData with
                             ' the same target and path. Integrated security is passed as False
                             ' because compact files do not use it. A failed repair returns
@@ -314,6 +315,7 @@ sql5:
                         End If
                     Catch ex As Exception
                         If ex.Message.ToLower.Contains("The database file may be corrupted. Run the repair utility to check the database file".ToLower) Then
+                            SQLConnection1.Close()
                             If _RepairDataBaseLocal(_var_TypeDataBase, _StrPath) Then
                                 ' Every corruption report triggers another repair and another
                                 ' recursive call with the same arguments.
@@ -393,6 +395,7 @@ sql5:
 
                     Catch ex As Exception
                         If ex.Message.ToLower.Contains("The database file may be corrupted. Run the repair utility to check the database file".ToLower) Then
+                            SQLConnection.Close()
                             If _RepairDataBaseLocal(_var_TypeDataBase, _Var_Path) Then
                                 ' After a successful repair the fill is retried by recursion
                                 ' into the same objDataTable.
@@ -466,6 +469,7 @@ sql5:
 
                     Catch ex As Exception
                         If ex.Message.ToLower.Contains("The database file may be corrupted. Run the repair utility to check the database file".ToLower) Then
+                            SQLConnection.Close()
                             If _RepairDataBaseLocal(_var_TypeDataBase, _Var_Path) Then
                                 Msg = _ExecuteDatabase(_var_TypeDataBase, _Var_Path, False)
                             Else
