@@ -21,7 +21,7 @@ Partial Public Class ClsDataBase
 
         Select Case _var_TypeDataBase
             Case ClsGlobal._TypeDataBase.None, ClsGlobal._TypeDataBase.Key, ClsGlobal._TypeDataBase.License, ClsGlobal._TypeDataBase.Local, ClsGlobal._TypeDataBase.Parameter, ClsGlobal._TypeDataBase.Setup, ClsGlobal._TypeDataBase.Transfer, ClsGlobal._TypeDataBase.FromTemp, ClsGlobal._TypeDataBase.Calrorio_Send, ClsGlobal._TypeDataBase.Calrorio_Receive
-                ' When validation fails nothing runs and _Result stays True.
+                ' When validation fails nothing runs and _Result becomes False.
                 If _validatin_File(_var_TypeDataBase, _Var_Path) Then
                     Dim _Cnn As New SqlCeConnection(GetConnectionString(_var_TypeDataBase, _Var_Path, False))
                     Try
@@ -60,6 +60,8 @@ Partial Public Class ClsDataBase
                     ' Sits outside the Try, so the connection is closed on success and on failure.
                     _Cnn.Close()
 
+                Else
+                    _Result = False
                 End If
 
             Case ClsGlobal._TypeDataBase.Network, ClsGlobal._TypeDataBase.Local_SqlExperss
@@ -165,6 +167,7 @@ Partial Public Class ClsDataBase
                             ' attempts are made in turn, each running only if the previous one
                             ' failed.
                             If _Result = False Then
+                                _Cnn.Close()
                                 _Cnn = New SqlClient.SqlConnection(GetConnectionString(ClsGlobal._TypeDataBase.Backup_Restore, _Var_Path, _Var_IntegratedSecurity))
                                 _Cnn.Open()
                                 If _Cnn.State = ConnectionState.Open Then
@@ -177,7 +180,8 @@ Partial Public Class ClsDataBase
                                         _Cmd.CommandText += " FROM sys.dm_exec_sessions "
                                         _Cmd.CommandText += " WHERE login_name = @User"
                                         _Cmd.CommandText += " EXEC(@kill); "
-                                        _Cmd.CommandText += " BACKUP DATABASE @Catalog FROM  DISK = @Path WITH  FILE = 1,  NOUNLOAD,  REPLACE,  STATS = 10"
+                                        _Cmd.CommandText += " BACKUP DATABASE @Catalog TO  DISK = @Path WITH NOFORMAT, NOINIT,  NAME = @BackupName, SKIP, NOREWIND, NOUNLOAD,  STATS = 10"
+                                        _Cmd.Connection = _Cnn
                                         _Cmd.ExecuteNonQuery()
                                         _Cnn.Close()
                                         _Result = True
@@ -224,7 +228,7 @@ Partial Public Class ClsDataBase
                                         ''''''''''''''''''''''''''''''''' kill database
                                         _Cmd.CommandText = "USE master;"
                                         _Cmd.CommandText += " DECLARE @kill varchar(8000); SET @kill = '';  "
-                                        _Cmd.CommandText += " if not exists (SELECT dbid "
+                                        _Cmd.CommandText += " if  exists (SELECT dbid "
                                         _Cmd.CommandText += " FROM master..sysprocesses  "
                                         _Cmd.CommandText += " WHERE dbid = db_id(@Catalog))"
                                         _Cmd.CommandText += " begin "
@@ -266,9 +270,10 @@ Partial Public Class ClsDataBase
                 ' the inner Close calls.
                 _Cnn.Close()
 
+            Case Else
+                _Result = False
         End Select
-        ' Also True when no Case matches the type, for example Backup_Restore, because the Select
-        ' has no Case Else.
+        ' False when no Case matches the type, for example Backup_Restore.
         Return _Result
     End Function
 End Class
