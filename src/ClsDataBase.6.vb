@@ -189,10 +189,12 @@ sql35:
                         ' Backup_Restore connection is opened for another attempt.
                         If Msg = False Then
                             Try
+                                cn_destination.Close()
                                 cn_destination = New SqlConnection(GetConnectionString(_TypeDataBase.Backup_Restore, _Var_Path, _Var_IntegratedSecurity))
                                 cn_destination.Open()
                                 If cn_destination.State = ConnectionState.Open Then
 sql4:
+                                    cmd.CommandText = " USE [master]; "
                                     cmd.CommandText += " RESTORE DATABASE @DataBaseName FROM  DISK = @BackupPath WITH  FILE = 1,  NOUNLOAD,  REPLACE,  STATS = 10 "
                                     cmd.Connection = cn_destination
                                     cmd.ExecuteNonQuery()
@@ -207,6 +209,7 @@ sql4:
                         ' A final round opens yet another connection. An Open failure here is
                         ' caught by the outer Try, shown in a message box, and returns False.
                         If Msg = False Then
+                            cn_destination.Close()
                             cn_destination = New SqlConnection(GetConnectionString(_TypeDataBase.Backup_Restore, _Var_Path, _Var_IntegratedSecurity))
                             cn_destination.Open()
                             If cn_destination.State = ConnectionState.Open Then
@@ -298,7 +301,7 @@ sql5:
           , _TypeDataBase.License
                 If _validatin_File(_var_TypeDataBase, _StrPath) Then
 
-                    Dim SQLConnection1 As New SqlCeConnection(GetConnectionString(_var_TypeDataBase, "", False))
+                    Dim SQLConnection1 As New SqlCeConnection(GetConnectionString(_var_TypeDataBase, _StrPath, False))
                     Try
                         SQLConnection1.Open()
                         If SQLConnection1.State = ConnectionState.Open Then
@@ -311,7 +314,7 @@ sql5:
                             ' If the query returns no rows, ExecuteScalar gives Nothing and
                             ' CLng turns it into 0. A DBNull value throws instead and ends in
                             ' the Catch below.
-                            Return CLng(cmd.ExecuteScalar)
+                            _ReturnData = CLng(cmd.ExecuteScalar)
                         End If
                     Catch ex As Exception
                         If ex.Message.ToLower.Contains("The database file may be corrupted. Run the repair utility to check the database file".ToLower) Then
@@ -500,6 +503,7 @@ sql5:
                         SQLCommand.ExecuteNonQuery()
                     End If
                 Catch ex As Exception
+                    Msg = False
                     ' The permission error is matched by exact equality, including the table
                     ' name Tb17 and the database name built from "misarele" &
                     ' _CurrentMantaghe. With _CurrentMantaghe = "3" it must name 'misarele3'
@@ -523,7 +527,6 @@ sql5:
                             End If
                         End If
                     End If
-                    Msg = False
                 End Try
                 SQLConnection.Close()
         End Select
