@@ -222,10 +222,11 @@ Partial Public Class ClsDataBase
                 _Check_Connection = False
             ElseIf ex.Message.ToLower.Contains(("Login failed for user '" + "misarel" & _CurrentMantaghe & "'.").ToLower) Then
                 _Check_Connection = _Modify_UserName(False)
+                If Not _Check_Connection Then _Var_Msg = "ارتباط برقرار نشد"
             Else
                 _Check_Connection = False
+                _Var_Msg = "ارتباط برقرار نشد"
             End If
-            If _Check_Connection Then _Var_Msg = "ارتباط برقرار نشد"
 
         End Try
 
@@ -299,7 +300,7 @@ Partial Public Class ClsDataBase
             End If
 
             ' The result is not checked; True is returned either way.
-            _Class_DataBase._StrSql = " ALTER AUTHORIZATION ON SCHEMA::db_owner TO misarele" & _CurrentMantaghe
+            _Class_DataBase._StrSql = " ALTER AUTHORIZATION ON SCHEMA::db_owner TO misarel" & _CurrentMantaghe
             _Class_DataBase._ExecuteDatabase(_Current_DataBase, "", True)
             Return (True)
         Else
@@ -352,12 +353,20 @@ Partial Public Class ClsDataBase
             _Var_Query += "Create DATABASE misarele" & _CurrentMantaghe
             ' Open is not wrapped in Try here; a failure propagates to the caller.
             _Var_Cn.Open()
-            If _Var_Cn.State = ConnectionState.Open Then
-                _Cmd = New SqlCommand
-                _Cmd.CommandText = _Var_Query
-                _Cmd.Connection = _Var_Cn
-                Return (_Cmd.ExecuteNonQuery)
-            End If
+            Try
+                If _Var_Cn.State = ConnectionState.Open Then
+                    _Cmd = New SqlCommand
+                    Try
+                        _Cmd.CommandText = _Var_Query
+                        _Cmd.Connection = _Var_Cn
+                        Return (_Cmd.ExecuteNonQuery)
+                    Finally
+                        _Cmd.Dispose()
+                    End Try
+                End If
+            Finally
+                _Var_Cn.Dispose()
+            End Try
 
         End If
 
