@@ -68,16 +68,16 @@ Partial Public Class ClsDataBase
             End If
         ElseIf _var_TypeDataBase = ClsGlobal._TypeDataBase.FromTemp Then
             If _Var_Path = "" Then
-                _Str_Path = My.Application.Info.DirectoryPath & "\Misarele"
+                _Str_Path = My.Application.Info.DirectoryPath & "\MisareleTemp"
             Else
                 _Str_Path = _Var_Path.Remove(_Var_Path.Length - 4, 4)
             End If
-            If File.Exists(_Str_Path & "Temp.sdf") Then
-                File.Delete(_Str_Path & "Temp.sdf")
-                File.Copy(_Str_Path & "Temp.kdb", _Str_Path & "Temp.sdf")
+            If File.Exists(_Str_Path & ".sdf") Then
+                File.Delete(_Str_Path & ".sdf")
+                File.Copy(_Str_Path & ".kdb", _Str_Path & ".sdf")
                 _Var_out = True
             Else
-                File.Copy(_Str_Path & "Temp.kdb", _Str_Path & "Temp.sdf")
+                File.Copy(_Str_Path & ".kdb", _Str_Path & ".sdf")
                 _Var_out = True
             End If
         ElseIf _var_TypeDataBase = ClsGlobal._TypeDataBase.Local Or _var_TypeDataBase = ClsGlobal._TypeDataBase.Parameter Then
@@ -119,7 +119,7 @@ Partial Public Class ClsDataBase
             End If
             If Not _Var_out Then
                 Try
-                    engine.Repair(GetConnectionString(_var_TypeDataBase, _Str_Path, False), RepairOption.DeleteCorruptedRows)
+                    engine.Repair(GetConnectionString(_var_TypeDataBase, _Str_Path & ".sdf", False), RepairOption.DeleteCorruptedRows)
                 Catch ex As Exception
                     _Var_out = False
                 End Try
@@ -140,6 +140,7 @@ Partial Public Class ClsDataBase
                             _Var_out = True
                         End If
                         If _Var_out Then
+                            engine.Dispose()
                             engine = New SqlCeEngine("Data Source=" & _Str_Path & ".sdf;")
                             Try
                                 engine.Repair(GetConnectionString(_var_TypeDataBase, _Str_Path & ".sdf;", False), RepairOption.RecoverCorruptedRows)
@@ -168,6 +169,7 @@ Partial Public Class ClsDataBase
                             _Var_out = True
                         End If
                         If _Var_out Then
+                            engine.Dispose()
                             engine = New SqlCeEngine("Data Source=" & _Str_Path & ".sdf;")
                             Try
                                 engine.Repair(GetConnectionString(_var_TypeDataBase, _Str_Path & ".sdf;", False), RepairOption.RecoverCorruptedRows)
@@ -195,6 +197,7 @@ Partial Public Class ClsDataBase
                             _Var_out = True
                         End If
                         If _Var_out Then
+                            engine.Dispose()
                             engine = New SqlCeEngine("Data Source=" & _Str_Path & ".sdf;")
                             Try
                                 engine.Repair(GetConnectionString(_var_TypeDataBase, _Str_Path & ".sdf;", False), RepairOption.RecoverCorruptedRows)
@@ -220,6 +223,7 @@ Partial Public Class ClsDataBase
             End Try
         End If
 
+        engine.Dispose()
         Return _Var_out
     End Function
 #End Region

@@ -123,10 +123,15 @@ Namespace System.Data.SqlServerCe
     End Class
 
     Public Class SqlCeEngine
+        Implements IDisposable
         Private ReadOnly _file As String
 
         Public Sub New(ByVal connectionString As String)
             _file = Dialect.FilePath(connectionString)
+        End Sub
+
+        ' Holds no open file between calls: nothing to release.
+        Public Sub Dispose() Implements IDisposable.Dispose
         End Sub
 
         ' True when SQLite's integrity check passes.
