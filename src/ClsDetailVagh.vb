@@ -55,6 +55,7 @@ Public Class ClsDetailVagh
         Me.Columns.Add(_FiNew9)
         Me.Columns.Add(_Fiold9)
         Me.Columns.Add(_FiNew10)
+        Me.Columns.Add(_Fiold10)
         Me.Columns.Add(_Sharh)
         Me.Columns.Add(_Name)
         Me.Columns.Add(_Family)
