@@ -336,6 +336,7 @@ Public Class ClsEblaghAccess
         ' with Code and DtStart filled the statement becomes "Insert Into Tb_Eblagh ( Code,DtStart
         ' ) Values ( @Code,@DtStart)".
         If _comma Then db._StrSql += _Field & " ) Values ( " & _value & ")"
+        If Not _comma Then Return 0
         Return db._InsertData(ClsGlobal._TypeDataBase.None, "", False)
     End Function
     ''' <summary>
