@@ -528,10 +528,10 @@ Partial Public Class ClsGlobal
             If _Var_Olad < 3 Then
                 Return 2967 * _Var_Olad
             Else
-                ' The first two children count at 2967 each (5934) and the rest at 3857, whether
-                ' or not _Add_30_Darsad_Aele_Olad_1404 is set. Four children give 5934 + 2 × 3857
-                ' = 13648. Years after 1404 fall through to 0.
-                Return 5934 + ((3857) * (_Var_Olad - 2))
+                ' The first two children count at 2967 each (5934) and the rest at 3857 when
+                ' _Add_30_Darsad_Aele_Olad_1404 is set, else at 2967. Four children with the flag
+                ' give 5934 + 2 × 3857 = 13648. Years after 1404 fall through to 0.
+                Return 5934 + (If(_Add_30_Darsad_Aele_Olad_1404, 3857, 2967) * (_Var_Olad - 2))
             End If
         End If
         Return 0

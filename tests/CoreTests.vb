@@ -11,6 +11,13 @@ Public Class CoreTests
         Return d
     End Function
 
+    ' The children's score in 1404 without the 30 percent flag: every child at 2967.
+    <Fact>
+    Public Sub ChildrenScore1404()
+        _Add_30_Darsad_Aele_Olad_1404 = False
+        Assert.Equal(4 * 2967.0, Calc_Emtiaz_Olad_Sum("1404/01/01", 4))
+    End Sub
+
     ' ClsDataBase on a Local file: a table made by FrmUpdateDataBase, rows inserted (with their new
     ' id), updated, read (table and data set) and deleted.
     <Fact>
