@@ -39,6 +39,9 @@ Partial Public Class ClsGlobal
             _Str_ColumnNameCodePardakht_In_Database = "Coalesce(" + _Str_ColumnNameCodePardakht_In_Database + ",0)"
             _Str_ColumnName_Date_In_Database = "Coalesce(" + _Str_ColumnName_Date_In_Database + ",0)"
         End If
+        ' The keywords below are written without spaces: these keep them apart from the columns.
+        _Str_ColumnName_Date_In_Database = " " + _Str_ColumnName_Date_In_Database
+        _Str_ColumnNameCodePardakht_In_Database = _Str_ColumnNameCodePardakht_In_Database + " "
 
         ' Each position has one code from 1388 onward and one or more older codes. Each older code
         ' counts only when the date is before 1388. The same numbers can mean different units on
@@ -52,9 +55,8 @@ Partial Public Class ClsGlobal
                 If _Var_Only_Afetr_1388 Then
                     _Condwhere += (_Str_ColumnNameCodePardakht_In_Database + "=" & 86)
                 Else
-                    ' The full form for case 1 is ((C=86 and D>=1388) or (C in(1,44) and D<1388)),
-                    ' written without spaces. Code 86 counts only from 1388 onward, and codes 1
-                    ' and 44 count only before it.
+                    ' The full form for case 1 is ((C =86and D>=1388)or(C in(1,44)and D<1388)).
+                    ' Code 86 counts only from 1388 onward, and codes 1 and 44 count only before it.
                     _Condwhere += "("
                     _Condwhere += (_Str_ColumnNameCodePardakht_In_Database + "=" & 86)
                     _Condwhere += "and"
@@ -75,7 +77,7 @@ Partial Public Class ClsGlobal
 
 
             ' Output for case 2 with code column C and date column D:
-            ' ((C=88andD>=1388)or(C=50andD<1388)).
+            ' ((C =88and D>=1388)or(C =50and D<1388)).
             Case 2 ' درز جذب تجهیزات
                 If _Var_Only_Afetr_1388 Then
                     _Condwhere += (_Str_ColumnNameCodePardakht_In_Database + "=" & 88)
