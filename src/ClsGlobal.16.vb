@@ -301,7 +301,7 @@ Partial Public Class ClsGlobal
         ' The check applies only to a valid ten-character start date, an eight-character personnel
         ' code and a nonzero code. Any other input is reported as Valid without checking.
         If Validate_Date(_Var_Date, , _TypeHokm_Bazneshastehi580._Shaghel) = ValidationResult.Valid And _Var_Date.Length = 10 And _
-            _Var_CodePrs.Length = 8 And _Var_CodeMostakhdem <> 0 Then
+            _Var_CodePrs.Length = 8 And IsNumeric(_Var_CodeMostakhdem) AndAlso _Var_CodeMostakhdem <> 0 Then
             ' The check digit is required only before year 1388. From 1388 on, any code that
             ' reaches here passes.
             If CDbl(_Var_Date.Substring(0, 4)) < 1388 Then
@@ -319,7 +319,7 @@ Partial Public Class ClsGlobal
                 _Aded = _Aded + (CDbl(_Var_CodePrs.Substring(5, 1)) * 7) Mod 10
                 _Aded = _Aded + (CDbl(_Var_CodePrs.Substring(6, 1)) * 8) Mod 10
 
-                _Aded = 10 - (_Aded Mod 10)
+                _Aded = (10 - (_Aded Mod 10)) Mod 10
 
                 If _Aded = _Var_CodeMostakhdem.Substring(0, 1) Then
                     Return ValidationResult.Valid
@@ -352,10 +352,10 @@ Partial Public Class ClsGlobal
 
         Dim _Result As ValidationResult = ValidationResult.Valid
         If _Var_DateS = String.Empty Then Return ValidationResult.IsNull
+        If _Var_DateS = "1   /  /" Or _Var_DateS = "13   /  /" Then Return ValidationResult.IsNull
         ' The length is checked before any Substring call, so the fixed-position reads below
         ' cannot run past the end.
         If _Var_DateS.Length < 10 Then Return ValidationResult.InVaild
-        If _Var_DateS = "1   /  /" Or _Var_DateS = "13   /  /" Then Return ValidationResult.IsNull
         ' _Dt_Seplator must be assigned before the first call. The date must split into exactly
         ' three parts.
         If Not _Var_DateS.Contains(_Dt_Seplator) Then Return ValidationResult.InVaild
@@ -365,6 +365,7 @@ Partial Public Class ClsGlobal
         If _Var_DateS.Contains("_") Then Return ValidationResult.InVaild
 
         If Not IsNumeric(_Var_DateS.ToString.Substring(0, 4)) Then Return ValidationResult.InVaild
+        If CInt(_Var_DateS.ToString.Substring(0, 4)) < 1000 Then Return ValidationResult.InVaild
         If CInt(_Var_DateS.ToString.Substring(0, 4)) < 1000 And CInt(_Var_DateS.ToString.Substring(0, 4)) > CInt(IIf(_Date_Max.ToString = "0", "1300/01/01", _Date_Max.ToString).ToString.Substring(0, 4)) Then Return ValidationResult.InVaild
 
         If Not IsNumeric(_Var_DateS.ToString.Substring(5, 2)) Then Return ValidationResult.InVaild
