@@ -155,7 +155,7 @@ Partial Public Class ClsGlobal
             _Mah_One = _Mah_One - 1
         Else
             ' Day 29 of month 12 is treated as 30 so it subtracts like a full month. lCount
-            ' remembers the added day and takes it back after the carries.
+            ' remembers the added day and takes it back before the carries.
             If _Mah_One = 12 And _Roz_One = 29 Then
                 _Roz_One = _Roz_One + 1
                 lCount = lCount + 1
@@ -175,6 +175,7 @@ Partial Public Class ClsGlobal
         End If
         _sal_One = _sal_One - _sal_Two
 
+        _Roz_One = _Roz_One - lCount
         If _Add Then
             _Roz_One = _Roz_One + 1
         End If
@@ -188,7 +189,6 @@ Partial Public Class ClsGlobal
             _Mah_One = _Mah_One - 12
             _sal_One = _sal_One + 1
         End If
-        _Roz_One = _Roz_One - lCount
         If _Mah_One = -1 Or _Roz_One = -1 Or _sal_One = -1 Then
             Return 0
         End If
@@ -214,7 +214,7 @@ Partial Public Class ClsGlobal
         If _Var_E.Substring(0, 4) > _Var_S.Substring(0, 4) Then
             If _Var_E.Substring(5, 2) = "01" And _Var_E.Substring(8, 2) = "01" Then
                 'RozHayeBaghimandeSale_Aval
-                lCalc = 30 - IIf(CInt(_Var_S.Substring(8, 2)) = 31, 30, CInt(_Var_S.Substring(8, 2))) + 1
+                lCalc = ((CInt(_Var_E.Substring(0, 4)) - CInt(_Var_S.Substring(0, 4)) - 1) * 360) + 30 - IIf(CInt(_Var_S.Substring(8, 2)) = 31, 30, CInt(_Var_S.Substring(8, 2))) + 1
                 'Mahhayeagri
                 lCalc = lCalc + ((12 - CInt(_Var_S.Substring(5, 2))) * 30)
             Else
@@ -229,7 +229,7 @@ Partial Public Class ClsGlobal
                 lCalc = lCalc + IIf(CInt(_Var_E.Substring(8, 2)) = 31 Or (CInt(_Var_E.Substring(8, 2)) = 29 And CInt(_Var_E.Substring(5, 2)) = 12), 30, CInt(_Var_E.Substring(8, 2)))
             End If
         Else
-            lCalc = lCalc + IIf(CInt(_Var_E.Substring(8, 2)) = 31 Or (CInt(_Var_E.Substring(8, 2)) = 29 And CInt(_Var_E.Substring(5, 2)) = 12), 30, CInt(_Var_E.Substring(8, 2)))
+            lCalc = lCalc + IIf(CInt(_Var_E.Substring(8, 2)) = 31 Or (CInt(_Var_E.Substring(8, 2)) = 29 And CInt(_Var_E.Substring(5, 2)) = 12), 30, CInt(_Var_E.Substring(8, 2))) - IIf(CInt(_Var_S.Substring(8, 2)) = 31, 30, CInt(_Var_S.Substring(8, 2))) + 1
         End If
         If lCalc >= 360 Then
             'Sal
@@ -272,7 +272,7 @@ Partial Public Class ClsGlobal
 
             If _Var_E.Substring(5, 2) = "01" And _Var_E.Substring(8, 2) = "01" Then
                 'RozHayeBaghimandeSale_Aval
-                lCalc = 30 - IIf(CInt(_Var_S.Substring(8, 2)) = 31, 30, CInt(_Var_S.Substring(8, 2))) + 1
+                lCalc = ((CInt(_Var_E.Substring(0, 4)) - CInt(_Var_S.Substring(0, 4)) - 1) * 360) + 30 - IIf(CInt(_Var_S.Substring(8, 2)) = 31, 30, CInt(_Var_S.Substring(8, 2))) + 1
                 'Mahhayeagri
                 lCalc = lCalc + ((12 - CInt(_Var_S.Substring(5, 2))) * 30)
             Else
@@ -292,7 +292,7 @@ Partial Public Class ClsGlobal
                 lCalc = lCalc + IIf(CInt(_Var_E.Substring(8, 2)) = 31 Or (CInt(_Var_E.Substring(8, 2)) = 29 And CInt(_Var_E.Substring(5, 2)) = 12), 30, CInt(_Var_E.Substring(8, 2)))
             End If
         Else
-            lCalc = lCalc + IIf(CInt(_Var_E.Substring(8, 2)) = 31 Or (CInt(_Var_E.Substring(8, 2)) = 29 And CInt(_Var_E.Substring(5, 2)) = 12), 30, CInt(_Var_E.Substring(8, 2)))
+            lCalc = lCalc + IIf(CInt(_Var_E.Substring(8, 2)) = 31 Or (CInt(_Var_E.Substring(8, 2)) = 29 And CInt(_Var_E.Substring(5, 2)) = 12), 30, CInt(_Var_E.Substring(8, 2))) - IIf(CInt(_Var_S.Substring(8, 2)) = 31, 30, CInt(_Var_S.Substring(8, 2))) + 1
         End If
         lTmp = lCalc
         ' _sal and _Mah are assigned only when the total reaches 360 or 30 days. Below that they

@@ -97,6 +97,11 @@ Public Class CoreTests
         Assert.Equal(d("1402", "08", "01"), _GetDate_After_Add_Day(d("1402", "07", "30"), 1))
         Assert.Equal(d("1403", "01", "01"), _GetDate_After_Add_Day(d("1402", "12", "29"), 1))
         Assert.Equal(d("1403", "12", "30"), _GetDate_After_Add_Day(d("1403", "12", "29"), 1))
+        ' Service spans count 30-day months, both ends included; an end on 01/01 closes the year before.
+        Assert.Equal(11, Calc_Per(d("1402", "03", "10"), d("1402", "03", "20")))
+        Dim sal = 0, mah = 0, roz = 0
+        Calc_SanavatKhedmat(d("1400", "03", "10"), d("1403", "01", "01"), sal, mah, roz)
+        Assert.Equal({2, 9, 21}, {sal, mah, roz})
     End Sub
 
     ' Amounts in Persian words, as decrees print them.
