@@ -165,7 +165,7 @@ Partial Public Class ClsGlobal
             End If
         End If
 
-        If _TypeHokm_Bazneshastehi580 <> _TypeHokm_Bazneshastehi580._AzKarOftadegi = True Or _TypeHokm_Bazneshastehi580 <> _TypeHokm_Bazneshastehi580._Sayer_Nahadha_GhavaninPardakht_MKK = True _
+        If _TypeHokm_Bazneshastehi580 <> _TypeHokm_Bazneshastehi580._AzKarOftadegi = True And _TypeHokm_Bazneshastehi580 <> _TypeHokm_Bazneshastehi580._Sayer_Nahadha_GhavaninPardakht_MKK = True _
         Or (_Course = _Course._Edari And _Exist_Vige = 0) Or _Course <> _Course._Edari Then
             'Emtiaz_Rotbe_Herfei
             Select Case _RotbeHerfei
