@@ -342,7 +342,7 @@ Partial Public Class ClsGlobal
 
 
             Case _MostanadBazneshastegi._BandKhMade87Barname6Tosea
-                Return "بند (خ) ماده 87 قانون نرم افزار ششم توسعه"
+                Return "بند (خ) ماده 87 قانون برنامه ششم توسعه"
 
 
             Case _MostanadBazneshastegi._Band1MadeVahedeGHnbazaneshategiJanbazan_1367_9_1
@@ -402,7 +402,7 @@ Partial Public Class ClsGlobal
 
 
             Case _MostanadBazneshastegi._GhanonMogharrarteEntezamiHeiatElmiDaneshgahha_1364_12_22
-                Return "'قانون مقررات انتظامي هيئت علمي دانشگاه ها-مصوب 1364/12/22"
+                Return "قانون مقررات انتظامي هيئت علمي دانشگاه ها-مصوب 1364/12/22"
 
 
             Case _MostanadBazneshastegi._GhavaninVaMogharrarteShohada
