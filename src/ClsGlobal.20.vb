@@ -106,7 +106,7 @@ Partial Public Class ClsGlobal
                 '#----------
             Case 1379
                 '#ÇÌÑÇÆí ìÇÍÍå ÇÕáÇÍí ÏÑ ÓáæÇÊ 88  
-                If _Var_Mah >= 11 And _Var_Roz >= 12 Then
+                If _Var_Mah > 11 Or _Var_Mah = 11 And _Var_Roz >= 12 Then
                     If _Var_Maghta = _Maghta.ebtedaii Then
                         Select Case _Var_Madrak
                             Case _Madrak.Bisavad, _Madrak.paiane_Ebtedai, _Madrak.Sicl
@@ -258,8 +258,8 @@ Partial Public Class ClsGlobal
                 Return _calc_FogholadeShoghl(1370, _Var_Mah, _Var_Roz, CType(_Var_Madrak, _Madrak_View), _Var_Maghta, _Var_Goroh, _var_Post, _var_Rasteh, 0, _Var_Faraiand, _Var_Sharh)
         End Select
         ' Administrative staff in the administrative category, whose post is none of the teacher
-        ' or trainer posts listed, get 0.05 off the rate. Year 1392 is left out of this deduction.
-        If _Var_Sal <> 1392 Then
+        ' or trainer posts listed, get 0.05 off the rate. Year 1392 and a rate of 0 are left out of this deduction.
+        If _Var_Sal <> 1392 And _Darsad_FogholadeShoghl > 0 Then
             If _Var_Maghta = _Maghta.edari And _var_Rasteh = _Rasteh.edari And _
         _var_Post <> _Post._Amozegar And _var_Post <> _Post._Dabir And _
         _var_Post <> _Post._DabirTarbiatBadani And _var_Post <> _Post._morabiTarbiati And _
