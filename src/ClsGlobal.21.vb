@@ -76,13 +76,13 @@ Partial Public Class ClsGlobal
     ''' The year is the first four characters of _Var_DtEjra, so a shorter string throws; CInt
     ''' throws if _Var_Olad is not numeric.
     ''' </summary>
-    Public Shared Function _Calc_AeleMandi(ByVal _Var_DtEjra As String, ByVal _var_Post As _Post, ByVal _var_sharh As String, ByVal _Var_Olad As String) As Long
+    Public Shared Function _Calc_AeleMandi(ByVal _Var_DtEjra As String, ByVal _var_Post As _Post, ByRef _var_sharh As String, ByVal _Var_Olad As String) As Long
         Dim _Zarib As Double = Calc_Emtiaz_Aelemandi(_Var_DtEjra, CInt(_Var_Olad))
         _var_sharh = " *  ضریب سال" & _Zarib
         Return (_Zarib * Calc_Zarib(_Var_DtEjra.Substring(0, 4), 0))
     End Function
 
-    Public Shared Function _Calc_Olad(ByVal _Var_DtEjra As String, ByVal _var_Olad As Integer, ByVal _var_Post As _Post, ByVal _var_sharh As String) As Long
+    Public Shared Function _Calc_Olad(ByVal _Var_DtEjra As String, ByVal _var_Olad As Integer, ByVal _var_Post As _Post, ByRef _var_sharh As String) As Long
 
         ' Before 1393 at most three children count, e.g. 5 children in 1392 become 3 but stay 5 in
         ' 1393; the four-character year is converted to a number for the comparison.
@@ -142,57 +142,57 @@ Partial Public Class ClsGlobal
             Case "1387"
                 _Hadeaghal_Daryafti = 1650000
             Case "1395"
-                Return 9000000
+                _Hadeaghal_Daryafti = 9000000
             Case "1396"
-                Return 10350000
+                _Hadeaghal_Daryafti = 10350000
             Case "1397"
-                Return 12420000
+                _Hadeaghal_Daryafti = 12420000
             Case "1398"
-                Return 15630000
+                _Hadeaghal_Daryafti = 15630000
             Case "1399"
                 ' From 1399 the minimum has two scales chosen by _Is_Kadamat.
                 If _Is_Kadamat = True Then
-                    Return 17974500
+                    _Hadeaghal_Daryafti = 17974500
                 Else
-                    Return 9717500
+                    _Hadeaghal_Daryafti = 9717500
                 End If
             Case "1400"
                 If _Is_Kadamat = True Then
-                    Return 22468000
+                    _Hadeaghal_Daryafti = 22468000
                 Else
-                    Return 12146900
+                    _Hadeaghal_Daryafti = 12146900
                 End If
             Case "1401"
                 If _Is_Kadamat = True Then
-                    Return 24715000
+                    _Hadeaghal_Daryafti = 24715000
                 Else
-                    Return 13362000
+                    _Hadeaghal_Daryafti = 13362000
                 End If
             Case "1402"
                 If _Is_Kadamat = True Then
-                    Return 29658000
+                    _Hadeaghal_Daryafti = 29658000
                 Else
-                    Return 16034400
+                    _Hadeaghal_Daryafti = 16034400
                 End If
             Case "1403"
                 If _Is_Kadamat = True Then
-                    Return 35589600
+                    _Hadeaghal_Daryafti = 35589600
                 Else
-                    Return 19241280
+                    _Hadeaghal_Daryafti = 19241280
                 End If
             Case "1404"
                 If _Is_Kadamat = True Then
-                    Return 42707520
+                    _Hadeaghal_Daryafti = 42707520
                 Else
-                    Return 23089536
+                    _Hadeaghal_Daryafti = 23089536
                 End If
             Case "1405"
 
 
                 If _Is_Kadamat = True Then
-                    Return 51249024
+                    _Hadeaghal_Daryafti = 51249024
                 Else
-                    Return 27707443
+                    _Hadeaghal_Daryafti = 27707443
                 End If
 
 

@@ -111,4 +111,11 @@ Public Class CoreTests
         Assert.Equal("دو میلیون و پانصد هزار", GetString_Numeric(2500000))
         Assert.Equal("سیصد و هفده میلیون و چهل هزار و نه", GetString_Numeric(317040009))
     End Sub
+
+    ' The minimum-pay top-up is the gap between the year's minimum and the pay.
+    <Fact>
+    Public Sub MinimumPayTopUp()
+        Assert.Equal(9658000L, _Calc_Hadeaghal_Daryafti_Base("1402", 20000000, _Jensiat.Mard, _Taahol.Moteaahel))
+        Assert.Equal(0L, _Calc_Hadeaghal_Daryafti_Base("1402", 30000000, _Jensiat.Mard, _Taahol.Moteaahel))
+    End Sub
 End Class
