@@ -211,25 +211,6 @@ Partial Public Class ClsGlobal
                         Jadval = 0.35
                 End Select
 
-                If _Var_Post = _Post._BarnamehNevisKarbordi And Madrak > 15 Then
-
-                    Select Case _Var_Sal
-                        Case 1387
-                            Jadval = 0.88
-                        Case 1384, 1385, 1386
-                            Jadval = 0.83
-                        Case 1381, 1382, 1383
-                            Jadval = 0.63
-                        Case 1379, 1380
-                            Jadval = 0.55
-                        Case 1377, 1378
-                            Jadval = 0.55
-                        Case 1375, 1376
-                            Jadval = 0.35
-                    End Select
-
-                End If
-
             Case ClsGlobal._Post._KarshenasHerasat
                 Select Case _Var_Sal
                     Case 1387
@@ -281,33 +262,52 @@ Partial Public Class ClsGlobal
                         Jadval = 0.4
                 End Select
 
-                If ((_Var_Post = _Post._KarshenasMasolBarnamehnevisSystem Or _Var_Post = _Post._ReisEdarehBarnameNevisi _
-                   Or _Var_Post = _Post._ReisGhesmatBarnameNevisi Or _Var_Post = _Post._ReisGorohBarnameNevisi)) _
-                   And Madrak > 15 Then
-
-                    Select Case _Var_Sal
-                        Case 1384, 1385, 1386
-                            Jadval = 0.88
-                        Case 1381, 1382, 1383
-                            Jadval = 0.68
-                        Case 1379, 1380
-                            Jadval = 0.6
-                        Case 1377, 1378
-                            Jadval = 0.6
-                        Case 1387
-                            Jadval = 0.93
-                        Case 1375, 1376
-                            Jadval = 0.4
-                    End Select
-
-                End If
-
         End Select
 
+        If _Var_Post = _Post._BarnamehNevisKarbordi And Madrak > 15 Then
+
+            Select Case _Var_Sal
+                Case 1387
+                    Jadval = 0.88
+                Case 1384, 1385, 1386
+                    Jadval = 0.83
+                Case 1381, 1382, 1383
+                    Jadval = 0.63
+                Case 1379, 1380
+                    Jadval = 0.55
+                Case 1377, 1378
+                    Jadval = 0.55
+                Case 1375, 1376
+                    Jadval = 0.35
+            End Select
+
+        End If
+
+        If ((_Var_Post = _Post._KarshenasMasolBarnamehnevisSystem Or _Var_Post = _Post._ReisEdarehBarnameNevisi _
+           Or _Var_Post = _Post._ReisGhesmatBarnameNevisi Or _Var_Post = _Post._ReisGorohBarnameNevisi)) _
+           And Madrak > 15 Then
+
+            Select Case _Var_Sal
+                Case 1384, 1385, 1386
+                    Jadval = 0.88
+                Case 1381, 1382, 1383
+                    Jadval = 0.68
+                Case 1379, 1380
+                    Jadval = 0.6
+                Case 1377, 1378
+                    Jadval = 0.6
+                Case 1387
+                    Jadval = 0.93
+                Case 1375, 1376
+                    Jadval = 0.4
+            End Select
+
+        End If
+
         ' This runs after the tables and subtracts from whatever rate they chose, for
-        ' office-section teachers only. For example, 1385 with a 0.95 table rate gives 0.95 - 0.17
+        ' office-section teachers with a table rate only. For example, 1385 with a 0.95 table rate gives 0.95 - 0.17
         ' = 0.78. Keep it below the tables, or the table would overwrite the reduction.
-        If _Var_Maghta = _Maghta.edari And (_Var_Post = _Post._Amozegar Or _Var_Post = _Post._Dabir Or _Var_Post = _Post._DabirTarbiatBadani) Then
+        If _Var_Maghta = _Maghta.edari And (_Var_Post = _Post._Amozegar Or _Var_Post = _Post._Dabir Or _Var_Post = _Post._DabirTarbiatBadani) And Jadval > 0 Then
             Select Case _Var_Sal
                 Case 1384
                     Jadval -= 0.07
