@@ -299,8 +299,8 @@ Partial Public Class ClsGlobal
                                         End Select
                                     Case 1379, 1380
                                         Select Case _Var_Daraje
-                                            Case 1 : _var_darsad = 0.68
-                                            ' Grade 2 holds 0.65 while grades 1 and 3 hold 0.68.
+                                            Case 1 : _var_darsad = 0.65
+                                            ' Grades 1 and 2 hold 0.65 while grade 3 holds 0.68.
                                             ' The grades are separate entries and are not derived
                                             ' from one another.
                                             Case 2 : _var_darsad = 0.65
