@@ -761,9 +761,9 @@ Partial Public Class ClsGlobal
 
     Public Shared Function _Calc_Fogholade_Vige_Daneshgah(ByVal _var_sal As Integer, ByVal _var_Mah As Integer, ByVal _var_Roz As Integer,
                                                   ByVal _Radif As _RadifHamtarazi) As Double
-        ' From month 11, day 12 of 1383 onward, a fixed factor is returned per Radif. Years after
-        ' 1383 qualify for any month and day.
-        If _var_sal > 1383 Or (_var_sal = 1383 And (_var_Mah > 11 Or (_var_Mah = 11 And _var_Roz >= 12))) Then
+        ' From month 11, day 12 of 1383 through 1388, a fixed factor is returned per Radif. Years
+        ' 1384 to 1388 qualify for any month and day.
+        If (_var_sal > 1383 And _var_sal <= 1388) Or (_var_sal = 1383 And (_var_Mah > 11 Or (_var_Mah = 11 And _var_Roz >= 12))) Then
             Select Case _Radif
                 Case _RadifHamtarazi.MorabiAmozeshYar
                     Return 3.6
@@ -780,7 +780,7 @@ Partial Public Class ClsGlobal
             ' are not reached.
             Return 0
         End If
-        If _var_Mah > 1388 Then
+        If _var_sal > 1388 Then
             Select Case _Radif
                 Case _RadifHamtarazi.MorabiAmozeshYar
                     Return 6.5
@@ -879,7 +879,7 @@ Partial Public Class ClsGlobal
     ''' pays it for every post.
     ''' </summary>
     Public Shared Function _Calc_KomakHazineMaskan(ByVal _var_sal As Integer, ByVal _var_Mah As Integer, ByVal _var_Roz As Integer,
-                                                   ByVal _Var_Post As _Post, ByVal _Var_Maghta As _Maghta, ByVal _var_sharh As String) As Long
+                                                   ByVal _Var_Post As _Post, ByVal _Var_Maghta As _Maghta, ByRef _var_sharh As String) As Long
 
         Dim _Hoghogh As Long = 0
         Select Case _Var_Maghta
