@@ -115,9 +115,9 @@ Partial Public Class ClsGlobal
                 End Select
             Next
         End If
-        ' Long times Single yields a Single, which rounds to the nearest whole number (ties to
-        ' even) on return as Long.
-        Return _Calc_Hadeaghal_Daryafti_Base(_sal, Var_R, _Var_Jensiat, _Var_Taahol, "", True) * _Var_Zarib
+        ' The Single coefficient is taken as a Decimal, and the product rounds to the nearest whole
+        ' number (ties to even) on return as Long.
+        Return _Calc_Hadeaghal_Daryafti_Base(_sal, Var_R, _Var_Jensiat, _Var_Taahol, "", True) * CDec(_Var_Zarib)
         '*****************************************************************************************************************************
     End Function
 
