@@ -405,7 +405,7 @@ Partial Public Class ClsGlobal
                 ' start or end date is not reported as an overlap.
                 If _Var_Start > _Var_Date_Start And _Var_Start < _Var_Date_end And _Var_Test = True Then
                     _Var_Test = False
-                    _Var_Str = _Var_Caption_One & "" & CStr(Index + 1) & "با" & _Var_Caption_Two & " هم پوشانی دارد ." & Chr(13) & "یکی از آنها را تغییر دهید"
+                    _Var_Str = _Var_Caption_One & "ردیف" & CStr(Index + 1) & "با" & _Var_Caption_Two & " هم پوشانی دارد ." & Chr(13) & "یکی از آنها را تغییر دهید"
                 End If
 
                 If _Var_end > _Var_Date_Start And _Var_end < _Var_Date_end And _Var_Test = True Then
