@@ -26,6 +26,8 @@ Partial Public Class ClsGlobal
             Case _MatchByCalrorio._Dastgah
 
             Case _MatchByCalrorio._City, _MatchByCalrorio._Prov, _MatchByCalrorio._Msodor, _MatchByCalrorio._ReshtehMadrakTasili, _MatchByCalrorio._MadrakTasili
+                ' Single quotes are doubled so the value can sit inside the filter literals.
+                _Val = _Val.Replace("'", "''")
 
                 If _Var_NameFiled_Match.ToLower.Contains("index") Then
                     ' Tries six spellings at once: as given, with alef-madda as plain alef, with
@@ -82,11 +84,9 @@ Partial Public Class ClsGlobal
                         ' comparison with the Index column.
                         Do While _Val.Trim.Length > 0
                             preketeye_name &= _Val.Trim.Split(" ")(0).Trim
-                            ' When the untrimmed value starts with a space, its first piece is
-                            ' empty, so the whole rest is removed instead of zero characters. This
-                            ' always ends the loop. In that case only the first word reaches
-                            ' preketeye_name.
-                            _Val = _Val.Remove(0, IIf(_Val.Split(" ")(0).Length = 0, _Val.Length, _Val.Split(" ")(0).Length)).Trim
+                            ' The value is trimmed before its first word is removed, so a
+                            ' leading space cannot leave an empty first piece.
+                            _Val = _Val.Trim.Remove(0, _Val.Trim.Split(" ")(0).Length).Trim
                         Loop
                         _Val = _FixFarsi_Hokm(_Val)
                         _Val = _Val.Replace("آ", "ا")
@@ -101,7 +101,7 @@ Partial Public Class ClsGlobal
                             ' before joining the words.
                             _Val = _Var_Value_Match
                             _Val = _FixFarsi_Hokm(_Val)
-                            _Val = _Val.Replace("آ", "ا")
+                            _Val = _Val.Replace("آ", "ا").Replace("'", "''")
                             Dim _ExitFor As Boolean = False
                             preketeye_name = String.Empty
 
@@ -130,6 +130,7 @@ Partial Public Class ClsGlobal
             ' _Rasteh tries only one substring match on the normalized value, without the alef and
             ' yeh variants, before the space-free Index match.
             Case _MatchByCalrorio._Rasteh
+                _Val = _Val.Replace("'", "''")
                 FullmatchV.RowFilter = _Var_NameFiled_Match & " like '%" & _Val & "%'"
                 If FullmatchV.Count = 1 Then
                     Return CLng(FullmatchV(0).Item(_Var_ValueFiled_Return))
@@ -165,21 +166,21 @@ Partial Public Class ClsGlobal
                         ' A compound title must be tested before any shorter keyword it contains.
                         ' That is why the bare "معاون" and "مدیر" checks come after their compound
                         ' forms.
-                        If _Val.Contains(_FixFarsi_Hokm("مدیرکل")) Then
+                        If _Val.Contains(_FixFarsi_Hokm("معاون مدیرکل")) Then
                             ' An Index match column holds space-free text, so the target is the
                             ' keyword with its spaces removed; any other column gets the spaced
                             ' form. The column-name check ignores case.
                             If _Var_NameFiled_Match.ToLower.Contains("Index".ToLower) Then
-                                FullmatchV.RowFilter = _Var_NameFiled_Match & "= '" & _FixFarsi_Hokm("مدیرکل") & "' and " & _Var_NameFiled_Match_Two & "=" & _Var_Value_Match_Temp_Two
-                            Else
-                                FullmatchV.RowFilter = _Var_NameFiled_Match & "= '" & _FixFarsi_Hokm("مدیرکل") & "' and " & _Var_NameFiled_Match_Two & "=" & _Var_Value_Match_Temp_Two
-                            End If
-
-                        ElseIf _Val.Contains(_FixFarsi_Hokm("معاون مدیرکل")) Then
-                            If _Var_NameFiled_Match.ToLower.Contains("Index".ToLower) Then
                                 FullmatchV.RowFilter = _Var_NameFiled_Match & "= '" & _FixFarsi_Hokm("معاونمدیرکل") & "' and " & _Var_NameFiled_Match_Two & "=" & _Var_Value_Match_Temp_Two
                             Else
                                 FullmatchV.RowFilter = _Var_NameFiled_Match & "= '" & _FixFarsi_Hokm("معاون مدیرکل") & "' and " & _Var_NameFiled_Match_Two & "=" & _Var_Value_Match_Temp_Two
+                            End If
+
+                        ElseIf _Val.Contains(_FixFarsi_Hokm("مدیرکل")) Then
+                            If _Var_NameFiled_Match.ToLower.Contains("Index".ToLower) Then
+                                FullmatchV.RowFilter = _Var_NameFiled_Match & "= '" & _FixFarsi_Hokm("مدیرکل") & "' and " & _Var_NameFiled_Match_Two & "=" & _Var_Value_Match_Temp_Two
+                            Else
+                                FullmatchV.RowFilter = _Var_NameFiled_Match & "= '" & _FixFarsi_Hokm("مدیرکل") & "' and " & _Var_NameFiled_Match_Two & "=" & _Var_Value_Match_Temp_Two
                             End If
 
                         ElseIf _Val.Contains(_FixFarsi_Hokm("مشاورمعاون وزير")) Then
@@ -299,9 +300,10 @@ Partial Public Class ClsGlobal
                             Else
                                 FullmatchV.RowFilter = _Var_NameFiled_Match & "= '" & _FixFarsi_Hokm("مدیر مدرسه راهنمايي") & "' and " & _Var_NameFiled_Match_Two & "=" & _Var_Value_Match_Temp_Two
                             End If
-                        ElseIf _Val.Contains(_FixFarsi_Hokm("مدیر")) Then
+                        ElseIf _Val.Contains(_FixFarsi_Hokm("مدیر")) And Not _Val.Contains(_FixFarsi_Hokm("آموزگار")) And Not (_Val.Contains(_FixFarsi_Hokm("مراكز")) And (_Val.Contains(_FixFarsi_Hokm("راهنمایی")) Or _Val.Contains(_FixFarsi_Hokm("راهنمائی"))) And _Val.Contains(_FixFarsi_Hokm("مشاوره"))) Then
                             ' This is the catch-all for any other title containing "مدیر". It must
-                            ' stay after every compound "مدیر" form it is meant to yield to.
+                            ' stay after every compound "مدیر" form it is meant to yield to; the
+                            ' counselling-centre and teacher forms below are left to their branches.
                             FullmatchV.RowFilter = _Var_NameFiled_Match & "= '" & _FixFarsi_Hokm("مدیر") & "' and " & _Var_NameFiled_Match_Two & "=" & _Var_Value_Match_Temp_Two
 
                         ElseIf _Val.Contains(_FixFarsi_Hokm("مربي")) And _Val.Contains(_FixFarsi_Hokm("پرورشي")) Then
@@ -318,7 +320,7 @@ Partial Public Class ClsGlobal
                                 FullmatchV.RowFilter = _Var_NameFiled_Match & "= '" & _FixFarsi_Hokm("دبیر") & "' and " & _Var_NameFiled_Match_Two & "=" & _Var_Value_Match_Temp_Two
                             End If
 
-                        ElseIf _Val.Contains(_FixFarsi_Hokm("آموزگار")) Then
+                        ElseIf _Val.Contains(_FixFarsi_Hokm("آموزگار")) And Not _Val.Contains(_FixFarsi_Hokm("مدير")) Then
                             If _Var_NameFiled_Match.ToLower.Contains("Index".ToLower) Then
                                 FullmatchV.RowFilter = _Var_NameFiled_Match & "= '" & _FixFarsi_Hokm("اموزگار") & "' and " & _Var_NameFiled_Match_Two & "=" & _Var_Value_Match_Temp_Two
                             Else

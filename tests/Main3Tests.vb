@@ -235,6 +235,16 @@ Public Class Main3Tests
         End Try
     End Sub
 
+    ' The place of issue typed on a retirement form is paired with a city of the pension fund's
+    ' site by its name, as FrmStage580 pairs it; a name with an apostrophe is found too.
+    <Fact>
+    Public Sub PensionFundCityWithApostropheIsMatched()
+        TestEnv.Fresh()
+        Call New ClsTbXCityAccess()._Insert(New ClsTbXCityData.InfoTable With {._Code_TbXCity = 22, ._Text_TbXCity = "Qal'eh", ._Index_TbXCity = "Qal'eh", ._Prov_TbXCity = 1, ._mali_TbXCity = 1})
+        Dim t = New ClsTbXCityAccess()._Search_ClsTbXCityData(New ClsTbXCityData.InfoTable, ClsGlobal._TypeDataBase.None, "")
+        Assert.Equal(CLng(t.Rows(0)("ID_TbXCity")), FrmMain._Match_Item_By_Calrorio(ClsGlobal._MatchByCalrorio._City, "TeXt_TbXCity", "ID_TbXCity", "Qal'eh", t, String.Empty, 0, -1))
+    End Sub
+
     ' Backup writes a copy of the database to the user's last backup folder; restore brings that
     ' copy back over later changes; the demo preparation runs the database update on the personnel
     ' server's demo database, which is not reachable here.
