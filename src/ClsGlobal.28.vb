@@ -491,7 +491,7 @@ Partial Public Class ClsGlobal
             End While
             If Not _is_prime Then list_Prime.Add(_Max)
         End While
-        If Not _Return_List Then list_Prime.RemoveRange(0, list_Prime.Count - 2)
+        If Not _Return_List Then list_Prime.RemoveRange(0, Math.Max(0, list_Prime.Count - 2))
         Return list_Prime
     End Function
 End Class
