@@ -289,9 +289,9 @@ Partial Public Class ClsGlobal
     ''' </summary>
     Public Shared Function _fix_String_Version(ByVal _Str_in As String) As Int64
 
-        ' Text that IsNumeric accepts as a whole is converted in one step and never split into
-        ' parts.
-        If Not IsNumeric(_Str_in) Then
+        ' Text that IsNumeric accepts as a whole and that has no dot is converted in one step and
+        ' never split into parts.
+        If Not IsNumeric(_Str_in) OrElse _Str_in.Contains(".") Then
             Dim _Int_Return As Int64 = 0
             Dim _Int_temp As Int64 = 0
             Dim _Flag_isPrevNum As Boolean = False
@@ -301,13 +301,13 @@ Partial Public Class ClsGlobal
                 If IsNumeric(_Str_in(i)) Then
                     ' A digit right after a separator fills the units place of the 100 just made
                     ' room for. Only that first digit is added; later digits of the same part
-                    ' shift the total by ten as usual.
+                    ' shift only that part by ten.
                     If _Flag_isPrevNum Then
                         _Int_temp += CLng(_Str_in(i).ToString())
                         _Flag_isPrevNum = False
                     Else
                         ' Ordinary decimal build-up within a part, e.g. "12" gives 1 and then 12.
-                        _Int_temp = (_Int_temp * 10) + CLng(_Str_in(i).ToString())
+                        _Int_temp = _Int_Return + ((_Int_temp - _Int_Return) * 10) + CLng(_Str_in(i).ToString())
                     End If
                 Else
                     ' The length tested is that of the whole text, not of the character. So in any
@@ -315,6 +315,7 @@ Partial Public Class ClsGlobal
                     ' two in a row multiply by 100 twice, e.g. "1..2" gives 10002.
                     If _Str_in.ToString.Length > 1 Then
                         _Int_temp = (_Int_temp * 100)
+                        _Int_Return = _Int_temp
                         _Flag_isPrevNum = True
                     End If
                 End If
