@@ -259,7 +259,7 @@ Partial Public Class ClsGlobal
                     ' The list form has no leading comma and produces "146,24,148,...,192". It
                     ' ends at 192, while the header form also carries 206, 204, 205 and 177 to
                     ' 180, which the _BedehiKosor and _Calrorio cases list on their own.
-                    _Str_ += 146
+                    _Str_ &= 146
 
                     _Str_ += "," & 24
 
@@ -566,14 +566,14 @@ Partial Public Class ClsGlobal
 
                         If TypeProccess <> _Type_Proccess_CodePardakht._None Then
 
-                            _Str_ += "Select " + R("Id_Domain") + " as " + "Id_Domain"
+                            _Str_ += "Select " & R("Id_Domain") & " as " + "Id_Domain"
 
                             ' Name_Domain goes in as a Unicode literal (N prefix) with each single
                             ' quote doubled. For example, a name containing O'Neil becomes
                             ' N'O''Neil', so the quote cannot end the literal early.
                             _Str_ += ",N'" + R("Name_Domain").ToString().Replace("'", "''") + "' as " + "Name_Domain"
 
-                            _Str_ += _Str_Typecode
+                            _Str_ += "," + _Str_Typecode
 
                             _Str_ += " union "
 
@@ -591,7 +591,7 @@ Partial Public Class ClsGlobal
                         Dim TypeProccess As _Type_Proccess_CodePardakht = _Set_CodePardakhtValidForPadashPaianKhedmatVaZakhireMorkhasi(IIf(IsDBNull(R("Id_Domain")), 0, R("Id_Domain")), False)
 
                         If TypeProccess <> _Type_Proccess_CodePardakht._None Then
-                            _Str_ += "Id_Domain,"
+                            _Str_ += R("Id_Domain") & ","
                         End If
 
                     Next
@@ -612,11 +612,11 @@ Partial Public Class ClsGlobal
                     ' same way.
                     For Each R As DataRow In New ClsDomain(_Enum._Type_Savabegh_One, False).Rows
 
-                        _Str_ += "Select " + R("Id_Domain") + " as " + "Id_Domain"
+                        _Str_ += "Select " & R("Id_Domain") & " as " + "Id_Domain"
 
                         _Str_ += ",N'" + R("Name_Domain").ToString().Replace("'", "''") + "' as " + "Name_Domain"
 
-                        _Str_ += _Str_Typecode
+                        _Str_ += "," + _Str_Typecode
 
                         _Str_ += " union "
 
@@ -629,7 +629,7 @@ Partial Public Class ClsGlobal
 
                     For Each R As DataRow In New ClsDomain(_Enum._Type_Savabegh_One, False).Rows
 
-                        _Str_ += R("Id_Domain") + ","
+                        _Str_ += R("Id_Domain") & ","
 
                     Next
 
