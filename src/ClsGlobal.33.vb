@@ -315,14 +315,14 @@ Partial Public Class ClsGlobal
         _MabeoTefavoteT2BandZM87Isaragran_Hokm = 267
         _Vige_Hokm = 268
         _RotbeHerfei_Hokm = 269
-        _GradeRotbe_Hokm = 263
-        _HadeaghlDaryafti_Hokm = 264
-        _FogholAdeNeshanhaiDolai_Hokm = 265
-        _KaheshNashiazAjraie_J_1_B_Alef_T_12_1400_Hokm = 266
+        _GradeRotbe_Hokm = 270
+        _HadeaghlDaryafti_Hokm = 271
+        _FogholAdeNeshanhaiDolai_Hokm = 272
+        _KaheshNashiazAjraie_J_1_B_Alef_T_12_1400_Hokm = 273
 
-        _DarsadZarib = 267
+        _DarsadZarib = 274
         ''' <summary>
-        ''' 270 to 276 name no member.
+        ''' 275 to 276 name no member.
         ''' </summary>
         _Course_Hokm = 277
         _Aelemandi_Hokm = 278
@@ -344,7 +344,7 @@ Partial Public Class ClsGlobal
 
         ''' <summary>
         ''' Here each _Hokm member is its unsuffixed partner plus one, for example 293 and 294. That
-        ''' offset is not a rule elsewhere: the _Hokm run from 254 to 269 stands apart from the
+        ''' offset is not a rule elsewhere: the _Hokm run from 254 to 273 stands apart from the
         ''' unsuffixed members it mirrors.
         ''' </summary>
         _TafavotTatbigh_J_1_B_Alef_T_12_1402 = 293
