@@ -97,11 +97,11 @@ Partial Public Class ClsGlobal
         _MabeoTefavoteT2BandZM87Isaragran_Hokm = 267
         _Vige_Hokm = 268
         _RotbeHerfei_Hokm = 269
-        _GradeRotbe_Hokm = 263
-        _HadeaghlDaryafti_Hokm = 264
-        _FogholAdeNeshanhaiDolai_Hokm = 265
-        _KaheshNashiazAjraie_J_1_B_Alef_T_12_1400_Hokm = 266
-        _DarsadZarib = 267
+        _GradeRotbe_Hokm = 270
+        _HadeaghlDaryafti_Hokm = 271
+        _FogholAdeNeshanhaiDolai_Hokm = 272
+        _KaheshNashiazAjraie_J_1_B_Alef_T_12_1400_Hokm = 273
+        _DarsadZarib = 274
         _Course_Hokm = 277
         ''' <summary>
         ''' 209 sits inside the 202–219 block used by _Columns_TbH580, far from the other _Hokm
