@@ -241,7 +241,7 @@ Partial Public Class ClsGlobal
             Case _GorohTadris._SanaieGhazaii
                 Return "صنایع غذایی"
             Case _GorohTadris._FoghBarname
-                Return "فوق نرم افزار"
+                Return "فوق برنامه"
             Case _GorohTadris._DarseParvareshi
                 Return "درس پرورشی"
             Case _GorohTadris._TarrahiODokht
