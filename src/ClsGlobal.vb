@@ -426,17 +426,19 @@ Partial Public Class ClsGlobal
                 ' The type match ignores case. The fallback is '' for string, 'False' for boolean,
                 ' and '0' for long, double or any other non-empty type. With an empty type no
                 ' fallback is added.
-                If _Var_DataType.ToLower = "string" Then
-                    ' Example: column "c", caption "Name", type "string", flag True gives
-                    ' Coalesce(convert(nvarchar(max),DecryptByPassPhrase('<_Keys>',c)),'') as
-                    ' Name.
-                    _Result &= ",'')"
-                ElseIf _Var_DataType.ToLower = "long" Or _Var_DataType.ToLower = "double" Then
-                    _Result &= ",'0')"
-                ElseIf _Var_DataType.ToLower = "boolean" Then
-                    _Result &= ",'False')"
-                ElseIf _Var_DataType.ToLower <> "" Then
-                    _Result &= ",'0')"
+                If _Var_Is_Coalesce_IN Then
+                    If _Var_DataType.ToLower = "string" Then
+                        ' Example: column "c", caption "Name", type "string", flag True gives
+                        ' Coalesce(convert(nvarchar(max),DecryptByPassPhrase('<_Keys>',c)),'') as
+                        ' Name.
+                        _Result &= ",'')"
+                    ElseIf _Var_DataType.ToLower = "long" Or _Var_DataType.ToLower = "double" Then
+                        _Result &= ",'0')"
+                    ElseIf _Var_DataType.ToLower = "boolean" Then
+                        _Result &= ",'False')"
+                    ElseIf _Var_DataType.ToLower <> "" Then
+                        _Result &= ",'0')"
+                    End If
                 End If
 
                 ' An empty caption leaves the column without an alias.
@@ -456,8 +458,8 @@ Partial Public Class ClsGlobal
         Dim _Result As String = String.Empty
         Select Case _Var_TypeItem
             Case _TypeItem._Select_Condition
-                ' This produces the same "column=EncryptByPassPhrase(...)" text as _Update_Value.
-                Return _Var_ColumnName & "=EncryptByPassPhrase('" & ClsDataBase._Keys & "',@" & _Var_ColumnCaption & ")"
+                ' This compares the decrypted column with the parameter named by the caption.
+                Return "convert(nvarchar(max),DecryptByPassPhrase('" & ClsDataBase._Keys & "'," & _Var_ColumnName & "))=@" & _Var_ColumnCaption
             Case _TypeItem._Insert_Value
                 ' _Var_ColumnName is not used here. Only the value expression is returned, for a
                 ' VALUES list whose column the caller names.
