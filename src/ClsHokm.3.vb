@@ -96,7 +96,7 @@ Partial Public Class ClsHokm
             Case _Aelemandi_Hokm : Return "کمک هزینه عائله مندی حکم"
             Case _Olad_Hokm : Return "کمک هزینه اولاد حکم"
             Case _ToseaYafteh_Hokm : Return "فوق العاده کمتر توسعه یافته حکم"
-            Case _BadiAbohava_Hokm : Return "بدی آب و هوا"
+            Case _BadiAbohava_Hokm : Return "بدی آب و هوا حکم"
             ' These captions are not literals. They are built from the payment-code labels in
             ' ClsGlobal, so renaming a payment code also relabels its column here. The _Hokm
             ' variant is the same label with " حکم" appended.
