@@ -255,7 +255,7 @@ Partial Public Class ClsHokm
                 Case _Columns_HokmLastTwoYear._Max_Score_Tadil
                     Return "Col2140 as Max_Score_Tadil"
                 Case _Columns_HokmLastTwoYear._Max_Score_TafavotBandYe98
-                    Return "Col2141 as Max_Score_TafavotBandYe98_Hokm"
+                    Return "Col2141 as Max_Score_TafavotBandYe98"
                 Case _Columns_HokmLastTwoYear._CodePostHokm_Calrorio
                     ' _CodePostHokm_Calrorio is aliased CodePost_Calrorio, without the Hokm part.
                     Return "Col2121 as CodePost_Calrorio"
