@@ -801,7 +801,6 @@ Partial Public Class ClsHokm
                 _Var_strSQL += "Tb21.Col2135," 'PerfectTalent
                 _Var_strSQL += "Tb21.Col127,"
                 _Var_strSQL += "Tb21.Col132,"
-                _Var_strSQL += "Tb21.Col813," 'ID_TbH580
                 _Var_strSQL += "Tb21.Col128,"
                 _Var_strSQL += "Tb21.Col119,"
                 _Var_strSQL += "Tb21.Col117,"
