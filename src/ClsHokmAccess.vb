@@ -25,8 +25,8 @@ Partial Public Class ClsHokmAccess
             _Cndb._StrSql &= " Where " & ClsGlobal._GetString_DecryptByPassPhrase("Col132", "Id_TbPrs", ClsGlobal._TypeItem._Select_Condition, False, "", False)
             _Cndb._StrSql &= " and Col813 IS NULL "
         Else
-            _Cndb._StrSql &= " Where " & ClsGlobal._GetString_DecryptByPassPhrase("Col132", "Id_TbPrs", ClsGlobal._TypeItem._Select_Condition, False, "", False)
-            _Cndb._StrSql &= " and convert(varchar(MAX),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Col813)) IS NULL "
+            _Cndb._StrSql &= " Where Col132=@Id_TbPrs"
+            _Cndb._StrSql &= " and Col813 IS NULL "
         End If
         _Cndb._lstParameterName.Add("@Id_TbPrs")
         _Cndb._lstParameterValue.Add(Nserial)
@@ -96,14 +96,14 @@ Partial Public Class ClsHokmAccess
 
         ' The Long values are written into the SQL as literals, the first without a comma. For
         ' example, {5, 9} gives "and Col131 not in (5,9 )".
-        _Cndb._StrSql &= " and Col131 not in ("
         If _lst.Count <> 0 Then
+            _Cndb._StrSql &= " and Col131 not in ("
             _Cndb._StrSql &= _lst(0)
         End If
         For j As Integer = 1 To _lst.Count - 1
             _Cndb._StrSql &= "," & _lst(j)
         Next
-        _Cndb._StrSql &= " ) "
+        If _lst.Count <> 0 Then _Cndb._StrSql &= " ) "
 
         Return _Cndb._ExecuteData(ClsGlobal._TypeDataBase.None, "", False)
     End Function
@@ -199,15 +199,15 @@ Partial Public Class ClsHokmAccess
             _Cndb._StrSql &= "Tb21"
             ' A value of -1 adds no filter, so every row of Tb21 is copied.
             If _Nserial_Select <> -1 Then
-                _Cndb._StrSql &= " where Col132=@Id_TbPrs"
+                _Cndb._StrSql &= " where " & ClsGlobal._GetString_DecryptByPassPhrase("Col132", "Id_TbPrs", ClsGlobal._TypeItem._Select_Condition, False, "", False)
                 _Cndb._StrSql &= " and convert(nvarchar(MAX),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Col813)) is NULL "
                 _Cndb._lstParameterName.Add("@Id_TbPrs")
                 _Cndb._lstParameterValue.Add(_Nserial_Select)
 
             End If
         Else
-            _Cndb._StrSql &= ClsHokm._GetSqlCommand(ClsGlobal._Type_Value_Return._Insert_Header) & " )"
-            _Cndb._StrSql &= " Select " & ClsHokm._GetSqlCommand(ClsGlobal._Type_Value_Return._insert_Value) & "," & _Nserial_Insert & " From "
+            _Cndb._StrSql &= ClsHokm._GetSqlCommand(ClsGlobal._Type_Value_Return._Insert_Header).Replace(",Col813", "") & ",Col813 )"
+            _Cndb._StrSql &= " Select " & ClsHokm._GetSqlCommand(ClsGlobal._Type_Value_Return._insert_Value).Replace(",Col813", "") & "," & _Nserial_Insert & " From "
             _Cndb._StrSql &= "Tb21"
             If _Nserial_Select <> -1 Then
                 _Cndb._StrSql &= " where Col132=@Id_TbPrs"
