@@ -273,11 +273,11 @@ Public Class ClsHokmPrintView
         _Str &= "COALESCE( Score_FogholadeTakhassosi , 0 ) as Score_FogholadeTakhassosi,"
 
         _Str &= "COALESCE( Fi_FogholadeKhas , 0 ) as Fi_FogholadeKhas,"
-        _Str &= "COALESCE( Fi_FogholadeKhas , 0 ) as Score_FogholadeKhas,"
+        _Str &= "COALESCE( Score_FogholadeKhas , 0 ) as Score_FogholadeKhas,"
 
 
         _Str &= "COALESCE( Fi_FogholadeMashaghelKhadamati , 0 ) as Fi_FogholadeMashaghelKhadamati,"
-        _Str &= "COALESCE( Fi_FogholadeMashaghelKhadamati , 0 ) as Score_FogholadeMashaghelKhadamati,"
+        _Str &= "COALESCE( Score_FogholadeMashaghelKhadamati , 0 ) as Score_FogholadeMashaghelKhadamati,"
 
 
         ' Total of the other allowances, minus the Kahesh reduction. It leaves out Shoghl,
