@@ -151,7 +151,7 @@ Partial Public Class ClsParameterAccess
                         _Condition += " where convert(nvarchar(MAX),DecryptByPassPhrase('" & ClsDataBase._Keys &
                      "',Col87)) ='Admin' "
                         _Condition += " and convert(nvarchar(MAX),DecryptByPassPhrase('" & ClsDataBase._Keys &
-                          "',Col87)) is null )"
+                          "',Col844)) is null )"
                     End If
                 End If
 
@@ -809,7 +809,9 @@ Partial Public Class ClsParameterAccess
                         ' The whole block is joined to the existing condition with " and " and
                         ' wrapped in parentheses, so the OR inside the user clause cannot spread
                         ' over the other filters.
-                        _Condition = _Condition & " and (" & _value_str & ")"
+                        If _FlagWhereExist = True Then _Condition += " and "
+                        _FlagWhereExist = True
+                        _Condition += "(" & _value_str & ")"
 
                         Exit Select
 
@@ -957,7 +959,9 @@ Partial Public Class ClsParameterAccess
                         _value_str += ClsGlobal._Type_Parameter._Form580_Col139 & ","
                         _value_str += ClsGlobal._Type_Parameter._Form580_Col53 & ")"
 
-                        _Condition = _Condition & " and (" & _value_str & ")"
+                        If _FlagWhereExist = True Then _Condition += " and "
+                        _FlagWhereExist = True
+                        _Condition += "(" & _value_str & ")"
 
                         Exit Select
 
@@ -1168,7 +1172,9 @@ Partial Public Class ClsParameterAccess
                         _value_str += ClsGlobal._Type_Parameter._Form580_Col162 & ","
                         _value_str += ClsGlobal._Type_Parameter._Form580_Col163 & ")"
 
-                        _Condition = _Condition & " and (" & _value_str & ")"
+                        If _FlagWhereExist = True Then _Condition += " and "
+                        _FlagWhereExist = True
+                        _Condition += "(" & _value_str & ")"
 
                         Exit Select
 
@@ -2046,7 +2052,9 @@ Partial Public Class ClsParameterAccess
 
                         ' Joined with " and " and its own parentheses, so the user OR stays inside
                         ' this block.
-                        _Condition = _Condition & " and (" & _value_str & ")"
+                        If _FlagWhereExist = True Then _Condition += " and "
+                        _FlagWhereExist = True
+                        _Condition += "(" & _value_str & ")"
 
                         Exit Select
 
@@ -2054,8 +2062,10 @@ Partial Public Class ClsParameterAccess
                     ' in the decrypting branch.
                     Case ClsParameter._Selection._PadashPaianKhedmatVaZakhireMorkhasi_Options
 
-                        _ClsDataBase._lstParameterName.Add("@Id_TbUser")
-                        _ClsDataBase._lstParameterValue.Add(._Id_TbUser)
+                        If ._Id_TbUser <= 0 Then
+                            _ClsDataBase._lstParameterName.Add("@Id_TbUser")
+                            _ClsDataBase._lstParameterValue.Add(._Id_TbUser)
+                        End If
 
                         Dim _id_tbUser_or_empty As String = "(Col1179=@Id_TbUser or Col1179 is NULL )"
 
@@ -2073,8 +2083,10 @@ Partial Public Class ClsParameterAccess
                     ' and its own @Id_TbUser pair.
                     Case ClsParameter._Selection._HazineSafar_Options
 
-                        _ClsDataBase._lstParameterName.Add("@Id_TbUser")
-                        _ClsDataBase._lstParameterValue.Add(._Id_TbUser)
+                        If ._Id_TbUser <= 0 Then
+                            _ClsDataBase._lstParameterName.Add("@Id_TbUser")
+                            _ClsDataBase._lstParameterValue.Add(._Id_TbUser)
+                        End If
 
                         Dim _id_tbUser_or_empty As String = "(Col1179=@Id_TbUser or Col1179 is NULL )"
 
@@ -2091,8 +2103,10 @@ Partial Public Class ClsParameterAccess
                     ' Same shape, with the two exemption type ids and its own @Id_TbUser pair.
                     Case ClsParameter._Selection._MoafiatAzKosor_Options
 
-                        _ClsDataBase._lstParameterName.Add("@Id_TbUser")
-                        _ClsDataBase._lstParameterValue.Add(._Id_TbUser)
+                        If ._Id_TbUser <= 0 Then
+                            _ClsDataBase._lstParameterName.Add("@Id_TbUser")
+                            _ClsDataBase._lstParameterValue.Add(._Id_TbUser)
+                        End If
 
                         Dim _id_tbUser_or_empty As String = "(Col1179=@Id_TbUser or Col1179 is NULL )"
 
@@ -2109,8 +2123,10 @@ Partial Public Class ClsParameterAccess
                     ' Same shape with a single type id; IN with one value behaves as equality.
                     Case ClsParameter._Selection._FormAzKarOftadegiOptions
 
-                        _ClsDataBase._lstParameterName.Add("@Id_TbUser")
-                        _ClsDataBase._lstParameterValue.Add(._Id_TbUser)
+                        If ._Id_TbUser <= 0 Then
+                            _ClsDataBase._lstParameterName.Add("@Id_TbUser")
+                            _ClsDataBase._lstParameterValue.Add(._Id_TbUser)
+                        End If
 
                         Dim _id_tbUser_or_empty As String = "(Col1179=@Id_TbUser or Col1179 is NULL )"
 
@@ -2187,7 +2203,9 @@ Partial Public Class ClsParameterAccess
                         _value_str += ClsGlobal._Type_Parameter._Form580_Col56 & ","
                         _value_str += ClsGlobal._Type_Parameter._Form580_Col53 & ")"
 
-                        _Condition = _Condition & " and (" & _value_str & ")"
+                        If _FlagWhereExist = True Then _Condition += " and "
+                        _FlagWhereExist = True
+                        _Condition += "(" & _value_str & ")"
 
                         Exit Select
 
@@ -2387,7 +2405,9 @@ Partial Public Class ClsParameterAccess
                         _value_str += ClsGlobal._Type_Parameter._Form580_Col162 & ","
                         _value_str += ClsGlobal._Type_Parameter._Form580_Col163 & ")"
 
-                        _Condition = _Condition & " and (" & _value_str & ")"
+                        If _FlagWhereExist = True Then _Condition += " and "
+                        _FlagWhereExist = True
+                        _Condition += "(" & _value_str & ")"
 
                         Exit Select
 
