@@ -111,7 +111,7 @@ Partial Public Class ClsParameterAccess
                         End If
                     Next
                     _Obje._StrSql = _Obje._StrSql.Remove(_Obje._StrSql.Length - " union ".Length, " union ".Length)
-                    _Str_Rule = _Str_Rule.Remove(_Str_Rule.Length - " union ".Length, " union ".Length)
+                    _Str_Rule = If(_Str_Rule.Length = 0, "Select null as Id_Domain,N'' as Name_Domain, null as Col_Ghanon", _Str_Rule.Remove(_Str_Rule.Length - " union ".Length, " union ".Length))
 
                     _Obje._StrSql &= ") as Tb_Refer_CodePardakht "
                     '-------------------------------
@@ -151,7 +151,7 @@ Partial Public Class ClsParameterAccess
                         End If
                     Next
                     _Obje._StrSql = _Obje._StrSql.Remove(_Obje._StrSql.Length - " union ".Length, " union ".Length)
-                    _Str_Rule = _Str_Rule.Remove(_Str_Rule.Length - " union ".Length, " union ".Length)
+                    _Str_Rule = If(_Str_Rule.Length = 0, "Select null as Id_Domain,N'' as Name_Domain, null as Col_Ghanon", _Str_Rule.Remove(_Str_Rule.Length - " union ".Length, " union ".Length))
 
                     _Obje._StrSql &= ") as Tb_Refer_CodePardakht "
                     '-------------------------------
@@ -191,7 +191,7 @@ Partial Public Class ClsParameterAccess
                         End If
                     Next
                     _Obje._StrSql = _Obje._StrSql.Remove(_Obje._StrSql.Length - " union ".Length, " union ".Length)
-                    _Str_Rule = _Str_Rule.Remove(_Str_Rule.Length - " union ".Length, " union ".Length)
+                    _Str_Rule = If(_Str_Rule.Length = 0, "Select null as Id_Domain,N'' as Name_Domain, null as Col_Ghanon", _Str_Rule.Remove(_Str_Rule.Length - " union ".Length, " union ".Length))
 
                     _Obje._StrSql &= ") as Tb_Refer_CodePardakht "
                     '-------------------------------
@@ -285,7 +285,7 @@ Partial Public Class ClsParameterAccess
                         End If
                     Next
                     _Obje._StrSql = _Obje._StrSql.Remove(_Obje._StrSql.Length - " union ".Length, " union ".Length)
-                    _Str_Rule = _Str_Rule.Remove(_Str_Rule.Length - " union ".Length, " union ".Length)
+                    _Str_Rule = If(_Str_Rule.Length = 0, "Select null as Id_Domain,N'' as Name_Domain, null as Col_Ghanon", _Str_Rule.Remove(_Str_Rule.Length - " union ".Length, " union ".Length))
 
                     _Obje._StrSql &= ") as Tb_Refer_CodePardakht "
                     '-------------------------------
@@ -321,7 +321,7 @@ Partial Public Class ClsParameterAccess
                         End If
                     Next
                     _Obje._StrSql = _Obje._StrSql.Remove(_Obje._StrSql.Length - " union ".Length, " union ".Length)
-                    _Str_Rule = _Str_Rule.Remove(_Str_Rule.Length - " union ".Length, " union ".Length)
+                    _Str_Rule = If(_Str_Rule.Length = 0, "Select null as Id_Domain,N'' as Name_Domain, null as Col_Ghanon", _Str_Rule.Remove(_Str_Rule.Length - " union ".Length, " union ".Length))
 
                     _Obje._StrSql &= ") as Tb_Refer_CodePardakht "
                     '-------------------------------
@@ -357,7 +357,7 @@ Partial Public Class ClsParameterAccess
                         End If
                     Next
                     _Obje._StrSql = _Obje._StrSql.Remove(_Obje._StrSql.Length - " union ".Length, " union ".Length)
-                    _Str_Rule = _Str_Rule.Remove(_Str_Rule.Length - " union ".Length, " union ".Length)
+                    _Str_Rule = If(_Str_Rule.Length = 0, "Select null as Id_Domain,N'' as Name_Domain, null as Col_Ghanon", _Str_Rule.Remove(_Str_Rule.Length - " union ".Length, " union ".Length))
 
                     _Obje._StrSql &= ") as Tb_Refer_CodePardakht "
                     '-------------------------------
