@@ -169,9 +169,11 @@ Partial Public Class ClsParameterAccess
             End With
 
 
-            ' With no column included, no column list or Values clause is appended.
+            ' With no column included, the statement is not sent and -1 (no row inserted) is returned.
             If _Comma = True Then
                 ._StrSql &= _strColumnName & " ) Values ( " & _strColumnValue & ")"
+            Else
+                Return -1
             End If
 
 
