@@ -176,8 +176,8 @@ Partial Public Class ClsParameterAccess
                         ' back as Tb_Other.Id_TbPara. Types the target lacks give a NULL
                         ' Id_TbPara, match no row here, and are left to the insert below.
                         Obj._StrSql &= " Where Tab_parameter.Id_TbPara=Col108"
+                        _Update_User_By_User = Obj._ExecuteData(_TypeDataBase.None, "", False)
                     End If
-                    _Update_User_By_User = Obj._ExecuteData(_TypeDataBase.None, "", False)
 
                     ' No insert is attempted after a failed update, so no rows are added when the
                     ' update did not go through.
@@ -438,7 +438,7 @@ Partial Public Class ClsParameterAccess
             Obj._StrSql &= " and Col91=" & _Current_Software
         Else
             Obj._StrSql = "Select Col86 as ID_TbUser From Tb17"
-            Obj._StrSql &= " where Tb20.ID_TbUser=" & _Nserial
+            Obj._StrSql &= " where Col86=" & _Nserial
             Obj._StrSql &= " and Col91=" & _Current_Software
         End If
 
@@ -497,6 +497,7 @@ Partial Public Class ClsParameterAccess
 
                     Counter_Other_Table = 0
                     While Counter_Other_Table < Tb_Parameter.Rows.Count And _Update_User_By_User = True
+                        Obj._StrSql = ""
                         ' Each type falls into one of three cases. If both source and target have
                         ' a row, the target row is overwritten. If only the source has one, a row
                         ' is inserted for the target. If only the target has one, it is deleted.
@@ -544,7 +545,7 @@ Partial Public Class ClsParameterAccess
                             Obj._StrSql &= " where Col108 = " & Tb_Parameter.Rows(Counter_Other_Table).Item("Id_TbPara")
 
                         End If
-                        _Update_User_By_User = Obj._ExecuteData(_TypeDataBase.None, "", False)
+                        If Obj._StrSql <> "" Then _Update_User_By_User = Obj._ExecuteData(_TypeDataBase.None, "", False)
                         Counter_Other_Table += 1
                     End While
                     Counter_Main_Table += 1

@@ -97,6 +97,18 @@ Public Class FormsHubTests
         Assert.True(Sizes(form).Width > 300 AndAlso Sizes(form).Height > 100, form & " " & Sizes(form).ToString())
     End Sub
 
+    ' The administrator has a Form 580 setting the clerk lacks: asked before the death form, the
+    ' clerk takes the administrator's settings (Yes) and gets that setting once.
+    <Fact>
+    Public Sub AdminSettingIsTakenOnce()
+        Dim admin = New ClsTbUserAccess()._Insert(New ClsTbUserData.InfoTable With {._Namek = "Admin", ._Pass = "a", ._ID_Group = ClsGlobal._Current_Software})
+        Call New ClsParameterAccess()._Insert(New ClsParameter.InfoTable With {._Type_TbPara = ClsGlobal._Type_Parameter._Form580_Col29, ._Id_TbUser = admin, ._Id_TbMantaghe = CInt(ClsGlobal._CurrentMantaghe), ._Value_TbPara = "True"})
+        _Kind = ClsGlobal._AllTypeHokm._Fot
+        TestEnv.ClickMain("BtnPishForms")
+        Assert.True(Shown.Contains("FrmStage580"), String.Join(", ", Shown) & " | " & String.Join(" | ", TestEnv.Messages))
+        Assert.Equal(1, TestEnv.Rows("Select Col108 From Tb20 Where Col1179=" & ClsGlobal._CurrentUser & " and Col106=" & ClsGlobal._Type_Parameter._Form580_Col29).Rows.Count)
+    End Sub
+
     ' The kind and person code of each row of the forms list that BtnOkForms shows (the drafts).
     Private Function DraftsListed() As List(Of String)
         Dim l As List(Of String) = Nothing
