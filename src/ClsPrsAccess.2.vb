@@ -200,9 +200,10 @@ Partial Public Class ClsPrsAccess
 
             Return _DB._ReadData(New DataTable)
         Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Information, "خطا در خواندن اطلاعات")
         End Try
-        ' Any exception is dropped and an empty table comes back, so a failed query looks the same
-        ' as no matching rows.
+        ' Any exception is shown in a message, and then an empty table comes back, so callers
+        ' still receive a table.
         Return New DataTable
     End Function
 
