@@ -697,7 +697,9 @@ Partial Public Class ClsPrsAccess
                     Flg = True
                     _ColName = "Col164"
                     If ._Adress.Length > 100 Then
-                        _ColValue = "'" + "Col164" + "'"
+                        _ColValue += "@Address"
+                        _Class._lstParameterName.Add("@Address")
+                        _Class._lstParameterValue.Add(._Adress)
                     Else
                         _ColValue += "@Address"
                         _Class._lstParameterName.Add("@Address")

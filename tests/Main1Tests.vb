@@ -105,6 +105,31 @@ Public Class Main1Tests
         End Try
     End Sub
 
+    ' BtnInsertInfo: a person registered with an address longer than 100 characters keeps it.
+    <Fact>
+    Public Sub InsertInfoKeepsALongAddress()
+        TestEnv.Fresh()
+        SignIn("clerk", 32)
+        Dim address = String.Join(" ", Enumerable.Repeat("Azadi Street, Lane 12, No 4", 5))
+        Dim m = TestEnv.OpenMain()
+        Try
+            Assert.True(Opens(Of FrmInsertPrsBazneshastegi)(Sub() TestEnv.Click(m, "BtnInsertInfo"), Sub(f)
+                                                                                                      f.TxtCode.Text = "55556666"
+                                                                                                      f.TxtName.Text = "Ali"
+                                                                                                      f.TxtFamily.Text = "Karimi"
+                                                                                                      f.TxtCmeli.Text = "1234567890"
+                                                                                                      f.TxtAddress.Text = address
+                                                                                                      f.BtnOk.PerformClick()
+                                                                                                      If f.Visible Then f.Close()
+                                                                                                  End Sub))
+        Finally
+            m.Close()
+        End Try
+        Dim t = TestEnv.Rows("Select Col164 From Tb22 Where Col135='55556666'")
+        Assert.True(t.Rows.Count = 1, String.Join(" | ", TestEnv.Messages))
+        Assert.Equal(address, CStr(t.Rows(0)(0)))
+    End Sub
+
     ' BtnInfo: the picked person's record lists his own Form 580 forms, debts forms and dependants,
     ' and keeps the fields the main window filled; the window left open, BtnInfo for the next
     ' person shows his own lists.
