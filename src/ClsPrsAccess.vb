@@ -553,7 +553,7 @@ Partial Public Class ClsPrsAccess
                         ' Tb69, Tb32 and Tb21 must therefore be readable with the key used for
                         ' Tb22.
                         _Strcondition += " convert(nvarchar(MAX),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Col305)) From "
-                        _Strcondition += "Tb69 Where "
+                        _Strcondition += "Tb32 Where "
                         _Strcondition += " convert(nvarchar(MAX),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Col316)) = "
                         ' The & operator turns the integer into text, so this appends "7)" and the
                         ' clause ends "= 7)". The number is compared with the decrypted nvarchar
@@ -594,7 +594,7 @@ Partial Public Class ClsPrsAccess
                         _Strcondition += " convert(nvarchar(MAX),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Col316)) = "
                         _Strcondition += 4 & ")"
                     ' The cases using Col316 differ only in the number compared: 1, 4, 5, 6, 10
-                    ' and 7. The 7 case reads Tb69 instead of Tb32 and has no Col306 IS NULL test.
+                    ' and 7. The 7 case has no Col306 IS NULL test.
                     Case ClsPrs._SelectedType.FormBedehiKosor_Erfaghi_Estesnaii
 
                         If _Is_Firt_Time = True Then _Strcondition += " and "
@@ -649,15 +649,15 @@ Partial Public Class ClsPrsAccess
                         ' Col799 and Col798 tests and share Col746 with the outer row Tb69_1. So
                         ' only each person's highest-Col825 matching row counts. For example, if
                         ' one person has matching rows with Col825 3 and 8, only the row with 8
-                        ' passes. The Col825 and Col746 comparisons here use the stored values;
-                        ' only the Col799 and Col798 tests are decrypted.
-                        _Strcondition += "Col825 in (Select Max( Col825"
+                        ' passes. The Col825 and Col746 comparisons here use the decrypted values,
+                        ' as do the Col799 and Col798 tests.
+                        _Strcondition += " convert(bigint,convert(nvarchar(MAX),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Col825))) in (Select Max( convert(bigint,convert(nvarchar(MAX),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Col825)))"
                         _Strcondition += ") From Tb69 Where "
-                        ' Col799 and Col798 are decrypted before comparison, but Col825 inside Max
-                        ' is not. The latest-row choice follows the stored Col825 values.
+                        ' Col799, Col798 and Col825 are all decrypted before comparison. The
+                        ' latest-row choice follows the decrypted Col825 values as numbers.
                         _Strcondition += " convert(nvarchar(MAX),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Col799))=" & 1 & " and "
                         _Strcondition += " convert(nvarchar(MAX),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Col798))=" & 1 & " And "
-                        _Strcondition += "Col746 = Tb69_1.Col746 ) )"
+                        _Strcondition += " convert(nvarchar(MAX),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Col746)) = convert(nvarchar(MAX),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Tb69_1.Col746)) ) )"
 
                     Case ClsPrs._SelectedType.Form580ChangeVares
                         If _Is_Firt_Time = True Then _Strcondition += " and "
@@ -665,11 +665,11 @@ Partial Public Class ClsPrsAccess
                         _Strcondition += "Col170 IN ( Select "
                         _Strcondition += " convert(nvarchar(MAX),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Col746)) From "
                         _Strcondition += "Tb69 as Tb69_1  where "
-                        _Strcondition += "Col825 in (Select Max( Col825"
+                        _Strcondition += " convert(bigint,convert(nvarchar(MAX),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Col825))) in (Select Max( convert(bigint,convert(nvarchar(MAX),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Col825)))"
                         _Strcondition += ") From Tb69 Where "
                         _Strcondition += " convert(nvarchar(MAX),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Col799))=" & 3 & " and "
                         _Strcondition += " convert(nvarchar(MAX),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Col798))=" & 1 & " And "
-                        _Strcondition += "Col746 = Tb69_1.Col746 ) )"
+                        _Strcondition += " convert(nvarchar(MAX),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Col746)) = convert(nvarchar(MAX),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Tb69_1.Col746)) ) )"
 
                     Case ClsPrs._SelectedType.Form580Fot_shaghel
                         If _Is_Firt_Time = True Then _Strcondition += " and "
@@ -677,11 +677,11 @@ Partial Public Class ClsPrsAccess
                         _Strcondition += "Col170 IN ( Select "
                         _Strcondition += " convert(nvarchar(MAX),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Col746)) From "
                         _Strcondition += "Tb69 as Tb69_1  where "
-                        _Strcondition += "Col825 in (Select Max( Col825"
+                        _Strcondition += " convert(bigint,convert(nvarchar(MAX),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Col825))) in (Select Max( convert(bigint,convert(nvarchar(MAX),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Col825)))"
                         _Strcondition += ") From Tb69 Where "
                         _Strcondition += " convert(nvarchar(MAX),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Col799))=" & 2 & " and "
                         _Strcondition += " convert(nvarchar(MAX),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Col798))=" & 1 & " And "
-                        _Strcondition += "Col746 = Tb69_1.Col746  and "
+                        _Strcondition += " convert(nvarchar(MAX),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Col746)) = convert(nvarchar(MAX),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Tb69_1.Col746))  and "
                         ' This branch keeps the person only when the Col744 of that latest
                         ' matching Tb69 row also appears among the decrypted Col813 values in
                         ' Tb21. Form580Fot_Bazneshaste below uses the same subquery with not in,
@@ -695,11 +695,11 @@ Partial Public Class ClsPrsAccess
                         _Strcondition += "Col170 IN ( Select "
                         _Strcondition += " convert(nvarchar(MAX),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Col746)) From "
                         _Strcondition += "Tb69 as Tb69_1  where "
-                        _Strcondition += "Col825 in (Select Max( Col825"
+                        _Strcondition += " convert(bigint,convert(nvarchar(MAX),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Col825))) in (Select Max( convert(bigint,convert(nvarchar(MAX),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Col825)))"
                         _Strcondition += ") From Tb69 Where "
                         _Strcondition += " convert(nvarchar(MAX),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Col799))=" & 2 & " and "
                         _Strcondition += " convert(nvarchar(MAX),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Col798))=" & 1 & " And "
-                        _Strcondition += "Col746 = Tb69_1.Col746  and "
+                        _Strcondition += " convert(nvarchar(MAX),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Col746)) = convert(nvarchar(MAX),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Tb69_1.Col746))  and "
                         ' This is the not in form of the Form580Fot_shaghel test. Under SQL rules,
                         ' if any value the Tb21 subquery returns is NULL, not in is never true and
                         ' this branch matches no one. A failed DecryptByPassPhrase also yields
@@ -1263,7 +1263,7 @@ Partial Public Class ClsPrsAccess
                         _Strcondition += 4 & ")"
 
                     ' In this branch the 7 case reads Tb32 and adds Col306 IS NULL. The encrypted
-                    ' branch's 7 case reads Tb69 without that test, so this selection can return
+                    ' branch's 7 case lacks that test, so this selection can return
                     ' different people depending on the branch.
                     Case ClsPrs._SelectedType.FormBedehiKosor_Erfaghi_Janbazazan
 
