@@ -76,7 +76,7 @@ Public Class ClsPrs_EnteghalView
         Str &= "Tb22.Mob,"
         Str &= "Tb22.ID_TbPrs,"
 
-        Str &= "TbEnteghal.Maghta,"
+        Str &= "TbEnteghal.maghta_m,"
         Str &= "TbEnteghal.Maghta,"
         Str &= "TbEnteghal.State_Enteghal,"
         Str &= "TbEnteghal.Type_Enteghal,"
