@@ -169,11 +169,9 @@ Public Class ClsTBSakhtiKarPostAccess
                         ' As the first possible filter it adds no " and ". A filter moved ahead of
                         ' it must check _IsWhere like the others.
                         _IsWhere = True
-                        ' The second argument names the parameter. It has to match the name added
-                        ' next with an @ in front, here @ID_TBSakhtiKarPost.
-                        StrQuery += ClsGlobal._GetString_DecryptByPassPhrase("Col880", "ID_TBSakhtiKarPost", _
-                                                                                  ClsGlobal._TypeItem._Select_Condition, False, _
-                                                                                  "", False)
+                        ' Col880 is compared as stored. The parameter name has to match the name
+                        ' added next, here @ID_TBSakhtiKarPost.
+                        StrQuery += "Col880=@ID_TBSakhtiKarPost"
                         _db._lstParameterName.Add("@ID_TBSakhtiKarPost") : _db._lstParameterValue.Add(._ID_TBSakhtiKarPost)
                     End If
                     If ._ID_TbPost <> Nothing Then
