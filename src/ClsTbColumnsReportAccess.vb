@@ -92,10 +92,10 @@ Public Class ClsTbColumnsReportAccess
                     _strWher &= " and "
                 End If
                 _Tedad = True
-                _strWher &= "Tb66.Col729=@Col729"
+                _strWher &= "Tb66.Col728=@Col728"
 
-                _ClsDb._lstParameterName.Add("@Col729")
-                _ClsDb._lstParameterValue.Add(._Id_TbTablesReport)
+                _ClsDb._lstParameterName.Add("@Col728")
+                _ClsDb._lstParameterValue.Add(._CodeTables)
             End If
             If ._Id_TbHdrReport <> 0 Then
                 If _Tedad = True Then

@@ -121,7 +121,7 @@ Public Class ClsTbIfReportAccess
         End With
     End Function
     ''' <summary>
-    ''' Same as _Search, but joined with Tb66 so filters can also use Tb66's Col729, Col730 and
+    ''' Same as _Search, but joined with Tb66 so filters can also use Tb66's Col728, Col730 and
     ''' Col731. The inner join drops Tb68 rows whose Col738 has no matching Tb66.Col729.
     ''' </summary>
     Public Function _SearchView(ByVal _info As ClsTbIfReportView.InfoTable, _
@@ -206,18 +206,16 @@ Public Class ClsTbIfReportAccess
                 _ObjDB._lstParameterValue.Add(._CodeColumns)
             End If
 
-            'Col729
+            'Col728
             If ._CodeTables <> Nothing Then
-                ' The join makes Tb66.Col729 equal Tb68.Col738, so setting _CodeTables and
-                ' _Id_TbTablesReport to different values returns no rows.
                 If _blnFlag = True Then
                     _StrTemp &= " and "
                 End If
                 _blnFlag = True
 
-                _StrTemp &= "Tb66.Col729=@Col729"
+                _StrTemp &= "Tb66.Col728=@Col728"
 
-                _ObjDB._lstParameterName.Add("@Col729")
+                _ObjDB._lstParameterName.Add("@Col728")
                 _ObjDB._lstParameterValue.Add(._CodeTables)
             End If
 
