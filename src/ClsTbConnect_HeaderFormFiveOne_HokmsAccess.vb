@@ -158,7 +158,7 @@ Public Class ClsTbConnect_HeaderFormFiveOne_HokmsAccess
 
                     If ._ID_TbConnect_HeaderFormFiveOne_Hokms <> 0 Then
                         If strWhere <> String.Empty Then strWhere &= " And "
-                        strWhere &= ClsGlobal._GetString_DecryptByPassPhrase("Col1006", "ID_TbConnect_HeaderFormFiveOne_Hokms", ClsGlobal._TypeItem._Select_Condition)
+                        strWhere &= "Col1006=@ID_TbConnect_HeaderFormFiveOne_Hokms"
                         _Class._lstParameterName.Add("@ID_TbConnect_HeaderFormFiveOne_Hokms") : _Class._lstParameterValue.Add(._ID_TbConnect_HeaderFormFiveOne_Hokms)
                     End If
 
@@ -856,7 +856,7 @@ Public Class ClsTbConnect_HeaderFormFiveOne_HokmsAccess
 
                 End If
 
-                strSql &= " Where Col1006=@Col1006"
+                strSql &= " Where Col1006=@ID_TbConnect_HeaderFormFiveOne_Hokms"
                 _Class._lstParameterName.Add("@ID_TbConnect_HeaderFormFiveOne_Hokms") : _Class._lstParameterValue.Add(._ID_TbConnect_HeaderFormFiveOne_Hokms)
             End With
 
@@ -918,7 +918,11 @@ Public Class ClsTbConnect_HeaderFormFiveOne_HokmsAccess
         _Class._StrSql &= " From Tb74"
 
         If _Nserial_Select <> -1 Then
-            _Class._StrSql &= " where Col1010=@Col1010"
+            If (ClsGlobal._Current_DataBase = ClsGlobal._TypeDataBase.Network Or ClsGlobal._Current_DataBase = ClsGlobal._TypeDataBase.Local_SqlExperss) Then
+                _Class._StrSql &= " where convert(nvarchar(MAX),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Col1010))=@Col1010"
+            Else
+                _Class._StrSql &= " where Col1010=@Col1010"
+            End If
             _Class._lstParameterName.Add("@Col1010") : _Class._lstParameterValue.Add(_Nserial_Select)
         End If
 
