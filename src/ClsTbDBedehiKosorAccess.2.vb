@@ -52,7 +52,7 @@ Partial Public Class ClsTbDBedehiKosorAccess
                 ' that the _lst list below is matched against.
                 If ._ID_TbHBedehiKosor <> 0 Then
                     If _Where <> String.Empty Then _Where &= " and "
-                    _Where &= "ID_TbHBedehiKosor=@ID_TbHBedehiKosor"
+                    _Where &= "Col304=@ID_TbHBedehiKosor"
                     objdata._lstParameterName.Add("@ID_TbHBedehiKosor")
                     objdata._lstParameterValue.Add(._ID_TbHBedehiKosor)
                 End If
@@ -476,9 +476,7 @@ Partial Public Class ClsTbDBedehiKosorAccess
 
                 If ._ID_TbHBedehiKosor <> 0 Then
                     If _Where <> String.Empty Then _Where &= " and "
-                    _Where &= _GetString_DecryptByPassPhrase("Col304", "ID_TbHBedehiKosor", _TypeItem._Select_Condition, False, "", False)
-                    objdata._lstParameterName.Add("@ID_TbHBedehiKosor")
-                    objdata._lstParameterValue.Add(._ID_TbHBedehiKosor)
+                    _Where &= _GetString_DecryptByPassPhrase("Col295", "ID_TbHBedehiKosor", _TypeItem._Select_Condition, False, "", False)
                 End If
 
                 If ._DtStart <> String.Empty Then
@@ -676,9 +674,7 @@ Partial Public Class ClsTbDBedehiKosorAccess
 
                 If ._ID_TbHBedehiKosor <> 0 Then
                     If _Where <> String.Empty Then _Where &= " and "
-                    _Where &= _GetString_DecryptByPassPhrase("Col304", "ID_TbHBedehiKosor", _TypeItem._Select_Condition, False, "", False)
-                    objdata._lstParameterName.Add("@ID_TbHBedehiKosor")
-                    objdata._lstParameterValue.Add(._ID_TbHBedehiKosor)
+                    _Where &= _GetString_DecryptByPassPhrase("Col618", "ID_TbHBedehiKosor", _TypeItem._Select_Condition, False, "", False)
                 End If
 
                 ' In the instalment subquery, the header id list is matched against the decrypted
@@ -1313,7 +1309,7 @@ Partial Public Class ClsTbDBedehiKosorAccess
                 If Not IsNothing(_lst) Then
                     If _lst.Count <> 0 Then
                         If _Where <> String.Empty Then _Where &= " and "
-                        _Where &= "Col304" & " in ( " & _lst(0)
+                        _Where &= "Col618" & " in ( " & _lst(0)
                         For i As Integer = 1 To _lst.Count - 1
                             _Where &= "," & _lst(i)
                         Next
