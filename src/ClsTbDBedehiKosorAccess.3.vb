@@ -46,6 +46,8 @@ Partial Public Class ClsTbDBedehiKosorAccess
         _ClsDB._StrSql &= "( " & "Tajmi.Col302=" & 5 & " or " & "Tajmi.Col302=" & 6 & " ) "
         _ClsDB._StrSql &= " Left Outer join Tb31 as HaghTadris on " & "HaghTadris.Col295 = " & "Tb32.Col304" & " And " & "HaghTadris.Col302=" & 1
         _ClsDB._StrSql &= " Left Outer join Tb31 as Sayer on " & "Sayer.Col295 = " & "Tb32.Col304" & " And " & "Sayer.Col302=" & 8
+        ' Unaliased Tb31 of any type, used only by the Tb31 criteria below.
+        _ClsDB._StrSql &= " Left Outer join Tb31 on " & "Tb31.Col295 = " & "Tb32.Col304"
         ' A left join, so rows with no matching Tb17.Col86 are kept with NULL Tb17 columns.
         _ClsDB._StrSql &= " Left Outer join Tb17 on " & "Tb32.Col842 = " & "Tb17.Col86"
 
@@ -614,13 +616,13 @@ Partial Public Class ClsTbDBedehiKosorAccess
                         _StrWhere += " and "
                     End If
                     _flag = True
-                    _StrWhere += "Col303 Is Not NULL"
+                    _StrWhere += "Tb31.Col303 Is Not NULL"
                 Case ClsTbDBedehiKosorView.Selection.NotLogged
                     If _flag = True Then
                         _StrWhere += " and "
                     End If
                     _flag = True
-                    _StrWhere += "Col303 Is  NULL"
+                    _StrWhere += "Tb31.Col303 Is  NULL"
 
             End Select
 
