@@ -637,7 +637,7 @@ Partial Public Class ClsTbDBedehiKosorAccess
             ' A Nothing or empty list adds no condition, so it does not restrict the report. The
             ' ids are written straight into the SQL text rather than as parameters; since the list
             ' holds Long values, only digits and minus signs can appear. Example: a list of 5 and
-            ' 9 gives "Tb31.Col295 in ( 5,9)". A very long list makes the statement text
+            ' 9 gives "Tb32.Col304 in ( 5,9)". A very long list makes the statement text
             ' correspondingly long.
             If Not IsNothing(_lst) Then
                 If Not _lst.Count = 0 Then
@@ -648,7 +648,7 @@ Partial Public Class ClsTbDBedehiKosorAccess
                     End If
                     _flag = True
 
-                    _strWhere &= "Tb31.Col295 in ( " & _lst(0)
+                    _strWhere &= "Tb32.Col304 in ( " & _lst(0)
                     For i As Integer = 1 To _lst.Count - 1
                         _strWhere &= "," & _lst(i)
                     Next
@@ -663,12 +663,12 @@ Partial Public Class ClsTbDBedehiKosorAccess
                     If _flag Then _strWhere &= " and "
                     _flag = True
 
-                    _strWhere &= "Col303 Is Not NULL"
+                    _strWhere &= "COALESCE(Nezam.Col303, Tahsil.Col303, Nehzat.Col303, Tajmi.Col303, HaghTadris.Col303, Sayer.Col303) Is Not NULL"
                 Case ClsTbDBedehiKosorView.Selection.NotLogged
                     If _flag Then _strWhere &= " and "
                     _flag = True
 
-                    _strWhere &= "Col303 Is  NULL"
+                    _strWhere &= "COALESCE(Nezam.Col303, Tahsil.Col303, Nehzat.Col303, Tajmi.Col303, HaghTadris.Col303, Sayer.Col303) Is  NULL"
             End Select
         End With
 
