@@ -12,6 +12,7 @@ Partial Public Class ClsTbDBedehiKosorAccess
         Dim ClsDB As New ClsDataBase
         Dim _where As String = String.Empty
         Dim _whereFlag As Boolean = False
+        Dim _orderBy As String = " order by DtStart"
         With _info
             ' Decrypted columns are used only when no explicit database type is given and the
             ' current database is Network or Local_SqlExperss. Every other case, including an
@@ -211,12 +212,10 @@ Partial Public Class ClsTbDBedehiKosorAccess
                         _whereFlag = True
                         _where &= " convert(nvarchar(MAX),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Col303)) Is  NULL"
 
-                    ' Sorted appends its text to _where without setting _whereFlag. The text
-                    ' therefore reaches the query only when some other filter has already set the
-                    ' flag, and it then sits before the later conditions and the final "order by
-                    ' DtStart".
+                    ' Sorted sets the ordering used after all conditions and adds no condition
+                    ' to _where.
                     Case ClsTbDBedehiKosorData.Selection.Sorted
-                        _where &= " order by Col294 Desc "
+                        _orderBy = " order by Col294 Desc, DtStart"
                 End Select
             Else
                 ' The plain-column branch compares Col columns directly against the same parameter
@@ -404,7 +403,7 @@ Partial Public Class ClsTbDBedehiKosorAccess
 
                     ' The same placement rule for "order by" applies as in the encrypted branch.
                     Case ClsTbDBedehiKosorData.Selection.Sorted
-                        _where &= " order by Col294 Desc "
+                        _orderBy = " order by Col294 Desc, DtStart"
                 End Select
             End If
             ' This filter is applied after both branches, with the same plain comparison on Col294
@@ -426,9 +425,9 @@ Partial Public Class ClsTbDBedehiKosorAccess
         If _whereFlag Then
             ClsDB._StrSql &= " Where " & _where
         End If
-        ' The result is always ordered by DtStart, and this clause is appended after all
-        ' conditions.
-        ClsDB._StrSql &= " order by DtStart"
+        ' The result is ordered by DtStart (after Col294 descending for Sorted), and this clause
+        ' is appended after all conditions.
+        ClsDB._StrSql &= _orderBy
         ' A new, empty ClsTbDBedehiKosorData is handed to _ReadData to receive the rows, using the
         ' same database type and path that chose the branch above.
         Return ClsDB._ReadData(New ClsTbDBedehiKosorData, _Var_TypeDataBase, _StrPath)
