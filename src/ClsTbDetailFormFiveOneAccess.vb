@@ -903,7 +903,12 @@ Public Class ClsTbDetailFormFiveOneAccess
         ' -1 means no source header. Without the where, every row in Tb76 is copied under the new
         ' header.
         If _Nserial_Select <> -1 Then
-            Db._StrSql += " where Col1031=@Col1031"
+            If _Current_DataBase = _TypeDataBase.Network Or _Current_DataBase = _TypeDataBase.Local_SqlExperss Then
+                ' Col1031 holds ciphertext here, so its decrypted value is compared with the id.
+                Db._StrSql += " where " & _GetString_DecryptByPassPhrase("Col1031", "Col1031", _TypeItem._Select_Condition, False, "", False)
+            Else
+                Db._StrSql += " where Col1031=@Col1031"
+            End If
             Db._lstParameterName.Add("@Col1031") : Db._lstParameterValue.Add(CStr(_Nserial_Select))
         End If
 

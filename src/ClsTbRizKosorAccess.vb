@@ -1890,7 +1890,11 @@ Public Class ClsTbRizKosorAccess
         ' -1 is the only value that skips the filter. Zero is treated as an ordinary header id and
         ' copies the rows whose Col1028 is 0.
         If _Nserial_Select <> -1 Then
-            MyClsDataBase._StrSql &= " where Col1028=@Col1028"
+            If ClsGlobal._Current_DataBase = ClsGlobal._TypeDataBase.Network Or ClsGlobal._Current_DataBase = ClsGlobal._TypeDataBase.Local_SqlExperss Then
+                MyClsDataBase._StrSql &= " where convert(nvarchar(MAX),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Col1028))=@Col1028"
+            Else
+                MyClsDataBase._StrSql &= " where Col1028=@Col1028"
+            End If
             MyClsDataBase._lstParameterName.Add("@Col1028")
             MyClsDataBase._lstParameterValue.Add(_Nserial_Select)
         End If
