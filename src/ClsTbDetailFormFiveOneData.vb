@@ -219,27 +219,28 @@ Public Class ClsTbDetailFormFiveOneData
                 ' Only the fields after it go through DecryptByPassPhrase.
                 sSQL = sSQL & _TablesName & "." & _ID_TbDetailFormFiveOne & " as " & _ID_TbDetailFormFiveOne & ","
                 sSQL = sSQL & ClsGlobal._GetString_DecryptByPassPhrase(_TablesName & "." & _ID_TbHeaderFormFiveOne, _ID_TbHeaderFormFiveOne, ClsGlobal._TypeItem._Select_Hedear, False, "", False) & ","
-                sSQL = sSQL & ClsGlobal._GetString_DecryptByPassPhrase(_TablesName & "." & _DtRegister_TbDetailFormFiveOne, _DtRegister_TbDetailFormFiveOne, ClsGlobal._TypeItem._Select_Hedear, False, "", False)
-                sSQL = sSQL & ClsGlobal._GetString_DecryptByPassPhrase(_TablesName & "." & _ID_TbUser_TbDetailFormFiveOne, _ID_TbUser_TbDetailFormFiveOne, ClsGlobal._TypeItem._Select_Hedear, False, "", False)
-                sSQL = sSQL & ClsGlobal._GetString_DecryptByPassPhrase(_TablesName & "." & _TimeRegister_TbDetailFormFiveOne, _TimeRegister_TbDetailFormFiveOne, ClsGlobal._TypeItem._Select_Hedear, False, "", False)
-                sSQL = sSQL & ClsGlobal._GetString_DecryptByPassPhrase(_TablesName & "." & _Code_TbDetailFormFiveOne, _Code_TbDetailFormFiveOne, ClsGlobal._TypeItem._Select_Hedear, False, "", False)
-                sSQL = sSQL & ClsGlobal._GetString_DecryptByPassPhrase(_TablesName & "." & _FiCurrentMonth_TbDetailFormFiveOne, _FiCurrentMonth_TbDetailFormFiveOne, ClsGlobal._TypeItem._Select_Hedear, False, "", False)
-                sSQL = sSQL & ClsGlobal._GetString_DecryptByPassPhrase(_TablesName & "." & _FiLastMonth_TbDetailFormFiveOne, _FiLastMonth_TbDetailFormFiveOne, ClsGlobal._TypeItem._Select_Hedear, False, "", False)
-                sSQL = sSQL & ClsGlobal._GetString_DecryptByPassPhrase(_TablesName & "." & _FiLastYear_TbDetailFormFiveOne, _FiLastYear_TbDetailFormFiveOne, ClsGlobal._TypeItem._Select_Hedear, False, "", False)
+                sSQL = sSQL & ClsGlobal._GetString_DecryptByPassPhrase(_TablesName & "." & _DtRegister_TbDetailFormFiveOne, _DtRegister_TbDetailFormFiveOne, ClsGlobal._TypeItem._Select_Hedear, False, "", False) & ","
+                sSQL = sSQL & ClsGlobal._GetString_DecryptByPassPhrase(_TablesName & "." & _ID_TbUser_TbDetailFormFiveOne, _ID_TbUser_TbDetailFormFiveOne, ClsGlobal._TypeItem._Select_Hedear, False, "", False) & ","
+                sSQL = sSQL & ClsGlobal._GetString_DecryptByPassPhrase(_TablesName & "." & _TimeRegister_TbDetailFormFiveOne, _TimeRegister_TbDetailFormFiveOne, ClsGlobal._TypeItem._Select_Hedear, False, "", False) & ","
+                sSQL = sSQL & ClsGlobal._GetString_DecryptByPassPhrase(_TablesName & "." & _Code_TbDetailFormFiveOne, _Code_TbDetailFormFiveOne, ClsGlobal._TypeItem._Select_Hedear, False, "", False) & ","
+                sSQL = sSQL & ClsGlobal._GetString_DecryptByPassPhrase(_TablesName & "." & _FiCurrentMonth_TbDetailFormFiveOne, _FiCurrentMonth_TbDetailFormFiveOne, ClsGlobal._TypeItem._Select_Hedear, False, "", False) & ","
+                sSQL = sSQL & ClsGlobal._GetString_DecryptByPassPhrase(_TablesName & "." & _FiLastMonth_TbDetailFormFiveOne, _FiLastMonth_TbDetailFormFiveOne, ClsGlobal._TypeItem._Select_Hedear, False, "", False) & ","
+                sSQL = sSQL & ClsGlobal._GetString_DecryptByPassPhrase(_TablesName & "." & _FiLastYear_TbDetailFormFiveOne, _FiLastYear_TbDetailFormFiveOne, ClsGlobal._TypeItem._Select_Hedear, False, "", False) & ","
                 ' The sum is computed in SQL from the decrypted figures. A figure that is NULL, or
                 ' that fails to decrypt, is replaced by 0, so it does not turn the whole sum into
                 ' NULL.
                 sSQL = sSQL & "COALESCE(convert(nvarchar(MAX),DecryptByPassPhrase('" & ClsDataBase._Keys & "'," & _TablesName & "." & _FiCurrentMonth_TbDetailFormFiveOne & ")) , 0 ) + "
                 sSQL = sSQL & "COALESCE(convert(nvarchar(MAX),DecryptByPassPhrase('" & ClsDataBase._Keys & "'," & _TablesName & "." & _FiLastMonth_TbDetailFormFiveOne & ")) , 0 ) + "
                 sSQL = sSQL & "COALESCE(convert(nvarchar(MAX),DecryptByPassPhrase('" & ClsDataBase._Keys & "'," & _TablesName & "." & _FiLastYear_TbDetailFormFiveOne & ")) , 0 ) as " & _SumCurrentRow_TbDetailFormFiveOne & ","
-                sSQL = sSQL & ClsGlobal._GetString_DecryptByPassPhrase(_TablesName & "." & _ID_TbPrs, _ID_TbPrs, ClsGlobal._TypeItem._Select_Hedear, False, "", False)
-                sSQL = sSQL & ClsGlobal._GetString_DecryptByPassPhrase(_TablesName & "." & _ID_TbDetailFormFiveOne_Transfer, _ID_TbDetailFormFiveOne_Transfer, ClsGlobal._TypeItem._Select_Hedear, False, "", False)
-                sSQL = sSQL & ClsGlobal._GetString_DecryptByPassPhrase(_TablesName & "." & _Month_TbDetailFormFiveOne, _Month_TbDetailFormFiveOne, ClsGlobal._TypeItem._Select_Hedear, False, "", False)
+                sSQL = sSQL & ClsGlobal._GetString_DecryptByPassPhrase(_TablesName & "." & _ID_TbPrs, _ID_TbPrs, ClsGlobal._TypeItem._Select_Hedear, False, "", False) & ","
+                sSQL = sSQL & ClsGlobal._GetString_DecryptByPassPhrase(_TablesName & "." & _ID_TbDetailFormFiveOne_Transfer, _ID_TbDetailFormFiveOne_Transfer, ClsGlobal._TypeItem._Select_Hedear, False, "", False) & ","
+                sSQL = sSQL & ClsGlobal._GetString_DecryptByPassPhrase(_TablesName & "." & _Month_TbDetailFormFiveOne, _Month_TbDetailFormFiveOne, ClsGlobal._TypeItem._Select_Hedear, False, "", False) & ","
                 sSQL = sSQL & ClsGlobal._GetString_DecryptByPassPhrase(_TablesName & "." & _Year_TbDetailFormFiveOne, _Year_TbDetailFormFiveOne, ClsGlobal._TypeItem._Select_Hedear, False, "", False)
             ' Returns the bare stored column names with no aliases. Readers of this result have to
             ' address the columns by their _Col_ names, not by the field names.
             Case ClsGlobal._Type_Value_Return._Select_Source_Without_Caption
                 sSQL = sSQL & _TablesName & "." & _Col_ID_TbDetailFormFiveOne & ","
+                sSQL = sSQL & _TablesName & "." & _Col_ID_TbHeaderFormFiveOne & ","
                 sSQL = sSQL & _TablesName & "." & _Col_DtRegister_TbDetailFormFiveOne & ","
                 sSQL = sSQL & _TablesName & "." & _Col_ID_TbUser_TbDetailFormFiveOne & ","
                 sSQL = sSQL & _TablesName & "." & _Col_TimeRegister_TbDetailFormFiveOne & ","
