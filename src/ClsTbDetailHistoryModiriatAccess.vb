@@ -475,7 +475,7 @@ Public Class ClsTbDetailHistoryModiriatAccess
                             db._lstParameterValue.Add(._Month_TbDetailHistoryModiriat)
                         End If
 
-                        If ._Day_TbDetailHistoryModiriat <> 0 Or ._Update_Month_TbDetailHistoryModiriat = _Updated._Yes Then
+                        If ._Day_TbDetailHistoryModiriat <> 0 Or ._Update_Day_TbDetailHistoryModiriat = _Updated._Yes Then
                             If I = True Then
                                 No_Select += IL
                                 No_Values += IL
@@ -672,7 +672,7 @@ Public Class ClsTbDetailHistoryModiriatAccess
                             db._lstParameterValue.Add(._Month_TbDetailHistoryModiriat)
                         End If
 
-                        If ._Day_TbDetailHistoryModiriat <> 0 Or ._Update_Month_TbDetailHistoryModiriat = _Updated._Yes Then
+                        If ._Day_TbDetailHistoryModiriat <> 0 Or ._Update_Day_TbDetailHistoryModiriat = _Updated._Yes Then
                             If I = True Then
                                 No_Select += IL
                                 No_Values += IL
