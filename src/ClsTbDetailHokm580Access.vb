@@ -25,7 +25,6 @@ Public Class ClsTbDetailHokm580Access
         str_sql &= "Post_TbHeaderHokm580 nvarchar(max) Null,"
         str_sql &= "RotbeShoghli_TbHeaderHokm580 nvarchar(max) Null,"
         str_sql &= "PerfectTalent_TbHeaderHokm580 nvarchar(max) Null,"
-        str_sql &= "PerfectTalent_TbHeaderHokm580 nvarchar(max) Null,"
 
         str_sql &= "ID_TbPrs nvarchar(max) Null,"
         str_sql &= "ID_TbH580 nvarchar(max) Null,"
@@ -48,7 +47,6 @@ Public Class ClsTbDetailHokm580Access
 
         str_sql &= "Tabaghe_Hokm_TbHeaderHokm580 nvarchar(max) Null,"
         str_sql &= "RotbeShoghli_Hokm_TbHeaderHokm580 nvarchar(max) Null,"
-        str_sql &= "PerfectTalent_Hokm_TbHeaderHokm580 nvarchar(max) Null,"
         str_sql &= "PerfectTalent_Hokm_TbHeaderHokm580 nvarchar(max) Null,"
         str_sql &= "RotbeHerfei_Hokm_TbHeaderHokm580 nvarchar(max) Null,"
         str_sql &= "GradeRotbe_Hokm_TbHeaderHokm580 nvarchar(max) Null,"
@@ -337,7 +335,6 @@ Public Class ClsTbDetailHokm580Access
         objClsDataBase._StrSql &= "Post_TbHeaderHokm580 nvarchar(1000) Null,"
         objClsDataBase._StrSql &= "RotbeShoghli_TbHeaderHokm580 numeric(18,0) Null,"
         objClsDataBase._StrSql &= "PerfectTalent_TbHeaderHokm580 numeric(18,0) Null,"
-        objClsDataBase._StrSql &= "PerfectTalent_TbHeaderHokm580 numeric(18,0) Null,"
         objClsDataBase._StrSql &= "Sal_TbHeaderHokm580 numeric(18,0) Null,"
         objClsDataBase._StrSql &= "Raste_TbHeaderHokm580 numeric(18,0) Null,"
         objClsDataBase._StrSql &= "Tabaghe_TbHeaderHokm580 numeric(18,0) Null,"
@@ -356,7 +353,6 @@ Public Class ClsTbDetailHokm580Access
         objClsDataBase._StrSql &= "Show_None_Calc_TbHeaderHokm580 numeric(5,0) null,"
         objClsDataBase._StrSql &= "Tabaghe_Hokm_TbHeaderHokm580 numeric(18,0) null,"
         objClsDataBase._StrSql &= "RotbeShoghli_Hokm_TbHeaderHokm580 numeric(18,0) null,"
-        objClsDataBase._StrSql &= "PerfectTalent_Hokm_TbHeaderHokm580 numeric(18,0) null,"
         objClsDataBase._StrSql &= "PerfectTalent_Hokm_TbHeaderHokm580 numeric(18,0) null,"
         objClsDataBase._StrSql &= "RotbeHerfei_Hokm_TbHeaderHokm580 numeric(18,0) null,"
         objClsDataBase._StrSql &= "GradeRotbe_Hokm_TbHeaderHokm580 numeric(18,0) null,"
@@ -1152,7 +1148,6 @@ Public Class ClsTbDetailHokm580Access
         Try
             strWhere = String.Empty
             objClsDataBase = New ClsDataBase
-            objClsDataBase._StrSql &= " From Tb05"
             With InfoClsTbDetailHokm580Data
                 ' The Network and Local_SqlExperss paths compare decrypted text. Any other
                 ' database compares the stored columns directly.
@@ -1243,14 +1238,6 @@ Public Class ClsTbDetailHokm580Access
                         strWhere &= ClsGlobal._GetString_DecryptByPassPhrase("Col1505", "ID_TbPrs", _TypeItem._Select_Condition, False, "", False)
                         objClsDataBase._lstParameterName.Add("@ID_TbPrs")
                         objClsDataBase._lstParameterValue.Add(CStr(._ID_TbPrs))
-                    End If
-                    If ._ID_TbDetailHokm580 <> 0 Then
-                        If strWhere <> String.Empty Then
-                            strWhere &= " And "
-                        End If
-                        strWhere &= ClsGlobal._GetString_DecryptByPassPhrase("Col1502", "ID_TbDetailHokm580", _TypeItem._Select_Condition, False, "", False)
-                        objClsDataBase._lstParameterName.Add("@ID_TbDetailHokm580")
-                        objClsDataBase._lstParameterValue.Add(CStr(._ID_TbDetailHokm580))
                     End If
                 Else
                     objClsDataBase._StrSql &= " Select " & ClsTbDetailHokm580Data._GetSqlCommand(_Type_Value_Return._Select_Source_By_Caption)
@@ -1344,6 +1331,7 @@ Public Class ClsTbDetailHokm580Access
                     End If
                 End If
             End With
+            objClsDataBase._StrSql &= " From Tb05"
             ' With no condition, every row of Tb05 is read.
             If strWhere <> String.Empty Then
                 objClsDataBase._StrSql &= " WHERE " & strWhere
@@ -1928,11 +1916,11 @@ Public Class ClsTbDetailHokm580Access
         objClsDataBase._StrSql &= " Delete From Tb05"
         If ClsGlobal._Current_DataBase = _TypeDataBase.Network Or ClsGlobal._Current_DataBase = _TypeDataBase.Local_SqlExperss Then
             objClsDataBase._StrSql &= " Where convert(nvarchar(MAX),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Col1501"
-            objClsDataBase._StrSql &= ")) Not in(Select convert(nvarchar(MAX),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Col1501)) From Tb05"
+            objClsDataBase._StrSql &= ")) Not in(Select Col1454 From Tb85"
             objClsDataBase._StrSql &= " ) And convert(nvarchar(MAX),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Col1501))  Is  NOT NULL"
         Else
             objClsDataBase._StrSql &= " Where Col1501"
-            objClsDataBase._StrSql &= " Not in(Select Col1501 From Tb05"
+            objClsDataBase._StrSql &= " Not in(Select Col1454 From Tb85"
             objClsDataBase._StrSql &= " ) And Col1501  Is  NOT NULL"
         End If
         Return objClsDataBase._ExecuteData(_TypeDataBase.None, "", False)
@@ -1954,6 +1942,14 @@ Public Class ClsTbDetailHokm580Access
         End If
         objClsDataBase._lstParameterName.Add("@ID_TbPrs")
         objClsDataBase._lstParameterValue.Add(_Nserial)
+        If _lst.Count = 0 Then
+            If ClsGlobal._Current_DataBase = _TypeDataBase.Network Or ClsGlobal._Current_DataBase = _TypeDataBase.Local_SqlExperss Then
+                objClsDataBase._StrSql &= " and convert(nvarchar(MAX),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Col1501))  Is  NOT NULL"
+            Else
+                objClsDataBase._StrSql &= " and Col1501  Is  NOT NULL"
+            End If
+            Return objClsDataBase._ExecuteData(_TypeDataBase.None, "", False)
+        End If
         If ClsGlobal._Current_DataBase = _TypeDataBase.Network Or ClsGlobal._Current_DataBase = _TypeDataBase.Local_SqlExperss Then
             objClsDataBase._StrSql &= " and convert(nvarchar(MAX),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Col1501)) not in ("
         Else
@@ -2063,6 +2059,7 @@ Public Class ClsTbDetailHokm580Access
         Dim strValues As String
         Dim str_sql As String
         Dim dr As DataRow
+        Dim intRow As Integer
         Try
             _Bool = False
             strSeparator = ","
@@ -2076,6 +2073,7 @@ Public Class ClsTbDetailHokm580Access
                 ' values in the columns that are included only when nonzero, or the column counts
                 ' disagree. A union also drops rows that are equal in every column.
                 For Each dr In objClsTbDetailHokm580Data.Rows
+                    intRow += 1
                     _Bool = False
                     strFields = String.Empty
                     strValues &= " Select  "
@@ -2086,8 +2084,8 @@ Public Class ClsTbDetailHokm580Access
                         End If
                         _Bool = True
                         strFields &= "Col1503"
-                        strValues &= ClsGlobal._GetString_EncryptByPassPhrase("ID_TbDetailHokm580_Transfer", "ID_TbDetailHokm580_Transfer", _TypeItem._Insert_Value)
-                        objClsDataBase._lstParameterName.Add("@ID_TbDetailHokm580_Transfer")
+                        strValues &= ClsGlobal._GetString_EncryptByPassPhrase("ID_TbDetailHokm580_Transfer" & intRow, "ID_TbDetailHokm580_Transfer" & intRow, _TypeItem._Insert_Value)
+                        objClsDataBase._lstParameterName.Add("@ID_TbDetailHokm580_Transfer" & intRow)
                         objClsDataBase._lstParameterValue.Add(CStr(dr("ID_TbDetailHokm580_Transfer")))
                     End If
                     If dr("CodePardakht") <> 0 Then
@@ -2097,8 +2095,8 @@ Public Class ClsTbDetailHokm580Access
                         End If
                         _Bool = True
                         strFields &= "Col1496"
-                        strValues &= ClsGlobal._GetString_EncryptByPassPhrase("CodePardakht", "CodePardakht", _TypeItem._Insert_Value)
-                        objClsDataBase._lstParameterName.Add("@CodePardakht")
+                        strValues &= ClsGlobal._GetString_EncryptByPassPhrase("CodePardakht" & intRow, "CodePardakht" & intRow, _TypeItem._Insert_Value)
+                        objClsDataBase._lstParameterName.Add("@CodePardakht" & intRow)
                         objClsDataBase._lstParameterValue.Add(CStr(dr("CodePardakht")))
                     End If
                     If dr("Sal_TbDetailHokm580") <> 0 Then
@@ -2108,8 +2106,8 @@ Public Class ClsTbDetailHokm580Access
                         End If
                         _Bool = True
                         strFields &= "Col1504"
-                        strValues &= ClsGlobal._GetString_EncryptByPassPhrase("Sal_TbDetailHokm580", "Sal_TbDetailHokm580", _TypeItem._Insert_Value)
-                        objClsDataBase._lstParameterName.Add("@Sal_TbDetailHokm580")
+                        strValues &= ClsGlobal._GetString_EncryptByPassPhrase("Sal_TbDetailHokm580" & intRow, "Sal_TbDetailHokm580" & intRow, _TypeItem._Insert_Value)
+                        objClsDataBase._lstParameterName.Add("@Sal_TbDetailHokm580" & intRow)
                         objClsDataBase._lstParameterValue.Add(CStr(dr("Sal_TbDetailHokm580")))
                     End If
                     If _Bool Then
@@ -2118,8 +2116,8 @@ Public Class ClsTbDetailHokm580Access
                     End If
                     _Bool = True
                     strFields &= "Col1497"
-                    strValues &= ClsGlobal._GetString_EncryptByPassPhrase("Fi_Form580", "Fi_Form580", _TypeItem._Insert_Value)
-                    objClsDataBase._lstParameterName.Add("@Fi_Form580")
+                    strValues &= ClsGlobal._GetString_EncryptByPassPhrase("Fi_Form580" & intRow, "Fi_Form580" & intRow, _TypeItem._Insert_Value)
+                    objClsDataBase._lstParameterName.Add("@Fi_Form580" & intRow)
                     objClsDataBase._lstParameterValue.Add(CStr(dr("Fi_Form580")))
                     If _Bool Then
                         strFields &= strSeparator
@@ -2127,8 +2125,8 @@ Public Class ClsTbDetailHokm580Access
                     End If
                     _Bool = True
                     strFields &= "Col1498"
-                    strValues &= ClsGlobal._GetString_EncryptByPassPhrase("Fi_Hokm", "Fi_Hokm", _TypeItem._Insert_Value)
-                    objClsDataBase._lstParameterName.Add("@Fi_Hokm")
+                    strValues &= ClsGlobal._GetString_EncryptByPassPhrase("Fi_Hokm" & intRow, "Fi_Hokm" & intRow, _TypeItem._Insert_Value)
+                    objClsDataBase._lstParameterName.Add("@Fi_Hokm" & intRow)
                     objClsDataBase._lstParameterValue.Add(CStr(dr("Fi_Hokm")))
                     If _Bool Then
                         strFields &= strSeparator
@@ -2136,8 +2134,8 @@ Public Class ClsTbDetailHokm580Access
                     End If
                     _Bool = True
                     strFields &= "Col1499"
-                    strValues &= ClsGlobal._GetString_EncryptByPassPhrase("Score_Form580", "Score_Form580", _TypeItem._Insert_Value)
-                    objClsDataBase._lstParameterName.Add("@Score_Form580")
+                    strValues &= ClsGlobal._GetString_EncryptByPassPhrase("Score_Form580" & intRow, "Score_Form580" & intRow, _TypeItem._Insert_Value)
+                    objClsDataBase._lstParameterName.Add("@Score_Form580" & intRow)
                     objClsDataBase._lstParameterValue.Add(CStr(dr("Score_Form580")))
                     If _Bool Then
                         strFields &= strSeparator
@@ -2145,8 +2143,8 @@ Public Class ClsTbDetailHokm580Access
                     End If
                     _Bool = True
                     strFields &= "Col1500"
-                    strValues &= ClsGlobal._GetString_EncryptByPassPhrase("Score_Hokm", "Score_Hokm", _TypeItem._Insert_Value)
-                    objClsDataBase._lstParameterName.Add("@Score_Hokm")
+                    strValues &= ClsGlobal._GetString_EncryptByPassPhrase("Score_Hokm" & intRow, "Score_Hokm" & intRow, _TypeItem._Insert_Value)
+                    objClsDataBase._lstParameterName.Add("@Score_Hokm" & intRow)
                     objClsDataBase._lstParameterValue.Add(CStr(dr("Score_Hokm")))
                     If dr("ID_TbHeaderHokm580") <> 0 Then
                         If _Bool Then
@@ -2155,8 +2153,8 @@ Public Class ClsTbDetailHokm580Access
                         End If
                         _Bool = True
                         strFields &= "Col1501"
-                        strValues &= ClsGlobal._GetString_EncryptByPassPhrase("ID_TbHeaderHokm580", "ID_TbHeaderHokm580", _TypeItem._Insert_Value)
-                        objClsDataBase._lstParameterName.Add("@ID_TbHeaderHokm580")
+                        strValues &= ClsGlobal._GetString_EncryptByPassPhrase("ID_TbHeaderHokm580" & intRow, "ID_TbHeaderHokm580" & intRow, _TypeItem._Insert_Value)
+                        objClsDataBase._lstParameterName.Add("@ID_TbHeaderHokm580" & intRow)
                         objClsDataBase._lstParameterValue.Add(CStr(dr("ID_TbHeaderHokm580")))
                     End If
                     If dr("ID_TbPrs") <> 0 Then
@@ -2166,13 +2164,13 @@ Public Class ClsTbDetailHokm580Access
                         End If
                         _Bool = True
                         strFields &= "Col1505"
-                        strValues &= ClsGlobal._GetString_EncryptByPassPhrase("ID_TbPrs", "ID_TbPrs", _TypeItem._Insert_Value)
-                        objClsDataBase._lstParameterName.Add("ID_TbPrs")
+                        strValues &= ClsGlobal._GetString_EncryptByPassPhrase("ID_TbPrs" & intRow, "ID_TbPrs" & intRow, _TypeItem._Insert_Value)
+                        objClsDataBase._lstParameterName.Add("@ID_TbPrs" & intRow)
                         objClsDataBase._lstParameterValue.Add(CStr(dr("ID_TbPrs")))
                     End If
                     strValues &= " union "
                 Next
-                strValues = strValues.Remove(strValues.Length - " union ".Length - 1, " union ".Length)
+                strValues = strValues.Remove(strValues.Length - " union ".Length, " union ".Length)
                 If strFields.Trim = String.Empty Or strValues.Trim = String.Empty Then
                     Return True
                 End If
@@ -2275,7 +2273,7 @@ Public Class ClsTbDetailHokm580Access
             Return True
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Information, "خطا در وارد کردن اطلاعات")
-            Return True
+            Return False
         End Try
     End Function
 End Class

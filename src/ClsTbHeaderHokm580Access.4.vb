@@ -72,11 +72,11 @@ Partial Public Class ClsTbHeaderHokm580Access
 
             If ClsGlobal._Current_DataBase = ClsGlobal._TypeDataBase.Network Or ClsGlobal._Current_DataBase = ClsGlobal._TypeDataBase.Local_SqlExperss Then
                 ._StrSql &= " Where convert(nvarchar(MAX),DecryptByPassPhrase('" & _Keys & "',Col1456"
-                ._StrSql &= ")) Not in(Select convert(nvarchar(MAX),DecryptByPassPhrase('" & _Keys & "',Col1456)) From Tb85"
+                ._StrSql &= ")) Not in(Select Col744 From Tb69"
                 ._StrSql &= " ) And convert(nvarchar(MAX),DecryptByPassPhrase('" & _Keys & "',Col1456))  Is  NOT NULL"
             Else
                 ._StrSql &= " Where Col1456"
-                ._StrSql &= " Not in(Select Col1456 From Tb85"
+                ._StrSql &= " Not in(Select Col744 From Tb69"
                 ._StrSql &= " ) And Col1456  Is  NOT NULL"
             End If
         End With
@@ -102,6 +102,7 @@ Partial Public Class ClsTbHeaderHokm580Access
             ._lstParameterValue.Add(_Nserial)
         End With
 
+        If _lst.Count = 0 Then Return _Bd._ExecuteData(ClsGlobal._TypeDataBase.None)
         ' This keeps only the person's rows whose Col1454 is in _lst. For example, person 7 with
         ' rows 1, 2 and 3 and _lst = {1, 3} loses row 2.
         With _Bd

@@ -1536,6 +1536,7 @@ Public Class ClsTbOneAccess
         End If
         X._lstParameterName.Add("@Id_TbPrs")
         X._lstParameterValue.Add(_Nserial)
+        If _lst.Count = 0 Then Return X._ExecuteData(ClsGlobal._TypeDataBase.None, "", False)
         X._StrSql &= " and Col190 not in ("
         If _lst.Count <> 0 Then
             X._StrSql &= _lst(0)

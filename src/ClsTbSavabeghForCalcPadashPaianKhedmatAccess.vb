@@ -675,6 +675,7 @@ Public Class ClsTbSavabeghForCalcPadashPaianKhedmatAccess
 		End If
 		_db._lstParameterName.Add("@Id_TbPrs")
 		_db._lstParameterValue.Add(_Nserial)
+		If _lst.Count = 0 Then Return _db._ExecuteData
 		' The kept ids are written into the text as numbers. Col2369 is plain, so no decryption is
 		' needed here.
 		_db._StrSql &= " and Col2369 not in ("
