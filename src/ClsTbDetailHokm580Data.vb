@@ -131,6 +131,7 @@ Public Class ClsTbDetailHokm580Data
                 _sql += ClsGlobal._GetString_DecryptByPassPhrase(_Col_Score_Form580, _Col_Score_Form580, ClsGlobal._TypeItem._Insert_Value, False) & ","
                 _sql += ClsGlobal._GetString_DecryptByPassPhrase(_Col_Score_Hokm, _Col_Score_Hokm, ClsGlobal._TypeItem._Insert_Value, False) & ","
                 _sql += ClsGlobal._GetString_DecryptByPassPhrase(_Col_ID_TbHeaderHokm580, _Col_ID_TbHeaderHokm580, ClsGlobal._TypeItem._Insert_Value, False) & ","
+                _sql += ClsGlobal._GetString_DecryptByPassPhrase(_Col_ID_TbDetailHokm580_Transfer, _Col_ID_TbDetailHokm580_Transfer, ClsGlobal._TypeItem._Insert_Value, False) & ","
                 _sql += ClsGlobal._GetString_DecryptByPassPhrase(_Col_Sal_TbDetailHokm580, _Col_Sal_TbDetailHokm580, ClsGlobal._TypeItem._Insert_Value, False) & ","
                 _sql += ClsGlobal._GetString_DecryptByPassPhrase(_Col_ID_TbPrs, _Col_ID_TbPrs, ClsGlobal._TypeItem._Insert_Value, False)
             ' Uses readable names qualified by the table name, so it only fits a source whose
@@ -149,18 +150,18 @@ Public Class ClsTbDetailHokm580Data
             Case ClsGlobal._Type_Value_Return._Select_Header_By_DecryptByPassPhrase
                 ' This branch uses the literal "Tb05" rather than _TablesName, so renaming the
                 ' table constant does not change it.
-                _sql += ClsGlobal._GetString_DecryptByPassPhrase("Tb05" & _CodePardakht, _CodePardakht, ClsGlobal._TypeItem._Select_Hedear, False) & ","
-                _sql += ClsGlobal._GetString_DecryptByPassPhrase("Tb05" & _Fi_Form580, _Fi_Form580, ClsGlobal._TypeItem._Select_Hedear, False) & ","
-                _sql += ClsGlobal._GetString_DecryptByPassPhrase("Tb05" & _Fi_Hokm, _Fi_Hokm, ClsGlobal._TypeItem._Select_Hedear, False) & ","
-                _sql += ClsGlobal._GetString_DecryptByPassPhrase("Tb05" & _Score_Form580, _Score_Form580, ClsGlobal._TypeItem._Select_Hedear, False) & ","
-                _sql += ClsGlobal._GetString_DecryptByPassPhrase("Tb05" & _Score_Hokm, _Score_Hokm, ClsGlobal._TypeItem._Select_Hedear, False) & ","
-                _sql += ClsGlobal._GetString_DecryptByPassPhrase("Tb05" & _ID_TbHeaderHokm580, _ID_TbHeaderHokm580, ClsGlobal._TypeItem._Select_Hedear, False) & ","
+                _sql += ClsGlobal._GetString_DecryptByPassPhrase("Tb05." & _CodePardakht, _CodePardakht, ClsGlobal._TypeItem._Select_Hedear, False) & ","
+                _sql += ClsGlobal._GetString_DecryptByPassPhrase("Tb05." & _Fi_Form580, _Fi_Form580, ClsGlobal._TypeItem._Select_Hedear, False) & ","
+                _sql += ClsGlobal._GetString_DecryptByPassPhrase("Tb05." & _Fi_Hokm, _Fi_Hokm, ClsGlobal._TypeItem._Select_Hedear, False) & ","
+                _sql += ClsGlobal._GetString_DecryptByPassPhrase("Tb05." & _Score_Form580, _Score_Form580, ClsGlobal._TypeItem._Select_Hedear, False) & ","
+                _sql += ClsGlobal._GetString_DecryptByPassPhrase("Tb05." & _Score_Hokm, _Score_Hokm, ClsGlobal._TypeItem._Select_Hedear, False) & ","
+                _sql += ClsGlobal._GetString_DecryptByPassPhrase("Tb05." & _ID_TbHeaderHokm580, _ID_TbHeaderHokm580, ClsGlobal._TypeItem._Select_Hedear, False) & ","
                 ' The detail ID is the only column read directly here. It is still aliased to its
                 ' readable name, so every result column name matches this table.
                 _sql += _TablesName & "." & _ID_TbDetailHokm580 & " as " & _ID_TbDetailHokm580 & ","
-                _sql += ClsGlobal._GetString_DecryptByPassPhrase("Tb05" & _ID_TbDetailHokm580_Transfer, _ID_TbDetailHokm580_Transfer, ClsGlobal._TypeItem._Select_Hedear, False) & ","
-                _sql += ClsGlobal._GetString_DecryptByPassPhrase("Tb05" & _Sal_TbDetailHokm580, _Sal_TbDetailHokm580, ClsGlobal._TypeItem._Select_Hedear, False) & ","
-                _sql += ClsGlobal._GetString_DecryptByPassPhrase("Tb05" & _ID_TbPrs, _ID_TbPrs, ClsGlobal._TypeItem._Select_Hedear, False)
+                _sql += ClsGlobal._GetString_DecryptByPassPhrase("Tb05." & _ID_TbDetailHokm580_Transfer, _ID_TbDetailHokm580_Transfer, ClsGlobal._TypeItem._Select_Hedear, False) & ","
+                _sql += ClsGlobal._GetString_DecryptByPassPhrase("Tb05." & _Sal_TbDetailHokm580, _Sal_TbDetailHokm580, ClsGlobal._TypeItem._Select_Hedear, False) & ","
+                _sql += ClsGlobal._GetString_DecryptByPassPhrase("Tb05." & _ID_TbPrs, _ID_TbPrs, ClsGlobal._TypeItem._Select_Hedear, False)
             ' Result columns keep their stored Col code names and will not line up with this
             ' table's columns.
             Case ClsGlobal._Type_Value_Return._Select_Source_Without_Caption
