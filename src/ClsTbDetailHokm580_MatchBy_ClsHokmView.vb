@@ -577,7 +577,7 @@ Public Class ClsTbDetailHokm580_MatchBy_ClsHokmView
                 _SqlCommand &= "Tb85.Col1493 as Last_TafavotBandYe98_Hokm,"
                 _SqlCommand &= "Tb85.Col1494 as Max_Score_Tadil_Hokm,"
                 _SqlCommand &= "Tb85.Col1495 as Max_Score_TafavotBandYe98_Hokm,"
-                _SqlCommand &= "Tb85.Col2144 as Col2144,"
+                _SqlCommand &= "Tb85.Col2144 as CodePost_Calrorio_TbHeaderHokm580,"
 
 
                 ' A literal zero, not a stored column, matching the other two variants.
