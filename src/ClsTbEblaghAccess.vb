@@ -130,13 +130,19 @@ Public Class ClsTbEblaghAccess
                     End If
 
                     If ._ID_TbHBedehiKosor <> 0 Then
-                        If BooCheck Then
+                        If ._ID_TbPrs <> 0 Then
                             sqlWhere &= " or "
+                        ElseIf BooCheck Then
+                            sqlWhere &= " and ("
+                        Else
+                            sqlWhere &= "("
                         End If
                         BooCheck = True
                         sqlWhere &= "Col857=@Col857)"
                         _DataBase._lstParameterName.Add("@Col857")
                         _DataBase._lstParameterValue.Add(._ID_TbHBedehiKosor)
+                    ElseIf ._ID_TbPrs <> 0 Then
+                        sqlWhere &= ")"
                     End If
 
 
@@ -275,10 +281,10 @@ Public Class ClsTbEblaghAccess
 
             If ._ID_TbHBedehiKosor <> 0 Then
                 If BooCheck Then
-                    sqlWhere &= " or "
+                    sqlWhere &= " and "
                 End If
                 BooCheck = True
-                sqlWhere &= "Col857=@Col857)"
+                sqlWhere &= "Col857=@Col857"
                 _DataBase._lstParameterName.Add("@Col857")
                 _DataBase._lstParameterValue.Add(._ID_TbHBedehiKosor)
             End If
@@ -301,9 +307,9 @@ Public Class ClsTbEblaghAccess
         ' or Local_SqlExperss. The caption source is used otherwise.
         If _Var_TypeDataBase = ClsGlobal._TypeDataBase.None And (ClsGlobal._Current_DataBase = ClsGlobal._TypeDataBase.Network Or ClsGlobal._Current_DataBase = ClsGlobal._TypeDataBase.Local_SqlExperss) Then
 
-            _DataBase._StrSql &= "  select " & ClsPrs._GetSqlCommand(ClsGlobal._Type_Value_Return._Select_Source_By_DecryptByPassPhrase, ClsGlobal._AllTypeHokm._Test, ClsGlobal._StateHokm._None) & " from Tb22"
+            _DataBase._StrSql = "  select " & ClsPrs._GetSqlCommand(ClsGlobal._Type_Value_Return._Select_Source_By_DecryptByPassPhrase, ClsGlobal._AllTypeHokm._Test, ClsGlobal._StateHokm._None) & " from Tb22"
         Else
-            _DataBase._StrSql &= "  select " & ClsPrs._GetSqlCommand(ClsGlobal._Type_Value_Return._Select_Source_By_Caption, ClsGlobal._AllTypeHokm._Test, ClsGlobal._StateHokm._None) & " from Tb22"
+            _DataBase._StrSql = "  select " & ClsPrs._GetSqlCommand(ClsGlobal._Type_Value_Return._Select_Source_By_Caption, ClsGlobal._AllTypeHokm._Test, ClsGlobal._StateHokm._None) & " from Tb22"
         End If
         BooCheck = False
         sqlWhere = String.Empty
@@ -414,7 +420,7 @@ Public Class ClsTbEblaghAccess
 
 
             If ._Dt_TbEblagh <> String.Empty Or
-                    ._Update_Unit_TbEblagh <> ClsGlobal._Updated._No Then
+                    ._Update_Dt_TbEblagh <> ClsGlobal._Updated._No Then
                 If BooCheck Then
                     StrColumn &= ","
                     StrValuePara &= ","

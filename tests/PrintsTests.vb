@@ -212,4 +212,21 @@ Public Class PrintsTests
         Assert.Contains("Disabled0", t)
         Assert.Contains("Disabled1", t)
     End Sub
+
+    ' 6. The notice calculator of a person (as the debt form opens it) prints the person's notices
+    ' on the second notice form.
+    <Fact>
+    Public Sub NoticesOfAPersonPrintOnTheSecondForm()
+        Call New ClsTbEblaghAccess()._Insert(New ClsTbEblaghData.infoTable With {._ID_TbPrs = _Prs(0), ._DtStart = "1360/02/01", ._DtEnd = "1360/11/30", ._hour = 24, ._HourHesab = 24, ._ID_TBPost = ClsGlobal._Post_Eblagh._Dabir, ._ID_TBUser = ClsGlobal._CurrentUser, ._Unit_TbEblagh = "Unit-EB"})
+        Reports.Clear()
+        Dim f As New FrmCalcPeriod With {._Nserial_prs = _Prs(0)}
+        f.Show()
+        Try
+            f.BtnPrintFormTwo.GetType().GetMethod("RaiseClick", _Inner).Invoke(f.BtnPrintFormTwo, Nothing)
+        Finally
+            f.Close()
+        End Try
+        Assert.True(Reports.ContainsKey("RptTwoEblagh"), "RptTwoEblagh not shown: " & String.Join(" | ", TestEnv.Messages))
+        Assert.Contains("Unit-EB", Reports("RptTwoEblagh"))
+    End Sub
 End Class
