@@ -293,9 +293,27 @@ Partial Public Class ClsTbEncryptDecryptAccess
                         _ClsDataBase._lstParameterName.Add("@Decrypt_CaptionVersionSoftware_TbEncryptDecrypt")
                         _ClsDataBase._lstParameterValue.Add(._Decrypt_CaptionVersionSoftware_TbEncryptDecrypt)
                     End If
-                    ' In this branch TypeDataBase follows the caption block directly. The plain
-                    ' branch puts the MaxValue block in between, so the two branches do not list
-                    ' the same fields.
+                    ' MaxValue is matched on Col2196 to Col2198, between the caption block and
+                    ' TypeDataBase, in the same order as the plain branch.
+                    If ._Reference_MaxValue_TbEncryptDecrypt <> String.Empty Or ._Update_Reference_MaxValue_TbEncryptDecrypt = ClsGlobal._Updated._Yes Then
+                        If _StrConditionSql <> String.Empty Then _StrConditionSql &= " And "
+                        _StrConditionSql &= ClsGlobal._GetString_DecryptByPassPhrase("Col2196", "Reference_MaxValue_TbEncryptDecrypt", ClsGlobal._TypeItem._Select_Condition, False, "", False)
+                        _ClsDataBase._lstParameterName.Add("@Reference_MaxValue_TbEncryptDecrypt")
+                        _ClsDataBase._lstParameterValue.Add(._Reference_MaxValue_TbEncryptDecrypt)
+                    End If
+                    If ._Encrypt_MaxValue_TbEncryptDecrypt <> String.Empty Or ._Update_Encrypt_MaxValue_TbEncryptDecrypt = ClsGlobal._Updated._Yes Then
+                        If _StrConditionSql <> String.Empty Then _StrConditionSql &= " And "
+                        _StrConditionSql &= ClsGlobal._GetString_DecryptByPassPhrase("Col2197", "Encrypt_MaxValue_TbEncryptDecrypt", ClsGlobal._TypeItem._Select_Condition, False, "", False)
+                        _ClsDataBase._lstParameterName.Add("@Encrypt_MaxValue_TbEncryptDecrypt")
+                        _ClsDataBase._lstParameterValue.Add(._Encrypt_MaxValue_TbEncryptDecrypt)
+                    End If
+                    If ._Decrypt_MaxValue_TbEncryptDecrypt <> String.Empty Or ._Update_Decrypt_MaxValue_TbEncryptDecrypt = ClsGlobal._Updated._Yes Then
+                        If _StrConditionSql <> String.Empty Then _StrConditionSql &= " And "
+                        _StrConditionSql &= ClsGlobal._GetString_DecryptByPassPhrase("Col2198", "Decrypt_MaxValue_TbEncryptDecrypt", ClsGlobal._TypeItem._Select_Condition, False, "", False)
+                        _ClsDataBase._lstParameterName.Add("@Decrypt_MaxValue_TbEncryptDecrypt")
+                        _ClsDataBase._lstParameterValue.Add(._Decrypt_MaxValue_TbEncryptDecrypt)
+                    End If
+                    ' TypeDataBase follows the MaxValue block, as in the plain branch.
                     If ._Reference_TypeDataBase_TbEncryptDecrypt <> String.Empty Or ._Update_Reference_TypeDataBase_TbEncryptDecrypt = ClsGlobal._Updated._Yes Then
                         If _StrConditionSql <> String.Empty Then _StrConditionSql &= " And "
                         _StrConditionSql &= ClsGlobal._GetString_DecryptByPassPhrase("Col2199", "Reference_TypeDataBase_TbEncryptDecrypt", ClsGlobal._TypeItem._Select_Condition, False, "", False)
@@ -843,7 +861,7 @@ Partial Public Class ClsTbEncryptDecryptAccess
                         _ClsDataBase._lstParameterValue.Add(._Decrypt_DirectFromAddressDownload_TbEncryptDecrypt)
                     End If
                     ' The caption of the version uses Col2310 to Col2312. The MaxValue block that
-                    ' follows exists only in this branch.
+                    ' follows is also present in the decrypting branch.
                     If ._Reference_CaptionVersionSoftware_TbEncryptDecrypt <> String.Empty Or ._Update_Reference_CaptionVersionSoftware_TbEncryptDecrypt = ClsGlobal._Updated._Yes Then
                         If _StrConditionSql <> String.Empty Then _StrConditionSql &= " And "
                         _StrConditionSql &= "Col2310=@Reference_CaptionVersionSoftware_TbEncryptDecrypt"
@@ -862,10 +880,8 @@ Partial Public Class ClsTbEncryptDecryptAccess
                         _ClsDataBase._lstParameterName.Add("@Decrypt_CaptionVersionSoftware_TbEncryptDecrypt")
                         _ClsDataBase._lstParameterValue.Add(._Decrypt_CaptionVersionSoftware_TbEncryptDecrypt)
                     End If
-                    ' Only the plain branch filters on MaxValue, using Col2196, Col2197 and
-                    ' Col2198. The decrypting branch has no MaxValue conditions, so on Network and
-                    ' Local_SqlExperss these three fields play no part in the search, whatever
-                    ' values or flags they carry.
+                    ' MaxValue is matched on Col2196, Col2197 and Col2198, the same columns the
+                    ' decrypting branch uses.
                     If ._Reference_MaxValue_TbEncryptDecrypt <> String.Empty Or ._Update_Reference_MaxValue_TbEncryptDecrypt = ClsGlobal._Updated._Yes Then
                         If _StrConditionSql <> String.Empty Then _StrConditionSql &= " And "
                         _StrConditionSql &= "Col2196=@Reference_MaxValue_TbEncryptDecrypt"
@@ -1191,8 +1207,8 @@ Partial Public Class ClsTbEncryptDecryptAccess
                         _ClsDataBase._lstParameterName.Add("@Decrypt_FamilyRiasat_TbEncryptDecrypt")
                         _ClsDataBase._lstParameterValue.Add(._Decrypt_FamilyRiasat_TbEncryptDecrypt)
                     End If
-                    ' PostRiasat is the last plain block. Together with MaxValue, this branch can
-                    ' add up to three more conditions than the decrypting branch.
+                    ' PostRiasat is the last plain block. Both branches can add the same
+                    ' conditions.
                     If ._Reference_PostRiasat_TbEncryptDecrypt <> String.Empty Or ._Update_Reference_PostRiasat_TbEncryptDecrypt = ClsGlobal._Updated._Yes Then
                         If _StrConditionSql <> String.Empty Then _StrConditionSql &= " And "
                         _StrConditionSql &= "Col2283=@Reference_PostRiasat_TbEncryptDecrypt"
@@ -1222,7 +1238,7 @@ Partial Public Class ClsTbEncryptDecryptAccess
             ' through the two parameter lists filled above.
             _ClsDataBase._StrSql = _StrCommandSql
             ' The value _ReadData returns becomes the result of this search.
-            _ClsTbEncryptDecryptData = _ClsDataBase._ReadData(New ClsTbEncryptDecryptData, ClsGlobal._TypeDataBase.None, "", False)
+            _ClsTbEncryptDecryptData = _ClsDataBase._ReadData(New ClsTbEncryptDecryptData, _Var_TypeDataBase, _StrPath, False)
         Catch ex As Exception
             ' Any exception, whether from building the command or from reading, is shown in a
             ' modal message box and is not rethrown. The caller sees no exception.
