@@ -124,7 +124,6 @@ Public Class ClsTbFiBedehiKosorView_ForPrint
                 sb &= "Tb58.Col841 as ID_TbUser,"
                 sb &= "Tb58.Col853 as ID_TbFiBedehiKosor_Transfer,"
                 sb &= "Tb58.Col625 as Mabna,"
-                sb &= "Tb58.Col2288 as ID_TbDBedehiKosor,"
 
                 sb &= "Tb58.Col1078 as Sahm_Karfarma,"
                 sb &= "Tb58.Col2288 as ID_TbDBedehiKosor"
@@ -144,7 +143,6 @@ Public Class ClsTbFiBedehiKosorView_ForPrint
                 sb &= _GetString_DecryptByPassPhrase("Tb58.Col841", _ID_TbUser, _TypeItem._Select_Hedear, False, "", False) & ","
                 sb &= _GetString_DecryptByPassPhrase("Tb58.Col853", _ID_TbFiBedehiKosor_Transfer, _TypeItem._Select_Hedear, False, "", False) & ","
                 sb &= _GetString_DecryptByPassPhrase("Tb58.Col625", _Mabna, _TypeItem._Select_Hedear, False, "", False) & ","
-                sb &= _GetString_DecryptByPassPhrase("Tb58.Col2288", _ID_TbDBedehiKosor, _TypeItem._Select_Hedear, False, "", False) & ","
 
                 sb &= _GetString_DecryptByPassPhrase("Tb58.Col1078", _Sahm_Karfarma, _TypeItem._Select_Hedear, False, "", False) & ","
                 sb &= _GetString_DecryptByPassPhrase("Tb58.Col2288", _ID_TbDBedehiKosor, _TypeItem._Select_Hedear, False, "", False)
