@@ -74,7 +74,7 @@ Partial Public Class ClsHokmAccess
             _Cndb._StrSql &= " Not in(Select Col744 From Tb69"
             _Cndb._StrSql &= " ) And Col813  Is  NOT NULL)"
         End If
-        Return _Cndb._ExecuteData(ClsGlobal._TypeDataBase.None, "", False)
+        Return _Cndb._ExecuteData(_Var_TypeDataBase, _StrPath, False)
     End Function
 
 

@@ -1368,7 +1368,7 @@ Public Class ClsTbFourAccess
             db._StrSql &= " Not in(Select Col744 From Tb69"
             db._StrSql &= " ) And Col814  Is  NOT NULL)"
         End If
-        Return db._ExecuteData
+        Return db._ExecuteData(_Var_TypeDataBase, _StrPath)
     End Function
     ''' <summary>
     ''' Copies the rows of one header and form type into new rows whose Col814 is _Nserial_Insert.

@@ -1585,7 +1585,7 @@ Public Class ClsTbOneAccess
             X._StrSql &= " Not in(Select Col744 From Tb69"
             X._StrSql &= " ) And Col817  Is  NOT NULL)"
         End If
-        Return X._ExecuteData(ClsGlobal._TypeDataBase.None, "", False)
+        Return X._ExecuteData(_Var_TypeDataBase, _StrPath, False)
     End Function
 
     ''' <summary>

@@ -1498,7 +1498,7 @@ Public Class ClsTbThreeAccess
             clsdata._StrSql &= " ) And Col815  Is  NOT NULL)"
 
         End If
-        Return clsdata._ExecuteData(_TypeDataBase.None, "", False)
+        Return clsdata._ExecuteData(_Var_TypeDataBase, _StrPath, False)
     End Function
 
     ''' <summary>

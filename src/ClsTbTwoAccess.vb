@@ -678,8 +678,7 @@ Public Class ClsTbTwoAccess
         With _Obj_DataBase
             ._StrSql += " Delete From Tb24"
 
-            ' _Var_TypeDataBase only chooses which SQL text is built. The statement below is
-            ' always executed with None and an empty path.
+            ' _Var_TypeDataBase chooses the SQL text and, with _StrPath, the database it runs on.
             If _Var_TypeDataBase = ClsGlobal._TypeDataBase.None And (ClsGlobal._Current_DataBase = ClsGlobal._TypeDataBase.Network Or ClsGlobal._Current_DataBase = ClsGlobal._TypeDataBase.Local_SqlExperss) Then
 
                 ' The passphrase key is written into the SQL text, and Col816 is compared after
@@ -694,7 +693,7 @@ Public Class ClsTbTwoAccess
                 ._StrSql += " ) And Col816  Is  NOT NULL)"
             End If
 
-            Return ._ExecuteData(ClsGlobal._TypeDataBase.None, "", False)
+            Return ._ExecuteData(_Var_TypeDataBase, _StrPath, False)
 
         End With
 

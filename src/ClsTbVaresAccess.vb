@@ -1172,7 +1172,7 @@ Public Class ClsTbVaresAccess
             _Cls_DB._StrSql &= " Not in(Select Col744 From Tb69"
             _Cls_DB._StrSql &= " ) And Col818  Is  NOT NULL)"
         End If
-        Return _Cls_DB._ExecuteData(ClsGlobal._TypeDataBase.None, "")
+        Return _Cls_DB._ExecuteData(_Var_TypeDataBase, _StrPath)
     End Function
 
     ''' <summary>
