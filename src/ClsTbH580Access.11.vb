@@ -21,8 +21,8 @@ Partial Public Class ClsTbH580Access
             For _Column As Integer = 0 To _Nserial.Count - 1
                 ._StrSql &= "'" & CStr(_Nserial(_Column)) & "',"
             Next
-            ' Drops the comma left after the last number, then closes the list.
-            ._StrSql = ._StrSql.Remove(._StrSql.Length - 1, 1) & ")"
+            ' Drops the comma left after the last number, then closes the list; with no numbers every row is deleted.
+            ._StrSql = If(_Nserial.Count = 0, "Delete Tb69", ._StrSql.Remove(._StrSql.Length - 1, 1) & ")")
             ' Runs against the transfer database file at _strPath.
             Return ._ExecuteData(ClsGlobal._TypeDataBase.Transfer, _strPath, False)
         End With
