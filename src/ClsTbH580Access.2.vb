@@ -178,7 +178,7 @@ Partial Public Class ClsTbH580Access
             Dim dtTypeBazneshastegi As New ClsDomain(ClsGlobal._Enum._TypeBazneshastegi, False)
             For Each dr As DataRow In dtTypeBazneshastegi.Rows
                 Rf._StrSql &= " Select " & CStr(dr("Id_Domain")) & " as Id_Domain"
-                Rf._StrSql += ",N'" + dr("Name_Domain") + "' as " + "Name_Domain"
+                Rf._StrSql &= ",N'" & dr("Name_Domain").ToString.Replace("'", "''") & "' as " & "Name_Domain"
                 Rf._StrSql &= " union "
             Next
             ' Strips the trailing " union ". This assumes the domain returned at least one row;
@@ -193,7 +193,7 @@ Partial Public Class ClsTbH580Access
             Dim dtRotbe As New ClsDomain(ClsGlobal._Enum._Rotbe, False)
             For Each dr As DataRow In dtRotbe.Rows
                 Rf._StrSql &= " Select " & CStr(dr("Id_Domain")) & " as Id_Domain"
-                Rf._StrSql += ",N'" + dr("Name_Domain") + "' as " + "Name_Domain"
+                Rf._StrSql &= ",N'" & dr("Name_Domain").ToString.Replace("'", "''") & "' as " & "Name_Domain"
                 Rf._StrSql &= " union "
             Next
             Rf._StrSql = Rf._StrSql.Remove(Rf._StrSql.Length - Len(" union "), Len(" union "))
@@ -204,7 +204,7 @@ Partial Public Class ClsTbH580Access
             Dim dtRank As New ClsDomain(ClsGlobal._Enum._Rank, False)
             For Each dr As DataRow In dtRank.Rows
                 Rf._StrSql &= " Select " & CStr(dr("Id_Domain")) & " as Id_Domain"
-                Rf._StrSql += ",N'" + dr("Name_Domain") + "' as " + "Name_Domain"
+                Rf._StrSql &= ",N'" & dr("Name_Domain").ToString.Replace("'", "''") & "' as " & "Name_Domain"
                 Rf._StrSql &= " union "
             Next
             Rf._StrSql = Rf._StrSql.Remove(Rf._StrSql.Length - Len(" union "), Len(" union "))
