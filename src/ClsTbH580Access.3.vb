@@ -177,7 +177,7 @@ Partial Public Class ClsTbH580Access
 
                     dbObj._StrSql &= " ) as  Tb69"
                     dbObj._StrSql &= " inner join "
-                    dbObj._StrSql &= "(  select " & ClsHokm._GetSqlCommand(_Type_Value_Return._Select_Source_By_DecryptByPassPhrase) & " from Tb21"
+                    dbObj._StrSql &= "(  select " & ClsHokm._GetSqlCommand(_Type_Value_Return._Select_Source_By_Caption) & " from Tb21"
 
 
 
