@@ -273,7 +273,7 @@ Partial Public Class ClsTbH580Access
                     _Class._lstParameterName.Add("@CodeShahresatanMahalKhedmat_Calrorio")
                     _Class._lstParameterValue.Add(._CodeShahresatanMahalKhedmat_Calrorio)
                 End If
-                If ._CodeMSodor_Calrorio <> -1 Then
+                If ._CodeMSodor_Calrorio <> -1 AndAlso Not _Class._lstParameterName.Contains("@CodeMSodor_Calrorio") Then
                     If _And Then _Where &= " and "
                     _And = True
                     _Where &= ClsGlobal._GetString_DecryptByPassPhrase("Col2118", "CodeMSodor_Calrorio", ClsGlobal._TypeItem._Select_Condition, False, "", False)
