@@ -323,8 +323,8 @@ Partial Public Class ClsTbH580Access
             If ._CodeMSodor_Calrorio <> -1 Then
                 If Where Then RunLetter &= " and "
                 Where = True
-                RunLetter &= " convert(nvarchar(max),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Col2118))=@CodeMSodor_Calrorio"
-                db._lstParameterName.Add("@CodeMSodor_Calrorio")
+                RunLetter &= " convert(nvarchar(max),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Col2118))=@CodeMSodor_Calrorio_2"
+                db._lstParameterName.Add("@CodeMSodor_Calrorio_2")
                 db._lstParameterValue.Add(._CodeMSodor_Calrorio)
             End If
 
@@ -670,7 +670,7 @@ Partial Public Class ClsTbH580Access
                 If _lst.Count <> 0 Then
                     If Where Then RunLetter &= " And "
                     Where = True
-                    RunLetter &= " convert(nvarchar(max),DecryptByPassPhrase('" & ClsDataBase._Keys & "'Tb69.Col746)) in ( " & _lst.Item(0)
+                    RunLetter &= " convert(nvarchar(max),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Tb69.Col746)) in ( " & _lst.Item(0)
                     ' The first id is written before the loop, so commas appear only between
                     ' items. For example, {12, 40, 7} gives "in ( 12,40,7)". The items are Long
                     ' values, so they are written as plain digits.
@@ -690,10 +690,10 @@ Partial Public Class ClsTbH580Access
                 ' Set directly because this clause is always written, whether or not any earlier
                 ' criterion existed.
                 Where = True
-                RunLetter = " convert(nvarchar(max),DecryptByPassPhrase('" & ClsDataBase._Keys & "'Tb69.Col798))<>" & 5
+                RunLetter = " convert(nvarchar(max),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Tb69.Col798))<>" & 5
                 RunLetter &= " and "
 
-                RunLetter &= " convert(nvarchar(max),DecryptByPassPhrase('" & ClsDataBase._Keys & "'Tb69.Col746))=@ID_TbPrs"
+                RunLetter &= " convert(nvarchar(max),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Tb69.Col746))=@ID_TbPrs"
                 ' Cleared so that no parameter is left over from a criterion that has just been
                 ' dropped from the text. Any parameter still in the lists must appear in the SQL.
                 db._lstParameterName.Clear()
@@ -711,12 +711,12 @@ Partial Public Class ClsTbH580Access
                 Case ClsTbH580View.Selection.UpSerial
                     If Where Then RunLetter &= " And "
                     Where = True
-                    RunLetter &= " convert(nvarchar(max),DecryptByPassPhrase('" & ClsDataBase._Keys & "'Tb69.Col744)) IN ( Select "
-                    RunLetter &= " convert(nvarchar(max),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Col744 From "
-                    RunLetter &= " convert(nvarchar(max),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Tb69 as Tb69_1  where "
-                    RunLetter &= " convert(nvarchar(max),DecryptByPassPhrase('" & ClsDataBase._Keys & "'Col825)) in (Select Max( convert(nvarchar(max),DecryptByPassPhrase('" & ClsDataBase._Keys & "'Col825))"
+                    RunLetter &= " Tb69.Col744 IN ( Select "
+                    RunLetter &= " Tb69_1.Col744 From "
+                    RunLetter &= " Tb69 as Tb69_1  where "
+                    RunLetter &= " convert(nvarchar(max),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Tb69_1.Col825)) in (Select Max( convert(nvarchar(max),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Col825))"
                     RunLetter &= ") From Tb69 Where "
-                    RunLetter &= " convert(nvarchar(max),DecryptByPassPhrase('" & ClsDataBase._Keys & "'Col799))=@UpSerial_Type_TbH580 and "
+                    RunLetter &= " convert(nvarchar(max),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Col799))=@UpSerial_Type_TbH580 and "
                     ' A separate name from @Type_TbH580 is used, because @Type_TbH580 may already
                     ' be in the lists when _Type_TbH580 is set. The same value is then bound under
                     ' both names.
@@ -724,8 +724,8 @@ Partial Public Class ClsTbH580Access
                     db._lstParameterValue.Add(._Type_TbH580)
                     ' The literal 1 is joined into the text as a number and is not bound as a
                     ' parameter.
-                    RunLetter &= " convert(nvarchar(max),DecryptByPassPhrase('" & ClsDataBase._Keys & "'Col798)) = " & 1 & " And "
-                    RunLetter &= " convert(nvarchar(max),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Col746 = Tb69_1.Col746 ) )"
+                    RunLetter &= " convert(nvarchar(max),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Col798)) = " & 1 & " And "
+                    RunLetter &= " convert(nvarchar(max),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Col746)) = convert(nvarchar(max),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Tb69_1.Col746)) ) )"
 
             End Select
         End With
