@@ -327,8 +327,8 @@ Partial Public Class ClsTbH580Access
             If ._CodeMSodor_Calrorio <> -1 Then
                 If _BlnStatus Then _Str &= " and "
                 _BlnStatus = True
-                _Str &= " convert(nvarchar(max),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Tb69.Col2118))=@CodeMSodor_Calrorio"
-                _obj._lstParameterName.Add("@CodeMSodor_Calrorio")
+                _Str &= " convert(nvarchar(max),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Tb69.Col2118))=@CodeMSodor_Calrorio_2"
+                _obj._lstParameterName.Add("@CodeMSodor_Calrorio_2")
                 _obj._lstParameterValue.Add(._CodeMSodor_Calrorio)
             End If
 
@@ -645,16 +645,16 @@ Partial Public Class ClsTbH580Access
             End If
 
             If ._Barjestegi <> Nothing Then
-                If _BlnStatus Then _obj._StrSql &= ","
+                If _BlnStatus Then _Str &= " and "
                 _BlnStatus = True
-                _Str &= "Tb21.Barjestegi=EncryptByPassPhrase('" & ClsDataBase._Keys & "',@Barjestegi'"
+                _Str &= "Tb21.Barjestegi=@Barjestegi"
                 _obj._lstParameterName.Add("@Barjestegi")
                 _obj._lstParameterValue.Add(._Barjestegi)
             End If
             If ._Sal <> Nothing Then
                 If _BlnStatus Then _Str &= " and "
                 _BlnStatus = True
-                _Str &= "Tb21.Sal=EncryptByPassPhrase('" & ClsDataBase._Keys & "',@Sal'"
+                _Str &= "Tb21.Sal=@Sal"
                 _obj._lstParameterName.Add("@Sal")
                 _obj._lstParameterValue.Add(._Sal)
             End If
@@ -662,7 +662,7 @@ Partial Public Class ClsTbH580Access
             If ._DtEnd <> String.Empty Then
                 If _BlnStatus Then _Str &= " and "
                 _BlnStatus = True
-                _Str &= "Tb21.DtEnd=EncryptByPassPhrase('" & ClsDataBase._Keys & "',@DtEnd'"
+                _Str &= "Tb21.DtEnd=@DtEnd"
                 _obj._lstParameterName.Add("@DtEnd")
                 _obj._lstParameterValue.Add(._DtEnd)
             End If
@@ -670,7 +670,7 @@ Partial Public Class ClsTbH580Access
             If ._DtStart <> String.Empty Then
                 If _BlnStatus Then _Str &= " and "
                 _BlnStatus = True
-                _Str &= "Tb21.Dtstart=EncryptByPassPhrase('" & ClsDataBase._Keys & "',@Dtstart'"
+                _Str &= "Tb21.Dtstart=@Dtstart"
                 _obj._lstParameterName.Add("@Dtstart")
                 _obj._lstParameterValue.Add(._DtStart)
             End If
@@ -678,7 +678,7 @@ Partial Public Class ClsTbH580Access
             If ._FogholadeSakhtiKar <> Nothing Then
                 If _BlnStatus Then _Str &= " and "
                 _BlnStatus = True
-                _Str &= "Tb21.FogholadeSakhtiKar=EncryptByPassPhrase('" & ClsDataBase._Keys & "',@FogholadeSakhtiKar'"
+                _Str &= "Tb21.FogholadeSakhtiKar=@FogholadeSakhtiKar"
                 _obj._lstParameterName.Add("@FogholadeSakhtiKar")
                 _obj._lstParameterValue.Add(._FogholadeSakhtiKar)
             End If
@@ -686,7 +686,7 @@ Partial Public Class ClsTbH580Access
             If ._FogholadeShoghl <> Nothing Then
                 If _BlnStatus Then _Str &= " and "
                 _BlnStatus = True
-                _Str &= "Tb21.FogholadeShoghl=EncryptByPassPhrase('" & ClsDataBase._Keys & "',@FogholadeShoghl'"
+                _Str &= "Tb21.FogholadeShoghl=@FogholadeShoghl"
                 _obj._lstParameterName.Add("@FogholadeShoghl")
                 _obj._lstParameterValue.Add(._FogholadeShoghl)
             End If
@@ -694,7 +694,7 @@ Partial Public Class ClsTbH580Access
             If ._FogholadeIsargari <> Nothing Then
                 If _BlnStatus Then _Str &= " and "
                 _BlnStatus = True
-                _Str &= "Tb21.FogholadeIsarGari=EncryptByPassPhrase('" & ClsDataBase._Keys & "',@FogholadeIsarGari'"
+                _Str &= "Tb21.FogholadeIsarGari=@FogholadeIsarGari"
                 _obj._lstParameterName.Add("@FogholadeIsarGari")
                 _obj._lstParameterValue.Add(._FogholadeIsargari)
             End If
@@ -702,7 +702,7 @@ Partial Public Class ClsTbH580Access
             If ._KhGang <> Nothing Then
                 If _BlnStatus Then _Str &= " and "
                 _BlnStatus = True
-                _Str &= "Tb21.KhGang=EncryptByPassPhrase('" & ClsDataBase._Keys & "',@KhGang'"
+                _Str &= "Tb21.KhGang=@KhGang"
                 _obj._lstParameterName.Add("@KhGang")
                 _obj._lstParameterValue.Add(._KhGang)
             End If
@@ -710,7 +710,7 @@ Partial Public Class ClsTbH580Access
             If ._FogholadeModiriat <> Nothing Then
                 If _BlnStatus Then _Str &= " and "
                 _BlnStatus = True
-                _Str &= "Tb21.FogholadeModiriat=EncryptByPassPhrase('" & ClsDataBase._Keys & "',@FogholadeModiriat'"
+                _Str &= "Tb21.FogholadeModiriat=@FogholadeModiriat"
                 _obj._lstParameterName.Add("@FogholadeModiriat")
                 _obj._lstParameterValue.Add(._FogholadeModiriat)
             End If
@@ -718,7 +718,7 @@ Partial Public Class ClsTbH580Access
             If ._MSum <> Nothing Then
                 If _BlnStatus Then _Str &= " and "
                 _BlnStatus = True
-                _Str &= "Tb21.MSum=EncryptByPassPhrase('" & ClsDataBase._Keys & "',@MSum'"
+                _Str &= "Tb21.MSum=@MSum"
                 _obj._lstParameterName.Add("@MSum")
                 _obj._lstParameterValue.Add(._MSum)
             End If
@@ -726,7 +726,7 @@ Partial Public Class ClsTbH580Access
             If ._Per <> Nothing Then
                 If _BlnStatus Then _Str &= " and "
                 _BlnStatus = True
-                _Str &= "Tb21.Per=EncryptByPassPhrase('" & ClsDataBase._Keys & "',@Per'"
+                _Str &= "Tb21.Per=@Per"
                 _obj._lstParameterName.Add("@Per")
                 _obj._lstParameterValue.Add(._Per)
             End If
@@ -734,32 +734,32 @@ Partial Public Class ClsTbH580Access
             If ._Post <> String.Empty Then
                 If _BlnStatus Then _Str &= " and "
                 _BlnStatus = True
-                _Str &= "Tb21.Post=EncryptByPassPhrase('" & ClsDataBase._Keys & "',@Post'"
-                _obj._lstParameterName.Add("@Post")
+                _Str &= "Tb21.Post=@Post_Hokm"
+                _obj._lstParameterName.Add("@Post_Hokm")
                 _obj._lstParameterValue.Add(._Post)
             End If
 
             If ._Rotbe <> Nothing Then
                 If _BlnStatus Then _Str &= " and "
                 _BlnStatus = True
-                _Str &= "Tb21.RotbeShoghli=EncryptByPassPhrase('" & ClsDataBase._Keys & "',@RotbeShoghli'"
-                _obj._lstParameterName.Add("@RotbeShoghli")
+                _Str &= "Tb21.RotbeShoghli=@RotbeShoghli_Hokm"
+                _obj._lstParameterName.Add("@RotbeShoghli_Hokm")
                 _obj._lstParameterValue.Add(._Rotbe)
             End If
 
             If ._PerfectTalent <> Nothing Then
                 If _BlnStatus Then _Str &= " and "
                 _BlnStatus = True
-                _Str &= "Tb21.PerfectTalent=EncryptByPassPhrase('" & ClsDataBase._Keys & "',@PerfectTalent'"
-                _obj._lstParameterName.Add("@PerfectTalent")
+                _Str &= "Tb21.PerfectTalent=@PerfectTalent_Hokm"
+                _obj._lstParameterName.Add("@PerfectTalent_Hokm")
                 _obj._lstParameterValue.Add(._PerfectTalent)
             End If
 
             If ._Status <> Nothing Then
                 If _BlnStatus Then _Str &= " and "
                 _BlnStatus = True
-                _Str &= "Tb21.Raste=EncryptByPassPhrase('" & ClsDataBase._Keys & "',@Raste'"
-                _obj._lstParameterName.Add("@Raste")
+                _Str &= "Tb21.Raste=@Status_Hokm"
+                _obj._lstParameterName.Add("@Status_Hokm")
                 _obj._lstParameterValue.Add(._Status)
 
 
@@ -768,7 +768,7 @@ Partial Public Class ClsTbH580Access
             If ._FogholadeIsargari51 <> Nothing Then
                 If _BlnStatus Then _Str &= " and "
                 _BlnStatus = True
-                _Str &= "Tb21.FogholadeIsarGari51=EncryptByPassPhrase('" & ClsDataBase._Keys & "',@FogholadeIsarGari51'"
+                _Str &= "Tb21.FogholadeIsarGari51=@FogholadeIsarGari51"
                 _obj._lstParameterName.Add("@FogholadeIsarGari51")
                 _obj._lstParameterValue.Add(._FogholadeIsargari51)
             End If
@@ -776,7 +776,7 @@ Partial Public Class ClsTbH580Access
             If ._MabeoTefavoteT2BandZM87Isaragran <> Nothing Then
                 If _BlnStatus Then _Str &= " and "
                 _BlnStatus = True
-                _Str &= "Tb21.MabeoTefavoteT2BandZM87Isaragran=EncryptByPassPhrase('" & ClsDataBase._Keys & "',@MabeoTefavoteT2BandZM87Isaragran'"
+                _Str &= "Tb21.MabeoTefavoteT2BandZM87Isaragran=@MabeoTefavoteT2BandZM87Isaragran"
                 _obj._lstParameterName.Add("@MabeoTefavoteT2BandZM87Isaragran")
                 _obj._lstParameterValue.Add(._MabeoTefavoteT2BandZM87Isaragran)
             End If
@@ -784,7 +784,7 @@ Partial Public Class ClsTbH580Access
             If ._Shaghel <> Nothing Then
                 If _BlnStatus Then _Str &= " and "
                 _BlnStatus = True
-                _Str &= "Tb21.Shaghel=EncryptByPassPhrase('" & ClsDataBase._Keys & "',@Shaghel'"
+                _Str &= "Tb21.Shaghel=@Shaghel"
                 _obj._lstParameterName.Add("@Shaghel")
                 _obj._lstParameterValue.Add(._Shaghel)
             End If
@@ -792,7 +792,7 @@ Partial Public Class ClsTbH580Access
             If ._Shoghl <> Nothing Then
                 If _BlnStatus Then _Str &= " and "
                 _BlnStatus = True
-                _Str &= "Tb21.Shoghl=EncryptByPassPhrase('" & ClsDataBase._Keys & "',@Shoghl'"
+                _Str &= "Tb21.Shoghl=@Shoghl"
                 _obj._lstParameterName.Add("@Shoghl")
                 _obj._lstParameterValue.Add(._Shoghl)
             End If
@@ -800,7 +800,7 @@ Partial Public Class ClsTbH580Access
             If ._Tadil <> Nothing Then
                 If _BlnStatus Then _Str &= " and "
                 _BlnStatus = True
-                _Str &= "Tb21.Tadil=EncryptByPassPhrase('" & ClsDataBase._Keys & "',@Tadil'"
+                _Str &= "Tb21.Tadil=@Tadil"
                 _obj._lstParameterName.Add("@Tadil")
                 _obj._lstParameterValue.Add(._Tadil)
             End If
@@ -808,7 +808,7 @@ Partial Public Class ClsTbH580Access
             If ._TafavotTatbigh <> Nothing Then
                 If _BlnStatus Then _Str &= " and "
                 _BlnStatus = True
-                _Str &= "Tb21.TafavotTatbigh=EncryptByPassPhrase('" & ClsDataBase._Keys & "',@TafavotTatbigh'"
+                _Str &= "Tb21.TafavotTatbigh=@TafavotTatbigh"
                 _obj._lstParameterName.Add("@TafavotTatbigh")
                 _obj._lstParameterValue.Add(._TafavotTatbigh)
             End If
@@ -816,15 +816,15 @@ Partial Public Class ClsTbH580Access
             If ._Tabaghe <> Nothing Then
                 If _BlnStatus Then _Str &= " and "
                 _BlnStatus = True
-                _Str &= "Tb21.Tabaghe=EncryptByPassPhrase('" & ClsDataBase._Keys & "',@Tabaghe'"
-                _obj._lstParameterName.Add("@Tabaghe")
+                _Str &= "Tb21.Tabaghe=@Tabaghe_Hokm"
+                _obj._lstParameterName.Add("@Tabaghe_Hokm")
                 _obj._lstParameterValue.Add(._Tabaghe)
             End If
 
             If ._Vige <> Nothing Then
                 If _BlnStatus Then _Str &= " and "
                 _BlnStatus = True
-                _Str &= "Tb21.Vige=EncryptByPassPhrase('" & ClsDataBase._Keys & "',@Vige'"
+                _Str &= "Tb21.Vige=@Vige"
                 _obj._lstParameterName.Add("@Vige")
                 _obj._lstParameterValue.Add(._Vige)
             End If
@@ -833,7 +833,7 @@ Partial Public Class ClsTbH580Access
             If ._Type <> Nothing Then
                 If _BlnStatus Then _Str &= " and "
                 _BlnStatus = True
-                _Str &= "Tb21.Type=EncryptByPassPhrase('" & ClsDataBase._Keys & "',@Type'"
+                _Str &= "Tb21.Type=@Type"
                 _obj._lstParameterName.Add("@Type")
                 _obj._lstParameterValue.Add(._Type)
             End If
@@ -842,7 +842,7 @@ Partial Public Class ClsTbH580Access
             If ._ID_TbH580 <> Nothing Then
                 If _BlnStatus Then _Str &= " and "
                 _BlnStatus = True
-                _Str &= "Tb21.ID_TbH580=EncryptByPassPhrase('" & ClsDataBase._Keys & "',@ID_TbH580'"
+                _Str &= "Tb21.ID_TbH580=@ID_TbH580"
                 _obj._lstParameterName.Add("@ID_TbH580")
                 _obj._lstParameterValue.Add(._ID_TbH580)
             End If
@@ -859,7 +859,7 @@ Partial Public Class ClsTbH580Access
             If ._TypeEstekhdam_Hokm <> Nothing Then
                 If _BlnStatus Then _Str &= " and "
                 _BlnStatus = True
-                _Str &= "Tb21.TypeEstekhdam_Hokm=EncryptByPassPhrase('" & ClsDataBase._Keys & "',@TypeEstekhdam_Hokm'"
+                _Str &= "Tb21.TypeEstekhdam_Hokm=@TypeEstekhdam_Hokm"
                 _obj._lstParameterName.Add("@TypeEstekhdam_Hokm")
                 _obj._lstParameterValue.Add(._TypeEstekhdam_Hokm)
             End If
@@ -867,7 +867,7 @@ Partial Public Class ClsTbH580Access
             If ._TypeIsar_Hokm <> Nothing Then
                 If _BlnStatus Then _Str &= " and "
                 _BlnStatus = True
-                _Str &= "Tb21.TypeIsar_Hokm=EncryptByPassPhrase('" & ClsDataBase._Keys & "',@TypeIsar_Hokm'"
+                _Str &= "Tb21.TypeIsar_Hokm=@TypeIsar_Hokm"
                 _obj._lstParameterName.Add("@TypeIsar_Hokm")
                 _obj._lstParameterValue.Add(._TypeIsar_Hokm)
             End If
