@@ -43,6 +43,7 @@ Partial Public Class ClsTbH580Access
                     Str_Where = Str_Where & _
                         _GetString_DecryptByPassPhrase("Col776", "Address", _TypeItem._Select_Condition)
                     _DB._lstParameterName.Add("@Address")
+                    _DB._lstParameterValue.Add(._Adress)
                     _DB._lstParameterValueType.Add("varbinary")
                 End If
                 'Output: Col936
@@ -432,17 +433,6 @@ Partial Public Class ClsTbH580Access
                             _GetString_DecryptByPassPhrase("Col2117", "CodeShahresatanMahalKhedmat_Calrorio", _TypeItem._Select_Condition)
                     _DB._lstParameterName.Add("@CodeShahresatanMahalKhedmat_Calrorio")
                     _DB._lstParameterValue.Add(._CodeShahresatanMahalKhedmat_Calrorio)
-                End If
-                'Output: Col2118
-                If (._CodeMSodor_Calrorio <> -1L) Then
-                    If BlnChak = True Then
-                        Str_Where &= " and "
-                    End If
-                    BlnChak = True
-                    Str_Where = Str_Where & _
-                        _GetString_DecryptByPassPhrase("Col2118", "CodeMSodor_Calrorio", _TypeItem._Select_Condition)
-                    _DB._lstParameterName.Add("@CodeMSodor_Calrorio")
-                    _DB._lstParameterValue.Add(._CodeMSodor_Calrorio)
                 End If
                 'Output: Col2119
                 If (._CodeMadrak_Calrorio <> -1L) Then
@@ -1077,17 +1067,17 @@ Partial Public Class ClsTbH580Access
                         Str_Where &= " convert(nvarchar(MAX),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Col798))=" & 5 & " or "
                         Str_Where &= " convert(nvarchar(MAX),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Col798))=" & 0 & " or "
                         Str_Where &= " ( "
-                        ' Col825 is used as stored inside the subquery, while Col854 and Col746
+                        ' Col825 is decrypted and compared as a number, and Col854 and Col746
                         ' are decrypted. DecryptByPassPhrase returns NULL for a NULL input, so "is
                         ' NULL" on the decrypted Col854 matches the rows where that column is
                         ' NULL.
-                        Str_Where &= "Col825 in (Select Max(Col825"
+                        Str_Where &= "convert(bigint,convert(nvarchar(MAX),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Col825))) in (Select Max(convert(bigint,convert(nvarchar(MAX),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Col825)))"
                         Str_Where &= ") From Tb69 Where "
                         Str_Where &= " convert(nvarchar(MAX),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Col854)) is NULL  and "
                         Str_Where &= "convert(nvarchar(MAX),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Col746))=@ID_TbPrs ) and "
                         Str_Where &= " convert(nvarchar(MAX),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Col854)) is Null ) "
                         Str_Where &= " or ( "
-                        Str_Where &= "Col825 in (Select Max(Col825"
+                        Str_Where &= "convert(bigint,convert(nvarchar(MAX),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Col825))) in (Select Max(convert(bigint,convert(nvarchar(MAX),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Col825)))"
                         Str_Where &= ") From Tb69 Where "
                         Str_Where &= " convert(nvarchar(MAX),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Col854)) is not NULL  and "
                         Str_Where &= "convert(nvarchar(MAX),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Col746))=@ID_TbPrs ) and "
@@ -1143,6 +1133,7 @@ Partial Public Class ClsTbH580Access
                     BlnChak = True
                     Str_Where &= "Col776=@Address"
                     _DB._lstParameterName.Add("@Address")
+                    _DB._lstParameterValue.Add(._Adress)
                     _DB._lstParameterValueType.Add("varbinary")
                 End If
                 'Output: Col936
@@ -1494,16 +1485,6 @@ Partial Public Class ClsTbH580Access
                     Str_Where &= "Col2117=@CodeShahresatanMahalKhedmat_Calrorio"
                     _DB._lstParameterName.Add("@CodeShahresatanMahalKhedmat_Calrorio")
                     _DB._lstParameterValue.Add(._CodeShahresatanMahalKhedmat_Calrorio)
-                End If
-                'Output: Col2118
-                If (._CodeMSodor_Calrorio <> -1L) Then
-                    If BlnChak = True Then
-                        Str_Where &= " and "
-                    End If
-                    BlnChak = True
-                    Str_Where &= "Col2118=@CodeMSodor_Calrorio"
-                    _DB._lstParameterName.Add("@CodeMSodor_Calrorio")
-                    _DB._lstParameterValue.Add(._CodeMSodor_Calrorio)
                 End If
                 'Output: Col2119
                 If (._CodeMadrak_Calrorio <> -1L) Then
@@ -2094,9 +2075,9 @@ Partial Public Class ClsTbH580Access
                             Str_Where &= " And "
                         End If
                         BlnChak = True
-                        Str_Where &= "Col745 IS  NULL "
-                        Str_Where &= " And "
-                        Str_Where &= "Col745 = 0 "
+                        Str_Where &= "(Col745 IS  NULL "
+                        Str_Where &= " Or "
+                        Str_Where &= "Col745 = 0) "
                 End Select
             End If
 
