@@ -497,6 +497,7 @@ Public Class ClsTbH580Data
                 Case ClsGlobal._Columns_TbH580._Tel_TbH580 : Return _Col_Tel
                 Case ClsGlobal._Columns_TbH580._TypeEstekhdam_TbH580 : Return _Col_TypeEstekhdam
                 Case ClsGlobal._Columns_TbH580._Type_TbH580 : Return _Col_Type_TbH580
+                Case ClsGlobal._Columns_TbH580._Status_TbH580 : Return _Col_Status_TbH580
                 Case ClsGlobal._Columns_TbH580._TimeRegister_TbH580 : Return _Col_TimeRegister_TbH580
                 Case ClsGlobal._Columns_TbH580._Sal_Tajil_TbH580 : Return _Col_Sal_Tajil_TbH580
                 Case ClsGlobal._Columns_TbH580._Mah_Tajil_TbH580 : Return _Col_Mah_Tajil_TbH580
