@@ -38,6 +38,12 @@ Partial Public Class ClsTbHBedehiKosorAccess
             '================================
             _DB._StrSql &= " ( Select " & ClsTbHBedehiKosorData._GetSqlCommand(_Type_Value_Return._Select_Source_By_DecryptByPassPhrase) & " From Tb32"
             '-------------------------
+            If Not _info_1._ID_TbHokms = 0 Then
+                _Where &= IIf(_Where <> String.Empty, " and ", "") & _GetString_DecryptByPassPhrase("Tb32.Col309", "ID_TbHokms", _TypeItem._Select_Condition)
+                _DB._lstParameterName.Add("@ID_TbHokms")
+                _DB._lstParameterValue.Add(_info_1._ID_TbHokms)
+            End If
+            '-------------------------
             If Not _info_1._ID_TbHBedehiKosor = 0 Then
                 ' The record ID column Col304 is compared directly here, not decrypted, the same
                 ' as in the plain branch.
