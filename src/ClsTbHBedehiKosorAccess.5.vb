@@ -34,6 +34,13 @@ Partial Public Class ClsTbHBedehiKosorAccess
 
                 _db._StrSql &= " ( Select " & ClsTbHBedehiKosorData._GetSqlCommand(_Type_Value_Return._Select_Source_By_DecryptByPassPhrase) & " From Tb32"
 
+                If ._ID_TbHokms <> 0 Then
+                    _where += IIf(_where <> String.Empty, " and ", "")
+                    _where += _GetString_DecryptByPassPhrase("Tb32.Col309", "ID_TbHokms", _TypeItem._Select_Condition)
+                    _db._lstParameterName.Add("@ID_TbHokms")
+                    _db._lstParameterValue.Add(._ID_TbHokms)
+                End If
+
 
                 If _info._ID_TbHBedehiKosor <> 0 Then
                     _where += IIf(_where <> String.Empty, " and ", "")
@@ -637,6 +644,15 @@ Partial Public Class ClsTbHBedehiKosorAccess
                     _where &= "Tb32.Col304 in ( " & _lst.Item(0)
                     For i As Integer = 1 To _lst.Count - 1
                         _where &= "," & _lst.Item(i)
+                    Next
+                    _where &= ")"
+                End If
+
+                If Not IsNothing(_lst_Prs) AndAlso _lst_Prs.Count <> 0 Then
+                    _where += IIf(_where <> String.Empty, " and ", "")
+                    _where &= "Tb32.Col305 in ( " & _lst_Prs.Item(0)
+                    For i As Integer = 1 To _lst_Prs.Count - 1
+                        _where &= "," & _lst_Prs.Item(i)
                     Next
                     _where &= ")"
                 End If
