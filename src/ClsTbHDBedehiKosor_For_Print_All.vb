@@ -112,6 +112,8 @@ Public Class ClsTbHDBedehiKosor_For_Print_All
         Str &= "Tb32.roz,"
         Str &= "Tb32.Type_Bedhi,"
         Str &= "Tb32.ID_Mantaghe_TbHBedhiKosor,"
+        Str &= "Tb32.TedadGhest,"
+        Str &= "Tb32.FiGhest,"
         Str &= "Tb32.Status,"
         Str &= "Tb32.Serial,"
         ' This is the only column taken from Tb31; without that alias in the caller's FROM, the
