@@ -115,15 +115,10 @@ Partial Public Class ClsHokmAccess
     Public Function _Delete_All_Transfer(ByVal _strPath As String, Optional ByVal _Var_TypeDataBase As ClsGlobal._TypeDataBase = ClsGlobal._TypeDataBase.None) As Boolean
         Dim _Cndb As New ClsDataBase
         _Cndb._StrSql &= " Delete From Tb21"
-        If _Var_TypeDataBase = ClsGlobal._TypeDataBase.None And (ClsGlobal._Current_DataBase = ClsGlobal._TypeDataBase.Network Or ClsGlobal._Current_DataBase = ClsGlobal._TypeDataBase.Local_SqlExperss) Then
-            _Cndb._StrSql &= " Where convert(nvarchar(MAX),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Col132))"
-            _Cndb._StrSql &= " not in ( Select Col170 From "
-            _Cndb._StrSql &= "Tb22)"
-        Else
-            _Cndb._StrSql &= " Where Col132"
-            _Cndb._StrSql &= " not in ( Select Col170 From "
-            _Cndb._StrSql &= "Tb22)"
-        End If
+        ' Col132 is compared as stored, since _Insert with a named target writes plain values.
+        _Cndb._StrSql &= " Where Col132"
+        _Cndb._StrSql &= " not in ( Select Col170 From "
+        _Cndb._StrSql &= "Tb22)"
 
         Return _Cndb._ExecuteData(ClsGlobal._TypeDataBase.Transfer, _strPath, False)
     End Function

@@ -1289,13 +1289,8 @@ Public Class ClsTbFourAccess
         Dim db As New ClsDataBase
         db._StrSql &= " Delete From Tb26"
 
-        If _Current_DataBase = _TypeDataBase.Network Or _Current_DataBase = _TypeDataBase.Local_SqlExperss Then
-            ' The column form follows _Current_DataBase, while the statement runs against the
-            ' Transfer database at _strPath passed below.
-            db._StrSql &= " Where convert(nvarchar(MAX),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Col208))"
-        Else
-            db._StrSql &= " Where Col208"
-        End If
+        ' Col208 is compared as stored, since _Insert with a named target writes plain values.
+        db._StrSql &= " Where Col208"
 
         ' This is a NOT IN against a subquery. Rows whose Col208 is NULL are never deleted. If any
         ' Tb22.Col170 is NULL, the condition is never true and nothing is deleted.

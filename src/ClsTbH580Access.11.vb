@@ -15,9 +15,8 @@ Partial Public Class ClsTbH580Access
         Dim _Obj As New ClsDataBase
         With _Obj
             ._StrSql = "Delete Tb69"
-            ' Col746 is stored encrypted, so it is decrypted and compared as text, which is why
-            ' each number is quoted.
-            ._StrSql &= " Where convert(nvarchar(max),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Col746)) not in ( "
+            ' Col746 is compared as stored, since _Insert with a named target writes plain values.
+            ._StrSql &= " Where Col746 not in ( "
             For _Column As Integer = 0 To _Nserial.Count - 1
                 ._StrSql &= "'" & CStr(_Nserial(_Column)) & "',"
             Next

@@ -116,7 +116,7 @@ Public Class ClsTbHFormAzKarOftadegiAccess
                     If _f_Where = True Then _StrSqlWhere = _StrSqlWhere & " and "
                     _f_Where = True
                     _StrSqlWhere = _StrSqlWhere & ClsGlobal._GetString_DecryptByPassPhrase("Col2447", "Name_TbHFormAzKarOftadegi", ClsGlobal._TypeItem._Select_Condition, False, "", False)
-                    _ClsDataBase._lstParameterName.Add("@Name_TbHFormAzKarOftadegi") : _ClsDataBase._lstParameterValue.Add(._Name_TbHFormAzKarOftadegi)
+                    _ClsDataBase._lstParameterName.Add("@Name_TbHFormAzKarOftadegi") : _ClsDataBase._lstParameterValue.Add(ClsGlobal._FixFarsi(._Name_TbHFormAzKarOftadegi))
                 End If
                 If ._DtBorn_TbHFormAzKarOftadegi <> String.Empty Then
                     If _f_Where = True Then _StrSqlWhere = _StrSqlWhere & " and "
@@ -417,7 +417,7 @@ Public Class ClsTbHFormAzKarOftadegiAccess
                     If _f_Where = True Then _StrSqlWhere = _StrSqlWhere & " and "
                     _f_Where = True
                     _StrSqlWhere = _StrSqlWhere & "Col2447=@Name_TbHFormAzKarOftadegi"
-                    _ClsDataBase._lstParameterName.Add("@Name_TbHFormAzKarOftadegi") : _ClsDataBase._lstParameterValue.Add(._Name_TbHFormAzKarOftadegi)
+                    _ClsDataBase._lstParameterName.Add("@Name_TbHFormAzKarOftadegi") : _ClsDataBase._lstParameterValue.Add(ClsGlobal._FixFarsi(._Name_TbHFormAzKarOftadegi))
                 End If
                 If ._DtBorn_TbHFormAzKarOftadegi <> String.Empty Then
                     If _f_Where = True Then _StrSqlWhere = _StrSqlWhere & " and "
@@ -748,8 +748,8 @@ Public Class ClsTbHFormAzKarOftadegiAccess
                     _StrSql = _StrSql & "Col2447"
                     _StrSqlValues = _StrSqlValues & ClsGlobal._GetString_EncryptByPassPhrase("Name_TbHFormAzKarOftadegi", "Name_TbHFormAzKarOftadegi", ClsGlobal._TypeItem._Insert_Value)
                     ' The name, birth date, address, Cmeli, post id and post name values pass
-                    ' through ClsGlobal._FixFarsi before they are stored. _Search passes the same
-                    ' fields on unchanged.
+                    ' through ClsGlobal._FixFarsi before they are stored. _Search applies it
+                    ' only to the name.
                     _ClsDataBase._lstParameterName.Add("@Name_TbHFormAzKarOftadegi") : _ClsDataBase._lstParameterValue.Add(ClsGlobal._FixFarsi(._Name_TbHFormAzKarOftadegi))
                 End If
                 If ._DtBorn_TbHFormAzKarOftadegi <> String.Empty Then
@@ -1800,17 +1800,20 @@ Public Class ClsTbHFormAzKarOftadegiAccess
         Dim _ClsDataBase As New ClsDataBase
 
         _ClsDataBase._StrSql = "Delete Tb122"
-        ' Keeps only the rows whose decrypted Col2435 is in the list. Each id is quoted as text,
-        ' so the list {5, 12} gives "not in ( '5','12')". A row whose Col2435 decrypts to null is
+        ' Keeps only the rows whose Col2435 is in the list. Each id is quoted as text,
+        ' so the list {5, 12} gives "not in ( '5','12')". A row whose Col2435 is null is
         ' never deleted, because NOT IN with a null on the left is not true.
-        _ClsDataBase._StrSql = _ClsDataBase._StrSql & " Where convert(nvarchar(max),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Col2435)) not in ( "
+        If _Nserial.Count > 0 Then
+        _ClsDataBase._StrSql = _ClsDataBase._StrSql & " Where Col2435 not in ( "
 
         For i = 0 To _Nserial.Count - 1
             _ClsDataBase._StrSql = _ClsDataBase._StrSql & "'" & _Nserial(i) & "',"
         Next
 
-        ' Drops the comma after the last quoted id, then closes the list.
+        ' Drops the comma after the last quoted id, then closes the list; with an empty list no
+        ' condition is added and every transfer row is deleted.
         _ClsDataBase._StrSql = _ClsDataBase._StrSql.Remove(_ClsDataBase._StrSql.Length - 1, 1) & ")"
+        End If
         ' This runs against the Transfer database type at _strPath, not against the current
         ' database.
         Return _ClsDataBase._ExecuteData(ClsGlobal._TypeDataBase.Transfer, _strPath, False)

@@ -129,18 +129,12 @@ Partial Public Class ClsTbHeaderHokm580Access
         With _Bd
             ._StrSql &= " Delete From Tb85"
 
-            If ClsGlobal._Current_DataBase = ClsGlobal._TypeDataBase.Network Or ClsGlobal._Current_DataBase = ClsGlobal._TypeDataBase.Local_SqlExperss Then
-                ' This runs against the transfer database at _strPath and removes rows whose
-                ' Col1455 no longer matches any Col170 in Tb22. On server databases only the Tb85
-                ' side is decrypted before the comparison.
-                ._StrSql &= " Where convert(nvarchar(MAX),DecryptByPassPhrase('" & _Keys & "',Col1455"
-                ._StrSql &= ")) not in ( Select Col170 From "
-                ._StrSql &= "Tb22)"
-            Else
-                ._StrSql &= " Where Col1455"
-                ._StrSql &= " not in ( Select Col170 From "
-                ._StrSql &= "Tb22)"
-            End If
+            ' This runs against the transfer database at _strPath and removes rows whose
+            ' Col1455 no longer matches any Col170 in Tb22. Col1455 is compared as stored, since
+            ' _Insert with a named target writes plain values.
+            ._StrSql &= " Where Col1455"
+            ._StrSql &= " not in ( Select Col170 From "
+            ._StrSql &= "Tb22)"
         End With
 
         Return _Bd._ExecuteData(ClsGlobal._TypeDataBase.Transfer, _strPath)

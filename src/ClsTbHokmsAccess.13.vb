@@ -18,14 +18,8 @@ Partial Public Class ClsTbHokmsAccess
 
       _ObjDB._StrSql &= " Delete From Tb34"
 
-      ' On the two SQL Server modes Col365 is stored encrypted, so it is decrypted to nvarchar
-      ' before the comparison. Other modes compare the column directly.
-      If _Current_DataBase = _TypeDataBase.Network Or _Current_DataBase = _TypeDataBase.Local_SqlExperss Then
-         _ObjDB._StrSql &= " Where convert(nvarchar(MAX),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Col365))"
-
-      Else
-         _ObjDB._StrSql &= " Where Col365"
-      End If
+      ' Col365 is compared as stored, since _Insert with a named target writes plain values.
+      _ObjDB._StrSql &= " Where Col365"
 
 
       ' Deletes Tb34 rows whose Col365 has no match in Tb22.Col170. Under SQL NOT IN, one NULL

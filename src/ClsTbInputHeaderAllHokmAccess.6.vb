@@ -181,14 +181,15 @@ Partial Public Class ClsTbInputHeaderAllHokmAccess
     End Function
 
     ''' <summary>
-    ''' Removes header rows whose decrypted Col381 is not found in Tb22.Col170. It always runs
-    ''' against the Transfer database.
+    ''' Removes header rows whose Col381 is not found in Tb22.Col170. It always runs against the
+    ''' Transfer database, and compares Col381 as stored, since _Insert with a named target
+    ''' writes plain values.
     ''' </summary>
     Public Function _Delete_All_Transfer(_strPath As String, Optional _Var_TypeDataBase As ClsGlobal._TypeDataBase = ClsGlobal._TypeDataBase.None) As Boolean
         Dim _ClsDataBase As New ClsDataBase
         With _ClsDataBase
             ._StrSql &= " Delete From Tb37"
-            ._StrSql &= " Where convert(nvarchar(MAX),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Col381))"
+            ._StrSql &= " Where Col381"
             ' Under SQL's NOT IN rules, a NULL in Tb22.Col170 makes the test match no row, so
             ' nothing is deleted.
             ._StrSql &= " not in ( Select Col170 From "

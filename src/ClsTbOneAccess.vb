@@ -1590,17 +1590,13 @@ Public Class ClsTbOneAccess
 
     ''' <summary>
     ''' Runs against the Transfer database at _strPath and removes rows whose person id is not in
-    ''' Tb22.Col170. Whether Col189 is decrypted follows the current database, not the transfer
-    ''' target.
+    ''' Tb22.Col170. Col189 is compared as stored, since _Insert with a named target writes plain
+    ''' values.
     ''' </summary>
     Public Function _Delete_All_Transfer(ByVal _strPath As String) As Boolean
         Dim X As New ClsDataBase
         X._StrSql &= " Delete From Tb23"
-        If ClsGlobal._Current_DataBase = ClsGlobal._TypeDataBase.Network Or ClsGlobal._Current_DataBase = ClsGlobal._TypeDataBase.Local_SqlExperss Then
-            X._StrSql &= " Where convert(nvarchar(MAX),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Col189))"
-        Else
-            X._StrSql &= " Where Col189"
-        End If
+        X._StrSql &= " Where Col189"
         X._StrSql &= " not in ( Select Col170 From "
         X._StrSql &= "Tb22)"
         Return X._ExecuteData(ClsGlobal._TypeDataBase.Transfer, _strPath, False)

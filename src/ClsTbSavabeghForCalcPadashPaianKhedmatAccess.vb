@@ -724,16 +724,12 @@ Public Class ClsTbSavabeghForCalcPadashPaianKhedmatAccess
 	End Function
 	''' <summary>
 	''' Deletes rows whose person id is not in Tb22.Col170. It runs against the Transfer database at
-	''' _strPath, while the SQL form is chosen from _Current_DataBase.
+	''' _strPath and compares Col2177 as stored, since _Insert with a named target writes plain values.
 	''' </summary>
 	Public Function _Delete_All_Transfer(ByVal _strPath As String) As Boolean
 		Dim _db As New ClsDataBase
 		_db._StrSql &= " Delete From Tb119"
-		If _Current_DataBase = _TypeDataBase.Network Or _Current_DataBase = _TypeDataBase.Local_SqlExperss Then
-			_db._StrSql &= " Where convert(nvarchar(MAX),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Col2177))"
-		Else
-			_db._StrSql &= " Where Col2177"
-		End If
+		_db._StrSql &= " Where Col2177"
 		' Under SQL rules, a NULL in Tb22.Col170 makes NOT IN match nothing, so no row is deleted.
 		_db._StrSql &= " not in ( Select Col170 From "
 		_db._StrSql &= "Tb22)"

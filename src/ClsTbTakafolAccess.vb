@@ -1768,17 +1768,18 @@ Public Class ClsTbTakafolAccess
     End Function
 
     ''' <summary>
-    ''' This runs in the Transfer database at _strPath. It removes every dependent whose decrypted
-    ''' person id does not appear in Tb22.Col170. Under NOT IN rules, a single NULL Col170 makes the
-    ''' test unknown for every row, and then nothing is deleted. A dependent whose Col024 decrypts
-    ''' to NULL is never deleted either.
+    ''' This runs in the Transfer database at _strPath. It removes every dependent whose person id
+    ''' does not appear in Tb22.Col170. Under NOT IN rules, a single NULL Col170 makes the test
+    ''' unknown for every row, and then nothing is deleted. A dependent whose Col024 is NULL is
+    ''' never deleted either.
     ''' </summary>
     Public Function _Delete_All_Transfer(ByVal _strPath As String) As Boolean
         Dim Data As New ClsDataBase
         Data._StrSql = Data._StrSql & " Delete From Tb02"
-        ' Decrypted Col024 is compared with Col170 of Tb22 in the same Transfer database.
-        Data._StrSql = Data._StrSql & " Where convert(nvarchar(MAX),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Col024"
-        Data._StrSql = Data._StrSql & ")) not in ( Select Col170 From "
+        ' Col024 is compared as stored with Col170 of Tb22 in the same Transfer database, since
+        ' _Insert with a named target writes plain values.
+        Data._StrSql = Data._StrSql & " Where Col024"
+        Data._StrSql = Data._StrSql & " not in ( Select Col170 From "
         Data._StrSql = Data._StrSql & "Tb22)"
 
         Return Data._ExecuteData(ClsGlobal._TypeDataBase.Transfer, _strPath, False)

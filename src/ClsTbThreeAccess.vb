@@ -1423,22 +1423,15 @@ Public Class ClsTbThreeAccess
         Return clsdata._ExecuteData(_TypeDataBase.None, "", False)
     End Function
     ''' <summary>
-    ''' Runs on the database at _strPath. Removes rows whose person id, read through
-    ''' DecryptByPassPhrase, has no Col170 in that database's Tb22. Both branches build the same
-    ''' text.
+    ''' Runs on the database at _strPath. Removes rows whose person id, compared as stored since
+    ''' _Insert with a named target writes plain values, has no Col170 in that database's Tb22.
     ''' </summary>
     Public Function _Delete_All_Transfer(ByVal _strPath As String) As Boolean
         Dim clsdata As New ClsDataBase
         clsdata._StrSql &= " Delete From Tb25"
-        If ClsGlobal._Current_DataBase = _TypeDataBase.Network Or ClsGlobal._Current_DataBase = _TypeDataBase.Local_SqlExperss Then
-            clsdata._StrSql &= " Where convert(nvarchar(MAX),DecryptByPassPhrase('" & _Keys & "',Col193))"
-            clsdata._StrSql &= " not in ( Select Col170 From "
-            clsdata._StrSql &= "Tb22)"
-        Else
-            clsdata._StrSql &= " Where convert(nvarchar(MAX),DecryptByPassPhrase('" & _Keys & "',Col193))"
-            clsdata._StrSql &= " not in ( Select Col170 From "
-            clsdata._StrSql &= "Tb22)"
-        End If
+        clsdata._StrSql &= " Where Col193"
+        clsdata._StrSql &= " not in ( Select Col170 From "
+        clsdata._StrSql &= "Tb22)"
 
         Return clsdata._ExecuteData(_TypeDataBase.Transfer, _strPath, False)
     End Function

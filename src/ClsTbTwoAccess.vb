@@ -705,21 +705,11 @@ Public Class ClsTbTwoAccess
         Dim _Obj_DataBase As New ClsDataBase
         With _Obj_DataBase
             ._StrSql += " Delete From Tb24"
-            ' The SQL form follows the current database, but the statement runs against the
-            ' Transfer database at _strPath. Both must use the same column form for the text to
-            ' fit.
-            If ClsGlobal._Current_DataBase = ClsGlobal._TypeDataBase.Network Or ClsGlobal._Current_DataBase = ClsGlobal._TypeDataBase.Local_SqlExperss Then
-
-                ' Col185 is decrypted before comparing with Tb22.Col170. As with any NOT IN, a
-                ' NULL in Col170 makes no row match.
-                ._StrSql += " Where convert(nvarchar(MAX),DecryptByPassPhrase('" + ClsDataBase._Keys + "',Col185))"
-                ._StrSql += " not in ( Select Col170 From "
-                ._StrSql += "Tb22)"
-            Else
-                ._StrSql += " Where Col185"
-                ._StrSql += " not in ( Select Col170 From "
-                ._StrSql += "Tb22)"
-            End If
+            ' Col185 is compared as stored with Tb22.Col170, since _Insert with a named target
+            ' writes plain values. As with any NOT IN, a NULL in Col170 makes no row match.
+            ._StrSql += " Where Col185"
+            ._StrSql += " not in ( Select Col170 From "
+            ._StrSql += "Tb22)"
             ' Only this method executes on the Transfer database. All other methods here pass None
             ' with an empty path, except where the caller passes them through to _Insert and
             ' _Search.
