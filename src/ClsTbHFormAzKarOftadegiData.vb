@@ -334,7 +334,6 @@ Public Class ClsTbHFormAzKarOftadegiData
                 _Str_Return &= _GetString_DecryptByPassPhrase("Tb122.NFather_TbHFormAzKarOftadegi", _NFather_TbHFormAzKarOftadegi, _TypeItem._Select_Hedear, False, "", False) & ","
                 _Str_Return &= _GetString_DecryptByPassPhrase("Tb122.ShSh_TbHFormAzKarOftadegi", _ShSh_TbHFormAzKarOftadegi, _TypeItem._Select_Hedear, False, "", False) & ","
                 _Str_Return &= _GetString_DecryptByPassPhrase("Tb122.MonthKhedmat_TbHFormAzKarOftadegi", _MonthKhedmat_TbHFormAzKarOftadegi, _TypeItem._Select_Hedear, False, "", False) & ","
-                _Str_Return &= _GetString_DecryptByPassPhrase("Tb122.DayKhedmat_TbHFormAzKarOftadegi", _DayKhedmat_TbHFormAzKarOftadegi, _TypeItem._Select_Hedear, False, "", False) & ","
 
                 _Str_Return &= _GetString_DecryptByPassPhrase("Tb122.DtEjra_TbHFormAzKarOftadegi", _DtEjra_TbHFormAzKarOftadegi, _TypeItem._Select_Hedear, False, "", False) & ","
                 _Str_Return &= _GetString_DecryptByPassPhrase("Tb122.Sn_Form_TbHFormAzKarOftadegi", _SnForm_TbHFormAzKarOftadegi, _TypeItem._Select_Hedear, False, "", False) & ","
