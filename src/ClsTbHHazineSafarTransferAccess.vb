@@ -1652,27 +1652,26 @@ Public Class ClsTbHHazineSafarTransferAccess
     End Function
 
     ''' <summary>
-    ''' Deletes every Tb120 row in the Transfer database whose decrypted person id is not in
+    ''' Deletes every Tb120 row in the Transfer database whose person id is not in
     ''' _Nserial. The list is the set of persons to keep: a duplicate id changes nothing, and any
     ''' person left out loses all their rows.
     ''' </summary>
     Public Function _Delete_All_Transfer(ByVal _Nserial As List(Of Long), ByVal _strPath As String) As Boolean
         Dim _DB As New ClsDataBase
         _DB._StrSql = "Delete Tb120"
-        ' Rows whose Col2388 is null, or does not decrypt with the key, give null here. NOT IN
-        ' yields unknown for a null, so those rows are kept, not deleted. The column is always
-        ' decrypted, whatever kind of database the Transfer target is.
-        _DB._StrSql &= " Where convert(nvarchar(max),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Col2388)) not in ( "
+        ' Rows whose Col2388 is null give null here. NOT IN yields unknown for a null, so those
+        ' rows are kept, not deleted. The column is compared as stored, since _Insert with a
+        ' named target writes plain values.
+        If _Nserial.Count > 0 Then
+        _DB._StrSql &= " Where Col2388 not in ( "
         For i As Integer = 0 To _Nserial.Count - 1
-            ' Each id is written as a quoted literal, so this is a text match against the
-            ' decrypted nvarchar value. An id matches only when its decimal text equals the
-            ' decrypted text exactly.
-            _DB._StrSql &= "'" & _Nserial(i) & "',"
+            ' Each id is written as a bare number, as in the plain branch of _Search.
+            _DB._StrSql &= _Nserial(i) & ","
         Next
-        ' The list must hold at least one id. Remove drops the comma left after the last literal,
-        ' so {12, 57} gives "not in ( '12','57')". With an empty list it drops the space after the
-        ' bracket instead, and the text becomes "not in ()".
+        ' Remove drops the comma left after the last literal, so {12, 57} gives "not in ( 12,57)";
+        ' with an empty list no condition is added and every transfer row is deleted.
         _DB._StrSql = _DB._StrSql.Remove(_DB._StrSql.Length - 1, 1) & ")"
+        End If
         ' Runs against the Transfer target at _strPath, not against the current database.
         Return _DB._ExecuteData(_TypeDataBase.Transfer, _strPath)
     End Function
