@@ -320,7 +320,7 @@ Public Class ClsTbHHazineSafarTransferData
                 _Var_Str &= ClsGlobal._GetString_DecryptByPassPhrase(_TablesName & "." & _Col_ID_TbPrs, _ID_TbPrs, ClsGlobal._TypeItem._Select_Hedear, False, "", False)
 
             Case ClsGlobal._Type_Value_Return._Insert_Header
-                _Var_Str &= _GetSqlCommand(ClsGlobal._Type_Value_Return._Select_Header).Replace(_TablesName & " + " & ControlChars.Quote.ToString & "." & ControlChars.Quote.ToString & " + ", ControlChars.Quote.ToString & "." & ControlChars.Quote.ToString & " + _Col")
+                _Var_Str &= _GetSqlCommand(ClsGlobal._Type_Value_Return._Select_Source_Without_Caption).Replace(_TablesName & ".", "")
 
         End Select
         Return _Var_Str
