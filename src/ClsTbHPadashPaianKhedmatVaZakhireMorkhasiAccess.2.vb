@@ -173,12 +173,16 @@ Partial Public Class ClsTbHPadashPaianKhedmatVaZakhireMorkhasiAccess
                 For Each Row_Domain As DataRow In New ClsDomain(_Enum._Bank).Rows()
                     _ClsDataBase._StrSql &= " Select " & Row_Domain("Id_Domain") & " as Id_Domain"
                     ' The N prefix keeps non-Latin bank names intact.
-                    _ClsDataBase._StrSql += ",N'" + Row_Domain("Name_Domain") + "' as " + "Name_Domain"
+                    _ClsDataBase._StrSql += ",N'" + Row_Domain("Name_Domain").ToString().Replace("'", "''") + "' as " + "Name_Domain"
                     _ClsDataBase._StrSql &= " union "
                 Next ' Row_Domain
-                ' Cuts the trailing " union " after the last row. This needs at least one bank
-                ' row; with none, the same length is cut from the join text instead.
-                _ClsDataBase._StrSql = _ClsDataBase._StrSql.Remove(_ClsDataBase._StrSql.Length - Len(" union "), Len(" union "))
+                ' Cuts the trailing " union " after the last row. With no bank rows, one row
+                ' that matches nothing is used instead.
+                If _ClsDataBase._StrSql.EndsWith(" union ") Then
+                    _ClsDataBase._StrSql = _ClsDataBase._StrSql.Remove(_ClsDataBase._StrSql.Length - Len(" union "), Len(" union "))
+                Else
+                    _ClsDataBase._StrSql &= " Select null as Id_Domain, null as Name_Domain"
+                End If
                 _ClsDataBase._StrSql &= " ) as Domain on "
                 _ClsDataBase._StrSql &= "Domain.Id_Domain"
                 ' Uses the record's own bank if set, otherwise the employee's Nbank, otherwise -1.
