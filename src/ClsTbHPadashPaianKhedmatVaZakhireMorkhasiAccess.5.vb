@@ -30,16 +30,17 @@ Partial Public Class ClsTbHPadashPaianKhedmatVaZakhireMorkhasiAccess
         Dim _Dbtbl117 As New ClsDataBase
         '-------------------------------------------- Delete Record
         _Dbtbl117._StrSql = "Delete Tb117"
-        ' Col2385 is stored encrypted, so it is decrypted and compared as text; that is why each
-        ' id is quoted.
-        _Dbtbl117._StrSql &= " Where convert(nvarchar(max),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Col2385)) not in ( "
+        ' Col2385 is compared as stored, since _Insert with a named target writes plain values.
+        If _Nserial.Count > 0 Then
+        _Dbtbl117._StrSql &= " Where Col2385 not in ( "
 
         For i As Integer = 0 To _Nserial.Count - 1
-            _Dbtbl117._StrSql &= "'" & _Nserial(i) & "',"
+            _Dbtbl117._StrSql &= _Nserial(i) & ","
         Next
-        ' Drops the trailing comma and closes the list, so ids 5 and 9 give "'5','9')"; with an
-        ' empty list the removed character is the space after the parenthesis instead.
+        ' Drops the trailing comma and closes the list, so ids 5 and 9 give "5,9)"; with an
+        ' empty list no condition is added and every transfer row is deleted.
         _Dbtbl117._StrSql = _Dbtbl117._StrSql.Remove(_Dbtbl117._StrSql.Length - 1, 1) & ")"
+        End If
 
         ' Runs against the transfer database at _strPath.
         Return _Dbtbl117._ExecuteData(ClsGlobal._TypeDataBase.Transfer, _strPath, False)
