@@ -634,6 +634,7 @@ Public Class ClsTbHPadashPaianKhedmatVaZakhireMorkhasiData : Inherits System.Dat
                 _Str += _GetString_DecryptByPassPhrase("Tb117.Zarib_By_OptionsSoftware_TbHPadashPaianKhedmatVaZakhireMorkhasi", _Zarib_By_OptionsSoftware_TbHPadashPaianKhedmatVaZakhireMorkhasi, _TypeItem._Select_Hedear, False, "", False) + ","
                 _Str += _GetString_DecryptByPassPhrase("Tb117.DtEjra_TbHPadashPaianKhedmatVaZakhireMorkhasi", _DtEjra_TbHPadashPaianKhedmatVaZakhireMorkhasi, _TypeItem._Select_Hedear, False, "", False) + ","
                 _Str += _GetString_DecryptByPassPhrase("Tb117.Zarib_By_Misarel_TbHPadashPaianKhedmatVaZakhireMorkhasi", _Zarib_By_Misarel_TbHPadashPaianKhedmatVaZakhireMorkhasi, _TypeItem._Select_Hedear, False, "", False) + ","
+                _Str += _GetString_DecryptByPassPhrase("Tb117.Nbank_TbHPadashPaianKhedmatVaZakhireMorkhasi", _Nbank_TbHPadashPaianKhedmatVaZakhireMorkhasi, _TypeItem._Select_Hedear, False, "", False) + ","
                 _Str += _GetString_DecryptByPassPhrase("Tb117.ShHesab_TbHPadashPaianKhedmatVaZakhireMorkhasi", _ShHesab_TbHPadashPaianKhedmatVaZakhireMorkhasi, _TypeItem._Select_Hedear, False, "", False) + ","
                 _Str += _GetString_DecryptByPassPhrase("Tb117.Sn_Form", _SnForm_TbHPadashPaianKhedmatVaZakhireMorkhasi, _TypeItem._Select_Hedear, False, "", False) + ","
                 _Str += _GetString_DecryptByPassPhrase("Tb117.Dt_Form", _DtForm_TbHPadashPaianKhedmatVaZakhireMorkhasi, _TypeItem._Select_Hedear, False, "", False) + ","
