@@ -422,10 +422,9 @@ Public Class ClsTbHeaderFormFiveOneAccess
 
                         Case ClsTbHeaderFormFiveOneData._Selection._serial
                             WhereString = String.Empty
-                            db._StrSql = "Select Count(Serial_TbHeaderFormFiveOne) as Serial_TbHeaderFormFiveOne From Tb73"
-                            db._StrSql &= " where Col999 <> " & 5
-                            db._StrSql &= " and "
-                            db._StrSql &= "Col1039 = " & ._ID_TbPrs
+                            db._StrSql = "Select Count(Serial_TbHeaderFormFiveOne) as Serial_TbHeaderFormFiveOne From (" & db._StrSql & ") as Tab"
+                            WhereString &= "ID_TbPrs = " & ._ID_TbPrs & " and "
+                            WhereString &= "Status_TbHeaderFormFiveOne <> " & 5
 
                         Case ClsTbHeaderFormFiveOneData._Selection._Delete
                             WhereString = String.Empty
@@ -495,9 +494,9 @@ Public Class ClsTbHeaderFormFiveOneAccess
 
                         Case ClsTbHeaderFormFiveOneData._Selection._NotLogged
                             If WhereString <> String.Empty Then WhereString &= " And "
-                            WhereString &= "ID_Log_TbHeaderFormFiveOne IS  NULL "
-                            WhereString &= " And "
-                            WhereString &= "ID_Log_TbHeaderFormFiveOne = 0 "
+                            WhereString &= "(ID_Log_TbHeaderFormFiveOne IS  NULL "
+                            WhereString &= " Or "
+                            WhereString &= "ID_Log_TbHeaderFormFiveOne = 0) "
 
                         ' _Sorted adds no outer filter. Because it is not _None it also skips the
                         ' ORDER BY wrap below.
@@ -644,10 +643,9 @@ Public Class ClsTbHeaderFormFiveOneAccess
 
                         Case ClsTbHeaderFormFiveOneData._Selection._serial
                             WhereString = String.Empty
-                            db._StrSql = "Select Count(Serial_TbHeaderFormFiveOne) as Serial_TbHeaderFormFiveOne From Tb73"
-                            db._StrSql &= " where Col999 <> " & 5
-                            db._StrSql &= " and "
-                            db._StrSql &= "Col1039 = " & ._ID_TbPrs
+                            db._StrSql = "Select Count(Serial_TbHeaderFormFiveOne) as Serial_TbHeaderFormFiveOne From (" & db._StrSql & ") as Tab"
+                            WhereString &= "ID_TbPrs = " & ._ID_TbPrs & " and "
+                            WhereString &= "Status_TbHeaderFormFiveOne <> " & 5
 
                         Case ClsTbHeaderFormFiveOneData._Selection._Delete
                             WhereString = String.Empty
@@ -698,9 +696,9 @@ Public Class ClsTbHeaderFormFiveOneAccess
 
                         Case ClsTbHeaderFormFiveOneData._Selection._NotLogged
                             If WhereString <> String.Empty Then WhereString &= " And "
-                            WhereString &= "ID_Log_TbHeaderFormFiveOne IS  NULL "
-                            WhereString &= " And "
-                            WhereString &= "ID_Log_TbHeaderFormFiveOne = 0 "
+                            WhereString &= "(ID_Log_TbHeaderFormFiveOne IS  NULL "
+                            WhereString &= " Or "
+                            WhereString &= "ID_Log_TbHeaderFormFiveOne = 0) "
 
                     End Select
 
