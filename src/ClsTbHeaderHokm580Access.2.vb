@@ -1123,7 +1123,7 @@ Partial Public Class ClsTbHeaderHokm580Access
             Cls._StrSql = _Str
             ' Whatever _InsertData returns, expected to be the new record's id, is passed straight
             ' back to the caller with no extra check here.
-            Return Cls._InsertData(ClsGlobal._TypeDataBase.None, "", False)
+            Return Cls._InsertData(_Var_TypeDataBase, _StrPath, False)
         Catch ex As Exception
             ' Any exception is shown to the user in a message box and is not rethrown. The method
             ' then returns -1, the same value used for empty input. This includes the case where

@@ -4,8 +4,9 @@ Partial Public Class ClsTbHeaderHokm580Access
 
     ''' <summary>
     ''' Builds a SELECT over Tb85 from only the criteria the caller filled in, and reads the rows
-    ''' into a new ClsTbHeaderHokm580Data. _lst and _StrPath are never read here. An explicit
-    ''' _Var_TypeDataBase always selects the plain-comparison branch.
+    ''' into a new ClsTbHeaderHokm580Data from the database that _Var_TypeDataBase and _StrPath
+    ''' name. _lst is never read here. An explicit _Var_TypeDataBase always selects the
+    ''' plain-comparison branch.
     ''' </summary>
     Public Function _Search_ClsTbHeaderHokm580Data(ByVal InfoClsTbHeaderHokm580Data As ClsTbHeaderHokm580Data.InfoTable, Optional ByVal _lst As List(Of Long) = Nothing, Optional ByVal _Var_TypeDataBase As ClsGlobal._TypeDataBase = ClsGlobal._TypeDataBase.None, Optional ByVal _StrPath As String = "") As ClsTbHeaderHokm580Data
         ' Building the SQL and reading the data share one handler, so any failure in either step
@@ -554,7 +555,7 @@ Partial Public Class ClsTbHeaderHokm580Access
             End If
             ' _ReadData is given a new, empty data object to fill, so the result never carries
             ' rows from an earlier search.
-            Return MyClsDataBase._ReadData(New ClsTbHeaderHokm580Data)
+            Return MyClsDataBase._ReadData(New ClsTbHeaderHokm580Data, _Var_TypeDataBase, _StrPath)
         Catch ex As Exception
             ' Every failure, whether from building the SQL or from reading, is shown to the user
             ' as an information box with the exception's message. The exception is not passed on
