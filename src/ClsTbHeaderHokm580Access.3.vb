@@ -1023,9 +1023,9 @@ Partial Public Class ClsTbHeaderHokm580Access
                 ._lstParameterName.AddRange(InfoClsTbHeaderHokm580Data._lstParameterName)
                 ._lstParameterValue.AddRange(InfoClsTbHeaderHokm580Data._lstParameterValue)
 
-                ' The arguments are fixed. The caller's _Var_TypeDataBase only chooses the
-                ' fragment form above and is not passed on here.
-                Return ._ExecuteData(ClsGlobal._TypeDataBase.None, "", False)
+                ' The caller's _Var_TypeDataBase chooses the fragment form above and, with
+                ' _StrPath, is passed on here.
+                Return ._ExecuteData(_Var_TypeDataBase, _StrPath, False)
             End With
 
         Catch ex As Exception

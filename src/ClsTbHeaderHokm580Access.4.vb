@@ -42,7 +42,7 @@ Partial Public Class ClsTbHeaderHokm580Access
             ._lstParameterValue.Add(Nserial)
         End With
 
-        Return _Bd._ExecuteData(ClsGlobal._TypeDataBase.None)
+        Return _Bd._ExecuteData(_Var_TypeDataBase, _StrPath)
     End Function
 
     Public Function _Delete_TbH580(ByVal NSerial As Long) As Boolean
