@@ -106,11 +106,7 @@ Partial Public Class ClsTbHeaderHokm580Access
         ' This keeps only the person's rows whose Col1454 is in _lst. For example, person 7 with
         ' rows 1, 2 and 3 and _lst = {1, 3} loses row 2.
         With _Bd
-            If ClsGlobal._Current_DataBase = ClsGlobal._TypeDataBase.Network Or ClsGlobal._Current_DataBase = ClsGlobal._TypeDataBase.Local_SqlExperss Then
-                ._StrSql &= " and convert(nvarchar(MAX),DecryptByPassPhrase('" & _Keys & "',Col1454)) not in ("
-            Else
-                ._StrSql &= " and Col1454 not in ("
-            End If
+            ._StrSql &= " and Col1454 not in ("
 
             If _lst.Count <> 0 Then
                 ._StrSql &= _lst.Item(0)
