@@ -118,7 +118,7 @@ Public Class ClsTbDetailHokm580Access
         ' parameter name in _lstParameterName. The condition text refers to that parameter, so the
         ' name and its value must both be present before this method runs.
         If objClsDataBase._lstParameterName.Contains("@ID_TbHeaderHokm580") Then
-            strWhere &= ClsGlobal._GetString_DecryptByPassPhrase("Tb85.Col1454", "ID_TbHeaderHokm580", _TypeItem._Select_Condition, True, "", False)
+            strWhere &= "Tb85.Col1454=@ID_TbHeaderHokm580"
         End If
         If objClsDataBase._lstParameterName.Contains("@ID_TbPrs") Then
             strWhere &= IIf(strWhere = String.Empty, "", " AND ") & ClsGlobal._GetString_DecryptByPassPhrase("Tb85.Col1455", "ID_TbPrs", _TypeItem._Select_Condition, True, "", False)

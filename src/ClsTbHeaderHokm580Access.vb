@@ -35,10 +35,9 @@ Partial Public Class ClsTbHeaderHokm580Access
                         ' C". Reordering blocks changes the text of the SQL but not which rows
                         ' match.
                         If StrWhere <> String.Empty Then StrWhere += " And "
-                        ' The second argument is the parameter name without its "@". It has to
-                        ' stay identical to the name added on the next line, or the placeholder in
-                        ' the condition will have no value bound to it.
-                        StrWhere += ClsGlobal._GetString_DecryptByPassPhrase("Col1454", "ID_TbHeaderHokm580", ClsGlobal._TypeItem._Select_Condition)
+                        ' Col1454 is the row's identity and is stored plain, so it is compared
+                        ' without decrypting, as the select list reads it.
+                        StrWhere += "Col1454=@ID_TbHeaderHokm580"
                         ' Name and value go into two parallel lists in the same statement, so
                         ' index i of one list always pairs with index i of the other. Adding to
                         ' only one list would shift every later pair.
@@ -538,11 +537,6 @@ Partial Public Class ClsTbHeaderHokm580Access
                         StrWhere += "Col1483=@Raste_Hokm_TbHeaderHokm580"
                         MyClsDataBase._lstParameterName.Add("@Raste_Hokm_TbHeaderHokm580") : MyClsDataBase._lstParameterValue.Add(._Raste_Hokm_TbHeaderHokm580)
                     End If
-                End If
-                If ._Id_TbHeaderHokm580 <> 0 Then
-                    If StrWhere <> String.Empty Then StrWhere += " And "
-                    StrWhere += "Col1454=@ID_TbHeaderHokm580"
-                    MyClsDataBase._lstParameterName.Add("@ID_TbHeaderHokm580") : MyClsDataBase._lstParameterValue.Add(._Id_TbHeaderHokm580)
                 End If
             End With
             ' With no criteria set, no WHERE clause is added and every row of Tb85 is read. For
