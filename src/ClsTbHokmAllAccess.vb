@@ -1324,6 +1324,28 @@ Public Class ClsTbHokmAllAccess
                 _DataBase._lstParameterName.Add("@Col669") : _DataBase._lstParameterValue.Add(._TypeGhanon)
             End If
 
+            If ._Taahol <> String.Empty Then
+                If _Value = True Then
+                    _StrFild &= ","
+                    _StrPsrm &= ","
+                End If
+                _Value = True
+                _StrFild &= "Col670"
+                _StrPsrm &= "@Col670"
+                _DataBase._lstParameterName.Add("@Col670") : _DataBase._lstParameterValue.Add(._Taahol)
+            End If
+
+            If ._Olad <> String.Empty Then
+                If _Value = True Then
+                    _StrFild &= ","
+                    _StrPsrm &= ","
+                End If
+                _Value = True
+                _StrFild &= "Col671"
+                _StrPsrm &= "@Col671"
+                _DataBase._lstParameterName.Add("@Col671") : _DataBase._lstParameterValue.Add(._Olad)
+            End If
+
         End With
 
         ' The closing parenthesis and the VALUES part are added only when at least one column was
