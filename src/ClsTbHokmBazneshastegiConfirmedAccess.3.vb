@@ -992,8 +992,9 @@ Partial Public Class ClsTbHokmBazneshastegiConfirmedAccess
                     ' Integer overflows for hours 22 and 23, since 22*10^8 is more than
                     ' 2147483647. The year factor is already too large for Integer and is
                     ' therefore a Long literal. The sum is sent as a string.
-                    _DataBase._lstParameterValue.Add(CType(Now.Year * 100000000000000 + Now.Month * 1000000000000 + Now.Day * 10000000000 + Now.Hour * 100000000L + _
-                                                               Now.Minute * 1000000 + Now.Second * 10000 + Now.Millisecond, String))
+                    Dim _dtNow As DateTime = Now
+                    _DataBase._lstParameterValue.Add(CType(_dtNow.Year * 100000000000000 + _dtNow.Month * 1000000000000 + _dtNow.Day * 10000000000 + _dtNow.Hour * 100000000L + _
+                                                               _dtNow.Minute * 1000000 + _dtNow.Second * 10000 + _dtNow.Millisecond, String))
 
                 ElseIf _Var_TypeDataBase = _TypeDataBase.None And (_Current_DataBase = _TypeDataBase.Network Or _Current_DataBase = _TypeDataBase.Local_SqlExperss) Then
                     ' The two statements are put in front of the INSERT in reverse order. After
@@ -1007,7 +1008,7 @@ Partial Public Class ClsTbHokmBazneshastegiConfirmedAccess
                     ' parameter is added for this column because the value is an expression, not a
                     ' placeholder. SQL Server datetime keeps milliseconds only to about 3 ms, so
                     ' the last digits follow that rounding.
-                    _strColParam += " year(@date)*100000000000000+month(@date)*1000000000000+day(@date)*10000000000+DATEPART(HOUR,@date)*100000000+DATEPART(MINUTE,@date)*1000000+DATEPART(SECOND,@date)*10000+DATEPART(MILLISECOND,@date)"
+                    _strColParam += " year(@date)*100000000000000+month(@date)*1000000000000+day(@date)*10000000000+DATEPART(HOUR,@date)*CAST(100000000 AS bigint)+DATEPART(MINUTE,@date)*1000000+DATEPART(SECOND,@date)*10000+DATEPART(MILLISECOND,@date)"
 
                 Else
                     ' This covers every other combination, including a networked database when the

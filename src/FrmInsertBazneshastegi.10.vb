@@ -56,7 +56,8 @@ Partial Public Class FrmInsertBazneshastegi
                 ._ID_TbUser_TbHeaderFormFiveOne = _CurrentUser
                 ' Packs the time as HHMMSSmmm, e.g. 14:05:09.123 gives 1405090123. CLng on the
                 ' hour keeps the sum in Long, since 23 * 100000000 is past Integer's maximum.
-                ._TimeRegister_TbHeaderFormFiveOne = (CLng(Now.Hour) * 100000000) + (Now.Minute * 1000000) + (Now.Second * 10000) + Now.Millisecond
+                Dim _Now As DateTime = Now
+                ._TimeRegister_TbHeaderFormFiveOne = (CLng(_Now.Hour) * 100000000) + (_Now.Minute * 1000000) + (_Now.Second * 10000) + _Now.Millisecond
 
 
                 ._ID_TbRegion = _CurrentMantaghe

@@ -25,7 +25,8 @@ Partial Public Class FrmStageFormFiveOne
                     ' The time is packed as hhmmssfff in one Long. For example, 14:05:09.123 gives
                     ' 14*100000000 + 5*1000000 + 9*10000 + 123 = 1405090123. CLng on the hour is
                     ' needed because 23*100000000 does not fit in an Integer.
-                    ._TimeRegister_TbHeaderFormFiveOne = CLng(Now.Hour) * 100000000 + Now.Minute * 1000000 + Now.Second * 10000 + Now.Millisecond
+                    Dim _Now As DateTime = Now
+                    ._TimeRegister_TbHeaderFormFiveOne = CLng(_Now.Hour) * 100000000 + _Now.Minute * 1000000 + _Now.Second * 10000 + _Now.Millisecond
                     ._ID_TbRegion = ClsGlobal._CurrentMantaghe
                     ._Update_DtEnd_TbHeaderFormFiveOne = ClsGlobal._Updated._Yes
                     ._Update_DtStart_TbHeaderFormFiveOne = ClsGlobal._Updated._Yes
@@ -132,7 +133,8 @@ Partial Public Class FrmStageFormFiveOne
                             ._ID_TbPrs = _Nserial_TbPrs
                             ._ID_TbUser_TbDetailFormFiveOne = ClsGlobal._CurrentUser
                             ' Uses the same hhmmssfff packing as the header time.
-                            ._TimeRegister_TbDetailFormFiveOne = CLng(Now.Hour) * 100000000 + Now.Minute * 1000000 + Now.Second * 10000 + Now.Millisecond
+                            Dim _Now As DateTime = Now
+                            ._TimeRegister_TbDetailFormFiveOne = CLng(_Now.Hour) * 100000000 + _Now.Minute * 1000000 + _Now.Second * 10000 + _Now.Millisecond
 
                             InfoResult._DtRegister_TbDetailFormFiveOne = ClsGlobal._CurrentDate
                             InfoResult._DtRegister_TbDetailFormFiveOne = ClsGlobal._CurrentDate

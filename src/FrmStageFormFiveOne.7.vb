@@ -33,7 +33,8 @@ Partial Public Class FrmStageFormFiveOne
                         ' 1,405,090,123. The L suffix makes the hour product a Long, because 23 *
                         ' 100000000 would not fit in an Integer. Each field's largest value stays
                         ' below the next multiplier, so the parts never overlap.
-                        InfoHeaderFormFiveOne._TimeRegister_TbHeaderFormFiveOne = Now.Hour * (100000000L) + Now.Minute * (1000000) + Now.Second * (10000) + Now.Millisecond
+                        Dim _Now As DateTime = Now
+                        InfoHeaderFormFiveOne._TimeRegister_TbHeaderFormFiveOne = _Now.Hour * (100000000L) + _Now.Minute * (1000000) + _Now.Second * (10000) + _Now.Millisecond
                         InfoHeaderFormFiveOne._ID_TbRegion = ClsGlobal._CurrentMantaghe
                         InfoHeaderFormFiveOne._Type_TbHeaderFormFiveOne = ClsGlobal._Type_FormFiveOne._For_VaghfehKhedmati
                         InfoHeaderFormFiveOne._Update_DtEnd_TbHeaderFormFiveOne = ClsGlobal._Updated._Yes
@@ -186,7 +187,8 @@ Partial Public Class FrmStageFormFiveOne
                             InfoHeaderFormFiveOne._Type_TbHeaderFormFiveOne = _Type_FormFiveOne
                             InfoHeaderFormFiveOne._ID_TbHeaderFormFiveOne = _NSerial_TbHeaderFormFiveOne
                             InfoHeaderFormFiveOne._ID_TbUser_TbHeaderFormFiveOne = ClsGlobal._CurrentUser
-                            InfoHeaderFormFiveOne._TimeRegister_TbHeaderFormFiveOne = Now.Hour * (100000000L) + Now.Minute * (1000000) + Now.Second * (10000) + Now.Millisecond
+                            Dim _Now As DateTime = Now
+                            InfoHeaderFormFiveOne._TimeRegister_TbHeaderFormFiveOne = _Now.Hour * (100000000L) + _Now.Minute * (1000000) + _Now.Second * (10000) + _Now.Millisecond
                             InfoHeaderFormFiveOne._ID_TbRegion = ClsGlobal._CurrentMantaghe
                             InfoHeaderFormFiveOne._Type_TbHeaderFormFiveOne = ClsGlobal._Type_FormFiveOne._For_VaghfehKhedmati
                             InfoHeaderFormFiveOne._Update_DtEnd_TbHeaderFormFiveOne = ClsGlobal._Updated._Yes
@@ -278,7 +280,8 @@ Partial Public Class FrmStageFormFiveOne
                                     InfoDetailFormFiveOne._ID_TbUser_TbDetailFormFiveOne = ClsGlobal._CurrentUser
                                     ' Each row takes its own time stamp, so rows saved in one pass
                                     ' can carry different values.
-                                    InfoDetailFormFiveOne._TimeRegister_TbDetailFormFiveOne = Now.Hour * (100000000L) + Now.Minute * (1000000) + Now.Second * (10000) + Now.Millisecond
+                                    Dim _RowNow As DateTime = Now
+                                    InfoDetailFormFiveOne._TimeRegister_TbDetailFormFiveOne = _RowNow.Hour * (100000000L) + _RowNow.Minute * (1000000) + _RowNow.Second * (10000) + _RowNow.Millisecond
                                     InfoDetailFormFiveOne._DtRegister_TbDetailFormFiveOne = ClsGlobal._CurrentDate
                                     InfoDetailFormFiveOne._DtRegister_TbDetailFormFiveOne = ClsGlobal._CurrentDate
                                     Res = If(New ClsTbDetailFormFiveOneAccess()._Insert(InfoDetailFormFiveOne) = -1, False, True)
