@@ -344,7 +344,7 @@ Partial Public Class ClsTbHokmBazneshastegiConfirmedAccess
                 cmd._lstParameterValue.Add(._TafavotBandYe98)
             End If
 
-            If ._FogholadeHemayatGhazai <> Nothing Or ._Update_TafavotBandYe98 <> ClsGlobal._Updated._No Then
+            If ._FogholadeHemayatGhazai <> Nothing Or ._Update_FogholadeHemayatGhazai <> ClsGlobal._Updated._No Then
                 If _First = True Then
                     cmd._StrSql += ","
                 End If
@@ -355,7 +355,7 @@ Partial Public Class ClsTbHokmBazneshastegiConfirmedAccess
                 cmd._lstParameterValue.Add(._FogholadeHemayatGhazai)
             End If
 
-            If ._Score_FogholadeHemayatGhazai <> Nothing Or ._Update_TafavotBandYe98 <> ClsGlobal._Updated._No Then
+            If ._Score_FogholadeHemayatGhazai <> Nothing Or ._Update_Score_FogholadeHemayatGhazai <> ClsGlobal._Updated._No Then
                 If _First = True Then
                     cmd._StrSql += ","
                 End If
@@ -903,7 +903,8 @@ Partial Public Class ClsTbHokmBazneshastegiConfirmedAccess
                     ' terms use Long literals, and the hour term is marked L, so none of them
                     ' overflow Integer. For example, 13:05:09.042 fills the last ten digits as
                     ' 1305090042.
-                    cmd._lstParameterValue.Add((Now.Year * 100000000000000) + (Now.Month * 1000000000000) + (Now.Day * 10000000000) + (Now.Hour * 100000000L) + (Now.Minute * 1000000) + (Now.Second * 10000) + Now.Millisecond)
+                    Dim _Now As DateTime = Now
+                    cmd._lstParameterValue.Add((_Now.Year * 100000000000000) + (_Now.Month * 1000000000000) + (_Now.Day * 10000000000) + (_Now.Hour * 100000000L) + (_Now.Minute * 1000000) + (_Now.Second * 10000) + _Now.Millisecond)
                 ElseIf _Var_TypeDataBase = ClsGlobal._TypeDataBase.None And (ClsGlobal._Current_DataBase = ClsGlobal._TypeDataBase.Network Or ClsGlobal._Current_DataBase = ClsGlobal._TypeDataBase.Local_SqlExperss) Then
                     cmd._StrSql = " set @date=getdate()" & cmd._StrSql
                     ' The leading spaces keep the batch's statements apart once the strings are
@@ -913,7 +914,7 @@ Partial Public Class ClsTbHokmBazneshastegiConfirmedAccess
                     ' same instant. The digit layout matches the client-side formula in the Local
                     ' branch. SQL Server datetime keeps milliseconds only to about 3 ms steps, so
                     ' the last digits end in 0, 3 or 7.
-                    cmd._StrSql += "Col1067= year(@date)*100000000000000+month(@date)*1000000000000+day(@date)*10000000000+DATEPART(HOUR,@date)*100000000+DATEPART(MINUTE,@date)*1000000+DATEPART(SECOND,@date)*10000+DATEPART(MILLISECOND,@date)"
+                    cmd._StrSql += "Col1067= year(@date)*100000000000000+month(@date)*1000000000000+day(@date)*10000000000+DATEPART(HOUR,@date)*CAST(100000000 AS bigint)+DATEPART(MINUTE,@date)*1000000+DATEPART(SECOND,@date)*10000+DATEPART(MILLISECOND,@date)"
                 Else
                     ' In this branch the caller's own _DtTimeModified is stored unchanged, so it
                     ' must already be in the packed yyyyMMddHHmmss plus milliseconds form used

@@ -294,6 +294,8 @@ Public Class FrmShowConfigureData
 
 
                 objInfo._Update_TafavotBandYe98 = ClsGlobal._Updated._Yes
+                objInfo._Update_FogholadeHemayatGhazai = ClsGlobal._Updated._Yes
+                objInfo._Update_Score_FogholadeHemayatGhazai = ClsGlobal._Updated._Yes
                 objInfo._Update_Score_Tadil = ClsGlobal._Updated._Yes
                 objInfo._Update_Score_TafavotBandYe98 = ClsGlobal._Updated._Yes
 
