@@ -34,6 +34,7 @@ Partial Public Class ClsTbHokmBazneshastegiConfirmedAccess
             ._StrSql = ._StrSql & "Col674,"
             ._StrSql = ._StrSql & "Col695,"
             ._StrSql = ._StrSql & "Col679,"
+            ._StrSql = ._StrSql & "Col959,"
             ._StrSql = ._StrSql & "Col678,"
             ._StrSql = ._StrSql & "Col680,"
             ._StrSql = ._StrSql & "Col809,"
@@ -54,6 +55,7 @@ Partial Public Class ClsTbHokmBazneshastegiConfirmedAccess
             ._StrSql = ._StrSql & "Col805,"
             ._StrSql = ._StrSql & "Col379 From "
             ._StrSql = ._StrSql & " (  Select "
+            ._StrSql = ._StrSql & "Col383,"
             ._StrSql = ._StrSql & "Col378,"
             ._StrSql = ._StrSql & "Col381,"
             ._StrSql = ._StrSql & "Col606,"
@@ -66,16 +68,17 @@ Partial Public Class ClsTbHokmBazneshastegiConfirmedAccess
             ._StrSql = ._StrSql & "Col805 From "
             ._StrSql = ._StrSql & "Tb37"
             ._StrSql = ._StrSql & " where "
-            ' The key is Col381 and Col606 joined as one nvarchar string. For example, 12 and 3
-            ' become "123". It must match the key built from Tb62.Col674 and Col695 below.
+            ' The key is Col381 and Col606 joined as one nvarchar string with "|" between. For
+            ' example, 12 and 3 become "12|3". It must match the key built from Tb62.Col674 and
+            ' Col695 below.
             ._StrSql = ._StrSql & " convert(nvarchar(100),"
-            ._StrSql = ._StrSql & "Tb37.Col381)+ "
+            ._StrSql = ._StrSql & "Tb37.Col381)+ '|' + "
             ._StrSql = ._StrSql & " convert(nvarchar(100),"
             ._StrSql = ._StrSql & "Tb37.Col606) "
             ._StrSql = ._StrSql & " Not in ( "
             ._StrSql = ._StrSql & " Select "
             ._StrSql = ._StrSql & " convert(nvarchar(100),"
-            ._StrSql = ._StrSql & "Tb62.Col674)+ "
+            ._StrSql = ._StrSql & "Tb62.Col674)+ '|' + "
             ._StrSql = ._StrSql & " convert(nvarchar(100),"
             ._StrSql = ._StrSql & "Tb62.Col695) From "
             ._StrSql = ._StrSql & "Tb62)"
@@ -95,13 +98,13 @@ Partial Public Class ClsTbHokmBazneshastegiConfirmedAccess
             ._StrSql = ._StrSql & CStr(86)
             ._StrSql = ._StrSql & " and "
             ._StrSql = ._StrSql & " convert(nvarchar(100),"
-            ._StrSql = ._StrSql & "Tb37.Col381)+ "
+            ._StrSql = ._StrSql & "Tb77.Col1059)+ '|' + "
             ._StrSql = ._StrSql & " convert(nvarchar(100),"
-            ._StrSql = ._StrSql & "Tb37.Col606) "
+            ._StrSql = ._StrSql & "Tb77.Col1061) "
             ._StrSql = ._StrSql & " Not in ( "
             ._StrSql = ._StrSql & " Select "
             ._StrSql = ._StrSql & " convert(nvarchar(100),"
-            ._StrSql = ._StrSql & "Tb62.Col674)+ "
+            ._StrSql = ._StrSql & "Tb62.Col674)+ '|' + "
             ._StrSql = ._StrSql & " convert(nvarchar(100),"
             ._StrSql = ._StrSql & "Tb62.Col695) From "
             ._StrSql = ._StrSql & "Tb62)"
@@ -113,7 +116,6 @@ Partial Public Class ClsTbHokmBazneshastegiConfirmedAccess
             ._StrSql = ._StrSql & " = Tb77.Col1059"
             ._StrSql = ._StrSql & " and Tb37.Col606"
             ._StrSql = ._StrSql & " = Tb77.Col1061"
-            ._StrSql = ._StrSql & " ) as Tb37"
             Return ._ExecuteData(IIf(ClsGlobal._Current_DataBase = ClsGlobal._TypeDataBase.Network Or ClsGlobal._Current_DataBase = ClsGlobal._TypeDataBase.Local_SqlExperss, ClsGlobal._TypeDataBase.None, ClsGlobal._TypeDataBase.FromTemp), _StrPath, False)
         End With
     End Function

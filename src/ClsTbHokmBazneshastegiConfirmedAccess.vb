@@ -526,11 +526,11 @@ Partial Public Class ClsTbHokmBazneshastegiConfirmedAccess
                     _DB._StrSql += "Tb37.Col377 = "
                     _DB._StrSql += CStr(86)
                     _DB._StrSql += " and "
-                    _DB._StrSql += " convert(nvarchar(100),Tb37.Col381)+ "
+                    _DB._StrSql += " convert(nvarchar(100),Tb37.Col381)+ '|' + "
                     _DB._StrSql += " convert(nvarchar(100),Tb37.Col606) "
                     _DB._StrSql += "  in ( "
                     _DB._StrSql += " Select "
-                    _DB._StrSql += " convert(nvarchar(100),Tb62.Col674)+ "
+                    _DB._StrSql += " convert(nvarchar(100),Tb62.Col674)+ '|' + "
                     _DB._StrSql += " convert(nvarchar(100),Tb62.Col695) From Tb62)"
 
                 Case ClsTbItemHokmBazneshastegiConfirmedView.Type._shaghel
