@@ -477,6 +477,8 @@ Partial Public Class ClsTbHokmBazneshastegiConfirmedAccess
                 ' above clears it because it has already written its own Where.
                 If _Write_Where Then
                     _DB._StrSql += " Where " & _Where
+                ElseIf ._selection <> ClsTbHokmBazneshastegiConfirmed_ForForm580Data.Selection._update_DateEnd Then
+                    _DB._StrSql += _Where
                 End If
 
                 ' Network and local SQL Express connections read with None, and any other current
