@@ -980,6 +980,7 @@ Public Class ClsTbHokmBazneshastegiConfirmed_ForForm580Data
 
 
         _sql = _sql & _TablesName & "." & _Col_Score_RotbeBandi & " as " & _Score_RotbeBandi & ","
+        _sql = _sql & _TablesName & "." & _Col_Score_Vige & " as " & _Score_Vige & ","
         _sql = _sql & _TablesName & "." & _Col_GradeRotbe & " as " & _GradeRotbe & ","
         _sql = _sql & _TablesName & "." & _Col_Course & " as " & _Course & ","
         _sql = _sql & _TablesName & "." & _Col_TafavotTatbighMaghamat & " as " & _TafavotTatbighMaghamat & ","
