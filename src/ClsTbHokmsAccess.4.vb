@@ -10,6 +10,7 @@ Partial Public Class ClsTbHokmsAccess
         Dim Obj As New ClsDataBase
         Dim _StrWhere As String = String.Empty
         Dim _Isand As Boolean = False
+        Dim _StrOrder As String = String.Empty
         With _info
             ' The encrypted form, where every column is read through DecryptByPassPhrase, is built
             ' only when the caller passes no database type and the current database is Network or
@@ -502,19 +503,18 @@ Partial Public Class ClsTbHokmsAccess
                         _StrWhere &= (._DtEjra.Substring(0, 4) * 10000 + ._DtEjra.Substring(5, 2) * 100 + ._DtEjra.Substring(8, 2)) & " and "
                         _StrWhere &= " convert(nvarchar(MAX),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Col347)) = " & 2
                     ' This mode replaces the whole select statement but keeps the WHERE text built
-                    ' so far, and it leaves out rows whose Col347 is 5. This branch returns
-                    ' Count(Col346) under the alias Serial; the plain branch returns max(Col346)
-                    ' under the same alias.
+                    ' so far, and it leaves out rows whose Col347 is 5. This branch returns the
+                    ' highest decrypted Col346, read as a number, under the alias Serial; the
+                    ' plain branch returns max(Col346) under the same alias.
                     Case ClsTbHokms.Selection.Serial
                         If _Isand Then _StrWhere &= " and "
                         _Isand = True
                         _StrWhere &= " convert(nvarchar(MAX),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Col347)) <> " & 5
-                        Obj._StrSql = "Select Count(Col346) as Serial From Tb34"
-                    ' Sorted adds ORDER BY to the condition text and leaves _Isand as it is. The
-                    ' ordering therefore reaches the query only when some filter has already set
-                    ' _Isand.
+                        Obj._StrSql = "Select MAX(convert(numeric(18,0),convert(nvarchar(MAX),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Col346)))) as Serial From Tb34"
+                    ' Sorted keeps an ORDER BY clause that is appended after the WHERE clause,
+                    ' and leaves _Isand as it is.
                     Case ClsTbHokms.Selection.Sorted
-                        _StrWhere &= " Order by Col361 Desc "
+                        _StrOrder = " Order by Col361 Desc "
                     Case Else
 
                 End Select
@@ -959,11 +959,11 @@ Partial Public Class ClsTbHokmsAccess
                         If _Isand Then _StrWhere &= " and "
                         _Isand = True
                         _StrWhere &= "Col347 <> " & 5
-                        ' This branch uses max(Col346), while the encrypted branch uses
-                        ' Count(Col346).
+                        ' This branch uses max(Col346) directly, while the encrypted branch
+                        ' takes the max of the decrypted serials.
                         Obj._StrSql = "Select max(Col346) as Serial From Tb34"
                     Case ClsTbHokms.Selection.Sorted
-                        _StrWhere &= " Order by Col361 Desc "
+                        _StrOrder = " Order by Col361 Desc "
                     Case Else
 
                 End Select
@@ -980,6 +980,7 @@ Partial Public Class ClsTbHokmsAccess
             ' WHERE is written only when some condition has set _Isand. With none set, every row
             ' of Tb34 is read.
             If _Isand Then Obj._StrSql &= " Where " & _StrWhere
+            Obj._StrSql &= _StrOrder
             Return Obj._ReadData(New ClsTbHokms, _Var_TypeDataBase, _StrPath, False)
         End With
     End Function
