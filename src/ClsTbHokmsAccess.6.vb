@@ -195,6 +195,8 @@ Partial Public Class ClsTbHokmsAccess
 
                 ' Serial is decrypted and converted to numeric(18,0) so that max compares numbers
                 ' rather than text. Text comparison would rank '9' above '10'.
+                StrSelect &= IIf(StrSelect.Contains("Col365"), String.Empty, IIf(StrSelect <> String.Empty, ",", "") & "Col365")
+                StrSelect &= IIf(StrSelect.Contains("Col332"), String.Empty, IIf(StrSelect <> String.Empty, ",", "") & "Col332")
                 Dim StrHeder As String = " select " & "max(convert(numeric(18,0),convert(nvarchar(MAX),DecryptByPassPhrase('" &
                             ClsDataBase._Keys & "',Col346)))) as  Serial"
 
@@ -238,7 +240,7 @@ Partial Public Class ClsTbHokmsAccess
 
                 ' A date condition is joined to the shared filter with " and ". If there is no
                 ' shared filter, it opens a new HAVING clause.
-                _ClsDataBase._StrSql &= IIf(StrWhere <> String.Empty, " and ", IIf(StrWhereForDtStart <> String.Empty, " having ", "")) & StrWhereForDtStart
+                _ClsDataBase._StrSql &= IIf(StrWhereForDtStart <> String.Empty, IIf(StrWhere <> String.Empty, " and ", " having "), "") & StrWhereForDtStart
 
                 _ClsDataBase._StrSql &= ") as  tab "
 
@@ -251,7 +253,7 @@ Partial Public Class ClsTbHokmsAccess
                 _ClsDataBase._StrSql &= " Select Max(Serial) as  Serial,Id_TbPrs From ("
                 _ClsDataBase._StrSql &= StrHeder
 
-                _ClsDataBase._StrSql &= IIf(StrWhere <> String.Empty, " and ", IIf(StrWhereForDtEnd <> String.Empty, " having ", "")) & StrWhereForDtEnd
+                _ClsDataBase._StrSql &= IIf(StrWhereForDtEnd <> String.Empty, IIf(StrWhere <> String.Empty, " and ", " having "), "") & StrWhereForDtEnd
 
                 _ClsDataBase._StrSql &= ") as  tab "
 
@@ -402,6 +404,9 @@ Partial Public Class ClsTbHokmsAccess
                 End If
 
 
+                StrSelect &= IIf(StrSelect.Contains("Col365"), String.Empty, IIf(StrSelect <> String.Empty, ",", "") & "Col365")
+                StrSelect &= IIf(StrSelect.Contains("Col332"), String.Empty, IIf(StrSelect <> String.Empty, ",", "") & "Col332")
+
                 ' The first half takes the highest serial per person among rows that pass all
                 ' filters and the date range.
                 _ClsDataBase._StrSql &= " ( Select Col365 as Id_TbPrs"
@@ -411,7 +416,7 @@ Partial Public Class ClsTbHokmsAccess
                 _ClsDataBase._StrSql &= IIf(StrWhere_ForeEachRecord <> String.Empty, " having ", "") & StrWhere_ForeEachRecord
                 _ClsDataBase._StrSql &= " union "
                 ' The second half takes the highest serial per person among rows dated before the
-                ' start date.
+                ' start date, or among all filtered rows when no start date is set.
                 _ClsDataBase._StrSql &= " Select Id_TbPrs"
                 _ClsDataBase._StrSql &= " , max(Serial) as Serial"
                 _ClsDataBase._StrSql &= " From "
@@ -420,11 +425,13 @@ Partial Public Class ClsTbHokmsAccess
                 _ClsDataBase._StrSql &= ",Col332"
                 _ClsDataBase._StrSql &= " From Tb34"
                 _ClsDataBase._StrSql &= IIf(StrSelect <> String.Empty, " Group by ", "") & StrSelect
-                _ClsDataBase._StrSql &= IIf(StrWhere <> String.Empty, " having ", "") & StrWhere
-                _ClsDataBase._StrSql &= " and SUBSTRING(coalesce( Col332,'0000/00/00'),1,4) * 10000 + "
-                _ClsDataBase._StrSql &= " SUBSTRING(coalesce( Col332,'0000/00/00'),6,2) * 100 + "
-                _ClsDataBase._StrSql &= " SUBSTRING( coalesce(Col332,'0000/00/00'),9,2) "
-                _ClsDataBase._StrSql &= " < " & CDbl(._DtStart.Substring(0, 4)) * 10000 + CDbl(._DtStart.Substring(5, 2)) * 100 + CDbl(._DtStart.Substring(8, 2))
+                _ClsDataBase._StrSql &= IIf(StrWhere <> String.Empty Or ._DtStart <> String.Empty, " having ", "") & StrWhere
+                If ._DtStart <> String.Empty Then
+                    _ClsDataBase._StrSql &= IIf(StrWhere <> String.Empty, " and ", " ") & "SUBSTRING(coalesce( Col332,'0000/00/00'),1,4) * 10000 + "
+                    _ClsDataBase._StrSql &= " SUBSTRING(coalesce( Col332,'0000/00/00'),6,2) * 100 + "
+                    _ClsDataBase._StrSql &= " SUBSTRING( coalesce(Col332,'0000/00/00'),9,2) "
+                    _ClsDataBase._StrSql &= " < " & CDbl(._DtStart.Substring(0, 4)) * 10000 + CDbl(._DtStart.Substring(5, 2)) * 100 + CDbl(._DtStart.Substring(8, 2))
+                End If
                 _ClsDataBase._StrSql &= " ) as tab "
                 _ClsDataBase._StrSql &= " group by Id_TbPrs"
                 _ClsDataBase._StrSql &= " ) as tab  on "
