@@ -319,7 +319,7 @@ Public Class ClsTbIfReportAccess
                 _ObjDB._lstParameterValue.Add(._Id_TbTablesReport)
             End If
 
-            If ._CodeColumns <> Nothing Then
+            If ._CodeColumns <> Nothing Or ._Update_CodeColumns <> _Updated._No Then
                 If _blnFlag = True Then
                     _StrValue &= ","
                     _StrColumn &= ","
@@ -333,7 +333,7 @@ Public Class ClsTbIfReportAccess
                 _ObjDB._lstParameterValue.Add(._CodeColumns)
             End If
 
-            If ._Values_TbIfReport <> String.Empty Then
+            If ._Values_TbIfReport <> String.Empty Or ._Update_Values_TbIfReport <> _Updated._No Then
                 If _blnFlag = True Then
                     _StrValue &= ","
                     _StrColumn &= ","
