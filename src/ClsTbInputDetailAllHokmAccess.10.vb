@@ -15,7 +15,7 @@ Partial Public Class ClsTbInputDetailAllHokmAccess
         For Each _RowDomain As DataRow In (New ClsDomain(ClsGlobal._Enum.CodePardakht, False)).Rows
             Dim _Type_Proccess_CodePardakht = ClsGlobal._Set_CodePardakhtValidForPadashPaianKhedmatVaZakhireMorkhasi(IIf(IsDBNull(_RowDomain("Id_Domain")), 0, _RowDomain("Id_Domain")), False)
             If _Type_Proccess_CodePardakht = ClsGlobal._Type_Proccess_CodePardakht._Calced Then
-                _StrSelect_Ghanon += "Select " + _RowDomain("Id_Domain") + " as " + "Id_Domain"
+                _StrSelect_Ghanon += "Select " & _RowDomain("Id_Domain").ToString() & " as " + "Id_Domain"
                 _StrSelect_Ghanon += ",N'" + _RowDomain("Name_Domain").ToString().Replace("'", "''") + "' as " + "Name_Domain"
                 _StrSelect_Ghanon &= ", 'True' as Col_Ghanon"
                 _StrSelect_Ghanon &= " union "
@@ -46,7 +46,7 @@ Partial Public Class ClsTbInputDetailAllHokmAccess
             _ClsDataBase._StrSql &= "( Select 0 as Value_TbPara"
             _ClsDataBase._StrSql &= " , 'False' as Col_Options"
             For Each _Item In _ClsParameter_Source.Rows
-                _ClsDataBase._StrSql += " union Select " + IIf(IsDBNull(_Item("Value_TbPara")), 0, _Item("Value_TbPara")) + " as " + "Value_TbPara"
+                _ClsDataBase._StrSql += " union Select " & IIf(IsDBNull(_Item("Value_TbPara")), 0, _Item("Value_TbPara")) & " as " + "Value_TbPara"
                 _ClsDataBase._StrSql &= " , 'True' as Col_Options"
             Next
         End If
@@ -190,6 +190,7 @@ Partial Public Class ClsTbInputDetailAllHokmAccess
             _ClsDataBase._StrSql &= " Group by ID_TbPrs"
             _ClsDataBase._StrSql &= ") as Tb77_Max"
             _ClsDataBase._StrSql &= " inner join "
+            _StrWhere = String.Empty
             _ClsDataBase._StrSql &= "( Select " + ClsTbInputDetailAllHokmData._GetSqlCommand(ClsGlobal._Type_Value_Return._Select_Source_By_Caption) + " From Tb77"
             If _InfoTable._CodePardakht <> 0 Then
                 _StrWhere &= "Col377=@CodePardakht"
