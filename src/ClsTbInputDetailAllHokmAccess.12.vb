@@ -90,7 +90,7 @@ Partial Public Class ClsTbInputDetailAllHokmAccess
                     If Not CType(._Score, String).Contains("E") Then
                         _DataBase._lstParameterValue.Add(._Score)
                     Else
-                        Dim _Str As String = "0."
+                        Dim _Str As String = If(_info._Score.ToString.StartsWith("-"), "-0.", "0.")
                         ' For 1.5E-05 the exponent text is "-05", so the loop runs 5 - 1 = 4 times
                         ' and gives "0.0000". The mantissa 1.5 without its point adds "15", which
                         ' gives 0.000015. The exponent text becomes a number by implicit
@@ -98,7 +98,7 @@ Partial Public Class ClsTbInputDetailAllHokmAccess
                         For i As Integer = 1 To _info._Score.ToString.Split("E")(1) * -1 - 1
                             _Str &= "0"
                         Next
-                        _Str = _Str & _info._Score.ToString.Split("E")(0).Replace(".", "").ToLower
+                        _Str = _Str & _info._Score.ToString.Split("E")(0).Replace(".", "").Replace("/", "").Replace("-", "").ToLower
                         _DataBase._lstParameterValue.Add(_Str.Replace("/", "."))
                     End If
                 End If
@@ -136,7 +136,7 @@ Partial Public Class ClsTbInputDetailAllHokmAccess
                 ' reverse. The script then runs as: declare @date; set @date=getdate(); declare
                 ' @strdate; set @strdate=...; then the Insert. On this path the stamp comes from
                 ' the SQL Server clock, not the client's Now.
-                _DataBase._StrSql = " set @strdate=year(@date)*100000000000000+month(@date)*1000000000000+day(@date)*10000000000+DATEPART(HOUR,@date)*100000000+DATEPART(MINUTE,@date)*1000000+DATEPART(SECOND,@date)*10000+DATEPART(MILLISECOND,@date)" & _DataBase._StrSql
+                _DataBase._StrSql = " set @strdate=year(@date)*100000000000000+month(@date)*1000000000000+day(@date)*10000000000+DATEPART(HOUR,@date)*CAST(100000000 AS bigint)+DATEPART(MINUTE,@date)*1000000+DATEPART(SECOND,@date)*10000+DATEPART(MILLISECOND,@date)" & _DataBase._StrSql
                 _DataBase._StrSql = " declare @strdate  nvarchar(max);" & _DataBase._StrSql
                 _DataBase._StrSql = " set @date=getdate()" & _DataBase._StrSql
                 _DataBase._StrSql = " declare @date  datetime;" & _DataBase._StrSql
@@ -203,11 +203,11 @@ Partial Public Class ClsTbInputDetailAllHokmAccess
                     If Not CType(._Score, String).Contains("E") Then
                         _DataBase._lstParameterValue.Add(._Score)
                     Else
-                        Dim _Str As String = "0."
+                        Dim _Str As String = If(_info._Score.ToString.StartsWith("-"), "-0.", "0.")
                         For i As Integer = 1 To _info._Score.ToString.Split("E")(1) * -1 - 1
                             _Str &= "0"
                         Next
-                        _Str = _Str & _info._Score.ToString.Split("E")(0).Replace(".", "").ToLower
+                        _Str = _Str & _info._Score.ToString.Split("E")(0).Replace(".", "").Replace("/", "").Replace("-", "").ToLower
                         _DataBase._lstParameterValue.Add(_Str.Replace("/", "."))
                     End If
                 End If
@@ -250,7 +250,8 @@ Partial Public Class ClsTbInputDetailAllHokmAccess
                 ' example, 13:05:09.250 ends in ...1305090250. The hour factor needs the L suffix
                 ' because Hour * 100000000 in Integer overflows from hour 22 upward. The larger
                 ' factors are already Long literals.
-                _DataBase._lstParameterValue.Add(Now.Year * 100000000000000 + Now.Month * 1000000000000 + Now.Day * 10000000000 + Now.Hour * 100000000L + Now.Minute * 1000000 + Now.Second * 10000 + Now.Millisecond)
+                Dim _DtNow As DateTime = Now
+                _DataBase._lstParameterValue.Add(_DtNow.Year * 100000000000000 + _DtNow.Month * 1000000000000 + _DtNow.Day * 10000000000 + _DtNow.Hour * 100000000L + _DtNow.Minute * 1000000 + _DtNow.Second * 10000 + _DtNow.Millisecond)
 
             End If
         End With
@@ -331,11 +332,11 @@ Partial Public Class ClsTbInputDetailAllHokmAccess
                     If Not CType(._Score, String).Contains("E") Then
                         _DataBase._lstParameterValue.Add(._Score)
                     Else
-                        Dim _Str As String = "0."
+                        Dim _Str As String = If(_info._Score.ToString.StartsWith("-"), "-0.", "0.")
                         For i As Integer = 1 To _info._Score.ToString.Split("E")(1) * -1 - 1
                             _Str &= "0"
                         Next
-                        _Str = _Str & _info._Score.ToString.Split("E")(0).Replace(".", "").ToLower
+                        _Str = _Str & _info._Score.ToString.Split("E")(0).Replace(".", "").Replace("/", "").Replace("-", "").ToLower
                         _DataBase._lstParameterValue.Add(_Str.Replace("/", "."))
                     End If
                 End If
@@ -366,7 +367,7 @@ Partial Public Class ClsTbInputDetailAllHokmAccess
                 _Build = True
                 ' The statements are put in front of the existing text in reverse, so the
                 ' declarations and the server-clock stamp run before the Update itself.
-                _DataBase._StrSql = " set @strdate=year(@date)*100000000000000+month(@date)*1000000000000+day(@date)*10000000000+DATEPART(HOUR,@date)*100000000+DATEPART(MINUTE,@date)*1000000+DATEPART(SECOND,@date)*10000+DATEPART(MILLISECOND,@date)" & _DataBase._StrSql
+                _DataBase._StrSql = " set @strdate=year(@date)*100000000000000+month(@date)*1000000000000+day(@date)*10000000000+DATEPART(HOUR,@date)*CAST(100000000 AS bigint)+DATEPART(MINUTE,@date)*1000000+DATEPART(SECOND,@date)*10000+DATEPART(MILLISECOND,@date)" & _DataBase._StrSql
                 _DataBase._StrSql = " declare @strdate  nvarchar(max);" & _DataBase._StrSql
                 _DataBase._StrSql = " set @date=getdate()" & _DataBase._StrSql
                 _DataBase._StrSql = " declare @date  datetime;" & _DataBase._StrSql
@@ -421,11 +422,11 @@ Partial Public Class ClsTbInputDetailAllHokmAccess
                     If Not CType(._Score, String).Contains("E") Then
                         _DataBase._lstParameterValue.Add(._Score)
                     Else
-                        Dim _Str As String = "0."
+                        Dim _Str As String = If(_info._Score.ToString.StartsWith("-"), "-0.", "0.")
                         For i As Integer = 1 To _info._Score.ToString.Split("E")(1) * -1 - 1
                             _Str &= "0"
                         Next
-                        _Str = _Str & _info._Score.ToString.Split("E")(0).Replace(".", "").ToLower
+                        _Str = _Str & _info._Score.ToString.Split("E")(0).Replace(".", "").Replace("/", "").Replace("-", "").ToLower
                         _DataBase._lstParameterValue.Add(_Str.Replace("/", "."))
                     End If
                 End If
@@ -460,13 +461,14 @@ Partial Public Class ClsTbInputDetailAllHokmAccess
                                     Or _Var_TypeDataBase = ClsGlobal._TypeDataBase.Send Then
                     _DataBase._StrSql &= "Col1192=@DtTimeModified"
                     _DataBase._lstParameterName.Add("@DtTimeModified")
-                    _DataBase._lstParameterValue.Add(Now.Year * 100000000000000 + Now.Month * 1000000000000 + Now.Day * 10000000000 + Now.Hour * 100000000L + Now.Minute * 1000000 + Now.Second * 10000 + Now.Millisecond)
+                    Dim _DtNow As DateTime = Now
+                    _DataBase._lstParameterValue.Add(_DtNow.Year * 100000000000000 + _DtNow.Month * 1000000000000 + _DtNow.Day * 10000000000 + _DtNow.Hour * 100000000L + _DtNow.Minute * 1000000 + _DtNow.Second * 10000 + _DtNow.Millisecond)
                 ElseIf _Var_TypeDataBase = ClsGlobal._TypeDataBase.None _
                                    And (ClsGlobal._Current_DataBase = ClsGlobal._TypeDataBase.Network _
                                    Or ClsGlobal._Current_DataBase = ClsGlobal._TypeDataBase.Local_SqlExperss) Then
                     _DataBase._StrSql = " set @date=getdate()" & _DataBase._StrSql
                     _DataBase._StrSql = " declare @date  datetime;" & _DataBase._StrSql
-                    _DataBase._StrSql &= "Col1192= year(@date)*100000000000000+month(@date)*1000000000000+day(@date)*10000000000+DATEPART(HOUR,@date)*100000000+DATEPART(MINUTE,@date)*1000000+DATEPART(SECOND,@date)*10000+DATEPART(MILLISECOND,@date)"
+                    _DataBase._StrSql &= "Col1192= year(@date)*100000000000000+month(@date)*1000000000000+day(@date)*10000000000+DATEPART(HOUR,@date)*CAST(100000000 AS bigint)+DATEPART(MINUTE,@date)*1000000+DATEPART(SECOND,@date)*10000+DATEPART(MILLISECOND,@date)"
                 Else
                     ' Any other target keeps _DtTimeModified_TbInputDetailAllHokm from the record,
                     ' so the stamp carried by the incoming data is kept and not reset to now.
@@ -483,12 +485,11 @@ Partial Public Class ClsTbInputDetailAllHokmAccess
             _DataBase._lstParameterName.Add("@ID_TbInputDetailAllHokm")
             _DataBase._lstParameterValue.Add(_info._ID_TbInputDetailAllHokm)
 
-            ' The execution target depends only on the current database: None for Network or
-            ' Local_SqlExperss, FromTemp otherwise. _Var_TypeDataBase affects only the form of the
-            ' SQL here.
+            ' For Network or Local_SqlExperss the caller's _Var_TypeDataBase is the execution
+            ' target (None by default); otherwise the target is FromTemp.
             Return _DataBase._ExecuteData(IIf(ClsGlobal._Current_DataBase = ClsGlobal._TypeDataBase.Network _
                                Or ClsGlobal._Current_DataBase = ClsGlobal._TypeDataBase.Local_SqlExperss,
-                                              ClsGlobal._TypeDataBase.None,
+                                              _Var_TypeDataBase,
                                               ClsGlobal._TypeDataBase.FromTemp), _StrPath, False)
         Else
             ' Nothing returned from a Boolean function gives False.
@@ -550,7 +551,7 @@ Partial Public Class ClsTbInputDetailAllHokmAccess
             ._lstParameterValue.Add(_Type)
             Return ._ExecuteData(IIf(ClsGlobal._Current_DataBase = ClsGlobal._TypeDataBase.Network _
                                 Or ClsGlobal._Current_DataBase = ClsGlobal._TypeDataBase.Local_SqlExperss,
-                                               ClsGlobal._TypeDataBase.None,
+                                               _Var_TypeDataBase,
                                                ClsGlobal._TypeDataBase.FromTemp), _StrPath, False)
         End With
     End Function
@@ -589,7 +590,7 @@ Partial Public Class ClsTbInputDetailAllHokmAccess
             ._lstParameterValue.Add(_Type)
             Return ._ExecuteData(IIf(ClsGlobal._Current_DataBase = ClsGlobal._TypeDataBase.Network _
                                 Or ClsGlobal._Current_DataBase = ClsGlobal._TypeDataBase.Local_SqlExperss,
-                                               ClsGlobal._TypeDataBase.None,
+                                               _Var_TypeDataBase,
                                                ClsGlobal._TypeDataBase.FromTemp), _StrPath, False)
         End With
     End Function
