@@ -47,9 +47,9 @@ Partial Public Class ClsTbInputDetailAllHokmAccess
                 If _Stat = True Then _str += " And "
                 _Stat = True : _str += "Col2129=@Type_TbInputDetailAllHokm" : _db._lstParameterName.Add("@Type_TbInputDetailAllHokm") : _db._lstParameterValue.Add(CStr(._Type_TbInputDetailAllHokm))
             End If
-            ' Rows are kept when their Col1059 and Col1061 text, joined with no separator, appears
-            ' among the Tb62 Col674 and Col695 pairs. For example, 12 and 3 give "123", the same
-            ' key as 1 and 23.
+            ' Rows are kept when their Col1059 and Col1061 text, joined with a '|' separator, appears
+            ' among the Tb62 Col674 and Col695 pairs. For example, 12 and 3 give "12|3", which differs
+            ' from the key of 1 and 23.
             Select Case ._selection
                 Case ClsTbInputDetailAllHokmData.Selection._NotExistCodePardakht
                     If (_Stat = True) Then
@@ -57,13 +57,13 @@ Partial Public Class ClsTbInputDetailAllHokmAccess
                     End If
                     _Stat = True
                     _str += " convert(nvarchar(100),"
-                    _str += "Tb77.Col1059)+ "
+                    _str += "Tb77.Col1059)+ '|' + "
                     _str += " convert(nvarchar(100),"
                     _str += "Tb77.Col1061) "
                     _str += " Not in ( "
                     _str += " Select "
                     _str += " convert(nvarchar(100),"
-                    _str += "Tb62.Col674)+ "
+                    _str += "Tb62.Col674)+ '|' + "
                     _str += " convert(nvarchar(100),"
                     _str += "Tb62.Col695) From "
                     _str += "Tb62)"
