@@ -175,7 +175,7 @@ Partial Public Class ClsTbInputDetailAllHokmAccess
         _str_Create += " where convert(nvarchar(MAX),DecryptByPassPhrase('" + ClsDataBase._Keys + "',Tb37." + "Col1063" + _
             "))" + "<>" + CType(1, String)
 
-        _str_Create += IIf(_str_Where <> String.Empty, " and ", " Where ") + _str_Where
+        _str_Create += IIf(_str_Where <> String.Empty, " and ", "") + _str_Where
 
         If (objClsDataBase._lstParameterName.Contains("@ID_TbPrs") = True) Then
             _str_Create += " AND convert(nvarchar(MAX),DecryptByPassPhrase('" + ClsDataBase._Keys + "',Tb37." + "Col381" + "))=@" + "ID_TbPrs"
@@ -257,7 +257,7 @@ Partial Public Class ClsTbInputDetailAllHokmAccess
         _str_Create += " AND EventCode<>" + CType(14, String)
         If (_Var_DtEjra) <> 0 Then
             _str_Create += " and (("
-            _str_Create += " Tb37.DtEjra>" + IIf(_Var_DtEjra.Length > 6, _Var_DtEjra.Substring(0, 6), _Var_DtEjra.ToString)
+            _str_Create += " Tb37.DtEjra>" + If(_Var_DtEjra.Length > 6, _Var_DtEjra.Substring(2, 6), _Var_DtEjra.ToString)
             _str_Create += " and "
             _str_Create += "len(convert(numeric(18,0),Tb37.DtEjra))<7)"
 
@@ -268,7 +268,7 @@ Partial Public Class ClsTbInputDetailAllHokmAccess
         End If
         If (_Var_DtEnd) <> 0 Then
             _str_Create += " and (("
-            _str_Create += " Tb37.DtEjra <= " + IIf(_Var_DtEnd.Length > 6, _Var_DtEnd.Substring(0, 6), _Var_DtEnd.ToString)
+            _str_Create += " Tb37.DtEjra <= " + If(_Var_DtEnd.Length > 6, _Var_DtEnd.Substring(2, 6), _Var_DtEnd.ToString)
             _str_Create += " and "
             _str_Create += "len(convert(numeric(18,0),Tb37.DtEjra))<7)"
 
@@ -876,7 +876,7 @@ Partial Public Class ClsTbInputDetailAllHokmAccess
         _str_Create += " where ID_TbPrs"
         _str_Create += " = Tb_Last_TafavotBandYe98.Col1059"
 
-        Dim _DtEnd As String = CType(IIf(CDbl(_Var_DtEnd.Substring(4, 2)) < 7 And CDbl(_Var_DtEnd.Substring(6, 2)) = 31, _Var_DtEnd.Substring(0, 7) + "0", _Var_DtEnd), String)
+        Dim _DtEnd As String = CType(If(_Var_DtEnd.Length >= 8 AndAlso CDbl(_Var_DtEnd.Substring(4, 2)) < 7 AndAlso CDbl(_Var_DtEnd.Substring(6, 2)) = 31, _Var_DtEnd.Substring(0, 7) + "0", _Var_DtEnd), String)
 
         _str_Create += " Update @Temp_" + _Nserial + "_" + ClsGlobal._MyComputerName.Replace("-", "_") + "_Tb37 set EndDate="
         _str_Create += "tab.EndDate"
