@@ -335,10 +335,10 @@ Partial Public Class ClsTbInputDetailAllHokmAccess
         If _Var_DtEjra <> 0 Then
             objClsDataBase._StrSql &= " and (("
             objClsDataBase._StrSql &= "DtEjra"
-            ' Six-digit DtEjra values are compared with the first six characters of the bound,
-            ' longer ones with the whole bound. Example: bound "13990101" gives 139901 for short
+            ' Six-digit DtEjra values are compared with the last six characters of the bound,
+            ' longer ones with the whole bound. Example: bound "13990101" gives 990101 for short
             ' dates.
-            objClsDataBase._StrSql &= " > " & IIf(_Var_DtEjra.Length > 6, _Var_DtEjra.Substring(0, 6), _Var_DtEjra.ToString)
+            objClsDataBase._StrSql &= " > " & IIf(_Var_DtEjra.Length > 6, _Var_DtEjra.Substring(_Var_DtEjra.Length - 6), _Var_DtEjra.ToString)
             objClsDataBase._StrSql &= " and "
             objClsDataBase._StrSql &= "len(convert(numeric(18,0),DtEjra))<7)"
             objClsDataBase._StrSql &= " or ( "
@@ -351,7 +351,7 @@ Partial Public Class ClsTbInputDetailAllHokmAccess
         If _Var_DtEnd <> 0 Then
             objClsDataBase._StrSql &= " and (("
             objClsDataBase._StrSql &= "DtEjra"
-            objClsDataBase._StrSql &= " <= " & IIf(_Var_DtEnd.Length > 6, _Var_DtEnd.Substring(0, 6), _Var_DtEnd.ToString)
+            objClsDataBase._StrSql &= " <= " & IIf(_Var_DtEnd.Length > 6, _Var_DtEnd.Substring(_Var_DtEnd.Length - 6), _Var_DtEnd.ToString)
             objClsDataBase._StrSql &= " and "
             objClsDataBase._StrSql &= "len(convert(numeric(18,0),DtEjra))<7)"
             objClsDataBase._StrSql &= " or ( "
@@ -788,11 +788,10 @@ Partial Public Class ClsTbInputDetailAllHokmAccess
         ' EndDate is the next decree's raw DtEjra, not the adjusted one. For the last decree it is
         ' _Var_DtEnd as given.
         objClsDataBase._StrSql &= ",coalesce(Tb37.DtEjra,'" & _Var_DtEnd.ToString & "') as EndDate"
-        ' Both Substring calls always run, because VB's And does not short-circuit. So _Var_DtEnd
-        ' needs at least eight characters here, or an ArgumentOutOfRangeException is thrown. Day
+        ' Values shorter than eight characters, such as "0", are kept as they are. Day
         ' 31 in months 1–6 becomes day 30 for the day count, e.g. "13990631" → "13990630", while
         ' "13990731" stays.
-        _Date_End = IIf(_Var_DtEnd.Substring(4, 2) < 7 And _Var_DtEnd.Substring(6, 2) = 31, _Var_DtEnd.Substring(0, 7) & "0", _Var_DtEnd)
+        _Date_End = If(_Var_DtEnd.Length > 7 AndAlso _Var_DtEnd.Substring(4, 2) < 7 AndAlso _Var_DtEnd.Substring(6, 2) = 31, _Var_DtEnd.Substring(0, 7) & "0", _Var_DtEnd)
         ' Per counts days on a 360-day year and 30-day months: (Y2−Y1)*360 + (M2−M1)*30 + (D2−D1).
         ' The first date is the next decree's adjusted date, or _Date_End when there is none.
         ' Example: 13990215 to 13990501 gives 0 + 90 − 14 = 76.
@@ -1498,6 +1497,8 @@ Partial Public Class ClsTbInputDetailAllHokmAccess
         objClsDataBase._StrSql &= " on "
         objClsDataBase._StrSql &= "Temp_" & _Nserial & "_" & ClsGlobal._MyComputerName.Replace("-", "_") & "_Tb37.ID_TbPrs"
         objClsDataBase._StrSql &= "=Temp_" & _Nserial & "_" & ClsGlobal._MyComputerName.Replace("-", "_") & "_Tb_TafavotTatbigh_88.ID_TbPrs"
+        objClsDataBase._StrSql &= " and Temp_" & _Nserial & "_" & ClsGlobal._MyComputerName.Replace("-", "_") & "_Tb37.Type_TbInputHeaderAllHokm"
+        objClsDataBase._StrSql &= "=Temp_" & _Nserial & "_" & ClsGlobal._MyComputerName.Replace("-", "_") & "_Tb_TafavotTatbigh_88.Type_TbInputHeaderAllHokm"
 
 
         _strJoin = String.Empty
@@ -1639,7 +1640,7 @@ Partial Public Class ClsTbInputDetailAllHokmAccess
             objClsDataBase._StrSql &= " and  ("
             objClsDataBase._StrSql &= "("
             objClsDataBase._StrSql &= "convert(numeric(18,0),Temp_" & _Nserial & "_" & ClsGlobal._MyComputerName.Replace("-", "_") & "_Tb37.DtEjra"
-            objClsDataBase._StrSql &= ") > " & IIf(_Var_DtEjra.Length > 6, _Var_DtEjra.Substring(0, 6), _Var_DtEjra.ToString)
+            objClsDataBase._StrSql &= ") > " & IIf(_Var_DtEjra.Length > 6, _Var_DtEjra.Substring(_Var_DtEjra.Length - 6), _Var_DtEjra.ToString)
             objClsDataBase._StrSql &= " and "
             objClsDataBase._StrSql &= "len(convert(numeric(18,0),Temp_" & _Nserial & "_" & ClsGlobal._MyComputerName.Replace("-", "_") & "_Tb37.DtEjra))<7)"
             objClsDataBase._StrSql &= " or ( "
@@ -1653,7 +1654,7 @@ Partial Public Class ClsTbInputDetailAllHokmAccess
             objClsDataBase._StrSql &= " and  ("
             objClsDataBase._StrSql &= "("
             objClsDataBase._StrSql &= "convert(numeric(18,0),Temp_" & _Nserial & "_" & ClsGlobal._MyComputerName.Replace("-", "_") & "_Tb37.DtEjra"
-            objClsDataBase._StrSql &= ") <= " & IIf(_Var_DtEnd.Length > 6, _Var_DtEnd.Substring(0, 6), _Var_DtEnd.ToString)
+            objClsDataBase._StrSql &= ") <= " & IIf(_Var_DtEnd.Length > 6, _Var_DtEnd.Substring(_Var_DtEnd.Length - 6), _Var_DtEnd.ToString)
             objClsDataBase._StrSql &= " and "
             objClsDataBase._StrSql &= "len(convert(numeric(18,0),Temp_" & _Nserial & "_" & ClsGlobal._MyComputerName.Replace("-", "_") & "_Tb37.DtEjra))<7)"
             objClsDataBase._StrSql &= " or ( "
@@ -1675,6 +1676,10 @@ Partial Public Class ClsTbInputDetailAllHokmAccess
         objClsDataBase._StrSql &= "Temp_" & _Nserial & "_" & ClsGlobal._MyComputerName.Replace("-", "_") & "_Tb37.Type_TbInputHeaderAllHokm"
         objClsDataBase._StrSql &= " = "
         objClsDataBase._StrSql &= "Parameter_Tb37.Type_TbInputHeaderAllHokm"
+        objClsDataBase._StrSql &= " and "
+        objClsDataBase._StrSql &= "Temp_" & _Nserial & "_" & ClsGlobal._MyComputerName.Replace("-", "_") & "_Tb37._Calc"
+        objClsDataBase._StrSql &= " = "
+        objClsDataBase._StrSql &= "Parameter_Tb37._Calc"
         objClsDataBase._StrSql &= ") as tab "
         ' _Calc is numeric, so main rows (e.g. 13 for Mantaghe 3) sort before the tagged rows
         ' 881…, 971–992 whenever the concatenated value is smaller. Within each _Calc the newest

@@ -354,14 +354,14 @@ Partial Public Class ClsTbInputDetailAllHokmAccess
             ' ignore them. The lower bound is exclusive, the upper one inclusive, and each is
             ' skipped when it is 0.
             If _Var_DtEjra <> 0 Then
-                ._StrSql &= " and ((" & "DtEjra" & " > " & IIf(_Var_DtEjra.Length > 6, _Var_DtEjra.Substring(0, 6), _Var_DtEjra.ToString) _
+                ._StrSql &= " and ((" & "DtEjra" & " > " & IIf(_Var_DtEjra.Length > 6, _Var_DtEjra.Substring(_Var_DtEjra.Length - 6), _Var_DtEjra.ToString) _
                                 & " and " & "len(convert(numeric(18,0),DtEjra))<7)" _
                                 & " or ( " & _
                                 "DtEjra" & " > " & _Var_DtEjra _
                                 & " and " & "len(convert(numeric(18,0),DtEjra))>6))"
             End If
             If _Var_DtEnd <> 0 Then
-                ._StrSql &= " and ((" & "DtEjra" & " <= " & IIf(_Var_DtEnd.Length > 6, _Var_DtEnd.Substring(0, 6), _Var_DtEnd.ToString) _
+                ._StrSql &= " and ((" & "DtEjra" & " <= " & IIf(_Var_DtEnd.Length > 6, _Var_DtEnd.Substring(_Var_DtEnd.Length - 6), _Var_DtEnd.ToString) _
                                 & " and " & "len(convert(numeric(18,0),DtEjra))<7)" _
                                 & " or ( " & _
                                 " Temp_First_" & _Nserial & "_" & _MyComputerName.Replace("-", "_") & "_Tb37.DtEjra" & " <= " & _Var_DtEnd _
@@ -860,9 +860,8 @@ Partial Public Class ClsTbInputDetailAllHokmAccess
             ._StrSql &= ",coalesce(Tb37.DtEjra,'" & _Var_DtEnd.ToString & "') as EndDate"
             ' Day 31 of months 1 to 6 is pulled back to 30 so the 30-day month arithmetic below
             ' never counts a 31st day. For example, 14000631 becomes 14000630 while 14001229 stays
-            ' as it is. Substring(4, 2) and Substring(6, 2) run whatever the value is, so
-            ' _Var_DtEnd needs at least eight characters here even when it is 0.
-            _Mtemp1 = IIf(_Var_DtEnd.Substring(4, 2) < 7 And _Var_DtEnd.Substring(6, 2) = 31, _Var_DtEnd.Substring(0, 7) & "0", _Var_DtEnd)
+            ' as it is. Values shorter than eight characters, such as "0", are kept as they are.
+            _Mtemp1 = If(_Var_DtEnd.Length > 7 AndAlso _Var_DtEnd.Substring(4, 2) < 7 AndAlso _Var_DtEnd.Substring(6, 2) = 31, _Var_DtEnd.Substring(0, 7) & "0", _Var_DtEnd)
             ' Per counts the days from this decree's start to the following decree's start, or to
             ' _Mtemp1 for the last decree. It uses a 360-day year and 30-day months built from
             ' characters 1-4, 5-6 and 7-8 of the date. Example: 13990105 to 13990301 gives 0*360 +
@@ -1616,12 +1615,14 @@ Partial Public Class ClsTbInputDetailAllHokmAccess
             ._StrSql &= _S_Join_RightTb77_LeftTb37_Hoghogh
 
             ._StrSql &= " Left Outer join "
-            ' Joined on the person only, so each report row picks up every Tb_TafavotTatbigh_88
-            ' row of that person.
+            ' Joined on the person and the decree type, so each report row picks up the
+            ' Tb_TafavotTatbigh_88 row of its own type.
             ._StrSql &= "Temp_" & _Nserial & "_" & _MyComputerName.Replace("-", "_") & "_Tb_TafavotTatbigh_88"
             ._StrSql &= " on "
             ._StrSql &= "Temp_" & _Nserial & "_" & _MyComputerName.Replace("-", "_") & "_Tb37.ID_TbPrs"
             ._StrSql &= "=Temp_" & _Nserial & "_" & _MyComputerName.Replace("-", "_") & "_Tb_TafavotTatbigh_88.ID_TbPrs"
+            ._StrSql &= " and Temp_" & _Nserial & "_" & _MyComputerName.Replace("-", "_") & "_Tb37.Type_TbInputHeaderAllHokm"
+            ._StrSql &= "=Temp_" & _Nserial & "_" & _MyComputerName.Replace("-", "_") & "_Tb_TafavotTatbigh_88.Type_TbInputHeaderAllHokm"
 
             Dim _str_Tab_Course As String = String.Empty
             ' Maps each ClsGlobal._All_Course value to Course group 2, 3 or 1, and anything else
@@ -1750,7 +1751,7 @@ Partial Public Class ClsTbInputDetailAllHokmAccess
             ._StrSql &= " From Temp_" & _Nserial & "_" & _MyComputerName.Replace("-", "_") & "_Tb37"
             ._StrSql &= " inner join Parameter_Tb37"
             ' The ON clause also carries the RamzaniUse exclusion and the date bounds. The key
-            ' match to Parameter_Tb37 comes last and does not include _Calc.
+            ' match to Parameter_Tb37 comes last and includes _Calc.
             ._StrSql &= " on Temp_" & _Nserial & "_" & _MyComputerName.Replace("-", "_") & "_Tb37.Type_TbInputHeaderAllHokm<>" & ClsGlobal.TypeHokm.RamzaniUse
 
             ' _None_Hoghogh holds person, Serial and type for every decree with a non-zero pay
@@ -1766,7 +1767,7 @@ Partial Public Class ClsTbInputDetailAllHokmAccess
             ' Uses the same bounds as the first union part of Temp_..._Tb37: lower exclusive,
             ' upper inclusive, each skipped when it is 0.
             If _Var_DtEjra <> "0" Then
-                ._StrSql &= " and  ((" & "convert(numeric(18,0),Temp_" & _Nserial & "_" & _MyComputerName.Replace("-", "_") & "_Tb37.DtEjra" & ") > " & IIf(_Var_DtEjra.Length > 6, _Var_DtEjra.Substring(0, 6), _Var_DtEjra.ToString) _
+                ._StrSql &= " and  ((" & "convert(numeric(18,0),Temp_" & _Nserial & "_" & _MyComputerName.Replace("-", "_") & "_Tb37.DtEjra" & ") > " & IIf(_Var_DtEjra.Length > 6, _Var_DtEjra.Substring(_Var_DtEjra.Length - 6), _Var_DtEjra.ToString) _
                                 & " and " & "len(convert(numeric(18,0),Temp_" & _Nserial & "_" & _MyComputerName.Replace("-", "_") & "_Tb37.DtEjra" & "))<7)" _
                                 & " or ( " & _
                                 "convert(numeric(18,0),Temp_" & _Nserial & "_" & _MyComputerName.Replace("-", "_") & "_Tb37.DtEjra" & ") > " & _Var_DtEjra _
@@ -1774,7 +1775,7 @@ Partial Public Class ClsTbInputDetailAllHokmAccess
             End If
 
             If _Var_DtEnd <> 0 Then
-                ._StrSql &= " and  ((" & "convert(numeric(18,0),Temp_" & _Nserial & "_" & _MyComputerName.Replace("-", "_") & "_Tb37.DtEjra" & ") <= " & IIf(_Var_DtEnd.Length > 6, _Var_DtEnd.Substring(0, 6), _Var_DtEnd.ToString) _
+                ._StrSql &= " and  ((" & "convert(numeric(18,0),Temp_" & _Nserial & "_" & _MyComputerName.Replace("-", "_") & "_Tb37.DtEjra" & ") <= " & IIf(_Var_DtEnd.Length > 6, _Var_DtEnd.Substring(_Var_DtEnd.Length - 6), _Var_DtEnd.ToString) _
                                 & " and " & "len(convert(numeric(18,0),Temp_" & _Nserial & "_" & _MyComputerName.Replace("-", "_") & "_Tb37.DtEjra" & "))<7)" _
                                 & " or ( " & _
                                 "convert(numeric(18,0),Temp_" & _Nserial & "_" & _MyComputerName.Replace("-", "_") & "_Tb37.DtEjra" & ") <= " & _Var_DtEnd _
@@ -1792,6 +1793,10 @@ Partial Public Class ClsTbInputDetailAllHokmAccess
             ._StrSql &= "Temp_" & _Nserial & "_" & _MyComputerName.Replace("-", "_") & "_Tb37.Type_TbInputHeaderAllHokm"
             ._StrSql &= " = "
             ._StrSql &= "Parameter_Tb37.Type_TbInputHeaderAllHokm"
+            ._StrSql &= " and "
+            ._StrSql &= "Temp_" & _Nserial & "_" & _MyComputerName.Replace("-", "_") & "_Tb37._Calc"
+            ._StrSql &= " = "
+            ._StrSql &= "Parameter_Tb37._Calc"
             ._StrSql &= ") as tab "
 
             ' Orders by _Calc tag, then newest DtEjra and highest Serial first. The current-region
