@@ -23,10 +23,10 @@ Partial Public Class ClsTbInputDetailAllHokmAccess
             objClsDataBase._StrSql = " Drop Table Temp_" & _Nserial & "_" & ClsGlobal._MyComputerName.Replace("-", "_") & "_Tb77"
             objClsDataBase._ExecuteDatabase(ClsGlobal._TypeDataBase.FromTemp, "", False)
         End If
-        objClsDataBase._StrSql = " Select 1 From Temp_" & _Nserial & "_" & ClsGlobal._MyComputerName.Replace("-", "_") & "_Tb77"
+        objClsDataBase._StrSql = " Select 1 From Temp_" & _Nserial & "_" & ClsGlobal._MyComputerName.Replace("-", "_") & "_Tb37"
         _blnIsExist = objClsDataBase._ExecuteDatabase(ClsGlobal._TypeDataBase.FromTemp, "", False)
         If _blnIsExist = True Then
-            objClsDataBase._StrSql = " Drop Table Temp_" & _Nserial & "_" & ClsGlobal._MyComputerName.Replace("-", "_") & "_Tb77"
+            objClsDataBase._StrSql = " Drop Table Temp_" & _Nserial & "_" & ClsGlobal._MyComputerName.Replace("-", "_") & "_Tb37"
             objClsDataBase._ExecuteDatabase(ClsGlobal._TypeDataBase.FromTemp, "", False)
         End If
         ' Every column named by _Select_Header, with "Tb37." removed, must exist here. The insert
@@ -360,9 +360,9 @@ Partial Public Class ClsTbInputDetailAllHokmAccess
         objClsDataBase._StrSql &= ",coalesce( Tb_Last_TafavotBandYe98.Last_Fi_TafavotBandYe98 ,0) as Last_Fi_TafavotBandYe98"
         objClsDataBase._StrSql &= ",coalesce( Tb_Last_TafavotBandYe98.Max_Score_TafavotBandYe98 ,0) as Max_Score_TafavotBandYe98"
         objClsDataBase._StrSql &= ",coalesce( Tb_TafavotTatbigh_88.Fi_TafavotTatbigh_88 ,0) as Fi_TafavotTatbigh_88"
-        ' The detail temp table is the driving table. Every header column reaches the result
+        ' The header temp table is the driving table. Every detail column reaches the result
         ' through the join conditions built in the loop.
-        _strJoinTemp = " From Temp_" & _Nserial & "_" & ClsGlobal._MyComputerName.Replace("-", "_") & "_Tb77"
+        _strJoinTemp = " From Temp_" & _Nserial & "_" & ClsGlobal._MyComputerName.Replace("-", "_") & "_Tb37"
         intPosition = _intFirstPos
         ' Positions run from 1 up to one before the position of _Eydi_Pardakht, so that item and
         ' everything after it get no columns here.
@@ -405,7 +405,7 @@ Partial Public Class ClsTbInputDetailAllHokmAccess
         objClsDataBase._StrSql &= ",Fi"
 
         objClsDataBase._StrSql &= " From Temp_"
-        objClsDataBase._StrSql &= "Tb37"
+        objClsDataBase._StrSql &= _Nserial & "_" & ClsGlobal._MyComputerName.Replace("-", "_") & "_Tb37"
         objClsDataBase._StrSql &= " inner Join "
         ' For each person this picks the highest nonzero serial in the fixed range whose EventCode
         ' is not 1.
@@ -444,7 +444,7 @@ Partial Public Class ClsTbInputDetailAllHokmAccess
         objClsDataBase._StrSql &= "( Select sum(Fi) as Fi"
         objClsDataBase._StrSql &= ",ID_TbPrs as ID_TbPrs"
         objClsDataBase._StrSql &= ",Serial as Serial"
-        objClsDataBase._StrSql &= " From Temp_Tb77"
+        objClsDataBase._StrSql &= " From Temp_" & _Nserial & "_" & ClsGlobal._MyComputerName.Replace("-", "_") & "_Tb77"
         objClsDataBase._StrSql &= " group by "
         objClsDataBase._StrSql &= "ID_TbPrs"
         objClsDataBase._StrSql &= ",Serial"
@@ -482,7 +482,7 @@ Partial Public Class ClsTbInputDetailAllHokmAccess
         objClsDataBase._StrSql &= " ,coalesce(max(Score),0) as Max_Score_Tadil"
         objClsDataBase._StrSql &= " ,coalesce(max(Fi),0) as Last_Fi_Tadil"
         objClsDataBase._StrSql &= " From Temp_"
-        objClsDataBase._StrSql &= "Tb77"
+        objClsDataBase._StrSql &= _Nserial & "_" & ClsGlobal._MyComputerName.Replace("-", "_") & "_Tb77"
         objClsDataBase._StrSql &= " group by ID_TbPrs"
         objClsDataBase._StrSql &= ",CodePardakht"
         objClsDataBase._StrSql &= " having "
@@ -503,7 +503,7 @@ Partial Public Class ClsTbInputDetailAllHokmAccess
         objClsDataBase._StrSql &= " ,coalesce(max(Score),0) as Max_Score_TafavotBandYe98"
         objClsDataBase._StrSql &= " ,coalesce(max(Fi),0) as Last_Fi_TafavotBandYe98"
         objClsDataBase._StrSql &= " From Temp_"
-        objClsDataBase._StrSql &= "Tb77"
+        objClsDataBase._StrSql &= _Nserial & "_" & ClsGlobal._MyComputerName.Replace("-", "_") & "_Tb77"
         objClsDataBase._StrSql &= " group by ID_TbPrs"
         objClsDataBase._StrSql &= ",CodePardakht"
         objClsDataBase._StrSql &= " having "
