@@ -209,6 +209,7 @@ Partial Public Class ClsTbInputDetailAllHokmAccess
         _cmd_84_86 = _cmd_84_86 &
                          " From Tb77"
 
+        Dim _CmndSelectValueTb37 As String = _CmndSelectValueTemp
         _CmndSelectValueTemp = String.Empty
         If objClsDataBase._lstParameterName.Contains("@ID_TbInputHeaderAllHokm") = True Then
             _CmndSelectValueTemp += IIf(_CmndSelectValueTemp <> String.Empty, " and ", "").ToLower _
@@ -218,19 +219,19 @@ Partial Public Class ClsTbInputDetailAllHokmAccess
 
         If objClsDataBase._lstParameterName.Contains("@Serial") = True Then
             _CmndSelectValueTemp += IIf(_CmndSelectValueTemp <> String.Empty, " and ", "").ToLower _
-                                + "Serial" + "=@" + "Serial"
+                                + ClsGlobal._GetString_DecryptByPassPhrase("Col1061", "Serial", _TypeItem._Select_Condition, False, "", False)
         End If
 
 
         If objClsDataBase._lstParameterName.Contains("@ID_TbPrs") = True Then
             _CmndSelectValueTemp +=
                         IIf(_CmndSelectValueTemp <> String.Empty, " and ", "").ToLower _
-                        + "ID_TbPrs" + "=@" + "ID_TbPrs"
+                        + ClsGlobal._GetString_DecryptByPassPhrase("Col1059", "ID_TbPrs", _TypeItem._Select_Condition, False, "", False)
         End If
 
         If objClsDataBase._lstParameterName.Contains("@Code") = True Then
             _CmndSelectValueTemp += IIf(_CmndSelectValueTemp <> String.Empty, " and ", "").ToLower _
-                                + "Code" + "=@" + "Code"
+                                + ClsGlobal._GetString_DecryptByPassPhrase("Col383", "Code", _TypeItem._Select_Condition, False, "", False)
         End If
 
         _cmd_84_86 += IIf(_CmndSelectValueTemp <> String.Empty, " where ", " ") + _CmndSelectValueTemp
@@ -301,7 +302,7 @@ Partial Public Class ClsTbInputDetailAllHokmAccess
         _cmd_84_86 = _cmd_84_86 & " where convert(nvarchar(MAX),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Tb37.Col1063"
         _cmd_84_86 = _cmd_84_86 & "))<>" & CStr(ClsGlobal._EventCode._Jadid)
         If objClsDataBase._lstParameterName.Contains("@ID_TbPrs") Then
-            _cmd_84_86 += IIf(_CmndSelectValueTemp <> String.Empty, " and ", "") + _CmndSelectValueTemp
+            _cmd_84_86 += IIf(_CmndSelectValueTb37 <> String.Empty, " and ", "") + _CmndSelectValueTb37
             _cmd_84_86 = _cmd_84_86 & " AND convert(nvarchar(MAX),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Tb37.Col381))=@ID_TbPrs"
         End If
         _cmd_84_86 = _cmd_84_86 & " and convert(nvarchar(MAX),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Tb37.Col606))"
@@ -318,21 +319,21 @@ Partial Public Class ClsTbInputDetailAllHokmAccess
 
         _cmd_84_86 = _cmd_84_86 & " and "
         _cmd_84_86 = _cmd_84_86 & " ( "
-        _cmd_84_86 = _cmd_84_86 & "Col378>=" & _Var_DtEjra
+        _cmd_84_86 = _cmd_84_86 & "convert(nvarchar(MAX),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Tb37.Col378))>=" & _Var_DtEjra
         _cmd_84_86 = _cmd_84_86 & " or "
-        _cmd_84_86 = _cmd_84_86 & "Col1063"
+        _cmd_84_86 = _cmd_84_86 & "convert(nvarchar(MAX),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Tb37.Col1063))"
         _cmd_84_86 = _cmd_84_86 & "=" & CStr(_EventCode._Barg_Estefa)
         _cmd_84_86 = _cmd_84_86 & " or "
-        _cmd_84_86 = _cmd_84_86 & "Col1063"
+        _cmd_84_86 = _cmd_84_86 & "convert(nvarchar(MAX),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Tb37.Col1063))"
         _cmd_84_86 = _cmd_84_86 & "=" & CStr(_EventCode._Barg_Tatilat)
         _cmd_84_86 = _cmd_84_86 & " or "
-        _cmd_84_86 = _cmd_84_86 & "Col1063"
+        _cmd_84_86 = _cmd_84_86 & "convert(nvarchar(MAX),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Tb37.Col1063))"
         _cmd_84_86 = _cmd_84_86 & "=" & CStr(_EventCode._Mazad)
         _cmd_84_86 = _cmd_84_86 & " ) "
 
 
         _cmd_84_86 = _cmd_84_86 & " and "
-        _cmd_84_86 = _cmd_84_86 & "Col378>13880101"
+        _cmd_84_86 = _cmd_84_86 & "convert(nvarchar(MAX),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Tb37.Col378))>13880101"
 
 
         _cmd_84_86 = _cmd_84_86 &
