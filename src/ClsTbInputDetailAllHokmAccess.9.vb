@@ -63,14 +63,6 @@ Partial Public Class ClsTbInputDetailAllHokmAccess
                     _DB._lstParameterValue.Add(._Type_TbInputDetailAllHokm)
                 End If
 
-                If ._ID_TbInputDetailAllHokm <> 0 Then
-                    If _blnFirstEnter = True Then _StrCondition &= " and "
-                    _blnFirstEnter = True
-                    _StrCondition &= ClsGlobal._GetString_DecryptByPassPhrase("Col1060", "ID_TbInputDetailAllHokm", ClsGlobal._TypeItem._Select_Condition, False, "", False)
-                    _DB._lstParameterName.Add("@ID_TbInputDetailAllHokm")
-                    _DB._lstParameterValue.Add(._ID_TbInputDetailAllHokm)
-                End If
-
                 If ._ID_TbPrs <> 0 Then
                     If _blnFirstEnter = True Then _StrCondition &= " and "
                     _blnFirstEnter = True
@@ -122,6 +114,7 @@ Partial Public Class ClsTbInputDetailAllHokmAccess
                         _DB._lstParameterName.Clear()
                         _DB._lstParameterValue.Clear()
                         _blnFirstEnter = False
+                        _StrCondition = String.Empty
                 End Select
             Else
                 ' This branch compares the raw columns directly and uses the caption form of the
@@ -203,7 +196,7 @@ Partial Public Class ClsTbInputDetailAllHokmAccess
                         Dim _Val_ClsTbInputDetailAllHokmData As New ClsTbInputDetailAllHokmData
                         _Val_ClsTbInputDetailAllHokmData.Columns.Clear()
                         _Val_ClsTbInputDetailAllHokmData.Columns.Add("ID_TbPrs")
-                        _Val_ClsTbInputDetailAllHokmData = _DB._ReadData(New ClsTbInputDetailAllHokmData())
+                        _Val_ClsTbInputDetailAllHokmData = _DB._ReadData(New ClsTbInputDetailAllHokmData(), IIf(_Var_TypeDataBase = ClsGlobal._TypeDataBase.None, ClsGlobal._TypeDataBase.FromTemp, _Var_TypeDataBase), _StrPath)
                         Return _Val_ClsTbInputDetailAllHokmData
                     Case ClsTbInputDetailAllHokmData.Selection._NumHokm
                         _DB._StrSql = "Select Distinct Col1059 as ID_TbPrs"
@@ -212,6 +205,7 @@ Partial Public Class ClsTbInputDetailAllHokmAccess
                         _DB._lstParameterName.Clear()
                         _DB._lstParameterValue.Clear()
                         _blnFirstEnter = False
+                        _StrCondition = String.Empty
                 End Select
             End If
 
