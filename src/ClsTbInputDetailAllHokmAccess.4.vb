@@ -1161,9 +1161,9 @@ Partial Public Class ClsTbInputDetailAllHokmAccess
         ' HaghShoghl_Year row this becomes (Zarib / 1) / Zarib = 1, and Fi stays the summed
         ' amount. Example: Fi 6,000,000 with Score 2 against a coefficient of 1,500,000 is a ratio
         ' of 2, halving the sum.
-        objClsDataBase._StrSql &= "/((coalesce(Tb_Shoghl.Fi,Tab_Zarib.Zarib)/coalesce(Tb_Shoghl.Score,1))/Tab_Zarib.Zarib)) as Fi"
-        objClsDataBase._StrSql &= ",coalesce(Tb_Shoghl.Fi,0)/coalesce(Tb_Shoghl.Score,1) as Zarib_Year"
-        objClsDataBase._StrSql &= ",(coalesce(Tb_Shoghl.Fi,0)/coalesce(Tb_Shoghl.Score,1))/Tab_Zarib.Year as Value "
+        objClsDataBase._StrSql &= "/((coalesce(Tb_Shoghl.Fi,Tab_Zarib.Zarib)/coalesce(nullif(Tb_Shoghl.Score,0),1))/Tab_Zarib.Zarib)) as Fi"
+        objClsDataBase._StrSql &= ",coalesce(Tb_Shoghl.Fi,0)/coalesce(nullif(Tb_Shoghl.Score,0),1) as Zarib_Year"
+        objClsDataBase._StrSql &= ",(coalesce(Tb_Shoghl.Fi,0)/coalesce(nullif(Tb_Shoghl.Score,0),1))/Tab_Zarib.Year as Value "
         objClsDataBase._StrSql &= " From Temp_" & _Nserial & "_" & ClsGlobal._MyComputerName.Replace("-", "_") & "_Tb37"
         objClsDataBase._StrSql &= " inner Join "
         objClsDataBase._StrSql &= "(Select ID_TbPrs"

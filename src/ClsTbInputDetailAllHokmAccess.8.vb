@@ -1253,11 +1253,11 @@ Partial Public Class ClsTbInputDetailAllHokmAccess
             ' of 3,000,000, a code 86 row of 4,000,000 over 2,000 (ratio 2,000) and a year
             ' coefficient of 2,500 give 3,750,000. With no code 86 row the divisor is
             ' Zarib/1/Zarib = 1, so the sum passes through unchanged.
-            ._StrSql &= "/((coalesce(Tb_Shoghl.Fi,Tab_Zarib.Zarib)/coalesce(Tb_Shoghl.Score,1))/Tab_Zarib.Zarib)) as Fi"
+            ._StrSql &= "/((coalesce(Tb_Shoghl.Fi,Tab_Zarib.Zarib)/coalesce(nullif(Tb_Shoghl.Score,0),1))/Tab_Zarib.Zarib)) as Fi"
             ' Zarib_Year is 0 when there is no code 86 row; the outer coalesce to 1 applies only
             ' to null.
-            ._StrSql &= ",coalesce(Tb_Shoghl.Fi,0)/coalesce(Tb_Shoghl.Score,1) as Zarib_Year"
-            ._StrSql &= ",(coalesce(Tb_Shoghl.Fi,0)/coalesce(Tb_Shoghl.Score,1))/Tab_Zarib.Year as Value "
+            ._StrSql &= ",coalesce(Tb_Shoghl.Fi,0)/coalesce(nullif(Tb_Shoghl.Score,0),1) as Zarib_Year"
+            ._StrSql &= ",(coalesce(Tb_Shoghl.Fi,0)/coalesce(nullif(Tb_Shoghl.Score,0),1))/Tab_Zarib.Year as Value "
             ._StrSql &= " From Temp_" & _Nserial & "_" & _MyComputerName.Replace("-", "_") & "_Tb37"
 
             ._StrSql &= " inner Join "

@@ -217,7 +217,7 @@ Public Class ClsTbInputDetailAllHokm_MatchBy_HokmRowKeshvarisView
                 _Sql += "coalesce(convert(numeric(18,11),Score_Tadil),0)+"
                 _Sql += "coalesce(convert(numeric(18,11),Score_KhGang),0)+"
                 _Sql += "coalesce(convert(numeric(18,11),Score_Olad),0)+"
-                _Sql += "coalesce(convert(numeric(18,0),Score_Aelemandi),0)+"
+                _Sql += "coalesce(convert(numeric(18,11),Score_Aelemandi),0)+"
                 _Sql += "coalesce(convert(numeric(18,11),Score_FogholAdeNeshanhaiDolai),0)+"
                 _Sql += "coalesce(convert(numeric(18,11),Score_Tarmim),0)+"
                 _Sql += "coalesce(convert(numeric(18,11),Score_FogholadeTakhassosi),0)+"
@@ -519,7 +519,7 @@ Public Class ClsTbInputDetailAllHokm_MatchBy_HokmRowKeshvarisView
                     _Sql += " ,convert(numeric(18,2),convert(numeric(18,3), coalesce( Fi_Vige , 0))"
                     _Sql += "/"
                     _Sql += " coalesce( "
-                    _Sql += "convert(numeric(18,3), "
+                    _Sql += "convert(numeric(18,3), nullif("
                     _Sql += "coalesce( Fi_Shoghl , 0) + "
                     _Sql += "coalesce( Fi_Shoghl_Herfei , 0) + "
                     _Sql += "coalesce( Fi_Shaghel , 0) + "
@@ -530,22 +530,22 @@ Public Class ClsTbInputDetailAllHokm_MatchBy_HokmRowKeshvarisView
                     _Sql += "coalesce( Fi_FogholAdeNeshanhaiDolai , 0) + "
                     _Sql += "coalesce( Fi_Tadil , 0) + "
                     _Sql += "coalesce( Fi_KhGang , 0) + "
-                    _Sql += "coalesce( Fi_TafavotBandYe98 , 0)),1) "
+                    _Sql += "coalesce( Fi_TafavotBandYe98 , 0),0)),1) "
                     _Sql += ")* 100 as Zarib_Vige"
 
                     _Sql += " ,convert(numeric(18,2),convert(numeric(18,3), coalesce( Fi_FogholadeRotbeBandi , 0))"
                     _Sql += "/"
                     _Sql += " coalesce( "
-                    _Sql += "convert(numeric(18,3), "
+                    _Sql += "convert(numeric(18,3), nullif("
                     _Sql += "coalesce( Fi_Shoghl , 0) + "
                     _Sql += "coalesce( Fi_Shaghel , 0) + "
-                    _Sql += "coalesce( Fi_FogholadeShoghl , 0)),1) "
+                    _Sql += "coalesce( Fi_FogholadeShoghl , 0),0)),1) "
                     _Sql += ")* 100 as Zarib_RotbrBandi"
 
-                    ' Here the divisor is Score_Shoghl, or 1 when it is NULL. The quotient is
+                    ' Here the divisor is Score_Shoghl, or 1 when it is NULL or zero. The quotient is
                     ' rounded to 3 decimals and then to 1.
                     _Sql += " ,convert( numeric(18,1), convert(numeric(18,3), coalesce(Fi_Shoghl,0) / "
-                    _Sql += " coalesce(Score_Shoghl,1))) as Zarib_Year"
+                    _Sql += " coalesce(nullif(Score_Shoghl,0),1))) as Zarib_Year"
 
                 End If
 
@@ -876,7 +876,7 @@ Public Class ClsTbInputDetailAllHokm_MatchBy_HokmRowKeshvarisView
 
     Public Const _Score_TafavotTatbighHamtaraziHeatElmi As String = "Score_TafavotTatbighHamtaraziHeatElmi"
 
-    Public Const _Fi_TafavotTatbighHamtaraziHeatElmi As String = "Score_TafavotTatbighHamtaraziHeatElmi"
+    Public Const _Fi_TafavotTatbighHamtaraziHeatElmi As String = "Fi_TafavotTatbighHamtaraziHeatElmi"
 
     Public Const _Sum_Score_All As String = "Sum_Score_All"
     Public Const _Sum_Fi_All As String = "Sum_Fi_All"

@@ -579,9 +579,9 @@ Public Class ClsTbItemHokmBazneshastegiConfirmed_From_TbInputRowHokm_FullItem_Fi
 
                     _Dim_str += " , coalesce(" & _AddColumns("Fi_" & _GetPosition_For_CodePardakht_All(ClsGlobal.CodePardakht.HaghShoghl)) & ",0) / "
 
-                    ' Only a NULL score is replaced by 1 here. A row with Fi_HaghShoghl of zero is
+                    ' A NULL or zero score is replaced by 1 here. A row with Fi_HaghShoghl of zero is
                     ' not filtered out the way the subquery form filters it.
-                    _Dim_str += " coalesce(" & _AddColumns("Score_" & _GetPosition_For_CodePardakht_All(ClsGlobal.CodePardakht.HaghShoghl)) & ",1) as Zarib_Year"
+                    _Dim_str += " coalesce(nullif(" & _AddColumns("Score_" & _GetPosition_For_CodePardakht_All(ClsGlobal.CodePardakht.HaghShoghl)) & ",0),1) as Zarib_Year"
                 End If
 
 
@@ -814,7 +814,7 @@ Public Class ClsTbItemHokmBazneshastegiConfirmed_From_TbInputRowHokm_FullItem_Fi
 
                     _Dim_str += " , coalesce(" & _AddColumns("Fi_" & _GetPosition_For_CodePardakht_All(ClsGlobal.CodePardakht.HaghShoghl)) & ",0) / "
 
-                    _Dim_str += " coalesce(" & _AddColumns("Score_" & _GetPosition_For_CodePardakht_All(ClsGlobal.CodePardakht.HaghShoghl)) & ",1) as Zarib_Year"
+                    _Dim_str += " coalesce(nullif(" & _AddColumns("Score_" & _GetPosition_For_CodePardakht_All(ClsGlobal.CodePardakht.HaghShoghl)) & ",0),1) as Zarib_Year"
                 End If
         End Select
 
