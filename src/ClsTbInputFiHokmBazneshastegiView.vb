@@ -323,8 +323,8 @@ Public Class ClsTbInputFiHokmBazneshastegiView
         _Sql &= "Tb77.Col1193 as Sal_TbInputDetailAllHokm,"
 
 
-        _Sql &= "Tb37.Col604 as ReshteShoghli,"
-        _Sql &= "Tb37.Col2137 as ReshteShoghli,"
+        _Sql &= "Tb37.Col604 as RotbehShoghli,"
+        _Sql &= "Tb37.Col2137 as PerfectTalent,"
         ' Code, Serial and ID_TbPrs are selected from both Tb77 and Tb37 under the same alias.
         _Sql &= "Tb37.Col383 as Code,"
 
