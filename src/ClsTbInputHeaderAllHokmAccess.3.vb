@@ -517,14 +517,12 @@ Partial Public Class ClsTbInputHeaderAllHokmAccess
                 ._StrSql += "Tb37.Col381"
                 ._StrSql += " = " & _info._ID_TbPrs
             End If
-            ' Picks the row with the largest Col606 for the person named by @Col381. This is the
-            ' same parameter name the where clause binds from _ID_TbPrs below, so renaming one
-            ' without the other breaks the lookup.
+            ' Picks the row with the largest Col606 for the same person as the Tb37 row being read.
             ._StrSql += " and "
             ._StrSql += "Tb37.Col606"
             ._StrSql += "=(Select max( Col606"
-            ._StrSql += ") from Tb37 where "
-            ._StrSql += "Col381=@Col381 and "
+            ._StrSql += ") from Tb37 as Tb37Max where "
+            ._StrSql += "Col381=Tb37.Col381 and "
             ' Both pairs of bounds are checked so that values stored with six or with eight digits
             ' match. The eight-digit bounds are the six-digit ones with 13 in front. For example,
             ' 890515 matches the first pair and 13890515 the second. The upper bounds are
@@ -705,10 +703,10 @@ Partial Public Class ClsTbInputHeaderAllHokmAccess
                         If _AddAnd Then _Where &= " and "
                         _AddAnd = True
                         _Where &= "Tb_Shoghl.Col378"
-                        _Where &= " > @Col378"
-                        _objData._lstParameterName.Add("Col378")
+                        _Where &= " > @Col378_End"
+                        _objData._lstParameterName.Add("@Col378_End")
                         _objData._lstParameterValue.Add(._DtEnd)
-                        _objData._StrSql = _objData._StrSql.Replace("Select ", String.Empty)
+                        _objData._StrSql = _objData._StrSql.Remove(_objData._StrSql.IndexOf("Select "), "Select ".Length)
                         ' With Top(1) and the ascending order by below, the row returned is the
                         ' one with the earliest Tb_Shoghl.Col378 later than _DtEnd. No row comes
                         ' back when no later one exists.
