@@ -1093,7 +1093,8 @@ Partial Public Class ClsTbInputHeaderAllHokmAccess
                 ' since Integer would overflow. The year, month and day factors are already Long
                 ' literals. The minute, second and millisecond products fit in Integer. A time of
                 ' 14:07:09.123 gives a value ending in 1407090123.
-                _DataBase._lstParameterValue.Add(Now.Year * 100000000000000 + Now.Month * 1000000000000 + Now.Day * 10000000000 + Now.Hour * 100000000L + Now.Minute * 1000000 + Now.Second * 10000 + Now.Millisecond)
+                Dim _DtNow As DateTime = Now
+                _DataBase._lstParameterValue.Add(_DtNow.Year * 100000000000000 + _DtNow.Month * 1000000000000 + _DtNow.Day * 10000000000 + _DtNow.Hour * 100000000L + _DtNow.Minute * 1000000 + _DtNow.Second * 10000 + _DtNow.Millisecond)
 
             End If
         End With

@@ -1017,7 +1017,8 @@ Public Class ClsTbInputRowHokm_ForForm580Access
                     ' literals are too large for Integer and so are Long, and the hour factor is
                     ' marked L, so those products are done in Long. The minute and second products
                     ' stay well inside Integer.
-                    cmd._lstParameterName.Add("@DtTimeModified_TbInputRowHokm_ForForm580") : cmd._lstParameterValue.Add(Now.Year * 100000000000000 + Now.Month * 1000000000000 + Now.Day * 10000000000 + Now.Hour * 100000000L + Now.Minute * 1000000 + Now.Second * 10000 + Now.Millisecond)
+                    Dim _DtNow As DateTime = Now
+                    cmd._lstParameterName.Add("@DtTimeModified_TbInputRowHokm_ForForm580") : cmd._lstParameterValue.Add(_DtNow.Year * 100000000000000 + _DtNow.Month * 1000000000000 + _DtNow.Day * 10000000000 + _DtNow.Hour * 100000000L + _DtNow.Minute * 1000000 + _DtNow.Second * 10000 + _DtNow.Millisecond)
                 ElseIf _Var_TypeDataBase = ClsGlobal._TypeDataBase.None And (ClsGlobal._Current_DataBase = ClsGlobal._TypeDataBase.Network Or ClsGlobal._Current_DataBase = ClsGlobal._TypeDataBase.Local_SqlExperss) Then
                     ' The server clock is read once into @date, so every part of the stamp comes
                     ' from the same instant. The declare and set have to come before the INSERT in
@@ -1648,7 +1649,8 @@ Public Class ClsTbInputRowHokm_ForForm580Access
 
                     ' This is the same packed stamp from the client clock as in _Insert, bound as
                     ' a parameter.
-                    cmd._lstParameterName.Add("@DtTimeModified_TbInputRowHokm_ForForm580") : cmd._lstParameterValue.Add(Now.Year * 100000000000000 + Now.Month * 1000000000000 + Now.Day * 10000000000 + Now.Hour * 100000000L + Now.Minute * 1000000 + Now.Second * 10000 + Now.Millisecond)
+                    Dim _DtNow As DateTime = Now
+                    cmd._lstParameterName.Add("@DtTimeModified_TbInputRowHokm_ForForm580") : cmd._lstParameterValue.Add(_DtNow.Year * 100000000000000 + _DtNow.Month * 1000000000000 + _DtNow.Day * 10000000000 + _DtNow.Hour * 100000000L + _DtNow.Minute * 1000000 + _DtNow.Second * 10000 + _DtNow.Millisecond)
                 ElseIf _Var_TypeDataBase = ClsGlobal._TypeDataBase.None And (ClsGlobal._Current_DataBase = ClsGlobal._TypeDataBase.Network Or ClsGlobal._Current_DataBase = ClsGlobal._TypeDataBase.Local_SqlExperss) Then
                     ' The SET text is already in StrGeted, so the server-clock lines are put in
                     ' front of it. They are added in reverse, set first and declare second, so the
