@@ -938,12 +938,11 @@ Partial Public Class ClsTbInputHeaderAllHokmAccess
             _ClsDataBase._lstParameterName.Add("@ID_TbInputHeaderAllHokm")
             _ClsDataBase._lstParameterValue.Add(_info._ID_TbInputHeaderAllHokm)
 
-            ' The execution target depends only on ClsGlobal._Current_DataBase. Network and
-            ' Local_SqlExperss are passed through, and everything else becomes FromTemp.
-            ' _Var_TypeDataBase is not consulted here, so passing a type changes which SET text is
-            ' built but not where it runs. IIf evaluates both branches and returns Object, so the
-            ' value reaches _ExecuteData late-bound.
-            Return _ClsDataBase._ExecuteData(IIf(ClsGlobal._Current_DataBase = ClsGlobal._TypeDataBase.Network Or ClsGlobal._Current_DataBase = ClsGlobal._TypeDataBase.Local_SqlExperss, ClsGlobal._Current_DataBase, ClsGlobal._TypeDataBase.FromTemp), _StrPath, False)
+            ' When the caller passes a type, the statement runs against that type. Otherwise the
+            ' target depends only on ClsGlobal._Current_DataBase. Network and Local_SqlExperss are
+            ' passed through, and everything else becomes FromTemp. IIf evaluates both branches
+            ' and returns Object, so the value reaches _ExecuteData late-bound.
+            Return _ClsDataBase._ExecuteData(IIf(_Var_TypeDataBase <> ClsGlobal._TypeDataBase.None, _Var_TypeDataBase, IIf(ClsGlobal._Current_DataBase = ClsGlobal._TypeDataBase.Network Or ClsGlobal._Current_DataBase = ClsGlobal._TypeDataBase.Local_SqlExperss, ClsGlobal._Current_DataBase, ClsGlobal._TypeDataBase.FromTemp)), _StrPath, False)
         End If
 
         ' Reached only when nothing was executed, and _Res is never assigned, so this returns

@@ -52,9 +52,9 @@ Partial Public Class ClsTbInputHeaderAllHokmAccess
             ' Values are added in the same order as the names above.
             ._lstParameterValue.Add(nserial)
             ._lstParameterValue.Add(_Type)
-            Dim _type_ As ClsGlobal._TypeDataBase = CType(IIf(_Current_DataBase = ClsGlobal._TypeDataBase.Network _
+            Dim _type_ As ClsGlobal._TypeDataBase = CType(IIf(_Var_TypeDataBase <> ClsGlobal._TypeDataBase.None, _Var_TypeDataBase, IIf(_Current_DataBase = ClsGlobal._TypeDataBase.Network _
                                           Or _Current_DataBase = ClsGlobal._TypeDataBase.Local_SqlExperss,
-                                          ClsGlobal._TypeDataBase.None, ClsGlobal._TypeDataBase.FromTemp), ClsGlobal._TypeDataBase)
+                                          ClsGlobal._TypeDataBase.None, ClsGlobal._TypeDataBase.FromTemp)), ClsGlobal._TypeDataBase)
 
             Return ._ExecuteData(_type_, _StrPath, False)
         End With
@@ -174,9 +174,9 @@ Partial Public Class ClsTbInputHeaderAllHokmAccess
                 ' removes every row of Tb37.
                 If _fBool = True Then _ClsDataBase._StrSql &= " Where " & _strCondition
             End With
-            Return ._ExecuteData(CType(IIf(_Current_DataBase = ClsGlobal._TypeDataBase.Network _
+            Return ._ExecuteData(CType(IIf(_Var_TypeDataBase <> ClsGlobal._TypeDataBase.None, _Var_TypeDataBase, IIf(_Current_DataBase = ClsGlobal._TypeDataBase.Network _
                                            Or _Current_DataBase = ClsGlobal._TypeDataBase.Local_SqlExperss,
-                                           ClsGlobal._TypeDataBase.None, ClsGlobal._TypeDataBase.FromTemp), ClsGlobal._TypeDataBase), _StrPath, False)
+                                           ClsGlobal._TypeDataBase.None, ClsGlobal._TypeDataBase.FromTemp)), ClsGlobal._TypeDataBase), _StrPath, False)
         End With
     End Function
 

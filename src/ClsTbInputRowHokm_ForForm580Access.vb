@@ -463,10 +463,11 @@ Public Class ClsTbInputRowHokm_ForForm580Access
             ' WHERE is appended only when at least one condition was built. Otherwise the query
             ' returns every row of Tb78.
             If Str_Where <> String.Empty Then cmd._StrSql &= " WHERE " & Str_Where
-            ' Network and Local_SqlExperss run with mode None, and every other current database
-            ' runs with FromTemp. _Insert, _Update and _Delete use the same mapping, so all four
-            ' members pick their target the same way. The path passed in is handed on unchanged.
-            Return CType(cmd._ReadData(New ClsTbInputRowHokm_ForForm580Data, IIf(ClsGlobal._Current_DataBase = ClsGlobal._TypeDataBase.Network Or ClsGlobal._Current_DataBase = ClsGlobal._TypeDataBase.Local_SqlExperss, ClsGlobal._TypeDataBase.None, ClsGlobal._TypeDataBase.FromTemp), _StrPath, False), ClsTbInputRowHokm_ForForm580Data)
+            ' A type passed by the caller is used as given. With None, Network and Local_SqlExperss
+            ' run with mode None, and every other current database runs with FromTemp. _Insert,
+            ' _Update and _Delete use the same mapping, so all four members pick their target the
+            ' same way. The path passed in is handed on unchanged.
+            Return CType(cmd._ReadData(New ClsTbInputRowHokm_ForForm580Data, IIf(_Var_TypeDataBase = ClsGlobal._TypeDataBase.None, IIf(ClsGlobal._Current_DataBase = ClsGlobal._TypeDataBase.Network Or ClsGlobal._Current_DataBase = ClsGlobal._TypeDataBase.Local_SqlExperss, ClsGlobal._TypeDataBase.None, ClsGlobal._TypeDataBase.FromTemp), _Var_TypeDataBase), _StrPath, False), ClsTbInputRowHokm_ForForm580Data)
         Catch ex As Exception
             ' Any failure is shown to the user and swallowed, and an empty data object is returned
             ' in place of the rows.
@@ -1048,7 +1049,7 @@ Public Class ClsTbInputRowHokm_ForForm580Access
             StrGeted &= " ( " & Col & " ) values ( " & Val & " )"
             cmd._StrSql = StrGeted
             ' Returns whatever _InsertData reports for the new row.
-            Return cmd._InsertData(IIf(ClsGlobal._Current_DataBase = ClsGlobal._TypeDataBase.Network Or ClsGlobal._Current_DataBase = ClsGlobal._TypeDataBase.Local_SqlExperss, ClsGlobal._TypeDataBase.None, ClsGlobal._TypeDataBase.FromTemp), _StrPath, False)
+            Return cmd._InsertData(IIf(_Var_TypeDataBase = ClsGlobal._TypeDataBase.None, IIf(ClsGlobal._Current_DataBase = ClsGlobal._TypeDataBase.Network Or ClsGlobal._Current_DataBase = ClsGlobal._TypeDataBase.Local_SqlExperss, ClsGlobal._TypeDataBase.None, ClsGlobal._TypeDataBase.FromTemp), _Var_TypeDataBase), _StrPath, False)
 
         Catch ex As Exception
             ' Any failure is shown to the user and reported as -1. This is the same value as an
@@ -1677,7 +1678,7 @@ Public Class ClsTbInputRowHokm_ForForm580Access
 
             cmd._StrSql = StrGeted
             ' Returns True or False as reported by _ExecuteData.
-            Return cmd._ExecuteData(IIf(ClsGlobal._Current_DataBase = ClsGlobal._TypeDataBase.Network Or ClsGlobal._Current_DataBase = ClsGlobal._TypeDataBase.Local_SqlExperss, ClsGlobal._TypeDataBase.None, ClsGlobal._TypeDataBase.FromTemp), _StrPath, False)
+            Return cmd._ExecuteData(IIf(_Var_TypeDataBase = ClsGlobal._TypeDataBase.None, IIf(ClsGlobal._Current_DataBase = ClsGlobal._TypeDataBase.Network Or ClsGlobal._Current_DataBase = ClsGlobal._TypeDataBase.Local_SqlExperss, ClsGlobal._TypeDataBase.None, ClsGlobal._TypeDataBase.FromTemp), _Var_TypeDataBase), _StrPath, False)
         Catch ex As Exception
             ' Failures are shown to the user and returned as False.
             MsgBox(ex.Message, MsgBoxStyle.Information, "خطا در ویرایش اطلاعات")
@@ -1696,7 +1697,7 @@ Public Class ClsTbInputRowHokm_ForForm580Access
             cmd._StrSql = " Delete From Tb78 Where Col1105  = @Col1105"
             ' This uses the same @Col1105 name that _Update uses for the key.
             cmd._lstParameterName.Add("@Col1105") : cmd._lstParameterValue.Add(NSerial)
-            Return cmd._ExecuteData(IIf(ClsGlobal._Current_DataBase = ClsGlobal._TypeDataBase.Network Or ClsGlobal._Current_DataBase = ClsGlobal._TypeDataBase.Local_SqlExperss, ClsGlobal._TypeDataBase.None, ClsGlobal._TypeDataBase.FromTemp), _StrPath, False)
+            Return cmd._ExecuteData(IIf(_Var_TypeDataBase = ClsGlobal._TypeDataBase.None, IIf(ClsGlobal._Current_DataBase = ClsGlobal._TypeDataBase.Network Or ClsGlobal._Current_DataBase = ClsGlobal._TypeDataBase.Local_SqlExperss, ClsGlobal._TypeDataBase.None, ClsGlobal._TypeDataBase.FromTemp), _Var_TypeDataBase), _StrPath, False)
         Catch ex As Exception
             ' Failures are shown to the user and returned as False.
             MsgBox(ex.Message, MsgBoxStyle.Information, "خطا در حذف اطلاعات")

@@ -316,9 +316,9 @@ Public Class ClsTbTempInsuranceAccess
             ' ( @Code_TbTempInsurance,@Primary_TbTempInsurance )".
             _StrSql &= " ( " & _strCol & " ) values ( " & _strVal & " )"
             objDB._StrSql = _StrSql
-            ' The target depends on ClsGlobal._Current_DataBase alone. Network and SQL Express map
+            ' An explicit _Var_TypeDataBase is used as given. With None, Network and SQL Express map
             ' to None, and anything else maps to FromTemp.
-            Return objDB._InsertData(IIf(ClsGlobal._Current_DataBase = ClsGlobal._TypeDataBase.Network Or ClsGlobal._Current_DataBase = ClsGlobal._TypeDataBase.Local_SqlExperss, ClsGlobal._TypeDataBase.None, ClsGlobal._TypeDataBase.FromTemp), _StrPath)
+            Return objDB._InsertData(IIf(_Var_TypeDataBase = ClsGlobal._TypeDataBase.None, IIf(ClsGlobal._Current_DataBase = ClsGlobal._TypeDataBase.Network Or ClsGlobal._Current_DataBase = ClsGlobal._TypeDataBase.Local_SqlExperss, ClsGlobal._TypeDataBase.None, ClsGlobal._TypeDataBase.FromTemp), _Var_TypeDataBase), _StrPath)
         Catch _Err As Exception
             ' The error is shown in a message box and -1 is returned, the same value as the
             ' empty-insert case.
