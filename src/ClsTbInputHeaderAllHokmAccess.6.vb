@@ -102,7 +102,11 @@ Partial Public Class ClsTbInputHeaderAllHokmAccess
                 If ._ID_TbPrs <> 0 Then
                     If _fBool = True Then _strCondition &= " And "
                     _fBool = True
-                    _strCondition &= "Col381=@Col381"
+                    If _Var_TypeDataBase = ClsGlobal._TypeDataBase.None And (_Current_DataBase = ClsGlobal._TypeDataBase.Network Or _Current_DataBase = ClsGlobal._TypeDataBase.Local_SqlExperss) Then
+                        _strCondition &= ClsGlobal._GetString_DecryptByPassPhrase("Col381", "Col381", ClsGlobal._TypeItem._Select_Condition, False, "", False)
+                    Else
+                        _strCondition &= "Col381=@Col381"
+                    End If
                     _ClsDataBase._lstParameterName.Add("@Col381")
                     _ClsDataBase._lstParameterValue.Add(._ID_TbPrs)
                 End If
@@ -142,7 +146,11 @@ Partial Public Class ClsTbInputHeaderAllHokmAccess
                 If ._Serial <> String.Empty Then
                     If _fBool = True Then _strCondition &= " And "
                     _fBool = True
-                    _strCondition &= "Col606=@Col606"
+                    If _Var_TypeDataBase = ClsGlobal._TypeDataBase.None And (_Current_DataBase = ClsGlobal._TypeDataBase.Network Or _Current_DataBase = ClsGlobal._TypeDataBase.Local_SqlExperss) Then
+                        _strCondition &= ClsGlobal._GetString_DecryptByPassPhrase("Col606", "Col606", ClsGlobal._TypeItem._Select_Condition, False, "", False)
+                    Else
+                        _strCondition &= "Col606=@Col606"
+                    End If
                     _ClsDataBase._lstParameterName.Add("@Col606")
                     _ClsDataBase._lstParameterValue.Add(._Serial)
                 End If
@@ -156,16 +164,16 @@ Partial Public Class ClsTbInputHeaderAllHokmAccess
                 End If
                 ' _NotExistCodePardakht keeps only rows whose Col381 and Col606, joined as text,
                 ' do not appear among Tb62's joined Col674 and Col695. For example, Col381 = 12
-                ' and Col606 = "5" give "125".
+                ' and Col606 = "5" give "12|5".
                 Select Case ._selection
                     Case ClsTbInputHeaderAllHokmData.Selection._NotExistCodePardakht
                         If _fBool = True Then _strCondition &= " And "
                         _fBool = True
-                        _strCondition &= " convert(nvarchar(100)," & "Tb37.Col381)+ "
+                        _strCondition &= " convert(nvarchar(100)," & "Tb37.Col381)+ '|' + "
                         _strCondition &= " convert(nvarchar(100)," & "Tb37.Col606) "
                         _strCondition &= " Not in ( "
                         _strCondition &= " Select "
-                        _strCondition &= " convert(nvarchar(100)," & "Tb62.Col674)+ "
+                        _strCondition &= " convert(nvarchar(100)," & "Tb62.Col674)+ '|' + "
                         _strCondition &= " convert(nvarchar(100)," & "Tb62.Col695) From "
                         _strCondition &= "Tb62)"
                 End Select
