@@ -97,7 +97,7 @@ Public Class ClsTbInputHeaderAllHokmView
             ' Bare output names, with no table prefix and no spaces, and no comma after the last
             ' one. _LastHokm builds its list from this text, so a name added here is added there
             ' too. A name that has a swap in _LastHokm must stay followed by a comma to be
-            ' matched.
+            ' matched, except CodePost, which must stay last.
             Case _Selection._Header
 
 
@@ -285,10 +285,11 @@ Public Class ClsTbInputHeaderAllHokmView
                         ' are exact complements, so at most one branch yields a row and the union
                         ' yields one value. When Tb37_Main.EventCode is NULL, neither condition is
                         ' true and the column comes out NULL. The search text includes the
-                        ' trailing comma, and the inserted text mentions Tb37_Main.EventCode only
-                        ' before "<>" or "=". It ends with "as <name>,", so later Replace calls
+                        ' trailing comma, except for CodePost, which is last and has none. The
+                        ' inserted text mentions Tb37_Main.EventCode only before "<>" or "=". It
+                        ' ends with "as <name>," (or "as CodePost"), so later Replace calls
                         ' never match inside text inserted earlier, and the order of the swaps
-                        ' does not matter. Only a name followed by a comma in the prefixed list is
+                        ' does not matter. Only CodePost and the names followed by a comma in the prefixed list are
                         ' swapped. Code, both IDs, RotbeHerfei, Raste, TypeEstekhdam, TypeIsar,
                         ' Course, GradeRotbe, ChildNo, Rank and DtTimeModified are never swapped
                         ' and always come from Tb37_Main.
@@ -467,7 +468,7 @@ Public Class ClsTbInputHeaderAllHokmView
                                             _TablesName & "_Main.EventCode=" & ClsGlobal._TypeEventOfHokm._Ezafat_En_ProvissionalHukm & " or " & _
                                             _TablesName & "_Main.EventCode=" & ClsGlobal._TypeEventOfHokm._Ezafat_De_Formal & ") as StatusTaahol,")
 
-                        _Str = _Str.Replace(_TablesName & "_Main.CodePost,", _
+                        _Str = _Str.Replace(_TablesName & "_Main.CodePost", _
                                             "   ( Select " & _TablesName & "_Main.CodePost " & _
                                             "where " & _TablesName & "_Main.EventCode<>" & ClsGlobal._TypeEventOfHokm._Kashf_Hoghogh_Dolati & " and " & _
                                             _TablesName & "_Main.EventCode<>" & ClsGlobal._TypeEventOfHokm._Kashf_Hoghogh_SajamKarmandan & " and " & _
@@ -484,7 +485,7 @@ Public Class ClsTbInputHeaderAllHokmView
                                             _TablesName & "_Main.EventCode=" & ClsGlobal._TypeEventOfHokm._Ezafat_En_Haghogh & " or " & _
                                             _TablesName & "_Main.EventCode=" & ClsGlobal._TypeEventOfHokm._Ezafat_En_Preorder & " or " & _
                                             _TablesName & "_Main.EventCode=" & ClsGlobal._TypeEventOfHokm._Ezafat_En_ProvissionalHukm & " or " & _
-                                            _TablesName & "_Main.EventCode=" & ClsGlobal._TypeEventOfHokm._Ezafat_De_Formal & ") as CodePost,")
+                                            _TablesName & "_Main.EventCode=" & ClsGlobal._TypeEventOfHokm._Ezafat_De_Formal & ") as CodePost")
 
 
                     End If
