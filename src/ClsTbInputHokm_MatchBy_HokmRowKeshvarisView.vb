@@ -56,7 +56,7 @@ Public Class ClsTbInputHokm_MatchBy_HokmRowKeshvarisView : Inherits DataTable
     Public Const _Fi_Shoghl_All = "Fi_Shoghl_All"
     Public Const _Fi_FogholadeModiriat = "Fi_FogholadeModiriat"
     Public Const _Fi_Shaghel = "Fi_Shaghel"
-    Public Const _Fi_TafavotTatbigh = "Fi_TafavotTatbighh"
+    Public Const _Fi_TafavotTatbigh = "Fi_TafavotTatbigh"
     Public Const _Fi_TafavotTatbigh_All = "Fi_TafavotTatbigh_All"
     Public Const _Fi_TafavotTatbigh_88 = "Fi_TafavotTatbigh_88"
     Public Const _Fi_FogholadeIsargari = "Fi_FogholadeIsargari"
@@ -843,14 +843,14 @@ Public Class ClsTbInputHokm_MatchBy_HokmRowKeshvarisView : Inherits DataTable
                 _Str_Sql &= " coalesce( HokmKeshvaries" &
                            74 & ".EducationMajorCode,"
                 _Str_Sql &= "HokmKeshvaries" &
-                   75 & ".EducationMajorCode )  as " & _EducationMajorDescription & " ,"
+                   75 & ".EducationMajorCode )  as EducationMajorCode ,"
 
                 _Str_Sql &= " ( select Description from  Majors where MajorCode = "
 
                 _Str_Sql &= " coalesce( HokmKeshvaries" &
                            74 & ".EducationMajorCode,"
                 _Str_Sql &= "HokmKeshvaries" &
-                   75 & ".EducationMajorCode ))  as EducationMajorCode ,"
+                   75 & ".EducationMajorCode ))  as " & _EducationMajorDescription & " ,"
 
                 _Str_Sql &= " coalesce( HokmKeshvaries" &
                            74 & "." & _EventCode & ","
