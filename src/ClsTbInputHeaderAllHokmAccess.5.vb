@@ -501,7 +501,7 @@ Partial Public Class ClsTbInputHeaderAllHokmAccess
                 ' of 9:05:03.120, the last ten digits come out as 0905030120. datetime keeps
                 ' milliseconds only in steps of about 3 ms, so the final digit is 0, 3 or 7.
                 ' getdate() is the database server's clock, not the client's.
-                _ClsDataBase._StrSql = " set @strdate=year(@date)*100000000000000+month(@date)*1000000000000+day(@date)*10000000000+DATEPART(HOUR,@date)*100000000+DATEPART(MINUTE,@date)*1000000+DATEPART(SECOND,@date)*10000+DATEPART(MILLISECOND,@date)" & _ClsDataBase._StrSql
+                _ClsDataBase._StrSql = " set @strdate=year(@date)*100000000000000+month(@date)*1000000000000+day(@date)*10000000000+DATEPART(HOUR,@date)*CAST(100000000 AS bigint)+DATEPART(MINUTE,@date)*1000000+DATEPART(SECOND,@date)*10000+DATEPART(MILLISECOND,@date)" & _ClsDataBase._StrSql
                 _ClsDataBase._StrSql = " declare @strdate  nvarchar(max);" & _ClsDataBase._StrSql
                 _ClsDataBase._StrSql = " set @date=getdate()" & _ClsDataBase._StrSql
                 ' The four lines above and this one prepend text, so they run in reverse of how

@@ -1030,7 +1030,7 @@ Public Class ClsTbInputRowHokm_ForForm580Access
                     ' This is the same packing as the client-side stamp, done in T-SQL on @date
                     ' and written straight into the values list. No parameter is added for Col1168
                     ' on this path.
-                    Col &= "Col1168" : Val &= " year(@date)*100000000000000+month(@date)*1000000000000+day(@date)*10000000000+DATEPART(HOUR,@date)*100000000+DATEPART(MINUTE,@date)*1000000+DATEPART(SECOND,@date)*10000+DATEPART(MILLISECOND,@date)"
+                    Col &= "Col1168" : Val &= " year(@date)*100000000000000+month(@date)*1000000000000+day(@date)*10000000000+CONVERT(bigint,DATEPART(HOUR,@date))*100000000+DATEPART(MINUTE,@date)*1000000+DATEPART(SECOND,@date)*10000+DATEPART(MILLISECOND,@date)"
                 Else
                     ' The stamp already held by the InfoTable is written unchanged instead of a
                     ' new time. The property read here is the same one Search uses for Col1168.
@@ -1661,7 +1661,7 @@ Public Class ClsTbInputRowHokm_ForForm580Access
                     StrGeted = " declare @date  datetime;" & StrGeted
                     ' This is the server-side packing of @date, the same layout as the client
                     ' stamp. No parameter is bound for Col1168 on this path.
-                    StrGeted &= "Col1168= year(@date)*100000000000000+month(@date)*1000000000000+day(@date)*10000000000+DATEPART(HOUR,@date)*100000000+DATEPART(MINUTE,@date)*1000000+DATEPART(SECOND,@date)*10000+DATEPART(MILLISECOND,@date)"
+                    StrGeted &= "Col1168= year(@date)*100000000000000+month(@date)*1000000000000+day(@date)*10000000000+CONVERT(bigint,DATEPART(HOUR,@date))*100000000+DATEPART(MINUTE,@date)*1000000+DATEPART(SECOND,@date)*10000+DATEPART(MILLISECOND,@date)"
                 Else
                     ' The InfoTable's own stamp is written unchanged, as in the last branch of
                     ' _Insert.
