@@ -1416,6 +1416,9 @@ Public Class ClsTbInputRowHokm_ForForm580Data : Inherits DataTable
 
         _Str += "," + _TablesName + ".Col1170 as " + _NoSodor
 
+        _Str += "," + _TablesName + ".Col1171 as " + _Madrak
+        _Str += "," + _TablesName + ".Col1172 as " + _ReshteMadrak
+
 
         Return _Str
     End Function
