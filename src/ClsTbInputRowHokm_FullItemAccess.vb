@@ -2007,6 +2007,24 @@ Public Class ClsTbInputRowHokm_FullItemAccess
                     strSQL &= "Col1381=@Fi_36"
                     _ClsDataBase._lstParameterName.Add("@Fi_36") : _ClsDataBase._lstParameterValue.Add(._Fi_36)
                 End If
+                If Not ._Fi_37 = Nothing Or ._Update_Fi_37 = ClsGlobal._Updated._Yes Then
+                    If _IsPri = True Then strSQL &= _CHR_Fix
+                    _IsPri = True
+                    strSQL &= "Col2229=@Fi_37"
+                    _ClsDataBase._lstParameterName.Add("@Fi_37") : _ClsDataBase._lstParameterValue.Add(._Fi_37)
+                End If
+                If Not ._Fi_38 = Nothing Or ._Update_Fi_38 = ClsGlobal._Updated._Yes Then
+                    If _IsPri = True Then strSQL &= _CHR_Fix
+                    _IsPri = True
+                    strSQL &= "Col2230=@Fi_38"
+                    _ClsDataBase._lstParameterName.Add("@Fi_38") : _ClsDataBase._lstParameterValue.Add(._Fi_38)
+                End If
+                If Not ._Fi_39 = Nothing Or ._Update_Fi_39 = ClsGlobal._Updated._Yes Then
+                    If _IsPri = True Then strSQL &= _CHR_Fix
+                    _IsPri = True
+                    strSQL &= "Col2231=@Fi_39"
+                    _ClsDataBase._lstParameterName.Add("@Fi_39") : _ClsDataBase._lstParameterValue.Add(._Fi_39)
+                End If
                 If Not ._Score_1 = Nothing Or ._Update_Score_1 = ClsGlobal._Updated._Yes Then
                     If _IsPri = True Then strSQL &= _CHR_Fix
                     _IsPri = True
@@ -2223,6 +2241,24 @@ Public Class ClsTbInputRowHokm_FullItemAccess
                     strSQL &= "Col1417=@Score_36"
                     _ClsDataBase._lstParameterName.Add("@Score_36") : _ClsDataBase._lstParameterValue.Add(._Score_36)
                 End If
+                If Not ._Score_37 = Nothing Or ._Update_Score_37 = ClsGlobal._Updated._Yes Then
+                    If _IsPri = True Then strSQL &= _CHR_Fix
+                    _IsPri = True
+                    strSQL &= "Col2232=@Score_37"
+                    _ClsDataBase._lstParameterName.Add("@Score_37") : _ClsDataBase._lstParameterValue.Add(._Score_37)
+                End If
+                If Not ._Score_38 = Nothing Or ._Update_Score_38 = ClsGlobal._Updated._Yes Then
+                    If _IsPri = True Then strSQL &= _CHR_Fix
+                    _IsPri = True
+                    strSQL &= "Col2233=@Score_38"
+                    _ClsDataBase._lstParameterName.Add("@Score_38") : _ClsDataBase._lstParameterValue.Add(._Score_38)
+                End If
+                If Not ._Score_39 = Nothing Or ._Update_Score_39 = ClsGlobal._Updated._Yes Then
+                    If _IsPri = True Then strSQL &= _CHR_Fix
+                    _IsPri = True
+                    strSQL &= "Col2234=@Score_39"
+                    _ClsDataBase._lstParameterName.Add("@Score_39") : _ClsDataBase._lstParameterValue.Add(._Score_39)
+                End If
                 If Not ._Code_1 = Nothing Or ._Update_Code_1 = ClsGlobal._Updated._Yes Then
                     If _IsPri = True Then strSQL &= _CHR_Fix
                     _IsPri = True
@@ -2438,6 +2474,24 @@ Public Class ClsTbInputRowHokm_FullItemAccess
                     _IsPri = True
                     strSQL &= "Col1453=@Code_36"
                     _ClsDataBase._lstParameterName.Add("@Code_36") : _ClsDataBase._lstParameterValue.Add(._Code_36)
+                End If
+                If Not ._Code_37 = Nothing Or ._Update_Code_37 = ClsGlobal._Updated._Yes Then
+                    If _IsPri = True Then strSQL &= _CHR_Fix
+                    _IsPri = True
+                    strSQL &= "Col2235=@Code_37"
+                    _ClsDataBase._lstParameterName.Add("@Code_37") : _ClsDataBase._lstParameterValue.Add(._Code_37)
+                End If
+                If Not ._Code_38 = Nothing Or ._Update_Code_38 = ClsGlobal._Updated._Yes Then
+                    If _IsPri = True Then strSQL &= _CHR_Fix
+                    _IsPri = True
+                    strSQL &= "Col2236=@Code_38"
+                    _ClsDataBase._lstParameterName.Add("@Code_38") : _ClsDataBase._lstParameterValue.Add(._Code_38)
+                End If
+                If Not ._Code_39 = Nothing Or ._Update_Code_39 = ClsGlobal._Updated._Yes Then
+                    If _IsPri = True Then strSQL &= _CHR_Fix
+                    _IsPri = True
+                    strSQL &= "Col2237=@Code_39"
+                    _ClsDataBase._lstParameterName.Add("@Code_39") : _ClsDataBase._lstParameterValue.Add(._Code_39)
                 End If
                 ' The modification time is written only from the record's own value or flag. This
                 ' method does not stamp the time itself.
