@@ -1781,6 +1781,10 @@ Public Class ClsTbInputRowHokm_FullItemData
         _StrSql &= "," & _TablesName & "." & ClsTbInputRowHokm_FullItemData._Col_DtTimeModified_TbInputRowHokm_FullItem & " as " & ClsTbInputRowHokm_FullItemData._DtTimeModified_TbInputRowHokm_FullItem
         _StrSql &= "," & _TablesName & "." & ClsTbInputRowHokm_FullItemData._Col_DtSodor & " as " & ClsTbInputRowHokm_FullItemData._DtSodor
         _StrSql &= "," & _TablesName & "." & ClsTbInputRowHokm_FullItemData._Col_NoSodor & " as " & ClsTbInputRowHokm_FullItemData._NoSodor
+        _StrSql &= "," & _TablesName & "." & ClsTbInputRowHokm_FullItemData._Col_Madrak & " as " & ClsTbInputRowHokm_FullItemData._Madrak
+        _StrSql &= "," & _TablesName & "." & ClsTbInputRowHokm_FullItemData._Col_ReshteMadrak & " as " & ClsTbInputRowHokm_FullItemData._ReshteMadrak
+        _StrSql &= "," & _TablesName & "." & ClsTbInputRowHokm_FullItemData._Col_ChildNo & " as " & ClsTbInputRowHokm_FullItemData._ChildNo
+        _StrSql &= "," & _TablesName & "." & ClsTbInputRowHokm_FullItemData._Col_StatusTaahol & " as " & ClsTbInputRowHokm_FullItemData._StatusTaahol
 
         ' Amounts come from Col1346 to Col1381, then from Col2229 to Col2231.
         _StrSql &= "," & _TablesName & "." & ClsTbInputRowHokm_FullItemData._Col_Fi_1 & " as " & ClsTbInputRowHokm_FullItemData._Fi_1
