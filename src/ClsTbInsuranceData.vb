@@ -52,6 +52,9 @@ Public Class ClsTbInsuranceData
         Dim dc As DataColumn
         '~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~
 
+        dc = New DataColumn(_ID_TbInsurance, GetType(Int64))
+        Columns.Add(dc)
+
         dc = New DataColumn(_ID_Log_TbInsurance, GetType(Int64))
         ' Every column is Int64, so a value stored into a row must convert to Int64 or the
         ' assignment throws.
