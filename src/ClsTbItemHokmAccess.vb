@@ -37,7 +37,7 @@ Public Class ClsTbItemHokmAccess
                 ' Cuts the trailing " UNION " left by the last loop pass. This needs at least one
                 ' domain row: with none, no UNION exists and the cut lands inside the preceding
                 ' SQL text.
-                ObjectClsDataBase._StrSql = ObjectClsDataBase._StrSql.Remove(ObjectClsDataBase._StrSql.Length - " UNION ".Length - 1, " UNION ".Length)
+                ObjectClsDataBase._StrSql = ObjectClsDataBase._StrSql.Remove(ObjectClsDataBase._StrSql.Length - " UNION ".Length, " UNION ".Length)
                 ObjectClsDataBase._StrSql += " ) AS TAB ) as Domain"
                 ' Pay codes are stored encrypted, so the join compares the decrypted code text
                 ' with the domain ids. A left outer join keeps every Tb35 row. Items whose code is
@@ -71,13 +71,12 @@ Public Class ClsTbItemHokmAccess
                     If _Blnkoma = True Then _Str += " and "
                     _Blnkoma = True
                     _Str += ClsGlobal._GetString_DecryptByPassPhrase("Col973", ._ScoreNew, ClsGlobal._TypeItem._Select_Condition, False, "long", True)
-                    ObjectClsDataBase._lstParameterName.Add("@CodePardakht")
                 End If
 
                 If ._ScoreOld <> 0 Then
                     If _Blnkoma = True Then _Str += " and "
                     _Blnkoma = True
-                    _Str += ClsGlobal._GetString_DecryptByPassPhrase("ScoreOld", ._ScoreOld, ClsGlobal._TypeItem._Select_Condition, False, "long", True)
+                    _Str += ClsGlobal._GetString_DecryptByPassPhrase("Col974", ._ScoreOld, ClsGlobal._TypeItem._Select_Condition, False, "long", True)
                 End If
 
                 If ._ID_TbHokm <> 0 Then
@@ -111,7 +110,7 @@ Public Class ClsTbItemHokmAccess
                     If _Lst.Count <> 0 Then
                         _Blnkoma = True
                         If _Str <> String.Empty Then _Str += " And "
-                        _Str += " convert(nvarchar(MAX),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Tb35.Id_TbHokm)) in ( " & _Lst(0)
+                        _Str += " convert(nvarchar(MAX),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Tb35.Col371)) in ( " & _Lst(0)
                         For i = 1 To _Lst.Count - 1
                             _Str += "," & _Lst(i)
                         Next
@@ -129,7 +128,7 @@ Public Class ClsTbItemHokmAccess
                     ObjectClsDataBase._StrSql += " Select " & Rowitm("Id_Domain") & " as Id_Domain UNION "
                 Next
                 ' Same trim as the server branch, with the same need for at least one domain row.
-                ObjectClsDataBase._StrSql = ObjectClsDataBase._StrSql.Remove(ObjectClsDataBase._StrSql.Length - " UNION ".Length - 1, " UNION ".Length)
+                ObjectClsDataBase._StrSql = ObjectClsDataBase._StrSql.Remove(ObjectClsDataBase._StrSql.Length - " UNION ".Length, " UNION ".Length)
                 ObjectClsDataBase._StrSql += " ) AS TAB ) as Domain"
                 ObjectClsDataBase._StrSql += " on Tb35.Col367"
                 ObjectClsDataBase._StrSql += " = Domain.Id_Domain"
@@ -159,13 +158,17 @@ Public Class ClsTbItemHokmAccess
                 If ._ScoreNew <> 0 Then
                     If _Blnkoma = True Then _Str += " and "
                     _Blnkoma = True
-                    _Str += "Col973=" & ._ScoreNew
+                    _Str += "Col973=@ScoreNew"
+                    ObjectClsDataBase._lstParameterName.Add("@ScoreNew")
+                    ObjectClsDataBase._lstParameterValue.Add(._ScoreNew)
                 End If
 
                 If ._ScoreOld <> 0 Then
                     If _Blnkoma = True Then _Str += " and "
                     _Blnkoma = True
-                    _Str += "ScoreOld=" & ._ScoreOld
+                    _Str += "Col974=@ScoreOld"
+                    ObjectClsDataBase._lstParameterName.Add("@ScoreOld")
+                    ObjectClsDataBase._lstParameterValue.Add(._ScoreOld)
                 End If
 
                 If ._ID_TbHokm <> 0 Then
@@ -196,7 +199,7 @@ Public Class ClsTbItemHokmAccess
                     If _Lst.Count <> 0 Then
                         _Blnkoma = True
                         If _Str <> String.Empty Then _Str += " And "
-                        _Str += "Tb35.Id_TbHokm in ( " & _Lst(0)
+                        _Str += "Tb35.Col371 in ( " & _Lst(0)
                         For i = 1 To _Lst.Count - 1
                             _Str += "," & _Lst(i)
                         Next
@@ -1386,8 +1389,8 @@ Public Class ClsTbItemHokmAccess
                 ' Only positions above 4 enter Sum_Fi_For_Bedehi_Not_View. Positions 1 to 4 are
                 ' left out of that sum.
                 If i > 4 Then
-                    _StrSum_Fi_Other_Not_Calc_For_Bedehi += "coalesce(convert(nvarchar(MAX),DecryptByPassPhrase('" & ClsDataBase._Keys & "',"
-                    _StrSum_Fi_Other_Not_Calc_For_Bedehi += "Fi" & i & ")),0)+"
+                    _StrSum_Fi_Other_Not_Calc_For_Bedehi += "coalesce(convert(numeric(18,0),"
+                    _StrSum_Fi_Other_Not_Calc_For_Bedehi += "Fi" & i & "),0)+"
                 End If
             Next
             ' Drops the final " and ". The loop must run at least once, or Remove is asked to cut
@@ -1400,7 +1403,7 @@ Public Class ClsTbItemHokmAccess
             ObjectClsDataBase._StrSql += "))) from Tb35"
             ObjectClsDataBase._StrSql += " where "
             ObjectClsDataBase._StrSql += "Tb34.Col364"
-            ObjectClsDataBase._StrSql += " = Tb35.Col371"
+            ObjectClsDataBase._StrSql += " = convert(nvarchar(MAX),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Tb35.Col371))"
             ObjectClsDataBase._StrSql += " and "
             ObjectClsDataBase._StrSql += _StrOther
             ObjectClsDataBase._StrSql += " ) as "
@@ -1410,7 +1413,7 @@ Public Class ClsTbItemHokmAccess
             ObjectClsDataBase._StrSql += "))) from Tb35"
             ObjectClsDataBase._StrSql += " where "
             ObjectClsDataBase._StrSql += "Tb34.Col364"
-            ObjectClsDataBase._StrSql += " = Tb35.Col371"
+            ObjectClsDataBase._StrSql += " = convert(nvarchar(MAX),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Tb35.Col371))"
             ObjectClsDataBase._StrSql += " and "
             ObjectClsDataBase._StrSql += _StrOther
             ObjectClsDataBase._StrSql += " ) as Sum_Score_Other_Not_Calc_For_Bedehi"
@@ -1419,9 +1422,9 @@ Public Class ClsTbItemHokmAccess
             ObjectClsDataBase._StrSql += "))) from Tb35"
             ObjectClsDataBase._StrSql += " where "
             ObjectClsDataBase._StrSql += "Tb34.Col364"
-            ObjectClsDataBase._StrSql += " = Tb35.Col371"
+            ObjectClsDataBase._StrSql += " = convert(nvarchar(MAX),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Tb35.Col371))"
             ObjectClsDataBase._StrSql += " and ( "
-            ObjectClsDataBase._StrSql += _StrOther.Replace(" and ", " or ")
+            ObjectClsDataBase._StrSql += " not ( " & _StrOther & " ) "
             ObjectClsDataBase._StrSql += " ) "
             ObjectClsDataBase._StrSql += " ) as "
             ObjectClsDataBase._StrSql += "Sum_Fi_For_Bedehi"
@@ -1621,8 +1624,7 @@ Public Class ClsTbItemHokmAccess
                         For i = 1 To CInt(CDbl(._ScoreNew.ToString.Split("E")(1)) * -1 - 1)
                             _Stre += "0"
                         Next
-                        _Stre += ._ScoreNew.ToString.Split("E")(0).Replace(".", "").ToLower
-                        _Stre = "EncryptByPassPhrase('" & ClsDataBase._Keys & "',convert(nvarchar(max), REPLACE(" & _Stre & ",'/','.')))"
+                        _Stre += ._ScoreNew.ToString.Split("E")(0).Replace(".", "").Replace("/", "").ToLower
                         ObjectClsDataBase._lstParameterValue.Add(_Stre)
                     End If
                 End If
@@ -1642,8 +1644,7 @@ Public Class ClsTbItemHokmAccess
                         For i = 1 To CInt(CDbl(._ScoreOld.ToString.Split("E")(1)) * -1 - 1)
                             _Strh += "0"
                         Next
-                        _Strh += ._ScoreOld.ToString.Split("E")(0).Replace(".", "").ToLower
-                        _Strh = "EncryptByPassPhrase('" & ClsDataBase._Keys & "',convert(nvarchar(max), REPLACE(" & _Strh & ",'/','.')))"
+                        _Strh += ._ScoreOld.ToString.Split("E")(0).Replace(".", "").Replace("/", "").ToLower
                         ObjectClsDataBase._lstParameterValue.Add(_Strh)
                     End If
                 End If
@@ -1725,7 +1726,7 @@ Public Class ClsTbItemHokmAccess
                         For i = 1 To CInt(CDbl(._ScoreNew.ToString.Split("E")(1)) * -1 - 1)
                             _Stre += "0"
                         Next
-                        _Stre += ._ScoreNew.ToString.Split("E")(0).Replace(".", "").ToLower
+                        _Stre += ._ScoreNew.ToString.Split("E")(0).Replace(".", "").Replace("/", "").ToLower
                         ObjectClsDataBase._lstParameterValue.Add(_Stre)
                     End If
                 End If
@@ -1745,7 +1746,7 @@ Public Class ClsTbItemHokmAccess
                         For i = 1 To CInt(CDbl(._ScoreOld.ToString.Split("E")(1)) * -1 - 1)
                             _Strh += "0"
                         Next
-                        _Strh += ._ScoreOld.ToString.Split("E")(0).Replace(".", "").ToLower
+                        _Strh += ._ScoreOld.ToString.Split("E")(0).Replace(".", "").Replace("/", "").ToLower
                         ObjectClsDataBase._lstParameterValue.Add(_Strh)
                     End If
                 End If
@@ -2004,8 +2005,7 @@ Public Class ClsTbItemHokmAccess
                         For i = 1 To CInt(CDbl(._ScoreNew.ToString.Split("E")(1)) * -1 - 1)
                             _Stre += "0"
                         Next
-                        _Stre += ._ScoreNew.ToString.Split("E")(0).Replace(".", "").ToLower
-                        _Stre = "EncryptByPassPhrase('" & ClsDataBase._Keys & "',convert(nvarchar(max),REPLACE(" & _Stre & ",'/','.')))"
+                        _Stre += ._ScoreNew.ToString.Split("E")(0).Replace(".", "").Replace("/", "").ToLower
                         ObjectClsDataBase._lstParameterValue.Add(_Stre)
                     End If
                 End If
@@ -2023,8 +2023,7 @@ Public Class ClsTbItemHokmAccess
                         For i = 1 To CInt(CDbl(._ScoreOld.ToString.Split("E")(1)) * -1 - 1)
                             _Stre += "0"
                         Next
-                        _Stre += ._ScoreOld.ToString.Split("E")(0).Replace(".", "").ToLower
-                        _Stre = "EncryptByPassPhrase('" & ClsDataBase._Keys & "',convert(nvarchar(max),REPLACE(" & _Stre & ",'/','.')))"
+                        _Stre += ._ScoreOld.ToString.Split("E")(0).Replace(".", "").Replace("/", "").ToLower
                         ObjectClsDataBase._lstParameterValue.Add(_Stre)
                     End If
                 End If
@@ -2094,7 +2093,7 @@ Public Class ClsTbItemHokmAccess
                         For i = 1 To CInt(CDbl(._ScoreNew.ToString.Split("E")(1)) * -1 - 1)
                             _Stre += "0"
                         Next
-                        _Stre += ._ScoreNew.ToString.Split("E")(0).Replace(".", "").ToLower
+                        _Stre += ._ScoreNew.ToString.Split("E")(0).Replace(".", "").Replace("/", "").ToLower
                         ObjectClsDataBase._lstParameterValue.Add(_Stre)
                     End If
                 End If
@@ -2112,7 +2111,7 @@ Public Class ClsTbItemHokmAccess
                         For i = 1 To CInt(CDbl(._ScoreOld.ToString.Split("E")(1)) * -1 - 1)
                             _Stre += "0"
                         Next
-                        _Stre += ._ScoreOld.ToString.Split("E")(0).Replace(".", "").ToLower
+                        _Stre += ._ScoreOld.ToString.Split("E")(0).Replace(".", "").Replace("/", "").ToLower
                         ObjectClsDataBase._lstParameterValue.Add(_Stre)
                     End If
                 End If
