@@ -58,6 +58,7 @@ Public Class ClsTbItemHokmBazneshastegiConfirmedView
         Me.Columns.Add(_Fi)
         Me.Columns.Add(_Serials)
         Me.Columns.Add(_RotbehShoghli)
+        Me.Columns.Add(_PerfectTalent)
 
     End Sub
 #Region " xro High Class "
