@@ -436,10 +436,10 @@ Public Class ClsTbItemHokmBazneshastegiConfirmed_From_TbInputRowHokm_ForForm580_
                         _Str &= " , coalesce( Zarib_Year , 0) as Zarib_Year"
                     Else
                         ' Same rounding and percentage as the server branch, but the divisor here
-                        ' is the twelve-item sum itself, without the inner Select and its test on
-                        ' Col681.
+                        ' is the twelve-item sum itself, or 1 when that sum is zero, without the
+                        ' inner Select and its test on Col681.
                         _Str &= " ,convert(numeric(18,2),convert(numeric(18,2), coalesce( Col693 , 0))"
-                        _Str &= " /convert(numeric(18,2), coalesce( Col681 , 0) + "
+                        _Str &= " /convert(numeric(18,2), coalesce(nullif( coalesce( Col681 , 0) + "
                         _Str &= "coalesce( Col834 , 0) + "
                         _Str &= "coalesce( Col683 , 0) + "
                         _Str &= "coalesce( Col682 , 0) + "
@@ -450,8 +450,8 @@ Public Class ClsTbItemHokmBazneshastegiConfirmed_From_TbInputRowHokm_ForForm580_
                         _Str &= "coalesce( Col896 , 0) + "
                         _Str &= "coalesce( Col690 , 0) + "
                         _Str &= "coalesce( Col686 , 0) + "
-                        _Str &= "coalesce( Col899 , 0) "
-                        _Str &= ",1)) * 100 as Zarib_Vige"
+                        _Str &= "coalesce( Col899 , 0) ,0)"
+                        _Str &= ",1))) * 100 as Zarib_Vige"
                         _Str &= " , coalesce(Col681,0) / "
                         _Str &= " coalesce(Col947,1) as Zarib_Year"
                     End If
@@ -502,7 +502,7 @@ Public Class ClsTbItemHokmBazneshastegiConfirmed_From_TbInputRowHokm_ForForm580_
                 _Str &= ",COALESCE(Col959 ,0) as Rotbe"
                 ' MarriageStatus is fixed at 0 on every row.
                 _Str &= ", 0 as MarriageStatus"
-                _Str &= ",COALESCE(Col1076 ,0) as MainJobBranchDescription"
+                _Str &= ",COALESCE(Col1076 ,'') as MainJobBranchDescription"
                 ' Col834 here and Col948 in the Score below are folded into this first item. That
                 ' is why the Shoghl_Herfei item that follows carries 0 for both Fi and Score.
                 _Str &= ",COALESCE(Col681,0) + "
@@ -618,7 +618,7 @@ Public Class ClsTbItemHokmBazneshastegiConfirmed_From_TbInputRowHokm_ForForm580_
                 _Str &= ClsGlobal._GetPosition_For_CodePardakht_Contain_bedehi(ClsGlobal.CodePardakht.MabeoTefavoteT2BandZM87Isaragran, 1388)
                 _Str &= "," & 114 & "  as Code"
                 _Str &= ClsGlobal._GetPosition_For_CodePardakht_Contain_bedehi(ClsGlobal.CodePardakht.MabeoTefavoteT2BandZM87Isaragran, 1388)
-                _Str &= ",COALESCE(Col709,0) as Fi"
+                _Str &= ",COALESCE(Col961,0) as Fi"
                 _Str &= ClsGlobal._GetPosition_For_CodePardakht_Contain_bedehi(ClsGlobal.CodePardakht.TafavotTatbighMaghamat, 1388)
                 _Str &= ",0 Score"
                 _Str &= ClsGlobal._GetPosition_For_CodePardakht_Contain_bedehi(ClsGlobal.CodePardakht.TafavotTatbighMaghamat, 1388)
@@ -814,7 +814,7 @@ Public Class ClsTbItemHokmBazneshastegiConfirmed_From_TbInputRowHokm_ForForm580_
                         _Str &= " , coalesce( Zarib_Year , 0) as Zarib_Year"
                     Else
                         _Str &= " ,convert(numeric(18,2),convert(numeric(18,2), coalesce( Col693 , 0))"
-                        _Str &= " /convert(numeric(18,2), coalesce( Col681 , 0) + "
+                        _Str &= " /convert(numeric(18,2), coalesce(nullif( coalesce( Col681 , 0) + "
                         _Str &= "coalesce( Col834 , 0) + "
                         _Str &= "coalesce( Col683 , 0) + "
                         _Str &= "coalesce( Col682 , 0) + "
@@ -825,8 +825,8 @@ Public Class ClsTbItemHokmBazneshastegiConfirmed_From_TbInputRowHokm_ForForm580_
                         _Str &= "coalesce( Col896 , 0) + "
                         _Str &= "coalesce( Col690 , 0) + "
                         _Str &= "coalesce( Col686 , 0) + "
-                        _Str &= "coalesce( Col899 , 0) "
-                        _Str &= ",1)) * 100 as Zarib_Vige"
+                        _Str &= "coalesce( Col899 , 0) ,0)"
+                        _Str &= ",1))) * 100 as Zarib_Vige"
                         _Str &= " , coalesce(Col681,0) / "
                         _Str &= " coalesce(Col947,1) as Zarib_Year"
                     End If
