@@ -560,7 +560,7 @@ Public Class ClsTbItemHokmBazneshastegiConfirmed_From_TbInputRowHokm_FullItem_Fi
                     _Dim_str += " ,convert(numeric(18,2),convert(numeric(18,2), coalesce(" & _AddColumns("Fi_" & _GetPosition_For_CodePardakht_All(ClsGlobal.CodePardakht.FogholAdeVizheh)) & " , 0))"
 
 
-                    _Dim_str += " /convert(numeric(18,2), coalesce(" & _AddColumns("Fi_" & _GetPosition_For_CodePardakht_All(ClsGlobal.CodePardakht.HaghShoghl)) & " , 0) + "
+                    _Dim_str += " /convert(numeric(18,2), coalesce(nullif(coalesce(" & _AddColumns("Fi_" & _GetPosition_For_CodePardakht_All(ClsGlobal.CodePardakht.HaghShoghl)) & " , 0) + "
                     _Dim_str += "coalesce(" & _AddColumns("Fi_" & _GetPosition_For_CodePardakht_All(ClsGlobal.CodePardakht.HaghShaghel)) & " , 0) + "
 
                     _Dim_str += "coalesce(" & _AddColumns("Fi_" & _GetPosition_For_CodePardakht_All(ClsGlobal.CodePardakht.FogholAdeModiriat)) & " , 0) + "
@@ -575,7 +575,7 @@ Public Class ClsTbItemHokmBazneshastegiConfirmed_From_TbInputRowHokm_FullItem_Fi
                     _Dim_str += "coalesce(" & _AddColumns("Fi_" & _GetPosition_For_CodePardakht_All(ClsGlobal.CodePardakht.Tadil)) & " , 0) + "
                     _Dim_str += "coalesce(" & _AddColumns("Fi_" & _GetPosition_For_CodePardakht_All(ClsGlobal.CodePardakht.KhadamatDarManateghJangZadeh)) & " , 0) + "
                     _Dim_str += "coalesce(" & _AddColumns("Fi_" & _GetPosition_For_CodePardakht_All(ClsGlobal.CodePardakht.TafavotBandYe98)) & " , 0) "
-                    _Dim_str += ",1)) * 100 as Zarib_Vige"
+                    _Dim_str += ",0),1))) * 100 as Zarib_Vige"
 
                     _Dim_str += " , coalesce(" & _AddColumns("Fi_" & _GetPosition_For_CodePardakht_All(ClsGlobal.CodePardakht.HaghShoghl)) & ",0) / "
 
