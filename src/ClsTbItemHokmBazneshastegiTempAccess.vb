@@ -962,7 +962,6 @@ Public Class ClsTbItemHokmBazneshastegiTempAccess
         _DB._StrSql += " = Tb77.Col1059"
         _DB._StrSql += " and Tb37.Col383"
         _DB._StrSql += " = Tb77.Col383"
-        _DB._StrSql += " ) as tab "
         _DB._ExecuteData()
         ' The parameter lists are cleared so the count query below runs without the two parameters
         ' of the insert.
