@@ -116,6 +116,7 @@ Public Class ClsTbItemHokmBazneshastegiTempView
         Me.Columns.Add(_Fi_TafavotTatbighIsargaran)
         Me.Columns.Add(_Fi_TafavotTatbighModiriat)
         Me.Columns.Add(_Fi_AfzayeshJezeBBand11)
+        Me.Columns.Add(_Fi_ShoghlHerfei)
     End Sub
 #Region " xro High Class "
     ''' <summary>
