@@ -37,10 +37,11 @@ Public Class ClsTbItemHokmFormAzKarOftadegiAccess
             _DB._StrSql &= " ( "
             ' The domain ids are inlined as one SELECT per row, joined by UNION, to form a
             ' one-column table to left-join against.
+            _DB._StrSql &= " Select NULL as Id_Domain UNION "
             For Each dr As DataRow In (New ClsDomain(ClsGlobal._Enum._Item_CodePardakht_MashmolKosor)).Rows
                 _DB._StrSql &= " Select " & dr("Id_Domain") & " as Id_Domain UNION "
             Next
-            _DB._StrSql = _DB._StrSql.Remove(_DB._StrSql.Length - " UNION ".Length - 1, " UNION ".Length)
+            _DB._StrSql = _DB._StrSql.Remove(_DB._StrSql.Length - " UNION ".Length, " UNION ".Length)
             _DB._StrSql &= " ) AS TAB ) as Domain"
 
             ' The stored Col2473 is decrypted to text before it is compared with Id_Domain.
@@ -78,15 +79,16 @@ Public Class ClsTbItemHokmFormAzKarOftadegiAccess
                         strsqlDomain &= " and "
                     End If
                     Flag_Where = True
-                    strsqlDomain &= ClsGlobal._GetString_DecryptByPassPhrase("Col2481", CStr(._ScoreNew_TbItemHokmFormAzKarOftadegi), ClsGlobal._TypeItem._Select_Condition, , "long", True)
-                    _DB._lstParameterName.Add("@CodePardakht_TbItemHokmFormAzKarOftadegi")
+                    strsqlDomain &= ClsGlobal._GetString_DecryptByPassPhrase("Col2481", "ScoreNew_TbItemHokmFormAzKarOftadegi", ClsGlobal._TypeItem._Select_Condition)
+                    _DB._lstParameterName.Add("@ScoreNew_TbItemHokmFormAzKarOftadegi")
+                    _DB._lstParameterValue.Add(._ScoreNew_TbItemHokmFormAzKarOftadegi)
                 End If
                 If ._ScoreOld_TbItemHokmFormAzKarOftadegi <> 0 Then
                     If Flag_Where Then
                         strsqlDomain &= " and "
                     End If
                     Flag_Where = True
-                    strsqlDomain &= ClsGlobal._GetString_DecryptByPassPhrase("ScoreOld_TbItemHokmFormAzKarOftadegi", CStr(._ScoreOld_TbItemHokmFormAzKarOftadegi), ClsGlobal._TypeItem._Select_Condition, , "long", True)
+                    strsqlDomain &= ClsGlobal._GetString_DecryptByPassPhrase("Col2482", CStr(._ScoreOld_TbItemHokmFormAzKarOftadegi), ClsGlobal._TypeItem._Select_Condition, , "long", True)
                 End If
                 If ._ID_TbHFormAzKarOftadegi <> 0 Then
                     If Flag_Where Then
@@ -152,7 +154,7 @@ Public Class ClsTbItemHokmFormAzKarOftadegiAccess
                         If strsqlDomain <> String.Empty Then
                             strsqlDomain &= " And "
                         End If
-                        strsqlDomain &= " convert(nvarchar(MAX),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Tb123.ID_TbHFormAzKarOftadegi)) in ( " & _Lst(0)
+                        strsqlDomain &= " convert(nvarchar(MAX),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Tb123.Col2477)) in ( " & _Lst(0)
                         For i As Integer = 1 To _Lst.Count - 1
                             strsqlDomain &= "," & _Lst(i)
                         Next
@@ -172,10 +174,11 @@ Public Class ClsTbItemHokmFormAzKarOftadegiAccess
 
             _DB._StrSql &= " from "
             _DB._StrSql &= " ( "
+            _DB._StrSql &= " Select NULL as Id_Domain UNION "
             For Each dr As DataRow In (New ClsDomain(ClsGlobal._Enum._Item_CodePardakht_MashmolKosor)).Rows
                 _DB._StrSql &= " Select " & dr("Id_Domain") & " as Id_Domain UNION "
             Next
-            _DB._StrSql = _DB._StrSql.Remove(_DB._StrSql.Length - " UNION ".Length - 1, " UNION ".Length)
+            _DB._StrSql = _DB._StrSql.Remove(_DB._StrSql.Length - " UNION ".Length, " UNION ".Length)
             _DB._StrSql &= " ) AS TAB ) as Domain"
 
             ' Plain join: Col2473 is compared with Id_Domain as stored.
@@ -212,14 +215,18 @@ Public Class ClsTbItemHokmFormAzKarOftadegiAccess
                         strsqlDomain &= " and "
                     End If
                     Flag_Where = True
-                    strsqlDomain &= "Col2481=" & ._ScoreNew_TbItemHokmFormAzKarOftadegi
+                    strsqlDomain &= "Col2481=@ScoreNew_TbItemHokmFormAzKarOftadegi"
+                    _DB._lstParameterName.Add("@ScoreNew_TbItemHokmFormAzKarOftadegi")
+                    _DB._lstParameterValue.Add(._ScoreNew_TbItemHokmFormAzKarOftadegi)
                 End If
                 If ._ScoreOld_TbItemHokmFormAzKarOftadegi <> 0 Then
                     If Flag_Where Then
                         strsqlDomain &= " and "
                     End If
                     Flag_Where = True
-                    strsqlDomain &= "ScoreOld_TbItemHokmFormAzKarOftadegi=" & ._ScoreOld_TbItemHokmFormAzKarOftadegi
+                    strsqlDomain &= "Col2482=@ScoreOld_TbItemHokmFormAzKarOftadegi"
+                    _DB._lstParameterName.Add("@ScoreOld_TbItemHokmFormAzKarOftadegi")
+                    _DB._lstParameterValue.Add(._ScoreOld_TbItemHokmFormAzKarOftadegi)
                 End If
                 If ._ID_TbHFormAzKarOftadegi <> 0 Then
                     If Flag_Where Then
@@ -283,7 +290,7 @@ Public Class ClsTbItemHokmFormAzKarOftadegiAccess
                         If strsqlDomain <> String.Empty Then
                             strsqlDomain &= " And "
                         End If
-                        strsqlDomain &= "Tb123.ID_TbHFormAzKarOftadegi in ( " & _Lst(0)
+                        strsqlDomain &= "Tb123.Col2477 in ( " & _Lst(0)
                         For i As Integer = 1 To _Lst.Count - 1
                             strsqlDomain &= "," & _Lst(i)
                         Next
@@ -339,7 +346,7 @@ Public Class ClsTbItemHokmFormAzKarOftadegiAccess
         For Each DrGhanon As DataRow In (New ClsDomain(ClsGlobal._Enum.CodePardakht)).Rows
             Select Case ClsGlobal._Set_CodePardakhtValidForHazineSafar(IIf(IsDBNull(DrGhanon("Id_Domain")), 0, DrGhanon("Id_Domain")))
                 Case ClsGlobal._Type_Proccess_CodePardakht._Calced
-                    strsqlGhanon += "Select " + DrGhanon("Id_Domain") + " as " + "Id_Domain"
+                    strsqlGhanon &= "Select " & DrGhanon("Id_Domain") & " as " & "Id_Domain"
                     strsqlGhanon += ",N'" + DrGhanon("Name_Domain") + "' as " + "Name_Domain"
                     strsqlGhanon &= ", '" & True & "'" & " as Col_Ghanon"
                     strsqlGhanon &= " union "
@@ -717,8 +724,7 @@ Public Class ClsTbItemHokmFormAzKarOftadegiAccess
                         For i As Integer = 1 To CInt((._ScoreNew_TbItemHokmFormAzKarOftadegi.ToString.Split("E")(1)) * -1 - 1)
                             _Value &= "0"
                         Next
-                        _Value &= ._ScoreNew_TbItemHokmFormAzKarOftadegi.ToString.Split("E")(0).Replace(".", "").ToLower
-                        _Value = ("EncryptByPassPhrase('" & ClsDataBase._Keys & "',convert(nvarchar(max), REPLACE(" & _Value & ",'/','.')))")
+                        _Value &= ._ScoreNew_TbItemHokmFormAzKarOftadegi.ToString.Split("E")(0).Replace(".", "").Replace("/", "").ToLower
                         _DB._lstParameterValue.Add(_Value)
                     End If
                 End If
@@ -738,8 +744,7 @@ Public Class ClsTbItemHokmFormAzKarOftadegiAccess
                         For i As Integer = 1 To CInt((._ScoreOld_TbItemHokmFormAzKarOftadegi.ToString.Split("E")(1)) * -1 - 1)
                             _Value &= "0"
                         Next
-                        _Value &= ._ScoreOld_TbItemHokmFormAzKarOftadegi.ToString.Split("E")(0).Replace(".", "").ToLower
-                        _Value = ("EncryptByPassPhrase('" & ClsDataBase._Keys & "',convert(nvarchar(max), REPLACE(" & _Value & ",'/','.')))")
+                        _Value &= ._ScoreOld_TbItemHokmFormAzKarOftadegi.ToString.Split("E")(0).Replace(".", "").Replace("/", "").ToLower
                         _DB._lstParameterValue.Add(_Value)
                     End If
                 End If
@@ -868,7 +873,7 @@ Public Class ClsTbItemHokmFormAzKarOftadegiAccess
                         For i As Integer = 1 To CInt((._ScoreNew_TbItemHokmFormAzKarOftadegi.ToString.Split("E")(1)) * -1 - 1)
                             _Value &= "0"
                         Next
-                        _Value &= ._ScoreNew_TbItemHokmFormAzKarOftadegi.ToString.Split("E")(0).Replace(".", "").ToLower
+                        _Value &= ._ScoreNew_TbItemHokmFormAzKarOftadegi.ToString.Split("E")(0).Replace(".", "").Replace("/", "").ToLower
                         _DB._lstParameterValue.Add(_Value)
                     End If
                 End If
@@ -888,7 +893,7 @@ Public Class ClsTbItemHokmFormAzKarOftadegiAccess
                         For i As Integer = 1 To CInt((._ScoreOld_TbItemHokmFormAzKarOftadegi.ToString.Split("E")(1)) * -1 - 1)
                             _Value &= "0"
                         Next
-                        _Value &= ._ScoreOld_TbItemHokmFormAzKarOftadegi.ToString.Split("E")(0).Replace(".", "").ToLower
+                        _Value &= ._ScoreOld_TbItemHokmFormAzKarOftadegi.ToString.Split("E")(0).Replace(".", "").Replace("/", "").ToLower
                         _DB._lstParameterValue.Add(_Value)
                     End If
                 End If
@@ -1194,7 +1199,7 @@ Public Class ClsTbItemHokmFormAzKarOftadegiAccess
                         For i As Integer = 1 To CInt((._ScoreNew_TbItemHokmFormAzKarOftadegi.ToString.Split("E")(1)) * -1 - 1)
                             _Value &= "0"
                         Next
-                        _Value = ("EncryptByPassPhrase('" & ClsDataBase._Keys & "',convert(nvarchar(max),REPLACE(" & _Value & ",'/','.')))")
+                        _Value &= ._ScoreNew_TbItemHokmFormAzKarOftadegi.ToString.Split("E")(0).Replace(".", "").Replace("/", "").ToLower
                         _DB._lstParameterValue.Add(_Value)
                     End If
                 End If
@@ -1212,7 +1217,7 @@ Public Class ClsTbItemHokmFormAzKarOftadegiAccess
                         For i As Integer = 1 To CInt((._ScoreOld_TbItemHokmFormAzKarOftadegi.ToString.Split("E")(1)) * -1 - 1)
                             _Value &= "0"
                         Next
-                        _Value = ("EncryptByPassPhrase('" & ClsDataBase._Keys & "',convert(nvarchar(max),REPLACE(" & _Value & ",'/','.')))")
+                        _Value &= ._ScoreOld_TbItemHokmFormAzKarOftadegi.ToString.Split("E")(0).Replace(".", "").Replace("/", "").ToLower
                         _DB._lstParameterValue.Add(_Value)
                     End If
                 End If
@@ -1319,7 +1324,7 @@ Public Class ClsTbItemHokmFormAzKarOftadegiAccess
                         For i As Integer = 1 To CInt((._ScoreNew_TbItemHokmFormAzKarOftadegi.ToString.Split("E")(1)) * -1 - 1)
                             _Value &= "0"
                         Next
-                        _Value &= ._ScoreNew_TbItemHokmFormAzKarOftadegi.ToString.Split("E")(0).Replace(".", "").ToLower
+                        _Value &= ._ScoreNew_TbItemHokmFormAzKarOftadegi.ToString.Split("E")(0).Replace(".", "").Replace("/", "").ToLower
                         _DB._lstParameterValue.Add(_Value)
                     End If
                 End If
@@ -1337,7 +1342,7 @@ Public Class ClsTbItemHokmFormAzKarOftadegiAccess
                         For i As Integer = 1 To CInt((._ScoreOld_TbItemHokmFormAzKarOftadegi.ToString.Split("E")(1)) * -1 - 1)
                             _Value &= "0"
                         Next
-                        _Value &= ._ScoreOld_TbItemHokmFormAzKarOftadegi.ToString.Split("E")(0).Replace(".", "").ToLower
+                        _Value &= ._ScoreOld_TbItemHokmFormAzKarOftadegi.ToString.Split("E")(0).Replace(".", "").Replace("/", "").ToLower
                         _DB._lstParameterValue.Add(_Value)
                     End If
                 End If
