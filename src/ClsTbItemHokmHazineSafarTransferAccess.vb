@@ -38,7 +38,7 @@ Public Class ClsTbItemHokmHazineSafarTransferAccess
                 For Each Row As DataRow In New ClsDomain(ClsGlobal._Enum._Item_CodePardakht_MashmolKosor, False).Rows
                     ._StrSql &= " Select " & Row("Id_Domain") & " as Id_Domain UNION "
                 Next
-                ._StrSql = ._StrSql.Remove(._StrSql.Length - " UNION ".Length - 1, " UNION ".Length)
+                ._StrSql = ._StrSql.Remove(._StrSql.Length - " UNION ".Length, " UNION ".Length)
                 ._StrSql &= " ) AS TAB ) as Domain"
                 ' The join compares the decrypted code text with Domain.Id_Domain. The pass phrase
                 ' from ClsDataBase._Keys is written into the statement text rather than passed as
@@ -85,7 +85,6 @@ Public Class ClsTbItemHokmHazineSafarTransferAccess
                 _Where &= ClsGlobal._GetString_DecryptByPassPhrase(ClsSystemInfo.cCol2416, _
                                                                    _info._ScoreNew_TbItemHokmHazineSafarTransfer, _
                                                                    ClsGlobal._TypeItem._Select_Condition, False, "long", True)
-                _Db._lstParameterName.Add("@" & ClsTbItemHokmHazineSafarTransferData.StrCodePardakht_TbItemHokmHazineSafarTransfer)
             End If
 
             If _info._ScoreOld_TbItemHokmHazineSafarTransfer <> 0 Then
@@ -201,7 +200,7 @@ Public Class ClsTbItemHokmHazineSafarTransferAccess
                 For Each Row As DataRow In New ClsDomain(ClsGlobal._Enum._Item_CodePardakht_MashmolKosor, False).Rows
                     ._StrSql &= " Select " & Row("Id_Domain") & " as Id_Domain UNION "
                 Next
-                ._StrSql = ._StrSql.Remove(._StrSql.Length - " UNION ".Length - 1, " UNION ".Length)
+                ._StrSql = ._StrSql.Remove(._StrSql.Length - " UNION ".Length, " UNION ".Length)
                 ._StrSql &= " ) AS TAB ) as Domain"
                 ' In plain databases the code column is compared with Domain.Id_Domain as stored.
                 ._StrSql &= " on " & ClsSystemInfo.ctbTbItemHokmHazineSafarTransfer & "." & ClsSystemInfo.cCol2408
@@ -235,16 +234,17 @@ Public Class ClsTbItemHokmHazineSafarTransferAccess
             If _info._ScoreNew_TbItemHokmHazineSafarTransfer <> 0 Then
                 If _Find = True Then _Where &= " and "
                 _Find = True
-                ' The score is inlined as text, not passed as a parameter, so its CStr form must
-                ' be valid SQL for the comparison to parse.
-                _Where &= ClsSystemInfo.cCol2416 & "=" & _info._ScoreNew_TbItemHokmHazineSafarTransfer
+                _Where &= ClsSystemInfo.cCol2416 & "=@" & ClsTbItemHokmHazineSafarTransferData.StrScoreNew_TbItemHokmHazineSafarTransfer
+                _Db._lstParameterName.Add("@" & ClsTbItemHokmHazineSafarTransferData.StrScoreNew_TbItemHokmHazineSafarTransfer)
+                _Db._lstParameterValue.Add(_info._ScoreNew_TbItemHokmHazineSafarTransfer)
             End If
 
             If _info._ScoreOld_TbItemHokmHazineSafarTransfer <> 0 Then
                 If _Find = True Then _Where &= " and "
                 _Find = True
-                _Where &= ClsSystemInfo.cCol2417 & _
-                            "=" & _info._ScoreOld_TbItemHokmHazineSafarTransfer
+                _Where &= ClsSystemInfo.cCol2417 & "=@" & ClsTbItemHokmHazineSafarTransferData.StrScoreOld_TbItemHokmHazineSafarTransfer
+                _Db._lstParameterName.Add("@" & ClsTbItemHokmHazineSafarTransferData.StrScoreOld_TbItemHokmHazineSafarTransfer)
+                _Db._lstParameterValue.Add(_info._ScoreOld_TbItemHokmHazineSafarTransfer)
             End If
 
 
@@ -960,7 +960,7 @@ Public Class ClsTbItemHokmHazineSafarTransferAccess
                 ' same filtered rows.
                 _Where = _Db._StrSql
 
-                _Db._StrSql &= IIf(_Where <> String.Empty, " and ", String.Empty)
+                _Db._StrSql &= IIf(_CheckWhere = True, " and ", " where ")
                 ' The first part lists only rows whose code is outside the five none codes. Rows
                 ' with those codes appear only in summed form in the next two parts, so no amount
                 ' is counted twice.
@@ -1002,7 +1002,7 @@ Public Class ClsTbItemHokmHazineSafarTransferAccess
                 ' the outer SUM and GROUP BY refer to the Str names directly.
                 _Db._StrSql &= " from ( "
                 _Db._StrSql &= _Where
-                _Db._StrSql &= IIf(_CheckWhere = True, " and ", String.Empty)
+                _Db._StrSql &= IIf(_CheckWhere = True, " and ", " where ")
                 _Db._StrSql &= " convert(nvarchar(MAX),DecryptByPassPhrase('" & ClsDataBase._Keys & "'," & _
                                ClsSystemInfo.ctbTbItemHokmHazineSafarTransfer & "." & _
                                ClsSystemInfo.cCol2408 & "))  in ( " &
@@ -1043,7 +1043,7 @@ Public Class ClsTbItemHokmHazineSafarTransferAccess
                 _Db._StrSql &= "0 as Id_TbUser_TbItemHokmHazineSafarTransfer"
                 _Db._StrSql &= " from ( "
                 _Db._StrSql &= _Where
-                _Db._StrSql &= IIf(_CheckWhere = True, " and ", String.Empty)
+                _Db._StrSql &= IIf(_CheckWhere = True, " and ", " where ")
                 _Db._StrSql &= " convert(nvarchar(MAX),DecryptByPassPhrase('" & ClsDataBase._Keys & "'," & _
                                ClsSystemInfo.ctbTbItemHokmHazineSafarTransfer & "." & _
                                ClsSystemInfo.cCol2408 & "))  in ( " &
@@ -1209,7 +1209,7 @@ Public Class ClsTbItemHokmHazineSafarTransferAccess
                 Dim _CheckWhere As Boolean = IIf(_Where <> String.Empty, True, False)
                 _Where = _Db._StrSql
 
-                _Db._StrSql &= IIf(_Where <> String.Empty, " and ", String.Empty)
+                _Db._StrSql &= IIf(_CheckWhere = True, " and ", " where ")
                 ' The table-qualified code column keeps the none-code test on the item table
                 ' inside the derived source.
                 _Db._StrSql &= ClsSystemInfo.ctbTbItemHokmHazineSafarTransfer & "." & _
@@ -1238,7 +1238,7 @@ Public Class ClsTbItemHokmHazineSafarTransferAccess
                 _Db._StrSql &= "0 as Id_TbUser_TbItemHokmHazineSafarTransfer"
                 _Db._StrSql &= " from ( "
                 _Db._StrSql &= _Where
-                _Db._StrSql &= IIf(_CheckWhere = True, " and ", String.Empty)
+                _Db._StrSql &= IIf(_CheckWhere = True, " and ", " where ")
                 _Db._StrSql &= ClsSystemInfo.ctbTbItemHokmHazineSafarTransfer & "." & _
                                ClsSystemInfo.cCol2408 & "  in ( " &
                                ClsParameter._Type_Proccess_Mali_TbHazineSafarTransfer._NoneCodePardakht
@@ -1266,14 +1266,14 @@ Public Class ClsTbItemHokmHazineSafarTransferAccess
                 _Db._StrSql &= "sum(convert(numeric(18,11),(coalesce(ScoreOld_TbItemHokmHazineSafarTransfer,'0')))) as ScoreOld_TbItemHokmHazineSafarTransfer,"
                 _Db._StrSql &= "ID_TbHHazineSafarTransfer,"
                 _Db._StrSql &= "0 as ID_TbItemHokmHazineSafarTransfer_Transfer,"
-                _Db._StrSql &= "0 as Sharh_TbItemHokmHazineSafarTransfer,"
+                _Db._StrSql &= "'' as Sharh_TbItemHokmHazineSafarTransfer,"
                 _Db._StrSql &= "'False' as IsGhanon_TbItemHokmHazineSafarTransfer,"
                 _Db._StrSql &= "'False' as IsOptions_TbItemHokmHazineSafarTransfer,"
                 _Db._StrSql &= "'False' as IsMisarel_TbItemHokmHazineSafarTransfer,"
                 _Db._StrSql &= "0 as Id_TbUser_TbItemHokmHazineSafarTransfer"
                 _Db._StrSql &= " from ( "
                 _Db._StrSql &= _Where
-                _Db._StrSql &= IIf(_CheckWhere = True, " and ", String.Empty)
+                _Db._StrSql &= IIf(_CheckWhere = True, " and ", " where ")
                 _Db._StrSql &= ClsSystemInfo.ctbTbItemHokmHazineSafarTransfer & "." & _
                                ClsSystemInfo.cCol2408 & "  in ( " &
                                ClsParameter._Type_Proccess_Mali_TbHazineSafarTransfer._NoneCodePardakht
@@ -1403,7 +1403,7 @@ Public Class ClsTbItemHokmHazineSafarTransferAccess
 
                         ' The mantissa's dot is removed so its digits follow the leading zeros
                         ' directly. ToLower only affects letters and leaves digits unchanged.
-                        _ScoreNew &= ._ScoreNew_TbItemHokmHazineSafarTransfer.ToString.Split("E")(0).Replace(".", "").ToLower
+                        _ScoreNew &= ._ScoreNew_TbItemHokmHazineSafarTransfer.ToString.Split("E")(0).Replace(".", "").Replace("/", "").ToLower
                         _Db._lstParameterValue.Add(_ScoreNew)
                     End If
 
@@ -1429,7 +1429,7 @@ Public Class ClsTbItemHokmHazineSafarTransferAccess
                             _ScoreOld &= "0"
                         Next
 
-                        _ScoreOld &= ._ScoreOld_TbItemHokmHazineSafarTransfer.ToString.Split("E")(0).Replace(".", "").ToLower
+                        _ScoreOld &= ._ScoreOld_TbItemHokmHazineSafarTransfer.ToString.Split("E")(0).Replace(".", "").Replace("/", "").ToLower
                         _Db._lstParameterValue.Add(_ScoreOld)
                     End If
                 End If
@@ -1597,7 +1597,7 @@ Public Class ClsTbItemHokmHazineSafarTransferAccess
                             _ScoreNew &= "0"
                         Next
 
-                        _ScoreNew &= ._ScoreNew_TbItemHokmHazineSafarTransfer.ToString.Split("E")(0).Replace(".", "").ToLower
+                        _ScoreNew &= ._ScoreNew_TbItemHokmHazineSafarTransfer.ToString.Split("E")(0).Replace(".", "").Replace("/", "").ToLower
                         _Db._lstParameterValue.Add(_ScoreNew)
                     End If
 
@@ -1623,7 +1623,7 @@ Public Class ClsTbItemHokmHazineSafarTransferAccess
                             _ScoreOld &= "0"
                         Next
 
-                        _ScoreOld &= ._ScoreOld_TbItemHokmHazineSafarTransfer.ToString.Split("E")(0).Replace(".", "").ToLower
+                        _ScoreOld &= ._ScoreOld_TbItemHokmHazineSafarTransfer.ToString.Split("E")(0).Replace(".", "").Replace("/", "").ToLower
                         _Db._lstParameterValue.Add(_ScoreOld)
                     End If
 
@@ -1993,7 +1993,7 @@ Public Class ClsTbItemHokmHazineSafarTransferAccess
                             _ScoreNew &= "0"
                         Next
 
-                        _ScoreNew &= ._ScoreNew_TbItemHokmHazineSafarTransfer.ToString.Split("E")(0).Replace(".", "").ToLower
+                        _ScoreNew &= ._ScoreNew_TbItemHokmHazineSafarTransfer.ToString.Split("E")(0).Replace(".", "").Replace("/", "").ToLower
 
                         _Db._lstParameterValue.Add(_ScoreNew)
                     End If
@@ -2019,7 +2019,7 @@ Public Class ClsTbItemHokmHazineSafarTransferAccess
                             _ScoreOld &= "0"
                         Next
 
-                        _ScoreOld &= ._ScoreOld_TbItemHokmHazineSafarTransfer.ToString.Split("E")(0).Replace(".", "").ToLower
+                        _ScoreOld &= ._ScoreOld_TbItemHokmHazineSafarTransfer.ToString.Split("E")(0).Replace(".", "").Replace("/", "").ToLower
 
                         _Db._lstParameterValue.Add(_ScoreOld)
                     End If
@@ -2163,7 +2163,7 @@ Public Class ClsTbItemHokmHazineSafarTransferAccess
                             _ScoreNew &= "0"
                         Next
 
-                        _ScoreNew &= ._ScoreNew_TbItemHokmHazineSafarTransfer.ToString.Split("E")(0).Replace(".", "").ToLower
+                        _ScoreNew &= ._ScoreNew_TbItemHokmHazineSafarTransfer.ToString.Split("E")(0).Replace(".", "").Replace("/", "").ToLower
                         _Db._lstParameterValue.Add(_ScoreNew)
                     End If
 
@@ -2187,7 +2187,7 @@ Public Class ClsTbItemHokmHazineSafarTransferAccess
                             _ScoreOld &= "0"
                         Next
 
-                        _ScoreOld &= ._ScoreOld_TbItemHokmHazineSafarTransfer.ToString.Split("E")(0).Replace(".", "").ToLower
+                        _ScoreOld &= ._ScoreOld_TbItemHokmHazineSafarTransfer.ToString.Split("E")(0).Replace(".", "").Replace("/", "").ToLower
                         _Db._lstParameterValue.Add(_ScoreOld)
                     End If
 
