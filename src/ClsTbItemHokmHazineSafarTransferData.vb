@@ -223,7 +223,7 @@ Public Class ClsTbItemHokmHazineSafarTransferData
                 _SqlText &= ClsGlobal._GetString_DecryptByPassPhrase(_TablesName & "." & _IsGhanon_TbItemHokmHazineSafarTransfer, _IsGhanon_TbItemHokmHazineSafarTransfer, ClsGlobal._TypeItem._Select_Hedear, True, "Long", False) & ","
                 _SqlText &= ClsGlobal._GetString_DecryptByPassPhrase(_TablesName & "." & _IsOptions_TbItemHokmHazineSafarTransfer, _IsOptions_TbItemHokmHazineSafarTransfer, ClsGlobal._TypeItem._Select_Hedear, True, "Boolean", False) & ","
                 _SqlText &= ClsGlobal._GetString_DecryptByPassPhrase(_TablesName & "." & _IsMisarel_TbItemHokmHazineSafarTransfer, _IsMisarel_TbItemHokmHazineSafarTransfer, ClsGlobal._TypeItem._Select_Hedear, True, "Boolean", False) & ","
-                _SqlText &= ClsGlobal._GetString_DecryptByPassPhrase(_TablesName & "." & _ID_TbUser_TbItemHokmHazineSafarTransfer, _ID_TbUser_TbItemHokmHazineSafarTransfer, ClsGlobal._TypeItem._Select_Hedear, True, "Boolean", False)
+                _SqlText &= ClsGlobal._GetString_DecryptByPassPhrase(_TablesName & "." & _ID_TbUser_TbItemHokmHazineSafarTransfer, _ID_TbUser_TbItemHokmHazineSafarTransfer, ClsGlobal._TypeItem._Select_Hedear, False, "", False)
 
             Case ClsGlobal._Type_Value_Return._Select_Source_Without_Caption
 
