@@ -37,7 +37,7 @@ Public Class ClsTbItemHokmPadashPaianKhedmatVaZakhireMorkhasiAccess
             For Each _ROW As DataRow In New ClsDomain(ClsGlobal._Enum._Item_CodePardakht_MashmolKosor, False).Rows
                 _db._StrSql &= " Select " & _ROW("Id_Domain") & " as Id_Domain UNION "
             Next
-            _db._StrSql = _db._StrSql.Remove(_db._StrSql.Length - " UNION ".Length - 1, " UNION ".Length)
+            _db._StrSql = _db._StrSql.Remove(_db._StrSql.Length - " UNION ".Length, " UNION ".Length)
             _db._StrSql &= " ) AS TAB ) as Domain"
             ' The stored values are encrypted from nvarchar text, so they are read back through
             ' convert(nvarchar(max), ...) to get the same characters again. The decrypted text is
@@ -81,14 +81,13 @@ Public Class ClsTbItemHokmPadashPaianKhedmatVaZakhireMorkhasiAccess
                     End If
                     _Ordered = True
                     _StrWhere &= ClsGlobal._GetString_DecryptByPassPhrase("Col2364", CStr(._ScoreNew_TbItemHokmPadashPaianKhedmatVaZakhireMorkhasi), ClsGlobal._TypeItem._Select_Condition, False, "long", True)
-                    _db._lstParameterName.Add("@CodePardakht_TbItemHokmPadashPaianKhedmatVaZakhireMorkhasi")
                 End If
                 If ._ScoreOld_TbItemHokmPadashPaianKhedmatVaZakhireMorkhasi <> 0 Then
                     If _Ordered = True Then
                         _StrWhere &= " and "
                     End If
                     _Ordered = True
-                    _StrWhere &= ClsGlobal._GetString_DecryptByPassPhrase("ScoreOld_TbItemHokmPadashPaianKhedmatVaZakhireMorkhasi", CStr(._ScoreOld_TbItemHokmPadashPaianKhedmatVaZakhireMorkhasi), ClsGlobal._TypeItem._Select_Condition, False, "long", True)
+                    _StrWhere &= ClsGlobal._GetString_DecryptByPassPhrase("Col2365", CStr(._ScoreOld_TbItemHokmPadashPaianKhedmatVaZakhireMorkhasi), ClsGlobal._TypeItem._Select_Condition, False, "long", True)
                 End If
 
                 If ._ID_TbHPadashPaianKhedmatVaZakhireMorkhasi <> 0 Then
@@ -177,7 +176,7 @@ Public Class ClsTbItemHokmPadashPaianKhedmatVaZakhireMorkhasiAccess
             For Each _ROW As DataRow In New ClsDomain(ClsGlobal._Enum._Item_CodePardakht_MashmolKosor, False).Rows
                 _db._StrSql &= " Select " & _ROW("Id_Domain") & " as Id_Domain UNION "
             Next
-            _db._StrSql = _db._StrSql.Remove(_db._StrSql.Length - " UNION ".Length - 1, " UNION ".Length)
+            _db._StrSql = _db._StrSql.Remove(_db._StrSql.Length - " UNION ".Length, " UNION ".Length)
             _db._StrSql &= " ) AS TAB ) as Domain"
             _db._StrSql &= " on Tb118.Col2356"
             _db._StrSql &= " = Domain.Id_Domain"
@@ -214,14 +213,18 @@ Public Class ClsTbItemHokmPadashPaianKhedmatVaZakhireMorkhasiAccess
                         _StrWhere &= " and "
                     End If
                     _Ordered = True
-                    _StrWhere &= "Col2364=" & ._ScoreNew_TbItemHokmPadashPaianKhedmatVaZakhireMorkhasi
+                    _StrWhere &= "Col2364=@ScoreNew_TbItemHokmPadashPaianKhedmatVaZakhireMorkhasi"
+                    _db._lstParameterName.Add("@ScoreNew_TbItemHokmPadashPaianKhedmatVaZakhireMorkhasi")
+                    _db._lstParameterValue.Add(._ScoreNew_TbItemHokmPadashPaianKhedmatVaZakhireMorkhasi)
                 End If
                 If ._ScoreOld_TbItemHokmPadashPaianKhedmatVaZakhireMorkhasi <> 0 Then
                     If _Ordered = True Then
                         _StrWhere &= " and "
                     End If
                     _Ordered = True
-                    _StrWhere &= "ScoreOld_TbItemHokmPadashPaianKhedmatVaZakhireMorkhasi=" & ._ScoreOld_TbItemHokmPadashPaianKhedmatVaZakhireMorkhasi
+                    _StrWhere &= "Col2365=@ScoreOld_TbItemHokmPadashPaianKhedmatVaZakhireMorkhasi"
+                    _db._lstParameterName.Add("@ScoreOld_TbItemHokmPadashPaianKhedmatVaZakhireMorkhasi")
+                    _db._lstParameterValue.Add(._ScoreOld_TbItemHokmPadashPaianKhedmatVaZakhireMorkhasi)
                 End If
                 If ._ID_TbHPadashPaianKhedmatVaZakhireMorkhasi <> 0 Then
                     If _Ordered = True Then
@@ -284,7 +287,7 @@ Public Class ClsTbItemHokmPadashPaianKhedmatVaZakhireMorkhasiAccess
                         If _StrWhere <> String.Empty Then
                             _StrWhere &= " And "
                         End If
-                        _StrWhere &= "Tb118.ID_TbHPadashPaianKhedmatVaZakhireMorkhasi in ( " & _Lst(0)
+                        _StrWhere &= "Tb118.Col2360 in ( " & _Lst(0)
                         For _i As Integer = 1 To _Lst.Count - 1
                             _StrWhere &= "," & _Lst(_i)
                         Next
@@ -1010,7 +1013,7 @@ Public Class ClsTbItemHokmPadashPaianKhedmatVaZakhireMorkhasiAccess
                 _db._StrSql &= "sum(convert(numeric(18,11),(coalesce(ScoreOld_TbItemHokmPadashPaianKhedmatVaZakhireMorkhasi,'0')))) as ScoreOld_TbItemHokmPadashPaianKhedmatVaZakhireMorkhasi,"
                 _db._StrSql &= "ID_TbHPadashPaianKhedmatVaZakhireMorkhasi,"
                 _db._StrSql &= "0 as ID_TbItemHokmPadashPaianKhedmatVaZakhireMorkhasi_Transfer,"
-                _db._StrSql &= "0 as Sharh_TbItemHokmPadashPaianKhedmatVaZakhireMorkhasi,"
+                _db._StrSql &= "'' as Sharh_TbItemHokmPadashPaianKhedmatVaZakhireMorkhasi,"
                 _db._StrSql &= "'False' as IsGhanon_TbItemHokmPadashPaianKhedmatVaZakhireMorkhasi,"
                 _db._StrSql &= "'False' as IsOptions_TbItemHokmPadashPaianKhedmatVaZakhireMorkhasi,"
                 _db._StrSql &= "'False' as IsMisarel_TbItemHokmPadashPaianKhedmatVaZakhireMorkhasi,"
@@ -1118,7 +1121,6 @@ Public Class ClsTbItemHokmPadashPaianKhedmatVaZakhireMorkhasiAccess
                             _Count &= "0"
                         Next
                         _Count &= ._ScoreNew_TbItemHokmPadashPaianKhedmatVaZakhireMorkhasi.ToString().Split("E"c)(0).Replace(".", "").ToLower
-                        _Count = "EncryptByPassPhrase('" & ClsDataBase._Keys & "',convert(nvarchar(max), REPLACE(" & _Count & ",'/','.')))"
                         _db._lstParameterValue.Add(_Count)
                     End If
                 End If
@@ -1140,7 +1142,6 @@ Public Class ClsTbItemHokmPadashPaianKhedmatVaZakhireMorkhasiAccess
                             _Count2 &= "0"
                         Next
                         _Count2 &= ._ScoreOld_TbItemHokmPadashPaianKhedmatVaZakhireMorkhasi.ToString().Split("E"c)(0).Replace(".", "").ToLower
-                        _Count2 = "EncryptByPassPhrase('" & ClsDataBase._Keys & "',convert(nvarchar(max), REPLACE(" & _Count2 & ",'/','.')))"
                         _db._lstParameterValue.Add(_Count2)
                     End If
                 End If
@@ -1607,7 +1608,7 @@ Public Class ClsTbItemHokmPadashPaianKhedmatVaZakhireMorkhasiAccess
                         For i As Integer = 1 To CInt((CDbl(._ScoreNew_TbItemHokmPadashPaianKhedmatVaZakhireMorkhasi.ToString.Split("E"c)(1)) * -1) - 1)
                             _Count &= "0"
                         Next
-                        _Count = "EncryptByPassPhrase('" & ClsDataBase._Keys & "',convert(nvarchar(max),REPLACE(" & _Count & ",'/','.')))"
+                        _Count &= ._ScoreNew_TbItemHokmPadashPaianKhedmatVaZakhireMorkhasi.ToString().Split("E"c)(0).Replace(".", "").ToLower
                         _db._lstParameterValue.Add(_Count)
                     End If
                 End If
@@ -1626,7 +1627,7 @@ Public Class ClsTbItemHokmPadashPaianKhedmatVaZakhireMorkhasiAccess
                         For i As Integer = 1 To CInt((CDbl(._ScoreOld_TbItemHokmPadashPaianKhedmatVaZakhireMorkhasi.ToString.Split("E"c)(1)) * -1) - 1)
                             _Count &= "0"
                         Next
-                        _Count = "EncryptByPassPhrase('" & ClsDataBase._Keys & "',convert(nvarchar(max),REPLACE(" & _Count & ",'/','.')))"
+                        _Count &= ._ScoreOld_TbItemHokmPadashPaianKhedmatVaZakhireMorkhasi.ToString().Split("E"c)(0).Replace(".", "").ToLower
                         _db._lstParameterValue.Add(_Count)
                     End If
                 End If
