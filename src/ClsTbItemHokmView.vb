@@ -111,7 +111,7 @@ Public Class ClsTbItemHokmView
         Sql += "Tb34.DtEjra,"
         Sql += "Tb34.Tabageh,"
 
-        Sql += "Tb34.Id_TbHokms,"
+        Sql += "Tb34.Id_TbHokms as Id_TbHokm,"
         Sql += "Tb34.Id_TbPrs,"
 
         Sql += "COALESCE( Tb_Shoghl.FiNew , 0 ) as Fi_Shoghl,"
