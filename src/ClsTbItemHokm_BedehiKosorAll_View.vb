@@ -33,6 +33,8 @@ Public Class ClsTbItemHokm_BedehiKosorAll_View
         Columns.Add("DtEjra")
         Columns.Add("Tabageh")
         Columns.Add("GradePast")
+        Columns.Add("Fi_Sayer_Mashmol_Kosor", GetType(Long))
+        Columns.Add(_Sum_Kosor, GetType(Long))
         ' The loop stops one below the returned position. A result of 4 adds Code1–Code3, Fi1–Fi3
         ' and Score1–Score3, and a result of 1 or less adds none of them.
         For i As Integer = 1 To ClsGlobal._GetPosition_For_CodePardakht_Contain_bedehi(0, 0) - 1
@@ -59,7 +61,7 @@ Public Class ClsTbItemHokm_BedehiKosorAll_View
         SqlCommand += "Tb34.DtSodor,"
         SqlCommand += "Tb34.DtEjra,"
         SqlCommand += "Tb34.Tabageh,"
-        SqlCommand += "Tb34.Id_TbHokms,"
+        SqlCommand += "Tb34.Id_TbHokms as Id_TbHokm,"
         SqlCommand += "Tb34.Id_TbPrs,"
         ' COALESCE turns a missing joined amount into 0, so one absent item does not make the
         ' whole total NULL.
