@@ -97,9 +97,8 @@ Public Class ClsTbMaghtaAccess
 
         If (_Bool_Insert = True) Then
             _ClsDtb._StrSql = _ClsDtb._StrSql & StrInto & " ) Values ( " & StrValue & ")"
+            Return _ClsDtb._InsertData
             End If
-
-        Return _ClsDtb._InsertData
     End Function
 
     Public Function _Update(ByVal _info As ClsTbMaghtaData.InfoTable) As Boolean

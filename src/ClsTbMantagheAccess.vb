@@ -129,9 +129,8 @@ Public Class ClsTbMantagheAccess
         End With
         If (_Bool_Insert = True) Then
             _ClsDtb._StrSql = _ClsDtb._StrSql & StrInto & " ) Values ( " & StrValue & ")"
+            Return _ClsDtb._InsertData(_var_TypeDataBase)
         End If
-
-        Return _ClsDtb._InsertData(_var_TypeDataBase)
     End Function
 
     Public Function _Update(ByVal _info As ClsTbMantagheData.InfoTable, Optional ByVal _var_TypeDataBase As Integer = 0) As Boolean
