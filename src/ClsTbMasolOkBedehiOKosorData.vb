@@ -42,7 +42,7 @@ Public Class ClsTbMasolOkBedehiOKosorData
             Case _Name_Family : Return _Col_Name_Family
             Case _Type : Return _Col_Type
             Case _ID_TbMasolOkBedehiOKosor : Return _Col_ID_TbMasolOkBedehiOKosor
-            Case _Sn, _Dt : Return _Col_Type
+            Case _Sn, _Dt : Return Nothing
         End Select
         Return Nothing
     End Function
