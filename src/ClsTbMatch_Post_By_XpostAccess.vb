@@ -418,7 +418,11 @@ Public Class ClsTbMatch_Post_By_XpostAccess
 
         ' -1 means no filter, so every row in Tb114 is copied.
         If _Nserial_Select <> -1 Then
-            ClsDtb._StrSql &= " where Col2125=@Col2125"
+            If ClsGlobal._Current_DataBase = ClsGlobal._TypeDataBase.Network Or ClsGlobal._Current_DataBase = ClsGlobal._TypeDataBase.Local_SqlExperss Then
+                ClsDtb._StrSql &= " where " & ClsGlobal._GetString_DecryptByPassPhrase("Col2125", "Col2125", ClsGlobal._TypeItem._Select_Condition, False, "", False)
+            Else
+                ClsDtb._StrSql &= " where Col2125=@Col2125"
+            End If
             ClsDtb._lstParameterName.Add("@Col2125")
             ClsDtb._lstParameterValue.Add(_Nserial_Select)
         End If
@@ -433,7 +437,13 @@ Public Class ClsTbMatch_Post_By_XpostAccess
     Public Function _Delete_ID_TbPost(ByVal NSerial As Long) As Boolean
         Try
             Dim ClsDtb As New ClsDataBase
-            ClsDtb._StrSql = " Delete From Tb114 Where Col2125  = " & NSerial
+            If ClsGlobal._Current_DataBase = ClsGlobal._TypeDataBase.Network Or ClsGlobal._Current_DataBase = ClsGlobal._TypeDataBase.Local_SqlExperss Then
+                ClsDtb._StrSql = " Delete From Tb114 Where " & ClsGlobal._GetString_DecryptByPassPhrase("Col2125", "ID_TbPost", ClsGlobal._TypeItem._Select_Condition, False, "", False)
+                ClsDtb._lstParameterName.Add("@ID_TbPost")
+                ClsDtb._lstParameterValue.Add(NSerial)
+            Else
+                ClsDtb._StrSql = " Delete From Tb114 Where Col2125  = " & NSerial
+            End If
 
             Return ClsDtb._ExecuteData
 
