@@ -64,7 +64,7 @@ Public Class ClsTbMatch_Post_By_XpostData
         Select Case _Var_Type_Value_Return_Select
             Case ClsGlobal._Type_Value_Return._insert_Value
 
-                _Out_Str += _Col_ID_TbXPost + ","
+                _Out_Str += _Col_ID_TbPost + ","
 
                 _Out_Str += _Col_ID_TbXPost
 
