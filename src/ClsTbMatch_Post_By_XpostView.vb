@@ -72,9 +72,9 @@ Public Class ClsTbMatch_Post_By_XpostView
             ' Gives only the three stored keys, under their raw names and without aliases, so they
             ' do not match this table's column names.
             Case _Type_Value_Return._Select_Source_Without_Caption
-                _Query &= "TbMatch_Post_By_XpostView.Col2124,"
-                _Query &= "TbMatch_Post_By_XpostView.Col2125,"
-                _Query &= "TbMatch_Post_By_XpostView.Col2126"
+                _Query &= "Tb114.Col2124,"
+                _Query &= "Tb114.Col2125,"
+                _Query &= "Tb114.Col2126"
 
             ' These names are unqualified, so each must be unique across the tables in the
             ' caller's FROM.
