@@ -246,11 +246,11 @@ Partial Public Class ClsGlobal
         _Years_Tbone = 106
         _Type_For_Form_TbOne = 528
         ''' <summary>
-        ''' 562 lies far from this enum's 101–115 block. Its value must stay as set, not follow its
+        ''' 562 lies far from this enum's 101–116 block. Its value must stay as set, not follow its
         ''' position.
         ''' </summary>
         _By_Sanavat_Bime_TbOne = 562
-        _SharheBime_Tbone = 106
+        _SharheBime_Tbone = 116
         _DaysBime_Tbone = 107
         _MonthsBime_Tbone = 108
         _YearsBime_Tbone = 109

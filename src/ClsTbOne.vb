@@ -126,7 +126,7 @@ Public Class ClsTbOne
                     Return _Col_MonthsBime & " as " & _MonthsBime
                 Case ClsGlobal._Columns_TbOne._Sharhe_Tbone
                     Return _Col_Sharhe & " as " & _Sharhe
-                Case ClsGlobal._Columns_TbOne._Years_Tbone
+                Case ClsGlobal._Columns_TbOne._SharheBime_Tbone
                     Return _Col_SharheBime & " as " & _SharheBime
                 Case ClsGlobal._Columns_TbOne._StartDate_Tbone
                     Return _Col_StartDate & " as " & _StartDate
@@ -155,7 +155,7 @@ Public Class ClsTbOne
                     Return _Col_MonthsBime
                 Case ClsGlobal._Columns_TbOne._Sharhe_Tbone
                     Return _Col_Sharhe
-                Case ClsGlobal._Columns_TbOne._Years_Tbone
+                Case ClsGlobal._Columns_TbOne._SharheBime_Tbone
                     Return _Col_SharheBime
                 Case ClsGlobal._Columns_TbOne._StartDate_Tbone
                     Return _Col_StartDate
@@ -322,7 +322,6 @@ Public Class ClsTbOne
                     _Str &= ClsGlobal._GetString_DecryptByPassPhrase(_TablesName & "." & _YearsBime, _YearsBime, ClsGlobal._TypeItem._Select_Hedear, False, "", False) & ","
                 End If
                 _Str &= ClsGlobal._GetString_DecryptByPassPhrase(_TablesName & "." & _Id_TbPrs, _Id_TbPrs, ClsGlobal._TypeItem._Select_Hedear, False, "", False) & ","
-                _Str &= ClsGlobal._GetString_DecryptByPassPhrase(_TablesName & "." & _ID_TbH580, _ID_TbH580, ClsGlobal._TypeItem._Select_Hedear, False, "", False) & ","
                 _Str &= ClsGlobal._GetString_DecryptByPassPhrase(_TablesName & "." & _ID_TbUser, _ID_TbUser, ClsGlobal._TypeItem._Select_Hedear, False, "", False) & ","
                 _Str &= ClsGlobal._GetString_DecryptByPassPhrase(_TablesName & "." & _Type_For_Form_TbOne, _Type_For_Form_TbOne, ClsGlobal._TypeItem._Select_Hedear, False, "", False) & ","
                 _Str &= ClsGlobal._GetString_DecryptByPassPhrase(_TablesName & "." & _By_Sanavat_Bime_TbOne, _By_Sanavat_Bime_TbOne, ClsGlobal._TypeItem._Select_Hedear, False, "", False) & ","
