@@ -51,7 +51,8 @@ Public Class ClstbPermissionAccess
                 _DB._lstParameterValue.Add(._Name)
             End If
         End With
-        If _Colse Then _DB._StrSql &= _Fild & " ) Values ( " & _Value & ")"
+        If Not _Colse Then Return -1
+        _DB._StrSql &= _Fild & " ) Values ( " & _Value & ")"
         Return _DB._InsertData
     End Function
     ''' <summary>

@@ -597,6 +597,7 @@ Public Class ClsTbUserPermissionAccess
 
 
         End With
+        If Not _AddDot Then Return -1
         Return _DataBase._InsertData
     End Function
 
