@@ -232,7 +232,7 @@ Public Class ClsTbPrsEnteghalData
             Case _MantagheMabda.ToLower
                 Return "منطقه مبدا"
             Case _Mob.ToLower
-                Return "تلفن همراه پرسنل"
+                Return "تلفن همراه"
             Case _Name.ToLower
                 Return "نام و نام خانوادگی"
             Case _NFather.ToLower
@@ -278,18 +278,18 @@ Public Class ClsTbPrsEnteghalData
             Case _SanvatKhedmat.ToLower
                 Return "سنوات خدمت"
             Case _MantagheMaghsad.ToLower
-                Return "استان مقصد"
-            Case _OstanMaghsad.ToLower
                 Return "منطقه مقصد"
+            Case _OstanMaghsad.ToLower
+                Return "استان مقصد"
             ' The Persian cases are compared with the output of ClsGlobal._FixFarsi, so any label
             ' added below must be spelled the way _FixFarsi returns it or it will never match.
             Case "آدرس"
                 Return Nothing
             Case "علت انتقال"
                 Return _AllatEnteghal
-            Case "كد پرسنلی"
+            Case "کد پرسنلی"
                 Return _Code
-            Case "دوره تدریس"
+            Case "دوره تحصیلی"
                 Return _DorehTadris
             Case "تاریخ ثبت"
                 Return _Dt
@@ -307,13 +307,13 @@ Public Class ClsTbPrsEnteghalData
                 Return _GorohTadris
             Case "جنسیت"
                 Return _Jensiat
-            Case "مدرك تحصیلی"
+            Case "مدرک تحصیلی"
                 Return _Madrak
             Case "ماه تجربی"
                 Return _MahTagrobe
             Case "ماه دولتی"
                 Return _Mah
-            Case "مبدا انتقال"
+            Case "منطقه مبدا"
                 Return _MantagheMabda
             Case "تلفن همراه"
                 Return _Mob
@@ -321,7 +321,7 @@ Public Class ClsTbPrsEnteghalData
                 Return _Name
             Case "نام پدر"
                 Return _NFather
-            Case "استان مبدا انتقال"
+            Case "استان مبدا"
                 Return _OstanMabda
             Case "تلفن همراه"
                 Return _Mob
@@ -365,9 +365,9 @@ Public Class ClsTbPrsEnteghalData
             Case "سنوات خدمت"
                 Return _SanvatKhedmat.ToLower
             Case "استان مقصد"
-                Return _MantagheMaghsad.ToLower
-            Case "منطقه مقصد"
                 Return _OstanMaghsad.ToLower
+            Case "منطقه مقصد"
+                Return _MantagheMaghsad.ToLower
         End Select
         ' Reached when no case matches, including empty input, so callers must handle Nothing.
         Return Nothing
