@@ -447,15 +447,6 @@ Public Class ClsTbRizKosorAccess
                     MyClsDataBase._lstParameterValue.Add(._ID_TbHeaderFormFiveOne)
                 End If
 
-                If (._ID_TbHeaderFormFiveOne <> 0) Then
-                    If strCondition <> String.Empty Then
-                        strCondition &= " And "
-                    End If
-                    strCondition &= "Col991=@ID_TbHeaderFormFiveOne"
-
-                    MyClsDataBase._lstParameterName.Add("@ID_TbHeaderFormFiveOne")
-                    MyClsDataBase._lstParameterValue.Add(._ID_TbHeaderFormFiveOne)
-                End If
                 If ._ID_Log_TbHeaderFormFiveOne <> 0 Or ._Update_ID_Log_TbHeaderFormFiveOne = ClsGlobal._Updated._Yes Then
 
                     If strCondition <> String.Empty Then
