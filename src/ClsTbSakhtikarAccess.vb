@@ -58,6 +58,7 @@ Public Class ClsTbSakhtikarAccess
                     ' Top(1) with a descending sort on Col005 returns only the region's latest
                     ' effective record.
                     mydata._StrSql = mydata._StrSql.Replace("Select ", " Select Top(1) ")
+                    If Not _havePara Then SqlWhere &= "1=1"
                     _havePara = True
                     ' The sort is appended to the WHERE text so it follows the filters. For region
                     ' 7 this gives "... Where Col004=@Col004 order by Col005 Desc".
