@@ -194,7 +194,6 @@ Public Class ClsTbSavabeghForCalcPadashPaianKhedmatData
             ' argument gives the name it is returned under. The key is added last as a plain
             ' aliased column.
             Case ClsGlobal._Type_Value_Return._Select_Header_By_DecryptByPassPhrase
-                _sql &= ClsGlobal._GetString_DecryptByPassPhrase("" & _TablesName & "." & _ID_TbHPadashPaianKhedmatVaZakhireMorkhasi & "", _ID_TbHPadashPaianKhedmatVaZakhireMorkhasi, ClsGlobal._TypeItem._Select_Hedear, False, "", False) & ","
                 _sql &= ClsGlobal._GetString_DecryptByPassPhrase("" & _TablesName & "." & _Sharhe_TbSavabeghForCalcPadashPaianKhedmat & "", _Sharhe_TbSavabeghForCalcPadashPaianKhedmat, ClsGlobal._TypeItem._Select_Hedear, False, "", False) & ","
                 If _Converted Then
                     _sql &= ClsGlobal._GetString_DecryptByPassPhrase("" & _TablesName & "." & _Days_TbSavabeghForCalcPadashPaianKhedmat & "", _Days_TbSavabeghForCalcPadashPaianKhedmat, ClsGlobal._TypeItem._Select_Hedear, True, "long", False) & ","
