@@ -154,6 +154,16 @@ Public Class ClsTbTakafolAccess
                 Data._lstParameterValue.Add(_infoo._ID_TbUser)
             End If
 
+            If _infoo._ID_TbTakafol <> 0 Then
+                If m = True Then
+                    _Str = _Str & " and "
+                End If
+                m = True
+                _Str = _Str & "Col025=@ID_TbTakafol"
+                Data._lstParameterName.Add("@ID_TbTakafol")
+                Data._lstParameterValue.Add(_infoo._ID_TbTakafol)
+            End If
+
             If _infoo._ID_Log_TbTakafol <> 0 Then
                 If m = True Then
                     _Str = _Str & " and "
