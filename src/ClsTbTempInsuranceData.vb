@@ -272,7 +272,7 @@ Public Class ClsTbTempInsuranceData
                 _Result &= _Three_TbTempInsurance & ""
                 ''''''''''''''''''''''''''''''''''''''''''
             Case ClsGlobal._Type_Value_Return._Select_Header_By_DecryptByPassPhrase
-                _Result &= _TablesName & ".ID_TbTempInsurance,"
+                _Result &= _TablesName & "." & _Col_ID_TbTempInsurance & " as " & _ID_TbTempInsurance & ","
                 _Result &= ClsGlobal._GetString_DecryptByPassPhrase(_TablesName & "." & _Col_Code_TbTempInsurance, _Code_TbTempInsurance, ClsGlobal._TypeItem._Select_Hedear, False, "", False) & ","
                 _Result &= ClsGlobal._GetString_DecryptByPassPhrase(_TablesName & "." & _Col_CodeNational_TbTempInsurance, _CodeNational_TbTempInsurance, ClsGlobal._TypeItem._Select_Hedear, False, "", False) & ","
                 _Result &= ClsGlobal._GetString_DecryptByPassPhrase(_TablesName & "." & _Col_Primary_TbTempInsurance, _Primary_TbTempInsurance, ClsGlobal._TypeItem._Select_Hedear, False, "", False) & ","
