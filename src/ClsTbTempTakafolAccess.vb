@@ -511,7 +511,7 @@ Public Class ClsTbTempTakafolAccess
             _clsDataBase._StrSql &= " Where " & _Str_Condition
         End If
 
-        Return CType(_clsDataBase._ReadData(New TakafolsData(), CType(IIf(_Current_DataBase = _TypeDataBase.Network Or _Current_DataBase = _TypeDataBase.Local_SqlExperss, _TypeDataBase.None, _TypeDataBase.FromTemp), _TypeDataBase), _StrPath), TakafolsData)
+        Return CType(_clsDataBase._ReadData(New TakafolsData(), CType(IIf(_Var_TypeDataBase = _TypeDataBase.None, IIf(_Current_DataBase = _TypeDataBase.Network Or _Current_DataBase = _TypeDataBase.Local_SqlExperss, _TypeDataBase.None, _TypeDataBase.FromTemp), _Var_TypeDataBase), _TypeDataBase), _StrPath), TakafolsData)
 
     End Function
 
