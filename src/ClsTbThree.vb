@@ -253,6 +253,8 @@ Public Class ClsTbThree
                 _StrSQL &= _TablesName & "." & _ID_TbThree_Transfer & ","
                 'AccetedInSanavat_TbThree
                 _StrSQL &= _TablesName & "." & _AccetedInSanavat_TbThree & ","
+                'Type_For_Form_TbThree
+                _StrSQL &= _TablesName & "." & _Type_For_Form_TbThree & ","
                 'ID_TbThree
                 _StrSQL += _TablesName & "." & _ID_TbThree
                 ' ID_TbThree is last and has no trailing comma. A new field must be inserted
