@@ -223,7 +223,7 @@ Public Class ClsTbTwo
 
             ' Each field goes through _GetString_DecryptByPassPhrase with its readable name as the
             ' alias. The True, "long" pair is passed only for Days, Months and Years when
-            ' _Converted is set. The key ID_TbTwo skips the wrapper and is read by its code.
+            ' _Converted is set. The key ID_TbTwo skips the wrapper and is read by its readable name.
             Case _Type_Value_Return._Select_Header_By_DecryptByPassPhrase
                 _Sql_Command += _GetString_DecryptByPassPhrase(_Tablesname + "." + _Sharhe, _Sharhe, _TypeItem._Select_Hedear, False, "", False) + ","
                 _Sql_Command += _GetString_DecryptByPassPhrase(_Tablesname + "." + _StartDate, _StartDate, _TypeItem._Select_Hedear, False, "", False) + ","
@@ -244,7 +244,7 @@ Public Class ClsTbTwo
                 _Sql_Command += _GetString_DecryptByPassPhrase(_Tablesname + "." + _ID_TbTwo_Transfer, _ID_TbTwo_Transfer, _TypeItem._Select_Hedear, False, "", False) + ","
                 _Sql_Command += _GetString_DecryptByPassPhrase(_Tablesname + "." + _AccetedInSanavat_TbTwo, _AccetedInSanavat_TbTwo, _TypeItem._Select_Hedear, False, "", False) + ","
                 _Sql_Command += _GetString_DecryptByPassPhrase(_Tablesname + "." + _Type_For_Form_TbTwo, _Type_For_Form_TbTwo, _TypeItem._Select_Hedear, False, "", False) + ","
-                _Sql_Command += _Tablesname + "." + _Col_ID_TbTwo + " as " + _ID_TbTwo + ""
+                _Sql_Command += _Tablesname + "." + _ID_TbTwo + " as " + _ID_TbTwo + ""
 
 
             ' No aliases are given, so result columns keep the Col codes. In the converted branch
