@@ -235,7 +235,7 @@ Public Class ClsTbUserPermissionAccess
                     If _AddAnd = True Then _Where = _Where & " and "
                     _AddAnd = True
 
-                    _Where = _Where & _GetString_DecryptByPassPhrase("Tb17.Col90", "Col90", _TypeItem._Select_Condition)
+                    _Where = _Where & _GetString_DecryptByPassPhrase("Tb17.Col90", "Family_TbUser", _TypeItem._Select_Condition)
                     _DataBase._lstParameterName.Add("@Family_TbUser")
                     _DataBase._lstParameterValue.Add(._Family)
 
@@ -246,7 +246,7 @@ Public Class ClsTbUserPermissionAccess
                     If _AddAnd = True Then _Where = _Where & " and "
                     _AddAnd = True
 
-                    _Where = _Where & _GetString_DecryptByPassPhrase("Tb17.Col89", "Col89", _TypeItem._Select_Condition)
+                    _Where = _Where & _GetString_DecryptByPassPhrase("Tb17.Col89", "Name_TbUser", _TypeItem._Select_Condition)
                     _DataBase._lstParameterName.Add("@Name_TbUser")
                     _DataBase._lstParameterValue.Add(._Name_TbUser)
 
@@ -257,7 +257,7 @@ Public Class ClsTbUserPermissionAccess
                     If _AddAnd = True Then _Where = _Where & " and "
                     _AddAnd = True
 
-                    _Where = _Where & _GetString_DecryptByPassPhrase("Tb17.Col87", "Col87", _TypeItem._Select_Condition)
+                    _Where = _Where & _GetString_DecryptByPassPhrase("Tb17.Col87", "NameK", _TypeItem._Select_Condition)
                     _DataBase._lstParameterName.Add("@NameK")
                     _DataBase._lstParameterValue.Add(._NameK)
 
@@ -268,7 +268,7 @@ Public Class ClsTbUserPermissionAccess
                     If _AddAnd = True Then _Where = _Where & " and "
                     _AddAnd = True
 
-                    _Where = _Where & _GetString_DecryptByPassPhrase("Tb17.Col92", "Col92", _TypeItem._Select_Condition)
+                    _Where = _Where & _GetString_DecryptByPassPhrase("Tb17.Col92", "Post", _TypeItem._Select_Condition)
                     _DataBase._lstParameterName.Add("@Post")
                     _DataBase._lstParameterValue.Add(._Post)
 
@@ -279,7 +279,7 @@ Public Class ClsTbUserPermissionAccess
                     If _AddAnd = True Then _Where = _Where & " and "
                     _AddAnd = True
 
-                    _Where = _Where & _GetString_DecryptByPassPhrase("Tb8.Col93", "Col93", _TypeItem._Select_Condition)
+                    _Where = _Where & _GetString_DecryptByPassPhrase("Tb17.Col93", "Type_TbUser", _TypeItem._Select_Condition)
                     _DataBase._lstParameterName.Add("@Type_TbUser")
                     _DataBase._lstParameterValue.Add(._Type)
 
@@ -379,7 +379,7 @@ Public Class ClsTbUserPermissionAccess
                     If _AddAnd = True Then _Where = _Where & " and "
                     _AddAnd = True
 
-                    _Where = _Where & "Tb8.Col93=@Type_TbUser"
+                    _Where = _Where & "Tb17.Col93=@Type_TbUser"
                     _DataBase._lstParameterName.Add("@Type_TbUser")
                     _DataBase._lstParameterValue.Add(._Type)
 
