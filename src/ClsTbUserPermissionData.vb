@@ -98,7 +98,7 @@ Public Class ClsTbUserPermissionData
             ' readable name as the alias. The permission id is read as stored. Commas between
             ' items are appended here.
             Case _Type_Value_Return._Select_Header_By_DecryptByPassPhrase
-                _ObjSelectCommand &= _GetString_DecryptByPassPhrase("Tb19.Col102", _ID_TbUser, _TypeItem._Select_Hedear, False, "", False) & ","
+                _ObjSelectCommand &= _GetString_DecryptByPassPhrase("Tb19.ID_TbUser", _ID_TbUser, _TypeItem._Select_Hedear, False, "", False) & ","
                 _ObjSelectCommand &= "Tb19.ID_TbUserPermission as ID_TbUserPermission,"
 
                 _ObjSelectCommand &= _GetString_DecryptByPassPhrase("Tb19.TypePermission", _TypePermission, _TypeItem._Select_Hedear, False, "", False) & ","
