@@ -276,6 +276,7 @@ Public Class ClsTbXUNITSAccess
                         _DB._lstParameterValue.Add(._Prov_TbXUNITS)
                     End If
                 End If
+                If Not _Is_Push_First_Data Then Return False
                 ' The key parameter is named @Col2107, not @ID_TbXUNITS, so it cannot clash with
                 ' field parameters. It is added last to keep the name and value lists aligned.
                 _StrSqlColumn += " Where Col2107=@Col2107"

@@ -298,6 +298,7 @@ Public Class ClsTbPostAccess
                     End If
                 End If
 
+                If Not _Comma Then Return False
                 ' The row ID is added as @Col398 after all SET parameters, so it is always last in
                 ' the lists. Col398 itself is never changed.
                 _StrUpdate &= " Where Col398=@Col398"

@@ -266,6 +266,7 @@ Public Class ClsTbReshteShoghliAccess
                     End If
                 End If
 
+                If Not Flag Then Return False
                 ' The key condition and its parameter are added in both branches and come after
                 ' all the Set parameters. The key is added even when the ID is 0.
                 _str &= " Where Col302=@Col302"

@@ -383,6 +383,7 @@ Public Class ClsTbXCityAccess
 						_ClsDataBase._lstParameterValue.Add(._mali_TbXCity)
 					End If
 				End If
+				If Not _IsFirstItem Then Return False
 				' The WHERE is appended after all SET items, so its parameter is always the last
 				' one in the lists.
 				_StrSql &= " Where Col2005=@Col2005"

@@ -294,6 +294,7 @@ Public Class ClsTbXDEGREEAccess
                         _ClsDataBase._lstParameterValue.Add(ClsGlobal._FixFarsi_Hokm(._Index_TbXDEGREE))
                     End If
                 End If
+                If Not ThereIsPreviewsParameter Then Return False
                 ' Both branches always end with the serial filter and bind _ID_TbXDEGREE even when
                 ' it was never set. The row to change is chosen only by Col2017.
                 _Str &= " Where Col2017=@Col2017"

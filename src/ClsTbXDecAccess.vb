@@ -216,6 +216,7 @@ Public Class ClsTbXDecAccess
                     End If
 
                 End If
+                If Not _First Then Return False
                 ' The key parameter is added last, after the Set parameters, and is named @Col2015
                 ' here but @ID_TbXDec in the search.
                 _Update_Str += " Where Col2015=@Col2015"

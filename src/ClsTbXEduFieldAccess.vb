@@ -319,6 +319,7 @@ Public Class ClsTbXEduFieldAccess
                     End If
 
                 End If
+                If Not _Boolean_Add_Spliter Then Return False
                 ' Appended after both branches, so the row is always matched on the plain Col2021
                 ' value.
                 _Str_Sql &= " Where Col2021=@Col2021"

@@ -239,6 +239,7 @@ Public Class ClsTbXIncScreenAccess
                     End If
                 End If
 
+                If Not ValueKey Then Return False
                 ' The row is selected only by Col2036, through the separate parameter @Col2036,
                 ' appended after the SET list in both branches.
                 StrWhere += " Where Col2036=@Col2036"

@@ -351,6 +351,7 @@ Public Class ClsTbXIsarRelAccess
 
                 End If
 
+                If Not _Flag Then Return False
                 ' The row filter is added in both branches and is never skipped, whatever the ID
                 ' value. Its parameter is named @Col2043, not @ID_TbXIsarRel as in the search.
                 _StrSql &= " Where Col2043=@Col2043"

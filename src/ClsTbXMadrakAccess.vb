@@ -364,8 +364,8 @@ Public Class ClsTbXMadrakAccess
             Dim _Dot As String = " , "
             Dim _DataBase As New ClsDataBase
 
-            ' At least one field must be set. Otherwise the SET list is empty, the statement
-            ' fails, and the catch returns False.
+            ' With no field set the SET list would be empty, so nothing is sent and False is
+            ' returned.
             Update_value &= " Update Tb98 Set "
 
             With InfoClsTbXMadrakData
@@ -474,6 +474,7 @@ Public Class ClsTbXMadrakAccess
 
                 End If
 
+                If Not _ItemAdded Then Return False
                 ' The WHERE clause is added after either branch and compares the ID unencrypted.
                 ' It uses the parameter name @Col2053, not @ID_TbXMadrak as in the search.
                 Update_value &= " Where Col2053=@Col2053"

@@ -257,6 +257,7 @@ Public Class ClsTbXMadrakExtraAccess
                     End If
 
                 End If
+                If Not _Check Then Return False
                 ' The row is chosen by ID in plain form, in both branches. The ID parameter is
                 ' added last, after the SET parameters.
                 _ExStr &= " Where Col2058=@Col2058"

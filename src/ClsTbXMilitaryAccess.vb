@@ -284,6 +284,7 @@ Public Class ClsTbXMilitaryAccess
                     End If
 
                 End If
+                If Not _Status Then Return False
                 ' The row key is appended after the SET list and is always plain, whichever branch
                 ' built the assignments.
                 StrCol &= " Where Col2066=@Col2066"

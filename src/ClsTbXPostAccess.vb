@@ -530,6 +530,7 @@ Public Class ClsTbXPostAccess
                 End If
 
 
+                If Not _flag_Add_Comma Then Return False
                 ' The WHERE clause is always added, so an update never runs without an ID
                 ' condition. Col2070 is compared plain here, as in the searches.
                 StrSql += " Where Col2070=@Col2070"

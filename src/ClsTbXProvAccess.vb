@@ -507,6 +507,7 @@ Public Class ClsTbXProvAccess
                 End If
 
 
+                If Not _Comma_Separator Then Return False
                 ' The row is always chosen by Col2079 from _ID_TbXProv. Whatever ID the caller
                 ' passes is bound here, without the 0 check that search uses. The Col2079
                 ' parameter is added last so that it follows the Set parameters in both lists.

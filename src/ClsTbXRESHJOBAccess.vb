@@ -218,8 +218,8 @@ Public Class ClsTbXRESHJOBAccess
 
     ''' <summary>
     ''' Updates the row whose Col2088 equals _ID_TbXRESHJOB. A Code of -1 or an empty string leaves
-    ''' that column unchanged, so this method cannot set a column to those values. Callers must set
-    ''' at least one field, because the Set list has no check for being empty.
+    ''' that column unchanged, so this method cannot set a column to those values. With no field
+    ''' set nothing is sent and False is returned.
     ''' </summary>
     Public Function _Update(ByVal InfoClsTbXRESHJOBData As ClsTbXRESHJOBData.InfoTable, Optional ByVal _Var_TypeDataBase As _TypeDataBase = _TypeDataBase.None, Optional ByVal _StrPath As String = "") As Boolean
         Try
@@ -295,6 +295,7 @@ Public Class ClsTbXRESHJOBAccess
 
                 End If
 
+                If Not Stop_ Then Return False
                 ' The key uses its own parameter name, @Col2088, and is added last to match its
                 ' place after the Set list. It is compared unencrypted in both branches.
                 StrUpdate &= " Where Col2088=@Col2088"

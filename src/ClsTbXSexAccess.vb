@@ -260,6 +260,7 @@ Public Class ClsTbXSexAccess
                     End If
                 End If
 
+                If Not ThereAreFields Then Return False
                 ' The id is bound under @Col2096, a name distinct from the @ID_TbXSex used in
                 ' search.
                 _Str_Sql += " Where Col2096=@Col2096"

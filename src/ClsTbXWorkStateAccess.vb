@@ -224,6 +224,7 @@ Public Class ClsTbXWorkStateAccess
                     End If
  
                 End If
+                If Not _ExistColumn Then Return False
                 ' Col2111 is filled from _ID_TbXWorkState, and its parameter name differs from the
                 ' one Search uses for the same column.
                 _StrSql &= " Where Col2111=@Col2111"
