@@ -288,6 +288,11 @@ Public Class ClsTbXDastgahAccess
                 DB._lstParameterValue.Add(CStr(._ID_TbXDastgah))
             End With
 
+            ' With no field set the Set list is empty, so nothing is updated.
+            If Not _First Then
+                Return False
+            End If
+
             DB._StrSql = _Update_Str
             Return DB._ExecuteData(_Var_TypeDataBase, IIf(_Var_TypeDataBase = ClsGlobal._TypeDataBase.None, "", _StrPath), False)
         Catch ex As Exception
