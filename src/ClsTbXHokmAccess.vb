@@ -317,6 +317,9 @@ Public Class ClsTbXHokmAccess
 
                 End If
 
+                ' Returns False when no field was set, so no statement is run.
+                If Not blnFirst Then Return False
+
                 ' The WHERE clause and its ID parameter are always added, even when the ID is 0.
                 strSqlCommand &= " Where Col2025=@Col2025"
                 strDatabase._lstParameterName.Add("@Col2025")
