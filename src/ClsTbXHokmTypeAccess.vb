@@ -343,6 +343,12 @@ Public Class ClsTbXHokmTypeAccess
                 End If
 
 
+                ' With every field unset there is nothing to set, so False is returned without
+                ' contacting the database, as _Insert does.
+                If IsFirst = False Then
+                    Return False
+                End If
+
                 ' The WHERE clause is always added, after the SET list, so the ID parameter is the
                 ' last entry in both lists.
                 _StrSql &= " Where Col2029=@Col2029"
