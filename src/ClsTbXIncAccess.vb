@@ -243,6 +243,8 @@ Public Class ClsTbXIncAccess
                     End If
                 End If
 
+                If ValueKey = False Then Return False
+
                 ' The id condition is appended after the SET list in both branches. The row is
                 ' chosen by Col2033 alone, through its own parameter @Col2033.
                 StrWhere += " Where Col2033=@Col2033"
