@@ -303,8 +303,9 @@ Public Class ClsTbXIsarAccess
 
                 End If
 
-                ' The WHERE clause is added no matter which fields were set. The parameter here is
+                ' With no field set, no SQL is sent at all. The parameter here is
                 ' named @Col2039, while the search uses @ID_TbXIsar for the same column.
+                If _Flag = False Then Return False
                 _StrSql &= " Where Col2039=@Col2039"
                 _ClsDataBase._lstParameterName.Add("@Col2039")
                 _ClsDataBase._lstParameterValue.Add(._ID_TbXIsar)
