@@ -233,6 +233,8 @@ Public Class ClsTbXJOBHAMSAccess
                 _ClsDataBase._lstParameterName.Add("@Col2047")
                 _ClsDataBase._lstParameterValue.Add(._ID_TbXJOBHAMS)
             End With
+            ' With no column set the SET list would be empty.
+            If Not B_Set Then Return False
 
             _ClsDataBase._StrSql = _Str_Sql
             ' Returns the result of _ExecuteData, or False after an error message.
