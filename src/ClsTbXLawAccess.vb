@@ -230,6 +230,8 @@ Public Class ClsTbXLawAccess
                 _ClsDataBase._lstParameterValue.Add(._ID_TbXLaw)
             End With
 
+            If Not B_Set Then Return False
+
             _ClsDataBase._StrSql = _Str_Sql
             ' Returns the result of _ExecuteData, or False on error.
             Return _ClsDataBase._ExecuteData(_Var_TypeDataBase, IIf(_Var_TypeDataBase = ClsGlobal._TypeDataBase.None, "", _StrPath))
