@@ -239,7 +239,7 @@ Public Class ClsTbXMartialAccess
     ''' <param name="_StrPath">اگر بخواهیم در دیتابیسی غیر از دیتابیس فعال جستجو کنیم نام آن را باید به اینجا بدهیم و اگر بخواهیم نام دیتابیس فعال را بدهیم و یا در نرم افزار های تحت شبکه در صورتی که نام سرور را تغییر نداده باشیم نیازی به آدرس دهی نیست</param>
     Public Function _Update(ByVal InfoClsTbXMartialData As ClsTbXMartialData.InfoTable, Optional ByVal _Var_TypeDataBase As ClsGlobal._TypeDataBase = ClsGlobal._TypeDataBase.None, Optional ByVal _StrPath As String = "") As Boolean
         ' Overwrites the set fields of the row whose Col2062 equals the record's ID. Returns the
-        ' result of _ExecuteData, or False on error.
+        ' result of _ExecuteData, or False when no field is set or on error.
         Try
             Dim _strSqlCommand As String = String.Empty                         '.. متغییری برای نگه داری دستور اس کیو ال جدول که باید با ان اطلاعات را از دیتابیس بخوانیم و اصطلاحا سلکت کنیم را تولید می کنیم
             Dim _WithSerial As Boolean = False                                  '.. اگر مقداری برای فیلدی وارد کرده باشیم یا خیر؛ یعنی دیگر خالی نباشد این متغیر را برابر با درست می گیریم
@@ -321,6 +321,7 @@ Public Class ClsTbXMartialAccess
                 SqlCom._lstParameterName.Add("@Col2062")
                 SqlCom._lstParameterValue.Add(._ID_TbXMartial)
             End With
+            If _WithSerial = False Then Return False
             SqlCom._StrSql = _strSqlCommand
             Return SqlCom._ExecuteData(_Var_TypeDataBase, IIf(_Var_TypeDataBase = ClsGlobal._TypeDataBase.None, "", _StrPath))
         Catch ex As Exception
