@@ -257,6 +257,15 @@ Public Class ClsTbXPostAccess
                         db._lstParameterValue.Add(._Code_TbXRasteh)
                     End If
 
+                    If ._Text_TbXRasteh <> String.Empty Then
+                        If _StrWhere <> String.Empty Then
+                            _StrWhere += " And "
+                        End If
+                        _StrWhere += "Col2086=@Text_TbXRasteh"
+                        db._lstParameterName.Add("@Text_TbXRasteh")
+                        db._lstParameterValue.Add(._Text_TbXRasteh)
+                    End If
+
                 End If
 
                 If ._ID_TbXPost <> Nothing Then
