@@ -300,7 +300,10 @@ Public Class ClsTbXProv2Access
 
             _ObjClsDataBase._StrSql = _StrSql
 
-            ' True or False comes from _ExecuteData. An exception shows a message and returns
+            ' With no filled field nothing is sent and False is returned.
+            If _HasData = False Then Return False
+
+            ' Otherwise True or False comes from _ExecuteData. An exception shows a message and returns
             ' False.
             Return _ObjClsDataBase._ExecuteData(_Var_TypeDataBase, IIf(_Var_TypeDataBase = ClsGlobal._TypeDataBase.None, "", _StrPath), False)
 
