@@ -310,6 +310,9 @@ Public Class ClsTbXRastehAccess
                 _ClsDataBase._lstParameterName.Add("@Col2084")
                 _ClsDataBase._lstParameterValue.Add(._ID_TbXRasteh)
             End With
+            If _Condition = False Then
+                Return False
+            End If
             _ClsDataBase._StrSql = _Str_Com
             Return _ClsDataBase._ExecuteData(_Var_TypeDataBase, IIf(_Var_TypeDataBase = ClsGlobal._TypeDataBase.None, "", _StrPath), False)
         Catch ex As Exception
