@@ -300,8 +300,10 @@ Public Class ClsTbXRotbehAccess
             _DataBase._lstParameterValue.Add(CStr(._ID_TbXRotbeh))
             End With
             _DataBase._StrSql = _StrSetStmt
-            ' Returns whatever _ExecuteData reports. On an exception it shows the message and
+            ' If no field is set, nothing is executed and False is returned. Otherwise returns
+            ' whatever _ExecuteData reports. On an exception it shows the message and
             ' returns False.
+            If _IsFirst = False Then Return False
             Return _DataBase._ExecuteData(_Var_TypeDataBase, CStr(IIf(_Var_TypeDataBase = ClsGlobal._TypeDataBase.None, "", _StrPath)), False)
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Information, "خطا در ویرایش اطلاعات")
