@@ -212,6 +212,9 @@ Public Class ClsTbXSortAccess
                 _ClsDataBase._lstParameterValue.Add(._ID_TbXSort)
             End With
 
+            ' Prevents sending an update with an empty SET list.
+            If ThereAreFields = False Then Return False
+
             _ClsDataBase._StrSql = _Str_Sql
             Return _ClsDataBase._ExecuteData(_Var_TypeDataBase, CStr(IIf(_Var_TypeDataBase = ClsGlobal._TypeDataBase.None, "", _StrPath)), False)
         Catch ex As Exception
