@@ -207,6 +207,7 @@ Public Class ClsTbXStateAccess
                         ObjDb._lstParameterName.Add("@Index_TbXState") : ObjDb._lstParameterValue.Add(ClsGlobal._FixFarsi_Hokm(._Index_TbXState))
                     End If
                 End If
+                If Not Sgh Then Return False
                 ' The row to change is picked only by Col2103, taken from the ID field. The
                 ' parameter here is named @Col2103, not @ID_TbXState as in the search.
                 Str &= " Where Col2103=@Col2103"
