@@ -172,9 +172,8 @@ Public Class EmployeesAccess
             With (InfoEmployeesView)
                 ' EmpID is written straight into the SQL text here instead of being passed as a
                 ' parameter.
-                If ._EmpID <> 0 Then _StrSql &= "EmpID=" & ._EmpID
+                If ._EmpID <> 0 Then _StrSql &= "EmpID=" & ._EmpID & " and "
             End With
-            _StrSql &= " and "
             _StrSql &= "Serial = ( select max( Serial"
             _StrSql &= ") From HokmKeshvaries as HokmKeshvaries_1"
 
@@ -187,9 +186,8 @@ Public Class EmployeesAccess
             ' Without it, only the employee owning the single highest Serial would match.
             _StrSql &= "HokmKeshvaries_1.EmpID=HokmKeshvaries.EmpID"
 
-            _StrSql &= " and "
             With (InfoEmployeesView)
-                If ._EmpID <> 0 Then _StrSql &= "HokmKeshvaries_1.EmpID=" & ._EmpID
+                If ._EmpID <> 0 Then _StrSql &= " and HokmKeshvaries_1.EmpID=" & ._EmpID
             End With
             ' The derived table is aliased back to HokmKeshvaries, so the joins below and the
             ' select list can keep using the table name.
