@@ -404,8 +404,10 @@ Partial Friend Class FrmMain
                 End If
                 ' This call is modal, so the timer restarts only after the preview closes.
                 ObjFrmPrint.ShowDialog()
+                Dim _Rpt = TryCast(ObjFrmPrint.CrsViw.ReportSource, CrystalDecisions.CrystalReports.Engine.ReportDocument)
+                If _Rpt IsNot Nothing Then _Rpt.Close()
+                ObjFrmPrint.Dispose()
             End If
-            Tmr_CheckDate.Start()
         Catch ex As Exception
             ' Only this exact message text produces a notice, which tells the user the report
             ' runtime is not correctly installed. Any other exception ends the method without a
@@ -415,6 +417,8 @@ Partial Friend Class FrmMain
                 Case "The type initializer for 'CrystalDecisions.CrystalReports.Engine.ReportDocument' threw an exception."
                     MsgBox("نرم افزار بررسی چاپ فرم های نرم افزار به درستی بر روی رایانه شما نصب نشده است", MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "")
             End Select
+        Finally
+            Tmr_CheckDate.Start()
         End Try
 
     End Sub

@@ -728,6 +728,8 @@ Public Class FrmCalcPeriod
         Dim _Tmp_FrmPrint As New FrmPrint
         _Tmp_FrmPrint.CrsViw.ReportSource = _Var_RptOneEblagh
         _Tmp_FrmPrint.ShowDialog()
+        _Var_RptOneEblagh.Close()
+        _Tmp_FrmPrint.Dispose()
     End Sub
     Private Sub BtnPrintFormTwo_Click(ByVal sender As System.Object, ByVal e As Janus.Windows.UI.CommandBars.CommandEventArgs) Handles BtnPrintFormTwo.Click
 
@@ -753,6 +755,8 @@ Public Class FrmCalcPeriod
         Dim _Tmp_FrmPrint As New FrmPrint
         _Tmp_FrmPrint.CrsViw.ReportSource = _Var_RptTwoEblagh
         _Tmp_FrmPrint.ShowDialog()
+        _Var_RptTwoEblagh.Close()
+        _Tmp_FrmPrint.Dispose()
     End Sub
     Private Sub BtnPrintFormThree_Click(ByVal sender As System.Object, ByVal e As Janus.Windows.UI.CommandBars.CommandEventArgs) Handles BtnPrintFormThree.Click
 
@@ -767,6 +771,8 @@ Public Class FrmCalcPeriod
         Dim _Tmp_FrmPrint As New FrmPrint
         _Tmp_FrmPrint.CrsViw.ReportSource = _Var_RptThreeEblagh
         _Tmp_FrmPrint.ShowDialog()
+        _Var_RptThreeEblagh.Close()
+        _Tmp_FrmPrint.Dispose()
     End Sub
 #End Region
 End Class

@@ -2024,6 +2024,8 @@ Partial Public Class FrmInsertBazneshastegi
                                     ' The report dialog is modal; the form closes only after
                                     ' it is dismissed.
                                     FrmPrint1.ShowDialog()
+                                    RptPishBedehiKosor1.Close()
+                                    FrmPrint1.Dispose()
                                 End If
 
                             End If
@@ -3092,6 +3094,8 @@ Partial Public Class FrmInsertBazneshastegi
                                 Dim FrmPrint1 As New FrmPrint
                                 FrmPrint1.CrsViw.ReportSource = RptPishBedehiKosor1
                                 FrmPrint1.ShowDialog()
+                                RptPishBedehiKosor1.Close()
+                                FrmPrint1.Dispose()
                             End If
 
                         End If

@@ -190,6 +190,8 @@ Partial Friend Class FrmMain
                         ' The dialog blocks until the viewer is closed, so the report document
                         ' stays in use until then.
                         Frm_Print.ShowDialog()
+                        RptBedehi.Close()
+                        Frm_Print.Dispose()
                     End If
                 End If
             ElseIf BlShow = False Then

@@ -164,6 +164,8 @@ Partial Friend Class FrmMain
         _FrmPrint.StartPosition = FormStartPosition.Manual
         _FrmPrint.Location = New Point(0, 0)
         _FrmPrint.ShowDialog()
+        _Rpt.Close()
+        _FrmPrint.Dispose()
     End Sub
 
     ''' <summary>

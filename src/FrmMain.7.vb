@@ -6,8 +6,8 @@ Partial Friend Class FrmMain
 
     Public Sub _Print_Form_MoafiatAzKosor(ByVal _lst As List(Of Long), ByVal objClsTbHMoafiatAzKosorView As ClsTbHMoafiatAzKosorView)
         Try
-            ' The timer is paused while the modal print dialog is open and resumes once ShowDialog
-            ' returns.
+            ' The timer is paused while the modal print dialog is open and resumes in Finally,
+            ' also when the print fails.
             Tmr_CheckDate.Stop()
             Dim Mantageh As Integer
 
@@ -123,7 +123,9 @@ Partial Friend Class FrmMain
                 FrmPrint.CrsViw.ReportSource = RptFormCheckMoafiatAzKosor
             End If
             FrmPrint.ShowDialog()
-            Tmr_CheckDate.Start()
+            Dim _Rpt = TryCast(FrmPrint.CrsViw.ReportSource, CrystalDecisions.CrystalReports.Engine.ReportDocument)
+            If _Rpt IsNot Nothing Then _Rpt.Close()
+            FrmPrint.Dispose()
         Catch ex As Exception
             Dim dfdd As String = ex.Message
             ' Only this exact message, raised when the Crystal Reports engine cannot initialize,
@@ -131,6 +133,8 @@ Partial Friend Class FrmMain
             If dfdd = "The type initializer for 'CrystalDecisions.CrystalReports.Engine.ReportDocument' threw an exception." Then
                 MsgBox("نرم افزار بررسی چاپ فرم های نرم افزار به درستی بر روی رایانه شما نصب نشده است", MsgBoxStyle.Critical, "")
             End If
+        Finally
+            Tmr_CheckDate.Start()
         End Try
 
     End Sub
@@ -204,7 +208,8 @@ Partial Friend Class FrmMain
             FrmPrint.CrsViw.ReportSource = RptForm580
 
             FrmPrint.ShowDialog()
-            Tmr_CheckDate.Start()
+            RptForm580.Close()
+            FrmPrint.Dispose()
 
         Catch ex As Exception
             Dim dfdd As String = ex.Message
@@ -212,6 +217,8 @@ Partial Friend Class FrmMain
             If dfdd = "The type initializer for 'CrystalDecisions.CrystalReports.Engine.ReportDocument' threw an exception." Then
                 MsgBox("نرم افزار بررسی چاپ فرم های نرم افزار به درستی بر روی رایانه شما نصب نشده است", MsgBoxStyle.Critical, "")
             End If
+        Finally
+            Tmr_CheckDate.Start()
         End Try
 
     End Sub
@@ -261,13 +268,17 @@ Partial Friend Class FrmMain
             Rpt.SetParameterValue(_NameDastgah, ClsGlobal._Set_Parameter(Parameter._Dastgah, _CurrentMantaghe))
             FrmPrint.CrsViw.ReportSource = Rpt
             FrmPrint.ShowDialog()
-            Tmr_CheckDate.Start()
+            RptTemps.Close()
+            Rpt.Close()
+            FrmPrint.Dispose()
 
         Catch ex As Exception
             Dim dfdd As String = ex.Message
             If dfdd = "The type initializer for 'CrystalDecisions.CrystalReports.Engine.ReportDocument' threw an exception." Then
                 MsgBox("نرم افزار بررسی چاپ فرم های نرم افزار به درستی بر روی رایانه شما نصب نشده است", MsgBoxStyle.Critical, "")
             End If
+        Finally
+            Tmr_CheckDate.Start()
         End Try
     End Sub
 

@@ -768,14 +768,19 @@ Partial Friend Class FrmMain
             _Rpt_FiveAndOne.SetParameterValue(ClsGlobal._NameDastgah, ClsGlobal._Set_Parameter(ClsGlobal.Parameter._Dastgah, ClsGlobal._CurrentMantaghe))
             FrmPrintViewVag.CrsViw.ReportSource = _Rpt_FiveAndOne
             FrmPrintViewVag.ShowDialog()
+            objRptPrintVagh.Close()
+            _Rpt_RizKosor.Close()
+            _Rpt_FiveAndOne.Close()
+            FrmPrintViewVag.Dispose()
 
-            Tmr_CheckDate.Start()
         Catch ex As Exception
             Dim StrMassege As String = ex.Message
             Select Case StrMassege
                 Case "The type initializer for 'CrystalDecisions.CrystalReports.Engine.ReportDocument' threw an exception."
                     MsgBox("نرم افزار بررسی چاپ فرم های نرم افزار به درستی بر روی رایانه شما نصب نشده است", MsgBoxStyle.Critical, "")
             End Select
+        Finally
+            Tmr_CheckDate.Start()
         End Try
 
     End Sub

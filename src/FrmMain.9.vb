@@ -196,6 +196,9 @@ Partial Friend Class FrmMain
 
             ' This blocks until the preview window is closed.
             _FrmPrint.ShowDialog()
+            Dim _Rpt = TryCast(_FrmPrint.CrsViw.ReportSource, CrystalDecisions.CrystalReports.Engine.ReportDocument)
+            If _Rpt IsNot Nothing Then _Rpt.Close()
+            _FrmPrint.Dispose()
 
         End If
     End Sub
@@ -341,6 +344,8 @@ Partial Friend Class FrmMain
             rpt.SetParameterValue(ClsGlobal._NameShahrestan, ClsGlobal._Set_Parameter(ClsGlobal.Parameter._Calrorio_ShahrestanMantaghe, CType(_Id_Mantaghe, ClsGlobal._Manategh)))
             _FrmPrint.CrsViw.ReportSource = rpt
             _FrmPrint.ShowDialog()
+            rpt.Close()
+            _FrmPrint.Dispose()
 
         End If
 

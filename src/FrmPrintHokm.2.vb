@@ -473,6 +473,9 @@ Partial Public Class FrmPrintHokm
                             frmp.CrsViw.ReportSource = rpt
                         End If
                         frmp.ShowDialog()
+                        Dim _Rpt = TryCast(frmp.CrsViw.ReportSource, CrystalDecisions.CrystalReports.Engine.ReportDocument)
+                        If _Rpt IsNot Nothing Then _Rpt.Close()
+                        frmp.Dispose()
 
                     End If
 
@@ -1492,6 +1495,8 @@ Partial Public Class FrmPrintHokm
                     rptVagh.SetParameterValue(_NameModir, NameRiasat & " " & FamilyRiasat)
                     rptVagh.SetParameterValue("_MaximumRecord", ClsinfoPrint.Rows.Count)
                     frmp.ShowDialog()
+                    rptVagh.Close()
+                    frmp.Dispose()
 
                 ' A draft decree is removed by id through _Delete. A valid decree is not removed;
                 ' it is updated to the _Delete state. The grid is reloaded only when the data call

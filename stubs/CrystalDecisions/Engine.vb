@@ -52,6 +52,10 @@ Namespace CrystalDecisions.CrystalReports.Engine
             End If
         End Sub
 
+        ''' <summary>Unloads the report: the stand-in holds no engine or temporary files, so nothing is released.</summary>
+        Public Sub Close()
+        End Sub
+
         Public Sub SetParameterValue(ByVal name As String, ByVal val As Object)
             _Params(name) = val
         End Sub
