@@ -119,7 +119,7 @@ Partial Public Class Frm580ForRegisterCalrorio
             Me.WbrMain.Stop()
             ' When not registering, any pending load is stopped and the browser is moved off the
             ' portal page.
-            Me.WbrMain.Navigate("HTTP://Blank")
+            Me.WbrMain.Navigate("about:blank")
 
         ElseIf _Automat = True And _Register_For_Private = True Then
 
@@ -222,11 +222,11 @@ Partial Public Class Frm580ForRegisterCalrorio
         Me.Cmb_Calrorio_ShahrestanMantaghe.ValueMember = "ID_TbXCity"
         Me.Cmb_Calrorio_ShahrestanMantaghe.DisplayMember = "TeXt_TbXCity"
 
-        Me.Cmb_Calrorio_CodeMsodor.DataSource = objClsTbXCityData
+        Me.Cmb_Calrorio_CodeMsodor.DataSource = objClsTbXCityData.DefaultView
         Me.Cmb_Calrorio_CodeMsodor.ValueMember = "ID_TbXCity"
         Me.Cmb_Calrorio_CodeMsodor.DisplayMember = "Code_TbXCity"
 
-        Me.Cmb_Calrorio_Msodor.DataSource = objClsTbXCityData
+        Me.Cmb_Calrorio_Msodor.DataSource = objClsTbXCityData.DefaultView
         Me.Cmb_Calrorio_Msodor.ValueMember = "ID_TbXCity"
         Me.Cmb_Calrorio_Msodor.DisplayMember = "TeXt_TbXCity"
 
@@ -247,11 +247,11 @@ Partial Public Class Frm580ForRegisterCalrorio
         Me.CmbPostCalrorio.ValueMember = "ID_TbXPost"
         Me.CmbPostCalrorio.DisplayMember = "Text_TbXPost"
 
-        Me.CmbCodePost_Calrorio_Hokm.DataSource = objClsTbXPostData
+        Me.CmbCodePost_Calrorio_Hokm.DataSource = objClsTbXPostData.DefaultView
         Me.CmbCodePost_Calrorio_Hokm.ValueMember = "ID_TbXPost"
         Me.CmbCodePost_Calrorio_Hokm.DisplayMember = "Code_TbXPost"
 
-        Me.CmbPost_Calrorio_Hokm.DataSource = objClsTbXPostData
+        Me.CmbPost_Calrorio_Hokm.DataSource = objClsTbXPostData.DefaultView
         Me.CmbPost_Calrorio_Hokm.ValueMember = "ID_TbXPost"
         Me.CmbPost_Calrorio_Hokm.DisplayMember = "Text_TbXPost"
 
