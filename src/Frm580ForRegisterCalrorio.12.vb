@@ -226,9 +226,9 @@ Partial Public Class Frm580ForRegisterCalrorio
                         End If
                         _Str_Temp_Web = _Str_Temp_Web.Remove(0, _Indx_Position + 4).Trim
                         ' Dim with an initializer runs on every pass, so this starts at 0 for each
-                        ' row. It is shared by the four sayer pairs. A code name that matches no
-                        ' single domain row therefore keeps whatever an earlier pair in the same
-                        ' row left here, or 0 for the first pair.
+                        ' row. It is shared by the four sayer pairs and set back to 0 before each
+                        ' later pair's lookup, so a code name that matches no single domain row
+                        ' stores 0.
                         Dim _Index_Comvert_Num As Integer = 0
                         Dim objView_Domain_For_Sayer As New DataView
                         ' The list is built once per row and reused by all four pairs; only
@@ -316,6 +316,7 @@ Partial Public Class Frm580ForRegisterCalrorio
                             If _Str_Temp.Replace("<TD>".ToLower, "").Trim = "&nbsp;" Then
                                 objdtrow("CodePardakht_Sayer2") = 0
                             Else
+                                _Index_Comvert_Num = 0
                                 If IsNumeric(_Str_Temp.Replace("<TD>".ToLower, "").Trim) Then
                                     _Index_Comvert_Num = _Str_Temp.Replace("<TD>".ToLower, "").Trim
                                 Else
@@ -359,6 +360,7 @@ Partial Public Class Frm580ForRegisterCalrorio
                             If _Str_Temp.Replace("<TD>".ToLower, "").Trim = "&nbsp;" Then
                                 objdtrow("CodePardakht_Sayer3") = 0
                             Else
+                                _Index_Comvert_Num = 0
                                 If IsNumeric(_Str_Temp.Replace("<TD>".ToLower, "").Trim) Then
                                     _Index_Comvert_Num = _Str_Temp.Replace("<TD>".ToLower, "").Trim
                                 Else
@@ -402,6 +404,7 @@ Partial Public Class Frm580ForRegisterCalrorio
                             If _Str_Temp.Replace("<TD>".ToLower, "").Trim = "&nbsp;" Then
                                 objdtrow("CodePardakht_Sayer4") = 0
                             Else
+                                _Index_Comvert_Num = 0
                                 If IsNumeric(_Str_Temp.Replace("<TD>".ToLower, "").Trim) Then
                                     _Index_Comvert_Num = _Str_Temp.Replace("<TD>".ToLower, "").Trim
                                 Else
