@@ -585,8 +585,11 @@ Partial Public Class Frm580ForRegisterCalrorio
                 End If
 
                 Dim _Var_Tahsil_Odl As String = String.Empty
-                ' These CALRORIO rows are read before the row-count test further down, so _Var_Index
-                ' must already be within objClsTbVares_CalrorioView.Rows here.
+                ' These CALRORIO rows are read before the comparisons further down, so a local heir
+                ' with no CALRORIO row at the same position fails the stage here.
+                If _Var_Index > objClsTbVares_CalrorioView.Rows.Count - 1 Then
+                    _Compare_Contian_Page_Load = False : Exit Function
+                End If
                 _Var_Tahsil_Odl = _FixFarsi_For_Calrorio(IIf(IsDBNull(objClsTbVares_CalrorioView.Rows(_Var_Index)("Danesh_TbVares")), "خیر", objClsTbVares_CalrorioView.Rows(_Var_Index)("Danesh_TbVares")).ToString())
 
                 Dim _Var_Bangi As String = String.Empty
