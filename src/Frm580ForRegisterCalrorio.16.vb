@@ -56,11 +56,11 @@ Partial Public Class Frm580ForRegisterCalrorio
                 FrmMain._Match_Item_By_Calrorio(ClsGlobal._MatchByCalrorio._ReshtehMadrakTasili, "Text_TbXEduField", "ID_TbXEduField", TxtReshteMadrak.Text, New ClsTbXEduFieldAccess()._Search_ClsTbXEduFieldData(New ClsTbXEduFieldData.InfoTable, ClsGlobal._TypeDataBase.None, ""), String.Empty, 0, -1)
             End If
 
-            If IsNothing(CmbMadrakCalrorio.SelectedValue) And TxtMadrak.Text.Length = 0 Then
+            If IsNothing(CmbMadrakCalrorio.SelectedValue) And Not TxtMadrak.Text.Length = 0 Then
                 FrmMain._Match_Item_By_Calrorio(ClsGlobal._MatchByCalrorio._MadrakTasili, "Text_TbXMadrak", "ID_TbXMadrak", TxtMadrak.Text, New ClsTbXMadrakAccess()._Search_ClsTbXMadrakData(New ClsTbXMadrakData.InfoTable, ClsGlobal._TypeDataBase.None, ""), String.Empty, 0, -1)
             End If
 
-            If IsNothing(Cmb_Calrorio_CodeMsodor.SelectedValue) And TxtMsodor.Text.Length = 0 Then
+            If IsNothing(Cmb_Calrorio_CodeMsodor.SelectedValue) And Not TxtMsodor.Text.Length = 0 Then
                 FrmMain._Match_Item_By_Calrorio(ClsGlobal._MatchByCalrorio._City, "TeXt_TbXCity", "ID_TbXCity", TxtMsodor.Text, New ClsTbXCityAccess()._Search_ClsTbXCityData(New ClsTbXCityData.InfoTable, ClsGlobal._TypeDataBase.None, ""), String.Empty, 0, -1)
             End If
 
@@ -163,12 +163,13 @@ Partial Public Class Frm580ForRegisterCalrorio
                     ElseIf DtEjra.Substring(0, 4) > ClsGlobal._CurrentDate.Substring(0, 4) Then
                         MessageBox.Show(" با توجه به تاریخ جاری نرم افزار شما فقط قادر به ثبت اطلاعات فرم های با تاریخ اجرای حداکثر تا سال " & ClsGlobal._CurrentDate.Substring(0, 4) & " می باشید ", "خطا", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1, MessageBoxOptions.DefaultDesktopOnly)
                     ElseIf DtEjra.Substring(0, 4) = ClsGlobal._CurrentDate.Substring(0, 4) And (DtEjra.Substring(5, 2) * 30) + IIf(DtEjra.Substring(5, 2) < 7 And DtEjra.Substring(8, 2) = 31, 30, DtEjra.Substring(8, 2)) - ((ClsGlobal._CurrentDate.Substring(5, 2)) * 30) - IIf(ClsGlobal._CurrentDate.Substring(5, 2) < 7 And ClsGlobal._CurrentDate.Substring(8, 2) = 31, 30, ClsGlobal._CurrentDate.Substring(8, 2)) > ClsGlobal._Max_Days_To_Register_From_CurrentDays Then
-                        ' The limit shown is the current month plus 4, padded to two digits, with
-                        ' day 31 shown as 30. For example, current 1402/05/31 displays 1402/09/30.
+                        ' The limit shown is the current month plus 4, padded to two digits and
+                        ' carried into the next year past month 12, with day 31 shown as 30. For
+                        ' example, current 1402/05/31 displays 1402/09/30 and 1402/10/05 1403/02/05.
                         MessageBox.Show(" در سایت بازنشستگی امکان ثبت اطلاعات احکام و سوابق تا چهار ماه پس از تاریخ " & ClsGlobal._CurrentDate & _
                                     " وجود دارد " & vbCr & _
                                     " شما تنها قادر خواهید بود فرم هایی که تاریخ بازنشستگی آنها حداکثر تا  " & _
-                                    ClsGlobal._CurrentDate.Substring(0, 4) & "/" & IIf(CInt(ClsGlobal._CurrentDate.Substring(5, 2) + 4) < 10, "0", "") & CInt(ClsGlobal._CurrentDate.Substring(5, 2) + 4).ToString & "/" & IIf(ClsGlobal._CurrentDate.Substring(8, 2) = 31, "30", ClsGlobal._CurrentDate.Substring(8, 2)) & _
+                                    (CInt(ClsGlobal._CurrentDate.Substring(0, 4)) + (CInt(ClsGlobal._CurrentDate.Substring(5, 2)) + 3) \ 12).ToString & "/" & IIf(((CInt(ClsGlobal._CurrentDate.Substring(5, 2)) + 3) Mod 12) + 1 < 10, "0", "") & (((CInt(ClsGlobal._CurrentDate.Substring(5, 2)) + 3) Mod 12) + 1).ToString & "/" & IIf(ClsGlobal._CurrentDate.Substring(8, 2) = 31, "30", ClsGlobal._CurrentDate.Substring(8, 2)) & _
                                    " می باشد را ثبت نمایید ", "خطا", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1, MessageBoxOptions.DefaultDesktopOnly)
 
                     Else
