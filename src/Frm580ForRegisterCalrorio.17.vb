@@ -240,7 +240,7 @@ Partial Public Class Frm580ForRegisterCalrorio
             CmbCodePostCalrorio.SelectedValue = _Tmp_CodePostCalrorio
         Else
             If _Loaded Then
-                CmbNamePost.SelectedIndex = -1
+                CmbCodePost.SelectedIndex = -1
                 CmbCodePostCalrorio.SelectedIndex = -1
             End If
         End If
