@@ -99,7 +99,7 @@ Partial Public Class Frm580ForRegisterCalrorio
                 TmrMain.Start()
                 objWebBrowserReadyState = WbrMain.ReadyState
             End If
-        ElseIf WbrMain.ReadyState = WbrMain.ReadyState Then
+        ElseIf WbrMain.ReadyState = WebBrowserReadyState.Uninitialized Then
             If _IS_Prepared_For_Register() And Not _Cancel Then
                 If Not _Click_BtnEdit_Hokm Then
                     _Click_btnOkHokm = False
