@@ -202,8 +202,10 @@ Partial Public Class Frm580ForRegisterCalrorio
 
                                 Return True
                             ElseIf (WbrMain.Document.GetElementById("btnSavabegh").OuterHtml.ToLower.Contains("class=""clsbtn2""") = True) Or (WbrMain.Document.GetElementById("btnSavabegh").OuterHtml.ToLower.Contains("class=".ToLower & "clsbtn2".ToLower) = True) Then
-                                ' If none of btn36 to btn39 is marked active, no level is set. The
-                                ' code falls out of the Select and returns False.
+                                ' If btn36 to btn39 are not all present yet, or none of them is marked
+                                ' active, no level is set. The code falls out of the Select and
+                                ' returns False.
+                                If (IsNothing(WbrMain.Document.GetElementById("btn36Savabegh")) = False And IsNothing(WbrMain.Document.GetElementById("btn37Savabegh")) = False And IsNothing(WbrMain.Document.GetElementById("btn38Savabegh")) = False And IsNothing(WbrMain.Document.GetElementById("btn39Savabegh")) = False) Then
                                 If (WbrMain.Document.GetElementById("btn36Savabegh").OuterHtml.ToLower.Contains("class=""clsbtn2""") = True) Or (WbrMain.Document.GetElementById("btn36Savabegh").OuterHtml.ToLower.Contains("class=".ToLower & "clsbtn2".ToLower) = True) Then
                                     _Counter_Hokm = 0
                                     _Counter_Two = 0
@@ -276,6 +278,7 @@ Partial Public Class Frm580ForRegisterCalrorio
 
                                     Return True
 
+                                End If
                                 End If
 
                             ElseIf (WbrMain.Document.GetElementById("btnMovazzaf").OuterHtml.ToLower.Contains("class=""clsbtn2""") = True) Or (WbrMain.Document.GetElementById("btnMovazzaf").OuterHtml.ToLower.Contains("class=".ToLower & "clsbtn2".ToLower) = True) Then
