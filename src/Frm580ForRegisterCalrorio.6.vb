@@ -386,13 +386,13 @@ Partial Public Class Frm580ForRegisterCalrorio
                                     ' past the row that failed.
                                     While _isTrue_Page_Load And iindex < grdinfo.RecordCount
                                         LblHokm.Text = "در حال بارگزاری اطلاعات ردیف " & ClsGlobal.GetString_Numeric(_Last_index_Insert_Hokm + 1) & " حکم"
-                                        ' CInt rounds the ratio before the multiplication, so the
-                                        ' bar only ever shows 0 or 100. Two of 5 rows gives
-                                        ' CInt(0.4) * 100 = 0, and 3 of 5 gives CInt(0.6) * 100 =
-                                        ' 100. dv_Show.Count is at least 1 here, because this
+                                        ' The ratio is scaled before CInt rounds it, so the bar
+                                        ' shows the steps in between. Two of 5 rows gives
+                                        ' CInt(0.4 * 100) = 40, and 3 of 5 gives 60.
+                                        ' dv_Show.Count is at least 1 here, because this
                                         ' branch requires the counter to be below it, so there is
                                         ' no division by zero.
-                                        PrgHokm.Value = CInt(_Last_index_Insert_Hokm / dv_Show.Count) * 100
+                                        PrgHokm.Value = CInt((_Last_index_Insert_Hokm / dv_Show.Count) * 100)
                                         _Msg_Wait = LblHokm.Text
                                         _Proccess_Wait = PrgHokm.Value
                                         If objFrmWait.IsDisposed Then objFrmWait = New FrmWait
@@ -460,7 +460,7 @@ Partial Public Class Frm580ForRegisterCalrorio
 
                                         While _isTrue_Page_Load And iindex < grdinfo.RecordCount
                                             LblHokm.Text = "در حال بارگزاری اطلاعات ردیف " & ClsGlobal.GetString_Numeric(_Last_index_Insert_Hokm + 1) & " حکم"
-                                            PrgHokm.Value = CInt(_Last_index_Insert_Hokm / dv_Show.Count) * 100
+                                            PrgHokm.Value = CInt((_Last_index_Insert_Hokm / dv_Show.Count) * 100)
                                             _Msg_Wait = LblHokm.Text
                                             _Proccess_Wait = PrgHokm.Value
                                             If objFrmWait.IsDisposed Then objFrmWait = New FrmWait
@@ -501,8 +501,8 @@ Partial Public Class Frm580ForRegisterCalrorio
                                                 _Msg_Wait = LblHokm.Text
                                                 _Proccess_Wait = PrgHokm.Value
                                                 If objFrmWait.IsDisposed Then objFrmWait = New FrmWait
-                                                objFrmWait.LblMsg.Text = Lbl37.Text
-                                                objFrmWait.PgbMain.Value = Prg37.Value
+                                                objFrmWait.LblMsg.Text = LblHokm.Text
+                                                objFrmWait.PgbMain.Value = PrgHokm.Value
                                                 _isTrue_Page_Load = _Compare_Contian_Page_Load(iindex)
                                                 If _isTrue_Page_Load Then _Last_index_Insert_Hokm += 1
                                                 iindex += 1
@@ -791,13 +791,13 @@ Partial Public Class Frm580ForRegisterCalrorio
 
                                                         While _isTrue_Page_Load And iindex < dv_Show36.Count
 
-                                                            Lbl37.Text = "در حال بارگزاری اطلاعات سوابق خدمت هاي پاره وقت ردیف " & ClsGlobal.GetString_Numeric(_Last_index_Insert_One + 1)
-                                                            Prg37.Value = (_Last_index_Insert_One / dv_Show.Count) * 100
+                                                            Lbl36.Text = "در حال بارگزاری اطلاعات سوابق خدمت های دولتي و غيردولتي ردیف " & ClsGlobal.GetString_Numeric(_Last_index_Insert_One + 1)
+                                                            Prg36.Value = (_Last_index_Insert_One / dv_Show.Count) * 100
                                                             _Msg_Wait = Lbl36.Text
                                                             _Proccess_Wait = Prg36.Value
                                                             If objFrmWait.IsDisposed Then objFrmWait = New FrmWait
-                                                            objFrmWait.LblMsg.Text = Lbl37.Text
-                                                            objFrmWait.PgbMain.Value = Prg37.Value
+                                                            objFrmWait.LblMsg.Text = Lbl36.Text
+                                                            objFrmWait.PgbMain.Value = Prg36.Value
 
                                                             _isTrue_Page_Load = _Compare_Contian_Page_Load(iindex)
 
@@ -885,7 +885,7 @@ Partial Public Class Frm580ForRegisterCalrorio
                             If _Last_index_Insert_Two = 0 Then _Last_index_Insert_Two = objClsTbTwo.Rows.Count
 
                             Lbl37.Text = "در حال حذف اطلاعات ردیف " & _Last_index_Insert_Two - objClsTbTwo.Rows.Count + 1 & " سوابق خدمت هاي پاره وقت سایت صندوق بازنشستگی "
-                            Prg37.Value = (objClsTbTwo.Rows.Count / ((_Last_index_Insert_Two - objClsTbTwo.Rows.Count + 1))) * 100
+                            Prg37.Value = ((_Last_index_Insert_Two - objClsTbTwo.Rows.Count + 1) / _Last_index_Insert_Two) * 100
                             If objFrmWait.IsDisposed Then objFrmWait = New FrmWait
                             objFrmWait.LblMsg.Text = Lbl37.Text
                             objFrmWait.PgbMain.Value = Prg37.Value
@@ -1128,7 +1128,7 @@ Partial Public Class Frm580ForRegisterCalrorio
                             If _Last_index_Insert_Three = 0 Then _Last_index_Insert_Three = objClsTbThree.Rows.Count
 
                             Lbl38.Text = "در حال حذف اطلاعات ردیف " & _Last_index_Insert_Three - objClsTbThree.Rows.Count + 1 & " فواصل خدمت سایت صندوق بازنشستگی "
-                            Prg38.Value = (objClsTbThree.Rows.Count / ((_Last_index_Insert_Three + objClsTbThree.Rows.Count) + 1)) * 100
+                            Prg38.Value = ((_Last_index_Insert_Three - objClsTbThree.Rows.Count + 1) / _Last_index_Insert_Three) * 100
                             If objFrmWait.IsDisposed Then objFrmWait = New FrmWait
                             objFrmWait.LblMsg.Text = Lbl38.Text
                             objFrmWait.PgbMain.Value = Prg38.Value
@@ -1278,11 +1278,11 @@ Partial Public Class Frm580ForRegisterCalrorio
                                                     _Register_Level()
                                                     iindex = 0
                                                     While _isTrue_Page_Load And iindex < GrdinfoThree.RecordCount
-                                                        Lbl37.Text = "در حال بارگزاری اطلاعات سوابق خدمت هاي پاره وقت ردیف " & ClsGlobal.GetString_Numeric(_Last_index_Insert_Three + 1)
-                                                        Prg37.Value = (_Last_index_Insert_Three / dv_Show.Count) * 100
+                                                        Lbl38.Text = "در حال بارگزاری اطلاعات فواصل خدمت ردیف " & ClsGlobal.GetString_Numeric(_Last_index_Insert_Three + 1)
+                                                        Prg38.Value = (_Last_index_Insert_Three / dv_Show.Count) * 100
                                                         If objFrmWait.IsDisposed Then objFrmWait = New FrmWait
-                                                        objFrmWait.LblMsg.Text = Lbl37.Text
-                                                        objFrmWait.PgbMain.Value = Prg37.Value
+                                                        objFrmWait.LblMsg.Text = Lbl38.Text
+                                                        objFrmWait.PgbMain.Value = Prg38.Value
 
                                                         _isTrue_Page_Load = _Compare_Contian_Page_Load(iindex)
 
@@ -1360,7 +1360,7 @@ Partial Public Class Frm580ForRegisterCalrorio
                             If _Last_index_Insert_Four = 0 Then _Last_index_Insert_Four = objClsTbFour.Rows.Count
 
                             Lbl39.Text = "در حال حذف اطلاعات ردیف " & ClsGlobal.GetString_Numeric(_Last_index_Insert_Four - objClsTbFour.Rows.Count + 1) & " وضعيت پرداخت کسور سایت صندوق بازنشستگی"
-                            Prg39.Value = (objClsTbFour.Rows.Count / ((_Last_index_Insert_Four - objClsTbFour.Rows.Count) + 1)) * 100
+                            Prg39.Value = ((_Last_index_Insert_Four - objClsTbFour.Rows.Count + 1) / _Last_index_Insert_Four) * 100
                             If objFrmWait.IsDisposed Then objFrmWait = New FrmWait
                             objFrmWait.LblMsg.Text = Lbl39.Text
                             objFrmWait.PgbMain.Value = Prg39.Value
@@ -1583,11 +1583,11 @@ Partial Public Class Frm580ForRegisterCalrorio
                                                 _Register_Level()
                                                 iindex = 0
                                                 While _isTrue_Page_Load And iindex < grdInfoFour.RecordCount
-                                                    Lbl37.Text = "در حال بارگزاری اطلاعات سوابق خدمت هاي پاره وقت ردیف " & ClsGlobal.GetString_Numeric(_Last_index_Insert_Four + 1)
-                                                    Prg37.Value = (_Last_index_Insert_Four / dv_Show.Count) * 100
+                                                    Lbl39.Text = "در حال بارگزاری اطلاعات وضعيت پرداخت کسور ردیف " & ClsGlobal.GetString_Numeric(_Last_index_Insert_Four + 1)
+                                                    Prg39.Value = (_Last_index_Insert_Four / dv_Show.Count) * 100
                                                     If objFrmWait.IsDisposed Then objFrmWait = New FrmWait
-                                                    objFrmWait.LblMsg.Text = Lbl37.Text
-                                                    objFrmWait.PgbMain.Value = Prg37.Value
+                                                    objFrmWait.LblMsg.Text = Lbl39.Text
+                                                    objFrmWait.PgbMain.Value = Prg39.Value
 
                                                     _isTrue_Page_Load = _Compare_Contian_Page_Load(iindex)
 
@@ -1694,7 +1694,7 @@ Partial Public Class Frm580ForRegisterCalrorio
                             If _Last_index_Insert_Vares = 0 Then _Last_index_Insert_Vares = objClsTbVares_CalrorioView.Rows.Count
 
                             LblVares.Text = "در حال حذف اطلاعات ردیف " & ClsGlobal.GetString_Numeric(_Last_index_Insert_Vares - objClsTbVares_CalrorioView.Rows.Count + 1) & " وراث سایت صندوق بازنشستگی"
-                            PrgVares.Value = (objClsTbVares_CalrorioView.Rows.Count / ((_Last_index_Insert_Vares - objClsTbVares_CalrorioView.Rows.Count) + 1)) * 100
+                            PrgVares.Value = ((_Last_index_Insert_Vares - objClsTbVares_CalrorioView.Rows.Count + 1) / _Last_index_Insert_Vares) * 100
                             If objFrmWait.IsDisposed Then objFrmWait = New FrmWait
                             objFrmWait.LblMsg.Text = LblVares.Text
                             objFrmWait.PgbMain.Value = PrgVares.Value
@@ -1902,11 +1902,11 @@ Partial Public Class Frm580ForRegisterCalrorio
 
                                                     While _isTrue_Page_Load And iindex < GrdInfoVares.RecordCount
 
-                                                        Lbl37.Text = "در حال بارگزاری اطلاعات سوابق خدمت هاي پاره وقت ردیف " & ClsGlobal.GetString_Numeric(_Last_index_Insert_Vares + 1)
-                                                        Prg37.Value = (_Last_index_Insert_Vares / dv_Show.Count) * 100
+                                                        LblVares.Text = "در حال بارگزاری اطلاعات وراث ردیف " & ClsGlobal.GetString_Numeric(_Last_index_Insert_Vares + 1)
+                                                        PrgVares.Value = (_Last_index_Insert_Vares / dv_Show.Count) * 100
                                                         If objFrmWait.IsDisposed Then objFrmWait = New FrmWait
-                                                        objFrmWait.LblMsg.Text = Lbl37.Text
-                                                        objFrmWait.PgbMain.Value = Prg37.Value
+                                                        objFrmWait.LblMsg.Text = LblVares.Text
+                                                        objFrmWait.PgbMain.Value = PrgVares.Value
 
                                                         _isTrue_Page_Load = _Compare_Contian_Page_Load(iindex)
 
@@ -1992,7 +1992,9 @@ Partial Public Class Frm580ForRegisterCalrorio
                     MsgBox("مستدعی است نسبت به بررسی مجدد اطلاعات در سامانه جمع آوری اطلاعات حقوق صندوق بازنشستگی کشوری اقدام و پس از انجام این امر ، ثبت نهایی را انجام دهید  ", MsgBoxStyle.Information, "")
                     ' LnkCalrorio is enabled again so the user can return to the site section.
                     LnkCalrorio.Enabled = True
-                    WbrMain.Document.GetElementById("HyperLink3").InvokeMember("Click")
+                    If Not IsNothing(WbrMain.Document.GetElementById("HyperLink3")) Then
+                        WbrMain.Document.GetElementById("HyperLink3").InvokeMember("Click")
+                    End If
 
                     'Update registercspf
                     Dim objInfo As New ClsTbH580Data.InfoTable
