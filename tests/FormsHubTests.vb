@@ -133,6 +133,16 @@ Public Class FormsHubTests
         Assert.Equal({CInt(_Kind) & " " & _Code}, DraftsListed())
     End Sub
 
+    ' The 5-1 form's decree search with its start date left empty takes the person's decrees up
+    ' to the end date.
+    <Fact>
+    Public Sub FiveOneDecreesWithoutStartDate()
+        Call New ClsTbHokmsAccess()._Insert(New ClsTbHokms.InfoTable With {._Id_TbPrs = Prs(0), ._DtEjra = "1403/02/01", ._DtSodor = "1403/02/01", ._State = ClsGlobal._StateHokm._New, ._TypeHokm = 1, ._Serial = 1, ._SnHokm = "100"})
+        Dim v = New ClsTbHokmsAccess()._Search_ClsTbHokmsFormFiveOneView(New ClsTbHokmsFormFiveOneView.InfoTable With {._DtEnd = "1403/06/31", ._Id_TbPrs = Prs(0),
+            ._State = ClsGlobal._StateHokm._New, ._Selection = ClsTbHokmsFormFiveOneView.Selection._For_Current_Vaghfe_Holm}, Nothing, True)
+        Assert.Equal({"100"}, v.Rows.Cast(Of DataRow).Select(Function(r) CStr(r("SnHokm"))))
+    End Sub
+
     ' A draft opened to correct (BtnPishEditHokmBaz) brings its kind and date to the hub, whose OK
     ' then opens the draft's stage form; with the setting that shows the history of forms too.
     <Theory>
