@@ -165,6 +165,21 @@ Public Class ExcelImportTests
         End Try
     End Sub
 
+    ' A decree item's small score, which a Persian system writes "1/5E-05", is stored by the
+    ' import's insert as its value.
+    <Fact>
+    Public Sub SmallScoreOfADecreeItemIsStoredAsItsValue()
+        TestEnv.Fresh()
+        Dim c = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("fa-IR")
+        Try
+            Call New ClsTbInputDetailAllHokmAccess()._Insert(New ClsTbInputDetailAllHokmData.InfoTable With {._ID_TbPrs = 1, ._Serial = 7, ._CodePardakht = 1, ._Fi = 5000, ._Score = 0.000015}, ClsGlobal._TypeDataBase.FromTemp, "")
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = c
+        End Try
+        Assert.Equal(0.000015, CDbl(TestEnv.Rows("Select Col380 From Tb77", ClsGlobal._TypeDataBase.FromTemp).Rows(0)(0)), 11)
+    End Sub
+
     ' The full decree rows are stored, then FrmPrepaeAhkam opens to prepare them.
     <Fact>
     Public Sub FullDecreeRowsGoOnToPreparation()
