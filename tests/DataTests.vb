@@ -9,4 +9,17 @@ Public Class DataTests
         Assert.Null(ClsTbMantagheData._AddColumns(ClsTbMantagheData._ID_TbMantaghe))
         Assert.Equal(ClsTbMantagheData._CodeMantaghe, ClsTbMantagheData._GetStringName(ClsTbMantagheData._GetStringName("codemantaghe")))
     End Sub
+
+    ' FrmPrepaeAhkam's copy of a person's decree rows (Tb37 paired with Tb77) into Tb63.
+    <Fact>
+    Public Sub PersonsDecreeRowsAreCopiedForPreparation()
+        TestEnv.Fresh()
+        Dim d As New ClsDataBase
+        d._StrSql = "Insert into Tb37 (Col381, Col383, Col606, Col378) values (1001, 1, 7, '13950101')"
+        Assert.True(d._ExecuteData())
+        d._StrSql = "Insert into Tb77 (Col1059, Col383, Col1061, Col377, Col379) values (1001, 1, 7, 1, 5000)"
+        Assert.True(d._ExecuteData())
+        Assert.Equal(1L, New ClsTbItemHokmBazneshastegiTempAccess()._Insert_Prs(1001))
+        Assert.Equal(1, TestEnv.Rows("Select * From Tb63 Where Col704 = '1001'").Rows.Count)
+    End Sub
 End Class
