@@ -245,6 +245,19 @@ Public Class Main3Tests
         Assert.Equal(CLng(t.Rows(0)("ID_TbXCity")), FrmMain._Match_Item_By_Calrorio(ClsGlobal._MatchByCalrorio._City, "TeXt_TbXCity", "ID_TbXCity", "Qal'eh", t, String.Empty, 0, -1))
     End Sub
 
+    ' A base-table row received with no field filled changes nothing: no statement is sent, so no
+    ' database error is shown, and False comes back as from _Insert's -1.
+    <Fact>
+    Public Sub PensionFundRowWithNoFieldSendsNoUpdate()
+        TestEnv.Fresh()
+        Assert.False(New ClsTbXCityAccess()._Update(New ClsTbXCityData.InfoTable With {._ID_TbXCity = 1}))
+        Assert.False(New ClsTbXHokmAccess()._Update(New ClsTbXHokmData.InfoTable With {._ID_TbXHokm = 1}))
+        Assert.False(New ClsTbXRastehAccess()._Update(New ClsTbXRastehData.InfoTable With {._ID_TbXRasteh = 1}))
+        Assert.False(New ClsTbXPostAccess()._Update(New ClsTbXPostData.InfoTable With {._ID_TbXPost = 1}))
+        Assert.False(New ClsTbXDecAccess()._Update(New ClsTbXDecData.InfoTable With {._ID_TbXDec = 1}))
+        Assert.Empty(TestEnv.Messages)
+    End Sub
+
     ' Backup writes a copy of the database to the user's last backup folder; restore brings that
     ' copy back over later changes; the demo preparation runs the database update on the personnel
     ' server's demo database, which is not reachable here.
