@@ -115,7 +115,9 @@ Public Class Main3Tests
     Public Sub SendWritesTheFileAndReceiveReadsIt()
         TestEnv.Fresh()
         TestEnv.SignIn(42, 43)
-        Person("1001", ClsGlobal._StateHokm._New)
+        Dim id = Person("1001", ClsGlobal._StateHokm._New)
+        ' A Form 580 decree row of his travels with him, degree and all.
+        Call New ClsTbInputRowHokm_ForForm580Access()._Insert(New ClsTbInputRowHokm_ForForm580Data.InfoTable With {._ID_TbPrs = id, ._Serial = 1, ._Madrak = "Lisans"})
         Dim file = Path.Combine(Dir, "send.kdb")
         Dim m = TestEnv.OpenMain()
         Try
@@ -142,6 +144,7 @@ Public Class Main3Tests
             Run(m, "BtnRecive_Data_From_Lower", Sub(f) FileName(f, file))
             Assert.Equal("Karimi1001", New ClsPrsAccess()._Search(New ClsPrs.InfoTable, ClsGlobal._TypeDataBase.None, "").Rows(0)("Family"))
             Assert.Equal(1, TestEnv.Rows("Select * From Tb32").Rows.Count)
+            Assert.Equal({"Lisans"}, New ClsTbInputRowHokm_ForForm580Access()._Search_ClsTbInputRowHokm_ForForm580Data(New ClsTbInputRowHokm_ForForm580Data.InfoTable).Rows.Cast(Of DataRow).Select(Function(r) r("Madrak").ToString()))
         Finally
             m.Close()
         End Try
