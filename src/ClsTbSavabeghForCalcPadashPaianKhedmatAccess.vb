@@ -265,21 +265,22 @@ Public Class ClsTbSavabeghForCalcPadashPaianKhedmatAccess
 				' still land in the same _db lists as the outer statement.
 				_db._StrSql &= "( Select " & ClsTbSavabeghForCalcPadashPaianKhedmatData._GetSqlCommand(_Type_Value_Return._Select_Source_By_DecryptByPassPhrase, False) & " From Tb119"
 				If ._Days_TbSavabeghForCalcPadashPaianKhedmat <> 0 Then _Sql &= _GetString_DecryptByPassPhrase("Col2371", "Days_TbSavabeghForCalcPadashPaianKhedmat", _TypeItem._Select_Condition, False) : _db._lstParameterName.Add("@Days_TbSavabeghForCalcPadashPaianKhedmat") : _db._lstParameterValue.Add(._Days_TbSavabeghForCalcPadashPaianKhedmat)
-				' In Visual Basic CInt(True) is -1 and CInt(False) is 0, so the flag is sent as an
-				' integer here rather than as a Boolean.
-				If ._CalcInGhanon_TbSavabeghForCalcPadashPaianKhedmat Or ._Update_CalcInGhanon_TbSavabeghForCalcPadashPaianKhedmat = _Updated._Yes Then _Sql &= IIf(_Sql <> String.Empty, " and ", String.Empty) : _Sql &= _GetString_DecryptByPassPhrase("Col2374", "CalcInGhanon_TbSavabeghForCalcPadashPaianKhedmat", _TypeItem._Select_Condition, False) : _db._lstParameterName.Add("@CalcInGhanon_TbSavabeghForCalcPadashPaianKhedmat") : _db._lstParameterValue.Add(CInt(._CalcInGhanon_TbSavabeghForCalcPadashPaianKhedmat))
+				' The flag is sent as a Boolean, as in _Search, so a set flag matches the stored
+				' value 1 whatever non-zero number it holds.
+				If ._CalcInGhanon_TbSavabeghForCalcPadashPaianKhedmat Or ._Update_CalcInGhanon_TbSavabeghForCalcPadashPaianKhedmat = _Updated._Yes Then _Sql &= IIf(_Sql <> String.Empty, " and ", String.Empty) : _Sql &= _GetString_DecryptByPassPhrase("Col2374", "CalcInGhanon_TbSavabeghForCalcPadashPaianKhedmat", _TypeItem._Select_Condition, False) : _db._lstParameterName.Add("@CalcInGhanon_TbSavabeghForCalcPadashPaianKhedmat") : _db._lstParameterValue.Add(CBool(._CalcInGhanon_TbSavabeghForCalcPadashPaianKhedmat))
 				If ._ID_TbSavabeghForCalcPadashPaianKhedmat <> 0 Then _Sql &= IIf(_Sql <> String.Empty, " and ", String.Empty) : _Sql &= "Col2369" & "=@ID_TbSavabeghForCalcPadashPaianKhedmat" : _db._lstParameterName.Add("@ID_TbSavabeghForCalcPadashPaianKhedmat") : _db._lstParameterValue.Add(._ID_TbSavabeghForCalcPadashPaianKhedmat)
 				If ._Id_TbPrs <> 0 Then _Sql &= IIf(_Sql <> String.Empty, " and ", String.Empty) : _Sql &= _GetString_DecryptByPassPhrase("Col2177", "Id_TbPrs", _TypeItem._Select_Condition, False) : _db._lstParameterName.Add("@Id_TbPrs") : _db._lstParameterValue.Add(._Id_TbPrs)
 				If ._ID_TbSavabeghForCalcPadashPaianKhedmat_Transfer <> 0 Then _Sql &= IIf(_Sql <> String.Empty, " and ", String.Empty) : _Sql &= _GetString_DecryptByPassPhrase("Col2380", "ID_TbSavabeghForCalcPadashPaianKhedmat_Transfer", _TypeItem._Select_Condition, False) : _db._lstParameterName.Add("@ID_TbSavabeghForCalcPadashPaianKhedmat_Transfer") : _db._lstParameterValue.Add(._ID_TbSavabeghForCalcPadashPaianKhedmat_Transfer)
 				If ._Month_TbSavabeghForCalcPadashPaianKhedmat <> 0 Then _Sql &= IIf(_Sql <> String.Empty, " and ", String.Empty) : _Sql &= _GetString_DecryptByPassPhrase("Col2372", "Month_TbSavabeghForCalcPadashPaianKhedmat", _TypeItem._Select_Condition, False) : _db._lstParameterName.Add("@Month_TbSavabeghForCalcPadashPaianKhedmat") : _db._lstParameterValue.Add(._Month_TbSavabeghForCalcPadashPaianKhedmat)
-				If ._CalcByOptions_TbSavabeghForCalcPadashPaianKhedmat Or ._Update_CalcByOptions_TbSavabeghForCalcPadashPaianKhedmat = _Updated._Yes Then _Sql &= IIf(_Sql <> String.Empty, " and ", String.Empty) : _Sql &= _GetString_DecryptByPassPhrase("Col2375", "CalcByOptions_TbSavabeghForCalcPadashPaianKhedmat", _TypeItem._Select_Condition, False) : _db._lstParameterName.Add("@CalcByOptions_TbSavabeghForCalcPadashPaianKhedmat") : _db._lstParameterValue.Add(CInt(._CalcByOptions_TbSavabeghForCalcPadashPaianKhedmat))
+				If ._CalcByOptions_TbSavabeghForCalcPadashPaianKhedmat Or ._Update_CalcByOptions_TbSavabeghForCalcPadashPaianKhedmat = _Updated._Yes Then _Sql &= IIf(_Sql <> String.Empty, " and ", String.Empty) : _Sql &= _GetString_DecryptByPassPhrase("Col2375", "CalcByOptions_TbSavabeghForCalcPadashPaianKhedmat", _TypeItem._Select_Condition, False) : _db._lstParameterName.Add("@CalcByOptions_TbSavabeghForCalcPadashPaianKhedmat") : _db._lstParameterValue.Add(CBool(._CalcByOptions_TbSavabeghForCalcPadashPaianKhedmat))
 				If Not ._Sharhe_TbSavabeghForCalcPadashPaianKhedmat.Trim = String.Empty Then _Sql &= IIf(_Sql <> String.Empty, " and ", String.Empty) : _Sql &= "(" : _Sql &= _GetString_DecryptByPassPhrase("Col2370", "Sharhe_TbSavabeghForCalcPadashPaianKhedmat", _TypeItem._Select_Condition, False) : _Sql &= " or " : _Sql &= _GetString_DecryptByPassPhrase("Col2370", "Sharhe_TbSavabeghForCalcPadashPaianKhedmat_1", _TypeItem._Select_Condition, False) : _Sql &= ")" : _db._lstParameterName.Add("@Sharhe_TbSavabeghForCalcPadashPaianKhedmat") : _db._lstParameterValue.Add(._Sharhe_TbSavabeghForCalcPadashPaianKhedmat.Trim) : _db._lstParameterName.Add("@Sharhe_TbSavabeghForCalcPadashPaianKhedmat_1") : _db._lstParameterValue.Add(_FixFarsi(._Sharhe_TbSavabeghForCalcPadashPaianKhedmat.Trim))
 				If ._Years_TbSavabeghForCalcPadashPaianKhedmat <> 0 Then _Sql &= IIf(_Sql <> String.Empty, " and ", String.Empty) : _Sql &= _GetString_DecryptByPassPhrase("Col2373", "Years_TbSavabeghForCalcPadashPaianKhedmat", _TypeItem._Select_Condition, False) : _db._lstParameterName.Add("@Years_TbSavabeghForCalcPadashPaianKhedmat") : _db._lstParameterValue.Add(._Years_TbSavabeghForCalcPadashPaianKhedmat)
-				If ._CalcByUser_TbSavabeghForCalcPadashPaianKhedmat Or ._Update_CalcByUser_TbSavabeghForCalcPadashPaianKhedmat = _Updated._Yes Then _Sql &= IIf(_Sql <> String.Empty, " and ", String.Empty) : _Sql &= _GetString_DecryptByPassPhrase("Col2376", "CalcByUser_TbSavabeghForCalcPadashPaianKhedmat", _TypeItem._Select_Condition, False) : _db._lstParameterName.Add("@CalcByUser_TbSavabeghForCalcPadashPaianKhedmat") : _db._lstParameterValue.Add(CInt(._CalcByUser_TbSavabeghForCalcPadashPaianKhedmat))
+				If ._CalcByUser_TbSavabeghForCalcPadashPaianKhedmat Or ._Update_CalcByUser_TbSavabeghForCalcPadashPaianKhedmat = _Updated._Yes Then _Sql &= IIf(_Sql <> String.Empty, " and ", String.Empty) : _Sql &= _GetString_DecryptByPassPhrase("Col2376", "CalcByUser_TbSavabeghForCalcPadashPaianKhedmat", _TypeItem._Select_Condition, False) : _db._lstParameterName.Add("@CalcByUser_TbSavabeghForCalcPadashPaianKhedmat") : _db._lstParameterValue.Add(CBool(._CalcByUser_TbSavabeghForCalcPadashPaianKhedmat))
 				If ._ID_TbHPadashPaianKhedmatVaZakhireMorkhasi <> 0 Then _Sql &= IIf(_Sql <> String.Empty, " and ", String.Empty) : _Sql &= _GetString_DecryptByPassPhrase("Col2378", "ID_TbHPadashPaianKhedmatVaZakhireMorkhasi", _TypeItem._Select_Condition, False) : _db._lstParameterName.Add("@ID_TbHPadashPaianKhedmatVaZakhireMorkhasi") : _db._lstParameterValue.Add(._ID_TbHPadashPaianKhedmatVaZakhireMorkhasi)
 				If ._ID_TBUser_TbSavabeghForCalcPadashPaianKhedmat <> 0 Then _Sql &= IIf(_Sql <> String.Empty, " and ", String.Empty) : _Sql &= _GetString_DecryptByPassPhrase("Col2379", "ID_TbUser", _TypeItem._Select_Condition, False) : _db._lstParameterName.Add("@ID_TbUser") : _db._lstParameterValue.Add(._ID_TBUser_TbSavabeghForCalcPadashPaianKhedmat)
 				If Not IsNothing(_lst) AndAlso _lst.Count <> 0 Then
 					_Sql &= IIf(_Sql <> String.Empty, " and ", String.Empty)
+					_Sql &= " convert(nvarchar(MAX),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Tb119.Col2378)) in ( " & _lst(0)
 					For i As Integer = 1 To _lst.Count - 1
 						_Sql &= "," & _lst(i)
 					Next
@@ -291,19 +292,20 @@ Public Class ClsTbSavabeghForCalcPadashPaianKhedmatAccess
 			Else
 				_db._StrSql &= "( Select " & ClsTbSavabeghForCalcPadashPaianKhedmatData._GetSqlCommand(_Type_Value_Return._Select_Source_By_Caption, False) & " From Tb119"
 				If ._Days_TbSavabeghForCalcPadashPaianKhedmat <> 0 Then _Sql &= "Col2371" & "=@Days_TbSavabeghForCalcPadashPaianKhedmat" : _db._lstParameterName.Add("@Days_TbSavabeghForCalcPadashPaianKhedmat") : _db._lstParameterValue.Add(._Days_TbSavabeghForCalcPadashPaianKhedmat)
-				If ._CalcInGhanon_TbSavabeghForCalcPadashPaianKhedmat Or ._Update_CalcInGhanon_TbSavabeghForCalcPadashPaianKhedmat = _Updated._Yes Then _Sql &= IIf(_Sql <> String.Empty, " and ", String.Empty) : _Sql &= "Col2374" & "=@CalcInGhanon_TbSavabeghForCalcPadashPaianKhedmat" : _db._lstParameterName.Add("@CalcInGhanon_TbSavabeghForCalcPadashPaianKhedmat") : _db._lstParameterValue.Add(CInt(._CalcInGhanon_TbSavabeghForCalcPadashPaianKhedmat))
+				If ._CalcInGhanon_TbSavabeghForCalcPadashPaianKhedmat Or ._Update_CalcInGhanon_TbSavabeghForCalcPadashPaianKhedmat = _Updated._Yes Then _Sql &= IIf(_Sql <> String.Empty, " and ", String.Empty) : _Sql &= "Col2374" & "=@CalcInGhanon_TbSavabeghForCalcPadashPaianKhedmat" : _db._lstParameterName.Add("@CalcInGhanon_TbSavabeghForCalcPadashPaianKhedmat") : _db._lstParameterValue.Add(CBool(._CalcInGhanon_TbSavabeghForCalcPadashPaianKhedmat))
 				If ._ID_TbSavabeghForCalcPadashPaianKhedmat <> 0 Then _Sql &= IIf(_Sql <> String.Empty, " and ", String.Empty) : _Sql &= "Col2369" & "=@ID_TbSavabeghForCalcPadashPaianKhedmat" : _db._lstParameterName.Add("@ID_TbSavabeghForCalcPadashPaianKhedmat") : _db._lstParameterValue.Add(._ID_TbSavabeghForCalcPadashPaianKhedmat)
 				If ._Id_TbPrs <> 0 Then _Sql &= IIf(_Sql <> String.Empty, " and ", String.Empty) : _Sql &= "Col2177" & "=@Id_TbPrs" : _db._lstParameterName.Add("@Id_TbPrs") : _db._lstParameterValue.Add(._Id_TbPrs)
 				If ._ID_TbSavabeghForCalcPadashPaianKhedmat_Transfer <> 0 Then _Sql &= IIf(_Sql <> String.Empty, " and ", String.Empty) : _Sql &= "Col2380" & "=@ID_TbSavabeghForCalcPadashPaianKhedmat_Transfer" : _db._lstParameterName.Add("@ID_TbSavabeghForCalcPadashPaianKhedmat_Transfer") : _db._lstParameterValue.Add(._ID_TbSavabeghForCalcPadashPaianKhedmat_Transfer)
 				If ._Month_TbSavabeghForCalcPadashPaianKhedmat <> 0 Then _Sql &= IIf(_Sql <> String.Empty, " and ", String.Empty) : _Sql &= "Col2372" & "=@Month_TbSavabeghForCalcPadashPaianKhedmat" : _db._lstParameterName.Add("@Month_TbSavabeghForCalcPadashPaianKhedmat") : _db._lstParameterValue.Add(._Month_TbSavabeghForCalcPadashPaianKhedmat)
-				If ._CalcByOptions_TbSavabeghForCalcPadashPaianKhedmat Or ._Update_CalcByOptions_TbSavabeghForCalcPadashPaianKhedmat = _Updated._Yes Then _Sql &= IIf(_Sql <> String.Empty, " and ", String.Empty) : _Sql &= "Col2375" & "=@CalcByOptions_TbSavabeghForCalcPadashPaianKhedmat" : _db._lstParameterName.Add("@CalcByOptions_TbSavabeghForCalcPadashPaianKhedmat") : _db._lstParameterValue.Add(CInt(._CalcByOptions_TbSavabeghForCalcPadashPaianKhedmat))
+				If ._CalcByOptions_TbSavabeghForCalcPadashPaianKhedmat Or ._Update_CalcByOptions_TbSavabeghForCalcPadashPaianKhedmat = _Updated._Yes Then _Sql &= IIf(_Sql <> String.Empty, " and ", String.Empty) : _Sql &= "Col2375" & "=@CalcByOptions_TbSavabeghForCalcPadashPaianKhedmat" : _db._lstParameterName.Add("@CalcByOptions_TbSavabeghForCalcPadashPaianKhedmat") : _db._lstParameterValue.Add(CBool(._CalcByOptions_TbSavabeghForCalcPadashPaianKhedmat))
 				If Not ._Sharhe_TbSavabeghForCalcPadashPaianKhedmat.Trim = String.Empty Then _Sql &= IIf(_Sql <> String.Empty, " and ", String.Empty) : _Sql &= "(" : _Sql &= "Col2370" & "=@Sharhe_TbSavabeghForCalcPadashPaianKhedmat" : _Sql &= " or " : _Sql &= "Col2370" & "=@Sharhe_TbSavabeghForCalcPadashPaianKhedmat_1" : _Sql &= ")" : _db._lstParameterName.Add("@Sharhe_TbSavabeghForCalcPadashPaianKhedmat") : _db._lstParameterValue.Add(._Sharhe_TbSavabeghForCalcPadashPaianKhedmat.Trim) : _db._lstParameterName.Add("@Sharhe_TbSavabeghForCalcPadashPaianKhedmat_1") : _db._lstParameterValue.Add(_FixFarsi(._Sharhe_TbSavabeghForCalcPadashPaianKhedmat.Trim))
 				If ._Years_TbSavabeghForCalcPadashPaianKhedmat <> 0 Then _Sql &= IIf(_Sql <> String.Empty, " and ", String.Empty) : _Sql &= "Col2373" & "=@Years_TbSavabeghForCalcPadashPaianKhedmat" : _db._lstParameterName.Add("@Years_TbSavabeghForCalcPadashPaianKhedmat") : _db._lstParameterValue.Add(._Years_TbSavabeghForCalcPadashPaianKhedmat)
-				If ._CalcByUser_TbSavabeghForCalcPadashPaianKhedmat Or ._Update_CalcByUser_TbSavabeghForCalcPadashPaianKhedmat = _Updated._Yes Then _Sql &= IIf(_Sql <> String.Empty, " and ", String.Empty) : _Sql &= "Col2376" & "=@CalcByUser_TbSavabeghForCalcPadashPaianKhedmat" : _db._lstParameterName.Add("@CalcByUser_TbSavabeghForCalcPadashPaianKhedmat") : _db._lstParameterValue.Add(CInt(._CalcByUser_TbSavabeghForCalcPadashPaianKhedmat))
+				If ._CalcByUser_TbSavabeghForCalcPadashPaianKhedmat Or ._Update_CalcByUser_TbSavabeghForCalcPadashPaianKhedmat = _Updated._Yes Then _Sql &= IIf(_Sql <> String.Empty, " and ", String.Empty) : _Sql &= "Col2376" & "=@CalcByUser_TbSavabeghForCalcPadashPaianKhedmat" : _db._lstParameterName.Add("@CalcByUser_TbSavabeghForCalcPadashPaianKhedmat") : _db._lstParameterValue.Add(CBool(._CalcByUser_TbSavabeghForCalcPadashPaianKhedmat))
 				If ._ID_TbHPadashPaianKhedmatVaZakhireMorkhasi <> 0 Then _Sql &= IIf(_Sql <> String.Empty, " and ", String.Empty) : _Sql &= "Col2378" & "=@ID_TbHPadashPaianKhedmatVaZakhireMorkhasi" : _db._lstParameterName.Add("@ID_TbHPadashPaianKhedmatVaZakhireMorkhasi") : _db._lstParameterValue.Add(._ID_TbHPadashPaianKhedmatVaZakhireMorkhasi)
 				If ._ID_TBUser_TbSavabeghForCalcPadashPaianKhedmat <> 0 Then _Sql &= IIf(_Sql <> String.Empty, " and ", String.Empty) : _Sql &= "Col2379" & "=@ID_TbUser" : _db._lstParameterName.Add("@ID_TbUser") : _db._lstParameterValue.Add(._ID_TBUser_TbSavabeghForCalcPadashPaianKhedmat)
 				If Not IsNothing(_lst) AndAlso _lst.Count <> 0 Then
 					_Sql &= IIf(_Sql <> String.Empty, " and ", String.Empty)
+					_Sql &= "Tb119.Col2378 in ( " & _lst(0)
 					For i As Integer = 1 To _lst.Count - 1
 						_Sql &= "," & _lst(i)
 					Next
@@ -668,14 +670,14 @@ Public Class ClsTbSavabeghForCalcPadashPaianKhedmatAccess
 	Public Function _Delete_List(ByVal _lst As List(Of Long), ByVal _Nserial As String, Optional ByVal _Var_TypeDataBase As _TypeDataBase = _TypeDataBase.None, Optional ByVal _StrPath As String = "") As Boolean
 		Dim _db As New ClsDataBase
 		_db._StrSql &= " Delete From Tb119"
-		If _Current_DataBase = _TypeDataBase.Network Or _Current_DataBase = _TypeDataBase.Local_SqlExperss Then
+		If _Var_TypeDataBase = _TypeDataBase.None And (_Current_DataBase = _TypeDataBase.Network Or _Current_DataBase = _TypeDataBase.Local_SqlExperss) Then
 			_db._StrSql &= " Where " & _GetString_DecryptByPassPhrase("Col2177", "Id_TbPrs", _TypeItem._Select_Condition, False)
 		Else
 			_db._StrSql &= " Where Col2177=@Id_TbPrs"
 		End If
 		_db._lstParameterName.Add("@Id_TbPrs")
 		_db._lstParameterValue.Add(_Nserial)
-		If _lst.Count = 0 Then Return _db._ExecuteData
+		If _lst.Count = 0 Then Return _db._ExecuteData(_Var_TypeDataBase, _StrPath)
 		' The kept ids are written into the text as numbers. Col2369 is plain, so no decryption is
 		' needed here.
 		_db._StrSql &= " and Col2369 not in ("
@@ -684,7 +686,7 @@ Public Class ClsTbSavabeghForCalcPadashPaianKhedmatAccess
 			_db._StrSql &= "," & _lst(i)
 		Next
 		_db._StrSql &= " ) "
-		Return _db._ExecuteData
+		Return _db._ExecuteData(_Var_TypeDataBase, _StrPath)
 	End Function
 	''' <summary>
 	''' Deletes every row linked to one header id in Col2378.
@@ -720,7 +722,7 @@ Public Class ClsTbSavabeghForCalcPadashPaianKhedmatAccess
 			_db._StrSql &= " Not in(Select Col2316 From Tb117"
 			_db._StrSql &= " ) And Col2378  Is  NOT NULL)"
 		End If
-		Return _db._ExecuteData()
+		Return _db._ExecuteData(_Var_TypeDataBase, _StrPath)
 	End Function
 	''' <summary>
 	''' Deletes rows whose person id is not in Tb22.Col170. It runs against the Transfer database at
