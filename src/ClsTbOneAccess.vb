@@ -168,14 +168,16 @@ Public Class ClsTbOneAccess
                     Add = True
                     Str &= " convert(nvarchar(MAX),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Col817)) IS  NULL "
             End Select
-            ' Overlap search: three OR'd cases keep a record whose start/end fall in the range.
+            ' Overlap search: four OR'd cases keep a record whose span meets the range.
             ' Case one: the record lies wholly inside [@StartDate_TbOne, @EndDate_TbOne]. Case
             ' two: it starts on or before the range start and ends inside the range. Case three:
-            ' it starts inside the range and ends on or after the range end. Both sides are
+            ' it starts inside the range and ends on or after the range end. Case four: it starts
+            ' on or before the range start and ends on or after the range end. Both sides are
             ' compared as integers of the form yyyymmdd rather than as text.
             If _ClsInfo._Selected = ClsGlobal._Select_Date._Hamposhani Then
                 ' The separator here is decided by whether Str already has text, not by Add.
                 Str += IIf(Str <> String.Empty, " And ", String.Empty)
+                Add = True
                 Str &= "(( "
                 ' SQL substring is 1-based, so positions 1-4, 6-2 and 9-2 read the same characters
                 ' as .NET Substring(0,4), (5,2) and (8,2) below. Stored dates must keep that fixed
@@ -214,6 +216,16 @@ Public Class ClsTbOneAccess
                 Str &= "+substring(convert(nvarchar(MAX),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Col180)),6,2)*100 "
                 Str &= "+substring(convert(nvarchar(MAX),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Col180)),9,2)"
                 Str &= "<=@EndDate_TbOne"
+                Str &= " And "
+                Str &= "substring(convert(nvarchar(MAX),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Col181)),1,4)*10000 "
+                Str &= "+substring(convert(nvarchar(MAX),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Col181)),6,2)*100 "
+                Str &= "+substring(convert(nvarchar(MAX),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Col181)),9,2)"
+                Str &= ">=@EndDate_TbOne"
+                Str &= ") or ("
+                Str &= "substring(convert(nvarchar(MAX),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Col180)),1,4)*10000 "
+                Str &= "+substring(convert(nvarchar(MAX),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Col180)),6,2)*100 "
+                Str &= "+substring(convert(nvarchar(MAX),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Col180)),9,2)"
+                Str &= "<=@StartDate_TbOne"
                 Str &= " And "
                 Str &= "substring(convert(nvarchar(MAX),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Col181)),1,4)*10000 "
                 Str &= "+substring(convert(nvarchar(MAX),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Col181)),6,2)*100 "
@@ -390,6 +402,7 @@ Public Class ClsTbOneAccess
             End If
             If _ClsInfo._Selected = ClsGlobal._Select_Date._Hamposhani Then
                 Str += IIf(Str <> String.Empty, " And ", String.Empty)
+                Add = True
                 Str &= "(( "
                 Str &= "substring(Col180,1,4)*10000 "
                 Str &= "+substring(Col180,6,2)*100 "
@@ -425,6 +438,16 @@ Public Class ClsTbOneAccess
                 Str &= "+substring(Col180,6,2)*100 "
                 Str &= "+substring(Col180,9,2)"
                 Str &= "<=@EndDate_TbOne"
+                Str &= " And "
+                Str &= "substring(Col181,1,4)*10000 "
+                Str &= "+substring(Col181,6,2)*100 "
+                Str &= "+substring(Col181,9,2)"
+                Str &= ">=@EndDate_TbOne"
+                Str &= ") or ("
+                Str &= "substring(Col180,1,4)*10000 "
+                Str &= "+substring(Col180,6,2)*100 "
+                Str &= "+substring(Col180,9,2)"
+                Str &= "<=@StartDate_TbOne"
                 Str &= " And "
                 Str &= "substring(Col181,1,4)*10000 "
                 Str &= "+substring(Col181,6,2)*100 "
@@ -881,7 +904,7 @@ Public Class ClsTbOneAccess
                 X._lstParameterName.Add("@Days_TbOne")
                 X._lstParameterValue.Add(_ClsInfo._Days)
             End If
-            If _ClsInfo._DaysBime <> 0 Or _ClsInfo._Update_DaysBime = ClsGlobal._Updated._No Then
+            If _ClsInfo._DaysBime <> 0 Or _ClsInfo._Update_DaysBime = ClsGlobal._Updated._Yes Then
                 If Add Then
                     Str &= ","
                     Str_Vlue &= ","
@@ -1529,14 +1552,14 @@ Public Class ClsTbOneAccess
     Public Function _Delete_List(ByVal _lst As List(Of Long), ByVal _Nserial As String, Optional ByVal _Var_TypeDataBase As ClsGlobal._TypeDataBase = ClsGlobal._TypeDataBase.None, Optional ByVal _StrPath As String = "") As Boolean
         Dim X As New ClsDataBase
         X._StrSql &= " Delete From Tb23"
-        If ClsGlobal._Current_DataBase = ClsGlobal._TypeDataBase.Network Or ClsGlobal._Current_DataBase = ClsGlobal._TypeDataBase.Local_SqlExperss Then
+        If _Var_TypeDataBase = ClsGlobal._TypeDataBase.None And (ClsGlobal._Current_DataBase = ClsGlobal._TypeDataBase.Network Or ClsGlobal._Current_DataBase = ClsGlobal._TypeDataBase.Local_SqlExperss) Then
             X._StrSql &= " Where " & ClsGlobal._GetString_DecryptByPassPhrase("Col189", "Id_TbPrs", ClsGlobal._TypeItem._Select_Condition, False, "", False)
         Else
             X._StrSql &= " Where Col189=@Id_TbPrs"
         End If
         X._lstParameterName.Add("@Id_TbPrs")
         X._lstParameterValue.Add(_Nserial)
-        If _lst.Count = 0 Then Return X._ExecuteData(ClsGlobal._TypeDataBase.None, "", False)
+        If _lst.Count = 0 Then Return X._ExecuteData(_Var_TypeDataBase, _StrPath, False)
         X._StrSql &= " and Col190 not in ("
         If _lst.Count <> 0 Then
             X._StrSql &= _lst(0)
@@ -1545,7 +1568,7 @@ Public Class ClsTbOneAccess
             X._StrSql &= "," & _lst(n)
         Next
         X._StrSql &= " ) "
-        Return X._ExecuteData(ClsGlobal._TypeDataBase.None, "", False)
+        Return X._ExecuteData(_Var_TypeDataBase, _StrPath, False)
     End Function
     ''' <summary>
     ''' Deletes the rows of one header that also carry the given form type. Rows of the same header

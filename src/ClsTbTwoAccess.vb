@@ -999,7 +999,8 @@ Public Class ClsTbTwoAccess
                     ' separator at positions 5 and 8. The first group matches periods lying wholly
                     ' inside the range. The second matches periods that start on or before the
                     ' range start and end inside it. The third matches periods that start inside
-                    ' the range and end on or after its end.
+                    ' the range and end on or after its end. The fourth matches periods that start
+                    ' on or before the range start and end on or after its end.
                     _StrSqlWhere += "substring(convert(nvarchar(MAX),DecryptByPassPhrase('" + ClsDataBase._Keys + "',Col180)),1,4)*10000 "
                     _StrSqlWhere += "+substring(convert(nvarchar(MAX),DecryptByPassPhrase('" + ClsDataBase._Keys + "',Col180)),6,2)*100 "
                     _StrSqlWhere += "+substring(convert(nvarchar(MAX),DecryptByPassPhrase('" + ClsDataBase._Keys + "',Col180)),9,2)"
@@ -1034,6 +1035,16 @@ Public Class ClsTbTwoAccess
                     _StrSqlWhere += "+substring(convert(nvarchar(MAX),DecryptByPassPhrase('" + ClsDataBase._Keys + "',Col180)),6,2)*100 "
                     _StrSqlWhere += "+substring(convert(nvarchar(MAX),DecryptByPassPhrase('" + ClsDataBase._Keys + "',Col180)),9,2)"
                     _StrSqlWhere += "<=@EndDate_TbTwo"
+                    _StrSqlWhere += " And "
+                    _StrSqlWhere += "substring(convert(nvarchar(MAX),DecryptByPassPhrase('" + ClsDataBase._Keys + "',Col181)),1,4)*10000 "
+                    _StrSqlWhere += "+substring(convert(nvarchar(MAX),DecryptByPassPhrase('" + ClsDataBase._Keys + "',Col181)),6,2)*100 "
+                    _StrSqlWhere += "+substring(convert(nvarchar(MAX),DecryptByPassPhrase('" + ClsDataBase._Keys + "',Col181)),9,2)"
+                    _StrSqlWhere += ">=@EndDate_TbTwo"
+                    _StrSqlWhere += ") or ("
+                    _StrSqlWhere += "substring(convert(nvarchar(MAX),DecryptByPassPhrase('" + ClsDataBase._Keys + "',Col180)),1,4)*10000 "
+                    _StrSqlWhere += "+substring(convert(nvarchar(MAX),DecryptByPassPhrase('" + ClsDataBase._Keys + "',Col180)),6,2)*100 "
+                    _StrSqlWhere += "+substring(convert(nvarchar(MAX),DecryptByPassPhrase('" + ClsDataBase._Keys + "',Col180)),9,2)"
+                    _StrSqlWhere += "<=@StartDate_TbTwo"
                     _StrSqlWhere += " And "
                     _StrSqlWhere += "substring(convert(nvarchar(MAX),DecryptByPassPhrase('" + ClsDataBase._Keys + "',Col181)),1,4)*10000 "
                     _StrSqlWhere += "+substring(convert(nvarchar(MAX),DecryptByPassPhrase('" + ClsDataBase._Keys + "',Col181)),6,2)*100 "
@@ -1266,6 +1277,16 @@ Public Class ClsTbTwoAccess
                     _StrSqlWhere += "+substring(Col180,6,2)*100 "
                     _StrSqlWhere += "+substring(Col180,9,2)"
                     _StrSqlWhere += "<=@EndDate_TbTwo"
+                    _StrSqlWhere += " And "
+                    _StrSqlWhere += "substring(Col181,1,4)*10000 "
+                    _StrSqlWhere += "+substring(Col181,6,2)*100 "
+                    _StrSqlWhere += "+substring(Col181,9,2)"
+                    _StrSqlWhere += ">=@EndDate_TbTwo"
+                    _StrSqlWhere += ") or ("
+                    _StrSqlWhere += "substring(Col180,1,4)*10000 "
+                    _StrSqlWhere += "+substring(Col180,6,2)*100 "
+                    _StrSqlWhere += "+substring(Col180,9,2)"
+                    _StrSqlWhere += "<=@StartDate_TbTwo"
                     _StrSqlWhere += " And "
                     _StrSqlWhere += "substring(Col181,1,4)*10000 "
                     _StrSqlWhere += "+substring(Col181,6,2)*100 "
