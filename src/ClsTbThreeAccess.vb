@@ -157,12 +157,14 @@ Public Class ClsTbThreeAccess
                 ' Overlap mode turns each stored date into an integer yyyymmdd from characters
                 ' 1-4, 6-7 and 9-10. Dates must therefore be stored as a four-digit year, a
                 ' separator, a two-digit month, a separator and a two-digit day. A row matches
-                ' in three cases: it lies within the range; it starts on or before the range
-                ' start and ends inside the range; or it starts inside the range and ends on
-                ' or after the range end.
+                ' in four cases: it lies within the range; it starts on or before the range
+                ' start and ends inside the range; it starts inside the range and ends on or
+                ' after the range end; or it starts on or before the range start and ends on or
+                ' after the range end.
                 If ._Selected = _Select_Date._Hamposhani Then
 
                     where = where + IIf(Not where = String.Empty, " And ", String.Empty)
+                    _Check_where = True
 
 
                     where &= "(( "
@@ -224,6 +226,16 @@ Public Class ClsTbThreeAccess
                     where &= "+substring(convert(nvarchar(MAX),DecryptByPassPhrase('" & _Keys & "',Col189)),9,2)"
 
                     where &= ">=@EndDate_TbThree"
+                    where &= ") or ("
+                    where &= "substring(convert(nvarchar(MAX),DecryptByPassPhrase('" & _Keys & "',Col188)),1,4)*10000 "
+                    where &= "+substring(convert(nvarchar(MAX),DecryptByPassPhrase('" & _Keys & "',Col188)),6,2)*100 "
+                    where &= "+substring(convert(nvarchar(MAX),DecryptByPassPhrase('" & _Keys & "',Col188)),9,2)"
+                    where &= "<=@StartDate_TbThree"
+                    where &= " And "
+                    where &= "substring(convert(nvarchar(MAX),DecryptByPassPhrase('" & _Keys & "',Col189)),1,4)*10000 "
+                    where &= "+substring(convert(nvarchar(MAX),DecryptByPassPhrase('" & _Keys & "',Col189)),6,2)*100 "
+                    where &= "+substring(convert(nvarchar(MAX),DecryptByPassPhrase('" & _Keys & "',Col189)),9,2)"
+                    where &= ">=@EndDate_TbThree"
                     where &= "))"
                     ' Both names are added before both values, but in the same order, so the
                     ' name and value lists stay paired by index.
@@ -241,7 +253,7 @@ Public Class ClsTbThreeAccess
 
                     Else
                         ' With both bounds 0, any row whose stored dates give positive numbers
-                        ' fails all three cases, so an invalid range lets no such row through.
+                        ' fails all four cases, so an invalid range lets no such row through.
                         clsdata._lstParameterValue.Add(0)
                         clsdata._lstParameterValue.Add(0)
                     End If
@@ -422,9 +434,10 @@ Public Class ClsTbThreeAccess
 
 
                 ' Plain-column form of the overlap filter above, with the same yyyymmdd
-                ' arithmetic and the same three cases.
+                ' arithmetic and the same four cases.
                 If ._Selected = _Select_Date._Hamposhani Then
                     where = where + IIf(Not where = String.Empty, " And ", String.Empty)
+                    _Check_where = True
                     where &= "(( "
                     where &= "substring(Col188,1,4)*10000 "
                     where &= "+substring(Col188,6,2)*100 "
@@ -482,6 +495,16 @@ Public Class ClsTbThreeAccess
                     where &= "+substring(Col189,6,2)*100 "
                     where &= "+substring(Col189,9,2)"
 
+                    where &= ">=@EndDate_TbThree"
+                    where &= ") or ("
+                    where &= "substring(Col188,1,4)*10000 "
+                    where &= "+substring(Col188,6,2)*100 "
+                    where &= "+substring(Col188,9,2)"
+                    where &= "<=@StartDate_TbThree"
+                    where &= " And "
+                    where &= "substring(Col189,1,4)*10000 "
+                    where &= "+substring(Col189,6,2)*100 "
+                    where &= "+substring(Col189,9,2)"
                     where &= ">=@EndDate_TbThree"
                     where &= "))"
                     clsdata._lstParameterName.Add("@StartDate_TbThree")
