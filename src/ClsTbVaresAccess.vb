@@ -1150,7 +1150,7 @@ Public Class ClsTbVaresAccess
             _Cls_DB._StrSql &= " Where Col818=@ID_TbH580"
         End If
         _Cls_DB._lstParameterName.Add("@ID_TbH580") : _Cls_DB._lstParameterValue.Add(CStr(nserial))
-        Return _Cls_DB._ExecuteData(ClsGlobal._TypeDataBase.None, "")
+        Return _Cls_DB._ExecuteData(_Var_TypeDataBase, _StrPath)
     End Function
 
     ''' <summary>
