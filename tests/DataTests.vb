@@ -22,4 +22,14 @@ Public Class DataTests
         Assert.Equal(1L, New ClsTbItemHokmBazneshastegiTempAccess()._Insert_Prs(1001))
         Assert.Equal(1, TestEnv.Rows("Select * From Tb63 Where Col704 = '1001'").Rows.Count)
     End Sub
+
+    ' A service period of table three reads back with its form type, as the send to the centre
+    ' copies it.
+    <Fact>
+    Public Sub TableThreePeriodKeepsItsFormType()
+        TestEnv.Fresh()
+        Call New ClsTbThreeAccess()._Insert(New ClsTbThree.InfoTable With {._Id_TbPrs = 5, ._ID_TbH580 = 9, ._Sharhe = "x", ._StartDate = "1370/01/01", ._EndDate = "1390/12/29", ._Type_For_Form_TbThree = 1})
+        Dim t = New ClsTbThreeAccess()._Search(New ClsTbThree.InfoTable With {._ID_TbH580 = 9, ._selection = ClsGlobal._Selection._By_Header})
+        Assert.Equal("1", CStr(t.Rows(0)("Type_For_Form_TbThree")))
+    End Sub
 End Class
