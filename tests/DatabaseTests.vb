@@ -8,4 +8,20 @@ Public Class DatabaseTests
             Assert.NotNull(TestEnv.Rows("Select count(*) From " & t))
         Next
     End Sub
+
+    ' Preparing by payment code copies a received decree (Tb37 with its item 86 in Tb77) into the
+    ' confirmed decrees (Tb62), its grade too, although a stored decree of person 1, serial 23
+    ' writes the same digits as this one of person 12, serial 3.
+    <Fact>
+    Public Sub PaymentCodePreparationCopiesAReceivedDecree()
+        TestEnv.Fresh()
+        For Each q In {"Insert Into Tb62 (Col674,Col695) Values (1,23)",
+                       "Insert Into Tb37 (Col383,Col381,Col606,Col378,Col962) Values (5,12,3,'1402/01/01',4)",
+                       "Insert Into Tb77 (Col383,Col1059,Col1061,Col377,Col379) Values (5,12,3,86,700)"}
+            Assert.True(New ClsDataBase With {._StrSql = q}._ExecuteData(ClsGlobal._TypeDataBase.FromTemp), q)
+        Next
+        ' The first step of FrmPrepaeAhkam's payment-code run.
+        Assert.True(New ClsTbHokmBazneshastegiConfirmedAccess()._Update_Item(ClsGlobal._TypeDataBase.None, ""), String.Join(" | ", TestEnv.Messages))
+        Assert.Equal({"4/700"}, TestEnv.Rows("Select Col959, Col681 From Tb62 Where Col674=12 And Col695=3", ClsGlobal._TypeDataBase.FromTemp).Rows.Cast(Of DataRow).Select(Function(r) r(0) & "/" & r(1)))
+    End Sub
 End Class
