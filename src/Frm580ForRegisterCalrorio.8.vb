@@ -79,7 +79,7 @@ Partial Public Class Frm580ForRegisterCalrorio
                     End If
                     _Showed_MainInfoPrs = True
                 End If
-                If _Count_MainInfoPrs <> 0 Then
+                If _Count_MainInfoPrs = 0 Then
                     WbrMain.Document.GetElementById("txtGradeCode").SetAttribute("Value", _FixFarsiNumber_To_English(CmbCodeMadrakCalrorio.Text))
                     ' Setting Value through the DOM raises no events. The keypress is invoked so
                     ' the page's own handler runs for the code just written.
@@ -141,7 +141,7 @@ Partial Public Class Frm580ForRegisterCalrorio
                     If CkbDarman.Checked = True Then
                         WbrMain.Document.GetElementById("rbtnTakmiliYes").SetAttribute("checked", "True")
                     Else
-                        WbrMain.Document.GetElementById("rbtnTakmiliNo").SetAttribute("checked", "False")
+                        WbrMain.Document.GetElementById("rbtnTakmiliNo").SetAttribute("checked", "True")
                     End If
                     WbrMain.Document.GetElementById("ddlFirstEstablishDoc").SetAttribute("Value", cmbMostanad.SelectedValue)
 
@@ -727,7 +727,7 @@ Partial Public Class Frm580ForRegisterCalrorio
                             If _FixFarsi_For_Calrorio(DV_Result(_Last_index_Insert_Four)("Sharh_TbFour")).Contains(_FixFarsi_For_Calrorio("غير")) = True And _FixFarsi_For_Calrorio(DV_Result(_Last_index_Insert_Four)("Sharh_TbFour")).Contains(_FixFarsi_For_Calrorio("رسمي")) = True Then
 
                                 WbrMain.Document.GetElementById("ddl39KhedmatOnvan").SetAttribute("Value", "2")
-                            ElseIf _FixFarsi_For_Calrorio(DV_Result(_Last_index_Insert_Four)("Sharh_TbFour")).Contains(_FixFarsi_For_Calrorio("دولتي")) = True And _FixFarsi_For_Calrorio(DV_Result(_Last_index_Insert_Four)("Sharh_TbFour")).Contains(_FixFarsi_For_Calrorio("دولتي")) = True Then
+                            ElseIf _FixFarsi_For_Calrorio(DV_Result(_Last_index_Insert_Four)("Sharh_TbFour")).Contains(_FixFarsi_For_Calrorio("غير")) = True And _FixFarsi_For_Calrorio(DV_Result(_Last_index_Insert_Four)("Sharh_TbFour")).Contains(_FixFarsi_For_Calrorio("دولتي")) = True Then
                                 WbrMain.Document.GetElementById("ddl39KhedmatOnvan").SetAttribute("Value", "3")
                             ElseIf _FixFarsi_For_Calrorio(DV_Result(_Last_index_Insert_Four)("Sharh_TbFour")).Contains(_FixFarsi_For_Calrorio("ارفاقي")) = True Then
                                 WbrMain.Document.GetElementById("ddl39KhedmatOnvan").SetAttribute("Value", "4")
