@@ -43,12 +43,14 @@ Partial Public Class Frm580ForRegisterCalrorio
                     End If
 
                 Case ClsGlobal._FixFarsi_For_Calrorio("ورود").Trim()
-                    ' The national code is written on every visit to this page, before the
-                    ' error check reads it back.
-                    WbrMain.Document.GetElementById("ContentPlaceHolder1_txtNationalCode").SetAttribute("Value", TxtCmeli.Text)
+                    ' The national code is written only while the error label is empty, so
+                    ' the error check reads back the value the site returned.
+                    If WbrMain.Document.GetElementById("ContentPlaceHolder1_lblError").InnerText = String.Empty Then
+                        WbrMain.Document.GetElementById("ContentPlaceHolder1_txtNationalCode").SetAttribute("Value", TxtCmeli.Text)
+                    End If
                     ' The site's error is shown and BtnLevel clicked only when the error label
-                    ' has text and the national code field no longer holds TxtCmeli.Text after
-                    ' the write above. Otherwise, a passing validation submits through
+                    ' has text and the national code field does not hold TxtCmeli.Text.
+                    ' Otherwise, a passing validation submits through
                     ' btnEdit.
                     If WbrMain.Document.GetElementById("ContentPlaceHolder1_lblError").InnerText <> String.Empty And WbrMain.Document.GetElementById("ContentPlaceHolder1_txtNationalCode").GetAttribute("Value").ToString() <> TxtCmeli.Text Then
                         MsgBox(WbrMain.Document.GetElementById("ContentPlaceHolder1_lblError").InnerText, MsgBoxStyle.Information, "")
@@ -135,10 +137,9 @@ Partial Public Class Frm580ForRegisterCalrorio
                             End If
                             _Showed_MainInfoPrs = True
                         End If
-                        ' Fields are written only when the count is nonzero, so a pass that
-                        ' starts at 0, including the first visit, moves on without filling
-                        ' anything.
-                        If _Count_MainInfoPrs <> 0 Then
+                        ' Fields are written only when the count is 0, that is on the first
+                        ' visit or after the user asks to reload.
+                        If _Count_MainInfoPrs = 0 Then
                             Dim strValue As String
                             WbrMain.Document.GetElementById("txtGradeCode").SetAttribute("Value", ClsGlobal._FixFarsiNumber_To_English(CmbCodeMadrakCalrorio.Text))
                             ' InvokeMember("keypress") raises the page's keypress handler,
@@ -197,7 +198,7 @@ Partial Public Class Frm580ForRegisterCalrorio
                             If CkbDarman.Checked Then
                                 WbrMain.Document.GetElementById("rbtnTakmiliYes").SetAttribute("checked", "True")
                             Else
-                                WbrMain.Document.GetElementById("rbtnTakmiliNo").SetAttribute("checked", "False")
+                                WbrMain.Document.GetElementById("rbtnTakmiliNo").SetAttribute("checked", "True")
                             End If
                             WbrMain.Document.GetElementById("ddlFirstEstablishDoc").SetAttribute("Value", CStr(cmbMostanad.SelectedValue))
                             ' The retirement date goes through the same split only when
@@ -240,9 +241,9 @@ Partial Public Class Frm580ForRegisterCalrorio
                         ' Worked example in automatic mode: passes that start with counts 0,
                         ' 1, 2 and 3 leave counts 1, 2, 3 and 4. The first three click
                         ' btnGotoLevel2, and the fourth, now above 3, clicks btn2SalAkhar.
-                        ' Only the last three of those passes fill fields. In manual mode, a
+                        ' Only the first of those passes fills fields. In manual mode, a
                         ' failing validation raises the count from 0 to 1 once and then holds
-                        ' it there, so the page is refilled and btnGotoLevel2 clicked on each
+                        ' it there, so btnGotoLevel2 is clicked on each
                         ' pass until validation passes.
                         If _Validation() Then
                             _Count_MainInfoPrs += 1
@@ -264,10 +265,10 @@ Partial Public Class Frm580ForRegisterCalrorio
                         End If
 
                     ElseIf (WbrMain.Document.GetElementById("btn2SalAkhar").OuterHtml.ToLower().Contains("class=".ToLower() & ControlChars.Quote & "clsbtn2".ToLower() & ControlChars.Quote) Or WbrMain.Document.GetElementById("btn2SalAkhar").OuterHtml.ToLower().Contains("class=".ToLower() & "clsbtn2".ToLower())) And Not IsNothing(WbrMain.Document.GetElementById("btn2Save2SalAkhar")) Then
-                        WbrMain.Document.Window.ScrollTo(WbrMain.Size.Height, WbrMain.Size.Width)
+                        WbrMain.Document.Window.ScrollTo(WbrMain.Size.Width, WbrMain.Size.Height)
                         ' AutoScrollOffset is set to the same point the page window was just
                         ' scrolled to.
-                        WbrMain.AutoScrollOffset = New Point(WbrMain.Size.Height, WbrMain.Size.Width)
+                        WbrMain.AutoScrollOffset = New Point(WbrMain.Size.Width, WbrMain.Size.Height)
                         ' In insert state, _Compare first runs for the current row index and
                         ' fills _Var_Table_Moddified. The view then keeps only the change rows
                         ' whose Index_Moddified equals that index. With no change rows, the
@@ -455,8 +456,8 @@ Partial Public Class Frm580ForRegisterCalrorio
                         ' timer multipliers, and in that only the main grid calls
                         ' _Fix_Item_Hokm before saving.
                         If (WbrMain.Document.GetElementById("btn36Savabegh").OuterHtml.ToLower().Contains("class=".ToLower() & ControlChars.Quote & "clsbtn2".ToLower() & ControlChars.Quote) Or WbrMain.Document.GetElementById("btn36Savabegh").OuterHtml.ToLower().Contains("class=".ToLower() & "clsbtn2".ToLower())) And Not IsNothing(WbrMain.Document.GetElementById("btn36Ok")) Then
-                            WbrMain.Document.Window.ScrollTo(WbrMain.Size.Height, WbrMain.Size.Width)
-                            WbrMain.AutoScrollOffset = New Point(WbrMain.Size.Height, WbrMain.Size.Width)
+                            WbrMain.Document.Window.ScrollTo(WbrMain.Size.Width, WbrMain.Size.Height)
+                            WbrMain.AutoScrollOffset = New Point(WbrMain.Size.Width, WbrMain.Size.Height)
                             ' Same insert-state sync as the main grid, using
                             ' _Last_index_Insert_One, objClsTbOne and _str_Web_savabegh36.
                             If _FormState = ClsGlobal._state._insert Then
@@ -581,8 +582,8 @@ Partial Public Class Frm580ForRegisterCalrorio
                             End If
 
                         ElseIf (WbrMain.Document.GetElementById("btn37Savabegh").OuterHtml.ToLower().Contains("class=".ToLower() & ControlChars.Quote & "clsbtn2".ToLower() & ControlChars.Quote) Or WbrMain.Document.GetElementById("btn37Savabegh").OuterHtml.ToLower().Contains("class=".ToLower() & "clsbtn2".ToLower())) And Not IsNothing(WbrMain.Document.GetElementById("btn37Ok")) Then
-                            WbrMain.Document.Window.ScrollTo(WbrMain.Size.Height, WbrMain.Size.Width)
-                            WbrMain.AutoScrollOffset = New Point(WbrMain.Size.Height, WbrMain.Size.Width)
+                            WbrMain.Document.Window.ScrollTo(WbrMain.Size.Width, WbrMain.Size.Height)
+                            WbrMain.AutoScrollOffset = New Point(WbrMain.Size.Width, WbrMain.Size.Height)
                             ' Same insert-state sync, using _Last_index_Insert_Two,
                             ' objClsTbTwo and _str_Web_savabegh37.
                             If _FormState = ClsGlobal._state._insert Then
@@ -703,8 +704,8 @@ Partial Public Class Frm580ForRegisterCalrorio
                             End If
 
                         ElseIf (WbrMain.Document.GetElementById("btn38Savabegh").OuterHtml.ToLower().Contains("class=".ToLower() & ControlChars.Quote & "clsbtn2".ToLower() & ControlChars.Quote) Or WbrMain.Document.GetElementById("btn38Savabegh").OuterHtml.ToLower().Contains("class=".ToLower() & "clsbtn2".ToLower())) And Not IsNothing(WbrMain.Document.GetElementById("btn38Ok")) Then
-                            WbrMain.Document.Window.ScrollTo(WbrMain.Size.Height, WbrMain.Size.Width)
-                            WbrMain.AutoScrollOffset = New Point(WbrMain.Size.Height, WbrMain.Size.Width)
+                            WbrMain.Document.Window.ScrollTo(WbrMain.Size.Width, WbrMain.Size.Height)
+                            WbrMain.AutoScrollOffset = New Point(WbrMain.Size.Width, WbrMain.Size.Height)
                             ' Same insert-state sync, using _Last_index_Insert_Three,
                             ' objClsTbThree and _str_Web_savabegh38.
                             If _FormState = ClsGlobal._state._insert Then
@@ -824,8 +825,8 @@ Partial Public Class Frm580ForRegisterCalrorio
                             End If
 
                         ElseIf (WbrMain.Document.GetElementById("btn39Savabegh").OuterHtml.ToLower().Contains("class=".ToLower() & ControlChars.Quote & "clsbtn2".ToLower() & ControlChars.Quote) Or WbrMain.Document.GetElementById("btn39Savabegh").OuterHtml.ToLower().Contains("class=".ToLower() & "clsbtn2".ToLower())) And Not IsNothing(WbrMain.Document.GetElementById("btn39Ok")) Then
-                            WbrMain.Document.Window.ScrollTo(WbrMain.Size.Height, WbrMain.Size.Width)
-                            WbrMain.AutoScrollOffset = New Point(WbrMain.Size.Height, WbrMain.Size.Width)
+                            WbrMain.Document.Window.ScrollTo(WbrMain.Size.Width, WbrMain.Size.Height)
+                            WbrMain.AutoScrollOffset = New Point(WbrMain.Size.Width, WbrMain.Size.Height)
                             ' Same insert-state sync, using _Last_index_Insert_Four,
                             ' objClsTbFour and _str_Web_savabegh39.
                             If _FormState = ClsGlobal._state._insert Then
@@ -949,8 +950,8 @@ Partial Public Class Frm580ForRegisterCalrorio
                         End If
 
                     ElseIf (WbrMain.Document.GetElementById("btnMovazzaf").OuterHtml.ToLower().Contains("class=".ToLower() & ControlChars.Quote & "clsbtn2".ToLower() & ControlChars.Quote) Or WbrMain.Document.GetElementById("btnMovazzaf").OuterHtml.ToLower().Contains("class=".ToLower() & "clsbtn2".ToLower())) And Not IsNothing(WbrMain.Document.GetElementById("btnMovIns")) Then
-                        WbrMain.Document.Window.ScrollTo(WbrMain.Size.Height, WbrMain.Size.Width)
-                        WbrMain.AutoScrollOffset = New Point(WbrMain.Size.Height, WbrMain.Size.Width)
+                        WbrMain.Document.Window.ScrollTo(WbrMain.Size.Width, WbrMain.Size.Height)
+                        WbrMain.AutoScrollOffset = New Point(WbrMain.Size.Width, WbrMain.Size.Height)
                         If _FormState = ClsGlobal._state._insert Then
                             _Compare(CInt(_Last_index_Insert_Vares))
                             Dim dvModdified As New DataView
