@@ -13,7 +13,6 @@ Partial Public Class Frm580ForRegisterCalrorio
     ''' </summary>
     Sub _Compare(Optional ByVal _Var_Index As Integer = 0)
         Dim _View As New DataView
-        Dim Frm As New FrmKhata
         Dim Tbl As New DataTable("Khata")
         Tbl.Columns.Add("Field", GetType(String))
         Tbl.Columns.Add("Msg", GetType(String))
@@ -721,7 +720,7 @@ Partial Public Class Frm580ForRegisterCalrorio
                                 Or IIf(IsDBNull(_View(_Var_Index)("bedhi_TbFour")), 0, _View(_Var_Index)("bedhi_TbFour")) <> IIf(IsDBNull(objClsTbFour.Rows(_Var_Index)("bedhi_TbFour")), 0, objClsTbFour.Rows(_Var_Index)("bedhi_TbFour")) _
                                 Or IIf(IsDBNull(_View(_Var_Index)("DayToDay_TbFour")), 0, _View(_Var_Index)("DayToDay_TbFour")) <> IIf(IsDBNull(objClsTbFour.Rows(_Var_Index)("DayToDay_TbFour")), 0, objClsTbFour.Rows(_Var_Index)("DayToDay_TbFour")) _
                                 Or (_SnMadrak_S39 <> IIf(IsDBNull(objClsTbFour.Rows(_Var_Index)("SnMadrak_TbFour")), 0, objClsTbFour.Rows(_Var_Index)("SnMadrak_TbFour"))) _
-                                Or (_DtvarizS39 <> IIf(IsDBNull(objClsTbFour.Rows(_Var_Index)("DtVariz_TbFour")), 0, objClsTbFour.Rows(_Var_Index)("DtVariz_TbFour"))) _
+                                Or (_DtvarizS39 <> IIf(IsDBNull(objClsTbFour.Rows(_Var_Index)("DtVariz_TbFour")), 14000101, objClsTbFour.Rows(_Var_Index)("DtVariz_TbFour"))) _
                                 Or IIf(IsDBNull(_View(_Var_Index)("MabKsr_TbFour")), 0, _View(_Var_Index)("MabKsr_TbFour")) <> IIf(IsDBNull(objClsTbFour.Rows(_Var_Index)("MabKsr_TbFour")), 0, objClsTbFour.Rows(_Var_Index)("MabKsr_TbFour")) Then
                                     _Row(_Type_Moddified) = CStr(2)
                                 Else
@@ -875,7 +874,7 @@ Partial Public Class Frm580ForRegisterCalrorio
                             Or IIf(IsDBNull(_View(_Var_Index)("Code_TbVares")), 0, _View(_Var_Index)("Code_TbVares")) <> IIf(IsDBNull(objClsTbVares_CalrorioView.Rows(_Var_Index)("Code_TbVares")), 0, objClsTbVares_CalrorioView.Rows(_Var_Index)("Code_TbVares")) _
                             Or IIf(IsDBNull(_View(_Var_Index)("CShobe_TbVares")), 0, _View(_Var_Index)("CShobe_TbVares")) <> IIf(IsDBNull(objClsTbVares_CalrorioView.Rows(_Var_Index)("CShobe_TbVares")), 0, objClsTbVares_CalrorioView.Rows(_Var_Index)("CShobe_TbVares")) _
                             Or Not _Danesh_Calrorio = _Danesh_TmpS311_Calrorio _
-                            Or _Dtborn_S311 <> IIf(IsDBNull(objClsTbVares_CalrorioView.Rows(_Var_Index)("DtBorn_TbVares")), 0, objClsTbVares_CalrorioView.Rows(_Var_Index)("DtBorn_TbVares")) _
+                            Or _Dtborn_S311 <> IIf(IsDBNull(objClsTbVares_CalrorioView.Rows(_Var_Index)("DtBorn_TbVares")), 10000101, objClsTbVares_CalrorioView.Rows(_Var_Index)("DtBorn_TbVares")) _
                             Or IIf(IsDBNull(_View(_Var_Index)("Family_TbVares")), "", _View(_Var_Index)("Family_TbVares")) <> IIf(IsDBNull(objClsTbVares_CalrorioView.Rows(_Var_Index)("Family_TbVares")), "", objClsTbVares_CalrorioView.Rows(_Var_Index)("Family_TbVares")) _
                             Or Not _Jenseat = _Jens_TmpS311_Calrorio _
                             Or Not _Malul_Calrorio = _Malol_TmpS311_Calrorio _
