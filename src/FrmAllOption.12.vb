@@ -296,20 +296,22 @@ Partial Public Class FrmAllOption
     ''' The text changes only when the dialog returns OK. On cancel the existing path is kept.
     ''' </summary>
     Private Sub Btn_Set_Location_Report_Prs_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Btn_Set_Location_Report_Prs.Click
-        Dim Foldrbrws As New FolderBrowserDialog
-        If Foldrbrws.ShowDialog = Windows.Forms.DialogResult.OK Then
-            Txt_Set_Location_Report_Prs.Text = Foldrbrws.SelectedPath
-        End If
+        Using Foldrbrws As New FolderBrowserDialog
+            If Foldrbrws.ShowDialog = Windows.Forms.DialogResult.OK Then
+                Txt_Set_Location_Report_Prs.Text = Foldrbrws.SelectedPath
+            End If
+        End Using
     End Sub
 
     ''' <summary>
     ''' As with the report folder above, a cancelled dialog leaves the backup path unchanged.
     ''' </summary>
     Private Sub Btn_Set_Location_BackUp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Btn_Set_Location_BackUp.Click
-        Dim Foldrbrws As New FolderBrowserDialog
-        If Foldrbrws.ShowDialog = Windows.Forms.DialogResult.OK Then
-            Txt_Set_Location_BackUp.Text = Foldrbrws.SelectedPath
-        End If
+        Using Foldrbrws As New FolderBrowserDialog
+            If Foldrbrws.ShowDialog = Windows.Forms.DialogResult.OK Then
+                Txt_Set_Location_BackUp.Text = Foldrbrws.SelectedPath
+            End If
+        End Using
     End Sub
 
 #Region "GridEx"
