@@ -104,8 +104,8 @@ Partial Public Class FrmAllOption
                     _isValid = False
                     r = dta.NewRow()
                     r("Type") = 2
-                    r("Msg") = ClsGlobal.Get_Msg_Validation(_validate, "تاریخ اعمال فوق العاده تخصصی", "")
-                    r("Field") = "بخش فوق العاده تخصصی فرم 580"
+                    r("Msg") = ClsGlobal.Get_Msg_Validation(_validate, "تاریخ اعمال فوق العاده مشاغل خدماتی", "")
+                    r("Field") = "بخش فوق العاده مشاغل خدماتی فرم 580"
                     dta.Rows.Add(r)
                 End If
             End If
@@ -199,6 +199,7 @@ Partial Public Class FrmAllOption
         End If
 
 
+        FrmKh.Dispose()
         Return _isValid
 
 
