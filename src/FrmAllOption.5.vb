@@ -40,9 +40,11 @@ Partial Public Class FrmAllOption
             Dim _Var_Type As String
             _Var_Type = GetName_Parameter(CInt(_Var_MyDataView(_Var_for_i).Item("Type_TbPara")))
             If IsNothing(GetName_Parameter(CInt(_Var_MyDataView(_Var_for_i).Item("Type_TbPara")))) = False Then
-                ' The category is the second underscore-separated part of the parameter name. A
-                ' name with no underscore throws here.
-                Select Case _Var_Type.Split("_")(1)
+                ' The category is the second underscore-separated part of the parameter name. The
+                ' _TafavotTatbigh_J_1_B_Alef_T_12 options sit on the page with the long
+                ' underscore-containing name, so they take that name. A name with no underscore
+                ' throws here.
+                Select Case If(_Var_Type.Contains("_TafavotTatbigh_J_1_B_Alef_T_12"), "TafavotTatbigh_J_1_B_Alef_T_12_1401", _Var_Type.Split("_")(1))
                     Case "Tadil"
                         ' The suffix is the last underscore part of the tab name:
                         ' "TbForm580_Current" gives inner page "TbpTadil_Current" and box
