@@ -46,7 +46,7 @@ Partial Public Class FrmAllOption
         ' The New button acts on whichever grid has focus when it is clicked. If none of these
         ' grids has focus, nothing happens.
         If GrdInfo_NoskheBedehi.Focused Or GrdInfo_NoskheForm580.Focused Or GrdInfo_NoskheMoafiatAzKosor.Focused Or GrdInfo_NoskhePadashPaianKhedmat.Focused Or GrdInfo_NoskheHazineSafar.Focused Or GrdInfo_Noskheform_Five_One.Focused Or GrdInfo_NoskheFormAzKarOftadegi.Focused Or GrdInfo_TypeBimari.Focused Or GrdInfo_NazarMahalKhedmat.Focused Or GrdInfo_NazarShora.Focused Then
-            Dim _FrmInsert As New FrmInsertNoskhe
+            Using _FrmInsert As New FrmInsertNoskhe
             _FrmInsert._state = _StateHokm._New
 
             Dim _Info As New ClsParameter.InfoTable
@@ -118,9 +118,10 @@ Partial Public Class FrmAllOption
                     _LoadData_FormAzKarOftadegi_NazarShora()
                 End If
             End If
+            End Using
         ElseIf GrdInfoMasolOkBedehiOKosor.Focused Then
 
-            Dim _FrmInsert As New FrmInsertMasolBedhiOKosor
+            Using _FrmInsert As New FrmInsertMasolBedhiOKosor
 
             _FrmInsert._Intialize()
 
@@ -147,6 +148,7 @@ Partial Public Class FrmAllOption
 
                 End If
             End If
+            End Using
         End If
     End Sub
 
