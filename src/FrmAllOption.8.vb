@@ -56,6 +56,7 @@ Partial Public Class FrmAllOption
                         _LoadData_BedehiKosor_Noskhe()
                     End If
                 End If
+                Objfrm.Dispose()
             End If
 
         ElseIf GrdInfo_NoskheForm580.Focused = True Then
@@ -84,6 +85,7 @@ Partial Public Class FrmAllOption
                         _LoadData_Form580_Noskhe()
                     End If
                 End If
+                Objfrm.Dispose()
             End If
 
         ElseIf GrdInfo_NoskheMoafiatAzKosor.Focused = True Then
@@ -112,6 +114,7 @@ Partial Public Class FrmAllOption
                         _LoadData_MoafiatAzKosor_Noskhe()
                     End If
                 End If
+                Objfrm.Dispose()
             End If
 
         ElseIf GrdInfo_NoskhePadashPaianKhedmat.Focused = True Then
@@ -140,6 +143,7 @@ Partial Public Class FrmAllOption
                         _LoadData_PadashPaianKhedmat_Noskhe()
                     End If
                 End If
+                Objfrm.Dispose()
             End If
 
         ElseIf GrdInfo_NoskheHazineSafar.Focused = True Then
@@ -168,6 +172,7 @@ Partial Public Class FrmAllOption
                         _LoadData_HazineSafar_Noskhe()
                     End If
                 End If
+                Objfrm.Dispose()
             End If
 
         ElseIf GrdInfo_NoskheFormAzKarOftadegi.Focused = True Then
@@ -196,6 +201,7 @@ Partial Public Class FrmAllOption
                         _LoadData_FormAzKarOftadegi_Noskhe()
                     End If
                 End If
+                Objfrm.Dispose()
             End If
         ElseIf GrdInfo_Noskheform_Five_One.Focused = True Then
             If IsDBNull(GrdInfo_Noskheform_Five_One.CurrentRow) = False And IsNothing(GrdInfo_Noskheform_Five_One.CurrentRow) = False _
@@ -223,6 +229,7 @@ Partial Public Class FrmAllOption
                         _LoadData_Form_Five_One_Noskhe()
                     End If
                 End If
+                Objfrm.Dispose()
             End If
         ElseIf GrdInfo_TypeBimari.Focused = True Then
             If IsDBNull(GrdInfo_TypeBimari.CurrentRow) = False And IsNothing(GrdInfo_TypeBimari.CurrentRow) = False _
@@ -250,6 +257,7 @@ Partial Public Class FrmAllOption
                         _LoadData_FormAzKarOftadegi_TypeBimari()
                     End If
                 End If
+                Objfrm.Dispose()
             End If
 
         ElseIf GrdInfo_NazarShora.Focused = True Then
@@ -278,6 +286,7 @@ Partial Public Class FrmAllOption
                         _LoadData_FormAzKarOftadegi_NazarShora()
                     End If
                 End If
+                Objfrm.Dispose()
             End If
 
         ElseIf GrdInfo_NazarMahalKhedmat.Focused = True Then
@@ -306,6 +315,7 @@ Partial Public Class FrmAllOption
                         _LoadData_FormAzKarOftadegi_NazarMahalKhedmat()
                     End If
                 End If
+                Objfrm.Dispose()
             End If
         ElseIf GrdInfoMasolOkBedehiOKosor.Focused = True Then
             ' Here the two id checks are grouped with And inside parentheses, so both run. This is
@@ -364,6 +374,7 @@ Partial Public Class FrmAllOption
                         _loadData_MasolOkBedehiOKosor()
                     End If
                 End If
+                objfrm.Dispose()
             End If
         End If
 
