@@ -278,8 +278,9 @@ Partial Public Class FrmAllOption
             Ckb_Form580_Vige_Calc_By_Shoghl_Mutiply_1_1_For_Exist_RotbeBandi.Checked = IIf(Ckb_Form580_Vige_Calc_By_Shoghl_Mutiply_1_1_For_Exist_RotbeBandi.Enabled = False, False, Ckb_Form580_Vige_Calc_By_Shoghl_Mutiply_1_1_For_Exist_RotbeBandi.Checked)
             Ckb_Form580_Vige_Hokm_Mabna_Calc_by_Option.Checked = IIf(Ckb_Form580_Vige_Hokm_Mabna_Calc_by_Option.Enabled = False, False, Ckb_Form580_Vige_Hokm_Mabna_Calc_by_Option.Checked)
             Ckb_Form580_Vige_Calc_By_TafavotTatbigh_Other.Checked = IIf(Ckb_Form580_Vige_Calc_By_TafavotTatbigh_Other.Enabled = False, False, Ckb_Form580_Vige_Calc_By_TafavotTatbigh_Other.Checked)
-            Ckb_Form580_Vige_By_KhGang.Enabled = Ckb_Form580_Vige_Calc_By_Software.Checked
-            Ckb_Form580_Vige_Calc_230Edari_By_School.Enabled = Ckb_Form580_Vige_Calc_By_Software.Checked
+            Ckb_Form580_Vige_Calc_By_TafavotTatbigh.Checked = IIf(Ckb_Form580_Vige_Calc_By_TafavotTatbigh.Enabled = False, False, Ckb_Form580_Vige_Calc_By_TafavotTatbigh.Checked)
+            Ckb_Form580_Vige_By_KhGang.Checked = IIf(Ckb_Form580_Vige_By_KhGang.Enabled = False, False, Ckb_Form580_Vige_By_KhGang.Checked)
+            Ckb_Form580_Vige_Calc_230Edari_By_School.Checked = IIf(Ckb_Form580_Vige_Calc_230Edari_By_School.Enabled = False, False, Ckb_Form580_Vige_Calc_230Edari_By_School.Checked)
         End If
 
     End Sub
