@@ -96,7 +96,7 @@ Partial Public Class FrmBedhiOKosorAll
                 ' The type 45 value becomes a prefix followed by "/", but only when it is present,
                 ' non-empty and not zero.
                 If view_D.Count = 1 AndAlso Not IsDBNull(view_D(0).Item("Value_TbPara")) AndAlso view_D(0).Item("Value_TbPara") <> String.Empty Then
-                    Me.TxtSn.Text += IIf(view_D(0).Item("Value_TbPara") = 0, "", view_D(0).Item("Value_TbPara") + "/")
+                    Me.TxtSn.Text += IIf(view_D(0).Item("Value_TbPara").ToString() = "0", "", view_D(0).Item("Value_TbPara") + "/")
                 End If
 
                 objtbsn._Selection = ClsTbSnDabirkhaneData.Selection.LastSn
@@ -138,7 +138,7 @@ Partial Public Class FrmBedhiOKosorAll
                 If view_D.Count = 1 Then
 
                     If Not IsDBNull(view_D(0).Item("Value_TbPara")) AndAlso view_D(0).Item("Value_TbPara") <> String.Empty Then
-                        Me.TxtSn.Text += IIf(view_D(0).Item("Value_TbPara") = 0, "", "/" + view_D(0).Item("Value_TbPara"))
+                        Me.TxtSn.Text += IIf(view_D(0).Item("Value_TbPara").ToString() = "0", "", "/" + view_D(0).Item("Value_TbPara"))
                     End If
 
                 End If
