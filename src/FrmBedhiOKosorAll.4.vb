@@ -49,6 +49,7 @@ Partial Public Class FrmBedhiOKosorAll
             End If
 
             Dim _DtEnd As String
+            Dim _Esarat As Integer = 0
             For _RowIndexHistory As Integer = 0 To GrdInfo_History.RecordCount - 1
                 Dim _GRowHistory As Janus.Windows.GridEX.GridEXRow = GrdInfo_History.GetRow(_RowIndexHistory)
 
@@ -56,7 +57,6 @@ Partial Public Class FrmBedhiOKosorAll
                 ' Type 2 check at the end decides the outcome from those rows.
                 _Result = FrmInsertDBedehiKosor._Validation(_Fill_infoClsTbDBedehiKosorData(_GRowHistory), TbOutErrors, _GRowHistory.Position, Nothing, Nothing, Nothing, Me._DtEjra)
 
-                Dim _Esarat As Integer = 0
                 ' Once any row has type 14 this flag stays True for the rest of the loop, so the
                 ' start and end limits below also apply to every later row, whatever its type.
                 ' Rows before the first type-14 row are not checked against them.
@@ -98,9 +98,9 @@ Partial Public Class FrmBedhiOKosorAll
                 If Val_Sodor_bedehi_Bazneshastegi And _DtEnd > _DtEjra.Substring(0, 4) * 10000 + _DtEjra.Substring(5, 2) * 100 + _DtEjra.Substring(8, 2) Then
                     _Dr = TbOutErrors.NewRow
                     _Dr("Radif") = _RowIndexHistory + 1
-                    _Dr("Msg") = "تاریخ پایان  " & IIf(IsDBNull(_GRowHistory.Cells("DtStart").Value), 13000101, _GRowHistory.Cells("DtStart").Value) & " در ردیف " & _RowIndexHistory + 1 & " ، نمی تواند بعد از تاریخ " & _DtEjra & " باشد."
+                    _Dr("Msg") = "تاریخ پایان  " & IIf(IsDBNull(_GRowHistory.Cells("DtEnd").Value), 13000101, _GRowHistory.Cells("DtEnd").Value) & " در ردیف " & _RowIndexHistory + 1 & " ، نمی تواند بعد از تاریخ " & _DtEjra & " باشد."
                     _Dr("Type") = "2"
-                    _Dr("Field") = "تاریخ پایان  " & IIf(IsDBNull(_GRowHistory.Cells("DtStart").Value), 13000101, _GRowHistory.Cells("DtStart").Value) & " در ردیف " & _RowIndexHistory + 1 & " ، نمی تواند بعد از تاریخ " & _DtEjra & " باشد."
+                    _Dr("Field") = "تاریخ پایان  " & IIf(IsDBNull(_GRowHistory.Cells("DtEnd").Value), 13000101, _GRowHistory.Cells("DtEnd").Value) & " در ردیف " & _RowIndexHistory + 1 & " ، نمی تواند بعد از تاریخ " & _DtEjra & " باشد."
 
                     TbOutErrors.Rows.Add(_Dr)
                     Err.SetError(GrdInfo_Bedhi, _Dr("Msg"))
@@ -108,9 +108,9 @@ Partial Public Class FrmBedhiOKosorAll
                 ElseIf Val_Sodor_bedehi_Bazneshastegi And _Esarat = 3 And Not _DtEnd = _DtEjra.Substring(0, 4) * 10000 + _DtEjra.Substring(5, 2) * 100 + _DtEjra.Substring(8, 2) Then
                     _Dr = TbOutErrors.NewRow
                     _Dr("Radif") = _RowIndexHistory + 1
-                    _Dr("Msg") = "تاریخ پایان  " & IIf(IsDBNull(_GRowHistory.Cells("DtStart").Value), 13000101, _GRowHistory.Cells("DtStart").Value) & " در ردیف " & _RowIndexHistory + 1 & " نمی تواند با تاریخ اجرای فرم به تاریخ  " & _DtEjra & " متفاوت باشد."
+                    _Dr("Msg") = "تاریخ پایان  " & IIf(IsDBNull(_GRowHistory.Cells("DtEnd").Value), 13000101, _GRowHistory.Cells("DtEnd").Value) & " در ردیف " & _RowIndexHistory + 1 & " نمی تواند با تاریخ اجرای فرم به تاریخ  " & _DtEjra & " متفاوت باشد."
                     _Dr("Type") = "2"
-                    _Dr("Field") = "تاریخ پایان  " & IIf(IsDBNull(_GRowHistory.Cells("DtStart").Value), 13000101, _GRowHistory.Cells("DtStart").Value) & " در ردیف " & _RowIndexHistory + 1 & " نمی تواند با تاریخ اجرای فرم به تاریخ " & _DtEjra & " متفاوت باشد."
+                    _Dr("Field") = "تاریخ پایان  " & IIf(IsDBNull(_GRowHistory.Cells("DtEnd").Value), 13000101, _GRowHistory.Cells("DtEnd").Value) & " در ردیف " & _RowIndexHistory + 1 & " نمی تواند با تاریخ اجرای فرم به تاریخ " & _DtEjra & " متفاوت باشد."
 
                     TbOutErrors.Rows.Add(_Dr)
                     Err.SetError(GrdInfo_Bedhi, _Dr("Msg"))
@@ -137,13 +137,14 @@ Partial Public Class FrmBedhiOKosorAll
                     ' row has type _Erfaghi_Esarat or the earlier row has type _Esarat.
                     If _DtStart1 <> IIf(IsDBNull(_GRowHistory.Cells("DtStart").Value), 13000101, _GRowHistory.Cells("DtStart").Value) And _DtEnd <> IIf(IsDBNull(_GRowHistory.Cells("DtEnd").Value), 13000101, _GRowHistory.Cells("DtEnd").Value) And _DtStart2 <> IIf(IsDBNull(_GRowHistory2.Cells("DtStart").Value), 13000101, _GRowHistory2.Cells("DtStart").Value) And _DtEnd2 <> IIf(IsDBNull(_GRowHistory2.Cells("DtEnd").Value), 13000101, _GRowHistory2.Cells("DtEnd").Value) And Not IIf(IsDBNull(_GRowHistory2.Cells("Type").Value), 0, _GRowHistory2.Cells("Type").Value) = _TypeGovahiBedehiKosor._Erfaghi_Esarat And Not IIf(IsDBNull(_GRowHistory.Cells("Type").Value), 0, _GRowHistory.Cells("Type").Value) = _TypeGovahiBedehiKosor._Esarat Then
                         ' Overlap rule on the eight-digit strings: row 2 overlaps row 1 when its
-                        ' start lies in [start1, end1) or its end lies in (start1, end1]. And
+                        ' start lies in [start1, end1), its end lies in (start1, end1], or it
+                        ' starts before start1 and ends after end1. And
                         ' binds tighter than Or, so each pair of bounds groups together. Example:
                         ' row 1 13900101–13901229 and row 2 13901201–13911229 overlap because
                         ' 13901201 falls inside row 1; a row 2 starting exactly on 13901229 does
                         ' not count by its start. Both sides are Strings here, so the order is
                         ' textual and follows date order only while both hold eight digits.
-                        If _DtStart2 >= _DtStart1 And _DtStart2 < _DtEnd Or _DtEnd2 > _DtStart1 And _DtEnd2 <= _DtEnd Then
+                        If _DtStart2 >= _DtStart1 And _DtStart2 < _DtEnd Or _DtEnd2 > _DtStart1 And _DtEnd2 <= _DtEnd Or _DtStart2 < _DtStart1 And _DtEnd2 > _DtEnd Then
                             _Dr = TbOutErrors.NewRow
                             _Dr("Radif") = _RowIndexHistory + 1
                             _Dr("Msg") = "ردیف " & _RowIndexHistory + 1 & " با ردیف " & _RowIndexHistory2 + 1 & " جدول سابقه های خدمت تداخل دارد "
@@ -178,7 +179,7 @@ Partial Public Class FrmBedhiOKosorAll
             If Grdinfo_Hokm.RecordCount = 0 Then
                 ' Only the control is marked; no row goes into TbOutErrors, so the summary dialog
                 ' does not list this case.
-                Err.SetError(GrdInfo_Bedhi, Get_Msg_Validation(ValidationResult.IsNull, "", ""))
+                Err.SetError(Grdinfo_Hokm, Get_Msg_Validation(ValidationResult.IsNull, "", ""))
                 _Result = False
             Else
 
@@ -307,7 +308,7 @@ Partial Public Class FrmBedhiOKosorAll
                             If IIf(IsDBNull(_GRowHokm.Cells("For_TypeBedehi").Value), 0, _GRowHokm.Cells("For_TypeBedehi").Value) = _Selected_Hokm_For_Bedehi._Last_Hokm And IIf(IsDBNull(_GRowHokm.Cells("DtEjra").Value), "1300/01/01", _GRowHokm.Cells("DtEjra").Value).ToString.Substring(0, 4) <> 1397 And Abs(Floor(IIf(IsDBNull(_GRowHokm.Cells("Fi_Shoghl").Value), 0, _GRowHokm.Cells("Fi_Shoghl").Value) / IIf(IsDBNull(_GRowHokm.Cells("Score_Shoghl").Value), IIf(IsDBNull(_GRowHokm.Cells("Fi_Shoghl").Value), 1, _GRowHokm.Cells("Fi_Shoghl").Value), _GRowHokm.Cells("Score_Shoghl").Value)) - Calc_Zarib(_DtEjra.Substring(0, 4), 0)) > 1 And IIf(IsDBNull(_GRowHokm.Cells("DtEjra").Value), "1300/01/01", _GRowHokm.Cells("DtEjra").Value).ToString.Substring(0, 4) = _DtEjra.Substring(0, 4) Then
                                 _Dr = TbOutErrors.NewRow
                                 _Dr("Radif") = I + 1
-                                _Dr("Msg") = " حق شغل حکم ردیف " & I + 1 & " با ضریب " & Floor(IIf(IsDBNull(_GRowHokm.Cells("Fi_Shoghl").Value), 0, _GRowHokm.Cells("Fi_Shoghl").Value) / IIf(IsDBNull(_GRowHokm.Cells("Score_Shoghl").Value), 0, _GRowHokm.Cells("Score_Shoghl").Value)) & " اعمال شده است در حالی با توجه به اینکه بدهی باید بر حسب سال " & _DtEjra.Substring(0, 4) & " محاسبه شود مبالغ نیز مجدد بر حسب ضریب سال " & _DtEjra.Substring(0, 4) & " اصلاح گردند  "
+                                _Dr("Msg") = " حق شغل حکم ردیف " & I + 1 & " با ضریب " & Floor(IIf(IsDBNull(_GRowHokm.Cells("Fi_Shoghl").Value), 0, _GRowHokm.Cells("Fi_Shoghl").Value) / IIf(IsDBNull(_GRowHokm.Cells("Score_Shoghl").Value), IIf(IsDBNull(_GRowHokm.Cells("Fi_Shoghl").Value), 1, _GRowHokm.Cells("Fi_Shoghl").Value), _GRowHokm.Cells("Score_Shoghl").Value)) & " اعمال شده است در حالی با توجه به اینکه بدهی باید بر حسب سال " & _DtEjra.Substring(0, 4) & " محاسبه شود مبالغ نیز مجدد بر حسب ضریب سال " & _DtEjra.Substring(0, 4) & " اصلاح گردند  "
                                 _Dr("Field") = " ردیف " & I + 1 & " جدول حکم ها "
                                 TbOutErrors.Rows.Add(_Dr)
                                 Err.SetError(Grdinfo_Hokm, _Dr("Msg"))
@@ -319,10 +320,10 @@ Partial Public Class FrmBedhiOKosorAll
                                 Else
                                     _Dr("Type") = "1"
                                 End If
-                            ElseIf IIf(IsDBNull(_GRowHokm.Cells("For_TypeBedehi").Value), 0, _GRowHokm.Cells("For_TypeBedehi").Value) = _Selected_Hokm_For_Bedehi._Last_Hokm And Not IIf(IsDBNull(_GRowHokm.Cells("DtEjra").Value), "1300/01/01", _GRowHokm.Cells("DtEjra").Value).ToString.Substring(0, 4) = 1397 And Abs(Floor(IIf(IsDBNull(_GRowHokm.Cells("Fi_Shoghl").Value), 0, _GRowHokm.Cells("Fi_Shoghl").Value) / IIf(IsDBNull(_GRowHokm.Cells("Score_Shoghl").Value), IIf(IsDBNull(_GRowHokm.Cells("Fi_Shoghl").Value), 1, _GRowHokm.Cells("Fi_Shoghl").Value), _GRowHokm.Cells("Score_Shoghl").Value)) - Calc_Zarib(_DtEjra.Substring(0, 4), 0)) > 1 And IIf(IsDBNull(_GRowHokm.Cells("DtEjra").Value), "1300/01/01", _GRowHokm.Cells("DtEjra").Value).ToString.Substring(0, 4) = _DtEjra.Substring(0, 4) Then
+                            ElseIf IIf(IsDBNull(_GRowHokm.Cells("For_TypeBedehi").Value), 0, _GRowHokm.Cells("For_TypeBedehi").Value) = _Selected_Hokm_For_Bedehi._Last_Hokm_Berfore_Request And Not IIf(IsDBNull(_GRowHokm.Cells("DtEjra").Value), "1300/01/01", _GRowHokm.Cells("DtEjra").Value).ToString.Substring(0, 4) = 1397 And Abs(Floor(IIf(IsDBNull(_GRowHokm.Cells("Fi_Shoghl").Value), 0, _GRowHokm.Cells("Fi_Shoghl").Value) / IIf(IsDBNull(_GRowHokm.Cells("Score_Shoghl").Value), IIf(IsDBNull(_GRowHokm.Cells("Fi_Shoghl").Value), 1, _GRowHokm.Cells("Fi_Shoghl").Value), _GRowHokm.Cells("Score_Shoghl").Value)) - Calc_Zarib(_DtEjra.Substring(0, 4), 0)) > 1 And IIf(IsDBNull(_GRowHokm.Cells("DtEjra").Value), "1300/01/01", _GRowHokm.Cells("DtEjra").Value).ToString.Substring(0, 4) = _DtEjra.Substring(0, 4) Then
                                 _Dr = TbOutErrors.NewRow
                                 _Dr("Radif") = I + 1
-                                _Dr("Msg") = " حق شغل حکم ردیف " & I + 1 & " با ضریب " & Floor(IIf(IsDBNull(_GRowHokm.Cells("Fi_Shoghl").Value), 0, _GRowHokm.Cells("Fi_Shoghl").Value) / _Set_Score_Mabna(IIf(IsDBNull(_GRowHokm.Cells("Goroh").Value), 0, _GRowHokm.Cells("Goroh").Value))) & " اعمال شده است در حالی با توجه به اینکه بدهی باید بر حسب سال " & _DtEjra.Substring(0, 4) & " محاسبه شود مبالغ نیز مجدد بر حسب ضریب سال " & _DtEjra.Substring(0, 4) & " اصلاح گردند  "
+                                _Dr("Msg") = " حق شغل حکم ردیف " & I + 1 & " با ضریب " & Floor(IIf(IsDBNull(_GRowHokm.Cells("Fi_Shoghl").Value), 0, _GRowHokm.Cells("Fi_Shoghl").Value) / IIf(IsDBNull(_GRowHokm.Cells("Score_Shoghl").Value), IIf(IsDBNull(_GRowHokm.Cells("Fi_Shoghl").Value), 1, _GRowHokm.Cells("Fi_Shoghl").Value), _GRowHokm.Cells("Score_Shoghl").Value)) & " اعمال شده است در حالی با توجه به اینکه بدهی باید بر حسب سال " & _DtEjra.Substring(0, 4) & " محاسبه شود مبالغ نیز مجدد بر حسب ضریب سال " & _DtEjra.Substring(0, 4) & " اصلاح گردند  "
                                 _Dr("Type") = "2"
                                 _Dr("Field") = " ردیف " & I + 1 & " جدول حکم ها "
                                 TbOutErrors.Rows.Add(_Dr)
@@ -332,7 +333,7 @@ Partial Public Class FrmBedhiOKosorAll
                             If Not IIf(IsDBNull(_GRowHokm.Cells("DtEjra").Value), "1300/01/01", _GRowHokm.Cells("DtEjra").Value).ToString.Substring(0, 4) = 1397 And Abs(Floor(IIf(IsDBNull(_GRowHokm.Cells("Fi_Shoghl").Value), 0, _GRowHokm.Cells("Fi_Shoghl").Value) / IIf(IsDBNull(_GRowHokm.Cells("Score_Shoghl").Value), IIf(IsDBNull(_GRowHokm.Cells("Fi_Shoghl").Value), 1, _GRowHokm.Cells("Fi_Shoghl").Value), _GRowHokm.Cells("Score_Shoghl").Value)) - Calc_Zarib(IIf(IsDBNull(_GRowHokm.Cells("DtEjra").Value), "1300/01/01", _GRowHokm.Cells("DtEjra").Value).ToString.Substring(0, 4), 0)) > 1 Then
                                 _Dr = TbOutErrors.NewRow
                                 _Dr("Radif") = I + 1
-                                _Dr("Msg") = " حق شغل حکم ردیف " & I + 1 & " با ضریب " & Floor(IIf(IsDBNull(_GRowHokm.Cells("Fi_Shoghl").Value), 0, _GRowHokm.Cells("Fi_Shoghl").Value) / _Set_Score_Mabna(IIf(IsDBNull(_GRowHokm.Cells("Goroh").Value), 0, _GRowHokm.Cells("Goroh").Value))) & " اعمال شده است در حالی با توجه به اینکه بدهی باید بر حسب سال " & IIf(IsDBNull(_GRowHokm.Cells("DtEjra").Value), "1300/01/01", _GRowHokm.Cells("DtEjra").Value).ToString.Substring(0, 4) & " محاسبه شود مبالغ نیز مجدد بر حسب ضریب سال " & IIf(IsDBNull(_GRowHokm.Cells("DtEjra").Value), "1300/01/01", _GRowHokm.Cells("DtEjra").Value).ToString.Substring(0, 4) & " اصلاح گردند  "
+                                _Dr("Msg") = " حق شغل حکم ردیف " & I + 1 & " با ضریب " & Floor(IIf(IsDBNull(_GRowHokm.Cells("Fi_Shoghl").Value), 0, _GRowHokm.Cells("Fi_Shoghl").Value) / IIf(IsDBNull(_GRowHokm.Cells("Score_Shoghl").Value), IIf(IsDBNull(_GRowHokm.Cells("Fi_Shoghl").Value), 1, _GRowHokm.Cells("Fi_Shoghl").Value), _GRowHokm.Cells("Score_Shoghl").Value)) & " اعمال شده است در حالی با توجه به اینکه بدهی باید بر حسب سال " & IIf(IsDBNull(_GRowHokm.Cells("DtEjra").Value), "1300/01/01", _GRowHokm.Cells("DtEjra").Value).ToString.Substring(0, 4) & " محاسبه شود مبالغ نیز مجدد بر حسب ضریب سال " & IIf(IsDBNull(_GRowHokm.Cells("DtEjra").Value), "1300/01/01", _GRowHokm.Cells("DtEjra").Value).ToString.Substring(0, 4) & " اصلاح گردند  "
                                 _Dr("Type") = "2"
                                 _Dr("Field") = " ردیف " & I + 1 & " جدول حکم ها "
                                 TbOutErrors.Rows.Add(_Dr)
@@ -602,6 +603,7 @@ Partial Public Class FrmBedhiOKosorAll
 
         End If
 
+        _Validation_Form.Dispose()
         Return _Result
     End Function
 
