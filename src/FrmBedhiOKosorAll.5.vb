@@ -35,7 +35,7 @@ Partial Public Class FrmBedhiOKosorAll
                 _DateE = (Me.GrdInfo_History.GetRow(_i).Cells("DtEnd").Value.substring(0, 4) * 10000) + (Me.GrdInfo_History.GetRow(_i).Cells("DtEnd").Value.substring(5, 2) * 100) + Me.GrdInfo_History.GetRow(_i).Cells("DtEnd").Value.substring(8, 2)
                 ' In edit mode the grid's current row is the record being edited. It is skipped so
                 ' it cannot clash with itself, which requires a current row to exist.
-                If _Form_State = ClsGlobal._StateHokm._New Or (_Form_State = ClsGlobal._StateHokm._Edit And _i <> Me.GrdInfo_History.CurrentRow.RowIndex) Then
+                If _Form_State = ClsGlobal._StateHokm._New OrElse (_Form_State = ClsGlobal._StateHokm._Edit AndAlso _i <> Me.GrdInfo_History.CurrentRow.RowIndex) Then
                     ' The comparisons are strict, so a period may start on the day another ends,
                     ' or end on the day another starts.
                     If _DateS_Search_BedehiKosor > _DateS And _DateS_Search_BedehiKosor < _DateE And Validation_Date = True Then
@@ -48,7 +48,7 @@ Partial Public Class FrmBedhiOKosorAll
                     End If
                     ' This catches an existing row lying wholly inside the entered range, which
                     ' the two tests above miss.
-                    If _DateS > _DateS_Search_BedehiKosor And _DateS < _DateE_Search_BedehiKosor And _DateE > _DateS_Search_BedehiKosor And _DateE < _DateE_Search_BedehiKosor And Validation_Date = True Then
+                    If _DateS >= _DateS_Search_BedehiKosor And _DateS < _DateE_Search_BedehiKosor And _DateE > _DateS_Search_BedehiKosor And _DateE <= _DateE_Search_BedehiKosor And Validation_Date = True Then
                         Validation_Date = False
                         MsgBox("از تاریخ شروع تا تاریخ پایان وارد شده با یكی از ردیف جدول حقوق همپوشانی دارد" & Chr(13).ToString & "تاریخ پایان را تغییر دهید", MsgBoxStyle.Critical, "خطا در ثبت اطلاعات")
                     End If
@@ -275,6 +275,7 @@ Partial Public Class FrmBedhiOKosorAll
                     objTbDBedehiKosorData._ID_TbHokms = _Nserial_Hokm
                     ' A failed link sets the ID to -1, so the function returns False.
                     _Nserial_Hokm = IIf(New ClsTbDBedehiKosorAccess()._Update(objTbDBedehiKosorData) = True, _Nserial_Hokm, -1)
+                    If _Nserial_Hokm = -1 Then Exit For
                 End If
             Next
         End If
