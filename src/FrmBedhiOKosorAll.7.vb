@@ -264,6 +264,7 @@ Partial Public Class FrmBedhiOKosorAll
                                 End If
                             End If
                         End With
+                        FrmInsertDaramd.Dispose()
                     End If
                 End If
             Case TbpHokm.Name
@@ -277,14 +278,14 @@ Partial Public Class FrmBedhiOKosorAll
 
                                 ' Items are rewritten only for a ruling with a real ID. A DBNull
                                 ' ID was turned into -1 for _ModifyHokm.
-                                If Grdinfo_Hokm.CurrentRow.Cells("Id_TbHokms").Value <> -1 Then
+                                If Not IsDBNull(Grdinfo_Hokm.CurrentRow.Cells("Id_TbHokms").Value) AndAlso Grdinfo_Hokm.CurrentRow.Cells("Id_TbHokms").Value <> -1 Then
 
                                     ' The salary ruling's items are replaced as a whole: all are
                                     ' deleted, then every grid row is inserted again. If the
                                     ' delete fails, nothing is inserted and the old items stay. If
                                     ' an insert fails, the deleted items are not restored.
                                     If New ClsTbItemHokmAccess()._Delete_All(Grdinfo_Hokm.CurrentRow.Cells("Id_TbHokms").Value) = True Then
-                                        Dim Vl_Result As Boolean = False
+                                        Dim Vl_Result As Boolean = True
                                         For Each Vg_ItmRow As GridEXRow In _FrmInsert.Grdinfo_ItemHokm.GetRows
                                             Dim Vm_Info As New ClsTbItemHokm.InfoTable
                                             ' DBNull cells in the item grid are saved as 0.
@@ -294,10 +295,13 @@ Partial Public Class FrmBedhiOKosorAll
                                             Vm_Info._ID_TbHokm = Grdinfo_Hokm.CurrentRow.Cells("Id_TbHokms").Value
                                             Vm_Info._ScoreNew = IIf(IsDBNull(Vg_ItmRow.Cells("ScoreNew").Value), 0, Vg_ItmRow.Cells("ScoreNew").Value)
                                             Vm_Info._ScoreOld = IIf(IsDBNull(Vg_ItmRow.Cells("ScoreOld").Value), 0, Vg_ItmRow.Cells("ScoreOld").Value)
-                                            If New ClsTbItemHokmAccess()._Insert(Vm_Info, ClsGlobal._TypeDataBase.None, "") Then
-                                                Vl_Result = True
+                                            If New ClsTbItemHokmAccess()._Insert(Vm_Info, ClsGlobal._TypeDataBase.None, "") = -1 Then
+                                                Vl_Result = False
                                             End If
                                         Next
+                                        If Not Vl_Result Then
+                                            MsgBox("ثبت اطلاعات با مشكل مواجه شد", MsgBoxStyle.Critical, "خطا در ویرایش")
+                                        End If
                                     End If
                                 End If
                                 ' The ruling list is reloaded once _ModifyHokm succeeds, whether
@@ -306,6 +310,7 @@ Partial Public Class FrmBedhiOKosorAll
 
                             End If
                         End If
+                        _FrmInsert.Dispose()
 
                     End If
                 End If
@@ -427,6 +432,7 @@ Partial Public Class FrmBedhiOKosorAll
                             End If
 
                         End If
+                        FrmInsertBedehi.Dispose()
                     End If
                 End If
         End Select
