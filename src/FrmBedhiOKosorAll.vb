@@ -104,9 +104,9 @@ Partial Public Class FrmBedhiOKosorAll
         _infoTable._SnHokm = IIf(IsDBNull(_Var_GridEXRow.Cells.Item("SnHokm").Value), String.Empty, _Var_GridEXRow.Cells.Item("SnHokm").Value)
         _infoTable._TypeEstekhdam = IIf(IsDBNull(_Var_GridEXRow.Cells.Item("TypeEstekhdam").Value), 0, _Var_GridEXRow.Cells.Item("TypeEstekhdam").Value)
 
-        ' Only these fields are flagged as updated. The ids and DtEjra are filled above without a
-        ' flag.
+        ' Only these fields are flagged as updated. The ids are filled above without a flag.
         _infoTable._Update_DtRegister = ClsGlobal._Updated._Yes
+        _infoTable._Update_DtEjra = ClsGlobal._Updated._Yes
         _infoTable._Update_DtSodor = ClsGlobal._Updated._Yes
         _infoTable._Update_Goroh = ClsGlobal._Updated._Yes
         _infoTable._Update_For_TypeBedehi = ClsGlobal._Updated._Yes
