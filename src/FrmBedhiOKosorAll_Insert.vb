@@ -42,6 +42,7 @@ Partial Public Class FrmBedhiOKosorAll
                 ' before anything is inserted.
                 If Validation_Date(Frm.TxtDtStart.Text, Frm.TxtDtEnd.Text, ClsGlobal._StateHokm._New, "") = False Then Exit Sub
                 If Insert_Info._Type = 14 Then
+                    ' The dialog's OK has already stored the exceptional ranges; they are only shown.
                     _LoadData_Detail(_Nserial_HBedehiKosor)
                 ElseIf Insert_Info._Type = 13 Then
                     ' For type 13, the combo selection is replaced by the last ruling, and the
@@ -174,6 +175,7 @@ Partial Public Class FrmBedhiOKosorAll
                             ' are written again, so repeated saves do not duplicate them. If the
                             ' clear fails, the grid rows are not written.
                             If New ClsTbItemHokmAccess()._Delete_All(New_Id_HHokm) Then
+                                Dim Vl_Result As Boolean = True
                                 For Each Row As Janus.Windows.GridEX.GridEXRow In Frm.Grdinfo_ItemHokm.GetRows
                                     Dim Info As New ClsTbItemHokm.InfoTable
                                     ' Empty grid cells are stored as 0.
@@ -183,9 +185,11 @@ Partial Public Class FrmBedhiOKosorAll
                                     Info._ID_TbHokm = New_Id_HHokm
                                     Info._ScoreNew = IIf(IsDBNull(Row.Cells("ScoreNew").Value) = True, 0, Row.Cells("ScoreNew").Value)
                                     Info._ScoreOld = IIf(IsDBNull(Row.Cells("ScoreOld").Value) = True, 0, Row.Cells("ScoreOld").Value)
-                                    If New ClsTbItemHokmAccess()._Insert(Info, ClsGlobal._TypeDataBase.None, "") Then
+                                    If New ClsTbItemHokmAccess()._Insert(Info, ClsGlobal._TypeDataBase.None, "") = -1 Then
+                                        Vl_Result = False
                                     End If
                                 Next
+                                If Not Vl_Result Then MsgBox("ثبت اطلاعات با مشكل مواجه شد", MsgBoxStyle.Critical, "خطا در درج")
                             End If
                         End If
                         ' The ruling list is refreshed whenever the ruling itself was saved,
