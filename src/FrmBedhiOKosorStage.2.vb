@@ -176,6 +176,7 @@ Partial Public Class FrmBedhiOKosorStage
                 _Form._Type_Recall = FrmInsertDataExcel.Recall.Recalled
                 _Form._Selection = FrmInsertDataExcel._Select.Header_by_Item_Hokm_BedehiKosor_DeleteAll
                 _result = _Form.ShowDialog
+                _Form.Dispose()
                 _Show_FormInsert = True
 
                 _Tb_HokmView = New ClsTbInputDetailAllHokmAccess()._Search_ClsTbInputDetailAllHokm_For_BedehiKosor(_Inf_All_Tb_HokmView, _TypeDataBase.None, "", Nothing)
@@ -281,7 +282,7 @@ Partial Public Class FrmBedhiOKosorStage
                         'ماده واحده اش هم نبودن و بعد از قانون جدید هم بند ب فرهنگیان ماده 49 میشدن که با دوازده میشد همون
                         'بند ب ماده 29 که با سال 1369 قانون 1369 فعال که طبقه ی 12 شده
                         'و ترم قدیمی 11 به همون طبقه ی 12 تبدیل شده
-                        If CDbl(_Dv(0)("StartDate").ToString.Substring(0, 2)) < 1388 Then
+                        If CDbl("13" & _Dv(0)("StartDate").ToString.Substring(0, 2)) < 1388 Then
                             ' For start dates before 1388, only occupational ranks from 9 to 13
                             ' are shown. Outside that range the combo keeps its previous value,
                             ' and that value is what gets stored at 303.
@@ -394,7 +395,7 @@ Partial Public Class FrmBedhiOKosorStage
                 ' basis when the last ruling is not in use.
                 If _Type_Calculator = 9 And _var_Type_Hokm_Calc <> _Selected_Hokm_For_Bedehi._Last_Hokm Then
                     If Not IsDBNull(_Tb_HokmView.Rows(0)("StartDate")) Then
-                        If CDbl(_Dv(0)("StartDate").ToString.Substring(0, 4)) <> CDbl(TxtEjraHokm.Text.Substring(0, 4)) * 10000 + CDbl(TxtEjraHokm.Text.Substring(5, 2)) * 100 + CDbl(TxtEjraHokm.Text.Substring(8, 2)) Then
+                        If CDbl(IIf(_Dv(0)("StartDate").ToString.Length = 6, "13", "") & _Dv(0)("StartDate").ToString) <> CDbl(TxtEjraHokm.Text.Substring(0, 4)) * 10000 + CDbl(TxtEjraHokm.Text.Substring(5, 2)) * 100 + CDbl(TxtEjraHokm.Text.Substring(8, 2)) Then
                             ' These messages only warn. The calculation below still runs after
                             ' them.
                             MsgBox("تاریخ اجرا با تاریخ نخستین حکم رسمی مغایر است", MsgBoxStyle.Critical, "")
