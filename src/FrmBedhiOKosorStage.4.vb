@@ -164,7 +164,7 @@ Partial Public Class FrmBedhiOKosorStage
 
                                     Case 50
 
-                                        New_KasrMabna += View_Mabna(i)("FiNew")
+                                        If Not IsDBNull(View_Mabna(i)("FiNew")) Then New_KasrMabna += View_Mabna(i)("FiNew")
                                     Case 54
 
                                         New_KasrMabna += _Calc_FogholadeBarjestegi(NumGoroh.Value, CInt(TxtEjraHokm.Text.Substring(0, 4)))
