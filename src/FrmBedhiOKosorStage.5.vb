@@ -162,12 +162,12 @@ Partial Public Class FrmBedhiOKosorStage
                 Dim Met1370 As Long = 0
                 ' A pay code counts only when exactly one row matches it. Duplicates or no match
                 ' leave the amount at 0.
-                If _View.Count = 1 Then
+                If _View.Count = 1 AndAlso Not IsDBNull(_View(0).Item("FiNew")) Then
                     Met1370 = _View(0).Item("FiNew")
                 End If
                 _View.RowFilter = "CodePardakht=" & 2
                 Dim Met1360 As Long = 0
-                If _View.Count = 1 Then
+                If _View.Count = 1 AndAlso Not IsDBNull(_View(0).Item("FiNew")) Then
                     Met1360 = _View(0).Item("FiNew")
                 End If
 
@@ -190,6 +190,7 @@ Partial Public Class FrmBedhiOKosorStage
             Dim _BedMos9 As Long = 0
             Dim _BedMos13_5 As Long = 0
             Dim _BedDol As Long = 0
+            Dim _BedDolHadeaghal As Long = 0
             ' Both debts start at 0, so with no period left none is shown.
             NumBedhiMos.Text = 0
             numBedhiDol.Text = 0
@@ -294,15 +295,15 @@ Partial Public Class FrmBedhiOKosorStage
                                 ' floored at 0, is added to the employee figure. For example, with
                                 ' a minimum of 10,000,000, a base of 12,000,000 and 30 days, the
                                 ' shares are 1,350,000 and 1,620,000, so 270,000 moves to
-                                ' NumBedhiMos. Here _BedDol and the minimum share are replaced for
-                                ' each row rather than added.
+                                ' NumBedhiMos. Here _BedDol and the minimum share are added across
+                                ' rows.
                                 _BedMos22_5_Khadamati_BeBeimeh_Bazneshastagi = ClsGlobal._Calc_Hadeaghal_Daryafti_Base(Me._DtEjra.Substring(0, 4), 0, ClsGlobal._Jensiat.Mard, ClsGlobal._Taahol.Moteaahel, "", True)
                                 _BedMos22_5_Khadamati_BeBeimeh_Bazneshastagi = ((_BedMos22_5_Khadamati_BeBeimeh_Bazneshastagi) / 30) * ((_Sal * 360) + (_Mah * 30) + _Roz) * (13.5 / 100)
-                                _BedDol = ((NumMabna.Text / 30) * ((_Sal * 360) + (_Mah * 30) + _Roz) * (13.5 / 100))
-                                _BedDol = IIf(_BedDol - _BedMos22_5_Khadamati_BeBeimeh_Bazneshastagi < 0, 0, _BedDol - _BedMos22_5_Khadamati_BeBeimeh_Bazneshastagi)
+                                _BedDol = _BedDol + Math.Max(0L, CLng((NumMabna.Text / 30) * ((_Sal * 360) + (_Mah * 30) + _Roz) * (13.5 / 100)) - _BedMos22_5_Khadamati_BeBeimeh_Bazneshastagi)
+                                _BedDolHadeaghal = _BedDolHadeaghal + _BedMos22_5_Khadamati_BeBeimeh_Bazneshastagi
                                 _BedMos22_5 = _BedMos22_5 + ((NumMabna.Text / 30) * ((_Sal * 360) + (_Mah * 30) + _Roz) * (9 / 100))
                                 NumBedhiMos.Text = _BedMos22_5 + _BedDol
-                                numBedhiDol.Text = _BedMos22_5_Khadamati_BeBeimeh_Bazneshastagi
+                                numBedhiDol.Text = _BedDolHadeaghal
                             End If
 
                         ' Any other type carries only the 9% employee share and clears the
