@@ -722,10 +722,10 @@ Partial Public Class FrmBedhiOKosorStage
                                     End If
                                 End If
                             Next
-                            ' Decree items are checked only when at least one record has a Type
-                            ' other than _HagholTadris_22_5. Records of that Type alone skip this
-                            ' whole block.
-                            If Me.GrdInfo.RowCount <> 0 And HavayekGhablTarikh Then
+                            ' Decree items are checked only when the records have Types other
+                            ' than _HagholTadris_22_5 and none of that Type. Records of that Type
+                            ' alone skip this whole block; mixed records are reported below.
+                            If Me.GrdInfo.RowCount <> 0 And HavayekGhablTarikh And Not HavaYek42 Then
                                 Dim Dv As New DataView
                                 Dv.Table = GrdinfoHokm.DataSource
                                 Dim havayekAvaliyat As Boolean = False
@@ -1260,6 +1260,7 @@ Partial Public Class FrmBedhiOKosorStage
 
         End If
 
+        FrmK.Dispose()
         Return x
     End Function
 
