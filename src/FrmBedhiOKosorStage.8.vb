@@ -32,7 +32,7 @@ Partial Public Class FrmBedhiOKosorStage
 
             ' In edit mode the grid's current row is the one being edited and is skipped, so it
             ' cannot conflict with itself. This requires a current row whenever _Edit is passed.
-            If _Form_State = ClsGlobal._StateHokm._New Or (_Form_State = ClsGlobal._StateHokm._Edit And row <> Me.GrdInfo.CurrentRow.RowIndex) Then
+            If _Form_State = ClsGlobal._StateHokm._New OrElse (_Form_State = ClsGlobal._StateHokm._Edit AndAlso row <> Me.GrdInfo.CurrentRow.RowIndex) Then
                 ' All comparisons are strict. A period that only touches an existing row, such as
                 ' one starting on the day another row ends, counts as no overlap.
                 If _Current_Dt_Typed_start > _Start_Row And _Current_Dt_Typed_start < _End_Row And _Flag = True Then
@@ -43,9 +43,10 @@ Partial Public Class FrmBedhiOKosorStage
                     _Flag = False
                     MsgBox("تاریخ پایان مورد نظر در جدول قبلا ثبت گردیده است." & Chr(13) & "تاریخ پایان را تغییر دهید", MsgBoxStyle.Critical, "خطا در ثبت اطلاعات")
                 End If
-                ' This catches an existing row lying wholly inside the typed range. The two checks
-                ' above miss that case because neither typed endpoint falls inside the row.
-                If _Start_Row > _Current_Dt_Typed_start And _Start_Row < _Current_Dt_Typed_End And _End_Row > _Current_Dt_Typed_start And _End_Row < _Current_Dt_Typed_End And _Flag = True Then
+                ' This catches an existing row lying wholly inside the typed range, or equal to it.
+                ' The two checks above miss that case because neither typed endpoint falls inside
+                ' the row.
+                If ((_Start_Row > _Current_Dt_Typed_start And _Start_Row < _Current_Dt_Typed_End And _End_Row > _Current_Dt_Typed_start And _End_Row < _Current_Dt_Typed_End) Or (_Start_Row = _Current_Dt_Typed_start And _End_Row = _Current_Dt_Typed_End)) And _Flag = True Then
                     _Flag = False
                     MsgBox("از تاریخ شروع تا تاریخ پایان وارد شده با یكی از ردیف جدول حقوق همپوشانی دارد" & Chr(13) & "تاریخ پایان را تغییر دهید", MsgBoxStyle.Critical, "خطا در ثبت اطلاعات")
                 End If
@@ -258,8 +259,8 @@ Partial Public Class FrmBedhiOKosorStage
                         Dim _Access As New ClsTbHokmsAccess
                         _Access._Update(_info)
                     End If
-                    ' If the insert also returned -1, no items are written and the dialog still
-                    ' closes with OK.
+                    ' If the insert also returned -1, no items are written, an error message is
+                    ' shown and the form stays open.
                     If _Nserial_Hokm <> -1 Then
                         Dim _Access_Del As New ClsTbItemHokmAccess
                         ' Payment items are replaced as a whole: every existing item of the hokm
@@ -293,8 +294,7 @@ Partial Public Class FrmBedhiOKosorStage
                             Me.Close()
                         End If
                     Else
-                        Me.DialogResult = Windows.Forms.DialogResult.OK
-                        Me.Close()
+                        MsgBox("خطا در ثبت اطلاعات", MsgBoxStyle.Critical, "خطا")
 
                     End If
 
