@@ -102,7 +102,7 @@ Partial Public Class FrmBedhiOKosorStage
                         _FrmInsertHokmBedehiHamahang.TxtDtEjra.Text = TxtEjraHokm.Text
                         _FrmInsertHokmBedehiHamahang.TxtDtEjra.ReadOnly = True
 
-                        GrdinfoHokm.DataSource = New ClsTbItemHokm
+                        _FrmInsertHokmBedehiHamahang.GrdInfo.DataSource = New ClsTbItemHokm
                     End If
 
 
@@ -122,6 +122,7 @@ Partial Public Class FrmBedhiOKosorStage
                         ' since the debt is worked out from these controls.
                         _Calc_Bedehi()
                     End If
+                    _FrmInsertHokmBedehiHamahang.Dispose()
 
 
                 Case ClsGlobal._TypeGhanon.Before70
@@ -208,6 +209,7 @@ Partial Public Class FrmBedhiOKosorStage
 
                         ' Only rows coded HoghoghMabna or FogholadeShoghl contribute their FiNew
                         ' value to NumMabna. Other payment codes are ignored.
+                        NumMabna.Text = "0"
                         For I As Integer = 0 To _FrmInsertHokmBedehiBefore1370.GrdInfo.RecordCount - 1
                             Dim _CodeStr As Object = _FrmInsertHokmBedehiBefore1370.GrdInfo.GetRow(I).Cells("CodePardakht").Value
 
@@ -221,6 +223,7 @@ Partial Public Class FrmBedhiOKosorStage
                         _Calc_Bedehi()
 
                     End If
+                    _FrmInsertHokmBedehiBefore1370.Dispose()
 
                 Case ClsGlobal._TypeGhanon.Khadamat
                     Dim _FrmInsertHokmBedehiKhadamat As New FrmInsertHokmBedehiKhadamat
@@ -251,7 +254,11 @@ Partial Public Class FrmBedhiOKosorStage
                         End If
 
                         If Not IsDBNull(_TbHokm.Rows(0)("Post")) Then
-                            _FrmInsertHokmBedehiKhadamat.CmbPost.SelectedValue = _TbHokm.Rows(0)("Post")
+                            If IsNumeric(_TbHokm.Rows(0)("Post")) Then
+                                _FrmInsertHokmBedehiKhadamat.CmbPost.SelectedValue = _TbHokm.Rows(0)("Post")
+                            Else
+                                _FrmInsertHokmBedehiKhadamat.CmbPost.Text = _TbHokm.Rows(0)("Post")
+                            End If
                         End If
                         If Not IsDBNull(_TbHokm.Rows(0)("RASTEH")) Then
                             _FrmInsertHokmBedehiKhadamat.CmbRasteh.SelectedValue = _TbHokm.Rows(0)("RASTEH")
@@ -306,6 +313,7 @@ Partial Public Class FrmBedhiOKosorStage
                         _Nserial_Hokm = _FrmInsertHokmBedehiKhadamat._Nserial
                         _Calc_Bedehi()
                     End If
+                    _FrmInsertHokmBedehiKhadamat.Dispose()
             End Select
         End If
 
@@ -338,8 +346,8 @@ Partial Public Class FrmBedhiOKosorStage
             _InfoDateBedehiKosor._ID_TbHBedehiKosor = _Nserial
             'Validation
             If Validation_Date(_FrmInsertDBedehiKosor.TxtDtStart.Text, _FrmInsertDBedehiKosor.TxtDtEnd.Text, ClsGlobal._StateHokm._New, "") = True Then
-                ' This one info object is reused for every grid row, so a DBNull cell leaves the
-                ' value copied from the previous row in place.
+                ' This info object selects the saved rows of this header; each grid row below is
+                ' copied into a fresh one, so a DBNull cell stays empty.
                 Dim _InfoDBedehiKosor As New ClsTbDBedehiKosorData.infoTable
                 _InfoDBedehiKosor._ID_TbHBedehiKosor = _Nserial
                 Dim _acc As New ClsTbDBedehiKosorAccess
@@ -350,6 +358,7 @@ Partial Public Class FrmBedhiOKosorStage
                 ' entirely.
                 If _tableDBedehiKosor.Rows.Count = 0 And GrdInfo.RecordCount <> 0 Then
                     For I As Integer = 0 To GrdInfo.RecordCount - 1
+                        _InfoDBedehiKosor = New ClsTbDBedehiKosorData.infoTable
                         If Not IsDBNull(GrdInfo.GetRow(I).Cells("Dt_Sodor_Govahi").Value) Then
                             _InfoDBedehiKosor._Dt_Sodor_Govahi = GrdInfo.GetRow(I).Cells("Dt_Sodor_Govahi").Value
                         End If
@@ -403,6 +412,7 @@ Partial Public Class FrmBedhiOKosorStage
 
             End If
         End If
+        _FrmInsertDBedehiKosor.Dispose()
 
     End Sub
 
