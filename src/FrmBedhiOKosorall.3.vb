@@ -676,7 +676,7 @@ Partial Public Class FrmBedhiOKosorAll
 
                                 ' The Priority 1 line holds the 9% employee share of the full
                                 ' order.
-                                DV_GrdPerson.RowFilter = "Type=" & GrdInfo_History.GetRow(I).Cells("Type").Value & " and For_TypeBedehi_TbDBedehiKosor=" & DV_Hokm_For_Bedehi(0).Item("For_TypeBedehi") & " and ID_TbDBedehiKosor=" & IIf(IsDBNull(GrdInfo_History.GetRow(I).Cells("ID_TbDBedehiKosor").Value), 0, GrdInfo_History.GetRow(I).Cells("ID_TbDBedehiKosor").Value)
+                                DV_GrdPerson.RowFilter = "Type=" & GrdInfo_History.GetRow(I).Cells("Type").Value & " and For_TypeBedehi_TbDBedehiKosor=" & DV_Hokm_For_Bedehi(0).Item("For_TypeBedehi") & " and ID_TbDBedehiKosor=" & IIf(IsDBNull(GrdInfo_History.GetRow(I).Cells("ID_TbDBedehiKosor").Value), 0, GrdInfo_History.GetRow(I).Cells("ID_TbDBedehiKosor").Value) & " and Priority=1"
 
 
                                 If DV_GrdPerson.Count = 0 Then
@@ -749,6 +749,7 @@ Partial Public Class FrmBedhiOKosorAll
 
                                     DV_GrdPerson(0).Item("Mabna") = _var_Hadeaghal
                                     DV_GrdPerson(0).Item("Nerkh") = 13.5
+                                    DV_GrdPerson(0).Item("Sahm_Karfarma") = BimeKargarma
                                     DV_GrdPerson(0).Item("Sahm_Mostakhdem") = 0
                                     DV_GrdPerson(0).Item("Priority") = 2
                                     DV_GrdPerson(0).Item("TedadGhest") = 1
@@ -993,15 +994,13 @@ Partial Public Class FrmBedhiOKosorAll
 
                                 DV_GrdPerson(0).Item("Mabna") = _Count_History
                                 DV_GrdPerson(0).Item("Nerkh") = 9
-                                ' On update this branch adds the new amounts to the stored
-                                ' Sahm_Mostakhdem, Sahm_Karfarma and FiGhest instead of replacing
-                                ' them, and a DBNull amount counts as 0. Every other branch
-                                ' overwrites the stored values.
-                                DV_GrdPerson(0).Item("Sahm_Mostakhdem") = (IIf(IsDBNull(DV_GrdPerson(0).Item("Sahm_Mostakhdem")), 0, DV_GrdPerson(0).Item("Sahm_Mostakhdem"))) + BimeMostakhdem
-                                DV_GrdPerson(0).Item("Sahm_Karfarma") = (IIf(IsDBNull(DV_GrdPerson(0).Item("Sahm_Karfarma")), 0, DV_GrdPerson(0).Item("Sahm_Karfarma"))) + BimeKargarma
+                                ' On update this branch overwrites the stored Sahm_Mostakhdem,
+                                ' Sahm_Karfarma and FiGhest, as every other branch does.
+                                DV_GrdPerson(0).Item("Sahm_Mostakhdem") = BimeMostakhdem
+                                DV_GrdPerson(0).Item("Sahm_Karfarma") = BimeKargarma
 
                                 DV_GrdPerson(0).Item("TedadGhest") = 1
-                                DV_GrdPerson(0).Item("FiGhest") = IIf(IsDBNull(DV_GrdPerson(0).Item("FiGhest")), 0, DV_GrdPerson(0).Item("FiGhest")) + BimeMostakhdem + BimeKargarma
+                                DV_GrdPerson(0).Item("FiGhest") = BimeMostakhdem + BimeKargarma
                                 DV_GrdPerson(0).Item("ID_TbHBedehiKosor") = _Nserial_HBedehiKosor
 
                                 DV_GrdPerson(0).Item("ID_TbDBedehiKosor") = IIf(IsDBNull(GrdInfo_History.GetRow(I).Cells("ID_TbDBedehiKosor").Value), 0, GrdInfo_History.GetRow(I).Cells("ID_TbDBedehiKosor").Value)
