@@ -419,7 +419,7 @@ Partial Class FrmCalcPeriod
         '
         'FrmCalcPeriod
         '
-        Me.AcceptButton = Me.BtnCancel
+        Me.AcceptButton = Me.BtnoK
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(869, 398)
