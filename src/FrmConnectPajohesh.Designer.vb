@@ -123,7 +123,7 @@ Partial Class FrmConnectPajohesh
         Me.TxtUserName.HideSelection = False
         Me.TxtUserName.Location = New System.Drawing.Point(15, 79)
         Me.TxtUserName.Name = "TxtUserName"
-        Me.TxtUserName.PasswordChar = Global.Microsoft.VisualBasic.ChrW(42)
+        Me.TxtUserName.PasswordChar = Global.Microsoft.VisualBasic.ChrW(0)
         Me.TxtUserName.Size = New System.Drawing.Size(239, 21)
         Me.TxtUserName.TabIndex = 23
         Me.TxtUserName.VisualStyle = Janus.Windows.GridEX.VisualStyle.Office2003
