@@ -61,7 +61,6 @@ Public Class FrmConnectPajohesh
             dv.RowFilter = "Type_TbPara=" & 57 & " and Id_TbMantaghe=" & _CurrentMantaghe
             Param._Type_TbPara = 57
             Param._Value_TbPara = True
-            ClsGlobal._IsConnectPajohesh = True
             If dv.Count = 0 Then
                 Dim Acc As New ClsParameterAccess
                 If Acc._Insert(Param, ClsGlobal._TypeDataBase.None, "") = -1 Then
@@ -81,7 +80,6 @@ Public Class FrmConnectPajohesh
             dv.RowFilter = "Type_TbPara=" & 54 & " and Id_TbMantaghe=" & _CurrentMantaghe
             Param._Type_TbPara = 54
             Param._Value_TbPara = TxtServerName.Text
-            ClsDataBase._DataSource_read = TxtServerName.Text
             If dv.Count = 0 Then
                 Dim Acc As New ClsParameterAccess
                 If Acc._Insert(Param, ClsGlobal._TypeDataBase.None, "") = -1 Then
@@ -100,7 +98,6 @@ Public Class FrmConnectPajohesh
                 dv.RowFilter = "Type_TbPara=" & 55 & " and Id_TbMantaghe=" & _CurrentMantaghe
                 Param._Type_TbPara = 55
                 Param._Value_TbPara = TxtUserName.Text
-                ClsDataBase._User_Read = TxtUserName.Text
                 If dv.Count = 0 Then
                     Dim Acc As New ClsParameterAccess
                     If Acc._Insert(Param, ClsGlobal._TypeDataBase.None, "") = -1 Then
@@ -119,7 +116,6 @@ Public Class FrmConnectPajohesh
                 dv.RowFilter = "Type_TbPara=" & 56 & " and Id_TbMantaghe=" & _CurrentMantaghe
                 Param._Type_TbPara = 56
                 Param._Value_TbPara = TxtPassword.Text
-                ClsDataBase._Password_Read = TxtPassword.Text
                 If dv.Count = 0 Then
                     Dim Acc As New ClsParameterAccess
                     If Acc._Insert(Param, ClsGlobal._TypeDataBase.None, "") = -1 Then
@@ -140,7 +136,6 @@ Public Class FrmConnectPajohesh
             dv.RowFilter = "Type_TbPara=" & 57 & " and Id_TbMantaghe=" & _CurrentMantaghe
             Param._Type_TbPara = 57
             Param._Value_TbPara = False
-            ClsGlobal._IsConnectPajohesh = False
             If dv.Count = 0 Then
                 Dim Acc As New ClsParameterAccess
                 If Acc._Insert(Param, ClsGlobal._TypeDataBase.None, "") = -1 Then
@@ -159,6 +154,14 @@ Public Class FrmConnectPajohesh
         End If
 
         If Key = True Then
+            ClsGlobal._IsConnectPajohesh = CkbConnectPrs.Checked
+            If CkbConnectPrs.Checked Then
+                ClsDataBase._DataSource_read = TxtServerName.Text
+                If CkbIntegratedSecurity.Checked = False Then
+                    ClsDataBase._User_Read = TxtUserName.Text
+                    ClsDataBase._Password_Read = TxtPassword.Text
+                End If
+            End If
             Me.Close()
         Else
             MessageBox.Show("ثبت اطلاعات با مشكل مواجه شد", "خطا", MessageBoxButtons.OK, MessageBoxIcon.Error)
