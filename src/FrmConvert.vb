@@ -424,7 +424,7 @@ Public Class FrmConvert
                                     _one._ID_TabOne = New ClsTbOneAccess()._Insert(_one, ClsGlobal._TypeDataBase.None, "")
                                 Else
                                     _one._ID_TabOne = dt1.Rows(0)("ID_TabOne")
-                                    If Not New ClsHokmAccess()._Update(_hokm, ClsGlobal._TypeDataBase.None, "") Then
+                                    If Not New ClsTbOneAccess()._Update(_one) Then
                                         _one._ID_TabOne = -1
                                     End If
                                 End If
@@ -671,6 +671,8 @@ Public Class FrmConvert
                 Next
                 ' The headers are read again so that the serials written just above are part of
                 ' the rows copied below.
+                _tb9001 = New ClsTbHBedehiKosorData.infoTable
+                _tb9001._ID_TBPrs = DRRow("ID_TbPrs")
                 _tempdbPr9001 = New ClsTbHBedehiKosorAccess()._Search(_tb9001, ClsGlobal._TypeDataBase.Transfer, _StrPath)
                 For Each _dr9001 As DataRow In _tempdbPr9001.Rows
                     _tb9001 = New ClsTbHBedehiKosorData.infoTable
@@ -711,12 +713,14 @@ Public Class FrmConvert
                         ' Source child rows are looked up by the source header id.
                         _hokm9001._ID_TbHBedehiKosor = _dr9001("ID_TbHBedehiKosor")
                         Dim dtHokm9001 As DataTable = New ClsTbHokmsAccess()._Search(_hokm9001, ClsGlobal._TypeDataBase.Transfer, _StrPath, Nothing)
+                        ' The decree rows already under the current-side header, read once before
+                        ' any row is copied.
+                        Dim _dt9001 As DataTable = New ClsTbHokmsAccess()._Search(New ClsTbHokms.InfoTable With {._Id_TbPrs = _infotabeprs._ID_TbPrs, ._ID_TbHBedehiKosor = _tb9001._ID_TbHBedehiKosor}, ClsGlobal._TypeDataBase.None, "", Nothing)
                         For Each _drHokm9001 As DataRow In dtHokm9001.Rows
                             _hokm9001 = New ClsTbHokms.InfoTable
                             _hokm9001._Id_TbPrs = _infotabeprs._ID_TbPrs
                             _hokm9001._ID_TbHBedehiKosor = _tb9001._ID_TbHBedehiKosor
                             _hokm9001._Id_TbHokms_Transfer = _drHokm9001("Id_TbHokms")
-                            Dim _dt9001 As DataTable = New ClsTbHokmsAccess()._Search(_hokm9001, ClsGlobal._TypeDataBase.Transfer, _StrPath, Nothing)
                             If Not IsDBNull(_drHokm9001("Azaadegi")) Then _hokm9001._Azaadegi = _drHokm9001("Azaadegi")
                             If Not IsDBNull(_drHokm9001("DtEjra")) Then _hokm9001._DtEjra = _drHokm9001("DtEjra")
                             If Not IsDBNull(_drHokm9001("DtSodor")) Then _hokm9001._DtSodor = _drHokm9001("DtSodor")
@@ -757,7 +761,8 @@ Public Class FrmConvert
 
                             _hokm9001._Id_TbPrs = _infotabeprs._ID_TbPrs
                             _hokm9001._Id_TbHokms_Transfer = _drHokm9001("Id_TbHokms")
-                            ' Decree rows under a debt are inserted only when no match exists.
+                            ' Decree rows under a debt are inserted only when the current-side
+                            ' header had none before the copy, so a second run adds no copies.
                             If _dt9001.Rows.Count = 0 Then
                                 _hokm9001._Id_TbHokms = New ClsTbHokmsAccess()._Insert(_hokm9001, ClsGlobal._TypeDataBase.None, "")
                             End If
@@ -915,11 +920,12 @@ Public Class FrmConvert
     End Sub
 
     ''' <summary>
-    ''' On an error or a cancellation the form stays open with no message and no DialogResult. Only
-    ''' a completed run closes it with OK.
+    ''' On an error the error message is shown. On an error or a cancellation the form stays open
+    ''' with no DialogResult. Only a completed run closes it with OK.
     ''' </summary>
     Private Sub bgwmain_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles bgwmain.RunWorkerCompleted
         If Not IsNothing(e.Error) Then
+            MsgBox(e.Error.Message, MsgBoxStyle.Critical, "")
         ElseIf e.Cancelled Then
         Else
             Me.DialogResult = Windows.Forms.DialogResult.OK
