@@ -84,8 +84,8 @@ Public Class FrmDefineNoskhe
             _Frm._state = _StateHokm._Edit
             '------------------
             Dim _Info As New ClsParameter.InfoTable
-            _Frm._Type = Parameter._Form580_Noskhe
-            _Info._Type_TbPara = Parameter._Form580_Noskhe
+            _Frm._Type = _Type
+            _Info._Type_TbPara = _Type
             If Not IsDBNull(GrdInfoForm580.CurrentRow.Cells("Value_TbPara").Value) And Not IsNothing(GrdInfoForm580.CurrentRow.Cells("Value_TbPara").Value) Then
                 _Frm.TxtSharh.Text = CStr(GrdInfoForm580.CurrentRow.Cells("Value_TbPara").Value)
             End If
