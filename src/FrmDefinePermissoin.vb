@@ -62,9 +62,8 @@ Public Class FrmDefinePermissoin
 
     Private Sub CmbFaraiand_SelectedValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CmbFaraiand.SelectedValueChanged
         If Not IsDBNull(CmbFaraiand.SelectedValue) And Not IsNothing(CmbFaraiand.SelectedValue) Then
-            Dim domain As New ClsDomain(ClsGlobal._Enum._Faraiand, False)
-            ' Values other than 4, 1 and 2 fall through, leaving the grid bound to the process
-            ' list itself rather than to a permission list.
+            Dim domain As ClsDomain = Nothing
+            ' Values other than 4, 1 and 2 fall through, leaving the grid with no data source.
             Select Case CmbFaraiand.SelectedValue
                 Case 4
                     domain = New ClsDomain(ClsGlobal._Enum._Permission_Bazneshastegi, False)
