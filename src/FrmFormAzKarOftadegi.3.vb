@@ -435,6 +435,7 @@ Partial Public Class FrmFormAzKarOftadegi
 
         End If
 
+        FrmKhata.Dispose()
         Return _Rslt
 
     End Function
@@ -461,6 +462,10 @@ Partial Public Class FrmFormAzKarOftadegi
                 Else
                     _info._ID_TbHFormAzKarOftadegi = _Nserial_TbHFormAzKarOftadegi
                     _Rslt = New ClsTbHFormAzKarOftadegiAccess()._Update(_info)
+                End If
+                If Not _Rslt Then
+                    MsgBox("عدم امکان ثبت اطلاعات فرم", MsgBoxStyle.Critical, "")
+                    e.Cancel = True
                 End If
 
             ElseIf _Result = Windows.Forms.DialogResult.No Then
