@@ -331,6 +331,7 @@ Public Class FrmHazineSafarTransfer
         End If
       End If
     End If
+    _FrmKhata.Dispose()
     Return _result
   End Function
 
@@ -351,6 +352,7 @@ Public Class FrmHazineSafarTransfer
       If _Nserial_TbHHazineSafarTransfer = -1 Then
         MsgBox("خطا در فرم پیش نویس بدهی و كسور", MsgBoxStyle.Critical, "خطا")
         Me.Close()
+        Exit Sub
       End If
     End If
 
@@ -411,8 +413,10 @@ Public Class FrmHazineSafarTransfer
       Dim _Dataview As New DataView
       _Dataview.Table = _Table_TbInputDetailAllHokm_PadashPaianKhedmat_View
 
-      ' The delete result is overwritten, so only the region check below can stop insertion.
-      _Result = True
+      ' A failed delete stops insertion, as does the region check below.
+      If Not _Result Then
+        MsgBox("عدم امکان ثبت اطلاعات فرم", MsgBoxStyle.Critical, "")
+      End If
 
       ' Only the first imported row's region flag is checked, and a null or "0" flag skips the
       ' check.
@@ -431,7 +435,7 @@ Public Class FrmHazineSafarTransfer
             ' On a mismatch, import continues only in the test region. Setting both counters to 3
             ' stops the automatic retries in _LoadData_Hokm. It also keeps the import dialog from
             ' opening on its own, because _max_Reload then moves past 3.
-            _Result = (ClsGlobal._CurrentMantaghe = ClsGlobal._Manategh._Test)
+            _Result = _Result AndAlso (ClsGlobal._CurrentMantaghe = ClsGlobal._Manategh._Test)
             Me._max_Reload = 3
             Me._max_Try_Load_Hokm = 3
           End If
@@ -473,6 +477,8 @@ Public Class FrmHazineSafarTransfer
 
             If New ClsTbItemHokmHazineSafarTransferAccess()._Insert(_Info_TbItemHokmHazineSafarTransfer, ClsGlobal._TypeDataBase.None, "") = -1 Then
               _Id_TbItemHokmHazineSafarTransfer = -1
+              MsgBox("عدم امکان ثبت اطلاعات فرم", MsgBoxStyle.Critical, "")
+              Exit For
             End If
           End If
         Next
