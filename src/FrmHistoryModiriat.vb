@@ -96,11 +96,13 @@ Public Class FrmHistoryModiriat
                             _Info_TbHeaderHistoryModiriat._Serial_TbHeaderHistoryModiriat = 0
                             _Info_TbHeaderHistoryModiriat._Update_Serial_TbHeaderHistoryModiriat = _Updated._Yes
                             _Info_TbHeaderHistoryModiriat._ID_TbHeaderHistoryModiriat = CType(New ClsTbHeaderHistoryModiriatAccess, ClsTbHeaderHistoryModiriatAccess).Insert(_Info_TbHeaderHistoryModiriat)
+                            _Nserial_ID_TbHeaderHistoryModiriat = _Info_TbHeaderHistoryModiriat._ID_TbHeaderHistoryModiriat
+                            _Nserial_ID_TbHeaderHistoryModiriat_Edit = _Nserial_ID_TbHeaderHistoryModiriat
                         End If
-                        If _Info_TbHeaderHistoryModiriat._ID_TbHeaderHistoryModiriat <> -1 Then
-                            ' The info object created at the top of the method is reused for every
-                            ' fetched row. A field left unset for one row keeps the value from the
-                            ' previous qualifying row.
+                        If _Nserial_ID_TbHeaderHistoryModiriat <> -1 Then
+                            ' Each fetched row starts from a fresh info object, so a field left
+                            ' unset for one row keeps its default value.
+                            _ClsInfo_TbDetailHistoryModiriat = New ClsTbDetailHistoryModiriatData.InfoTable
                             If Not IsDBNull(Row("SazPostDescription")) Then _ClsInfo_TbDetailHistoryModiriat._Name_TbDetailHistoryModiriat = CType(Row("SazPostDescription"), String)
 
                             ' Turns an eight-digit value into slash form, e.g. 12345678 becomes
@@ -296,6 +298,7 @@ Public Class FrmHistoryModiriat
                     _Khata.ShowDialog()
                     Value_Return = False
                 End If
+                _Khata.Dispose()
             End If
 
         End If
@@ -463,7 +466,8 @@ Public Class FrmHistoryModiriat
         Next
         If objDataTableKhata.Rows.Count <> 0 Then
             Dim _dview As New DataView
-            _dview.RowFilter = "Type=" & _Alert.khata
+            _dview.Table = objDataTableKhata
+            _dview.RowFilter = "Type=" & "'" & GetString_Alert(_Alert.khata) & "'"
 
             Dim _Khata As New FrmKhata
             _Khata.StartPosition = FormStartPosition.Manual
@@ -473,6 +477,7 @@ Public Class FrmHistoryModiriat
             End If
             ' The dialog only shows the messages; its result does not change the return value.
             _Khata.ShowDialog()
+            _Khata.Dispose()
         End If
         Return Value_Return
     End Function
@@ -482,6 +487,17 @@ Public Class FrmHistoryModiriat
 
 
 #Region "Toolbar Items"
+
+    ''' <summary>
+    ''' Adds a storing error for the given 1-based grid row to the shared message table.
+    ''' </summary>
+    Private Sub _AddSaveError(ByVal _Index As Integer)
+        Dim _drow As DataRow = objDataTableKhata.NewRow()
+        _drow("Index") = _Index
+        _drow("Msg") = "خطا درج اطلاعات"
+        _drow("Type") = GetString_Alert(_Alert.khata)
+        objDataTableKhata.Rows.Add(_drow)
+    End Sub
 
     ''' <summary>
     ''' Validates, stores the person and the header, then stores each grid row and closes with OK on
@@ -506,6 +522,7 @@ Public Class FrmHistoryModiriat
             ' caught by the check below.
             If _Nserial_ID_TbPrs = -1 Then
                 _Nserial_ID_TbPrs = (New ClsPrsAccess)._Insert(_ClsInfo_TbPrs, ClsGlobal._TypeDataBase.None, "")
+                Update_Prs = (_Nserial_ID_TbPrs <> -1)
             Else
                 _ClsInfo_TbPrs._ID_TbPrs = _Nserial_ID_TbPrs
                 Update_Prs = (New ClsPrsAccess)._Update(_ClsInfo_TbPrs)
@@ -588,23 +605,15 @@ Public Class FrmHistoryModiriat
                             ' other header each row is inserted.
                             If _Nserial_ID_TbHeaderHistoryModiriat <> _Nserial_ID_TbHeaderHistoryModiriat_Edit Then
                                 If New ClsTbDetailHistoryModiriatAccess().Insert(_Info) = -1 Then
-                                    Me.DialogResult = Windows.Forms.DialogResult.Retry
-                                Else
-                                    Me.DialogResult = Windows.Forms.DialogResult.OK
-
+                                    _AddSaveError(i)
                                 End If
                             Else
                                 If New ClsTbDetailHistoryModiriatAccess().Update(_Info) = False Then
-                                    Me.DialogResult = Windows.Forms.DialogResult.Retry
-                                Else
-                                    Me.DialogResult = Windows.Forms.DialogResult.OK
-
+                                    _AddSaveError(i)
                                 End If
                             End If
-                            Me.Close()
                         Else
-                            Me.DialogResult = Windows.Forms.DialogResult.Retry
-                            Me.Close()
+                            _AddSaveError(i)
                         End If
                     Else
                         Dim _drow As New DataView
@@ -638,6 +647,7 @@ Public Class FrmHistoryModiriat
                     End If
 
                     _Khata.ShowDialog()
+                    _Khata.Dispose()
                 Else
                     Me.DialogResult = Windows.Forms.DialogResult.OK
                     Me.Close()
@@ -759,7 +769,7 @@ Public Class FrmHistoryModiriat
     End Sub
 
     ''' <summary>
-    ''' Adds an entry under the current header ID, which stays -1 until a header has been stored.
+    ''' Adds an entry under the current header ID, storing a header first when the form has none yet.
     ''' </summary>
     Private Sub BtnNew_Click(ByVal sender As System.Object, ByVal e As Janus.Windows.UI.CommandBars.CommandEventArgs) Handles BtnNew.Click
 
@@ -776,6 +786,21 @@ Public Class FrmHistoryModiriat
 
         If _FrmInsertDetailHistoryModiriat.ShowDialog = Windows.Forms.DialogResult.OK Then
             Dim _ClsInfo_TbDetailHistoryModiriat As New ClsTbDetailHistoryModiriatData.InfoTable
+
+            If _Nserial_ID_TbHeaderHistoryModiriat = -1 Then
+                Dim _Info_TbHeaderHistoryModiriat As New ClsTbHeaderHistoryModiriatData.InfoTable
+                _Info_TbHeaderHistoryModiriat._ID_TbPrs = _Nserial_ID_TbPrs
+                _Info_TbHeaderHistoryModiriat._Type_TbHeaderHistoryModiriat = _Var_Type_History
+                ' Stored as a draft (status 5, as OK stores it), so a form left without OK opens
+                ' again with its rows.
+                _Info_TbHeaderHistoryModiriat._Status_TbHeaderHistoryModiriat = 5
+                _Info_TbHeaderHistoryModiriat._ID_TbUser_TbHeaderHistoryModiriat = ClsGlobal._CurrentUser
+                _Info_TbHeaderHistoryModiriat._DateModified_TbHeaderHistoryModiriat = ClsGlobal._CurrentDate
+                _Info_TbHeaderHistoryModiriat._Serial_TbHeaderHistoryModiriat = 0
+                _Info_TbHeaderHistoryModiriat._Update_Serial_TbHeaderHistoryModiriat = _Updated._Yes
+                _Nserial_ID_TbHeaderHistoryModiriat = CType(New ClsTbHeaderHistoryModiriatAccess, ClsTbHeaderHistoryModiriatAccess).Insert(_Info_TbHeaderHistoryModiriat)
+                _Nserial_ID_TbHeaderHistoryModiriat_Edit = _Nserial_ID_TbHeaderHistoryModiriat
+            End If
 
             _ClsInfo_TbDetailHistoryModiriat._ID_TbHeaderHistoryModiriat = _Nserial_ID_TbHeaderHistoryModiriat
 
@@ -807,7 +832,7 @@ Public Class FrmHistoryModiriat
 
             Dim _ACTbDetailHistoryModiriat As New ClsTbDetailHistoryModiriatAccess
             ' Insert returns -1 on failure.
-            If _ACTbDetailHistoryModiriat.Insert(_ClsInfo_TbDetailHistoryModiriat) <> -1 Then
+            If _Nserial_ID_TbHeaderHistoryModiriat <> -1 AndAlso _ACTbDetailHistoryModiriat.Insert(_ClsInfo_TbDetailHistoryModiriat) <> -1 Then
 
                 MessageBox.Show("عملیات درج اطلاعات با موفقیت انجام شد", "عملیات موفق", MessageBoxButtons.OK, MessageBoxIcon.Asterisk)
             Else
