@@ -221,7 +221,7 @@ Partial Public Class FrmHokm
                 CmbRotbeKhOld.Visible = True
                 LblRotbeHerfeiKhOld.Visible = True
                 CmbRotbeHerfeiKhOld.Visible = True
-                LblGorohNew.Text = "طبقه شغلی جديد"
+                LblTabagheNew.Text = "طبقه شغلی جديد"
                 LblRotbeKhNew.Text = "رتبه شغلی جدید:"
                 LblRotbeHerfeiKhNew.Text = "رتبه حرفه ای جدید:"
                 LblGradeKhNew.Text = "رتبه جدید(نظام رتبه بندی):"
@@ -332,15 +332,15 @@ Partial Public Class FrmHokm
                         NumEmtiazFogholAdeShoghlKHOld.Enabled = True
                     End If
 
-                    ' Only years 1394 and later pass this test; the month does not change the
-                    ' result.
-                    If (CDbl(TxtDtNew.Text.Substring(0, 4))) > 1393 Or (CDbl(TxtDtNew.Text.Substring(0, 4)) > 1393 And CDbl(TxtDtNew.Text.Substring(5, 2)) > 11) Then
+                    ' Years 1394 and later pass this test, and so does the last month of
+                    ' 1393.
+                    If (CDbl(TxtDtNew.Text.Substring(0, 4))) > 1393 Or (CDbl(TxtDtNew.Text.Substring(0, 4)) = 1393 And CDbl(TxtDtNew.Text.Substring(5, 2)) > 11) Then
                         NumScore_VigeNew.ReadOnly = False
                         NumScore_VigeOld.ReadOnly = False
                         NumScore_VigeNew.Enabled = True
                         NumScore_VigeOld.Enabled = True
 
-                        ' NumVigeOld opens only for years 1394 to 1396.
+                        ' NumVigeOld opens only up to year 1396.
                         If CDbl(TxtDtNew.Text.Substring(0, 4)) < 1397 Then
                             NumVigeOld.ReadOnly = False
                             NumVigeOld.Enabled = True
@@ -410,15 +410,15 @@ Partial Public Class FrmHokm
             Ckb_Tadil.Enabled = _SelectHokm = ClsGlobal._SelectHokm._vaghfe
 
             ' This runs after the record is loaded, so the past job rank, professional rank, grade
-            ' and rank read above are always cleared here, even for a _vaghfe decree.
+            ' and rank read above are cleared here for a normal decree; a _vaghfe decree keeps them.
             CmbRotbeKhOld.Visible = _SelectHokm = ClsGlobal._SelectHokm._vaghfe
-            CmbRotbeKhOld.SelectedIndex = -1
+            If _SelectHokm <> ClsGlobal._SelectHokm._vaghfe Then CmbRotbeKhOld.SelectedIndex = -1
             CmbRotbeHerfeiKhOld.Visible = _SelectHokm = ClsGlobal._SelectHokm._vaghfe
-            CmbRotbeHerfeiKhOld.SelectedIndex = -1
+            If _SelectHokm <> ClsGlobal._SelectHokm._vaghfe Then CmbRotbeHerfeiKhOld.SelectedIndex = -1
             NumGradeKhOld.Visible = _SelectHokm = ClsGlobal._SelectHokm._vaghfe
-            NumGradeKhOld.Value = 0
+            If _SelectHokm <> ClsGlobal._SelectHokm._vaghfe Then NumGradeKhOld.Value = 0
             CmbRankOld.Visible = _SelectHokm = ClsGlobal._SelectHokm._vaghfe
-            CmbRankOld.SelectedIndex = -1
+            If _SelectHokm <> ClsGlobal._SelectHokm._vaghfe Then CmbRankOld.SelectedIndex = -1
 
             NumEmtiazHaghShaghelOld.Enabled = _SelectHokm = ClsGlobal._SelectHokm._vaghfe
             NumToseaOld.Enabled = _SelectHokm = ClsGlobal._SelectHokm._vaghfe
