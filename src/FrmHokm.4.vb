@@ -82,6 +82,7 @@ Partial Public Class FrmHokm
                     LblOldPast.Visible = False
                 End If
                 Dim objClsTbHokms_FiHokm As New ClsTbHokms.InfoTable
+                Dim blnSaved As Boolean = False
 
                 ' Only the person and the pending state are set before the search. The result is
                 ' therefore every pending ruling of this person, whatever its date or type.
@@ -224,7 +225,6 @@ Partial Public Class FrmHokm
                             ' Items already inserted remain, and the dialog still closes with OK.
                             While i < GrdInfoNew.RowCount And j = True
                                 Dim objClsTbItemHokm As New ClsTbItemHokm.InfoTable
-                                objClsTbItemHokm._CodePardakht = CLng(GrdInfoNew.GetRows(i).Cells("CodePardakht").Value)
                                 objClsTbItemHokm._ID_TbHokm = objClsTbHokms_FiHokm._Id_TbHokms
 
                                 objClsTbItemHokm._CodePardakht = CLng(IIf(IsDBNull(GrdInfoNew.GetRows(i).Cells("CodePardakht").Value), 0, GrdInfoNew.GetRows(i).Cells("CodePardakht").Value))
@@ -405,7 +405,6 @@ Partial Public Class FrmHokm
                                 Dim n As Boolean = True
                                 While m < GrdInfoNew.RowCount And n = True
                                     Dim objClsTbItemHokm As New ClsTbItemHokm.InfoTable
-                                    objClsTbItemHokm._CodePardakht = CLng(GrdInfoNew.GetRows(m).Cells("CodePardakht").Value)
                                     objClsTbItemHokm._ID_TbHokm = objClsTbHokms_FiHokm._Id_TbHokms
 
                                     objClsTbItemHokm._CodePardakht = CLng(IIf(IsDBNull(GrdInfoNew.GetRows(m).Cells("CodePardakht").Value), 0, GrdInfoNew.GetRows(m).Cells("CodePardakht").Value))
@@ -469,14 +468,15 @@ Partial Public Class FrmHokm
                         objClsTbHokms_FiHokm._Paye = CInt(NumPayeHamtarazi.Value)
                         If _Type = ClsGlobal._TypeHokm.EetaieGorohErfaghi Then
                             If objClsTbHokms.Rows.Count = 1 Then
-                                ' The message does not stop the save. Whenever one prior ruling
-                                ' row exists, the new ruling gets GorohErfaghi = 1, whatever the
-                                ' old value was.
+                                ' When the prior ruling already holds a group, the message is
+                                ' shown and nothing is saved. Otherwise the new ruling gets
+                                ' GorohErfaghi = 1.
                                 If Not IsDBNull(objClsTbHokms.Rows(0)("GorohErfaghi")) AndAlso objClsTbHokms.Rows(0)("GorohErfaghi") <> 0 Then
                                     MsgBox("اعطای گروه ارفاقی بیش از یک بار مجاز نیست", MsgBoxStyle.Critical, "")
+                                    Exit Sub
                                 End If
-                                objClsTbHokms_FiHokm._GorohErfaghi = 1
                             End If
+                            objClsTbHokms_FiHokm._GorohErfaghi = 1
                         ElseIf _Type = ClsGlobal._TypeHokm.EetaieGorohTashvighi Then
                             ' A missing or null prior value counts as 0 before the increment. For
                             ' example, a prior value of 2 gives 3, and no prior row gives 1.
@@ -561,6 +561,8 @@ Partial Public Class FrmHokm
                     ' real Id.
                     objClsTbHokms_FiHokm._Id_TbHokms = CType(New ClsTbHokmsAccess()._Insert(objClsTbHokms_FiHokm, ClsGlobal._TypeDataBase.None, ""), Int64)
                     If objClsTbHokms_FiHokm._Id_TbHokms <> -1 Then
+                        Dim lngIdNew As Long = objClsTbHokms_FiHokm._Id_TbHokms
+                        blnSaved = True
                         objClsTbHokms_FiHokm = New ClsTbHokms.InfoTable
                         objClsTbHokms_FiHokm._DtEjra = TxtDtNew.Text
                         objClsTbHokms_FiHokm._Id_TbPrs = _Nserial_Prs
@@ -573,7 +575,7 @@ Partial Public Class FrmHokm
                         objClsTbHokms = New ClsTbHokmsAccess()._Search(objClsTbHokms_FiHokm, ClsGlobal._TypeDataBase.None, "", Nothing)
                         Dim i As Integer = 0
 
-                        Call New ClsTbItemHokmAccess()._Delete_All(objClsTbHokms_FiHokm._Id_TbHokms)
+                        Call New ClsTbItemHokmAccess()._Delete_All(lngIdNew)
                         While i < GrdInfoNew.RowCount
                             Dim objClsTbItemHokm As New ClsTbItemHokm.InfoTable
 
@@ -612,9 +614,10 @@ Partial Public Class FrmHokm
                     End If
                 End If
 
-                ' Every step-3 outcome reaches this line, including the paths that only showed an
-                ' error message. When the form is shown modally, setting DialogResult closes it.
-                DialogResult = Windows.Forms.DialogResult.OK
+                ' Only a successful insert of a new ruling sets the result here; paths that only
+                ' showed an error message leave the dialog open. When the form is shown modally,
+                ' setting DialogResult closes it.
+                If blnSaved Then DialogResult = Windows.Forms.DialogResult.OK
             End If
         End If
     End Sub
