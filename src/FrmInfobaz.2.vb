@@ -174,6 +174,7 @@ Partial Public Class FrmInfobaz
                     frm.ShowDialog()
 
                 End If
+                frm.Dispose()
             End If
         End If
     End Sub
