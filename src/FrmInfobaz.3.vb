@@ -10,7 +10,7 @@ Partial Public Class FrmInfobaz
         ' VB's Or does not short-circuit, so both checks always run. IsDBNull(Nothing) returns
         ' False, so a missing row is caught by IsNothing.
         If IsDBNull(grdinfo.CurrentRow) Or IsNothing(grdinfo.CurrentRow) Then Exit Sub
-        If IsDBNull(grdinfo.CurrentRow.Cells("ID_TbH580")) Or IsNothing(grdinfo.CurrentRow.Cells("ID_TbH580")) Then Exit Sub
+        If IsDBNull(grdinfo.CurrentRow.Cells("ID_TbH580").Value) OrElse IsNothing(grdinfo.CurrentRow.Cells("ID_TbH580").Value) OrElse CStr(grdinfo.CurrentRow.Cells("ID_TbH580").Value) = "" Then Exit Sub
 
 
 
@@ -141,5 +141,6 @@ Partial Public Class FrmInfobaz
         FrmSt580.StartPosition = FormStartPosition.Manual
         FrmSt580.WindowState = FormWindowState.Maximized
         FrmSt580.ShowDialog()
+        FrmSt580.Dispose()
     End Sub
 End Class
