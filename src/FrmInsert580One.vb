@@ -152,6 +152,7 @@ Public Class FrmInsert580One
                 ' Types containing any of these four words get no further date or length checks in
                 ' this branch.
                 If Not _FixFarsi_Hokm(CmbSharhe.Text).Contains(_FixFarsi_Hokm("ارفاقی")) And Not _FixFarsi_Hokm(CmbSharhe.Text).Contains(_FixFarsi_Hokm("پرچم")) And Not _FixFarsi_Hokm(CmbSharhe.Text).Contains(_FixFarsi_Hokm("نظام")) And Not _FixFarsi_Hokm(CmbSharhe.Text).Contains(_FixFarsi_Hokm("وظیفه")) Then
+                    Result = Validate_Date(TxtStartDate)
                     If Result <> ValidationResult.Valid Then
 
                         Err.SetError(TxtStartDate, Get_Msg_Validation(Result, "", ""))
@@ -317,6 +318,7 @@ Public Class FrmInsert580One
             If yearsum > NumYear.Maximum Then
                 MsgBox("سقف سال 40  می باشد", MsgBoxStyle.Critical, "")
                 NumYear.Value = 40
+                yearsum = NumYear.Value
             ElseIf yearsum >= 0 Then
                 NumYear.Value = yearsum
             End If
