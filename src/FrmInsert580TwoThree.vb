@@ -26,9 +26,9 @@ Public Class FrmInsert580TwoThree
         _Dv.Sort = "Name_Domain"
         ' The list is sorted by name, and SelectedValue carries Id_Domain. The checkbox rules in
         ' CmbSharhe_SelectedValueChanged compare against those ids.
-        CmbSharhe.DataSource = _Dv
         CmbSharhe.ValueMember = "Id_Domain"
         CmbSharhe.DisplayMember = "Name_Domain"
+        CmbSharhe.DataSource = _Dv
 
         ' The year, month and day spinners start disabled. The date TextChanged handler sets their
         ' values.
@@ -76,9 +76,9 @@ Public Class FrmInsert580TwoThree
                 End If
             End If
             If Validate_Date = ClsGlobal.ValidationResult.Valid Then
-                ' Months 1–6 accept days 1–31 and months 8–12 accept days 1–30.
+                ' Months 1–6 accept days 1–31 and months 7–12 accept days 1–30.
                 If CDbl(objControl.Text.Substring(5, 2)) < 7 And (CDbl(objControl.Text.Substring(8, 2)) < 1 Or CDbl(objControl.Text.Substring(8, 2)) > 31) Or _
-                CDbl(objControl.Text.Substring(5, 2)) > 7 And (CDbl(objControl.Text.Substring(8, 2)) < 1 Or CDbl(objControl.Text.Substring(8, 2)) > 30) Then
+                CDbl(objControl.Text.Substring(5, 2)) >= 7 And (CDbl(objControl.Text.Substring(8, 2)) < 1 Or CDbl(objControl.Text.Substring(8, 2)) > 30) Then
                     Validate_Date = ClsGlobal.ValidationResult.InVaild
                 End If
             End If
@@ -97,14 +97,13 @@ Public Class FrmInsert580TwoThree
                     End If
                 End If
             End If
-          
-            ' The accepted-time group is enabled only while the start date is valid. Checking the
-            ' end date leaves it as it is.
-            If objControl.Name = TxtStartDate.Name And Validate_Date = ClsGlobal.ValidationResult.Valid Then
-                GrpKhedmat.Enabled = True
-            Else
-                If objControl.Name = TxtStartDate.Name Then GrpKhedmat.Enabled = False
-            End If
+        End If
+        ' The accepted-time group is enabled only while the start date is valid. Checking the
+        ' end date leaves it as it is.
+        If objControl.Name = TxtStartDate.Name And Validate_Date = ClsGlobal.ValidationResult.Valid Then
+            GrpKhedmat.Enabled = True
+        Else
+            If objControl.Name = TxtStartDate.Name Then GrpKhedmat.Enabled = False
         End If
     End Function
     ''' <summary>
