@@ -60,7 +60,6 @@ Partial Public Class FrmInsertBazneshastegi
                 ._TimeRegister_TbHeaderFormFiveOne = (CLng(_Now.Hour) * 100000000) + (_Now.Minute * 1000000) + (_Now.Second * 10000) + _Now.Millisecond
 
 
-                ._ID_TbRegion = _CurrentMantaghe
                 ._Type_TbHeaderFormFiveOne = _Type_FormFiveOne._For_VaghfehKhedmati
                 ._Update_DtEnd_TbHeaderFormFiveOne = _Updated._Yes
                 ._Update_DtRegister_TbHeaderFormFiveOne = _Updated._Yes
