@@ -14,8 +14,8 @@ Partial Public Class FrmInsertBazneshastegi
 
         Dim obj_Info_ClsPrs As ClsPrs.InfoTable
         ' The flag starts True and each failing check sets it False, while the remaining checks
-        ' still run so every field error shows in one pass. The region check and the two state
-        ' updates assign it instead, so they can also leave it True.
+        ' still run so every field error shows in one pass. The two state updates assign it
+        ' instead, so they can also leave it True.
         Dim flgIsOK As Boolean = True
         ' r0 is kept because the end-date check for event codes 14, 15 and 16 runs only when this
         ' execution date was valid.
@@ -99,10 +99,10 @@ Partial Public Class FrmInsertBazneshastegi
                     ' _CurrentMantaghe.
                     If ClsGlobal._CurrentMantaghe <> (str_Id_Mantaghe_TbPrs.Substring(1, 1) * 1000 + str_Id_Mantaghe_TbPrs.Substring(3, 1) * 100 + str_Id_Mantaghe_TbPrs.Substring(0, 1) * 10 + str_Id_Mantaghe_TbPrs.Substring(2, 1)) Then
                         Err.SetError(TxtCode, "بر حسب اطلاعات دریافت شده فرد موردنظر پرسنل منطقه شما نمی باشد")
-                        ' This assigns the flag rather than only clearing it. Outside the _Test
-                        ' region the result becomes False. In _Test it becomes True whatever
-                        ' earlier checks set, so there the field error stays only as a warning.
-                        flgIsOK = ClsGlobal._CurrentMantaghe = ClsGlobal._Manategh._Test
+                        ' This keeps any earlier failure. Outside the _Test region the result
+                        ' becomes False. In _Test it stays as earlier checks set it, so there the
+                        ' field error stays only as a warning.
+                        flgIsOK = flgIsOK AndAlso ClsGlobal._CurrentMantaghe = ClsGlobal._Manategh._Test
                     End If
                 End If
             End If
