@@ -29,11 +29,12 @@ Partial Public Class FrmInsertBazneshastegi
                         _Nserial_Prs = -1
                     Else
                         ' Starts at 1 so the first matching personnel row is kept. Every later row
-                        ' with the same code is deleted from the database each time a full code is
-                        ' entered.
-                        For i As Integer = 1 To Obj.Rows.Count - 1
-                            Call New ClsPrsAccess()._Delete(Obj.Rows(i).Item("ID_TbPrs"))
-                        Next
+                        ' with the same code is deleted from the database once the user confirms.
+                        If Obj.Rows.Count > 1 AndAlso MsgBox("رکوردهای تکراری این کد پرسنلی حذف شوند؟", MsgBoxStyle.YesNo Or MsgBoxStyle.Question, "حذف رکورد تکراری") = MsgBoxResult.Yes Then
+                            For i As Integer = 1 To Obj.Rows.Count - 1
+                                Call New ClsPrsAccess()._Delete(Obj.Rows(i).Item("ID_TbPrs"))
+                            Next
+                        End If
                         ' The kept row's ID identifies the employee from here on. With no match it
                         ' is -1 rather than 0, so the "not found" checks below do not fire.
                         _Nserial_Prs = Obj.Rows(0).Item("ID_TbPrs")
@@ -198,6 +199,7 @@ Partial Public Class FrmInsertBazneshastegi
                         End If
 
                     End If
+                    Frm.Dispose()
 
                 ElseIf ClsGlobal._View_History Then
                     TxtName.Text = IIf(IsDBNull(dv.Item(0)("Name")), String.Empty, dv.Item(0)("Name")) + " " + IIf(IsDBNull(dv.Item(0)("Family")), String.Empty, dv.Item(0)("Family"))
