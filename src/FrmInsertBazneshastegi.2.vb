@@ -81,15 +81,13 @@ Partial Public Class FrmInsertBazneshastegi
                         ._GradeRotbe = dt1.Rows(0)("Rotbe")
                     End If
 
-                    ' Without a post code, the local post ID comes from a search by post name. It
-                    ' is set only when exactly one post matches; zero or several matches leave
-                    ' _ID_TbPost unset.
-                    If Not IsDBNull(dt1.Rows(0)("SazPostCode")) Then
-                        ._ID_TbPost = CStr(dt1.Rows(0)("SazPostCode"))
-                    Else
-                        Dim OBjetemp_TbPost As New ClsTbPostData.InfoTable
-                        Dim DtTempTbPost As ClsTbPostData
-                        If IsDBNull(dt1.Rows(0)("SazPostCode")) Then
+                    ' The central post code is looked up among the local posts, and the post name
+                    ' when there is no code or it finds no single post. The local post ID is set
+                    ' only when exactly one post matches; zero or several leave _ID_TbPost unset.
+                    Dim OBjetemp_TbPost As New ClsTbPostData.InfoTable
+                    Dim DtTempTbPost As ClsTbPostData
+                    If IsDBNull(dt1.Rows(0)("SazPostCode")) Then
+                        If Not IsDBNull(dt1.Rows(0)("SazPostDescription")) Then
                             OBjetemp_TbPost._Name_TbPost = ClsGlobal._FixFarsi_Hokm(CStr(dt1.Rows(0)("SazPostDescription")))
                             DtTempTbPost = New ClsTbPostAccess()._Search_ClsTbPostData(OBjetemp_TbPost, ClsGlobal._TypeDataBase.None, "")
                             If DtTempTbPost.Rows.Count = 1 Then
@@ -97,24 +95,14 @@ Partial Public Class FrmInsertBazneshastegi
                                     ._ID_TbPost = DtTempTbPost.Rows(0)("ID_TbPost")
                                 End If
                             End If
-                        Else
-                            If dt1.Rows(0)("SazPostCode") <> 0 Then
-                                OBjetemp_TbPost._Code_TbPost = CInt(dt1.Rows(0)("SazPostCode"))
-                                DtTempTbPost = New ClsTbPostAccess()._Search_ClsTbPostData(OBjetemp_TbPost, ClsGlobal._TypeDataBase.None, "")
-                                If DtTempTbPost.Rows.Count = 1 Then
-                                    If Not IsDBNull(DtTempTbPost.Rows(0)("ID_TbPost")) Then
-                                        ._ID_TbPost = DtTempTbPost.Rows(0)("ID_TbPost")
-                                    End If
-                                Else
-                                    OBjetemp_TbPost._Name_TbPost = ClsGlobal._FixFarsi_Hokm(CStr(dt1.Rows(0)("SazPostDescription")))
-                                    DtTempTbPost = New ClsTbPostAccess()._Search_ClsTbPostData(OBjetemp_TbPost, ClsGlobal._TypeDataBase.None, "")
-                                    If DtTempTbPost.Rows.Count = 1 Then
-                                        If Not IsDBNull(DtTempTbPost.Rows(0)("ID_TbPost")) Then
-                                            ._ID_TbPost = DtTempTbPost.Rows(0)("ID_TbPost")
-                                        End If
-
-                                    End If
-
+                        End If
+                    Else
+                        If dt1.Rows(0)("SazPostCode") <> 0 Then
+                            OBjetemp_TbPost._Code_TbPost = CInt(dt1.Rows(0)("SazPostCode"))
+                            DtTempTbPost = New ClsTbPostAccess()._Search_ClsTbPostData(OBjetemp_TbPost, ClsGlobal._TypeDataBase.None, "")
+                            If DtTempTbPost.Rows.Count = 1 Then
+                                If Not IsDBNull(DtTempTbPost.Rows(0)("ID_TbPost")) Then
+                                    ._ID_TbPost = DtTempTbPost.Rows(0)("ID_TbPost")
                                 End If
                             Else
                                 OBjetemp_TbPost._Name_TbPost = ClsGlobal._FixFarsi_Hokm(CStr(dt1.Rows(0)("SazPostDescription")))
@@ -123,6 +111,16 @@ Partial Public Class FrmInsertBazneshastegi
                                     If Not IsDBNull(DtTempTbPost.Rows(0)("ID_TbPost")) Then
                                         ._ID_TbPost = DtTempTbPost.Rows(0)("ID_TbPost")
                                     End If
+
+                                End If
+
+                            End If
+                        Else
+                            OBjetemp_TbPost._Name_TbPost = ClsGlobal._FixFarsi_Hokm(CStr(dt1.Rows(0)("SazPostDescription")))
+                            DtTempTbPost = New ClsTbPostAccess()._Search_ClsTbPostData(OBjetemp_TbPost, ClsGlobal._TypeDataBase.None, "")
+                            If DtTempTbPost.Rows.Count = 1 Then
+                                If Not IsDBNull(DtTempTbPost.Rows(0)("ID_TbPost")) Then
+                                    ._ID_TbPost = DtTempTbPost.Rows(0)("ID_TbPost")
                                 End If
                             End If
                         End If
