@@ -121,7 +121,6 @@ Partial Public Class FrmInsertBazneshastegi
             Else
                 _TbHMoafiatAzKosor._ID_Mantaghe_TbHMoafiatAzKosor = ClsGlobal._CurrentMantaghe
             End If
-            _TbHMoafiatAzKosor._ID_Mantaghe_TbHMoafiatAzKosor = ClsGlobal._CurrentMantaghe
             _TbHMoafiatAzKosor._ID_TBPrs = objClsPrs.Rows(0).Item("ID_TbPrs")
             _TbHMoafiatAzKosor._ID_TBUser = ClsGlobal._CurrentUser
             _TbHMoafiatAzKosor._Dt_TbHMoafiatAzKosor = ClsGlobal._CurrentDate
