@@ -9,11 +9,11 @@ Partial Public Class FrmInsertBazneshastegi
         If IsNothing(_var_ClsPrs) = False Then
             ' Fields are filled only when exactly one person row matches; with zero or several
             ' rows the form is left as it was.
-            If objClsPrs.Rows.Count = 1 Then
-                objFrmHazineSafar._Nserial_Prs = objClsPrs.Rows(0)("ID_TbPrs")
-                objFrmHazineSafar.TxtCode.Text = IIf(IsDBNull(objClsPrs.Rows(0)("Code")) = True, String.Empty, objClsPrs.Rows(0)("Code"))
-                objFrmHazineSafar.TxtName.Text = IIf(IsDBNull(objClsPrs.Rows(0)("Name")) = True, String.Empty, objClsPrs.Rows(0)("Name"))
-                objFrmHazineSafar.TxtFamily.Text = IIf(IsDBNull(objClsPrs.Rows(0)("Family")) = True, 0, objClsPrs.Rows(0)("Family"))
+            If _var_ClsPrs.Rows.Count = 1 Then
+                objFrmHazineSafar._Nserial_Prs = _var_ClsPrs.Rows(0)("ID_TbPrs")
+                objFrmHazineSafar.TxtCode.Text = IIf(IsDBNull(_var_ClsPrs.Rows(0)("Code")) = True, String.Empty, _var_ClsPrs.Rows(0)("Code"))
+                objFrmHazineSafar.TxtName.Text = IIf(IsDBNull(_var_ClsPrs.Rows(0)("Name")) = True, String.Empty, _var_ClsPrs.Rows(0)("Name"))
+                objFrmHazineSafar.TxtFamily.Text = IIf(IsDBNull(_var_ClsPrs.Rows(0)("Family")) = True, String.Empty, _var_ClsPrs.Rows(0)("Family"))
             End If
         Else
             If IsDBNull(ObjView(0)("ID_TbHHazineSafarTransfer")) = False Then
@@ -27,14 +27,14 @@ Partial Public Class FrmInsertBazneshastegi
             End If
             objFrmHazineSafar.TxtCode.Text = IIf(IsDBNull(objClsPrs.Rows(0)("Code")) = True, String.Empty, objClsPrs.Rows(0)("Code"))
             objFrmHazineSafar.TxtName.Text = IIf(IsDBNull(objClsPrs.Rows(0)("Name")) = True, String.Empty, objClsPrs.Rows(0)("Name"))
-            objFrmHazineSafar.TxtFamily.Text = IIf(IsDBNull(objClsPrs.Rows(0)("Family")) = True, 0, objClsPrs.Rows(0)("Family"))
+            objFrmHazineSafar.TxtFamily.Text = IIf(IsDBNull(objClsPrs.Rows(0)("Family")) = True, String.Empty, objClsPrs.Rows(0)("Family"))
 
             ' Missing numeric values become 0 so the numeric controls always receive a number.
             objFrmHazineSafar.NumTahtTakafol.Value = IIf(IsDBNull(ObjView(0)("TahtTakafol_TbHHazineSafarTransfer")) = True, 0, ObjView(0)("TahtTakafol_TbHHazineSafarTransfer"))
             objFrmHazineSafar.TxNameDestation.Text = IIf(IsDBNull(ObjView(0)("NameDestation_TbHHazineSafarTransfer")) = True, String.Empty, ObjView(0)("NameDestation_TbHHazineSafarTransfer"))
             objFrmHazineSafar.NumDistance.Value = IIf(IsDBNull(ObjView(0)("Distance_TbHHazineSafarTransfer")) = True, 0, ObjView(0)("Distance_TbHHazineSafarTransfer"))
             objFrmHazineSafar.TxtFi_Safar.Value = IIf(IsDBNull(ObjView(0)("Fi_Safar_TbHHazineSafarTransfer")) = True, 0, ObjView(0)("Fi_Safar_TbHHazineSafarTransfer"))
-            objFrmHazineSafar.TxtFi_AppliancesHome.Value = IIf(IsDBNull(ObjView(0)("Fi_AppliancesHome_TbHHazineSafarTransfer")) = True, String.Empty, ObjView(0)("Fi_AppliancesHome_TbHHazineSafarTransfer"))
+            objFrmHazineSafar.TxtFi_AppliancesHome.Value = IIf(IsDBNull(ObjView(0)("Fi_AppliancesHome_TbHHazineSafarTransfer")) = True, 0, ObjView(0)("Fi_AppliancesHome_TbHHazineSafarTransfer"))
             objFrmHazineSafar._Nserial_Prs = IIf(IsDBNull(ObjView(0)("ID_TbPrs")) = True, 0, ObjView(0)("ID_TbPrs"))
 
             ' -1 here means no open draft was found, so a new one is inserted for this person.
