@@ -623,7 +623,7 @@ Partial Public Class FrmInsertBazneshastegi
 
                     Dim ObjClsTbFourAccess As New ClsTbFourAccess
                     If ObjClsTbFourAccess._Insert_All(ObjView(0)("ID_TbH580"), ObjFrmStage580._Nserial_TbH580, _Type_For_Form._Form580, False) = False Then
-
+                        MsgBox("درج اطلاعات با مشكل مواجه شد", MsgBoxStyle.Critical, "خطا در درج")
                     End If
 
                 Case 2
@@ -645,7 +645,7 @@ Partial Public Class FrmInsertBazneshastegi
 
                     Dim ObjTbVares As New ClsTbVaresAccess()
                     If ObjTbVares._Insert_All(ObjView(0)("ID_TbH580"), ObjFrmStage580._Nserial_TbH580) = False Then
-
+                        MsgBox("درج اطلاعات با مشكل مواجه شد", MsgBoxStyle.Critical, "خطا در درج")
                     End If
 
                 Case 3
