@@ -102,11 +102,11 @@ Partial Public Class FrmInsertBazneshastegi
                     End If
                 Else
                     ' Without a post code the post is looked up by its description. Here the
-                    ' description is passed unchanged, while the code branch above runs it through
-                    ' _FixFarsi_Hokm.
+                    ' description is run through _FixFarsi_Hokm for the lookup, as in the code
+                    ' branch above.
                     If Not IsDBNull(objdata.Rows(0)("SazPostDescription")) Then
                         Dim objClsTbPostData As New ClsTbPostData.InfoTable
-                        objClsTbPostData._Name_TbPost = CStr(objdata.Rows(0)("SazPostDescription"))
+                        objClsTbPostData._Name_TbPost = _FixFarsi_Hokm(CStr(objdata.Rows(0)("SazPostDescription")))
                         Dim objTbPostAccess As New ClsTbPostAccess
                         Dim objTbPostData As ClsTbPostData
                         objTbPostData = objTbPostAccess._Search_ClsTbPostData(objClsTbPostData, ClsGlobal._TypeDataBase.None, "")
