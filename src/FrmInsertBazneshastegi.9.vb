@@ -173,52 +173,52 @@ Partial Public Class FrmInsertBazneshastegi
                         objinfoHokms._Id_TbUser = _CurrentUser
                         objinfoHokms._Id_TbHokms = objRowHokm("Id_TbHokms")
                         ' _Copy returns the new ruling id, and -1 means no copy was made. Ruling
-                        ' items are copied from the old ruling id to the new one only when the
-                        ' copy succeeded.
+                        ' items and detail lines are copied from the old ruling id to the new one
+                        ' only when the copy succeeded.
                         objinfoHokms._Id_TbHokms = (New ClsTbHokmsAccess)._Copy(objinfoHokms, ClsGlobal._TypeDataBase.None, "")
                         If objinfoHokms._Id_TbHokms <> -1 Then
                             If (New ClsTbItemHokmAccess)._Insert_All(objRowHokm("Id_TbHokms"), objinfoHokms._Id_TbHokms, ClsGlobal._TypeDataBase.None, "", ClsGlobal._Type_For_Form._Form580) Then
 
                             End If
 
-                        End If
-                        objinfoTbDBedehiKosor = New ClsTbDBedehiKosorData.infoTable
-                        ' Detail lines are looked up by the earlier case and the earlier ruling
-                        ' id, but saved under the new case and the new ruling id.
-                        objinfoTbDBedehiKosor._ID_TbHBedehiKosor = ObjView(0)("ID_TbHBedehiKosor")
-                        objinfoTbDBedehiKosor._ID_TbHokms = objRowHokm("Id_TbHokms")
-                        objClsTbDBedehiKosorData = (New ClsTbDBedehiKosorAccess)._Search(objinfoTbDBedehiKosor, Nothing, ClsGlobal._TypeDataBase.None, "")
-                        For Each objRowDBedehiKosor In objClsTbDBedehiKosorData.Rows
-                            If Not IsDBNull(objRowDBedehiKosor("ID_TbDBedehiKosor")) Then
-                                objinfoTbDBedehiKosor._ID_TbHBedehiKosor = ObjFrmBedhiOKosorAll._Nserial_HBedehiKosor
-                                objinfoTbDBedehiKosor._ID_TbUser = _CurrentUser
-                                objinfoTbDBedehiKosor._ID_TbHokms = objinfoHokms._Id_TbHokms
-                                objinfoTbDBedehiKosor._ID_TbDBedehiKosor = objRowDBedehiKosor("ID_TbDBedehiKosor")
-                                ' The returned id replaces the old detail id in this object, and
-                                ' the item copy below uses it as the new parent.
-                                objinfoTbDBedehiKosor._ID_TbDBedehiKosor = (New ClsTbDBedehiKosorAccess)._Copy(objinfoTbDBedehiKosor, ClsGlobal._TypeDataBase.None, "")
-                                If objinfoTbDBedehiKosor._ID_TbDBedehiKosor <> -1 Then
-                                    objinfoTbFiBedehiKosor = New ClsTbFiBedehiKosorData.infoTable
-                                    ' Items are looked up by the earlier case and the earlier
-                                    ' detail id, then attached to the new case and the new detail
-                                    ' line.
-                                    objinfoTbFiBedehiKosor._ID_TbHBedehiKosor = ObjView(0)("ID_TbHBedehiKosor")
-                                    objinfoTbFiBedehiKosor._ID_TbDBedehiKosor = objRowDBedehiKosor("ID_TbDBedehiKosor")
-                                    objClsTbFiBedehiKosorData = (New ClsTbFiBedehiKosorAccess)._Search(objinfoTbFiBedehiKosor, Nothing, ClsGlobal._TypeDataBase.None, "")
-                                    For Each objRowFiBedehiKosor In objClsTbFiBedehiKosorData.Rows
-                                        If Not IsDBNull(objRowFiBedehiKosor("ID_TbFiBedehiKosor")) Then
-                                            objinfoTbFiBedehiKosor._ID_TbHBedehiKosor = ObjFrmBedhiOKosorAll._Nserial_HBedehiKosor
-                                            objinfoTbFiBedehiKosor._ID_TbUser = _CurrentUser
-                                            objinfoTbFiBedehiKosor._ID_TbDBedehiKosor = objinfoTbDBedehiKosor._ID_TbDBedehiKosor
-                                            objinfoTbFiBedehiKosor._ID_TbFiBedehiKosor = objRowFiBedehiKosor("ID_TbFiBedehiKosor")
-                                            objinfoTbFiBedehiKosor._ID_TbFiBedehiKosor = (New ClsTbFiBedehiKosorAccess)._Copy(objinfoTbFiBedehiKosor, ClsGlobal._TypeDataBase.None, "")
-                                        End If
-                                    Next objRowFiBedehiKosor
+                            objinfoTbDBedehiKosor = New ClsTbDBedehiKosorData.infoTable
+                            ' Detail lines are looked up by the earlier case and the earlier ruling
+                            ' id, but saved under the new case and the new ruling id.
+                            objinfoTbDBedehiKosor._ID_TbHBedehiKosor = ObjView(0)("ID_TbHBedehiKosor")
+                            objinfoTbDBedehiKosor._ID_TbHokms = objRowHokm("Id_TbHokms")
+                            objClsTbDBedehiKosorData = (New ClsTbDBedehiKosorAccess)._Search(objinfoTbDBedehiKosor, Nothing, ClsGlobal._TypeDataBase.None, "")
+                            For Each objRowDBedehiKosor In objClsTbDBedehiKosorData.Rows
+                                If Not IsDBNull(objRowDBedehiKosor("ID_TbDBedehiKosor")) Then
+                                    objinfoTbDBedehiKosor._ID_TbHBedehiKosor = ObjFrmBedhiOKosorAll._Nserial_HBedehiKosor
+                                    objinfoTbDBedehiKosor._ID_TbUser = _CurrentUser
+                                    objinfoTbDBedehiKosor._ID_TbHokms = objinfoHokms._Id_TbHokms
+                                    objinfoTbDBedehiKosor._ID_TbDBedehiKosor = objRowDBedehiKosor("ID_TbDBedehiKosor")
+                                    ' The returned id replaces the old detail id in this object, and
+                                    ' the item copy below uses it as the new parent.
+                                    objinfoTbDBedehiKosor._ID_TbDBedehiKosor = (New ClsTbDBedehiKosorAccess)._Copy(objinfoTbDBedehiKosor, ClsGlobal._TypeDataBase.None, "")
+                                    If objinfoTbDBedehiKosor._ID_TbDBedehiKosor <> -1 Then
+                                        objinfoTbFiBedehiKosor = New ClsTbFiBedehiKosorData.infoTable
+                                        ' Items are looked up by the earlier case and the earlier
+                                        ' detail id, then attached to the new case and the new detail
+                                        ' line.
+                                        objinfoTbFiBedehiKosor._ID_TbHBedehiKosor = ObjView(0)("ID_TbHBedehiKosor")
+                                        objinfoTbFiBedehiKosor._ID_TbDBedehiKosor = objRowDBedehiKosor("ID_TbDBedehiKosor")
+                                        objClsTbFiBedehiKosorData = (New ClsTbFiBedehiKosorAccess)._Search(objinfoTbFiBedehiKosor, Nothing, ClsGlobal._TypeDataBase.None, "")
+                                        For Each objRowFiBedehiKosor In objClsTbFiBedehiKosorData.Rows
+                                            If Not IsDBNull(objRowFiBedehiKosor("ID_TbFiBedehiKosor")) Then
+                                                objinfoTbFiBedehiKosor._ID_TbHBedehiKosor = ObjFrmBedhiOKosorAll._Nserial_HBedehiKosor
+                                                objinfoTbFiBedehiKosor._ID_TbUser = _CurrentUser
+                                                objinfoTbFiBedehiKosor._ID_TbDBedehiKosor = objinfoTbDBedehiKosor._ID_TbDBedehiKosor
+                                                objinfoTbFiBedehiKosor._ID_TbFiBedehiKosor = objRowFiBedehiKosor("ID_TbFiBedehiKosor")
+                                                objinfoTbFiBedehiKosor._ID_TbFiBedehiKosor = (New ClsTbFiBedehiKosorAccess)._Copy(objinfoTbFiBedehiKosor, ClsGlobal._TypeDataBase.None, "")
+                                            End If
+                                        Next objRowFiBedehiKosor
+                                    End If
+
                                 End If
 
-                            End If
-
-                        Next objRowDBedehiKosor
+                            Next objRowDBedehiKosor
+                        End If
                     End If
                 Next objRowHokm
             End If
