@@ -102,7 +102,6 @@ Public Class FrmInsertBedehiKosor_Estesnaei
                     _Dt.Rows.Add(dr)
                 End If
 
-                Err.SetError(numPer, ClsGlobal.Get_Msg_Validation(ClsGlobal.ValidationResult.IsNull, "", ""))
                 _shart = False
             End If
         End If
