@@ -467,6 +467,7 @@ Public Class FrmInsertDBedehiKosor
                                Not (_Var_info._For_TypeBedehi_TbDBedehiKosor = _Selected_Hokm_For_Bedehi._Last_Hokm) And _
                                Not (_Var_info._For_TypeBedehi_TbDBedehiKosor = _Selected_Hokm_For_Bedehi._Last_Hokm_Berfore_Request)) Then
                                 Dim Row As DataRow = _Var_Table.NewRow()
+                                Row("Radif") = IIf(_index = -1, 0, _index + 1)
                                 Row("Field") = _Var_FrmInsertDBedehiKosor.LblTypeBedehi.Text.Remove(_Var_FrmInsertDBedehiKosor.LblTypeBedehi.Text.Length - 2, 2)
                                 Row("Msg") = "حتماً نوع حکم مبنای محاسبه بدهی کسور " & GetString_Selected_Hokm_For_Bedehi(_Selected_Hokm_For_Bedehi._Last_Hokm) & " یا " & GetString_Selected_Hokm_For_Bedehi(_Selected_Hokm_For_Bedehi._Last_Hokm_Berfore_Request) & " انتخاب شود"
                                 Row("Type") = 2 'خطا
@@ -557,35 +558,36 @@ Public Class FrmInsertDBedehiKosor
                         End If
                     Else
                         ' Each grid row is validated with its own position, so its messages carry
-                        ' a 1-based row number. bool is overwritten on every pass, so after the
-                        ' loop it reflects only the last row checked.
+                        ' a 1-based row number. bool turns false if any row fails, so an earlier
+                        ' failure is kept when later rows pass.
                         For Each GR As Janus.Windows.GridEX.GridEXRow In _Var_Grdinfo.GetRows()
                             Dim ItemBedehiKosor As New ClsTbDBedehiKosorData.infoTable
                             ItemBedehiKosor._ID_TbDBedehiKosor = IIf(IsDBNull(GR.Cells("ID_TbDBedehiKosor").Value), -1, GR.Cells("ID_TbDBedehiKosor").Value)
                             ItemBedehiKosor._DtStart = IIf(IsDBNull(GR.Cells("DtStart").Value), -1, GR.Cells("DtStart").Value)
                             ItemBedehiKosor._DtEnd = IIf(IsDBNull(GR.Cells("DtEnd").Value), -1, GR.Cells("DtEnd").Value)
                             ItemBedehiKosor._roz_TbDBedehiKosor = IIf(IsDBNull(GR.Cells("roz_TbDBedehiKosor").Value), -1, GR.Cells("roz_TbDBedehiKosor").Value)
-                            ItemBedehiKosor._ID_TbDBedehiKosor = IIf(IsDBNull(GR.Cells("ID_TbHBedehiKosor").Value), -1, GR.Cells("ID_TbHBedehiKosor").Value)
+                            ItemBedehiKosor._ID_TbHBedehiKosor = IIf(IsDBNull(GR.Cells("ID_TbHBedehiKosor").Value), -1, GR.Cells("ID_TbHBedehiKosor").Value)
                             ItemBedehiKosor._Type = IIf(IsDBNull(GR.Cells("Type").Value), -1, GR.Cells("Type").Value)
-                            bool = _Validation(ItemBedehiKosor, _Var_Table, GR.Position, _Var_FrmInsertDBedehiKosor, _Var_Err, _Var_Grdinfo, _Var_DtEjra)
-                            If bool Then
+                            Dim RowValid As Boolean = _Validation(ItemBedehiKosor, _Var_Table, GR.Position, _Var_FrmInsertDBedehiKosor, _Var_Err, Nothing, _Var_DtEjra)
+                            If RowValid Then
                                 Dim Aval As Int32 = 0
                                 Dim Mah As Int32 = 0
                                 Dim Sal As Int32 = 0
-                                Dim SalEblagh As Int32 = Calc_Per_Bazneshastegi(_Var_info._DtStart, _Var_info._DtEnd, Sal, Mah, Aval, False)
-                                If _Var_info._roz_TbDBedehiKosor > Math.Ceiling(SalEblagh * 0.2) Then
+                                Dim SalEblagh As Int32 = Calc_Per_Bazneshastegi(ItemBedehiKosor._DtStart, ItemBedehiKosor._DtEnd, Aval, Mah, Sal, False)
+                                If ItemBedehiKosor._roz_TbDBedehiKosor > Math.Ceiling(SalEblagh * 0.2) Then
                                     If Not IsNothing(_Var_Table) Then
                                         Dim Row As DataRow = _Var_Table.NewRow()
                                         Row("Radif") = GR.Position + 1
                                         Row("Field") = FrmInsertDBedehiKosor.LblDtEnd.Text.Remove(FrmInsertDBedehiKosor.LblDtEnd.Text.Length - 2, 2)
-                                        Row("Msg") = " حداکثر مدت ارفاقی از " & _Var_info._DtStart & " تا " & _Var_info._DtEnd & " می تواند " & Math.Ceiling(SalEblagh * 0.2) & " باشد. "
+                                        Row("Msg") = " حداکثر مدت ارفاقی از " & ItemBedehiKosor._DtStart & " تا " & ItemBedehiKosor._DtEnd & " می تواند " & Math.Ceiling(SalEblagh * 0.2) & " باشد. "
                                         Row("Type") = 2 'خطا
                                         _Var_Table.Rows.Add(Row)
                                     End If
-                                    bool = False
+                                    RowValid = False
                                 End If
 
                             End If
+                            If Not RowValid Then bool = False
 
                         Next
                     End If
@@ -655,6 +657,7 @@ Public Class FrmInsertDBedehiKosor
             dv.RowFilter = "Type=" & "2"
             bool = If(dv.Count = 0, True, False)
         End If
+        _Var_frmKhata.Dispose()
         Return bool
     End Function
     ''' <summary>
@@ -817,6 +820,7 @@ Public Class FrmInsertDBedehiKosor
 
             End If
         End If
+        frm.Dispose()
     End Sub
 
     ''' <summary>
@@ -893,9 +897,10 @@ Public Class FrmInsertDBedehiKosor
                     ' The running total changes by the difference in the cell and is capped at the
                     ' spinner maximum. For example, a total of 50 with a cell changed from 10 to
                     ' 25 gives 65.
-                    If (NumRoz.Value - e.InitialValue + e.Value) < NumRoz.Maximum Then
+                    Dim RozInitial As Object = IIf(IsDBNull(e.InitialValue), 0, e.InitialValue)
+                    If (NumRoz.Value - RozInitial + e.Value) < NumRoz.Maximum Then
 
-                        NumRoz.Value = NumRoz.Value - e.InitialValue + e.Value
+                        NumRoz.Value = NumRoz.Value - RozInitial + e.Value
                     Else
                         NumRoz.Value = NumRoz.Maximum
                     End If
@@ -910,6 +915,7 @@ Public Class FrmInsertDBedehiKosor
             _Var_Table.Columns.Add("Type")
             ' If a cell-level check already cancelled the edit, the full validation is skipped.
             If e.Cancel Then
+                _Var_frmKhata.Dispose()
                 Exit Sub
             End If
             If Not _Validation(infoItem, _Var_Table, GrdInfo_Estesnaei.CurrentRow.Position, Me, Nothing, Nothing, _DtEjra) Then
@@ -918,7 +924,7 @@ Public Class FrmInsertDBedehiKosor
                     dv.Table = _Var_Table
                     _Var_frmKhata.Grdinfo.DataSource = _Var_Table
                     dv.RowFilter = "Type=" & "2"
-                    _Var_frmKhata.BtnContinue.Visible = If(dv.Count = 0, False, True)
+                    _Var_frmKhata.BtnContinue.Visible = If(dv.Count = 0, True, False)
                     If _Var_frmKhata.BtnContinue.Visible Then
                         dv.RowFilter = "Type=" & "1"
                         _Var_frmKhata.BtnContinue.Visible = If(dv.Count = 0, False, True)
@@ -937,6 +943,7 @@ Public Class FrmInsertDBedehiKosor
 
                 End If
             End If
+            _Var_frmKhata.Dispose()
         End If
     End Sub
 
@@ -952,7 +959,6 @@ Public Class FrmInsertDBedehiKosor
         If Not IsDBNull(GrdInfo_Estesnaei.CurrentRow.Cells("DtEnd").Value) Then infoItem._DtEnd = GrdInfo_Estesnaei.CurrentRow.Cells("DtEnd").Value
         If Not IsDBNull(GrdInfo_Estesnaei.CurrentRow.Cells("ID_TbDBedehiKosor").Value) Then infoItem._ID_TbDBedehiKosor = GrdInfo_Estesnaei.CurrentRow.Cells("ID_TbDBedehiKosor").Value
         If Not IsDBNull(GrdInfo_Estesnaei.CurrentRow.Cells("roz_TbDBedehiKosor").Value) Then infoItem._roz_TbDBedehiKosor = GrdInfo_Estesnaei.CurrentRow.Cells("roz_TbDBedehiKosor").Value
-        Dim _Var_frmKhata As New FrmKhata
         ' Passing a position makes _Validation return without showing its dialog, so an invalid
         ' row is silently not saved.
         If Not _Validation(infoItem, , GrdInfo_Estesnaei.CurrentRow.Position, Me, Nothing, Nothing, _DtEjra) Then
@@ -1002,8 +1008,8 @@ Public Class FrmInsertDBedehiKosor
                     If Not IsDBNull(GrItem.Cells("DtEnd").Value) Then infoItem._DtEnd = GrItem.Cells("DtEnd").Value
                     If Not IsDBNull(GrItem.Cells("ID_TbDBedehiKosor").Value) Then infoItem._ID_TbDBedehiKosor = GrItem.Cells("ID_TbDBedehiKosor").Value
                     If Not IsDBNull(GrItem.Cells("roz_TbDBedehiKosor").Value) Then infoItem._roz_TbDBedehiKosor = GrItem.Cells("roz_TbDBedehiKosor").Value
-                    ' Rows with ID 0 are inserted; every other ID goes to update.
-                    If infoItem._ID_TbDBedehiKosor = 0 Then
+                    ' Rows with ID 0 or less are inserted; every other ID goes to update.
+                    If infoItem._ID_TbDBedehiKosor <= 0 Then
                         Dim Insert As New ClsTbDBedehiKosorAccess
                         Insert._Insert(infoItem, _TypeDataBase.None, "")
                     Else
