@@ -18,7 +18,7 @@ Partial Public Class FrmInsertDataExcel
             ' numeric cell is measured as its digits. Values of any other length are stored
             ' unchanged.
             If objDataRowView(ClsTbInputFiHokmBazneshastegiView._GetStringName("DtEjra")).ToString.Length = 6 Then
-                infoClsTbInputHeaderAllHokmData._DtEjra = "13" + objDataRowView(ClsTbInputFiHokmBazneshastegiView._GetStringName("DtEjra"))
+                infoClsTbInputHeaderAllHokmData._DtEjra = "13" & objDataRowView(ClsTbInputFiHokmBazneshastegiView._GetStringName("DtEjra")).ToString
             Else
                 infoClsTbInputHeaderAllHokmData._DtEjra = objDataRowView(ClsTbInputFiHokmBazneshastegiView._GetStringName("DtEjra"))
             End If
@@ -35,7 +35,7 @@ Partial Public Class FrmInsertDataExcel
             ' Same rule as the execution date. A six-character value gets "13" in front, and any
             ' other length is stored as is.
             If objDataRowView(ClsTbInputFiHokmBazneshastegiView._GetStringName("DtSodor")).ToString.Length = 6 Then
-                infoClsTbInputHeaderAllHokmData._DtSodor = "13" + objDataRowView(ClsTbInputFiHokmBazneshastegiView._GetStringName("DtSodor"))
+                infoClsTbInputHeaderAllHokmData._DtSodor = "13" & objDataRowView(ClsTbInputFiHokmBazneshastegiView._GetStringName("DtSodor")).ToString
             Else
                 infoClsTbInputHeaderAllHokmData._DtSodor = objDataRowView(ClsTbInputFiHokmBazneshastegiView._GetStringName("DtSodor"))
             End If
@@ -61,7 +61,7 @@ Partial Public Class FrmInsertDataExcel
                 objDataview.Table = objClsDomain
                 ' The cell text is first passed through _FixFarsi_Hokm so it can match the stored
                 ' names. The match is an exact comparison against Name_Domain.
-                objDataview.RowFilter = "Name_Domain='" & ClsGlobal._FixFarsi_Hokm(objDataRowView(ClsTbInputFiHokmBazneshastegiView._GetStringName("Madrak"))) & "'"
+                objDataview.RowFilter = "Name_Domain='" & Replace(ClsGlobal._FixFarsi_Hokm(objDataRowView(ClsTbInputFiHokmBazneshastegiView._GetStringName("Madrak"))), "'", "''") & "'"
                 ' Only a single exact match is accepted. No match, or several rows with the same
                 ' name, stores 0.
                 If objDataview.Count = 1 Then
