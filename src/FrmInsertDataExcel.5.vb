@@ -187,6 +187,7 @@ Partial Public Class FrmInsertDataExcel
                                 End If
                                 j += 1
                             End While
+                            If Not op Then Return False
                         Case _Select.SakhtiKar
                             ' Both the post and the percentage columns must be present.
                             If Not objView.Table.Columns.Contains(ClsTbSakhtikarData._GetStringName("Post_Tb_FogholadeSakhtiKar")) Then
@@ -212,6 +213,7 @@ Partial Public Class FrmInsertDataExcel
                                 End If
                                 j += 1
                             End While
+                            If Not op Then Return False
                         Case _Select.TempTakafol
                             Dim TbSabeghehKhadamat As New ClsTbTempTakafolData
                             Dim j As Integer
@@ -225,6 +227,7 @@ Partial Public Class FrmInsertDataExcel
                                 End If
                                 j += 1
                             End While
+                            If Not op Then Return False
                             ' The view is sorted by personnel code, so rows come out grouped by
                             ' person. If that column is missing from the file, setting Sort throws
                             ' and the catch returns False.
