@@ -64,7 +64,7 @@ Partial Public Class FrmInsertDataExcel
             Me.DialogResult = System.Windows.Forms.DialogResult.Cancel
             Me.Close()
         ElseIf Not IsNothing(e.Error) Then
-            MsgBox(e.Error)
+            MsgBox(e.Error.Message)
             DialogResult = Windows.Forms.DialogResult.Abort
         ElseIf e.Result Then
             DialogResult = Windows.Forms.DialogResult.OK
