@@ -39,6 +39,9 @@ Partial Public Class FrmInsertData_Base
                     If _Update_File() Then
                         BgwRec.RunWorkerAsync()
                     Else
+                        BtnOk.Enabled = True
+                        BtnSelect.Enabled = True
+                        TxtFile.ReadOnly = False
                         MsgBox("دوباره سعی بفرمایید")
                     End If
                 End If
