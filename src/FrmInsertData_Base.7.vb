@@ -28,7 +28,7 @@ Partial Public Class FrmInsertData_Base
             Me.Close()
             Exit Sub
         ElseIf Not IsNothing(e.Error) Then
-            MsgBox(e.Error)
+            MsgBox(e.Error.Message)
             Me.DialogResult = Windows.Forms.DialogResult.Abort
             Exit Sub
         End If
@@ -110,7 +110,7 @@ Partial Public Class FrmInsertData_Base
 
     Private Sub BtnSelect_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnSelect.Click
         ' Receiving opens an existing file. Sending creates a new file by copying Base.kdf from
-        ' the current directory, overwriting any file already at the chosen path.
+        ' the application folder, overwriting any file already at the chosen path.
         If _VAR_TypeDataBase = ClsGlobal._TypeDataBase.Calrorio_Receive Then
             Dim OpnDlg As OpenFileDialog = New OpenFileDialog
 
@@ -133,7 +133,7 @@ Partial Public Class FrmInsertData_Base
             OpnDlg.Filter = "Base Data File|*.kdf"
 
             If OpnDlg.ShowDialog = Windows.Forms.DialogResult.OK Then
-                IO.File.Copy(My.Computer.FileSystem.CurrentDirectory & "\Base.kdf", OpnDlg.FileName, True)
+                IO.File.Copy(IO.Path.Combine(Application.StartupPath, "Base.kdf"), OpnDlg.FileName, True)
 
                 If System.IO.File.Exists(OpnDlg.FileName) Then
                     TxtFile.Text = OpnDlg.FileName
