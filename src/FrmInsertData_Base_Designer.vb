@@ -66,9 +66,9 @@ Partial Class FrmInsertData_Base
                     TmprRow = TmpTb.NewRow
                     TmprRow(_Col_Caption) = ClsTbXDecData._GetStringName(Obj.Columns(i).ColumnName)
                     TmprRow(_Col_Name) = ClsTbXDecData.Get_ColumnName(Obj.Columns(i).ColumnName)
-                    ' Unlike the other cases, this check looks only at the name. A field with a
-                    ' name but no caption is still listed, without a caption.
-                    If Not IsNothing(TmprRow(_Col_Name)) And Not IsDBNull(TmprRow(_Col_Name)) Then
+                    ' As in the other cases, this check looks at both the name and the caption.
+                    ' A field with a name but no caption is not listed.
+                    If Not IsNothing(TmprRow(_Col_Name)) And Not IsDBNull(TmprRow(_Col_Name)) And Not IsNothing(TmprRow(_Col_Caption)) And Not IsDBNull(TmprRow(_Col_Caption)) Then
                         TmpTb.Rows.Add(TmprRow)
                     End If
                 Next
