@@ -21,6 +21,7 @@ Public Class FrmInsertDetailHistoryModiriat
         infoClsTbDetailHistoryModiriatData._Day_TbDetailHistoryModiriat = NumRoz.Value
         infoClsTbDetailHistoryModiriatData._EndDate_TbDetailHistoryModiriat = TxtDtEnd.Text
         infoClsTbDetailHistoryModiriatData._Month_TbDetailHistoryModiriat = NumMah.Value
+        infoClsTbDetailHistoryModiriatData._Year_TbDetailHistoryModiriat = numSal.Value
         infoClsTbDetailHistoryModiriatData._Name_TbDetailHistoryModiriat = TxtName.Text
         infoClsTbDetailHistoryModiriatData._SnHokm_TbDetailHistoryModiriat = TxtSnGovahi.Text
         infoClsTbDetailHistoryModiriatData._StartDate_TbDetailHistoryModiriat = TxtDtStart.Text
@@ -321,9 +322,15 @@ Public Class FrmInsertDetailHistoryModiriat
                             ._Fill_infoClsTbDetailHistoryModiriatData(ClsTbDetailHistoryModiriatDataINFO), objDataTable_Khata, 0) Then
 
                 ' Only a valid entry sets OK and closes. On failure the dialog stays open, and the
-                ' error rows remain in this local table without being displayed by this handler.
+                ' error messages from this local table are shown.
                 Me.DialogResult = System.Windows.Forms.DialogResult.OK
                 Me.Close()
+            Else
+                Dim _msg As String = String.Empty
+                For Each _row As DataRow In objDataTable_Khata.Rows
+                    _msg &= CStr(_row("Msg")) & vbCrLf
+                Next
+                MsgBox(_msg, MsgBoxStyle.Critical, "")
             End If
         End With
     End Sub
