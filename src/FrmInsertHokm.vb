@@ -70,6 +70,7 @@ Public Class FrmInsertHokm
                 Exit Sub
             End If
 
+            Err.SetError(TxtCode, String.Empty)
             TxtName.Text = IIf(IsDBNull(objClsPrs.Rows(0).Item("Name")), String.Empty, objClsPrs.Rows(0).Item("Name")) + " " + IIf(IsDBNull(objClsPrs.Rows(0).Item("Family")), String.Empty, objClsPrs.Rows(0).Item("Family"))
         Else
             TxtName.Text = String.Empty
