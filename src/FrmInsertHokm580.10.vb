@@ -157,9 +157,9 @@ Partial Public Class FrmInsertHokm580
             NumFogholadeKhas_Hokm.ReadOnly = Not GrpHokm.Enabled
             NumFogholadeKhas_Hokm.Enabled = GrpHokm.Enabled
             '-------------------------------------------------------------------
-            NumTafavotTatbighSal90.ReadOnly = GrpForm580.Enabled
-            NumTafavotTatbighSal90.Enabled = Not GrpForm580.Enabled
-            NumEmtiazTafavotTatbighSal90_Hokm.ReadOnly = GrpHokm.Enabled
+            NumTafavotTatbighSal90.ReadOnly = Not GrpForm580.Enabled
+            NumTafavotTatbighSal90.Enabled = GrpForm580.Enabled
+            NumEmtiazTafavotTatbighSal90_Hokm.ReadOnly = Not GrpHokm.Enabled
             NumEmtiazTafavotTatbighSal90_Hokm.Enabled = GrpHokm.Enabled
             NumTafavotTatbighSal90_Hokm.ReadOnly = Not GrpHokm.Enabled
             NumTafavotTatbighSal90_Hokm.Enabled = GrpHokm.Enabled
