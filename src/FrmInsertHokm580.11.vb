@@ -29,12 +29,12 @@ Partial Public Class FrmInsertHokm580
                         i = ClsGlobal.ValidationResult.InVaild
                     End If
 
-                    ' Months below 7 allow up to 31 days, and months above 7 allow up to 30.
+                    ' Months below 7 allow up to 31 days, and months from 7 on allow up to 30.
                     If CType(objControl.Text.Substring(5, 2), Double) < 7 And CType(objControl.Text.Substring(8, 2), Double) > 31 Then
                         i = ClsGlobal.ValidationResult.InVaild
                     End If
 
-                    If CType(objControl.Text.Substring(5, 2), Double) > 7 And CType(objControl.Text.Substring(8, 2), Double) > 30 Then
+                    If CType(objControl.Text.Substring(5, 2), Double) >= 7 And CType(objControl.Text.Substring(8, 2), Double) > 30 Then
                         i = ClsGlobal.ValidationResult.InVaild
                     End If
 
@@ -67,7 +67,7 @@ Partial Public Class FrmInsertHokm580
             End If
             If i = ClsGlobal.ValidationResult.Valid Then
                 ' Repeats the day ranges and also rejects day 0.
-                If (CType(objControl.Text.Substring(5, 2), Double) < 7 And (CType(objControl.Text.Substring(8, 2), Double) < 1 Or CType(objControl.Text.Substring(8, 2), Double) > 31)) Or (CType(objControl.Text.Substring(5, 2), Double) > 7 And (CType(objControl.Text.Substring(8, 2), Double) < 1 Or CType(objControl.Text.Substring(8, 2), Double) > 30)) Then
+                If (CType(objControl.Text.Substring(5, 2), Double) < 7 And (CType(objControl.Text.Substring(8, 2), Double) < 1 Or CType(objControl.Text.Substring(8, 2), Double) > 31)) Or (CType(objControl.Text.Substring(5, 2), Double) >= 7 And (CType(objControl.Text.Substring(8, 2), Double) < 1 Or CType(objControl.Text.Substring(8, 2), Double) > 30)) Then
                     i = ClsGlobal.ValidationResult.InVaild
                 End If
             End If
@@ -241,10 +241,10 @@ Partial Public Class FrmInsertHokm580
                 Me.NumFogholadeHemayatGhazai_Hokm.ReadOnly = Not GrpHokm.Enabled
                 Me.NumFogholadeHemayatGhazai_Hokm.Enabled = GrpHokm.Enabled
 
-                Me.NumTafavotTatbighSal90.ReadOnly = GrpForm580.Enabled
-                Me.NumTafavotTatbighSal90.Enabled = Not GrpForm580.Enabled
+                Me.NumTafavotTatbighSal90.ReadOnly = Not GrpForm580.Enabled
+                Me.NumTafavotTatbighSal90.Enabled = GrpForm580.Enabled
 
-                Me.NumEmtiazTafavotTatbighSal90_Hokm.ReadOnly = GrpHokm.Enabled
+                Me.NumEmtiazTafavotTatbighSal90_Hokm.ReadOnly = Not GrpHokm.Enabled
                 Me.NumEmtiazTafavotTatbighSal90_Hokm.Enabled = GrpHokm.Enabled
 
                 Me.NumTafavotTatbighSal90_Hokm.ReadOnly = Not GrpHokm.Enabled
@@ -590,11 +590,11 @@ Partial Public Class FrmInsertHokm580
 
                     Me.NumEmtiazTarmim.Value = 0
 
-                    Me.NumEmtiazTarmim_Hokm.ReadOnly = True
-                    Me.NumEmtiazTarmim_Hokm.Enabled = False
                     If Me.NumEmtiazTarmim_Hokm.Enabled Then
                         Me.NumEmtiazTarmim_Hokm.Value = 0
                     End If
+                    Me.NumEmtiazTarmim_Hokm.ReadOnly = True
+                    Me.NumEmtiazTarmim_Hokm.Enabled = False
 
 
                 End If
@@ -612,11 +612,11 @@ Partial Public Class FrmInsertHokm580
 
                     Me.NumEmtiazFogholadeTakhassosi.Value = 0
 
-                    Me.NumEmtiazFogholadeTakhassosi_Hokm.ReadOnly = True
-                    Me.NumEmtiazFogholadeTakhassosi_Hokm.Enabled = False
                     If Me.NumEmtiazFogholadeTakhassosi_Hokm.Enabled Then
                         Me.NumEmtiazFogholadeTakhassosi_Hokm.Value = 0
                     End If
+                    Me.NumEmtiazFogholadeTakhassosi_Hokm.ReadOnly = True
+                    Me.NumEmtiazFogholadeTakhassosi_Hokm.Enabled = False
                 End If
 
                 ' The OK button only becomes available once the start date is valid.
