@@ -10,7 +10,7 @@ Partial Public Class FrmInsertHokm580
         Try
             ' Runs only when the form has a state, item calculation is on, and the decree type is
             ' not _Sayer_Nahadha_GhavaninPardakht_MKK. With no selection the type compares as 0.
-            If _Form_State <> ClsGlobal._state._None And (NumEmtiazFogholadeVige.Focused = False Or NumEmtiazFogholadeVige_Hokm.Focused = False) And _Calc_Item = True And IIf(cmbTypeHokm.SelectedIndex <> -1 And Not IsDBNull(cmbTypeHokm.SelectedValue) And Not IsNothing(cmbTypeHokm.SelectedValue), cmbTypeHokm.SelectedValue, 0) <> ClsGlobal._TypeHokm_Bazneshastehi580._Sayer_Nahadha_GhavaninPardakht_MKK Then
+            If _Form_State <> ClsGlobal._state._None And (NumEmtiazFogholadeVige.Focused = False And NumEmtiazFogholadeVige_Hokm.Focused = False) And _Calc_Item = True And IIf(cmbTypeHokm.SelectedIndex <> -1 And Not IsDBNull(cmbTypeHokm.SelectedValue) And Not IsNothing(cmbTypeHokm.SelectedValue), cmbTypeHokm.SelectedValue, 0) <> ClsGlobal._TypeHokm_Bazneshastehi580._Sayer_Nahadha_GhavaninPardakht_MKK Then
                 ' Nothing is computed when both special-allowance amounts are zero.
                 If Not (NumFogholadeVige.Value <> 0 Or NumFogholadeVige_Hokm.Value <> 0) Then Exit Sub
                 Dim _Sum As Long = 0
@@ -95,9 +95,9 @@ Partial Public Class FrmInsertHokm580
                     objDataRowClsHokm("MSum") += IIf((CDbl(TxtDtStart.Text.Substring(0, 4))) > 1397, CDbl(objDataRowClsHokm("Tadil")), 0)
                     objDataRowClsHokm("MSum") += IIf((CDbl(TxtDtStart.Text.Substring(0, 4))) > 1397, CDbl(objDataRowClsHokm("TafavotBandYe98")), 0)
 
-                    ' Unlike MSum, MSum_Hokm is not reset first in this branch, so it adds onto
-                    ' whatever the given row already holds.
-                    objDataRowClsHokm("MSum_Hokm") += CDbl(objDataRowClsHokm("Shoghl_Hokm"))
+                    ' Like MSum, MSum_Hokm is set first in this branch, so any value the given
+                    ' row already holds is replaced.
+                    objDataRowClsHokm("MSum_Hokm") = CDbl(objDataRowClsHokm("Shoghl_Hokm"))
                     objDataRowClsHokm("MSum_Hokm") += CDbl(objDataRowClsHokm("FogholadeModiriat_Hokm"))
                     objDataRowClsHokm("MSum_Hokm") += CDbl(objDataRowClsHokm("Shaghel_Hokm"))
                     objDataRowClsHokm("MSum_Hokm") += CDbl(objDataRowClsHokm("FogholadeIsarGari_Hokm"))
