@@ -149,7 +149,7 @@ Partial Public Class FrmInsertHokm580
                     ' Form-side recalculation needs one of three things: GrpForm580 enabled,
                     ' insert state, or info._Show_None_Calc below 1000. It never runs in the None
                     ' state, and it is skipped when both the amount and the percent are zero.
-                    If ((GrpForm580.Enabled) Or (_Form_State = ClsGlobal._state._insert) Or (info._Show_None_Calc < 1000)) And Not _Form_State = ClsGlobal._state._None And (Not NumFogholadeVige.Value = 0 Or Not NumEmtiazFogholadeVige.Value = 0) And (NumFogholadeVige.Focused = False Or NumFogholadeVige_Hokm.Focused = False) Then
+                    If ((GrpForm580.Enabled) Or (_Form_State = ClsGlobal._state._insert) Or (info._Show_None_Calc < 1000)) And Not _Form_State = ClsGlobal._state._None And (Not NumFogholadeVige.Value = 0 Or Not NumEmtiazFogholadeVige.Value = 0) And (NumFogholadeVige.Focused = False And NumFogholadeVige_Hokm.Focused = False) Then
                         ' First path: administrative course outside the Farhangi category, or
                         ' Farhangi when the multiply-by-1 flags apply and the school rule is off.
                         ' Here the amount is f times the percent and then times
@@ -310,7 +310,7 @@ Partial Public Class FrmInsertHokm580
                             ' suggestion matches and the percent field still equals the looked-up
                             ' default percent. DBNull becomes 0.
                             If DV.Count = 1 Then
-                                If CDbl(NumEmtiazFogholadeVige.Value) = Aveed_art_Sanavat * 100 Then
+                                If CDec(NumEmtiazFogholadeVige.Value) = CDec(Aveed_art_Sanavat * 100) Then
                                     NumEmtiazFogholadeVige.Value = IIf(IsDBNull(_Table.Rows(0)("Darsad")), 0, _Table.Rows(0)("Darsad"))
                                     NumFogholadeVige.Value = IIf(IsDBNull(_Table.Rows(0)("Value")), 0, _Table.Rows(0)("Value"))
                                 End If
@@ -352,6 +352,7 @@ Partial Public Class FrmInsertHokm580
                                     NumFogholadeVige.Value = CDec(FrmAlarm.Grdinfo.CurrentRow.Cells("Type").Value)
                                     NumEmtiazFogholadeVige.Value = CDec(FrmAlarm.Grdinfo.CurrentRow.Cells("Field").Value)
                                 End If
+                                FrmAlarm.Dispose()
 
                             ElseIf _Form580_Vige_Calc_By_Software = True Then
                                 If _Form580_Vige_RoundType = ClsGlobal._TypeRound._Ceiling Then
@@ -370,7 +371,7 @@ Partial Public Class FrmInsertHokm580
                     ' The decree-side amount is recomputed from the decree-side scores and percent
                     ' after the form-side work, whichever path ran. GrpHokm must be enabled, and
                     ' the decree amount or percent must be nonzero.
-                    If GrpHokm.Enabled And _Calc_Item = True And _Form_Loaded = True And Not _Form_Closed And Not _Form_State = ClsGlobal._state._None And (Not NumFogholadeVige_Hokm.Value = 0 Or Not NumEmtiazFogholadeVige_Hokm.Value = 0) And (NumFogholadeVige.Focused = False Or NumFogholadeVige_Hokm.Focused = False) Then
+                    If GrpHokm.Enabled And _Calc_Item = True And _Form_Loaded = True And Not _Form_Closed And Not _Form_State = ClsGlobal._state._None And (Not NumFogholadeVige_Hokm.Value = 0 Or Not NumEmtiazFogholadeVige_Hokm.Value = 0) And (NumFogholadeVige.Focused = False And NumFogholadeVige_Hokm.Focused = False) Then
 
                         Scoref = NumEmtiazFogholAdeShoghl_Hokm.Value + NumEmtiazFogholAdeNeshanhaiDolai_Hokm.Value + NumEmtiazKhGang_Hokm.Value + NumEmtiazFogholadeIsargari_Hokm.Value + NumEmtiazFogholadeModiriat_Hokm.Value + NumEmtiazShaghel_Hokm.Value + NumEmtiazFogholadeSakhtiKar_Hokm.Value + NumEmtiazShoghl_Hokm.Value
                         ' This rounds half up by testing the fractional part. For positive totals
@@ -402,15 +403,18 @@ Partial Public Class FrmInsertHokm580
                             ' _Calc_Vige stays True while the form-side fields are written, which
                             ' keeps the suggestion dialog at 252 from opening during that time.
                             _Calc_Vige = True
-                            If _Form580_Vige_RoundType = ClsGlobal._TypeRound._Ceiling Then
-                                NumFogholadeVige.Value = Math.Ceiling((f * NumEmtiazFogholadeVige_Hokm.Value * 0.01))
-                            ElseIf _Form580_Vige_RoundType = ClsGlobal._TypeRound._Floor Then
-                                NumFogholadeVige.Value = Math.Floor((f * NumEmtiazFogholadeVige_Hokm.Value * 0.01))
-                            Else
-                                NumFogholadeVige.Value = Math.Round((f * NumEmtiazFogholadeVige_Hokm.Value * 0.01), 0, MidpointRounding.AwayFromZero)
-                            End If
-                            NumEmtiazFogholadeVige.Value = NumEmtiazFogholadeVige_Hokm.Value
-                            _Calc_Vige = False
+                            Try
+                                If _Form580_Vige_RoundType = ClsGlobal._TypeRound._Ceiling Then
+                                    NumFogholadeVige.Value = Math.Ceiling((f * NumEmtiazFogholadeVige_Hokm.Value * 0.01))
+                                ElseIf _Form580_Vige_RoundType = ClsGlobal._TypeRound._Floor Then
+                                    NumFogholadeVige.Value = Math.Floor((f * NumEmtiazFogholadeVige_Hokm.Value * 0.01))
+                                Else
+                                    NumFogholadeVige.Value = Math.Round((f * NumEmtiazFogholadeVige_Hokm.Value * 0.01), 0, MidpointRounding.AwayFromZero)
+                                End If
+                                NumEmtiazFogholadeVige.Value = NumEmtiazFogholadeVige_Hokm.Value
+                            Finally
+                                _Calc_Vige = False
+                            End Try
                         End If
 
                     End If
