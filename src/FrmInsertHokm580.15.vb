@@ -76,9 +76,9 @@ Partial Public Class FrmInsertHokm580
                                 Soal.RowFilter = "Dtstart Like '1399*' and Show > 1000 "
 
                                 ' Every previous-year item below is read from Soal(Soal.Count -
-                                ' 1), which under this descending sort is the row with the
-                                ' smallest Dtstart.
-                                Soal.Sort = "Dtstart Desc "
+                                ' 1), which under this ascending sort is the row with the
+                                ' largest Dtstart.
+                                Soal.Sort = "Dtstart Asc "
                                 Dim _Calc_Hokm_168 As Double = 0
                                 Dim _Calc_Hokm_33 As Double = 0
                                 _Calc_Hokm_ToMount = 0
