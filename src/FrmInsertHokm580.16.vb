@@ -205,7 +205,7 @@ Partial Public Class FrmInsertHokm580
 
                             ' These stored amounts are added as they are, without a coefficient.
                             _Var_FogholadeSakhtKar_Shoghl_FogholAdenDolai += IIf(IsDBNull(_Var_Row("TafavotTatbigh_Hokm")), 0, _Var_Row("TafavotTatbigh_Hokm"))
-                            _Var_TafavotTatbigh_Maghamat += IIf(IsDBNull(_Var_Row("TafavotTatbigh_Maghamat_Hokm")), 0, _Var_Row("TafavotTatbighKalanshahr_Hokm"))
+                            _Var_TafavotTatbigh_Maghamat += IIf(IsDBNull(_Var_Row("TafavotTatbigh_Maghamat_Hokm")), 0, _Var_Row("TafavotTatbigh_Maghamat_Hokm"))
                             _Var_FogholadeSakhtKar_Shoghl_FogholAdenDolai += IIf(IsDBNull(_Var_Row("HadeaghlDaryafti")), 0, _Var_Row("HadeaghlDaryafti"))
 
                             ' A nonzero Isargari51 on the decree is replaced by a quarter of the
@@ -434,17 +434,17 @@ Partial Public Class FrmInsertHokm580
                                     If IIf(IsDBNull(_Var_Row("Dtstart")), "1388/01/01", _Var_Row("Dtstart")).ToString.Substring(0, 4) * 10000 + IIf(IsDBNull(_Var_Row("Dtstart")), "1388/01/01", _Var_Row("Dtstart")).ToString.Substring(5, 2) * 100 + IIf(IsDBNull(_Var_Row("Dtstart")), "1388/01/01", _Var_Row("Dtstart")).ToString.Substring(8, 2) >= ClsGlobal._Form580_Tarmim_From_Date Then
                                         If IIf(IsDBNull(_Var_Row("Dtstart")), "1388/01/01", _Var_Row("Dtstart")).ToString.Substring(0, 4) * 10000 + IIf(IsDBNull(_Var_Row("Dtstart")), "1388/01/01", _Var_Row("Dtstart")).ToString.Substring(5, 2) * 100 + IIf(IsDBNull(_Var_Row("Dtstart")), "1388/01/01", _Var_Row("Dtstart")).ToString.Substring(8, 2) >= 14010701 And IIf(IsDBNull(_Var_Row("Dtstart")), "1388/01/01", _Var_Row("Dtstart")).ToString.Substring(0, 4) * 10000 + IIf(IsDBNull(_Var_Row("Dtstart")), "1388/01/01", _Var_Row("Dtstart")).ToString.Substring(5, 2) * 100 + IIf(IsDBNull(_Var_Row("Dtstart")), "1388/01/01", _Var_Row("Dtstart")).ToString.Substring(8, 2) < 14020101 Then
                                             If ClsGlobal._Form580_TafavotTatbigh_J_1_B_Alef_T_12_14010701_To_14020101_ByTarmim = True Then
-                                                _Var_FogholadeSakhtKar_Shoghl_FogholAdenDolai += IIf(IsDBNull(_Var_Row("Tarmim")), 0, _Var_Row("Tarmim"))
+                                                sum1 += IIf(IsDBNull(_Var_Row("Tarmim")), 0, _Var_Row("Tarmim"))
                                             End If
                                         Else
-                                            _Var_FogholadeSakhtKar_Shoghl_FogholAdenDolai += IIf(IsDBNull(_Var_Row("Tarmim")), 0, _Var_Row("Tarmim"))
+                                            sum1 += IIf(IsDBNull(_Var_Row("Tarmim")), 0, _Var_Row("Tarmim"))
                                         End If
                                     Else
-                                        _Var_TafavotTatbigh_Maghamat += IIf(IsDBNull(_Var_Row("Tarmim")), 0, _Var_Row("Tarmim"))
+                                        sum2 += IIf(IsDBNull(_Var_Row("Tarmim")), 0, _Var_Row("Tarmim"))
 
                                     End If
                                 Else
-                                    _Var_TafavotTatbigh_Maghamat += IIf(IsDBNull(_Var_Row("Tarmim")), 0, _Var_Row("Tarmim"))
+                                    sum2 += IIf(IsDBNull(_Var_Row("Tarmim")), 0, _Var_Row("Tarmim"))
                                 End If
 
                                 sum1 += IIf(IsDBNull(_Var_Row("FogholadeTakhassosi")), 0, _Var_Row("FogholadeTakhassosi"))
@@ -539,6 +539,8 @@ Partial Public Class FrmInsertHokm580
                                     Else
                                         sum2 += CLng(IIf(IsDBNull(_Var_Row("Score_Tarmim")), 0, _Var_Row("Score_Tarmim")) * ClsGlobal.Calc_Zarib(IIf(IsDBNull(_Var_Row("Dtstart")), "1388/01/01", _Var_Row("Dtstart")).ToString.Substring(0, 4), 0))
                                     End If
+                                Else
+                                    sum2 += CLng(IIf(IsDBNull(_Var_Row("Score_Tarmim")), 0, _Var_Row("Score_Tarmim")) * ClsGlobal.Calc_Zarib(IIf(IsDBNull(_Var_Row("Dtstart")), "1388/01/01", _Var_Row("Dtstart")).ToString.Substring(0, 4), 0))
                                 End If
                                 sum1 += CLng(IIf(IsDBNull(_Var_Row("Score_FogholadeTakhassosi")), 0, _Var_Row("Score_FogholadeTakhassosi")) * ClsGlobal.Calc_Zarib(IIf(IsDBNull(_Var_Row("Dtstart")), "1388/01/01", _Var_Row("Dtstart")).ToString.Substring(0, 4), 0))
                                 sum1 += CLng(IIf(IsDBNull(_Var_Row("Score_FogholadeKhas")), 0, _Var_Row("Score_FogholadeKhas")) * ClsGlobal.Calc_Zarib(IIf(IsDBNull(_Var_Row("Dtstart")), "1388/01/01", _Var_Row("Dtstart")).ToString.Substring(0, 4), 0))
@@ -591,7 +593,7 @@ Partial Public Class FrmInsertHokm580
                                 sum2 += IIf(IsDBNull(_Var_Row("TafavotTatbighSal90")), 0, _Var_Row("TafavotTatbighSal90"))
                                 sum2 += IIf(IsDBNull(_Var_Row("TafavotTatbighKalanshahr")), 0, _Var_Row("TafavotTatbighKalanshahr"))
 
-                                sum2 += CLng(IIf(IsDBNull(_Var_Row("Score_FogholadeHemayatGhazai_Hokm")), 0, _Var_Row("Score_FogholadeHemayatGhazai_Hokm")) / ClsGlobal.Calc_Zarib(IIf(IsDBNull(_Var_Row("Dtstart")), "1388/01/01", _Var_Row("Dtstart")).ToString.Substring(0, 4), 0) * _Var_Zarib)
+                                sum2 += CLng(IIf(IsDBNull(_Var_Row("Score_FogholadeHemayatGhazai_Hokm")), 0, _Var_Row("Score_FogholadeHemayatGhazai_Hokm")) * ClsGlobal.Calc_Zarib(IIf(IsDBNull(_Var_Row("Dtstart")), "1388/01/01", _Var_Row("Dtstart")).ToString.Substring(0, 4), 0))
 
                                 If ClsGlobal._Form580_TafavotTatbigh_J_1_B_Alef_T_12_No_Subract_MashmolNoKosor Then
 
