@@ -97,7 +97,7 @@ Partial Public Class FrmInsertHokm580
                         NumTafavotBandYe98.Value = 0
                         NumEmtiazFogholAdeShoghl.Value = 0
                         NumEmtiazKhGang.Value = 0
-                        NumFogholAdeNeshanhaiDolai.Value = 0
+                        NumEmtiazFogholAdeNeshanhaiDolai.Value = 0
 
                         NumEmtiazFogholadeIsargari.Value = 0
                         NumEmtiazFogholadeSakhtiKar.Value = 0
@@ -186,7 +186,7 @@ Partial Public Class FrmInsertHokm580
                         '
                         NumEmtiazFogholAdeShoghl.Value = 0
                         NumEmtiazKhGang.Value = 0
-                        NumFogholAdeNeshanhaiDolai.Value = 0
+                        NumEmtiazFogholAdeNeshanhaiDolai.Value = 0
 
                         NumEmtiazFogholadeIsargari.Value = 0
                         NumEmtiazFogholadeSakhtiKar.Value = 0
