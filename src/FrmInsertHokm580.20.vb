@@ -194,10 +194,11 @@ Partial Public Class FrmInsertHokm580
                     DtStartM_Now_For_compare = DtStartM_Now_For_compare + (TxtDtStart.Text.Substring(5, 2) * 100)
                     DtStartM_Now_For_compare = DtStartM_Now_For_compare + (TxtDtStart.Text.Substring(8, 2))
 
-                    If IsDBNull(dv(0)("Score_Shoghl")) Then
+                    If Not IsDBNull(dv(0)("Score_Shoghl")) AndAlso dv(0)("Score_Shoghl") <> 0 Then
                         NumEmtiazShoghl.Value = dv(0)("Score_Shoghl")
                     ElseIf Not IsDBNull(dv(0)("Shoghl")) Then
-                        ' The score comes from the stored amount divided by the current default
+                        ' Without a stored score (a received decree keeps 0), the score comes from
+                        ' the stored amount divided by the current default
                         ' coefficient, rounded to 3 decimals, e.g. 5,000,000 / 2500 gives 2000.
                         NumEmtiazShoghl.Value = Math.Round(dv(0)("Shoghl") / NumDefaultZarib.Value, 3)
                     End If
@@ -211,7 +212,7 @@ Partial Public Class FrmInsertHokm580
                     ' Vige. emtiaz_hokm does the same for the _Hokm side.
                     emtiaz_ghbl += NumEmtiazShoghl.Value
 
-                    If IsDBNull(dv(0)("Score_Shoghl_Hokm")) Then
+                    If Not IsDBNull(dv(0)("Score_Shoghl_Hokm")) AndAlso dv(0)("Score_Shoghl_Hokm") <> 0 Then
                         NumEmtiazShoghl_Hokm.Value = dv(0)("Score_Shoghl_Hokm")
                     ElseIf Not IsDBNull(dv(0)("Shoghl_Hokm")) Then
                         ' The _Hokm side converts amounts to scores with tadilHM, not
@@ -222,7 +223,7 @@ Partial Public Class FrmInsertHokm580
                     If DtStartM_Now_For_compare >= 13981201 And MaxScore_Hokm_DtStart < 13981201 Then NumEmtiazShoghl_Hokm.Value *= 1.5
                     emtiaz_hokm += NumEmtiazShoghl_Hokm.Value
 
-                    If IsDBNull(dv(0)("Score_Shaghel")) Then
+                    If Not IsDBNull(dv(0)("Score_Shaghel")) AndAlso dv(0)("Score_Shaghel") <> 0 Then
                         NumEmtiazShaghel.Value = dv(0)("Score_Shaghel")
                     ElseIf Not IsDBNull(dv(0)("Shaghel")) Then
                         NumEmtiazShaghel.Value = Math.Round(dv(0)("Shaghel") / NumDefaultZarib.Value, 3)
@@ -231,7 +232,7 @@ Partial Public Class FrmInsertHokm580
                     If DtStartM_Now_For_compare >= 13981201 And MaxScore_Hokm_DtStart < 13981201 Then NumEmtiazShaghel.Value *= 1.5
                     emtiaz_ghbl += NumEmtiazShaghel.Value
 
-                    If IsDBNull(dv(0)("Score_Shaghel_Hokm")) Then
+                    If Not IsDBNull(dv(0)("Score_Shaghel_Hokm")) AndAlso dv(0)("Score_Shaghel_Hokm") <> 0 Then
                         NumEmtiazShaghel_Hokm.Value = dv(0)("Score_Shaghel_Hokm")
                     ElseIf Not IsDBNull(dv(0)("Shaghel_Hokm")) Then
                         NumEmtiazShaghel_Hokm.Value = Math.Round(dv(0)("Shaghel_Hokm") / tadilHM, 3)
@@ -240,7 +241,7 @@ Partial Public Class FrmInsertHokm580
                     If DtStartM_Now_For_compare >= 13981201 And MaxScore_Hokm_DtStart < 13981201 Then NumEmtiazShaghel_Hokm.Value *= 1.5
                     emtiaz_hokm += NumEmtiazShaghel_Hokm.Value
 
-                    If IsDBNull(dv(0)("Score_FogholadeSakhtiKar")) Then
+                    If Not IsDBNull(dv(0)("Score_FogholadeSakhtiKar")) AndAlso dv(0)("Score_FogholadeSakhtiKar") <> 0 Then
                         NumEmtiazFogholadeSakhtiKar.Value = dv(0)("Score_FogholadeSakhtiKar")
                     ElseIf Not IsDBNull(dv(0)("FogholadeSakhtiKar")) Then
                         NumEmtiazFogholadeSakhtiKar.Value = Math.Round(dv(0)("FogholadeSakhtiKar") / NumDefaultZarib.Value, 3)
@@ -249,7 +250,7 @@ Partial Public Class FrmInsertHokm580
                     If DtStartM_Now_For_compare >= 13981201 And MaxScore_Hokm_DtStart < 13981201 Then NumEmtiazFogholadeSakhtiKar.Value *= 1.5
                     emtiaz_ghbl += NumEmtiazFogholadeSakhtiKar.Value
 
-                    If IsDBNull(dv(0)("Score_FogholadeSakhtiKar_Hokm")) Then
+                    If Not IsDBNull(dv(0)("Score_FogholadeSakhtiKar_Hokm")) AndAlso dv(0)("Score_FogholadeSakhtiKar_Hokm") <> 0 Then
                         NumEmtiazFogholadeSakhtiKar_Hokm.Value = dv(0)("Score_FogholadeSakhtiKar_Hokm")
                     ElseIf Not IsDBNull(dv(0)("FogholadeSakhtiKar_Hokm")) Then
                         NumEmtiazFogholadeSakhtiKar_Hokm.Value = Math.Round(dv(0)("FogholadeSakhtiKar_Hokm") / tadilHM, 3)
@@ -258,7 +259,7 @@ Partial Public Class FrmInsertHokm580
                     If DtStartM_Now_For_compare >= 13981201 And MaxScore_Hokm_DtStart < 13981201 Then NumEmtiazFogholadeSakhtiKar_Hokm.Value *= 1.5
                     emtiaz_hokm += NumEmtiazFogholadeSakhtiKar_Hokm.Value
 
-                    If IsDBNull(dv(0)("Score_FogholadeShoghl")) Then
+                    If Not IsDBNull(dv(0)("Score_FogholadeShoghl")) AndAlso dv(0)("Score_FogholadeShoghl") <> 0 Then
                         NumEmtiazFogholAdeShoghl.Value = dv(0)("Score_FogholadeShoghl")
                     ElseIf Not IsDBNull(dv(0)("FogholadeShoghl")) Then
                         NumEmtiazFogholAdeShoghl.Value = Math.Round(dv(0)("FogholadeShoghl") / NumDefaultZarib.Value, 3)
@@ -267,7 +268,7 @@ Partial Public Class FrmInsertHokm580
                     If DtStartM_Now_For_compare >= 13981201 And MaxScore_Hokm_DtStart < 13981201 Then NumEmtiazFogholAdeShoghl.Value *= 1.5
                     emtiaz_ghbl += NumEmtiazFogholAdeShoghl.Value
 
-                    If IsDBNull(dv(0)("Score_FogholadeShoghl_Hokm")) Then
+                    If Not IsDBNull(dv(0)("Score_FogholadeShoghl_Hokm")) AndAlso dv(0)("Score_FogholadeShoghl_Hokm") <> 0 Then
                         NumEmtiazFogholAdeShoghl_Hokm.Value = dv(0)("Score_FogholadeShoghl_Hokm")
                     ElseIf Not IsDBNull(dv(0)("FogholadeShoghl_Hokm")) Then
                         NumEmtiazFogholAdeShoghl_Hokm.Value = Math.Round(dv(0)("FogholadeShoghl_Hokm") / tadilHM, 3)
@@ -276,7 +277,7 @@ Partial Public Class FrmInsertHokm580
                     If DtStartM_Now_For_compare >= 13981201 And MaxScore_Hokm_DtStart < 13981201 Then NumEmtiazFogholAdeShoghl_Hokm.Value *= 1.5
                     emtiaz_hokm += NumEmtiazFogholAdeShoghl_Hokm.Value
 
-                    If IsDBNull(dv(0)("Score_KhGang")) Then
+                    If Not IsDBNull(dv(0)("Score_KhGang")) AndAlso dv(0)("Score_KhGang") <> 0 Then
                         NumEmtiazKhGang.Value = dv(0)("Score_KhGang")
                     ElseIf Not IsDBNull(dv(0)("KhGang")) Then
                         NumEmtiazKhGang.Value = Math.Round(dv(0)("KhGang") / NumDefaultZarib.Value, 3)
@@ -286,7 +287,7 @@ Partial Public Class FrmInsertHokm580
                     ' nor emtiaz_hokm, so it never enters the Vige base.
                     If DtStartM_Now_For_compare >= 13981201 And MaxScore_Hokm_DtStart < 13981201 Then NumEmtiazKhGang.Value *= 1.5
 
-                    If IsDBNull(dv(0)("Score_KhGang_Hokm")) Then
+                    If Not IsDBNull(dv(0)("Score_KhGang_Hokm")) AndAlso dv(0)("Score_KhGang_Hokm") <> 0 Then
                         NumEmtiazKhGang_Hokm.Value = dv(0)("Score_KhGang_Hokm")
                     ElseIf Not IsDBNull(dv(0)("KhGang_Hokm")) Then
                         NumEmtiazKhGang_Hokm.Value = Math.Round(dv(0)("KhGang_Hokm") / tadilHM, 3)
@@ -294,7 +295,7 @@ Partial Public Class FrmInsertHokm580
 
                     If DtStartM_Now_For_compare >= 13981201 And MaxScore_Hokm_DtStart < 13981201 Then NumEmtiazKhGang_Hokm.Value *= 1.5
 
-                    If IsDBNull(dv(0)("Score_FogholAdeNeshanhaiDolai")) Then
+                    If Not IsDBNull(dv(0)("Score_FogholAdeNeshanhaiDolai")) AndAlso dv(0)("Score_FogholAdeNeshanhaiDolai") <> 0 Then
                         NumEmtiazFogholAdeNeshanhaiDolai.Value = dv(0)("Score_FogholAdeNeshanhaiDolai")
                     ElseIf Not IsDBNull(dv(0)("FogholAdeNeshanhaiDolai")) Then
                         NumEmtiazFogholAdeNeshanhaiDolai.Value = Math.Round(dv(0)("FogholAdeNeshanhaiDolai") / NumDefaultZarib.Value, 3)
@@ -303,7 +304,7 @@ Partial Public Class FrmInsertHokm580
                     If DtStartM_Now_For_compare >= 13981201 And MaxScore_Hokm_DtStart < 13981201 Then NumEmtiazFogholAdeNeshanhaiDolai.Value *= 1.5
                     emtiaz_ghbl += NumEmtiazFogholAdeNeshanhaiDolai.Value
 
-                    If IsDBNull(dv(0)("Score_FogholAdeNeshanhaiDolai_Hokm")) Then
+                    If Not IsDBNull(dv(0)("Score_FogholAdeNeshanhaiDolai_Hokm")) AndAlso dv(0)("Score_FogholAdeNeshanhaiDolai_Hokm") <> 0 Then
                         NumEmtiazFogholAdeNeshanhaiDolai_Hokm.Value = dv(0)("Score_FogholAdeNeshanhaiDolai_Hokm")
                     ElseIf Not IsDBNull(dv(0)("FogholAdeNeshanhaiDolai_Hokm")) Then
                         NumEmtiazFogholAdeNeshanhaiDolai_Hokm.Value = Math.Round(dv(0)("FogholAdeNeshanhaiDolai_Hokm") / tadilHM, 3)
@@ -316,7 +317,7 @@ Partial Public Class FrmInsertHokm580
                     If Not IsDBNull(dv(0)("KaheshNashiazAjraie_J_1_B_Alef_T_12_1400")) Then NumKaheshNashiazAjraie_J_1_B_Alef_T_12_1400.Value = dv(0)("KaheshNashiazAjraie_J_1_B_Alef_T_12_1400")
                     If Not IsDBNull(dv(0)("KaheshNashiazAjraie_J_1_B_Alef_T_12_1400_Hokm")) Then NumKaheshNashiazAjraie_J_1_B_Alef_T_12_1400_Hokm.Value = dv(0)("KaheshNashiazAjraie_J_1_B_Alef_T_12_1400_Hokm")
 
-                    If IsDBNull(dv(0)("Score_FogholadeIsarGari")) Then
+                    If Not IsDBNull(dv(0)("Score_FogholadeIsarGari")) AndAlso dv(0)("Score_FogholadeIsarGari") <> 0 Then
                         NumEmtiazFogholadeIsargari.Value = dv(0)("Score_FogholadeIsarGari")
                     ElseIf Not IsDBNull(dv(0)("FogholadeIsarGari")) Then
                         NumEmtiazFogholadeIsargari.Value = Math.Round(dv(0)("FogholadeIsarGari") / NumDefaultZarib.Value, 3)
@@ -325,7 +326,7 @@ Partial Public Class FrmInsertHokm580
                     If DtStartM_Now_For_compare >= 13981201 And MaxScore_Hokm_DtStart < 13981201 Then NumEmtiazFogholadeIsargari.Value *= 1.5
                     emtiaz_ghbl += NumEmtiazFogholadeIsargari.Value
 
-                    If IsDBNull(dv(0)("Score_FogholadeIsarGari_Hokm")) Then
+                    If Not IsDBNull(dv(0)("Score_FogholadeIsarGari_Hokm")) AndAlso dv(0)("Score_FogholadeIsarGari_Hokm") <> 0 Then
                         NumEmtiazFogholadeIsargari_Hokm.Value = dv(0)("Score_FogholadeIsarGari_Hokm")
                     ElseIf Not IsDBNull(dv(0)("FogholadeIsarGari_Hokm")) Then
                         NumEmtiazFogholadeIsargari_Hokm.Value = Math.Round(dv(0)("FogholadeIsarGari_Hokm") / tadilHM, 3)
@@ -334,7 +335,7 @@ Partial Public Class FrmInsertHokm580
                     If DtStartM_Now_For_compare >= 13981201 And MaxScore_Hokm_DtStart < 13981201 Then NumEmtiazFogholadeIsargari_Hokm.Value *= 1.5
                     emtiaz_hokm += NumEmtiazFogholadeIsargari_Hokm.Value
 
-                    If IsDBNull(dv(0)("Score_FogholadeModiriat")) Then
+                    If Not IsDBNull(dv(0)("Score_FogholadeModiriat")) AndAlso dv(0)("Score_FogholadeModiriat") <> 0 Then
                         NumEmtiazFogholadeModiriat.Value = dv(0)("Score_FogholadeModiriat")
                     ElseIf Not IsDBNull(dv(0)("FogholadeModiriat")) Then
                         NumEmtiazFogholadeModiriat.Value = Math.Round(dv(0)("FogholadeModiriat") / NumDefaultZarib.Value, 3)
@@ -343,7 +344,7 @@ Partial Public Class FrmInsertHokm580
                     If DtStartM_Now_For_compare >= 13981201 And MaxScore_Hokm_DtStart < 13981201 Then NumEmtiazFogholadeModiriat.Value *= 1.5
                     emtiaz_ghbl += NumEmtiazFogholadeModiriat.Value
 
-                    If IsDBNull(dv(0)("Score_FogholadeModiriat_Hokm")) Then
+                    If Not IsDBNull(dv(0)("Score_FogholadeModiriat_Hokm")) AndAlso dv(0)("Score_FogholadeModiriat_Hokm") <> 0 Then
                         NumEmtiazFogholadeModiriat_Hokm.Value = dv(0)("Score_FogholadeModiriat_Hokm")
                     ElseIf Not IsDBNull(dv(0)("FogholadeModiriat_Hokm")) Then
                         NumEmtiazFogholadeModiriat_Hokm.Value = Math.Round(dv(0)("FogholadeModiriat_Hokm") / tadilHM, 3)
@@ -354,23 +355,23 @@ Partial Public Class FrmInsertHokm580
 
                     ' Tarmim and HemayatGhazai are neither scaled by 1.5 nor summed into the
                     ' totals.
-                    If IsDBNull(dv(0)("Score_Tarmim")) Then
+                    If Not IsDBNull(dv(0)("Score_Tarmim")) AndAlso dv(0)("Score_Tarmim") <> 0 Then
                         NumEmtiazTarmim.Value = dv(0)("Score_Tarmim")
                     ElseIf Not IsDBNull(dv(0)("Tarmim")) Then
                         NumEmtiazTarmim.Value = Math.Round(dv(0)("Tarmim") / NumDefaultZarib.Value, 3)
                     End If
 
-                    If IsDBNull(dv(0)("Score_Tarmim_Hokm")) Then
+                    If Not IsDBNull(dv(0)("Score_Tarmim_Hokm")) AndAlso dv(0)("Score_Tarmim_Hokm") <> 0 Then
                         NumEmtiazTarmim_Hokm.Value = dv(0)("Score_Tarmim_Hokm")
                     ElseIf Not IsDBNull(dv(0)("Tarmim_Hokm")) Then
                         NumEmtiazTarmim_Hokm.Value = Math.Round(dv(0)("Tarmim_Hokm") / tadilHM, 3)
                     End If
-                    If IsDBNull(dv(0)("Score_FogholadeHemayatGhazai")) Then
+                    If Not IsDBNull(dv(0)("Score_FogholadeHemayatGhazai")) AndAlso dv(0)("Score_FogholadeHemayatGhazai") <> 0 Then
                         NumEmtiazFogholadeHemayatGhazai.Value = dv(0)("Score_FogholadeHemayatGhazai")
                     ElseIf Not IsDBNull(dv(0)("FogholadeHemayatGhazai")) Then
                         NumEmtiazFogholadeHemayatGhazai.Value = Math.Round(dv(0)("FogholadeHemayatGhazai") / NumDefaultZarib.Value, 3)
                     End If
-                    If IsDBNull(dv(0)("Score_FogholadeHemayatGhazai_Hokm")) Then
+                    If Not IsDBNull(dv(0)("Score_FogholadeHemayatGhazai_Hokm")) AndAlso dv(0)("Score_FogholadeHemayatGhazai_Hokm") <> 0 Then
                         NumEmtiazFogholadeHemayatGhazai_Hokm.Value = dv(0)("Score_FogholadeHemayatGhazai_Hokm")
                     ElseIf Not IsDBNull(dv(0)("FogholadeHemayatGhazai_Hokm")) Then
                         NumEmtiazFogholadeHemayatGhazai_Hokm.Value = Math.Round(dv(0)("FogholadeHemayatGhazai_Hokm") / tadilHM, 3)
@@ -419,7 +420,7 @@ Partial Public Class FrmInsertHokm580
                     k = k + IIf(IsDBNull(dv(0)("TafavotTatbigh_Hokm")), 0, dv(0)("TafavotTatbigh_Hokm"))
                     ' The new base is built from the _Hokm scores already filled above, so those
                     ' scores, including any 1.5 factor, must be set before this line.
-                    If Not IsDBNull(dv(0)("BadiAbohava")) Then NumBadiAboHava.Value = CLng(CDbl(dv(0)("BadiAbohava_Hokm") / IIf(k = 0, 1, k)) * (NumEmtiazShoghl_Hokm.Value * tadilHM + NumEmtiazFogholadeModiriat_Hokm.Value * tadilHM + NumEmtiazShaghel_Hokm.Value * tadilHM + NumTafavotTatbigh_Hokm.Value))
+                    If Not IsDBNull(dv(0)("BadiAbohava")) Then NumBadiAboHava.Value = CLng(CDbl(dv(0)("BadiAbohava") / IIf(k = 0, 1, k)) * (NumEmtiazShoghl_Hokm.Value * tadilHM + NumEmtiazFogholadeModiriat_Hokm.Value * tadilHM + NumEmtiazShaghel_Hokm.Value * tadilHM + NumTafavotTatbigh_Hokm.Value))
                     If Not IsDBNull(dv(0)("BadiAbohava_Hokm")) Then NumBadiAboHava_Hokm.Value = CLng(CDbl(dv(0)("BadiAbohava_Hokm") / IIf(k = 0, 1, k)) * (NumEmtiazShoghl_Hokm.Value * tadilHM + NumEmtiazFogholadeModiriat_Hokm.Value * tadilHM + NumEmtiazShaghel_Hokm.Value * tadilHM + NumTafavotTatbigh_Hokm.Value))
                     If Not IsDBNull(dv(0)("ToseaYafteh")) Then NumTosea.Value = CLng(CDbl(dv(0)("ToseaYafteh") / IIf(k = 0, 1, k)) * (NumEmtiazShoghl_Hokm.Value * tadilHM + NumEmtiazFogholadeModiriat_Hokm.Value * tadilHM + NumEmtiazShaghel_Hokm.Value * tadilHM + NumTafavotTatbigh_Hokm.Value))
                     If Not IsDBNull(dv(0)("ToseaYafteh_Hokm")) Then NumTosea_Hokm.Value = CLng(CDbl(dv(0)("ToseaYafteh_Hokm") / IIf(k = 0, 1, k)) * (NumEmtiazShoghl_Hokm.Value * tadilHM + NumEmtiazFogholadeModiriat_Hokm.Value * tadilHM + NumEmtiazShaghel_Hokm.Value * tadilHM + NumTafavotTatbigh_Hokm.Value))
@@ -537,7 +538,7 @@ UpdateTadil:            info._Update_Tadil_Hokm = ClsGlobal._Updated._Yes
                             ' so it can differ slightly from the stored Vige_Hokm.
                             NumFogholadeVige_Hokm.Value = CLng((CLng(IIf(emtiaz_hokm = 0, 1, emtiaz_hokm * IIf(IIf(IsDBNull(dv(0)("Shoghl_Hokm")), 0, dv(0)("Shoghl_Hokm")) <> 0 And NumEmtiazShoghl_Hokm.Value <> 0, CLng(IIf(IsDBNull(dv(0)("Shoghl_Hokm")), 0, dv(0)("Shoghl_Hokm")) / IIf(NumEmtiazShoghl_Hokm.Value = 0, 1, NumEmtiazShoghl_Hokm.Value)), 0))) + IIf(IsDBNull(dv(0)("Tadil_Hokm")), 0, dv(0)("Tadil_Hokm")) + IIf(IsDBNull(dv(0)("TafavotBandYe98_Hokm")), 0, dv(0)("TafavotBandYe98_Hokm"))) * NumEmtiazFogholadeVige_Hokm.Value * 0.01)
                         Else
-                            NumFogholadeVige_Hokm.Value = CLng(CDbl(dv(0)("Vige_Hokm") / ClsGlobal.Calc_Zarib(dv(0)("Dtstart").ToString.Substring(0, 4), 0) * ClsGlobal.Calc_Zarib(dv(0)("Dtstart").ToString.Substring(0, 4), 0)))
+                            NumFogholadeVige_Hokm.Value = CLng(CDbl(dv(0)("Vige_Hokm") / ClsGlobal.Calc_Zarib(dv(0)("Dtstart").ToString.Substring(0, 4), 0) * ClsGlobal.Calc_Zarib(TxtDtStart.Text.Substring(0, 4), 0)))
                         End If
                     End If
                     If Not IsDBNull(dv(0)("Vige")) Then
