@@ -27,7 +27,7 @@ Partial Public Class FrmInsertHokm580
         info._DtEnd = TxtDtEnd.Text
         ' NumericUpDown.Value is Decimal and is converted to Double for _Score.
         info._Score = CDbl(NumDefaultZarib.Value)
-        If info._DarsadZarib = 0 Then
+        If NumDarsadZarib.Value = 0 Then
             info._DarsadZarib = 100
         Else
             info._DarsadZarib = CDbl(NumDarsadZarib.Value)
