@@ -101,9 +101,7 @@ Partial Public Class FrmInsertHokm580
                 .info._Tarmim = Me.NumTarmim.Value
                 .info._FogholadeTakhassosi = Me.NumFogholadeTakhassosi.Value
                 .info._FogholadeKhas = Me.NumFogholadeKhas.Value
-                ' The non-decree item here is read from the _Hokm control, so zeroing that control
-                ' below affects both sides.
-                .info._FogholadeMashaghelKhadamati = Me.NumFogholadeMashaghelKhadamati_Hokm.Value
+                .info._FogholadeMashaghelKhadamati = Me.NumFogholadeMashaghelKhadamati.Value
                 .info._KhGang = Me.NumKhGang.Value
                 .info._FogholadeModiriat_BandZ = Me.NumFogholadeModiriat_BandZ.Value
 
@@ -259,10 +257,7 @@ Partial Public Class FrmInsertHokm580
                     .NumTarmim.Value = 0
                     .NumFogholadeTakhassosi.Value = 0
                     .NumFogholadeKhas.Value = 0
-
-                    ' This is the _Hokm control, matching what is read into
-                    ' info._FogholadeMashaghelKhadamati above.
-                    .NumFogholadeMashaghelKhadamati_Hokm.Value = 0
+                    .NumFogholadeMashaghelKhadamati.Value = 0
 
                     .NumKaheshNashiazAjraie_J_1_B_Alef_T_12_1400.Value = 0
                     .NumTafavotTatbigh.Value = 0
@@ -311,6 +306,7 @@ Partial Public Class FrmInsertHokm580
                         .NumTafavotTatbighKalanshahr_Hokm.Value = 0
                         .NumTafavotTatbighSal90_Hokm.Value = 0
                     End If
+                    .info._Type = Me.cmbTypeHokm.SelectedValue
 
                 ElseIf C = ClsGlobal._TypeHokm_Bazneshastehi580._Sayer_Nahadha_GhavaninPardakht_MKK OrElse C = ClsGlobal._TypeHokm_Bazneshastehi580._band_j_made_9_takalofat OrElse C = ClsGlobal._TypeHokm_Bazneshastehi580._ModifyScoreHaghShoghl Then
                     ._Zarib_For_Calc_Hoghogh_Form580 = 1
@@ -429,12 +425,12 @@ Partial Public Class FrmInsertHokm580
                     ' Under the same first condition, the post was cleared at the top for every
                     ' type except _Maghamat. So this recomputation of the job score is reached for
                     ' _Maghamat with a post chosen.
-                    If (GrpForm580.Enabled = True Or _Form_State = ClsGlobal._state._insert Or .info._Show_None_Calc < 1000) And CmbPost_Maghamat.SelectedIndex <> -1 And Not IsDBNull(CmbPost_Maghamat.SelectedValue) And Not IsNothing(CmbPost_Maghamat.SelectedValue) Then
+                    If (GrpForm580.Enabled = True Or _Form_State = ClsGlobal._state._insert Or .info._Show_None_Calc < 1000) And CmbPost_Maghamat.SelectedIndex <> -1 And Not IsDBNull(CmbPost_Maghamat.SelectedValue) And Not IsNothing(CmbPost_Maghamat.SelectedValue) And TxtDtStart.Text.Length = 10 Then
                         ' This runs before the new job score is assigned to NumEmtiazShoghl.
                         _Intialize_Maximum()
 
-                        ' VB's And does not short-circuit, so the Substring calls always run here.
-                        ' TxtDtStart must therefore hold at least 10 characters in the form
+                        ' VB's And does not short-circuit, so the Substring calls always run here;
+                        ' the test above keeps them to a 10-character TxtDtStart in the form
                         ' yyyy/mm/dd. The start-date test is true from 1400/06/31 onward, and when
                         ' true it forces the multiply flag to False. In the other part, And binds
                         ' tighter than Or, so the flag is _Form580_Shoghl_Calc_All_By_Mutiply_1 or
