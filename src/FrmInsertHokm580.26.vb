@@ -193,8 +193,8 @@ Partial Public Class FrmInsertHokm580
                                                          Math.Floor(1822.5 * IIf(cmbTypeHokm.SelectedValue = ClsGlobal._TypeHokm_Bazneshastehi580._band_j_made_9_takalofat, 100, NumDarsadZarib.Value) * 0.01 * _Zarib_For_Calc_Hoghogh_Form580)
                     End If
 
-                ElseIf (GrpForm580.Enabled Or _Form_State = ClsGlobal._state._insert Or info._Show_None_Calc < 1000) And CInt(TxtDtStart.Text.Substring(0, 4)) > 1398 Or _
-                CInt(TxtDtStart.Text.Substring(0, 4)) = 1398 And CInt(TxtDtStart.Text.Substring(5, 2)) >= 12 Then
+                ElseIf (GrpForm580.Enabled Or _Form_State = ClsGlobal._state._insert Or info._Show_None_Calc < 1000) And (CInt(TxtDtStart.Text.Substring(0, 4)) > 1398 Or _
+                CInt(TxtDtStart.Text.Substring(0, 4)) = 1398 And CInt(TxtDtStart.Text.Substring(5, 2)) >= 12) Then
 
                     If NumEmtiazAeleMandi.Value <> 0 Then
                         ' Unlike the later periods, this result is not floored, so a fractional
@@ -261,7 +261,7 @@ Partial Public Class FrmInsertHokm580
                                                          Math.Floor(1822.5 * IIf(cmbTypeHokm.SelectedValue = ClsGlobal._TypeHokm_Bazneshastehi580._band_j_made_9_takalofat, 100, NumDarsadZarib.Value) * 0.01 * _Zarib_For_Calc_Hoghogh_Form580)
                     End If
 
-                ElseIf (GrpForm580.Enabled Or _Form_State = ClsGlobal._state._insert Or info._Show_None_Calc < 1000) And CInt(TxtDtStart.Text.Substring(0, 4)) > 1398 Or CInt(TxtDtStart.Text.Substring(0, 4)) = 1398 And CInt(TxtDtStart.Text.Substring(5, 2)) >= 12 Then
+                ElseIf (GrpForm580.Enabled Or _Form_State = ClsGlobal._state._insert Or info._Show_None_Calc < 1000) And (CInt(TxtDtStart.Text.Substring(0, 4)) > 1398 Or CInt(TxtDtStart.Text.Substring(0, 4)) = 1398 And CInt(TxtDtStart.Text.Substring(5, 2)) >= 12) Then
 
                     If NumEmtiazAeleMandi_Hokm.Value <> 0 Then
                         NumEmtiazAeleMandi_Hokm.Value = _
@@ -345,7 +345,7 @@ Partial Public Class FrmInsertHokm580
                     And (NumEmtiazOlad.Value - 3560) Mod 2314 <> 0 Then
                         ' Worked example: 2000 becomes 1780 × 2 = 3560, and 6000 becomes 3560 +
                         ' 2314 × Ceiling(2440 / 2314) = 8188.
-                        If NumEmtiazOlad.Value < 5874 Then
+                        If NumEmtiazOlad.Value <= 3560 Then
                             NumEmtiazOlad.Value = 1780 * Math.Ceiling(NumEmtiazOlad.Value / 1780)
                         Else
                             NumEmtiazOlad.Value = 3560 + 2314 * Math.Ceiling((NumEmtiazOlad.Value - 3560) / 2314)
