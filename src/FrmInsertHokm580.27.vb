@@ -30,9 +30,8 @@ Partial Public Class FrmInsertHokm580
                 ' multiple of 2314.
                 If NumEmtiazOlad_Hokm.Value <> 0 And NumEmtiazOlad_Hokm.Value Mod 1780 <> 0 And (NumEmtiazOlad_Hokm.Value - 3560) Mod 2314 <> 0 Then
 
-                    ' 5874 is 3560 + 2314, the first step of the upper ladder. Below it, 4000
-                    ' rounds to 5340.
-                    If NumEmtiazOlad_Hokm.Value < 5874 Then
+                    ' Up to 3560 the steps are 1780, so 2000 becomes 3560.
+                    If NumEmtiazOlad_Hokm.Value <= 3560 Then
                         NumEmtiazOlad_Hokm.Value = 1780 * Math.Ceiling(NumEmtiazOlad_Hokm.Value / 1780)
                     Else
 
@@ -193,7 +192,7 @@ Partial Public Class FrmInsertHokm580
     End Sub
     Private Sub NumEmtiazFogholadeMashaghelKhadamati_ValueChanged(sender As Object, e As EventArgs) Handles NumEmtiazFogholadeMashaghelKhadamati.ValueChanged
 
-        NumFogholadeMashaghelKhadamati_Hokm.Value = CLng(CDbl(NumEmtiazFogholadeMashaghelKhadamati.Value * NumDefaultZarib.Value) * _Zarib_For_Calc_Hoghogh_Form580)
+        NumFogholadeMashaghelKhadamati.Value = CLng(CDbl(NumEmtiazFogholadeMashaghelKhadamati.Value * NumDefaultZarib.Value) * _Zarib_For_Calc_Hoghogh_Form580)
     End Sub
     Private Sub NumEmtiazFogholadeTakhassosi_Hokm_ValueChanged(sender As Object, e As EventArgs) Handles NumEmtiazFogholadeTakhassosi_Hokm.ValueChanged
         If _Form_State = ClsGlobal._state._insert Or info._Show_None_Calc < 1000 Then
