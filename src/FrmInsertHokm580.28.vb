@@ -365,6 +365,7 @@ Partial Public Class FrmInsertHokm580
             ' Setting CmbCodePost starts the code/name sync and the central match.
             CmbCodePost.SelectedValue = Dlg.GrdInfo.CurrentRow.Cells("ID").Value
         End If
+        Dlg.Dispose()
     End Sub
 
     ''' <summary>
@@ -378,6 +379,7 @@ Partial Public Class FrmInsertHokm580
             ' to the same item.
             cmbCodePostCalrorio.SelectedValue = Dlg.GrdInfo.CurrentRow.Cells("ID").Value
         End If
+        Dlg.Dispose()
     End Sub
 
 #End Region
