@@ -56,6 +56,7 @@ Partial Public Class FrmInsertHokm580
     Private Sub NumEmtiazFogholadeIsargari_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NumEmtiazFogholadeIsargari.ValueChanged
         If Me.cmbTypeHokm.SelectedIndex <> -1 AndAlso (Not IsDBNull(Me.cmbTypeHokm.SelectedValue) And Not (IsNothing(Me.cmbTypeHokm.SelectedValue))) Then
             If Me.cmbTypeHokm.SelectedValue = ClsGlobal._TypeHokm_Bazneshastehi580._Sayer_Nahadha_GhavaninPardakht_MKK Then
+                _Intialize_Maximum()
                 Me.NumEmtiazShaghel.Maximum += CLng(0.75 * NumEmtiazFogholadeIsargari.Value)
             Else
                 _Intialize_Maximum()
@@ -142,7 +143,7 @@ Partial Public Class FrmInsertHokm580
             Me.Columns(_TypeError).DefaultValue = 1
 
             Me.Columns.Add(_InHokm, GetType(Int64))
-            Me.Columns(_TypeError).DefaultValue = 0
+            Me.Columns(_InHokm).DefaultValue = 0
 
 
         End Sub
