@@ -18,11 +18,11 @@ Partial Public Class FrmInsertHokm580
             ' "A:1;B:2;" splits into "A:1", "B:2" and "", and the last one is skipped.
             If Split_Field.Length > 0 Then
                 _DataRow = _ClsParameter.NewRow
-                If IsDBNull(Split_Field) Then
+                If Not IsDBNull(Split_Field) Then
                     _DataRow("Type_TbPara") = Split_Field.Split(":"c)(0)
                     _DataRow("Value_TbPara") = Split_Field.Split(":"c)(1)
                     _ClsParameter.Rows.Add(_DataRow)
-                    _Calculated_Parameter = _Calculated_Parameter.Remove(0, Split_Field.Length + 1)
+                    _Calculated_Parameter = _Calculated_Parameter.Remove(0, Math.Min(Split_Field.Length + 1, _Calculated_Parameter.Length))
                 End If
             End If
         Next
