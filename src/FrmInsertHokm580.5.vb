@@ -206,7 +206,7 @@ Partial Public Class FrmInsertHokm580
         R_NEW("Tarmim") = NumTarmim.Value
         R_NEW("FogholadeTakhassosi") = NumFogholadeTakhassosi.Value
         R_NEW("FogholadeKhas") = NumFogholadeKhas.Value
-        R_NEW("FogholadeMashaghelKhadamati") = NumFogholadeMashaghelKhadamati_Hokm.Value
+        R_NEW("FogholadeMashaghelKhadamati") = NumFogholadeMashaghelKhadamati.Value
         R_NEW("Calculated_Parameter") = _str_Calculated_Parameter
         R_NEW("ToseaYafteh") = NumTosea.Value
         R_NEW("Score_Vige") = NumEmtiazFogholadeVige.Value
