@@ -78,9 +78,9 @@ Partial Public Class FrmInsertHokm580
             If CInt(txtDtStart.Text.Substring(0, 4)) = 1398 And CInt(txtDtStart.Text.Substring(5, 2)) >= 12 Or CInt(txtDtStart.Text.Substring(0, 4)) >= 1399 Then
                 ' The band_j_made_9_takalofat type always takes 100 percent, and other types take
                 ' NumDarsadZarib. For example, 1560 at 100 gives 1560, and at 75 gives 1170.
-                i = 1560 * IIf(cmbTypeHokm.SelectedValue = ClsGlobal._TypeHokm_Bazneshastehi580._band_j_made_9_takalofat, 100, NumDarsadZarib.Value) * 0.01
+                i = 1560 * IIf(Not IsDBNull(cmbTypeHokm.SelectedValue) AndAlso cmbTypeHokm.SelectedValue = ClsGlobal._TypeHokm_Bazneshastehi580._band_j_made_9_takalofat, 100, NumDarsadZarib.Value) * 0.01
             Else
-                i = 1040 * IIf(cmbTypeHokm.SelectedValue = ClsGlobal._TypeHokm_Bazneshastehi580._band_j_made_9_takalofat, 100, NumDarsadZarib.Value) * 0.01
+                i = 1040 * IIf(Not IsDBNull(cmbTypeHokm.SelectedValue) AndAlso cmbTypeHokm.SelectedValue = ClsGlobal._TypeHokm_Bazneshastehi580._band_j_made_9_takalofat, 100, NumDarsadZarib.Value) * 0.01
             End If
 
             If NumEmtiazKhGang.Value > i Then
@@ -92,9 +92,9 @@ Partial Public Class FrmInsertHokm580
 
 
             If CInt(txtDtStart.Text.Substring(0, 4)) = 1398 And CInt(txtDtStart.Text.Substring(5, 2)) >= 12 Or CInt(txtDtStart.Text.Substring(0, 4)) >= 1399 Then
-                i = 1560 * IIf(cmbTypeHokm.SelectedValue = ClsGlobal._TypeHokm_Bazneshastehi580._band_j_made_9_takalofat, 100, NumDarsadZarib.Value) * 0.01
+                i = 1560 * IIf(Not IsDBNull(cmbTypeHokm.SelectedValue) AndAlso cmbTypeHokm.SelectedValue = ClsGlobal._TypeHokm_Bazneshastehi580._band_j_made_9_takalofat, 100, NumDarsadZarib.Value) * 0.01
             Else
-                i = 1040 * IIf(cmbTypeHokm.SelectedValue = ClsGlobal._TypeHokm_Bazneshastehi580._band_j_made_9_takalofat, 100, NumDarsadZarib.Value) * 0.01
+                i = 1040 * IIf(Not IsDBNull(cmbTypeHokm.SelectedValue) AndAlso cmbTypeHokm.SelectedValue = ClsGlobal._TypeHokm_Bazneshastehi580._band_j_made_9_takalofat, 100, NumDarsadZarib.Value) * 0.01
             End If
 
 
@@ -106,9 +106,9 @@ Partial Public Class FrmInsertHokm580
 
 
             If CInt(txtDtStart.Text.Substring(0, 4)) = 1398 And CInt(txtDtStart.Text.Substring(5, 2)) >= 12 Or CInt(txtDtStart.Text.Substring(0, 4)) >= 1399 Then
-                i = 1200 * IIf(cmbTypeHokm.SelectedValue = ClsGlobal._TypeHokm_Bazneshastehi580._band_j_made_9_takalofat, 100, NumDarsadZarib.Value) * 0.01
+                i = 1200 * IIf(Not IsDBNull(cmbTypeHokm.SelectedValue) AndAlso cmbTypeHokm.SelectedValue = ClsGlobal._TypeHokm_Bazneshastehi580._band_j_made_9_takalofat, 100, NumDarsadZarib.Value) * 0.01
             Else
-                i = 800 * IIf(cmbTypeHokm.SelectedValue = ClsGlobal._TypeHokm_Bazneshastehi580._band_j_made_9_takalofat, 100, NumDarsadZarib.Value) * 0.01
+                i = 800 * IIf(Not IsDBNull(cmbTypeHokm.SelectedValue) AndAlso cmbTypeHokm.SelectedValue = ClsGlobal._TypeHokm_Bazneshastehi580._band_j_made_9_takalofat, 100, NumDarsadZarib.Value) * 0.01
             End If
 
             If NumFogholAdeNeshanhaiDolai.Value > i Then
@@ -120,9 +120,9 @@ Partial Public Class FrmInsertHokm580
 
 
             If CInt(txtDtStart.Text.Substring(0, 4)) = 1398 And CInt(txtDtStart.Text.Substring(5, 2)) >= 12 Or CInt(txtDtStart.Text.Substring(0, 4)) >= 1399 Then
-                i = 1200 * IIf(cmbTypeHokm.SelectedValue = ClsGlobal._TypeHokm_Bazneshastehi580._band_j_made_9_takalofat, 100, NumDarsadZarib.Value) * 0.01
+                i = 1200 * IIf(Not IsDBNull(cmbTypeHokm.SelectedValue) AndAlso cmbTypeHokm.SelectedValue = ClsGlobal._TypeHokm_Bazneshastehi580._band_j_made_9_takalofat, 100, NumDarsadZarib.Value) * 0.01
             Else
-                i = 800 * IIf(cmbTypeHokm.SelectedValue = ClsGlobal._TypeHokm_Bazneshastehi580._band_j_made_9_takalofat, 100, NumDarsadZarib.Value) * 0.01
+                i = 800 * IIf(Not IsDBNull(cmbTypeHokm.SelectedValue) AndAlso cmbTypeHokm.SelectedValue = ClsGlobal._TypeHokm_Bazneshastehi580._band_j_made_9_takalofat, 100, NumDarsadZarib.Value) * 0.01
             End If
 
             If NumEmtiazFogholAdeNeshanhaiDolai_Hokm.Value > i Then
@@ -135,9 +135,9 @@ Partial Public Class FrmInsertHokm580
 
 
             If CInt(txtDtStart.Text.Substring(0, 4)) = 1398 And CInt(txtDtStart.Text.Substring(5, 2)) >= 12 Or CInt(txtDtStart.Text.Substring(0, 4)) >= 1399 Then
-                i = 2250 * IIf(cmbTypeHokm.SelectedValue = ClsGlobal._TypeHokm_Bazneshastehi580._band_j_made_9_takalofat, 100, NumDarsadZarib.Value) * 0.01
+                i = 2250 * IIf(Not IsDBNull(cmbTypeHokm.SelectedValue) AndAlso cmbTypeHokm.SelectedValue = ClsGlobal._TypeHokm_Bazneshastehi580._band_j_made_9_takalofat, 100, NumDarsadZarib.Value) * 0.01
             Else
-                i = 1500 * IIf(cmbTypeHokm.SelectedValue = ClsGlobal._TypeHokm_Bazneshastehi580._band_j_made_9_takalofat, 100, NumDarsadZarib.Value) * 0.01
+                i = 1500 * IIf(Not IsDBNull(cmbTypeHokm.SelectedValue) AndAlso cmbTypeHokm.SelectedValue = ClsGlobal._TypeHokm_Bazneshastehi580._band_j_made_9_takalofat, 100, NumDarsadZarib.Value) * 0.01
             End If
 
 
@@ -150,22 +150,22 @@ Partial Public Class FrmInsertHokm580
             NumEmtiazFogholadeIsargari.Maximum = i
 
             If CInt(txtDtStart.Text.Substring(0, 4)) = 1398 And CInt(txtDtStart.Text.Substring(5, 2)) >= 12 Or CInt(txtDtStart.Text.Substring(0, 4)) >= 1399 Then
-                i = 1500 * IIf(cmbTypeHokm.SelectedValue = ClsGlobal._TypeHokm_Bazneshastehi580._band_j_made_9_takalofat, 100, NumDarsadZarib.Value) * 0.01
+                i = 1500 * IIf(Not IsDBNull(cmbTypeHokm.SelectedValue) AndAlso cmbTypeHokm.SelectedValue = ClsGlobal._TypeHokm_Bazneshastehi580._band_j_made_9_takalofat, 100, NumDarsadZarib.Value) * 0.01
             Else
-                i = 1000 * IIf(cmbTypeHokm.SelectedValue = ClsGlobal._TypeHokm_Bazneshastehi580._band_j_made_9_takalofat, 100, NumDarsadZarib.Value) * 0.01
+                i = 1000 * IIf(Not IsDBNull(cmbTypeHokm.SelectedValue) AndAlso cmbTypeHokm.SelectedValue = ClsGlobal._TypeHokm_Bazneshastehi580._band_j_made_9_takalofat, 100, NumDarsadZarib.Value) * 0.01
             End If
 
             ' The four branches cover every date and replace the value just computed. Up to month
             ' 6 of 1398 the base is 2000, and from month 7 of 1398 it is 3000. At 80 percent, 3000
             ' gives 2400.
             If CInt(txtDtStart.Text.Substring(0, 4)) < 1394 Or CInt(txtDtStart.Text.Substring(0, 4)) = 1394 And CInt(txtDtStart.Text.Substring(5, 2)) < 7 Then
-                i = 2000 * IIf(cmbTypeHokm.SelectedValue = ClsGlobal._TypeHokm_Bazneshastehi580._band_j_made_9_takalofat, 100, NumDarsadZarib.Value) * 0.01
+                i = 2000 * IIf(Not IsDBNull(cmbTypeHokm.SelectedValue) AndAlso cmbTypeHokm.SelectedValue = ClsGlobal._TypeHokm_Bazneshastehi580._band_j_made_9_takalofat, 100, NumDarsadZarib.Value) * 0.01
             ElseIf CInt(txtDtStart.Text.Substring(0, 4)) = 1394 And CInt(txtDtStart.Text.Substring(5, 2)) > 6 Or CInt(txtDtStart.Text.Substring(0, 4)) < 1398 Or CInt(txtDtStart.Text.Substring(0, 4)) = 1398 And CInt(txtDtStart.Text.Substring(5, 2)) < 7 Then
-                i = 2000 * IIf(cmbTypeHokm.SelectedValue = ClsGlobal._TypeHokm_Bazneshastehi580._band_j_made_9_takalofat, 100, NumDarsadZarib.Value) * 0.01
+                i = 2000 * IIf(Not IsDBNull(cmbTypeHokm.SelectedValue) AndAlso cmbTypeHokm.SelectedValue = ClsGlobal._TypeHokm_Bazneshastehi580._band_j_made_9_takalofat, 100, NumDarsadZarib.Value) * 0.01
             ElseIf CInt(txtDtStart.Text.Substring(0, 4)) = 1398 And CInt(txtDtStart.Text.Substring(5, 2)) > 6 And CInt(txtDtStart.Text.Substring(5, 2)) < 12 Then
-                i = 3000 * IIf(cmbTypeHokm.SelectedValue = ClsGlobal._TypeHokm_Bazneshastehi580._band_j_made_9_takalofat, 100, NumDarsadZarib.Value) * 0.01
+                i = 3000 * IIf(Not IsDBNull(cmbTypeHokm.SelectedValue) AndAlso cmbTypeHokm.SelectedValue = ClsGlobal._TypeHokm_Bazneshastehi580._band_j_made_9_takalofat, 100, NumDarsadZarib.Value) * 0.01
             ElseIf CInt(txtDtStart.Text.Substring(0, 4)) = 1398 And CInt(txtDtStart.Text.Substring(5, 2)) >= 12 Or CInt(txtDtStart.Text.Substring(0, 4)) >= 1399 Then
-                i = 3000 * IIf(cmbTypeHokm.SelectedValue = ClsGlobal._TypeHokm_Bazneshastehi580._band_j_made_9_takalofat, 100, NumDarsadZarib.Value) * 0.01
+                i = 3000 * IIf(Not IsDBNull(cmbTypeHokm.SelectedValue) AndAlso cmbTypeHokm.SelectedValue = ClsGlobal._TypeHokm_Bazneshastehi580._band_j_made_9_takalofat, 100, NumDarsadZarib.Value) * 0.01
             End If
 
 
@@ -182,11 +182,11 @@ Partial Public Class FrmInsertHokm580
             ' _Add_30_Darsad_Aele_Olad_1404. Branch order matters, because each test assumes the
             ' earlier ones failed.
             If txtDtStart.Text.Substring(0, 4) < 1398 Or CInt(txtDtStart.Text.Substring(0, 4)) = 1398 And CInt(txtDtStart.Text.Substring(5, 2)) < 12 Then
-                i = 810 * IIf(cmbTypeHokm.SelectedValue = ClsGlobal._TypeHokm_Bazneshastehi580._band_j_made_9_takalofat, 100, NumDarsadZarib.Value) * 0.01
+                i = 810 * IIf(Not IsDBNull(cmbTypeHokm.SelectedValue) AndAlso cmbTypeHokm.SelectedValue = ClsGlobal._TypeHokm_Bazneshastehi580._band_j_made_9_takalofat, 100, NumDarsadZarib.Value) * 0.01
             ElseIf CInt(txtDtStart.Text.Substring(0, 4)) = 1398 And CInt(txtDtStart.Text.Substring(5, 2)) >= 12 Or CInt(txtDtStart.Text.Substring(0, 4)) >= 1399 And CInt(txtDtStart.Text.Substring(0, 4)) <= 1400 Or CInt(txtDtStart.Text.Substring(0, 4)) = 1401 And CInt(txtDtStart.Text.Substring(5, 2)) <= 6 Then
-                i = 1215 * IIf(cmbTypeHokm.SelectedValue = ClsGlobal._TypeHokm_Bazneshastehi580._band_j_made_9_takalofat, 100, NumDarsadZarib.Value) * 0.01
+                i = 1215 * IIf(Not IsDBNull(cmbTypeHokm.SelectedValue) AndAlso cmbTypeHokm.SelectedValue = ClsGlobal._TypeHokm_Bazneshastehi580._band_j_made_9_takalofat, 100, NumDarsadZarib.Value) * 0.01
             ElseIf CInt(txtDtStart.Text.Substring(0, 4)) = 1401 And CInt(txtDtStart.Text.Substring(5, 2)) >= 7 Then
-                i = 3645 * IIf(cmbTypeHokm.SelectedValue = ClsGlobal._TypeHokm_Bazneshastehi580._band_j_made_9_takalofat, 100, NumDarsadZarib.Value) * 0.01
+                i = 3645 * IIf(Not IsDBNull(cmbTypeHokm.SelectedValue) AndAlso cmbTypeHokm.SelectedValue = ClsGlobal._TypeHokm_Bazneshastehi580._band_j_made_9_takalofat, 100, NumDarsadZarib.Value) * 0.01
             ElseIf CInt(txtDtStart.Text.Substring(0, 4)) = 1402 Then
                 i = 2280
             ElseIf CInt(txtDtStart.Text.Substring(0, 4)) < 1404 Then
@@ -202,11 +202,11 @@ Partial Public Class FrmInsertHokm580
             ' cap is 5934 plus 18 units: 5934 + 3857 * 18 = 75360 with the flag, or 5934 + 2967 *
             ' 18 = 59340 without it.
             If txtDtStart.Text.Substring(0, 4) < 1398 Or CInt(txtDtStart.Text.Substring(0, 4)) = 1398 And CInt(txtDtStart.Text.Substring(5, 2)) < 12 Then
-                i = 210 * IIf(cmbTypeHokm.SelectedValue = ClsGlobal._TypeHokm_Bazneshastehi580._band_j_made_9_takalofat, 100, NumDarsadZarib.Value) * 0.01 * 20
+                i = 210 * IIf(Not IsDBNull(cmbTypeHokm.SelectedValue) AndAlso cmbTypeHokm.SelectedValue = ClsGlobal._TypeHokm_Bazneshastehi580._band_j_made_9_takalofat, 100, NumDarsadZarib.Value) * 0.01 * 20
             ElseIf CInt(txtDtStart.Text.Substring(0, 4)) = 1398 And CInt(txtDtStart.Text.Substring(5, 2)) >= 12 Or CInt(txtDtStart.Text.Substring(0, 4)) >= 1399 And CInt(txtDtStart.Text.Substring(0, 4)) <= 1400 Then
-                i = 315 * IIf(cmbTypeHokm.SelectedValue = ClsGlobal._TypeHokm_Bazneshastehi580._band_j_made_9_takalofat, 100, NumDarsadZarib.Value) * 0.01 * 20
+                i = 315 * IIf(Not IsDBNull(cmbTypeHokm.SelectedValue) AndAlso cmbTypeHokm.SelectedValue = ClsGlobal._TypeHokm_Bazneshastehi580._band_j_made_9_takalofat, 100, NumDarsadZarib.Value) * 0.01 * 20
             ElseIf CInt(txtDtStart.Text.Substring(0, 4)) = 1401 Then
-                i = 945 * IIf(cmbTypeHokm.SelectedValue = ClsGlobal._TypeHokm_Bazneshastehi580._band_j_made_9_takalofat, 100, NumDarsadZarib.Value) * 0.01 * 20
+                i = 945 * IIf(Not IsDBNull(cmbTypeHokm.SelectedValue) AndAlso cmbTypeHokm.SelectedValue = ClsGlobal._TypeHokm_Bazneshastehi580._band_j_made_9_takalofat, 100, NumDarsadZarib.Value) * 0.01 * 20
             ElseIf CInt(txtDtStart.Text.Substring(0, 4)) = 1402 Then
                 i = 21000
             ElseIf CInt(txtDtStart.Text.Substring(0, 4)) < 1404 Then
