@@ -237,14 +237,9 @@ Public Class FrmInsertHokmBedehiBefore1370
 
                         TblC._ID_TbHokm = _Nserial
 
-                        ' Rows with no ID_TbItemHokm are inserted and the others are updated.
-                        If IsDBNull(Me.GrdInfo.GetRow(I).Cells("ID_TbItemHokm").Value) Then
-                            Dim Id_TbItm As Long = (New ClsTbItemHokmAccess)._Insert(TblC, ClsGlobal._TypeDataBase.None, "")
-                            If Id_TbItm = -1 Then Ok = False
-                        Else
-                            TblC._ID_TbItemHokm = Me.GrdInfo.GetRow(I).Cells("ID_TbItemHokm").Value
-                            Ok = (New ClsTbItemHokmAccess)._Update(TblC)
-                        End If
+                        ' All items were removed above, so every row is inserted again.
+                        Dim Id_TbItm As Long = (New ClsTbItemHokmAccess)._Insert(TblC, ClsGlobal._TypeDataBase.None, "")
+                        If Id_TbItm = -1 Then Ok = False
 
                     Next
 
@@ -266,7 +261,7 @@ Public Class FrmInsertHokmBedehiBefore1370
 
     Private Sub GrdInfo_RecordAdded(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GrdInfo.RecordAdded
 
-        If (IsDBNull(Me.GrdInfo.CurrentRow) And IsNothing(Me.GrdInfo.CurrentRow)) AndAlso _
+        If (Not IsNothing(Me.GrdInfo.CurrentRow) AndAlso Not IsDBNull(Me.GrdInfo.CurrentRow)) AndAlso _
             (Not IsDBNull(Me.GrdInfo.CurrentRow.Cells("SharhePardakht").Value) Or _
              Not IsDBNull(Me.GrdInfo.CurrentRow.Cells("CodePardakht").Value)) Then
 
