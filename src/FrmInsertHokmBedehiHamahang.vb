@@ -251,7 +251,7 @@ Public Class FrmInsertHokmBedehiHamahang
                 _Tbhokms._Id_TbPrs = _Id_Prs
                 _Tbhokms._Madrak = CmbMadrak.SelectedValue
                 _Tbhokms._Maghta = CmbMaghta.SelectedValue
-                _Tbhokms._Post = CmbPost.SelectedValue
+                _Tbhokms._Post = If(CmbPost.SelectedIndex <> -1, CmbPost.SelectedValue, CmbPost.Text)
                 _Tbhokms._RASTEH = CmbRasteh.SelectedValue
                 _Tbhokms._Reshteh_Shoghli = CmbReshtehShoghli.SelectedValue
                 _Tbhokms._Rotbe = CmbRotbe.SelectedValue
