@@ -192,7 +192,7 @@ Public Class FrmInsertHokmBedehiKhadamat
             MsgBox("فوق العاده سختی كار یكی از آیتم های محاسباتی در محاسبه بدهی كسور می باشد. مبلغ  این آیتم را ثبت نمایید.", MsgBoxStyle.Critical, "خطا")
             err.SetError(GrdInfo, "فوق العاده سختی كار یكی از آیتم های محاسباتی در محاسبه بدهی كسور می باشد. این آیتم را ثبت نمایید.")
             _Validation = False
-        Else
+        ElseIf TxtDtEjra.Text <> String.Empty AndAlso Validate_Date(TxtDtEjra.Text, , _TypeHokm_Bazneshastehi580._Shaghel) = ValidationResult.Valid Then
             '=============
             If CLng(TxtDtEjra.Text.Split("/")(0)) > 1392 Or CLng(TxtDtEjra.Text.Split("/")(0)) = 1392 And CLng(TxtDtEjra.Text.Split("/")(1)) > 3 Or CLng(TxtDtEjra.Text.Split("/")(0)) = 1392 And CLng(TxtDtEjra.Text.Split("/")(1)) = 3 And CLng(TxtDtEjra.Text.Split("/")(2)) > 26 Then
                 ' The enclosing condition holds for execution dates after 1392/03/26, read as
@@ -346,7 +346,7 @@ Public Class FrmInsertHokmBedehiKhadamat
                 ObjRecord._Id_TbPrs = _Id_Prs
 
                 ObjRecord._Madrak = CmbMadrak.SelectedValue
-                ObjRecord._Post = CmbPost.SelectedValue
+                ObjRecord._Post = If(CmbPost.SelectedIndex <> -1, CmbPost.SelectedValue, CmbPost.Text)
                 ObjRecord._RASTEH = CmbRasteh.SelectedValue
                 ObjRecord._Reshteh_Shoghli = CmbReshtehShoghli.SelectedValue
                 ObjRecord._Rotbe = CmbRotbe.SelectedValue
@@ -412,16 +412,11 @@ Public Class FrmInsertHokmBedehiKhadamat
                                 ObjRecordItemHokms._FiOld = GrdInfo.GetRow(I).Cells("FiOld").Value
                             End If
                             ObjRecordItemHokms._ID_TbHokm = _Nserial
-                            ' Rows without an ID_TbItemHokm are inserted as new items. Rows that
-                            ' carry one are sent as updates.
-                            If IsDBNull(GrdInfo.GetRow(I).Cells("ID_TbItemHokm").Value) Then
-                                Dim ResultItemHokms As Int64 = New ClsTbItemHokmAccess()._Insert(ObjRecordItemHokms)
-                                If ResultItemHokms = -1 Then
-                                    _ResultItemHokm = False
-                                End If
-                            Else
-                                ObjRecordItemHokms._ID_TbItemHokm = GrdInfo.GetRow(I).Cells("ID_TbItemHokm").Value
-                                _ResultItemHokm = New ClsTbItemHokmAccess()._Update(ObjRecordItemHokms)
+                            ' All stored items were deleted above, so every row is inserted as a
+                            ' new item, whether or not it carries an ID_TbItemHokm.
+                            Dim ResultItemHokms As Int64 = New ClsTbItemHokmAccess()._Insert(ObjRecordItemHokms)
+                            If ResultItemHokms = -1 Then
+                                _ResultItemHokm = False
                             End If
                             I += 1
                         End While
