@@ -293,11 +293,11 @@ Public Class FrmInsertHokmBedehiKosor
                 If (_flag = True) Then
                     Dim _infoClsTbItemHokm_Search As New ClsTbItemHokm.InfoTable
                     _infoClsTbItemHokm_Search._ID_TbHokm = _Var_infoClsTbItemHokm._ID_TbHokm
-                    _infoClsTbItemHokm_Search._CodePardakht = _Var_infoClsTbItemHokm._FiNew
+                    _infoClsTbItemHokm_Search._CodePardakht = _Var_infoClsTbItemHokm._CodePardakht
                     Dim _ClsTbItemHokmAccess As New ClsTbItemHokmAccess
                     Dim _ClsTbItemHokm_Search As ClsTbItemHokm = _ClsTbItemHokmAccess._Search(_infoClsTbItemHokm_Search, ClsGlobal._TypeDataBase.None, "", Nothing)
                     If _ClsTbItemHokm_Search.Rows.Count = 1 Then
-                        If (IIf(IsDBNull(_ClsTbItemHokm_Search.Rows(0).Item("ID_TbItemHokm")), 0, _ClsTbItemHokm_Search.Rows(0).Item("ID_TbItemHokm")) <> _infoClsTbItemHokm_Search._ID_TbItemHokm) Then
+                        If (IIf(IsDBNull(_ClsTbItemHokm_Search.Rows(0).Item("ID_TbItemHokm")), 0, _ClsTbItemHokm_Search.Rows(0).Item("ID_TbItemHokm")) <> _Var_infoClsTbItemHokm._ID_TbItemHokm) Then
                             Dim _dtrow As DataRow = _Var_Table.NewRow
                             _dtrow.Item("Radif") = IIf(_index = -1, 0, _index + 1)
                             _dtrow.Item("Field") = "بند حکم"
@@ -380,7 +380,7 @@ Public Class FrmInsertHokmBedehiKosor
             Dim _dtrow As DataRow = _Var_Table.NewRow
             _dtrow.Item("Radif") = IIf(_index = -1, 0, _index + 1)
             _dtrow.Item("Field") = _Var_FrmInsertHokmBedehiKosor.LblTabaghe.Text.Remove(_Var_FrmInsertHokmBedehiKosor.LblTabaghe.Text.Length - 1, 1)
-            _dtrow.Item("Msg") = ClsGlobal.Get_Msg_Validation(_ValidationResult, "", "")
+            _dtrow.Item("Msg") = ClsGlobal.Get_Msg_Validation(ClsGlobal.ValidationResult.IsNull, "", "")
             _dtrow.Item("Type") = 2
             _Var_Table.Rows.Add(_dtrow)
             _flag = False
@@ -1075,6 +1075,7 @@ Public Class FrmInsertHokmBedehiKosor
             _flag = _viewError.Count = 0
 
         End If
+        _FrmKhata.Dispose()
         Return _flag
     End Function
 
@@ -1096,8 +1097,7 @@ Public Class FrmInsertHokmBedehiKosor
                 CmbTypeEstestekhdam.Enabled = True
 
                 ' Before 1388, scores do not apply: the score column is hidden and locked. The
-                ' step can be edited only before 1370. Otherwise it is forced to 0, which also
-                ' makes NumPaye_ValueChanged run for 1370 to 1387.
+                ' step can be edited only before 1370. Otherwise it is forced to 0.
                 If TxtDtEjra.Text.Substring(0, 4) < 1388 Then
                     Grdinfo_ItemHokm.RootTable.Columns.Item("ScoreNew").EditType = Janus.Windows.GridEX.EditType.NoEdit
                     Grdinfo_ItemHokm.RootTable.Columns.Item("ScoreNew").Visible = False
@@ -1273,7 +1273,6 @@ Public Class FrmInsertHokmBedehiKosor
         If (IsDBNull(Grdinfo_ItemHokm.CurrentRow) = False) And (IsNothing(Grdinfo_ItemHokm.CurrentRow) = False) And ActiveControl.Name = Grdinfo_ItemHokm.Name Then
             Dim _infoClsTbItemHokm As ClsTbItemHokm.InfoTable = _Fill_infoClsTbItemHokm_From_GridexRow(Grdinfo_ItemHokm.CurrentRow, _NSerial_Hokm)
 
-            Dim _FrmKhata As New FrmKhata
             ' An id of zero or less marks a row not yet stored, which is inserted. Any other row
             ' is updated. Only a successful write reloads the grid and the total. On failure, the
             ' grid keeps the edited values.
@@ -1417,9 +1416,9 @@ Public Class FrmInsertHokmBedehiKosor
 
     Private Sub NumPaye_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NumPaye.ValueChanged
         If ClsGlobal.Validate_Date(TxtDtEjra.Text, "", ClsGlobal._TypeHokm_Bazneshastehi580._Shaghel) = ClsGlobal.ValidationResult.Valid And _Form_Loaded Then
-            ' Only decrees dated 1370 to 1387 inclusive recompute the base pay when the step
+            ' Only decrees dated before 1370 recompute the base pay when the step
             ' changes. In other years this handler does nothing.
-            If TxtDtEjra.Text.Substring(0, 4) < 1388 And TxtDtEjra.Text.Substring(0, 4) > 1369 Then
+            If TxtDtEjra.Text.Substring(0, 4) < 1370 Then
                 Dim _ViewCalc As New DataView
                 _ViewCalc.Table = Grdinfo_ItemHokm.DataSource
                 _ViewCalc.RowFilter = "CodePardakht=1"
