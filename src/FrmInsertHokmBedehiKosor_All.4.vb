@@ -905,7 +905,7 @@ Partial Public Class FrmInsertHokmBedehiKosor_All
                     End If
                 End If
             Else
-                ' In the 1370 to 1387 period, Goroh is again limited to 1 to 16. The components
+                ' In the 1370 to 1387 period, Goroh is limited to 1 to 20. The components
                 ' that follow are checked only for zero and for negative values; no amount is
                 ' recomputed from a score.
                 If IIf(IsDBNull(_Var_Row("DtEjra")), "", _Var_Row("DtEjra")).Substring(0, 4) >= 1370 Then
@@ -917,7 +917,7 @@ Partial Public Class FrmInsertHokmBedehiKosor_All
                         _Var_DataRow("Type") = 2
                         _Var_DataRow(_Control_Name) = "NumTabaghe"
                         objKhata.Rows.Add(_Var_DataRow)
-                    ElseIf IIf(IsDBNull(_Var_Row("Goroh")), 0, _Var_Row("Goroh")) > 16 Then
+                    ElseIf IIf(IsDBNull(_Var_Row("Goroh")), 0, _Var_Row("Goroh")) > 20 Then
                         _Var_DataRow = objKhata.NewRow()
                         _Validation = False
                         _Var_DataRow("Field") = IIf(_Var_Position = -1, "گروه", _Var_Position + 1)
@@ -1353,7 +1353,7 @@ Partial Public Class FrmInsertHokmBedehiKosor_All
                         _Var_DataRow("Type") = 2
                         _Var_DataRow(_Control_Name) = "NumTabaghe"
                         objKhata.Rows.Add(_Var_DataRow)
-                    ElseIf IIf(IsDBNull(_Var_Row("Goroh")), 0, _Var_Row("Goroh")) > 16 Then
+                    ElseIf IIf(IsDBNull(_Var_Row("Goroh")), 0, _Var_Row("Goroh")) > 12 Then
                         _Var_DataRow = objKhata.NewRow()
                         _Validation = False
                         _Var_DataRow("Field") = IIf(_Var_Position = -1, "گروه", _Var_Position + 1)
