@@ -23,6 +23,7 @@ Partial Public Class FrmInsertHokmBedehiKosor_All
                     LblTabaghe.Text = "گروه :"
 
                     ' Before 1370 the base stays editable and the grade is capped at 12.
+                    NumPaye.Enabled = True
                     If NumTabaghe.Value > 12 Then NumTabaghe.Value = 12
                 End If
                 ' The upper bound comes from calling the position lookup with Nothing and 0.
