@@ -313,9 +313,9 @@ Public Class FrmInsertPrsBazneshastegi
 
     ''' <summary>
     ''' One handler restricts all eleven numeric boxes, including the plain TextBox for the
-    ''' personnel code, to keystrokes IsNumeric accepts.
+    ''' personnel code, to keystrokes IsNumeric accepts, plus backspace.
     ''' </summary>
     Private Sub TxtCmeli_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TxtCmeli.KeyPress, TxtCode.KeyPress, TxtKPosti.KeyPress, TxtSerial.KeyPress, Txtel.KeyPress, Txtmob.KeyPress, txtShHesab.KeyPress, TxtShShenasname.KeyPress, TxtShMostakhdem.KeyPress, TxtSeriNumber.KeyPress, TxtCShobe.KeyPress
-        If Not IsNumeric(e.KeyChar.ToString) Then e.Handled = True
+        If Not IsNumeric(e.KeyChar.ToString) AndAlso e.KeyChar <> ControlChars.Back Then e.Handled = True
     End Sub
 End Class
