@@ -213,6 +213,9 @@ Partial Class FrmInsertPrsJanus
                 Obj._ID_TbPrs = _nserial
                 Dim _Access As New ClsPrsAccess
                 IsValid = _Access._Update(Obj)
+                If Not IsValid Then
+                    MsgBox("خطا در دریافت اطلاعات", MsgBoxStyle.Critical, "هشدار")
+                End If
 
             End If
 
