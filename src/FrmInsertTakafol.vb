@@ -168,12 +168,14 @@ Public Class FrmInsertTakafol
                                     Dim _ClsAccess_ClsPrs As New ClsPrsAccess
                                     Dim objdata_ClsPrs = _ClsAccess_ClsPrs._Search(_info_ClsPrs, ClsGlobal._TypeDataBase.None, "")
 
-                                    _row("Msg") = " کد ملی " + infoClsTbTakafolData._Code_TbTakafol + " در سامانه تحت تکفل " + objdata(0)("Name_TbTakafol") + " " + objdata(0)("Family_TbTakafol") + " با کد پرسنلی " + CStr(objdata(0)("Code_TbTakafol")) + " ثبت شده است "
-                                    _row("Type") = ClsGlobal.GetString_Alert(ClsGlobal._Alert.khata)
-                                    If _var_index <> 0 Then
-                                        _row("Index") = CStr(_var_index)
+                                    If objdata_ClsPrs.Rows.Count = 1 Then
+                                        _row("Msg") = " کد ملی " + infoClsTbTakafolData._Code_TbTakafol + " در سامانه تحت تکفل " + objdata_ClsPrs.Rows(0)("Name") + " " + objdata_ClsPrs.Rows(0)("Family") + " با کد پرسنلی " + CStr(objdata_ClsPrs.Rows(0)("Code")) + " ثبت شده است "
+                                        _row("Type") = ClsGlobal.GetString_Alert(ClsGlobal._Alert.khata)
+                                        If _var_index <> 0 Then
+                                            _row("Index") = CStr(_var_index)
+                                        End If
+                                        objDataTable_Khata.Rows.Add(_row)
                                     End If
-                                    objDataTable_Khata.Rows.Add(_row)
                                     Validation = False
 
                                 Else
@@ -835,6 +837,7 @@ Public Class FrmInsertTakafol
             _frmKhata.StartPosition = FormStartPosition.Manual
             _frmKhata.Grdinfo.DataSource = objDataTable_Khata
             _frmKhata.ShowDialog()
+            _frmKhata.Dispose()
         End If
 
     End Sub
