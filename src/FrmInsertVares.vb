@@ -261,8 +261,8 @@ Public Class FrmInsertVares
         info._Jensiat = Me.CmbJensiat.SelectedValue
         info._Malol_TbVares = CkbMalol.Checked
         info._MSodor = CmbMsodorCalrorio.Text
-        ' CLng throws if the code text is not numeric.
-        info._MSodor_Calrorio = CLng(CmbCodeMsodorCalrorio.Text)
+        ' The code is converted only when its text is numeric; Validation reports other entries.
+        If IsNumeric(CmbCodeMsodorCalrorio.Text) Then info._MSodor_Calrorio = CLng(CmbCodeMsodorCalrorio.Text)
         info._Name = TxtFname.Text
         info._Nbank = CmbBank.Text
         info._Nesbat = CmbNesbat.SelectedValue
@@ -408,6 +408,7 @@ Public Class FrmInsertVares
             ' handler update the name combo.
             Me.CmbCodeMsodorCalrorio.SelectedValue = Frmseselect.GrdInfo.CurrentRow.Cells("ID").Value
         End If
+        Frmseselect.Dispose()
     End Sub
 
 
