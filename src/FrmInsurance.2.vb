@@ -127,7 +127,7 @@ Partial Public Class FrmInsurance
                 _ClsData = New TakafolsAccess().Search_TakafolsData(_Info_Takafol)
             End If
             '--Takafaols
-            If _TbTakafol.Rows.Count = 0 And _Reset = False Then
+            If _TbTakafol.Rows.Count = 0 And _Reset = False And _ClsData.Rows.Count = 0 Then
                 Dim _Info1 As New ClsTbTempTakafolData.InfoTable
                 _Info1._CodePrs_TbTempTakafol = TxtCode.Text
                 ' Network and Local_SqlExperss databases search with None; any other database
