@@ -200,7 +200,7 @@ Partial Public Class FrmInsurance
         If info._ShHesab = String.Empty Then
             Khata.SetError(Me.TxtShHesab, "وارد کردن مقدار الزامی می باشد")
             IsValid = False
-        ElseIf Not IsNumeric(info._ShHesab.Length) Then
+        ElseIf Not IsNumeric(info._ShHesab) Then
             Khata.SetError(Me.TxtShHesab, "مقدار وارد شده باید به صورت عددی باشد")
             IsValid = False
         ElseIf info._ShHesab.Length > Me.TxtShHesab.MaxLength Then
@@ -234,7 +234,7 @@ Partial Public Class FrmInsurance
             Dim info_TbTakafol As ClsTbTakafolData.InfoTable
             For Each Row As Janus.Windows.GridEX.GridEXRow In GrdinfoTakafol.GetRows
                 info_TbTakafol = New ClsTbTakafolData.InfoTable
-                If Not IsDBNull(Row.Cells("Code_TbTakafol")) Then
+                If Not IsDBNull(Row.Cells("Code_TbTakafol").Value) Then
                     info_TbTakafol._Code_TbTakafol = CType(Row.Cells("Code_TbTakafol").Value, String)
                 End If
                 If Not IsDBNull(Row.Cells("DtBorn_TbTakafol")) Then
@@ -432,6 +432,7 @@ Partial Public Class FrmInsurance
                     IsValid = False
 
                 End If
+                Frm.Dispose()
 
 
             End If
