@@ -61,14 +61,14 @@ Partial Public Class FrmStage580
             Dim _dt_TbTakafol As ClsTbTakafolData = New ClsTbTakafolAccess()._Search(_Info_TbTakafol, False, Nothing, ClsGlobal._TypeDataBase.None, "")
             '------------------------------*   Load From Local  *---------------------------------------
             Dim _dt_Temp_Takafol As New TakafolsData
-            ' Both sources use the same conditions apart from the connection flag. When both run,
-            ' the card-reader result replaces the external one.
+            ' Both sources use the same conditions apart from the connection flag, and the
+            ' card-reader source is read only when the external one gave no rows.
             If ClsGlobal._IsConnectPajohesh And (_dt_TbTakafol.Rows.Count = 0 Or _Reset) And (Me._Form_State = ClsGlobal._state._insert Or Me._Form_State = ClsGlobal._state._Edit) Then 'Load From Pajohesh
                 Dim _Info_Prs_Acc As New TakafolsData.InfoTable
                 _Info_Prs_Acc._EmpID = TxtCode.Text
                 _dt_Temp_Takafol = New TakafolsAccess().Search_TakafolsData(_Info_Prs_Acc)
             End If
-            If (_dt_TbTakafol.Rows.Count = 0 Or _Reset) And (Me._Form_State = ClsGlobal._state._insert Or Me._Form_State = ClsGlobal._state._Edit) Then 'Load From Temp ,trasfer By CardReader
+            If (_dt_TbTakafol.Rows.Count = 0 Or _Reset) And (Me._Form_State = ClsGlobal._state._insert Or Me._Form_State = ClsGlobal._state._Edit) And _dt_Temp_Takafol.Rows.Count = 0 Then 'Load From Temp ,trasfer By CardReader
                 Dim _InfoTemp As New ClsTbTempTakafolData.InfoTable
                 _InfoTemp._CodePrs_TbTempTakafol = TxtCode.Text
                 _dt_Temp_Takafol = New ClsTbTempTakafolAccess()._SearchView(_InfoTemp, IIf(ClsGlobal._Current_DataBase = ClsGlobal._TypeDataBase.Network Or ClsGlobal._Current_DataBase = ClsGlobal._TypeDataBase.Local_SqlExperss, ClsGlobal._TypeDataBase.None, ClsGlobal._TypeDataBase.FromTemp), Nothing, ClsGlobal._TypeDataBase.None, "")
