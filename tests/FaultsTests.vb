@@ -238,4 +238,35 @@ Public Class FaultsTests
         Assert.True(shown.Count = 6, String.Join(" | ", TestEnv.Messages))
         Assert.Equal({12D, 4D, 10D, 12D, 4D, 10D}, shown)
     End Sub
+
+    ' 7. The insurance form, set up for a person as the forms hub sets it: OK refuses an account
+    ' number with letters; with a dependant stored without a national code it lists that row's
+    ' missing code rather than failing.
+    <Fact>
+    Public Sub InsuranceFormChecksAccountAndDependantWithoutCode()
+        TestEnv.Fresh()
+        Dim p = TestEnv.TwoPersons()(0)
+        Call New ClsTbTakafolAccess()._Insert(New ClsTbTakafolData.InfoTable With {._Id_TbPrs = p, ._Name_TbTakafol = "Sara", ._Family_TbTakafol = "Rezaei", ._Nesbat_TbTakafol = 1, ._Jensiat_TbTakafol = 2})
+        Dim f As New FrmInsurance With {._Type_Faraiand = ClsGlobal._Faraiand.Bazneshastegi, ._Nserial_ID_TbPrs = p}
+        f._Intialize()
+        f.Show()
+        Try
+            f.TxtCode.Text = "11111111" : f.TxtName.Text = "Ali" : f.TxtFamily.Text = "Rezaei" : f.TxtNFather.Text = "Reza" : f.TxtCMeli.Text = "1111111100"
+            f.TxtAddress.Text = "Tehran, Azadi street 12" : f.TxtkPosti.Text = "1234567890" : f.TxtMob.Text = "09121234567"
+            f.TxtCshobe.Text = "12" : f.TxtNshobe.Text = "Azadi" : f.txtDtBorn.Text = "1340/01/01" : f.TxtShHesab.Text = "12ab"
+            f.CmbJensiat.SelectedValue = 1 : f.CmbStatus_Taahol.SelectedValue = CInt(ClsGlobal._Taahol.Moteaahel) : f.CmbRegionShahrdari_TbPrs.SelectedValue = 5
+            f._LoadData_Takafol()
+            Opens(Of FrmKhata)(AddressOf f.BtnOK.PerformClick, Sub(k) k.Close())
+            Assert.Equal("مقدار وارد شده باید به صورت عددی باشد", f.Khata.GetError(f.TxtShHesab))
+            f.TxtShHesab.Text = "1234"
+            Dim listed = ""
+            Assert.True(Opens(Of FrmKhata)(AddressOf f.BtnOK.PerformClick, Sub(k)
+                                                                             listed = String.Join(" | ", k.Grdinfo.GetRows().Select(Function(r) CStr(r.Cells("Msg").Value)))
+                                                                             k.Close()
+                                                                         End Sub), String.Join(" | ", TestEnv.Messages))
+            Assert.Contains("کد ملی باید دارای مقدار باشد", listed)
+        Finally
+            f.Close()
+        End Try
+    End Sub
 End Class
