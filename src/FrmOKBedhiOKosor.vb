@@ -457,7 +457,7 @@ Public Class FrmOKBedhiOKosor
                     If V(0)("Value_TbPara") <> String.Empty Then
                         ' A prefix value of 0 means no prefix. Otherwise the value is written
                         ' followed by "/".
-                        Me.TxtSn.Text += IIf(V(0)("Value_TbPara") = 0, "", V(0)("Value_TbPara") + "/")
+                        Me.TxtSn.Text += IIf(V(0)("Value_TbPara").ToString() = "0", "", V(0)("Value_TbPara") + "/")
                     End If
                 End If
             End If
@@ -506,7 +506,7 @@ Public Class FrmOKBedhiOKosor
 
                         ' A suffix value of 0 means no suffix. For example, prefix 12, last number
                         ' 340 and suffix 7 give "12/341/7".
-                        Me.TxtSn.Text += IIf(V(0)("Value_TbPara") = 0, "", "/" + V(0)("Value_TbPara"))
+                        Me.TxtSn.Text += IIf(V(0)("Value_TbPara").ToString() = "0", "", "/" + V(0)("Value_TbPara"))
                     End If
                 End If
             End If
