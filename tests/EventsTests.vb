@@ -189,4 +189,21 @@ Public Class EventsTests
         End Try
     End Sub
 
+    ' The debt wizard's approval: a register prefix and suffix typed as letters in the register
+    ' settings frame the number the approval offers ("A/1/B"); comparing them with 0 threw.
+    <Fact>
+    Public Sub FrmBedhiOKosorAll_ApprovalNumberTakesLetterPrefixAndSuffix()
+        ClsGlobal._CurrentDate = ClsGlobal._Set_String_PersianDate(Date.MinValue) ' as FrmMain's Load sets it
+        Dim o As New FrmOptionsDabirkhane
+        o.Show()
+        o.TxtPishvand.Text = "A"
+        o.TxtPasvand.Text = "B"
+        o.BtnOk.PerformClick()
+        Dim f As New FrmBedhiOKosorAll With {._Nserial_Prs = _Prs, ._DtEjra = "1395/01/01", ._DtStart = "1390/01/01", ._Form_State = ClsGlobal._state._OK}
+        f._Nserial_HBedehiKosor = Draft()
+        f._intialize()
+        Assert.Matches("^A/[0-9]+/B$", f.TxtSn.Text)
+        f.Dispose()
+    End Sub
+
 End Class
