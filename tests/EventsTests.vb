@@ -206,4 +206,19 @@ Public Class EventsTests
         f.Dispose()
     End Sub
 
+    ' The debt wizard: a period entered again with the dates of a stored one overlaps it and is
+    ' refused (only a period strictly inside another was); a period that starts where it ends is not.
+    <Fact>
+    Public Sub FrmBedhiOKosorAll_RefusesTheSamePeriodTwice()
+        Dim f As New FrmBedhiOKosorAll With {._Nserial_Prs = _Prs, ._DtEjra = "1395/01/01", ._DtStart = "1390/01/01", ._Form_State = ClsGlobal._state._Edit}
+        f._Nserial_HBedehiKosor = Draft()
+        Call New ClsTbDBedehiKosorAccess()._Insert(New ClsTbDBedehiKosorData.infoTable With {._ID_TbHBedehiKosor = f._Nserial_HBedehiKosor, ._DtStart = "1392/01/01", ._DtEnd = "1393/02/02", ._sal_TbDBedehiKosor = 1, ._mah_TbDBedehiKosor = 1, ._roz_TbDBedehiKosor = 1, ._Type = 1}, ClsGlobal._TypeDataBase.None, "")
+        f._intialize()
+        f.Show()
+        Application.DoEvents()
+        Assert.False(f.Validation_Date("1392/01/01", "1393/02/02"))
+        Assert.True(f.Validation_Date("1393/02/02", "1394/01/01"))
+        f.Close()
+    End Sub
+
 End Class
