@@ -224,21 +224,24 @@ Public Class FrmCalcPeriod
         Else
             Dim _Tmp_Cnt_Sal As Integer
             Dim _Tmp_index As Integer
-            ' The cycle count is the year difference plus one when the end month is past 06.
+            Dim _Tmp_Sal_Ofs As Integer = 0
+            ' The cycle count is the year difference plus one when the end month is past 06, and
+            ' one more when the start month is 06 or earlier.
             ' Example: 1388/09/10 to 1392/08/05 gives 4 + 1 = 5 cycles: up to 1389/06/31, three
             ' full 07/01 to 06/31 cycles, then 1392/07/01 to the end.
-            _Tmp_Cnt_Sal = CInt(_EndDate.Substring(0, 4) - _StartDate.Substring(0, 4))
+            If (_StartDate.Substring(5, 2) <= 6) Then _Tmp_Sal_Ofs = 1
+            _Tmp_Cnt_Sal = CInt(_EndDate.Substring(0, 4) - _StartDate.Substring(0, 4)) + _Tmp_Sal_Ofs
             If (_EndDate.Substring(5, 2) > 6) Then _Tmp_Cnt_Sal = _Tmp_Cnt_Sal + 1
             For _Tmp_index = 0 To _Tmp_Cnt_Sal - 1
                 If _Tmp_index = 0 Then
                     ' Visual Basic's "+" between the year text and a number adds numerically
                     ' before "&" joins the text, so "1388" + 1 gives 1389 before the separator and
                     ' "06/31" are appended.
-                    _Calc_Period_Eblagh(_Var_Post, _StartDate, (_StartDate.Substring(0, 4) + 1) & ClsGlobal._Dt_Seplator & "06/31", _Var_Hour_Eblagh, _Var_Sal_eblagh, _Var_Mah_eblagh, _Var_Roz_eblagh)
+                    _Calc_Period_Eblagh(_Var_Post, _StartDate, (_StartDate.Substring(0, 4) + 1 - _Tmp_Sal_Ofs) & ClsGlobal._Dt_Seplator & "06/31", _Var_Hour_Eblagh, _Var_Sal_eblagh, _Var_Mah_eblagh, _Var_Roz_eblagh)
                 ElseIf _Tmp_index = _Tmp_Cnt_Sal - 1 Then
-                    _Calc_Period_Eblagh(_Var_Post, _StartDate.Substring(0, 4) + _Tmp_index & ClsGlobal._Dt_Seplator & "07/01", _EndDate, _Var_Hour_Eblagh, _Var_Sal_eblagh, _Var_Mah_eblagh, _Var_Roz_eblagh)
+                    _Calc_Period_Eblagh(_Var_Post, _StartDate.Substring(0, 4) + _Tmp_index - _Tmp_Sal_Ofs & ClsGlobal._Dt_Seplator & "07/01", _EndDate, _Var_Hour_Eblagh, _Var_Sal_eblagh, _Var_Mah_eblagh, _Var_Roz_eblagh)
                 Else
-                    _Calc_Period_Eblagh(_Var_Post, _StartDate.Substring(0, 4) + _Tmp_index & ClsGlobal._Dt_Seplator & "07/01", _StartDate.Substring(0, 4) + _Tmp_index + 1 & ClsGlobal._Dt_Seplator & "06/31", _Var_Hour_Eblagh, _Var_Sal_eblagh, _Var_Mah_eblagh, _Var_Roz_eblagh)
+                    _Calc_Period_Eblagh(_Var_Post, _StartDate.Substring(0, 4) + _Tmp_index - _Tmp_Sal_Ofs & ClsGlobal._Dt_Seplator & "07/01", _StartDate.Substring(0, 4) + _Tmp_index + 1 - _Tmp_Sal_Ofs & ClsGlobal._Dt_Seplator & "06/31", _Var_Hour_Eblagh, _Var_Sal_eblagh, _Var_Mah_eblagh, _Var_Roz_eblagh)
                 End If
             Next
         End If
@@ -289,10 +292,10 @@ Public Class FrmCalcPeriod
                     ' service from the assigned hours is used instead.
                     If _Var_Hour_Hesab < _Tmp_Hour_Hesab_Period Then
                         _Var_Sal_hesab = _Var_Sal_hesab + Math.Floor(_Var_Hour_Hesab / 1456)
-                        _Var_Mah_hesab = _Var_Mah_hesab + Math.Floor((_Var_Hour_Hesab - Math.Floor(_Var_Hour_Hesab / 1456) * 1456) / (_Full_Period(_Var_Post, _Tmp_Start_Date, _Tmp_End_Date) / 6))
+                        _Var_Mah_hesab = _Var_Mah_hesab + Math.Floor((_Var_Hour_Hesab - Math.Floor(_Var_Hour_Hesab / 1456) * 1456) / ((_Full_Period(_Var_Post, _Tmp_Start_Date, _Tmp_End_Date) / 6) * 26))
                         _Var_Roz_hesab = _Var_Roz_hesab + (_Var_Hour_Hesab - Math.Floor(_Var_Hour_Hesab / 1456) * 1456 - Math.Floor((_Var_Hour_Hesab - Math.Floor(_Var_Hour_Hesab / 1456) * 1456) / ((_Full_Period(_Var_Post, _Tmp_Start_Date, _Tmp_End_Date) / 6) * 26)) * ((_Full_Period(_Var_Post, _Tmp_Start_Date, _Tmp_End_Date) / 6) * 26)) / ((_Full_Period(_Var_Post, _Tmp_Start_Date, _Tmp_End_Date) / 6) * 26) * 30
                     Else
-                        _Var_Sal_hesab = _Var_Sal_hesab + (Math.Floor(_Tmp_Sum_Hour_Eblagh / 360) * 12)
+                        _Var_Sal_hesab = _Var_Sal_hesab + (Math.Floor(_Tmp_Sum_Hour_Eblagh / 360))
                         _Var_Mah_hesab = _Var_Mah_hesab + Math.Floor((_Tmp_Sum_Hour_Eblagh - Math.Floor(_Tmp_Sum_Hour_Eblagh / 360) * 360) / 30)
                         _Var_Roz_hesab = _Var_Roz_hesab + (_Tmp_Sum_Hour_Eblagh - Math.Floor(_Tmp_Sum_Hour_Eblagh / 360) * 360 - Math.Floor((_Tmp_Sum_Hour_Eblagh - Math.Floor(_Tmp_Sum_Hour_Eblagh / 360) * 360) / 30) * 30)
                     End If
@@ -309,7 +312,7 @@ Public Class FrmCalcPeriod
                         _Var_Mah_hesab = _Var_Mah_hesab + Math.Floor((_Var_Hour_Hesab - Math.Floor(_Var_Hour_Hesab / 1248) * 1248) / 104)
                         _Var_Roz_hesab = _Var_Roz_hesab + (_Var_Hour_Hesab - Math.Floor(_Var_Hour_Hesab / 1248) * 1248 - Math.Floor((_Var_Hour_Hesab - Math.Floor(_Var_Hour_Hesab / 1248) * 1248) / 104) * 104) / 104 * 30
                     Else
-                        _Var_Sal_hesab = _Var_Sal_hesab + Math.Floor(_Tmp_Sum_Hour_Eblagh / 360) * 12
+                        _Var_Sal_hesab = _Var_Sal_hesab + Math.Floor(_Tmp_Sum_Hour_Eblagh / 360)
                         _Var_Mah_hesab = _Var_Mah_hesab + Math.Floor((_Tmp_Sum_Hour_Eblagh - Math.Floor(_Tmp_Sum_Hour_Eblagh / 360) * 360) / 30)
                         _Var_Roz_hesab = _Var_Roz_hesab + (_Tmp_Sum_Hour_Eblagh - Math.Floor(_Tmp_Sum_Hour_Eblagh / 360) * 360 - Math.Floor((_Tmp_Sum_Hour_Eblagh - Math.Floor(_Tmp_Sum_Hour_Eblagh / 360) * 360) / 30) * 30)
                     End If
@@ -327,7 +330,7 @@ Public Class FrmCalcPeriod
                     _Var_Mah_hesab = _Var_Mah_hesab + Math.Floor((_Var_Hour_Hesab - Math.Floor(_Var_Hour_Hesab / 1248) * 1248) / 104)
                     _Var_Roz_hesab = _Var_Roz_hesab + (_Var_Hour_Hesab - Math.Floor(_Var_Hour_Hesab / 1248) * 1248 - Math.Floor((_Var_Hour_Hesab - Math.Floor(_Var_Hour_Hesab / 1248) * 1248) / 104) * 104) / 104 * 30
                 Else
-                    _Var_Sal_hesab = _Var_Sal_hesab + (Math.Floor(_Tmp_Sum_Hour_Eblagh / 360) * 12)
+                    _Var_Sal_hesab = _Var_Sal_hesab + (Math.Floor(_Tmp_Sum_Hour_Eblagh / 360))
                     _Var_Mah_hesab = _Var_Mah_hesab + Math.Floor((_Tmp_Sum_Hour_Eblagh - Math.Floor(_Tmp_Sum_Hour_Eblagh / 360) * 360) / 30)
                     _Var_Roz_hesab = _Var_Roz_hesab + (_Tmp_Sum_Hour_Eblagh - Math.Floor(_Tmp_Sum_Hour_Eblagh / 360) * 360 - Math.Floor((_Tmp_Sum_Hour_Eblagh - Math.Floor(_Tmp_Sum_Hour_Eblagh / 360) * 360) / 30) * 30)
                 End If
@@ -344,7 +347,7 @@ Public Class FrmCalcPeriod
                         _Var_Mah_hesab = _Var_Mah_hesab + Math.Floor((_Var_Hour_Hesab - Math.Floor(_Var_Hour_Hesab / (30 * 26 * 2)) * (30 * 26 * 2)) / 130)
                         _Var_Roz_hesab = _Var_Roz_hesab + (_Var_Hour_Hesab - Math.Floor(_Var_Hour_Hesab / (30 * 26 * 2)) * (30 * 26 * 2) - Math.Floor((_Var_Hour_Hesab - Math.Floor(_Var_Hour_Hesab / (30 * 26 * 2)) * (30 * 26 * 2)) / 130) * 130) / 130 * 30
                     Else
-                        _Var_Sal_hesab = _Var_Sal_hesab + (Math.Floor(_Tmp_Sum_Hour_Eblagh / 360) * 12)
+                        _Var_Sal_hesab = _Var_Sal_hesab + (Math.Floor(_Tmp_Sum_Hour_Eblagh / 360))
                         _Var_Mah_hesab = _Var_Mah_hesab + Math.Floor((_Tmp_Sum_Hour_Eblagh - Math.Floor(_Tmp_Sum_Hour_Eblagh / 360) * 360) / 30)
                         _Var_Roz_hesab = _Var_Roz_hesab + (_Tmp_Sum_Hour_Eblagh - Math.Floor(_Tmp_Sum_Hour_Eblagh / 360) * 360 - Math.Floor((_Tmp_Sum_Hour_Eblagh - Math.Floor(_Tmp_Sum_Hour_Eblagh / 360) * 360) / 30) * 30)
                     End If
@@ -358,7 +361,7 @@ Public Class FrmCalcPeriod
                         _Var_Mah_hesab = _Var_Mah_hesab + Math.Floor((_Var_Hour_Hesab - Math.Floor(_Var_Hour_Hesab / 1248) * 1248) / 104)
                         _Var_Roz_hesab = _Var_Roz_hesab + (_Var_Hour_Hesab - Math.Floor(_Var_Hour_Hesab / 1248) * 1248 - Math.Floor((_Var_Hour_Hesab - Math.Floor(_Var_Hour_Hesab / 1248) * 1248) / 104) * 104) / 104 * 30
                     Else
-                        _Var_Sal_hesab = _Var_Sal_hesab + Math.Floor(_Tmp_Sum_Hour_Eblagh / 360) * 12
+                        _Var_Sal_hesab = _Var_Sal_hesab + Math.Floor(_Tmp_Sum_Hour_Eblagh / 360)
                         _Var_Mah_hesab = _Var_Mah_hesab + Math.Floor((_Tmp_Sum_Hour_Eblagh - Math.Floor(_Tmp_Sum_Hour_Eblagh / 360) * 360) / 30)
                         _Var_Roz_hesab = _Var_Roz_hesab + (_Tmp_Sum_Hour_Eblagh - Math.Floor(_Tmp_Sum_Hour_Eblagh / 360) * 360 - Math.Floor((_Tmp_Sum_Hour_Eblagh - Math.Floor(_Tmp_Sum_Hour_Eblagh / 360) * 360) / 30) * 30)
                     End If
@@ -373,9 +376,9 @@ Public Class FrmCalcPeriod
                     If _Var_Hour_Hesab < _Tmp_Hour_Hesab_Period Then
                         _Var_Sal_hesab = _Var_Sal_hesab + Math.Floor(_Var_Hour_Hesab / (30 * 26 * 2))
                         _Var_Mah_hesab = _Var_Mah_hesab + Math.Floor((_Var_Hour_Hesab - Math.Floor(_Var_Hour_Hesab / (30 * 26 * 2)) * (30 * 26 * 2)) / 130)
-                        _Var_Roz_hesab = _Var_Roz_hesab + (_Var_Hour_Hesab - Math.Floor(_Var_Hour_Hesab / (30 * 26 * 2)) * (30 * 26 * 2) - Math.Floor((_Var_Hour_Hesab - Math.Floor(_Var_Hour_Hesab / (30 * 26 * 2)) * (30 * 26 * 2)) / 130) * 130) / 104 * 30
+                        _Var_Roz_hesab = _Var_Roz_hesab + (_Var_Hour_Hesab - Math.Floor(_Var_Hour_Hesab / (30 * 26 * 2)) * (30 * 26 * 2) - Math.Floor((_Var_Hour_Hesab - Math.Floor(_Var_Hour_Hesab / (30 * 26 * 2)) * (30 * 26 * 2)) / 130) * 130) / 130 * 30
                     Else
-                        _Var_Sal_hesab = _Var_Sal_hesab + (Math.Floor(_Tmp_Sum_Hour_Eblagh / 360) * 12)
+                        _Var_Sal_hesab = _Var_Sal_hesab + (Math.Floor(_Tmp_Sum_Hour_Eblagh / 360))
                         _Var_Mah_hesab = _Var_Mah_hesab + Math.Floor((_Tmp_Sum_Hour_Eblagh - Math.Floor(_Tmp_Sum_Hour_Eblagh / 360) * 360) / 30)
                         _Var_Roz_hesab = _Var_Roz_hesab + (_Tmp_Sum_Hour_Eblagh - Math.Floor(_Tmp_Sum_Hour_Eblagh / 360) * 360 - Math.Floor((_Tmp_Sum_Hour_Eblagh - Math.Floor(_Tmp_Sum_Hour_Eblagh / 360) * 360) / 30) * 30)
                     End If
@@ -557,7 +560,7 @@ Public Class FrmCalcPeriod
     Function _Validation(ByVal TmpS As String, ByVal TmpE As String, Optional ByRef _Str As String = "") As Boolean
         Dim _Msg As String = String.Empty
         Dim _Ans As Boolean = True
-        If ClsGlobal._HamPoshani_Date(Me.GrdInfo.DataSource, TmpS, TmpE, "DtStart", "DtEnd", Me.GrdInfo.RootTable.Columns.Item("DtStart").Caption, Me.GrdInfo.RootTable.Columns.Item("DtEnd").Caption, "") = False Then
+        If ClsGlobal._HamPoshani_Date(Me.GrdInfo.DataSource, TmpS, TmpE, "DtStart", "DtEnd", Me.GrdInfo.RootTable.Columns.Item("DtStart").Caption, Me.GrdInfo.RootTable.Columns.Item("DtEnd").Caption, _Msg) = False Then
             MsgBox(_Msg, MsgBoxStyle.Critical, "")
             _Ans = False
         End If
@@ -622,13 +625,14 @@ Public Class FrmCalcPeriod
                 End If
             End If
         End If
+        _Var_FrmInsertEblagh.Dispose()
         ' Runs on every exit, cancel included; after a successful insert _LoadData has already
         ' recalculated.
         _Calc_Periods()
     End Sub
     Private Sub BtnEdit_Click(ByVal sender As System.Object, ByVal e As Janus.Windows.UI.CommandBars.CommandEventArgs) Handles BtnEdit.Click
         ' Only rows with an ID can be edited; null cells leave the dialog's own defaults in place.
-        If Not (IsDBNull(Me.GrdInfo.CurrentRow.Cells("ID_TbEblagh").Value)) Then
+        If Me.GrdInfo.CurrentRow IsNot Nothing AndAlso Not (IsDBNull(Me.GrdInfo.CurrentRow.Cells("ID_TbEblagh").Value)) Then
             Dim _Var_FrmInsertEblagh As New FrmInsertEblagh
             _Var_FrmInsertEblagh._Initialize()
             If Not (IsDBNull(Me.GrdInfo.CurrentRow.Cells("Dt_TbEblagh").Value)) Then
@@ -675,11 +679,12 @@ Public Class FrmCalcPeriod
                     End If
                 End If
             End If
+            _Var_FrmInsertEblagh.Dispose()
             _Calc_Periods()
         End If
     End Sub
     Private Sub BtnDelete_Click(ByVal sender As System.Object, ByVal e As Janus.Windows.UI.CommandBars.CommandEventArgs) Handles BtnDelete.Click
-        If Not (IsDBNull(Me.GrdInfo.CurrentRow.Cells("ID_TbEblagh").Value)) Then
+        If Me.GrdInfo.CurrentRow IsNot Nothing AndAlso Not (IsDBNull(Me.GrdInfo.CurrentRow.Cells("ID_TbEblagh").Value)) Then
             ' The reload also refreshes the totals.
             If (New ClsTbEblaghAccess()._Delete(Me.GrdInfo.CurrentRow.Cells("ID_TbEblagh").Value)) Then _LoadData()
         End If
@@ -708,8 +713,8 @@ Public Class FrmCalcPeriod
         If _Str.Contains("مدیریت") Then
             _Str = "مدیر محترم " & _Str.Replace("مدیریت", String.Empty)
         ElseIf _Str.Contains("اداره کل") Then
-            ' Only "اداره" is removed here, so "کل" stays in the name.
-            _Str = "مدیر کل محترم " & _Str.Replace("اداره", String.Empty)
+            ' The whole "اداره کل" phrase is removed here.
+            _Str = "مدیر کل محترم " & _Str.Replace("اداره کل", String.Empty)
         ElseIf _Str.Contains("دبیرخانه") Then
             ' Unlike the other branches, the name is kept whole here.
             _Str = "دبیر کل محترم " & _Str
