@@ -307,4 +307,33 @@ Public Class Main3Tests
             m.Close()
         End Try
     End Sub
+
+    ' Converting a file twice copies the decree rows of a debt once: both rows, and no copies.
+    ' (The current side holds the person and his debt, copied before under another id, with no
+    ' decree rows yet.)
+    <Fact>
+    Public Sub ConvertTwiceCopiesDebtDecreesOnce()
+        TestEnv.Fresh()
+        Dim debt = Function(p As Long, t As Long) New ClsTbHBedehiKosorAccess()._Insert(New ClsTbHBedehiKosorData.infoTable With {._ID_TBPrs = p, ._ID_TbHBedehiKosor_Transfer = t, ._DtEjra_TbHBedehiKosor = "1402/01/01", ._Serial = 1, ._Status = ClsGlobal._StateHokm._New, ._Type_Bedhi = ClsGlobal._TypeBedehiKosor.Erfaghi_Razmande}, ClsGlobal._TypeDataBase.None, "")
+        Dim id = Person("1005", ClsGlobal._StateHokm._New), h = debt(id, 0)
+        For Each d In {"1390/01/01", "1391/01/01"}
+            Call New ClsTbHokmsAccess()._Insert(New ClsTbHokms.InfoTable With {._Id_TbPrs = id, ._ID_TbHBedehiKosor = h, ._DtEjra = d, ._State = ClsGlobal._StateHokm._New, ._TypeHokm = 1, ._Serial = 1})
+        Next
+        Dim file = Path.Combine(Dir, "single.kdb")
+        GC.Collect()
+        IO.File.Copy(Path.Combine(TestEnv.ProgramDir, "Misarele.kdb"), file)
+        TestEnv.Fresh()
+        h = debt(New ClsPrsAccess()._Insert(New ClsPrs.InfoTable With {._Code = "1005", ._Name = "Ali", ._Family = "Karimi", ._NFather = "Reza", ._Jensiat = "1"}), h)
+        TestEnv.SignIn()
+        Dim m = TestEnv.OpenMain()
+        Try
+            m.BtnConvert.Enabled = True
+            For i = 1 To 2
+                Run(m, "BtnConvert", Sub(f) FileName(f, file))
+            Next
+            Assert.Equal(2, TestEnv.Rows("Select * From Tb34 Where Col845 = " & h).Rows.Count)
+        Finally
+            m.Close()
+        End Try
+    End Sub
 End Class
