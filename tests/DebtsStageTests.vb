@@ -131,4 +131,29 @@ Public Class DebtsStageTests
         TestEnv.ClickMain("BtnAmalKardeBedehiKosor")
         Assert.Equal({"11111111 1369/06/01 15900 17172"}, Listed)
     End Sub
+
+    ' The notice calculator (FrmCalcPeriod) on a teacher's rows of three school years, with more
+    ' hours reported than the assigned hours give, counts their years as years, not months (3 *
+    ' 255 days: 2 years 1 month 15 days); a row that starts before month 7 is split into school
+    ' years once, with no endless split (30 more days).
+    <Fact>
+    Public Sub NoticeRowsOfThreeYearsAreCountedInYears()
+        Dim f As New FrmCalcPeriod
+        Dim total = Function(start As String)
+                        Dim r = New Double(2) {}, err As Exception = Nothing
+                        Dim t As New Threading.Thread(Sub()
+                                                          Try
+                                                              f._Calc_Period_Hesab(ClsGlobal._Post_Eblagh._Dabir, start, "1395/06/31", 24, 5000, r(0), r(1), r(2))
+                                                          Catch ex As Exception
+                                                              err = ex
+                                                          End Try
+                                                      End Sub, 1024 * 1024)
+                        t.Start()
+                        Assert.True(t.Join(60000) AndAlso err Is Nothing, "no total: " & If(err Is Nothing, "", err.GetType().Name))
+                        Return r
+                    End Function
+        Assert.Equal({2.0, 1.0, 15.0}, total("1392/07/01"))
+        Assert.Equal({2.0, 2.0, 15.0}, total("1392/03/01"))
+        f.Dispose()
+    End Sub
 End Class
