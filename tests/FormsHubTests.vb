@@ -308,4 +308,35 @@ Public Class FormsHubTests
             IssueDebt(f)
         End If
     End Sub
+
+    ' The management history form, as the hub opens it for a person with none: an entry added with
+    ' New (its years typed) is kept under the person's own form, OK is enabled and saves it: one
+    ' row with its years, under the person's form, and none under a form of no one.
+    <Fact>
+    Public Sub HistoryEntryIsKeptUnderThePersonsForm()
+        _OnStage = Sub(f)
+                       Dim d = CType(f, FrmInsertDetailHistoryModiriat)
+                       d.TxtName.Text = "Modir"
+                       d.TxtDtStart.Text = "1390/01/01"
+                       d.TxtDtEnd.Text = "1392/01/01"
+                       d.TxtSnGovahi.Text = "12"
+                       d.TxtDtGovahi.Text = "1390/01/01"
+                       d.numSal.Value = 2
+                       d.BtnOk.PerformClick()
+                   End Sub
+        Dim h As New FrmHistoryModiriat With {._Nserial_ID_TbPrs = Prs(0), ._Form_State = ClsGlobal._state._insert}
+        h._Intialize()
+        h.TxtCode.Text = "11111111" : h.TxtCMeli.Text = "1111111100" : h.TxtName.Text = "Ali" : h.TxtFamily.Text = "Rezaei1"
+        h.Show()
+        Try
+            h.BtnNew.GetType().GetMethod("RaiseClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(h.BtnNew, Nothing)
+            Assert.True(h.BtnOK.Enabled, "OK disabled: " & String.Join(" | ", TestEnv.Messages))
+            h.BtnOK.PerformClick()
+            Assert.True(h.DialogResult = DialogResult.OK, "not saved: " & String.Join(" | ", TestEnv.Messages))
+        Finally
+            h.Close()
+        End Try
+        Dim hdr = New ClsTbHeaderHistoryModiriatAccess().Search_ClsTbHeaderHistoryModiriatData(New ClsTbHeaderHistoryModiriatData.InfoTable With {._ID_TbPrs = Prs(0)}).Rows(0)("ID_TbHeaderHistoryModiriat")
+        Assert.Equal({hdr & " 2"}, New ClsTbDetailHistoryModiriatAccess().Search_ClsTbDetailHistoryModiriatData(New ClsTbDetailHistoryModiriatData.InfoTable).Rows.Cast(Of DataRow).Select(Function(r) r("ID_TbHeaderHistoryModiriat") & " " & r("Year_TbDetailHistoryModiriat")))
+    End Sub
 End Class
