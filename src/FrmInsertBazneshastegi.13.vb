@@ -309,9 +309,11 @@ Partial Public Class FrmInsertBazneshastegi
                                         _Fill_FormHistoryModiriat(HistoryModiriat, DV, True, CType(DV.Item(0).Item("Type_TbHeaderHistoryModiriat"), ClsGlobal._Type_History))
                                     Else
                                         Close()
+                                        Exit Sub
                                     End If
                                 Else
                                     Close()
+                                    Exit Sub
                                 End If
                             End If
                         End If
@@ -1008,11 +1010,11 @@ Partial Public Class FrmInsertBazneshastegi
                                     ' the column is not null.
                                     Insuranc._Nserial_ID_TbInsurance = objClsTbInsuranceOUTInstance.Rows(0).Item("ID_TbInsurance")
                                 End If
-                            Else
+                            ElseIf IsNumeric(Insuranc.TxtCMeli.Text) Then
 
                                 Dim ClsTbTempInsuranceData2Instance As New ClsTbTempInsuranceData.InfoTable
-                                ' CLng needs digits in TxtCMeli, so an empty or non-numeric
-                                ' national code throws here.
+                                ' CLng needs digits in TxtCMeli, so the temporary table is read
+                                ' only for a numeric national code.
                                 ClsTbTempInsuranceData2Instance._CodeNational_TbTempInsurance = CLng(Insuranc.TxtCMeli.Text)
                                 Dim objClsTbInsuranceData2OUTInstance As ClsTbTempInsuranceData = _
                                     New ClsTbTempInsuranceAccess().Search_ClsTbTempInsuranceData(ClsTbTempInsuranceData2Instance, ClsGlobal._TypeDataBase.None, "")
@@ -1169,6 +1171,7 @@ Partial Public Class FrmInsertBazneshastegi
                             Stage.CmbJensiat.SelectedIndex = -1
                             MsgBox("ابتدا جنسیت پرسنل مورد نظر را از طریق فرم ویرایش مشخصات اصلاح فرمایید!", MsgBoxStyle.Information, "هشدار")
                             Close()
+                            Exit Sub
                         End If
 
 
@@ -1987,6 +1990,7 @@ Partial Public Class FrmInsertBazneshastegi
                                     ' and adds two copies. With two rows it adds one. With no
                                     ' rows the Rows.Count check adds nothing, and three or
                                     ' more rows skip the loop.
+                                    Dim Rows_Before_Padding As Integer = objClsTbDBedehiKosorView.Rows.Count
                                     For III As Integer = objClsTbDBedehiKosorView.Rows.Count To 2
                                         Dim Nrow As DataRow = objClsTbDBedehiKosorView.NewRow
                                         If objClsTbDBedehiKosorView.Rows.Count <> 0 Then
@@ -2002,7 +2006,7 @@ Partial Public Class FrmInsertBazneshastegi
                                             objClsTbDBedehiKosorView.Rows.Add(Nrow)
                                         End If
                                     Next
-                                    If objClsTbDBedehiKosorView.Rows.Count = 1 Then
+                                    If Rows_Before_Padding = 1 Then
                                         Dim Ejra_Char() As Char = {Chr(47)}
                                         Dim Ejra As String = objClsTbDBedehiKosorView.Rows(0).Item("DtEjra")
                                         If CLng(Ejra.Split(Ejra_Char)(0)) < 1370 Then
@@ -2248,10 +2252,13 @@ Partial Public Class FrmInsertBazneshastegi
                                 Nserial_HBedehiKosor = Frm_BedehiKosorAll._Nserial_HBedehiKosor
                                 In_Info._ID_TbHBedehiKosor = Nserial_HBedehiKosor
                                 In_Info._ID_TBUser = ClsGlobal._CurrentUser
+                                In_Info._Type_Bedhi = Frm_BedehiKosorAll._Var_TypeBedehiKosor
+                                In_Info._DtEjra_TbHBedehiKosor = Frm_BedehiKosorAll._DtEjra
                                 ' Same insert-or-update rule as above: -1 inserts, and a
                                 ' failed update sets the id to -1.
                                 If Nserial_HBedehiKosor = -1 Then
                                     Nserial_HBedehiKosor = New ClsTbHBedehiKosorAccess()._Insert(In_Info, ClsGlobal._TypeDataBase.None, "")
+                                    In_Info._ID_TbHBedehiKosor = Nserial_HBedehiKosor
                                 Else
                                     If Not New ClsTbHBedehiKosorAccess()._Update(In_Info, ClsGlobal._TypeDataBase.None, "") Then
                                         Nserial_HBedehiKosor = -1
@@ -2300,10 +2307,10 @@ Partial Public Class FrmInsertBazneshastegi
                                         Variz_IT = New ClsParameterAccess()._Update_User_By_User(-1000, ClsGlobal._CurrentUser, ClsGlobal._DataType_Compare._PadashPaianKhedmat_CodePardakht)
                                     End If
                                     If ParameterUser_Options <> ParameterAdmin_Options Then
-                                        Variz_IT = New ClsParameterAccess()._Update_User_By_User(-1000, ClsGlobal._CurrentUser, ClsGlobal._DataType_Compare._PadashPaianKhedmat)
+                                        Variz_IT = New ClsParameterAccess()._Update_User_By_User(-1000, ClsGlobal._CurrentUser, ClsGlobal._DataType_Compare._PadashPaianKhedmat) And Variz_IT
                                     End If
                                     If ParameterUser_TypeSavabegh <> ParameterAdmin_TypeSavabegh Then
-                                        Variz_IT = New ClsParameterAccess()._Update_User_By_User(-1000, ClsGlobal._CurrentUser, ClsGlobal._DataType_Compare._PadashPaianKhedmat_SavabeghKhedmat)
+                                        Variz_IT = New ClsParameterAccess()._Update_User_By_User(-1000, ClsGlobal._CurrentUser, ClsGlobal._DataType_Compare._PadashPaianKhedmat_SavabeghKhedmat) And Variz_IT
                                     End If
                                     If Variz_IT Then
                                         MessageBox.Show("همسان سازی با  تنظیمات مدیر سیستم با موفقیت انجام شد", "", MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -2938,7 +2945,7 @@ Partial Public Class FrmInsertBazneshastegi
                                     Nserial_Hokm = CLng(-1)
                                 End If
                             End If
-                            Frm_BedhiOKosorAll._LoadData_Hokm(Nserial_HBedehiKosor, _Nserial_Prs)
+                            Frm_BedhiOKosorAll._LoadData_Hokm(Nserial_Hokm, Frm_BedhiOKosorAll._Nserial_Prs)
 
                         End If
 
@@ -3061,6 +3068,7 @@ Partial Public Class FrmInsertBazneshastegi
                                 ' Same padding as the print block of the stage-form branch.
                                 ' One or two detail rows become three, and each added row
                                 ' carries only sal, mah and roz from the row above it.
+                                Dim Rows_Before_Padding As Integer = objClsTbDBedehiKosorView.Rows.Count
                                 For III As Integer = objClsTbDBedehiKosorView.Rows.Count To 2
                                     Dim Nrow As DataRow = objClsTbDBedehiKosorView.NewRow
                                     If objClsTbDBedehiKosorView.Rows.Count <> 0 Then
@@ -3076,7 +3084,7 @@ Partial Public Class FrmInsertBazneshastegi
                                         objClsTbDBedehiKosorView.Rows.Add(Nrow)
                                     End If
                                 Next
-                                If objClsTbDBedehiKosorView.Rows.Count = 1 Then
+                                If Rows_Before_Padding = 1 Then
                                     Dim Ejra_Char() As Char = {Chr(47)}
                                     Dim Ejra As String = objClsTbDBedehiKosorView.Rows(0).Item("DtEjra")
                                     If CLng(Ejra.Split(Ejra_Char)(0)) < 1370 Then
