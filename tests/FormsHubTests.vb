@@ -109,6 +109,21 @@ Public Class FormsHubTests
         Assert.Equal(1, TestEnv.Rows("Select Col108 From Tb20 Where Col1179=" & ClsGlobal._CurrentUser & " and Col106=" & ClsGlobal._Type_Parameter._Form580_Col29).Rows.Count)
     End Sub
 
+    ' A person registered without gender and national code, as the personnel forms may leave
+    ' him: Form 580 asks for the gender first and opens no stage form; the insurance form opens.
+    <Fact>
+    Public Sub PersonWithoutGenderOrNationalCode()
+        Call New ClsPrsAccess()._Insert(New ClsPrs.InfoTable With {._Code = "33333333", ._Name = "Ali", ._Family = "Karimi", ._DtBorn = "1340/01/01", ._dtEstekhdam = "1370/01/01"})
+        _Code = "33333333"
+        _Kind = ClsGlobal._AllTypeHokm._Bazneshastegi
+        TestEnv.ClickMain("BtnPishForms")
+        Assert.False(Shown.Contains("FrmStage580"), String.Join(", ", Shown))
+        Assert.Contains(TestEnv.Messages, Function(m) m.Contains("جنسیت"))
+        _Kind = ClsGlobal._AllTypeHokm._Register_Takafol
+        TestEnv.ClickMain("BtnPishForms")
+        Assert.True(Shown.Contains("FrmInsurance"), String.Join(", ", Shown) & " | " & String.Join(" | ", TestEnv.Messages))
+    End Sub
+
     ' The kind and person code of each row of the forms list that BtnOkForms shows (the drafts).
     Private Function DraftsListed() As List(Of String)
         Dim l As List(Of String) = Nothing
