@@ -188,4 +188,18 @@ Public Class InputTests
         Next
         Assert.Equal({2900D, 1780D, 2900D, 1780D}, seen)
     End Sub
+
+    ' The personnel code box of the personnel form (BtnInsertInfo) takes digits and backspace,
+    ' with which the user corrects a mistyped digit, and refuses a letter.
+    <Fact>
+    Public Sub PersonnelCodeTakesBackspace()
+        Using f As New FrmInsertPrsBazneshastegi
+            Dim press = Function(c As Char)
+                            Dim e As New KeyPressEventArgs(c)
+                            GetType(Control).GetMethod("OnKeyPress", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f.TxtCode, {e})
+                            Return e.Handled
+                        End Function
+            Assert.Equal({False, True, False}, {"5"c, "x"c, ControlChars.Back}.Select(press))
+        End Using
+    End Sub
 End Class
