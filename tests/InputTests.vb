@@ -202,4 +202,20 @@ Public Class InputTests
             Assert.Equal({False, True, False}, {"5"c, "x"c, ControlChars.Back}.Select(press))
         End Using
     End Sub
+
+    ' The dialog refuses the 31st of Mehr (months 7 to 12 have 30 days at most) and takes its 30th.
+    <Fact>
+    Public Sub StartDateOfMehrHasThirtyDays()
+        Dim seen As ClsGlobal.ValidationResult() = Nothing
+        _Steps.Add(Sub(h)
+                       h.TxtDtStart.Text = "1403/07/31"
+                       Dim bad = h.Validate_Date(h.TxtDtStart)
+                       h.TxtDtStart.Text = "1403/07/30"
+                       seen = {bad, h.Validate_Date(h.TxtDtStart)}
+                       h.Close()
+                   End Sub)
+        Issue()
+        Assert.Equal({ClsGlobal.ValidationResult.InVaild, ClsGlobal.ValidationResult.Valid}, seen)
+    End Sub
+
 End Class
