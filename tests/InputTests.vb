@@ -218,4 +218,22 @@ Public Class InputTests
         Assert.Equal({ClsGlobal.ValidationResult.InVaild, ClsGlobal.ValidationResult.Valid}, seen)
     End Sub
 
+    ' On a 1403 decree a child score of 4000, above two children's 3560, is brought to the upper
+    ' step when the user enters its box: 3560 + 2314 = 5874.
+    <Fact>
+    Public Sub ChildScoreAboveTwoStepsTakesTheUpperStep()
+        Dim seen As Decimal
+        _Steps.Add(Sub(h)
+                       h.cmbTypeHokm.SelectedIndex = h.cmbTypeHokm.Items.Cast(Of DataRowView).ToList().FindIndex(Function(r) CStr(r("Id_Domain")) = "1")
+                       h.TxtDtStart.Text = "1403/01/01"
+                       h.TxtDtEnd.Text = "1403/06/31"
+                       h.NumEmtiazOlad_Hokm.Value = 4000
+                       h.NumEmtiazOlad_Hokm.Focus()
+                       h.TxtDtEnd.Focus()
+                       seen = h.NumEmtiazOlad_Hokm.Value
+                       h.Close()
+                   End Sub)
+        Issue()
+        Assert.Equal(5874D, seen)
+    End Sub
 End Class
