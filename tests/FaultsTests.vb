@@ -269,4 +269,34 @@ Public Class FaultsTests
             f.Close()
         End Try
     End Sub
+
+    ' 8. A vaghfe decree opens with the past grade its last decree holds.
+    <Fact>
+    Public Sub VaghfeDecreeKeepsPastGrade()
+        TestEnv.DecreeClerk()
+        Dim prs = New ClsPrsAccess()._Insert(New ClsPrs.InfoTable With {._Code = "12345678", ._Name = "Ali", ._Family = "Rezaei", ._NFather = "Reza", ._Jensiat = "1"})
+        Call New ClsTbHokmsAccess()._Insert(New ClsTbHokms.InfoTable With {._Id_TbPrs = prs, ._DtEjra = "1399/01/01", ._State = ClsGlobal._StateHokm._New, ._GradePast = 3}, ClsGlobal._TypeDataBase.None, "")
+        Using f As New FrmHokm With {._Nserial_Prs = prs, ._SelectHokm = ClsGlobal._SelectHokm._vaghfe, .objClsTbHokms = New ClsTbHokmsAccess()._Search(New ClsTbHokms.InfoTable With {._Id_TbPrs = prs})}
+            f.TxtDtNew.Text = "1400/01/01"
+            f._initialize()
+            Assert.Equal(3D, CDec(f.NumGradeKhOld.Value))
+        End Using
+    End Sub
+
+    ' 9. A dependant's national code stored under another employee is refused with
+    ' that employee's name and personnel code.
+    <Fact>
+    Public Sub DependantCodeOfAnotherEmployeeNamesTheOwner()
+        TestEnv.Fresh()
+        Dim prs = New ClsPrsAccess()._Insert(New ClsPrs.InfoTable With {._Code = "12345678", ._Name = "Ali", ._Family = "Rezaei", ._NFather = "Reza", ._Jensiat = "1"})
+        Dim other = New ClsPrsAccess()._Insert(New ClsPrs.InfoTable With {._Code = "87654321", ._Name = "Hasan", ._Family = "Karimi", ._NFather = "Ali", ._Jensiat = "1"})
+        Call New ClsTbTakafolAccess()._Insert(New ClsTbTakafolData.InfoTable With {._Id_TbPrs = other, ._Code_TbTakafol = "0012345678", ._Name_TbTakafol = "Sara", ._Family_TbTakafol = "Karimi", ._Nesbat_TbTakafol = 2, ._Jensiat_TbTakafol = 2})
+        Dim khata As New DataTable
+        khata.Columns.Add("Msg")
+        khata.Columns.Add("Type")
+        Using f As New FrmInsertTakafol
+            Assert.False(f.Validation(New ClsPrs.InfoTable With {._ID_TbPrs = prs, ._Name = "Ali", ._Jensiat = "1"}, New ClsTbTakafolData.InfoTable With {._Id_TbPrs = prs, ._Code_TbTakafol = "0012345678", ._Name_TbTakafol = "Mina", ._Family_TbTakafol = "Rezaei"}, khata))
+        End Using
+        Assert.Contains(khata.Rows.Cast(Of DataRow), Function(r) CStr(r("Msg")).Contains("Hasan Karimi") AndAlso CStr(r("Msg")).Contains("87654321"))
+    End Sub
 End Class
