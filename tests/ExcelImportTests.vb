@@ -268,4 +268,25 @@ Public Class ExcelImportTests
             m.Close()
         End Try
     End Sub
+
+    ' Issue 48: a received decree row with six-digit number cells for its dates gets "13" in
+    ' front of them; a degree name with an apostrophe matches no degree and is stored as 0.
+    <Fact>
+    Public Sub SixDigitDatesAndApostropheInDegree()
+        TestEnv.Fresh()
+        Dim t As New DataTable
+        For Each c As DataColumn In New ClsTbInputFiHokmBazneshastegiView().Columns
+            Dim n = ClsTbInputFiHokmBazneshastegiView._GetStringName(c.ColumnName)
+            If n IsNot Nothing AndAlso Not t.Columns.Contains(n) Then t.Columns.Add(n, GetType(Object))
+        Next
+        t.Rows.Add(t.NewRow())
+        t.Rows(0)(ClsTbInputFiHokmBazneshastegiView._GetStringName("DtEjra")) = 950101.0
+        t.Rows(0)(ClsTbInputFiHokmBazneshastegiView._GetStringName("DtSodor")) = 950102.0
+        t.Rows(0)(ClsTbInputFiHokmBazneshastegiView._GetStringName("Madrak")) = "O'Level"
+        Dim info As New ClsTbInputHeaderAllHokmData.InfoTable
+        Using f As New FrmInsertDataExcel
+            f._Fill_infoClsTbInputHeaderAllHokmData(info, t.DefaultView(0))
+        End Using
+        Assert.Equal({"13950101", "13950102", "0"}, {info._DtEjra, info._DtSodor, info._Madrak})
+    End Sub
 End Class
