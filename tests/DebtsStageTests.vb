@@ -10,6 +10,7 @@ Public Class DebtsStageTests
     Private WithEvents _Tmr As New Timer With {.Interval = 100}
     Private ReadOnly _Seen As New HashSet(Of Form)
     Private ReadOnly Debts As New List(Of String)
+    Private _Start As String = "1368/01/01"
     Private _End As String = "1369/01/01"
     Private _Work As Action(Of FrmBedhiOKosorStage) = AddressOf Periods
     Private ReadOnly Listed As New List(Of String)
@@ -58,7 +59,7 @@ Public Class DebtsStageTests
                                          Dim d = CType(f, FrmInsertDBedehiKosor)
                                          d.CmbTypeBedehi.SelectedValue = CInt(ClsGlobal._TypeGovahiBedehiKosor._Gharardadi)
                                          d.CmbFor_TypeBedehi.SelectedValue = CInt(ClsGlobal._Selected_Hokm_For_Bedehi._Last_Hokm)
-                                         d.TxtDtStart.Text = "1368/01/01"
+                                         d.TxtDtStart.Text = _Start
                                          d.TxtDtEnd.Text = _End
                                          GetType(Control).GetMethod("OnValidated", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(d.TxtDtEnd, {EventArgs.Empty})
                                          d.TxtSnGovahi.Text = "12"
@@ -76,8 +77,9 @@ Public Class DebtsStageTests
     End Sub
 
     ' The decree's group 5 (its pay before 1370 is worked out from group and step), then New (a
-    ' year), Edit (to half a year), Delete, two New (half a year each) and the grid's own delete
-    ' of both: the periods listed and the debt shown after each.
+    ' year), Edit (to half a year), Delete, two New (half a year each, one after the other), the
+    ' second once more (refused: the same period again) and the grid's own delete of both: the
+    ' periods listed and the debt shown after each.
     Private Sub Periods(s As FrmBedhiOKosorStage)
         Dim shown = Sub() Debts.Add(s.GrdInfo.RecordCount & " " & s.NumBedhiMos.Text)
         s.NumGoroh.Value = 5
@@ -89,6 +91,8 @@ Public Class DebtsStageTests
         click(s.BtnDelete)
         shown()
         ' Two periods, then the user's Delete key in the grid, once for each.
+        click(s.BtnNew)
+        _Start = "1368/07/01" : _End = "1369/01/01"
         click(s.BtnNew)
         click(s.BtnNew)
         shown()
