@@ -100,6 +100,25 @@ Public Class EventsTests
         f.Close()
     End Sub
 
+    ' Two Nezam periods (half a year each) of a debt executed from 1403/05 on: the employer's share
+    ' on the year's minimum pay (13.5%) of each period is added up, not only the last one's kept.
+    <Fact>
+    Public Sub FrmBedhiOKosorStage_AddsTheEmployerShareOfEachNezamPeriod()
+        Dim h = New ClsTbHBedehiKosorAccess()._Insert(New ClsTbHBedehiKosorData.infoTable With {._ID_TBPrs = _Prs, ._Dt_HBedehiKosor = "1403/06/01", ._DtEjra_TbHBedehiKosor = "1403/06/01", ._Status = ClsGlobal._StateHokm._Pish}, ClsGlobal._TypeDataBase.None, "")
+        For Each y In {"1401", "1402"}
+            Call New ClsTbDBedehiKosorAccess()._Insert(New ClsTbDBedehiKosorData.infoTable With {._ID_TbHBedehiKosor = h, ._DtStart = y & "/01/01", ._DtEnd = y & "/07/01", ._mah_TbDBedehiKosor = 6, ._Type = ClsGlobal._TypeGovahiBedehiKosor._Nezam}, ClsGlobal._TypeDataBase.None, "")
+        Next
+        Dim f As New FrmBedhiOKosorStage With {._DtEjra = "1403/06/01", ._Var_TypeGhanon = ClsGlobal._TypeGhanon.Khadamat, ._Id_Prs = _Prs, ._Show_FormInsert = True, ._Nserial = h}
+        f.TxtEjraHokm.Text = "1403/06/01"
+        f._intialize()
+        f.Show()
+        Application.DoEvents()
+        Dim m = ClsGlobal._Calc_Hadeaghal_Daryafti_Base("1403", 0, ClsGlobal._Jensiat.Mard, ClsGlobal._Taahol.Moteaahel, "", True)
+        Assert.Equal(2, f.GrdInfo.RecordCount)
+        Assert.Equal(2 * CLng(m / 30 * 180 * (13.5 / 100)), CLng(f.NumBedhiDol.Text))
+        f.Close()
+    End Sub
+
     ' The salary decree: Load starts the wizard, OK moves to the score page, and a changed score
     ' recomputes the amounts and the decree's total.
     <Fact>
