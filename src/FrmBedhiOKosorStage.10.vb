@@ -27,8 +27,8 @@ Partial Public Class FrmBedhiOKosorStage
         If Not IsDBNull(_Row.Cells("roz_TbDBedehiKosor").Value) Then _Frm.NumRoz.Value = _Row.Cells("roz_TbDBedehiKosor").Value
         If Not IsDBNull(_Row.Cells("Sn_Govahi").Value) Then _Frm.TxtSnGovahi.Text = _Row.Cells("Sn_Govahi").Value
         If Not IsDBNull(_Row.Cells("Type").Value) Then _Frm.CmbTypeBedehi.SelectedValue = _Row.Cells("Type").Value
-        If _Frm.ShowDialog <> Windows.Forms.DialogResult.OK Then Exit Sub
-        If Not Validation_Date(_Frm.TxtDtStart.Text, _Frm.TxtDtEnd.Text, ClsGlobal._StateHokm._Edit, "") Then Exit Sub
+        If _Frm.ShowDialog <> Windows.Forms.DialogResult.OK Then _Frm.Dispose() : Exit Sub
+        If Not Validation_Date(_Frm.TxtDtStart.Text, _Frm.TxtDtEnd.Text, ClsGlobal._StateHokm._Edit, "") Then _Frm.Dispose() : Exit Sub
 
         Dim _Info As New ClsTbDBedehiKosorData.infoTable
         _Info._Dt_Register = ClsGlobal._CurrentDate
@@ -50,6 +50,7 @@ Partial Public Class FrmBedhiOKosorStage
         _Info._Type = _Frm.CmbTypeBedehi.SelectedValue
         _Info._Update_Type = ClsGlobal._Updated._Yes
         _Info._ID_TbHBedehiKosor = _Nserial
+        _Frm.Dispose()
 
         Dim _Ok As Boolean
         If IsDBNull(_Row.Cells("ID_TbDBedehiKosor").Value) OrElse IsDBNull(_Row.Cells("ID_TbHBedehiKosor").Value) OrElse CLng(_Row.Cells("ID_TbHBedehiKosor").Value) <> _Nserial Then
@@ -119,6 +120,7 @@ Partial Public Class FrmBedhiOKosorStage
         _Form._Type_Recall = FrmInsertDataExcel.Recall.Recalled
         _Form._Selection = FrmInsertDataExcel._Select.Header_by_Item_Hokm_BedehiKosor_DeleteAll
         If _Form.ShowDialog() = Windows.Forms.DialogResult.OK Then BtnReload_Click(Nothing, Nothing)
+        _Form.Dispose()
     End Sub
 
     ''' <summary>
