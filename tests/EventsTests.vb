@@ -240,4 +240,24 @@ Public Class EventsTests
         f.Close()
     End Sub
 
+    ' Settings: the bonus form's serial-and-date option shows as stored; turning software
+    ' calculation of Vige off clears the KhGang option it disables.
+    <Fact>
+    Public Sub FrmAllOption_ShowsBonusSerialOptionAndClearsVigeOptions()
+        Dim f As New FrmAllOption
+        f.Show()
+        Application.DoEvents()
+        f.Ckb_PadashPaianKhedmatVaZakhireMorkhasi_Show_Sn_Dt_Form.Checked = True
+        f.Ckb_Form580_Vige_Calc_By_Software.Checked = True
+        f.Ckb_Form580_Vige_By_KhGang.Checked = True
+        f.Ckb_Form580_Vige_Calc_By_Software.Checked = False
+        Assert.False(f.Ckb_Form580_Vige_By_KhGang.Checked)
+        f.BtnOk.PerformClick()
+        Dim g As New FrmAllOption
+        g.Show()
+        Application.DoEvents()
+        Assert.True(g.Ckb_PadashPaianKhedmatVaZakhireMorkhasi_Show_Sn_Dt_Form.Checked)
+        g.Close()
+    End Sub
+
 End Class
