@@ -260,4 +260,19 @@ Public Class EventsTests
         g.Close()
     End Sub
 
+    ' The decree form's settings page ticks a J_1_B_Alef_T_12 option the decree was calculated with.
+    <Fact>
+    Public Sub FrmInsertHokm580_ShowsCalculatedTatbighOption()
+        Dim f As New FrmAllOption
+        f.Show()
+        Application.DoEvents()
+        f.Ckb_Form580_TafavotTatbigh_J_1_B_Alef_T_12_Show.Checked = True
+        f.BtnOk.PerformClick()
+        Dim h As New FrmInsertHokm580
+        f._Fill_Control(h.TbForm580_Calculated, ClsParameter._Selection._Form580_Options_Calculator, FrmInsertHokm580._Read_Parameter_Calculate(FrmMain._Write_Parameter_Calculate()))
+        Assert.True(h.Ckb_Form580_TafavotTatbigh_J_1_B_Alef_T_12_Show_Calculated.Checked)
+        h.Dispose()
+        ClsGlobal._Form580_TafavotTatbigh_J_1_B_Alef_T_12_Show = False ' OK loaded it for the session; later tests start without it
+    End Sub
+
 End Class
