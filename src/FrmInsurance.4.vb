@@ -616,6 +616,7 @@ Partial Public Class FrmInsurance
             f.Grdinfo.DataSource = objDataTableKhata
             If dv.Count <> 0 Then f.BtnContinue.Visible = False
             f.ShowDialog()
+            f.Dispose()
         End If
         ' False means at least one check failed. True can still come with warnings already shown
         ' from the block that leaves Result unchanged.
