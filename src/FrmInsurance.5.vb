@@ -199,6 +199,7 @@ Partial Public Class FrmInsurance
 
                     End If
                     objFrmKhata.ShowDialog()
+                    objFrmKhata.Dispose()
 
 
                 Else
