@@ -485,6 +485,7 @@ Partial Public Class FrmPadashPaianKhedmatVaZakhireMorkhasi
                 End If
             End If
         End If
+        _frm.Dispose()
         Return _bool
     End Function
 
