@@ -976,6 +976,7 @@ Partial Public Class FrmStage580
         End If
 
 
+        F_Khata.Dispose()
         ' True means the entries may be saved: either nothing failed, or only warnings were raised
         ' and the user accepted them.
         Return X
