@@ -447,6 +447,7 @@ Partial Public Class FrmStageFormFiveOne
                 End If
             End If
         End If
+        FrmObj.Dispose()
 
         Return IsValid
     End Function
