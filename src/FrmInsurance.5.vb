@@ -47,6 +47,7 @@ Partial Public Class FrmInsurance
             ' form open, the next click updates the same person instead of inserting a second one.
             If _Nserial_ID_TbPrs = -1 Then
                 _Nserial_ID_TbPrs = New ClsPrsAccess()._Insert(objInfoTbPrsData, ClsGlobal._TypeDataBase.None, "")
+                flg_updated = (_Nserial_ID_TbPrs <> -1)
             Else
                 objInfoTbPrsData._ID_TbPrs = _Nserial_ID_TbPrs
                 flg_updated = New ClsPrsAccess()._Update(objInfoTbPrsData)
@@ -70,6 +71,7 @@ Partial Public Class FrmInsurance
                 ' through Update.
                 If _Nserial_ID_TbInsurance = -1 Then
                     _Nserial_ID_TbInsurance = New ClsTbInsuranceAccess().Insert(objInfoTbInsuranceData, ClsGlobal._TypeDataBase.None, "")
+                    flg_updated_TbIns = (_Nserial_ID_TbInsurance <> -1)
                 Else
                     objInfoTbInsuranceData._ID_TbInsurance = _Nserial_ID_TbInsurance
                     flg_updated_TbIns = New ClsTbInsuranceAccess().Update(objInfoTbInsuranceData)
@@ -156,7 +158,7 @@ Partial Public Class FrmInsurance
                     objInfoTbPrsData_Takafol._Id_TbPrs = _Nserial_ID_TbPrs
 
                     Dim flg As Boolean = FrmInsertTakafol.Validation(objInfoTbPrsData, objInfoTbPrsData_Takafol, objDataTableKhata, 0)
-                    If flg Then
+                    If flg And i = GrdinfoTakafol.RecordCount And objDataTableKhata.Rows.Count = 0 Then
                         DialogResult = Windows.Forms.DialogResult.OK
                         Me.Close()
                     Else
@@ -362,6 +364,7 @@ Partial Public Class FrmInsurance
                 ' stored.
                 _LoadData_Takafol(False)
             End If
+            obj.Dispose()
         End If
     End Sub
 
