@@ -82,6 +82,7 @@ Partial Public Class FrmInsurance
             ' the database actually holds.
             _LoadData_Takafol(False)
         End If
+        _Forminsert.Dispose()
 
 
     End Sub
