@@ -144,7 +144,7 @@ Partial Public Class FrmLicenseKey
         ' _FixFarsi. Other filter types are skipped.
         For Each col In grdinfo.RootTable.Columns
             If Not IsNothing(grdinfo.FilterRow.Cells(col).Value) And _
-                Not IsNothing(grdinfo.FilterRow.Cells(col).Value) Then
+                Not IsDBNull(grdinfo.FilterRow.Cells(col).Value) Then
                 Select Case col.FilterEditType
                     Case Janus.Windows.GridEX.FilterEditType.TextBox
 
