@@ -15,11 +15,12 @@ Partial Friend Class FrmMain
     ''' </summary>
     Public Sub _Print_SelectedPrs(ByVal _Selection As ClsPrintAllFormView.Selection, Optional ByVal _Is_Tajamoi As Boolean = True,
                                   Optional ByVal _Selection_Two As Integer = 0)
+        Dim _Frm As FrmSelectViewAllForm = Nothing
         Try
             ' The date timer stays stopped while the modal dialog and printing run, and is started
             ' again after dispatch.
             Tmr_CheckDate.Stop()
-            Dim _Frm As New FrmSelectViewAllForm
+            _Frm = New FrmSelectViewAllForm
             _Frm._Selection = _Selection
             If _Is_Tajamoi Then
                 _Frm._Type_Select_Status = ClsGlobal._StateHokm._New
@@ -137,14 +138,18 @@ Partial Friend Class FrmMain
             ElseIf Not Check Then
                 MsgBox("اطلاعاتی جهت فرآیند مد نظر در نرم افزار ثبت نگردیده است", MsgBoxStyle.Information, "عدم وجود اطلاعات برای فرآیند")
             End If
-            Tmr_CheckDate.Start()
         Catch ex As Exception
-            ' Only the Crystal Reports initializer failure is recognised, by its exact message
-            ' text. Any other exception ends the method without a message.
+            ' The Crystal Reports initializer failure is recognised by its exact message text;
+            ' any other exception shows its own message.
             Select Case ex.Message
                 Case "The type initializer for 'CrystalDecisions.CrystalReports.Engine.ReportDocument' threw an exception."
                     MsgBox("نرم افزار بررسی چاپ فرم های نرم افزار به درستی بر روی رایانه شما نصب نشده است", MsgBoxStyle.Critical, "")
+                Case Else
+                    MsgBox(ex.Message, MsgBoxStyle.Critical, "")
             End Select
+        Finally
+            If _Frm IsNot Nothing Then _Frm.Dispose()
+            Tmr_CheckDate.Start()
         End Try
     End Sub
 
