@@ -35,7 +35,7 @@ Partial Friend Class FrmMain
 
             _Dv_ItemHokm.RowFilter = "Id_TbHokm=" & _VAR_ClsHokmPrintView.Rows(Index_TbHokm).Item("Id_TbHokms")
             For _Index_ItemHokm = 0 To _Dv_ItemHokm.Count - 1
-                Select Case _Var_ClsTbItemHokm.Rows(Index_TbHokm).Item("CodePardakht")
+                Select Case _Dv_ItemHokm(_Index_ItemHokm).Item("CodePardakht")
                     Case ClsGlobal.CodePardakht.HoghoghMabna
                         ' Appending to the decree filter keeps the second view inside the same
                         ' decree. Only an exact single match is copied into the columns; zero or
@@ -49,13 +49,15 @@ Partial Friend Class FrmMain
                             _VAR_ClsHokmPrintView.Rows(Index_TbHokm).Item("Bandb") = 0
                         End If
                         _VAR_ClsHokmPrintView.Rows(Index_TbHokm).Item("BandAs") = ClsGlobal.GetString_CodePardakht(ClsGlobal.CodePardakht.HoghoghMabna)
-                        _VAR_ClsHokmPrintView.Rows(Index_TbHokm).Item("BandAs") = ClsGlobal.GetString_CodePardakht(ClsGlobal.CodePardakht.HoghoghSabet)
+                        _VAR_ClsHokmPrintView.Rows(Index_TbHokm).Item("Bandbs") = ClsGlobal.GetString_CodePardakht(ClsGlobal.CodePardakht.HoghoghSabet)
                         ' IIf guards only a DBNull value. Both of its arguments are evaluated, so
                         ' row 0 of the view must exist.
-                        _Jam_Hoghogh = _Jam_Hoghogh + IIf(IsDBNull(_Dv_ItemHokmHoghogh(0).Item("FiNew")), 0, _Dv_ItemHokmHoghogh(0).Item("FiNew"))
-                        _Sahm_Mostakhdem = _Sahm_Mostakhdem + IIf(IsDBNull(_Dv_ItemHokmHoghogh(0).Item("FiNew")), 0, _Dv_ItemHokmHoghogh(0).Item("FiNew"))
+                        If _Dv_ItemHokmHoghogh.Count = 1 Then
+                            _Jam_Hoghogh = _Jam_Hoghogh + IIf(IsDBNull(_Dv_ItemHokmHoghogh(0).Item("FiNew")), 0, _Dv_ItemHokmHoghogh(0).Item("FiNew"))
+                            _Sahm_Mostakhdem = _Sahm_Mostakhdem + IIf(IsDBNull(_Dv_ItemHokmHoghogh(0).Item("FiNew")), 0, _Dv_ItemHokmHoghogh(0).Item("FiNew"))
+                        End If
                     Case ClsGlobal.CodePardakht.AfzayeshSanavati
-                        _Dv_ItemHokmHoghogh.RowFilter = _Dv_ItemHokm.RowFilter & " And " & "CodePardakht" & "=" & 1
+                        _Dv_ItemHokmHoghogh.RowFilter = _Dv_ItemHokm.RowFilter & " And " & "CodePardakht" & "=" & CInt(ClsGlobal.CodePardakht.AfzayeshSanavati)
                         If _Dv_ItemHokmHoghogh.Count = 1 Then
                             ' Bandb accumulates. If it already holds a value it is added to,
                             ' otherwise it starts from this amount. For example, 5,000,000 already
@@ -73,8 +75,8 @@ Partial Friend Class FrmMain
                         _Bime = _Bime + IIf(IsDBNull(_Dv_ItemHokmHoghogh(0).Item("FiNew")), 0, _Dv_ItemHokmHoghogh(0).Item("FiNew"))
                         _Sahm_Mostakhdem = _Sahm_Mostakhdem + IIf(IsDBNull(_Dv_ItemHokmHoghogh(0).Item("FiNew")), 0, _Dv_ItemHokmHoghogh(0).Item("FiNew"))
                     Case ClsGlobal.CodePardakht.AfzayeshSanavatiBasij
-                        _Dv_ItemHokmHoghogh.RowFilter = _Dv_ItemHokm.RowFilter & " And " & "CodePardakht" & "=" & 1
-                        If _Dv_ItemHokm.Count = 1 Then
+                        _Dv_ItemHokmHoghogh.RowFilter = _Dv_ItemHokm.RowFilter & " And " & "CodePardakht" & "=" & CInt(ClsGlobal.CodePardakht.AfzayeshSanavatiBasij)
+                        If _Dv_ItemHokmHoghogh.Count = 1 Then
                             If Not IsDBNull(_VAR_ClsHokmPrintView.Rows(Index_TbHokm).Item("Bandb")) Then
                                 _VAR_ClsHokmPrintView.Rows(Index_TbHokm).Item("Bandb") += CLng(_Dv_ItemHokmHoghogh(0).Item("FiNew"))
                             Else
@@ -96,7 +98,8 @@ Partial Friend Class FrmMain
             For _Index_ItemHokm = 0 To _Var_ClsTbItemHokm.Rows.Count - 1
                 ' Items carrying any of the three codes handled above are skipped here, so they
                 ' never take a numbered slot.
-                If _Var_ClsTbItemHokm.Rows(_Index_ItemHokm).Item("CodePardakht") <> ClsGlobal.CodePardakht.HoghoghMabna _
+                If _Var_ClsTbItemHokm.Rows(_Index_ItemHokm).Item("Id_TbHokm") = _VAR_ClsHokmPrintView.Rows(Index_TbHokm).Item("Id_TbHokms") _
+                   And _Var_ClsTbItemHokm.Rows(_Index_ItemHokm).Item("CodePardakht") <> ClsGlobal.CodePardakht.HoghoghMabna _
                    And _Var_ClsTbItemHokm.Rows(_Index_ItemHokm).Item("CodePardakht") <> ClsGlobal.CodePardakht.AfzayeshSanavati _
                    And _Var_ClsTbItemHokm.Rows(_Index_ItemHokm).Item("CodePardakht") <> ClsGlobal.CodePardakht.AfzayeshSanavatiBasij Then
 
@@ -110,83 +113,83 @@ Partial Friend Class FrmMain
                     Select Case _Index_ItemHokmHoghogh
                         Case 0
                             _Dv_ItemHokmHoghogh.RowFilter = _Dv_ItemHokm.RowFilter & " And " & "CodePardakht" & "=" & 1
-                            If _Dv_ItemHokm.Count = 1 Then
-                                _VAR_ClsHokmPrintView.Rows(Index_TbHokm).Item("Bandc") = _Dv_ItemHokmHoghogh(0).Item("FiNew")
+                            If Not IsDBNull(_Var_ClsTbItemHokm.Rows(_Index_ItemHokm).Item("FiNew")) Then
+                                _VAR_ClsHokmPrintView.Rows(Index_TbHokm).Item("Bandc") = _Var_ClsTbItemHokm.Rows(_Index_ItemHokm).Item("FiNew")
                             End If
                             _VAR_ClsHokmPrintView.Rows(Index_TbHokm).Item("Bandcs") = ClsGlobal.GetString_CodePardakht(_Var_ClsTbItemHokm.Rows(_Index_ItemHokm).Item("CodePardakht"))
                             _Index_ItemHokmHoghogh = _Index_ItemHokmHoghogh + 1
                         Case 1
                             _Dv_ItemHokmHoghogh.RowFilter = _Dv_ItemHokm.RowFilter & " And " & "CodePardakht" & "=" & 1
-                            If _Dv_ItemHokm.Count = 1 Then
-                                _VAR_ClsHokmPrintView.Rows(Index_TbHokm).Item("Bandd") = _Dv_ItemHokmHoghogh(0).Item("FiNew")
+                            If Not IsDBNull(_Var_ClsTbItemHokm.Rows(_Index_ItemHokm).Item("FiNew")) Then
+                                _VAR_ClsHokmPrintView.Rows(Index_TbHokm).Item("Bandd") = _Var_ClsTbItemHokm.Rows(_Index_ItemHokm).Item("FiNew")
                             End If
                             _VAR_ClsHokmPrintView.Rows(Index_TbHokm).Item("Bandds") = ClsGlobal.GetString_CodePardakht(_Var_ClsTbItemHokm.Rows(_Index_ItemHokm).Item("CodePardakht"))
                             _Index_ItemHokmHoghogh = _Index_ItemHokmHoghogh + 1
                         Case 2
                             _Dv_ItemHokmHoghogh.RowFilter = _Dv_ItemHokm.RowFilter & " And " & "CodePardakht" & "=" & 1
-                            If _Dv_ItemHokm.Count = 1 Then
-                                _VAR_ClsHokmPrintView.Rows(Index_TbHokm).Item("BandE") = _Dv_ItemHokmHoghogh(0).Item("FiNew")
+                            If Not IsDBNull(_Var_ClsTbItemHokm.Rows(_Index_ItemHokm).Item("FiNew")) Then
+                                _VAR_ClsHokmPrintView.Rows(Index_TbHokm).Item("BandE") = _Var_ClsTbItemHokm.Rows(_Index_ItemHokm).Item("FiNew")
                             End If
                             _VAR_ClsHokmPrintView.Rows(Index_TbHokm).Item("BandEs") = ClsGlobal.GetString_CodePardakht(_Var_ClsTbItemHokm.Rows(_Index_ItemHokm).Item("CodePardakht"))
                             _Index_ItemHokmHoghogh = _Index_ItemHokmHoghogh + 1
                         Case 3
                             _Dv_ItemHokmHoghogh.RowFilter = _Dv_ItemHokm.RowFilter & " And " & "CodePardakht" & "=" & 1
-                            If _Dv_ItemHokm.Count = 1 Then
-                                _VAR_ClsHokmPrintView.Rows(Index_TbHokm).Item("BandF") = _Dv_ItemHokmHoghogh(0).Item("FiNew")
+                            If Not IsDBNull(_Var_ClsTbItemHokm.Rows(_Index_ItemHokm).Item("FiNew")) Then
+                                _VAR_ClsHokmPrintView.Rows(Index_TbHokm).Item("BandF") = _Var_ClsTbItemHokm.Rows(_Index_ItemHokm).Item("FiNew")
                             End If
                             _VAR_ClsHokmPrintView.Rows(Index_TbHokm).Item("BandFs") = ClsGlobal.GetString_CodePardakht(_Var_ClsTbItemHokm.Rows(_Index_ItemHokm).Item("CodePardakht"))
                             _Index_ItemHokmHoghogh = _Index_ItemHokmHoghogh + 1
                         Case 4
                             _Dv_ItemHokmHoghogh.RowFilter = _Dv_ItemHokm.RowFilter & " And " & "CodePardakht" & "=" & 1
-                            If _Dv_ItemHokm.Count = 1 Then
-                                _VAR_ClsHokmPrintView.Rows(Index_TbHokm).Item("BandG") = _Dv_ItemHokmHoghogh(0).Item("FiNew")
+                            If Not IsDBNull(_Var_ClsTbItemHokm.Rows(_Index_ItemHokm).Item("FiNew")) Then
+                                _VAR_ClsHokmPrintView.Rows(Index_TbHokm).Item("BandG") = _Var_ClsTbItemHokm.Rows(_Index_ItemHokm).Item("FiNew")
                             End If
                             _VAR_ClsHokmPrintView.Rows(Index_TbHokm).Item("BandGs") = ClsGlobal.GetString_CodePardakht(_Var_ClsTbItemHokm.Rows(_Index_ItemHokm).Item("CodePardakht"))
                             _Index_ItemHokmHoghogh = _Index_ItemHokmHoghogh + 1
                         Case 5
                             _Dv_ItemHokmHoghogh.RowFilter = _Dv_ItemHokm.RowFilter & " And " & "CodePardakht" & "=" & 1
-                            If _Dv_ItemHokm.Count = 1 Then
-                                _VAR_ClsHokmPrintView.Rows(Index_TbHokm).Item("BandH") = _Dv_ItemHokmHoghogh(0).Item("FiNew")
+                            If Not IsDBNull(_Var_ClsTbItemHokm.Rows(_Index_ItemHokm).Item("FiNew")) Then
+                                _VAR_ClsHokmPrintView.Rows(Index_TbHokm).Item("BandH") = _Var_ClsTbItemHokm.Rows(_Index_ItemHokm).Item("FiNew")
                             End If
                             _VAR_ClsHokmPrintView.Rows(Index_TbHokm).Item("BandHs") = ClsGlobal.GetString_CodePardakht(_Var_ClsTbItemHokm.Rows(_Index_ItemHokm).Item("CodePardakht"))
                             _Index_ItemHokmHoghogh = _Index_ItemHokmHoghogh + 1
                         Case 6
                             _Dv_ItemHokmHoghogh.RowFilter = _Dv_ItemHokm.RowFilter & " And " & "CodePardakht" & "=" & 1
-                            If _Dv_ItemHokm.Count = 1 Then
-                                _VAR_ClsHokmPrintView.Rows(Index_TbHokm).Item("BandI") = _Dv_ItemHokmHoghogh(0).Item("FiNew")
+                            If Not IsDBNull(_Var_ClsTbItemHokm.Rows(_Index_ItemHokm).Item("FiNew")) Then
+                                _VAR_ClsHokmPrintView.Rows(Index_TbHokm).Item("BandI") = _Var_ClsTbItemHokm.Rows(_Index_ItemHokm).Item("FiNew")
                             End If
                             _VAR_ClsHokmPrintView.Rows(Index_TbHokm).Item("BandIs") = ClsGlobal.GetString_CodePardakht(_Var_ClsTbItemHokm.Rows(_Index_ItemHokm).Item("CodePardakht"))
                             _Index_ItemHokmHoghogh = _Index_ItemHokmHoghogh + 1
                         Case 7
                             _Dv_ItemHokmHoghogh.RowFilter = _Dv_ItemHokm.RowFilter & " And " & "CodePardakht" & "=" & 1
-                            If _Dv_ItemHokm.Count = 1 Then
-                                _VAR_ClsHokmPrintView.Rows(Index_TbHokm).Item("BandJ") = _Dv_ItemHokmHoghogh(0).Item("FiNew")
+                            If Not IsDBNull(_Var_ClsTbItemHokm.Rows(_Index_ItemHokm).Item("FiNew")) Then
+                                _VAR_ClsHokmPrintView.Rows(Index_TbHokm).Item("BandJ") = _Var_ClsTbItemHokm.Rows(_Index_ItemHokm).Item("FiNew")
                             End If
                             _VAR_ClsHokmPrintView.Rows(Index_TbHokm).Item("BandJs") = ClsGlobal.GetString_CodePardakht(_Var_ClsTbItemHokm.Rows(_Index_ItemHokm).Item("CodePardakht"))
                             _Index_ItemHokmHoghogh = _Index_ItemHokmHoghogh + 1
                         Case 8
                             _Dv_ItemHokmHoghogh.RowFilter = _Dv_ItemHokm.RowFilter & " And " & "CodePardakht" & "=" & 1
-                            If _Dv_ItemHokm.Count = 1 Then
-                                _VAR_ClsHokmPrintView.Rows(Index_TbHokm).Item("Bandk") = _Dv_ItemHokmHoghogh(0).Item("FiNew")
+                            If Not IsDBNull(_Var_ClsTbItemHokm.Rows(_Index_ItemHokm).Item("FiNew")) Then
+                                _VAR_ClsHokmPrintView.Rows(Index_TbHokm).Item("Bandk") = _Var_ClsTbItemHokm.Rows(_Index_ItemHokm).Item("FiNew")
                             End If
                             _VAR_ClsHokmPrintView.Rows(Index_TbHokm).Item("Bandks") = ClsGlobal.GetString_CodePardakht(_Var_ClsTbItemHokm.Rows(_Index_ItemHokm).Item("CodePardakht"))
                             _Index_ItemHokmHoghogh = _Index_ItemHokmHoghogh + 1
                         Case 9
                             _Dv_ItemHokmHoghogh.RowFilter = _Dv_ItemHokm.RowFilter & " And " & "CodePardakht" & "=" & 1
-                            If _Dv_ItemHokm.Count = 1 Then
-                                _VAR_ClsHokmPrintView.Rows(Index_TbHokm).Item("Bandl") = _Dv_ItemHokmHoghogh(0).Item("FiNew")
+                            If Not IsDBNull(_Var_ClsTbItemHokm.Rows(_Index_ItemHokm).Item("FiNew")) Then
+                                _VAR_ClsHokmPrintView.Rows(Index_TbHokm).Item("Bandl") = _Var_ClsTbItemHokm.Rows(_Index_ItemHokm).Item("FiNew")
                             End If
                             _VAR_ClsHokmPrintView.Rows(Index_TbHokm).Item("Bandls") = ClsGlobal.GetString_CodePardakht(_Var_ClsTbItemHokm.Rows(_Index_ItemHokm).Item("CodePardakht"))
                             _Index_ItemHokmHoghogh = _Index_ItemHokmHoghogh + 1
                         Case Else
                             _Dv_ItemHokmHoghogh.RowFilter = _Dv_ItemHokm.RowFilter & " And " & "CodePardakht" & "=" & 1
-                            If _Dv_ItemHokm.Count = 1 Then
+                            If Not IsDBNull(_Var_ClsTbItemHokm.Rows(_Index_ItemHokm).Item("FiNew")) Then
                                 ' Overflow items are summed into Bandm, starting fresh when it is
                                 ' DBNull. Bandms keeps only the name of the last overflow item.
                                 If IsDBNull(_VAR_ClsHokmPrintView.Rows(Index_TbHokm).Item("Bandm")) Then
-                                    _VAR_ClsHokmPrintView.Rows(Index_TbHokm).Item("Bandm") = _Dv_ItemHokmHoghogh(0).Item("FiNew")
+                                    _VAR_ClsHokmPrintView.Rows(Index_TbHokm).Item("Bandm") = _Var_ClsTbItemHokm.Rows(_Index_ItemHokm).Item("FiNew")
                                 Else
-                                    _VAR_ClsHokmPrintView.Rows(Index_TbHokm).Item("Bandm") = CLng(_VAR_ClsHokmPrintView.Rows(Index_TbHokm).Item("Bandm")) + _Dv_ItemHokmHoghogh(0).Item("FiNew")
+                                    _VAR_ClsHokmPrintView.Rows(Index_TbHokm).Item("Bandm") = CLng(_VAR_ClsHokmPrintView.Rows(Index_TbHokm).Item("Bandm")) + _Var_ClsTbItemHokm.Rows(_Index_ItemHokm).Item("FiNew")
                                 End If
                             End If
                             _VAR_ClsHokmPrintView.Rows(Index_TbHokm).Item("Bandms") = ClsGlobal.GetString_CodePardakht(_Var_ClsTbItemHokm.Rows(_Index_ItemHokm).Item("CodePardakht"))
