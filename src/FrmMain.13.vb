@@ -149,7 +149,7 @@ Partial Friend Class FrmMain
                 ' Only rows whose Dtstart begins with year 1401 are adjusted, and only with the
                 ' setting on; a Dtstart under four characters throws and is caught below.
                 If Not IsDBNull(objClstbH580HokmView.Rows(i).Item("Dtstart")) AndAlso
-                    (_Form580_Sum_Tadil_TafavotBandYe98_In_TafavotTatbigh_J_1_B_Alef_T_12 And
+                    (_Form580_Sum_Tadil_TafavotBandYe98_In_TafavotTatbigh_J_1_B_Alef_T_12 AndAlso
                     CDbl(objClstbH580HokmView.Rows(i).Item("Dtstart").ToString.Substring(0, 4)) = 1401) Then
                     ''search 1401
 
