@@ -230,7 +230,7 @@ Partial Friend Class FrmMain
 
                     dataview(i1)("ID_TbHMoafiatAzKosor") = dataview(i1)("ID_TbH580")
                     If Not IsDBNull(dataview(i1)("Sharhe_TbOne")) Then
-                        dataview(i1)("Sharhe_TbOne") += IIf(IsNumeric(dataview(i1)("Sharhe_TbOne")), dataview(i1)("Sharhe_TbOne"), "")
+                        dataview(i1)("Sharhe_TbOne") = dataview(i1)("Sharhe_TbOne")
                     End If
 
                     ClsGlobal._Calc_Sum_Sabeghe(SumOne2, SumOne1, SumOne0)
@@ -269,28 +269,28 @@ Partial Friend Class FrmMain
                     If dataview.Count > dataview2.Count Then
                         For i = 0 To dataview.Count - dataview2.Count - 1
                             rrr = objClsTbThree.NewRow
-                            ' Extra rows take their IDs from the last row of the whole objClsTbTwo
-                            ' table, which may not be this employee's row. Their sums come from
-                            ' the last row of the table being extended. If that ID is DBNull, the
+                            ' Extra rows take their IDs from this employee's last TbTwo row. Their
+                            ' sums come from this employee's last row of the table being
+                            ' extended. If that ID is DBNull, the
                             ' row is added empty and no ID_TbH580 filter will match it.
-                            If Not IsDBNull(objClsTbTwo.Rows(objClsTbTwo.Rows.Count - 1)("ID_TbH580")) Then
-                                rrr("ID_TbH580") = objClsTbTwo.Rows(objClsTbTwo.Rows.Count - 1)("ID_TbH580")
-                                rrr("ID_TbHMoafiatAzKosor") = objClsTbTwo.Rows(objClsTbTwo.Rows.Count - 1)("ID_TbHMoafiatAzKosor")
-                                rrr("SumYears") = objClsTbThree.Rows(objClsTbThree.Rows.Count - 1)("SumYears")
-                                rrr("SumMonths") = objClsTbThree.Rows(objClsTbThree.Rows.Count - 1)("SumMonths")
-                                rrr("SumDays") = objClsTbThree.Rows(objClsTbThree.Rows.Count - 1)("SumDays")
+                            If Not IsDBNull(dataview(dataview.Count - 1)("ID_TbH580")) Then
+                                rrr("ID_TbH580") = dataview(dataview.Count - 1)("ID_TbH580")
+                                rrr("ID_TbHMoafiatAzKosor") = dataview(dataview.Count - 1)("ID_TbHMoafiatAzKosor")
+                                rrr("SumYears") = dataview2(dataview2.Count - 1)("SumYears")
+                                rrr("SumMonths") = dataview2(dataview2.Count - 1)("SumMonths")
+                                rrr("SumDays") = dataview2(dataview2.Count - 1)("SumDays")
                             End If
                             objClsTbThree.Rows.Add(rrr)
                         Next
                     Else
                         For i = 0 To dataview2.Count - dataview.Count - 1
                             rrr = objClsTbTwo.NewRow
-                            If Not IsDBNull(objClsTbTwo.Rows(objClsTbTwo.Rows.Count - 1)("ID_TbH580")) Then
-                                rrr("ID_TbH580") = objClsTbTwo.Rows(objClsTbTwo.Rows.Count - 1)("ID_TbH580")
-                                rrr("ID_TbHMoafiatAzKosor") = objClsTbTwo.Rows(objClsTbTwo.Rows.Count - 1)("ID_TbHMoafiatAzKosor")
-                                rrr("SumYears") = objClsTbTwo.Rows(objClsTbTwo.Rows.Count - 1)("SumYears")
-                                rrr("SumMonths") = objClsTbTwo.Rows(objClsTbTwo.Rows.Count - 1)("SumMonths")
-                                rrr("SumDays") = objClsTbTwo.Rows(objClsTbTwo.Rows.Count - 1)("SumDays")
+                            If Not IsDBNull(dataview(dataview.Count - 1)("ID_TbH580")) Then
+                                rrr("ID_TbH580") = dataview(dataview.Count - 1)("ID_TbH580")
+                                rrr("ID_TbHMoafiatAzKosor") = dataview(dataview.Count - 1)("ID_TbHMoafiatAzKosor")
+                                rrr("SumYears") = dataview(dataview.Count - 1)("SumYears")
+                                rrr("SumMonths") = dataview(dataview.Count - 1)("SumMonths")
+                                rrr("SumDays") = dataview(dataview.Count - 1)("SumDays")
                             End If
                             objClsTbTwo.Rows.Add(rrr)
                         Next
