@@ -33,9 +33,12 @@ Partial Friend Class FrmMain
         Dim JamPayeh As Long = 0
         Dim JamTashvighi As Long = 0
 
-        ' Each decree row gets 25 labelled rows, new or not. Block b therefore covers rows b*25 to
+        ' Each group of up to eight new decrees gets 25 labelled rows. Block b therefore covers rows b*25 to
         ' b*25+24, and the writes below rely on that layout.
         For J = 0 To _Var_ClsTbHokms.Rows.Count - 1
+            If Not (_Var_ClsTbHokms.Rows(J)("State") = _StateHokm._New) Then Continue For
+            I = I + 1
+            If ((I - 1) Mod 8) <> 0 Then Continue For
             For K As Integer = 0 To 24
                 Select Case K
                     Case 0
@@ -100,9 +103,11 @@ Partial Friend Class FrmMain
             Next
         Next
         Dim DataView_TbHokms As DataView = New DataView
+        I = 0
+        J = 0
 
-        For J = 0 To _Var_ClsTbHokms.Rows.Count - 1
-            If _Var_ClsTbHokms.Rows(J)("State") = _StateHokm._New Then
+        For R As Integer = 0 To _Var_ClsTbHokms.Rows.Count - 1
+            If _Var_ClsTbHokms.Rows(R)("State") = _StateHokm._New Then
 
                 If ((I Mod 8) = 0 And I <> 0) Then
                     I = 0
@@ -111,7 +116,7 @@ Partial Friend Class FrmMain
                 Dim _ClsInfoTbItemHokm As New ClsTbItemHokm.InfoTable
                 ' The pay items of this decree are fetched by its Id_TbHokms, one search per new
                 ' decree.
-                _ClsInfoTbItemHokm._ID_TbHokm = _Var_ClsTbHokms.Rows(J)("Id_TbHokms")
+                _ClsInfoTbItemHokm._ID_TbHokm = _Var_ClsTbHokms.Rows(R)("Id_TbHokms")
                 Dim _AccessClsTbItemHokm As New ClsTbItemHokmAccess
                 Dim _ClsTbItemHokmS As ClsTbItemHokm _
                 = _AccessClsTbItemHokm._Search(_ClsInfoTbItemHokm, _TypeDataBase.None, "", Nothing)
@@ -119,10 +124,10 @@ Partial Friend Class FrmMain
                 For K = 0 To _ClsTbItemHokmS.Rows.Count - 1
 
 
-                    _Var_ClsDetailVagh.Rows(Math.Floor(J / 8) * 25).Item(2 * I) = GetString_TypeHokm(_Var_ClsTbHokms.Rows(J)("TypeHokm"))
+                    _Var_ClsDetailVagh.Rows(Math.Floor(J / 8) * 25).Item(2 * I) = GetString_TypeHokm(_Var_ClsTbHokms.Rows(R)("TypeHokm"))
                     _Var_ClsDetailVagh.Rows(Math.Floor(J / 8) * 25).Item(2 * I + 1) = _Var_ClsDetailVagh.Rows(Math.Floor(J / 8) * 25).Item(2 * I)
                     'Next row ...DtEjra
-                    _Var_ClsDetailVagh.Rows(Math.Floor(J / 8) * 25 + 1).Item(2 * I) = _Var_ClsTbHokms.Rows(J)("DtEjra")
+                    _Var_ClsDetailVagh.Rows(Math.Floor(J / 8) * 25 + 1).Item(2 * I) = _Var_ClsTbHokms.Rows(R)("DtEjra")
                     _Var_ClsDetailVagh.Rows(Math.Floor(J / 8) * 25 + 1).Item(2 * I + 1) = _Var_ClsDetailVagh.Rows(Math.Floor(J / 8) * 25 + 1).Item(2 * I)
 
 
@@ -352,12 +357,13 @@ Partial Friend Class FrmMain
 
 
                 'add Goroh And GorohPast
-                _Var_ClsDetailVagh.Rows(Math.Floor(J / 8) * 25 + 2).Item(2 * I) = _Var_ClsTbHokms.Rows(J)("Goroh")
-                _Var_ClsDetailVagh.Rows(Math.Floor(J / 8) * 25 + 2).Item(2 * I + 1) = _Var_ClsTbHokms.Rows(J)("Goroh_Past")
+                _Var_ClsDetailVagh.Rows(Math.Floor(J / 8) * 25 + 2).Item(2 * I) = _Var_ClsTbHokms.Rows(R)("Goroh")
+                _Var_ClsDetailVagh.Rows(Math.Floor(J / 8) * 25 + 2).Item(2 * I + 1) = _Var_ClsTbHokms.Rows(R)("Goroh_Past")
 
                 ' The per-decree sums are cleared here so the next new decree starts from zero.
                 ' Only the variables listed here are cleared.
                 I = I + 1
+                J = J + 1
                 IJadid = 0
                 IKol = 0
                 fAfzayeshSanati = 0
