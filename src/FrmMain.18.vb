@@ -43,7 +43,7 @@ Partial Friend Class FrmMain
                     ' _FixFarsi is therefore called only for non-null values and never receives
                     ' DBNull. Switching these lines to IIf would pass DBNull into _FixFarsi for
                     ' empty cells. Plain text boxes take the raw cell value without _FixFarsi.
-                    FrmPrs.CmbEstekhdam.Text = If(IsDBNull(Search.GrdInfo.CurrentRow.Cells("TypeSandoughBazneshastegi").Value), String.Empty, _FixFarsi(Search.GrdInfo.CurrentRow.Cells("TypeSandoughBazneshastegi").Value))
+                    FrmPrs.CmbEstekhdam.Text = If(IsDBNull(Search.GrdInfo.CurrentRow.Cells("TypeEstekhdam").Value), String.Empty, _FixFarsi(Search.GrdInfo.CurrentRow.Cells("TypeEstekhdam").Value))
                     FrmPrs.TxtFamily.Text = IIf(IsDBNull(Search.GrdInfo.CurrentRow.Cells("Family").Value), String.Empty, Search.GrdInfo.CurrentRow.Cells("Family").Value)
                     FrmPrs.CmbIsar.Text = If(IsDBNull(Search.GrdInfo.CurrentRow.Cells("Isar").Value), String.Empty, _FixFarsi(Search.GrdInfo.CurrentRow.Cells("Isar").Value))
                     FrmPrs.CmbJensiat.Text = If(IsDBNull(Search.GrdInfo.CurrentRow.Cells("Jensiat").Value), String.Empty, _FixFarsi(Search.GrdInfo.CurrentRow.Cells("Jensiat").Value))
@@ -73,6 +73,7 @@ Partial Friend Class FrmMain
                     ' field has been filled.
                     FrmPrs.Show()
                 End If
+                Search.Dispose()
             ' This edition has no details form here; the click has no effect.
             Case _Faraiand.Tashvighat
 
@@ -81,7 +82,7 @@ Partial Friend Class FrmMain
                 Dim Search As New FrmSelectPrsJanus
                 Search._SelectedType = ClsPrs._SelectedType.FormViewPrs
                 If (Search.ShowDialog = Windows.Forms.DialogResult.OK) Then
-                    If Not IsDBNull(Search.GrdInfo.CurrentRow) And Not IsDBNull(Search.GrdInfo.CurrentRow) Then
+                    If Not IsNothing(Search.GrdInfo.CurrentRow) And Not IsDBNull(Search.GrdInfo.CurrentRow) Then
                         ' Here the form is initialised before MdiParent is set, the reverse of the
                         ' order in the branch above. It still runs before any field is written, so
                         ' the values below take precedence.
@@ -160,6 +161,7 @@ Partial Friend Class FrmMain
                         MsgBox("خطا", MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "خطا")
                     End If
                 End If
+                Search.Dispose()
         End Select
     End Sub
 
