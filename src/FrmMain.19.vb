@@ -47,12 +47,14 @@ Partial Friend Class FrmMain
                 FrmInsertPrs._intialize()
 
                 FrmInsertPrs.ShowDialog()
+                FrmInsertPrs.Dispose()
 
             Case ClsGlobal._Faraiand.HoghoghOMazaya
 
                 Dim frminspr As New FrmInsertPrsJanus
                 frminspr._Action = FrmInsertPrsJanus.Action.Insert
                 frminspr.ShowDialog()
+                frminspr.Dispose()
 
         End Select
 
