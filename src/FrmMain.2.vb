@@ -183,7 +183,7 @@ Partial Class FrmMain
         ' their suffixes in the view's default row order.
         DvHokm.RowFilter = "Show > 1000 "
         For I As Integer = 0 To DvHokm.Count
-            If ((I Mod 7 <> 0) Or I = 0) And I <> DvHokm.Count Then
+            If Ghalb < 7 And I <> DvHokm.Count Then
                 ' & binds looser than +, so this is "DtStart_" & (Ghalb + 1): with Ghalb = 0 the
                 ' column is DtStart_1. The view must have columns for suffixes 1 to 7 of every
                 ' name used in this block.
@@ -330,9 +330,12 @@ Partial Class FrmMain
                 ' starts.
                 Ghalb += 1
             ElseIf I <> DvHokm.Count Then
-                _Get_View1.Rows.Add(_Get_View1.NewRow)
+                For R As Integer = 1 To 20
+                    _Get_View1.Rows.Add(_Get_View1.NewRow)
+                Next
                 BarcodeRowId = BarcodeRowId + 20
                 Ghalb = 0
+                I -= 1
             End If
         Next
         ' If no row passes either filter, the view comes back with none of these columns written.
