@@ -16,7 +16,7 @@ Partial Class FrmMain
     ''' </summary>
     Private Sub btnEditInfo_Click(ByVal sender As Object, ByVal e As Janus.Windows.Ribbon.CommandEventArgs) Handles BtnEditInfo.Click
         Dim frmSelectPrs As New FrmSelectPrsJanus
-        If IsDBNull(frmSelectPrs.GrdInfo.CurrentRow) And IsDBNull(frmSelectPrs.GrdInfo.CurrentRow) Then Exit Sub
+        If IsDBNull(frmSelectPrs.GrdInfo.CurrentRow) And IsDBNull(frmSelectPrs.GrdInfo.CurrentRow) Then frmSelectPrs.Dispose() : Exit Sub
         ' The active module decides which edit form opens and which columns are copied. The
         ' retirement and arrears modules share FrmInsertPrsBazneshastegi, and the payroll module
         ' uses FrmInsertPrsJanus.
@@ -24,6 +24,7 @@ Partial Class FrmMain
             Case ClsGlobal._Faraiand.Tashvighat
                 ' In the Tashvighat module the handler returns without opening anything, so the
                 ' selection form created above is never shown.
+                frmSelectPrs.Dispose()
                 Exit Sub
             Case ClsGlobal._Faraiand.Bazneshastegi, ClsGlobal._Faraiand.BedehiOKoaor
                 frmSelectPrs._SelectedType = ClsPrs._SelectedType.EditBazneshastegi
@@ -311,6 +312,7 @@ Partial Class FrmMain
                     ' The dialog result is not checked here. Anything saved is saved by
                     ' FrmInsertPrsBazneshastegi itself.
                     FrmEdit.ShowDialog()
+                    FrmEdit.Dispose()
                 End If
             ' The payroll module uses FrmInsertPrsJanus with its own _Action property and copies a
             ' smaller set of columns.
@@ -444,7 +446,9 @@ Partial Class FrmMain
                     ' The edit form is shown modally and its result is ignored, the same as in the
                     ' other branch.
                     FrmEdit.ShowDialog()
+                    FrmEdit.Dispose()
                 End If
         End Select
+        frmSelectPrs.Dispose()
     End Sub
 End Class
