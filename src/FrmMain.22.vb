@@ -21,7 +21,8 @@ Partial Class FrmMain
         If _Frm.ShowDialog() = Windows.Forms.DialogResult.OK Then
             Dim Sfd As New SaveFileDialog
 
-            Sfd.Filter = "*.Xml|ٍXml Files"
+            Sfd.Filter = "ٍXml Files|*.Xml"
+            Sfd.AddExtension = False
             If Sfd.ShowDialog() = Windows.Forms.DialogResult.OK Then
                 Dim _InfoTbH580view As New ClsTbH580View.InfoTable
                 ' Reads the id from the picker grid's current row after it closed with OK. A
@@ -62,17 +63,17 @@ Partial Class FrmMain
                     ' global must be set before export.
                     sWr.WriteLine("<Unit_Code>" & CStr(ClsGlobal._CurrentMantaghe) & "</Unit_Code>")
                     If Not IsDBNull(_TbH580view.Rows(0)("Name")) Then
-                        sWr.WriteLine("<Name>" & CStr(_TbH580view.Rows(0)("Name")) & "</Name>")
+                        sWr.WriteLine("<Name>" & System.Security.SecurityElement.Escape(CStr(_TbH580view.Rows(0)("Name"))) & "</Name>")
                     Else
                         sWr.WriteLine("<Name />")
                     End If
                     If Not IsDBNull(_TbH580view.Rows(0)("Family")) Then
-                        sWr.WriteLine("<Family>" & CStr(_TbH580view.Rows(0)("Family")) & "</Family>")
+                        sWr.WriteLine("<Family>" & System.Security.SecurityElement.Escape(CStr(_TbH580view.Rows(0)("Family"))) & "</Family>")
                     Else
                         sWr.WriteLine("<Family />")
                     End If
                     If Not IsDBNull(_TbH580view.Rows(0)("NFather")) Then
-                        sWr.WriteLine("<Father>" & CStr(_TbH580view.Rows(0)("NFather")) & "</Father>")
+                        sWr.WriteLine("<Father>" & System.Security.SecurityElement.Escape(CStr(_TbH580view.Rows(0)("NFather"))) & "</Father>")
                     Else
                         sWr.WriteLine("<Father />")
                     End If
@@ -87,7 +88,7 @@ Partial Class FrmMain
                         sWr.WriteLine("<Id_No />")
                     End If
                     If Not IsDBNull(_TbH580view.Rows(0)("MSodor")) Then
-                        sWr.WriteLine("<Sodur_City>" & CStr(_TbH580view.Rows(0)("MSodor")) & "</Sodur_City>")
+                        sWr.WriteLine("<Sodur_City>" & System.Security.SecurityElement.Escape(CStr(_TbH580view.Rows(0)("MSodor"))) & "</Sodur_City>")
                     Else
                         sWr.WriteLine("<Sodur_City />")
                     End If
@@ -107,7 +108,7 @@ Partial Class FrmMain
                         sWr.WriteLine("<Emp_Date />")
                     End If
                     If Not IsDBNull(_TbH580view.Rows(0)("Post")) Then
-                        sWr.WriteLine("<Post>" & CStr(_TbH580view.Rows(0)("Post")) & "</Post>")
+                        sWr.WriteLine("<Post>" & System.Security.SecurityElement.Escape(CStr(_TbH580view.Rows(0)("Post"))) & "</Post>")
                     Else
                         sWr.WriteLine("<Post />")
                     End If
@@ -158,7 +159,7 @@ Partial Class FrmMain
                         sWr.WriteLine("<Mostakh_No />")
                     End If
                     If Not IsDBNull(_TbH580view.Rows(0)("ReshteMadrak")) Then
-                        sWr.WriteLine("<Course>" & CStr(_TbH580view.Rows(0)("ReshteMadrak")) & "</Course>")
+                        sWr.WriteLine("<Course>" & System.Security.SecurityElement.Escape(CStr(_TbH580view.Rows(0)("ReshteMadrak"))) & "</Course>")
                     Else
                         sWr.WriteLine("<Course />")
                     End If
@@ -194,7 +195,7 @@ Partial Class FrmMain
                         sWr.WriteLine("<Tel />")
                     End If
                     If Not IsDBNull(_TbH580view.Rows(0)("Address")) Then
-                        sWr.WriteLine("<Address>" & CStr(_TbH580view.Rows(0)("Address")) & "</Address>")
+                        sWr.WriteLine("<Address>" & System.Security.SecurityElement.Escape(CStr(_TbH580view.Rows(0)("Address"))) & "</Address>")
                     Else
                         sWr.WriteLine("<Address />")
                     End If
