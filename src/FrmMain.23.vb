@@ -263,6 +263,7 @@ Partial Friend Class FrmMain
         newForm.BtnOK.Visible = False
         newForm._var_Type_File_Recieve_From_Site = _Type_File_Recieve_From_Site._Modiran
         newForm.ShowDialog()
+        newForm.Dispose()
     End Sub
 
     Private Sub BtnPrintTajamoeiForms_Bedehi_Nehzat_After_1402_Click(sender As Object, e As Janus.Windows.Ribbon.CommandEventArgs) Handles BtnPrintTajamoeiForms_Bedehi_Nehzat_After_1402.Click
