@@ -156,7 +156,7 @@ Partial Friend Class FrmMain
                     ' And does not short-circuit, so the comparison still runs when the flag is
                     ' off.
                     If _Form580_Replace_Rotbe_GradeRotbe And IIf(IsDBNull(objRow("RotbeHokm")), 0, objRow("RotbeHokm")) < dv.Item(0).Item("Value") Then
-                        objRow("RotbeHokm") = dv1.Item(0).Item("Value")
+                        objRow("RotbeHokm") = dv.Item(0).Item("Value")
                     End If
                     If _Form580_Replace_Rotbe_GradeRotbe And IIf(IsDBNull(objRow("RotbeShoghli")), 0, objRow("RotbeShoghli")) < dv1.Item(0).Item("Value") Then
                         objRow("RotbeShoghli") = dv1.Item(0).Item("Value")
