@@ -249,6 +249,7 @@ Public Class FrmOkHokm
                                 ' after it are not visited in this click.
                                 Me.Close()
                             End If
+                            objinsertOK.Dispose()
                         End If
                     End If
 
@@ -413,8 +414,8 @@ Public Class FrmOkHokm
 
                         ' The confirmation box appears only when later decrees exist and the row
                         ' is New. If later decrees exist and the row is in Edit state, or the user
-                        ' answers No, the else branch runs, and it reads dvHokm(0), so dvHokm must
-                        ' hold a row there.
+                        ' answers No, the else branch runs. A No answer ends the correction there,
+                        ' and an Edit row reads dvHokm(0) only when dvHokm holds a row.
                         If dtOKhokmAYandehEdit.Rows.Count = 0 Or (Not (dtOKhokmAYandehEdit.Rows.Count = 0) And Grdinfo.CurrentRow.Cells("State").Value = ClsGlobal._StateHokm._New _
                             AndAlso MsgBox("بعد از تاريخ " & objOktasviyat.TxtDtNew.Text & " تعداد " & dtOKhokmAYandehEdit.Rows.Count & " حکم ثبت گرديده است . در صورت ادامه حکم هاي بعدي حذف مي گردند. آيا مي خواهيد ادامه دهيد؟", MsgBoxStyle.YesNo, "هشدار") = MsgBoxResult.Yes) Then
 
@@ -464,7 +465,15 @@ Public Class FrmOkHokm
                                 FrmInsertHokmJanus._Fill_FormStage_ClsPrs(objOktasviyat, dtprs2)
                             End If
                         Else
-                            FrmInsertHokmJanus._Fill_FormStage_History(objOktasviyat, dvHokm, True, dvHokm(0).Item("Type_Event"), dtprs2)
+                            If Grdinfo.CurrentRow.Cells("State").Value = ClsGlobal._StateHokm._New Then
+                                objOktasviyat.Dispose()
+                                Exit Sub
+                            End If
+                            If dvHokm.Count = 0 Then
+                                FrmInsertHokmJanus._Fill_FormStage_ClsPrs(objOktasviyat, dtprs2)
+                            Else
+                                FrmInsertHokmJanus._Fill_FormStage_History(objOktasviyat, dvHokm, True, dvHokm(0).Item("Type_Event"), dtprs2)
+                            End If
 
                         End If
 
@@ -496,6 +505,7 @@ Public Class FrmOkHokm
                             Me.DialogResult = Windows.Forms.DialogResult.OK
                             Me.Close()
                         End If
+                        objOktasviyat.Dispose()
                     Else
 
                         MsgBox("شما فقط مجاز به اصلاح احكامی می باشید كه وضعیت آنها جدید یا نیازمند به اصلاح باشد", MsgBoxStyle.Information, "راهنمایی")
@@ -516,12 +526,13 @@ Public Class FrmOkHokm
         For i = 0 To Grdinfo.RootTable.Columns.Count - 1
             If Not IsDBNull(Grdinfo.FilterRow.Cells(i).Text) Then
                 If Not Grdinfo.FilterRow.Cells(i).Text = String.Empty Then
-                    fc = New GridEXFilterCondition(Grdinfo.RootTable.Columns(i), ConditionOperator.Contains, Grdinfo.FilterRow.Cells.Item(i).Text)
+                    fc.AddCondition(LogicalOperator.And, New GridEXFilterCondition(Grdinfo.RootTable.Columns(i), ConditionOperator.Contains, Grdinfo.FilterRow.Cells.Item(i).Text))
                 End If
             End If
         Next
 
         Grdinfo.RootTable.FilterCondition = fc
+        e.Cancel = True
     End Sub
 
 End Class
