@@ -30,13 +30,13 @@ Public Class FrmOptionsDabirkhane
         ' Load the stored values first, so the check below compares saved numbers.
         _Intialize()
 
-        ' When the end number is at or below the start, the end is raised by one (start 10, end 10
-        ' gives end 11). At the control's Maximum it cannot grow, so the user is warned instead.
+        ' When the end number is at or below the start, the end is set to one above the start (start 10, end 10
+        ' gives end 11). When that would pass the control's Maximum, the user is warned instead.
         If (NumEndSn.Value <= NumStartSn.Value) Then
-            If NumEndSn.Value + 1 > NumEndSn.Maximum Then
+            If NumStartSn.Value + 1 > NumEndSn.Maximum Then
                 MsgBox("شماره شروه و پایان اندیكاتور را ویرایش نمایید", MsgBoxStyle.Critical)
             Else
-                NumEndSn.Value += 1
+                NumEndSn.Value = NumStartSn.Value + 1
             End If
         End If
     End Sub
