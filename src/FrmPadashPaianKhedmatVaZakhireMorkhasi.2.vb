@@ -81,9 +81,9 @@ Partial Public Class FrmPadashPaianKhedmatVaZakhireMorkhasi
         ' Same guard as for service years: runs only after load and in insert or edit state.
         If _Loaded_Form = True And (_Form_State = ClsGlobal._state._insert Or _Form_State = ClsGlobal._state._Edit) Then
             ' From more than 2000 approved leave days, or exactly 2000 with hours, the final days
-            ' are capped at 30. Above 2000, the hours are cleared and locked.
+            ' are capped at 2001. Above 2000, the hours are cleared and locked.
             If NumSumDay_MorkhasiOk_By_Misarel_TbHPadashPaianKhedmatVaZakhireMorkhasi.Value > 2000 Or (NumSumDay_MorkhasiOk_By_Misarel_TbHPadashPaianKhedmatVaZakhireMorkhasi.Value = 2000 And NumSumHour_MorkhasiOk_By_Misarel_TbHPadashPaianKhedmatVaZakhireMorkhasi.Value <> 0) Then
-                NumSumDay_Final_Morakhasi_TbHPadashPaianKhedmatVaZakhireMorkhasi.Maximum = 30
+                NumSumDay_Final_Morakhasi_TbHPadashPaianKhedmatVaZakhireMorkhasi.Maximum = 2001
                 If NumSumDay_MorkhasiOk_By_Misarel_TbHPadashPaianKhedmatVaZakhireMorkhasi.Value > 2000 Then
                     NumSumHour_Final_Morakhasi_TbHPadashPaianKhedmatVaZakhireMorkhasi.Value = 0
                     NumSumHour_Final_Morakhasi_TbHPadashPaianKhedmatVaZakhireMorkhasi.Enabled = False
