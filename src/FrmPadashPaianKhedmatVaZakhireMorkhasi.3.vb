@@ -164,9 +164,9 @@ Partial Public Class FrmPadashPaianKhedmatVaZakhireMorkhasi
         tbl.Columns(_Fi_Padash_By_Zarib_User_Raw).DefaultValue = 0
 
         tbl.Columns.Add(_Name_Fi_Padash_User)
-        tbl.Columns(_Name_Fi_Padash_User).DefaultValue = "مبلغ پاداش طبق بندهای حکم انتخاب شده کاربر بر حسب " & SumOkYear & " با ضریب " & TxtZarib_By_OptionsSoftware_TbHPadashPaianKhedmatVaZakhireMorkhasi.Text
+        tbl.Columns(_Name_Fi_Padash_User).DefaultValue = "مبلغ پاداش طبق بندهای حکم انتخاب شده کاربر بر حسب " & SumOkYear & " با ضریب " & TxtZarib_By_Misarel_TbHPadashPaianKhedmatVaZakhireMorkhasi.Text
         tbl.Columns.Add(_Name_Fi_Padash_User_Raw)
-        tbl.Columns(_Name_Fi_Padash_User_Raw).DefaultValue = "مبلغ پاداش طبق بندهای حکم انتخاب شده کاربر بر حسب " & SumOkYear_Raw & " با ضریب " & TxtZarib_By_OptionsSoftware_TbHPadashPaianKhedmatVaZakhireMorkhasi.Text
+        tbl.Columns(_Name_Fi_Padash_User_Raw).DefaultValue = "مبلغ پاداش طبق بندهای حکم انتخاب شده کاربر بر حسب " & SumOkYear_Raw & " با ضریب " & TxtZarib_By_Misarel_TbHPadashPaianKhedmatVaZakhireMorkhasi.Text
 
         '------Sum All Type
         tbl.Columns.Add(_Fi_Padash_By_Zarib_All)
