@@ -20,6 +20,7 @@ Partial Public Class FrmPadashPaianKhedmatVaZakhireMorkhasi
             If _Nserial_TbHPadashPaianKhedmatVaZakhireMorkhasi = -1 Then
                 MsgBox("خطا در فرم پیش نویس بدهی و كسور", MsgBoxStyle.Critical, "خطا")
                 Me.Close()
+                Exit Sub
             End If
         End If
 
