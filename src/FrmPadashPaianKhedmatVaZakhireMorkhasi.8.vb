@@ -111,6 +111,8 @@ Partial Public Class FrmPadashPaianKhedmatVaZakhireMorkhasi
                             Dim _AccessItemHokm As New ClsTbItemHokmPadashPaianKhedmatVaZakhireMorkhasiAccess
                             If _AccessItemHokm._Insert(_Info, _TypeDataBase.None, "") = -1 Then
                                 _nCodePar1 = -1
+                                MessageBox.Show("ثبت اقلام حکم به طور کامل انجام نشد", "", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                                Exit For
                             End If
                         End If
 
@@ -167,7 +169,8 @@ Partial Public Class FrmPadashPaianKhedmatVaZakhireMorkhasi
 
                     Dim _AccessSav As New ClsTbSavabeghForCalcPadashPaianKhedmatAccess
                     If _AccessSav._Insert(_Info_Savabegh, _TypeDataBase.None, "") = -1 Then
-
+                        MessageBox.Show("ثبت سوابق خدمت به طور کامل انجام نشد", "", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                        Exit For
                     End If
                 Next
                 _LoadData_Savabegh(Me._Nserial_TbHPadashPaianKhedmatVaZakhireMorkhasi, True)
