@@ -12,9 +12,13 @@ Public Class FrmPermission
         objClsTbUser._Selection = ClsTbUserData._Selection._NoAdmin
         objClsTbUser._ID_Group = ClsGlobal._Current_Software
         Dim objUser As New ClsTbUserAccess
+        Dim _SelectedUser As Object = cmbUser.SelectedValue
         cmbUser.DataSource = objUser._Search(objClsTbUser)
         cmbUser.ValueMember = "ID_TbUser"
         cmbUser.DisplayMember = "NameK"
+        If _SelectedUser IsNot Nothing AndAlso Not IsDBNull(_SelectedUser) Then
+            cmbUser.SelectedValue = _SelectedUser
+        End If
     End Sub
 
     Public Sub _loadViewDetail()
@@ -38,7 +42,7 @@ Public Class FrmPermission
 #Region "Event Control"
     ''' <summary>
     ''' Runs on every activation, so the user list and grid are rebuilt each time the form regains
-    ''' focus.
+    ''' focus; the chosen user stays selected.
     ''' </summary>
     Private Sub FrmPermissoin_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
 
@@ -71,7 +75,7 @@ Public Class FrmPermission
 
             ' Empty filter cells are skipped. If every cell is empty, an empty condition is
             ' assigned.
-            If IsNothing(GrdinfoPermission.FilterRow.Cells(ObjColumns).Value) = False And IsNothing(GrdinfoPermission.FilterRow.Cells(ObjColumns).Value) = False Then
+            If IsNothing(GrdinfoPermission.FilterRow.Cells(ObjColumns).Value) = False And IsDBNull(GrdinfoPermission.FilterRow.Cells(ObjColumns).Value) = False Then
                 Select Case ObjColumns.FilterEditType
 
                     Case FilterEditType.Combo 'Filter...
