@@ -180,7 +180,7 @@ Partial Class FrmPermission_Beta
         TreeNode2.Text = "ثبت اطلاعات"
         TreeNode3.Name = "TrnEditPrs"
         TreeNode3.Text = "ویرایش اطلاعات"
-        TreeNode4.Name = "TrnNewPrs"
+        TreeNode4.Name = "TrnDeletePrs"
         TreeNode4.Text = "حذف اطلاعات"
         TreeNode5.Name = "FPrs"
         TreeNode5.Text = "پرسنل"
