@@ -24,15 +24,21 @@ Public Class FrmPermission_Beta
         _InfoTable._Selection = ClsTbUserData._Selection._NoAdmin
         _InfoTable._ID_Group = ClsGlobal._Current_Software
         ' Users are searched with the _NoAdmin selection and the current software as group.
+        Dim _SelectedUser As Object = cmbUser.SelectedValue
         cmbUser.DataSource = New ClsTbUserAccess()._Search(_InfoTable)
         cmbUser.ValueMember = "ID_TbUser"
         cmbUser.DisplayMember = "NameK"
+        If _SelectedUser IsNot Nothing AndAlso Not IsDBNull(_SelectedUser) Then
+            cmbUser.SelectedValue = _SelectedUser
+        End If
 
         ' Child node keys are "FPrs" plus the permission name; the text comes from
         ' GetString_AllPermission by index.
-        TrwPermission.Nodes("FPrs").Nodes.Add("FPrs" & ClsGlobal.GetName_AllPermission(ClsGlobal._AllPermission._InfoPrs), ClsGlobal.GetString_AllPermission(36))
-        TrwPermission.Nodes("FPrs").Nodes.Add("FPrs" & ClsGlobal.GetName_AllPermission(ClsGlobal._AllPermission._InsertPrs), ClsGlobal.GetString_AllPermission(37))
-        TrwPermission.Nodes("FPrs").Nodes.Add("FPrs" & ClsGlobal.GetName_AllPermission(ClsGlobal._AllPermission._EditPrs), ClsGlobal.GetString_AllPermission(38))
+        If Not TrwPermission.Nodes("FPrs").Nodes.ContainsKey("FPrs" & ClsGlobal.GetName_AllPermission(ClsGlobal._AllPermission._InfoPrs)) Then
+            TrwPermission.Nodes("FPrs").Nodes.Add("FPrs" & ClsGlobal.GetName_AllPermission(ClsGlobal._AllPermission._InfoPrs), ClsGlobal.GetString_AllPermission(36))
+            TrwPermission.Nodes("FPrs").Nodes.Add("FPrs" & ClsGlobal.GetName_AllPermission(ClsGlobal._AllPermission._InsertPrs), ClsGlobal.GetString_AllPermission(37))
+            TrwPermission.Nodes("FPrs").Nodes.Add("FPrs" & ClsGlobal.GetName_AllPermission(ClsGlobal._AllPermission._EditPrs), ClsGlobal.GetString_AllPermission(38))
+        End If
 
     End Sub
 
@@ -95,7 +101,7 @@ Public Class FrmPermission_Beta
 
         For Each Col As GridEXColumn In GrdinfoPermission.RootTable.Columns
 
-            If Not IsNothing(GrdinfoPermission.FilterRow.Cells(Col).Value) And Not IsNothing(GrdinfoPermission.FilterRow.Cells(Col).Value) Then
+            If Not IsNothing(GrdinfoPermission.FilterRow.Cells(Col).Value) And Not IsDBNull(GrdinfoPermission.FilterRow.Cells(Col).Value) Then
 
                 Select Case Col.FilterEditType
 
@@ -136,6 +142,7 @@ Public Class FrmPermission_Beta
 
 
         ' If no filter cell is filled, the empty condition is assigned.
+        e.Cancel = True
         GrdinfoPermission.RootTable.FilterCondition = FilterMiddleCondition
     End Sub
 
