@@ -26,16 +26,20 @@ Public Class FrmPost
             MsgBox(" پست  انتخاب نشده است", MsgBoxStyle.Critical, "")
             _Validation = False
         Else
-            ' The search filters on the code alone, and only more than one match rejects it. A
-            ' single match passes, so a record that finds its own stored row is not flagged.
+            ' The search filters on the code alone, and any match with another ID rejects it, so a
+            ' record that finds its own stored row is not flagged.
             Dim InfoX As New ClsTbPostData.InfoTable
             InfoX._Code_TbPost = info._Code_TbPost
             Dim ObjAccess As New ClsTbPostAccess
             '------
-            If _
-            ObjAccess._Search_ClsTbPostData(InfoX, _
-                                             ClsGlobal._TypeDataBase.None, "").Rows.Count > 1 _
-            Then
+            Dim Duplicate As Boolean = False
+            For Each Row As DataRow In ObjAccess._Search_ClsTbPostData(InfoX, _
+                                             ClsGlobal._TypeDataBase.None, "").Rows
+                If IsDBNull(Row("ID_TbPost")) OrElse CLng(Row("ID_TbPost")) <> info._ID_TbPost Then
+                    Duplicate = True
+                End If
+            Next
+            If Duplicate Then
                 MsgBox(" کد پست تکراری می باشد", _
                        MsgBoxStyle.Critical, "")
                 _Validation = False
@@ -135,7 +139,7 @@ Public Class FrmPost
         Dim ConditionHamed As New Janus.Windows.GridEX.GridEXFilterCondition
 
         For Each Cols As Janus.Windows.GridEX.GridEXColumn In GrdInfo.RootTable.Columns
-            If Not IsNothing(GrdInfo.FilterRow.Cells(Cols).Value) And Not IsNothing(GrdInfo.FilterRow.Cells(Cols).Value) Then
+            If Not IsNothing(GrdInfo.FilterRow.Cells(Cols).Value) And Not IsDBNull(GrdInfo.FilterRow.Cells(Cols).Value) Then
                 Select Case Cols.FilterEditType
                     Case Janus.Windows.GridEX.FilterEditType.TextBox
                         Condition = New Janus.Windows.GridEX.GridEXFilterCondition(Cols, Janus.Windows.GridEX.ConditionOperator.Like, ClsGlobal._FixFarsi(GrdInfo.FilterRow.Cells(Cols).Text))
@@ -165,6 +169,7 @@ Public Class FrmPost
         Next
         ' The condition is rebuilt from nothing on each filter change, so earlier filter values
         ' never pile up.
+        e.Cancel = True
         GrdInfo.RootTable.FilterCondition = ConditionHamed
     End Sub
     '_____________________________________________________________
