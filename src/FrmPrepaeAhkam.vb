@@ -88,7 +88,7 @@ Public Class FrmPrepaeAhkam
             Case FrmPrepaeAhkam._Recall._Version
                 BtnProcess.Visible = False
                 Me.Text = "لطفا تا پایان عملیات منتظر بمانید"
-                BtnProcess.PerformClick()
+                BtnProcess_Click(BtnProcess, System.EventArgs.Empty)
         End Select
 
     End Sub
@@ -112,6 +112,7 @@ Public Class FrmPrepaeAhkam
                     ' queried, but nothing is written for it, so a new enum member needs its own
                     ' Case.
                     For Each aaaa As ClsTbItemHokmBazneshastegiConfirmedView.Type In [Enum].GetValues(GetType(ClsTbItemHokmBazneshastegiConfirmedView.Type))
+                        If BgwMain.CancellationPending Then e.Cancel = True : Exit For
                         Dim objInfoView As New ClsTbItemHokmBazneshastegiConfirmedView.InfoTable
 
                         objInfoView._Type = aaaa
@@ -281,6 +282,7 @@ Public Class FrmPrepaeAhkam
 
 
                 For j As Integer = 0 To objClsTbItemHokmBazneshastegiData.Rows.Count - 1
+                    If BgwMain.CancellationPending Then e.Cancel = True : Exit For
 
                     ' Rows without an employee id are skipped and send no progress report.
                     If IsDBNull(objClsTbItemHokmBazneshastegiData.Rows(j)("ID_TbPrs")) Then Continue For
@@ -450,7 +452,7 @@ Public Class FrmPrepaeAhkam
                             objInfoCheckInsert._ID_TbPrs = objTempData.Rows(o)("ID_TbPrs")
                             Dim ObjCheckInsert = New ClsTbHokmBazneshastegiConfirmedAccess()._Search(objInfoCheckInsert, IIf(ClsGlobal._Current_DataBase = ClsGlobal._TypeDataBase.Network Or ClsGlobal._Current_DataBase = ClsGlobal._TypeDataBase.Local_SqlExperss, ClsGlobal._TypeDataBase.None, ClsGlobal._TypeDataBase.FromTemp), "")
                             ' Records are matched on Serial and ID_TbPrs. No match inserts a new
-                            ' record. Several matches are all deleted before _Update is called
+                            ' record. Several matches are all deleted before _Insert is called
                             ' with the copied values. One match is updated in place.
                             If ObjCheckInsert.Rows.Count = 0 Then
                                 Dim objResult2 = New ClsTbHokmBazneshastegiConfirmedAccess()._Insert(objInfoInsert, ClsGlobal._TypeDataBase.None, "")
@@ -462,7 +464,7 @@ Public Class FrmPrepaeAhkam
                                 For Each aaa As DataRow In ObjCheckInsert.Rows
                                     Call New ClsTbHokmBazneshastegiConfirmedAccess()._Delete(aaa("ID_TbHokmBazneshastegiConfirmed_ForForm580"), ClsGlobal._TypeDataBase.None, "")
                                 Next
-                                Dim objResult2 = New ClsTbHokmBazneshastegiConfirmedAccess()._Update(objInfoInsert, ClsGlobal._TypeDataBase.None, "")
+                                Dim objResult2 = New ClsTbHokmBazneshastegiConfirmedAccess()._Insert(objInfoInsert, ClsGlobal._TypeDataBase.None, "")
                                 If objResult2 <> -1 Then
 
                                 End If
@@ -497,20 +499,21 @@ Public Class FrmPrepaeAhkam
     End Sub
 
     ''' <summary>
-    ''' Raised on the UI thread, so the labels are updated here and not in DoWork. UserState must be
-    ''' text of the form "processed/total". Split("/")(1) fails on any value without a slash.
+    ''' Raised on the UI thread, so the labels are updated here and not in DoWork. UserState is
+    ''' text of the form "processed/total", or a plain row index; a total is added only when present.
     ''' </summary>
     Private Sub BgwMain_ProgressChanged(ByVal sender As Object, ByVal e As System.ComponentModel.ProgressChangedEventArgs) Handles BgwMain.ProgressChanged
+        Dim objState() As String = CStr(e.UserState).Split("/")
         ' The band total is added once per change of employee index, not once per report. For
         ' example, employees reporting totals 3 and then 5 move the label from 0 to 3 to 8.
         If LblPrsProcess.Text <> CStr(e.ProgressPercentage) Then
             LblPrsProcess.Text = e.ProgressPercentage
-            LblBandProccessed.Text = CLng(LblBandProccessed.Text) + CLng(CStr(e.UserState).Split("/")(1))
+            If objState.Length > 1 Then LblBandProccessed.Text = CLng(LblBandProccessed.Text) + CLng(objState(1))
 
 
         End If
 
-        LblNumProccessHokm.Text = CStr(e.UserState).Split("/")(0)
+        LblNumProccessHokm.Text = objState(0)
     End Sub
 
     Private Sub BgwMain_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BgwMain.RunWorkerCompleted
@@ -522,7 +525,7 @@ Public Class FrmPrepaeAhkam
             Exit Sub
         End If
         If IsNothing(e.Error) = False Then
-            MsgBox(e.Error, MsgBoxStyle.Critical, "خطا")
+            MsgBox(e.Error.Message, MsgBoxStyle.Critical, "خطا")
             Exit Sub
         End If
         ' This is reached only when the run was neither cancelled nor failed. The input headers
@@ -540,9 +543,9 @@ Public Class FrmPrepaeAhkam
 
 
             ' Version-mode callers read the result: OK only when the employee-count label text
-            ' equals the last reported employee index, and Retry otherwise. Both sides are
-            ' compared as label text.
-            If LblNumPrs.Text = LblPrsProcess.Text Then
+            ' equals one more than the last reported employee index, and Retry otherwise. Both
+            ' sides are compared as label text.
+            If LblNumPrs.Text = CStr(Val(LblPrsProcess.Text) + 1) Then
                 Me.DialogResult = Windows.Forms.DialogResult.OK
             Else
                 Me.DialogResult = Windows.Forms.DialogResult.Retry
