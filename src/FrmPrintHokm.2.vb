@@ -64,12 +64,12 @@ Partial Public Class FrmPrintHokm
                                 Case ClsGlobal.CodePardakht.AfzayeshSanavati
                                     dv1.RowFilter = "CodePardakht=" & ClsGlobal.CodePardakht.AfzayeshSanavati
                                     If dv1.Count = 1 Then
-                                        ' When the grid cell Bandb has a value, the slot becomes
-                                        ' that value plus this item. When the cell is null, the
+                                        ' When the grid cell Bandb has a value, each seniority
+                                        ' item adds to that value. When the cell is null, the
                                         ' two seniority codes add into the same slot. For example,
                                         ' 500,000 and 200,000 print 700,000.
                                         If IsDBNull(GrdInfo.CurrentRow.Cells("Bandb").Value) = False Then
-                                            Mrow("Bandb") = CLng(GrdInfo.CurrentRow.Cells("Bandb").Value) + dv1(0)("FiNew")
+                                            Mrow("Bandb") = CLng(IIf(IsDBNull(Mrow("Bandb")), GrdInfo.CurrentRow.Cells("Bandb").Value, Mrow("Bandb"))) + dv1(0)("FiNew")
                                         Else
                                             If IsDBNull(Mrow("Bandb")) = False Then
                                                 Mrow("Bandb") = CLng(Mrow("Bandb")) + CLng(dv1(0)("FiNew"))
@@ -93,7 +93,7 @@ Partial Public Class FrmPrintHokm
                                     If dv1.Count = 1 Then
 
                                         If IsDBNull(GrdInfo.CurrentRow.Cells("Bandb").Value) = False Then
-                                            Mrow("Bandb") = CLng(GrdInfo.CurrentRow.Cells("Bandb").Value) + dv1(0)("FiNew")
+                                            Mrow("Bandb") = CLng(IIf(IsDBNull(Mrow("Bandb")), GrdInfo.CurrentRow.Cells("Bandb").Value, Mrow("Bandb"))) + dv1(0)("FiNew")
                                         Else
                                             If IsDBNull(Mrow("Bandb")) = False Then
                                                 Mrow("Bandb") += CLng(dv1(0)("FiNew"))
@@ -376,7 +376,7 @@ Partial Public Class FrmPrintHokm
                                     If IsDate(GrdInfo.CurrentRow.Cells("DtBorn").Value) Then
                                         Mrow("DtBorn") = GrdInfo.CurrentRow.Cells("DtBorn").Value
                                     Else
-                                        If GrdInfo.CurrentRow.Cells("DtBorn").Text.Length = 8 Then Mrow("DtBorn") = GrdInfo.CurrentRow.Cells("DtBorn").Value.ToString.Substring(0, 2) & "/" & GrdInfo.CurrentRow.Cells("DtBorn").Value.ToString().Substring(2, 2) & "/" & GrdInfo.CurrentRow.Cells("DtBorn").Value.ToString().Substring(4, 2)
+                                        If GrdInfo.CurrentRow.Cells("DtBorn").Text.Length = 8 Then Mrow("DtBorn") = GrdInfo.CurrentRow.Cells("DtBorn").Value.ToString.Substring(0, 4) & "/" & GrdInfo.CurrentRow.Cells("DtBorn").Value.ToString().Substring(4, 2) & "/" & GrdInfo.CurrentRow.Cells("DtBorn").Value.ToString().Substring(6, 2)
                                     End If
                                 End If
                             End If
@@ -772,7 +772,7 @@ Partial Public Class FrmPrintHokm
                                         ClsinfoPrint.Rows((Math.Floor((i / 8)) * 29) + 22)(counter * 2 + 1) = IIf(IsDBNull(itemHokm.Rows(j)("FiOld")), 0, itemHokm.Rows(j)("FiOld"))
 
 
-                                    Case ClsGlobal.CodePardakht.FogholadeTakhassosi, ClsGlobal.CodePardakht.FogholadeMashaghelKhadamati
+                                    Case ClsGlobal.CodePardakht.FogholadeTakhassosi
 
                                         ClsinfoPrint.Rows((Math.Floor((i / 8)) * 29) + 23)(counter * 2) = IIf(IsDBNull(itemHokm.Rows(j)("FiNew")), 0, itemHokm.Rows(j)("FiNew"))
                                         ClsinfoPrint.Rows((Math.Floor((i / 8)) * 29) + 23)(counter * 2 + 1) = IIf(IsDBNull(itemHokm.Rows(j)("FiOld")), 0, itemHokm.Rows(j)("FiOld"))
@@ -995,14 +995,14 @@ Partial Public Class FrmPrintHokm
                                                 If dv.Count = 1 Then
 
                                                     ' Months are prorated on a 30-day basis by the
-                                                    ' factor (day2 - day) / 30. With day 10, day2 25 and
-                                                    ' a base of 6,000,000, the month gets 6,000,000 * 15
-                                                    ' / 30 = 3,000,000. That amount is added to the row
+                                                    ' factor (31 - day) / 30. With day 16 and a base of
+                                                    ' 6,000,000, the month gets 6,000,000 * 15 / 30 =
+                                                    ' 3,000,000. That amount is added to the row
                                                     ' already present for the same year and month, so a
                                                     ' second decree inside one month extends that month
                                                     ' rather than adding a new row.
-                                                    dv(0)("Hoghogh_TbRizKosor") = dv(0)("Hoghogh_TbRizKosor") + Math.Round(_moosheKosor_PrevYear * ((day2 - day) / 30), 0)
-                                                    dv(0)("Mazaya_TbRizKosor") = dv(0)("Mazaya_TbRizKosor") + Math.Round(_sanavati_PrevYear * ((day2 - day) / 30), 0)
+                                                    dv(0)("Hoghogh_TbRizKosor") = dv(0)("Hoghogh_TbRizKosor") + Math.Round(_moosheKosor_PrevYear * ((31 - day) / 30), 0)
+                                                    dv(0)("Mazaya_TbRizKosor") = dv(0)("Mazaya_TbRizKosor") + Math.Round(_sanavati_PrevYear * ((31 - day) / 30), 0)
 
 
                                                     dv(0)("SumRowHoghoghMazaya_TbRizKosor") = dv(0)("Hoghogh_TbRizKosor") + dv(0)("Mazaya_TbRizKosor")
@@ -1093,12 +1093,12 @@ Partial Public Class FrmPrintHokm
                                         Next
 
 
-                                        For L = year To year2
-                                            For M = month To 12
+                                        For L = year + 1 To year2 - 1
+                                            For M = 1 To 12
 
                                                 Mrow = _infoTbRizKosor.NewRow
 
-                                                Mrow("Year_TbRizKosor") = year
+                                                Mrow("Year_TbRizKosor") = L
                                                 Mrow("Month_TbRizKosor") = M
                                                 Mrow("Hoghogh_TbRizKosor") = _moosheKosor_PrevYear
                                                 Mrow("Mazaya_TbRizKosor") = _sanavati_PrevYear
@@ -1131,19 +1131,19 @@ Partial Public Class FrmPrintHokm
 
                                         Next
                                         ' Rows run from month 1 up to month2, and month2 itself
-                                        ' counts day2 / 30. With day2 15 that month gets half the
-                                        ' base.
+                                        ' counts (day2 - 1) / 30. With day2 16 that month gets half
+                                        ' the base.
                                         If month2 > 1 Or month2 = 1 And day2 <> 1 Then
                                             For L = 1 To month2
 
                                                 Mrow = _infoTbRizKosor.NewRow
 
-                                                Mrow("Year_TbRizKosor") = year
+                                                Mrow("Year_TbRizKosor") = year2
                                                 Mrow("Month_TbRizKosor") = L
                                                 If L = month2 Then
 
-                                                    Mrow("Hoghogh_TbRizKosor") = Math.Round(_moosheKosor_PrevYear * (day2 / 30), 0)
-                                                    Mrow("Mazaya_TbRizKosor") = Math.Round(_sanavati_PrevYear * (day2 / 30), 0)
+                                                    Mrow("Hoghogh_TbRizKosor") = Math.Round(_moosheKosor_PrevYear * ((day2 - 1) / 30), 0)
+                                                    Mrow("Mazaya_TbRizKosor") = Math.Round(_sanavati_PrevYear * ((day2 - 1) / 30), 0)
 
                                                     Mrow("SumRowHoghoghMazaya_TbRizKosor") = CLng(Mrow("Hoghogh_TbRizKosor")) + CLng(Mrow("Mazaya_TbRizKosor"))
 
@@ -1206,17 +1206,17 @@ Partial Public Class FrmPrintHokm
                                             Mrow("Month_TbRizKosor") = k
                                             If k = month Then
                                                 If dv.Count = 1 Then
-                                                    Mrow("Hoghogh_TbRizKosor") = Math.Round(_moosheKosor_PrevYear * ((day2 - day) / 30), 0)
-                                                    Mrow("Mazaya_TbRizKosor") = Math.Round(_sanavati_PrevYear * ((day2 - day) / 30), 0)
-                                                    Mrow("SumRowHoghoghMazaya_TbRizKosor") = CLng(Mrow("Hoghogh_TbRizKosor")) + CLng(Mrow("Mazaya_TbRizKosor"))
+                                                    dv(0)("Hoghogh_TbRizKosor") = dv(0)("Hoghogh_TbRizKosor") + Math.Round(_moosheKosor_PrevYear * ((31 - day) / 30), 0)
+                                                    dv(0)("Mazaya_TbRizKosor") = dv(0)("Mazaya_TbRizKosor") + Math.Round(_sanavati_PrevYear * ((31 - day) / 30), 0)
+                                                    dv(0)("SumRowHoghoghMazaya_TbRizKosor") = dv(0)("Hoghogh_TbRizKosor") + dv(0)("Mazaya_TbRizKosor")
 
-                                                    dv(0)("MostakhdemKosorCurrent_TbRizKosor") = Math.Round(Mrow("SumRowHoghoghMazaya_TbRizKosor") * 0.09, 0)
-                                                    dv(0)("KarfarmaKosorCurrent_TbRizKosor") = Math.Round(Mrow("SumRowHoghoghMazaya_TbRizKosor") * 0.135, 0)
+                                                    dv(0)("MostakhdemKosorCurrent_TbRizKosor") = Math.Round(dv(0)("SumRowHoghoghMazaya_TbRizKosor") * 0.09, 0)
+                                                    dv(0)("KarfarmaKosorCurrent_TbRizKosor") = Math.Round(dv(0)("SumRowHoghoghMazaya_TbRizKosor") * 0.135, 0)
 
                                                     dv(0)("SumMashmolKosor_TbRizKosor") = _moosheKosor_PrevYear + _sanavati_PrevYear
                                                     dv(0)("TOneM72Current_TbRizKosor") = 0
                                                     dv(0)("TOneM72KosorLast_TbRizKosor") = 0
-                                                    dv(0)("SumAllRow_TbRizKosor") = (dv(0)("MostakhdemKosorLast_TbRizKosor") + dv(0)("KarfarmaKosorCurrent_TbRizKosor") + dv(0)("KarfarmaKosorLast_TbRizKosor") + dv(0)("FirstMogharari_TbRizKosor") + dv(0)("TOneM72Current_TbRizKosor") + dv(0)("TOneM72KosorLast_TbRizKosor"))
+                                                    dv(0)("SumAllRow_TbRizKosor") = (dv(0)("MostakhdemKosorCurrent_TbRizKosor") + dv(0)("MostakhdemKosorLast_TbRizKosor") + dv(0)("KarfarmaKosorCurrent_TbRizKosor") + dv(0)("KarfarmaKosorLast_TbRizKosor") + dv(0)("FirstMogharari_TbRizKosor") + dv(0)("TOneM72Current_TbRizKosor") + dv(0)("TOneM72KosorLast_TbRizKosor"))
                                                 Else
                                                     Mrow("Hoghogh_TbRizKosor") = Math.Round(_moosheKosor_PrevYear * ((31 - day) / 30), 0)
                                                     Mrow("Mazaya_TbRizKosor") = Math.Round(_sanavati_PrevYear * ((31 - day) / 30), 0)
@@ -1389,11 +1389,10 @@ Partial Public Class FrmPrintHokm
                         If i = 1 Then
                             _infoTbRizKosor.Rows(0)("FirstMogharari_TbRizKosor") = _infoTbRizKosor.Rows(0)("SumMashmolKosor_TbRizKosor")
                             _infoTbRizKosor.Rows(0)("SumAllRow_TbRizKosor") = _infoTbRizKosor.Rows(0)("SumAllRow_TbRizKosor") + _infoTbRizKosor.Rows(0)("FirstMogharari_TbRizKosor")
-                        Else
-                            If _infoTbRizKosor.Rows(i)("SumMashmolKosor_TbRizKosor") <> _infoTbRizKosor.Rows(i - 1)("SumMashmolKosor_TbRizKosor") Then
-                                _infoTbRizKosor.Rows(i)("FirstMogharari_TbRizKosor") = _infoTbRizKosor.Rows(i)("SumMashmolKosor_TbRizKosor") - _infoTbRizKosor.Rows(i - 1)("SumMashmolKosor_TbRizKosor")
-                                _infoTbRizKosor.Rows(i)("SumAllRow_TbRizKosor") = _infoTbRizKosor.Rows(i)("SumAllRow_TbRizKosor") + _infoTbRizKosor.Rows(i)("FirstMogharari_TbRizKosor")
-                            End If
+                        End If
+                        If _infoTbRizKosor.Rows(i)("SumMashmolKosor_TbRizKosor") <> _infoTbRizKosor.Rows(i - 1)("SumMashmolKosor_TbRizKosor") Then
+                            _infoTbRizKosor.Rows(i)("FirstMogharari_TbRizKosor") = _infoTbRizKosor.Rows(i)("SumMashmolKosor_TbRizKosor") - _infoTbRizKosor.Rows(i - 1)("SumMashmolKosor_TbRizKosor")
+                            _infoTbRizKosor.Rows(i)("SumAllRow_TbRizKosor") = _infoTbRizKosor.Rows(i)("SumAllRow_TbRizKosor") + _infoTbRizKosor.Rows(i)("FirstMogharari_TbRizKosor")
                         End If
 
                     Next
@@ -1565,12 +1564,14 @@ Partial Public Class FrmPrintHokm
 
         Catch ex As Exception
 
-            ' Only the Crystal Reports start-up failure, matched by exact message text, shows a
-            ' dialog. Any other exception ends the click with no message and no report.
+            ' The Crystal Reports start-up failure, matched by exact message text, shows its own
+            ' dialog. Any other exception shows its message and ends the click with no report.
             Select Case ex.Message
 
                 Case "The type initializer for 'CrystalDecisions.CrystalReports.Engine.ReportDocument' threw an exception."
                     MsgBox("نرم افزار بررسی چاپ فرم های نرم افزار به درستی بر روی رایانه شما نصب نشده است", MsgBoxStyle.OkOnly + MsgBoxStyle.Critical, "")
+                Case Else
+                    MsgBox(ex.Message, MsgBoxStyle.OkOnly + MsgBoxStyle.Critical, "")
             End Select
 
         End Try
