@@ -16,7 +16,7 @@ Public Class FrmProccessInputTable
         If (BgrWMain.IsBusy = True) Then
             BgrWMain.CancelAsync()
             Me.DialogResult = Windows.Forms.DialogResult.Cancel
-        Else
+        ElseIf Me.DialogResult = Windows.Forms.DialogResult.None Then
             Me.DialogResult = Windows.Forms.DialogResult.OK
         End If
     End Sub
@@ -146,7 +146,7 @@ Public Class FrmProccessInputTable
                 If DeleteRep = False Then
                     Intj = 0
                     MainCounter = 0
-                    While Intj < Dt.Rows.Count And e.Cancel = False
+                    While Intj < Dt.Rows.Count And Not BgrWMain.CancellationPending
                         If Not IsDBNull(Dt.Rows(Intj).Item(0)) Then
                             ClsDB._StrSql = " Delete from Tb37"
                             ClsDB._StrSql &= " where Col382"
@@ -154,7 +154,7 @@ Public Class FrmProccessInputTable
                             If _Current_DataBase = _TypeDataBase.Network Or _Current_DataBase = _TypeDataBase.Local_SqlExperss Then
                                 ' The filter goes into the inner query too, so the maximum is
                                 ' taken only among this employee's rows.
-                                ClsDB._StrSql &= Str1.Replace(" from Tb37", " from Tb37 where convert(nvarchar(MAX),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Col381))=" & Dt.Rows(Intj).Item(0))
+                                ClsDB._StrSql &= IIf(_Var_Nserial_Prs <> 0, Str1, Str1.Replace(" from Tb37", " from Tb37 where convert(nvarchar(MAX),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Col381))=" & Dt.Rows(Intj).Item(0)))
                                 ClsDB._StrSql &= ")"
                                 ClsDB._StrSql &= " and convert(nvarchar(MAX),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Col381))=" & Dt.Rows(Intj).Item(0)
                             Else
@@ -163,7 +163,7 @@ Public Class FrmProccessInputTable
                                 ClsDB._StrSql &= " and Col381=" & Dt.Rows(Intj).Item(0)
                             End If
 
-                            If _Var_Nserial_Prs <> 0 Then
+                            If _Var_Nserial_Prs <> 0 And (_Current_DataBase = _TypeDataBase.Network Or _Current_DataBase = _TypeDataBase.Local_SqlExperss) Then
                                 ClsDB._StrSql &= " and convert(nvarchar(MAX),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Col381)) = " & _Var_Nserial_Prs
                             End If
                             DeleteRep = ClsDB._ExecuteDatabase(IIf(_Current_DataBase <> _TypeDataBase.Local, _Current_DataBase, _TypeDataBase.FromTemp), "", False)
@@ -178,6 +178,12 @@ Public Class FrmProccessInputTable
                         BgrWMain.ReportProgress(MainCounter, Dt.Rows.Count)
                     End While
                 End If
+
+                If BgrWMain.CancellationPending Then
+                    e.Cancel = True
+                    Exit Sub
+                End If
+                Dim StageOneOk As Boolean = (MainCounter = Dt.Rows.Count)
 
                 ' Stage two works the same way on the detail table, and the payment code is part
                 ' of its grouping key.
@@ -212,7 +218,7 @@ Public Class FrmProccessInputTable
                 If DeleteRep = False Then
                     Intj = 0
                     MainCounter = 0
-                    While Intj < Dt1.Rows.Count And e.Cancel = False
+                    While Intj < Dt1.Rows.Count And Not BgrWMain.CancellationPending
                         If Not IsDBNull(Dt1.Rows(Intj).Item(0)) Then
                             ClsDB._StrSql = " Delete from Tb77"
                             ClsDB._StrSql &= " where Col1060"
@@ -227,7 +233,7 @@ Public Class FrmProccessInputTable
                                 ClsDB._StrSql &= ")"
                                 ClsDB._StrSql &= " and Col1059=" & Dt1.Rows(Intj).Item(0)
                             End If
-                            If _Var_Nserial_Prs <> 0 Then
+                            If _Var_Nserial_Prs <> 0 And (_Current_DataBase = _TypeDataBase.Network Or _Current_DataBase = _TypeDataBase.Local_SqlExperss) Then
                                 ClsDB._StrSql &= " and convert(nvarchar(MAX),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Col1059)) = " & _Var_Nserial_Prs
                             End If
 
@@ -239,9 +245,10 @@ Public Class FrmProccessInputTable
                         BgrWMain.ReportProgress(MainCounter, Dt1.Rows.Count)
                     End While
                 End If
-                ' Only stage two decides the result. If stage two finds no duplicates, 0 equals 0
-                ' and the result is True.
-                e.Result = (MainCounter = Dt1.Rows.Count)
+                ' Both stages decide the result. If a stage finds no duplicates, 0 equals 0
+                ' and that stage counts as successful.
+                e.Cancel = BgrWMain.CancellationPending
+                e.Result = StageOneOk And (MainCounter = Dt1.Rows.Count)
 
         End Select
     End Sub
@@ -258,7 +265,7 @@ Public Class FrmProccessInputTable
     End Sub
 
     Private Sub BgrWMain_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BgrWMain.RunWorkerCompleted
-        ' When the worker ends with an error, DialogResult is left unchanged. When it succeeds
+        ' When the worker ends with an error, the caller gets Abort. When it succeeds
         ' with fewer deletes than groups, the caller gets Retry.
         If e.Cancelled = True Then
             Call MsgBox("عملیات توسط كاربر لغو گردید", MsgBoxStyle.Critical, "هشدار")
@@ -266,7 +273,8 @@ Public Class FrmProccessInputTable
             Me.DialogResult = Windows.Forms.DialogResult.Cancel
         ElseIf Not IsNothing(e.Error) Then
             BgrWMain.CancelAsync()
-            Call MsgBox(e.Error, MsgBoxStyle.Critical, "خطا")
+            Call MsgBox(e.Error.Message, MsgBoxStyle.Critical, "خطا")
+            Me.DialogResult = Windows.Forms.DialogResult.Abort
         ElseIf e.Result Then
             Me.DialogResult = Windows.Forms.DialogResult.OK
         Else
