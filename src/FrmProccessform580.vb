@@ -155,7 +155,7 @@ Public Class FrmProccessform580
         Dim TbFour As ClsTbFour
         Dim InfoTbFour As New ClsTbFour.InfoTable
 
-        InfoTbFour._Id_TbPrs = InfoTbFour._Id_TbPrs
+        InfoTbFour._Id_TbPrs = _Nserial_TbPrs
         InfoTbFour._Selection = ClsGlobal._Selection._By_Prs
 
         Dim ExecuteTbFour As New ClsTbFourAccess
@@ -610,6 +610,10 @@ Public Class FrmProccessform580
 
         Loop
 
+        If BgrWMain.CancellationPending Then
+            e.Cancel = True
+        End If
+
     End Sub
 
     Private Sub BgrWMain_ProgressChanged(ByVal sender As Object, ByVal e As System.ComponentModel.ProgressChangedEventArgs) Handles BgrWMain.ProgressChanged
@@ -626,7 +630,7 @@ Public Class FrmProccessform580
             Me.DialogResult = Windows.Forms.DialogResult.Cancel
         ElseIf Not IsNothing(e.Error) Then
             ' A worker exception lands here, and no parameter is stored.
-            MsgBox(e.Error, MsgBoxStyle.Critical, "خطا")
+            MsgBox(e.Error.Message, MsgBoxStyle.Critical, "خطا")
         Else
 
             Me.DialogResult = Windows.Forms.DialogResult.OK
