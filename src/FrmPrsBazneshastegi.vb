@@ -159,7 +159,7 @@ Public Class FrmPrsBazneshastegi
       Else
         GrdVares.GetRow(I).Cells(_Col_ColDanesh_TbVares).Value = False
       End If
-      GrdVares.GetRow(I).BeginEdit()
+      GrdVares.GetRow(I).EndEdit()
 
     Next
 
@@ -301,6 +301,7 @@ Public Class FrmPrsBazneshastegi
         _Frm.TxtSn.ReadOnly = True
 
         _Frm.ShowDialog()
+        _Frm.Dispose()
       End If
     End If
   End Sub
