@@ -364,7 +364,7 @@ Friend Class FrmReportOne
             Try
                 GrDexp.Export(_fs)
             Catch ex As Exception
-
+                MessageBox.Show(ex.Message)
             End Try
             ' Runs whether or not Export throws, because the catch above takes every exception.
             ' The file handle is released either way.
