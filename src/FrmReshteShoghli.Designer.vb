@@ -30,7 +30,7 @@ Partial Class FrmReshteShoghli
         Me.GrdInfo = New Janus.Windows.GridEX.GridEX
         Me.ErrKhata = New System.Windows.Forms.ErrorProvider(Me.components)
         Me.RCM = New Janus.Windows.Ribbon.RibbonContextMenu(Me.components)
-        Me.BtnNew = New Janus.Windows.Ribbon.LabelCommand
+        Me.BtnNew = New Janus.Windows.Ribbon.ButtonCommand
         Me.BtnEdit = New Janus.Windows.Ribbon.ButtonCommand
         CType(Me.OfficeFormAdorner1, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.UiGroupBox1, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -132,6 +132,6 @@ Partial Class FrmReshteShoghli
     Friend WithEvents ErrKhata As System.Windows.Forms.ErrorProvider
     Friend WithEvents GrdInfo As Janus.Windows.GridEX.GridEX
     Friend WithEvents RCM As Janus.Windows.Ribbon.RibbonContextMenu
-    Friend WithEvents BtnNew As Janus.Windows.Ribbon.LabelCommand
+    Friend WithEvents BtnNew As Janus.Windows.Ribbon.ButtonCommand
     Friend WithEvents BtnEdit As Janus.Windows.Ribbon.ButtonCommand
 End Class
