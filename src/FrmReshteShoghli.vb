@@ -31,9 +31,10 @@ Public Class FrmReshteShoghli
             Dim searchInfo As New ClsTbReshteShoghliData.InfoTable
             searchInfo._Code_TbReshteShoghli = info._Code_TbReshteShoghli
             Dim access As New ClsTbReshteShoghliAccess
-            ' A code stored once is accepted, because a row being updated is already stored under
-            ' its own code. Only two or more stored matches are reported as a duplicate.
-            If access._Search_ClsTbReshteShoghliData(searchInfo, ClsGlobal._TypeDataBase.None, "").Rows.Count > 1 Then
+            ' A code stored once is accepted only when it belongs to this same row (same ID), as
+            ' for a row being updated. Any other stored match is reported as a duplicate.
+            Dim found As DataTable = access._Search_ClsTbReshteShoghliData(searchInfo, ClsGlobal._TypeDataBase.None, "")
+            If found.Rows.Count > 1 Or (found.Rows.Count = 1 AndAlso Convert.ToString(found.Rows(0)("ID_TbReshteShoghli")) <> Convert.ToString(info._ID_TbReshteShoghli)) Then
                 MsgBox(" کد پست تکراری می باشد", MsgBoxStyle.Critical)
                 ret = False
             End If
@@ -121,34 +122,33 @@ Public Class FrmReshteShoghli
     End Sub
     Private Sub GrdInfo_ApplyingFilter(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles GrdInfo.ApplyingFilter
         Dim condition, filter As New Janus.Windows.GridEX.GridEXFilterCondition
-        ' Each filled filter cell adds one Like condition. Only the first one is joined with And;
-        ' the rest are joined with Or, so a row is shown if it matches any filled cell. For
-        ' example, a code of 12 and a title of x show rows whose code is like 12 or whose title is
-        ' like x.
+        ' Each filled filter cell adds one Like condition. All of them are joined with And, so a
+        ' row is shown only if it matches every filled cell. For example, a code of 12 and a title
+        ' of x show rows whose code is like 12 and whose title is like x.
         For Each _col As Janus.Windows.GridEX.GridEXColumn In GrdInfo.RootTable.Columns
 
-            If IsNothing(GrdInfo.FilterRow.Cells(_col).Value) = False And IsNothing(GrdInfo.FilterRow.Cells(_col).Value) = False Then
+            If IsNothing(GrdInfo.FilterRow.Cells(_col).Value) = False And IsDBNull(GrdInfo.FilterRow.Cells(_col).Value) = False Then
                 Select Case _col.FilterEditType
                     Case Janus.Windows.GridEX.FilterEditType.NumericUpDown
                         condition = New Janus.Windows.GridEX.GridEXFilterCondition(_col, Janus.Windows.GridEX.ConditionOperator.Like, ClsGlobal._FixFarsi(GrdInfo.FilterRow.Cells(_col).Text))
                         If filter.Conditions.Count = 0 Then
                             filter.AddCondition(Janus.Windows.GridEX.LogicalOperator.And, condition)
                         Else
-                            filter.AddCondition(Janus.Windows.GridEX.LogicalOperator.Or, condition)
+                            filter.AddCondition(Janus.Windows.GridEX.LogicalOperator.And, condition)
                         End If
                     Case Janus.Windows.GridEX.FilterEditType.TextBox
                         condition = New Janus.Windows.GridEX.GridEXFilterCondition(_col, Janus.Windows.GridEX.ConditionOperator.Like, ClsGlobal._FixFarsi(GrdInfo.FilterRow.Cells(_col).Text))
                         If filter.Conditions.Count = 0 Then
                             filter.AddCondition(Janus.Windows.GridEX.LogicalOperator.And, condition)
                         Else
-                            filter.AddCondition(Janus.Windows.GridEX.LogicalOperator.Or, condition)
+                            filter.AddCondition(Janus.Windows.GridEX.LogicalOperator.And, condition)
                         End If
                     Case Else
                         condition = New Janus.Windows.GridEX.GridEXFilterCondition(_col, Janus.Windows.GridEX.ConditionOperator.Like, ClsGlobal._FixFarsi(GrdInfo.FilterRow.Cells(_col).Text))
                         If filter.Conditions.Count = 0 Then
                             filter.AddCondition(Janus.Windows.GridEX.LogicalOperator.And, condition)
                         Else
-                            filter.AddCondition(Janus.Windows.GridEX.LogicalOperator.Or, condition)
+                            filter.AddCondition(Janus.Windows.GridEX.LogicalOperator.And, condition)
                         End If
                 End Select
 
@@ -157,6 +157,7 @@ Public Class FrmReshteShoghli
         Next
         ' This replaces the grid's own filter with the condition built above.
         GrdInfo.RootTable.FilterCondition = filter
+        e.Cancel = True
     End Sub
 
 
