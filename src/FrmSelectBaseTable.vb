@@ -741,8 +741,9 @@ Public Class FrmSelectBaseTable
                 Case FilterEditType.Combo
                     ' Every visible column added in _Intialize is a Combo column, so text typed by
                     ' the user takes this branch. The cell's Text, not its Value, is normalised
-                    ' with _FixFarsi_Hokm. A condition is added here whether or not the cell holds
-                    ' any text.
+                    ' with _FixFarsi_Hokm. A condition is added here only when the cell holds
+                    ' some text.
+                    If Not String.IsNullOrEmpty(GrdInfo.FilterRow.Cells(col).Text) Then
                     fx = New Janus.Windows.GridEX.GridEXFilterCondition(col, ConditionOperator.Contains, _FixFarsi_Hokm(GrdInfo.FilterRow.Cells(col).Text))
                     ' The group starts empty. The first condition takes And because nothing comes
                     ' before it, and every later condition joins with Or.
@@ -751,10 +752,11 @@ Public Class FrmSelectBaseTable
                     Else
                         fxGroup.AddCondition(LogicalOperator.Or, fx)
                     End If
+                    End If
                 ' The TextBox and Else branches behave the same way: they normalise with _FixFarsi
                 ' and add a condition only when the cell has a value.
                 Case FilterEditType.TextBox
-                    If Not IsNothing(GrdInfo.FilterRow.Cells(col).Value) And Not IsNothing(GrdInfo.FilterRow.Cells(col).Value) Then
+                    If Not IsNothing(GrdInfo.FilterRow.Cells(col).Value) And Not IsDBNull(GrdInfo.FilterRow.Cells(col).Value) Then
                         fx = New Janus.Windows.GridEX.GridEXFilterCondition(col, ConditionOperator.Contains, _FixFarsi(GrdInfo.FilterRow.Cells(col).Text))
                         If fxGroup.Conditions.Count = 0 Then
                             fxGroup.AddCondition(LogicalOperator.And, fx)
@@ -763,7 +765,7 @@ Public Class FrmSelectBaseTable
                         End If
                     End If
                 Case Else
-                    If Not IsNothing(GrdInfo.FilterRow.Cells(col).Value) And Not IsNothing(GrdInfo.FilterRow.Cells(col).Value) Then
+                    If Not IsNothing(GrdInfo.FilterRow.Cells(col).Value) And Not IsDBNull(GrdInfo.FilterRow.Cells(col).Value) Then
                         fx = New Janus.Windows.GridEX.GridEXFilterCondition(col, ConditionOperator.Contains, _FixFarsi(GrdInfo.FilterRow.Cells(col).Text))
                         If fxGroup.Conditions.Count = 0 Then
                             fxGroup.AddCondition(LogicalOperator.And, fx)
@@ -775,7 +777,8 @@ Public Class FrmSelectBaseTable
         Next
         ' Assigned once, after every column has been visited, so the whole group replaces the
         ' previous filter in a single step.
-        GrdInfo.RootTable.FilterCondition = fxGroup
+        GrdInfo.RootTable.FilterCondition = If(fxGroup.Conditions.Count = 0, Nothing, fxGroup)
+        e.Cancel = True
     End Sub
 
     Private Sub GrdInfo_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles GrdInfo.KeyPress
