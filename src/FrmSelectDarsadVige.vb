@@ -38,6 +38,14 @@ Public Class FrmSelectDarsadVige
                         Me.Size = New Size(Me.Width, Me.Height - (RdoDarsadThree.Height + 7) * 2)
                         RdoDarsadTwo.Text = _Lst_Value.Item(1) & " درصد "
                         RdoDarsadOne.Text = _Lst_Value.Item(0) & " درصد "
+                    Else
+                        RdoDarsadFive.Visible = False
+                        RdoDarsadFour.Visible = False
+                        RdoDarsadThree.Visible = False
+                        RdoDarsadTwo.Visible = False
+                        ' Three hidden rows shrink the form by (18 + 7) * 3 = 75 pixels.
+                        Me.Size = New Size(Me.Width, Me.Height - (RdoDarsadTwo.Height + 7) * 3)
+                        RdoDarsadOne.Text = _Lst_Value.Item(0) & " درصد "
                     End If
 
                 End If
