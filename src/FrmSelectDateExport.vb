@@ -34,6 +34,7 @@ Public Class FrmSelectDateExport
             End If
         ElseIf RdoDtEjra.Checked = True Then 'Ejra
             Dim Vr = Validate_Date(txtDtStartEjra.Text, "", _TypeHokm_Bazneshastehi580._Shaghel)
+            Dim StartValid As Boolean = (Vr = ValidationResult.Valid)
             If Vr <> ValidationResult.Valid Then
                 Err.SetError(txtDtStartEjra, Get_Msg_Validation(Vr, "", ""))
                 DialogResult = Windows.Forms.DialogResult.Retry
@@ -47,7 +48,7 @@ Public Class FrmSelectDateExport
             If Vr <> ValidationResult.Valid Then
                 Err.SetError(txtDtEndEjra, Get_Msg_Validation(Vr, "", ""))
                 DialogResult = Windows.Forms.DialogResult.Retry
-            ElseIf (txtDtEndEjra.Text.Substring(0, 4) * 10000 + txtDtEndEjra.Text.Substring(5, 2) * 100 + txtDtEndEjra.Text.Substring(8, 2)) < (txtDtStartEjra.Text.Substring(0, 4) * 10000 + txtDtStartEjra.Text.Substring(5, 2) * 100 + txtDtStartEjra.Text.Substring(8, 2)) Then
+            ElseIf StartValid AndAlso (txtDtEndEjra.Text.Substring(0, 4) * 10000 + txtDtEndEjra.Text.Substring(5, 2) * 100 + txtDtEndEjra.Text.Substring(8, 2)) < (txtDtStartEjra.Text.Substring(0, 4) * 10000 + txtDtStartEjra.Text.Substring(5, 2) * 100 + txtDtStartEjra.Text.Substring(8, 2)) Then
                 Err.SetError(txtDtEndEjra, "تاریخ پایان نباید قبل از تاریخ شروع باشد.")
                 DialogResult = Windows.Forms.DialogResult.Retry
             ElseIf txtDtEndEjra.Text.Substring(0, 4) < 1399 Then
@@ -56,6 +57,7 @@ Public Class FrmSelectDateExport
             End If
         ElseIf RdoDtSodor.Checked = True Then 'Sodor
             Dim Vr = Validate_Date(txtDtStartSodor.Text, "", _TypeHokm_Bazneshastehi580._Shaghel)
+            Dim StartValid As Boolean = (Vr = ValidationResult.Valid)
             If Vr <> ValidationResult.Valid Then
                 Err.SetError(txtDtStartSodor, Get_Msg_Validation(Vr, "", ""))
                 DialogResult = Windows.Forms.DialogResult.Retry
@@ -67,7 +69,7 @@ Public Class FrmSelectDateExport
             If Vr <> ValidationResult.Valid Then
                 Err.SetError(txtDtEndSodor, Get_Msg_Validation(Vr, "", ""))
                 DialogResult = Windows.Forms.DialogResult.Retry
-            ElseIf (txtDtEndSodor.Text.Substring(0, 4) * 10000 + txtDtEndSodor.Text.Substring(5, 2) * 100 + 10000 + txtDtEndSodor.Text.Substring(8, 2)) < (txtDtStartSodor.Text.Substring(0, 4) * 10000 + txtDtStartSodor.Text.Substring(5, 2) * 100 + 10000 + txtDtStartSodor.Text.Substring(8, 2)) Then
+            ElseIf StartValid AndAlso (txtDtEndSodor.Text.Substring(0, 4) * 10000 + txtDtEndSodor.Text.Substring(5, 2) * 100 + 10000 + txtDtEndSodor.Text.Substring(8, 2)) < (txtDtStartSodor.Text.Substring(0, 4) * 10000 + txtDtStartSodor.Text.Substring(5, 2) * 100 + 10000 + txtDtStartSodor.Text.Substring(8, 2)) Then
                 Err.SetError(txtDtEndSodor, "تاریخ پایان نباید قبل از تاریخ شروع باشد.")
                 DialogResult = Windows.Forms.DialogResult.Retry
             ElseIf txtDtEndSodor.Text.Substring(0, 4) < 1399 Then
