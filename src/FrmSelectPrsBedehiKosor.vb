@@ -32,6 +32,7 @@ Public Class FrmSelectPrsBedehiKosor
                 Me.Err.SetError(Me.TxtCode, ClsGlobal.Get_Msg_Validation(ClsGlobal.ValidationResult.InVaild, "", ""))
                 ' Reset so a failed search never leaves zero or several rows behind.
                 objClsPrs = New ClsPrs
+                TxtName.Text = String.Empty
             Else
                 ' DBNull parts become empty strings, so a missing family name still gives the name
                 ' followed by a space.
@@ -73,6 +74,7 @@ Public Class FrmSelectPrsBedehiKosor
             FrmP.TxtCmeli.Text = IIf(IsDBNull(objClsPrs.Rows(0).Item("CMeli")), String.Empty, objClsPrs.Rows(0).Item("CMeli"))
 
             FrmP.ShowDialog()
+            FrmP.Dispose()
         End If
     End Sub
 
