@@ -167,8 +167,8 @@ Public Class FrmSelectPrsJanus
         If Not IsDBNull(GrdInfo.CurrentRow) And Not IsNothing(GrdInfo.CurrentRow) Then
             If GrdInfo.CurrentRow.RowType = RowType.Record Then
 
-                ' Types that Load handles but this Select omits, such as HokmValid, HokmPish or
-                ' ExistAllTypeHokm_Pish, leave the dialog open with no action.
+                ' Types that Load handles but this Select omits leave the dialog open with no
+                ' action.
                 Select Case _SelectedType
 
                     Case ClsPrs._SelectedType.Form580All, ClsPrs._SelectedType.FormViewPrs, _
@@ -178,7 +178,14 @@ Public Class FrmSelectPrsJanus
                          ClsPrs._SelectedType.SodorNehzat, _
                          ClsPrs._SelectedType.FormBedehiKosorAll, ClsPrs._SelectedType.Form580Exist, _
                          ClsPrs._SelectedType.ViewAllTypeHokm, _
-                         ClsPrs._SelectedType.ExistAllTypeHokm, ClsPrs._SelectedType.ExistAllTypeHokm_OK
+                         ClsPrs._SelectedType.ExistAllTypeHokm, ClsPrs._SelectedType.ExistAllTypeHokm_OK, _
+                         ClsPrs._SelectedType.HokmValid, ClsPrs._SelectedType.HokmPish, _
+                         ClsPrs._SelectedType.ExistAllTypeHokm_Pish, _
+                         ClsPrs._SelectedType.FormBedehiKosor_Erfaghi_Janbazazan, _
+                         ClsPrs._SelectedType.FormBedehiKosor_Erfaghi_Razmande, _
+                         ClsPrs._SelectedType.FormBedehiKosor_Erfaghi_Estesnaii, _
+                         ClsPrs._SelectedType.FormBedehiKosor_Hagh_Tadris, _
+                         ClsPrs._SelectedType.FormBedehiKosor_GhirRasmi
 
                         ' The caller reads the chosen person from the grid after OK. Nothing is
                         ' passed back through the fields.
@@ -213,7 +220,7 @@ Public Class FrmSelectPrsJanus
                         Dim _Info = New ClsHokmPrintView.infoTable
                         _Info._Id_TbPrs = IIf(IsDBNull(GrdInfo.CurrentRow.Cells("ID_TbPrs").Value), 0, GrdInfo.CurrentRow.Cells("ID_TbPrs").Value)
                         Dim FrmHokm = New FrmPrintHokm
-                        FrmHokm._TypePrint = FrmPrintHokm._State.DeleteHokmValid
+                        FrmHokm._TypePrint = FrmPrintHokm._State.PrintHokmAll
                         FrmHokm._IS_AFour = _IS_AFour
                         _Info._State = ClsGlobal._StateHokm._New
                         ' The print form's grid is filled here with this person's decrees in the
@@ -361,7 +368,7 @@ Public Class FrmSelectPrsJanus
         Dim _GroupedFilterCondition As New GridEXFilterCondition
 
         For Each _item As GridEXColumn In GrdInfo.RootTable.Columns
-            If Not IsNothing(GrdInfo.FilterRow.Cells(_item).Value) And Not IsNothing(GrdInfo.FilterRow.Cells(_item).Value) Then
+            If Not IsNothing(GrdInfo.FilterRow.Cells(_item).Value) And Not IsDBNull(GrdInfo.FilterRow.Cells(_item).Value) Then
                 Select Case _item.FilterEditType
                     Case FilterEditType.TextBox
                         ' The compared value goes through _FixFarsi while the raw text is kept as
@@ -385,6 +392,7 @@ Public Class FrmSelectPrsJanus
         Next
         ' If every filter cell is empty, the group has no conditions.
         GrdInfo.RootTable.FilterCondition = _GroupedFilterCondition
+        e.Cancel = True
 
     End Sub
 End Class
