@@ -15,6 +15,8 @@ Public Class FrmSelectPrsSimpleJanus
                 ' Null name parts become empty, so a record with neither still shows a single
                 ' space.
                 TxtName.Text = IIf(IsDBNull(Tb.Rows(0)("Name")), String.Empty, Tb.Rows(0)("Name")) + " " + IIf(IsDBNull(Tb.Rows(0)("Family")), String.Empty, Tb.Rows(0)("Family"))
+            Else
+                TxtName.Text = String.Empty
             End If
         Else
             TxtName.Text = String.Empty
