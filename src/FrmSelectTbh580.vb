@@ -67,7 +67,7 @@ Public Class FrmSelectTbh580
     Private Sub BtnOk_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BtnOk.Click
         Select Case _Form_State
             Case ClsGlobal._state._Delete
-                If Not IsDBNull(GrdInfo.CurrentRow) And Not IsDBNull(GrdInfo.CurrentRow.Cells("ID_TbH580").Value) Then
+                If Not IsNothing(GrdInfo.CurrentRow) AndAlso Not IsDBNull(GrdInfo.CurrentRow.Cells("ID_TbH580").Value) Then
                     If _Validtion_Delete() Then
                         Dim Sdata As New ClsTbH580Data.InfoTable
                         Sdata._ID_TbH580 = CLng(GrdInfo.CurrentRow.Cells("ID_TbH580").Value)
@@ -160,7 +160,7 @@ Public Class FrmSelectTbh580
         Dim Ufc0 As New GridEXFilterCondition
         For Each gridexcolumn As GridEXColumn In GrdInfo.RootTable.Columns
 
-            If Not IsNothing(GrdInfo.FilterRow.Cells(gridexcolumn).Value) And Not IsNothing(GrdInfo.FilterRow.Cells(gridexcolumn).Value) Then
+            If Not IsNothing(GrdInfo.FilterRow.Cells(gridexcolumn).Value) And Not IsDBNull(GrdInfo.FilterRow.Cells(gridexcolumn).Value) Then
 
                 Select Case gridexcolumn.FilterEditType
 
@@ -185,5 +185,6 @@ Public Class FrmSelectTbh580
         Next
         ' This replaces the grid's own filter for the root table with the one built above.
         GrdInfo.RootTable.FilterCondition = Ufc0
+        e.Cancel = True
     End Sub
 End Class
