@@ -24,7 +24,7 @@ Partial Public Class FrmSelectViewAllForm
                         ' Only one message is ever shown. The first failing check sets Flag to
                         ' False and the remaining date checks are in the Else branch, so they do
                         ' not run. A null Jensiat is treated as Mard when picking the title.
-                        MsgBox("تاریخ اجرا رویداد " + IIf(IsDBNull(Me.GrdInfo.CurrentRow.Cells("Type_Event").Value), "1300/01/01", Me.GrdInfo.CurrentRow.Cells("Type_Event").Value) + " مربوط به " + IIf(IIf(IsDBNull(Me.GrdInfo.CurrentRow.Cells("Jensiat").Value), ClsGlobal._Jensiat.Mard, Me.GrdInfo.CurrentRow.Cells("Jensiat").Value) = ClsGlobal._Jensiat.Mard, " آقای ", " خانم ") + IIf(IsDBNull(Me.GrdInfo.CurrentRow.Cells("Name").Value), "", Me.GrdInfo.CurrentRow.Cells("Name").Value) + " " + IIf(IsDBNull(Me.GrdInfo.CurrentRow.Cells("Family").Value), "", Me.GrdInfo.CurrentRow.Cells("Family").Value) + " نامعتبر است ", vbOKOnly + vbCritical, "")
+                        MsgBox("تاریخ اجرا رویداد " + CStr(IIf(IsDBNull(Me.GrdInfo.CurrentRow.Cells("Type_Event").Value), "1300/01/01", Me.GrdInfo.CurrentRow.Cells("Type_Event").Value)) + " مربوط به " + IIf(IIf(IsDBNull(Me.GrdInfo.CurrentRow.Cells("Jensiat").Value), ClsGlobal._Jensiat.Mard, Me.GrdInfo.CurrentRow.Cells("Jensiat").Value) = ClsGlobal._Jensiat.Mard, " آقای ", " خانم ") + IIf(IsDBNull(Me.GrdInfo.CurrentRow.Cells("Name").Value), "", Me.GrdInfo.CurrentRow.Cells("Name").Value) + " " + IIf(IsDBNull(Me.GrdInfo.CurrentRow.Cells("Family").Value), "", Me.GrdInfo.CurrentRow.Cells("Family").Value) + " نامعتبر است ", vbOKOnly + vbCritical, "")
                         Flag = False
 
                     Else
