@@ -41,7 +41,7 @@ Partial Public Class FrmSelectViewAllForm
         ' joined with And and later ones with Or, so a row matches when any filled cell matches.
         ' Columns with other filter edit types are skipped.
         For Each clm As GridEXColumn In GrdInfo.RootTable.Columns
-            If Not IsNothing(GrdInfo.FilterRow.Cells(clm).Value) And Not IsNothing(GrdInfo.FilterRow.Cells(clm).Value) Then
+            If Not IsNothing(GrdInfo.FilterRow.Cells(clm).Value) And Not IsDBNull(GrdInfo.FilterRow.Cells(clm).Value) Then
                 Select Case clm.FilterEditType
                     Case FilterEditType.Combo
                         ' The condition compares against the _FixFarsi form of the typed text,
@@ -64,6 +64,7 @@ Partial Public Class FrmSelectViewAllForm
         Next
         ' This replaces any earlier filter rather than adding to it.
         GrdInfo.RootTable.FilterCondition = cnd2
+        e.Cancel = True
 
     End Sub
 
