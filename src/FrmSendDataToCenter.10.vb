@@ -3,7 +3,7 @@ Partial Public Class FrmSendDataToCenter
 
     ''' <summary>
     ''' Copies the confirmed retirement-decree records of one employee, read under the sending
-    ''' serial and written under the receiving serial. Returns False when the last write made fails.
+    ''' serial and written under the receiving serial. Returns False when any write made fails.
     ''' </summary>
     Public Function _Modify_TbHokmBazneshastegiConfirmedData(ByVal _Var_NSerial_Prs_Send As Long, ByVal _Var_NSerial_Prs_Receive As Long) As Boolean
 
@@ -69,7 +69,7 @@ Partial Public Class FrmSendDataToCenter
                     If IsNumeric(R.Item("Course")) Then
                         _DataView.RowFilter = "Id_Domain=" & R.Item("Course")
                     Else
-                        _DataView.RowFilter = "Name_Domain=" & _FixFarsi(CStr(R.Item("Course")))
+                        _DataView.RowFilter = "Name_Domain='" & Replace(_FixFarsi(CStr(R.Item("Course"))), "'", "''") & "'"
                     End If
                     If _DataView.Count = 1 Then
                         _Info._Course = _DataView(0).Item("Id_Domain")
@@ -151,7 +151,7 @@ Partial Public Class FrmSendDataToCenter
                     If IsNumeric(R.Item("Rank")) Then
                         _DataView.RowFilter = "Id_Domain=" & R.Item("Rank")
                     Else
-                        _DataView.RowFilter = "Name_Domain=" & _FixFarsi(CStr(R.Item("Rank")))
+                        _DataView.RowFilter = "Name_Domain='" & Replace(_FixFarsi(CStr(R.Item("Rank"))), "'", "''") & "'"
                     End If
                     If _DataView.Count = 1 Then
                         _Info._Rank = _DataView(0).Item("Id_Domain")
@@ -163,7 +163,7 @@ Partial Public Class FrmSendDataToCenter
                     If IsNumeric(R.Item("Raste_TbItemHokmBazneshastegiConfirmed")) Then
                         _DataView.RowFilter = "Id_Domain=" & R.Item("Raste_TbItemHokmBazneshastegiConfirmed")
                     Else
-                        _DataView.RowFilter = "Name_Domain=" & _FixFarsi(CStr(R.Item("Raste_TbItemHokmBazneshastegiConfirmed")))
+                        _DataView.RowFilter = "Name_Domain='" & Replace(_FixFarsi(CStr(R.Item("Raste_TbItemHokmBazneshastegiConfirmed"))), "'", "''") & "'"
                     End If
                     If _DataView.Count = 1 Then
                         _Info._Raste_TbItemHokmBazneshastegiConfirmed = _DataView(0).Item("Id_Domain")
@@ -181,7 +181,7 @@ Partial Public Class FrmSendDataToCenter
                     If IsNumeric(R.Item("RotbeHerfei")) Then
                         _DataView.RowFilter = "Id_Domain=" & R.Item("RotbeHerfei")
                     Else
-                        _DataView.RowFilter = "Name_Domain=" & _FixFarsi(CStr(R.Item("RotbeHerfei")))
+                        _DataView.RowFilter = "Name_Domain='" & Replace(_FixFarsi(CStr(R.Item("RotbeHerfei"))), "'", "''") & "'"
                     End If
                     If _DataView.Count = 1 Then
                         _Info._RotbeHerfei = _DataView(0).Item("Id_Domain")
@@ -193,7 +193,7 @@ Partial Public Class FrmSendDataToCenter
                     If IsNumeric(R.Item("RotbehShoghli")) Then
                         _DataView.RowFilter = "Id_Domain=" & R.Item("RotbehShoghli")
                     Else
-                        _DataView.RowFilter = "Name_Domain=" & _FixFarsi(CStr(R.Item("RotbehShoghli")))
+                        _DataView.RowFilter = "Name_Domain='" & Replace(_FixFarsi(CStr(R.Item("RotbehShoghli"))), "'", "''") & "'"
                     End If
                     If _DataView.Count = 1 Then
                         _Info._RotbehShoghli = _DataView(0).Item("Id_Domain")
@@ -208,7 +208,7 @@ Partial Public Class FrmSendDataToCenter
                         If IsNumeric(R.Item("RotbehShoghli")) Then
                             _DataView.RowFilter = "Id_Domain=" & R.Item("RotbehShoghli")
                         Else
-                            _DataView.RowFilter = "Name_Domain=" & _FixFarsi(CStr(R.Item("RotbehShoghli")))
+                            _DataView.RowFilter = "Name_Domain='" & Replace(_FixFarsi(CStr(R.Item("RotbehShoghli"))), "'", "''") & "'"
                         End If
                         If _DataView.Count = 1 Then
                             _Info._RotbehShoghli = _DataView(0).Item("Id_Domain") - ClsGlobal._Num_Rotbe
@@ -223,7 +223,7 @@ Partial Public Class FrmSendDataToCenter
                     If IsNumeric(R.Item("PerfectTalent")) Then
                         _DataView.RowFilter = "Id_Domain=" & R.Item("PerfectTalent")
                     Else
-                        _DataView.RowFilter = "Name_Domain=" & _FixFarsi(CStr(R.Item("PerfectTalent")))
+                        _DataView.RowFilter = "Name_Domain='" & Replace(_FixFarsi(CStr(R.Item("PerfectTalent"))), "'", "''") & "'"
                     End If
                     If _DataView.Count = 1 Then
                         _Info._PerfectTalent = _DataView(0).Item("Id_Domain")
@@ -332,7 +332,7 @@ Partial Public Class FrmSendDataToCenter
                     If IsNumeric(R.Item("TypeEstekhdam_TbItemHokmBazneshastegiConfirmed")) Then
                         _DataView.RowFilter = "Id_Domain=" & R.Item("TypeEstekhdam_TbItemHokmBazneshastegiConfirmed")
                     Else
-                        _DataView.RowFilter = "Name_Domain=" & _FixFarsi(CStr(R.Item("TypeEstekhdam_TbItemHokmBazneshastegiConfirmed")))
+                        _DataView.RowFilter = "Name_Domain='" & Replace(_FixFarsi(CStr(R.Item("TypeEstekhdam_TbItemHokmBazneshastegiConfirmed"))), "'", "''") & "'"
                     End If
                     If _DataView.Count = 1 Then
                         _Info._TypeEstekhdam_TbItemHokmBazneshastegiConfirmed = _DataView(0).Item("Id_Domain")
@@ -344,7 +344,7 @@ Partial Public Class FrmSendDataToCenter
                     If IsNumeric(R.Item("TypeIsar_TbItemHokmBazneshastegiConfirmed")) Then
                         _DataView.RowFilter = "Id_Domain=" & R.Item("TypeIsar_TbItemHokmBazneshastegiConfirmed")
                     Else
-                        _DataView.RowFilter = "Name_Domain=" & _FixFarsi(CStr(R.Item("TypeIsar_TbItemHokmBazneshastegiConfirmed")))
+                        _DataView.RowFilter = "Name_Domain='" & Replace(_FixFarsi(CStr(R.Item("TypeIsar_TbItemHokmBazneshastegiConfirmed"))), "'", "''") & "'"
                     End If
                     If _DataView.Count = 1 Then
                         _Info._TypeIsar_TbItemHokmBazneshastegiConfirmed = _DataView(0).Item("Id_Domain")
@@ -365,9 +365,9 @@ Partial Public Class FrmSendDataToCenter
                     End If
 
                     Dim _Tb As New ClsTbHokmBazneshastegiConfirmedAccess
-                    ' _Insert returns -1 on failure. _Bl_Return holds the result of the most
-                    ' recent write only.
-                    _Bl_Return = Not (_Tb._Insert(_Info, ClsGlobal._TypeDataBase.Send, _StrPath) = -1)
+                    ' _Insert returns -1 on failure. _Bl_Return turns False at the first failed
+                    ' write and stays so.
+                    _Bl_Return = Not (_Tb._Insert(_Info, ClsGlobal._TypeDataBase.Send, _StrPath) = -1) And _Bl_Return
 
                 Else
 
@@ -400,13 +400,13 @@ Partial Public Class FrmSendDataToCenter
                         ' A null record ID in the matched row is passed to _Update as 0.
                         _Info._ID_TbHokmBazneshastegiConfirmed_ForForm580 = IIf(IsDBNull(_Result_Search.Rows(0).Item("ID_TbHokmBazneshastegiConfirmed_ForForm580")), 0, _Result_Search.Rows(0).Item("ID_TbHokmBazneshastegiConfirmed_ForForm580"))
                         Dim _tb As New ClsTbHokmBazneshastegiConfirmedAccess
-                        _Bl_Return = _tb._Update(_Info, IIf(_Current_DataBase = ClsGlobal._TypeDataBase.Network Or _Current_DataBase = ClsGlobal._TypeDataBase.Local_SqlExperss, ClsGlobal._TypeDataBase.None, ClsGlobal._TypeDataBase.FromTemp), "")
+                        _Bl_Return = _tb._Update(_Info, IIf(_Current_DataBase = ClsGlobal._TypeDataBase.Network Or _Current_DataBase = ClsGlobal._TypeDataBase.Local_SqlExperss, ClsGlobal._TypeDataBase.None, ClsGlobal._TypeDataBase.FromTemp), "") And _Bl_Return
 
                     ElseIf _Result_Search.Rows.Count = 0 Then
 
                         Dim _Tb As New ClsTbHokmBazneshastegiConfirmedAccess
 
-                        _Bl_Return = Not (_Tb._Insert(_Info, IIf(_Current_DataBase = ClsGlobal._TypeDataBase.Network Or _Current_DataBase = ClsGlobal._TypeDataBase.Local_SqlExperss, ClsGlobal._TypeDataBase.None, ClsGlobal._TypeDataBase.FromTemp), "") = -1)
+                        _Bl_Return = Not (_Tb._Insert(_Info, IIf(_Current_DataBase = ClsGlobal._TypeDataBase.Network Or _Current_DataBase = ClsGlobal._TypeDataBase.Local_SqlExperss, ClsGlobal._TypeDataBase.None, ClsGlobal._TypeDataBase.FromTemp), "") = -1) And _Bl_Return
 
                     End If
 
