@@ -8,8 +8,8 @@ Partial Public Class FrmSendDataToCenter
     ''' تغییر وضعیت رکوردها
     ''' </summary>
     Public Function _Modify_TbInputHeaderAllHokm(ByVal _Var_NSerial_Prs_Send As Long, ByVal _Var_NSerial_Prs_Receive As Long) As Boolean
-        ' Sends or receives the decree header rows of one person. The result reflects the last row
-        ' processed, and it is True when no rows exist.
+        ' Sends or receives the decree header rows of one person. The result is False if any row
+        ' fails, and it is True when no rows exist.
         Dim _Ok As Boolean = True
 
         Dim _Row As DataRow
@@ -114,7 +114,7 @@ Partial Public Class FrmSendDataToCenter
 
                     Dim _Access1 As New ClsTbInputHeaderAllHokmAccess
                     ' Insert returns -1 on failure.
-                    _Ok = _Access1._Insert(_Info, ClsGlobal._TypeDataBase.Send, Me._StrPath) <> -1
+                    _Ok = (_Access1._Insert(_Info, ClsGlobal._TypeDataBase.Send, Me._StrPath) <> -1) And _Ok
 
                 Else
                     ' On receive, the person id stored in the file is replaced by the receiving
@@ -138,11 +138,11 @@ Partial Public Class FrmSendDataToCenter
                         Dim _Access2 As New ClsTbInputHeaderAllHokmAccess
                         ' The target is None for Network or Local_SqlExperss databases and
                         ' FromTemp for any other database type.
-                        _Ok = _Access2._Update(_Info, IIf(ClsGlobal._Current_DataBase = ClsGlobal._TypeDataBase.Network Or ClsGlobal._Current_DataBase = ClsGlobal._TypeDataBase.Local_SqlExperss, ClsGlobal._TypeDataBase.None, ClsGlobal._TypeDataBase.FromTemp), "")
+                        _Ok = _Access2._Update(_Info, IIf(ClsGlobal._Current_DataBase = ClsGlobal._TypeDataBase.Network Or ClsGlobal._Current_DataBase = ClsGlobal._TypeDataBase.Local_SqlExperss, ClsGlobal._TypeDataBase.None, ClsGlobal._TypeDataBase.FromTemp), "") And _Ok
 
                     ElseIf _InfoDtsearch.Rows.Count = 0 Then
                         Dim _Access2 As New ClsTbInputHeaderAllHokmAccess
-                        _Ok = _Access2._Insert(_Info, IIf(ClsGlobal._Current_DataBase = ClsGlobal._TypeDataBase.Network Or ClsGlobal._Current_DataBase = ClsGlobal._TypeDataBase.Local_SqlExperss, ClsGlobal._TypeDataBase.None, ClsGlobal._TypeDataBase.FromTemp), "") <> -1
+                        _Ok = (_Access2._Insert(_Info, IIf(ClsGlobal._Current_DataBase = ClsGlobal._TypeDataBase.Network Or ClsGlobal._Current_DataBase = ClsGlobal._TypeDataBase.Local_SqlExperss, ClsGlobal._TypeDataBase.None, ClsGlobal._TypeDataBase.FromTemp), "") <> -1) And _Ok
                     Else
                         ' More than one match leaves the row neither updated nor inserted and sets
                         ' the result to False.
@@ -220,7 +220,7 @@ Partial Public Class FrmSendDataToCenter
                     If Not IsDBNull(_Row.Item("ID_TbPrs")) Then _Info._ID_TbPrs = _Row.Item("ID_TbPrs")
 
                     Dim _Access1 As New ClsTbInputDetailAllHokmAccess
-                    _Ok = _Access1._Insert(_Info, ClsGlobal._TypeDataBase.Send, Me._StrPath) <> -1
+                    _Ok = (_Access1._Insert(_Info, ClsGlobal._TypeDataBase.Send, Me._StrPath) <> -1) And _Ok
 
                 Else
                     _Info._ID_TbPrs = _Var_NSerial_Prs_Receive
@@ -238,12 +238,12 @@ Partial Public Class FrmSendDataToCenter
                         _Info._ID_TbInputDetailAllHokm = _InfoDtsearch.Rows(0).Item("ID_TbInputDetailAllHokm")
 
                         Dim _Access2 As New ClsTbInputDetailAllHokmAccess
-                        _Ok = _Access2._Update(_Info, IIf(ClsGlobal._Current_DataBase = ClsGlobal._TypeDataBase.Network Or ClsGlobal._Current_DataBase = ClsGlobal._TypeDataBase.Local_SqlExperss, ClsGlobal._TypeDataBase.None, ClsGlobal._TypeDataBase.FromTemp), "")
+                        _Ok = _Access2._Update(_Info, IIf(ClsGlobal._Current_DataBase = ClsGlobal._TypeDataBase.Network Or ClsGlobal._Current_DataBase = ClsGlobal._TypeDataBase.Local_SqlExperss, ClsGlobal._TypeDataBase.None, ClsGlobal._TypeDataBase.FromTemp), "") And _Ok
 
                     Else
                         ' Every count other than exactly one match takes this insert path.
                         Dim _Access2 As New ClsTbInputDetailAllHokmAccess
-                        _Ok = _Access2._Insert(_Info, IIf(ClsGlobal._Current_DataBase = ClsGlobal._TypeDataBase.Network Or ClsGlobal._Current_DataBase = ClsGlobal._TypeDataBase.Local_SqlExperss, ClsGlobal._TypeDataBase.None, ClsGlobal._TypeDataBase.FromTemp), "") <> -1
+                        _Ok = (_Access2._Insert(_Info, IIf(ClsGlobal._Current_DataBase = ClsGlobal._TypeDataBase.Network Or ClsGlobal._Current_DataBase = ClsGlobal._TypeDataBase.Local_SqlExperss, ClsGlobal._TypeDataBase.None, ClsGlobal._TypeDataBase.FromTemp), "") <> -1) And _Ok
 
                     End If
                 End If
