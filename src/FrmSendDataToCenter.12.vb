@@ -9,8 +9,7 @@ Partial Public Class FrmSendDataToCenter
     ''' <summary>
     ''' Copies one staff member's rows of this table. On Send it writes them from the live database
     ''' into the transfer file. Otherwise it writes them from the transfer file into the live
-    ''' database. The return value comes from the last row written, since each row's write result
-    ''' replaces the one before.
+    ''' database. The return value is True only when every row written succeeded.
     ''' </summary>
     Public Function _Modify_TbInputRowHokm_ForForm580(ByVal _Var_NSerial_Prs_Send As Long, ByVal _Var_NSerial_Prs_Receive As Long) As Boolean
 
@@ -320,7 +319,7 @@ Partial Public Class FrmSendDataToCenter
                     End If
 
                     Dim _ClsAccess As New ClsTbInputRowHokm_ForForm580Access
-                    _Result = Not _ClsAccess._Insert(_Cls_Info, ClsGlobal._TypeDataBase.Send, _StrPath) = -1
+                    _Result = (Not _ClsAccess._Insert(_Cls_Info, ClsGlobal._TypeDataBase.Send, _StrPath) = -1) And _Result
 
                 Else
 
@@ -353,13 +352,13 @@ Partial Public Class FrmSendDataToCenter
                         ' The target is None when the current database is Network or
                         ' Local_SqlExperss, and FromTemp otherwise. _Update returns its result
                         ' directly, while _Insert signals failure with -1.
-                        _Result = _ClsAccess._Update(_Cls_Info, IIf(ClsGlobal._Current_DataBase = ClsGlobal._TypeDataBase.Network Or ClsGlobal._Current_DataBase = ClsGlobal._TypeDataBase.Local_SqlExperss, ClsGlobal._TypeDataBase.None, ClsGlobal._TypeDataBase.FromTemp), "")
+                        _Result = _ClsAccess._Update(_Cls_Info, IIf(ClsGlobal._Current_DataBase = ClsGlobal._TypeDataBase.Network Or ClsGlobal._Current_DataBase = ClsGlobal._TypeDataBase.Local_SqlExperss, ClsGlobal._TypeDataBase.None, ClsGlobal._TypeDataBase.FromTemp), "") And _Result
 
                     Else
 
                         Dim _ClsAccess As New ClsTbInputRowHokm_ForForm580Access
                         ' Uses the same database choice as the update branch above.
-                        _Result = Not _ClsAccess._Insert(_Cls_Info, IIf(ClsGlobal._Current_DataBase = ClsGlobal._TypeDataBase.Network Or ClsGlobal._Current_DataBase = ClsGlobal._TypeDataBase.Local_SqlExperss, ClsGlobal._TypeDataBase.None, ClsGlobal._TypeDataBase.FromTemp), "") = -1
+                        _Result = (Not _ClsAccess._Insert(_Cls_Info, IIf(ClsGlobal._Current_DataBase = ClsGlobal._TypeDataBase.Network Or ClsGlobal._Current_DataBase = ClsGlobal._TypeDataBase.Local_SqlExperss, ClsGlobal._TypeDataBase.None, ClsGlobal._TypeDataBase.FromTemp), "") = -1) And _Result
 
                     End If
 
