@@ -37,12 +37,12 @@ Partial Public Class FrmSendDataToCenter
                     If Not IsDBNull(row("Sal")) Then _Info._Sal = row("Sal")
                     If Not IsDBNull(row("Sharh")) Then _Info._Sharh = row("Sharh")
                     If Not IsDBNull(row("EmployeeType")) Then _Info._EmployeeType = row("EmployeeType")
-                    ' Every row overwrites _Result, so the return value reflects the last row
-                    ' written. With no rows it stays True.
+                    ' A failed row leaves _Result False for the rest of the rows. With no rows
+                    ' it stays True.
                     If _Type_DataTrasfer = ClsGlobal._TypeDataBase.Send Then
                         If Not IsDBNull(row("ID_TbPrs")) Then _Info._ID_TbPrs = row("ID_TbPrs")
                         With New ClsTbSavabegh502Access
-                            _Result = (._Insert(_Info, ClsGlobal._TypeDataBase.Send, _StrPath) <> -1)
+                            _Result = (._Insert(_Info, ClsGlobal._TypeDataBase.Send, _StrPath) <> -1) And _Result
                         End With
                     Else
                         ' Received rows are re-owned by the local person before matching, so
@@ -62,12 +62,12 @@ Partial Public Class FrmSendDataToCenter
                                     ' The write goes to the current database (None) when that
                                     ' is Network or Local_SqlExperss, and through FromTemp
                                     ' otherwise.
-                                    _Result = ._Update(_Info, IIf(ClsGlobal._Current_DataBase = ClsGlobal._TypeDataBase.Network Or ClsGlobal._Current_DataBase = ClsGlobal._TypeDataBase.Local_SqlExperss, ClsGlobal._TypeDataBase.None, ClsGlobal._TypeDataBase.FromTemp), "")
+                                    _Result = ._Update(_Info, IIf(ClsGlobal._Current_DataBase = ClsGlobal._TypeDataBase.Network Or ClsGlobal._Current_DataBase = ClsGlobal._TypeDataBase.Local_SqlExperss, ClsGlobal._TypeDataBase.None, ClsGlobal._TypeDataBase.FromTemp), "") And _Result
                                 End With
                             Else
                                 '-------Sabt Jadid-----
                                 With New ClsTbSavabegh502Access
-                                    _Result = (._Insert(_Info, IIf(ClsGlobal._Current_DataBase = ClsGlobal._TypeDataBase.Network Or ClsGlobal._Current_DataBase = ClsGlobal._TypeDataBase.Local_SqlExperss, ClsGlobal._TypeDataBase.None, ClsGlobal._TypeDataBase.FromTemp), "") <> -1)
+                                    _Result = (._Insert(_Info, IIf(ClsGlobal._Current_DataBase = ClsGlobal._TypeDataBase.Network Or ClsGlobal._Current_DataBase = ClsGlobal._TypeDataBase.Local_SqlExperss, ClsGlobal._TypeDataBase.None, ClsGlobal._TypeDataBase.FromTemp), "") <> -1) And _Result
                                 End With
                             End If
                         End With
@@ -127,7 +127,7 @@ Partial Public Class FrmSendDataToCenter
 
                     If _Type_DataTrasfer = ClsGlobal._TypeDataBase.Send Then
                         With New ClsTbTempTakafolAccess
-                            _Result = (._Insert(_InfoTable, ClsGlobal._TypeDataBase.Send, _StrPath) <> -1)
+                            _Result = (._Insert(_InfoTable, ClsGlobal._TypeDataBase.Send, _StrPath) <> -1) And _Result
                         End With
                     Else
                         ' On receive, rows are attached to this screen's person code. The
@@ -143,12 +143,12 @@ Partial Public Class FrmSendDataToCenter
                                 '-------Update
                                 _InfoTable._ID_TbTempTakafol = _DtTemp.Rows(0).Item("ID_TbTempTakafol")
                                 With New ClsTbTempTakafolAccess
-                                    _Result = ._Update(_InfoTable, ClsGlobal._TypeDataBase.None)
+                                    _Result = ._Update(_InfoTable, ClsGlobal._TypeDataBase.None) And _Result
                                 End With
                             Else
                                 '-------Sabt Jadid-----
                                 With New ClsTbTempTakafolAccess
-                                    _Result = (._Insert(_InfoTable, ClsGlobal._TypeDataBase.None, "") <> -1)
+                                    _Result = (._Insert(_InfoTable, ClsGlobal._TypeDataBase.None, "") <> -1) And _Result
                                 End With
                             End If
                         End With
@@ -181,9 +181,11 @@ Partial Public Class FrmSendDataToCenter
             With New ClsTbTempInsuranceAccess
 
 
-                ' _Current_Table and _Max_Table are not reset in this method, so the table bar
-                ' continues from the counts left by the previous stage.
+                ' _Current_Table and _Max_Table are reset here, so the table bar
+                ' counts only the rows of this stage.
                 Dim dt As ClsTbTempInsuranceData = .Search_ClsTbTempInsuranceData(_InfoTable, IIf(_Type_DataTrasfer = ClsGlobal._TypeDataBase.Send, ClsGlobal._TypeDataBase.None, _Type_DataTrasfer), IIf(_Type_DataTrasfer = ClsGlobal._TypeDataBase.Send, String.Empty, _StrPath))
+                _Current_Table = 0
+                _Max_Table = dt.Rows.Count
                 For Each row As DataRow In dt.Rows
                     _InfoTable = New ClsTbTempInsuranceData.InfoTable
                     If Not IsDBNull(row("CodeNational_TbTempInsurance")) Then _InfoTable._CodeNational_TbTempInsurance = row("CodeNational_TbTempInsurance")
@@ -199,7 +201,7 @@ Partial Public Class FrmSendDataToCenter
 
                     If _Type_DataTrasfer = ClsGlobal._TypeDataBase.Send Then
                         With New ClsTbTempInsuranceAccess
-                            _Result = (.Insert(_InfoTable, ClsGlobal._TypeDataBase.Send, _StrPath) <> -1)
+                            _Result = (.Insert(_InfoTable, ClsGlobal._TypeDataBase.Send, _StrPath) <> -1) And _Result
                         End With
                     Else
                         ' The match key is person code plus national code. Exactly one match
@@ -215,12 +217,12 @@ Partial Public Class FrmSendDataToCenter
                                 '-------Update
                                 _InfoTable._ID_TbTempInsurance = _DtTemp.Rows(0).Item("ID_TbTempInsurance")
                                 With New ClsTbTempInsuranceAccess
-                                    _Result = .Update(_InfoTable, ClsGlobal._TypeDataBase.None, "")
+                                    _Result = .Update(_InfoTable, ClsGlobal._TypeDataBase.None, "") And _Result
                                 End With
                             Else
                                 '-------Sabt Jadid-----
                                 With New ClsTbTempInsuranceAccess
-                                    _Result = (.Insert(_InfoTable, ClsGlobal._TypeDataBase.None, "") <> -1)
+                                    _Result = (.Insert(_InfoTable, ClsGlobal._TypeDataBase.None, "") <> -1) And _Result
                                 End With
                             End If
                         End With
