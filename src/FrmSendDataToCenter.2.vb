@@ -11,8 +11,8 @@ Partial Public Class FrmSendDataToCenter
     Public Function _Modify_Prs() As Boolean
 
         Dim _ID_BackUpTb_Prs As Long = -1
-        ' A serial of -1 becomes 0. The source ID is therefore never -1 from here on, and every
-        ' linked-table step receives it.
+        ' A serial of -1 becomes 0. The source ID is therefore never -1 from here on. Each
+        ' linked-table step receives the source ID of the employee being copied.
         Dim _ID_Prs_RegSource As Long = IIf(_NSerial_Prs = -1, 0, _NSerial_Prs)
         Dim _result As Boolean = True
 
@@ -180,6 +180,7 @@ Partial Public Class FrmSendDataToCenter
             ' exists. Each step can only turn _result to False, never back to True. Because IIf
             ' evaluates all its arguments, every step still runs after an earlier step has failed.
             If _result = True Then
+                _ID_Prs_RegSource = CLng(rowT.Item("ID_TbPrs"))
                 '2-Modify TbH580
                 _result = IIf(_Modify_TbH580(_ID_Prs_RegSource, _ID_BackUpTb_Prs) = False, False, _result)
 
