@@ -15,6 +15,7 @@ Partial Public Class FrmSendDataToCenter
     ''' </summary>
     Public Function _Modify_TbH580(ByVal _Var_NSerial_Prs_Send As Long, ByVal _Var_NSerial_Prs_Receive As Long) As Boolean
         Dim _Success As Boolean
+        Dim _All_Success As Boolean = True
         Dim _ID_Insert_TbH580_Receive As Long
         Dim _ID_TbH580_Send As Long
         Dim _oStruct As ClsTbH580Data.InfoTable
@@ -408,6 +409,8 @@ Partial Public Class FrmSendDataToCenter
                     _Success = IIf(_Modify_TbVares(_Var_NSerial_Prs_Send, _Var_NSerial_Prs_Receive, _ID_TbH580_Send, _ID_Insert_TbH580_Receive) = False, False, _Success)
                 End If
 
+                If Not _Success Then _All_Success = False
+
                 'Modiriat Current_Table Barname , SetProgressBarMain
                 _Current_Table = _Current_Table + 1
                 ' The first argument is a row count, not a percentage, and the maximum travels as
@@ -427,7 +430,7 @@ Partial Public Class FrmSendDataToCenter
         ' The stage advances exactly once per call, whichever branch ran.
         bgwMain.ReportProgress(_Current_Stage, _Max_Stage)
 
-        Return _Success
+        Return _Success AndAlso _All_Success
     End Function
 
 
