@@ -122,7 +122,7 @@ Partial Public Class FrmSendDataToCenter
 
                         ' An _Insert result of -1 counts as failure and any other value as
                         ' success.
-                        _Success = Not _Cls_TbFourAccess._Insert(_Obj_TbFour, ClsGlobal._TypeDataBase.Send, _StrPath) = -1
+                        _Success = _Success And Not _Cls_TbFourAccess._Insert(_Obj_TbFour, ClsGlobal._TypeDataBase.Send, _StrPath) = -1
                     Else
                         If IsDBNull(_DataRow("ID_TbFour")) = False Then
                             ' On receive, the file's own ID_TbFour becomes _ID_TbFour_Transfer,
@@ -157,10 +157,10 @@ Partial Public Class FrmSendDataToCenter
                             _Obj_TbFour._ID_TbFour = CLng(_dtTbFourInfo.Rows(0)("ID_TbFour"))
                             Dim _Cls_TbFourAccess1 As New ClsTbFourAccess()
 
-                            _Success = _Cls_TbFourAccess1._Update(_Obj_TbFour)
+                            _Success = _Success And _Cls_TbFourAccess1._Update(_Obj_TbFour)
                         Else
                             Dim _Cls_TbFourAccess2 As New ClsTbFourAccess()
-                            _Success = Not _Cls_TbFourAccess2._Insert(_Obj_TbFour, ClsGlobal._TypeDataBase.None, "") = -1
+                            _Success = _Success And Not _Cls_TbFourAccess2._Insert(_Obj_TbFour, ClsGlobal._TypeDataBase.None, "") = -1
                         End If
                     End If
                     _Current_SubTable += 1
@@ -291,7 +291,7 @@ Partial Public Class FrmSendDataToCenter
                     _Obj_TbVares._Id_TbPrs = _Var_NSerial_Prs_Send
 
                     Dim _Obj_TbVaresAccess1 As ClsTbVaresAccess = New ClsTbVaresAccess()
-                    _Success = Not _Obj_TbVaresAccess1._Insert(_Obj_TbVares, ClsGlobal._TypeDataBase.Send, _StrPath) = -1
+                    _Success = _Success And Not _Obj_TbVaresAccess1._Insert(_Obj_TbVares, ClsGlobal._TypeDataBase.Send, _StrPath) = -1
                 Else
                     If IsDBNull(_DataRow("ID_TbVares")) = False Then
                         ' The file's ID_TbVares becomes the transfer key used to find an earlier
@@ -314,10 +314,10 @@ Partial Public Class FrmSendDataToCenter
                     If _dtTbVaresInfo.Rows.Count = 1 Then
                         _Obj_TbVares._ID_TbVares = CLng(_dtTbVaresInfo.Rows(0)("ID_TbVares"))
                         Dim _Obj_TbVaresAccess2 As ClsTbVaresAccess = New ClsTbVaresAccess()
-                        _Success = _Obj_TbVaresAccess2._Update(_Obj_TbVares)
+                        _Success = _Success And _Obj_TbVaresAccess2._Update(_Obj_TbVares)
                     Else
                         Dim _Obj_TbVaresAccess2 As ClsTbVaresAccess = New ClsTbVaresAccess()
-                        _Success = Not _Obj_TbVaresAccess2._Insert(_Obj_TbVares, ClsGlobal._TypeDataBase.None, "") = -1
+                        _Success = _Success And Not _Obj_TbVaresAccess2._Insert(_Obj_TbVares, ClsGlobal._TypeDataBase.None, "") = -1
                     End If
                 End If
                 _Current_SubTable += 1
@@ -397,7 +397,7 @@ Partial Public Class FrmSendDataToCenter
                         _Obj_TbInsurance._ID_TbPrs = CLng(_DataRow("ID_TbPrs"))
                     End If
                     Dim _Obj_TbInsuranceAccess1 As ClsTbInsuranceAccess = New ClsTbInsuranceAccess()
-                    _Success = Not _Obj_TbInsuranceAccess1.Insert(_Obj_TbInsurance, ClsGlobal._TypeDataBase.Send, _StrPath) = -1
+                    _Success = _Success And Not _Obj_TbInsuranceAccess1.Insert(_Obj_TbInsurance, ClsGlobal._TypeDataBase.Send, _StrPath) = -1
                 Else
                     If IsDBNull(_DataRow("ID_TbInsurance")) = False Then
                         _Obj_TbInsurance._ID_TbInsurance_Transfer = CLng(_DataRow("ID_TbInsurance"))
@@ -416,10 +416,10 @@ Partial Public Class FrmSendDataToCenter
                     If _dtTbInsuranceDataDetail.Rows.Count = 1 Then
                         _Obj_TbInsurance._ID_TbInsurance = CLng(_dtTbInsuranceDataDetail.Rows(0)("ID_TbInsurance"))
                         Dim _Obj_TbInsuranceAccess2 As ClsTbInsuranceAccess = New ClsTbInsuranceAccess()
-                        _Success = _Obj_TbInsuranceAccess2.Update(_Obj_TbInsurance)
+                        _Success = _Success And _Obj_TbInsuranceAccess2.Update(_Obj_TbInsurance)
                     ElseIf _dtTbInsuranceDataDetail.Rows.Count = 0 Then
                         Dim _Obj_TbInsuranceAccess2 As ClsTbInsuranceAccess = New ClsTbInsuranceAccess()
-                        _Success = Not _Obj_TbInsuranceAccess2.Insert(_Obj_TbInsurance, ClsGlobal._TypeDataBase.None, "") = -1
+                        _Success = _Success And Not _Obj_TbInsuranceAccess2.Insert(_Obj_TbInsurance, ClsGlobal._TypeDataBase.None, "") = -1
                     Else
                         _Success = False
                     End If
