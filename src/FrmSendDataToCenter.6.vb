@@ -47,7 +47,7 @@ Partial Public Class FrmSendDataToCenter
                     Dim _Access_Send_Insert As New ClsTbTakafolAccess
                     ' Sent rows go to the transfer database at _StrPath; an insert returning -1
                     ' counts as failure.
-                    _Return_Result = Not (_Access_Send_Insert._Insert(_Info_Table, ClsGlobal._TypeDataBase.Send, _StrPath) = -1)
+                    _Return_Result = _Return_Result And Not (_Access_Send_Insert._Insert(_Info_Table, ClsGlobal._TypeDataBase.Send, _StrPath) = -1)
                 Else
                     ' The source row's ID is kept as the transfer ID so that the local row keeps
                     ' its own ID_TbTakafol.
@@ -72,10 +72,10 @@ Partial Public Class FrmSendDataToCenter
                         _Info_Table._ID_TbTakafol = _Info_Data_Prs_Receive.Rows(0).Item("ID_TbTakafol")
 
                         Dim _Access_Prs_Receive_Update As New ClsTbTakafolAccess
-                        _Return_Result = _Access_Prs_Receive_Update._Update(_Info_Table)
+                        _Return_Result = _Return_Result And _Access_Prs_Receive_Update._Update(_Info_Table)
                     ElseIf _Info_Data_Prs_Receive.Rows.Count = 0 Then
                         Dim _Access_Prs_Receive_Insert As New ClsTbTakafolAccess
-                        _Return_Result = Not (_Access_Prs_Receive_Insert._Insert(_Info_Table, ClsGlobal._TypeDataBase.None, "") = -1)
+                        _Return_Result = _Return_Result And Not (_Access_Prs_Receive_Insert._Insert(_Info_Table, ClsGlobal._TypeDataBase.None, "") = -1)
                     Else
                         _Return_Result = False
                     End If
