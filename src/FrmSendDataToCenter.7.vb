@@ -5,7 +5,7 @@ Partial Public Class FrmSendDataToCenter
 #Region " Prs 1 logic "
     ''' <summary>
     ''' Copies every decree row of one person between the local database and the transfer file. The
-    ''' direction is set by _Type_DataTrasfer. Returns False when the last write failed.
+    ''' direction is set by _Type_DataTrasfer. Returns False when any write failed.
     ''' </summary>
     Public Function _Modify_Hokm(ByVal _Var_NSerial_Prs_Send As Long, ByVal _Var_NSerial_Prs_Receive As Long, _
                                  ByVal _Var_NSerial_TbH580_Send As Long, ByVal _Var_NSerial_TbH580_Receive As Long) As Boolean
@@ -228,7 +228,7 @@ Partial Public Class FrmSendDataToCenter
                     Dim _Access As New ClsHokmAccess
                     ' _Insert returns -1 on failure, so any other value counts as success. _Update
                     ' below returns a Boolean directly.
-                    Continue_ = Not _Access._Insert(_Info, ClsGlobal._TypeDataBase.Send, _StrPath) = -1
+                    Continue_ = Continue_ And Not _Access._Insert(_Info, ClsGlobal._TypeDataBase.Send, _StrPath) = -1
                 Else
                     If Not IsDBNull(_Dr("Current_Parameter")) Then _Info._Current_Parameter = _Dr("Current_Parameter")
                     ' On receive, the sender's Id_TbHokm is kept only as _ID_TbHokm_Transfer. The
@@ -267,26 +267,25 @@ Partial Public Class FrmSendDataToCenter
                         _Info._Id_TbHokm = _DT_Search_Id_Tbhokm.Rows(0)("Id_TbHokm")
                         '`Update
                         Dim _Access As New ClsHokmAccess
-                        Continue_ = _Access._Update(_Info, ClsGlobal._TypeDataBase.None, "")
+                        Continue_ = Continue_ And _Access._Update(_Info, ClsGlobal._TypeDataBase.None, "")
 
                     ElseIf _DT_Search_Id_Tbhokm.Rows.Count > 1 Then
                         '`if Repeated in Table Then Delete All
                         For Each _Dr_Id_Tbhokm As DataRow In _DT_Search_Id_Tbhokm.Rows
                             Dim _Access_Delete_Factor As New ClsHokmAccess
-                            ' Each duplicate is deleted by its own ID_TbH580 value, not by
-                            ' Id_TbHokm. Continue_ is overwritten on every pass, so only the last
-                            ' delete's result survives into the insert that follows.
-                            Continue_ = _Access_Delete_Factor._Delete(_Dr_Id_Tbhokm("ID_TbH580"), ClsGlobal._TypeDataBase.None, "")
+                            ' Each duplicate is deleted by its own Id_TbHokm value, not by the
+                            ' shared ID_TbH580. A failed delete leaves Continue_ False.
+                            Continue_ = Continue_ And _Access_Delete_Factor._Delete(_Dr_Id_Tbhokm("Id_TbHokm"), ClsGlobal._TypeDataBase.None, "")
                         Next
                         '`Then Insert Again
                         Dim _Access As New ClsHokmAccess
                         ' After all duplicates are removed, a single fresh copy is inserted.
-                        Continue_ = Not _Access._Insert(_Info, ClsGlobal._TypeDataBase.None, "") = -1
+                        Continue_ = Continue_ And Not _Access._Insert(_Info, ClsGlobal._TypeDataBase.None, "") = -1
                     Else
                         '`Insert
                         Dim _Access As New ClsHokmAccess
                         ' With no match, the record is new on this side and is inserted.
-                        Continue_ = Not _Access._Insert(_Info, ClsGlobal._TypeDataBase.None, "") = -1
+                        Continue_ = Continue_ And Not _Access._Insert(_Info, ClsGlobal._TypeDataBase.None, "") = -1
 
                     End If
                 End If
@@ -300,8 +299,7 @@ Partial Public Class FrmSendDataToCenter
         ' state here is 1, not the row total. The counter is reset only inside the block, so a
         ' skipped block reports whatever value it already held.
         bgwMain.ReportProgress(IIf(_Current_SubTable = 0, 1, _Current_SubTable), 1)
-        ' Continue_ holds the result of the last insert, update or delete only; earlier results in
-        ' the loop are overwritten.
+        ' Continue_ is False when any insert, update or delete in the loop failed.
         Return Continue_
     End Function
 
