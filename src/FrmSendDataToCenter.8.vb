@@ -7,6 +7,7 @@ Partial Public Class FrmSendDataToCenter
     Public Function _Modify_TbHBedehiKosor(ByVal _Var_NSerial_Prs_Send As Long, ByVal _Var_NSerial_Prs_Receive As Long) As Boolean
 
         Dim _var_Success As Boolean = True
+        Dim _var_AllSuccess As Boolean = True
         Dim _Var_ID_Send As Long
         Dim _infoSearch As ClsTbHBedehiKosorData.infoTable
         ' -1 stands for "no person on that side". The transfer runs unless both serials are -1.
@@ -28,6 +29,7 @@ Partial Public Class FrmSendDataToCenter
 
             ' _Max_Table and _Current_Table measure progress over the header rows of this one
             ' person.
+            _Current_Table = 0
             _Max_Table = _TbHBedehiKosorData.Rows.Count
 
             For Each dtr As DataRow In _TbHBedehiKosorData.Rows
@@ -120,6 +122,8 @@ Partial Public Class FrmSendDataToCenter
 
                 End If
 
+                If Not _var_Success Then _var_AllSuccess = False
+
                 _Current_Table += 1
 
                 ' ReportProgress takes the current count as its percentage argument and the
@@ -137,7 +141,7 @@ Partial Public Class FrmSendDataToCenter
         _Current_Stage += 1
         bgwMain.ReportProgress(_Current_Stage, _Max_Stage)
 
-        Return _var_Success
+        Return _var_AllSuccess
 
     End Function
 
@@ -147,6 +151,7 @@ Partial Public Class FrmSendDataToCenter
     ''' </summary>
     Public Function _Modify_TbDBedehiKosor(ByVal _var_NSerial_TbHBedehiKosor_Send As Long, ByVal _var_NSerial_TbHBedehiKosor_Receive As Long) As Boolean
         Dim _success As Boolean = True
+        Dim _AllSuccess As Boolean = True
         Dim _Var_ID As Long = -1
 
         Dim _Var_ID_DTbHBedehiKosor As Long = -1
@@ -188,7 +193,7 @@ Partial Public Class FrmSendDataToCenter
 
                     _Var_ID_DTbHBedehiKosor = (New ClsTbDBedehiKosorAccess)._Insert(info, ClsGlobal._TypeDataBase.Send, _StrPath)
 
-                    _success = _var_NSerial_TbHBedehiKosor_Receive <> -1
+                    _success = _Var_ID_DTbHBedehiKosor <> -1
 
                 Else
                     If Not IsDBNull(dtr.Item("ID_TbDBedehiKosor")) Then info._ID_TbDBedehiKosor_Transfer = dtr.Item("ID_TbDBedehiKosor") 'Long 
@@ -203,13 +208,14 @@ Partial Public Class FrmSendDataToCenter
                     Dim _TbDBedehiKosorDataNew As ClsTbDBedehiKosorData = (New ClsTbDBedehiKosorAccess)._Search(_InfoAlter, Nothing, ClsGlobal._TypeDataBase.None, "")
                     ' Exactly one local match means update. Any other count means insert.
                     If _TbDBedehiKosorDataNew.Rows.Count = 1 Then
-                        info._ID_TbHBedehiKosor = _TbDBedehiKosorDataNew.Rows(0).Item("ID_TbHBedehiKosor")
+                        info._ID_TbDBedehiKosor = _TbDBedehiKosorDataNew.Rows(0).Item("ID_TbDBedehiKosor")
+                        _Var_ID_DTbHBedehiKosor = info._ID_TbDBedehiKosor
 
                         _success = (New ClsTbDBedehiKosorAccess)._Update(info)
 
                     Else
-                        _var_NSerial_TbHBedehiKosor_Receive = (New ClsTbDBedehiKosorAccess)._Insert(info, ClsGlobal._TypeDataBase.None, "")
-                        _success = _var_NSerial_TbHBedehiKosor_Receive <> -1
+                        _Var_ID_DTbHBedehiKosor = (New ClsTbDBedehiKosorAccess)._Insert(info, ClsGlobal._TypeDataBase.None, "")
+                        _success = _Var_ID_DTbHBedehiKosor <> -1
 
                     End If
                 End If
@@ -219,6 +225,8 @@ Partial Public Class FrmSendDataToCenter
                     _success = IIf(_Modify_TbFiBedehiKosor(_var_NSerial_TbHBedehiKosor_Send, _var_NSerial_TbHBedehiKosor_Receive, _Var_ID, _Var_ID_DTbHBedehiKosor) = False, False, _success)
 
                 End If
+
+                If Not _success Then _AllSuccess = False
 
                 _Current_SubTable += 1
 
@@ -232,7 +240,7 @@ Partial Public Class FrmSendDataToCenter
         End If
         ' The final report shows at least 1 of 1, even when the search returned no detail lines.
         bgwMain.ReportProgress(IIf(_Current_SubTable = 0, 1, _Current_SubTable), 1)
-        Return _success
+        Return _AllSuccess
     End Function
 
 
