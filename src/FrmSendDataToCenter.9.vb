@@ -17,6 +17,7 @@ Partial Public Class FrmSendDataToCenter
     Function _Modify_TbHokms(ByVal _var_NSerial_Prs_Send As Long, ByVal _var_NSerial_Prs_Receive As Long, ByVal _var_NSerial_TbHBedehiKosor_Send As Long, ByVal _var_NSerial_TbHBedehiKosor_Receive As Long) As Boolean
 
         Dim _Return As Boolean = True
+        Dim _Failed As Boolean = False
 
         Dim _Serial_Hokms As Long
         Dim _Var As Long
@@ -129,6 +130,7 @@ Partial Public Class FrmSendDataToCenter
                     ' matched id or the one returned by the insert.
                     _Return = IIf((_Modify_TbItemHokm(_Serial_Hokms, _Var) = False), False, _Return)
                 End If
+                If Not _Return Then _Failed = True
                 _Current_SubTable += 1
                 ' The maximum travels as the userState argument, so the ProgressChanged handler
                 ' reads it from e.UserState rather than from a percentage.
@@ -141,7 +143,7 @@ Partial Public Class FrmSendDataToCenter
             bgwMain.ReportProgress(_Current_SubTable, _Max_subTable)
 
         End If
-        Return _Return
+        Return _Return And Not _Failed
     End Function
 
     ''' <summary>
@@ -184,7 +186,7 @@ Partial Public Class FrmSendDataToCenter
                     ' kept from the row.
                     infoTable._ID_TbDBedehiKosor = _var_NSerial_TbDBedehiKosor_Send
                     Dim Cls As New ClsTbFiBedehiKosorAccess
-                    _Return = Cls._Insert(infoTable, _TypeDataBase.Send, _StrPath) <> -1
+                    _Return = (Cls._Insert(infoTable, _TypeDataBase.Send, _StrPath) <> -1) And _Return
                 Else
                     If Not IsDBNull(dr("ID_TbFiBedehiKosor")) Then infoTable._ID_TbFiBedehiKosor_Transfer = dr("ID_TbFiBedehiKosor")
 
@@ -201,10 +203,10 @@ Partial Public Class FrmSendDataToCenter
                     If _Result.Rows.Count = 1 Then
                         infoTable._ID_TbFiBedehiKosor = _Result.Rows(0)("ID_TbFiBedehiKosor")
                         Dim Cls As New ClsTbFiBedehiKosorAccess
-                        _Return = Cls._Update(infoTable)
+                        _Return = Cls._Update(infoTable) And _Return
                     Else
                         Dim Cls As New ClsTbFiBedehiKosorAccess
-                        _Return = Cls._Insert(infoTable, _TypeDataBase.None, "") <> -1
+                        _Return = (Cls._Insert(infoTable, _TypeDataBase.None, "") <> -1) And _Return
                     End If
                 End If
 
@@ -246,7 +248,7 @@ Partial Public Class FrmSendDataToCenter
                     If Not IsDBNull(dr("ID_TbItemHokm")) Then infoTable._ID_TbItemHokm = dr("ID_TbItemHokm")
 
                     Dim Cls As New ClsTbItemHokmAccess
-                    _Return = Cls._Insert(infoTable, _TypeDataBase.Send, _StrPath) <> -1
+                    _Return = (Cls._Insert(infoTable, _TypeDataBase.Send, _StrPath) <> -1) And _Return
                 Else
                     If Not IsDBNull(dr("ID_TbItemHokm")) Then infoTable._ID_TbItemHokm_Transfer = dr("ID_TbItemHokm")
 
@@ -261,10 +263,10 @@ Partial Public Class FrmSendDataToCenter
                     If CleTbItemHokm.Rows.Count = 1 Then
                         infoTable._ID_TbItemHokm = CleTbItemHokm.Rows(0)("ID_TbItemHokm")
                         Dim cls As New ClsTbItemHokmAccess
-                        _Return = cls._Update(infoTable)
+                        _Return = cls._Update(infoTable) And _Return
                     Else
                         Dim cls As New ClsTbItemHokmAccess
-                        _Return = cls._Insert(infoTable, _TypeDataBase.None, "") <> -1
+                        _Return = (cls._Insert(infoTable, _TypeDataBase.None, "") <> -1) And _Return
                     End If
                 End If
                 _Current_Record += 1
@@ -277,7 +279,7 @@ Partial Public Class FrmSendDataToCenter
         End If
         ' When nothing was copied this still reports 1 of 1, so the item bar shows complete. For
         ' example, zero items gives ReportProgress(1, 1).
-        bgwMain.ReportProgress(IIf(_Current_Record = 0, 1, _Current_Record), 1)
+        bgwMain.ReportProgress(IIf(_Current_Record = 0, 1, _Current_Record), IIf(_Current_Record = 0, 1, _Current_Record))
         Return _Return
     End Function
 
