@@ -51,7 +51,7 @@ Public Class FrmSetRegion
                 For i = 1 To Dt_TbPara.Rows.Count - 1
                     If IsDBNull(Dt_TbPara.Rows(i).Item("Id_TbPara")) = False Then
                         With New ClsParameterAccess
-                            ._Delete(CLng(Dt_TbPara.Rows(i).Item("Id_TbPara")), ClsGlobal._TypeDataBase.Local, "")
+                            ._Delete(CLng(Dt_TbPara.Rows(i).Item("Id_TbPara")), ClsGlobal._TypeDataBase.Parameter, "")
                         End With
                     End If
                 Next
@@ -69,6 +69,10 @@ Public Class FrmSetRegion
 
 
             ElseIf Dt_TbPara.Rows.Count = 0 Then
+                If CmbRegion.SelectedValue Is Nothing OrElse IsDBNull(CmbRegion.SelectedValue) Then
+                    MsgBox(" لطفا منطقه خود را انتخاب نمایید. ", MsgBoxStyle.Information, "")
+                    Exit Sub
+                End If
                 Info_TbPara._Type_TbPara = 36
                 Info_TbPara._Value_TbPara = CmbRegion.SelectedValue
                 Info_TbPara._Id_TbMantaghe = CmbRegion.SelectedValue
