@@ -58,6 +58,10 @@ Public Class FrmShowConfigureData
         ' and the form closes as after a successful run.
         If ClsGlobal._InputDataTwo = ClsGlobal.InputDataTwo._ByForm580 Then
             For It As Integer = 0 To objClsTbItemHokmBazneshastegiView.Rows.Count - 1
+                If BgwMain.CancellationPending Then
+                    e.Cancel = True
+                    Exit Sub
+                End If
                 Dim objInfo As New ClsTbHokmBazneshastegiConfirmed_ForForm580Data.InfoTable
                 ' Each column is copied only when it is not DBNull, and a null leaves the
                 ' InfoTable field at its default. Any column name missing from the view throws and
@@ -353,13 +357,14 @@ Public Class FrmShowConfigureData
 
                     End If
                 ElseIf objData.Rows.Count > 1 Then
-                    ' All duplicates are deleted before the insert, so afterwards the key holds
-                    ' one row with this order's values.
-                    For Each row As DataRow In objData.Rows
-                        Call New ClsTbHokmBazneshastegiConfirmedAccess()._Delete(row("ID_TbHokmBazneshastegiConfirmed_ForForm580"), ClsGlobal._TypeDataBase.None, "")
-                    Next
+                    ' The fresh row is inserted before the duplicates are deleted, so afterwards the
+                    ' key holds one row with this order's values.
                     If New ClsTbHokmBazneshastegiConfirmedAccess()._Insert(objInfo, ClsGlobal._TypeDataBase.None, "") <> -1 Then
-
+                        For Each row As DataRow In objData.Rows
+                            Call New ClsTbHokmBazneshastegiConfirmedAccess()._Delete(row("ID_TbHokmBazneshastegiConfirmed_ForForm580"), ClsGlobal._TypeDataBase.None, "")
+                        Next
+                    Else
+                        Throw New Exception("عدم ثبت اطلاعات")
                     End If
                 Else
                     ' The update targets the existing record's ID, and a DBNull ID becomes 0. IIf
@@ -393,7 +398,7 @@ Public Class FrmShowConfigureData
         If e.Cancelled Then
 
         ElseIf Not IsNothing(e.Error) Then
-            MsgBox(e.Error, MsgBoxStyle.Critical, "خطا")
+            MsgBox(e.Error.Message, MsgBoxStyle.Critical, "خطا")
         Else
             BtnProcess.Enabled = True
             LblconfiuredAhkam.Text = LblNumAhkam.Text
