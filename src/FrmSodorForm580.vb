@@ -55,6 +55,7 @@ Public Class FrmSodorForm580
                 Err.SetError(TxtCode, ClsGlobal.Get_Msg_Validation(ClsGlobal.ValidationResult.InVaild, "", ""))
                 ' An empty result keeps Validation failing on the row count.
                 objClsPrs = New ClsPrs
+                TxtName.Text = String.Empty
 
             Else
                 ' A DBNull part becomes empty, so a missing family still shows the given name.
