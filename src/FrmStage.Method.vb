@@ -378,7 +378,7 @@ Partial Public Class FrmStage580
                     End If
 
                     If _TmpMax_Score_Tadil_Hokm <> -1.0 Then
-                        _Hokm_Class._Max_Score_Tadil = _Max_Score_Tadil_Modify
+                        _Hokm_Class._Max_Score_Tadil_Hokm = _Max_Score_Tadil_Hokm_Modify
                         _Hokm_Class._Update_Max_Score_Tadil_Hokm = _Updated._Yes
                     End If
 
@@ -414,15 +414,15 @@ Partial Public Class FrmStage580
                                                            IIf(IsDBNull(dv(_Index)("Dtstart")), "1388/01/01", dv(_Index)("Dtstart")).ToString.Substring(8, 2)
                     ' This rule covers all five grade-type edits that follow. An edit is applied
                     ' only while the decree's stored value differs from it and the decree starts
-                    ' strictly after _Date_Var. The first decree that fails the test sets the
-                    ' form-level edit to -1. That value persists for the rest of the loop, so
+                    ' strictly after _Date_Var. The first decree after _Date_Var that fails the
+                    ' test sets the form-level edit to -1. That value persists for the rest of the loop, so
                     ' later decrees never receive it. An edit therefore reaches one unbroken run
                     ' of decrees in sort order.
                     If _Tabaghe_Modify <> IIf(IsDBNull(dv(_Index)("Tabaghe")), 0, dv(_Index)("Tabaghe")) And _
                         _Tabaghe_Modify <> -1 And _Jari_Year_Month_Day_Ejra > _Date_Var Then
                         _Hokm_Class._Tabaghe = _Tabaghe_Modify
                         _Hokm_Class._Update_Tabaghe = _Updated._Yes
-                    Else
+                    ElseIf _Jari_Year_Month_Day_Ejra > _Date_Var Then
                         _Tabaghe_Modify = -1
                     End If
 
@@ -430,7 +430,7 @@ Partial Public Class FrmStage580
                         _Rotbe_Modify <> -1 And _Jari_Year_Month_Day_Ejra > _Date_Var Then
                         _Hokm_Class._Rotbe = _Rotbe_Modify
                         _Hokm_Class._Update_Rotbe = _Updated._Yes
-                    Else
+                    ElseIf _Jari_Year_Month_Day_Ejra > _Date_Var Then
                         _Rotbe_Modify = -1
                     End If
 
@@ -438,7 +438,7 @@ Partial Public Class FrmStage580
                         _Rank_Modify <> -1 And _Jari_Year_Month_Day_Ejra > _Date_Var Then
                         _Hokm_Class._Rank = _Rank_Modify
                         _Hokm_Class._Update_Rank = _Updated._Yes
-                    Else
+                    ElseIf _Jari_Year_Month_Day_Ejra > _Date_Var Then
                         _Rank_Modify = -1
                     End If
 
@@ -446,14 +446,14 @@ Partial Public Class FrmStage580
                         _RotbeHerfei_Modify <> -1 And _Jari_Year_Month_Day_Ejra > _Date_Var Then
                         _Hokm_Class._RotbeHerfei = _RotbeHerfei_Modify
                         _Hokm_Class._Update_RotbeHerfei = _Updated._Yes
-                    Else
+                    ElseIf _Jari_Year_Month_Day_Ejra > _Date_Var Then
                         _RotbeHerfei_Modify = -1
                     End If
                     If _GradeRotbe_Modify <> IIf(IsDBNull(dv(_Index)("GradeRotbe")), 0, dv(_Index)("GradeRotbe")) And
                         _GradeRotbe_Modify <> -1 And _Jari_Year_Month_Day_Ejra > _Date_Var Then
                         _Hokm_Class._GradeRotbe = _GradeRotbe_Modify
                         _Hokm_Class._Update_GradeRotbe = _Updated._Yes
-                    Else
+                    ElseIf _Jari_Year_Month_Day_Ejra > _Date_Var Then
                         _GradeRotbe_Modify = -1
                     End If
 
@@ -474,7 +474,7 @@ Partial Public Class FrmStage580
                     ' field was already set above. Otherwise the stored value is carried over, so
                     ' that MSum stays complete.
                     If _TmpTafavotTatbigh <> -1 Then
-                        _Hokm_Class._MSum += _TafavotTatbigh_Modify
+                        _Hokm_Class._MSum += _Hokm_Class._TafavotTatbigh
                     ElseIf Not IsDBNull(dv(_Index)("TafavotTatbigh")) Then
                         _Hokm_Class._MSum += dv(_Index)("TafavotTatbigh")
                         _Hokm_Class._TafavotTatbigh = dv(_Index)("TafavotTatbigh")
@@ -670,9 +670,8 @@ Partial Public Class FrmStage580
                             End If
                             If _Form580_Vige_Calc_By_Tarmim Then
                                 ' Tarmim enters the Vige base only when the decree starts on or
-                                ' before _Form580_Vige_Calc_By_Tarmim_From_Date, because the
-                                ' comparison runs from the option date to the decree date.
-                                If _Form580_Vige_Calc_By_Tarmim_From_Date >= _Jari_DateStart Then
+                                ' after _Form580_Vige_Calc_By_Tarmim_From_Date.
+                                If _Jari_DateStart >= _Form580_Vige_Calc_By_Tarmim_From_Date Then
                                     If _Form580_Vige_Calc_By_LastZaribYear Then
                                         _Jam_Fogholadeha += dv(_Index)("Tarmim")
                                     Else
@@ -819,7 +818,7 @@ Partial Public Class FrmStage580
                         End If
 
                         _Hokm_Class._MSum += _Hokm_Class._Shoghl
-                        _Jam_Sabet = _Hokm_Class._Shoghl
+                        _Jam_Sabet += _Hokm_Class._Shoghl
                         _Jam_ie_Kasr_Sabet_12 += _Hokm_Class._Shoghl
 
 
@@ -1111,7 +1110,7 @@ Partial Public Class FrmStage580
                                                              _Max_Score_TafavotBandYe98_Hokm_Modify <> IIf(IsDBNull(dv(_Index)("Max_Score_TafavotBandYe98_Hokm")), 0, dv(_Index)("Max_Score_TafavotBandYe98_Hokm"))
 
                     If _Max_Score_TafavotBandYe98_Hokm_Partai Then
-                        _Hokm_Class._Last_TafavotBandYe98_Hokm = (IIf(_Last_TafavotBandYe98_Hokm_Modify = -1, 0, _Last_TafavotBandYe98_Hokm_Modify) *
+                        _Hokm_Class._Last_TafavotBandYe98_Hokm = (IIf(_Max_Score_TafavotBandYe98_Hokm_Modify = -1, 0, _Max_Score_TafavotBandYe98_Hokm_Modify) *
                                               Calc_Zarib(IIf(IIf(IsDBNull(dv(_Index)("Sal")), "1388/01/01", dv(_Index)("Sal")).ToString.Substring(0, 4) > 1401, 1401, IIf(IsDBNull(dv(_Index)("Sal")), "1388/01/01", dv(_Index)("Sal")).ToString.Substring(0, 4)), 0))
                         _Last_TafavotBandYe98_Hokm_Partai = IIf(_Last_TafavotBandYe98_Hokm_Modify = -1, 0, _Last_TafavotBandYe98_Hokm_Modify) <>
                                                             IIf(IsDBNull(dv(_Index)("Last_TafavotBandYe98_Hokm")), 0, dv(_Index)("Last_TafavotBandYe98_Hokm"))
@@ -1227,7 +1226,7 @@ Partial Public Class FrmStage580
                            _TmpDarsadZarib)
 
                         If CDbl(dv(_Index)("Dtstart").ToString.Substring(0, 4)) = 1399 Then
-                            _TmpForTart = FrmInsertHokm580._Calc_Hokm_1400(dv(_Index).Row).Rows(0)("Value")
+                            _Hokm_Class._KaheshNashiazAjraie_J_1_B_Alef_T_12_1400 = FrmInsertHokm580._Calc_Hokm_1400(dv(_Index).Row).Rows(0)("Value")
 
                             ' For _AzKarOftadegi decrees the 1400 reduction is forced to 0, so a
                             ' stored nonzero value is marked for rewrite.
@@ -1410,6 +1409,9 @@ Partial Public Class FrmStage580
                         Or _Max_Score_Tadil_Partai Or _Max_Score_TafavotBandYe98_Partai _
                         Or _Last_Tadil_Hokm_Partai Or _Last_TafavotBandYe98_Hokm_Partai _
                         Or _Year_Last_Fi_Tadil_Partai Or _Year_Last_Fi_TafavotBandYe98_Partai _
+                        Or _Hokm_Class._Update_Tabaghe = _Updated._Yes Or _Hokm_Class._Update_Rotbe = _Updated._Yes _
+                        Or _Hokm_Class._Update_Rank = _Updated._Yes Or _Hokm_Class._Update_RotbeHerfei = _Updated._Yes _
+                        Or _Hokm_Class._Update_GradeRotbe = _Updated._Yes _
                         Or _Hokm_Class._Update_HadeaghlDaryafti = _Updated._Yes) _
                         And _Is_Calculator_Tadil_BandYe98_RotbeBandi_Vige Then
 
