@@ -272,7 +272,7 @@ Partial Public Class FrmStage580
                             Case Me.TbpThree.Name
                                 Me.TbpThree.TabVisible = True
                                 Me.BtnBefore.Visible = True
-                                Me.TbpThree.Selected = False
+                                Me.TbpThree.Selected = True
                                 Me.TbpInfo.TabVisible = False
                                 LoadData(5, True)
                                 BtnNext.Text = "تاييد"
