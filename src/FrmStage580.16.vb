@@ -100,7 +100,7 @@ Partial Public Class FrmStage580
                                 ElseIf _dr("BirthDate").ToString.Length = 8 Then
                                     _str1 = _dr("BirthDate").ToString.Substring(0, 4) + "/" + _dr("BirthDate").ToString.Substring(4, 2) + "/" + _dr("BirthDate").ToString.Substring(6, 2)
                                 End If
-                                If ClsGlobal.Validate_Date(_Str_sn, "", ClsGlobal._TypeHokm_Bazneshastehi580._Shaghel) = ClsGlobal.ValidationResult.Valid Then
+                                If ClsGlobal.Validate_Date(_str1, "", ClsGlobal._TypeHokm_Bazneshastehi580._Shaghel) = ClsGlobal.ValidationResult.Valid Then
                                     _Info_TbTakafol._DtBorn_TbTakafol = _str1
                                 End If
 
