@@ -209,7 +209,7 @@ Partial Public Class FrmStage580
 
 
                 If (IsDBNull(_Var_DataRow("Dtstart")) = False And IsDBNull(_Var_DataRow("Course")) = False) Then
-                    If CDbl(_Var_DataRow("Dtstart").ToString.Substring(0, 4)) = 1398 And CDbl(_Var_DataRow("Dtstart").ToString.Substring(5, 2)) > 6 And CDbl(_Var_DataRow("Dtstart").ToString.Substring(0, 4)) > 1398 Then
+                    If (CDbl(_Var_DataRow("Dtstart").ToString.Substring(0, 4)) = 1398 And CDbl(_Var_DataRow("Dtstart").ToString.Substring(5, 2)) > 6) Or CDbl(_Var_DataRow("Dtstart").ToString.Substring(0, 4)) > 1398 Then
                         If _Var_DataRow("Course") <> ClsGlobal._Course._Edari And IsDBNull(_Var_DataRow("RotbeHerfei")) = False And IsDBNull(_Var_DataRow("GradeRotbe")) = False Then
                             ' The check applies only when both values are nonzero. The grade is
                             ' expected to be one above the professional rank, e.g. rank 3 with
@@ -344,6 +344,7 @@ Partial Public Class FrmStage580
                 Dim Tb_one_Access As New ClsTbOneAccess
                 Tb_one_DataTable = Tb_one_Access._Search(_Info_TbOne, Nothing, ClsGlobal._TypeDataBase.None, "")
 
+                Count = 0
                 While Count < Tb_one_DataTable.Rows.Count And X = True
                     ' On edit, the row being edited is excluded by ID_TabOne; on insert, every
                     ' stored row is compared.
@@ -454,6 +455,7 @@ Partial Public Class FrmStage580
             Dim Tb_Two_Access As New ClsTbTwoAccess
             Tb_Two_DataTable = Tb_Two_Access._Search(_Info_TbTwo, Nothing, ClsGlobal._TypeDataBase.None, "")
 
+            Count = 0
             While Count < Tb_Two_DataTable.Rows.Count And X = True
                 If (Tb_Two_DataTable.Rows(Count)("ID_TbTwo") <> _Var_DataRow("ID_TbTwo") And _Form_State = ClsGlobal._state._Edit) Or _Form_State = ClsGlobal._state._insert Then
                     If IsDBNull(Tb_Two_DataTable.Rows(Count)("StartDate_TbTwo")) = False And IsDBNull(Tb_Two_DataTable.Rows(Count)("EndDate_TbTwo")) = False Then
@@ -602,6 +604,7 @@ Partial Public Class FrmStage580
             Dim Tb_Three_Datable_S As ClsTbThree
             Tb_Three_Datable_S = Tb_Three_Access_S._Search(_Info_TbThree_S, Nothing, ClsGlobal._TypeDataBase.None, "")
 
+            Count = 0
             While Count < Tb_Three_Datable_S.Rows.Count And X = True
                 If (Tb_Three_Datable_S.Rows(Count)("ID_TbThree") <> _Var_DataRow("ID_TbThree") And _Form_State = ClsGlobal._state._Edit) Or _Form_State = ClsGlobal._state._insert Then
                     If IsDBNull(Tb_Three_Datable_S.Rows(Count)("StartDate_TbThree")) = False And IsDBNull(Tb_Three_Datable_S.Rows(Count)("EndDate_TbThree")) = False Then
@@ -838,6 +841,7 @@ Partial Public Class FrmStage580
             Dim Tb_Four_DataTable As ClsTbFour
             Tb_Four_DataTable = Tb_Four_Access._Search(_Info_TbFour, Nothing, ClsGlobal._TypeDataBase.None, "")
 
+            Count = 0
             While Count < Tb_Four_DataTable.Rows.Count And X = True
                 If IsDBNull(Tb_Four_DataTable.Rows(Count)("DtStart_TbFour")) = False And IsDBNull(Tb_Four_DataTable.Rows(Count)("DtEnd_TbFour")) = False Then
                     If Tb_Four_DataTable.Rows(Count)("DtStart_TbFour") <> String.Empty And Tb_Four_DataTable.Rows(Count)("DtEnd_TbFour") <> String.Empty Then
