@@ -162,7 +162,7 @@ Partial Public Class FrmStage580
                 ' service before that date counts.
                 Sanavat1 = (CInt(_DtEjra_Global.Substring(0, 4)) - 1403) * 360 + (CInt(_DtEjra_Global.Substring(5, 2)) - 5) * 30 + (CInt(_DtEjra_Global.Substring(8, 2)) - 3)
                 Sanavat1 = 10800 - (NumSanavat.Value * 360 + NumMah.Value * 30 + NumRoz.Value - Sanavat1)
-                Sanavat2 = 9000 - (NumSanavat.Value * 360 + NumMah.Value * 30 + NumRoz.Value - Sanavat2)
+                Sanavat2 = 9000 - (10800 - Sanavat1)
             End If
 
 
