@@ -4,7 +4,7 @@ Partial Public Class FrmStage580
   Private Sub _Config_Hokm()
     ' _DtEjra_Global must be at least ten characters, with digits at 0-3, 5-6 and 8-9, as in
     ' yyyy/MM/dd; otherwise Substring or CDbl throws.
-    Dim toDate As Long = ((CDbl(_DtEjra_Global.Substring(0, 4)) - 3) Mod 13000000) + (CDbl(_DtEjra_Global.Substring(5, 2)) * 100) + (CDbl(_DtEjra_Global.Substring(8, 2)))
+    Dim toDate As Long = ((CDbl(_DtEjra_Global.Substring(0, 4)) * 10000) Mod 13000000) + (CDbl(_DtEjra_Global.Substring(5, 2)) * 100) + (CDbl(_DtEjra_Global.Substring(8, 2)))
 
     Dim _InfoTable As New HokmRowKeshvarisView.InfoTable
     _InfoTable._EmpID = _Nserial
