@@ -54,7 +54,6 @@ Partial Public Class FrmStage580
                 _Var_InfoClsTbHeaderHokm580._MSum_TbHeaderHokm580 += infoClsHokm._Tadil
                 _Var_InfoClsTbHeaderHokm580._MSum_TbHeaderHokm580 += infoClsHokm._TafavotBandYe98
                 _Var_InfoClsTbHeaderHokm580._MSum_TbHeaderHokm580 += infoClsHokm._HadeaghlDaryafti
-                _Var_InfoClsTbHeaderHokm580._MSum_TbHeaderHokm580 += infoClsHokm._KhGang
                 ' The flag works as a deletion: True takes the item out of the total. Its detail
                 ' row is still written further down, with its amount, whatever the flag says. The
                 ' row alone therefore does not tell whether the amount counted in the header
@@ -735,7 +734,7 @@ Partial Public Class FrmStage580
                         _Var_InfoClsTbDetailHokm580._Fi_Form580 = CLng(infoClsHokm._TafavotTatbigh_J_1_B_Alef_T_12_1399)
                         _Var_InfoClsTbDetailHokm580._Score_Form580 = 0
                         _Var_InfoClsTbDetailHokm580._Fi_Hokm = CLng(infoClsHokm._TafavotTatbigh_J_1_B_Alef_T_12_1399_Hokm)
-                        _Var_InfoClsTbDetailHokm580._Score_Hokm = infoClsHokm._TafavotTatbigh_J_1_B_Alef_T_12_1399_Hokm
+                        _Var_InfoClsTbDetailHokm580._Score_Hokm = 0
                         _Var_InfoClsTbDetailHokm580._ID_TbHeaderHokm580 = _Var_InfoClsTbHeaderHokm580._Id_TbHeaderHokm580
                         _Var_InfoClsTbDetailHokm580._Sal_TbDetailHokm580 = CLng(_Var_InfoClsTbHeaderHokm580._DtStart_TbHeaderHokm580.Substring(0, 4))
                         _Var_InfoClsTbDetailHokm580._ID_TbPrs = _Var_Nserial_Prs
@@ -1209,7 +1208,7 @@ Partial Public Class FrmStage580
                         _Var_RowInfoClsTbDetailHokm580("Fi_Form580") = infoClsHokm._TafavotTatbigh_J_1_B_Alef_T_12_1399
                         _Var_RowInfoClsTbDetailHokm580("Score_Form580") = 0
                         _Var_RowInfoClsTbDetailHokm580("Fi_Hokm") = infoClsHokm._TafavotTatbigh_J_1_B_Alef_T_12_1399_Hokm
-                        _Var_RowInfoClsTbDetailHokm580("Score_Hokm") = infoClsHokm._TafavotTatbigh_J_1_B_Alef_T_12_1399_Hokm
+                        _Var_RowInfoClsTbDetailHokm580("Score_Hokm") = 0
                         _Var_RowInfoClsTbDetailHokm580("ID_TbHeaderHokm580") = _Var_InfoClsTbHeaderHokm580._Id_TbHeaderHokm580
                         _Var_RowInfoClsTbDetailHokm580("Sal_TbDetailHokm580") = _Var_InfoClsTbHeaderHokm580._DtStart_TbHeaderHokm580.Substring(0, 4)
                         _Var_RowInfoClsTbDetailHokm580("ID_TbPrs") = _Var_Nserial_Prs
@@ -1277,6 +1276,7 @@ Partial Public Class FrmStage580
 
 
                         Call New ClsTbDetailHokm580Access()._Insert_By_Table(_Var_TableClsTbDetailHokm580, _TypeDataBase.None, "")
+                        _Var_TableClsTbDetailHokm580.Rows.Clear()
 
                         _Var_RowInfoClsTbDetailHokm580 = _Var_TableClsTbDetailHokm580.NewRow
                         '-----------------------------------
@@ -1292,6 +1292,7 @@ Partial Public Class FrmStage580
 
 
                         Call New ClsTbDetailHokm580Access()._Insert_By_Table(_Var_TableClsTbDetailHokm580, _TypeDataBase.None, "")
+                        _Var_TableClsTbDetailHokm580.Rows.Clear()
 
                         _Var_RowInfoClsTbDetailHokm580 = _Var_TableClsTbDetailHokm580.NewRow
                         '-----------------------------------
@@ -1311,6 +1312,7 @@ Partial Public Class FrmStage580
                     End If
 
                 End If
+                Return If(Ok, _Var_InfoClsTbHeaderHokm580._Id_TbHeaderHokm580, -1)
 
             Else
                 ' A fresh record is filled instead of saving infoClsHokm itself. The totals and
@@ -1338,7 +1340,6 @@ Partial Public Class FrmStage580
                 _Var_InfoClsHokm._MSum += infoClsHokm._Tadil
                 _Var_InfoClsHokm._MSum += infoClsHokm._TafavotBandYe98
                 _Var_InfoClsHokm._MSum += infoClsHokm._HadeaghlDaryafti
-                _Var_InfoClsHokm._MSum += infoClsHokm._KhGang
                 ' Not X is the same test as X = False in the header branch. With the flag True,
                 ' the item is left out of the total.
                 If Not _Form580_FogholadeIsargari51_Delete Then
@@ -1416,7 +1417,6 @@ Partial Public Class FrmStage580
                 _Var_InfoClsHokm._MSum_Hokm += infoClsHokm._Tadil_Hokm
                 _Var_InfoClsHokm._MSum_Hokm += infoClsHokm._TafavotBandYe98_Hokm
                 _Var_InfoClsHokm._MSum_Hokm += infoClsHokm._HadeaghlDaryafti_Hokm
-                _Var_InfoClsHokm._MSum_Hokm += infoClsHokm._KhGang_Hokm
                 If _Form580_FogholadeIsargari51_Delete = False Then
                     _Var_InfoClsHokm._MSum_Hokm += infoClsHokm._FogholadeIsargari51_Hokm
                 End If
@@ -1533,7 +1533,7 @@ Partial Public Class FrmStage580
                 _Var_InfoClsHokm._HadeaghlDaryafti_Hokm = infoClsHokm._HadeaghlDaryafti_Hokm
                 _Var_InfoClsHokm._FogholAdeNeshanhaiDolai_Hokm = infoClsHokm._FogholAdeNeshanhaiDolai_Hokm
                 _Var_InfoClsHokm._KaheshNashiazAjraie_J_1_B_Alef_T_12_1400_Hokm = infoClsHokm._KaheshNashiazAjraie_J_1_B_Alef_T_12_1400_Hokm
-                _Var_InfoClsHokm._TafavotTatbigh_Maghamat_Hokm = infoClsHokm._TafavotTatbigh_Maghamat
+                _Var_InfoClsHokm._TafavotTatbigh_Maghamat_Hokm = infoClsHokm._TafavotTatbigh_Maghamat_Hokm
                 _Var_InfoClsHokm._Tarmim_Hokm = infoClsHokm._Tarmim_Hokm
                 _Var_InfoClsHokm._Tarmim = infoClsHokm._Tarmim
                 _Var_InfoClsHokm._FogholadeTakhassosi_Hokm = infoClsHokm._FogholadeTakhassosi_Hokm
