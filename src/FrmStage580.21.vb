@@ -57,6 +57,9 @@ Partial Public Class FrmStage580
                 If _Nserial_Insurance = -1 Then
                     _Nserial_Insurance = xInsuranceAccess.Insert(_xInsuranceInfo, ClsGlobal._TypeDataBase.None, "")
                     If _Nserial_Insurance = -1 Then
+                        MessageBox.Show("خطا در ذخیره اطلاعات", "ذخیره", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                        e.Cancel = True
+                        Exit Sub
                     End If
                 Else
                     _xInsuranceInfo._ID_TbInsurance = _Nserial_Insurance
@@ -186,6 +189,10 @@ Partial Public Class FrmStage580
                     End If
                     blnReturn = New ClsTbH580Access()._Update(_xInfoTable)
                 End If
+                If Not blnReturn Then
+                    MessageBox.Show("خطا در ذخیره اطلاعات", "ذخیره", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    e.Cancel = True
+                End If
 
             ElseIf result = DialogResult.No Then
                 ' Delete only a record that exists, differs from the one the form started from,
@@ -249,16 +256,16 @@ Partial Public Class FrmStage580
         End If
         '----------------------------
         If IsNothing(CmbReshteMadrakCalrorio.SelectedValue) And TxtReshteMadrak.Text <> String.Empty Then
-            FrmMain._Match_Item_By_Calrorio(ClsGlobal._MatchByCalrorio._ReshtehMadrakTasili, "Text_TbXEduField", "ID_TbXEduField", TxtReshteMadrak.Text, New ClsTbXEduFieldAccess()._Search_ClsTbXEduFieldData(New ClsTbXEduFieldData.InfoTable, ClsGlobal._TypeDataBase.None, ""), String.Empty, 0, -1)
+            CmbReshteMadrakCalrorio.SelectedValue = FrmMain._Match_Item_By_Calrorio(ClsGlobal._MatchByCalrorio._ReshtehMadrakTasili, "Text_TbXEduField", "ID_TbXEduField", TxtReshteMadrak.Text, New ClsTbXEduFieldAccess()._Search_ClsTbXEduFieldData(New ClsTbXEduFieldData.InfoTable, ClsGlobal._TypeDataBase.None, ""), String.Empty, 0, -1)
         End If
         ' The education level is matched by the display text of CmbMadrak, and only when a level
         ' is selected.
         If IsNothing(CmbMadrakCalrorio.SelectedValue) And Not IsNothing(CmbMadrak.SelectedValue) Then
-            FrmMain._Match_Item_By_Calrorio(ClsGlobal._MatchByCalrorio._MadrakTasili, "Text_TbXMadrak", "ID_TbXMadrak", CmbMadrak.Text, New ClsTbXMadrakAccess()._Search_ClsTbXMadrakData(New ClsTbXMadrakData.InfoTable, ClsGlobal._TypeDataBase.None, ""), String.Empty, 0, -1)
+            CmbMadrakCalrorio.SelectedValue = FrmMain._Match_Item_By_Calrorio(ClsGlobal._MatchByCalrorio._MadrakTasili, "Text_TbXMadrak", "ID_TbXMadrak", CmbMadrak.Text, New ClsTbXMadrakAccess()._Search_ClsTbXMadrakData(New ClsTbXMadrakData.InfoTable, ClsGlobal._TypeDataBase.None, ""), String.Empty, 0, -1)
         End If
         '------
         If IsNothing(CmbMsodorCalrorio.SelectedValue) And Not IsNothing(TxtMsodor.Text) Then
-            FrmMain._Match_Item_By_Calrorio(ClsGlobal._MatchByCalrorio._City, "TeXt_TbXCity", "ID_TbXCity", TxtMsodor.Text, New ClsTbXCityAccess()._Search_ClsTbXCityData(New ClsTbXCityData.InfoTable, ClsGlobal._TypeDataBase.None, ""), String.Empty, 0, -1)
+            CmbMsodorCalrorio.SelectedValue = FrmMain._Match_Item_By_Calrorio(ClsGlobal._MatchByCalrorio._City, "TeXt_TbXCity", "ID_TbXCity", TxtMsodor.Text, New ClsTbXCityAccess()._Search_ClsTbXCityData(New ClsTbXCityData.InfoTable, ClsGlobal._TypeDataBase.None, ""), String.Empty, 0, -1)
         End If
 
         '------
