@@ -69,13 +69,13 @@ redo_New:
                             ' IIf evaluates both branches, and reading SelectedValue twice has no
                             ' side effect here.
                             If _Validation(FrmHokm.TxtDtStart.Text, FrmHokm.TxtDtEnd.Text, _Fill_Var_Row_ClsHokm(FrmHokm.info, _Nserial_TbH580, _Nserial), IIf(FrmHokm.cmbTypeHokm.SelectedIndex <> -1 AndAlso (IsDBNull(FrmHokm.cmbTypeHokm.SelectedValue) Or IsNothing(FrmHokm.cmbTypeHokm.SelectedValue)), ClsGlobal._TypeHokm_Bazneshastehi580._Shaghel, FrmHokm.cmbTypeHokm.SelectedValue), "") = False Then
-                                Peroid_Bazneshstegi580 = _
-                                    ClsGlobal.Calc_Per_Bazneshastegi(FrmHokm.TxtDtStart.Text, FrmHokm.TxtDtEnd.Text, 0, 0, 0, False)
                                 FrmHokm.StartPosition = FormStartPosition.Manual
                                 FrmHokm.Location = New Point(5, 5)
                                 If FrmHokm.ShowDialog <> Windows.Forms.DialogResult.OK Then
                                     R = False
                                 End If
+                                Peroid_Bazneshstegi580 = _
+                                    ClsGlobal.Calc_Per_Bazneshastegi(FrmHokm.TxtDtStart.Text, FrmHokm.TxtDtEnd.Text, 0, 0, 0, False)
                                 GoTo redo_New
                             End If
                         End If
@@ -94,6 +94,7 @@ redo_New:
                     ' Restored again so the grid returns to the edited row even when the first
                     ' dialog was cancelled.
                     grdinfo.Row = _Modify_Row
+                    FrmHokm.Dispose()
                 End If
 
             Case TbpTwo.Name
@@ -133,7 +134,7 @@ redo_New:
                                     ' matching Name_Domain. The same normalized text is written
                                     ' into the added row below, so the displayed and saved
                                     ' description is the normalized form.
-                                    dv.RowFilter = "Name_Domain='" + ClsGlobal._FixFarsi_Hokm(grdInfoOne.CurrentRow.Cells("Sharhe_TbOne").Value) + "'"
+                                    dv.RowFilter = "Name_Domain='" + CStr(ClsGlobal._FixFarsi_Hokm(grdInfoOne.CurrentRow.Cells("Sharhe_TbOne").Value)).Replace("'", "''") + "'"
                                     ' Exactly one domain row with this name selects that row's id.
                                     ' No match, or several rows with the same name, falls through
                                     ' to adding a row so the grid's text can still be shown and
@@ -340,6 +341,7 @@ redo:
                                 _Set_Period()
                             End If
 
+                            FrmTbOne.Dispose()
                         End If
                     Case GrdinfoTwo.Name
                         ' For table two, the dialog is created and initialized before the row
@@ -386,7 +388,7 @@ redo:
                                 Else
                                     Dim dv As New DataView
                                     dv.Table = New ClsDomain(ClsGlobal._Enum._Type_Savabegh_Two, False)
-                                    dv.RowFilter = "Name_Domain='" + ClsGlobal._FixFarsi_Hokm(GrdinfoTwo.CurrentRow.Cells("Sharhe_TbTwo").Value) + "'"
+                                    dv.RowFilter = "Name_Domain='" + CStr(ClsGlobal._FixFarsi_Hokm(GrdinfoTwo.CurrentRow.Cells("Sharhe_TbTwo").Value)).Replace("'", "''") + "'"
                                     If dv.Count = 1 Then
                                         Tb.CmbSharhe.SelectedValue = dv.Item(0)("Id_Domain")
                                     Else
@@ -523,6 +525,7 @@ redo_TbTwo:
                                 End If
                             End If
                         End If
+                        Tb.Dispose()
                     Case GrdinfoThree.Name
                         Dim Tb As New FrmInsert580TwoThree
                         Tb.StartPosition = FormStartPosition.Manual
@@ -559,7 +562,7 @@ redo_TbTwo:
                                 Else
                                     Dim dv As New DataView
                                     dv.Table = New ClsDomain(ClsGlobal._Enum._Type_Savabegh_Three, False)
-                                    dv.RowFilter = "Name_Domain='" + ClsGlobal._FixFarsi_Hokm(GrdinfoThree.CurrentRow.Cells("Sharhe_TbThree").Value) + "'"
+                                    dv.RowFilter = "Name_Domain='" + CStr(ClsGlobal._FixFarsi_Hokm(GrdinfoThree.CurrentRow.Cells("Sharhe_TbThree").Value)).Replace("'", "''") + "'"
                                     If dv.Count = 1 Then
                                         Tb.CmbSharhe.SelectedValue = dv.Item(0)("Id_Domain")
                                     Else
@@ -583,10 +586,10 @@ redo_TbTwo:
                                 End If
                             End If
                             If IsDBNull(GrdinfoThree.CurrentRow.Cells("Months_TbThree").Value) = False And IsNothing(GrdinfoThree.CurrentRow.Cells("Months_TbThree").Value) = False Then
-                                If GrdinfoThree.CurrentRow.Cells("Months_TbThree").Value < Tb.NumDay.Minimum Then
-                                    Tb.NumDay.Value = Tb.NumDay.Minimum
-                                ElseIf GrdinfoThree.CurrentRow.Cells("Months_TbThree").Value > Tb.NumDay.Maximum Then
-                                    Tb.NumMonth.Value = Tb.NumDay.Maximum
+                                If GrdinfoThree.CurrentRow.Cells("Months_TbThree").Value < Tb.NumMonth.Minimum Then
+                                    Tb.NumMonth.Value = Tb.NumMonth.Minimum
+                                ElseIf GrdinfoThree.CurrentRow.Cells("Months_TbThree").Value > Tb.NumMonth.Maximum Then
+                                    Tb.NumMonth.Value = Tb.NumMonth.Maximum
                                 Else
                                     Tb.NumMonth.Value = GrdinfoThree.CurrentRow.Cells("Months_TbThree").Value
                                 End If
@@ -680,6 +683,7 @@ redo_TbThree:
                                 _Set_Period()
                             End If
                         End If
+                        Tb.Dispose()
                     Case GrdinfoFour.Name
                         ' Keys, form type and edit state are set before _intialize. The row's
                         ' values are copied into the controls afterwards.
@@ -714,7 +718,7 @@ redo_TbThree:
                                 Else
                                     Dim dv As New DataView
                                     dv.Table = New ClsDomain(ClsGlobal._Enum._Type_Savabegh_Four, False)
-                                    dv.RowFilter = "Name_Domain='" + ClsGlobal._FixFarsi_Hokm(GrdinfoFour.CurrentRow.Cells("Sharh_TbFour").Value) + "'"
+                                    dv.RowFilter = "Name_Domain='" + CStr(ClsGlobal._FixFarsi_Hokm(GrdinfoFour.CurrentRow.Cells("Sharh_TbFour").Value)).Replace("'", "''") + "'"
                                     If dv.Count = 1 Then
                                         Frm4.CmbSharhe.SelectedValue = dv.Item(0)("Id_Domain")
                                     Else
@@ -879,6 +883,7 @@ redo_TbFour:
                                 _Set_Period()
                             End If
                         End If
+                        Frm4.Dispose()
                 End Select
             Case TbpThree.Name
                 ' Heir branch. There is no period validation loop; an OK result is saved directly.
@@ -1084,6 +1089,7 @@ redo_TbFour:
                             LoadData(5, True)
                         End If
                     End If
+                    Tb.Dispose()
                 End If
         End Select ' END SELECT ACTIVE CONTROL
     End Sub
