@@ -194,10 +194,12 @@ Partial Public Class FrmStage580
                         ' The reload below runs even when the removal is cancelled.
                         e.Cancel = True
                     End If
-                    ' This handler reloads with index 2. The toolbar path for the same grid uses
-                    ' 4.
-                    LoadData(2, True)
+                    ' This handler reloads with index 4, as the toolbar path for the same grid
+                    ' does.
+                    LoadData(4, True)
                 End If
+            Else
+                e.Cancel = True
             End If
 
         End If
@@ -251,6 +253,8 @@ Partial Public Class FrmStage580
                     LoadData(1, True)
                     _Set_Period()
                 End If
+            Else
+                e.Cancel = True
             End If
 
         End If
@@ -311,6 +315,8 @@ Partial Public Class FrmStage580
                     End If
                     LoadData(3, True)
                 End If
+            Else
+                e.Cancel = True
             End If
 
         End If
@@ -355,6 +361,8 @@ Partial Public Class FrmStage580
                     End If
                     LoadData(2, True)
                 End If
+            Else
+                e.Cancel = True
             End If
 
         End If
@@ -405,12 +413,14 @@ Partial Public Class FrmStage580
                     e.Cancel = True
                     MessageBox.Show("خطا در حذف اطلاعات", "عملیات ناموفق", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 End If
-                ' This last-row serial cleanup runs whether or not the row delete above succeeded.
-                If grdinfo.RecordCount = 1 Then
+                ' This last-row serial cleanup runs only when the row delete above succeeded.
+                If Not e.Cancel AndAlso grdinfo.RecordCount = 1 Then
                     Dim ObjHokmDetail580 As New ClsHokmAccess
                     ObjHokmDetail580._Delete_TbH580(_Nserial_TbH580, _Var_Type_For_Form, ClsGlobal._TypeDataBase.None, "")
                 End If
                 LoadData(0, True)
+            Else
+                e.Cancel = True
             End If
 
         End If
