@@ -76,14 +76,14 @@ Partial Public Class FrmStage580
                     ' null or DBNull. Otherwise SelectedValue is passed as it is. IIf evaluates
                     ' both branches every time.
                     Do While _flg AndAlso Not _Validation(_Fh.TxtDtStart.Text, IIf(_Fh.info._Show_None_Calc > 1000, _Fh.TxtDtEnd.Text, _Fh.TxtDtStart.Text), _Fill_Var_Row_ClsHokm(_Fh.info, _Nserial_TbH580, _Nserial), IIf(Not (_Fh.cmbTypeHokm.SelectedIndex = -1 OrElse (Not (IsDBNull(_Fh.cmbTypeHokm.SelectedValue) Or IsNothing(_Fh.cmbTypeHokm.SelectedValue)))), ClsGlobal._TypeHokm_Bazneshastehi580._Shaghel, _Fh.cmbTypeHokm.SelectedValue), "")
-                        _DtStart = _Fh.TxtDtStart.Text
-                        _Dt_end = IIf(_Fh.info._Show_None_Calc > 1000, _Fh.TxtDtEnd.Text, _Fh.TxtDtStart.Text)
-                        rest_bazneshstegi = ClsGlobal.Calc_Per_Bazneshastegi(_DtStart, _Dt_end, 0, 0, 0, False)
                         _Fh.Location = New System.Drawing.Point(5, 5)
                         If _Fh.ShowDialog() <> Windows.Forms.DialogResult.OK Then
 
                             _flg = False
                         End If
+                        _DtStart = _Fh.TxtDtStart.Text
+                        _Dt_end = IIf(_Fh.info._Show_None_Calc > 1000, _Fh.TxtDtEnd.Text, _Fh.TxtDtStart.Text)
+                        rest_bazneshstegi = ClsGlobal.Calc_Per_Bazneshastegi(_DtStart, _Dt_end, 0, 0, 0, False)
                     Loop
 
                     If _flg = True Then
@@ -91,6 +91,7 @@ Partial Public Class FrmStage580
                     End If
                 End If
             End If
+            _Fh.Dispose()
         End If
     End Sub
 
@@ -139,6 +140,8 @@ Partial Public Class FrmStage580
                     End If
                     LoadData(5, True)
                 End If
+            Else
+                e.Cancel = True
             End If
         End If
     End Sub
