@@ -167,6 +167,7 @@ Partial Public Class FrmStage580
                                     ' is stored. For the _Tehran_Shahr_Bazneshastegi issuing
                                     ' region the key is the record's _ID_Mantaghe; otherwise it is
                                     ' _CurrentMantaghe.
+                                    InfoH580._ID_Mantaghe = _ID_Mantaghe
                                     InfoH580._CodeDastgah_Calrorio = IIf(_CurrentMantaghe = _Manategh._Tehran_Shahr_Bazneshastegi, _Set_Parameter(ClsGlobal.Parameter._CodeDastgah, InfoH580._ID_Mantaghe), _Set_Parameter(ClsGlobal.Parameter._CodeDastgah, _CurrentMantaghe))
                                     ' The Tehran case looks up _Calrorio_CodeOstanMantaghe, while
                                     ' other regions use _Calrorio_CodeShahrestanMantaghe. The two
@@ -339,6 +340,7 @@ Partial Public Class FrmStage580
                                     If CmbCodePostCalrorio.SelectedIndex <> -1 Then
                                         InfoH580._CodePost_Calrorio = CmbCodePostCalrorio.SelectedValue
                                     End If
+                                    InfoH580._ID_Mantaghe = _ID_Mantaghe
                                     InfoH580._CodeDastgah_Calrorio = _Set_Parameter(ClsGlobal.Parameter._CodeDastgah, IIf(_CurrentMantaghe = _Manategh._Tehran_Shahr_Bazneshastegi, InfoH580._ID_Mantaghe, _CurrentMantaghe))
                                     InfoH580._CodeShahresatanMahalKhedmat_Calrorio = _Set_Parameter(ClsGlobal.Parameter._Calrorio_CodeShahrestanMantaghe, IIf(_CurrentMantaghe = _Manategh._Tehran_Shahr_Bazneshastegi, InfoH580._ID_Mantaghe, _CurrentMantaghe))
                                     If CmbCodeMsodorCalrorio.SelectedIndex <> -1 Then
@@ -597,6 +599,7 @@ Partial Public Class FrmStage580
                                     InfoH580._Nshobe = _FixFarsiNumber_To_English(TxtNshobe.Text)
                                     InfoH580._Post = CmbNamePost.Text
                                     InfoH580._CodePost_Calrorio = CmbCodePostCalrorio.SelectedValue
+                                    InfoH580._ID_Mantaghe = _ID_Mantaghe
                                     InfoH580._CodeDastgah_Calrorio = IIf(_CurrentMantaghe = _Manategh._Tehran_Shahr_Bazneshastegi, _Set_Parameter(ClsGlobal.Parameter._CodeDastgah, InfoH580._ID_Mantaghe), _Set_Parameter(ClsGlobal.Parameter._CodeDastgah, _CurrentMantaghe))
                                     InfoH580._CodeShahresatanMahalKhedmat_Calrorio = IIf(_CurrentMantaghe = _Manategh._Tehran_Shahr_Bazneshastegi, _Set_Parameter(ClsGlobal.Parameter._Calrorio_CodeOstanMantaghe, InfoH580._ID_Mantaghe), _Set_Parameter(ClsGlobal.Parameter._CodeDastgah, _CurrentMantaghe))
                                     InfoH580._CodeMSodor_Calrorio = CmbCodeMsodorCalrorio.SelectedValue
@@ -931,9 +934,9 @@ Partial Public Class FrmStage580
                                                 FlgErr = False
                                             End If
                                         End If
-                                        ' The same close test applies: an id other than -1 in
-                                        ' _Nserial_TbH580 closes the form with OK.
-                                        If _Nserial_TbH580 <> -1 Then
+                                        ' The form closes with OK only when the insert or update
+                                        ' above succeeded.
+                                        If FlgErr = True Then
                                             Me.DialogResult = System.Windows.Forms.DialogResult.OK
                                             Me.Close()
                                         End If
@@ -948,10 +951,8 @@ Partial Public Class FrmStage580
                                 _View_Validation_Made29_P7T = False
                                 ChangeLevel(TbpTwo.Name, TbpOne.Name)
                             ElseIf _Var_Type_For_Form = _Type_For_Form._BedehiKosor Then
-                                ' ChangeLevel runs before the save, so the tab switches whatever
-                                ' the save returns. The call at the end of the success path
-                                ' repeats the same switch.
-                                ChangeLevel(TbpTwo.Name, TbpOne.Name)
+                                ' The tab switches only at the end of the success path, after the
+                                ' save and the grid linking.
                                 Dim InfoHBedehi As New ClsTbHBedehiKosorData.infoTable
                                 Dim FlgErr As Boolean
                                 InfoHBedehi._ID_TBPrs = _Nserial
