@@ -355,6 +355,7 @@ Partial Public Class FrmStage580
         End If
         ' The dialog is modal, and nothing from it is read back here.
         _frminfobaz.ShowDialog()
+        _frminfobaz.Dispose()
 
     End Sub
 End Class
