@@ -68,7 +68,8 @@ Partial Public Class FrmStage580
                     ' filters on 0. Every later DView.Item access reads only this group. Because
                     ' of the sort, item 0 is the lowest Mabna with the earliest DtStart, and the
                     ' last item is the highest.
-                    DView.RowFilter = "ID_TbHBedehiKosor=" & IIf(IsDBNull(DView.Table.Rows(SelectedRow).Item("ID_TbHBedehiKosor")), 0, DView.Table.Rows(SelectedRow).Item("ID_TbHBedehiKosor"))
+                    DView.RowFilter = String.Empty
+                    DView.RowFilter = "ID_TbHBedehiKosor=" & IIf(IsDBNull(DView.Item(SelectedRow).Item("ID_TbHBedehiKosor")), 0, DView.Item(SelectedRow).Item("ID_TbHBedehiKosor"))
 
                     ' The start date comes from the first row of the group, while the end date and
                     ' certificate fields come from the last row. A null value leaves the field
@@ -190,7 +191,7 @@ Partial Public Class FrmStage580
                         ' 20230510. The check applies only when the description contains the
                         ' normalized word ارفاقی. In that case the certificate number is set to
                         ' "1" and the issue date moves to the day after the end date.
-                        If ClsGlobal._FixFarsi_Hokm(objTbFour._Sharhe).Contains(ClsGlobal._FixFarsi_Hokm("ارفاقی")) And objTbFour._DtVariz.Substring(0, 4) * 10000 + objTbFour._DtVariz.Substring(5, 2) * 100 + objTbFour._DtVariz.Substring(8, 2) < objTbFour._EndDate.Substring(0, 4) * 10000 + objTbFour._EndDate.Substring(5, 2) * 100 + objTbFour._EndDate.Substring(8, 2) Then
+                        If ClsGlobal._FixFarsi_Hokm(objTbFour._Sharhe).Contains(ClsGlobal._FixFarsi_Hokm("ارفاقی")) AndAlso objTbFour._DtVariz.Substring(0, 4) * 10000 + objTbFour._DtVariz.Substring(5, 2) * 100 + objTbFour._DtVariz.Substring(8, 2) < objTbFour._EndDate.Substring(0, 4) * 10000 + objTbFour._EndDate.Substring(5, 2) * 100 + objTbFour._EndDate.Substring(8, 2) Then
                             objTbFour._SnMadrak = "1"
                             objTbFour._DtVariz = ClsGlobal._GetDate_After_Add_Day(objTbFour._EndDate, 1)
                         End If
@@ -255,7 +256,7 @@ Partial Public Class FrmStage580
     End Sub
 
     Private Sub NumDarman_GotFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NumDarman.GotFocus, NumGorohErfaghi.GotFocus, NumGorohTashvighi.GotFocus, NumTabagheTashvighi.GotFocus, NumChildNo.GotFocus, NumRozTajil.GotFocus, NumMahTajil.GotFocus, NumSalTajil.GotFocus
-        Me.NumDarman.Select(0, Me.NumDarman.Value.ToString.Length)
+        sender.Select(0, sender.Value.ToString.Length)
     End Sub
 
     Private Sub NumGorohErfaghi_GotFocus(ByVal sender As System.Object, ByVal e As System.EventArgs)
@@ -345,7 +346,7 @@ Partial Public Class FrmStage580
     End Sub
 
     Private Sub TxtNshobe_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtNshobe.GotFocus, TxtCshobe.GotFocus
-        Me.TxtNshobe.SelectAll()
+        sender.SelectAll()
     End Sub
 
     Private Sub TxtReshteMadrak_GotFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TxtReshteMadrak.GotFocus
