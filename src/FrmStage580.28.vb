@@ -80,15 +80,16 @@ Partial Public Class FrmStage580
                 End If
             End If
             ' A numeric six-digit value gets "13" put in front and is split in pairs. With "/" as
-            ' the separator, "650312" becomes "1365/03/12". Any other numeric value is split as
-            ' four, two and two digits from its start, so "13650312" becomes "1365/03/12".
+            ' the separator, "650312" becomes "1365/03/12". A numeric value of eight or more digits
+            ' is split as four, two and two digits from its start, so "13650312" becomes "1365/03/12".
+            ' Any other numeric value leaves the field as it is.
             If IsDBNull(Dt_Send.Rows(0)("BirthDate")) = False Then
                 If IsNumeric(Dt_Send.Rows(0)("BirthDate")) = True Then
                     If CStr(Dt_Send.Rows(0)("BirthDate")).Length = 6 Then
                         .txtDtBorn.Text = "13" + CStr(Dt_Send.Rows(0)("BirthDate")).Substring(0, 2) + _Dt_Seplator.ToString
                         .txtDtBorn.Text &= CStr(Dt_Send.Rows(0)("BirthDate")).Substring(2, 2) + _Dt_Seplator.ToString
                         .txtDtBorn.Text &= CStr(Dt_Send.Rows(0)("BirthDate")).Substring(4, 2)
-                    Else
+                    ElseIf CStr(Dt_Send.Rows(0)("BirthDate")).Length >= 8 Then
                         .txtDtBorn.Text = CStr(Dt_Send.Rows(0)("BirthDate")).Substring(0, 4) + _Dt_Seplator.ToString
                         .txtDtBorn.Text &= CStr(Dt_Send.Rows(0)("BirthDate")).Substring(4, 2) + _Dt_Seplator.ToString
                         .txtDtBorn.Text &= CStr(Dt_Send.Rows(0)("BirthDate")).Substring(6, 2)
