@@ -27,9 +27,8 @@ Partial Public Class FrmStage580
             frm._Selected = ClsGlobal._Selection._By_Header
             ' A numeric ID, with 0 for an empty code, is in place while _Fill_Frm_Hokm loads the
             ' existing ruling into the dialog.
-            frm._EmpID = IIf(TxtCode.Text = "", 0, CLng(TxtCode.Text))
+            frm._EmpID = If(TxtCode.Text = "", 0, CLng(TxtCode.Text))
             _Fill_Frm_Hokm(frm, dvHokm(0)("Id_TbHokm"))
-            frm._EmpID = TxtCode.Text
 
             frm.Location = New System.Drawing.Point(5, 5)
             IsValid = True
@@ -54,6 +53,7 @@ Partial Public Class FrmStage580
                     End If
                 Loop
                 If IsValid Then
+                    NmCountVeteran = ClsGlobal.Calc_Per_Bazneshastegi(frm.TxtDtStart.Text, IIf(frm.info._Show_None_Calc > 1000, frm.TxtDtEnd.Text, frm.TxtDtStart.Text), 0, 0, 0, False)
                     _Modify_Hokm(frm, _DtEjra_Global, _Nserial_TbH580, _Nserial, objClsHokm, NmCountVeteran)
                 End If
             End If
@@ -61,7 +61,7 @@ Partial Public Class FrmStage580
             frm.StartPosition = FormStartPosition.Manual
             frm._Form_State = ClsGlobal._state._insert
             frm.info._Show_None_Calc = 971
-            frm._EmpID = IIf(Me.TxtCode.Text = "", 0, CLng(Me.TxtCode.Text))
+            frm._EmpID = If(Me.TxtCode.Text = "", 0, CLng(Me.TxtCode.Text))
             frm._initialize()
             frm.NumDefaultZarib.Value = 1797
             frm._Selected = ClsGlobal._Selection._By_Header
@@ -77,6 +77,7 @@ Partial Public Class FrmStage580
                 If _DtEjra_Global.Substring(0, 4) > 1387 Then
                     frm.NumSal.Value = CDec(_DtEjra_Global.Substring(0, 4))
                 Else
+                    frm.NumSal.Maximum = CDec(ClsGlobal._CurrentDate.Substring(0, 4))
                     frm.NumSal.Value = CDec(ClsGlobal._CurrentDate.Substring(0, 4))
                 End If
             Else
@@ -88,13 +89,12 @@ Partial Public Class FrmStage580
 
             Dim NmCountVeteran As Integer
             Dim IsValid As Boolean
-            frm._EmpID = IIf(Me.TxtCode.Text = "", 0, CLng(Me.TxtCode.Text))
+            frm._EmpID = If(Me.TxtCode.Text = "", 0, CLng(Me.TxtCode.Text))
             IsValid = True
             ' The serial of this stage's record is handed to the dialog only when a new ruling is
             ' created.
             frm._Serial_TbH580 = _Nserial_TbH580
             frm.StartPosition = FormStartPosition.Manual
-            frm._EmpID = Me.TxtCode.Text
             frm.Location = New System.Drawing.Point(5, 5)
 
             If frm.ShowDialog() = Windows.Forms.DialogResult.OK Then
@@ -115,6 +115,7 @@ Partial Public Class FrmStage580
                 Loop
 
                 If IsValid Then
+                    NmCountVeteran = ClsGlobal.Calc_Per_Bazneshastegi(frm.TxtDtStart.Text, IIf(frm.info._Show_None_Calc > 1000, frm.TxtDtEnd.Text, frm.TxtDtStart.Text), 0, 0, 0, False)
                     _Modify_Hokm(frm, _DtEjra_Global, _Nserial_TbH580, _Nserial, objClsHokm, NmCountVeteran)
                 End If
             End If
@@ -293,6 +294,7 @@ Partial Public Class FrmStage580
                             If Not IsNothing(frm.CmbStatusWife.SelectedValue) And _
                             Not IsDBNull(frm.CmbStatusWife.SelectedValue) Then
                                 info._StatusWife_TbPrs = frm.CmbStatusWife.SelectedValue
+                                info._Update_StatusWife_TbPrs = ClsGlobal._Updated._Yes
                             Else
                                 info._StatusWife_TbPrs = 0
                                 info._Update_StatusWife_TbPrs = ClsGlobal._Updated._Yes
