@@ -22,15 +22,15 @@ Partial Public Class FrmStage580
         ' Exact Double equality: the stored score counts as full only if it equals the computed
         ' score or 1.1 times it. With a computed score of 2000, 2000 or 2200 is full, 1000 or 1100
         ' gives 0.5, and 1500 or 1650 gives 0.75.
-        If Not (_Sum_Shoghl_Values = _Sum_Shoghl_Values_Hokm_580 * 1.1 Or _Sum_Shoghl_Values = _Sum_Shoghl_Values_Hokm_580) Then
-            If _Sum_Shoghl_Values = _Sum_Shoghl_Values_Hokm_580 * 1.1 * 0.5 Or _Sum_Shoghl_Values = _Sum_Shoghl_Values_Hokm_580 * 0.5 Then
+        If Not (_Sum_Shoghl_Values * 10 = _Sum_Shoghl_Values_Hokm_580 * 11 Or _Sum_Shoghl_Values = _Sum_Shoghl_Values_Hokm_580) Then
+            If _Sum_Shoghl_Values * 20 = _Sum_Shoghl_Values_Hokm_580 * 11 Or _Sum_Shoghl_Values = _Sum_Shoghl_Values_Hokm_580 * 0.5 Then
                 _Zarib_Score_Hokm = 0.5
                 _Zarib_Type_Hokm = 0.5
-            ElseIf _Sum_Shoghl_Values = _Sum_Shoghl_Values_Hokm_580 * 1.1 * 0.75 Or _Sum_Shoghl_Values = _Sum_Shoghl_Values_Hokm_580 * 0.75 Then
+            ElseIf _Sum_Shoghl_Values * 40 = _Sum_Shoghl_Values_Hokm_580 * 33 Or _Sum_Shoghl_Values = _Sum_Shoghl_Values_Hokm_580 * 0.75 Then
                 _Zarib_Score_Hokm = 0.75
                 _Zarib_Type_Hokm = 0.75
             End If
-        ElseIf _Sum_Shoghl_Values = _Sum_Shoghl_Values_Hokm_580 * 1.1 Or _Sum_Shoghl_Values = _Sum_Shoghl_Values_Hokm_580 Then
+        ElseIf _Sum_Shoghl_Values * 10 = _Sum_Shoghl_Values_Hokm_580 * 11 Or _Sum_Shoghl_Values = _Sum_Shoghl_Values_Hokm_580 Then
             ' The year check runs only when a nonzero stored Zarib_Year is below the factor for
             ' the start date. A missing StartDate falls back to the literal date string.
             If ClsGlobal.Calc_Zarib(IIf(IsDBNull(_Var_Row("StartDate")), "1388/01/01", _Var_Row("StartDate")), 0) > IIf(IsDBNull(_Var_Row("Zarib_Year")), 0, _Var_Row("Zarib_Year")) And IIf(IsDBNull(_Var_Row("Zarib_Year")), 0, _Var_Row("Zarib_Year")) <> 0 Then
