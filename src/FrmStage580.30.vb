@@ -72,9 +72,9 @@ Partial Public Class FrmStage580
                     objInfo._ID_TbPrs = objInfo_Takafol._Id_TbPrs
                     If Not IsNothing(Frm.CmbStatusWife.SelectedValue) And Not IsDBNull(Frm.CmbStatusWife.SelectedValue) Then
                         objInfo._StatusWife_TbPrs = Frm.CmbStatusWife.SelectedValue
+                        objInfo._Update_StatusWife_TbPrs = ClsGlobal._Updated._Yes
                     Else
-                        ' _Update_StatusWife_TbPrs is set to _Yes only when the dialog left the
-                        ' status empty and 0 is stored.
+                        ' When the dialog left the status empty, 0 is stored.
                         objInfo._StatusWife_TbPrs = 0
                         objInfo._Update_StatusWife_TbPrs = ClsGlobal._Updated._Yes
                     End If
@@ -139,12 +139,11 @@ Partial Public Class FrmStage580
 
             frm._Form_State = ClsGlobal._state._Edit
             frm._Selected = ClsGlobal._Selection._By_Header
-            frm._EmpID = IIf(Me.TxtCode.Text = "", 0, CLng(Me.TxtCode.Text))
+            frm._EmpID = If(Me.TxtCode.Text = "", 0, CLng(Me.TxtCode.Text))
             frm._initialize()
             ' The dialog is filled from the stored decree after _initialize(), so the stored
             ' values are what the user sees.
             _Fill_Frm_Hokm(frm, CLng(dv(0)("Id_TbHokm")))
-            frm._EmpID = CLng(Me.TxtCode.Text)
             Dim Cal_Jam_KSana As Integer
             frm.Location = New Point(5, 5)
             Check = True
@@ -158,11 +157,11 @@ Partial Public Class FrmStage580
 
 ' The edit loop re-enters here only after _Validation fails. It reopens the same form instance, so
 ' the user's entries stay. Cancelling sets Check to False, which ends the loop and skips saving.
-LblEdit:        Cal_Jam_KSana = Calc_Per_Bazneshastegi(frm.TxtDtStart.Text, IIf(frm.info._Show_None_Calc > 1000, frm.TxtDtEnd.Text, frm.TxtDtStart.Text), 0, 0, 0, False)
-                frm.Location = New Point(5, 5)
+LblEdit:        frm.Location = New Point(5, 5)
                 If frm.ShowDialog <> Windows.Forms.DialogResult.OK Then
                     Check = False
                 End If
+                Cal_Jam_KSana = Calc_Per_Bazneshastegi(frm.TxtDtStart.Text, IIf(frm.info._Show_None_Calc > 1000, frm.TxtDtEnd.Text, frm.TxtDtStart.Text), 0, 0, 0, False)
 
 LblEditCheck:
                 If Check = True Then
@@ -185,7 +184,7 @@ LblEditCheck:
             ' the insert path.
             frm.info._Show_None_Calc = 981
             frm._Form_State = ClsGlobal._state._insert
-            frm._EmpID = IIf(Me.TxtCode.Text = "", 0, CLng(Me.TxtCode.Text))
+            frm._EmpID = If(Me.TxtCode.Text = "", 0, CLng(Me.TxtCode.Text))
             frm._initialize()
             frm.NumDefaultZarib.Value = 1797
             frm._Selected = ClsGlobal._Selection._By_Header
@@ -198,10 +197,11 @@ LblEditCheck:
 
 
                 ' The string year is compared as a number. At 1387 or below, the current date's
-                ' year is used and must still fit under Maximum.
+                ' year is used and Maximum is set to that year first.
                 If _DtEjra_Global.Substring(0, 4) > 1387 Then
                     frm.NumSal.Value = _DtEjra_Global.Substring(0, 4)
                 Else
+                    frm.NumSal.Maximum = _CurrentDate.Substring(0, 4)
                     frm.NumSal.Value = _CurrentDate.Substring(0, 4)
                 End If
 
@@ -214,22 +214,21 @@ LblEditCheck:
             End If
 
             Dim Cal_Jam_KSana As Integer
-            frm._EmpID = IIf(Me.TxtCode.Text = "", 0, CLng(Me.TxtCode.Text))
+            frm._EmpID = If(Me.TxtCode.Text = "", 0, CLng(Me.TxtCode.Text))
             Dim Check As Boolean = True
             frm._Serial_TbH580 = _Nserial_TbH580
             frm.StartPosition = FormStartPosition.Manual
-            frm._EmpID = Me.TxtCode.Text
             frm.Location = New Point(5, 5)
             If frm.ShowDialog = Windows.Forms.DialogResult.OK Then
                 Cal_Jam_KSana = Calc_Per_Bazneshastegi(frm.TxtDtStart.Text, IIf(frm.info._Show_None_Calc > 1000, frm.TxtDtEnd.Text, frm.TxtDtStart.Text), 0, 0, 0, False)
                 frm.StartPosition = FormStartPosition.Manual
                 GoTo LblInsertCheck
-' Same loop as the edit path. Cal_Jam_KSana keeps the value computed after the first OK and is not
-' recomputed on the re-shows.
+' Same loop as the edit path. Cal_Jam_KSana is recomputed after each re-show.
 LblInsert:      frm.Location = New Point(5, 5)
                 If frm.ShowDialog <> Windows.Forms.DialogResult.OK Then
                     Check = False
                 End If
+                Cal_Jam_KSana = Calc_Per_Bazneshastegi(frm.TxtDtStart.Text, IIf(frm.info._Show_None_Calc > 1000, frm.TxtDtEnd.Text, frm.TxtDtStart.Text), 0, 0, 0, False)
 
 LblInsertCheck:
                 If Check = True Then
@@ -275,10 +274,9 @@ LblInsertCheck:
             Dim Check As Boolean
             frm._Form_State = ClsGlobal._state._Edit
             frm._Selected = ClsGlobal._Selection._By_Header
-            frm._EmpID = IIf(Me.TxtCode.Text = "", 0, CLng(Me.TxtCode.Text))
+            frm._EmpID = If(Me.TxtCode.Text = "", 0, CLng(Me.TxtCode.Text))
             frm._initialize()
             _Fill_Frm_Hokm(frm, CLng(dv(0)("Id_TbHokm")))
-            frm._EmpID = CLng(Me.TxtCode.Text)
             Dim Cal_Jam_KSana As Integer
             frm.Location = New Point(5, 5)
             Check = True
@@ -287,11 +285,11 @@ LblInsertCheck:
                 Cal_Jam_KSana = Calc_Per_Bazneshastegi(frm.TxtDtStart.Text, IIf(frm.info._Show_None_Calc > 1000, frm.TxtDtEnd.Text, frm.TxtDtStart.Text), 0, 0, 0, False)
                 GoTo LblEditCheck
 
-LblEdit:        Cal_Jam_KSana = Calc_Per_Bazneshastegi(frm.TxtDtStart.Text, IIf(frm.info._Show_None_Calc > 1000, frm.TxtDtEnd.Text, frm.TxtDtStart.Text), 0, 0, 0, False)
-                frm.Location = New Point(5, 5)
+LblEdit:        frm.Location = New Point(5, 5)
                 If frm.ShowDialog <> Windows.Forms.DialogResult.OK Then
                     Check = False
                 End If
+                Cal_Jam_KSana = Calc_Per_Bazneshastegi(frm.TxtDtStart.Text, IIf(frm.info._Show_None_Calc > 1000, frm.TxtDtEnd.Text, frm.TxtDtStart.Text), 0, 0, 0, False)
 
 LblEditCheck:
                 If Check = True Then
@@ -309,7 +307,7 @@ LblEditCheck:
             frm._Form_State = ClsGlobal._state._insert
             ' The insert path sets info to 973 regardless of what the flag chose above.
             frm.info._Show_None_Calc = 973
-            frm._EmpID = IIf(Me.TxtCode.Text = "", 0, CLng(Me.TxtCode.Text))
+            frm._EmpID = If(Me.TxtCode.Text = "", 0, CLng(Me.TxtCode.Text))
             frm._initialize()
             frm.NumDefaultZarib.Value = 1797
             frm._Selected = ClsGlobal._Selection._By_Header
@@ -322,6 +320,7 @@ LblEditCheck:
                 If _DtEjra_Global.Substring(0, 4) > 1387 Then
                     frm.NumSal.Value = _DtEjra_Global.Substring(0, 4)
                 Else
+                    frm.NumSal.Maximum = _CurrentDate.Substring(0, 4)
                     frm.NumSal.Value = _CurrentDate.Substring(0, 4)
                 End If
 
@@ -333,11 +332,10 @@ LblEditCheck:
 
 
             Dim Cal_Jam_KSana As Integer
-            frm._EmpID = IIf(Me.TxtCode.Text = "", 0, CLng(Me.TxtCode.Text))
+            frm._EmpID = If(Me.TxtCode.Text = "", 0, CLng(Me.TxtCode.Text))
             Dim Check As Boolean = True
             frm._Serial_TbH580 = _Nserial_TbH580
             frm.StartPosition = FormStartPosition.Manual
-            frm._EmpID = Me.TxtCode.Text
             frm.Location = New Point(5, 5)
             If frm.ShowDialog = Windows.Forms.DialogResult.OK Then
                 Cal_Jam_KSana = Calc_Per_Bazneshastegi(frm.TxtDtStart.Text, IIf(frm.info._Show_None_Calc > 1000, frm.TxtDtEnd.Text, frm.TxtDtStart.Text), 0, 0, 0, False)
@@ -347,6 +345,7 @@ LblInsert:      frm.Location = New Point(5, 5)
                 If frm.ShowDialog <> Windows.Forms.DialogResult.OK Then
                     Check = False
                 End If
+                Cal_Jam_KSana = Calc_Per_Bazneshastegi(frm.TxtDtStart.Text, IIf(frm.info._Show_None_Calc > 1000, frm.TxtDtEnd.Text, frm.TxtDtStart.Text), 0, 0, 0, False)
 
 LblInsertCheck:
                 If Check = True Then
