@@ -43,6 +43,7 @@ Partial Public Class FrmStage580
             ' post name and the central post. On Cancel, nothing changes.
             CmbCodePost.SelectedValue = _Selectform.GrdInfo.CurrentRow.Cells("ID").Value
         End If
+        _Selectform.Dispose()
     End Sub
 
     Private Sub BtnSelectXPost_Click(ByVal sender As Object, ByVal e As EventArgs) Handles BtnSelectXPost.Click
@@ -53,6 +54,7 @@ Partial Public Class FrmStage580
             ' chosen.
             CmbCodePostCalrorio.SelectedValue = _Selectform.GrdInfo.CurrentRow.Cells("ID").Value
         End If
+        _Selectform.Dispose()
     End Sub
 
     Private Sub BtnSelectXCity_Click(ByVal sender As Object, ByVal e As EventArgs) Handles BtnSelectXCity.Click
@@ -61,6 +63,7 @@ Partial Public Class FrmStage580
         If _DialogResult = Windows.Forms.DialogResult.OK Then
             CmbCodeMsodorCalrorio.SelectedValue = _Selectform.GrdInfo.CurrentRow.Cells("ID").Value
         End If
+        _Selectform.Dispose()
     End Sub
 
     Private Sub BtnSelectXmadrak_Click(ByVal sender As Object, ByVal e As EventArgs) Handles BtnSelectXMadrak.Click
@@ -69,6 +72,7 @@ Partial Public Class FrmStage580
         If _DialogResult = Windows.Forms.DialogResult.OK Then
             CmbCodeMadrakCalrorio.SelectedValue = _Selectform.GrdInfo.CurrentRow.Cells("ID").Value
         End If
+        _Selectform.Dispose()
     End Sub
 
     Private Sub BtnSelectXedufield_Click(ByVal sender As Object, ByVal e As EventArgs) Handles BtnSelectXEduField.Click
@@ -77,6 +81,7 @@ Partial Public Class FrmStage580
         If _DialogResult = Windows.Forms.DialogResult.OK Then
             CmbCodeReshteMadrakCalrorio.SelectedValue = _Selectform.GrdInfo.CurrentRow.Cells("ID").Value
         End If
+        _Selectform.Dispose()
     End Sub
 
     Private Sub BtnRetryReceiveHokmFile_UpdateHistory_Click(ByVal sender As Object, ByVal e As Janus.Windows.UI.CommandBars.CommandEventArgs) Handles BtnRetryReceiveHokmFile_UpdateHistory.Click
@@ -90,6 +95,7 @@ Partial Public Class FrmStage580
         If _InserDataExcel.ShowDialog = DialogResult.OK Then
             BtnAutoHokm_Click(Nothing, Nothing)
         End If
+        _InserDataExcel.Dispose()
     End Sub
 
     Private Sub BtnRetryReceiveHokmFile_DeleteHistory_Click(ByVal sender As Object, ByVal e As Janus.Windows.UI.CommandBars.CommandEventArgs) Handles BtnRetryReceiveHokmFile_DeleteHistory.Click
@@ -100,6 +106,7 @@ Partial Public Class FrmStage580
         If _InserDataExcel.ShowDialog = DialogResult.OK Then
             BtnAutoHokm_Click(Nothing, Nothing)
         End If
+        _InserDataExcel.Dispose()
     End Sub
 
     Private Sub BtnRetryReceiveForm502File_Click(ByVal sender As Object, ByVal e As Janus.Windows.UI.CommandBars.CommandEventArgs) Handles BtnRetryReceiveForm502File.Click
@@ -112,6 +119,7 @@ Partial Public Class FrmStage580
         If _InserDataExcel.ShowDialog = DialogResult.OK Then
             BtnAuto502_Click(Nothing, Nothing)
         End If
+        _InserDataExcel.Dispose()
 
     End Sub
 
@@ -265,9 +273,9 @@ Partial Public Class FrmStage580
             GrdinfoThree.Location = New Point(GrdinfoThree.Location.X, grdInfoOne.Location.Y + grdInfoOne.Height + 10)
             GrdinfoTwo.Location = New Point(GrdinfoThree.Location.X + GrdinfoThree.Width + 10, GrdinfoThree.Location.Y)
 
-            ' Grid four gets half the height below the middle row. For example, H=640 gives 300
-            ' px.
-            GrdinfoFour.Size = New Size(grdInfoOne.Width, (TbpTwo.Height - 40) / 2)
+            ' Grid four gets a third of the height below the middle row. For example, H=640 gives
+            ' 200 px.
+            GrdinfoFour.Size = New Size(grdInfoOne.Width, (TbpTwo.Height - 40) / 3)
             GrdinfoFour.Location = New Point(GrdinfoFour.Location.X, GrdinfoThree.Location.Y + GrdinfoThree.Height + 10)
 
         ElseIf _Var_Type_For_Form = ClsGlobal._Type_For_Form._BedehiKosor Then
