@@ -15,7 +15,7 @@ Partial Public Class FrmStage580
     ''' <summary>
     ''' All commands share one toolbar, so each case sets the visibility of every command it
     ''' affects. A command a case leaves out keeps whatever the previously selected tab gave it. For
-    ''' example, TbpTwo and TbpThree do not touch the retry-receive commands.
+    ''' example, TbpThree does not touch the retry-receive commands.
     ''' </summary>
     Private Sub TbMain_SelectedTabChanged(ByVal sender As Object, ByVal e As Janus.Windows.UI.Tab.TabEventArgs) Handles TbMain.SelectedTabChanged
         Select Case TbMain.SelectedTab.Name
@@ -154,7 +154,10 @@ Partial Public Class FrmStage580
                 BtnDelete.Visible = InheritableBoolean.True
                 Separator1.Visible = InheritableBoolean.True
                 BtnAuto502.Visible = InheritableBoolean.True
+                BtnRetryReceiveForm502File.Visible = InheritableBoolean.True
                 BtnAutoHokm.Visible = InheritableBoolean.False
+                BtnRetryReceiveHokmFile_UpdateHistory.Visible = InheritableBoolean.False
+                BtnRetryReceiveHokmFile_DeleteHistory.Visible = InheritableBoolean.False
                 BtnInsertExcelHokm.Visible = InheritableBoolean.False
                 ' For other form types BtnAddBedehi is not assigned here and keeps its last state.
                 ' Every other tab sets it to False.
