@@ -50,16 +50,16 @@ Partial Public Class FrmStage580
         ' All matches are exact Double comparisons, so a stored value must equal the product
         ' exactly. A match at the computed score or at 1.1 times it leaves the multipliers as
         ' passed in.
-        If Score_Now_Shoghl = Score_Avalin_Shoghl * 1.1 Or Score_Now_Shoghl = Score_Avalin_Shoghl Then
-        ElseIf Score_Now_Shoghl = (Score_Avalin_Shoghl * 1.1) * 0.5 Or Score_Now_Shoghl = (Score_Avalin_Shoghl * 0.5) Then
+        If Score_Now_Shoghl * 10 = Score_Avalin_Shoghl * 11 Or Score_Now_Shoghl = Score_Avalin_Shoghl Then
+        ElseIf Score_Now_Shoghl * 20 = Score_Avalin_Shoghl * 11 Or Score_Now_Shoghl = (Score_Avalin_Shoghl * 0.5) Then
             _Zarib_Score_Hokm = 0.5
             _Zarib_Type_Hokm = 0.5
-        ElseIf Score_Now_Shoghl = (Score_Avalin_Shoghl * 1.1) * 0.75 Or Score_Now_Shoghl = Score_Avalin_Shoghl * 0.75 Then
+        ElseIf Score_Now_Shoghl * 40 = Score_Avalin_Shoghl * 33 Or Score_Now_Shoghl = Score_Avalin_Shoghl * 0.75 Then
             _Zarib_Score_Hokm = 0.75
             _Zarib_Type_Hokm = 0.75
         End If
 
-        If Score_Now_Shoghl = Score_Avalin_Shoghl * 1.1 Or Score_Now_Shoghl = Score_Avalin_Shoghl Then
+        If Score_Now_Shoghl * 10 = Score_Avalin_Shoghl * 11 Or Score_Now_Shoghl = Score_Avalin_Shoghl Then
             ' The yearly score is checked only when it is nonzero and below the value for the
             ' start date. A DBNull start date uses the fixed default date string.
             If misarel.ClsGlobal.Calc_Zarib(CStr(IIf(IsDBNull(_Var_Row!Dtstart), "1388/01/01", _Var_Row!Dtstart)), 0) > IIf(IsDBNull(_Var_Row!Score), 0, _Var_Row!Score) And _
@@ -127,7 +127,7 @@ Partial Public Class FrmStage580
                 ' score. The multiplier is the stored amount divided by the job score times the
                 ' yearly score.
                 _Zarib_Fi_Hokm = IIf(IsDBNull(_Var_Row!Shoghl_Hokm), 0, _Var_Row!Shoghl_Hokm) / IIf(IsDBNull(_Var_Row!Score_Shoghl), 1, _Var_Row!Score_Shoghl)
-                _Zarib_Fi_Hokm = _Zarib_Fi_Hokm / IIf(IsDBNull(_Var_Row!Score), 1, _Var_Row!Score)
+                _Zarib_Fi_Hokm = _Zarib_Fi_Hokm / IIf(IsDBNull(_Var_Row!Score) OrElse _Var_Row!Score = 0, 1, _Var_Row!Score)
                 _Zarib_Type_Hokm = _Zarib_Fi_Hokm
             End If
         End If
