@@ -126,20 +126,20 @@ Partial Public Class FrmStage580
                 ' example 150 / 1000 × 100 = 15.
                 _Var_Row_Proccessed("ToseaYafteh") = Math.Round((_Var_Row_Source("ToseaYafteh") / (_Var_Row_Source("Shoghl_Hokm") + _Var_Row_Source("FogholadeModiriat") + _Var_Row_Source("Shaghel") + _Var_Row_Source("TafavotTatbigh_Hokm"))) * 100, 0, MidpointRounding.AwayFromZero)
 
-                If (_Var_Row_Proccessed("ToseaYafteh_Hokm") * (_Var_Row_Proccessed("Shoghl_Hokm") + _Var_Row_Proccessed("FogholadeModiriat_Hokm") + _Var_Row_Proccessed("Shaghel_Hokm") + _Var_Row_Proccessed("TafavotTatbigh_Hokm"))) - Math.Floor(_Var_Row_Proccessed("ToseaYafteh_Hokm") * (_Var_Row_Proccessed("Shoghl_Hokm") + _Var_Row_Proccessed("FogholadeModiriat_Hokm") + _Var_Row_Proccessed("Shaghel_Hokm") + _Var_Row_Proccessed("TafavotTatbigh_Hokm"))) > 0.5 Then
-                    _Var_Row_Proccessed("ToseaYafteh_Hokm") = Math.Ceiling(_Var_Row_Proccessed("ToseaYafteh_Hokm") * (_Var_Row_Proccessed("Shoghl_Hokm") + _Var_Row_Proccessed("FogholadeModiriat_Hokm") + _Var_Row_Proccessed("Shaghel_Hokm") + _Var_Row_Proccessed("TafavotTatbigh_Hokm")))
+                If (_Var_Row_Proccessed("ToseaYafteh") * 0.01 * (_Var_Row_Proccessed("Shoghl_Hokm") + _Var_Row_Proccessed("FogholadeModiriat") + _Var_Row_Proccessed("Shaghel") + _Var_Row_Proccessed("TafavotTatbigh_Hokm"))) - Math.Floor(_Var_Row_Proccessed("ToseaYafteh") * 0.01 * (_Var_Row_Proccessed("Shoghl_Hokm") + _Var_Row_Proccessed("FogholadeModiriat") + _Var_Row_Proccessed("Shaghel") + _Var_Row_Proccessed("TafavotTatbigh_Hokm"))) > 0.5 Then
+                    _Var_Row_Proccessed("ToseaYafteh_Hokm") = Math.Ceiling(_Var_Row_Proccessed("ToseaYafteh") * 0.01 * (_Var_Row_Proccessed("Shoghl_Hokm") + _Var_Row_Proccessed("FogholadeModiriat") + _Var_Row_Proccessed("Shaghel") + _Var_Row_Proccessed("TafavotTatbigh_Hokm")))
 
                 Else
 
-                    _Var_Row_Proccessed("ToseaYafteh_Hokm") = Math.Floor(_Var_Row_Proccessed("ToseaYafteh") * (_Var_Row_Proccessed("Shoghl_Hokm") + _Var_Row_Proccessed("FogholadeModiriat") + _Var_Row_Proccessed("Shaghel") + _Var_Row_Proccessed("TafavotTatbigh_Hokm")))
+                    _Var_Row_Proccessed("ToseaYafteh_Hokm") = Math.Floor(_Var_Row_Proccessed("ToseaYafteh") * 0.01 * (_Var_Row_Proccessed("Shoghl_Hokm") + _Var_Row_Proccessed("FogholadeModiriat") + _Var_Row_Proccessed("Shaghel") + _Var_Row_Proccessed("TafavotTatbigh_Hokm")))
                 End If
                 ' This percentage is taken against the source row's _Hokm items. For example 50 /
                 ' 1000 × 100 = 5.
                 _Var_Row_Proccessed("BadiAbohava_Hokm") = Math.Round((_Var_Row_Source("BadiAbohava_Hokm") / (_Var_Row_Source("Shoghl_Hokm") + _Var_Row_Source("FogholadeModiriat_Hokm") + _Var_Row_Source("Shaghel_Hokm") + _Var_Row_Source("TafavotTatbigh_Hokm"))) * 100, 0, MidpointRounding.AwayFromZero)
-                If (_Var_Row_Proccessed("BadiAbohava_Hokm") * (_Var_Row_Proccessed("Shoghl_Hokm") + _Var_Row_Proccessed("FogholadeModiriat_Hokm") + _Var_Row_Proccessed("Shaghel_Hokm") + _Var_Row_Proccessed("TafavotTatbigh_Hokm"))) - Math.Floor(_Var_Row_Proccessed("BadiAbohava_Hokm") * (_Var_Row_Proccessed("Shoghl_Hokm") + _Var_Row_Proccessed("FogholadeModiriat_Hokm") + _Var_Row_Proccessed("Shaghel_Hokm") + _Var_Row_Proccessed("TafavotTatbigh_Hokm"))) > 0.5 Then
-                    _Var_Row_Proccessed("BadiAbohava_Hokm") = Math.Ceiling(_Var_Row_Proccessed("BadiAbohava_Hokm") * (_Var_Row_Proccessed("Shoghl_Hokm") + _Var_Row_Proccessed("FogholadeModiriat_Hokm") + _Var_Row_Proccessed("Shaghel_Hokm") + _Var_Row_Proccessed("TafavotTatbigh_Hokm")))
+                If (_Var_Row_Proccessed("BadiAbohava_Hokm") * 0.01 * (_Var_Row_Proccessed("Shoghl_Hokm") + _Var_Row_Proccessed("FogholadeModiriat") + _Var_Row_Proccessed("Shaghel") + _Var_Row_Proccessed("TafavotTatbigh_Hokm"))) - Math.Floor(_Var_Row_Proccessed("BadiAbohava_Hokm") * 0.01 * (_Var_Row_Proccessed("Shoghl_Hokm") + _Var_Row_Proccessed("FogholadeModiriat") + _Var_Row_Proccessed("Shaghel") + _Var_Row_Proccessed("TafavotTatbigh_Hokm"))) > 0.5 Then
+                    _Var_Row_Proccessed("BadiAbohava_Hokm") = Math.Ceiling(_Var_Row_Proccessed("BadiAbohava_Hokm") * 0.01 * (_Var_Row_Proccessed("Shoghl_Hokm") + _Var_Row_Proccessed("FogholadeModiriat") + _Var_Row_Proccessed("Shaghel") + _Var_Row_Proccessed("TafavotTatbigh_Hokm")))
                 Else
-                    _Var_Row_Proccessed("BadiAbohava_Hokm") = Math.Floor(_Var_Row_Proccessed("BadiAbohava") * (_Var_Row_Proccessed("Shoghl_Hokm") + _Var_Row_Proccessed("FogholadeModiriat") + _Var_Row_Proccessed("Shaghel") + _Var_Row_Proccessed("TafavotTatbigh_Hokm")))
+                    _Var_Row_Proccessed("BadiAbohava_Hokm") = Math.Floor(_Var_Row_Proccessed("BadiAbohava_Hokm") * 0.01 * (_Var_Row_Proccessed("Shoghl_Hokm") + _Var_Row_Proccessed("FogholadeModiriat") + _Var_Row_Proccessed("Shaghel") + _Var_Row_Proccessed("TafavotTatbigh_Hokm")))
 
                 End If
 
