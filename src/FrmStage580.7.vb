@@ -229,7 +229,7 @@ Partial Public Class FrmStage580
         _Var_Row("TafavotTatbigh_Hokm") = info._TafavotTatbigh_Hokm
         _Var_Row("TafavotTatbigh_Maghamat_Hokm") = info._TafavotTatbigh_Maghamat_Hokm
         _Var_Row("MabeoTefavoteT2BandZM87Isaragran_Hokm") = info._MabeoTefavoteT2BandZM87Isaragran_Hokm
-        _Var_Row("HadeaghlDaryafti_Hokm") = info._HadeaghlDaryafti
+        _Var_Row("HadeaghlDaryafti_Hokm") = info._HadeaghlDaryafti_Hokm
         _Var_Row("FogholadeIsarGari51_Hokm") = info._FogholadeIsargari51_Hokm
         _Var_Row("KaheshNashiazAjraie_J_1_B_Alef_T_12_1400_Hokm") = info._KaheshNashiazAjraie_J_1_B_Alef_T_12_1400_Hokm
         _Var_Row("Aelemandi_Hokm") = info._Aelemandi_Hokm
