@@ -73,7 +73,7 @@ Partial Public Class FrmStage580
                             If CLng(_Tadil_Band_YE * _Sum_Score) <= CLng(objDataView(_index).Item("Max_Score_Tadil_Hokm") _
                                                              * ClsGlobal.Calc_Zarib(IIf(_Form580_Tadil_Or_BandAlef_Calc_By_LastZaribYear, _DtEjra_Global.Substring(0, 4), _
                                                                                         objDataView(_index).Item("Dtstart").Substring(0, 4)), 0)) Then
-                                If CLng(_Tadil_Band_YE * _Sum_Score) <= CLng(objDataView(_index).Item("Max_Score_Tadil_Hokm") _
+                                If CLng(_Tadil_Band_YE * _Sum_Score) <= CLng(objDataView(_index).Item("Max_Score_Tadil") _
                                                                  * ClsGlobal.Calc_Zarib(IIf(_Form580_Tadil_Or_BandAlef_Calc_By_LastZaribYear, _DtEjra_Global.Substring(0, 4), _
                                                                                             objDataView(_index).Item("Dtstart").Substring(0, 4)), 0)) Then
                                     ' CLng rounds halves to the even neighbour, so 12.5 becomes 12
@@ -282,7 +282,6 @@ Partial Public Class FrmStage580
                     If _Form580_Tadil_Or_BandAlef_Calc_Multiplied_by_SumScoreHokm_SubractZaribMabnaHokm97_And_1797 Then
                         ' In this mode the score is the raw percentage, not divided by any
                         ' coefficient.
-                        infoClsHokm._Score_Tadil = _Tadil_Band_YE
                         infoClsHokm._Tadil = CLng(_Tadil_Band_YE * Math.Round(_Sum_Score, 3, MidpointRounding.AwayFromZero))
 
                         If infoClsHokm._Sal > 1397 Then infoClsHokm._Score_Tadil = _Tadil_Band_YE
@@ -428,8 +427,8 @@ Partial Public Class FrmStage580
                     ' The candidate amount is chosen in this order. If no amount was entered, it
                     ' is the stored Tadil, with null counted as 0, divided by _Zarib_Type_Hokm. If
                     ' the row's Score_Tadil_Hokm is 0, the Score97 flag is off and Sal is after
-                    ' 1401, it is CLng of score × coefficient, and here the year for that case is
-                    ' always 1401. If the tracked year is after 1401, it is Math.Round of the same
+                    ' 1401, it is CLng of score × coefficient, with the year 1401 for a 1402 start and
+                    ' 1400 otherwise. If the tracked year is after 1401, it is Math.Round of the same
                     ' product with halves away from zero. Otherwise it is the entered amount. The
                     ' two roundings differ on halves: 2.5 gives 2 with CLng and 3 with Math.Round.
                     ' IIf evaluates every argument, so whenever this branch runs, Last_Tadil_Hokm
@@ -443,7 +442,7 @@ Partial Public Class FrmStage580
                                     * ClsGlobal.Calc_Zarib(IIf(_Form580_Tadil_Or_BandAlef_Calc_By_Score_Defined_In_Hokm, _
                                              _Set_DefaultZarib_In_Hokm_For_Tadil_Or_BandAlef_TafavotBandYe98(IIf(IsDBNull(objDataView(_index).Item("Sal")), 0, objDataView(_index).Item("Sal"))), _
                                              IIf((objDataView(_index).Item("Score_Tadil_Hokm") = 0 And Not _Form580_Tadil_Or_BandAlef_Calc_By_Score97) And infoClsHokm._Sal > 1401, _
-                                                 1401, _
+                                                 IIf(infoClsHokm._DtStart.Substring(0, 4) = 1402, 1401, 1400), _
                                                  IIf(_Form580_Tadil_Or_BandAlef_Calc_By_LastZaribYear, _
                                                      IIf(_Form580_Tadil_Or_BandAlef_Calc_ForAfter1401_ByScore1401 And infoClsHokm._Sal > 1401, 1401, _
                                                          IIf(_Form580_Tadil_Or_BandAlef_Calc_ForAfter1400_ByScore1400 And infoClsHokm._Sal > 1401, 1400, _DtEjra_Global.Substring(0, 4))), _
