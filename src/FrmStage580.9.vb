@@ -232,8 +232,8 @@ Partial Public Class FrmStage580
                 ._TafavotTatbigh = ObjFrmInsertHokm580.NumTafavotTatbigh.Value
                 ._Update_TafavotTatbigh = ClsGlobal._Updated._Yes
 
-                ._TafavotTatbigh_Maghamat_Hokm = ObjFrmInsertHokm580.NumTafavotTatbigh_Maghamat_Hokm.Value
-                ._Update_TafavotTatbigh_Maghamat_Hokm = ClsGlobal._Updated._Yes
+                ._TafavotTatbigh_Maghamat = ObjFrmInsertHokm580.numTafavotTatbigh_Maghamat.Value
+                ._Update_TafavotTatbigh_Maghamat = ClsGlobal._Updated._Yes
                 ._Post_Maghamat = ObjFrmInsertHokm580.CmbPost_Maghamat.SelectedValue
                 ._Update_Post_Maghamat = ClsGlobal._Updated._Yes
                 ._TafavotTatbigh_Hokm = ObjFrmInsertHokm580.NumTafavotTatbigh_Hokm.Value
@@ -544,8 +544,8 @@ Partial Public Class FrmStage580
                         ._Update_Tadil = ClsGlobal._Updated._Yes
                         ._TafavotBandYe98 = 0
                         ._Update_TafavotBandYe98 = ClsGlobal._Updated._Yes
-                        ._MabeoTefavoteT2BandZM87Isaragran_Hokm = 0
-                        ._Update_MabeoTefavoteT2BandZM87Isaragran_Hokm = ClsGlobal._Updated._Yes
+                        ._MabeoTefavoteT2BandZM87Isaragran = 0
+                        ._Update_MabeoTefavoteT2BandZM87Isaragran = ClsGlobal._Updated._Yes
                         ._TafavotTatbigh_J_1_B_Alef_T_12_1403 = 0
                         ._Update_TafavotTatbigh_J_1_B_Alef_T_12_1403 = ClsGlobal._Updated._Yes
                         ._TafavotTatbigh_J_1_B_Alef_T_12_1402 = 0
@@ -809,6 +809,7 @@ Partial Public Class FrmStage580
                     ' record unchanged.
                     If ObjFrmInsertHokm580.GrpHokm.Enabled And ObjFrmInsertHokm580._Max_Score_Tadil_Hokm < ObjFrmInsertHokm580.NumEmtiazTadil_Hokm.Value Then
                         ObjFrmInsertHokm580._Max_Score_Tadil_Hokm = ObjFrmInsertHokm580.NumEmtiazTadil_Hokm.Value
+                        ._Max_Score_Tadil_Hokm = ObjFrmInsertHokm580._Max_Score_Tadil_Hokm
                     Else
                         ._Max_Score_Tadil_Hokm = ObjFrmInsertHokm580._Max_Score_Tadil_Hokm
                     End If
@@ -996,7 +997,7 @@ Partial Public Class FrmStage580
                                 ' The earliest record is rewritten only when it starts on or after
                                 ' this decree's start.
                                 If DataViewTbHokm(0).Item("Dtstart").ToString.Substring(0, 4) * 10000 + DataViewTbHokm(0).Item("Dtstart").ToString.Substring(5, 2) * 100 + DataViewTbHokm(0).Item("Dtstart").ToString.Substring(8, 2) >= CDbl(._DtStart.Substring(0, 4)) * 10000 + CDbl(._DtStart.Substring(5, 2)) * 100 + CDbl(._DtStart.Substring(8, 2)) Then
-                                    _Info._Id_TbHokm = _TbHokm.Rows(0).Item("Id_TbHokm")
+                                    _Info._Id_TbHokm = DataViewTbHokm(0).Item("Id_TbHokm")
                                     _Modify_TbHokm(_Info, _Var_DtEjra_Global, _Var_Nserial_Main, _Var_Nserial_Prs, _Var_ClsHokm, 1)
                                 End If
                                 ' The loop starts at 1, so the earliest row in the sorted view is
@@ -1025,7 +1026,7 @@ Partial Public Class FrmStage580
                                 DataViewTbHokm.Table = _TbHokm
                                 DataViewTbHokm.Sort = "Dtstart"
                                 If DataViewTbHokm(0).Item("Dtstart").ToString.Substring(0, 4) * 10000 + DataViewTbHokm(0).Item("Dtstart").ToString.Substring(5, 2) * 100 + DataViewTbHokm(0).Item("Dtstart").ToString.Substring(8, 2) >= CDbl(._DtStart.Substring(0, 4)) * 10000 + CDbl(._DtStart.Substring(5, 2)) * 100 + CDbl(._DtStart.Substring(8, 2)) Then
-                                    _Info._Id_TbHokm = _TbHokm.Rows(0).Item("Id_TbHokm")
+                                    _Info._Id_TbHokm = DataViewTbHokm(0).Item("Id_TbHokm")
                                     _Modify_TbHokm(_Info, _Var_DtEjra_Global, _Var_Nserial_Main, _Var_Nserial_Prs, _Var_ClsHokm, 1)
                                 End If
                                 For i As Integer = 1 To DataViewTbHokm.Count - 1
@@ -1049,7 +1050,7 @@ Partial Public Class FrmStage580
                                 DataViewTbHokm.Table = _TbHokm
                                 DataViewTbHokm.Sort = "Dtstart"
                                 If DataViewTbHokm(0).Item("Dtstart").ToString.Substring(0, 4) * 10000 + DataViewTbHokm(0).Item("Dtstart").ToString.Substring(5, 2) * 100 + DataViewTbHokm(0).Item("Dtstart").ToString.Substring(8, 2) >= CDbl(._DtStart.Substring(0, 4)) * 10000 + CDbl(._DtStart.Substring(5, 2)) * 100 + CDbl(._DtStart.Substring(8, 2)) Then
-                                    _Info._Id_TbHokm = _TbHokm.Rows(0).Item("Id_TbHokm")
+                                    _Info._Id_TbHokm = DataViewTbHokm(0).Item("Id_TbHokm")
                                     _Modify_TbHokm(_Info, _Var_DtEjra_Global, _Var_Nserial_Main, _Var_Nserial_Prs, _Var_ClsHokm, 1)
                                 End If
                                 For i As Integer = 1 To DataViewTbHokm.Count - 1
@@ -1073,7 +1074,7 @@ Partial Public Class FrmStage580
                                 DataViewTbHokm.Table = _TbHokm
                                 DataViewTbHokm.Sort = "Dtstart"
                                 If DataViewTbHokm(0).Item("Dtstart").ToString.Substring(0, 4) * 10000 + DataViewTbHokm(0).Item("Dtstart").ToString.Substring(5, 2) * 100 + DataViewTbHokm(0).Item("Dtstart").ToString.Substring(8, 2) >= CDbl(._DtStart.Substring(0, 4)) * 10000 + CDbl(._DtStart.Substring(5, 2)) * 100 + CDbl(._DtStart.Substring(8, 2)) Then
-                                    _Info._Id_TbHokm = _TbHokm.Rows(0).Item("Id_TbHokm")
+                                    _Info._Id_TbHokm = DataViewTbHokm(0).Item("Id_TbHokm")
                                     _Modify_TbHokm(_Info, _Var_DtEjra_Global, _Var_Nserial_Main, _Var_Nserial_Prs, _Var_ClsHokm, 1)
                                 End If
                                 For i As Integer = 1 To DataViewTbHokm.Count - 1
@@ -1097,7 +1098,7 @@ Partial Public Class FrmStage580
                                 DataViewTbHokm.Table = _TbHokm
                                 DataViewTbHokm.Sort = "Dtstart"
                                 If DataViewTbHokm(0).Item("Dtstart").ToString.Substring(0, 4) * 10000 + DataViewTbHokm(0).Item("Dtstart").ToString.Substring(5, 2) * 100 + DataViewTbHokm(0).Item("Dtstart").ToString.Substring(8, 2) >= CDbl(._DtStart.Substring(0, 4)) * 10000 + CDbl(._DtStart.Substring(5, 2)) * 100 + CDbl(._DtStart.Substring(8, 2)) Then
-                                    _Info._Id_TbHokm = _TbHokm.Rows(0).Item("Id_TbHokm")
+                                    _Info._Id_TbHokm = DataViewTbHokm(0).Item("Id_TbHokm")
                                     _Modify_TbHokm(_Info, _Var_DtEjra_Global, _Var_Nserial_Main, _Var_Nserial_Prs, _Var_ClsHokm, 1)
                                 End If
                                 For i As Integer = 1 To DataViewTbHokm.Count - 1
@@ -1196,7 +1197,7 @@ Partial Public Class FrmStage580
                                 DataViewTbHokm.Table = _TbHokm
                                 DataViewTbHokm.Sort = "Dtstart"
                                 If DataViewTbHokm(0).Item("Dtstart").ToString.Substring(0, 4) * 10000 + DataViewTbHokm(0).Item("Dtstart").ToString.Substring(5, 2) * 100 + DataViewTbHokm(0).Item("Dtstart").ToString.Substring(8, 2) >= CDbl(._DtStart.Substring(0, 4)) * 10000 + CDbl(._DtStart.Substring(5, 2)) * 100 + CDbl(._DtStart.Substring(8, 2)) Then
-                                    _Info._Id_TbHokm = _TbHokm.Rows(0).Item("Id_TbHokm")
+                                    _Info._Id_TbHokm = DataViewTbHokm(0).Item("Id_TbHokm")
                                     _Modify_TbHokm(_Info, _Var_DtEjra_Global, _Var_Nserial_Main, _Var_Nserial_Prs, _Var_ClsHokm, 1)
                                 End If
                                 For i As Integer = 1 To DataViewTbHokm.Count - 1
@@ -1228,7 +1229,7 @@ Partial Public Class FrmStage580
                                 ' comparison, not the packed-number test. The extra rows are still
                                 ' deleted either way.
                                 If (DataViewTbHokm(0).Item("Dtstart") = "1397/01/02") And (_Info._DtStart = "1397/01/02") Then
-                                    _Info._Id_TbHokm = _TbHokm.Rows(0).Item("Id_TbHokm")
+                                    _Info._Id_TbHokm = DataViewTbHokm(0).Item("Id_TbHokm")
                                     _Modify_TbHokm(_Info, _Var_DtEjra_Global, _Var_Nserial_Main, _Var_Nserial_Prs, _Var_ClsHokm, 1)
                                 End If
                                 For i As Integer = 1 To DataViewTbHokm.Count - 1
@@ -1256,7 +1257,7 @@ Partial Public Class FrmStage580
                                 ' starts on or before this decree's start. The comparison is the
                                 ' reverse of the 971 test above.
                                 If DataViewTbHokm(0).Item("Dtstart").ToString.Substring(0, 4) * 10000 + DataViewTbHokm(0).Item("Dtstart").ToString.Substring(5, 2) * 100 + DataViewTbHokm(0).Item("Dtstart").ToString.Substring(8, 2) <= CDbl(._DtStart.Substring(0, 4)) * 10000 + CDbl(._DtStart.Substring(5, 2)) * 100 + CDbl(._DtStart.Substring(8, 2)) Then
-                                    _Info._Id_TbHokm = _TbHokm.Rows(0).Item("Id_TbHokm")
+                                    _Info._Id_TbHokm = DataViewTbHokm(0).Item("Id_TbHokm")
                                     _Modify_TbHokm(_Info, _Var_DtEjra_Global, _Var_Nserial_Main, _Var_Nserial_Prs, _Var_ClsHokm, 1)
                                 End If
                                 For i As Integer = 1 To DataViewTbHokm.Count - 1
@@ -1281,7 +1282,7 @@ Partial Public Class FrmStage580
                                 DataViewTbHokm.Table = _TbHokm
                                 DataViewTbHokm.Sort = "Dtstart"
                                 If DataViewTbHokm(0).Item("Dtstart").ToString.Substring(0, 4) * 10000 + DataViewTbHokm(0).Item("Dtstart").ToString.Substring(5, 2) * 100 + DataViewTbHokm(0).Item("Dtstart").ToString.Substring(8, 2) >= CDbl(._DtStart.Substring(0, 4)) * 10000 + CDbl(._DtStart.Substring(5, 2)) * 100 + CDbl(._DtStart.Substring(8, 2)) Then
-                                    _Info._Id_TbHokm = _TbHokm.Rows(0).Item("Id_TbHokm")
+                                    _Info._Id_TbHokm = DataViewTbHokm(0).Item("Id_TbHokm")
                                     _Modify_TbHokm(_Info, _Var_DtEjra_Global, _Var_Nserial_Main, _Var_Nserial_Prs, _Var_ClsHokm, 1)
                                 End If
                                 For i As Integer = 1 To DataViewTbHokm.Count - 1
@@ -1311,7 +1312,7 @@ Partial Public Class FrmStage580
                                 ' on-or-before. The matching branch of the _Modify_TbHokm path
                                 ' uses on-or-after.
                                 If DataViewTbHokm(0).Item("Dtstart").ToString.Substring(0, 4) * 10000 + DataViewTbHokm(0).Item("Dtstart").ToString.Substring(5, 2) * 100 + DataViewTbHokm(0).Item("Dtstart").ToString.Substring(8, 2) <= CDbl(._DtStart.Substring(0, 4)) * 10000 + CDbl(._DtStart.Substring(5, 2)) * 100 + CDbl(._DtStart.Substring(8, 2)) Then
-                                    _Info._Id_TbHokm = _TbHokm.Rows(0).Item("Id_TbHokm")
+                                    _Info._Id_TbHokm = DataViewTbHokm(0).Item("Id_TbHokm")
                                     _Modify_TbHokm(_Info, _Var_DtEjra_Global, _Var_Nserial_Main, _Var_Nserial_Prs, _Var_ClsHokm, 1)
                                 End If
                                 For i As Integer = 1 To DataViewTbHokm.Count - 1
