@@ -151,7 +151,7 @@ Partial Public Class FrmStageFormFiveOne
                 row("Msg") = "جدول ریزکسور ، حداقل باید دارای یک ردیف باشد"
                 row("Field") = "جدول ریزکسور"
                 objTable.Rows.Add(row)
-                ErrMain.SetError(GrdInfoHokm, "جدول ریزکسور ، حداقل باید دارای یک ردیف باشد")
+                ErrMain.SetError(GrdInfoRizKosor, "جدول ریزکسور ، حداقل باید دارای یک ردیف باشد")
                 IsValid = False
             Else
                 Dim DataViewRizKosor As New DataView
@@ -315,7 +315,7 @@ Partial Public Class FrmStageFormFiveOne
                 row("Msg") = "محاسبه جدول فرم 5/1 به درستی صورت نپذیرفته است . مجدداً محاسبات را انجام دهید"
                 row("Field") = "جدول فرم 5/1"
                 objTable.Rows.Add(row)
-                ErrMain.SetError(GrdInfoHokm, "جدول فرم 5/1 ، حداقل باید دارای یک ردیف باشد")
+                ErrMain.SetError(GrdinfoFormFiveOne, "جدول فرم 5/1 ، حداقل باید دارای یک ردیف باشد")
                 IsValid = False
             Else
                 Dim DataView_FormFiveOne As New DataView
