@@ -223,7 +223,7 @@ Partial Public Class FrmInsurance
                 _dataview_dom.RowFilter = "Id_Domain=" & CStr(r_inners.Cells("Jensiat_TbTakafol").Value)
 
                 If _dataview_dom.Count <> 1 Then
-                    Khata.SetError(Me.CmbJensiat, "مقدار جنسیت نامعتبر می باشد")
+                    r("Msg") = "مقدار جنسیت نامعتبر می باشد"
                     r("Type") = ClsGlobal.GetString_Alert(ClsGlobal._Alert.khata)
                     objDataTableKhata.Rows.Add(r)
                     Result = False
@@ -265,7 +265,7 @@ Partial Public Class FrmInsurance
                 _dataview_dom.RowFilter = "Id_Domain=" & CStr(r_inners.Cells("Nesbat_TbTakafol").Value)
 
                 If _dataview_dom.Count <> 1 Then
-                    Khata.SetError(Me.CmbJensiat, "مقدار نسبت نامعتبر می باشد")
+                    r("Msg") = "مقدار نسبت نامعتبر می باشد"
                     r("Type") = ClsGlobal.GetString_Alert(ClsGlobal._Alert.khata)
                     objDataTableKhata.Rows.Add(r)
 
@@ -415,7 +415,7 @@ Partial Public Class FrmInsurance
                     ElseIf r_inners.Cells("Status_Taahol_TbTakafol").Value <> ClsGlobal._Taahol.Moteaahel Then
                         r = objDataTableKhata.NewRow
                         r("Type") = ClsGlobal.GetString_Alert(ClsGlobal._Alert.khata)
-                        r("Msg") = r_inners.Cells("Name_TbTakafol").Text & " " & r_inners.Cells("Family_TbTakafol").Text & " با نسبت " & r_inners.Cells("Nesbat_TbTakafol").Text & " با وضعیت تاهل ، " & r_inners.Cells("Nesbat_TbTakafol").Text & " نمی تواند تحت تکفل " & TxtName.Text & " " & TxtFamily.Text & " قرار گیرد "
+                        r("Msg") = r_inners.Cells("Name_TbTakafol").Text & " " & r_inners.Cells("Family_TbTakafol").Text & " با نسبت " & r_inners.Cells("Nesbat_TbTakafol").Text & " با وضعیت تاهل ، " & r_inners.Cells("Status_Taahol_TbTakafol").Text & " نمی تواند تحت تکفل " & TxtName.Text & " " & TxtFamily.Text & " قرار گیرد "
                         Result = False
                         r("Index") = CStr(r_inners.Position + 1)
                         objDataTableKhata.Rows.Add(r)
@@ -482,7 +482,7 @@ Partial Public Class FrmInsurance
                             Or r_inners.Cells("OccupationState_TbTakafol").Value = ClsGlobal._OccupationState._ShaghelEdaratDolati Or r_inners.Cells("OccupationState_TbTakafol").Value = ClsGlobal._OccupationState._ShaghelGhirDolati) Then
                         r = objDataTableKhata.NewRow
                         r("Type") = ClsGlobal.GetString_Alert(ClsGlobal._Alert.khata)
-                        r("Msg") = r_inners.Cells("Name_TbTakafol").Text & " " & r_inners.Cells("Family_TbTakafol").Text & " با وضعیت اشتغال " & r_inners.Cells("Status_Taahol_TbTakafol").Text & " نمی تواند تحت تکفل " & TxtName.Text & " " & TxtFamily.Text & " قرار گیرد "
+                        r("Msg") = r_inners.Cells("Name_TbTakafol").Text & " " & r_inners.Cells("Family_TbTakafol").Text & " با وضعیت اشتغال " & r_inners.Cells("OccupationState_TbTakafol").Text & " نمی تواند تحت تکفل " & TxtName.Text & " " & TxtFamily.Text & " قرار گیرد "
                         Result = False
                         r("Index") = CStr(r_inners.Position + 1)
                         objDataTableKhata.Rows.Add(r)
@@ -521,7 +521,7 @@ Partial Public Class FrmInsurance
                     ElseIf r_inners.Cells("OccupationState_TbTakafol").Value <> ClsGlobal._OccupationState._Daneshjo And r_inners.Cells("OccupationState_TbTakafol").Value <> ClsGlobal._OccupationState._DaneshAmoz And r_inners.Cells("OccupationState_TbTakafol").Value <> ClsGlobal._OccupationState._GhirShaghel Then
                         r = objDataTableKhata.NewRow
                         r("Type") = ClsGlobal.GetString_Alert(ClsGlobal._Alert.khata)
-                        r("Msg") = r_inners.Cells("Name_TbTakafol").Text & " " & r_inners.Cells("Family_TbTakafol").Text & " با وضعیت اشتغال " & r_inners.Cells("Status_Taahol_TbTakafol").Text & " نمی تواند تحت تکفل " & TxtName.Text & " " & TxtFamily.Text & " قرار گیرد "
+                        r("Msg") = r_inners.Cells("Name_TbTakafol").Text & " " & r_inners.Cells("Family_TbTakafol").Text & " با وضعیت اشتغال " & r_inners.Cells("OccupationState_TbTakafol").Text & " نمی تواند تحت تکفل " & TxtName.Text & " " & TxtFamily.Text & " قرار گیرد "
                         Result = False
                         r("Index") = CStr(r_inners.Position + 1)
                         objDataTableKhata.Rows.Add(r)
@@ -544,8 +544,10 @@ Partial Public Class FrmInsurance
                         r("Index") = CStr(r_inners.Position + 1)
                         objDataTableKhata.Rows.Add(r)
 
-                    ElseIf _Sanavat > 6 And r_inners.Cells("Jensiat_TbTakafol").Value = ClsGlobal._Jensiat.Mard _
-                                              And r_inners.Cells("OccupationState_TbTakafol").Value <> ClsGlobal._OccupationState._DaneshAmoz Then
+                    ElseIf _Sanavat > 6 And _Sanavat <= 19 And r_inners.Cells("Jensiat_TbTakafol").Value = ClsGlobal._Jensiat.Mard _
+                                              And (r_inners.Cells("OccupationState_TbTakafol").Value <> ClsGlobal._OccupationState._DaneshAmoz _
+                                              And r_inners.Cells("OccupationState_TbTakafol").Value <> ClsGlobal._OccupationState._Daneshjo _
+                                              And r_inners.Cells("OccupationState_TbTakafol").Value <> ClsGlobal._OccupationState._GhirShaghel) Then
                         r = objDataTableKhata.NewRow
                         r("Type") = ClsGlobal.GetString_Alert(ClsGlobal._Alert.khata)
                         r("Msg") = r_inners.Cells("Name_TbTakafol").Text & " " & r_inners.Cells("Family_TbTakafol").Text & " با سن " & _Sanavat & " و جنسیت " & r_inners.Cells("Jensiat_TbTakafol").Text & _
@@ -610,7 +612,8 @@ Partial Public Class FrmInsurance
         If objDataTableKhata.Rows.Count <> 0 Then
 
             Dim dv As New DataView
-            dv.RowFilter = "Type=" & 2
+            dv.Table = objDataTableKhata
+            dv.RowFilter = "Type='" & ClsGlobal.GetString_Alert(ClsGlobal._Alert.khata) & "'"
             Dim f As New FrmKhata
             f.StartPosition = FormStartPosition.Manual
             f.Grdinfo.DataSource = objDataTableKhata
