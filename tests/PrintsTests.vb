@@ -229,4 +229,25 @@ Public Class PrintsTests
         Assert.True(Reports.ContainsKey("RptTwoEblagh"), "RptTwoEblagh not shown: " & String.Join(" | ", TestEnv.Messages))
         Assert.Contains("Unit-EB", Reports("RptTwoEblagh"))
     End Sub
+
+    ' 7. The arrears statement of a decree with eight periods: the eighth opens the second block of
+    ' 20 rows in its first column group.
+    <Fact>
+    Public Sub ArrearsStatementKeepsTheEighthPeriod()
+        Dim h As New ClsHokm
+        For p = 1 To 8
+            Dim r = h.NewRow()
+            r("Show") = 1000 + p
+            r("Dtstart") = "1400/01/0" & p
+            h.Rows.Add(r)
+        Next
+        Dim f As New FrmMain
+        Try
+            Dim v = f._Fill_TBHokmBedehiShahedView(h)
+            Assert.Equal(40, v.Rows.Count)
+            Assert.Equal("1400/01/08", v.Rows(20)("DtStart_1"))
+        Finally
+            f.Dispose()
+        End Try
+    End Sub
 End Class
