@@ -250,4 +250,29 @@ Public Class PrintsTests
             f.Dispose()
         End Try
     End Sub
+
+    ' 8. The service tables of two 580 forms: the first has three rows of table two and four of
+    ' table three, so table two gets a fourth row, under the first form and not the second.
+    <Fact>
+    Public Sub ServiceTablePaddingStaysWithItsForm()
+        Dim h As New ClsTbH580View, one As New ClsTbOne, two As New ClsTbTwo, three As New ClsTbThree, four As New ClsTbFour
+        For Each id In {1, 2}
+            Dim r = h.NewRow() : r("ID_TbH580") = id : h.Rows.Add(r)
+            For k = 1 To If(id = 1, 4, 3)
+                r = three.NewRow() : r("ID_TbH580") = id : three.Rows.Add(r)
+            Next
+        Next
+        For Each id In {1, 2}
+            For k = 1 To 3
+                Dim r = two.NewRow() : r("ID_TbH580") = id : two.Rows.Add(r)
+            Next
+        Next
+        Dim f As New FrmMain
+        Try
+            f._Intialize_Two(h, one, two, three, four)
+        Finally
+            f.Dispose()
+        End Try
+        Assert.True(two.Select("ID_TbH580=1").Length = 4 AndAlso two.Select("ID_TbH580=2").Length = 3, String.Join(" | ", TestEnv.Messages))
+    End Sub
 End Class
