@@ -404,11 +404,11 @@ Partial Friend Class FrmMain
                                         If dvMain.Count = 1 Then
                                             ' A merged month adds only the prorated share of this
                                             ' order and then recomputes every derived column from
-                                            ' the new totals. For example, start day 11, end day
-                                            ' 25 and HoghoghFiNew 3,000,000 add 3,000,000 * 14 /
-                                            ' 30 = 1,400,000.
-                                            dvMain(0)("Hoghogh_TbRizKosor") += Math.Round(HoghoghFiNew * ((DayFinish_TbHoghogh - DayBegin_TbHoghogh) / 30), 0)
-                                            dvMain(0)("Mazaya_TbRizKosor") += Math.Round(MazayaFiNew * ((DayFinish_TbHoghogh - DayBegin_TbHoghogh) / 30), 0)
+                                            ' the new totals. For example, start day 11 and
+                                            ' HoghoghFiNew 3,000,000 add 3,000,000 * 20 / 30 =
+                                            ' 2,000,000.
+                                            dvMain(0)("Hoghogh_TbRizKosor") += Math.Round(HoghoghFiNew * ((31 - DayBegin_TbHoghogh) / 30), 0)
+                                            dvMain(0)("Mazaya_TbRizKosor") += Math.Round(MazayaFiNew * ((31 - DayBegin_TbHoghogh) / 30), 0)
                                             dvMain(0)("SumRowHoghoghMazaya_TbRizKosor") = dvMain(0)("Hoghogh_TbRizKosor") + dvMain(0)("Mazaya_TbRizKosor")
                                             ' The deductions are 9% (MostakhdemKosorCurrent) and
                                             ' 13.5% (KarfarmaKosorCurrent) of the month's Hoghogh
@@ -459,10 +459,10 @@ Partial Friend Class FrmMain
                                         objClsTbRizKosorView.Rows.Add(NewRowRizKosor)
                                     End If
                                 Next
-                                For n1 As Integer = YearBegin_TbHoghogh To YearFinish_TbHoghogh
-                                    For n2 As Integer = MonthBegin_TbHoghogh To 12
+                                For n1 As Integer = YearBegin_TbHoghogh + 1 To YearFinish_TbHoghogh - 1
+                                    For n2 As Integer = 1 To 12
                                         NewRowRizKosor = objClsTbRizKosorView.NewRow
-                                        NewRowRizKosor("Year_TbRizKosor") = YearBegin_TbHoghogh
+                                        NewRowRizKosor("Year_TbRizKosor") = n1
                                         NewRowRizKosor("Month_TbRizKosor") = n2
                                         NewRowRizKosor("Hoghogh_TbRizKosor") = HoghoghFiNew
                                         NewRowRizKosor("Mazaya_TbRizKosor") = MazayaFiNew
@@ -486,14 +486,15 @@ Partial Friend Class FrmMain
                                 If MonthFinish_TbHoghogh > 1 Or (MonthFinish_TbHoghogh = 1 And DayFinish_TbHoghogh <> 1) Then
                                     For k1 As Integer = 1 To MonthFinish_TbHoghogh
                                         NewRowRizKosor = objClsTbRizKosorView.NewRow
-                                        NewRowRizKosor("Year_TbRizKosor") = YearBegin_TbHoghogh
+                                        NewRowRizKosor("Year_TbRizKosor") = YearFinish_TbHoghogh
                                         NewRowRizKosor("Month_TbRizKosor") = k1
                                         If k1 = MonthFinish_TbHoghogh Then
                                             ' The final month of a period that crosses a year is
-                                            ' prorated up to the end day. For example, end day 15
-                                            ' gives half of HoghoghFiNew and half of MazayaFiNew.
-                                            NewRowRizKosor("Hoghogh_TbRizKosor") = Math.Round(HoghoghFiNew * (DayFinish_TbHoghogh / 30), 0)
-                                            NewRowRizKosor("Mazaya_TbRizKosor") = Math.Round(MazayaFiNew * (DayFinish_TbHoghogh / 30), 0)
+                                            ' prorated over DayFinish - 1 days, as in the same-year
+                                            ' branch. For example, end day 16 gives half of
+                                            ' HoghoghFiNew and half of MazayaFiNew; end day 31 a full month.
+                                            NewRowRizKosor("Hoghogh_TbRizKosor") = Math.Round(HoghoghFiNew * ((DayFinish_TbHoghogh - 1) / 30), 0)
+                                            NewRowRizKosor("Mazaya_TbRizKosor") = Math.Round(MazayaFiNew * ((DayFinish_TbHoghogh - 1) / 30), 0)
                                             NewRowRizKosor("SumRowHoghoghMazaya_TbRizKosor") = CLng(NewRowRizKosor("Hoghogh_TbRizKosor")) + CLng(NewRowRizKosor("Mazaya_TbRizKosor"))
                                             NewRowRizKosor("MostakhdemKosorCurrent_TbRizKosor") = Math.Round(NewRowRizKosor("SumRowHoghoghMazaya_TbRizKosor") * 0.09, 0)
                                             NewRowRizKosor("MostakhdemKosorLast_TbRizKosor") = 0
@@ -527,11 +528,11 @@ Partial Friend Class FrmMain
                                     NewRowRizKosor("Month_TbRizKosor") = i
                                     If i = MonthBegin_TbHoghogh Then
                                         If dvMain.Count = 1 Then
-                                            NewRowRizKosor("Hoghogh_TbRizKosor") = Math.Round(HoghoghFiNew * ((DayFinish_TbHoghogh - DayBegin_TbHoghogh) / 30), 0)
-                                            NewRowRizKosor("Mazaya_TbRizKosor") = Math.Round(MazayaFiNew * ((DayFinish_TbHoghogh - DayBegin_TbHoghogh) / 30), 0)
-                                            NewRowRizKosor("SumRowHoghoghMazaya_TbRizKosor") = CLng(NewRowRizKosor("Hoghogh_TbRizKosor")) + CLng(NewRowRizKosor("Mazaya_TbRizKosor"))
-                                            dvMain(0)("MostakhdemKosorCurrent_TbRizKosor") = Math.Round(NewRowRizKosor("SumRowHoghoghMazaya_TbRizKosor") * 0.09, 0)
-                                            dvMain(0)("KarfarmaKosorCurrent_TbRizKosor") = Math.Round(NewRowRizKosor("SumRowHoghoghMazaya_TbRizKosor") * 0.135, 0)
+                                            dvMain(0)("Hoghogh_TbRizKosor") += Math.Round(HoghoghFiNew * ((31 - DayBegin_TbHoghogh) / 30), 0)
+                                            dvMain(0)("Mazaya_TbRizKosor") += Math.Round(MazayaFiNew * ((31 - DayBegin_TbHoghogh) / 30), 0)
+                                            dvMain(0)("SumRowHoghoghMazaya_TbRizKosor") = dvMain(0)("Hoghogh_TbRizKosor") + dvMain(0)("Mazaya_TbRizKosor")
+                                            dvMain(0)("MostakhdemKosorCurrent_TbRizKosor") = Math.Round(dvMain(0)("SumRowHoghoghMazaya_TbRizKosor") * 0.09, 0)
+                                            dvMain(0)("KarfarmaKosorCurrent_TbRizKosor") = Math.Round(dvMain(0)("SumRowHoghoghMazaya_TbRizKosor") * 0.135, 0)
                                             dvMain(0)("SumMashmolKosor_TbRizKosor") = HoghoghFiNew + MazayaFiNew
                                             dvMain(0)("TOneM72Current_TbRizKosor") = 0
                                             dvMain(0)("TOneM72KosorLast_TbRizKosor") = 0
@@ -660,7 +661,8 @@ Partial Friend Class FrmMain
                 If j = 1 Then
                     objClsTbRizKosorView.Rows(0)("FirstMogharari_TbRizKosor") = objClsTbRizKosorView.Rows(0)("SumMashmolKosor_TbRizKosor")
                     objClsTbRizKosorView.Rows(0)("SumAllRow_TbRizKosor") = objClsTbRizKosorView.Rows(0)("SumAllRow_TbRizKosor") + objClsTbRizKosorView.Rows(0)("FirstMogharari_TbRizKosor")
-                ElseIf objClsTbRizKosorView.Rows(j)("SumMashmolKosor_TbRizKosor") <> objClsTbRizKosorView.Rows(j - 1)("SumMashmolKosor_TbRizKosor") Then
+                End If
+                If objClsTbRizKosorView.Rows(j)("SumMashmolKosor_TbRizKosor") <> objClsTbRizKosorView.Rows(j - 1)("SumMashmolKosor_TbRizKosor") Then
                     objClsTbRizKosorView.Rows(j)("FirstMogharari_TbRizKosor") = objClsTbRizKosorView.Rows(j)("SumMashmolKosor_TbRizKosor") - objClsTbRizKosorView.Rows(j - 1)("SumMashmolKosor_TbRizKosor")
                     objClsTbRizKosorView.Rows(j)("SumAllRow_TbRizKosor") = objClsTbRizKosorView.Rows(j)("SumAllRow_TbRizKosor") + objClsTbRizKosorView.Rows(j)("FirstMogharari_TbRizKosor")
                 End If
@@ -778,6 +780,8 @@ Partial Friend Class FrmMain
             Select Case StrMassege
                 Case "The type initializer for 'CrystalDecisions.CrystalReports.Engine.ReportDocument' threw an exception."
                     MsgBox("نرم افزار بررسی چاپ فرم های نرم افزار به درستی بر روی رایانه شما نصب نشده است", MsgBoxStyle.Critical, "")
+                Case Else
+                    MsgBox(ex.Message, MsgBoxStyle.Critical, "")
             End Select
         Finally
             Tmr_CheckDate.Start()
