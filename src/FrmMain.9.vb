@@ -41,6 +41,10 @@ Partial Friend Class FrmMain
             _New_Form = _frmSelectViewAll._loaddata()
 
             _New_Form = _frmSelectViewAll.ShowDialog() = Windows.Forms.DialogResult.OK
+            If Not _New_Form Then
+                _frmSelectViewAll.Dispose()
+                Exit Sub
+            End If
 
             ' The id list is rebuilt from the ticked rows. A row whose id cell is DBNull is
             ' dropped, and when nothing is ticked the list is empty rather than Nothing.
@@ -52,6 +56,7 @@ Partial Friend Class FrmMain
                 End If
 
             Next
+            _frmSelectViewAll.Dispose()
 
         End If
 #End Region
@@ -228,6 +233,10 @@ Partial Friend Class FrmMain
             _New_Form = _frmSelectViewAll._loaddata()
 
             _New_Form = _frmSelectViewAll.ShowDialog() = Windows.Forms.DialogResult.OK
+            If Not _New_Form Then
+                _frmSelectViewAll.Dispose()
+                Exit Sub
+            End If
 
             _lst_in = New List(Of Long)
             For Each _row As Janus.Windows.GridEX.GridEXRow In _frmSelectViewAll.GrdInfo.GetCheckedRows
@@ -237,6 +246,7 @@ Partial Friend Class FrmMain
                 End If
 
             Next
+            _frmSelectViewAll.Dispose()
 
         End If
 #End Region
@@ -262,12 +272,12 @@ Partial Friend Class FrmMain
 
             ' -1 marks an unset disability type, and those rows keep whatever the name column
             ' already holds. The comparison is late bound on an Object.
-            If IIf(IsDBNull(_row("TypeBimari_TbHFormAzKarOftadegi")), 0, _row("TypeBimari_TbHFormAzKarOftadegi")) <> -1 Then
+            If IIf(IsDBNull(_row("TypeBimari_TbHFormAzKarOftadegi")), -1, _row("TypeBimari_TbHFormAzKarOftadegi")) <> -1 Then
                 _row("Name_TypeBimari_TbHFormAzKarOftadegi") = ClsGlobal.GetString_TypeBimari_For_Made79(CType(_row("TypeBimari_TbHFormAzKarOftadegi"), ClsGlobal._TypeBimari_For_Made79))
 
             End If
 
-            If IIf(IsDBNull(_row("TypeNazarMahalKhedmat_TbHFormAzKarOftadegi")), 0, _row("TypeNazarMahalKhedmat_TbHFormAzKarOftadegi")) <> -1 Then
+            If IIf(IsDBNull(_row("TypeNazarMahalKhedmat_TbHFormAzKarOftadegi")), -1, _row("TypeNazarMahalKhedmat_TbHFormAzKarOftadegi")) <> -1 Then
 
                 ' One view is re-filtered for every row instead of querying per row. Only the
                 ' first match is used, and when nothing matches the name column is left unchanged.
@@ -282,7 +292,7 @@ Partial Friend Class FrmMain
             End If
 
 
-            If IIf(IsDBNull(_row("TypeNazarShoraieOstan_TbHFormAzKarOftadegi")), 0, _row("TypeNazarShoraieOstan_TbHFormAzKarOftadegi")) <> -1 Then
+            If IIf(IsDBNull(_row("TypeNazarShoraieOstan_TbHFormAzKarOftadegi")), -1, _row("TypeNazarShoraieOstan_TbHFormAzKarOftadegi")) <> -1 Then
 
                 _ParaView_NazarShoraieOstan.RowFilter = "Id_TbPara=" & CStr(_row("TypeNazarShoraieOstan_TbHFormAzKarOftadegi"))
                 If _ParaView_NazarShoraieOstan.Count = 0 Then
