@@ -58,7 +58,7 @@ Partial Public Class FrmPadashPaianKhedmatVaZakhireMorkhasi
                 _Row = _table.NewRow
                 _Row("Type") = 2
                 _Row("Msg") = "شماره نمی تواند فاقد مقدار باشد"
-                _Row("Field") = "جدول سوابق خدمت"
+                _Row("Field") = "شماره"
                 _table.Rows.Add(_Row)
                 _bool = False
             End If
@@ -295,7 +295,7 @@ Partial Public Class FrmPadashPaianKhedmatVaZakhireMorkhasi
                 _Row = _table.NewRow
                 _Row("Type") = 2
                 _Row("Msg") = " روز و ساعت در بخش ذخیره مرخصی نهایی جهت محاسبه مبلغ ذخیره مرخصی نمی تواند همزمان صفر باشند"
-                _Row("Field") = "سال و ماه و روز در بخش سنوات نهایی"
+                _Row("Field") = "روز و ساعت در بخش ذخیره مرخصی نهایی"
                 _table.Rows.Add(_Row)
             End If
             If IsNothing(GrdInfo_Hokm.DataSource) = True Then
@@ -311,7 +311,7 @@ Partial Public Class FrmPadashPaianKhedmatVaZakhireMorkhasi
             ' only when the pay tab is visible and the form is inserting or editing.
             If _Form_State = _state._insert Or _Form_State = _state._Edit Then
 
-                If IsNothing(GrdInfoCalcPadash.DataSource) = True Then
+                If IsNothing(GrdInfoCalcPadash.DataSource) = True OrElse IsNothing(GrdInfoCalcPadash.GetRow(0)) Then
                     _bool = False
                     _Row = _table.NewRow
                     _Row("Type") = 2
