@@ -213,6 +213,15 @@ Public Class PrintsTests
         Assert.Contains("Disabled1", t)
     End Sub
 
+    ' 5b. A disability form stored without its illness type and the two opinions (NULL) prints
+    ' too: a NULL was taken for a value there, and the whole batch print threw.
+    <Fact>
+    Public Sub DisabilityFormWithoutTypeAndOpinionsPrints()
+        Call New ClsTbHFormAzKarOftadegiAccess()._Insert(New ClsTbHFormAzKarOftadegiData.InfoTable With {._ID_TbPrs = CStr(_Prs(0)), ._Status_TbHFormAzKarOftadegi = ClsGlobal._StateHokm._New,
+            ._Serial_TbHFormAzKarOftadegi = 1, ._DtEjra_TbHFormAzKarOftadegi = "1402/01/01", ._DtRegister_TbHFormAzKarOftadegi = "1402/01/01", ._Family_TbHFormAzKarOftadegi = "NoOpinion"})
+        Assert.Contains("NoOpinion", Print("BtnPrintTajamoeiFormAzKarOftadegi", "RptFormAzKarOftadegi"))
+    End Sub
+
     ' 6. The notice calculator of a person (as the debt form opens it) prints the person's notices
     ' on the second notice form.
     <Fact>
