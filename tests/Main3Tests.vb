@@ -118,6 +118,11 @@ Public Class Main3Tests
         Dim id = Person("1001", ClsGlobal._StateHokm._New)
         ' A Form 580 decree row of his travels with him, degree and all.
         Call New ClsTbInputRowHokm_ForForm580Access()._Insert(New ClsTbInputRowHokm_ForForm580Data.InfoTable With {._ID_TbPrs = id, ._Serial = 1, ._Madrak = "Lisans"})
+        ' So does his debt case with its two periods.
+        Dim h = New ClsTbHBedehiKosorAccess()._Search(New ClsTbHBedehiKosorData.infoTable With {._ID_TBPrs = id}, ClsGlobal._TypeDataBase.None, "").Rows(0)("ID_TbHBedehiKosor")
+        For Each y In {"1390", "1391"}
+            Call New ClsTbDBedehiKosorAccess()._Insert(New ClsTbDBedehiKosorData.infoTable With {._ID_TbHBedehiKosor = h, ._DtStart = y & "/01/01", ._DtEnd = y & "/07/01", ._Type = 1}, ClsGlobal._TypeDataBase.None, "")
+        Next
         Dim file = Path.Combine(Dir, "send.kdb")
         Dim m = TestEnv.OpenMain()
         Try
@@ -139,12 +144,16 @@ Public Class Main3Tests
 
         TestEnv.Fresh()
         TestEnv.SignIn(43)
+        ' A period of another case is here already, so period and case numbers differ.
+        Call New ClsTbDBedehiKosorAccess()._Insert(New ClsTbDBedehiKosorData.infoTable With {._ID_TbHBedehiKosor = 99, ._DtStart = "1380/01/01", ._DtEnd = "1380/07/01", ._Type = 1}, ClsGlobal._TypeDataBase.None, "")
         m = TestEnv.OpenMain()
         Try
             Run(m, "BtnRecive_Data_From_Lower", Sub(f) FileName(f, file))
             Assert.Equal("Karimi1001", New ClsPrsAccess()._Search(New ClsPrs.InfoTable, ClsGlobal._TypeDataBase.None, "").Rows(0)("Family"))
             Assert.Equal(1, TestEnv.Rows("Select * From Tb32").Rows.Count)
             Assert.Equal({"Lisans"}, New ClsTbInputRowHokm_ForForm580Access()._Search_ClsTbInputRowHokm_ForForm580Data(New ClsTbInputRowHokm_ForForm580Data.InfoTable).Rows.Cast(Of DataRow).Select(Function(r) r("Madrak").ToString()))
+            h = New ClsTbHBedehiKosorAccess()._Search(New ClsTbHBedehiKosorData.infoTable, ClsGlobal._TypeDataBase.None, "").Rows(0)("ID_TbHBedehiKosor")
+            Assert.Equal(2, New ClsTbDBedehiKosorAccess()._Search(New ClsTbDBedehiKosorData.infoTable With {._ID_TbHBedehiKosor = h}, Nothing, ClsGlobal._TypeDataBase.None, "").Rows.Count)
         Finally
             m.Close()
         End Try
