@@ -203,4 +203,29 @@ Public Class Hokm580RowTests
         Assert.Equal(New Object() {"1", "2", "1", 5D, 5175D, 5175 * z3, 500D, 500 * z3, 500 * z3}, seen)
         Assert.Equal({"1402/01/01 1 " & 5175 * z2 & " " & 500 * z3, "1403/01/01 1 " & 5175 * z3 & " " & 500 * z3}, _Listed)
     End Sub
+
+    ' A decree with a grade allowance (KhGang) counts it once in its totals.
+    <Fact>
+    Public Sub GradeAllowanceCountsOnceInTheTotal()
+        Dim h As New ClsHokm.InfoTable With {._DtStart = "1403/01/01", ._DtEnd = "1403/06/31", ._KhGang = 100, ._KhGang_Hokm = 100}
+        Dim id = FrmStage580._Modify_TbHokm(h, "1403/07/01", 1, _Prs, New ClsHokm)
+        Dim row = New ClsHokmAccess()._Search(New ClsHokm.InfoTable With {._Id_TbHokm = id}).Rows(0)
+        Assert.Equal({100L, 100L}, {CLng(row("MSum")), CLng(row("MSum_Hokm"))})
+    End Sub
+
+    ' Stored by pay code, a decree gets its header id back and one detail row per pay code.
+    <Fact>
+    Public Sub PayCodeDecreeStoresEachCodeOnce()
+        Dim mode = ClsGlobal._InputDataTwo
+        ClsGlobal._InputDataTwo = ClsGlobal.InputDataTwo._ByCodepardakht
+        Try
+            Dim id = FrmStage580._Modify_TbHokm(New ClsHokm.InfoTable With {._DtStart = "1403/01/01", ._DtEnd = "1403/06/31"}, "1403/07/01", 1, _Prs, New ClsHokm)
+            Dim codes = TestEnv.Rows("select Col1496 from Tb05 where Col1505 = " & _Prs).Rows.Cast(Of DataRow).Select(Function(r) CLng(r(0))).ToList()
+            Assert.True(id > 0, "no header id: " & id)
+            Assert.NotEmpty(codes)
+            Assert.Equal(codes.Distinct().Count(), codes.Count)
+        Finally
+            ClsGlobal._InputDataTwo = mode
+        End Try
+    End Sub
 End Class
