@@ -208,6 +208,42 @@ Public Class EventsTests
         End Try
     End Sub
 
+    ' The retirement form's year decree buttons open their decree dialog for a new decree: with an
+    ' execution year before 1388 (the dialog's year is this year's, above the execution year) and
+    ' with no personnel code.
+    <Theory>
+    <InlineData("BtnFirstYear1398", "1385/01/01", "1001")>
+    <InlineData("BtnFirstYear1397", "1385/01/01", "1001")>
+    <InlineData("BtnLastYear1397", "1385/01/01", "1001")>
+    <InlineData("BtnFirstYear1397", "1403/01/01", "")>
+    <InlineData("BtnFirstYear1398", "1403/01/01", "")>
+    Public Sub FrmStage580_YearDecreeButtonOpensItsDialog(button As String, dtEjra As String, code As String)
+        ClsGlobal._CurrentDate = ClsGlobal._Set_String_PersianDate(Date.MinValue) ' as FrmMain's Load sets it
+        Dim years As New List(Of String)
+        Dim tmr As New Timer With {.Interval = 50}
+        AddHandler tmr.Tick, Sub()
+                                 For Each d In Application.OpenForms.OfType(Of FrmInsertHokm580).Where(Function(x) x.Visible).ToList()
+                                     years.Add(CStr(d.NumSal.Value))
+                                     d.DialogResult = DialogResult.Cancel
+                                 Next
+                             End Sub
+        Dim f As New FrmStage580 With {._Nserial = _Prs, ._Form_State = ClsGlobal._state._insert, ._Var_Type_For_Form = ClsGlobal._Type_For_Form._Form580}
+        Try
+            f._intialize()
+            f._DtEjra_Global = dtEjra
+            f.TxtCode.Text = code
+            f.Show()
+            Application.DoEvents()
+            tmr.Start()
+            Dim c = If(button = "BtnFirstYear1397", f.BtnFirstYear1397, If(button = "BtnFirstYear1398", f.BtnFirstYear1398, f.BtnLastYear1397))
+            c.GetType().GetMethod("RaiseClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, Nothing)
+            Assert.Equal({If(dtEjra < "1388", ClsGlobal._CurrentDate, dtEjra).Substring(0, 4)}, years.ToArray())
+        Finally
+            tmr.Stop()
+            f.Dispose() ' closing would ask to save the unfilled record
+        End Try
+    End Sub
+
     ' The debt wizard's approval: a register prefix and suffix typed as letters in the register
     ' settings frame the number the approval offers ("A/1/B"); comparing them with 0 threw.
     <Fact>
