@@ -244,6 +244,27 @@ Public Class EventsTests
         End Try
     End Sub
 
+    ' The retirement form's Retry on the details reads the person's record again: a birth date
+    ' stored as a number of seven digits is left as shown, and the rest is read.
+    <Fact>
+    Public Sub FrmStage580_RetryInfoReadsRecordWithShortNumericBirthDate()
+        Dim p = New ClsPrsAccess()._Insert(New ClsPrs.InfoTable With {._Code = "1002", ._Name = "Reza", ._Family = "Karimi", ._NFather = "Ali", ._Jensiat = "1", ._DtBorn = "1365312"})
+        Dim f As New FrmStage580 With {._Nserial = p, ._Form_State = ClsGlobal._state._insert, ._Var_Type_For_Form = ClsGlobal._Type_For_Form._Form580}
+        Try
+            f._intialize()
+            f._DtEjra_Global = "1403/01/01"
+            f.TxtCode.Text = "1002"
+            f.Show()
+            Application.DoEvents()
+            f.TxtNFather.Text = ""
+            f.txtDtBorn.Text = "1365/03/12"
+            f.BtnRetryInfo.GetType().GetMethod("RaiseClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f.BtnRetryInfo, Nothing)
+            Assert.Equal("Ali 1365/03/12", f.TxtNFather.Text & " " & f.txtDtBorn.Text)
+        Finally
+            f.Dispose() ' closing would ask to save the unfilled record
+        End Try
+    End Sub
+
     ' The debt wizard's approval: a register prefix and suffix typed as letters in the register
     ' settings frame the number the approval offers ("A/1/B"); comparing them with 0 threw.
     <Fact>
