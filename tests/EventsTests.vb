@@ -265,6 +265,26 @@ Public Class EventsTests
         End Try
     End Sub
 
+    ' The retirement form's Add debts: a debt for unofficial service, issued (an issue date) and
+    ' with no end date, becomes one row of table four.
+    <Fact>
+    Public Sub FrmStage580_AddsDebtWithIssueDateAndNoEndDate()
+        Dim h = New ClsTbHBedehiKosorAccess()._Insert(New ClsTbHBedehiKosorData.infoTable With {._ID_TBPrs = _Prs, ._Dt_HBedehiKosor = "1395/01/01", ._DtEjra_TbHBedehiKosor = "1395/01/01", ._DtSodor_HBedehiKosor = "1395/02/01", ._Status = 1, ._Type_Bedhi = ClsGlobal._TypeBedehiKosor.GhirRasmi_TamamVaght}, ClsGlobal._TypeDataBase.None, "")
+        Call New ClsTbDBedehiKosorAccess()._Insert(New ClsTbDBedehiKosorData.infoTable With {._ID_TbHBedehiKosor = h, ._DtStart = "1390/01/01", ._sal_TbDBedehiKosor = 1, ._Type = 1}, ClsGlobal._TypeDataBase.None, "")
+        Dim f As New FrmStage580 With {._Nserial = _Prs, ._Form_State = ClsGlobal._state._insert, ._Var_Type_For_Form = ClsGlobal._Type_For_Form._Form580}
+        Try
+            f._intialize()
+            f._DtEjra_Global = "1403/01/01"
+            f.TxtCode.Text = "1001"
+            f.Show()
+            Application.DoEvents()
+            f.BtnAddBedehi.GetType().GetMethod("RaiseClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f.BtnAddBedehi, Nothing)
+            Assert.Equal(1, f.GrdinfoFour.RecordCount)
+        Finally
+            f.Dispose() ' closing would ask to save the unfilled record
+        End Try
+    End Sub
+
     ' The debt wizard's approval: a register prefix and suffix typed as letters in the register
     ' settings frame the number the approval offers ("A/1/B"); comparing them with 0 threw.
     <Fact>
