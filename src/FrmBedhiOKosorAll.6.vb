@@ -322,11 +322,10 @@ Partial Public Class FrmBedhiOKosorAll
             ' _Insert returns the new id, or -1 on failure. The id replaces -1 here, so the second
             ' _LoadData_Detail reads the new record.
             _Nserial_HBedehiKosor = objTbHBedehiKosorAccess._Insert(objTbHBedehiKosorData, ClsGlobal._TypeDataBase.None, "")
-            ' On a failed insert the form closes, but execution still reaches the reload below
-            ' with -1.
             If _Nserial_HBedehiKosor = -1 Then
                 MsgBox("خطا در فرم پیش نویس بدهی و كسور", MsgBoxStyle.Critical, "خطا")
                 Me.Close()
+                Exit Sub
             End If
 
         End If
