@@ -502,6 +502,7 @@ Partial Public Class FrmFormAzKarOftadegi
             If _Nserial_TbHFormAzKarOftadegi = -1 Then
                 MsgBox("خطا در فرم پیش نویس بدهی و كسور", MsgBoxStyle.Critical, "خطا")
                 Me.Close()
+                Exit Sub
             End If
         End If
 
