@@ -332,9 +332,8 @@ Partial Public Class FrmBedhiOKosorStage
             _Nserial = _Access._Insert(_info, ClsGlobal._TypeDataBase.None, "")
             If _Nserial = -1 Then
                 MsgBox("خطا در فرم پیش نویس بدهی و كسور", MsgBoxStyle.Critical, "خطا")
-                ' Close does not leave this handler. _Calc_Bedehi and _LoadData below still run
-                ' after the message.
                 Me.Close()
+                Exit Sub
             Else
                 ' A -1 from a detail insert does not stop the loop, so the remaining rows are
                 ' still copied.
