@@ -737,7 +737,7 @@ Public Class FrmInsertTakafol
                             _row("Index") = CStr(_var_index)
                         End If
                         objDataTable_Khata.Rows.Add(_row)
-                    ElseIf SanavatKhedmat > 6 And infoClsTbTakafolData._Jensiat_TbTakafol = 1 And infoClsTbTakafolData._OccupationState_TbTakafol <> 10 Then
+                    ElseIf SanavatKhedmat > 6 And SanavatKhedmat <= 19 And infoClsTbTakafolData._Jensiat_TbTakafol = 1 And (infoClsTbTakafolData._OccupationState_TbTakafol <> 10 And infoClsTbTakafolData._OccupationState_TbTakafol <> 9 And infoClsTbTakafolData._OccupationState_TbTakafol <> 5) Then
                         _row = objDataTable_Khata.NewRow
                         _row("Type") = ClsGlobal.GetString_Alert(ClsGlobal._Alert.khata)
                         _row("Msg") = infoClsTbTakafolData._Name_TbTakafol & " " & infoClsTbTakafolData._Family_TbTakafol & " با سن " & SanavatKhedmat & " و جنسیت " & ClsGlobal.GetString_Jensiat(infoClsTbTakafolData._Jensiat_TbTakafol) & "  وضعیت اشتغال " & ClsGlobal.GetString_OccupationState(infoClsTbTakafolData._OccupationState_TbTakafol) & " نمی تواند تحت تکفل " & infoClsPrs._Name & " " & infoClsPrs._Family & " قرار گیرد "
