@@ -253,6 +253,17 @@ Public Class Main1Tests
         End Try
     End Sub
 
+    ' BtnViewPost: a post code that another stored post has is refused; the stored post keeps it.
+    <Fact>
+    Public Sub PostCodeOfAnotherPostIsRefused()
+        TestEnv.Fresh()
+        Dim id = New ClsTbPostAccess()._Insert(New ClsTbPostData.InfoTable With {._Code_TbPost = 9001, ._Name_TbPost = "Teacher"})
+        Using f As New FrmPost
+            Assert.False(f._Validation(New ClsTbPostData.InfoTable With {._Code_TbPost = 9001, ._Name_TbPost = "Clerk"}))
+            Assert.True(f._Validation(New ClsTbPostData.InfoTable With {._Code_TbPost = 9001, ._Name_TbPost = "Teacher", ._ID_TbPost = id}))
+        End Using
+    End Sub
+
     ' The four licence-screen buttons (test region) open FrmLicenseKey in their mode with its data.
     <Fact>
     Public Sub LicenceScreensOpenInTheirMode()
