@@ -7,9 +7,8 @@ Partial Public Class FrmSendDataToCenter
 
     ''' <summary>
     ''' Copies the TbOne rows of one person and header. On send they go from the local database to
-    ''' the file; on receive they come from the file into the local database. Each row overwrites
-    ''' _return_val, so only the last row's outcome is returned, and True is returned when no row is
-    ''' processed.
+    ''' the file; on receive they come from the file into the local database. False is returned when
+    ''' any row fails, True when every row is copied or no row is processed.
     ''' </summary>
     Public Function _Modify_TbOne(ByVal _Var_NSerial_Prs_Send As Long, ByVal _Var_NSerial_Prs_Receive As Long, ByVal _Var_NSerial_TbH580_Send As Long, ByVal _Var_NSerial_TbH580_Receive As Long) As Boolean
         Dim _return_val As Boolean = True
@@ -52,7 +51,7 @@ Partial Public Class FrmSendDataToCenter
                     If Not IsDBNull(_Row("ID_TbH580")) Then _Tb_info._ID_TbH580 = _Row("ID_TbH580")
                     _Tb_info._Id_TbPrs = _Var_NSerial_Prs_Send
                     Dim _ExcellentDrugAccess As New ClsTbOneAccess
-                    _return_val = _ExcellentDrugAccess._Insert(_Tb_info, ClsGlobal._TypeDataBase.Send, Me._StrPath) <> -1
+                    _return_val = _return_val And _ExcellentDrugAccess._Insert(_Tb_info, ClsGlobal._TypeDataBase.Send, Me._StrPath) <> -1
                 Else
                     ' The file's ID_TabOne becomes the transfer key. It is the only row-level
                     ' field used to find the local copy.
@@ -76,10 +75,10 @@ Partial Public Class FrmSendDataToCenter
                     If _Dt_Tb_Info_5.Rows.Count = 1 Then
                         _Tb_info._ID_TabOne = _Dt_Tb_Info_5.Rows(0)("ID_TabOne")
                         Dim _dtTbFive As New ClsTbOneAccess
-                        _return_val = _dtTbFive._Update(_Tb_info)
+                        _return_val = _return_val And _dtTbFive._Update(_Tb_info)
                     Else
                         Dim _dtTbFive As New ClsTbOneAccess
-                        _return_val = _dtTbFive._Insert(_Tb_info, ClsGlobal._TypeDataBase.None, "") <> -1
+                        _return_val = _return_val And _dtTbFive._Insert(_Tb_info, ClsGlobal._TypeDataBase.None, "") <> -1
                     End If
                 End If
 
@@ -132,7 +131,7 @@ Partial Public Class FrmSendDataToCenter
                     If Not IsDBNull(_Row("ID_TbH580")) Then _Tb_info._ID_TbH580 = _Row("ID_TbH580")
                     _Tb_info._Id_TbPrs = _Var_NSerial_Prs_Send
                     Dim _ExcellentDrugAccess As New ClsTbTwoAccess
-                    _return_val = _ExcellentDrugAccess._Insert(_Tb_info, ClsGlobal._TypeDataBase.Send, Me._StrPath) <> -1
+                    _return_val = _return_val And _ExcellentDrugAccess._Insert(_Tb_info, ClsGlobal._TypeDataBase.Send, Me._StrPath) <> -1
                 Else
                     ' The file's ID_TbTwo becomes the transfer key used for matching below.
                     If Not IsDBNull(_Row("ID_TbTwo")) Then _Tb_info._ID_TbTwo_Transfer = _Row("ID_TbTwo")
@@ -152,10 +151,10 @@ Partial Public Class FrmSendDataToCenter
                     If _Dt_Tb_Info_5.Rows.Count = 1 Then
                         _Tb_info._ID_TbTwo = _Dt_Tb_Info_5.Rows(0)("ID_TbTwo")
                         Dim _dtTbTwo As New ClsTbTwoAccess
-                        _return_val = _dtTbTwo._Update(_Tb_info)
+                        _return_val = _return_val And _dtTbTwo._Update(_Tb_info)
                     Else
                         Dim _dtTbTwo As New ClsTbTwoAccess
-                        _return_val = _dtTbTwo._Insert(_Tb_info, ClsGlobal._TypeDataBase.None, "") <> -1
+                        _return_val = _return_val And _dtTbTwo._Insert(_Tb_info, ClsGlobal._TypeDataBase.None, "") <> -1
                     End If
                 End If
                 _Current_SubTable += 1
@@ -207,7 +206,7 @@ Partial Public Class FrmSendDataToCenter
                     If Not IsDBNull(_Row("ID_TbH580")) Then _Tb_info._ID_TbH580 = _Row("ID_TbH580")
                     _Tb_info._Id_TbPrs = _Var_NSerial_Prs_Send
                     Dim _accessOperations2 As New ClsTbThreeAccess
-                    _return_val = _accessOperations2._Insert(_Tb_info, ClsGlobal._TypeDataBase.Send, Me._StrPath) <> -1
+                    _return_val = _return_val And _accessOperations2._Insert(_Tb_info, ClsGlobal._TypeDataBase.Send, Me._StrPath) <> -1
                 Else
                     ' On receive, _ID_TbThree still holds the file's id after this line. It is
                     ' replaced only when a single local match is found; otherwise the insert gets
@@ -229,10 +228,10 @@ Partial Public Class FrmSendDataToCenter
                     If _Dt_Tb_Info_5.Rows.Count = 1 Then
                         _Tb_info._ID_TbThree = _Dt_Tb_Info_5.Rows(0)("ID_TbThree")
                         Dim _dtTbTwo As New ClsTbThreeAccess
-                        _return_val = _dtTbTwo._Update(_Tb_info)
+                        _return_val = _return_val And _dtTbTwo._Update(_Tb_info)
                     Else
                         Dim _dtTbTwo As New ClsTbThreeAccess
-                        _return_val = _dtTbTwo._Insert(_Tb_info, ClsGlobal._TypeDataBase.None, "") <> -1
+                        _return_val = _return_val And _dtTbTwo._Insert(_Tb_info, ClsGlobal._TypeDataBase.None, "") <> -1
                     End If
                 End If
                 _Current_SubTable += 1
