@@ -54,10 +54,9 @@ Partial Public Class FrmInsertBazneshastegi
                         ObjFrmStage580.txtDtBorn.Text = "13" + CStr(objdata.Rows(0)("BirthDate")).Substring(0, 2)
                         ObjFrmStage580.txtDtBorn.Text &= ClsGlobal._Dt_Seplator & CStr(objdata.Rows(0)("BirthDate")).Substring(2, 2)
                         ObjFrmStage580.txtDtBorn.Text &= ClsGlobal._Dt_Seplator & CStr(objdata.Rows(0)("BirthDate")).Substring(4, 2)
-                    Else
-                        ' Any other length is read as yyyymmdd and must be at least 8 characters,
-                        ' or Substring throws ArgumentOutOfRangeException. Characters after the
-                        ' eighth are dropped.
+                    ElseIf CStr(objdata.Rows(0)("BirthDate")).Length >= 8 Then
+                        ' A length of eight or more is read as yyyymmdd; characters after the
+                        ' eighth are dropped. Any other length leaves the field as it is.
                         ObjFrmStage580.txtDtBorn.Text = CStr(objdata.Rows(0)("BirthDate")).Substring(0, 4)
                         ObjFrmStage580.txtDtBorn.Text &= ClsGlobal._Dt_Seplator & CStr(objdata.Rows(0)("BirthDate")).Substring(4, 2)
                         ObjFrmStage580.txtDtBorn.Text &= ClsGlobal._Dt_Seplator & CStr(objdata.Rows(0)("BirthDate")).Substring(6, 2)
