@@ -270,14 +270,13 @@ Partial Public Class FrmInsertBazneshastegi
                 End If
                 If Not IsDBNull(objEmployeesView.Rows(0)("BirthDate")) Then
                     ' A six-character date is read as yyMMdd with the century prefix 13 added. For
-                    ' example, 580312 becomes 1358, 03 and 12 joined by _Dt_Seplator. Any other
-                    ' length is read as yyyyMMdd and needs at least eight characters, or Substring
-                    ' throws.
+                    ' example, 580312 becomes 1358, 03 and 12 joined by _Dt_Seplator. A length of
+                    ' eight or more is read as yyyyMMdd; any other length leaves the field as it is.
                     If CStr(objEmployeesView.Rows(0)("BirthDate")).Length = 6 Then
                         ObjFrmBedhiOKosorAll.TxtDtBorn.Text = "13" + CStr(objEmployeesView.Rows(0)("BirthDate")).Substring(0, 2)
                         ObjFrmBedhiOKosorAll.TxtDtBorn.Text += _Dt_Seplator + CStr(objEmployeesView.Rows(0)("BirthDate")).Substring(2, 2)
                         ObjFrmBedhiOKosorAll.TxtDtBorn.Text += _Dt_Seplator + CStr(objEmployeesView.Rows(0)("BirthDate")).Substring(4, 2)
-                    Else
+                    ElseIf CStr(objEmployeesView.Rows(0)("BirthDate")).Length >= 8 Then
                         ObjFrmBedhiOKosorAll.TxtDtBorn.Text = CStr(objEmployeesView.Rows(0)("BirthDate")).Substring(0, 4)
                         ObjFrmBedhiOKosorAll.TxtDtBorn.Text += _Dt_Seplator + CStr(objEmployeesView.Rows(0)("BirthDate")).Substring(4, 2)
                         ObjFrmBedhiOKosorAll.TxtDtBorn.Text += _Dt_Seplator + CStr(objEmployeesView.Rows(0)("BirthDate")).Substring(6, 2)
