@@ -132,6 +132,8 @@ Partial Friend Class FrmMain
             ' brings up the installation warning. The text must match character for character.
             If dfdd = "The type initializer for 'CrystalDecisions.CrystalReports.Engine.ReportDocument' threw an exception." Then
                 MsgBox("نرم افزار بررسی چاپ فرم های نرم افزار به درستی بر روی رایانه شما نصب نشده است", MsgBoxStyle.Critical, "")
+            Else
+                MsgBox(dfdd, MsgBoxStyle.Critical, "")
             End If
         Finally
             Tmr_CheckDate.Start()
@@ -216,6 +218,8 @@ Partial Friend Class FrmMain
 
             If dfdd = "The type initializer for 'CrystalDecisions.CrystalReports.Engine.ReportDocument' threw an exception." Then
                 MsgBox("نرم افزار بررسی چاپ فرم های نرم افزار به درستی بر روی رایانه شما نصب نشده است", MsgBoxStyle.Critical, "")
+            Else
+                MsgBox(dfdd, MsgBoxStyle.Critical, "")
             End If
         Finally
             Tmr_CheckDate.Start()
@@ -276,6 +280,8 @@ Partial Friend Class FrmMain
             Dim dfdd As String = ex.Message
             If dfdd = "The type initializer for 'CrystalDecisions.CrystalReports.Engine.ReportDocument' threw an exception." Then
                 MsgBox("نرم افزار بررسی چاپ فرم های نرم افزار به درستی بر روی رایانه شما نصب نشده است", MsgBoxStyle.Critical, "")
+            Else
+                MsgBox(dfdd, MsgBoxStyle.Critical, "")
             End If
         Finally
             Tmr_CheckDate.Start()
