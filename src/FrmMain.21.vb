@@ -72,7 +72,7 @@ Partial Friend Class FrmMain
             Frm._Type_Select_Status = ClsGlobal._StateHokm._New
             Frm._Selection = ClsPrintAllFormView.Selection.BedehiKosor_Erfaghi_Janbazan_FarzandShahid
             Frm._ShowCheck = True
-            Frm.Text = " چاپ تجمعی آخرین فرم های بدهی كسور سنوات ارفاقی جانبازان و فرزندان شهداء  " & BtnPrintTajamoeiForms_Bedehi_GhirRasmi_Sarbazi.Text
+            Frm.Text = " چاپ تجمعی آخرین فرم های بدهی كسور سنوات ارفاقی جانبازان و فرزندان شهداء  " & BtnPrintTajamoeiForms_Bedehi_Erfaghi_Janbazan.Text
 
             Dim BlShow As Boolean
             BlShow = True
@@ -127,7 +127,7 @@ Partial Friend Class FrmMain
                         tbl.DefaultView.Sort = "ID_TbHBedehiKosor"
 
                         ' The subreport is found by this exact name. If it is renamed in the
-                        ' report file, the lookup throws, and the catch below hides the error.
+                        ' report file, the lookup throws, and the catch below shows the error.
                         RptBedehi.Subreports("RptHokmErfaghiShahed.rpt").SetDataSource(TblHokm)
 
                         RptBedehi.SetDataSource(tbl)
@@ -197,11 +197,14 @@ Partial Friend Class FrmMain
             ElseIf BlShow = False Then
                 MsgBox("اطلاعاتی جهت فرآیند مد نظر در نرم افزار ثبت نگردیده است", MsgBoxStyle.Information, "عدم وجود اطلاعات برای فرآیند")
             End If
+            Frm.Dispose()
         Catch ex As Exception
-            ' Only a failed Crystal Reports engine start shows a message. Any other exception
-            ' ends the handler with no message.
+            ' A failed Crystal Reports engine start shows an install message. Any other
+            ' exception shows its own message.
             If ex.Message = "The type initializer for 'CrystalDecisions.CrystalReports.Engine.ReportDocument' threw an exception." Then
                 MsgBox("نرم افزار بررسی چاپ فرم های نرم افزار به درستی بر روی رایانه شما نصب نشده است", MsgBoxStyle.Critical, "")
+            Else
+                MsgBox(ex.Message, MsgBoxStyle.Critical, "")
             End If
         End Try
     End Sub
