@@ -109,6 +109,33 @@ Public Class Main3Tests
         End Try
     End Sub
 
+    ' BtnSendForm580ToSite: a Form 580 whose address holds "&" and "<" is written as well-formed
+    ' XML that gives the address back.
+    <Fact>
+    Public Sub SentForm580FileIsWellFormedXml()
+        TestEnv.Fresh()
+        TestEnv.SignIn()
+        Dim id = Person("1007", ClsGlobal._StateHokm._New)
+        Call New ClsTbH580Access()._Insert(New ClsTbH580Data.InfoTable With {._ID_TbPrs = id, ._Type_TbH580 = 1, ._Status_TbH580 = ClsGlobal._StateHokm._Pish, ._Serial_TbH580 = 1, ._Adress = "Tehran & Co <Karaj>"})
+        Dim m = TestEnv.OpenMain()
+        Try
+            m.BtnSendForm580ToSite.Enabled = True
+            Run(m, "BtnSendForm580ToSite", Sub(f)
+                                               Dim s = TryCast(f, FrmSelectViewAllForm)
+                                               If s IsNot Nothing Then
+                                                   s.GrdInfo.Row = 0
+                                                   s.BtnOk.PerformClick()
+                                               End If
+                                               FileName(f, Path.Combine(Dir, "form580"))
+                                           End Sub)
+        Finally
+            m.Close()
+        End Try
+        Dim x As New Xml.XmlDocument
+        x.Load(Path.Combine(Dir, "form580.Xml"))
+        Assert.Equal("Tehran & Co <Karaj>", x.SelectSingleNode("/Form580/Page1Header/Address").InnerText)
+    End Sub
+
     ' A retiree checked in the list of forms is sent to a new transfer file, which another
     ' office's database then receives.
     <Fact>
