@@ -409,13 +409,14 @@ Partial Friend Class FrmMain
                 ObjFrmPrint.Dispose()
             End If
         Catch ex As Exception
-            ' Only this exact message text produces a notice, which tells the user the report
-            ' runtime is not correctly installed. Any other exception ends the method without a
-            ' message. The match depends on the message text, so a localized runtime message would
-            ' not match.
+            ' This exact message text tells the user the report runtime is not correctly installed;
+            ' any other exception shows its own message. The match depends on the message text, so
+            ' a localized runtime message would not match.
             Select Case ex.Message
                 Case "The type initializer for 'CrystalDecisions.CrystalReports.Engine.ReportDocument' threw an exception."
                     MsgBox("نرم افزار بررسی چاپ فرم های نرم افزار به درستی بر روی رایانه شما نصب نشده است", MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "")
+                Case Else
+                    MsgBox(ex.Message, MsgBoxStyle.Critical, "")
             End Select
         Finally
             Tmr_CheckDate.Start()
