@@ -294,7 +294,7 @@ Partial Public Class Frm580ForRegisterCalrorio
         ' is added with And and the rest with Or, so a row matches when any one filled column
         ' matches. When no filter cell is filled, an empty condition is applied.
         For Each Col As GridEXColumn In GrdInfoPrs.RootTable.Columns
-            If Not IsNothing(GrdInfoPrs.FilterRow.Cells(Col).Value) And Not IsNothing(GrdInfoPrs.FilterRow.Cells(Col).Value) Then
+            If Not IsNothing(GrdInfoPrs.FilterRow.Cells(Col).Value) And Not IsDBNull(GrdInfoPrs.FilterRow.Cells(Col).Value) Then
                 Select Case Col.FilterEditType
                     Case Is = Janus.Windows.GridEX.FilterEditType.TextBox
                         ' The value searched for is normalised with _FixFarsi, while the original
@@ -316,6 +316,7 @@ Partial Public Class Frm580ForRegisterCalrorio
             End If
         Next
         GrdInfoPrs.RootTable.FilterCondition = AndCondition
+        e.Cancel = True
     End Sub
 
 #End Region
