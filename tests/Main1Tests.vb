@@ -229,6 +229,22 @@ Public Class Main1Tests
         End Try
     End Sub
 
+    ' FrmReshteShoghli (BtnViewReshtehShoghli) refuses a new row whose code is already stored
+    ' once, and still accepts that stored row itself.
+    <Fact>
+    Public Sub JobFieldCodeStoredOnceIsADuplicate()
+        TestEnv.Fresh()
+        Dim r As New ClsTbReshteShoghliData.InfoTable
+        r._Code_TbReshteShoghli = "12"
+        r._Name_TbReshteShoghli = "Teacher"
+        r._ID_TbReshteShoghli = New ClsTbReshteShoghliAccess()._Insert(r)
+        Dim f As New FrmReshteShoghli
+        Assert.True(f._Validation(r))
+        r._ID_TbReshteShoghli = 0
+        Assert.False(f._Validation(r))
+        f.Dispose()
+    End Sub
+
     ' BtnEditUser: the signed-in administrator changes his password; his name and software stay.
     <Fact>
     Public Sub EditUserChangesThePassword()
