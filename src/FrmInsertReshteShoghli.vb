@@ -20,7 +20,7 @@ Public Class FrmInsertReshteShoghli
             MyInfoSetSearch._Code_TbReshteShoghli = TxtCode.Value
             Dim MyAccessSearch As New ClsTbReshteShoghliAccess
             Dim MyDtSearch As DataTable = MyAccessSearch._Search_ClsTbReshteShoghliData(MyInfoSetSearch, ClsGlobal._TypeDataBase.None, "")
-            If MyDtSearch.Rows.Count > 1 Then
+            If MyDtSearch.Rows.Count > 1 Or (MyDtSearch.Rows.Count = 1 AndAlso Convert.ToString(MyDtSearch.Rows(0)("ID_TbReshteShoghli")) <> Convert.ToString(_Nserial)) Then
                 ErrKhata.SetError(TxtCode, " کد رشته شغلی تکراری می باشد")
                 _Return = False
             End If
