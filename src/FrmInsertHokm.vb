@@ -67,6 +67,7 @@ Public Class FrmInsertHokm
             If objClsPrs.Rows.Count <> 1 Then
                 Err.SetError(TxtCode, ClsGlobal.Get_Msg_Validation(ClsGlobal.ValidationResult.InVaild, "", ""))
                 objClsPrs = New ClsPrs
+                TxtName.Text = String.Empty
                 Exit Sub
             End If
 
