@@ -1118,6 +1118,7 @@ L30:
         If objClsPrs.Rows.Count <> 1 Then
             Err.SetError(TxtCode, ClsGlobal.Get_Msg_Validation(ClsGlobal.ValidationResult.InVaild, "", ""))
             objClsPrs = New ClsPrs
+            TxtName.Text = String.Empty
             Return
         End If
         ' A null part becomes empty, so a record with only a family name shows it after a leading
