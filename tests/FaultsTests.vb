@@ -299,4 +299,17 @@ Public Class FaultsTests
         End Using
         Assert.Contains(khata.Rows.Cast(Of DataRow), Function(r) CStr(r("Msg")).Contains("Hasan Karimi") AndAlso CStr(r("Msg")).Contains("87654321"))
     End Sub
+
+    ' 10. A brother of 22 who studies at university may be a dependant.
+    <Fact>
+    Public Sub StudentBrotherOf22IsADependant()
+        TestEnv.Fresh()
+        Dim prs = New ClsPrsAccess()._Insert(New ClsPrs.InfoTable With {._Code = "12345678", ._Name = "Ali", ._Family = "Rezaei", ._NFather = "Reza", ._Jensiat = "1"})
+        Dim khata As New DataTable
+        khata.Columns.Add("Msg")
+        khata.Columns.Add("Type")
+        Using f As New FrmInsertTakafol
+            Assert.True(f.Validation(New ClsPrs.InfoTable With {._ID_TbPrs = prs, ._Name = "Ali", ._Family = "Rezaei", ._NFather = "Reza", ._Jensiat = "1", ._Dt_Ejra = "1400/01/01"}, New ClsTbTakafolData.InfoTable With {._Id_TbPrs = prs, ._Code_TbTakafol = "0012345678", ._Name_TbTakafol = "Hasan", ._Family_TbTakafol = "Rezaei", ._NFather_TbTakafol = "Reza", ._Nesbat_TbTakafol = 6, ._Jensiat_TbTakafol = 1, ._Status_Taahol_TbTakafol = 1, ._OccupationState_TbTakafol = 9, ._DtBorn_TbTakafol = "1378/01/01"}, khata), String.Join(" | ", khata.Rows.Cast(Of DataRow).Select(Function(r) CStr(r("Msg")))))
+        End Using
+    End Sub
 End Class
