@@ -396,7 +396,7 @@ Partial Public Class FrmStageFormFiveOne
 
                     ' The label of offset 4 depends on the year of the decree being written. In a
                     ' block with mixed years, the last decree written decides it.
-                    If CType(MyTableDetailVhagh.Rows(Math.Floor(RowNum / 8) * 29 + 1)(2 * i).ToString.Substring(0, 4), Double) > 1387 Then
+                    If CType(MyView_TableHokm.Item(RowNum)("DtEjra").ToString.Substring(0, 4), Double) > 1387 Then
 
                         MyTableDetailVhagh.Rows(Math.Floor(RowNum / 8) * 29 + 4)("Sharh") = "حق شاغل"
                     Else
@@ -511,10 +511,10 @@ Partial Public Class FrmStageFormFiveOne
                                         ' decree's share is added into that row in place rather
                                         ' than adding a second row for the month.
                                         If MyView.Count = 1 Then
-                                            MyView.Item(0)("Hoghogh_TbRizKosor") = MyView.Item(0)("Hoghogh_TbRizKosor") + Math.Round((Hoghogh_Mabna - Hoghogh_Mabna_Old) * ((TmpDayNow - Day_Now) / 30), 0)
-                                            MyView.Item(0)("Mazaya_TbRizKosor") = MyView.Item(0)("Mazaya_TbRizKosor") + Math.Round((FHoghogh_Mabna - FHoghogh_Mabna_Old) * ((TmpDayNow - Day_Now) / 30), 0)
+                                            MyView.Item(0)("Hoghogh_TbRizKosor") = MyView.Item(0)("Hoghogh_TbRizKosor") + Math.Round((Hoghogh_Mabna - Hoghogh_Mabna_Old) * ((31 - Day_Now) / 30), 0)
+                                            MyView.Item(0)("Mazaya_TbRizKosor") = MyView.Item(0)("Mazaya_TbRizKosor") + Math.Round((FHoghogh_Mabna - FHoghogh_Mabna_Old) * ((31 - Day_Now) / 30), 0)
 
-                                            MyView.Item(0)("SumRowHoghoghMazaya_TbRizKosor") = (Hoghogh_Mabna - Hoghogh_Mabna_Old) + (FHoghogh_Mabna - FHoghogh_Mabna_Old)
+                                            MyView.Item(0)("SumRowHoghoghMazaya_TbRizKosor") = MyView.Item(0)("Hoghogh_TbRizKosor") + MyView.Item(0)("Mazaya_TbRizKosor")
 
                                             If (DateEnd > (Year_Now * 10000 + m * 100 + 1)) Then
                                                 ' These are 9% and 13.5% of the month's combined
@@ -532,7 +532,7 @@ Partial Public Class FrmStageFormFiveOne
                                             End If
 
                                             MyView.Item(0)("KarfarmaKosorCurrent_TbRizKosor") = Math.Round(MyView.Item(0)("SumRowHoghoghMazaya_TbRizKosor") * 0.135)
-                                            MyView.Item(0)("SumMashmolKosor_TbRizKosor") = Math.Round((Hoghogh_Mabna + FHoghogh_Mabna) * ((TmpDayNow - Day_Now) / 30), 0)
+                                            MyView.Item(0)("SumMashmolKosor_TbRizKosor") = MyView.Item(0)("SumMashmolKosor_TbRizKosor") + Math.Round((Hoghogh_Mabna - Hoghogh_Mabna_Old) * ((31 - Day_Now) / 30), 0) + Math.Round((FHoghogh_Mabna - FHoghogh_Mabna_Old) * ((31 - Day_Now) / 30), 0)
 
                                             MyRowRizKosor("TOneM72Current_TbRizKosor") = 0
                                             MyRowRizKosor("TOneM72KosorLast_TbRizKosor") = 0
@@ -564,7 +564,7 @@ Partial Public Class FrmStageFormFiveOne
                                             MyRowRizKosor("KarfarmaKosorCurrent_TbRizKosor") = Math.Round(MyRowRizKosor("SumRowHoghoghMazaya_TbRizKosor") * 0.135, 0)
                                             MyRowRizKosor("KarfarmaKosorLast_TbRizKosor") = 0
 
-                                            MyRowRizKosor("SumMashmolKosor_TbRizKosor") = (Hoghogh_Mabna - Hoghogh_Mabna_Old) + (FHoghogh_Mabna - FHoghogh_Mabna_Old)
+                                            MyRowRizKosor("SumMashmolKosor_TbRizKosor") = MyRowRizKosor("Hoghogh_TbRizKosor") + MyRowRizKosor("Mazaya_TbRizKosor")
                                             MyRowRizKosor("TOneM72Current_TbRizKosor") = 0
                                             MyRowRizKosor("TOneM72KosorLast_TbRizKosor") = 0
 
@@ -730,8 +730,8 @@ Partial Public Class FrmStageFormFiveOne
                                                 objClsRizKosor.Rows.Add(MyRowRizKosor)
                                             Else
 
-                                                MyView.Item(0)("Hoghogh_TbRizKosor") = MyView.Item(0)("Hoghogh_TbRizKosor") + Math.Round((Hoghogh_Mabna - Hoghogh_Mabna_Old) * ((TmpDayNow - Day_Now) / 30), 0)
-                                                MyView.Item(0)("Mazaya_TbRizKosor") = MyView.Item(0)("Mazaya_TbRizKosor") + Math.Round((FHoghogh_Mabna - FHoghogh_Mabna_Old) * ((TmpDayNow - Day_Now) / 30), 0)
+                                                MyView.Item(0)("Hoghogh_TbRizKosor") = MyView.Item(0)("Hoghogh_TbRizKosor") + Math.Round((Hoghogh_Mabna - Hoghogh_Mabna_Old) * ((31 - IIf(Day_Now = 31, 30, Day_Now)) / 30), 0)
+                                                MyView.Item(0)("Mazaya_TbRizKosor") = MyView.Item(0)("Mazaya_TbRizKosor") + Math.Round((FHoghogh_Mabna - FHoghogh_Mabna_Old) * ((31 - IIf(Day_Now = 31, 30, Day_Now)) / 30), 0)
 
                                                 MyView.Item(0)("SumRowHoghoghMazaya_TbRizKosor") = MyView.Item(0)("Hoghogh_TbRizKosor") + MyView.Item(0)("Mazaya_TbRizKosor")
 
@@ -742,7 +742,7 @@ Partial Public Class FrmStageFormFiveOne
                                                 MyView.Item(0)("KarfarmaKosorCurrent_TbRizKosor") = Math.Round(MyView.Item(0)("SumRowHoghoghMazaya_TbRizKosor") * 0.135, 0)
 
 
-                                                MyView.Item(0)("SumMashmolKosor_TbRizKosor") = MyView.Item(0)("SumMashmolKosor_TbRizKosor") + Math.Round((Hoghogh_Mabna - Hoghogh_Mabna_Old) * ((TmpDayNow - Day_Now) / 30), 0) + Math.Round((FHoghogh_Mabna - FHoghogh_Mabna_Old) * ((TmpDayNow - Day_Now) / 30), 0)
+                                                MyView.Item(0)("SumMashmolKosor_TbRizKosor") = MyView.Item(0)("SumMashmolKosor_TbRizKosor") + Math.Round((Hoghogh_Mabna - Hoghogh_Mabna_Old) * ((31 - IIf(Day_Now = 31, 30, Day_Now)) / 30), 0) + Math.Round((FHoghogh_Mabna - FHoghogh_Mabna_Old) * ((31 - IIf(Day_Now = 31, 30, Day_Now)) / 30), 0)
                                                 MyView.Item(0)("TOneM72Current_TbRizKosor") = 0
                                                 MyView.Item(0)("TOneM72KosorLast_TbRizKosor") = 0
 
@@ -864,7 +864,7 @@ Partial Public Class FrmStageFormFiveOne
 
                                     MyRowRizKosor("KarfarmaKosorCurrent_TbRizKosor") = Math.Round(MyRowRizKosor("SumRowHoghoghMazaya_TbRizKosor") * 0.135, 0)
                                     MyRowRizKosor("KarfarmaKosorLast_TbRizKosor") = 0
-                                    MyRowRizKosor("SumMashmolKosor_TbRizKosor") = Math.Round((Hoghogh_Mabna - (Hoghogh_Mabna - Hoghogh_Mabna_Old)) + (FHoghogh_Mabna - (FHoghogh_Mabna - FHoghogh_Mabna_Old)) * ((TmpDayNow - Day_Now) / 30), 0)
+                                    MyRowRizKosor("SumMashmolKosor_TbRizKosor") = MyRowRizKosor("Hoghogh_TbRizKosor") + MyRowRizKosor("Mazaya_TbRizKosor")
                                     MyRowRizKosor("TOneM72Current_TbRizKosor") = 0
                                     MyRowRizKosor("TOneM72KosorLast_TbRizKosor") = 0
 
@@ -916,7 +916,7 @@ Partial Public Class FrmStageFormFiveOne
 
                                     MyRowRizKosor("KarfarmaKosorCurrent_TbRizKosor") = Math.Round(MyRowRizKosor("SumRowHoghoghMazaya_TbRizKosor") * 0.135, 0)
                                     MyRowRizKosor("KarfarmaKosorLast_TbRizKosor") = 0
-                                    MyRowRizKosor("SumMashmolKosor_TbRizKosor") = Math.Round((Hoghogh_Mabna - (Hoghogh_Mabna - Hoghogh_Mabna_Old)) + (FHoghogh_Mabna - (FHoghogh_Mabna - FHoghogh_Mabna_Old)) * ((TmpDayNow - Day_Now + 1) / 30), 0)
+                                    MyRowRizKosor("SumMashmolKosor_TbRizKosor") = MyRowRizKosor("Hoghogh_TbRizKosor") + MyRowRizKosor("Mazaya_TbRizKosor")
                                     MyRowRizKosor("TOneM72Current_TbRizKosor") = 0
                                     MyRowRizKosor("TOneM72KosorLast_TbRizKosor") = 0
 
