@@ -45,7 +45,7 @@ Partial Public Class FrmStageFormFiveOne
             Case TbpHokm.Name
                 ' Nothing happens, with no message, unless the decree grid has focus and the start
                 ' date validates.
-                If TbpHokm.ActiveControl.Name = GrdInfoHokm.Name And ClsGlobal.Validate_Date(TxtDtStart.Text, "", ClsGlobal._TypeHokm_Bazneshastehi580._Shaghel) = ClsGlobal.ValidationResult.Valid Then
+                If Not IsNothing(TbpHokm.ActiveControl) AndAlso TbpHokm.ActiveControl.Name = GrdInfoHokm.Name And ClsGlobal.Validate_Date(TxtDtStart.Text, "", ClsGlobal._TypeHokm_Bazneshastehi580._Shaghel) = ClsGlobal.ValidationResult.Valid Then
                     Dim DtStart As Double
                     ' Packs the "yyyy/mm/dd" text into a yyyymmdd number: year times 10000, month
                     ' (chars 5-6) times 100, day (chars 8-9). Relies on implicit string-to-number
@@ -70,6 +70,7 @@ Partial Public Class FrmStageFormFiveOne
                         Frm_SelectHokmByItem._State = ClsGlobal._StateHokm._New
                         Frm_SelectHokmByItem._Lst_Serial_Hokm = _Lst_Serial_Hokm
                         Frm_SelectHokmByItem.ShowDialog()
+                        Frm_SelectHokmByItem.Dispose()
                     Else
                         MsgBox("شما امکان دسترسی به این بخش را ندارید", MsgBoxStyle.Critical, "عدم امکان دسترسی")
                     End If
