@@ -4,9 +4,8 @@ Partial Public Class FrmUpdateDataBase
 
     ''' <summary>
     ''' Brings Tb122 in line with the columns of ClsTbHFormAzKarOftadegiData for the given database
-    ''' kind, creating the table when it is missing. None runs the statements against
-    ''' _Current_DataBase, but the branch choice below tests the argument as passed, so None takes
-    ''' the second path. Returns True when the last statement run succeeded.
+    ''' kind, creating the table when it is missing. None stands for _Current_DataBase. Returns True
+    ''' when the last statement run succeeded.
     ''' </summary>
     Public Shared Function _Alter_ClsTbHFormAzKarOftadegiData(Optional ByVal _Var_Type_DaTabase As _TypeDataBase = _TypeDataBase.None, Optional ByVal _strPath As String = "") As Boolean
         Dim _Tb As New ClsTbHFormAzKarOftadegiData
@@ -15,6 +14,7 @@ Partial Public Class FrmUpdateDataBase
         ' instead of altered.
         _Db._StrSql = "Select * From Tb122"
         Dim _Rs As Boolean = _Db._ExecuteDatabase(IIf(_Var_Type_DaTabase = _TypeDataBase.None, _Current_DataBase, _Var_Type_DaTabase), _strPath, False)
+        If _Var_Type_DaTabase = _TypeDataBase.None Then _Var_Type_DaTabase = _Current_DataBase
         ' SQL Server kinds store every data column as varbinary(max). The other kinds keep typed
         ' numeric and nvarchar columns.
         If _Var_Type_DaTabase = _TypeDataBase.Network Or _Var_Type_DaTabase = _TypeDataBase.Local_SqlExperss Then
@@ -276,8 +276,10 @@ Partial Public Class FrmUpdateDataBase
                             _Db._StrSql &= " nvarchar(4000) null "
                         Case "Status_TbHFormAzKarOftadegi"
                             _Db._StrSql &= " numeric(18,0) null "
-                        Case "DtEjra_TbHFormAzKarOftadegi", "TedadOlad_TbHFormAzKarOftadegi", "Name_TbHFormAzKarOftadegi"
+                        Case "DtEjra_TbHFormAzKarOftadegi", "Name_TbHFormAzKarOftadegi"
                             _Db._StrSql &= " nvarchar(4000) null "
+                        Case "TedadOlad_TbHFormAzKarOftadegi"
+                            _Db._StrSql &= " numeric(18,0) null "
                         Case "ID_TbPrs"
                             _Db._StrSql &= " numeric(18,0) null "
                         Case "Sn_Form_TbHFormAzKarOftadegi"
@@ -303,11 +305,11 @@ Partial Public Class FrmUpdateDataBase
                         Case "ShSh_TbHFormAzKarOftadegi"
                             _Db._StrSql &= " nvarchar(100) null "
                     End Select
-                    ' As in the SQL Server branch, an existing key column is left untouched and
-                    ' only a missing one is added.
-                    If _Tb.Columns(_Index).ColumnName.ToLower <> "ID_TbHFormAzKarOftadegi".ToLower Then
+                    ' As in the SQL Server branch, an existing key column (and, for Send, the
+                    ' existing _Transfer identity key) is left untouched and only a missing one is added.
+                    If _Tb.Columns(_Index).ColumnName.ToLower <> "ID_TbHFormAzKarOftadegi".ToLower And Not (_Var_Type_DaTabase = _TypeDataBase.Send And _Tb.Columns(_Index).ColumnName.ToLower = "ID_TbHFormAzKarOftadegi_Transfer".ToLower) Then
                         _Rs = _Db._ExecuteDatabase(IIf(_Var_Type_DaTabase = _TypeDataBase.None, _Current_DataBase, _Var_Type_DaTabase), _strPath, False)
-                    ElseIf _Rs = False And _Tb.Columns(_Index).ColumnName.ToLower = "ID_TbHFormAzKarOftadegi".ToLower Then
+                    ElseIf _Rs = False Then
                         _Rs = _Db._ExecuteDatabase(IIf(_Var_Type_DaTabase = _TypeDataBase.None, _Current_DataBase, _Var_Type_DaTabase), _strPath, False)
                     End If
                     If _Rs = False Then
