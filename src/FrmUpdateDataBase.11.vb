@@ -25,8 +25,9 @@ Partial Public Class FrmUpdateDataBase
         _ClsDatabse._StrSql = "Select * From Tb117"
         Dim Result As Boolean = _ClsDatabse._ExecuteDatabase(IIf(_Var_Type_DaTabase = ClsGlobal._TypeDataBase.None, ClsGlobal._Current_DataBase, _Var_Type_DaTabase), _strPath, False)
 
-        ' This tests the argument as passed, not the resolved type. A call with None takes the
-        ' Else path even when the current database is a server one.
+        ' None is resolved to the current database type here, so the layout below follows the
+        ' database that is actually used.
+        If _Var_Type_DaTabase = ClsGlobal._TypeDataBase.None Then _Var_Type_DaTabase = ClsGlobal._Current_DataBase
         If _Var_Type_DaTabase = ClsGlobal._TypeDataBase.Network Or _Var_Type_DaTabase = ClsGlobal._TypeDataBase.Local_SqlExperss Then
             If Not Result Then
                 ' The server layout stores every column except the identity key as varbinary(max).
@@ -193,7 +194,7 @@ Partial Public Class FrmUpdateDataBase
                 End If
             End If
         Else
-            ' Reached for Local, Transfer, Send and None. These layouts use plain numeric and
+            ' Reached for Local, Transfer and Send. These layouts use plain numeric and
             ' nvarchar types instead of varbinary.
             If Not Result Then
                 _ClsDatabse._StrSql = " create Table Tb117 ( "
@@ -385,11 +386,11 @@ Partial Public Class FrmUpdateDataBase
                         Case "ShHesab_TbHPadashPaianKhedmatVaZakhireMorkhasi"
                             _ClsDatabse._StrSql += " nvarchar(4000) null "
                     End Select
-                    ' Same rule as the server loop: an existing key column is skipped, and Result
-                    ' keeps the probe's True value.
-                    If _ClsTbHPadashPaianKhedmatVaZakhireMorkhasiData.Columns(i).ColumnName.ToLower <> "ID_TbHPadashPaianKhedmatVaZakhireMorkhasi".ToLower Then
+                    ' As in the server loop, an existing key column (and, for Send, the existing
+                    ' _Transfer identity key) is skipped, and Result keeps the probe's True value.
+                    If _ClsTbHPadashPaianKhedmatVaZakhireMorkhasiData.Columns(i).ColumnName.ToLower <> "ID_TbHPadashPaianKhedmatVaZakhireMorkhasi".ToLower And Not (_Var_Type_DaTabase = ClsGlobal._TypeDataBase.Send And _ClsTbHPadashPaianKhedmatVaZakhireMorkhasiData.Columns(i).ColumnName.ToLower = "ID_TbHPadashPaianKhedmatVaZakhireMorkhasi_Transfer".ToLower) Then
                         Result = _ClsDatabse._ExecuteDatabase(IIf(_Var_Type_DaTabase = ClsGlobal._TypeDataBase.None, ClsGlobal._Current_DataBase, _Var_Type_DaTabase), _strPath, False)
-                    ElseIf (Not Result And _ClsTbHPadashPaianKhedmatVaZakhireMorkhasiData.Columns(i).ColumnName.ToLower = "ID_TbHPadashPaianKhedmatVaZakhireMorkhasi".ToLower) Then
+                    ElseIf Not Result Then
                         Result = _ClsDatabse._ExecuteDatabase(IIf(_Var_Type_DaTabase = ClsGlobal._TypeDataBase.None, ClsGlobal._Current_DataBase, _Var_Type_DaTabase), _strPath, False)
                     End If
                     If Not Result Then
