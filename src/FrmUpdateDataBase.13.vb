@@ -11,12 +11,13 @@ Partial Public Class FrmUpdateDataBase
         Dim _Cls_Db As ClsDataBase
         Dim _ClsTable As New ClsTbDetailHistoryModiriatData
         _Cls_Db = New ClsDataBase
+        If _Var_Type_DaTabase = ClsGlobal._TypeDataBase.None Then _Var_Type_DaTabase = ClsGlobal._Current_DataBase
         ' Any failure of this probe is taken to mean Tb80 is missing, and a create is attempted
         ' next.
         _Cls_Db._StrSql = "Select * From Tb80"
         _Result = _Cls_Db._ExecuteDatabase(IIf(_Var_Type_DaTabase = ClsGlobal._TypeDataBase.None, ClsGlobal._Current_DataBase, _Var_Type_DaTabase), _strPath)
-        ' The branch is chosen from the argument as passed. None and the file-based kinds take the
-        ' typed-column path below.
+        ' The branch is chosen from the kind, with None already resolved to the current database.
+        ' The file-based kinds take the typed-column path below.
         If _Var_Type_DaTabase = ClsGlobal._TypeDataBase.Network Or _Var_Type_DaTabase = ClsGlobal._TypeDataBase.Local_SqlExperss Then
             If Not _Result Then
                 _Cls_Db._StrSql = " create Table Tb80 ( "
@@ -55,7 +56,7 @@ Partial Public Class FrmUpdateDataBase
                 ' the new one.
                 _Cls_Db._StrSql &= " and COLUMN_NAME <>'Col1080'"
                 Dim Dt As New DataTable("Tb80")
-                _Cls_Db._ReadData(Dt)
+                _Cls_Db._ReadData(Dt, _Var_Type_DaTabase, _strPath)
                 Dim Dv As New DataView
                 Dv.Table = Dt
                 ' Any column left after this filter means the table still has the old typed
@@ -83,11 +84,11 @@ Partial Public Class FrmUpdateDataBase
                     _Cls_Db._StrSql &= "Col1089 numeric(18,0) null,"
                     _Cls_Db._StrSql &= "Col1088 numeric(2,0) null  ) "
                     ' Returns here without running the per-column loop. AndAlso means
-                    ' _Modify_Table runs only if Temp_Tb80 was created, and that create always
-                    ' targets the current database with no path, whatever kind was passed.
+                    ' _Modify_Table runs only if Temp_Tb80 was created, and that create
+                    ' targets the kind and path that were passed.
                     Return _
-                    _Cls_Db._ExecuteDatabase(ClsGlobal._TypeDataBase.None) AndAlso _
-                    _Modify_Table("Tb80", "Col1080", Dv.Table, Nothing)
+                    _Cls_Db._ExecuteDatabase(_Var_Type_DaTabase, _strPath) AndAlso _
+                    _Modify_Table("Tb80", "Col1080", Dv.Table, Nothing, _Var_Type_DaTabase, _strPath)
                 End If
                 Dim I As Integer = 0
                 ' The loop stops at the first failed step, so at most one message is shown and the
@@ -106,7 +107,7 @@ Partial Public Class FrmUpdateDataBase
                     End Select
                     ' The header-link column is never altered or added. Only its probe result is
                     ' kept, so if that column is missing the loop stops and the message shows.
-                    If _ClsTable.Columns(I).ColumnName.ToLower <> "ID_TbHeaderHistoryModiriat".ToLower Then
+                    If _ClsTable.Columns(I).ColumnName.ToLower <> "ID_TbHeaderHistoryModiriat".ToLower And _ClsTable.Columns(I).ColumnName.ToLower <> "ID_TbDetailHistoryModiriat".ToLower Then
                         _Result = _Cls_Db._ExecuteDatabase(IIf(_Var_Type_DaTabase = ClsGlobal._TypeDataBase.None, ClsGlobal._Current_DataBase, _Var_Type_DaTabase), _strPath)
                     ElseIf Not _Result And _ClsTable.Columns(I).ColumnName.ToLower = "ID_TbDetailHistoryModiriat".ToLower Then
                         _Result = _Cls_Db._ExecuteDatabase(IIf(_Var_Type_DaTabase = ClsGlobal._TypeDataBase.None, ClsGlobal._Current_DataBase, _Var_Type_DaTabase), _strPath)
@@ -126,7 +127,7 @@ Partial Public Class FrmUpdateDataBase
                         _Cls_Db._StrSql &= "Col1082 numeric(18,0) null,"
                     ' For Send the key roles swap: Col1082 becomes the identity key and Col1080 an
                     ' ordinary bigint.
-                    Case ClsGlobal._TypeDataBase.Send
+                    Case ClsGlobal._TypeDataBase.Send, ClsGlobal._TypeDataBase.Receive
                         _Cls_Db._StrSql &= "Col1082 bigint identity(1,1) primary key,"
                         _Cls_Db._StrSql &= "Col1080 bigint,"
                 End Select
@@ -184,7 +185,7 @@ Partial Public Class FrmUpdateDataBase
                         Case "SnHokm_TbDetailHistoryModiriat"
                             _Cls_Db._StrSql &= " nvarchar(100) null "
                     End Select
-                    If _ClsTable.Columns(I).ColumnName.ToLower <> "ID_TbHeaderHistoryModiriat".ToLower Then
+                    If _ClsTable.Columns(I).ColumnName.ToLower <> "ID_TbHeaderHistoryModiriat".ToLower And _ClsTable.Columns(I).ColumnName.ToLower <> "ID_TbDetailHistoryModiriat".ToLower And Not (_Result And _Var_Type_DaTabase = ClsGlobal._TypeDataBase.Send And _ClsTable.Columns(I).ColumnName.ToLower = "ID_TbDetailHistoryModiriat_Transfer".ToLower) Then
                         _Result = _Cls_Db._ExecuteDatabase(IIf(_Var_Type_DaTabase = ClsGlobal._TypeDataBase.None, ClsGlobal._Current_DataBase, _Var_Type_DaTabase), _strPath)
                     ElseIf Not _Result And _ClsTable.Columns(I).ColumnName.ToLower = "ID_TbDetailHistoryModiriat".ToLower Then
                         _Result = _Cls_Db._ExecuteDatabase(IIf(_Var_Type_DaTabase = ClsGlobal._TypeDataBase.None, ClsGlobal._Current_DataBase, _Var_Type_DaTabase), _strPath)
