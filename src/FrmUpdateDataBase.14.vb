@@ -16,8 +16,8 @@ Partial Public Class FrmUpdateDataBase
         ' A failing select means Tb73 does not exist yet, so a False result here leads to creating
         ' the table instead of altering it.
         _Result = _Cls_DataBase._ExecuteDatabase(IIf(_Var_Type_DaTabase = ClsGlobal._TypeDataBase.None, ClsGlobal._Current_DataBase, _Var_Type_DaTabase), _strPath, False)
-        ' This tests the type as passed, not the resolved one, so a call with None takes the Else
-        ' branch even when the current database is Network.
+        If _Var_Type_DaTabase = ClsGlobal._TypeDataBase.None Then _Var_Type_DaTabase = ClsGlobal._Current_DataBase
+        ' This tests the resolved type, so a call with None follows the current database.
         If _Var_Type_DaTabase = ClsGlobal._TypeDataBase.Network Or _Var_Type_DaTabase = ClsGlobal._TypeDataBase.Local_SqlExperss Then
             If Not _Result Then
                 _Cls_DataBase._StrSql = " create Table Tb73 ( "
@@ -55,8 +55,8 @@ Partial Public Class FrmUpdateDataBase
                 _Cls_DataBase._StrSql += " where TABLE_NAME ='Tb73'"
                 _Cls_DataBase._StrSql += " and COLUMN_NAME <>'Col991'"
                 Dim Dt As New DataTable("Tb73")
-                ' Reads from the current database with no path, whatever _strPath was passed.
-                _Cls_DataBase._ReadData(Dt, ClsGlobal._TypeDataBase.None, "", False)
+                ' Reads from the target database and path.
+                _Cls_DataBase._ReadData(Dt, _Var_Type_DaTabase, _strPath, False)
                 Dim DtV As New DataView
                 DtV.Table = Dt
                 ' Any data column that is not varbinary marks the table as still in the old typed
@@ -86,7 +86,7 @@ Partial Public Class FrmUpdateDataBase
                     ' This returns at once and skips the per-column loop. _Modify_Table runs only
                     ' if the temporary table was created. DtV.Table is the unfiltered Dt, so it
                     ' gets every column except Col991, not only the non-varbinary ones.
-                    Return _Cls_DataBase._ExecuteDatabase(ClsGlobal._TypeDataBase.None, "", False) AndAlso _Modify_Table("Tb73", "Col991", DtV.Table, Nothing)
+                    Return _Cls_DataBase._ExecuteDatabase(_Var_Type_DaTabase, _strPath, False) AndAlso _Modify_Table("Tb73", "Col991", DtV.Table, Nothing, _Var_Type_DaTabase, _strPath)
                 End If
                 Dim I As Integer = 0
                 ' The loop stops at the first failed step because _Result is part of the
@@ -136,7 +136,7 @@ Partial Public Class FrmUpdateDataBase
                     Case ClsGlobal._TypeDataBase.Local, ClsGlobal._TypeDataBase.Transfer
                         _Cls_DataBase._StrSql += "Col991 bigint identity(1,1) primary key,"
                         _Cls_DataBase._StrSql += "Col1004 numeric(18,0) null,"
-                    Case ClsGlobal._TypeDataBase.Send
+                    Case ClsGlobal._TypeDataBase.Send, ClsGlobal._TypeDataBase.Receive
                         _Cls_DataBase._StrSql += "Col1004 bigint identity(1,1) primary key,"
                         _Cls_DataBase._StrSql += "Col991 bigint,"
                 End Select
@@ -192,7 +192,7 @@ Partial Public Class FrmUpdateDataBase
                         Case "Sn_TbHeaderFormFiveOne"
                             _Cls_DataBase._StrSql += " nvarchar(100) null "
                     End Select
-                    If _Cls_TbHeaderFormFiveOneData.Columns(I).ColumnName.ToLower <> "ID_TbHeaderFormFiveOne".ToLower Then
+                    If _Cls_TbHeaderFormFiveOneData.Columns(I).ColumnName.ToLower <> "ID_TbHeaderFormFiveOne".ToLower AndAlso Not (_Result AndAlso _Var_Type_DaTabase = ClsGlobal._TypeDataBase.Send AndAlso _Cls_TbHeaderFormFiveOneData.Columns(I).ColumnName.ToLower = "ID_TbHeaderFormFiveOne_Transfer".ToLower) Then
                         _Result = _Cls_DataBase._ExecuteDatabase(IIf(_Var_Type_DaTabase = ClsGlobal._TypeDataBase.None, ClsGlobal._Current_DataBase, _Var_Type_DaTabase), _strPath, False)
                     ElseIf Not _Result And _Cls_TbHeaderFormFiveOneData.Columns(I).ColumnName.ToLower = "ID_TbHeaderFormFiveOne".ToLower Then
                         _Result = _Cls_DataBase._ExecuteDatabase(IIf(_Var_Type_DaTabase = ClsGlobal._TypeDataBase.None, ClsGlobal._Current_DataBase, _Var_Type_DaTabase), _strPath, False)
