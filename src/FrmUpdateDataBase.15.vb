@@ -9,9 +9,8 @@ Partial Public Class FrmUpdateDataBase
 
     ''' <summary>
     ''' Ensures Tb75 exists and matches the columns of ClsTbRizKosorData, and returns False as soon
-    ''' as a statement fails. When no type is passed, statements run against _Current_DataBase. The
-    ''' branch below, however, tests the parameter as passed, so a call with None takes the numeric
-    ''' path at the outer Else.
+    ''' as a statement fails. When no type is passed, statements run against _Current_DataBase, and
+    ''' the branch below also uses the type of _Current_DataBase to choose the layout.
     ''' </summary>
     Public Shared Function _Alter_ClsTbRizKosorData(Optional ByVal _Var_Type_DaTabase As _TypeDataBase = _TypeDataBase.None, Optional ByVal _strPath As String = "") As Boolean
         Dim _Res As Boolean
@@ -27,6 +26,7 @@ Partial Public Class FrmUpdateDataBase
         Dim _dvColumns As DataView
         Dim Count_Col As Integer
         Dim Count_Col2 As Integer
+        If _Var_Type_DaTabase = _TypeDataBase.None Then _Var_Type_DaTabase = CType(_Current_DataBase, _TypeDataBase)
         ' For these two types, every data column is stored as varbinary(max). Every other type
         ' stores the same columns as numeric(18,0).
         If _Var_Type_DaTabase = _TypeDataBase.Network Or _Var_Type_DaTabase = _TypeDataBase.Local_SqlExperss Then
@@ -153,7 +153,7 @@ Partial Public Class FrmUpdateDataBase
                     Case _TypeDataBase.Local, _TypeDataBase.Transfer
                         _clsDataBase._StrSql &= "Col1013 bigint identity(1,1) primary key,"
                         _clsDataBase._StrSql &= "Col1029 numeric(18,0) null,"
-                    Case _TypeDataBase.Send
+                    Case _TypeDataBase.Send, _TypeDataBase.Receive
                         _clsDataBase._StrSql &= "Col1029 bigint identity(1,1) primary key,"
                         _clsDataBase._StrSql &= "Col1013 bigint,"
                 End Select
@@ -210,7 +210,7 @@ Partial Public Class FrmUpdateDataBase
                     End Select
                     ' The key column is skipped when it already exists, for the same IDENTITY
                     ' reason as above.
-                    If _clsTable.Columns(Count_Col2).ColumnName.ToLower <> "ID_TBRizKosor".ToLower Then
+                    If _clsTable.Columns(Count_Col2).ColumnName.ToLower <> "ID_TBRizKosor".ToLower And Not (_Res And _Var_Type_DaTabase = _TypeDataBase.Send And _clsTable.Columns(Count_Col2).ColumnName.ToLower = "ID_TBRizKosor_Transfer".ToLower) Then
                         _Res = _clsDataBase._ExecuteDatabase(IIf(_Var_Type_DaTabase = _TypeDataBase.None, _Current_DataBase, _Var_Type_DaTabase), _strPath, False)
                     ElseIf Not _Res And _clsTable.Columns(Count_Col2).ColumnName.ToLower = "ID_TBRizKosor".ToLower Then
                         _Res = _clsDataBase._ExecuteDatabase(IIf(_Var_Type_DaTabase = _TypeDataBase.None, _Current_DataBase, _Var_Type_DaTabase), _strPath, False)
