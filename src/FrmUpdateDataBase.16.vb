@@ -19,8 +19,9 @@ Partial Public Class FrmUpdateDataBase
         ' A failing select is read as "table missing". Any error here leads to a create attempt,
         ' not to an alter.
         _Blnexists = _Obj_DataBase._ExecuteDatabase(IIf(_Var_Type_DaTabase = _TypeDataBase.None, _Current_DataBase, _Var_Type_DaTabase), _strPath, False)
-        ' The test uses the parameter as passed, so None goes to the Else branch and gets the
-        ' numeric layout.
+        ' None is first resolved to _Current_DataBase, so the test and the cases below see the
+        ' actual database type.
+        If _Var_Type_DaTabase = _TypeDataBase.None Then _Var_Type_DaTabase = _Current_DataBase
         If (_Var_Type_DaTabase = _TypeDataBase.Network Or _Var_Type_DaTabase = _TypeDataBase.Local_SqlExperss) Then
             If _Blnexists = False Then
                 _Obj_DataBase._StrSql = " create Table Tb74 ( "
@@ -134,7 +135,7 @@ Partial Public Class FrmUpdateDataBase
                         _Obj_DataBase._StrSql += "Col1006 bigint identity(1,1) primary key,"
                         _Obj_DataBase._StrSql += "Col1012 numeric(18,0) null,"
                     ' In Send databases Col1012 is the identity key and Col1006 is a plain bigint.
-                    Case _TypeDataBase.Send
+                    Case _TypeDataBase.Send, _TypeDataBase.Receive
                         _Obj_DataBase._StrSql += "Col1012 bigint identity(1,1) primary key,"
                         _Obj_DataBase._StrSql += "Col1006 bigint,"
                 End Select
@@ -188,7 +189,7 @@ Partial Public Class FrmUpdateDataBase
 
                     End Select
 
-                    If Obj_New_ClsTbConnect_HeaderFormFiveOne_HokmsData.Columns.Item(_Int_Index).ColumnName.ToLower <> "ID_TbConnect_HeaderFormFiveOne_Hokms".ToLower Then
+                    If Obj_New_ClsTbConnect_HeaderFormFiveOne_HokmsData.Columns.Item(_Int_Index).ColumnName.ToLower <> "ID_TbConnect_HeaderFormFiveOne_Hokms".ToLower And Not (_Blnexists And _Var_Type_DaTabase = _TypeDataBase.Send And Obj_New_ClsTbConnect_HeaderFormFiveOne_HokmsData.Columns.Item(_Int_Index).ColumnName.ToLower = "ID_TbConnect_HeaderFormFiveOne_Hokms_Transfer".ToLower) Then
                         _Blnexists = _Obj_DataBase._ExecuteDatabase(IIf(_Var_Type_DaTabase = _TypeDataBase.None, _Current_DataBase, _Var_Type_DaTabase), _strPath, False)
                     ElseIf _Blnexists = False And Obj_New_ClsTbConnect_HeaderFormFiveOne_HokmsData.Columns.Item(_Int_Index).ColumnName.ToLower = "ID_TbConnect_HeaderFormFiveOne_Hokms".ToLower Then
                         _Blnexists = _Obj_DataBase._ExecuteDatabase(IIf(_Var_Type_DaTabase = _TypeDataBase.None, _Current_DataBase, _Var_Type_DaTabase), _strPath, False)
