@@ -11,12 +11,12 @@ Partial Public Class FrmUpdateDataBase
         Dim _DataBase As ClsDataBase
         Dim _ClsTbDetailFormFiveOneData As New ClsTbDetailFormFiveOneData(True)
         _DataBase = New ClsDataBase
+        If _Var_Type_DaTabase = ClsGlobal._TypeDataBase.None Then _Var_Type_DaTabase = CType(ClsGlobal._Current_DataBase, ClsGlobal._TypeDataBase)
         _DataBase._StrSql = "Select * From Tb76"
         ' This probe only checks whether Tb76 exists. A failure here means the table is created
         ' below rather than altered.
         _Is_Valid = _DataBase._ExecuteDatabase(IIf(_Var_Type_DaTabase = ClsGlobal._TypeDataBase.None, ClsGlobal._Current_DataBase, _Var_Type_DaTabase), _strPath, False)
-        ' This tests the argument, not the resolved type, so a None argument always takes the
-        ' local branch below.
+        ' This tests the resolved type, so a None argument follows the current database.
         If _Var_Type_DaTabase = ClsGlobal._TypeDataBase.Network Or _Var_Type_DaTabase = ClsGlobal._TypeDataBase.Local_SqlExperss Then
             If Not _Is_Valid Then
                 _DataBase._StrSql = " create Table Tb76 ( "
@@ -53,9 +53,8 @@ Partial Public Class FrmUpdateDataBase
                 _DataBase._StrSql &= " where TABLE_NAME ='Tb76'"
                 _DataBase._StrSql &= " and COLUMN_NAME <>'Col1030'"
                 Dim _Table As New DataTable("Tb76")
-                ' Type None and an empty path read from the current database, not from the type or
-                ' path passed in.
-                _DataBase._ReadData(_Table, ClsGlobal._TypeDataBase.None, "", False)
+                ' The column types are read with the resolved type and the path passed in.
+                _DataBase._ReadData(_Table, _Var_Type_DaTabase, _strPath, False)
                 Dim _dataview As New DataView
                 _dataview.Table = _Table
                 ' A single column that is not yet varbinary sends the whole table through the
@@ -81,7 +80,7 @@ Partial Public Class FrmUpdateDataBase
                     ' AndAlso skips _Modify_Table when the create fails, for example when
                     ' Temp_Tb76 already exists. Either way the function returns here, so the
                     ' column loop runs only on a later call.
-                    Return _DataBase._ExecuteDatabase(ClsGlobal._TypeDataBase.None, "", False) AndAlso _Modify_Table("Tb76", "Col1030", _dataview.Table, Nothing)
+                    Return _DataBase._ExecuteDatabase(_Var_Type_DaTabase, _strPath, False) AndAlso _Modify_Table("Tb76", "Col1030", _dataview.Table, Nothing, _Var_Type_DaTabase, _strPath)
                 End If
                 Dim _Index_Column As Integer = 0
                 ' The loop stops at the first failed statement, so later columns are left as they
@@ -139,7 +138,7 @@ Partial Public Class FrmUpdateDataBase
                         _DataBase._StrSql &= "Col1040 numeric(18,0) null,"
                     ' Send swaps the roles: Col1040 becomes the identity key and Col1030 a plain
                     ' bigint.
-                    Case ClsGlobal._TypeDataBase.Send
+                    Case ClsGlobal._TypeDataBase.Send, ClsGlobal._TypeDataBase.Receive
                         _DataBase._StrSql &= "Col1040 bigint identity(1,1) primary key,"
                         _DataBase._StrSql &= "Col1030 bigint,"
                 End Select
@@ -195,7 +194,7 @@ Partial Public Class FrmUpdateDataBase
                         Case "TimeRegister_TbDetailFormFiveOne"
                             _DataBase._StrSql &= " numeric(18,0) null  "
                     End Select
-                    If _ClsTbDetailFormFiveOneData.Columns(_Index_Column).ColumnName.ToLower <> "ID_TbDetailFormFiveOne".ToLower Then
+                    If _ClsTbDetailFormFiveOneData.Columns(_Index_Column).ColumnName.ToLower <> "ID_TbDetailFormFiveOne".ToLower And Not (_Is_Valid And _Var_Type_DaTabase = ClsGlobal._TypeDataBase.Send And _ClsTbDetailFormFiveOneData.Columns(_Index_Column).ColumnName.ToLower = "ID_TbDetailFormFiveOne_Transfer".ToLower) Then
                         _Is_Valid = _DataBase._ExecuteDatabase(IIf(_Var_Type_DaTabase = ClsGlobal._TypeDataBase.None, ClsGlobal._Current_DataBase, _Var_Type_DaTabase), _strPath, False)
                     ElseIf Not _Is_Valid And _ClsTbDetailFormFiveOneData.Columns(_Index_Column).ColumnName.ToLower = "ID_TbDetailFormFiveOne".ToLower Then 'Col Ident
                         _Is_Valid = _DataBase._ExecuteDatabase(IIf(_Var_Type_DaTabase = ClsGlobal._TypeDataBase.None, ClsGlobal._Current_DataBase, _Var_Type_DaTabase), _strPath, False)
