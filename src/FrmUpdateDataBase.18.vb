@@ -19,13 +19,14 @@ Partial Public Class FrmUpdateDataBase
 
         End If
 
+        If _Var_Type_DataBase = ClsGlobal._TypeDataBase.None Then _Var_Type_DataBase = ClsGlobal._Current_DataBase
         ' This is an existence probe. A False result is treated as "table missing" and leads to
         ' the CREATE.
         _Cls_DataBase._StrSql = "Select * From Tb03"
         _Bln_Result = _Cls_DataBase._ExecuteDatabase(IIf(_Var_Type_DataBase = ClsGlobal._TypeDataBase.None, ClsGlobal._Current_DataBase, _Var_Type_DataBase), _strPath, False)
 
-        ' This tests the parameter, not the resolved type. A None type therefore takes the numeric
-        ' layout in the Else branch.
+        ' This tests the resolved type. A None type therefore follows the layout of the current
+        ' database.
         If _Var_Type_DataBase = ClsGlobal._TypeDataBase.Network Or _Var_Type_DataBase = ClsGlobal._TypeDataBase.Local_SqlExperss Then
 
             If _Bln_Result = False Then
