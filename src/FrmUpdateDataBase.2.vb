@@ -26,6 +26,7 @@ Partial Public Class FrmUpdateDataBase
             _ClsDataBase._StrSql = "Drop Table Tb89"
             _Alter_ClsTbXDEGREEData = _ClsDataBase._ExecuteDatabase(IIf(_Var_Type_DataBase = ClsGlobal._TypeDataBase.None, ClsGlobal._Current_DataBase, _Var_Type_DataBase), _strPath, False)
         End If
+        If _Var_Type_DataBase = ClsGlobal._TypeDataBase.None Then _Var_Type_DataBase = ClsGlobal._Current_DataBase
         _ClsDataBase._StrSql = "Select * From Tb89"
         ' This probe is the only existence test. Any failure of _ExecuteDatabase, not just a
         ' missing table, sends control to the create branch, and the flag also decides the
@@ -134,6 +135,7 @@ Partial Public Class FrmUpdateDataBase
             _ClsDataBase._StrSql = "Drop Table Tb90"
             _Alter_ClsTbXEduFieldData = _ClsDataBase._ExecuteDatabase(IIf(_Var_Type_DataBase = ClsGlobal._TypeDataBase.None, ClsGlobal._Current_DataBase, _Var_Type_DataBase), _strPath, False)
         End If
+        If _Var_Type_DataBase = ClsGlobal._TypeDataBase.None Then _Var_Type_DataBase = ClsGlobal._Current_DataBase
         _ClsDataBase._StrSql = "Select * From Tb90"
         _Alter_ClsTbXEduFieldData = _ClsDataBase._ExecuteDatabase(IIf(_Var_Type_DataBase = ClsGlobal._TypeDataBase.None, ClsGlobal._Current_DataBase, _Var_Type_DataBase), _strPath, False)
         If Not _Alter_ClsTbXEduFieldData Then
@@ -214,6 +216,7 @@ Partial Public Class FrmUpdateDataBase
             _ClsDataBase._StrSql = "Drop Table Tb91"
             _Alter_ClsTbXHokmData = _ClsDataBase._ExecuteDatabase(IIf(_Var_Type_DataBase = ClsGlobal._TypeDataBase.None, ClsGlobal._Current_DataBase, _Var_Type_DataBase), _strPath, False)
         End If
+        If _Var_Type_DataBase = ClsGlobal._TypeDataBase.None Then _Var_Type_DataBase = ClsGlobal._Current_DataBase
         _ClsDataBase._StrSql = "Select * From Tb91"
         _Alter_ClsTbXHokmData = _ClsDataBase._ExecuteDatabase(IIf(_Var_Type_DataBase = ClsGlobal._TypeDataBase.None, ClsGlobal._Current_DataBase, _Var_Type_DataBase), _strPath, False)
         If Not _Alter_ClsTbXHokmData Then
