@@ -4,14 +4,15 @@ Partial Public Class FrmUpdateDataBase
     ''' <summary>
     ''' Checks Tb02 and creates it, adds or alters its columns, or rebuilds it, and returns True
     ''' only if the last step run succeeded. When the parameter is None the statements run against
-    ''' _Current_DataBase. The branch below tests the parameter as passed, so None takes the Else
-    ''' path even when _Current_DataBase is a server kind.
+    ''' _Current_DataBase. None is resolved to the kind of _Current_DataBase before the branch
+    ''' below, so a server kind takes the server path.
     ''' </summary>
     Public Function _Alter_ClsTbTakafolData(Optional ByVal _Var_Type_DataBase As ClsGlobal._TypeDataBase = ClsGlobal._TypeDataBase.None, Optional ByVal _strPath As String = "") As Boolean
         Dim ClsTbTakafolData_ = New ClsTbTakafolData
         Dim _ClsDataBase = New ClsDataBase With
                         {._StrSql = "Select * From Tb02"}
         Dim _ResulDatabase As Boolean
+        If _Var_Type_DataBase = ClsGlobal._TypeDataBase.None Then _Var_Type_DataBase = _Current_DataBase
         ' This select works as an existence probe: a failure is taken to mean Tb02 is missing and
         ' must be created.
         _ResulDatabase = _ClsDataBase._ExecuteDatabase(IIf(_Var_Type_DataBase = ClsGlobal._TypeDataBase.None, _Current_DataBase, _Var_Type_DataBase), _strPath, False)
@@ -168,7 +169,7 @@ Partial Public Class FrmUpdateDataBase
                     Case ClsGlobal._TypeDataBase.Transfer, ClsGlobal._TypeDataBase.Local
                         _ClsDataBase._StrSql += "Col025 bigint identity(1,1) primary key,"
                         _ClsDataBase._StrSql += "Col028 Numeric(18,0) null,"
-                    Case ClsGlobal._TypeDataBase.Send
+                    Case ClsGlobal._TypeDataBase.Send, ClsGlobal._TypeDataBase.Receive
                         _ClsDataBase._StrSql += "Col028 bigint identity(1,1) primary key,"
                         _ClsDataBase._StrSql += "Col025 bigint,"
                 End Select
@@ -240,7 +241,7 @@ Partial Public Class FrmUpdateDataBase
                         Case "Nesbat_TbTakafol", "OccupationState_TbTakafol", "Nesbat_TbTakafol", "Status_Taahol_TbTakafol", "Jensiat_TbTakafol"
                             _ClsDataBase._StrSql += " numeric(3,0) null "
                     End Select
-                    If ClsTbTakafolData_.Columns(i).ColumnName.ToLower <> "ID_TbTakafol".ToLower And (_Var_Type_DataBase <> ClsGlobal._TypeDataBase.Receive Or (_Var_Type_DataBase = ClsGlobal._TypeDataBase.Receive And ClsTbTakafolData_.Columns(i).ColumnName.ToLower <> "ID_TbTakafol_Transfer".ToLower)) Then
+                    If ClsTbTakafolData_.Columns(i).ColumnName.ToLower <> "ID_TbTakafol".ToLower And (_Var_Type_DataBase <> ClsGlobal._TypeDataBase.Receive Or (_Var_Type_DataBase = ClsGlobal._TypeDataBase.Receive And ClsTbTakafolData_.Columns(i).ColumnName.ToLower <> "ID_TbTakafol_Transfer".ToLower)) And Not (_ResulDatabase And _Var_Type_DataBase = ClsGlobal._TypeDataBase.Send And ClsTbTakafolData_.Columns(i).ColumnName.ToLower = "ID_TbTakafol_Transfer".ToLower) Then
                         _ResulDatabase = _ClsDataBase._ExecuteDatabase(IIf(_Var_Type_DataBase = ClsGlobal._TypeDataBase.None, _Current_DataBase, _Var_Type_DataBase), _strPath, False)
                     ElseIf Not _ResulDatabase And ClsTbTakafolData_.Columns(i).ColumnName.ToLower = "ID_TbTakafol".ToLower Then
                         _ResulDatabase = _ClsDataBase._ExecuteDatabase(IIf(_Var_Type_DataBase = ClsGlobal._TypeDataBase.None, _Current_DataBase, _Var_Type_DataBase), _strPath, False)
