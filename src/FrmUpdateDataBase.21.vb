@@ -26,13 +26,14 @@ Partial Public Class FrmUpdateDataBase
             _ClsDataBase._StrSql = "Drop Table Tb79"
             _Execut = _ClsDataBase._ExecuteDatabase(ClsGlobal._TypeDataBase.Local, _strPath, False)
         End If
+        If _Var_Type_DataBase = ClsGlobal._TypeDataBase.None Then _Var_Type_DataBase = ClsGlobal._Current_DataBase
         ' This probe query succeeds only when Tb79 exists. Its result decides between creating and
         ' updating the table.
         _ClsDataBase._StrSql = "Select * From Tb79"
         _Execut = _ClsDataBase._ExecuteDatabase(IIf(_Var_Type_DataBase = ClsGlobal._TypeDataBase.None, ClsGlobal._Current_DataBase, _Var_Type_DataBase), _strPath, False)
-        ' Only an explicit Network or Local_SqlExperss argument takes this branch, where every
-        ' data column is varbinary(max). Every other value, None included, builds typed nvarchar
-        ' and numeric columns.
+        ' Network and Local_SqlExperss, None resolved above included, take this branch, where
+        ' every data column is varbinary(max). Every other value builds typed nvarchar and
+        ' numeric columns.
         If _Var_Type_DataBase = ClsGlobal._TypeDataBase.Network Or _Var_Type_DataBase = ClsGlobal._TypeDataBase.Local_SqlExperss Then
             If Not _Execut Then
                 _ClsDataBase._StrSql = " create Table Tb79 ( "
@@ -155,7 +156,7 @@ Partial Public Class FrmUpdateDataBase
                     ' the path that follows the drop above.
                     Case ClsGlobal._TypeDataBase.Local, ClsGlobal._TypeDataBase.Transfer, ClsGlobal._TypeDataBase.FromTemp
                         _ClsDataBase._StrSql += "Col025 bigint identity(1,1) primary key,"
-                    Case ClsGlobal._TypeDataBase.Send
+                    Case ClsGlobal._TypeDataBase.Send, ClsGlobal._TypeDataBase.Receive
                         _ClsDataBase._StrSql += "Col025 bigint,"
                 End Select
                 _ClsDataBase._StrSql += "Col018 nvarchar(" & _ClsTbTempTakafolData._GetMaxLength("Code_TbTempTakafol") & ") Null,"
