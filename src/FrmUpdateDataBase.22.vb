@@ -8,6 +8,7 @@ Partial Public Class FrmUpdateDataBase
     Function _Alter_ClsTbEblaghData(Optional ByVal _Var_Type_DataBase As ClsGlobal._TypeDataBase = ClsGlobal._TypeDataBase.None, Optional ByVal _strPath As String = "") As Boolean
         Dim obj_TbEblaghData As New ClsTbEblaghData
         Dim obj_Database As New ClsDataBase
+        If _Var_Type_DataBase = ClsGlobal._TypeDataBase.None Then _Var_Type_DataBase = ClsGlobal._Current_DataBase
         '---Create Table Tb71
         obj_Database._StrSql = "Select * From Tb71"
         ' This probe only checks whether Tb71 exists. If it fails, the table is created; if it
@@ -112,6 +113,7 @@ Partial Public Class FrmUpdateDataBase
                 End If
             Next
         Next
+        Return True
     End Function
 
     Function _Update_TbHBedehiKosor_TbHokms(Optional ByVal _Var_Type_DataBase As ClsGlobal._TypeDataBase = ClsGlobal._TypeDataBase.None, Optional ByVal _strPath As String = "") As Boolean
