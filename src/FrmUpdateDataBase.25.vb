@@ -30,6 +30,9 @@ Partial Public Class FrmUpdateDataBase
         ' rule, so all statements go to one database.
         Flag = DbI._ExecuteDatabase(IIf(_Var_Type_DataBase = ClsGlobal._TypeDataBase.None,
                             ClsGlobal._Current_DataBase, _Var_Type_DataBase), _strPath)
+        If _Var_Type_DataBase = ClsGlobal._TypeDataBase.None Then
+            _Var_Type_DataBase = ClsGlobal._Current_DataBase
+        End If
         ' On Network and Local_SqlExperss the data columns are varbinary(max) holding encrypted
         ' text. Other kinds keep plain nvarchar and numeric columns.
         If _Var_Type_DataBase = ClsGlobal._TypeDataBase.Network Or
