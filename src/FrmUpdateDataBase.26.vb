@@ -20,8 +20,9 @@ Partial Public Class FrmUpdateDataBase
         l_ClsDataBase._StrSql = "Select * From Tb20"
         _Success = l_ClsDataBase._ExecuteDatabase(IIf(_Var_Type_DataBase = _TypeDataBase.None, _Current_DataBase, _Var_Type_DataBase), _strPath, False)
         ' Only Network and Local_SqlExperss get the encrypted layout, where every column except
-        ' the key is varbinary(max). The test uses the argument as passed. None therefore takes
-        ' the plain branch below, even though its statements run against _Current_DataBase.
+        ' the key is varbinary(max). None is resolved to _Current_DataBase first, so the branch
+        ' matches the database its statements run against.
+        If _Var_Type_DataBase = _TypeDataBase.None Then _Var_Type_DataBase = _Current_DataBase
         If _Var_Type_DataBase = _TypeDataBase.Network Or _Var_Type_DataBase = _TypeDataBase.Local_SqlExperss Then
             If Not _Success Then
                 l_ClsDataBase._StrSql = " create Table Tb20 ( "
@@ -448,7 +449,7 @@ Partial Public Class FrmUpdateDataBase
                 l_ClsDataBase._StrSql += " or tab1.Col106=" & 228
                 l_ClsDataBase._StrSql += " or tab1.Col106=" & 195 & "))"
 
-                l_ClsDataBase._StrSql += " and tab1.Col1179=Tb20.Col1179"
+                l_ClsDataBase._StrSql += " and coalesce(tab1.Col1179,0)=coalesce(Tb20.Col1179,0)"
                 l_ClsDataBase._StrSql += " and tab1.Col106 <> " & 108
                 l_ClsDataBase._StrSql += " and tab1.Col106 <> " & 56
                 l_ClsDataBase._StrSql += " and tab1.Col106 <> " & 54
@@ -611,9 +612,9 @@ Partial Public Class FrmUpdateDataBase
                 _Success = l_ClsDataBase._ExecuteData(_TypeDataBase.None, "", False)
             End If
             If _Success Then
-                ' Only the resolved Network type compares decrypted values here. Every other type,
-                ' Local_SqlExperss included, uses the plain comparisons in the Else branch.
-                If (IIf(_Var_Type_DataBase = _TypeDataBase.None, _Current_DataBase, _Var_Type_DataBase)) = _TypeDataBase.Network Then
+                ' Only the resolved Network and Local_SqlExperss types compare decrypted values
+                ' here. Every other type uses the plain comparisons in the Else branch.
+                If (IIf(_Var_Type_DataBase = _TypeDataBase.None, _Current_DataBase, _Var_Type_DataBase)) = _TypeDataBase.Network Or (IIf(_Var_Type_DataBase = _TypeDataBase.None, _Current_DataBase, _Var_Type_DataBase)) = _TypeDataBase.Local_SqlExperss Then
                     l_ClsDataBase._StrSql = "Delete  from Tb20"
                     l_ClsDataBase._StrSql += " where "
                     l_ClsDataBase._StrSql += "(convert(nvarchar(MAX),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Col106))=" & 123
@@ -730,7 +731,7 @@ Partial Public Class FrmUpdateDataBase
                     ' A type-174 row with no value counts as True. Only owners whose type-174
                     ' value is something else, or who have no type-174 row at all, lose their rows
                     ' of the listed types.
-                    l_ClsDataBase._StrSql += " coalesce(convert(nvarchar(max),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Col107)),N'True') = N'True' "
+                    l_ClsDataBase._StrSql += " coalesce(convert(nvarchar(max),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Col107)),N'True') = N'True' and Col1179 is not null "
                     l_ClsDataBase._StrSql += "))"
                     _Success = l_ClsDataBase._ExecuteDatabase(IIf(_Var_Type_DataBase = _TypeDataBase.None, _Current_DataBase, _Var_Type_DataBase), "", False)
                     ' When the delete fails, the same rows are kept but their value is set to the
@@ -782,7 +783,7 @@ Partial Public Class FrmUpdateDataBase
                         l_ClsDataBase._StrSql += " having "
                         l_ClsDataBase._StrSql += " coalesce(convert(nvarchar(max),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Col106)),0) = " & 174
                         l_ClsDataBase._StrSql += " and "
-                        l_ClsDataBase._StrSql += " coalesce(convert(nvarchar(max),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Col107)),N'True') = N'True' "
+                        l_ClsDataBase._StrSql += " coalesce(convert(nvarchar(max),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Col107)),N'True') = N'True' and Col1179 is not null "
                         l_ClsDataBase._StrSql += ")) AS TAB )AS TAB"
                         l_ClsDataBase._StrSql += " where Tab.Id_TbPara="
                         l_ClsDataBase._StrSql += "Tb20.Col108"
@@ -819,9 +820,8 @@ Partial Public Class FrmUpdateDataBase
                     l_ClsDataBase._StrSql += " )  "
                     l_ClsDataBase._StrSql += " and "
                     l_ClsDataBase._StrSql += "coalesce(Col1179,0)<>0 and "
-                    ' If an owner in this list is NULL, NOT IN matches no row and nothing is
-                    ' deleted. One ownerless type-174 row whose value is True or empty is enough
-                    ' to cause that.
+                    ' Ownerless groups are kept out of this list, because one NULL owner in it
+                    ' would make NOT IN match no row.
                     l_ClsDataBase._StrSql += "Col1179 not in "
                     l_ClsDataBase._StrSql += "("
                     l_ClsDataBase._StrSql += " SELECT Col1179 as Id_TbUser"
@@ -832,7 +832,7 @@ Partial Public Class FrmUpdateDataBase
                     l_ClsDataBase._StrSql += " having "
                     l_ClsDataBase._StrSql += " coalesce(Col106,0) = " & 174
                     l_ClsDataBase._StrSql += " and "
-                    l_ClsDataBase._StrSql += " coalesce(Col107,N'True') = N'True' "
+                    l_ClsDataBase._StrSql += " coalesce(Col107,N'True') = N'True' and Col1179 is not null "
                     l_ClsDataBase._StrSql += "))"
                     _Success = l_ClsDataBase._ExecuteDatabase(IIf(_Var_Type_DataBase = _TypeDataBase.None, _Current_DataBase, _Var_Type_DataBase), "", False)
                     ' This is the plain-column form of the same fallback: Col107 takes the
@@ -884,7 +884,7 @@ Partial Public Class FrmUpdateDataBase
                         l_ClsDataBase._StrSql += " having "
                         l_ClsDataBase._StrSql += " coalesce(Col106,0) = " & 174
                         l_ClsDataBase._StrSql += " and "
-                        l_ClsDataBase._StrSql += " coalesce(Col107,N'True') = N'True' "
+                        l_ClsDataBase._StrSql += " coalesce(Col107,N'True') = N'True' and Col1179 is not null "
                         l_ClsDataBase._StrSql += ")) as tab ) as tab "
                         l_ClsDataBase._StrSql += " where Tab.Id_TbPara="
                         l_ClsDataBase._StrSql += "Tb20.Col108"
@@ -1048,7 +1048,7 @@ Partial Public Class FrmUpdateDataBase
                 ' Values of these six types are rewritten toward an eight-digit numeric form,
                 ' following the rules below.
                 If _Success Then
-                    If (IIf(_Var_Type_DataBase = _TypeDataBase.None, _Current_DataBase, _Var_Type_DataBase)) = _TypeDataBase.Network Then
+                    If (IIf(_Var_Type_DataBase = _TypeDataBase.None, _Current_DataBase, _Var_Type_DataBase)) = _TypeDataBase.Network Or (IIf(_Var_Type_DataBase = _TypeDataBase.None, _Current_DataBase, _Var_Type_DataBase)) = _TypeDataBase.Local_SqlExperss Then
                         l_ClsDataBase._StrSql = "SELECT " & _GetString_DecryptByPassPhrase("Col106", "Type_TbPara", _TypeItem._Select_Hedear, False, "", False)
                         l_ClsDataBase._StrSql += "," & _GetString_DecryptByPassPhrase("Col107", "Value_TbPara", _TypeItem._Select_Hedear, False, "", False)
                         l_ClsDataBase._StrSql += ",Col108 as Id_TbPara"
@@ -1136,7 +1136,7 @@ Partial Public Class FrmUpdateDataBase
 
                 End If
                 If _Success Then
-                    If (IIf(_Var_Type_DataBase = _TypeDataBase.None, _Current_DataBase, _Var_Type_DataBase)) = _TypeDataBase.Network Then
+                    If (IIf(_Var_Type_DataBase = _TypeDataBase.None, _Current_DataBase, _Var_Type_DataBase)) = _TypeDataBase.Network Or (IIf(_Var_Type_DataBase = _TypeDataBase.None, _Current_DataBase, _Var_Type_DataBase)) = _TypeDataBase.Local_SqlExperss Then
                         l_ClsDataBase._StrSql = " sELECT " & _GetString_DecryptByPassPhrase("Col106", "Type_TbPara", _TypeItem._Select_Hedear, False, "", False)
                         l_ClsDataBase._StrSql += "," & _GetString_DecryptByPassPhrase("Col1179", "Id_TbUser", _TypeItem._Select_Hedear, False, "", False)
                         l_ClsDataBase._StrSql += ",Col108 as Id_TbPara"
@@ -1161,7 +1161,7 @@ Partial Public Class FrmUpdateDataBase
                     Next
                 End If
                 If _Success Then
-                    If (IIf(_Var_Type_DataBase = _TypeDataBase.None, _Current_DataBase, _Var_Type_DataBase)) = _TypeDataBase.Network Then
+                    If (IIf(_Var_Type_DataBase = _TypeDataBase.None, _Current_DataBase, _Var_Type_DataBase)) = _TypeDataBase.Network Or (IIf(_Var_Type_DataBase = _TypeDataBase.None, _Current_DataBase, _Var_Type_DataBase)) = _TypeDataBase.Local_SqlExperss Then
                         l_ClsDataBase._StrSql = " sELECT " & _GetString_DecryptByPassPhrase("Col106", "Type_TbPara", _TypeItem._Select_Hedear, False, "", False)
                         l_ClsDataBase._StrSql += "," & _GetString_DecryptByPassPhrase("Col1179", "Id_TbUser", _TypeItem._Select_Hedear, False, "", False)
                         l_ClsDataBase._StrSql += ",Col108 as Id_TbPara"
@@ -1203,7 +1203,7 @@ Partial Public Class FrmUpdateDataBase
                 If _Success Then
                     ' For every type-174 row that is False or empty, that owner's rows of the
                     ' listed types are deleted.
-                    If (IIf(_Var_Type_DataBase = _TypeDataBase.None, _Current_DataBase, _Var_Type_DataBase)) = _TypeDataBase.Network Then
+                    If (IIf(_Var_Type_DataBase = _TypeDataBase.None, _Current_DataBase, _Var_Type_DataBase)) = _TypeDataBase.Network Or (IIf(_Var_Type_DataBase = _TypeDataBase.None, _Current_DataBase, _Var_Type_DataBase)) = _TypeDataBase.Local_SqlExperss Then
                         l_ClsDataBase._StrSql = " sELECT " & _GetString_DecryptByPassPhrase("Col106", "Type_TbPara", _TypeItem._Select_Hedear, False, "", False)
                         l_ClsDataBase._StrSql += "," & _GetString_DecryptByPassPhrase("Col1179", "Id_TbUser", _TypeItem._Select_Hedear, False, "", False)
                         l_ClsDataBase._StrSql += "," & _GetString_DecryptByPassPhrase("Col107", "Value_TbPara", _TypeItem._Select_Hedear, False, "", False)
@@ -1214,7 +1214,7 @@ Partial Public Class FrmUpdateDataBase
                         l_ClsDataBase._ReadData(dt_CheckTypeListBefore, IIf(_Var_Type_DataBase = _TypeDataBase.None, _Current_DataBase, _Var_Type_DataBase), "", False)
                         Dim Temp_Status As Integer = 0
                         Dim Temp_dv As New DataView
-                        While Temp_Status < dt_CheckTypeListBefore.Rows.Count - 1
+                        While Temp_Status < dt_CheckTypeListBefore.Rows.Count
                             ' A missing value counts as False here. Each such type-174 row removes
                             ' its owner's rows of the listed types.
                             If IIf(IsDBNull(dt_CheckTypeListBefore.Rows(Temp_Status).Item("Value_TbPara")), "False", dt_CheckTypeListBefore.Rows(Temp_Status).Item("Value_TbPara")).ToString = "False" Then
@@ -1252,9 +1252,9 @@ Partial Public Class FrmUpdateDataBase
                         l_ClsDataBase._StrSql += " where Col106=" & 174
                         Dim dt_CheckTypeListBefore As New DataTable("ASS")
                         l_ClsDataBase._ReadData(dt_CheckTypeListBefore, IIf(_Var_Type_DataBase = _TypeDataBase.None, _Current_DataBase, _Var_Type_DataBase), "", False)
-                        Dim Temp_Status As Integer = 1
+                        Dim Temp_Status As Integer = 0
                         Dim Temp_dv As New DataView
-                        While Temp_Status < dt_CheckTypeListBefore.Rows.Count - 1
+                        While Temp_Status < dt_CheckTypeListBefore.Rows.Count
                             If IIf(IsDBNull(dt_CheckTypeListBefore.Rows(Temp_Status).Item("Value_TbPara")), "False", dt_CheckTypeListBefore.Rows(Temp_Status).Item("Value_TbPara")).ToString = "False" Then
                                 l_ClsDataBase._StrSql = " Delete From Tb20"
                                 l_ClsDataBase._StrSql += " where (Col106=" & 156
