@@ -12,6 +12,7 @@ Partial Public Class FrmUpdateDataBase
         Dim _clsDataBase As New ClsDataBase
         Dim _clsTable As New ClsTbHokmAllData
         _Var_Exist = True
+        If _Var_Type_DataBase = ClsGlobal._TypeDataBase.None Then _Var_Type_DataBase = ClsGlobal._Current_DataBase
         'جدول  
         _clsDataBase._StrSql = "Select * From Tb59"
         ' This probe stands in for an existence check: only a failed query leads to the create
@@ -165,13 +166,13 @@ Partial Public Class FrmUpdateDataBase
                     Case "TypeHokm"
                         _clsDataBase._StrSql &= " nvarchar(100) null "
                     Case "ID_TbPrs"
-                        _clsDataBase._StrSql &= " numeric(18,0) null "
+                        _clsDataBase._StrSql &= " nvarchar(100) null "
                     Case "TypeGhanon"
-                        _clsDataBase._StrSql &= " numeric(18,0) null "
+                        _clsDataBase._StrSql &= " nvarchar(100) null "
                     Case "Taahol"
-                        _clsDataBase._StrSql &= " numeric(18,0) null "
+                        _clsDataBase._StrSql &= " nvarchar(100) null "
                     Case "Olad"
-                        _clsDataBase._StrSql &= " numeric(18,0) null "
+                        _clsDataBase._StrSql &= " nvarchar(100) null "
                 End Select
                 ' An existing key column is never run through alter, because an identity primary
                 ' key cannot be altered in place. Its probe left _Var_Exist True, so the loop goes
@@ -200,6 +201,7 @@ Partial Public Class FrmUpdateDataBase
         Dim _clsDataBase As ClsDataBase
         Dim _clsTable As New ClsTbHokmAllItemData
         _clsDataBase = New ClsDataBase
+        If _Var_Type_DataBase = ClsGlobal._TypeDataBase.None Then _Var_Type_DataBase = ClsGlobal._Current_DataBase
         'جدول  
         _clsDataBase._StrSql = "Select * From Tb60"
         ' A failed select is taken as a missing table and leads to the create branch.
@@ -257,7 +259,7 @@ Partial Public Class FrmUpdateDataBase
                     Case "FiNew"
                         _clsDataBase._StrSql &= " nvarchar(100) null "
                     Case "Id_TbHokmAll"
-                        _clsDataBase._StrSql &= " nvarchar(100) null "
+                        _clsDataBase._StrSql &= " numeric(18,0) null "
                 End Select
                 ' The key column is only added, never altered, and the name test here ignores
                 ' case.
