@@ -12,6 +12,7 @@ Partial Public Class FrmUpdateDataBase
         Dim _Var_Res As Boolean
         Dim _Var_Obj As New ClsTbInputRowHokm_FullItemData
         Dim _ObjDb As New ClsDataBase
+        If _Var_Type_DataBase = _TypeDataBase.None Then _Var_Type_DataBase = CType(_Current_DataBase, _TypeDataBase)
 
         '----------------------------------------------------------------------------------------------------------------------
         If _Var_Type_DataBase = _TypeDataBase.FromTemp Then
@@ -213,7 +214,7 @@ Partial Public Class FrmUpdateDataBase
                         Select Case _Var_Type_DataBase
                             Case _TypeDataBase.Network, _TypeDataBase.Local_SqlExperss
                                 _ObjDb._StrSql += " numeric(18,0) identity(1,1) primary key "
-                            Case _TypeDataBase.Local, _TypeDataBase.Transfer, _TypeDataBase.FromTemp
+                            Case _TypeDataBase.Local, _TypeDataBase.Transfer, _TypeDataBase.Send, _TypeDataBase.FromTemp
                                 _ObjDb._StrSql += " bigint identity(1,1) primary key "
                         End Select
                     Case "Post", "Madrak", "ReshteMadrak"
