@@ -42,7 +42,7 @@ Partial Public Class FrmUpdateDataBase
             ' type changed in one place must change in the other, or new and upgraded databases
             ' end up with different columns.
             _ClsDataBase._StrSql = " create Table Tb78 ( "
-            Select Case _Var_Type_DataBase
+            Select Case IIf(_Var_Type_DataBase = ClsGlobal._TypeDataBase.None, _Current_DataBase, _Var_Type_DataBase)
                 Case ClsGlobal._TypeDataBase.Network, ClsGlobal._TypeDataBase.Local_SqlExperss
                     ' The server kinds get a numeric(18,0) identity. The other kinds get bigint,
                     ' since SQL Server Compact accepts identity only on int or bigint.
@@ -148,14 +148,14 @@ Partial Public Class FrmUpdateDataBase
                 _Res = _ClsDataBase._ExecuteDatabase(IIf(_Var_Type_DataBase = ClsGlobal._TypeDataBase.None, _Current_DataBase, _Var_Type_DataBase), _strPath, False)
 
                 ' SQL Server takes a bare "Add", while the other kinds are given "Add Column".
-                _ClsDataBase._StrSql = " Alter Table Tb78" & IIf(_Res = True, " alter Column ", IIf(_Var_Type_DataBase = ClsGlobal._TypeDataBase.Network Or _Var_Type_DataBase = ClsGlobal._TypeDataBase.Local_SqlExperss, " Add ", " Add Column ")) & ClsTbInputRowHokm_ForForm580Data._AddColumns(_Cls.Columns(i).ColumnName)
+                _ClsDataBase._StrSql = " Alter Table Tb78" & IIf(_Res = True, " alter Column ", IIf(IIf(_Var_Type_DataBase = ClsGlobal._TypeDataBase.None, _Current_DataBase, _Var_Type_DataBase) = ClsGlobal._TypeDataBase.Network Or IIf(_Var_Type_DataBase = ClsGlobal._TypeDataBase.None, _Current_DataBase, _Var_Type_DataBase) = ClsGlobal._TypeDataBase.Local_SqlExperss, " Add ", " Add Column ")) & ClsTbInputRowHokm_ForForm580Data._AddColumns(_Cls.Columns(i).ColumnName)
 
                 Select Case _Cls.Columns(i).ColumnName
                     Case "ID_TbInputRowHokm_ForForm580"
-                        Select Case _Var_Type_DataBase
+                        Select Case IIf(_Var_Type_DataBase = ClsGlobal._TypeDataBase.None, _Current_DataBase, _Var_Type_DataBase)
                             Case ClsGlobal._TypeDataBase.Network, ClsGlobal._TypeDataBase.Local_SqlExperss
                                 _ClsDataBase._StrSql &= " numeric(18,0) identity(1,1) primary key "
-                            Case ClsGlobal._TypeDataBase.Transfer, ClsGlobal._TypeDataBase.Local, ClsGlobal._TypeDataBase.FromTemp
+                            Case ClsGlobal._TypeDataBase.Send, ClsGlobal._TypeDataBase.Transfer, ClsGlobal._TypeDataBase.Local, ClsGlobal._TypeDataBase.FromTemp
                                 _ClsDataBase._StrSql &= " bigint identity(1,1) primary key "
                         End Select
                     ' Each name here must also appear in one of the type cases. The alter
