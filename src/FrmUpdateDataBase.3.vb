@@ -13,6 +13,7 @@ Partial Public Class FrmUpdateDataBase
         Dim It_IsOk As Boolean = False
         Dim ClsTbXHokmTypeData As New ClsTbXHokmTypeData
         Dim CCls As New ClsDataBase
+        If _Var_Type_DataBase = _TypeDataBase.None Then _Var_Type_DataBase = _Current_DataBase
 
         'Start Drop Table Tb92
         If _Var_Type_DataBase = _TypeDataBase.Calrorio_Send Then
@@ -151,6 +152,7 @@ Partial Public Class FrmUpdateDataBase
         Dim It_IsOk As Boolean = False
         Dim ClsTbXIncData As New ClsTbXIncData
         Dim CCls As New ClsDataBase
+        If _Var_Type_DataBase = _TypeDataBase.None Then _Var_Type_DataBase = _Current_DataBase
 
         'Start Drop Table Tb93
         If _Var_Type_DataBase = _TypeDataBase.Calrorio_Send Then
@@ -270,6 +272,7 @@ Partial Public Class FrmUpdateDataBase
         Dim It_IsOk As Boolean = False
         Dim ClsTbXIncScreenData As New ClsTbXIncScreenData
         Dim CCls As New ClsDataBase
+        If _Var_Type_DataBase = _TypeDataBase.None Then _Var_Type_DataBase = _Current_DataBase
 
         'Start Drop Table Tb94
         If _Var_Type_DataBase = _TypeDataBase.Calrorio_Send Then
