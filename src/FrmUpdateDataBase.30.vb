@@ -7,6 +7,7 @@ Partial Public Class FrmUpdateDataBase
     Function _Alter_ClsTbSnDabirkhaneData(Optional ByVal _Var_Type_DataBase As ClsGlobal._TypeDataBase = ClsGlobal._TypeDataBase.None, Optional ByVal _strPath As String = "") As Boolean
         Dim _Class As New ClsTbSnDabirkhaneData
         Dim _Db As New ClsDataBase
+        If _Var_Type_DataBase = ClsGlobal._TypeDataBase.None Then _Var_Type_DataBase = ClsGlobal._Current_DataBase
         _Db._StrSql = "Select * From Tb61"
         ' A failed select is taken to mean the table is missing, which leads to creating it.
         Dim _Bol As Boolean = _Db._ExecuteDatabase(IIf(_Var_Type_DataBase = ClsGlobal._TypeDataBase.None, ClsGlobal._Current_DataBase, _Var_Type_DataBase), _strPath, False)
@@ -43,7 +44,7 @@ Partial Public Class FrmUpdateDataBase
                         Select Case _Var_Type_DataBase
                             Case ClsGlobal._TypeDataBase.Network, ClsGlobal._TypeDataBase.Local_SqlExperss
                                 _Db._StrSql += " numeric(18,0) identity(1,1) primary key "
-                            Case ClsGlobal._TypeDataBase.Local, ClsGlobal._TypeDataBase.Transfer, ClsGlobal._TypeDataBase.FromTemp
+                            Case ClsGlobal._TypeDataBase.Local, ClsGlobal._TypeDataBase.Transfer, ClsGlobal._TypeDataBase.Send, ClsGlobal._TypeDataBase.FromTemp
                                 _Db._StrSql += " bigint identity(1,1) primary key "
                         End Select
                     Case "sal"
