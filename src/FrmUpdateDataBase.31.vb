@@ -21,9 +21,10 @@ Partial Public Class FrmUpdateDataBase
         ' created; otherwise it is cleaned and its columns brought up to date. A None type
         ' resolves to ClsGlobal._Current_DataBase here and in every later call.
         _Bl = Cn._ExecuteDatabase(IIf(_Var_Type_DataBase = ClsGlobal._TypeDataBase.None, ClsGlobal._Current_DataBase, _Var_Type_DataBase), _strPath)
-        ' The test reads the argument as passed, not the database resolved from None, so a call
-        ' with the default None takes the plain-type branch. Network and Local_SqlExperss store
+        ' The test reads the database resolved from None, so a call with the default None
+        ' follows the current database. Network and Local_SqlExperss store
         ' every value but the key encrypted in varbinary(max).
+        If _Var_Type_DataBase = ClsGlobal._TypeDataBase.None Then _Var_Type_DataBase = ClsGlobal._Current_DataBase
         If _Var_Type_DataBase = ClsGlobal._TypeDataBase.Network Or _Var_Type_DataBase = ClsGlobal._TypeDataBase.Local_SqlExperss Then
 
 
@@ -411,7 +412,7 @@ Partial Public Class FrmUpdateDataBase
                     ' a plain bigint. This matches the loop below, where Send gives
                     ' ID_TbHBedehiKosor a plain bigint and ID_TbHBedehiKosor_Transfer the identity
                     ' key.
-                    Case ClsGlobal._TypeDataBase.Send
+                    Case ClsGlobal._TypeDataBase.Send, ClsGlobal._TypeDataBase.Receive
                         Cn._StrSql &= "Col855 bigint identity(1,1) primary key,"
                         Cn._StrSql &= "Col304 bigint,"
                 End Select
@@ -454,7 +455,7 @@ Partial Public Class FrmUpdateDataBase
                                     Cn._StrSql &= " numeric(18,0) identity(1,1) primary key "
                                 Case ClsGlobal._TypeDataBase.Local, ClsGlobal._TypeDataBase.Transfer
                                     Cn._StrSql &= " bigint identity(1,1) primary key "
-                                Case ClsGlobal._TypeDataBase.Send
+                                Case ClsGlobal._TypeDataBase.Send, ClsGlobal._TypeDataBase.Receive
                                     Cn._StrSql &= " bigint "
                             End Select
                         Case "ID_TbHBedehiKosor_Transfer"
@@ -522,10 +523,10 @@ Partial Public Class FrmUpdateDataBase
                     End Select
 
                     ' The key column ID_TbHBedehiKosor is only added when the probe found it
-                    ' missing, never altered. On a Receive database ID_TbHBedehiKosor_Transfer is
-                    ' left alone; when the probe finds it missing, _Bl stays False, the message
-                    ' shows and the loop ends.
-                    If CTopic.Columns(cnt).ColumnName.ToLower <> "ID_TbHBedehiKosor".ToLower And (_Var_Type_DataBase <> ClsGlobal._TypeDataBase.Receive Or (_Var_Type_DataBase = ClsGlobal._TypeDataBase.Receive And CTopic.Columns(cnt).ColumnName.ToLower <> "ID_TbHBedehiKosor_Transfer".ToLower)) Then
+                    ' missing, never altered. On a Receive database, or on Send once it exists,
+                    ' ID_TbHBedehiKosor_Transfer is left alone; on Receive, when the probe finds it
+                    ' missing, _Bl stays False, the message shows and the loop ends.
+                    If CTopic.Columns(cnt).ColumnName.ToLower <> "ID_TbHBedehiKosor".ToLower And (Not (_Var_Type_DataBase = ClsGlobal._TypeDataBase.Receive Or (_Var_Type_DataBase = ClsGlobal._TypeDataBase.Send And _Bl)) Or CTopic.Columns(cnt).ColumnName.ToLower <> "ID_TbHBedehiKosor_Transfer".ToLower) Then
                         _Bl = Cn._ExecuteDatabase(IIf(_Var_Type_DataBase = ClsGlobal._TypeDataBase.None, ClsGlobal._Current_DataBase, _Var_Type_DataBase), _strPath)
                     ElseIf Not _Bl And CTopic.Columns(cnt).ColumnName.ToLower = "ID_TbHBedehiKosor".ToLower Then
                         _Bl = Cn._ExecuteDatabase(IIf(_Var_Type_DataBase = ClsGlobal._TypeDataBase.None, ClsGlobal._Current_DataBase, _Var_Type_DataBase), _strPath)
@@ -561,9 +562,11 @@ Partial Public Class FrmUpdateDataBase
                             Else
                                 ' Unlike the encrypted branch there is no IsDate check. Any
                                 ' non-numeric text, an empty string included, is split on
-                                ' ClsGlobal._Dt_Seplator and must give at least three parts, or
-                                ' the indexing throws.
-                                _strDate = (_Dr.Item(1).ToString.Split(ClsGlobal._Dt_Seplator)(0) & ClsGlobal._Dt_Seplator) & (IIf((_Dr.Item(1).ToString.Split(ClsGlobal._Dt_Seplator)(1)).Length < 2, "0" & _Dr.Item(1).ToString.Split(ClsGlobal._Dt_Seplator)(1), _Dr.Item(1).ToString.Split(ClsGlobal._Dt_Seplator)(1))) & ClsGlobal._Dt_Seplator & (IIf((_Dr.Item(1).ToString.Split(ClsGlobal._Dt_Seplator)(2)).Length < 2, "0" & _Dr.Item(1).ToString.Split(ClsGlobal._Dt_Seplator)(2), _Dr.Item(1).ToString.Split(ClsGlobal._Dt_Seplator)(2)))
+                                ' ClsGlobal._Dt_Seplator; text giving fewer than three parts
+                                ' keeps the default.
+                                If _Dr.Item(1).ToString.Split(ClsGlobal._Dt_Seplator).Length >= 3 Then
+                                    _strDate = (_Dr.Item(1).ToString.Split(ClsGlobal._Dt_Seplator)(0) & ClsGlobal._Dt_Seplator) & (IIf((_Dr.Item(1).ToString.Split(ClsGlobal._Dt_Seplator)(1)).Length < 2, "0" & _Dr.Item(1).ToString.Split(ClsGlobal._Dt_Seplator)(1), _Dr.Item(1).ToString.Split(ClsGlobal._Dt_Seplator)(1))) & ClsGlobal._Dt_Seplator & (IIf((_Dr.Item(1).ToString.Split(ClsGlobal._Dt_Seplator)(2)).Length < 2, "0" & _Dr.Item(1).ToString.Split(ClsGlobal._Dt_Seplator)(2), _Dr.Item(1).ToString.Split(ClsGlobal._Dt_Seplator)(2)))
+                                End If
                             End If
 
 
@@ -610,7 +613,7 @@ Partial Public Class FrmUpdateDataBase
                                             ' index 4 and at least 9 characters; since only values
                                             ' under 10 characters are selected, exactly 9 are
                                             ' needed.
-                                            If _Dr.Item(1).ToString.Split(ClsGlobal._Dt_Seplator)(0).Length = 4 Then
+                                            If _Dr.Item(1).ToString.Split(ClsGlobal._Dt_Seplator)(0).Length = 4 AndAlso _Dr.Item(1).ToString.Length >= 9 Then
                                                 _strDate = (_Dr.Item(1).ToString.Substring(0, 4) & ClsGlobal._Dt_Seplator) & ((IIf(_Dr.Item(1).ToString.Substring(5, 2).Length < 2, "0" & _Dr.Item(1).ToString.Substring(5, 2), _Dr.Item(1).ToString.Substring(5, 2))) & ClsGlobal._Dt_Seplator & (IIf(_Dr.Item(1).ToString.Substring(7, 2).Length < 2, "0" & _Dr.Item(1).ToString.Substring(7, 2), _Dr.Item(1).ToString.Substring(7, 2))))
                                             End If
                                             ' Year and month run together before the separator, as
@@ -654,9 +657,9 @@ Partial Public Class FrmUpdateDataBase
 
                                 End If
                             Else
-                                ' Non-empty non-numeric text is split without a part-count check
-                                ' and must give at least three parts.
-                                If _Dr.Item(1).ToString.Trim <> "" Then
+                                ' Blank text, or text giving fewer than three parts, keeps the
+                                ' default.
+                                If _Dr.Item(1).ToString.Trim <> "" AndAlso _Dr.Item(1).ToString.Split(ClsGlobal._Dt_Seplator).Length >= 3 Then
 
                                     _strDate = (_Dr.Item(1).ToString.Split(ClsGlobal._Dt_Seplator)(0) & ClsGlobal._Dt_Seplator) & (IIf((_Dr.Item(1).ToString.Split(ClsGlobal._Dt_Seplator)(1)).Length < 2, "0" & _Dr.Item(1).ToString.Split(ClsGlobal._Dt_Seplator)(1), _Dr.Item(1).ToString.Split(ClsGlobal._Dt_Seplator)(1))) & ClsGlobal._Dt_Seplator & (IIf((_Dr.Item(1).ToString.Split(ClsGlobal._Dt_Seplator)(2)).Length < 2, "0" & _Dr.Item(1).ToString.Split(ClsGlobal._Dt_Seplator)(2), _Dr.Item(1).ToString.Split(ClsGlobal._Dt_Seplator)(2)))
 
@@ -686,7 +689,7 @@ Partial Public Class FrmUpdateDataBase
             _Bl = Cn._ExecuteDatabase(IIf(_Var_Type_DataBase = ClsGlobal._TypeDataBase.None, ClsGlobal._Current_DataBase, _Var_Type_DataBase), _strPath)
 
             Cn._StrSql = " Update Tb32 Set Col2287=" & ClsGlobal._CurrentMantaghe
-            Cn._StrSql &= " where Col316 is NULL "
+            Cn._StrSql &= " where coalesce(Col2287,0) = 0 "
             _Bl = Cn._ExecuteDatabase(IIf(_Var_Type_DataBase = ClsGlobal._TypeDataBase.None, ClsGlobal._Current_DataBase, _Var_Type_DataBase), _strPath)
 
         End If
