@@ -15,9 +15,9 @@ Partial Public Class FrmUpdateDataBase
         ' This probe succeeds only if Tb116 already exists, so its result decides between creating
         ' the table and updating its columns.
         Dim bool As Boolean = _ClsDataBase._ExecuteDatabase(IIf(_Var_Type_DataBase = ClsGlobal._TypeDataBase.None, ClsGlobal._Current_DataBase, _Var_Type_DataBase), _strPath, False)
-        ' This test uses the parameter exactly as passed, not the resolved type. A call with None
-        ' therefore takes the numeric/nvarchar branch below, even though the probe ran against the
-        ' current database.
+        ' A call with None is resolved to the current database here, so the branch and layout
+        ' below match the database the probe ran against.
+        If _Var_Type_DataBase = ClsGlobal._TypeDataBase.None Then _Var_Type_DataBase = ClsGlobal._Current_DataBase
         If _Var_Type_DataBase = ClsGlobal._TypeDataBase.Network Or _Var_Type_DataBase = ClsGlobal._TypeDataBase.Local_SqlExperss Then
             If bool = False Then
                 _ClsDataBase._StrSql = " create Table Tb116 ( "
@@ -128,7 +128,7 @@ Partial Public Class FrmUpdateDataBase
                     Case ClsGlobal._TypeDataBase.Local, ClsGlobal._TypeDataBase.Transfer
                         _ClsDataBase._StrSql &= "Col2293 bigint identity(1,1) primary key,"
                         _ClsDataBase._StrSql &= "Col2304 Numeric(18,0) null,"
-                    Case ClsGlobal._TypeDataBase.Send
+                    Case ClsGlobal._TypeDataBase.Send, ClsGlobal._TypeDataBase.Receive
                         _ClsDataBase._StrSql &= "Col2304 bigint identity(1,1) primary key,"
                         _ClsDataBase._StrSql &= "Col2293 bigint,"
                 End Select
@@ -158,7 +158,7 @@ Partial Public Class FrmUpdateDataBase
                                     _ClsDataBase._StrSql &= " numeric(18,0) identity(1,1) primary key "
                                 Case ClsGlobal._TypeDataBase.Local, ClsGlobal._TypeDataBase.Transfer
                                     _ClsDataBase._StrSql &= " bigint identity(1,1) primary key "
-                                Case ClsGlobal._TypeDataBase.Send
+                                Case ClsGlobal._TypeDataBase.Send, ClsGlobal._TypeDataBase.Receive
                                     _ClsDataBase._StrSql &= " bigint "
                             End Select
                         ' For Send, the transfer column becomes the identity primary key, matching
@@ -191,8 +191,8 @@ Partial Public Class FrmUpdateDataBase
                     End Select
 
                     ' Same skip rules as the binary branch: the key is never altered, and on
-                    ' Receive the transfer column is not touched.
-                    If _ClsTbHMoafiatAzKosorData.Columns(j).ColumnName.ToLower <> "ID_TbHMoafiatAzKosor".ToLower And (Not (_Var_Type_DataBase = ClsGlobal._TypeDataBase.Receive) Or (_Var_Type_DataBase = ClsGlobal._TypeDataBase.Receive And _ClsTbHMoafiatAzKosorData.Columns(j).ColumnName.ToLower <> "ID_TbHMoafiatAzKosor_Transfer".ToLower)) Then
+                    ' Receive, or on Send once it exists, the transfer column is not touched.
+                    If _ClsTbHMoafiatAzKosorData.Columns(j).ColumnName.ToLower <> "ID_TbHMoafiatAzKosor".ToLower And (Not (_Var_Type_DataBase = ClsGlobal._TypeDataBase.Receive Or (_Var_Type_DataBase = ClsGlobal._TypeDataBase.Send And bool)) Or _ClsTbHMoafiatAzKosorData.Columns(j).ColumnName.ToLower <> "ID_TbHMoafiatAzKosor_Transfer".ToLower) Then
                         bool = _ClsDataBase._ExecuteDatabase(IIf(_Var_Type_DataBase = ClsGlobal._TypeDataBase.None, ClsGlobal._Current_DataBase, _Var_Type_DataBase), _strPath, False)
                     ElseIf Not bool And _ClsTbHMoafiatAzKosorData.Columns(j).ColumnName.ToLower = "ID_TbHMoafiatAzKosor".ToLower Then
                         bool = _ClsDataBase._ExecuteDatabase(IIf(_Var_Type_DataBase = ClsGlobal._TypeDataBase.None, ClsGlobal._Current_DataBase, _Var_Type_DataBase), _strPath, False)
