@@ -3,9 +3,8 @@ Partial Public Class FrmUpdateDataBase
 
     ''' <summary>
     ''' Ensures Tb57 exists and has the expected columns. Returns True when the table is usable and
-    ''' False after the first failed statement. When the type is None, the database calls use the
-    ''' current database, but the branch below tests the parameter as passed, so None takes the
-    ''' second branch.
+    ''' False after the first failed statement. When the type is None, the database calls and the
+    ''' branch below use the current database type.
     ''' </summary>
     Public Function _Alter_ClsTbMasolOkBedehiOKosorData(Optional _Var_Type_DataBase As ClsGlobal._TypeDataBase = ClsGlobal._TypeDataBase.None, Optional _strPath As String = "") As Boolean
         Dim ClsTbMasolOkBedehiOKosorData As New ClsTbMasolOkBedehiOKosorData
@@ -15,6 +14,7 @@ Partial Public Class FrmUpdateDataBase
         ' A successful select means Tb57 already exists, and the rest of the method decides
         ' between creating and adjusting on that result.
         _flag = _DB._ExecuteDatabase(IIf(_Var_Type_DataBase = ClsGlobal._TypeDataBase.None, ClsGlobal._Current_DataBase, _Var_Type_DataBase), _strPath, False)
+        If _Var_Type_DataBase = ClsGlobal._TypeDataBase.None Then _Var_Type_DataBase = CType(ClsGlobal._Current_DataBase, ClsGlobal._TypeDataBase)
         ' Server and SQL Express databases store the three data columns as varbinary(max), while
         ' other types use nvarchar and numeric.
         If _Var_Type_DataBase = ClsGlobal._TypeDataBase.Network Or _Var_Type_DataBase = ClsGlobal._TypeDataBase.Local_SqlExperss Then
