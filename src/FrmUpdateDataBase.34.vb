@@ -19,11 +19,11 @@ Partial Public Class FrmUpdateDataBase
         Dim _Dv_Col_Name As DataView
         ' A failing Select is the only existence test. Any failure of it, not just a missing
         ' table, leads to the create path.
+        If _Var_Type_DataBase = ClsGlobal._TypeDataBase.None Then _Var_Type_DataBase = ClsGlobal._Current_DataBase
         _DataBase._StrSql = "Select * From Tb34"
         _Result = _DataBase._ExecuteDatabase(IIf(_Var_Type_DataBase = ClsGlobal._TypeDataBase.None, ClsGlobal._Current_DataBase, _Var_Type_DataBase), _strPath)
-        ' The branch is chosen from the argument as passed, not from the resolved database. A call
-        ' with None runs against the current database but takes the plain-typed path below, even
-        ' when the current database is a server edition.
+        ' The branch is chosen from the resolved database. A call with None runs against the
+        ' current database and takes the path that matches its kind.
         If _Var_Type_DataBase = ClsGlobal._TypeDataBase.Network Or _Var_Type_DataBase = ClsGlobal._TypeDataBase.Local_SqlExperss Then
             If Not _Result Then
                 _DataBase._StrSql = " create Table Tb34 ( "
@@ -251,7 +251,7 @@ Partial Public Class FrmUpdateDataBase
                 End If
             End If
         Else
-            ' This path covers Local, Transfer, Send, Receive and None, with plain, unencrypted
+            ' This path covers Local, Transfer, Send and Receive, with plain, unencrypted
             ' column types.
             If Not _Result Then
                 _DataBase._StrSql = " create Table Tb34 ( "
@@ -262,7 +262,7 @@ Partial Public Class FrmUpdateDataBase
                     Case ClsGlobal._TypeDataBase.Local, ClsGlobal._TypeDataBase.Transfer
                         _DataBase._StrSql &= "Col364 bigint identity(1,1) primary key,"
                         _DataBase._StrSql &= "Col851 Numeric(18,0) null,"
-                    Case ClsGlobal._TypeDataBase.Send
+                    Case ClsGlobal._TypeDataBase.Send, ClsGlobal._TypeDataBase.Receive
                         _DataBase._StrSql &= "Col851 bigint identity(1,1) primary key,"
                         _DataBase._StrSql &= "Col364 bigint,"
                 End Select
@@ -406,7 +406,7 @@ Partial Public Class FrmUpdateDataBase
                                 Case ClsGlobal._TypeDataBase.Local, ClsGlobal._TypeDataBase.Transfer
                                     _DataBase._StrSql &= " bigint identity(1,1) primary key"
 
-                                Case ClsGlobal._TypeDataBase.Send
+                                Case ClsGlobal._TypeDataBase.Send, ClsGlobal._TypeDataBase.Receive
                                     _DataBase._StrSql &= " bigint "
                             End Select
 
@@ -458,7 +458,8 @@ Partial Public Class FrmUpdateDataBase
                             _DataBase._StrSql &= " Numeric(18,0) null "
                     End Select
 
-                    If Not _Cls_TbHokms.Columns(_Loop).ColumnName.ToLower = "Id_TbHokms".ToLower And (Not _Var_Type_DataBase = ClsGlobal._TypeDataBase.Receive Or (_Var_Type_DataBase = ClsGlobal._TypeDataBase.Receive And Not _Cls_TbHokms.Columns(_Loop).ColumnName.ToLower = "Id_TbHokms_Transfer".ToLower)) Then
+                    ' On Receive, or on Send once it exists, Id_TbHokms_Transfer is not touched.
+                    If Not _Cls_TbHokms.Columns(_Loop).ColumnName.ToLower = "Id_TbHokms".ToLower And (Not (_Var_Type_DataBase = ClsGlobal._TypeDataBase.Receive Or (_Var_Type_DataBase = ClsGlobal._TypeDataBase.Send And _Result)) Or Not _Cls_TbHokms.Columns(_Loop).ColumnName.ToLower = "Id_TbHokms_Transfer".ToLower) Then
                         _Result = _DataBase._ExecuteDatabase(IIf(_Var_Type_DataBase = ClsGlobal._TypeDataBase.None, ClsGlobal._Current_DataBase, _Var_Type_DataBase), _strPath)
 
                     ElseIf Not _Result And _Cls_TbHokms.Columns(_Loop).ColumnName.ToLower = "Id_TbHokms".ToLower Then
