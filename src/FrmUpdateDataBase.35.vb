@@ -4,9 +4,7 @@ Partial Public Class FrmUpdateDataBase
 
     ''' <summary>
     ''' Creates Tb118 or brings its columns up to date for the given deployment kind, and returns
-    ''' the outcome of the last statement run. Branching reads the parameter as passed, so with the
-    ''' default None the typed-column Else branch runs even though statements go to
-    ''' _Current_DataBase.
+    ''' the outcome of the last statement run. None stands for _Current_DataBase.
     ''' </summary>
     Public Function _Alter_ClsTbItemHokmPadashPaianKhedmatVaZakhireMorkhasiData(Optional ByVal _Var_Type_DataBase As _TypeDataBase = _TypeDataBase.None, Optional ByVal _strPath As String = "") As Boolean
         ' Only its Columns list is used: each logical column name is mapped to its physical name
@@ -14,6 +12,7 @@ Partial Public Class FrmUpdateDataBase
         Dim _EmployeeTmp As New ClsTbItemHokmPadashPaianKhedmatVaZakhireMorkhasiData
         Dim _DS As Boolean
         Dim _DataBase As New ClsDataBase
+        If _Var_Type_DataBase = _TypeDataBase.None Then _Var_Type_DataBase = _Current_DataBase
         ' If Col2161 can be selected, the table is dropped so that it is rebuilt from scratch
         ' below.
         _DataBase._StrSql = "Select Col2161 From Tb118"
@@ -135,10 +134,9 @@ Partial Public Class FrmUpdateDataBase
                         _DS = _DataBase._ExecuteDatabase(IIf(_Var_Type_DataBase = _TypeDataBase.None, _Current_DataBase, _Var_Type_DataBase), _strPath, False)
 
                     End If
-                    ' After a failure the message is shown and the loop then ends on its next
-                    ' test.
+                    ' After a failure the loop ends; the check at the end shows the message.
                     If _DS = False Then
-                        MsgBox("خطا در به روزرسانی مبالغ احکام دریافتی")
+                        Exit While
                     End If
                     i += 1
                 End While
@@ -198,10 +196,10 @@ Partial Public Class FrmUpdateDataBase
                             _DataBase._StrSql &= " numeric(18,11) NULL "
                         Case "ID_TbHPadashPaianKhedmatVaZakhireMorkhasi"
                             _DataBase._StrSql &= " Numeric(18,0) null "
-                        ' The _Transfer column is matched here first, so it always gets
-                        ' Numeric(18,0) null in this branch.
+                        ' The _Transfer column is matched here first; Send gets the identity key,
+                        ' every other kind Numeric(18,0) null in this branch.
                         Case "ID_TbItemHokmPadashPaianKhedmatVaZakhireMorkhasi_Transfer"
-                            _DataBase._StrSql &= " Numeric(18,0) null "
+                            _DataBase._StrSql &= IIf(_Var_Type_DataBase = _TypeDataBase.Send, " bigint identity(1,1) primary key ", " Numeric(18,0) null ")
                         Case "ID_TbItemHokmPadashPaianKhedmatVaZakhireMorkhasi"
                             Select Case _Var_Type_DataBase
                                 Case _TypeDataBase.Network, _TypeDataBase.Local_SqlExperss
@@ -232,7 +230,7 @@ Partial Public Class FrmUpdateDataBase
 
                     End If
                     If _DS = False Then
-                        MsgBox("خطا در به روزرسانی مبالغ احکام دریافتی")
+                        Exit While
                     End If
                     i += 1
                 End While
