@@ -15,6 +15,7 @@ Partial Public Class FrmUpdateDataBase
 
         Dim _Exist_Col As Boolean
         Dim _ClsD As New ClsDataBase
+        If _Var_Type_DataBase = _TypeDataBase.None Then _Var_Type_DataBase = _Current_DataBase
         _ClsD._StrSql = "Select Col2161 From Tb121"
         ' _ExecuteDatabase reports whether the statement ran. A successful read of Col2161 marks
         ' the outdated layout, so the whole table is dropped with its rows and rebuilt below. IIf
@@ -30,8 +31,7 @@ Partial Public Class FrmUpdateDataBase
         ' Success means Tb121 still exists and is updated column by column. Failure leads to
         ' Create Table.
         _Exist_Col = _ClsD._ExecuteDatabase(IIf(_Var_Type_DataBase = _TypeDataBase.None, _Current_DataBase, _Var_Type_DataBase), _strPath, False)
-        ' This tests the parameter as passed, not the resolved kind, so a call with the default
-        ' None takes the Else branch even though its statements run against _Current_DataBase.
+        ' None has already been replaced with _Current_DataBase, so this tests the resolved kind.
         If _Var_Type_DataBase = _TypeDataBase.Network Or _Var_Type_DataBase = _TypeDataBase.Local_SqlExperss Then
             If _Exist_Col = False Then
                 '******************************************************************
@@ -174,15 +174,15 @@ Partial Public Class FrmUpdateDataBase
                     ElseIf _Exist_Col = False And _class.Columns(i).ColumnName.ToLower = "ID_TbItemHokmHazineSafarTransfer".ToLower Then
                         _Exist_Col = _ClsD._ExecuteDatabase(IIf(_Var_Type_DataBase = _TypeDataBase.None, _Current_DataBase, _Var_Type_DataBase), _strPath, False)
                     End If
-                    ' This warns at the failing column. The loop then ends and the check at the
-                    ' end runs too, so one failed column shows the warning twice.
-                    If Not _Exist_Col Then MsgBox("خطا در به روزرسانی مبالغ احکام دریافتی")
+                    ' This leaves the loop at the failing column, and the check at the end shows
+                    ' the warning once.
+                    If Not _Exist_Col Then Exit While
                     i += 1
                 End While
             End If
         Else
             ' For Local, Transfer and Send this creates typed columns rather than varbinary ones.
-            ' For any other kind, None included, neither Col2413 nor Col2414 is written into the
+            ' For any other kind, neither Col2413 nor Col2414 is written into the
             ' statement.
             If _Exist_Col = False Then
                 '******************************************************************
@@ -290,7 +290,7 @@ Partial Public Class FrmUpdateDataBase
                     ElseIf _Exist_Col = False And _class.Columns(i).ColumnName.ToLower = "ID_TbItemHokmHazineSafarTransfer".ToLower Then
                         _Exist_Col = _ClsD._ExecuteDatabase(IIf(_Var_Type_DataBase = _TypeDataBase.None, _Current_DataBase, _Var_Type_DataBase), _strPath, False)
                     End If
-                    If Not _Exist_Col Then MsgBox("خطا در به روزرسانی مبالغ احکام دریافتی")
+                    If Not _Exist_Col Then Exit While
                     i += 1
                 End While
             End If
