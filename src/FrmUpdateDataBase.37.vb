@@ -24,6 +24,7 @@ Partial Public Class FrmUpdateDataBase
         ' This probe decides the path: a failure means the table is created, and success means its
         ' columns are checked.
         _Alter_ClsTbItemHokmFormAzKarOftadegiData = _Var_ClsDB._ExecuteDatabase(IIf(_Var_Type_DataBase = ClsGlobal._TypeDataBase.None, ClsGlobal._Current_DataBase, _Var_Type_DataBase), _strPath)
+        If _Var_Type_DataBase = ClsGlobal._TypeDataBase.None Then _Var_Type_DataBase = ClsGlobal._Current_DataBase
         ' Network and Local_SqlExperss store the data columns as varbinary(max), while the other
         ' types use numeric, nvarchar and bit.
         If _Var_Type_DataBase = ClsGlobal._TypeDataBase.Network Or _Var_Type_DataBase = ClsGlobal._TypeDataBase.Local_SqlExperss Then
@@ -128,8 +129,8 @@ Partial Public Class FrmUpdateDataBase
                         ElseIf Not _Alter_ClsTbItemHokmFormAzKarOftadegiData And _Var_Cls.Columns(I).ColumnName.ToLower = "ID_TbItemHokmFormAzKarOftadegi".ToLower Then
                             _Alter_ClsTbItemHokmFormAzKarOftadegiData = _Var_ClsDB._ExecuteDatabase(IIf(_Var_Type_DataBase = ClsGlobal._TypeDataBase.None, ClsGlobal._Current_DataBase, _Var_Type_DataBase), _strPath)
                         End If
-                        ' The warning is shown for each failed column, before the loop stops.
-                        If Not _Alter_ClsTbItemHokmFormAzKarOftadegiData Then MsgBox("خطا در به روزرسانی مبالغ احکام دریافتی")
+                        ' The warning is shown for the failed column, and the function returns.
+                        If Not _Alter_ClsTbItemHokmFormAzKarOftadegiData Then MsgBox("خطا در به روزرسانی مبالغ احکام دریافتی") : Exit Function
                         I += 1
                     Loop
                 End If
@@ -205,13 +206,13 @@ Partial Public Class FrmUpdateDataBase
                 ElseIf Not _Alter_ClsTbItemHokmFormAzKarOftadegiData And _Var_Cls.Columns(I).ColumnName.ToLower = "ID_TbItemHokmFormAzKarOftadegi".ToLower Then
                     _Alter_ClsTbItemHokmFormAzKarOftadegiData = _Var_ClsDB._ExecuteDatabase(IIf(_Var_Type_DataBase = ClsGlobal._TypeDataBase.None, ClsGlobal._Current_DataBase, _Var_Type_DataBase), _strPath)
                 End If
-                If Not _Alter_ClsTbItemHokmFormAzKarOftadegiData Then MsgBox("خطا در به روزرسانی مبالغ احکام دریافتی")
+                If Not _Alter_ClsTbItemHokmFormAzKarOftadegiData Then MsgBox("خطا در به روزرسانی مبالغ احکام دریافتی") : Exit Function
                 I += 1
             Loop
         End If
 
-        ' This covers the create and column paths; it tells the user when the last step reported
-        ' failure.
+        ' This covers the create path and the column paths that finish; it tells the user when the
+        ' last step reported failure.
         If Not _Alter_ClsTbItemHokmFormAzKarOftadegiData Then MsgBox("خطا در به روزرسانی مبالغ احکام دریافتی")
 
     End Function
