@@ -17,14 +17,14 @@ Partial Public Class FrmUpdateDataBase
     ''' statement fails. The parameter hides the field of the same name.
     ''' </summary>
     Public Function _Alter_ClsTbItemHokm(Optional ByVal _Var_Type_DataBase As _TypeDataBase = _TypeDataBase.None, Optional ByVal _strPath As String = "") As Boolean
+        If _Var_Type_DataBase = _TypeDataBase.None Then _Var_Type_DataBase = _Current_DataBase
         Dim _Objhokm As New ClsTbItemHokm
         Dim Cnt As New ClsDataBase
         ' A failing select is taken to mean Tb35 does not exist yet, which leads to Create Table.
         ' Success leads to the column checks.
         Cnt._StrSql = "Select * From Tb35"
         Dim _Mysucsess = Cnt._ExecuteDatabase(IIf(_Var_Type_DataBase = _TypeDataBase.None, _Current_DataBase, _Var_Type_DataBase), _strPath, False)
-        ' Tests the parameter as passed. None is not resolved to _Current_DataBase here and takes
-        ' the typed layout below.
+        ' Tests the parameter, with None already resolved to _Current_DataBase above.
         If _Var_Type_DataBase = _TypeDataBase.Network Or _Var_Type_DataBase = _TypeDataBase.Local_SqlExperss Then
             If Not _Mysucsess Then
                 Cnt._StrSql = "Create Table Tb35("
@@ -120,7 +120,7 @@ Partial Public Class FrmUpdateDataBase
                             _Mysucsess = Cnt._ExecuteDatabase(IIf(_Var_Type_DataBase = _TypeDataBase.None, _Current_DataBase, _Var_Type_DataBase), _strPath, False)
                         End If
                         If Not _Mysucsess Then
-                            MsgBox("خطا در به روزرسانی مبالغ احکام دریافتی")
+                            Exit While
                         End If
 
                         j += 1
@@ -203,15 +203,14 @@ Partial Public Class FrmUpdateDataBase
                         _Mysucsess = Cnt._ExecuteDatabase(IIf(_Var_Type_DataBase = _TypeDataBase.None, _Current_DataBase, _Var_Type_DataBase), _strPath, False)
                     End If
                     If Not _Mysucsess Then
-                        MsgBox("خطا در به روزرسانی مبالغ احکام دریافتی")
+                        Exit While
                     End If
 
                     j += 1
                 End While
             End If
         End If
-        ' Also reports a failed Create Table. A failure inside a loop already showed this message
-        ' once.
+        ' Also reports a failed Create Table, and a failure inside a loop, once.
         If Not _Mysucsess Then
             MsgBox("خطا در به روزرسانی مبالغ احکام دریافتی")
         End If
