@@ -16,6 +16,7 @@ Partial Public Class FrmUpdateDataBase
         Dim _Dtv As System.Data.DataView
 
         Dim mCounter, mCounter1 As Integer
+        If _Var_Type_DataBase = ClsGlobal._TypeDataBase.None Then _Var_Type_DataBase = CType(ClsGlobal._Current_DataBase, ClsGlobal._TypeDataBase)
 
         ' A failing select means the table is missing, which leads to creating it below.
         _Cls_DataBase._StrSql = "Select * From Tb05"
@@ -32,8 +33,7 @@ Partial Public Class FrmUpdateDataBase
                 _Bln = False
             End If
         End If
-        ' This tests the parameter as passed, not the resolved type, so None always takes the Else
-        ' branch.
+        ' None was resolved to the current database above, so this tests the resolved type.
         If _Var_Type_DataBase = ClsGlobal._TypeDataBase.Network Or _Var_Type_DataBase = ClsGlobal._TypeDataBase.Local_SqlExperss Then
             If _Bln = False Then
                 ' Inside this branch only the server case matches. On servers every column except
@@ -71,7 +71,7 @@ Partial Public Class FrmUpdateDataBase
                 _Cls_DataBase._StrSql += " where TABLE_NAME ='Tb05'"
                 _Cls_DataBase._StrSql += " and COLUMN_NAME <>'Col1502'"
                 _Dtb = New System.Data.DataTable("Tb05")
-                _Cls_DataBase._ReadData(_Dtb)
+                _Cls_DataBase._ReadData(_Dtb, _Var_Type_DataBase, _strPath)
                 _Dtv = New System.Data.DataView
                 _Dtv.Table = _Dtb
                 ' Any column that is not varbinary means the table still has the numeric layout
@@ -95,7 +95,7 @@ Partial Public Class FrmUpdateDataBase
                     ' This returns at once, skipping the per-column loop and the final message.
                     ' Because of AndAlso, _Modify_Table does not run if creating the temp table
                     ' fails.
-                    Return _Cls_DataBase._ExecuteDatabase(ClsGlobal._TypeDataBase.None) AndAlso _Modify_Table("Tb05", "Col1502", _Dtv.Table, Nothing)
+                    Return _Cls_DataBase._ExecuteDatabase(_Var_Type_DataBase, _strPath) AndAlso _Modify_Table("Tb05", "Col1502", _Dtv.Table, Nothing, _Var_Type_DataBase, _strPath)
                 End If
                 mCounter = 0
                 ' The loop stops at the first column whose statement fails, so later columns are
@@ -146,10 +146,10 @@ Partial Public Class FrmUpdateDataBase
                     ElseIf _Bln = False And _Cls.Columns(mCounter).ColumnName.ToLower = "ID_TbDetailHokm580".ToLower Then
                         _Bln = _Cls_DataBase._ExecuteDatabase(IIf(_Var_Type_DataBase = ClsGlobal._TypeDataBase.None, ClsGlobal._Current_DataBase, _Var_Type_DataBase), _strPath)
                     End If
-                    ' One message is shown per failing column. The check after the branches shows
-                    ' it once more.
+                    ' A failing column ends the loop. The check after the branches shows the
+                    ' message once.
                     If _Bln = False Then
-                        MsgBox("خطا در به روزرسانی مبالغ احکام دریافتی")
+                        Exit While
                     End If
                     mCounter += 1
                 End While
@@ -234,7 +234,7 @@ Partial Public Class FrmUpdateDataBase
                         _Bln = _Cls_DataBase._ExecuteDatabase(IIf(_Var_Type_DataBase = ClsGlobal._TypeDataBase.None, ClsGlobal._Current_DataBase, _Var_Type_DataBase), _strPath)
                     End If
                     If _Bln = False Then
-                        MsgBox("خطا در به روزرسانی مبالغ احکام دریافتی")
+                        Exit While
                     End If
                     mCounter1 += 1
                 End While
