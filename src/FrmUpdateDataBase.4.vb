@@ -21,13 +21,14 @@ Partial Public Class FrmUpdateDataBase
 
         ' This probe decides between create and alter. Any failure of this select, not only a
         ' missing table, leads to a CREATE TABLE.
+        If _Var_Type_DataBase = ClsGlobal._TypeDataBase.None Then _Var_Type_DataBase = ClsGlobal._Current_DataBase
         _ClsDataBase._StrSql = "Select * From Tb95"
         _Blnoutput = _ClsDataBase._ExecuteDatabase(IIf(_Var_Type_DataBase = ClsGlobal._TypeDataBase.None, ClsGlobal._Current_DataBase, _Var_Type_DataBase), _strPath, False)
         If _Blnoutput = False Then
             _ClsDataBase._StrSql = " create Table Tb95 ( "
 
-            ' The column types are picked from the parameter as passed. None is resolved to the
-            ' current database only when executing.
+            ' The column types are picked from the database kind. None has already been resolved
+            ' to the current database above.
             Select Case _Var_Type_DataBase
                 Case ClsGlobal._TypeDataBase.Network, ClsGlobal._TypeDataBase.Local_SqlExperss
                     _ClsDataBase._StrSql += "Col2039 numeric(18,0) identity(1,1) primary key,"
@@ -131,6 +132,7 @@ Partial Public Class FrmUpdateDataBase
             _Blnoutput = _ClsDataBase._ExecuteDatabase(IIf(_Var_Type_DataBase = ClsGlobal._TypeDataBase.None, ClsGlobal._Current_DataBase, _Var_Type_DataBase), _strPath, False)
         End If
 
+        If _Var_Type_DataBase = ClsGlobal._TypeDataBase.None Then _Var_Type_DataBase = ClsGlobal._Current_DataBase
         _ClsDataBase._StrSql = "Select * From Tb96"
         _Blnoutput = _ClsDataBase._ExecuteDatabase(IIf(_Var_Type_DataBase = ClsGlobal._TypeDataBase.None, ClsGlobal._Current_DataBase, _Var_Type_DataBase), _strPath, False)
         If _Blnoutput = False Then
@@ -215,6 +217,7 @@ Partial Public Class FrmUpdateDataBase
             _Blnoutput = _ClsDataBase._ExecuteDatabase(IIf(_Var_Type_DataBase = ClsGlobal._TypeDataBase.None, ClsGlobal._Current_DataBase, _Var_Type_DataBase), _strPath, False)
         End If
 
+        If _Var_Type_DataBase = ClsGlobal._TypeDataBase.None Then _Var_Type_DataBase = ClsGlobal._Current_DataBase
         _ClsDataBase._StrSql = "Select * From Tb113"
         _Blnoutput = _ClsDataBase._ExecuteDatabase(IIf(_Var_Type_DataBase = ClsGlobal._TypeDataBase.None, ClsGlobal._Current_DataBase, _Var_Type_DataBase), _strPath, False)
         If _Blnoutput = False Then
