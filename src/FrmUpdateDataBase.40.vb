@@ -29,7 +29,7 @@ Partial Public Class FrmUpdateDataBase
             _Class._StrSql = "Create Table Tb62("
             ' The identity key type depends on the engine. The SQL Server kinds get numeric(18,0);
             ' the Compact kinds get Bigint. Both start at 1 and step by 1.
-            Select Case _Var_Type_DataBase
+            Select Case CType(IIf(_Var_Type_DataBase = ClsGlobal._TypeDataBase.None, ClsGlobal._Current_DataBase, _Var_Type_DataBase), ClsGlobal._TypeDataBase)
                 Case ClsGlobal._TypeDataBase.Network, ClsGlobal._TypeDataBase.Local_SqlExperss
                     _Class._StrSql &= "Col694 numeric(18,0) identity(1,1) primary key,"
                 Case ClsGlobal._TypeDataBase.Local, ClsGlobal._TypeDataBase.Transfer, ClsGlobal._TypeDataBase.Send, ClsGlobal._TypeDataBase.FromTemp
@@ -201,7 +201,7 @@ Partial Public Class FrmUpdateDataBase
                     ' The key column is only ever added, never altered. The check below skips it
                     ' when the probe found it.
                     Case "ID_TbHokmBazneshastegiConfirmed_ForForm580"
-                        Select Case _Var_Type_DataBase
+                        Select Case CType(IIf(_Var_Type_DataBase = ClsGlobal._TypeDataBase.None, ClsGlobal._Current_DataBase, _Var_Type_DataBase), ClsGlobal._TypeDataBase)
                             Case ClsGlobal._TypeDataBase.Network, ClsGlobal._TypeDataBase.Local_SqlExperss
                                 _Class._StrSql &= " numeric(18,0) identity(1,1) primary key "
                             Case ClsGlobal._TypeDataBase.Local, ClsGlobal._TypeDataBase.Transfer, ClsGlobal._TypeDataBase.Send, ClsGlobal._TypeDataBase.FromTemp
