@@ -23,7 +23,7 @@ Partial Public Class FrmUpdateDataBase
         _Res = _db._ExecuteDatabase(IIf(_Var_Type_DataBase = ClsGlobal._TypeDataBase.None, ClsGlobal._Current_DataBase, _Var_Type_DataBase), _strPath, False)
         If _Res = False Then
             _db._StrSql = "Create Table Tb83("
-            Select Case _Var_Type_DataBase
+            Select Case IIf(_Var_Type_DataBase = ClsGlobal._TypeDataBase.None, ClsGlobal._Current_DataBase, _Var_Type_DataBase)
                 Case ClsGlobal._TypeDataBase.Network, ClsGlobal._TypeDataBase.Local_SqlExperss
                     ' The identity key type depends on the target: numeric(18,0) for Network and
                     ' Local_SqlExperss, Bigint for the other listed types.
@@ -96,7 +96,7 @@ Partial Public Class FrmUpdateDataBase
                     Case "Raste", "TypeEstekhdam", "TypeIsargari", "RotbeHerfei", "ChildNo", "EventCode", "Rank", "EventCode"
                         _db._StrSql &= " Numeric(18,0) null "
                     Case "ID_TbHokmBazneshastegiConfirmed_FullItem"
-                        Select Case _Var_Type_DataBase
+                        Select Case IIf(_Var_Type_DataBase = ClsGlobal._TypeDataBase.None, ClsGlobal._Current_DataBase, _Var_Type_DataBase)
                             Case ClsGlobal._TypeDataBase.Network, ClsGlobal._TypeDataBase.Local_SqlExperss
                                 _db._StrSql &= " numeric(18,0) identity(1,1) primary key "
                             Case ClsGlobal._TypeDataBase.Local, ClsGlobal._TypeDataBase.Transfer, ClsGlobal._TypeDataBase.Send, ClsGlobal._TypeDataBase.FromTemp
@@ -141,7 +141,7 @@ Partial Public Class FrmUpdateDataBase
         ' For FromTemp a table is dropped on the Local database first. Its outcome is discarded
         ' because _Res is reassigned by the probe below.
         If _Var_Type_DataBase = ClsGlobal._TypeDataBase.FromTemp Then
-            _db._StrSql = "Drop Table Tb77"
+            _db._StrSql = "Drop Table Tb63"
             _Res = _db._ExecuteDatabase(ClsGlobal._TypeDataBase.Local, _strPath, False)
         End If
         _db._StrSql = "Select * From Tb63"
@@ -149,10 +149,10 @@ Partial Public Class FrmUpdateDataBase
         _Res = _db._ExecuteDatabase(IIf(_Var_Type_DataBase = ClsGlobal._TypeDataBase.None, ClsGlobal._Current_DataBase, _Var_Type_DataBase), _strPath, False)
         If _Res = False Then
             _db._StrSql = " create Table Tb63 ( "
-            Select Case _Var_Type_DataBase
+            Select Case IIf(_Var_Type_DataBase = ClsGlobal._TypeDataBase.None, ClsGlobal._Current_DataBase, _Var_Type_DataBase)
                 Case ClsGlobal._TypeDataBase.Network, ClsGlobal._TypeDataBase.Local_SqlExperss
                     _db._StrSql &= "Col705 numeric(18,0) identity(1,1) primary key,"
-                Case ClsGlobal._TypeDataBase.Local, ClsGlobal._TypeDataBase.Transfer, ClsGlobal._TypeDataBase.FromTemp
+                Case ClsGlobal._TypeDataBase.Local, ClsGlobal._TypeDataBase.Transfer, ClsGlobal._TypeDataBase.Send, ClsGlobal._TypeDataBase.FromTemp
                     _db._StrSql &= "Col705 bigint identity(1,1) primary key,"
             End Select
             _db._StrSql &= "Col696 nvarchar(100) null,"
@@ -188,7 +188,7 @@ Partial Public Class FrmUpdateDataBase
                     Case "Post"
                         _db._StrSql &= " nvarchar(4000) "
                     Case "ID_TbItemHokmBazneshastegiTemp"
-                        Select Case _Var_Type_DataBase
+                        Select Case IIf(_Var_Type_DataBase = ClsGlobal._TypeDataBase.None, ClsGlobal._Current_DataBase, _Var_Type_DataBase)
                             Case ClsGlobal._TypeDataBase.Network, ClsGlobal._TypeDataBase.Local_SqlExperss
                                 _db._StrSql &= " numeric(18,0) identity(1,1) primary key "
                             Case ClsGlobal._TypeDataBase.Local, ClsGlobal._TypeDataBase.Transfer, ClsGlobal._TypeDataBase.FromTemp
