@@ -15,12 +15,13 @@ Partial Public Class FrmUpdateDataBase
             _ClsDataBase._StrSql = "Drop Table Tb64"
             _Result = _ClsDataBase._ExecuteDatabase(ClsGlobal._TypeDataBase.Local, _strPath, False)
         End If
+        If _Var_Type_DataBase = ClsGlobal._TypeDataBase.None Then _Var_Type_DataBase = ClsGlobal._Current_DataBase
         ' After the FromTemp drop, this probe fails, so a fresh Tb64 is created. FromTemp goes to
         ' the Else branch and gets a bigint key.
         _ClsDataBase._StrSql = "Select * From Tb64"
         _Result = _ClsDataBase._ExecuteDatabase(IIf(_Var_Type_DataBase = ClsGlobal._TypeDataBase.None, ClsGlobal._Current_DataBase, _Var_Type_DataBase), _strPath, False)
-        ' This tests the passed type, not the resolved one. A caller passing None takes the Else
-        ' branch even when the current database is a server type.
+        ' This tests the resolved type: a caller passing None gets the current database type,
+        ' so a server database takes this branch.
         If (_Var_Type_DataBase = ClsGlobal._TypeDataBase.Network) Or (_Var_Type_DataBase = ClsGlobal._TypeDataBase.Local_SqlExperss) Then
             If Not (_Result) Then
                 _ClsDataBase._StrSql = " create Table Tb64 ( "
@@ -103,6 +104,7 @@ Partial Public Class FrmUpdateDataBase
                 End If
 
                 Dim _counter As Integer = 0
+                Dim _EmployeeTypeRetried As Boolean = False
                 ' The loop stops at the first failed statement, because _Result is part of the
                 ' condition.
                 While _counter < _ClsTbSavabegh502Data.Columns.Count And _Result
@@ -138,10 +140,11 @@ Partial Public Class FrmUpdateDataBase
                     If _ClsTbSavabegh502Data.Columns.Item(_counter).ColumnName.ToLower <> "ID_TbSavabegh502".ToLower Then
                         _Result = _ClsDataBase._ExecuteDatabase(IIf(_Var_Type_DataBase = ClsGlobal._TypeDataBase.None, ClsGlobal._Current_DataBase, _Var_Type_DataBase), _strPath, False)
                         ' If changing EmployeeType fails, Col1079 is set to '0' and the counter
-                        ' steps back one, so the same column is tried again. For example, the
+                        ' steps back one, so the same column is tried once more. For example, the
                         ' counter goes 7 → 6 → 7. If the update also fails, _Result is False and
                         ' the loop ends.
-                        If Not (_Result) And _ClsTbSavabegh502Data.Columns.Item(_counter).ColumnName.ToLower = "EmployeeType".ToLower Then
+                        If Not (_Result) And Not _EmployeeTypeRetried And _ClsTbSavabegh502Data.Columns.Item(_counter).ColumnName.ToLower = "EmployeeType".ToLower Then
+                            _EmployeeTypeRetried = True
                             _ClsDataBase._StrSql = " Update Tb64 set Col1079='0'"
                             _Result = _ClsDataBase._ExecuteDatabase(IIf(_Var_Type_DataBase = ClsGlobal._TypeDataBase.None, ClsGlobal._Current_DataBase, _Var_Type_DataBase), _strPath, False)
                             _counter -= 1
@@ -166,8 +169,8 @@ Partial Public Class FrmUpdateDataBase
             If Not (_Result) Then
                 _ClsDataBase._StrSql = " create Table Tb64 ( "
 
-                ' With None, no case matches, so the create statement is written without the
-                ' Col715 key column.
+                ' None has been resolved to the current database type above, so a case matches
+                ' and the Col715 key column is written.
                 Select Case _Var_Type_DataBase
 
                     Case ClsGlobal._TypeDataBase.Network, ClsGlobal._TypeDataBase.Local_SqlExperss
@@ -191,6 +194,7 @@ Partial Public Class FrmUpdateDataBase
                 _Result = _ClsDataBase._ExecuteDatabase(IIf(_Var_Type_DataBase = ClsGlobal._TypeDataBase.None, ClsGlobal._Current_DataBase, _Var_Type_DataBase), _strPath, False)
             Else
                 Dim _counter As Integer = 0
+                Dim _EmployeeTypeRetried As Boolean = False
                 While _counter < _ClsTbSavabegh502Data.Columns.Count And _Result
                     _ClsDataBase._StrSql = "Select " & ClsTbSavabegh502Data._AddColumns(_ClsTbSavabegh502Data.Columns.Item(_counter).ColumnName) & " From Tb64"
                     _Result = _ClsDataBase._ExecuteDatabase(IIf(_Var_Type_DataBase = ClsGlobal._TypeDataBase.None, ClsGlobal._Current_DataBase, _Var_Type_DataBase), _strPath, False)
@@ -227,7 +231,8 @@ Partial Public Class FrmUpdateDataBase
 
                     If _ClsTbSavabegh502Data.Columns.Item(_counter).ColumnName.ToLower <> "ID_TbSavabegh502".ToLower Then
                         _Result = _ClsDataBase._ExecuteDatabase(IIf(_Var_Type_DataBase = ClsGlobal._TypeDataBase.None, ClsGlobal._Current_DataBase, _Var_Type_DataBase), _strPath, False)
-                        If Not (_Result) And _ClsTbSavabegh502Data.Columns.Item(_counter).ColumnName.ToLower = "EmployeeType".ToLower Then
+                        If Not (_Result) And Not _EmployeeTypeRetried And _ClsTbSavabegh502Data.Columns.Item(_counter).ColumnName.ToLower = "EmployeeType".ToLower Then
+                            _EmployeeTypeRetried = True
                             _ClsDataBase._StrSql = " Update Tb64 set Col1079='0'"
                             _Result = _ClsDataBase._ExecuteDatabase(IIf(_Var_Type_DataBase = ClsGlobal._TypeDataBase.None, ClsGlobal._Current_DataBase, _Var_Type_DataBase), _strPath, False)
                             _counter -= 1
