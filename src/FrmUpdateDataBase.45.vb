@@ -7,12 +7,13 @@ Partial Public Class FrmUpdateDataBase
     Public Shared Function _Alter_ClsTbUserErfaghiSetData(Optional ByVal _Var_Type_DataBase As ClsGlobal._TypeDataBase = ClsGlobal._TypeDataBase.None, Optional ByVal _strPath As String = "") As Boolean
         Dim _Table As New ClsTbUserErfaghiSetData
         Dim _Class As New ClsDataBase
+        If _Var_Type_DataBase = ClsGlobal._TypeDataBase.None Then _Var_Type_DataBase = ClsGlobal._Current_DataBase
         _Class._StrSql = "Select * From Tb04"
         ' A failed select is taken to mean Tb04 does not exist yet, so the next step creates it
         ' instead of updating its columns.
         Dim _bln As Boolean = _Class._ExecuteDatabase(IIf(_Var_Type_DataBase = ClsGlobal._TypeDataBase.None, ClsGlobal._Current_DataBase, _Var_Type_DataBase), _strPath, False)
-        ' This test reads the argument as passed, not the resolved engine, so None takes the
-        ' numeric branch below. Network and SqlExpress store every data column as varbinary(max).
+        ' This test reads the resolved engine, since None was replaced by the current database
+        ' above. Network and SqlExpress store every data column as varbinary(max).
         If _Var_Type_DataBase = ClsGlobal._TypeDataBase.Network Or _Var_Type_DataBase = ClsGlobal._TypeDataBase.Local_SqlExperss Then
             If Not _bln Then
                 _Class._StrSql = " create Table Tb04 ( "
@@ -69,7 +70,7 @@ Partial Public Class FrmUpdateDataBase
             End If
 
         Else
-            ' Every other engine, including None, stores the data columns as numeric(18,0).
+            ' Every other engine stores the data columns as numeric(18,0).
             If Not _bln Then
                 _Class._StrSql = " create Table Tb04 ( "
                 Select Case _Var_Type_DataBase
