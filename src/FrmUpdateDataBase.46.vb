@@ -25,8 +25,9 @@ Partial Public Class FrmUpdateDataBase
         ' choice.
         _OK = _ObjDb._ExecuteDatabase(IIf(_Var_Type_DataBase = _TypeDataBase.None, _Current_DataBase, _Var_Type_DataBase), _
                                      _strPath, False)
-        ' The test is on the argument as passed. Only an explicit Network or Local_SqlExperss
-        ' takes the encrypted branch; every other value, None included, goes to the Else branch.
+        ' A None argument is resolved to _Current_DataBase first, so the branch below follows
+        ' the database actually in use.
+        If _Var_Type_DataBase = _TypeDataBase.None Then _Var_Type_DataBase = _Current_DataBase
         If _Var_Type_DataBase = _TypeDataBase.Network Or _
             _Var_Type_DataBase = _TypeDataBase.Local_SqlExperss Then
             If _OK = False Then
@@ -66,9 +67,7 @@ Partial Public Class FrmUpdateDataBase
                 _ObjDb._StrSql = "select COLUMN_NAME , DATA_TYPE from[misarele" & _CurrentMantaghe & "].INFORMATION_SCHEMA.COLUMNS "
                 _ObjDb._StrSql &= " where TABLE_NAME ='Tb24'"
                 _ObjDb._StrSql &= " and COLUMN_NAME <>'Col186'"
-                ' This read always uses None and no path, unlike the other calls, which take the
-                ' requested type and _strPath.
-                _ObjDb._ReadData(_ObjDt, _TypeDataBase.None, "", False)
+                _ObjDb._ReadData(_ObjDt, _Var_Type_DataBase, _strPath, False)
                 '----------------------------------------------------------------------------------
                 Dim _ObjDv As DataView
                 _ObjDv = New DataView
@@ -95,11 +94,10 @@ Partial Public Class FrmUpdateDataBase
                     _ObjDb._StrSql &= "Col2174 numeric(18,0) null,"
                     _ObjDb._StrSql &= "Col816 numeric(18,0) null   ) "
 
-                    ' Temp_Tb24 is also created with None and no path.
-                    _OK = _ObjDb._ExecuteDatabase(_TypeDataBase.None, "", False)
+                    _OK = _ObjDb._ExecuteDatabase(_Var_Type_DataBase, _strPath, False)
                     ' Returning here skips the row cleanup, the column pass and the Col2174
                     ' default below for this call.
-                    Return _OK AndAlso _Modify_Table("Tb24", "Col186", _ObjDv.Table, Nothing)
+                    Return _OK AndAlso _Modify_Table("Tb24", "Col186", _ObjDv.Table, Nothing, _Var_Type_DataBase, _strPath)
                 End If
                 _ObjDb._StrSql = "Delete from Tb24"
                 ' DecryptByPassPhrase gives NULL when a value cannot be decrypted with this key,
@@ -279,7 +277,9 @@ Partial Public Class FrmUpdateDataBase
                         End Select
                         If (_ObjClsTbTwo.Columns(_Index).ColumnName.ToLower = "SumDays".ToLower _
                             Or _ObjClsTbTwo.Columns(_Index).ColumnName.ToLower = "SumMonths".ToLower _
-                            Or _ObjClsTbTwo.Columns(_Index).ColumnName.ToLower = "SumYears".ToLower) Then
+                            Or _ObjClsTbTwo.Columns(_Index).ColumnName.ToLower = "SumYears".ToLower _
+                            Or (_OK = True And _Var_Type_DataBase = _TypeDataBase.Send And _
+                                _ObjClsTbTwo.Columns(_Index).ColumnName.ToLower = "ID_TbTwo_Transfer".ToLower)) Then
                             '------------------- Check 88,5,1------------------------------------------------------------------- 
                             _OK = True
                         ElseIf _ObjClsTbTwo.Columns(_Index).ColumnName.ToLower <> "ID_TbTwo".ToLower And _
