@@ -15,9 +15,9 @@ Partial Public Class FrmUpdateDataBase
         _ClsDataBase._StrSql = "Select * From Tb114"
         _Alter_ClsTbMatch_Post_By_Xpost = _ClsDataBase._ExecuteDatabase(IIf(_Var_Type_DataBase = ClsGlobal._TypeDataBase.None, ClsGlobal._Current_DataBase, _Var_Type_DataBase), _strPath, False)
 
-        ' This tests the argument as passed, not the resolved kind. A call with None takes the
-        ' numeric-column branch further down, even when ClsGlobal._Current_DataBase is a server
-        ' kind.
+        ' A None argument is resolved to ClsGlobal._Current_DataBase first, so the branch below
+        ' follows the kind actually in use.
+        If _Var_Type_DataBase = ClsGlobal._TypeDataBase.None Then _Var_Type_DataBase = ClsGlobal._Current_DataBase
         If _Var_Type_DataBase = ClsGlobal._TypeDataBase.Network Or _Var_Type_DataBase = ClsGlobal._TypeDataBase.Local_SqlExperss Then
             If _Alter_ClsTbMatch_Post_By_Xpost = False Then
                 _ClsDataBase._StrSql = " create Table Tb114 ( "
@@ -39,9 +39,7 @@ Partial Public Class FrmUpdateDataBase
                 _ClsDataBase._StrSql &= " where TABLE_NAME ='Tb114'"
                 _ClsDataBase._StrSql &= " and COLUMN_NAME <>'Col2124'"
                 Dim _dt As DataTable = New DataTable("Tb114")
-                ' The schema is read through the None kind with an empty path, not through the
-                ' kind and path passed in.
-                _ClsDataBase._ReadData(_dt, ClsGlobal._TypeDataBase.None, "", False)
+                _ClsDataBase._ReadData(_dt, _Var_Type_DataBase, _strPath, False)
                 Dim _DataView As DataView = New DataView
                 _DataView.Table = _dt
                 _DataView.RowFilter = "DATA_TYPE<>'varbinary'"
@@ -54,8 +52,8 @@ Partial Public Class FrmUpdateDataBase
                     _ClsDataBase._StrSql &= "Col2124 numeric(18,0) ,"
                     _ClsDataBase._StrSql &= "Col2125 numeric(18,0) null,"
                     _ClsDataBase._StrSql &= "Col2126 numeric(18,0) ) "
-                    If _ClsDataBase._ExecuteDatabase(ClsGlobal._TypeDataBase.None, "", False) Then
-                        Return _Modify_Table("Tb114", "Col2124", _DataView.Table, Nothing)
+                    If _ClsDataBase._ExecuteDatabase(_Var_Type_DataBase, _strPath, False) Then
+                        Return _Modify_Table("Tb114", "Col2124", _DataView.Table, Nothing, _Var_Type_DataBase, _strPath)
                     Else
                         Return False
                     End If
@@ -182,6 +180,7 @@ Partial Public Class FrmUpdateDataBase
         ' Success of this select is taken as proof that the table exists.
         _ClsDataBase._StrSql = "Select * From Tb72"
         _Alter_ClsTbSakhtiKarPost = _ClsDataBase._ExecuteDatabase(IIf(_Var_Type_DataBase = ClsGlobal._TypeDataBase.None, ClsGlobal._Current_DataBase, _Var_Type_DataBase), _strPath, False)
+        If _Var_Type_DataBase = ClsGlobal._TypeDataBase.None Then _Var_Type_DataBase = ClsGlobal._Current_DataBase
 
         If _Var_Type_DataBase = ClsGlobal._TypeDataBase.Network Or _Var_Type_DataBase = ClsGlobal._TypeDataBase.Local_SqlExperss Then
             If _Alter_ClsTbSakhtiKarPost = False Then
@@ -205,7 +204,7 @@ Partial Public Class FrmUpdateDataBase
                 _ClsDataBase._StrSql &= " where TABLE_NAME ='Tb72'"
                 _ClsDataBase._StrSql &= " and COLUMN_NAME <>'Col880'"
                 Dim _dt As DataTable = New DataTable("Tb72")
-                _ClsDataBase._ReadData(_dt, ClsGlobal._TypeDataBase.None, "", False)
+                _ClsDataBase._ReadData(_dt, _Var_Type_DataBase, _strPath, False)
                 Dim _DataView As DataView = New DataView
                 _DataView.Table = _dt
                 _DataView.RowFilter = "DATA_TYPE<>'varbinary'"
@@ -223,8 +222,8 @@ Partial Public Class FrmUpdateDataBase
                     _ClsDataBase._StrSql &= "Col882 varbinary(max) Null , "
                     _ClsDataBase._StrSql &= "Col2159 varbinary(max) Null ) "
 
-                    If _ClsDataBase._ExecuteDatabase(ClsGlobal._TypeDataBase.None, "", False) Then
-                        Return _Modify_Table("Tb72", "Col880", _DataView.Table, Nothing)
+                    If _ClsDataBase._ExecuteDatabase(_Var_Type_DataBase, _strPath, False) Then
+                        Return _Modify_Table("Tb72", "Col880", _DataView.Table, Nothing, _Var_Type_DataBase, _strPath)
                     Else
                         Return False
                     End If
