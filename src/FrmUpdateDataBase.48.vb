@@ -20,8 +20,9 @@ Partial Public Class FrmUpdateDataBase
         ' below.
         blnResult = command._ExecuteDatabase(IIf(_Var_Type_DataBase = ClsGlobal._TypeDataBase.None,
                                ClsGlobal._Current_DataBase, _Var_Type_DataBase), _strPath, False)
-        ' The branch is chosen by the argument as passed, not by the resolved type, so a None
-        ' argument takes the plain-text branch below even when the current database is Network.
+        ' A None argument is resolved to the current database type here, so the branch below
+        ' follows the database actually in use.
+        If _Var_Type_DataBase = ClsGlobal._TypeDataBase.None Then _Var_Type_DataBase = ClsGlobal._Current_DataBase
         If _Var_Type_DataBase = ClsGlobal._TypeDataBase.Network _
             Or _Var_Type_DataBase = ClsGlobal._TypeDataBase.Local_SqlExperss Then
             If Not blnResult Then  ' run if Table is not available in Database
@@ -71,8 +72,7 @@ Partial Public Class FrmUpdateDataBase
 
                 command._StrSql = "select COLUMN_NAME , DATA_TYPE from["
                 ' The schema is read from the database named misarele followed by
-                ' ClsGlobal._CurrentMantaghe. _ReadData is called with None and an empty path, not
-                ' with the argument and _strPath.
+                ' ClsGlobal._CurrentMantaghe.
                 command._StrSql += "misarele" & ClsGlobal._CurrentMantaghe & "]." _
                     & "INFORMATION_SCHEMA.COLUMNS "
                 command._StrSql += " where TABLE_NAME ='Tb27'"
@@ -87,7 +87,7 @@ Partial Public Class FrmUpdateDataBase
                 Next
                 Dim _dt As DataTable = New DataTable("Tb27")
                 Dim _dv As DataView
-                command._ReadData(_dt, ClsGlobal._TypeDataBase.None, "", False)
+                command._ReadData(_dt, _Var_Type_DataBase, _strPath, False)
                 _dv = New DataView
                 _dv.Table = _dt
                 ' Any column left that is not varbinary means the table still holds plain values
@@ -132,19 +132,19 @@ Partial Public Class FrmUpdateDataBase
                     Next
                     '-----------------------------------------------------
 
-                    If command._ExecuteDatabase(ClsGlobal._TypeDataBase.None, "", False) Then
+                    If command._ExecuteDatabase(_Var_Type_DataBase, _strPath, False) Then
                         ' _dv.Table is the whole column list read above, not only the rows that
                         ' pass the filter.
-                        Return _Modify_Table("Tb27", "Col229", _dv.Table, Nothing)
+                        Return _Modify_Table("Tb27", "Col229", _dv.Table, Nothing, _Var_Type_DataBase, _strPath)
 
                     Else
                         ' Creating Temp_Tb27 fails when one is left from an earlier run, so it is
-                        ' dropped and the whole check is repeated. The repeat passes None, so it
-                        ' takes the plain-text branch and cannot come back here. If the drop
+                        ' dropped and the whole check is repeated. The repeat passes the same
+                        ' database type, so it takes this branch again. If the drop
                         ' fails, AndAlso skips the repeat and False is returned.
                         command._StrSql = " Drop Table Temp_Tb27"
-                        Return command._ExecuteDatabase(ClsGlobal._TypeDataBase.None, "", False) AndAlso
-                               _Alter_ClsTbVares(ClsGlobal._TypeDataBase.None, "")
+                        Return command._ExecuteDatabase(_Var_Type_DataBase, _strPath, False) AndAlso
+                               _Alter_ClsTbVares(_Var_Type_DataBase, _strPath)
                     End If
                 Else
                     ' DecryptByPassPhrase returns NULL when the passphrase does not match, and
@@ -246,7 +246,8 @@ Partial Public Class FrmUpdateDataBase
                         , ClsGlobal._TypeDataBase.Transfer
                         command._StrSql += "Col229 bigint identity(1,1) primary key,"
                         command._StrSql += "Col850 numeric(18,0) null,"
-                    Case ClsGlobal._TypeDataBase.Send
+                    Case ClsGlobal._TypeDataBase.Send _
+                        , ClsGlobal._TypeDataBase.Receive
                         ' For Send the roles swap: Col850 is the identity key and Col229 a plain
                         ' bigint. This matches the Send cases below, where ID_TbVares_Transfer is
                         ' the key and ID_TbVares a plain bigint.
@@ -303,7 +304,7 @@ Partial Public Class FrmUpdateDataBase
                         Case "DtBorn_TbVares"
                             command._StrSql += " nvarchar(10) null "
                         Case "ID_TbH580", "ID_TbPrs_TbVares",
-                            "ID_TbUser", "ID_TbVares_Transfer"
+                            "ID_TbUser"
                             command._StrSql += " numeric(18,0) null "
                         Case "ID_TbVares"
                             Select Case _Var_Type_DataBase
@@ -340,7 +341,9 @@ Partial Public Class FrmUpdateDataBase
                     If objTableVares.Columns(i).ColumnName.ToLower <> "ID_TbVares".ToLower And
                            (_Var_Type_DataBase <> ClsGlobal._TypeDataBase.Receive Or
                            (_Var_Type_DataBase = ClsGlobal._TypeDataBase.Receive And
-                           objTableVares.Columns(i).ColumnName.ToLower <> "ID_TbVares_Transfer".ToLower)) Then
+                           objTableVares.Columns(i).ColumnName.ToLower <> "ID_TbVares_Transfer".ToLower)) And
+                           Not (blnResult And _Var_Type_DataBase = ClsGlobal._TypeDataBase.Send And
+                           objTableVares.Columns(i).ColumnName.ToLower = "ID_TbVares_Transfer".ToLower) Then
                         blnResult = command._ExecuteDatabase(
                                            IIf(_Var_Type_DataBase = ClsGlobal._TypeDataBase.None,
                                                ClsGlobal._Current_DataBase, _Var_Type_DataBase), _strPath, False)
