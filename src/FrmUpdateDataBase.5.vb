@@ -19,6 +19,8 @@ Partial Public Class FrmUpdateDataBase
             _blnOK = _ClsDataBase._ExecuteDatabase(IIf(_Var_Type_DataBase = ClsGlobal._TypeDataBase.None, ClsGlobal._Current_DataBase, _Var_Type_DataBase), _strPath)
         End If
 
+        If _Var_Type_DataBase = ClsGlobal._TypeDataBase.None Then _Var_Type_DataBase = ClsGlobal._Current_DataBase
+
         '---------------CHACK TABLE
         _ClsDataBase._StrSql = "Select * From Tb97"
         ' Any failure here, not only a missing table, leads to the create branch.
@@ -28,8 +30,8 @@ Partial Public Class FrmUpdateDataBase
             '---------------CREATE TABLE 
             _ClsDataBase._StrSql = " create Table Tb97 ( "
 
-            ' Column types follow the parameter as passed. None matches no case here; only the
-            ' execution call turns None into ClsGlobal._Current_DataBase.
+            ' Column types follow the database type; None has already been turned into
+            ' ClsGlobal._Current_DataBase above.
             Select Case _Var_Type_DataBase
                 Case ClsGlobal._TypeDataBase.Network, ClsGlobal._TypeDataBase.Local_SqlExperss
                     ' Network and Local_SqlExperss use numeric(18,0) for the identity key; the
@@ -142,6 +144,8 @@ Partial Public Class FrmUpdateDataBase
             _blnOK = _ClsDataBase._ExecuteDatabase(IIf(_Var_Type_DataBase = ClsGlobal._TypeDataBase.None, ClsGlobal._Current_DataBase, _Var_Type_DataBase), _strPath)
         End If
 
+        If _Var_Type_DataBase = ClsGlobal._TypeDataBase.None Then _Var_Type_DataBase = ClsGlobal._Current_DataBase
+
         '---------------CHACK TABLE
         _ClsDataBase._StrSql = "Select * From Tb98"
         _blnOK = _ClsDataBase._ExecuteDatabase(IIf(_Var_Type_DataBase = ClsGlobal._TypeDataBase.None, ClsGlobal._Current_DataBase, _Var_Type_DataBase), _strPath)
@@ -246,6 +250,8 @@ Partial Public Class FrmUpdateDataBase
             _ClsDataBase._StrSql = "Drop Table Tb99"
             _blnOK = _ClsDataBase._ExecuteDatabase(IIf(_Var_Type_DataBase = ClsGlobal._TypeDataBase.None, ClsGlobal._Current_DataBase, _Var_Type_DataBase), _strPath)
         End If
+
+        If _Var_Type_DataBase = ClsGlobal._TypeDataBase.None Then _Var_Type_DataBase = ClsGlobal._Current_DataBase
 
         '---------------CHACK TABLE
         _ClsDataBase._StrSql = "Select * From Tb99"
