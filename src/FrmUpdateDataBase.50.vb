@@ -5,7 +5,7 @@ Partial Public Class FrmUpdateDataBase
     ''' <summary>
     ''' If a select on Tb21 fails, the table is created. Otherwise its columns are brought into line
     ''' with the columns of c, and then duplicate and invalid rows are removed and empty values
-    ''' filled. Network and Local_SqlExperss, passed explicitly, use varbinary columns holding
+    ''' filled. Network and Local_SqlExperss use varbinary columns holding
     ''' EncryptByPassPhrase output; other types use typed columns. None means
     ''' ClsGlobal._Current_DataBase for every statement, and _strPath is passed to each call.
     ''' </summary>
@@ -21,10 +21,9 @@ Partial Public Class FrmUpdateDataBase
         ' created from scratch.
         Dim blMethod As Boolean = _ClsDataBase._ExecuteDatabase((IIf(_Var_Type_DataBase = ClsGlobal._TypeDataBase.None, _
                                                                      ClsGlobal._Current_DataBase, _Var_Type_DataBase)), _strPath)
-        ' The test uses the argument as passed, not the type resolved for the calls. A call with
-        ' None, the default, therefore always follows the Else branch with typed numeric and
-        ' nvarchar columns, even when ClsGlobal._Current_DataBase is Network. Only an explicit
-        ' Network or Local_SqlExperss argument reaches the encrypted varbinary layout.
+        ' A None argument is resolved to ClsGlobal._Current_DataBase first, so the branch below
+        ' follows the database actually in use.
+        If _Var_Type_DataBase = ClsGlobal._TypeDataBase.None Then _Var_Type_DataBase = ClsGlobal._Current_DataBase
         If _Var_Type_DataBase = ClsGlobal._TypeDataBase.Network _
         Or _Var_Type_DataBase = ClsGlobal._TypeDataBase.Local_SqlExperss Then
             If Not blMethod Then
@@ -216,8 +215,7 @@ Partial Public Class FrmUpdateDataBase
                                                                      ClsGlobal._Current_DataBase, _Var_Type_DataBase)), _strPath)
             Else
                 ' The catalogue query names the database as "misarele" followed by
-                ' ClsGlobal._CurrentMantaghe. It reads that database's schema whatever type and
-                ' path were passed, since _ReadData is called without them.
+                ' ClsGlobal._CurrentMantaghe.
                 _ClsDataBase._StrSql = "select COLUMN_NAME , DATA_TYPE from" & _
                                         "[misarele" & ClsGlobal._CurrentMantaghe & "].INFORMATION_SCHEMA.COLUMNS "
                 _ClsDataBase._StrSql &= " where TABLE_NAME ='Tb21'"
@@ -225,7 +223,7 @@ Partial Public Class FrmUpdateDataBase
                 ' key. It would always fail the varbinary test below.
                 _ClsDataBase._StrSql &= " and COLUMN_NAME <>'Col131'"
                 Dim _dtCheckDataType As New DataTable("Tb21")
-                _ClsDataBase._ReadData(_dtCheckDataType)
+                _ClsDataBase._ReadData(_dtCheckDataType, _Var_Type_DataBase, _strPath)
                 Dim _dv As New DataView
                 _dv.Table = _dtCheckDataType
                 ' Col131 aside, any column that is not varbinary means the table still has the
@@ -410,7 +408,7 @@ Partial Public Class FrmUpdateDataBase
                     ' function returns here, so the deletes and default fills further down are not
                     ' applied in this call. _dv.Table is the whole schema result, not only the
                     ' rows that pass the filter.
-                    Return _ClsDataBase._ExecuteDatabase(ClsGlobal._TypeDataBase.None) AndAlso _Modify_Table("Tb21", "Col131", _dv.Table, Nothing)
+                    Return _ClsDataBase._ExecuteDatabase(_Var_Type_DataBase, _strPath) AndAlso _Modify_Table("Tb21", "Col131", _dv.Table, Nothing, _Var_Type_DataBase, _strPath)
                 Else
                     ' This removes rows whose Col813 decrypts to text that isnumeric rejects. The
                     ' "is not NULL" test keeps rows with a null Col813; isnumeric of their null
@@ -580,8 +578,8 @@ Partial Public Class FrmUpdateDataBase
                                     _ClsDataBase._StrSql = "Delete from Tb21"
                                     _ClsDataBase._StrSql &= " where Col131 not in ( "
                                     _ClsDataBase._StrSql &= " Select Id_TbHokm From _Temp_Show"
-                                    _ClsDataBase._StrSql &= " where convert(nvarchar(MAX),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Col878))=Show"
-                                    _ClsDataBase._StrSql &= " and convert(nvarchar(MAX),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Col813))=ID_TbH580)"
+                                    _ClsDataBase._StrSql &= " where Col878=Show"
+                                    _ClsDataBase._StrSql &= " and Col813=ID_TbH580)"
                                     _ClsDataBase._StrSql &= " and convert(nvarchar(MAX),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Col878)) <1000 "
                                     _ClsDataBase._StrSql &= " and convert(nvarchar(MAX),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Col878)) is not null"
                                     blMethod = _ClsDataBase._ExecuteDatabase((IIf(_Var_Type_DataBase = ClsGlobal._TypeDataBase.None, _
@@ -640,7 +638,7 @@ Partial Public Class FrmUpdateDataBase
                             Dim dt As New DataTable("New")
                             _ClsDataBase._StrSql = " Select Col131 From Tb21"
                             _ClsDataBase._StrSql &= " where convert(nvarchar(MAX),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Col878)) is NULL  "
-                            _ClsDataBase._ReadData(dt)
+                            _ClsDataBase._ReadData(dt, _Var_Type_DataBase, _strPath)
                             For Each _Dr In dt.Rows
                                 _ClsDataBase._StrSql = "Declare @str nvarchar(max);"
                                 _ClsDataBase._StrSql &= "set @str='" & 10000 + ClsGlobal._CurrentMantaghe & "';"
@@ -868,7 +866,7 @@ Partial Public Class FrmUpdateDataBase
                                                                     ClsGlobal._Current_DataBase, _Var_Type_DataBase)), _strPath)
 
                     ' In this branch the argument is never Network or Local_SqlExperss. The add
-                    ' form is therefore always " Add Column ", including when None was passed.
+                    ' form is therefore always " Add Column ".
                     _ClsDataBase._StrSql = " Alter Table Tb21" & _
                                             IIf(blMethod, " alter Column ", _
                                                 IIf(_Var_Type_DataBase = ClsGlobal._TypeDataBase.Network Or _
@@ -1049,22 +1047,22 @@ Partial Public Class FrmUpdateDataBase
                         "TafavotTatbigh_J_1_B_Alef_T_12_1403", "TafavotTatbigh_J_1_B_Alef_T_12_1403_Hokm", "Year_Last_Fi_Tadil", "Year_Last_Fi_TafavotBandYe98", "FogholadeModiriat_BandZ", "FogholadeModiriat_BandZ_Hokm", "FogholadeShoghl_BandZ", "FogholadeShoghl_BandZ_Hokm", "BandZ"
                             _ClsDataBase._StrSql &= " numeric(18,0) null "
                         ' The alter text built so far is kept in strSql because _StrSql is reused
-                        ' for the update and the read below. The alter runs once inside this case.
-                        ' The text is then restored at the end of the case, so the common execute
-                        ' step after the Select Case runs it a second time.
+                        ' for the read and the update below. The alter runs once inside this case.
+                        ' At the end of the case _StrSql holds a select of the column, so the common
+                        ' execute step after the Select Case checks that the column now exists.
                         Case "Score"
                             Dim strSql As String = _ClsDataBase._StrSql
                             strSql &= " numeric(18,2) null "
                             Dim _dtScore As New DataTable("New")
+                            _ClsDataBase._StrSql = "Select Col131,Col849 From Tb21 where Col849 is not null "
+                            _ClsDataBase._ReadData(_dtScore, (IIf(_Var_Type_DataBase = ClsGlobal._TypeDataBase.None, _
+                                                                     ClsGlobal._Current_DataBase, _Var_Type_DataBase)), _strPath)
                             _ClsDataBase._StrSql = " Update Tb21 set "
                             ' The update has no where clause, so it sets Col849 to 0 on every row
                             ' before the column type changes to numeric(18,2).
                             _ClsDataBase._StrSql &= "Col849 = 0 "
                             blMethod = _ClsDataBase._ExecuteDatabase((IIf(_Var_Type_DataBase = ClsGlobal._TypeDataBase.None, _
                                                                           ClsGlobal._Current_DataBase, _Var_Type_DataBase)), _strPath)
-                            _ClsDataBase._StrSql = "Select Col131,Col849 From Tb21 where Col849 is null "
-                            _ClsDataBase._ReadData(_dtScore, (IIf(_Var_Type_DataBase = ClsGlobal._TypeDataBase.None, _
-                                                                     ClsGlobal._Current_DataBase, _Var_Type_DataBase)), _strPath)
                             _ClsDataBase._StrSql = strSql
                             blMethod = _ClsDataBase._ExecuteDatabase((IIf(_Var_Type_DataBase = ClsGlobal._TypeDataBase.None, _
                                                                           ClsGlobal._Current_DataBase, _Var_Type_DataBase)), _strPath)
@@ -1085,7 +1083,7 @@ Partial Public Class FrmUpdateDataBase
                                     End If
                                 Next
                             End If
-                            _ClsDataBase._StrSql = strSql
+                            _ClsDataBase._StrSql = "Select " & ClsHokm._AddColumns(c.Columns(i).ColumnName) & " From Tb21"
                         Case "Score_Aelemandi", "Score_Aelemandi_Hokm", "Score_FogholadeHemayatGhazai", "Score_FogholadeHemayatGhazai_Hokm", "Score_FogholadeIsarGari", "Score_FogholadeIsarGari_Hokm", _
                         "Score_FogholadeModiriat", "Score_FogholadeModiriat_Hokm", "Score_FogholAdeNeshanhaiDolai", "Score_FogholAdeNeshanhaiDolai_Hokm", "Score_FogholadeSakhtiKar", "Score_FogholadeSakhtiKar_Hokm", _
                         "Score_FogholadeShoghl", "Score_FogholadeShoghl_Hokm", "Score_KhGang", "Score_KhGang_Hokm", "Score_Olad", "Score_Olad_Hokm", "Score_FogholadeRotbeBandi", "Score_RotbeBandi_Hokm", _
@@ -1107,7 +1105,8 @@ Partial Public Class FrmUpdateDataBase
                         ' entirely, so its probe result stays in blMethod. If that probe failed,
                         ' the loop ends at that column.
                         If c.Columns(i).ColumnName.ToLower <> "Id_TbHokm".ToLower And (_Var_Type_DataBase <> ClsGlobal._TypeDataBase.Receive _
-                         Or (_Var_Type_DataBase = ClsGlobal._TypeDataBase.Receive And c.Columns(i).ColumnName.ToLower <> "ID_TbHokm_Transfer".ToLower)) Then
+                         Or (_Var_Type_DataBase = ClsGlobal._TypeDataBase.Receive And c.Columns(i).ColumnName.ToLower <> "ID_TbHokm_Transfer".ToLower)) _
+                         And Not (blMethod And _Var_Type_DataBase = ClsGlobal._TypeDataBase.Send And c.Columns(i).ColumnName.ToLower = "ID_TbHokm_Transfer".ToLower) Then
                             blMethod = _ClsDataBase._ExecuteDatabase((IIf(_Var_Type_DataBase = ClsGlobal._TypeDataBase.None, _
                                                                           ClsGlobal._Current_DataBase, _Var_Type_DataBase)), _strPath)
                         ElseIf blMethod = False And c.Columns(i).ColumnName.ToLower = "Id_TbHokm".ToLower Then
@@ -1398,7 +1397,7 @@ Partial Public Class FrmUpdateDataBase
                             ' This deletes the other rows of the same Col813 and Col878 pair,
                             ' keeping only the row with the highest Col131.
                             _ClsDataBase._StrSql &= " where Col131<>" & r(0)
-                            _ClsDataBase._StrSql &= " and Col813=" & r(1)
+                            _ClsDataBase._StrSql &= IIf(IsDBNull(r(1)), " and Col813 is null", " and Col813=" & r(1))
                             _ClsDataBase._StrSql &= " and Col878=" & r(2)
                             blMethod = _ClsDataBase._ExecuteDatabase((IIf(_Var_Type_DataBase = ClsGlobal._TypeDataBase.None, _
                                                                          ClsGlobal._Current_DataBase, _Var_Type_DataBase)), _strPath)
