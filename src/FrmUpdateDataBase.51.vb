@@ -14,6 +14,7 @@ Partial Public Class FrmUpdateDataBase
         Dim _classTbHdrReport As New ClsTbHdrReport()
         Dim _DataBase As New ClsDataBase()
         Dim _Count_Column As Integer
+        If _Var_Type_DataBase = ClsGlobal._TypeDataBase.None Then _Var_Type_DataBase = ClsGlobal._Current_DataBase
         ' For these version and region pairs the header table is dropped so the steps below
         ' rebuild it. The drop's result is not used, because the existence probe below overwrites
         ' _Blam.
@@ -46,11 +47,10 @@ Partial Public Class FrmUpdateDataBase
             ' On the create path the column loop is skipped and the method returns the create
             ' result.
             _DataBase._StrSql = " create Table Tb65 ( "
-            ' This tests the parameter, not the resolved current database.
             Select Case _Var_Type_DataBase
                 Case ClsGlobal._TypeDataBase.Network, ClsGlobal._TypeDataBase.Local_SqlExperss
                     _DataBase._StrSql &= "Col727 numeric(18,0) identity(1,1) primary key,"
-                Case ClsGlobal._TypeDataBase.Local
+                Case ClsGlobal._TypeDataBase.Local, ClsGlobal._TypeDataBase.Transfer
                     _DataBase._StrSql &= "Col727 bigint identity(1,1) primary key,"
             End Select
             _DataBase._StrSql &= "Col724 nvarchar(4000) null,"
@@ -67,8 +67,8 @@ Partial Public Class FrmUpdateDataBase
                 ' present column or add for a missing one.
                 _DataBase._StrSql = "Select " & ClsTbHdrReport._AddColumns(_classTbHdrReport.Columns(_Count_Column).ColumnName) & " From Tb65"
                 _Blam = _DataBase._ExecuteDatabase(IIf(_Var_Type_DataBase = ClsGlobal._TypeDataBase.None, ClsGlobal._Current_DataBase, _Var_Type_DataBase), _strPath, False)
-                ' Network and Local_SqlExperss use the SQL Server form "Add". Every other type,
-                ' including None, gets "Add Column".
+                ' Network and Local_SqlExperss use the SQL Server form "Add". Every other type
+                ' gets "Add Column".
                 _DataBase._StrSql = " Alter Table Tb65" & IIf(_Blam = True, " alter Column ", IIf(_Var_Type_DataBase = ClsGlobal._TypeDataBase.Network Or _Var_Type_DataBase = ClsGlobal._TypeDataBase.Local_SqlExperss, " Add ", " Add Column ")) & ClsTbHdrReport._AddColumns(_classTbHdrReport.Columns(_Count_Column).ColumnName)
                 ' A name not listed here gets no type, so the statement is sent without one.
                 Select Case _classTbHdrReport.Columns(_Count_Column).ColumnName
@@ -76,7 +76,7 @@ Partial Public Class FrmUpdateDataBase
                         Select Case _Var_Type_DataBase
                             Case ClsGlobal._TypeDataBase.Network, ClsGlobal._TypeDataBase.Local_SqlExperss
                                 _DataBase._StrSql &= " numeric(18,0) identity(1,1) primary key "
-                            Case ClsGlobal._TypeDataBase.Local
+                            Case ClsGlobal._TypeDataBase.Local, ClsGlobal._TypeDataBase.Transfer
                                 _DataBase._StrSql &= " bigint identity(1,1) primary key "
                         End Select
                     Case "NameReport"
@@ -113,6 +113,7 @@ Partial Public Class FrmUpdateDataBase
         Dim _classTbTablesReportData As New ClsTbTablesReportData()
         Dim _DataBase As New ClsDataBase()
         Dim _Count_Column As Integer
+        If _Var_Type_DataBase = ClsGlobal._TypeDataBase.None Then _Var_Type_DataBase = ClsGlobal._Current_DataBase
         _DataBase._StrSql = "Select * From Tb66"
         _Blam = _DataBase._ExecuteDatabase(IIf(_Var_Type_DataBase = ClsGlobal._TypeDataBase.None, ClsGlobal._Current_DataBase, _Var_Type_DataBase), _strPath, False)
         If _Blam = False Then
@@ -181,6 +182,7 @@ Partial Public Class FrmUpdateDataBase
         Dim _classTbColumnsReportData As New ClsTbColumnsReportData()
         Dim _DataBase As New ClsDataBase()
         Dim _Count_Column As Integer
+        If _Var_Type_DataBase = ClsGlobal._TypeDataBase.None Then _Var_Type_DataBase = ClsGlobal._Current_DataBase
         _DataBase._StrSql = "Select * From Tb67"
         _Blam = _DataBase._ExecuteDatabase(IIf(_Var_Type_DataBase = ClsGlobal._TypeDataBase.None, ClsGlobal._Current_DataBase, _Var_Type_DataBase), _strPath, False)
         If _Blam = False Then
@@ -240,6 +242,7 @@ Partial Public Class FrmUpdateDataBase
         Dim _classTbIfReportData As New ClsTbIfReportData()
         Dim _DataBase As New ClsDataBase()
         Dim _Count_Column As Integer
+        If _Var_Type_DataBase = ClsGlobal._TypeDataBase.None Then _Var_Type_DataBase = ClsGlobal._Current_DataBase
         _DataBase._StrSql = "Select * From Tb68"
         _Blam = _DataBase._ExecuteDatabase(IIf(_Var_Type_DataBase = ClsGlobal._TypeDataBase.None, ClsGlobal._Current_DataBase, _Var_Type_DataBase), _strPath, False)
         If _Blam = False Then
