@@ -11,6 +11,7 @@ Partial Public Class FrmUpdateDataBase
     Public Function _Alter_ClsTbSakhtiKar(Optional ByVal _Var_Type_DataBase As ClsGlobal._TypeDataBase = ClsGlobal._TypeDataBase.None, Optional ByVal _strPath As String = "") As Boolean
         Dim _Result As Boolean
         Dim _TbSchema As New ClsTbSakhtikarData
+        If _Var_Type_DataBase = _TypeDataBase.None Then _Var_Type_DataBase = CType(_Current_DataBase, _TypeDataBase)
         Dim _Data As New ClsDataBase
         ' A failing select is taken to mean the table is missing, so the whole table is created in
         ' one statement. Otherwise each column is checked in turn.
@@ -81,11 +82,12 @@ Partial Public Class FrmUpdateDataBase
     Public Function _Alter_ClsTbUserPermission(Optional ByVal _Var_Type_DataBase As ClsGlobal._TypeDataBase = ClsGlobal._TypeDataBase.None, Optional ByVal _strPath As String = "") As Boolean
         Dim _Result As Boolean
         Dim _TbSchema As New ClsTbUserPermissionData
+        If _Var_Type_DataBase = _TypeDataBase.None Then _Var_Type_DataBase = CType(_Current_DataBase, _TypeDataBase)
         Dim _Data As New ClsDataBase
         _Data._StrSql = "Select * From Tb19"
         _Result = _Data._ExecuteDatabase(CType(IIf(_Var_Type_DataBase = _TypeDataBase.None, _Current_DataBase, _Var_Type_DataBase), _TypeDataBase), _strPath, False)
-        ' The choice between binary and numeric columns is made from the passed type only, not
-        ' from the fallback to _Current_DataBase.
+        ' The choice between binary and numeric columns is made from the passed type, or from
+        ' _Current_DataBase when None was passed.
         If _Var_Type_DataBase = _TypeDataBase.Network Or _Var_Type_DataBase = _TypeDataBase.Local_SqlExperss Then
             If _Result = False Then
                 _Data._StrSql = " create Table Tb19 ( "
@@ -109,7 +111,7 @@ Partial Public Class FrmUpdateDataBase
                 _Data._StrSql &= " where TABLE_NAME ='Tb19'"
                 _Data._StrSql &= " and COLUMN_NAME <>'Col101'"
                 Dim _TempTable As New DataTable("Tb19")
-                _Data._ReadData(_TempTable, _TypeDataBase.None, "", False)
+                _Data._ReadData(_TempTable, _Var_Type_DataBase, _strPath, False)
                 Dim _TempView As New DataView
                 _TempView.Table = _TempTable
                 ' Any data column that is not varbinary marks an older table that must be rebuilt
@@ -124,7 +126,7 @@ Partial Public Class FrmUpdateDataBase
                     _Data._StrSql &= "Col105 numeric(18,0) null   )"
                     ' AndAlso runs _Modify_Table only if Temp_Tb19 was created. The method returns
                     ' here, so the per-column loop below is skipped for a rebuilt table.
-                    Return _Data._ExecuteDatabase(_TypeDataBase.None, "", False) AndAlso _Modify_Table("Tb19", "Col101", _TempView.Table, Nothing)
+                    Return _Data._ExecuteDatabase(_Var_Type_DataBase, _strPath, False) AndAlso _Modify_Table("Tb19", "Col101", _TempView.Table, Nothing, _Var_Type_DataBase, _strPath)
                 End If
                 Dim I As Integer = 0
                 While I < _TbSchema.Columns.Count And _Result = True
@@ -215,7 +217,7 @@ Partial Public Class FrmUpdateDataBase
     Public Function _Update_Ahkam_Recived(Optional ByVal _Var_Type_DataBase As ClsGlobal._TypeDataBase = ClsGlobal._TypeDataBase.None, Optional ByVal _strPath As String = "") As Boolean
         Dim _Result As Boolean = True
         Dim _DeleteAll As New ClsTbInputHeaderAllHokmAccess
-        If _DeleteAll._Delete_Item(New ClsTbInputHeaderAllHokmData.InfoTable, _TypeDataBase.None, "") = False Then
+        If _DeleteAll._Delete_Item(New ClsTbInputHeaderAllHokmData.InfoTable, _Var_Type_DataBase, _strPath) = False Then
             _Result = False
         End If
         Dim _Del As New ClsTbItemHokmBazneshastegiTempAccess
@@ -225,7 +227,7 @@ Partial Public Class FrmUpdateDataBase
         Dim _tem As New ClsTbInputHeaderAllHokmAccess
         ' Searching after the delete means the dialog only appears when header rows survived the
         ' delete.
-        Dim _Dt As ClsTbInputHeaderAllHokmData = _tem._Search(New ClsTbInputHeaderAllHokmData.InfoTable, _TypeDataBase.None, "")
+        Dim _Dt As ClsTbInputHeaderAllHokmData = _tem._Search(New ClsTbInputHeaderAllHokmData.InfoTable, _Var_Type_DataBase, _strPath)
         If _Dt.Rows.Count <> 0 Then
             Dim _FrmPrepaeAhkam As New FrmPrepaeAhkam
             ' The row count is shown as the number of raw rows to prepare.
