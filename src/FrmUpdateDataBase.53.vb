@@ -19,8 +19,8 @@ Partial Public Class FrmUpdateDataBase
         _GetBl = _DataBase._ExecuteDatabase(IIf(_Var_Type_DataBase = ClsGlobal._TypeDataBase.None, ClsGlobal._Current_DataBase, _Var_Type_DataBase), _strPath, False)
         ' Only Network and Local_SqlExperss store every column except Col744 as varbinary(max),
         ' encrypted with EncryptByPassPhrase. Every other kind keeps plain numeric and nvarchar
-        ' columns. The test uses the argument itself, so a call with None takes the plain path
-        ' whatever ClsGlobal._Current_DataBase is.
+        ' columns. A None argument is resolved to ClsGlobal._Current_DataBase first.
+        If _Var_Type_DataBase = ClsGlobal._TypeDataBase.None Then _Var_Type_DataBase = ClsGlobal._Current_DataBase
         If _Var_Type_DataBase = ClsGlobal._TypeDataBase.Network Or _Var_Type_DataBase = ClsGlobal._TypeDataBase.Local_SqlExperss Then
             If Not _GetBl Then
                 ' Creating the table on a server kind sets every column except Col744 to
@@ -120,12 +120,11 @@ Partial Public Class FrmUpdateDataBase
             Else
                 Dim _Dt As New DataTable("Tb69")
                 ' Columns are read from the INFORMATION_SCHEMA of the database whose name is
-                ' "misarele" followed by ClsGlobal._CurrentMantaghe, using the default
-                ' connection.
+                ' "misarele" followed by ClsGlobal._CurrentMantaghe.
                 _DataBase._StrSql = "select COLUMN_NAME , DATA_TYPE from[misarele" & CStr(ClsGlobal._CurrentMantaghe) & "].INFORMATION_SCHEMA.COLUMNS "
                 _DataBase._StrSql &= " where TABLE_NAME ='Tb69'"
                 _DataBase._StrSql &= " and COLUMN_NAME <>'Col744'"
-                _DataBase._ReadData(_Dt, ClsGlobal._TypeDataBase.None, "", False)
+                _DataBase._ReadData(_Dt, _Var_Type_DataBase, _strPath, False)
                 Dim _Dv As New DataView
                 _Dv.Table = _Dt
                 ' Col744 is left out of the query above, so any row here means some other column
@@ -221,7 +220,7 @@ Partial Public Class FrmUpdateDataBase
                     ' not run on this call. _Modify_Table runs only if creating Temp_Tb69
                     ' succeeded. Both statements use the default connection (None, empty path),
                     ' not the kind and path passed in.
-                    Return _DataBase._ExecuteDatabase(ClsGlobal._TypeDataBase.None, "", False) AndAlso _Modify_Table("Tb69", "Col744", _Dv.Table, Nothing)
+                    Return _DataBase._ExecuteDatabase(_Var_Type_DataBase, _strPath, False) AndAlso _Modify_Table("Tb69", "Col744", _Dv.Table, Nothing, _Var_Type_DataBase, _strPath)
                 End If
                 Dim _Int As Integer = 0
                 ' The loop stops at the first column whose statement fails, because _GetBl is part
@@ -531,7 +530,7 @@ Partial Public Class FrmUpdateDataBase
                         Case "GradeRotbe", "Rank", "Rank_Hokm"
                             _DataBase._StrSql &= " numeric(2,0) null  "
                     End Select
-                    If _Cls.Columns(_Int).ColumnName.ToLower <> "ID_TbH580".ToLower And ((_Var_Type_DataBase <> ClsGlobal._TypeDataBase.Receive) Or (_Var_Type_DataBase = ClsGlobal._TypeDataBase.Receive And _Cls.Columns(_Int).ColumnName.ToLower <> "ID_TbH580_Transfer".ToLower)) Then
+                    If _Cls.Columns(_Int).ColumnName.ToLower <> "ID_TbH580".ToLower And ((_Var_Type_DataBase <> ClsGlobal._TypeDataBase.Receive) Or (_Var_Type_DataBase = ClsGlobal._TypeDataBase.Receive And _Cls.Columns(_Int).ColumnName.ToLower <> "ID_TbH580_Transfer".ToLower)) And Not (_GetBl And _Var_Type_DataBase = ClsGlobal._TypeDataBase.Send And _Cls.Columns(_Int).ColumnName.ToLower = "ID_TbH580_Transfer".ToLower) Then
                         _GetBl = _DataBase._ExecuteDatabase(IIf(_Var_Type_DataBase = ClsGlobal._TypeDataBase.None, ClsGlobal._Current_DataBase, _Var_Type_DataBase), _strPath, False)
                         If Not _GetBl Then
                             MsgBox("بروز رسانی ساختار در جدول یوزر مشکل دارد")
@@ -563,7 +562,7 @@ Partial Public Class FrmUpdateDataBase
                 _DataBase._StrSql &= " or convert(nvarchar(MAX),DecryptByPassPhrase('" & ClsDataBase._Keys & "',tab.Col798))='0' "
                 _DataBase._StrSql &= " or convert(nvarchar(MAX),DecryptByPassPhrase('" & ClsDataBase._Keys & "',tab.Col798))='" & 6 & "'"
                 _DataBase._StrSql &= " or convert(nvarchar(MAX),DecryptByPassPhrase('" & ClsDataBase._Keys & "',tab.Col798))='" & 5 & "' )"
-                _DataBase._StrSql &= " and convert(nvarchar(MAX),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Tab.Col746))=Col746 )"
+                _DataBase._StrSql &= " and convert(nvarchar(MAX),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Tab.Col746))=convert(nvarchar(MAX),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Tb69.Col746)) )"
                 _DataBase._StrSql &= " and ( convert(nvarchar(MAX),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Col798)) is null "
                 _DataBase._StrSql &= " or convert(nvarchar(MAX),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Col798))='0' "
                 _DataBase._StrSql &= " or convert(nvarchar(MAX),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Col798))='" & 6 & "'"
@@ -683,7 +682,7 @@ Partial Public Class FrmUpdateDataBase
                 End If
                 _DataBase._StrSql = "Declare @str nvarchar(max);"
                 _DataBase._StrSql &= "set @str='1';"
-                _DataBase._StrSql = " Update Tb69 Set Col825 = EncryptByPassPhrase('" & ClsDataBase._Keys & "',@str)"
+                _DataBase._StrSql &= " Update Tb69 Set Col825 = EncryptByPassPhrase('" & ClsDataBase._Keys & "',@str)"
                 _DataBase._StrSql &= " where convert(nvarchar(MAX),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Col825)) = 0"
                 _DataBase._StrSql &= " and convert(nvarchar(MAX),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Col798)) = " & 1
                 _GetBl = IIf(_GetBl, _DataBase._ExecuteDatabase(IIf(_Var_Type_DataBase = ClsGlobal._TypeDataBase.None, ClsGlobal._Current_DataBase, _Var_Type_DataBase), _strPath, False), _GetBl)
@@ -697,17 +696,16 @@ Partial Public Class FrmUpdateDataBase
                 ' are never deleted.
                 _DataBase._StrSql = " Select Max( Col744) as ID_TbH580,"
                 _DataBase._StrSql &= "Col746 as ID_TbPrs,"
-                _DataBase._StrSql &= "Col798 as Status_TbH580"
+                _DataBase._StrSql &= "Max(Col798) as Status_TbH580"
                 _DataBase._StrSql &= " From Tb69"
-                ' Rows are grouped by both Col746 and Col798, so one row per pair survives. A
-                ' Col746 value with rows at Col798 = 0 and Col798 = 5 keeps the newest row of
-                ' each, and both end up as 5 after the update at 630.
-                _DataBase._StrSql &= " Group by Col746,Col798"
-                _DataBase._StrSql &= " having "
+                ' Rows are grouped by Col746 alone, so one row per Col746 value survives across
+                ' the whole status set, and it ends up as 5 after the update below.
+                _DataBase._StrSql &= " where "
                 _DataBase._StrSql &= "(Col798 is null "
                 _DataBase._StrSql &= " or Col798 = 0 "
                 _DataBase._StrSql &= " or Col798 = " & 6
                 _DataBase._StrSql &= " or Col798 = " & 5 & " )"
+                _DataBase._StrSql &= " Group by Col746"
                 _DataBase._ReadData(_Dt, IIf(_Var_Type_DataBase = ClsGlobal._TypeDataBase.None, ClsGlobal._Current_DataBase, _Var_Type_DataBase), _strPath, False)
                 ' The list opens and closes with 0 so the IN list is never empty and every id has
                 ' a leading comma. With ids 12 and 40 it reads "not in ( 0 ,12,40,0 )", and with
@@ -737,7 +735,7 @@ Partial Public Class FrmUpdateDataBase
                 _DataBase._StrSql &= " or Col798 = " & 5
                 _GetBl = _DataBase._ExecuteDatabase(IIf(_Var_Type_DataBase = ClsGlobal._TypeDataBase.None, ClsGlobal._Current_DataBase, _Var_Type_DataBase), _strPath, False)
                 _DataBase._StrSql = " Update Tb69 Set Col760 = NULL "
-                _DataBase._StrSql &= " where Col760 = '' or Col760=0"
+                _DataBase._StrSql &= " where Col760 = '' or Col760='0'"
                 _GetBl = _DataBase._ExecuteDatabase(IIf(_Var_Type_DataBase = ClsGlobal._TypeDataBase.None, ClsGlobal._Current_DataBase, _Var_Type_DataBase), _strPath, False)
             End If
             ' The plain-column date clean-up runs for every non-server kind after the status and
@@ -795,9 +793,11 @@ Partial Public Class FrmUpdateDataBase
                                     _StrEjra &= IIf(CInt(_Rowcmb("dtEjra").ToString.Substring(4, 2)) < 10, "0" & CInt(_Rowcmb("dtEjra").ToString.Substring(4, 2)).ToString, _Rowcmb("dtEjra").ToString.Substring(4, 2))
                                 End If
                             Else
-                                _StrEjra = _Rowcmb("dtEjra").ToString.Split(ClsGlobal._Dt_Seplator)(0) & ClsGlobal._Dt_Seplator
-                                _StrEjra &= IIf(CInt(_Rowcmb("dtEjra").ToString.Split(ClsGlobal._Dt_Seplator)(1)) < 10, "0" & CInt(_Rowcmb("dtEjra").ToString.Split(ClsGlobal._Dt_Seplator)(1)).ToString, _Rowcmb("dtEjra").ToString.Split(ClsGlobal._Dt_Seplator)(1)) & ClsGlobal._Dt_Seplator
-                                _StrEjra &= IIf(CInt(_Rowcmb("dtEjra").ToString.Split(ClsGlobal._Dt_Seplator)(2)) < 10, "0" & CInt(_Rowcmb("dtEjra").ToString.Split(ClsGlobal._Dt_Seplator)(2)).ToString, _Rowcmb("dtEjra").ToString.Split(ClsGlobal._Dt_Seplator)(2))
+                                If _Rowcmb("dtEjra") <> "13  /  /" Then
+                                    _StrEjra = _Rowcmb("dtEjra").ToString.Split(ClsGlobal._Dt_Seplator)(0) & ClsGlobal._Dt_Seplator
+                                    _StrEjra &= IIf(CInt(_Rowcmb("dtEjra").ToString.Split(ClsGlobal._Dt_Seplator)(1)) < 10, "0" & CInt(_Rowcmb("dtEjra").ToString.Split(ClsGlobal._Dt_Seplator)(1)).ToString, _Rowcmb("dtEjra").ToString.Split(ClsGlobal._Dt_Seplator)(1)) & ClsGlobal._Dt_Seplator
+                                    _StrEjra &= IIf(CInt(_Rowcmb("dtEjra").ToString.Split(ClsGlobal._Dt_Seplator)(2)) < 10, "0" & CInt(_Rowcmb("dtEjra").ToString.Split(ClsGlobal._Dt_Seplator)(2)).ToString, _Rowcmb("dtEjra").ToString.Split(ClsGlobal._Dt_Seplator)(2))
+                                End If
                             End If
                         End If
                         _DataBase._StrSql = " Update Tb69 Set Col769 = '" & _StrEjra.Replace("'", "''") & "' "
@@ -808,8 +808,8 @@ Partial Public Class FrmUpdateDataBase
             End If
         End If
         ' Decrypting data that was not encrypted with this pass phrase gives NULL. So rows whose
-        ' Col839 and Col746 do not decrypt are treated as still holding plain values, and every
-        ' column is rewritten as its own encrypted value.
+        ' Col839 and Col746 do not decrypt, and are not both NULL, are treated as still holding
+        ' plain values, and every column is rewritten as its own encrypted value.
         If _GetBl Then
             _DataBase._StrSql = " Update Tb69 set "
             ' Col854 is copied as it is and not encrypted, and Col744 is the join key, so neither
@@ -898,10 +898,11 @@ Partial Public Class FrmUpdateDataBase
                 _DataBase._StrSql &= " convert(nvarchar(4000),DecryptByPassPhrase('" & ClsDataBase._Keys & "',TbTemp.Col839)) is null "
                 _DataBase._StrSql &= " and "
                 _DataBase._StrSql &= " convert(nvarchar(4000),DecryptByPassPhrase('" & ClsDataBase._Keys & "',TbTemp.Col746)) is null "
+                _DataBase._StrSql &= " and (TbTemp.Col839 is not null or TbTemp.Col746 is not null) "
                 _GetBl = _DataBase._ExecuteDatabase(IIf(_Var_Type_DataBase = ClsGlobal._TypeDataBase.None, ClsGlobal._Current_DataBase, _Var_Type_DataBase), _strPath, False)
             End If
         End If
-        If (_Var_Type_DataBase = ClsGlobal._TypeDataBase.Network Or _Var_Type_DataBase = ClsGlobal._TypeDataBase.Local_SqlExperss) AndAlso (_Var_Type_DataBase <> ClsGlobal._TypeDataBase.Network And _Var_Type_DataBase <> ClsGlobal._TypeDataBase.Local_SqlExperss) Then
+        If _Var_Type_DataBase <> ClsGlobal._TypeDataBase.Network And _Var_Type_DataBase <> ClsGlobal._TypeDataBase.Local_SqlExperss Then
             _DataBase._StrSql = " Update Tb69 Set Col825 = 1"
             _DataBase._StrSql &= " where Col825 = 0"
             _DataBase._StrSql &= " and Col798 = " & 1
