@@ -14,9 +14,11 @@ Partial Public Class FrmUpdateDataBase
             _Bl_Flag = _Alter_ClsHokm(IIf(_Var_Type_DataBase = _TypeDataBase.None, _Current_DataBase, _Var_Type_DataBase), _strPath)
         Else
             _Bl_Flag = _Alter_ClsHokm(IIf(_Var_Type_DataBase = _TypeDataBase.None, _Current_DataBase, _Var_Type_DataBase), _strPath)
-            ' This tests the argument as passed, not the resolved database type. A None argument
-            ' therefore takes the plain update at the Else branch, even when the current database
-            ' is SQL Server.
+            ' A None argument is resolved to the current database type first, so the test below
+            ' follows the database actually in use.
+            If _Var_Type_DataBase = _TypeDataBase.None Then
+                _Var_Type_DataBase = _Current_DataBase
+            End If
             If _Var_Type_DataBase = _TypeDataBase.Network Or _Var_Type_DataBase = _TypeDataBase.Local_SqlExperss Then
                 _Co_DataBase._StrSql = "Declare @str nvarchar(max);"
                 _Co_DataBase._StrSql &= "set @str='1';"
@@ -35,7 +37,7 @@ Partial Public Class FrmUpdateDataBase
                     _Co_DataBase._StrSql = "Select Col131,Col723 from Tb21"
                     _Co_DataBase._StrSql &= " where Col723 IS NULL "
 
-                    _Co_DataBase._ReadData(Tb_flag)
+                    _Co_DataBase._ReadData(Tb_flag, _Var_Type_DataBase, _strPath)
                     ' Each pass re-reads the rows still NULL. The loop ends when none remain or
                     ' when a batch fails. With 250 NULL rows the batches are 100, 100 and 50, and
                     ' a fourth read returns 0. The result is that of the last batch.
@@ -47,10 +49,10 @@ Partial Public Class FrmUpdateDataBase
                         ' rows, one batch can mark more than 100 rows.
                         _Co_DataBase._StrSql &= " and Col131 in ( Select Top(" & _Int_LimitCount & ")Col131 from  Tb21"
                         _Co_DataBase._StrSql &= " where Col723 IS NULL )"
-                        _Bl_Flag = _Co_DataBase._ExecuteDatabase()
+                        _Bl_Flag = _Co_DataBase._ExecuteDatabase(_Var_Type_DataBase, _strPath)
                         _Co_DataBase._StrSql = "Select Col131,Col723 from Tb21"
                         _Co_DataBase._StrSql &= " where Col723 IS NULL "
-                        _Co_DataBase._ReadData(Tb_flag)
+                        _Co_DataBase._ReadData(Tb_flag, _Var_Type_DataBase, _strPath)
                     End While
                 End If
 
@@ -101,7 +103,7 @@ Partial Public Class FrmUpdateDataBase
                 _Co_DataBase._StrSql &= " and COLUMN_NAME <>'Col86'"
 
                 Dim _Tb_Columns As New DataTable("Tb17")
-                _Co_DataBase._ReadData(_Tb_Columns)
+                _Co_DataBase._ReadData(_Tb_Columns, _Var_Type_DataBase, _strPath)
                 Dim _dv As New DataView
                 _dv.Table = _Tb_Columns
                 _dv.RowFilter = "DATA_TYPE<>'varbinary'"
@@ -121,7 +123,7 @@ Partial Public Class FrmUpdateDataBase
                     _Co_DataBase._StrSql &= "Col93 numeric(18,0)null )"
                     ' AndAlso runs _Modify_Table only after Temp_Tb17 was created. If Temp_Tb17
                     ' already exists, the create fails and the method returns False.
-                    Return _Co_DataBase._ExecuteDatabase() AndAlso _Modify_Table("Tb17", "Col86", _dv.Table)
+                    Return _Co_DataBase._ExecuteDatabase(_Var_Type_DataBase, _strPath) AndAlso _Modify_Table("Tb17", "Col86", _dv.Table, Nothing, _Var_Type_DataBase, _strPath)
                 End If
                 Dim i As Int32 = 0
                 While i < _Co_TbUserdata.Columns.Count And (_Bl_Flag)
