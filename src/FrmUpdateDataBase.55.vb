@@ -55,7 +55,7 @@ Partial Public Class FrmUpdateDataBase
                             _Info._Id_TbPara = IIf(IsDBNull(_DtPar.Rows(0)!Id_TbPara), -1, _DtPar.Rows(0)!Id_TbPara)
 
                             Dim Db1 As New ClsParameterAccess
-                            If Db1._Update(_Info, ClsGlobal._TypeDataBase.Parameter, "") = False Then
+                            If Db1._Insert(_Info, ClsGlobal._TypeDataBase.Parameter, "") = -1 Then
                                 MsgBox("خطا در ثبت اطلاعات نگارش", MsgBoxStyle.Critical, "")
                             End If
                         ElseIf _DtPar.Rows.Count = 0 Then
@@ -91,7 +91,7 @@ Partial Public Class FrmUpdateDataBase
                         _Info._Id_TbPara = IIf(IsDBNull(_DtPar.Rows(0)!Id_TbPara), -1, _DtPar.Rows(0)!Id_TbPara)
 
                         Dim Db1 As New ClsParameterAccess
-                        If Db1._Update(_Info, ClsGlobal._TypeDataBase.None, "") = False Then
+                        If Db1._Insert(_Info, ClsGlobal._TypeDataBase.None, "") = -1 Then
                             MsgBox("خطا در ثبت اطلاعات نگارش", MsgBoxStyle.Critical, "")
                         End If
                     ElseIf _DtPar.Rows.Count = 0 Then
@@ -114,6 +114,10 @@ Partial Public Class FrmUpdateDataBase
             Else
                 DialogResult = Windows.Forms.DialogResult.Retry
             End If
+            Close()
+        Else
+            MsgBox("لغو عملیات به علت خطای نرم افزار" & vbCrLf & e.Error.Message, MsgBoxStyle.Critical, "هشدار")
+            DialogResult = Windows.Forms.DialogResult.Cancel
             Close()
         End If
     End Sub
