@@ -8,8 +8,7 @@ Partial Public Class FrmUpdateDataBase
     ''' <summary>
     ''' Creates table Tb104 when it is missing. Otherwise it brings each column of ClsTbXProvData
     ''' into line with the table, and returns whether the last statement succeeded. With None,
-    ''' statements run against ClsGlobal._Current_DataBase, while the column types below follow the
-    ''' parameter itself.
+    ''' statements and the column types below follow ClsGlobal._Current_DataBase.
     ''' </summary>
     Public Function _Alter_ClsTbXProvData(Optional ByVal _Var_Type_DataBase As ClsGlobal._TypeDataBase = ClsGlobal._TypeDataBase.None, _
                                           Optional ByVal _strPath As String = "") As Boolean
@@ -25,6 +24,10 @@ Partial Public Class FrmUpdateDataBase
             _ClsDataBase._StrSql = "Drop Table Tb104"
             Result = _ClsDataBase._ExecuteDatabase(IIf(_Var_Type_DataBase = ClsGlobal._TypeDataBase.None, _
                                                        ClsGlobal._Current_DataBase, _Var_Type_DataBase), _strPath)
+        End If
+
+        If _Var_Type_DataBase = ClsGlobal._TypeDataBase.None Then
+            _Var_Type_DataBase = ClsGlobal._Current_DataBase
         End If
 
 
@@ -181,6 +184,9 @@ Partial Public Class FrmUpdateDataBase
                                                        ClsGlobal._Current_DataBase, _Var_Type_DataBase), _strPath)
         End If
 
+        If _Var_Type_DataBase = ClsGlobal._TypeDataBase.None Then
+            _Var_Type_DataBase = ClsGlobal._Current_DataBase
+        End If
 
         _ClsDataBase._StrSql = "Select * From Tb103"
         Result = _ClsDataBase._ExecuteDatabase(IIf(_Var_Type_DataBase = ClsGlobal._TypeDataBase.None, _
@@ -310,6 +316,9 @@ Partial Public Class FrmUpdateDataBase
                                                        ClsGlobal._Current_DataBase, _Var_Type_DataBase), _strPath)
         End If
 
+        If _Var_Type_DataBase = ClsGlobal._TypeDataBase.None Then
+            _Var_Type_DataBase = ClsGlobal._Current_DataBase
+        End If
 
         _ClsDataBase._StrSql = "Select * From Tb105"
         Result = _ClsDataBase._ExecuteDatabase(IIf(_Var_Type_DataBase = ClsGlobal._TypeDataBase.None, _
