@@ -20,13 +20,14 @@ Partial Public Class FrmUpdateDataBase
             _ClsDataBase._StrSql = "Drop Table Tb106"
             _ChkAlter = _ClsDataBase._ExecuteDatabase(IIf(_Var_Type_DataBase = _TypeDataBase.None, _Current_DataBase, _Var_Type_DataBase), _strPath)
         End If
+        ' A None argument is resolved to _Current_DataBase before the kind is chosen.
+        If _Var_Type_DataBase = _TypeDataBase.None Then _Var_Type_DataBase = _Current_DataBase
         ' This Select works as an existence probe. If it fails, the table is treated as missing
         ' and is created.
         _ClsDataBase._StrSql = "Select * From Tb106"
         _ChkAlter = _ClsDataBase._ExecuteDatabase(IIf(_Var_Type_DataBase = _TypeDataBase.None, _Current_DataBase, _Var_Type_DataBase), _strPath)
         If _ChkAlter = False Then
             _ClsDataBase._StrSql = " create Table Tb106 ( "
-            ' A None argument matches neither case, so no key column text is added for it.
             Select Case _Var_Type_DataBase
                 Case _TypeDataBase.Network, _TypeDataBase.Local_SqlExperss
                     ' Server kinds get a numeric(18,0) key and the other kinds get bigint. The
@@ -137,6 +138,7 @@ Partial Public Class FrmUpdateDataBase
             _ClsDataBase._StrSql = "Drop Table Tb107"
             _ChkAlter = _ClsDataBase._ExecuteDatabase(IIf(_Var_Type_DataBase = _TypeDataBase.None, _Current_DataBase, _Var_Type_DataBase), _strPath)
         End If
+        If _Var_Type_DataBase = _TypeDataBase.None Then _Var_Type_DataBase = _Current_DataBase
         _ClsDataBase._StrSql = "Select * From Tb107"
         _ChkAlter = _ClsDataBase._ExecuteDatabase(IIf(_Var_Type_DataBase = _TypeDataBase.None, _Current_DataBase, _Var_Type_DataBase), _strPath)
         If _ChkAlter = False Then
@@ -232,6 +234,7 @@ Partial Public Class FrmUpdateDataBase
             _ClsDataBase._StrSql = "Drop Table Tb108"
             _ChkAlter = _ClsDataBase._ExecuteDatabase(IIf(_Var_Type_DataBase = _TypeDataBase.None, _Current_DataBase, _Var_Type_DataBase), _strPath)
         End If
+        If _Var_Type_DataBase = _TypeDataBase.None Then _Var_Type_DataBase = _Current_DataBase
         _ClsDataBase._StrSql = "Select * From Tb108"
         _ChkAlter = _ClsDataBase._ExecuteDatabase(IIf(_Var_Type_DataBase = _TypeDataBase.None, _Current_DataBase, _Var_Type_DataBase), _strPath)
         If _ChkAlter = False Then
