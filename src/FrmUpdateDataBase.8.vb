@@ -25,6 +25,7 @@ Partial Public Class FrmUpdateDataBase
         End If
 
 
+        If _Var_Type_DataBase = _TypeDataBase.None Then _Var_Type_DataBase = _Current_DataBase
         ' Any failure of this select leads to a create attempt, not only a missing table.
         _clsData._StrSql = "Select * From Tb109"
         _Status = _clsData._ExecuteDatabase(IIf(_Var_Type_DataBase = _TypeDataBase.None, _Current_DataBase, _Var_Type_DataBase), _strPath, False)
@@ -169,6 +170,7 @@ Partial Public Class FrmUpdateDataBase
 
         End If
 
+        If _Var_Type_DataBase = _TypeDataBase.None Then _Var_Type_DataBase = _Current_DataBase
         _clsData._StrSql = "Select * From Tb110"
         _Status = _clsData._ExecuteDatabase(IIf(_Var_Type_DataBase = _TypeDataBase.None, _Current_DataBase, _Var_Type_DataBase), _strPath, False)
 
@@ -305,6 +307,7 @@ Partial Public Class FrmUpdateDataBase
 
         End If
 
+        If _Var_Type_DataBase = _TypeDataBase.None Then _Var_Type_DataBase = _Current_DataBase
         _clsData._StrSql = "Select * From Tb111"
         _Status = _clsData._ExecuteDatabase(IIf(_Var_Type_DataBase = _TypeDataBase.None, _Current_DataBase, _Var_Type_DataBase), _strPath, False)
 
