@@ -15,14 +15,14 @@ Partial Public Class FrmUpdateDataBase
 
         Dim Ojb As New ClsTbHHazineSafarTransferData
         Dim _db As New ClsDataBase
+        If _Var_Type_DaTabase = _TypeDataBase.None Then _Var_Type_DaTabase = _Current_DataBase
 
         _db._StrSql = "Select * From Tb120"
         ' Success here means Tb120 already exists, and this flag picks the create path or the
         ' alter path below. A None argument falls back to _Current_DataBase for this call.
         _Alter_ClsTbHHazineSafarTransferData = _db._ExecuteDatabase(IIf(_Var_Type_DaTabase = _TypeDataBase.None, _Current_DataBase, _Var_Type_DaTabase), _strPath, False)
 
-        ' This tests the argument as passed, not the resolved kind. With the default None, the
-        ' Else branch runs whatever _Current_DataBase is.
+        ' The kind was resolved above, so with the default None this tests _Current_DataBase.
         If _Var_Type_DaTabase = _TypeDataBase.Network Or _Var_Type_DaTabase = _TypeDataBase.Local_SqlExperss Then
             If _Alter_ClsTbHHazineSafarTransferData = False Then
                 ' On the server kinds, every column except the key is created as varbinary(max)
@@ -152,12 +152,10 @@ Partial Public Class FrmUpdateDataBase
 
             End If
         Else
-            ' Reached for Local, Transfer, Send and None.
+            ' Reached for Local, Transfer and Send.
             If _Alter_ClsTbHHazineSafarTransferData = False Then
                 _db._StrSql = " create Table Tb120 ( "
-                ' Network and Local_SqlExperss never get here, so their case is unreachable. With
-                ' None no case matches, and neither Col2386 nor Col2398 is written into the
-                ' statement.
+                ' Network and Local_SqlExperss never get here, so their case is unreachable.
                 Select Case _Var_Type_DaTabase
                     Case _TypeDataBase.Local_SqlExperss, _TypeDataBase.Network
                         _db._StrSql &= "Col2386 numeric(18,0) identity(1,1) primary key,"
@@ -244,7 +242,7 @@ Partial Public Class FrmUpdateDataBase
                             _db._StrSql &= " nvarchar(4000) null "
                         Case "Status_TbHHazineSafarTransfer"
                             _db._StrSql &= " numeric(18,0) null "
-                        Case "DtEjra_TbHHazineSafarTransfer", "TahtTakafol_TbHHazineSafarTransfer", "NameDestation_TbHHazineSafarTransfer"
+                        Case "DtEjra_TbHHazineSafarTransfer", "NameDestation_TbHHazineSafarTransfer"
                             _db._StrSql &= " nvarchar(4000) null "
                         Case "ID_TbPrs"
                             _db._StrSql &= " numeric(18,0) null "
@@ -260,7 +258,7 @@ Partial Public Class FrmUpdateDataBase
                             _db._StrSql &= " numeric(18,0) null "
                         Case "ID_TbUser_TbHHazineSafarTransfer"
                             _db._StrSql &= " numeric(18,0) null "
-                        Case "SumHokm_TbHHazineSafarTransfer", "Distance_TbHHazineSafarTransfer", "Fi_Safar_TbHHazineSafarTransfer", "Fi_AppliancesHome_TbHHazineSafarTransfer"
+                        Case "TahtTakafol_TbHHazineSafarTransfer", "SumHokm_TbHHazineSafarTransfer", "Distance_TbHHazineSafarTransfer", "Fi_Safar_TbHHazineSafarTransfer", "Fi_AppliancesHome_TbHHazineSafarTransfer"
                             _db._StrSql &= " numeric(18,0) null "
                         Case "SumHokmOk_By_Ghavanin_TbHHazineSafarTransfer"
                             _db._StrSql &= " numeric(18,0) null "
@@ -270,12 +268,12 @@ Partial Public Class FrmUpdateDataBase
                             _db._StrSql &= " numeric(18,0) null "
                     End Select
 
-                    ' As in the server branch, an existing key column is left untouched and is
-                    ' only added when its probe failed.
-                    If Ojb.Columns(i).ColumnName.ToLower <> "ID_TbHHazineSafarTransfer".ToLower Then
+                    ' As in the server branch, an existing key column (and, for Send, the existing
+                    ' _Transfer identity key) is left untouched and is only added when its probe failed.
+                    If Ojb.Columns(i).ColumnName.ToLower <> "ID_TbHHazineSafarTransfer".ToLower And Not (_Var_Type_DaTabase = _TypeDataBase.Send And Ojb.Columns(i).ColumnName.ToLower = "ID_TbHHazineSafarTransfer_Transfer".ToLower) Then
 
                         _Alter_ClsTbHHazineSafarTransferData = _db._ExecuteDatabase(IIf(_Var_Type_DaTabase = _TypeDataBase.None, _Current_DataBase, _Var_Type_DaTabase), _strPath, False)
-                    ElseIf _Alter_ClsTbHHazineSafarTransferData = False And Ojb.Columns(i).ColumnName.ToLower = "ID_TbHHazineSafarTransfer".ToLower Then
+                    ElseIf _Alter_ClsTbHHazineSafarTransferData = False Then
                         _Alter_ClsTbHHazineSafarTransferData = _db._ExecuteDatabase(IIf(_Var_Type_DaTabase = _TypeDataBase.None, _Current_DataBase, _Var_Type_DaTabase), _strPath, False)
                     End If
                     If _Alter_ClsTbHHazineSafarTransferData = False Then
