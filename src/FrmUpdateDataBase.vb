@@ -166,8 +166,8 @@ Partial Public Class FrmUpdateDataBase
     Public Function _Alter_ClsTbXCityData(Optional ByVal _Var_Type_DataBase As ClsGlobal._TypeDataBase = ClsGlobal._TypeDataBase.None, Optional ByVal _strPath As String = "") As Boolean
 
         ' The parameter shadows the public field of the same name, so only the argument decides
-        ' the database type here. With None, calls go to ClsGlobal._Current_DataBase, but None
-        ' still picks the typed (non-varbinary) column branches below.
+        ' the database type here. With None, calls go to ClsGlobal._Current_DataBase, and None
+        ' is replaced by that type before the table checks below.
         Dim _Execute As Boolean
 
         Dim _ClsTbXCity As New ClsTbXCityData
@@ -180,6 +180,7 @@ Partial Public Class FrmUpdateDataBase
             _DataBase._StrSql = "Drop Table Tb86"
             _Execute = _DataBase._ExecuteDatabase(IIf(_Var_Type_DataBase = ClsGlobal._TypeDataBase.None, ClsGlobal._Current_DataBase, _Var_Type_DataBase), _strPath, False)
         End If
+        If _Var_Type_DataBase = ClsGlobal._TypeDataBase.None Then _Var_Type_DataBase = ClsGlobal._Current_DataBase
 
         ' A failing Select is taken to mean the table is missing and sends control to the create
         ' branch. Any other failure of this query also leads there.
@@ -307,6 +308,7 @@ Partial Public Class FrmUpdateDataBase
             _DataBase._StrSql = "Drop Table Tb88"
             _Execute = _DataBase._ExecuteDatabase(IIf(_Var_Type_DataBase = ClsGlobal._TypeDataBase.None, ClsGlobal._Current_DataBase, _Var_Type_DataBase), _strPath, False)
         End If
+        If _Var_Type_DataBase = ClsGlobal._TypeDataBase.None Then _Var_Type_DataBase = ClsGlobal._Current_DataBase
 
         ' A failing Select on Tb88 leads to table creation, whatever caused the failure.
         _DataBase._StrSql = "Select * From Tb88"
