@@ -39,7 +39,7 @@ Public Class FrmUser
 
 
     Private Sub BtnOk_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnOk.Click
-        If Not IsDBNull(Me.GrdInfo.CurrentRow) Then
+        If Not IsDBNull(Me.GrdInfo.CurrentRow) And Not IsNothing(Me.GrdInfo.CurrentRow) Then
 
             Me.DialogResult = Windows.Forms.DialogResult.OK
 
@@ -47,7 +47,7 @@ Public Class FrmUser
     End Sub
 
     Private Sub BtnNew_Click(ByVal sender As System.Object, ByVal e As Janus.Windows.UI.CommandBars.CommandEventArgs) Handles BtnNew.Click
-        Dim newfrm As New FrmInsertUser
+        Using newfrm As New FrmInsertUser
         If newfrm.ShowDialog = Windows.Forms.DialogResult.OK Then
             Dim userinfo As New ClsTbUserData.InfoTable
             userinfo._Family_TbUser = newfrm.TxtFamily.Text
@@ -69,6 +69,7 @@ Public Class FrmUser
                 MsgBox("خطا در درج اطلاعات كاربر حدید")
             End If
         End If
+        End Using
 
         Me._LoadData()
     End Sub
@@ -76,7 +77,7 @@ Public Class FrmUser
     Private Sub BtnEdit_Click(ByVal sender As System.Object, ByVal e As Janus.Windows.UI.CommandBars.CommandEventArgs) Handles BtnEdit.Click
 
         If Not IsDBNull(Me.GrdInfo.CurrentRow) And Not IsNothing(Me.GrdInfo.CurrentRow) Then
-            Dim newfrm As New FrmInsertUser
+            Using newfrm As New FrmInsertUser
 
             If IsDBNull(Me.GrdInfo.CurrentRow.Cells("Family_TbUser").Value) Then
                 newfrm.TxtFamily.Text = String.Empty
@@ -140,6 +141,7 @@ Public Class FrmUser
                     MsgBox("خطا در ویرایش اطلاعات كاربر ")
                 End If
             End If
+            End Using
         Else
             MsgBox("ابتدا یكی از ردیف های جدول را انتخاب كنید")
         End If
@@ -151,7 +153,7 @@ Public Class FrmUser
         If Not IsDBNull(Me.GrdInfo.CurrentRow) And Not IsNothing(Me.GrdInfo.CurrentRow) Then
             Dim idTbuser As Long
 
-            Dim newfrm As New FrmInsertUser
+            Using newfrm As New FrmInsertUser
             newfrm.TxtFamily.ReadOnly = True
             If IsDBNull(Me.GrdInfo.CurrentRow.Cells("Family_TbUser").Value) Then
                 newfrm.TxtFamily.Text = String.Empty
@@ -214,6 +216,7 @@ Public Class FrmUser
                 End If
                 Me._LoadData()
             End If
+            End Using
         Else
             MsgBox("ابتدا یكی از ردیف های جدول را انتخاب كنید")
         End If
