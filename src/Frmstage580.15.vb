@@ -39,17 +39,25 @@ Partial Public Class FrmStage580
                 ' order. s1 to s4 are Strings, so the comparisons are textual and match numeric
                 ' order only while every value has eight digits.
                 s1 = CDbl(RSTwo.Rows.Item(i).Item("StartDate_TbTwo").ToString.Substring(0, 4)) * 10000 + CDbl(RSTwo.Rows.Item(i).Item("StartDate_TbTwo").ToString.Substring(5, 2)) * 100 + CDbl(RSTwo.Rows.Item(i).Item("StartDate_TbTwo").ToString.Substring(8, 2))
+            Else
+                s1 = "00000000"
             End If
             If Not RSTwo.Rows.Item(i).Item("EndDate_TbTwo").ToString = String.Empty Then
                 s2 = CDbl(RSTwo.Rows.Item(i).Item("EndDate_TbTwo").ToString.Substring(0, 4)) * 10000 + CDbl(RSTwo.Rows.Item(i).Item("EndDate_TbTwo").ToString.Substring(5, 2)) * 100 + CDbl(RSTwo.Rows.Item(i).Item("EndDate_TbTwo").ToString.Substring(8, 2))
+            Else
+                s2 = "99999999"
             End If
             Dim j As Integer = 0
             While chkOK And j < RSThree.Rows.Count
                 If Not RSThree.Rows.Item(j).Item("StartDate_TbThree").ToString = String.Empty Then
                     s3 = CDbl(RSThree.Rows.Item(j).Item("StartDate_TbThree").ToString.Substring(0, 4)) * 10000 + CDbl(RSThree.Rows.Item(j).Item("StartDate_TbThree").ToString.Substring(5, 2)) * 100 + CDbl(RSThree.Rows.Item(j).Item("StartDate_TbThree").ToString.Substring(8, 2))
+                Else
+                    s3 = "00000000"
                 End If
                 If Not RSThree.Rows.Item(j).Item("EndDate_TbThree").ToString = String.Empty Then
                     s4 = RSThree.Rows.Item(j).Item("EndDate_TbThree").substring(0, 4) * 10000 + CDbl(RSThree.Rows.Item(j).Item("EndDate_TbThree").ToString.Substring(5, 2)) * 100 + RSThree.Rows.Item(j).Item("EndDate_TbThree").ToString.Substring(8, 2)
+                Else
+                    s4 = "99999999"
                 End If
 
                 ' Interruption start inside the half-open history period [s1, s2); a start equal
