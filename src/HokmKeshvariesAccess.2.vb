@@ -14,6 +14,10 @@ Partial Public Class HokmKeshvariesAccess
             ' FlagAnd serves both branches and is reset between them. It tells each block whether
             ' a separator is needed, and tells the end of each branch whether to write WHERE.
             Dim FlagAnd As Boolean = False
+            ' ORDER BY for the outer select over Tab, written after ") as Tab ".
+            Dim sqlOrder As String = String.Empty
+            ' Serial for that ORDER BY: the column lists of Tab hold no Serial of their own.
+            Dim sqlSerial As String = IIf(InfoHokmKeshvariesView._Selection = HokmKeshvariesView._Selection.HokmEdit Or InfoHokmKeshvariesView._Selection = HokmKeshvariesView._Selection.HokmBefore Or InfoHokmKeshvariesView._Selection = HokmKeshvariesView._Selection.HokmAfter, ",Serial", String.Empty)
 
             ' One instance holds the parameters for the whole union, so a placeholder used in both
             ' branches is registered once. Names and values go into parallel lists, each name Add
@@ -27,7 +31,7 @@ Partial Public Class HokmKeshvariesAccess
             ' second branch, since T-SQL requires an alias on a derived table. UNION matches
             ' columns by position, so the _Khadamat and _Hamahang lists must have the same number
             ' of columns, with compatible types, in the same order.
-            sqlQry = sqlQry & "Select " & HokmKeshvariesView.GetSqlCommand(HokmKeshvariesView._Select._Khadamat)
+            sqlQry = sqlQry & "Select " & HokmKeshvariesView.GetSqlCommand(HokmKeshvariesView._Select._Khadamat) & sqlSerial
             ' Plain table name, so the qualified HokmKeshvaries. columns below refer to it.
             sqlQry = sqlQry & " From HokmKeshvaries"
             '====================================
@@ -927,17 +931,16 @@ Partial Public Class HokmKeshvariesAccess
                         sqlWhere = sqlWhere & "HokmKeshvaries.Serial) From HokmKeshvaries"
                         sqlWhere = sqlWhere & " as HokmKeshvaries Where "
                         sqlWhere = sqlWhere & "HokmKeshvaries.EmpID=@EmpID )"
-                    ' Adds only an ORDER BY and leaves FlagAnd untouched. The text reaches the
-                    ' query only through the WHERE of this branch, so nothing is added when no
-                    ' criterion was set.
+                    ' Adds only an ORDER BY and leaves FlagAnd untouched. The ordering is applied
+                    ' to the outer select over Tab, whether or not a criterion was set.
                     Case HokmKeshvariesView._Selection.HokmEdit
-                        sqlWhere = sqlWhere & " order by Serial"
+                        sqlOrder = " order by Serial"
                     ' Aims at one row: the highest-serial decree of the employee and ActionType
                     ' with StartDate on or before @StartDate. Needs a non-zero StartDate, and
                     ' @EmpID and @ActionType registered.
                     Case HokmKeshvariesView._Selection.HokmBefore
                         If FlagAnd = True Then sqlWhere = sqlWhere & " And "
-                        sqlWhere = sqlWhere.Replace("StartDate=@StartDate", String.Empty)
+                        sqlWhere = sqlWhere.Replace("HokmKeshvaries.StartDate=@StartDate", String.Empty)
                         sqlWhere = sqlWhere.Replace(" And  And ", " And ")
                         ' At this point sqlQry starts with the outer "Select" of the _Header list.
                         ' The six removed characters are that word, and Top(1) limits the outer
@@ -955,13 +958,13 @@ Partial Public Class HokmKeshvariesAccess
                         sqlWhere = sqlWhere & "HokmKeshvaries.EmpID=@EmpID"
                         sqlWhere = sqlWhere & " And "
                         sqlWhere = sqlWhere & "HokmKeshvaries.ActionType=@ActionType"
-                        sqlWhere = sqlWhere & " Order By Serial Desc "
+                        sqlOrder = " Order By Serial Desc "
                     ' Mirror of HokmBefore with StartDate on or after @StartDate. The sort is
                     ' still Serial descending, so it aims at the latest decree in that range, not
                     ' the first one after the date.
                     Case HokmKeshvariesView._Selection.HokmAfter
                         If FlagAnd = True Then sqlWhere = sqlWhere & " And "
-                        sqlWhere = sqlWhere.Replace("StartDate=@StartDate", String.Empty)
+                        sqlWhere = sqlWhere.Replace("HokmKeshvaries.StartDate=@StartDate", String.Empty)
                         sqlWhere = sqlWhere.Replace(" And  And ", " And ")
                         sqlQry = " Select Top(1)" & sqlQry.Remove(0, 6)
 
@@ -972,7 +975,7 @@ Partial Public Class HokmKeshvariesAccess
                         sqlWhere = sqlWhere & "HokmKeshvaries.EmpID=@EmpID"
                         sqlWhere = sqlWhere & " And "
                         sqlWhere = sqlWhere & "HokmKeshvaries.ActionType=@ActionType"
-                        sqlWhere = sqlWhere & " Order By Serial Desc "
+                        sqlOrder = " Order By Serial Desc "
 
                     ' Keeps the employee's highest-serial decree for @ActionType with StartDate
                     ' from 901201 inclusive to 910101 exclusive. Both bounds are literals, and
@@ -1036,7 +1039,7 @@ Partial Public Class HokmKeshvariesAccess
                 ' copies come from one branch or from both.
                 sqlQry = sqlQry & " union "
                 ' Column list for HokmHamahangs rows, aligned by position with the _Khadamat list.
-                sqlQry = sqlQry & "Select " & HokmKeshvariesView.GetSqlCommand(HokmKeshvariesView._Select._Hamahang)
+                sqlQry = sqlQry & "Select " & HokmKeshvariesView.GetSqlCommand(HokmKeshvariesView._Select._Hamahang) & sqlSerial
                 ' The conditions below are unqualified, so they bind to HokmHamahangs columns.
                 sqlQry = sqlQry & " From HokmHamahangs"
 
@@ -1131,7 +1134,7 @@ Partial Public Class HokmKeshvariesAccess
                 If ._Tabageh <> 0 Then
                     If FlagAnd = True Then sqlWhere = sqlWhere & " And "
                     FlagAnd = True
-                    sqlWhere = sqlWhere & "Gorooh=@Gorooh"
+                    sqlWhere = sqlWhere & "Gorooh=@Tabageh"
                 End If
 
                 If ._JustificationNo <> String.Empty Then
@@ -1152,7 +1155,7 @@ Partial Public Class HokmKeshvariesAccess
                 If ._RasteType <> 0 Then
                     If FlagAnd = True Then sqlWhere = sqlWhere & " And "
                     FlagAnd = True
-                    sqlWhere = sqlWhere & "RastehType=@RastehType"
+                    sqlWhere = sqlWhere & "RastehType=@RasteType"
                 End If
                 If ._SazPostCode <> 0 Then
                     If FlagAnd = True Then sqlWhere = sqlWhere & " And "
@@ -1335,7 +1338,7 @@ Partial Public Class HokmKeshvariesAccess
                     Case HokmKeshvariesView._Selection.FirstHokm
                         If FlagAnd = True Then sqlWhere = sqlWhere & " And "
                         FlagAnd = True
-                        sqlWhere = sqlWhere & "HokmKeshvaries.Serial = ( Select Top(1) "
+                        sqlWhere = sqlWhere & "Serial = ( Select Top(1) "
                         sqlWhere = sqlWhere & "HokmKeshvaries.Serial From HokmKeshvaries"
                         sqlWhere = sqlWhere & " as HokmKeshvaries Where "
                         sqlWhere = sqlWhere & "HokmKeshvaries.EmpID=@EmpID"
@@ -1355,46 +1358,44 @@ Partial Public Class HokmKeshvariesAccess
                     Case HokmKeshvariesView._Selection.GetSerial
                         If FlagAnd = True Then sqlWhere = sqlWhere & " And "
                         FlagAnd = True
-                        sqlWhere = sqlWhere & "HokmKeshvaries.Serial = (Select Max("
+                        sqlWhere = sqlWhere & "Serial = (Select Max("
                         sqlWhere = sqlWhere & "HokmKeshvaries.Serial) From HokmKeshvaries"
                         sqlWhere = sqlWhere & " as HokmKeshvaries Where "
                         sqlWhere = sqlWhere & "HokmKeshvaries.EmpID=@EmpID )"
                     Case HokmKeshvariesView._Selection.HokmEdit
-                        sqlWhere = sqlWhere & " order by Serial"
+                        sqlOrder = " order by Serial"
                     Case HokmKeshvariesView._Selection.HokmBefore
                         If FlagAnd = True Then sqlWhere = sqlWhere & " And "
                         sqlWhere = sqlWhere.Replace("StartDate=@StartDate", String.Empty)
                         sqlWhere = sqlWhere.Replace(" And  And ", " And ")
-                        sqlQry = " Select Top(1)" & sqlQry.Remove(0, 6)
 
                         FlagAnd = True
-                        sqlWhere = sqlWhere & "HokmKeshvaries.StartDate <=@StartDate"
+                        sqlWhere = sqlWhere & "StartDate <=@StartDate"
                         sqlWhere = sqlWhere & " And "
-                        sqlWhere = sqlWhere & "HokmKeshvaries.EmpID=@EmpID"
+                        sqlWhere = sqlWhere & "EmpID=@EmpID"
                         sqlWhere = sqlWhere & " And "
-                        sqlWhere = sqlWhere & "HokmKeshvaries.ActionType=@ActionType"
-                        sqlWhere = sqlWhere & " Order By Serial Desc "
+                        sqlWhere = sqlWhere & "ActionType=@ActionType"
+                        sqlOrder = " Order By Serial Desc "
                     Case HokmKeshvariesView._Selection.HokmAfter
                         If FlagAnd = True Then sqlWhere = sqlWhere & " And "
                         sqlWhere = sqlWhere.Replace("StartDate=@StartDate", String.Empty)
                         sqlWhere = sqlWhere.Replace(" And  And ", " And ")
-                        sqlQry = " Select Top(1)" & sqlQry.Remove(0, 6)
 
                         FlagAnd = True
-                        sqlWhere = sqlWhere & "HokmKeshvaries.StartDate >=@StartDate"
+                        sqlWhere = sqlWhere & "StartDate >=@StartDate"
 
                         sqlWhere = sqlWhere & " And "
-                        sqlWhere = sqlWhere & "HokmKeshvaries.EmpID=@EmpID"
+                        sqlWhere = sqlWhere & "EmpID=@EmpID"
                         sqlWhere = sqlWhere & " And "
-                        sqlWhere = sqlWhere & "HokmKeshvaries.ActionType=@ActionType"
-                        sqlWhere = sqlWhere & " Order By Serial Desc "
+                        sqlWhere = sqlWhere & "ActionType=@ActionType"
+                        sqlOrder = " Order By Serial Desc "
 
                 End Select
 
                 ' Written inside the parentheses, before ") as Tab " closes the derived table.
                 If FlagAnd = True Then sqlQry = sqlQry & " WHERE " & sqlWhere
                 '================	
-                sqlQry = sqlQry & ") as Tab "
+                sqlQry = sqlQry & ") as Tab " & sqlOrder
                 '====================================
                 cls._StrSql = sqlQry
                 ' The value _ReadData returns is what this method returns, unlike the data search,
