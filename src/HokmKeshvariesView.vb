@@ -119,8 +119,8 @@ Public Class HokmKeshvariesView
     Public Const _BahreVariLevel As String = "BahreVariLevel"
     Public Const _RotbehShoghliHerfe As String = "RotbehShoghliHerfe"
     ''' <summary>
-    ''' The value "RotbeShoghli" differs from the member name. The table column and the _Header
-    ''' select list use "RotbeShoghli", not "Rotbe".
+    ''' The value "RotbeShoghli" differs from the member name. The _Header select list uses
+    ''' "RotbeShoghli", the name the _Khadamat list gives the table column Rotbe.
     ''' </summary>
     Public Const _Rotbe As String = "RotbeShoghli"
     ''' <summary>
@@ -283,9 +283,9 @@ Public Class HokmKeshvariesView
                 _StrSelect &= "HokmKeshvaries.EducationMajorCode,"
                 _StrSelect &= "HokmKeshvaries.RotbehShoghli,"
                 _StrSelect &= "HokmKeshvaries.RotbehShoghliHerfe,"
-                ' This entry reads "Rotbe", while the same position in the other two lists is
-                ' named RotbeShoghli.
-                _StrSelect &= "HokmKeshvaries.Rotbe,"
+                ' The table's column is Rotbe; the alias gives it the name RotbeShoghli used at
+                ' this position in the other two lists.
+                _StrSelect &= "HokmKeshvaries.Rotbe as RotbeShoghli,"
                 _StrSelect &= "HokmKeshvaries.EmployeeServiceType,"
                 _StrSelect &= "HokmKeshvaries.RasteType,"
                 _StrSelect &= "HokmKeshvaries.SazPostCode,"
