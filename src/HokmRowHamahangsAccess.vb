@@ -138,19 +138,19 @@ Public Class HokmRowHamahangsAccess
             If ._RasteType <> 0 Then
                 If Once = True Then StrWhere &= " and "
                 Once = True
-                StrWhere &= "HokmRowHamahangs.RastehType=@RastehType"
+                StrWhere &= "HokmHamahangs.RastehType=@RastehType"
                 Q._lstParameterName.Add("@RastehType") : Q._lstParameterValue.Add(CStr(._RasteType))
             End If
             If ._IsargarType <> 0 Then
                 If Once = True Then StrWhere &= " and "
                 Once = True
-                StrWhere &= "HokmRowHamahangs.IsargarType=@IsargarType"
+                StrWhere &= "HokmHamahangs.IsargarType=@IsargarType"
                 Q._lstParameterName.Add("@IsargarType") : Q._lstParameterValue.Add(CStr(._IsargarType))
             End If
             If ._EmployeeServiceType <> 0 Then
                 If Once = True Then StrWhere &= " and "
                 Once = True
-                StrWhere &= "HokmRowHamahangs.EmployeeServiceType=@EmployeeServiceType"
+                StrWhere &= "HokmHamahangs.EmployeeServiceType=@EmployeeServiceType"
                 Q._lstParameterName.Add("@EmployeeServiceType") : Q._lstParameterValue.Add(CStr(._EmployeeServiceType))
             End If
 
