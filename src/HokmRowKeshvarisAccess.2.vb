@@ -59,7 +59,7 @@ Partial Public Class HokmRowKeshvarisAccess
             _db._StrSql += " ) as tab ) "
             If _info._EmpID <> 0 Then
                 _db._StrSql += " and "
-                _db._StrSql += "Tb37.Col381 = " & _info._EmpID & ""
+                _db._StrSql += " convert(varchar(MAX),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Tb37.Col381)) = " & _info._EmpID & ""
             End If
             ' The latest decree is kept only if its Col378 reaches that bound or its Col1063 is 2,
             ' 29 or 206. An employee whose latest row fails this test has no group-3 row at all,
@@ -111,8 +111,8 @@ Partial Public Class HokmRowKeshvarisAccess
             _db._StrSql += "," & ClsGlobal._GetString_DecryptByPassPhrase("Col1069", "DtSodor", ClsGlobal._TypeItem._Select_Hedear)
             _db._StrSql += "," & ClsGlobal._GetString_DecryptByPassPhrase("Col378", "DtEjra", ClsGlobal._TypeItem._Select_Hedear)
             _db._StrSql += "," & ClsGlobal._GetString_DecryptByPassPhrase("Col1070", "NoSodor", ClsGlobal._TypeItem._Select_Hedear)
-            _db._StrSql += "," & ClsGlobal._GetString_DecryptByPassPhrase("Col1070", "Madrak", ClsGlobal._TypeItem._Select_Hedear)
-            _db._StrSql += "," & ClsGlobal._GetString_DecryptByPassPhrase("Col1070", "ReshteMadrak", ClsGlobal._TypeItem._Select_Hedear)
+            _db._StrSql += "," & ClsGlobal._GetString_DecryptByPassPhrase("Col1073", "Madrak", ClsGlobal._TypeItem._Select_Hedear)
+            _db._StrSql += "," & ClsGlobal._GetString_DecryptByPassPhrase("Col1074", "ReshteMadrak", ClsGlobal._TypeItem._Select_Hedear)
             _db._StrSql += " from "
             _db._StrSql += "Tb37"
             _db._StrSql += " where "
@@ -120,9 +120,8 @@ Partial Public Class HokmRowKeshvarisAccess
             If _info._EmpID <> 0 Then
                 _db._StrSql += " convert(varchar(MAX),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Col381"
                 _db._StrSql += "))=" & _info._EmpID & ""
+                _db._StrSql += " and "
             End If
-
-            _db._StrSql += " and "
             _db._StrSql += " convert(varchar(MAX),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Col1063"
             _db._StrSql += "))<>" & 1 & ""
             _db._StrSql += "  union "
@@ -140,15 +139,15 @@ Partial Public Class HokmRowKeshvarisAccess
             _db._StrSql += "," & ClsGlobal._GetString_DecryptByPassPhrase("Col1074", "ReshteMadrak", ClsGlobal._TypeItem._Select_Hedear)
             _db._StrSql += " from "
             _db._StrSql += "Tb37"
-            _db._StrSql += " where "
             If _info._EmpID <> 0 Then
+                _db._StrSql += " where "
                 _db._StrSql += " convert(varchar(MAX),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Col381"
                 _db._StrSql += "))=" & _info._EmpID & ""
             End If
             _db._StrSql += "  ) as tab where "
 
             _db._StrSql += " tab.Serial = (  select max("
-            _db._StrSql += " convert(varchar(MAX),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Serial)))"
+            _db._StrSql += " convert(bigint,convert(varchar(MAX),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Serial))))"
             _db._StrSql += "  From "
             _db._StrSql += " ( "
             _db._StrSql += " select Col381 as ID_TbPrs"
@@ -381,8 +380,8 @@ Partial Public Class HokmRowKeshvarisAccess
             _db._StrSql += ",Col1069 as DtSodor"
             _db._StrSql += ",Col378 as DtEjra"
             _db._StrSql += ",Col1070 as NoSodor"
-            _db._StrSql += ",Col1070 as Madrak"
-            _db._StrSql += ",Col1070 as ReshteMadrak"
+            _db._StrSql += ",Col1073 as Madrak"
+            _db._StrSql += ",Col1074 as ReshteMadrak"
             _db._StrSql += " from "
             _db._StrSql += "Tb37"
             _db._StrSql += " where "
@@ -390,9 +389,8 @@ Partial Public Class HokmRowKeshvarisAccess
             If _info._EmpID <> 0 Then
                 _db._StrSql += "Col381"
                 _db._StrSql += " = " & _info._EmpID & ""
+                _db._StrSql += " and "
             End If
-
-            _db._StrSql += " and "
             _db._StrSql += "Col1063"
             _db._StrSql += "<>" & 1 & ""
             _db._StrSql += "  union "
@@ -410,8 +408,8 @@ Partial Public Class HokmRowKeshvarisAccess
             _db._StrSql += ",Col1074 as ReshteMadrak"
             _db._StrSql += " from "
             _db._StrSql += "Tb37"
-            _db._StrSql += " where "
             If _info._EmpID <> 0 Then
+                _db._StrSql += " where "
                 _db._StrSql += "Col381"
                 _db._StrSql += " = " & _info._EmpID & ""
             End If
