@@ -119,15 +119,14 @@ Partial Public Class HokmRowKeshvarisAccess
                             strSelect &= "HokmRowKeshvaris as HokmRowKeshvaris_1"
                             ' This reuses @EmpID, which is bound only by the EmpID branch above.
                             ' The caller must set EmpID or its update flag in this mode.
-                            strSelect &= " on HokmRowKeshvaris.EmpID=@EmpID"
-                            strSelect &= " and HokmRowKeshvaris_1.EmpID=@EmpID"
+                            strSelect &= " on HokmRowKeshvaris_1.EmpID=@EmpID"
                             strSelect &= " and HokmRowKeshvaris.EmpID"
                             strSelect &= " = HokmRowKeshvaris_1.EmpID"
                             strSelect &= " and HokmRowKeshvaris.CodePayID"
                             strSelect &= " = HokmRowKeshvaris_1.CodePayID"
                             strSelect &= " and HokmRowKeshvaris_1.Serial=0"
                             ' Serial goes into the text as a literal, not as a parameter.
-                            strSelect &= " and HokmRowKeshvaris.Serial=" & CStr(._Serial)
+                            strSelect &= " WHERE HokmRowKeshvaris.EmpID=@EmpID and HokmRowKeshvaris.Serial=" & CStr(._Serial)
                             ' Drops the filter conditions built above. Their parameters stay in
                             ' the lists.
                             intWhereCount = False
