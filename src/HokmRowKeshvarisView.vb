@@ -863,11 +863,11 @@ Public Class HokmRowKeshvarisView
                 _Str_Cmd += " coalesce( HokmKeshvaries" & 74 & ".MainJobBranchCode,"
                 _Str_Cmd += "HokmKeshvaries" & 75 & ".MainJobBranchCode ))  as MainJobBranchDescription ,"
                 _Str_Cmd += " coalesce( HokmKeshvaries" & 74 & ".EducationMajorCode,"
-                _Str_Cmd += "HokmKeshvaries" & 75 & ".EducationMajorCode )  as EducationMajorDescription ,"
+                _Str_Cmd += "HokmKeshvaries" & 75 & ".EducationMajorCode )  as EducationMajorCode ,"
 
                 _Str_Cmd += " ( select Description from  Majors where MajorCode = "
                 _Str_Cmd += " coalesce( HokmKeshvaries" & 74 & ".EducationMajorCode,"
-                _Str_Cmd += "HokmKeshvaries" & 75 & ".EducationMajorCode ))  as EducationMajorCode ,"
+                _Str_Cmd += "HokmKeshvaries" & 75 & ".EducationMajorCode ))  as EducationMajorDescription ,"
 
                 _Str_Cmd += " coalesce( HokmKeshvaries" & 74 & ".EventCode,"
                 _Str_Cmd += "HokmKeshvaries" & 75 & ".EventCode ) as EventCode,"
