@@ -72,7 +72,7 @@ Public Class ClsTbPrintFormOneView
     Public Const _Per As String = "Per"
     Public Const _TabagheHokm As String = "TabagheHokm"
     Public Const _RotbeHokm As String = "RotbeHokm"
-    Public Const _PerfectTalentHokm As String = "PerfectTalent"
+    Public Const _PerfectTalentHokm As String = "PerfectTalentHokm"
     Public Const _PostHokm As String = "PostHokm"
     Public Const _Shoghl As String = "Shoghl"
     Public Const _FogholadeModiriat As String = "FogholadeModiriat"
@@ -163,8 +163,8 @@ Public Class ClsTbPrintFormOneView
             .Columns.Add(_Per)
             .Columns.Add(_TabagheHokm)
             .Columns.Add(_RotbeHokm)
-            .Columns.Add(_PerfectTalent)
-            .Columns.Add(_Post)
+            .Columns.Add(_PerfectTalentHokm)
+            .Columns.Add(_PostHokm)
             .Columns.Add(_Shoghl)
             .Columns.Add(_FogholadeModiriat)
             .Columns.Add(_Shaghel)
@@ -173,7 +173,6 @@ Public Class ClsTbPrintFormOneView
             .Columns.Add(_KhGang)
             .Columns.Add(_Barjestegi)
             .Columns.Add(_FogholadeShoghl)
-            .Columns.Add(_FogholadeSakhtiKar)
             .Columns.Add(_FogholadeSakhtiKar)
             .Columns.Add(_Tadil)
             .Columns.Add(_FogholadeIsargari51)
@@ -590,7 +589,6 @@ Public Class ClsTbPrsInsuranceView
             ' Only for this region is Name_Mantaghe an empty literal. For every other region it is
             ' the current region's name, so every row carries the same text.
             If ClsGlobal._CurrentMantaghe = ClsGlobal._Manategh._Tehran_Shahr_Bazneshastegi Then
-                _StrSqlCommand += ",ID_Mantaghe"
                 _StrSqlCommand += " , '' as Name_Mantaghe "
             Else
 
