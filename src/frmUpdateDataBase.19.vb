@@ -11,6 +11,7 @@ Partial Public Class FrmUpdateDataBase
         Dim _TbStruck As New ClsTbInsuranceData
 
         Dim _Cls As New ClsDataBase
+        If _Var_Type_DataBase = ClsGlobal._TypeDataBase.None Then _Var_Type_DataBase = ClsGlobal._Current_DataBase
         ' Any failure of this query, not only a missing table, is taken to mean the table must be
         ' created.
         _Cls._StrSql = "Select * From Tb01"
@@ -18,8 +19,8 @@ Partial Public Class FrmUpdateDataBase
         ' same way.
         _Result = _Cls._ExecuteDatabase(IIf(_Var_Type_DataBase = ClsGlobal._TypeDataBase.None, ClsGlobal._Current_DataBase, _Var_Type_DataBase), _strPath, False)
 
-        ' The branch tests the argument as passed, not the resolved type, so None takes the lower
-        ' path even when the current database is a server one.
+        ' The branch tests the resolved type, so None takes this path when the current database
+        ' is a server one.
         If _Var_Type_DataBase = ClsGlobal._TypeDataBase.Network Or _Var_Type_DataBase = ClsGlobal._TypeDataBase.Local_SqlExperss Then
             If Not _Result Then
                 _Cls._StrSql = " create Table Tb01 ( "
@@ -114,7 +115,7 @@ Partial Public Class FrmUpdateDataBase
                                 Case ClsGlobal._TypeDataBase.Local, ClsGlobal._TypeDataBase.Transfer
                                     _Cls._StrSql &= " Numeric(18,0) null "
                                 Case ClsGlobal._TypeDataBase.Send
-                                    _Cls._StrSql &= "Col015 bigint identity(1,1) primary key "
+                                    _Cls._StrSql &= " bigint identity(1,1) primary key "
 
                             End Select
 
@@ -140,16 +141,13 @@ Partial Public Class FrmUpdateDataBase
                     I += 1
                 End While
             End If
-            ' Server databases always end here; the code below handles every other type, including
-            ' None.
+            ' Server databases always end here; the code below handles every other type.
             Return _Result
         End If
 
         If Not _Result Then
             _Cls._StrSql = " create Table Tb01 ( "
 
-            ' For None and Receive no case matches, so the table is created without Col006 and
-            ' Col015.
             Select Case _Var_Type_DataBase
                 Case ClsGlobal._TypeDataBase.Network, ClsGlobal._TypeDataBase.Local_SqlExperss
                     _Cls._StrSql &= "Col006 numeric(18,0) identity(1,1) primary key,"
@@ -157,7 +155,7 @@ Partial Public Class FrmUpdateDataBase
                 Case ClsGlobal._TypeDataBase.Local, ClsGlobal._TypeDataBase.Transfer
                     _Cls._StrSql &= "Col006 bigint identity(1,1) primary key,"
                     _Cls._StrSql &= "Col015 Numeric(18,0) null,"
-                Case ClsGlobal._TypeDataBase.Send
+                Case ClsGlobal._TypeDataBase.Send, ClsGlobal._TypeDataBase.Receive
                     _Cls._StrSql &= "Col015 bigint identity(1,1) primary key,"
                     _Cls._StrSql &= "Col006 bigint,"
             End Select
@@ -204,7 +202,7 @@ Partial Public Class FrmUpdateDataBase
                             Case ClsGlobal._TypeDataBase.Local, ClsGlobal._TypeDataBase.Transfer
                                 _Cls._StrSql &= " Numeric(18,0) null "
                             Case ClsGlobal._TypeDataBase.Send
-                                _Cls._StrSql &= "Col015 bigint identity(1,1) primary key "
+                                _Cls._StrSql &= " bigint identity(1,1) primary key "
 
                         End Select
 
@@ -221,7 +219,7 @@ Partial Public Class FrmUpdateDataBase
                         _Cls._StrSql &= " numeric(2,0) null "
 
                 End Select
-                If _TbStruck.Columns(I).ColumnName.ToLower <> "ID_TbInsurance".ToLower And (_Var_Type_DataBase <> ClsGlobal._TypeDataBase.Receive Or (_Var_Type_DataBase = ClsGlobal._TypeDataBase.Receive And _TbStruck.Columns(I).ColumnName.ToLower <> "ID_TbInsurance_Transfer".ToLower)) Then
+                If _TbStruck.Columns(I).ColumnName.ToLower <> "ID_TbInsurance".ToLower And (_Var_Type_DataBase <> ClsGlobal._TypeDataBase.Receive Or (_Var_Type_DataBase = ClsGlobal._TypeDataBase.Receive And _TbStruck.Columns(I).ColumnName.ToLower <> "ID_TbInsurance_Transfer".ToLower)) And Not (_Result And _Var_Type_DataBase = ClsGlobal._TypeDataBase.Send And _TbStruck.Columns(I).ColumnName.ToLower = "ID_TbInsurance_Transfer".ToLower) Then
                     _Result = _Cls._ExecuteDatabase(IIf(_Var_Type_DataBase = ClsGlobal._TypeDataBase.None, ClsGlobal._Current_DataBase, _Var_Type_DataBase), _strPath, False)
 
                 ElseIf Not _Result And _TbStruck.Columns(I).ColumnName.ToLower = "ID_TbInsurance".ToLower Then
