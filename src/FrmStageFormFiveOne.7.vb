@@ -61,10 +61,11 @@ Partial Public Class FrmStageFormFiveOne
                         End If
                         ' The decree links for this header are deleted before the grid rows are
                         ' inserted again, so pressing Next more than once rewrites the links
-                        ' instead of adding copies. After this step ResHader is True whenever the
-                        ' delete succeeded.
-                        If Not New ClsTbConnect_HeaderFormFiveOne_HokmsAccess()._Delete_ID_TbHeaderFormFiveOne(_NSerial_TbHeaderFormFiveOne) Then
+                        ' instead of adding copies. After this step ResHader is True only when the
+                        ' header save and the delete both succeeded.
+                        If Not ResHader OrElse Not New ClsTbConnect_HeaderFormFiveOne_HokmsAccess()._Delete_ID_TbHeaderFormFiveOne(_NSerial_TbHeaderFormFiveOne) Then
                             MessageBox.Show("ثبت اطلاعات با مشكل مواجه شد", "خطا", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                            ResHader = False
                         Else
                             ResHader = True
                         End If
@@ -215,14 +216,15 @@ Partial Public Class FrmStageFormFiveOne
                             ' deleting first and then inserting, each keyed by the header ID. None
                             ' of this runs if the header insert or update failed.
                             If Res = True Then
-                                ' A failed delete shows the error but does not stop the inserts
-                                ' that follow. The same holds for the two deletes below.
+                                ' A failed delete shows the error and sets Res to False, which
+                                ' stops the inserts and deletes that follow. The same holds for the
+                                ' two deletes below.
                                 If Not New ClsTbRizKosorAccess()._Delete_ID_TbHeaderFormFiveOne(_NSerial_TbHeaderFormFiveOne) Then
                                     MessageBox.Show("ثبت اطلاعات با مشكل مواجه شد", "خطا", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                                    Res = False
                                 End If
-                                ' Unlike the earlier steps, these For Each loops do not stop at
-                                ' the first failed insert. Every row is attempted, and each result
-                                ' overwrites Res.
+                                ' As in the earlier steps, no further insert runs once one has
+                                ' failed, and Res then stays False.
                                 For Each row As GridEXRow In GrdInfoRizKosor.GetRows
                                     Dim InfoFromRizKosor As New ClsTbRizKosorData.InfoTable
                                     InfoFromRizKosor._FirstMogharari_TbRizKosor = IIf(IsDBNull(row.Cells("FirstMogharari_TbRizKosor").Value), 0, row.Cells("FirstMogharari_TbRizKosor").Value)
@@ -255,10 +257,11 @@ Partial Public Class FrmStageFormFiveOne
                                     InfoFromRizKosor._Update_Year_TbRizKosor = ClsGlobal._Updated._Yes
                                     InfoFromRizKosor._ID_TbHeaderFormFiveOne = _NSerial_TbHeaderFormFiveOne
                                     InfoFromRizKosor._ID_TBRizKosor = IIf(IsDBNull(row.Cells("ID_TBRizKosor").Value), 0, row.Cells("ID_TBRizKosor").Value)
-                                    Res = If(New ClsTbRizKosorAccess().Insert(InfoFromRizKosor) = -1, False, True)
+                                    Res = Res AndAlso If(New ClsTbRizKosorAccess().Insert(InfoFromRizKosor) = -1, False, True)
                                 Next
-                                If Not New ClsTbDetailFormFiveOneAccess()._Delete_ID_TbHeaderFormFiveOne(_NSerial_TbHeaderFormFiveOne) Then
+                                If Res AndAlso Not New ClsTbDetailFormFiveOneAccess()._Delete_ID_TbHeaderFormFiveOne(_NSerial_TbHeaderFormFiveOne) Then
                                     MessageBox.Show("ثبت اطلاعات با مشكل مواجه شد", "خطا", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                                    Res = False
                                 End If
                                 For Each row As GridEXRow In GrdinfoFormFiveOne.GetRows
                                     Dim InfoDetailFormFiveOne As New ClsTbDetailFormFiveOneData.InfoTable
@@ -284,22 +287,24 @@ Partial Public Class FrmStageFormFiveOne
                                     InfoDetailFormFiveOne._TimeRegister_TbDetailFormFiveOne = _RowNow.Hour * (100000000L) + _RowNow.Minute * (1000000) + _RowNow.Second * (10000) + _RowNow.Millisecond
                                     InfoDetailFormFiveOne._DtRegister_TbDetailFormFiveOne = ClsGlobal._CurrentDate
                                     InfoDetailFormFiveOne._DtRegister_TbDetailFormFiveOne = ClsGlobal._CurrentDate
-                                    Res = If(New ClsTbDetailFormFiveOneAccess()._Insert(InfoDetailFormFiveOne) = -1, False, True)
+                                    Res = Res AndAlso If(New ClsTbDetailFormFiveOneAccess()._Insert(InfoDetailFormFiveOne) = -1, False, True)
                                 Next
-                                If Not New ClsTbConnect_HeaderFormFiveOne_HokmsAccess()._Delete_ID_TbHeaderFormFiveOne(_NSerial_TbHeaderFormFiveOne) Then
+                                If Res AndAlso Not New ClsTbConnect_HeaderFormFiveOne_HokmsAccess()._Delete_ID_TbHeaderFormFiveOne(_NSerial_TbHeaderFormFiveOne) Then
                                     MessageBox.Show("ثبت اطلاعات با مشكل مواجه شد", "خطا", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                                    Res = False
                                 End If
-                                ' The decree links are rewritten last, so when this grid has rows,
-                                ' its inserts decide the value of Res.
+                                ' The decree links are rewritten last, and only while every
+                                ' earlier delete and insert has succeeded.
                                 For Each row As GridEXRow In GrdInfoHokm.GetRows
                                     Dim InfoFormhokm As New ClsTbConnect_HeaderFormFiveOne_HokmsData.InfoTable
                                     InfoFormhokm._ID_TbHeaderFormFiveOne = _NSerial_TbHeaderFormFiveOne
                                     InfoFormhokm._ID_TbHokms = IIf(IsDBNull(row.Cells("ID_TbHokms").Value), 0, row.Cells("ID_TbHokms").Value)
-                                    Res = If(New ClsTbConnect_HeaderFormFiveOne_HokmsAccess().Insert(InfoFormhokm) = -1, False, True)
+                                    Res = Res AndAlso If(New ClsTbConnect_HeaderFormFiveOne_HokmsAccess().Insert(InfoFormhokm) = -1, False, True)
                                 Next
                             End If
-                            ' Res holds only the result of the most recent insert, not of every
-                            ' row. If all three grids are empty, it still holds the header result.
+                            ' Res is True only if the header and every delete and insert
+                            ' succeeded. If all three grids are empty, it holds the header and
+                            ' delete results.
                             ' The form closes with OK only when Res is True; otherwise it stays
                             ' open on this tab.
                             If Res = True Then
