@@ -158,6 +158,31 @@ Public Class FormsHubTests
         Assert.Equal({"100"}, v.Rows.Cast(Of DataRow).Select(Function(r) CStr(r("SnHokm"))))
     End Sub
 
+    ' Next on the 5-1 form's decree step works out the deductions schedule from the person's
+    ' decrees: the first decree's pay counts from 1403/02/01 up to the next decree on the 16th
+    ' (half the month), and the month's amount subject to deductions is that pay plus benefits.
+    ' The next decree has no pay items yet; the schedule is still made.
+    <Fact>
+    Public Sub FiveOneScheduleOfADecreeEndingMidMonth()
+        Dim hokm = New ClsTbHokmsAccess()._Insert(New ClsTbHokms.InfoTable With {._Id_TbPrs = Prs(0), ._DtEjra = "1403/02/01", ._DtSodor = "1403/02/01", ._State = ClsGlobal._StateHokm._New, ._TypeHokm = 1, ._Serial = 1, ._SnHokm = "100"})
+        Call New ClsTbItemHokmAccess()._Insert(New ClsTbItemHokm.InfoTable With {._ID_TbHokm = hokm, ._CodePardakht = ClsGlobal.CodePardakht.HaghShaghel, ._FiNew = 3000000})
+        Call New ClsTbItemHokmAccess()._Insert(New ClsTbItemHokm.InfoTable With {._ID_TbHokm = hokm, ._CodePardakht = ClsGlobal.CodePardakht.FogholadeShoghl, ._FiNew = 600000})
+        Call New ClsTbHokmsAccess()._Insert(New ClsTbHokms.InfoTable With {._Id_TbPrs = Prs(0), ._DtEjra = "1403/02/16", ._DtSodor = "1403/02/16", ._State = ClsGlobal._StateHokm._New, ._TypeHokm = 1, ._Serial = 2, ._SnHokm = "101"})
+        Dim month2 As String = Nothing
+        _Kind = ClsGlobal._AllTypeHokm._Sodor_Form_Five_One_CurrentHokm
+        _OnStage = Sub(f)
+                       Dim s = CType(f, FrmStageFormFiveOne)
+                       s.BtnNext.PerformClick()
+                       Dim v = TryCast(s.GrdInfoRizKosor.DataSource, DataView)
+                       If v Is Nothing Then Return
+                       month2 = String.Join(" ", v.Cast(Of DataRowView).Where(Function(r) r("Month_TbRizKosor").ToString() = "2").
+                           Select(Function(r) r("Hoghogh_TbRizKosor") & " " & r("Mazaya_TbRizKosor") & " " & r("SumMashmolKosor_TbRizKosor")))
+                   End Sub
+        TestEnv.ClickMain("BtnPishForms")
+        Assert.True(Shown.Contains("FrmStageFormFiveOne"), String.Join(", ", Shown) & " | " & String.Join(" | ", TestEnv.Messages))
+        Assert.Equal("1500000 300000 1800000", month2)
+    End Sub
+
     ' A draft opened to correct (BtnPishEditHokmBaz) brings its kind and date to the hub, whose OK
     ' then opens the draft's stage form; with the setting that shows the history of forms too.
     <Theory>
