@@ -183,6 +183,24 @@ Public Class FormsHubTests
         Assert.Equal("1500000 300000 1800000", month2)
     End Sub
 
+    ' New on the 5-1 form's decree step, pressed before the decree grid was clicked, does nothing.
+    <Fact>
+    Public Sub FiveOneNewBeforeTheDecreeGridIsClicked()
+        Dim err As Exception = Nothing
+        _Kind = ClsGlobal._AllTypeHokm._Sodor_Form_Five_One_CurrentHokm
+        _OnStage = Sub(f)
+                       Try
+                           Dim n = CType(f, FrmStageFormFiveOne).BtnNew
+                           n.GetType().GetMethod("RaiseClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(n, Nothing)
+                       Catch ex As Exception
+                           err = ex
+                       End Try
+                   End Sub
+        TestEnv.ClickMain("BtnPishForms")
+        Assert.True(Shown.Contains("FrmStageFormFiveOne"), String.Join(", ", Shown) & " | " & String.Join(" | ", TestEnv.Messages))
+        Assert.Null(err)
+    End Sub
+
     ' A draft opened to correct (BtnPishEditHokmBaz) brings its kind and date to the hub, whose OK
     ' then opens the draft's stage form; with the setting that shows the history of forms too.
     <Theory>
