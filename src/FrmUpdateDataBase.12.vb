@@ -16,7 +16,7 @@ Partial Public Class FrmUpdateDataBase
         'For Test , Check Table Tb81 is Exist in Database
         _Alter_ClsTbHeaderHistoryModiriatData = _Obj_Database._ExecuteDatabase(IIf(_Var_Type_DaTabase = ClsGlobal._TypeDataBase.None, ClsGlobal._Current_DataBase, _Var_Type_DaTabase), _strPath, False)
 
-        ' A None type falls to the Else branch, whatever kind the current database is.
+        If _Var_Type_DaTabase = ClsGlobal._TypeDataBase.None Then _Var_Type_DaTabase = ClsGlobal._Current_DataBase
         If _Var_Type_DaTabase = ClsGlobal._TypeDataBase.Network Or _Var_Type_DaTabase = ClsGlobal._TypeDataBase.Local_SqlExperss Then
             If _Alter_ClsTbHeaderHistoryModiriatData = False Then
                 ' On SQL Server kinds every column except the identity key is stored as
@@ -112,7 +112,7 @@ Partial Public Class FrmUpdateDataBase
             End If
 
         Else
-            ' This branch serves Local, Transfer, Send and None.
+            ' This branch serves Local, Transfer and Send.
             If _Alter_ClsTbHeaderHistoryModiriatData = False Then
                 _Obj_Database._StrSql = " create Table Tb81 ( "
                 Select Case _Var_Type_DaTabase
@@ -178,12 +178,12 @@ Partial Public Class FrmUpdateDataBase
                         Case "DateModified_TbHeaderHistoryModiriat"
                             _Obj_Database._StrSql += " nvarchar(10) null "
                     End Select
-                    ' As above, an existing key column is left unaltered and is added only when
-                    ' missing.
-                    If klsTbHeaderHistoryModiriatData.Columns(i).ColumnName.ToLower <> "ID_TbHeaderHistoryModiriat".ToLower Then
+                    ' As above, an existing key column (and, for Send, the existing _Transfer
+                    ' identity key) is left unaltered and is added only when missing.
+                    If klsTbHeaderHistoryModiriatData.Columns(i).ColumnName.ToLower <> "ID_TbHeaderHistoryModiriat".ToLower And Not (_Var_Type_DaTabase = ClsGlobal._TypeDataBase.Send And klsTbHeaderHistoryModiriatData.Columns(i).ColumnName.ToLower = "ID_TbHeaderHistoryModiriat_Transfer".ToLower) Then
                         _Alter_ClsTbHeaderHistoryModiriatData = _Obj_Database._ExecuteDatabase(IIf(_Var_Type_DaTabase = ClsGlobal._TypeDataBase.None, ClsGlobal._Current_DataBase, _Var_Type_DaTabase), _strPath, False)
                     Else
-                        If _Alter_ClsTbHeaderHistoryModiriatData = False And klsTbHeaderHistoryModiriatData.Columns(i).ColumnName.ToLower = "ID_TbHeaderHistoryModiriat".ToLower Then
+                        If _Alter_ClsTbHeaderHistoryModiriatData = False Then
                             _Alter_ClsTbHeaderHistoryModiriatData = _Obj_Database._ExecuteDatabase(IIf(_Var_Type_DaTabase = ClsGlobal._TypeDataBase.None, ClsGlobal._Current_DataBase, _Var_Type_DaTabase), _strPath, False)
                         End If
                     End If
