@@ -5,9 +5,8 @@ Partial Public Class FrmUpdateDataBase
     ''' <summary>
     ''' Brings table Tb22 up to the current column layout and returns True only when every step
     ''' succeeds. A None type means the current database (_Current_DataBase), and _strPath is passed
-    ''' unchanged to every _ExecuteDatabase call. Only an explicit Network or Local_SqlExperss
-    ''' argument selects the encrypted varbinary layout; None and every other type take the
-    ''' plain-text branch.
+    ''' unchanged to every _ExecuteDatabase call. Network and Local_SqlExperss select the
+    ''' encrypted varbinary layout; every other type takes the plain-text branch.
     ''' </summary>
     Public Shared Function _Alter_ClsPrs(Optional _Var_Type_DataBase As ClsGlobal._TypeDataBase = _TypeDataBase.None, Optional _strPath As String = "") As Boolean
         Dim _Clsprs As New ClsPrs
@@ -20,6 +19,7 @@ Partial Public Class FrmUpdateDataBase
         ' "table does not exist".
         _Mlb._StrSql = "Select * From Tb22"
         _Value = _Mlb._ExecuteDatabase(CType(IIf(_Var_Type_DataBase = ClsGlobal._TypeDataBase.None, _Current_DataBase, _Var_Type_DataBase), ClsGlobal._TypeDataBase), _strPath, False)
+        If _Var_Type_DataBase = _TypeDataBase.None Then _Var_Type_DataBase = _Current_DataBase
         If _Var_Type_DataBase = _TypeDataBase.Network Or _Var_Type_DataBase = _TypeDataBase.Local_SqlExperss Then
             If Not _Value Then
                 _Mlb._StrSql = " create Table Tb22 ( "
@@ -99,13 +99,12 @@ Partial Public Class FrmUpdateDataBase
                 _Value = _Mlb._ExecuteDatabase(CType(IIf(_Var_Type_DataBase = ClsGlobal._TypeDataBase.None, _Current_DataBase, _Var_Type_DataBase), ClsGlobal._TypeDataBase), _strPath, False)
             Else
                 ' Reads the column types from the region's own catalog (misarele plus the region
-                ' value). It excludes the key Col170, which stays numeric in both layouts. It runs
-                ' against the current database, not the type and path passed in.
+                ' value). It excludes the key Col170, which stays numeric in both layouts.
                 _Mlb._StrSql = "select COLUMN_NAME , DATA_TYPE from[misarele" & _CurrentMantaghe & "].INFORMATION_SCHEMA.COLUMNS "
                 _Mlb._StrSql &= " where TABLE_NAME ='Tb22'"
                 _Mlb._StrSql &= " and COLUMN_NAME <>'Col170'"
                 _dt = New DataTable("Tb22")
-                _Mlb._ReadData(_dt, _TypeDataBase.None, "", False)
+                _Mlb._ReadData(_dt, _Var_Type_DataBase, _strPath, False)
                 _Dv = New DataView
                 _Dv.Table = _dt
                 ' Any column left after this filter is not varbinary, so the table is still in the
@@ -187,8 +186,8 @@ Partial Public Class FrmUpdateDataBase
                     _Mlb._StrSql &= "Col178 nvarchar(100))"
                     ' If the temporary table cannot be created, the function returns False right
                     ' away and does not attempt the conversion.
-                    If _Mlb._ExecuteDatabase(_TypeDataBase.None, "", False) Then
-                        _Value = _Modify_Table("Tb22", "Col170", _Dv.Table, Nothing)
+                    If _Mlb._ExecuteDatabase(_Var_Type_DataBase, _strPath, False) Then
+                        _Value = _Modify_Table("Tb22", "Col170", _Dv.Table, Nothing, _Var_Type_DataBase, _strPath)
                     Else
                         Return False
                     End If
@@ -259,7 +258,7 @@ Partial Public Class FrmUpdateDataBase
                 _Mlb._StrSql = " create Table Tb22 ( "
                 ' The key depends on the type. Local and Transfer use a bigint identity Col170.
                 ' Send makes Col935 the identity key and keeps Col170 as a plain bigint. Any other
-                ' type (such as None or Receive) appends no key column, and the table starts at
+                ' type (such as Receive) appends no key column, and the table starts at
                 ' Col164.
                 Select Case _Var_Type_DataBase
                     Case _TypeDataBase.Network, _TypeDataBase.Local_SqlExperss
