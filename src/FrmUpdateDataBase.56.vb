@@ -77,7 +77,8 @@ Partial Public Class FrmUpdateDataBase
 
     ''' <summary>
     ''' Network and Local_SqlExperss only: moves a table from the plain layout to the encrypted one.
-    ''' The caller has created Temp_ plus _TableName in the current database with the plain layout
+    ''' The caller has created Temp_ plus _TableName in the database given by _Var_Type_DataBase and
+    ''' _strPath (None: the current one) with the plain layout
     ''' and passes the table's non-key columns as read from INFORMATION_SCHEMA (COLUMN_NAME,
     ''' DATA_TYPE); with _List_Columns only those columns are carried over. The rows go into the
     ''' Temp table (columns already varbinary are decrypted), the table is created again with its
@@ -86,14 +87,16 @@ Partial Public Class FrmUpdateDataBase
     ''' as a parameter. Returns False at the first failed statement.
     ''' </summary>
     Private Shared Function _Modify_Table(ByVal _TableName As String, ByVal _Col_Key As String, ByVal _Columns As DataTable,
-                                          Optional ByVal _List_Columns As List(Of String) = Nothing) As Boolean
+                                          Optional ByVal _List_Columns As List(Of String) = Nothing,
+                                          Optional ByVal _Var_Type_DataBase As ClsGlobal._TypeDataBase = ClsGlobal._TypeDataBase.None,
+                                          Optional ByVal _strPath As String = "") As Boolean
         Dim _DataBase As New ClsDataBase
         Dim _Temp As String = "Temp_" & _TableName
 
         ' The Temp table's columns are the layout the rows come back in.
         Dim _Dt_Temp As New DataTable(_Temp)
         _DataBase._StrSql = "Select * From " & _Temp & " Where 1=0"
-        _DataBase._ReadData(_Dt_Temp, ClsGlobal._TypeDataBase.None, "", False)
+        _DataBase._ReadData(_Dt_Temp, _Var_Type_DataBase, _strPath, False)
         Dim _Temp_Columns As New List(Of String)
         For Each _Column As DataColumn In _Dt_Temp.Columns
             If _Column.ColumnName.ToLower <> _Col_Key.ToLower Then _Temp_Columns.Add(_Column.ColumnName)
@@ -113,10 +116,10 @@ Partial Public Class FrmUpdateDataBase
         _DataBase._lstParameterName.Add("@Keys")
         _DataBase._lstParameterValue.Add(ClsDataBase._Keys)
         _DataBase._StrSql = "Insert Into " & _Temp & " (" & String.Join(",", _Names) & ") Select " & String.Join(",", _Values) & " From " & _TableName
-        If Not _DataBase._ExecuteDatabase(ClsGlobal._TypeDataBase.None, "", False) Then Return False
+        If Not _DataBase._ExecuteDatabase(_Var_Type_DataBase, _strPath, False) Then Return False
 
         _DataBase._StrSql = "Drop Table " & _TableName
-        If Not _DataBase._ExecuteDatabase(ClsGlobal._TypeDataBase.None, "", False) Then Return False
+        If Not _DataBase._ExecuteDatabase(_Var_Type_DataBase, _strPath, False) Then Return False
 
         Dim _Definitions As New List(Of String) From {_Col_Key & " numeric(18,0) identity(1,1) primary key"}
         _Names = New List(Of String) From {_Col_Key}
@@ -127,15 +130,15 @@ Partial Public Class FrmUpdateDataBase
             _Values.Add("EncryptByPassPhrase(@Keys,convert(nvarchar(max)," & _Name & "))")
         Next
         _DataBase._StrSql = " create Table " & _TableName & " ( " & String.Join(",", _Definitions) & " ) "
-        If Not _DataBase._ExecuteDatabase(ClsGlobal._TypeDataBase.None, "", False) Then Return False
+        If Not _DataBase._ExecuteDatabase(_Var_Type_DataBase, _strPath, False) Then Return False
 
         _DataBase._StrSql = "Set Identity_Insert " & _TableName & " On;"
         _DataBase._StrSql &= "Insert Into " & _TableName & " (" & String.Join(",", _Names) & ") Select " & String.Join(",", _Values) & " From " & _Temp & ";"
         _DataBase._StrSql &= "Set Identity_Insert " & _TableName & " Off"
-        If Not _DataBase._ExecuteDatabase(ClsGlobal._TypeDataBase.None, "", False) Then Return False
+        If Not _DataBase._ExecuteDatabase(_Var_Type_DataBase, _strPath, False) Then Return False
 
         _DataBase._StrSql = "Drop Table " & _Temp
-        Return _DataBase._ExecuteDatabase(ClsGlobal._TypeDataBase.None, "", False)
+        Return _DataBase._ExecuteDatabase(_Var_Type_DataBase, _strPath, False)
     End Function
 
     ''' <summary>
