@@ -9,6 +9,15 @@ Public Class DatabaseTests
         Next
     End Sub
 
+    ' Updating a database that already holds a decree keeps the decree's score (Col849 of Tb21).
+    <Fact>
+    Public Sub UpdateKeepsTheScoreOfAStoredDecree()
+        TestEnv.Fresh()
+        Assert.True(New ClsDataBase With {._StrSql = "Insert Into Tb21 (Col813,Col878,Col849) Values (1,1,12)"}._ExecuteData(ClsGlobal._TypeDataBase.Local))
+        Assert.True(FrmUpdateDataBase._Alter_ClsHokm(ClsGlobal._TypeDataBase.Local, ""), String.Join(" | ", TestEnv.Messages))
+        Assert.Equal(12.0, CDbl(TestEnv.Rows("Select Col849 From Tb21").Rows(0)(0)))
+    End Sub
+
     ' Preparing by payment code copies a received decree (Tb37 with its item 86 in Tb77) into the
     ' confirmed decrees (Tb62), its grade too, although a stored decree of person 1, serial 23
     ' writes the same digits as this one of person 12, serial 3.
