@@ -18,6 +18,17 @@ Public Class DatabaseTests
         Assert.Equal(12.0, CDbl(TestEnv.Rows("Select Col849 From Tb21").Rows(0)(0)))
     End Sub
 
+    ' Updating keeps one unapproved 580 form of a person (status empty, 0, 5 or 6): the newest.
+    <Fact>
+    Public Sub UpdateKeepsOneUnapprovedFormPerPerson()
+        TestEnv.Fresh()
+        For Each st In {0, 5}
+            Assert.True(New ClsDataBase With {._StrSql = "Insert Into Tb69 (Col746,Col798,Col747,Col769) Values (7," & st & ",'1402/01/01','1402/01/01')"}._ExecuteData(ClsGlobal._TypeDataBase.Local))
+        Next
+        Assert.True(FrmUpdateDataBase._Alter_ClsTbH580(ClsGlobal._TypeDataBase.Local, ""), String.Join(" | ", TestEnv.Messages))
+        Assert.Equal(1, TestEnv.Rows("Select Col744 From Tb69 Where Col746 = 7").Rows.Count)
+    End Sub
+
     ' Preparing by payment code copies a received decree (Tb37 with its item 86 in Tb77) into the
     ' confirmed decrees (Tb62), its grade too, although a stored decree of person 1, serial 23
     ' writes the same digits as this one of person 12, serial 3.
