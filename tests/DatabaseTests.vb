@@ -29,6 +29,18 @@ Public Class DatabaseTests
         Assert.Equal(1, TestEnv.Rows("Select Col744 From Tb69 Where Col746 = 7").Rows.Count)
     End Sub
 
+    ' An update that finds the version stored twice for the region leaves it stored once, so the
+    ' next start does not update again.
+    <Fact>
+    Public Sub UpdateKeepsTheVersionFoundTwice()
+        TestEnv.Fresh()
+        Dim info = Function() New ClsParameter.InfoTable With {._Type_TbPara = 39, ._Id_TbMantaghe = CInt(ClsGlobal._CurrentMantaghe)}
+        Call New ClsParameterAccess()._Insert(info(), ClsGlobal._TypeDataBase.None, "")
+        Assert.Equal(2, New ClsParameterAccess()._Search(info(), ClsGlobal._TypeDataBase.None, "").Rows.Count)
+        Assert.True(FrmLog._UpdateDataBase(True), String.Join(" | ", TestEnv.Messages))
+        Assert.Equal(1, New ClsParameterAccess()._Search(info(), ClsGlobal._TypeDataBase.None, "").Rows.Count)
+    End Sub
+
     ' Preparing by payment code copies a received decree (Tb37 with its item 86 in Tb77) into the
     ' confirmed decrees (Tb62), its grade too, although a stored decree of person 1, serial 23
     ' writes the same digits as this one of person 12, serial 3.
