@@ -41,6 +41,16 @@ Public Class DatabaseTests
         Assert.Equal(1, New ClsParameterAccess()._Search(info(), ClsGlobal._TypeDataBase.None, "").Rows.Count)
     End Sub
 
+    ' The update keeps one row of a shared setting that has no owner (type 29 here): the
+    ' clean-up of repeated settings matches the rows of no owner with each other.
+    <Fact>
+    Public Sub UpdateKeepsASharedSettingWithoutOwner()
+        TestEnv.Fresh()
+        Assert.True(New ClsDataBase With {._StrSql = "Insert Into Tb20 (Col453,Col106,Col107) Values (1,29,'1')"}._ExecuteData(ClsGlobal._TypeDataBase.Local))
+        FrmUpdateDataBase._Alter_ClsTbParameter(ClsGlobal._TypeDataBase.Local)
+        Assert.Equal(1, TestEnv.Rows("Select Col108 From Tb20 Where Col106=29 And Col1179 is null").Rows.Count)
+    End Sub
+
     ' Preparing by payment code copies a received decree (Tb37 with its item 86 in Tb77) into the
     ' confirmed decrees (Tb62), its grade too, although a stored decree of person 1, serial 23
     ' writes the same digits as this one of person 12, serial 3.
