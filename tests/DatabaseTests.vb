@@ -51,6 +51,17 @@ Public Class DatabaseTests
         Assert.Equal(1, TestEnv.Rows("Select Col108 From Tb20 Where Col106=29 And Col1179 is null").Rows.Count)
     End Sub
 
+    ' The update of the debt headers (Tb32) reads dates it cannot split as the default date, and
+    ' gives a header without a region the current one.
+    <Fact>
+    Public Sub UpdateRepairsDebtHeaderDatesAndRegion()
+        TestEnv.Fresh()
+        Assert.True(New ClsDataBase With {._StrSql = "Insert Into Tb32 (Col305,Col941,Col307,Col308) Values (1,'x','1390/051','x')"}._ExecuteData(ClsGlobal._TypeDataBase.Local))
+        Assert.True(FrmUpdateDataBase._Alter_ClsTbHBedehiKosorData(ClsGlobal._TypeDataBase.Local), String.Join(" | ", TestEnv.Messages))
+        Dim r = TestEnv.Rows("Select Col941, Col307, Col308, Col2287 From Tb32 Where Col305=1").Rows(0)
+        Assert.Equal({"1388/01/01", "1388/01/01", "1388/01/01", CInt(ClsGlobal._CurrentMantaghe).ToString()}, r.ItemArray.Select(Function(x) x.ToString()))
+    End Sub
+
     ' Preparing by payment code copies a received decree (Tb37 with its item 86 in Tb77) into the
     ' confirmed decrees (Tb62), its grade too, although a stored decree of person 1, serial 23
     ' writes the same digits as this one of person 12, serial 3.
