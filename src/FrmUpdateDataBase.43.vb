@@ -3,14 +3,14 @@ Partial Public Class FrmUpdateDataBase
 
     ''' <summary>
     ''' Brings Tb119 up to date for the given database kind and returns whether the last statement
-    ''' it ran succeeded. None runs statements against ClsGlobal._Current_DataBase, but the branch
-    ''' tests below compare the argument as passed.
+    ''' it ran succeeded. None stands for ClsGlobal._Current_DataBase.
     ''' </summary>
     Public Shared Function _Alter_ClsTbSavabeghForCalcPadashPaianKhedmat(Optional ByVal _Var_Type_DataBase As ClsGlobal._TypeDataBase = ClsGlobal._TypeDataBase.None, Optional ByVal _strPath As String = "") As Boolean
 
         Dim _Fun As Boolean
         Dim _Class As New ClsTbSavabeghForCalcPadashPaianKhedmatData
         Dim _Cls As New ClsDataBase
+        If _Var_Type_DataBase = ClsGlobal._TypeDataBase.None Then _Var_Type_DataBase = ClsGlobal._Current_DataBase
         ' A failing select here means the column is absent. Any probe failure is read the same
         ' way, so it is not treated as an error.
         _Cls._StrSql = "Select Col2169 From Tb119"
@@ -25,8 +25,8 @@ Partial Public Class FrmUpdateDataBase
         ' altering, failure means it must be created.
         _Cls._StrSql = "Select * From Tb119"
         _Fun = _Cls._ExecuteDatabase(IIf(_Var_Type_DataBase = ClsGlobal._TypeDataBase.None, ClsGlobal._Current_DataBase, _Var_Type_DataBase), _strPath, False)
-        ' Only the SQL Server kinds use the encrypted layout. Every other kind, including None,
-        ' takes the plain typed layout in the else branch.
+        ' Only the SQL Server kinds use the encrypted layout. Every other kind takes the plain
+        ' typed layout in the else branch.
         If _Var_Type_DataBase = ClsGlobal._TypeDataBase.Network Or _Var_Type_DataBase = ClsGlobal._TypeDataBase.Local_SqlExperss Then
 
             If Not _Fun Then
