@@ -11,12 +11,12 @@ Partial Public Class FrmUpdateDataBase
         ' column through ClsTbEncryptDecryptData._AddColumns.
         Dim _Tb As New ClsTbEncryptDecryptData
         Dim Db As New ClsDataBase
+        If _Var_Type_DataBase = _TypeDataBase.None Then _Var_Type_DataBase = _Current_DataBase
         ' This probe decides the path taken. If the select fails, the table is treated as missing
         ' and is created; if it succeeds, the table is upgraded column by column.
         Db._StrSql = "Select * From Tb115"
         Dim rslt As Boolean = Db._ExecuteDatabase(IIf(_Var_Type_DataBase = _TypeDataBase.None, _Current_DataBase, _Var_Type_DataBase), _strPath)
-        ' This test uses the argument as passed, not the resolved _Current_DataBase. A call left
-        ' at None therefore takes the text-column branch further down, whatever engine is current.
+        ' None has been resolved to _Current_DataBase above, so this tests the current engine.
         If _Var_Type_DataBase = _TypeDataBase.Network Or _Var_Type_DataBase = _TypeDataBase.Local_SqlExperss Then
             If Not rslt Then
                 ' In this branch the value columns are varbinary(max). Only Network and
@@ -300,12 +300,11 @@ Partial Public Class FrmUpdateDataBase
                 End While
             End If
         Else
-            ' Every other engine type comes here, including None, Local and Transfer, and gets
-            ' text columns in place of varbinary.
+            ' Every other engine type comes here, such as Local and Transfer, and gets text
+            ' columns in place of varbinary.
             If Not rslt Then
                 Db._StrSql = " create Table Tb115 ( "
-                ' For types not listed, such as None, no key column is emitted and the table
-                ' starts at Col2181.
+                ' For types not listed no key column is emitted and the table starts at Col2181.
                 Select Case _Var_Type_DataBase
                     Case _TypeDataBase.Network, _TypeDataBase.Local_SqlExperss
                         Db._StrSql &= "Col2176 numeric(18,0) identity(1,1) primary key,"
