@@ -8,6 +8,7 @@ Partial Public Class FrmUpdateDataBase
         Dim _IsOK As Boolean
 
         _ClsDataBase = New ClsDataBase
+        If _Var_Type_DataBase = ClsGlobal._TypeDataBase.None Then _Var_Type_DataBase = ClsGlobal._Current_DataBase
         ' For Calrorio_Send the table is dropped first, so the probe below fails and Tb40 is
         ' rebuilt empty by the create branch.
         If _Var_Type_DataBase = ClsGlobal._TypeDataBase.Calrorio_Send Then
@@ -180,7 +181,7 @@ Partial Public Class FrmUpdateDataBase
                 Dim dr As DataRow
 
                 _TbTest = New DataTable("fdf")
-                _ClsDataBase._ReadData(_TbTest, ClsGlobal._TypeDataBase.None, "", False)
+                _ClsDataBase._ReadData(_TbTest, _Var_Type_DataBase, _strPath, False)
                 If (_TbTest.Rows.Count <> 0) Then
                     _ClsDataBase._StrSql = "Select Col398 From Tb40 where "
                     _ClsDataBase._StrSql &= "Col398 not in (  "
@@ -192,7 +193,7 @@ Partial Public Class FrmUpdateDataBase
                     _ClsDataBase._StrSql &= " from  Tb40"
                     _ClsDataBase._StrSql &= " Group By Col397)as tab)"
                     _TbTest = New DataTable("fdf")
-                    _ClsDataBase._ReadData(_TbTest, ClsGlobal._TypeDataBase.None, "", False)
+                    _ClsDataBase._ReadData(_TbTest, _Var_Type_DataBase, _strPath, False)
 
                     For Each dr In _TbTest.Rows
                         _ClsDataBase._StrSql = " Delete  From Tb40"
