@@ -274,6 +274,23 @@ Public Class Main3Tests
         End Try
     End Sub
 
+    ' A base-table file whose posts repeat a code keeps one post of that code when its tables are
+    ' brought up to date, as the posts of the program's own database do.
+    <Fact>
+    Public Sub PensionFundFileKeepsOnePostPerCode()
+        TestEnv.Fresh()
+        Dim file = Path.Combine(Dir, "posts.kdf")
+        IO.File.WriteAllBytes(file, New Byte() {})
+        Assert.True(FrmUpdateDataBase._Alter_ClsTbPost(ClsGlobal._TypeDataBase.Calrorio_Receive, file))
+        For Each q In {"Insert Into Tb40 (Col396,Col397) Values ('Manager',7)", "Insert Into Tb40 (Col396,Col397) Values ('Manager',7)"}
+            Assert.True(New ClsDataBase With {._StrSql = q}._ExecuteDatabase(ClsGlobal._TypeDataBase.Calrorio_Receive, file), q)
+        Next
+        Assert.True(FrmUpdateDataBase._Alter_ClsTbPost(ClsGlobal._TypeDataBase.Calrorio_Receive, file))
+        Dim t As New DataTable
+        Call New ClsDataBase With {._StrSql = "Select Col398 From Tb40"}._ReadData(t, ClsGlobal._TypeDataBase.Calrorio_Receive, file)
+        Assert.Equal(1, t.Rows.Count)
+    End Sub
+
     ' The place of issue typed on a retirement form is paired with a city of the pension fund's
     ' site by its name, as FrmStage580 pairs it; a name with an apostrophe is found too.
     <Fact>
