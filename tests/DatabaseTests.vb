@@ -9,6 +9,48 @@ Public Class DatabaseTests
         Next
     End Sub
 
+    ' An update step called with its default type (None), as FrmLicenseKey's site-licence update
+    ' calls Tb115's, builds its missing table on the current Local database with its key column,
+    ' and the next update walks the columns without an error; that second update keeps the counts
+    ' of dependants of Tb120 and of children of Tb122 numbers.
+    <Fact>
+    Public Sub UpdateStepsCalledWithNoneCreateTheKeyColumns()
+        TestEnv.Fresh(False)
+        Dim f As New FrmUpdateDataBase
+        For Each s In New Dictionary(Of String, Func(Of Boolean)) From {
+            {"Select Col2005 From Tb86", Function() f._Alter_ClsTbXCityData()},
+            {"Select Col2017 From Tb89", Function() f._Alter_ClsTbXDEGREEData()},
+            {"Select Col2029 From Tb92", Function() f._Alter_ClsTbXHokmTypeData()},
+            {"Select Col2039 From Tb95", Function() f._Alter_ClsTbXIsarData()},
+            {"Select Col2050 From Tb97", Function() f._Alter_ClsTbXLawData()},
+            {"Select Col2079 From Tb104", Function() f._Alter_ClsTbXProvData()},
+            {"Select Col2091 From Tb107", Function() f._Alter_ClsTbXRotbehData()},
+            {"Select Col2100 From Tb109", Function() f._Alter_ClsTbXSortData()},
+            {"Select Col2386 From Tb120", Function() FrmUpdateDataBase._Alter_ClsTbHHazineSafarTransferData()},
+            {"Select Col2433 From Tb122", Function() FrmUpdateDataBase._Alter_ClsTbHFormAzKarOftadegiData()},
+            {"Select Col2361 From Tb118", Function() f._Alter_ClsTbItemHokmPadashPaianKhedmatVaZakhireMorkhasiData()},
+            {"Select Col2413 From Tb121", Function() f._Alter_ClsTbItemHokmHazineSafarTransferData()},
+            {"Select Col2478 From Tb123", Function() f._Alter_ClsTbItemHokmFormAzKarOftadegiData()},
+            {"Select Col372 From Tb35", Function() f._Alter_ClsTbItemHokm()},
+            {"Select Col1502 From Tb05", Function() f._Alter_ClsTbDetailHokm580data()},
+            {"Select Col694 From Tb62", Function() f._Alter_ClsTbHokmBazneshastegiConfirmed_ForForm580Data()},
+            {"Select Col1194 From Tb83", Function() f._Alter_ClsTbHokmBazneshastegiConfirmed_FullItemData()},
+            {"Select Col705 From Tb63", Function() f._Alter_ClsTbItemHokmBazneshastegiTempData()},
+            {"Select Col715 From Tb64", Function() f._Alter_ClsTbSavabegh502Data()},
+            {"Select Col2369 From Tb119", Function() FrmUpdateDataBase._Alter_ClsTbSavabeghForCalcPadashPaianKhedmat()},
+            {"Select Col2176 From Tb115", Function() FrmUpdateDataBase._Alter_ClsTbEncryptDecryptData(ClsGlobal._TypeDataBase.None, "")},
+            {"Select Col043 From Tb04", Function() FrmUpdateDataBase._Alter_ClsTbUserErfaghiSetData()}}
+            Assert.True(s.Value.Invoke(), s.Key & " " & String.Join(" | ", TestEnv.Messages))
+            Assert.True(s.Value.Invoke(), s.Key & " " & String.Join(" | ", TestEnv.Messages))
+            Assert.True(New ClsDataBase With {._StrSql = s.Key}._ExecuteDatabase(), s.Key)
+        Next
+        Assert.True(New ClsDataBase With {._StrSql = "Insert Into Tb120 (Col2399) Values (3)"}._ExecuteData(ClsGlobal._TypeDataBase.Local))
+        Assert.Equal({1L}, TestEnv.Rows("Select Col2386 From Tb120 Where Col2399 < 10").Rows.Cast(Of DataRow).Select(Function(r) CLng(r(0))))
+        Assert.True(New ClsDataBase With {._StrSql = "Insert Into Tb122 (Col2446) Values (3)"}._ExecuteData(ClsGlobal._TypeDataBase.Local))
+        Assert.Equal({1L}, TestEnv.Rows("Select Col2433 From Tb122 Where Col2446 < 10").Rows.Cast(Of DataRow).Select(Function(r) CLng(r(0))))
+        Assert.Empty(TestEnv.Messages)
+    End Sub
+
     ' Updating a database that already holds a decree keeps the decree's score (Col849 of Tb21).
     <Fact>
     Public Sub UpdateKeepsTheScoreOfAStoredDecree()
