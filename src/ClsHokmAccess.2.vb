@@ -5,9 +5,9 @@ Partial Public Class ClsHokmAccess
     ''' (ClsDataBase._Set_Insert) and returns the new Id_TbHokm, -1 on failure.
     ''' </summary>
     Public Function _Insert(ByVal _info As ClsHokm.InfoTable, Optional ByVal _Var_TypeDataBase As ClsGlobal._TypeDataBase = ClsGlobal._TypeDataBase.None, Optional ByVal _StrPath As String = "") As Long
-        Dim _A As New ClsDataBase
-        _A._Set_Insert(_info, GetType(ClsHokm), "_Id_TbHokm", ClsDataBase._Is_Encrypt(_Var_TypeDataBase))
-        Return _A._InsertData(_Var_TypeDataBase, _StrPath)
+        Dim _objData As New ClsDataBase
+        _objData._Set_Insert(_info, GetType(ClsHokm), "_Id_TbHokm", ClsDataBase._Is_Encrypt(_Var_TypeDataBase))
+        Return _objData._InsertData(_Var_TypeDataBase, _StrPath)
     End Function
 
     ''' <summary>
@@ -41,8 +41,8 @@ Partial Public Class ClsHokmAccess
     End Function
 
     Private Function _Build_Search(ByVal _info As ClsHokm.InfoTable, ByVal _lst As List(Of Long), ByVal _Encrypt As Boolean, ByVal _Select As String) As ClsDataBase
-        Dim X As New ClsDataBase
-        Dim _Where As List(Of String) = X._Get_Where(_info, GetType(ClsHokm), "_Id_TbHokm", _Encrypt)
+        Dim _objData As New ClsDataBase
+        Dim _Where As List(Of String) = _objData._Get_Where(_info, GetType(ClsHokm), "_Id_TbHokm", _Encrypt)
         Dim _Col_H580 As String = ClsDataBase._Get_Column("Tb21." & ClsHokm._Col_ID_TbH580, _Encrypt)
         If _info._Selection = ClsHokm.Selection.LastHokm_Find_By_Exist_Fi Then
             Dim _i As Integer = _Where.FindIndex(Function(w) w.EndsWith("=@" & ClsHokm._DtStart))
@@ -55,11 +55,11 @@ Partial Public Class ClsHokmAccess
                 _Where.Add(_Col_H580 & " IS NULL")
         End Select
         If Not IsNothing(_lst) AndAlso _lst.Count <> 0 Then
-            _Where.Add(X._Get_Where_In(IIf(_info._selected = ClsGlobal._Selection._By_Prs, ClsDataBase._Get_Column("Tb21." & ClsHokm._Col_Id_TbPrs, _Encrypt), _Col_H580), _lst))
+            _Where.Add(_objData._Get_Where_In(IIf(_info._selected = ClsGlobal._Selection._By_Prs, ClsDataBase._Get_Column("Tb21." & ClsHokm._Col_Id_TbPrs, _Encrypt), _Col_H580), _lst))
         End If
-        X._StrSql = " Select " & _Select & " From Tb21"
-        If _Where.Count <> 0 Then X._StrSql &= " Where " & String.Join(" and ", _Where)
-        X._StrSql &= " order by Dtstart" & IIf(_info._Selection = ClsHokm.Selection.LastHokm_Find_By_Exist_Fi, " desc", "")
-        Return X
+        _objData._StrSql = " Select " & _Select & " From Tb21"
+        If _Where.Count <> 0 Then _objData._StrSql &= " Where " & String.Join(" and ", _Where)
+        _objData._StrSql &= " order by Dtstart" & IIf(_info._Selection = ClsHokm.Selection.LastHokm_Find_By_Exist_Fi, " desc", "")
+        Return _objData
     End Function
 End Class
