@@ -13,14 +13,14 @@ Public Class ClsTbFiBedehiKosorAccess
     ''' ID_TbHBedehiKosor.
     ''' </summary>
     Public Function _Search(ByVal _info As ClsTbFiBedehiKosorData.infoTable, Optional ByVal _lst As List(Of Long) = Nothing, Optional ByVal _Var_TypeDataBase As ClsGlobal._TypeDataBase = ClsGlobal._TypeDataBase.None, Optional ByVal _StrPath As String = "") As ClsTbFiBedehiKosorData
-        Dim X As New ClsDataBase
+        Dim _DataBase As New ClsDataBase
         Dim _Encrypt As Boolean = ClsDataBase._Is_Encrypt(_Var_TypeDataBase)
-        Dim _Where As List(Of String) = X._Get_Where(_info, GetType(ClsTbFiBedehiKosorData), _Key, _Encrypt)
-        If Not IsNothing(_lst) AndAlso _lst.Count <> 0 Then _Where.Add(X._Get_Where_In(ClsDataBase._Get_Column("Tb58.Col618", _Encrypt), _lst))
-        X._StrSql = " Select " & ClsTbFiBedehiKosorData._GetSqlCommand(IIf(_Encrypt, ClsGlobal._Type_Value_Return._Select_Source_By_DecryptByPassPhrase, ClsGlobal._Type_Value_Return._Select_Source_By_Caption)) & " From Tb58"
-        If _Where.Count <> 0 Then X._StrSql &= " Where " & String.Join(" and ", _Where)
-        X._StrSql &= " order by Priority"
-        Return X._ReadData(New ClsTbFiBedehiKosorData, _Var_TypeDataBase, _StrPath, False)
+        Dim _Where As List(Of String) = _DataBase._Get_Where(_info, GetType(ClsTbFiBedehiKosorData), _Key, _Encrypt)
+        If Not IsNothing(_lst) AndAlso _lst.Count <> 0 Then _Where.Add(_DataBase._Get_Where_In(ClsDataBase._Get_Column("Tb58.Col618", _Encrypt), _lst))
+        _DataBase._StrSql = " Select " & ClsTbFiBedehiKosorData._GetSqlCommand(IIf(_Encrypt, ClsGlobal._Type_Value_Return._Select_Source_By_DecryptByPassPhrase, ClsGlobal._Type_Value_Return._Select_Source_By_Caption)) & " From Tb58"
+        If _Where.Count <> 0 Then _DataBase._StrSql &= " Where " & String.Join(" and ", _Where)
+        _DataBase._StrSql &= " order by Priority"
+        Return _DataBase._ReadData(New ClsTbFiBedehiKosorData, _Var_TypeDataBase, _StrPath, False)
     End Function
 
     ''' <summary>
@@ -29,22 +29,22 @@ Public Class ClsTbFiBedehiKosorAccess
     ''' the case; the result is a ClsTbFiBedehiKosorData with the period columns added.
     ''' </summary>
     Public Function _Search_ClsTbFiBedehiKosorData_Fi_Detail_For_BedehiKosor(ByVal _Var_Serial As Long, ByVal _info As ClsTbFiBedehiKosorData.infoTable, Optional ByVal _Var_TypeDataBase As ClsGlobal._TypeDataBase = ClsGlobal._TypeDataBase.None, Optional ByVal _StrPath As String = "") As ClsTbFiBedehiKosorData
-        Dim X As New ClsDataBase
+        Dim _DataBase As New ClsDataBase
         Dim _Encrypt As Boolean = ClsDataBase._Is_Encrypt(_Var_TypeDataBase)
-        X._StrSql = " Select " & ClsTbDBedehiKosorData._GetSqlCommand(IIf(_Encrypt, ClsGlobal._Type_Value_Return._Select_Source_By_DecryptByPassPhrase, ClsGlobal._Type_Value_Return._Select_Source_By_Caption))
-        X._StrSql &= ",coalesce(Tb58.Col619,-1) as ID_TbFiBedehiKosor"
+        _DataBase._StrSql = " Select " & ClsTbDBedehiKosorData._GetSqlCommand(IIf(_Encrypt, ClsGlobal._Type_Value_Return._Select_Source_By_DecryptByPassPhrase, ClsGlobal._Type_Value_Return._Select_Source_By_Caption))
+        _DataBase._StrSql &= ",coalesce(Tb58.Col619,-1) as ID_TbFiBedehiKosor"
         For Each _Name As String In New String() {"_Sahm_Mostakhdem", "_FiGhest", "_TedadGhest", "_Nerkh", "_Mabna", "_Sahm_Karfarma", "_Priority"}
-            X._StrSql &= ",coalesce(" & ClsDataBase._Get_Column("Tb58." & ClsDataBase._GetConst(GetType(ClsTbFiBedehiKosorData), "_Col" & _Name), _Encrypt) & ",0) as " & ClsDataBase._GetConst(GetType(ClsTbFiBedehiKosorData), _Name)
+            _DataBase._StrSql &= ",coalesce(" & ClsDataBase._Get_Column("Tb58." & ClsDataBase._GetConst(GetType(ClsTbFiBedehiKosorData), "_Col" & _Name), _Encrypt) & ",0) as " & ClsDataBase._GetConst(GetType(ClsTbFiBedehiKosorData), _Name)
         Next
         For Each _Name As String In New String() {"_Sahm_Mostakhdem_H", "_Sharh_TbFiBedehiKosor"}
-            X._StrSql &= "," & ClsDataBase._Get_Column("Tb58." & ClsDataBase._GetConst(GetType(ClsTbFiBedehiKosorData), "_Col" & _Name), _Encrypt) & " as " & ClsDataBase._GetConst(GetType(ClsTbFiBedehiKosorData), _Name)
+            _DataBase._StrSql &= "," & ClsDataBase._Get_Column("Tb58." & ClsDataBase._GetConst(GetType(ClsTbFiBedehiKosorData), "_Col" & _Name), _Encrypt) & " as " & ClsDataBase._GetConst(GetType(ClsTbFiBedehiKosorData), _Name)
         Next
-        X._StrSql &= " From Tb31 left outer join Tb58 on " & ClsDataBase._Get_Column("Tb58.Col2288", _Encrypt) & "=Tb31.Col294"
-        X._StrSql &= " Where " & ClsDataBase._Get_Column("Tb31.Col295", _Encrypt) & "=@ID_TbHBedehiKosor"
-        X._StrSql &= " order by DtStart"
-        X._lstParameterName.Add("@ID_TbHBedehiKosor")
-        X._lstParameterValue.Add(_Var_Serial)
-        Return X._ReadData(New ClsTbFiBedehiKosorData, _Var_TypeDataBase, _StrPath, False)
+        _DataBase._StrSql &= " From Tb31 left outer join Tb58 on " & ClsDataBase._Get_Column("Tb58.Col2288", _Encrypt) & "=Tb31.Col294"
+        _DataBase._StrSql &= " Where " & ClsDataBase._Get_Column("Tb31.Col295", _Encrypt) & "=@ID_TbHBedehiKosor"
+        _DataBase._StrSql &= " order by DtStart"
+        _DataBase._lstParameterName.Add("@ID_TbHBedehiKosor")
+        _DataBase._lstParameterValue.Add(_Var_Serial)
+        Return _DataBase._ReadData(New ClsTbFiBedehiKosorData, _Var_TypeDataBase, _StrPath, False)
     End Function
 
     ''' <summary>
@@ -52,9 +52,9 @@ Public Class ClsTbFiBedehiKosorAccess
     ''' the new ID_TbFiBedehiKosor, -1 on failure.
     ''' </summary>
     Public Function _Insert(ByVal _info As ClsTbFiBedehiKosorData.infoTable, Optional ByVal _Var_TypeDataBase As ClsGlobal._TypeDataBase = ClsGlobal._TypeDataBase.None, Optional ByVal _StrPath As String = "") As Long
-        Dim _A As New ClsDataBase
-        _A._Set_Insert(_info, GetType(ClsTbFiBedehiKosorData), _Key, ClsDataBase._Is_Encrypt(_Var_TypeDataBase))
-        Return _A._InsertData(_Var_TypeDataBase, _StrPath)
+        Dim _DataBase As New ClsDataBase
+        _DataBase._Set_Insert(_info, GetType(ClsTbFiBedehiKosorData), _Key, ClsDataBase._Is_Encrypt(_Var_TypeDataBase))
+        Return _DataBase._InsertData(_Var_TypeDataBase, _StrPath)
     End Function
 
     ''' <summary>
