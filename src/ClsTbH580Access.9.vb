@@ -13,7 +13,7 @@ Partial Public Class ClsTbH580Access
 
         ' This ClsDataBase instance holds the statement in _StrSql and the two parallel parameter
         ' lists. It is created on each call, so no parameters carry over from a previous insert.
-        Dim _A As New ClsDataBase
+        Dim _objData As New ClsDataBase
         ' Both lists start empty and grow only when a field qualifies. They are empty at the end
         ' only when no field did.
         Dim _STRField As String = String.Empty
@@ -52,11 +52,11 @@ Partial Public Class ClsTbH580Access
                     ' _lstParameterName and _lstParameterValue are filled in step, one name and
                     ' one value per block, so entry i of one belongs with entry i of the other.
                     ' Any new block must add to both lists or to neither.
-                    _A._lstParameterName.Add("@Address")
+                    _objData._lstParameterName.Add("@Address")
                     ' The property is spelled _Adress but the parameter is @Address. The call
                     ' argument and the list name above agree with each other, and that agreement
                     ' is what the statement relies on.
-                    _A._lstParameterValue.Add(._Adress)
+                    _objData._lstParameterValue.Add(._Adress)
                 End If
 
                 ' Visual Basic string comparison treats Nothing as equal to String.Empty. So a
@@ -70,8 +70,8 @@ Partial Public Class ClsTbH580Access
                     _First = True
                     _STRField = _STRField & "Col936"
                     _STRValue = _STRValue & ClsGlobal._GetString_EncryptByPassPhrase("Calculated_Parameter_TbH580", "Calculated_Parameter_TbH580", ClsGlobal._TypeItem._Insert_Value)
-                    _A._lstParameterName.Add("@Calculated_Parameter_TbH580")
-                    _A._lstParameterValue.Add(._Calculated_Parameter_TbH580)
+                    _objData._lstParameterName.Add("@Calculated_Parameter_TbH580")
+                    _objData._lstParameterValue.Add(._Calculated_Parameter_TbH580)
                 End If
 
                 If (._Current_Parameter_TbH580 <> String.Empty) Then
@@ -82,8 +82,8 @@ Partial Public Class ClsTbH580Access
                     _First = True
                     _STRField = _STRField & "Col937"
                     _STRValue = _STRValue & ClsGlobal._GetString_EncryptByPassPhrase("Current_Parameter_TbH580", "Current_Parameter_TbH580", ClsGlobal._TypeItem._Insert_Value)
-                    _A._lstParameterName.Add("@Current_Parameter_TbH580")
-                    _A._lstParameterValue.Add(._Current_Parameter_TbH580)
+                    _objData._lstParameterName.Add("@Current_Parameter_TbH580")
+                    _objData._lstParameterValue.Add(._Current_Parameter_TbH580)
                 End If
 
                 If (._Bimeh <> String.Empty) Then
@@ -94,8 +94,8 @@ Partial Public Class ClsTbH580Access
                     _First = True
                     _STRField = _STRField & "Col767"
                     _STRValue = _STRValue & ClsGlobal._GetString_EncryptByPassPhrase("Bimeh", "Bimeh", ClsGlobal._TypeItem._Insert_Value)
-                    _A._lstParameterName.Add("@Bimeh")
-                    _A._lstParameterValue.Add(._Bimeh)
+                    _objData._lstParameterName.Add("@Bimeh")
+                    _objData._lstParameterValue.Add(._Bimeh)
                 End If
 
                 ' For numeric identifiers, 0 means "not set". A real value of 0 can never be
@@ -109,8 +109,8 @@ Partial Public Class ClsTbH580Access
                     _First = True
                     _STRField = _STRField & "Col795"
                     _STRValue = _STRValue & ClsGlobal._GetString_EncryptByPassPhrase("ID_Mantaghe", "ID_Mantaghe", ClsGlobal._TypeItem._Insert_Value)
-                    _A._lstParameterName.Add("@ID_Mantaghe")
-                    _A._lstParameterValue.Add(._ID_Mantaghe)
+                    _objData._lstParameterName.Add("@ID_Mantaghe")
+                    _objData._lstParameterValue.Add(._ID_Mantaghe)
                 End If
 
                 If (._ID_Mantaghe_Sodor <> 0) Then
@@ -121,8 +121,8 @@ Partial Public Class ClsTbH580Access
                     _First = True
                     _STRField = _STRField & "Col2157"
                     _STRValue = _STRValue & ClsGlobal._GetString_EncryptByPassPhrase("ID_Mantaghe_Sodor", "ID_Mantaghe_Sodor", ClsGlobal._TypeItem._Insert_Value)
-                    _A._lstParameterName.Add("@ID_Mantaghe_Sodor")
-                    _A._lstParameterValue.Add(._ID_Mantaghe_Sodor)
+                    _objData._lstParameterName.Add("@ID_Mantaghe_Sodor")
+                    _objData._lstParameterValue.Add(._ID_Mantaghe_Sodor)
                 End If
 
                 ' ChildNo uses the 0 test, so a record with no children omits Col967 entirely
@@ -135,8 +135,8 @@ Partial Public Class ClsTbH580Access
                     _First = True
                     _STRField = _STRField & "Col967"
                     _STRValue = _STRValue & ClsGlobal._GetString_EncryptByPassPhrase("ChildNo", "ChildNo", ClsGlobal._TypeItem._Insert_Value)
-                    _A._lstParameterName.Add("@ChildNo")
-                    _A._lstParameterValue.Add(._ChildNo)
+                    _objData._lstParameterName.Add("@ChildNo")
+                    _objData._lstParameterValue.Add(._ChildNo)
                 End If
 
                 ' An _ID_TbH580_Transfer of 0 leaves Col854 out of the statement.
@@ -148,8 +148,8 @@ Partial Public Class ClsTbH580Access
                     _First = True
                     _STRField = _STRField & "Col854"
                     _STRValue = _STRValue & ClsGlobal._GetString_EncryptByPassPhrase("ID_TbH580_Transfer", "ID_TbH580_Transfer", ClsGlobal._TypeItem._Insert_Value)
-                    _A._lstParameterName.Add("@ID_TbH580_Transfer")
-                    _A._lstParameterValue.Add(._ID_TbH580_Transfer)
+                    _objData._lstParameterName.Add("@ID_TbH580_Transfer")
+                    _objData._lstParameterValue.Add(._ID_TbH580_Transfer)
                 End If
 
                 If (._CMeli <> String.Empty) Then
@@ -160,8 +160,8 @@ Partial Public Class ClsTbH580Access
                     _First = True
                     _STRField = _STRField & "Col751"
                     _STRValue = _STRValue & ClsGlobal._GetString_EncryptByPassPhrase("CMeli", "CMeli", ClsGlobal._TypeItem._Insert_Value)
-                    _A._lstParameterName.Add("@CMeli")
-                    _A._lstParameterValue.Add(._CMeli)
+                    _objData._lstParameterName.Add("@CMeli")
+                    _objData._lstParameterValue.Add(._CMeli)
                 End If
 
                 If (._Cshobe <> String.Empty) Then
@@ -172,8 +172,8 @@ Partial Public Class ClsTbH580Access
                     _First = True
                     _STRField = _STRField & "Col775"
                     _STRValue = _STRValue & ClsGlobal._GetString_EncryptByPassPhrase("Cshobe", "Cshobe", ClsGlobal._TypeItem._Insert_Value)
-                    _A._lstParameterName.Add("@Cshobe")
-                    _A._lstParameterValue.Add(._Cshobe)
+                    _objData._lstParameterName.Add("@Cshobe")
+                    _objData._lstParameterValue.Add(._Cshobe)
                 End If
 
                 If (._DtBargharari <> String.Empty) Then
@@ -184,8 +184,8 @@ Partial Public Class ClsTbH580Access
                     _First = True
                     _STRField = _STRField & "Col770"
                     _STRValue = _STRValue & ClsGlobal._GetString_EncryptByPassPhrase("DtBargharari", "DtBargharari", ClsGlobal._TypeItem._Insert_Value)
-                    _A._lstParameterName.Add("@DtBargharari")
-                    _A._lstParameterValue.Add(._DtBargharari)
+                    _objData._lstParameterName.Add("@DtBargharari")
+                    _objData._lstParameterValue.Add(._DtBargharari)
                 End If
 
                 If (._dtEjra <> String.Empty) Then
@@ -196,8 +196,8 @@ Partial Public Class ClsTbH580Access
                     _First = True
                     _STRField = _STRField & "Col769"
                     _STRValue = _STRValue & ClsGlobal._GetString_EncryptByPassPhrase("dtEjra", "dtEjra", ClsGlobal._TypeItem._Insert_Value)
-                    _A._lstParameterName.Add("@dtEjra")
-                    _A._lstParameterValue.Add(._dtEjra)
+                    _objData._lstParameterName.Add("@dtEjra")
+                    _objData._lstParameterValue.Add(._dtEjra)
                 End If
 
                 If (._DtBorn <> String.Empty) Then
@@ -208,8 +208,8 @@ Partial Public Class ClsTbH580Access
                     _First = True
                     _STRField = _STRField & "Col754"
                     _STRValue = _STRValue & ClsGlobal._GetString_EncryptByPassPhrase("DtBorn", "DtBorn", ClsGlobal._TypeItem._Insert_Value)
-                    _A._lstParameterName.Add("@DtBorn")
-                    _A._lstParameterValue.Add(._DtBorn)
+                    _objData._lstParameterName.Add("@DtBorn")
+                    _objData._lstParameterValue.Add(._DtBorn)
                 End If
 
                 If (._dtEstekhdam <> String.Empty) Then
@@ -220,8 +220,8 @@ Partial Public Class ClsTbH580Access
                     _First = True
                     _STRField = _STRField & "Col762"
                     _STRValue = _STRValue & ClsGlobal._GetString_EncryptByPassPhrase("dtEstekhdam", "dtEstekhdam", ClsGlobal._TypeItem._Insert_Value)
-                    _A._lstParameterName.Add("@dtEstekhdam")
-                    _A._lstParameterValue.Add(._dtEstekhdam)
+                    _objData._lstParameterName.Add("@dtEstekhdam")
+                    _objData._lstParameterValue.Add(._dtEstekhdam)
                 End If
 
                 If (._DtMadrak <> String.Empty) Then
@@ -232,8 +232,8 @@ Partial Public Class ClsTbH580Access
                     _First = True
                     _STRField = _STRField & "Col758"
                     _STRValue = _STRValue & ClsGlobal._GetString_EncryptByPassPhrase("DtMadrak", "DtMadrak", ClsGlobal._TypeItem._Insert_Value)
-                    _A._lstParameterName.Add("@DtMadrak")
-                    _A._lstParameterValue.Add(._DtMadrak)
+                    _objData._lstParameterName.Add("@DtMadrak")
+                    _objData._lstParameterValue.Add(._DtMadrak)
                 End If
 
                 If (._TypeSandoughBazneshastegi <> String.Empty) Then
@@ -244,8 +244,8 @@ Partial Public Class ClsTbH580Access
                     _First = True
                     _STRField = _STRField & "Col761"
                     _STRValue = _STRValue & ClsGlobal._GetString_EncryptByPassPhrase("TypeSandoughBazneshastegi", "TypeSandoughBazneshastegi", ClsGlobal._TypeItem._Insert_Value)
-                    _A._lstParameterName.Add("@TypeSandoughBazneshastegi")
-                    _A._lstParameterValue.Add(._TypeSandoughBazneshastegi)
+                    _objData._lstParameterName.Add("@TypeSandoughBazneshastegi")
+                    _objData._lstParameterValue.Add(._TypeSandoughBazneshastegi)
                 End If
 
                 If (._Family <> String.Empty) Then
@@ -259,8 +259,8 @@ Partial Public Class ClsTbH580Access
                     ' Family passes through ClsGlobal._FixFarsi before it is stored. NFather and
                     ' the other text fields are stored as given. The Else branch does the same, so
                     ' both modes store identical text.
-                    _A._lstParameterName.Add("@Family")
-                    _A._lstParameterValue.Add(ClsGlobal._FixFarsi(._Family))
+                    _objData._lstParameterName.Add("@Family")
+                    _objData._lstParameterValue.Add(ClsGlobal._FixFarsi(._Family))
                 End If
 
                 ' For Isar a stored 0 could not be told apart from "not set". _Update_Isar = _Yes
@@ -274,8 +274,8 @@ Partial Public Class ClsTbH580Access
                     _First = True
                     _STRField = _STRField & "Col760"
                     _STRValue = _STRValue & ClsGlobal._GetString_EncryptByPassPhrase("Isar", "Isar", ClsGlobal._TypeItem._Insert_Value)
-                    _A._lstParameterName.Add("@Isar")
-                    _A._lstParameterValue.Add(._Isar)
+                    _objData._lstParameterName.Add("@Isar")
+                    _objData._lstParameterValue.Add(._Isar)
                 End If
 
                 ' Same rule as Isar. Rank 0 is written to Col1044 only when _Update_Rank is _Yes.
@@ -287,8 +287,8 @@ Partial Public Class ClsTbH580Access
                     _First = True
                     _STRField = _STRField & "Col1044"
                     _STRValue = _STRValue & ClsGlobal._GetString_EncryptByPassPhrase("Rank", "Rank", ClsGlobal._TypeItem._Insert_Value)
-                    _A._lstParameterName.Add("@Rank")
-                    _A._lstParameterValue.Add(._Rank)
+                    _objData._lstParameterName.Add("@Rank")
+                    _objData._lstParameterValue.Add(._Rank)
                 End If
 
                 ' Same rule as Isar. GradeRotbe 0 reaches Col1043 only when _Update_GradeRotbe is
@@ -301,8 +301,8 @@ Partial Public Class ClsTbH580Access
                     _First = True
                     _STRField = _STRField & "Col1043"
                     _STRValue = _STRValue & ClsGlobal._GetString_EncryptByPassPhrase("GradeRotbe", "GradeRotbe", ClsGlobal._TypeItem._Insert_Value)
-                    _A._lstParameterName.Add("@GradeRotbe")
-                    _A._lstParameterValue.Add(._GradeRotbe)
+                    _objData._lstParameterName.Add("@GradeRotbe")
+                    _objData._lstParameterValue.Add(._GradeRotbe)
                 End If
 
                 If (._Jensiat <> String.Empty) Then
@@ -313,8 +313,8 @@ Partial Public Class ClsTbH580Access
                     _First = True
                     _STRField = _STRField & "Col756"
                     _STRValue = _STRValue & ClsGlobal._GetString_EncryptByPassPhrase("Jensiat", "Jensiat", ClsGlobal._TypeItem._Insert_Value)
-                    _A._lstParameterName.Add("@Jensiat")
-                    _A._lstParameterValue.Add(._Jensiat)
+                    _objData._lstParameterName.Add("@Jensiat")
+                    _objData._lstParameterValue.Add(._Jensiat)
                 End If
 
                 If (._kPosti <> String.Empty) Then
@@ -325,8 +325,8 @@ Partial Public Class ClsTbH580Access
                     _First = True
                     _STRField = _STRField & "Col779"
                     _STRValue = _STRValue & ClsGlobal._GetString_EncryptByPassPhrase("kPosti", "kPosti", ClsGlobal._TypeItem._Insert_Value)
-                    _A._lstParameterName.Add("@kPosti")
-                    _A._lstParameterValue.Add(._kPosti)
+                    _objData._lstParameterName.Add("@kPosti")
+                    _objData._lstParameterValue.Add(._kPosti)
                 End If
 
                 ' madrak is numeric and skipped at 0, while ReshteMadrak further down is text and
@@ -339,8 +339,8 @@ Partial Public Class ClsTbH580Access
                     _First = True
                     _STRField = _STRField & "Col757"
                     _STRValue = _STRValue & ClsGlobal._GetString_EncryptByPassPhrase("madrak", "madrak", ClsGlobal._TypeItem._Insert_Value)
-                    _A._lstParameterName.Add("@madrak")
-                    _A._lstParameterValue.Add(._madrak)
+                    _objData._lstParameterName.Add("@madrak")
+                    _objData._lstParameterValue.Add(._madrak)
                 End If
 
                 If (._mBargharariHoghogh <> String.Empty) Then
@@ -351,8 +351,8 @@ Partial Public Class ClsTbH580Access
                     _First = True
                     _STRField = _STRField & "Col771"
                     _STRValue = _STRValue & ClsGlobal._GetString_EncryptByPassPhrase("mBargharariHoghogh", "mBargharariHoghogh", ClsGlobal._TypeItem._Insert_Value)
-                    _A._lstParameterName.Add("@mBargharariHoghogh")
-                    _A._lstParameterValue.Add(._mBargharariHoghogh)
+                    _objData._lstParameterName.Add("@mBargharariHoghogh")
+                    _objData._lstParameterValue.Add(._mBargharariHoghogh)
                 End If
 
                 If (._Mob <> String.Empty) Then
@@ -363,8 +363,8 @@ Partial Public Class ClsTbH580Access
                     _First = True
                     _STRField = _STRField & "Col778"
                     _STRValue = _STRValue & ClsGlobal._GetString_EncryptByPassPhrase("Mob", "Mob", ClsGlobal._TypeItem._Insert_Value)
-                    _A._lstParameterName.Add("@Mob")
-                    _A._lstParameterValue.Add(._Mob)
+                    _objData._lstParameterName.Add("@Mob")
+                    _objData._lstParameterValue.Add(._Mob)
                 End If
 
                 If (._MsBargharari <> String.Empty) Then
@@ -375,8 +375,8 @@ Partial Public Class ClsTbH580Access
                     _First = True
                     _STRField = _STRField & "Col768"
                     _STRValue = _STRValue & ClsGlobal._GetString_EncryptByPassPhrase("MsBargharari", "MsBargharari", ClsGlobal._TypeItem._Insert_Value)
-                    _A._lstParameterName.Add("@MsBargharari")
-                    _A._lstParameterValue.Add(._MsBargharari)
+                    _objData._lstParameterName.Add("@MsBargharari")
+                    _objData._lstParameterValue.Add(._MsBargharari)
                 End If
 
                 If (._MSodor <> String.Empty) Then
@@ -387,8 +387,8 @@ Partial Public Class ClsTbH580Access
                     _First = True
                     _STRField = _STRField & "Col755"
                     _STRValue = _STRValue & ClsGlobal._GetString_EncryptByPassPhrase("MSodor", "MSodor", ClsGlobal._TypeItem._Insert_Value)
-                    _A._lstParameterName.Add("@MSodor")
-                    _A._lstParameterValue.Add(._MSodor)
+                    _objData._lstParameterName.Add("@MSodor")
+                    _objData._lstParameterValue.Add(._MSodor)
                 End If
 
                 If (._Name <> String.Empty) Then
@@ -399,10 +399,10 @@ Partial Public Class ClsTbH580Access
                     _First = True
                     _STRField = _STRField & "Col748"
                     _STRValue = _STRValue & ClsGlobal._GetString_EncryptByPassPhrase("Name", "Name", ClsGlobal._TypeItem._Insert_Value)
-                    _A._lstParameterName.Add("@Name")
+                    _objData._lstParameterName.Add("@Name")
                     ' Name goes through ClsGlobal._FixFarsi like Family, while NFather below does
                     ' not. Keep this matching the Else branch.
-                    _A._lstParameterValue.Add(ClsGlobal._FixFarsi(._Name))
+                    _objData._lstParameterValue.Add(ClsGlobal._FixFarsi(._Name))
                 End If
 
                 If (._Nbank <> String.Empty) Then
@@ -413,8 +413,8 @@ Partial Public Class ClsTbH580Access
                     _First = True
                     _STRField = _STRField & "Col772"
                     _STRValue = _STRValue & ClsGlobal._GetString_EncryptByPassPhrase("Nbank", "Nbank", ClsGlobal._TypeItem._Insert_Value)
-                    _A._lstParameterName.Add("@Nbank")
-                    _A._lstParameterValue.Add(._Nbank)
+                    _objData._lstParameterName.Add("@Nbank")
+                    _objData._lstParameterValue.Add(._Nbank)
                 End If
 
                 If (._NFather <> String.Empty) Then
@@ -425,8 +425,8 @@ Partial Public Class ClsTbH580Access
                     _First = True
                     _STRField = _STRField & "Col750"
                     _STRValue = _STRValue & ClsGlobal._GetString_EncryptByPassPhrase("NFather", "NFather", ClsGlobal._TypeItem._Insert_Value)
-                    _A._lstParameterName.Add("@NFather")
-                    _A._lstParameterValue.Add(._NFather)
+                    _objData._lstParameterName.Add("@NFather")
+                    _objData._lstParameterValue.Add(._NFather)
                 End If
 
                 If (._Nshobe <> String.Empty) Then
@@ -437,8 +437,8 @@ Partial Public Class ClsTbH580Access
                     _First = True
                     _STRField = _STRField & "Col774"
                     _STRValue = _STRValue & ClsGlobal._GetString_EncryptByPassPhrase("Nshobe", "Nshobe", ClsGlobal._TypeItem._Insert_Value)
-                    _A._lstParameterName.Add("@Nshobe")
-                    _A._lstParameterValue.Add(._Nshobe)
+                    _objData._lstParameterName.Add("@Nshobe")
+                    _objData._lstParameterValue.Add(._Nshobe)
                 End If
 
                 If (._ID_TbPost <> 0) Then
@@ -449,8 +449,8 @@ Partial Public Class ClsTbH580Access
                     _First = True
                     _STRField = _STRField & "Co2128"
                     _STRValue = _STRValue & ClsGlobal._GetString_EncryptByPassPhrase("ID_TbPost", "ID_TbPost", ClsGlobal._TypeItem._Insert_Value)
-                    _A._lstParameterName.Add("@ID_TbPost")
-                    _A._lstParameterValue.Add(._ID_TbPost)
+                    _objData._lstParameterName.Add("@ID_TbPost")
+                    _objData._lstParameterValue.Add(._ID_TbPost)
                 End If
 
                 If (._Post <> String.Empty) Then
@@ -461,8 +461,8 @@ Partial Public Class ClsTbH580Access
                     _First = True
                     _STRField = _STRField & "Col764"
                     _STRValue = _STRValue & ClsGlobal._GetString_EncryptByPassPhrase("Post", "Post", ClsGlobal._TypeItem._Insert_Value)
-                    _A._lstParameterName.Add("@Post")
-                    _A._lstParameterValue.Add(._Post)
+                    _objData._lstParameterName.Add("@Post")
+                    _objData._lstParameterValue.Add(._Post)
                 End If
 
                 ' The Calrorio codes use -1, not 0, as "not set", so a code of 0 is written. A code of
@@ -476,8 +476,8 @@ Partial Public Class ClsTbH580Access
                     _First = True
                     _STRField = _STRField & "Col2115"
                     _STRValue = _STRValue & ClsGlobal._GetString_EncryptByPassPhrase("CodePost_Calrorio", "CodePost_Calrorio", ClsGlobal._TypeItem._Insert_Value)
-                    _A._lstParameterName.Add("@CodePost_Calrorio")
-                    _A._lstParameterValue.Add(._CodePost_Calrorio)
+                    _objData._lstParameterName.Add("@CodePost_Calrorio")
+                    _objData._lstParameterValue.Add(._CodePost_Calrorio)
                 End If
 
                 ' Same -1 rule as CodePost_Calrorio. A CodeDastgah_Calrorio of 0 is written, and -1 is
@@ -490,8 +490,8 @@ Partial Public Class ClsTbH580Access
                     _First = True
                     _STRField = _STRField & "Col2116"
                     _STRValue = _STRValue & ClsGlobal._GetString_EncryptByPassPhrase("CodeDastgah_Calrorio", "CodeDastgah_Calrorio", ClsGlobal._TypeItem._Insert_Value)
-                    _A._lstParameterName.Add("@CodeDastgah_Calrorio")
-                    _A._lstParameterValue.Add(._CodeDastgah_Calrorio)
+                    _objData._lstParameterName.Add("@CodeDastgah_Calrorio")
+                    _objData._lstParameterValue.Add(._CodeDastgah_Calrorio)
                 End If
 
                 ' Same -1 rule. 0 is written to Col2117, and -1 only with
@@ -504,8 +504,8 @@ Partial Public Class ClsTbH580Access
                     _First = True
                     _STRField = _STRField & "Col2117"
                     _STRValue = _STRValue & ClsGlobal._GetString_EncryptByPassPhrase("CodeShahresatanMahalKhedmat_Calrorio", "CodeShahresatanMahalKhedmat_Calrorio", ClsGlobal._TypeItem._Insert_Value)
-                    _A._lstParameterName.Add("@CodeShahresatanMahalKhedmat_Calrorio")
-                    _A._lstParameterValue.Add(._CodeShahresatanMahalKhedmat_Calrorio)
+                    _objData._lstParameterName.Add("@CodeShahresatanMahalKhedmat_Calrorio")
+                    _objData._lstParameterValue.Add(._CodeShahresatanMahalKhedmat_Calrorio)
                 End If
 
                 ' Same -1 rule. 0 is written to Col2118, and -1 only when its update flag is _Yes.
@@ -517,8 +517,8 @@ Partial Public Class ClsTbH580Access
                     _First = True
                     _STRField = _STRField & "Col2118"
                     _STRValue = _STRValue & ClsGlobal._GetString_EncryptByPassPhrase("CodeMSodor_Calrorio", "CodeMSodor_Calrorio", ClsGlobal._TypeItem._Insert_Value)
-                    _A._lstParameterName.Add("@CodeMSodor_Calrorio")
-                    _A._lstParameterValue.Add(._CodeMSodor_Calrorio)
+                    _objData._lstParameterName.Add("@CodeMSodor_Calrorio")
+                    _objData._lstParameterValue.Add(._CodeMSodor_Calrorio)
                 End If
 
                 ' Same -1 rule. 0 is written to Col2119, and -1 only when its update flag is _Yes.
@@ -530,8 +530,8 @@ Partial Public Class ClsTbH580Access
                     _First = True
                     _STRField = _STRField & "Col2119"
                     _STRValue = _STRValue & ClsGlobal._GetString_EncryptByPassPhrase("CodeMadrak_Calrorio", "CodeMadrak_Calrorio", ClsGlobal._TypeItem._Insert_Value)
-                    _A._lstParameterName.Add("@CodeMadrak_Calrorio")
-                    _A._lstParameterValue.Add(._CodeMadrak_Calrorio)
+                    _objData._lstParameterName.Add("@CodeMadrak_Calrorio")
+                    _objData._lstParameterValue.Add(._CodeMadrak_Calrorio)
                 End If
 
                 ' Same -1 rule. 0 is written to Col2120, and -1 only when its update flag is _Yes.
@@ -543,8 +543,8 @@ Partial Public Class ClsTbH580Access
                     _First = True
                     _STRField = _STRField & "Col2120"
                     _STRValue = _STRValue & ClsGlobal._GetString_EncryptByPassPhrase("CodeReshtehMadrak_Calrorio", "CodeReshtehMadrak_Calrorio", ClsGlobal._TypeItem._Insert_Value)
-                    _A._lstParameterName.Add("@CodeReshtehMadrak_Calrorio")
-                    _A._lstParameterValue.Add(._CodeReshtehMadrak_Calrorio)
+                    _objData._lstParameterName.Add("@CodeReshtehMadrak_Calrorio")
+                    _objData._lstParameterValue.Add(._CodeReshtehMadrak_Calrorio)
                 End If
 
                 ' Registered_Calrorio uses 0 as "not set", unlike the other Calrorio fields above, which
@@ -557,8 +557,8 @@ Partial Public Class ClsTbH580Access
                     _First = True
                     _STRField = _STRField & "Col2306"
                     _STRValue = _STRValue & ClsGlobal._GetString_EncryptByPassPhrase("Registered_Calrorio", "Registered_Calrorio", ClsGlobal._TypeItem._Insert_Value)
-                    _A._lstParameterName.Add("@Registered_Calrorio")
-                    _A._lstParameterValue.Add(._Registered_Calrorio)
+                    _objData._lstParameterName.Add("@Registered_Calrorio")
+                    _objData._lstParameterValue.Add(._Registered_Calrorio)
                 End If
 
                 If (._Raste <> String.Empty) Then
@@ -569,8 +569,8 @@ Partial Public Class ClsTbH580Access
                     _First = True
                     _STRField = _STRField & "Col763"
                     _STRValue = _STRValue & ClsGlobal._GetString_EncryptByPassPhrase("Raste", "Raste", ClsGlobal._TypeItem._Insert_Value)
-                    _A._lstParameterName.Add("@Raste")
-                    _A._lstParameterValue.Add(._Raste)
+                    _objData._lstParameterName.Add("@Raste")
+                    _objData._lstParameterValue.Add(._Raste)
                 End If
 
                 If (._ReshteMadrak <> String.Empty) Then
@@ -581,8 +581,8 @@ Partial Public Class ClsTbH580Access
                     _First = True
                     _STRField = _STRField & "Col759"
                     _STRValue = _STRValue & ClsGlobal._GetString_EncryptByPassPhrase("ReshteMadrak", "ReshteMadrak", ClsGlobal._TypeItem._Insert_Value)
-                    _A._lstParameterName.Add("@ReshteMadrak")
-                    _A._lstParameterValue.Add(._ReshteMadrak)
+                    _objData._lstParameterName.Add("@ReshteMadrak")
+                    _objData._lstParameterValue.Add(._ReshteMadrak)
                 End If
 
                 If (._Rotbe <> 0) Then
@@ -596,8 +596,8 @@ Partial Public Class ClsTbH580Access
                     ' the parameter name, not the property name, that must match between the
                     ' passphrase call and _lstParameterName.
                     _STRValue = _STRValue & ClsGlobal._GetString_EncryptByPassPhrase("RotbeShoghli", "RotbeShoghli", ClsGlobal._TypeItem._Insert_Value)
-                    _A._lstParameterName.Add("@RotbeShoghli")
-                    _A._lstParameterValue.Add(._Rotbe)
+                    _objData._lstParameterName.Add("@RotbeShoghli")
+                    _objData._lstParameterValue.Add(._Rotbe)
                 End If
 
                 If (._PerfectTalent <> 0) Then
@@ -608,8 +608,8 @@ Partial Public Class ClsTbH580Access
                     _First = True
                     _STRField = _STRField & "Col2131"
                     _STRValue = _STRValue & ClsGlobal._GetString_EncryptByPassPhrase("PerfectTalent", "PerfectTalent", ClsGlobal._TypeItem._Insert_Value)
-                    _A._lstParameterName.Add("@PerfectTalent")
-                    _A._lstParameterValue.Add(._PerfectTalent)
+                    _objData._lstParameterName.Add("@PerfectTalent")
+                    _objData._lstParameterValue.Add(._PerfectTalent)
                 End If
 
                 If (._Sabghe <> 0) Then
@@ -620,8 +620,8 @@ Partial Public Class ClsTbH580Access
                     _First = True
                     _STRField = _STRField & "Col781"
                     _STRValue = _STRValue & ClsGlobal._GetString_EncryptByPassPhrase("Sabghe", "Sabghe", ClsGlobal._TypeItem._Insert_Value)
-                    _A._lstParameterName.Add("@Sabghe")
-                    _A._lstParameterValue.Add(._Sabghe)
+                    _objData._lstParameterName.Add("@Sabghe")
+                    _objData._lstParameterValue.Add(._Sabghe)
                 End If
 
                 If (._serialSh <> String.Empty) Then
@@ -632,8 +632,8 @@ Partial Public Class ClsTbH580Access
                     _First = True
                     _STRField = _STRField & "Col753"
                     _STRValue = _STRValue & ClsGlobal._GetString_EncryptByPassPhrase("serialSh", "serialSh", ClsGlobal._TypeItem._Insert_Value)
-                    _A._lstParameterName.Add("@serialSh")
-                    _A._lstParameterValue.Add(._serialSh)
+                    _objData._lstParameterName.Add("@serialSh")
+                    _objData._lstParameterValue.Add(._serialSh)
                 End If
 
                 If (._ShHesab <> String.Empty) Then
@@ -644,8 +644,8 @@ Partial Public Class ClsTbH580Access
                     _First = True
                     _STRField = _STRField & "Col773"
                     _STRValue = _STRValue & ClsGlobal._GetString_EncryptByPassPhrase("ShHesab", "ShHesab", ClsGlobal._TypeItem._Insert_Value)
-                    _A._lstParameterName.Add("@ShHesab")
-                    _A._lstParameterValue.Add(._ShHesab)
+                    _objData._lstParameterName.Add("@ShHesab")
+                    _objData._lstParameterValue.Add(._ShHesab)
                 End If
 
                 If (._ShMostakhdem <> String.Empty) Then
@@ -656,8 +656,8 @@ Partial Public Class ClsTbH580Access
                     _First = True
                     _STRField = _STRField & "Col780"
                     _STRValue = _STRValue & ClsGlobal._GetString_EncryptByPassPhrase("ShMostakhdem", "ShMostakhdem", ClsGlobal._TypeItem._Insert_Value)
-                    _A._lstParameterName.Add("@ShMostakhdem")
-                    _A._lstParameterValue.Add(._ShMostakhdem)
+                    _objData._lstParameterName.Add("@ShMostakhdem")
+                    _objData._lstParameterValue.Add(._ShMostakhdem)
                 End If
 
                 If (._ShSh <> String.Empty) Then
@@ -668,8 +668,8 @@ Partial Public Class ClsTbH580Access
                     _First = True
                     _STRField = _STRField & "Col752"
                     _STRValue = _STRValue & ClsGlobal._GetString_EncryptByPassPhrase("ShSh", "ShSh", ClsGlobal._TypeItem._Insert_Value)
-                    _A._lstParameterName.Add("@ShSh")
-                    _A._lstParameterValue.Add(._ShSh)
+                    _objData._lstParameterName.Add("@ShSh")
+                    _objData._lstParameterValue.Add(._ShSh)
                 End If
 
                 If (._Tabaghe <> 0) Then
@@ -680,8 +680,8 @@ Partial Public Class ClsTbH580Access
                     _First = True
                     _STRField = _STRField & "Col766"
                     _STRValue = _STRValue & ClsGlobal._GetString_EncryptByPassPhrase("Tabaghe", "Tabaghe", ClsGlobal._TypeItem._Insert_Value)
-                    _A._lstParameterName.Add("@Tabaghe")
-                    _A._lstParameterValue.Add(._Tabaghe)
+                    _objData._lstParameterName.Add("@Tabaghe")
+                    _objData._lstParameterValue.Add(._Tabaghe)
                 End If
 
                 If (._Tel <> String.Empty) Then
@@ -692,8 +692,8 @@ Partial Public Class ClsTbH580Access
                     _First = True
                     _STRField = _STRField & "Col777"
                     _STRValue = _STRValue & ClsGlobal._GetString_EncryptByPassPhrase("Tel", "Tel", ClsGlobal._TypeItem._Insert_Value)
-                    _A._lstParameterName.Add("@Tel")
-                    _A._lstParameterValue.Add(._Tel)
+                    _objData._lstParameterName.Add("@Tel")
+                    _objData._lstParameterValue.Add(._Tel)
                 End If
 
                 If (._tedad <> String.Empty) Then
@@ -707,8 +707,8 @@ Partial Public Class ClsTbH580Access
                     ' is compared with String.Empty, so it is text, whereas Month and Day below
                     ' are numeric.
                     _STRValue = _STRValue & ClsGlobal._GetString_EncryptByPassPhrase("Tedad", "Tedad", ClsGlobal._TypeItem._Insert_Value)
-                    _A._lstParameterName.Add("@Tedad")
-                    _A._lstParameterValue.Add(._tedad)
+                    _objData._lstParameterName.Add("@Tedad")
+                    _objData._lstParameterValue.Add(._tedad)
                 End If
 
                 ' Month and Day are each skipped independently at 0. For example, Month = 5 with
@@ -721,8 +721,8 @@ Partial Public Class ClsTbH580Access
                     _First = True
                     _STRField = _STRField & "Col783"
                     _STRValue = _STRValue & ClsGlobal._GetString_EncryptByPassPhrase("Month", "Month", ClsGlobal._TypeItem._Insert_Value)
-                    _A._lstParameterName.Add("@Month")
-                    _A._lstParameterValue.Add(._Month)
+                    _objData._lstParameterName.Add("@Month")
+                    _objData._lstParameterValue.Add(._Month)
                 End If
 
                 If (._Day <> 0) Then
@@ -733,8 +733,8 @@ Partial Public Class ClsTbH580Access
                     _First = True
                     _STRField = _STRField & "Col784"
                     _STRValue = _STRValue & ClsGlobal._GetString_EncryptByPassPhrase("Day", "Day", ClsGlobal._TypeItem._Insert_Value)
-                    _A._lstParameterName.Add("@Day")
-                    _A._lstParameterValue.Add(._Day)
+                    _objData._lstParameterName.Add("@Day")
+                    _objData._lstParameterValue.Add(._Day)
                 End If
 
                 If (._TypeEstekhdam <> String.Empty) Then
@@ -745,8 +745,8 @@ Partial Public Class ClsTbH580Access
                     _First = True
                     _STRField = _STRField & "Col789"
                     _STRValue = _STRValue & ClsGlobal._GetString_EncryptByPassPhrase("TypeEstekhdam", "TypeEstekhdam", ClsGlobal._TypeItem._Insert_Value)
-                    _A._lstParameterName.Add("@TypeEstekhdam")
-                    _A._lstParameterValue.Add(._TypeEstekhdam)
+                    _objData._lstParameterName.Add("@TypeEstekhdam")
+                    _objData._lstParameterValue.Add(._TypeEstekhdam)
                 End If
 
                 If (._MBorn <> String.Empty) Then
@@ -759,8 +759,8 @@ Partial Public Class ClsTbH580Access
                     ' The parameter is @Mborn while the property is _MBorn. Keep the call argument
                     ' and the list name identical.
                     _STRValue = _STRValue & ClsGlobal._GetString_EncryptByPassPhrase("Mborn", "Mborn", ClsGlobal._TypeItem._Insert_Value)
-                    _A._lstParameterName.Add("@Mborn")
-                    _A._lstParameterValue.Add(._MBorn)
+                    _objData._lstParameterName.Add("@Mborn")
+                    _objData._lstParameterValue.Add(._MBorn)
                 End If
 
                 If (._SeriHarf <> String.Empty) Then
@@ -771,8 +771,8 @@ Partial Public Class ClsTbH580Access
                     _First = True
                     _STRField = _STRField & "Col785"
                     _STRValue = _STRValue & ClsGlobal._GetString_EncryptByPassPhrase("SeriHarf", "SeriHarf", ClsGlobal._TypeItem._Insert_Value)
-                    _A._lstParameterName.Add("@SeriHarf")
-                    _A._lstParameterValue.Add(._SeriHarf)
+                    _objData._lstParameterName.Add("@SeriHarf")
+                    _objData._lstParameterValue.Add(._SeriHarf)
                 End If
 
                 If (._SeriNumber <> String.Empty) Then
@@ -783,8 +783,8 @@ Partial Public Class ClsTbH580Access
                     _First = True
                     _STRField = _STRField & "Col786"
                     _STRValue = _STRValue & ClsGlobal._GetString_EncryptByPassPhrase("SeriNumber", "SeriNumber", ClsGlobal._TypeItem._Insert_Value)
-                    _A._lstParameterName.Add("@SeriNumber")
-                    _A._lstParameterValue.Add(._SeriNumber)
+                    _objData._lstParameterName.Add("@SeriNumber")
+                    _objData._lstParameterValue.Add(._SeriNumber)
                 End If
 
                 If (._SnDaftarKol <> String.Empty) Then
@@ -795,8 +795,8 @@ Partial Public Class ClsTbH580Access
                     _First = True
                     _STRField = _STRField & "Col796"
                     _STRValue = _STRValue & ClsGlobal._GetString_EncryptByPassPhrase("SnDaftarKol", "SnDaftarKol", ClsGlobal._TypeItem._Insert_Value)
-                    _A._lstParameterName.Add("@SnDaftarKol")
-                    _A._lstParameterValue.Add(._SnDaftarKol)
+                    _objData._lstParameterName.Add("@SnDaftarKol")
+                    _objData._lstParameterValue.Add(._SnDaftarKol)
                 End If
 
                 If (._SnForm <> String.Empty) Then
@@ -809,8 +809,8 @@ Partial Public Class ClsTbH580Access
                     ' The parameter is @Sn_Form while the property is _SnForm. Keep the call
                     ' argument and the list name identical.
                     _STRValue = _STRValue & ClsGlobal._GetString_EncryptByPassPhrase("Sn_Form", "Sn_Form", ClsGlobal._TypeItem._Insert_Value)
-                    _A._lstParameterName.Add("@Sn_Form")
-                    _A._lstParameterValue.Add(._SnForm)
+                    _objData._lstParameterName.Add("@Sn_Form")
+                    _objData._lstParameterValue.Add(._SnForm)
                 End If
 
                 If (._DtForm <> String.Empty) Then
@@ -823,8 +823,8 @@ Partial Public Class ClsTbH580Access
                     ' The parameter is @Dt_Form while the property is _DtForm. Keep the call
                     ' argument and the list name identical.
                     _STRValue = _STRValue & ClsGlobal._GetString_EncryptByPassPhrase("Dt_Form", "Dt_Form", ClsGlobal._TypeItem._Insert_Value)
-                    _A._lstParameterName.Add("@Dt_Form")
-                    _A._lstParameterValue.Add(._DtForm)
+                    _objData._lstParameterName.Add("@Dt_Form")
+                    _objData._lstParameterValue.Add(._DtForm)
                 End If
 
                 If (._GorohErfaghi <> 0) Then
@@ -835,8 +835,8 @@ Partial Public Class ClsTbH580Access
                     _First = True
                     _STRField = _STRField & "Col793"
                     _STRValue = _STRValue & ClsGlobal._GetString_EncryptByPassPhrase("GorohErfaghi", "GorohErfaghi", ClsGlobal._TypeItem._Insert_Value)
-                    _A._lstParameterName.Add("@GorohErfaghi")
-                    _A._lstParameterValue.Add(._GorohErfaghi)
+                    _objData._lstParameterName.Add("@GorohErfaghi")
+                    _objData._lstParameterValue.Add(._GorohErfaghi)
                 End If
 
                 If (._GorohTashvighi <> 0) Then
@@ -847,8 +847,8 @@ Partial Public Class ClsTbH580Access
                     _First = True
                     _STRField = _STRField & "Col792"
                     _STRValue = _STRValue & ClsGlobal._GetString_EncryptByPassPhrase("GorohTashvighi", "GorohTashvighi", ClsGlobal._TypeItem._Insert_Value)
-                    _A._lstParameterName.Add("@GorohTashvighi")
-                    _A._lstParameterValue.Add(._GorohTashvighi)
+                    _objData._lstParameterName.Add("@GorohTashvighi")
+                    _objData._lstParameterValue.Add(._GorohTashvighi)
                 End If
 
                 If (._TabagheTashvighi <> 0) Then
@@ -859,8 +859,8 @@ Partial Public Class ClsTbH580Access
                     _First = True
                     _STRField = _STRField & "Col794"
                     _STRValue = _STRValue & ClsGlobal._GetString_EncryptByPassPhrase("TabagheTashvighi", "TabagheTashvighi", ClsGlobal._TypeItem._Insert_Value)
-                    _A._lstParameterName.Add("@TabagheTashvighi")
-                    _A._lstParameterValue.Add(._TabagheTashvighi)
+                    _objData._lstParameterName.Add("@TabagheTashvighi")
+                    _objData._lstParameterValue.Add(._TabagheTashvighi)
                 End If
 
                 ' A Type_TbH580 of 0 leaves Col799 out.
@@ -872,8 +872,8 @@ Partial Public Class ClsTbH580Access
                     _First = True
                     _STRField = _STRField & "Col799"
                     _STRValue = _STRValue & ClsGlobal._GetString_EncryptByPassPhrase("Type_TbH580", "Type_TbH580", ClsGlobal._TypeItem._Insert_Value)
-                    _A._lstParameterName.Add("@Type_TbH580")
-                    _A._lstParameterValue.Add(._Type_TbH580)
+                    _objData._lstParameterName.Add("@Type_TbH580")
+                    _objData._lstParameterValue.Add(._Type_TbH580)
                 End If
 
                 ' An ID_TbPrs of 0 leaves Col746 out. Nothing in this method stops an insert that
@@ -888,8 +888,8 @@ Partial Public Class ClsTbH580Access
 
                     _STRField = _STRField & "Col746"
                     _STRValue = _STRValue & ClsGlobal._GetString_EncryptByPassPhrase("ID_TbPrs", "ID_TbPrs", ClsGlobal._TypeItem._Insert_Value)
-                    _A._lstParameterName.Add("@ID_TbPrs")
-                    _A._lstParameterValue.Add(._ID_TbPrs)
+                    _objData._lstParameterName.Add("@ID_TbPrs")
+                    _objData._lstParameterValue.Add(._ID_TbPrs)
 
                 End If
 
@@ -904,8 +904,8 @@ Partial Public Class ClsTbH580Access
 
                     _STRField = _STRField & "Col745"
                     _STRValue = _STRValue & ClsGlobal._GetString_EncryptByPassPhrase("ID_Log_TbH580", "ID_Log_TbH580", ClsGlobal._TypeItem._Insert_Value)
-                    _A._lstParameterName.Add("@ID_Log_TbH580")
-                    _A._lstParameterValue.Add(._ID_Log_TbH580)
+                    _objData._lstParameterName.Add("@ID_Log_TbH580")
+                    _objData._lstParameterValue.Add(._ID_Log_TbH580)
 
                 End If
 
@@ -921,10 +921,10 @@ Partial Public Class ClsTbH580Access
 
                     _STRField = _STRField & "Col798"
                     _STRValue = _STRValue & ClsGlobal._GetString_EncryptByPassPhrase("Status_TbH580", "Status_TbH580", ClsGlobal._TypeItem._Insert_Value)
-                    _A._lstParameterName.Add("@Status_TbH580")
+                    _objData._lstParameterName.Add("@Status_TbH580")
                     ' CInt stores the enum's underlying integer, so the column receives a number,
                     ' not the member name.
-                    _A._lstParameterValue.Add(CInt(._Status_TbH580))
+                    _objData._lstParameterValue.Add(CInt(._Status_TbH580))
 
                 End If
 
@@ -939,8 +939,8 @@ Partial Public Class ClsTbH580Access
 
                     _STRField = _STRField & "Col797"
                     _STRValue = _STRValue & ClsGlobal._GetString_EncryptByPassPhrase("User_Modified", "User_Modified", ClsGlobal._TypeItem._Insert_Value)
-                    _A._lstParameterName.Add("@User_Modified")
-                    _A._lstParameterValue.Add(._User_Modified)
+                    _objData._lstParameterName.Add("@User_Modified")
+                    _objData._lstParameterValue.Add(._User_Modified)
 
                 End If
 
@@ -956,8 +956,8 @@ Partial Public Class ClsTbH580Access
 
                     _STRField = _STRField & "Col747"
                     _STRValue = _STRValue & ClsGlobal._GetString_EncryptByPassPhrase("DtRegister_TbH580", "DtRegister_TbH580", ClsGlobal._TypeItem._Insert_Value)
-                    _A._lstParameterName.Add("@DtRegister_TbH580")
-                    _A._lstParameterValue.Add(._DtRegister_TbH580)
+                    _objData._lstParameterName.Add("@DtRegister_TbH580")
+                    _objData._lstParameterValue.Add(._DtRegister_TbH580)
 
                 End If
 
@@ -971,8 +971,8 @@ Partial Public Class ClsTbH580Access
 
                     _STRField = _STRField & "Col812"
                     _STRValue = _STRValue & ClsGlobal._GetString_EncryptByPassPhrase("TimeRegister_TbH580", "TimeRegister_TbH580", ClsGlobal._TypeItem._Insert_Value)
-                    _A._lstParameterName.Add("@TimeRegister_TbH580")
-                    _A._lstParameterValue.Add(._TimeRegister_TbH580)
+                    _objData._lstParameterName.Add("@TimeRegister_TbH580")
+                    _objData._lstParameterValue.Add(._TimeRegister_TbH580)
 
                 End If
 
@@ -989,8 +989,8 @@ Partial Public Class ClsTbH580Access
 
                     _STRField = _STRField & "Col819"
                     _STRValue = _STRValue & ClsGlobal._GetString_EncryptByPassPhrase("Sal_Tajil_TbH580", "Sal_Tajil_TbH580", ClsGlobal._TypeItem._Insert_Value)
-                    _A._lstParameterName.Add("@Sal_Tajil_TbH580")
-                    _A._lstParameterValue.Add(._Sal_Tajil_TbH580)
+                    _objData._lstParameterName.Add("@Sal_Tajil_TbH580")
+                    _objData._lstParameterValue.Add(._Sal_Tajil_TbH580)
 
                 End If
 
@@ -1004,8 +1004,8 @@ Partial Public Class ClsTbH580Access
 
                     _STRField = _STRField & "Col820"
                     _STRValue = _STRValue & ClsGlobal._GetString_EncryptByPassPhrase("Mah_Tajil_TbH580", "Mah_Tajil_TbH580", ClsGlobal._TypeItem._Insert_Value)
-                    _A._lstParameterName.Add("@Mah_Tajil_TbH580")
-                    _A._lstParameterValue.Add(._Mah_Tajil_TbH580)
+                    _objData._lstParameterName.Add("@Mah_Tajil_TbH580")
+                    _objData._lstParameterValue.Add(._Mah_Tajil_TbH580)
 
                 End If
 
@@ -1019,8 +1019,8 @@ Partial Public Class ClsTbH580Access
 
                     _STRField = _STRField & "Col821"
                     _STRValue = _STRValue & ClsGlobal._GetString_EncryptByPassPhrase("Roz_Tajil_TbH580", "Roz_Tajil_TbH580", ClsGlobal._TypeItem._Insert_Value)
-                    _A._lstParameterName.Add("@Roz_Tajil_TbH580")
-                    _A._lstParameterValue.Add(._Roz_Tajil_TbH580)
+                    _objData._lstParameterName.Add("@Roz_Tajil_TbH580")
+                    _objData._lstParameterValue.Add(._Roz_Tajil_TbH580)
 
                 End If
 
@@ -1037,8 +1037,8 @@ Partial Public Class ClsTbH580Access
                     ' _SabegheModiriat_TbH580. The call argument and the list name must match each
                     ' other, not the property.
                     _STRValue = _STRValue & ClsGlobal._GetString_EncryptByPassPhrase("Modiriat_TbH580", "Modiriat_TbH580", ClsGlobal._TypeItem._Insert_Value)
-                    _A._lstParameterName.Add("@Modiriat_TbH580")
-                    _A._lstParameterValue.Add(._SabegheModiriat_TbH580)
+                    _objData._lstParameterName.Add("@Modiriat_TbH580")
+                    _objData._lstParameterValue.Add(._SabegheModiriat_TbH580)
 
                 End If
 
@@ -1052,8 +1052,8 @@ Partial Public Class ClsTbH580Access
 
                     _STRField = _STRField & "Col823"
                     _STRValue = _STRValue & ClsGlobal._GetString_EncryptByPassPhrase("Ave_TbH580", "Ave_TbH580", ClsGlobal._TypeItem._Insert_Value)
-                    _A._lstParameterName.Add("@Ave_TbH580")
-                    _A._lstParameterValue.Add(._Ave_TbH580)
+                    _objData._lstParameterName.Add("@Ave_TbH580")
+                    _objData._lstParameterValue.Add(._Ave_TbH580)
 
                 End If
 
@@ -1067,8 +1067,8 @@ Partial Public Class ClsTbH580Access
 
                     _STRField = _STRField & "Col824"
                     _STRValue = _STRValue & ClsGlobal._GetString_EncryptByPassPhrase("Hogh_TbH580", "Hogh_TbH580", ClsGlobal._TypeItem._Insert_Value)
-                    _A._lstParameterName.Add("@Hogh_TbH580")
-                    _A._lstParameterValue.Add(._Hogh_TbH580)
+                    _objData._lstParameterName.Add("@Hogh_TbH580")
+                    _objData._lstParameterValue.Add(._Hogh_TbH580)
 
                 End If
 
@@ -1084,8 +1084,8 @@ Partial Public Class ClsTbH580Access
 
                     _STRField = _STRField & "Col825"
                     _STRValue = _STRValue & ClsGlobal._GetString_EncryptByPassPhrase("Serial_TbH580", "Serial_TbH580", ClsGlobal._TypeItem._Insert_Value)
-                    _A._lstParameterName.Add("@Serial_TbH580")
-                    _A._lstParameterValue.Add(._Serial_TbH580)
+                    _objData._lstParameterName.Add("@Serial_TbH580")
+                    _objData._lstParameterValue.Add(._Serial_TbH580)
 
                 End If
 
@@ -1099,8 +1099,8 @@ Partial Public Class ClsTbH580Access
                     _First = True
                     _STRField = _STRField & "Col839"
                     _STRValue = _STRValue & ClsGlobal._GetString_EncryptByPassPhrase("ID_TbUser", "ID_TbUser", ClsGlobal._TypeItem._Insert_Value)
-                    _A._lstParameterName.Add("@ID_TbUser")
-                    _A._lstParameterValue.Add(._ID_TbUser)
+                    _objData._lstParameterName.Add("@ID_TbUser")
+                    _objData._lstParameterValue.Add(._ID_TbUser)
                 End If
 
             Else
@@ -1116,8 +1116,8 @@ Partial Public Class ClsTbH580Access
                     ' _lstParameterName on the next line. The two must stay identical for the
                     ' value to bind.
                     _STRValue = "@Address"
-                    _A._lstParameterName.Add("@Address")
-                    _A._lstParameterValue.Add(._Adress)
+                    _objData._lstParameterName.Add("@Address")
+                    _objData._lstParameterValue.Add(._Adress)
                 End If
 
                 ' From here down, the Else branch mirrors the passphrase branch field for field
@@ -1131,8 +1131,8 @@ Partial Public Class ClsTbH580Access
                     _First = True
                     _STRField = _STRField & "Col936"
                     _STRValue = _STRValue & "@Calculated_Parameter_TbH580"
-                    _A._lstParameterName.Add("@Calculated_Parameter_TbH580")
-                    _A._lstParameterValue.Add(._Calculated_Parameter_TbH580)
+                    _objData._lstParameterName.Add("@Calculated_Parameter_TbH580")
+                    _objData._lstParameterValue.Add(._Calculated_Parameter_TbH580)
                 End If
 
                 If (._Current_Parameter_TbH580 <> String.Empty) Then
@@ -1143,8 +1143,8 @@ Partial Public Class ClsTbH580Access
                     _First = True
                     _STRField = _STRField & "Col937"
                     _STRValue = _STRValue & "@Current_Parameter_TbH580"
-                    _A._lstParameterName.Add("@Current_Parameter_TbH580")
-                    _A._lstParameterValue.Add(._Current_Parameter_TbH580)
+                    _objData._lstParameterName.Add("@Current_Parameter_TbH580")
+                    _objData._lstParameterValue.Add(._Current_Parameter_TbH580)
                 End If
 
                 If (._Bimeh <> String.Empty) Then
@@ -1155,8 +1155,8 @@ Partial Public Class ClsTbH580Access
                     _First = True
                     _STRField = _STRField & "Col767"
                     _STRValue = _STRValue & "@Bimeh"
-                    _A._lstParameterName.Add("@Bimeh")
-                    _A._lstParameterValue.Add(._Bimeh)
+                    _objData._lstParameterName.Add("@Bimeh")
+                    _objData._lstParameterValue.Add(._Bimeh)
                 End If
 
                 If (._ID_Mantaghe <> 0) Then
@@ -1167,8 +1167,8 @@ Partial Public Class ClsTbH580Access
                     _First = True
                     _STRField = _STRField & "Col795"
                     _STRValue = _STRValue & "@ID_Mantaghe"
-                    _A._lstParameterName.Add("@ID_Mantaghe")
-                    _A._lstParameterValue.Add(._ID_Mantaghe)
+                    _objData._lstParameterName.Add("@ID_Mantaghe")
+                    _objData._lstParameterValue.Add(._ID_Mantaghe)
                 End If
 
                 If (._ID_Mantaghe_Sodor <> 0) Then
@@ -1179,8 +1179,8 @@ Partial Public Class ClsTbH580Access
                     _First = True
                     _STRField = _STRField & "Col2157"
                     _STRValue = _STRValue & "@ID_Mantaghe_Sodor"
-                    _A._lstParameterName.Add("@ID_Mantaghe_Sodor")
-                    _A._lstParameterValue.Add(._ID_Mantaghe_Sodor)
+                    _objData._lstParameterName.Add("@ID_Mantaghe_Sodor")
+                    _objData._lstParameterValue.Add(._ID_Mantaghe_Sodor)
                 End If
 
                 If (._ChildNo <> 0) Then
@@ -1191,8 +1191,8 @@ Partial Public Class ClsTbH580Access
                     _First = True
                     _STRField = _STRField & "Col967"
                     _STRValue = _STRValue & "@ChildNo"
-                    _A._lstParameterName.Add("@ChildNo")
-                    _A._lstParameterValue.Add(._ChildNo)
+                    _objData._lstParameterName.Add("@ChildNo")
+                    _objData._lstParameterValue.Add(._ChildNo)
                 End If
 
                 If (._ID_TbH580_Transfer <> 0) Then
@@ -1203,8 +1203,8 @@ Partial Public Class ClsTbH580Access
                     _First = True
                     _STRField = _STRField & "Col854"
                     _STRValue = _STRValue & "@ID_TbH580_Transfer"
-                    _A._lstParameterName.Add("@ID_TbH580_Transfer")
-                    _A._lstParameterValue.Add(._ID_TbH580_Transfer)
+                    _objData._lstParameterName.Add("@ID_TbH580_Transfer")
+                    _objData._lstParameterValue.Add(._ID_TbH580_Transfer)
                 End If
 
                 If (._CMeli <> String.Empty) Then
@@ -1215,8 +1215,8 @@ Partial Public Class ClsTbH580Access
                     _First = True
                     _STRField = _STRField & "Col751"
                     _STRValue = _STRValue & "@CMeli"
-                    _A._lstParameterName.Add("@CMeli")
-                    _A._lstParameterValue.Add(._CMeli)
+                    _objData._lstParameterName.Add("@CMeli")
+                    _objData._lstParameterValue.Add(._CMeli)
                 End If
 
                 If (._Cshobe <> String.Empty) Then
@@ -1227,8 +1227,8 @@ Partial Public Class ClsTbH580Access
                     _First = True
                     _STRField = _STRField & "Col775"
                     _STRValue = _STRValue & "@Cshobe"
-                    _A._lstParameterName.Add("@Cshobe")
-                    _A._lstParameterValue.Add(._Cshobe)
+                    _objData._lstParameterName.Add("@Cshobe")
+                    _objData._lstParameterValue.Add(._Cshobe)
                 End If
 
                 If (._DtBargharari <> String.Empty) Then
@@ -1239,8 +1239,8 @@ Partial Public Class ClsTbH580Access
                     _First = True
                     _STRField = _STRField & "Col770"
                     _STRValue = _STRValue & "@DtBargharari"
-                    _A._lstParameterName.Add("@DtBargharari")
-                    _A._lstParameterValue.Add(._DtBargharari)
+                    _objData._lstParameterName.Add("@DtBargharari")
+                    _objData._lstParameterValue.Add(._DtBargharari)
                 End If
 
                 If (._dtEjra <> String.Empty) Then
@@ -1251,8 +1251,8 @@ Partial Public Class ClsTbH580Access
                     _First = True
                     _STRField = _STRField & "Col769"
                     _STRValue = _STRValue & "@dtEjra"
-                    _A._lstParameterName.Add("@dtEjra")
-                    _A._lstParameterValue.Add(._dtEjra)
+                    _objData._lstParameterName.Add("@dtEjra")
+                    _objData._lstParameterValue.Add(._dtEjra)
                 End If
 
                 If (._DtBorn <> String.Empty) Then
@@ -1263,8 +1263,8 @@ Partial Public Class ClsTbH580Access
                     _First = True
                     _STRField = _STRField & "Col754"
                     _STRValue = _STRValue & "@DtBorn"
-                    _A._lstParameterName.Add("@DtBorn")
-                    _A._lstParameterValue.Add(._DtBorn)
+                    _objData._lstParameterName.Add("@DtBorn")
+                    _objData._lstParameterValue.Add(._DtBorn)
                 End If
 
                 If (._dtEstekhdam <> String.Empty) Then
@@ -1275,8 +1275,8 @@ Partial Public Class ClsTbH580Access
                     _First = True
                     _STRField = _STRField & "Col762"
                     _STRValue = _STRValue & "@dtEstekhdam"
-                    _A._lstParameterName.Add("@dtEstekhdam")
-                    _A._lstParameterValue.Add(._dtEstekhdam)
+                    _objData._lstParameterName.Add("@dtEstekhdam")
+                    _objData._lstParameterValue.Add(._dtEstekhdam)
                 End If
 
                 If (._DtMadrak <> String.Empty) Then
@@ -1287,8 +1287,8 @@ Partial Public Class ClsTbH580Access
                     _First = True
                     _STRField = _STRField & "Col758"
                     _STRValue = _STRValue & "@DtMadrak"
-                    _A._lstParameterName.Add("@DtMadrak")
-                    _A._lstParameterValue.Add(._DtMadrak)
+                    _objData._lstParameterName.Add("@DtMadrak")
+                    _objData._lstParameterValue.Add(._DtMadrak)
                 End If
 
                 If (._TypeSandoughBazneshastegi <> String.Empty) Then
@@ -1299,8 +1299,8 @@ Partial Public Class ClsTbH580Access
                     _First = True
                     _STRField = _STRField & "Col761"
                     _STRValue = _STRValue & "@TypeSandoughBazneshastegi"
-                    _A._lstParameterName.Add("@TypeSandoughBazneshastegi")
-                    _A._lstParameterValue.Add(._TypeSandoughBazneshastegi)
+                    _objData._lstParameterName.Add("@TypeSandoughBazneshastegi")
+                    _objData._lstParameterValue.Add(._TypeSandoughBazneshastegi)
                 End If
 
                 If (._Family <> String.Empty) Then
@@ -1311,10 +1311,10 @@ Partial Public Class ClsTbH580Access
                     _First = True
                     _STRField = _STRField & "Col749"
                     _STRValue = _STRValue & "@Family"
-                    _A._lstParameterName.Add("@Family")
+                    _objData._lstParameterName.Add("@Family")
                     ' Same _FixFarsi step as the passphrase branch. Removing it from only one
                     ' branch would make the two modes store different Family text.
-                    _A._lstParameterValue.Add(ClsGlobal._FixFarsi(._Family))
+                    _objData._lstParameterValue.Add(ClsGlobal._FixFarsi(._Family))
                 End If
 
                 ' Same forcing rule as in the passphrase branch: a 0 is written to Col760 only
@@ -1327,8 +1327,8 @@ Partial Public Class ClsTbH580Access
                     _First = True
                     _STRField = _STRField & "Col760"
                     _STRValue = _STRValue & "@Isar"
-                    _A._lstParameterName.Add("@Isar")
-                    _A._lstParameterValue.Add(._Isar)
+                    _objData._lstParameterName.Add("@Isar")
+                    _objData._lstParameterValue.Add(._Isar)
                 End If
 
                 If ._Rank <> 0 Or ._Update_Rank = ClsGlobal._Updated._Yes Then
@@ -1339,8 +1339,8 @@ Partial Public Class ClsTbH580Access
                     _First = True
                     _STRField = _STRField & "Col1044"
                     _STRValue = _STRValue & "@Rank"
-                    _A._lstParameterName.Add("@Rank")
-                    _A._lstParameterValue.Add(._Rank)
+                    _objData._lstParameterName.Add("@Rank")
+                    _objData._lstParameterValue.Add(._Rank)
                 End If
 
                 If ._GradeRotbe <> 0 Or ._Update_GradeRotbe = ClsGlobal._Updated._Yes Then
@@ -1351,8 +1351,8 @@ Partial Public Class ClsTbH580Access
                     _First = True
                     _STRField = _STRField & "Col1043"
                     _STRValue = _STRValue & "@GradeRotbe"
-                    _A._lstParameterName.Add("@GradeRotbe")
-                    _A._lstParameterValue.Add(._GradeRotbe)
+                    _objData._lstParameterName.Add("@GradeRotbe")
+                    _objData._lstParameterValue.Add(._GradeRotbe)
                 End If
 
                 If (._Jensiat <> String.Empty) Then
@@ -1363,8 +1363,8 @@ Partial Public Class ClsTbH580Access
                     _First = True
                     _STRField = _STRField & "Col756"
                     _STRValue = _STRValue & "@Jensiat"
-                    _A._lstParameterName.Add("@Jensiat")
-                    _A._lstParameterValue.Add(._Jensiat)
+                    _objData._lstParameterName.Add("@Jensiat")
+                    _objData._lstParameterValue.Add(._Jensiat)
                 End If
 
                 If (._kPosti <> String.Empty) Then
@@ -1375,8 +1375,8 @@ Partial Public Class ClsTbH580Access
                     _First = True
                     _STRField = _STRField & "Col779"
                     _STRValue = _STRValue & "@kPosti"
-                    _A._lstParameterName.Add("@kPosti")
-                    _A._lstParameterValue.Add(._kPosti)
+                    _objData._lstParameterName.Add("@kPosti")
+                    _objData._lstParameterValue.Add(._kPosti)
                 End If
 
                 If (._madrak <> 0) Then
@@ -1387,8 +1387,8 @@ Partial Public Class ClsTbH580Access
                     _First = True
                     _STRField = _STRField & "Col757"
                     _STRValue = _STRValue & "@madrak"
-                    _A._lstParameterName.Add("@madrak")
-                    _A._lstParameterValue.Add(._madrak)
+                    _objData._lstParameterName.Add("@madrak")
+                    _objData._lstParameterValue.Add(._madrak)
                 End If
 
                 If (._mBargharariHoghogh <> String.Empty) Then
@@ -1399,8 +1399,8 @@ Partial Public Class ClsTbH580Access
                     _First = True
                     _STRField = _STRField & "Col771"
                     _STRValue = _STRValue & "@mBargharariHoghogh"
-                    _A._lstParameterName.Add("@mBargharariHoghogh")
-                    _A._lstParameterValue.Add(._mBargharariHoghogh)
+                    _objData._lstParameterName.Add("@mBargharariHoghogh")
+                    _objData._lstParameterValue.Add(._mBargharariHoghogh)
                 End If
 
                 If (._Mob <> String.Empty) Then
@@ -1411,8 +1411,8 @@ Partial Public Class ClsTbH580Access
                     _First = True
                     _STRField = _STRField & "Col778"
                     _STRValue = _STRValue & "@Mob"
-                    _A._lstParameterName.Add("@Mob")
-                    _A._lstParameterValue.Add(._Mob)
+                    _objData._lstParameterName.Add("@Mob")
+                    _objData._lstParameterValue.Add(._Mob)
                 End If
 
                 If (._MsBargharari <> String.Empty) Then
@@ -1423,8 +1423,8 @@ Partial Public Class ClsTbH580Access
                     _First = True
                     _STRField = _STRField & "Col768"
                     _STRValue = _STRValue & "@MsBargharari"
-                    _A._lstParameterName.Add("@MsBargharari")
-                    _A._lstParameterValue.Add(._MsBargharari)
+                    _objData._lstParameterName.Add("@MsBargharari")
+                    _objData._lstParameterValue.Add(._MsBargharari)
                 End If
 
                 If (._MSodor <> String.Empty) Then
@@ -1435,8 +1435,8 @@ Partial Public Class ClsTbH580Access
                     _First = True
                     _STRField = _STRField & "Col755"
                     _STRValue = _STRValue & "@MSodor"
-                    _A._lstParameterName.Add("@MSodor")
-                    _A._lstParameterValue.Add(._MSodor)
+                    _objData._lstParameterName.Add("@MSodor")
+                    _objData._lstParameterValue.Add(._MSodor)
                 End If
 
                 If (._Name <> String.Empty) Then
@@ -1447,10 +1447,10 @@ Partial Public Class ClsTbH580Access
                     _First = True
                     _STRField = _STRField & "Col748"
                     _STRValue = _STRValue & "@Name"
-                    _A._lstParameterName.Add("@Name")
+                    _objData._lstParameterName.Add("@Name")
                     ' Same _FixFarsi step as the passphrase branch. Keep both branches in step for
                     ' Name.
-                    _A._lstParameterValue.Add(ClsGlobal._FixFarsi(._Name))
+                    _objData._lstParameterValue.Add(ClsGlobal._FixFarsi(._Name))
                 End If
 
                 If (._Nbank <> String.Empty) Then
@@ -1461,8 +1461,8 @@ Partial Public Class ClsTbH580Access
                     _First = True
                     _STRField = _STRField & "Col772"
                     _STRValue = _STRValue & "@Nbank"
-                    _A._lstParameterName.Add("@Nbank")
-                    _A._lstParameterValue.Add(._Nbank)
+                    _objData._lstParameterName.Add("@Nbank")
+                    _objData._lstParameterValue.Add(._Nbank)
                 End If
 
                 If (._NFather <> String.Empty) Then
@@ -1473,8 +1473,8 @@ Partial Public Class ClsTbH580Access
                     _First = True
                     _STRField = _STRField & "Col750"
                     _STRValue = _STRValue & "@NFather"
-                    _A._lstParameterName.Add("@NFather")
-                    _A._lstParameterValue.Add(._NFather)
+                    _objData._lstParameterName.Add("@NFather")
+                    _objData._lstParameterValue.Add(._NFather)
                 End If
 
                 If (._Nshobe <> String.Empty) Then
@@ -1485,8 +1485,8 @@ Partial Public Class ClsTbH580Access
                     _First = True
                     _STRField = _STRField & "Col774"
                     _STRValue = _STRValue & "@Nshobe"
-                    _A._lstParameterName.Add("@Nshobe")
-                    _A._lstParameterValue.Add(._Nshobe)
+                    _objData._lstParameterName.Add("@Nshobe")
+                    _objData._lstParameterValue.Add(._Nshobe)
                 End If
 
                 If (._ID_TbPost <> 0) Then
@@ -1497,8 +1497,8 @@ Partial Public Class ClsTbH580Access
                     _First = True
                     _STRField = _STRField & "Co2128"
                     _STRValue = _STRValue & "@ID_TbPost"
-                    _A._lstParameterName.Add("@ID_TbPost")
-                    _A._lstParameterValue.Add(._ID_TbPost)
+                    _objData._lstParameterName.Add("@ID_TbPost")
+                    _objData._lstParameterValue.Add(._ID_TbPost)
                 End If
 
                 If (._Post <> String.Empty) Then
@@ -1509,8 +1509,8 @@ Partial Public Class ClsTbH580Access
                     _First = True
                     _STRField = _STRField & "Col764"
                     _STRValue = _STRValue & "@Post"
-                    _A._lstParameterName.Add("@Post")
-                    _A._lstParameterValue.Add(._Post)
+                    _objData._lstParameterName.Add("@Post")
+                    _objData._lstParameterValue.Add(._Post)
                 End If
 
                 ' Same -1 "not set" rule as in the passphrase branch: 0 is written, and -1 only
@@ -1523,8 +1523,8 @@ Partial Public Class ClsTbH580Access
                     _First = True
                     _STRField = _STRField & "Col2115"
                     _STRValue = _STRValue & "@CodePost_Calrorio"
-                    _A._lstParameterName.Add("@CodePost_Calrorio")
-                    _A._lstParameterValue.Add(._CodePost_Calrorio)
+                    _objData._lstParameterName.Add("@CodePost_Calrorio")
+                    _objData._lstParameterValue.Add(._CodePost_Calrorio)
                 End If
 
                 If ._CodeDastgah_Calrorio <> -1 Or ._Update_CodeDastgah_Calrorio = ClsGlobal._Updated._Yes Then
@@ -1535,8 +1535,8 @@ Partial Public Class ClsTbH580Access
                     _First = True
                     _STRField = _STRField & "Col2116"
                     _STRValue = _STRValue & "@CodeDastgah_Calrorio"
-                    _A._lstParameterName.Add("@CodeDastgah_Calrorio")
-                    _A._lstParameterValue.Add(._CodeDastgah_Calrorio)
+                    _objData._lstParameterName.Add("@CodeDastgah_Calrorio")
+                    _objData._lstParameterValue.Add(._CodeDastgah_Calrorio)
                 End If
 
                 If ._CodeShahresatanMahalKhedmat_Calrorio <> -1 Or ._Update_CodeShahresatanMahalKhedmat_Calrorio = ClsGlobal._Updated._Yes Then
@@ -1547,8 +1547,8 @@ Partial Public Class ClsTbH580Access
                     _First = True
                     _STRField = _STRField & "Col2117"
                     _STRValue = _STRValue & "@CodeShahresatanMahalKhedmat_Calrorio"
-                    _A._lstParameterName.Add("@CodeShahresatanMahalKhedmat_Calrorio")
-                    _A._lstParameterValue.Add(._CodeShahresatanMahalKhedmat_Calrorio)
+                    _objData._lstParameterName.Add("@CodeShahresatanMahalKhedmat_Calrorio")
+                    _objData._lstParameterValue.Add(._CodeShahresatanMahalKhedmat_Calrorio)
                 End If
 
                 If ._CodeMSodor_Calrorio <> -1 Or ._Update_CodeMSodor_Calrorio = ClsGlobal._Updated._Yes Then
@@ -1559,8 +1559,8 @@ Partial Public Class ClsTbH580Access
                     _First = True
                     _STRField = _STRField & "Col2118"
                     _STRValue = _STRValue & "@CodeMSodor_Calrorio"
-                    _A._lstParameterName.Add("@CodeMSodor_Calrorio")
-                    _A._lstParameterValue.Add(._CodeMSodor_Calrorio)
+                    _objData._lstParameterName.Add("@CodeMSodor_Calrorio")
+                    _objData._lstParameterValue.Add(._CodeMSodor_Calrorio)
                 End If
 
                 If ._CodeMadrak_Calrorio <> -1 Or ._Update_CodeMadrak_Calrorio = ClsGlobal._Updated._Yes Then
@@ -1571,8 +1571,8 @@ Partial Public Class ClsTbH580Access
                     _First = True
                     _STRField = _STRField & "Col2119"
                     _STRValue = _STRValue & "@CodeMadrak_Calrorio"
-                    _A._lstParameterName.Add("@CodeMadrak_Calrorio")
-                    _A._lstParameterValue.Add(._CodeMadrak_Calrorio)
+                    _objData._lstParameterName.Add("@CodeMadrak_Calrorio")
+                    _objData._lstParameterValue.Add(._CodeMadrak_Calrorio)
                 End If
 
                 If ._CodeReshtehMadrak_Calrorio <> -1 Or ._Update_CodeReshtehMadrak_Calrorio = ClsGlobal._Updated._Yes Then
@@ -1583,8 +1583,8 @@ Partial Public Class ClsTbH580Access
                     _First = True
                     _STRField = _STRField & "Col2120"
                     _STRValue = _STRValue & "@CodeReshtehMadrak_Calrorio"
-                    _A._lstParameterName.Add("@CodeReshtehMadrak_Calrorio")
-                    _A._lstParameterValue.Add(._CodeReshtehMadrak_Calrorio)
+                    _objData._lstParameterName.Add("@CodeReshtehMadrak_Calrorio")
+                    _objData._lstParameterValue.Add(._CodeReshtehMadrak_Calrorio)
                 End If
 
                 ' Here 0, not -1, is the "not set" value. Keep this consistent with the passphrase
@@ -1597,8 +1597,8 @@ Partial Public Class ClsTbH580Access
                     _First = True
                     _STRField = _STRField & "Col2306"
                     _STRValue = _STRValue & "@Registered_Calrorio"
-                    _A._lstParameterName.Add("@Registered_Calrorio")
-                    _A._lstParameterValue.Add(._Registered_Calrorio)
+                    _objData._lstParameterName.Add("@Registered_Calrorio")
+                    _objData._lstParameterValue.Add(._Registered_Calrorio)
                 End If
 
                 If (._Raste <> String.Empty) Then
@@ -1609,8 +1609,8 @@ Partial Public Class ClsTbH580Access
                     _First = True
                     _STRField = _STRField & "Col763"
                     _STRValue = _STRValue & "@Raste"
-                    _A._lstParameterName.Add("@Raste")
-                    _A._lstParameterValue.Add(._Raste)
+                    _objData._lstParameterName.Add("@Raste")
+                    _objData._lstParameterValue.Add(._Raste)
                 End If
 
                 If (._ReshteMadrak <> String.Empty) Then
@@ -1621,8 +1621,8 @@ Partial Public Class ClsTbH580Access
                     _First = True
                     _STRField = _STRField & "Col759"
                     _STRValue = _STRValue & "@ReshteMadrak"
-                    _A._lstParameterName.Add("@ReshteMadrak")
-                    _A._lstParameterValue.Add(._ReshteMadrak)
+                    _objData._lstParameterName.Add("@ReshteMadrak")
+                    _objData._lstParameterValue.Add(._ReshteMadrak)
                 End If
 
                 If (._Rotbe <> 0) Then
@@ -1635,8 +1635,8 @@ Partial Public Class ClsTbH580Access
                     ' Same renaming as the passphrase branch: the placeholder @RotbeShoghli and
                     ' the list name must stay identical, whatever the property is called.
                     _STRValue = _STRValue & "@RotbeShoghli"
-                    _A._lstParameterName.Add("@RotbeShoghli")
-                    _A._lstParameterValue.Add(._Rotbe)
+                    _objData._lstParameterName.Add("@RotbeShoghli")
+                    _objData._lstParameterValue.Add(._Rotbe)
                 End If
 
                 If (._PerfectTalent <> 0) Then
@@ -1647,8 +1647,8 @@ Partial Public Class ClsTbH580Access
                     _First = True
                     _STRField = _STRField & "Col2131"
                     _STRValue = _STRValue & "@PerfectTalent"
-                    _A._lstParameterName.Add("@PerfectTalent")
-                    _A._lstParameterValue.Add(._PerfectTalent)
+                    _objData._lstParameterName.Add("@PerfectTalent")
+                    _objData._lstParameterValue.Add(._PerfectTalent)
                 End If
 
                 If (._Sabghe <> 0) Then
@@ -1659,8 +1659,8 @@ Partial Public Class ClsTbH580Access
                     _First = True
                     _STRField = _STRField & "Col781"
                     _STRValue = _STRValue & "@Sabghe"
-                    _A._lstParameterName.Add("@Sabghe")
-                    _A._lstParameterValue.Add(._Sabghe)
+                    _objData._lstParameterName.Add("@Sabghe")
+                    _objData._lstParameterValue.Add(._Sabghe)
                 End If
 
                 If (._serialSh <> String.Empty) Then
@@ -1671,8 +1671,8 @@ Partial Public Class ClsTbH580Access
                     _First = True
                     _STRField = _STRField & "Col753"
                     _STRValue = _STRValue & "@serialSh"
-                    _A._lstParameterName.Add("@serialSh")
-                    _A._lstParameterValue.Add(._serialSh)
+                    _objData._lstParameterName.Add("@serialSh")
+                    _objData._lstParameterValue.Add(._serialSh)
                 End If
 
                 If (._ShHesab <> String.Empty) Then
@@ -1683,8 +1683,8 @@ Partial Public Class ClsTbH580Access
                     _First = True
                     _STRField = _STRField & "Col773"
                     _STRValue = _STRValue & "@ShHesab"
-                    _A._lstParameterName.Add("@ShHesab")
-                    _A._lstParameterValue.Add(._ShHesab)
+                    _objData._lstParameterName.Add("@ShHesab")
+                    _objData._lstParameterValue.Add(._ShHesab)
                 End If
 
                 If (._ShMostakhdem <> String.Empty) Then
@@ -1695,8 +1695,8 @@ Partial Public Class ClsTbH580Access
                     _First = True
                     _STRField = _STRField & "Col780"
                     _STRValue = _STRValue & "@ShMostakhdem"
-                    _A._lstParameterName.Add("@ShMostakhdem")
-                    _A._lstParameterValue.Add(._ShMostakhdem)
+                    _objData._lstParameterName.Add("@ShMostakhdem")
+                    _objData._lstParameterValue.Add(._ShMostakhdem)
                 End If
 
                 If (._ShSh <> String.Empty) Then
@@ -1707,8 +1707,8 @@ Partial Public Class ClsTbH580Access
                     _First = True
                     _STRField = _STRField & "Col752"
                     _STRValue = _STRValue & "@ShSh"
-                    _A._lstParameterName.Add("@ShSh")
-                    _A._lstParameterValue.Add(._ShSh)
+                    _objData._lstParameterName.Add("@ShSh")
+                    _objData._lstParameterValue.Add(._ShSh)
                 End If
 
                 If (._Tabaghe <> 0) Then
@@ -1719,8 +1719,8 @@ Partial Public Class ClsTbH580Access
                     _First = True
                     _STRField = _STRField & "Col766"
                     _STRValue = _STRValue & "@Tabaghe"
-                    _A._lstParameterName.Add("@Tabaghe")
-                    _A._lstParameterValue.Add(._Tabaghe)
+                    _objData._lstParameterName.Add("@Tabaghe")
+                    _objData._lstParameterValue.Add(._Tabaghe)
                 End If
 
                 If (._Tel <> String.Empty) Then
@@ -1731,8 +1731,8 @@ Partial Public Class ClsTbH580Access
                     _First = True
                     _STRField = _STRField & "Col777"
                     _STRValue = _STRValue & "@Tel"
-                    _A._lstParameterName.Add("@Tel")
-                    _A._lstParameterValue.Add(._Tel)
+                    _objData._lstParameterName.Add("@Tel")
+                    _objData._lstParameterValue.Add(._Tel)
                 End If
 
                 If (._tedad <> String.Empty) Then
@@ -1743,8 +1743,8 @@ Partial Public Class ClsTbH580Access
                     _First = True
                     _STRField = _STRField & "Col782"
                     _STRValue = _STRValue & "@Tedad"
-                    _A._lstParameterName.Add("@Tedad")
-                    _A._lstParameterValue.Add(._tedad)
+                    _objData._lstParameterName.Add("@Tedad")
+                    _objData._lstParameterValue.Add(._tedad)
                 End If
 
                 If (._Month <> 0) Then
@@ -1755,8 +1755,8 @@ Partial Public Class ClsTbH580Access
                     _First = True
                     _STRField = _STRField & "Col783"
                     _STRValue = _STRValue & "@Month"
-                    _A._lstParameterName.Add("@Month")
-                    _A._lstParameterValue.Add(._Month)
+                    _objData._lstParameterName.Add("@Month")
+                    _objData._lstParameterValue.Add(._Month)
                 End If
 
                 If (._Day <> 0) Then
@@ -1767,8 +1767,8 @@ Partial Public Class ClsTbH580Access
                     _First = True
                     _STRField = _STRField & "Col784"
                     _STRValue = _STRValue & "@Day"
-                    _A._lstParameterName.Add("@Day")
-                    _A._lstParameterValue.Add(._Day)
+                    _objData._lstParameterName.Add("@Day")
+                    _objData._lstParameterValue.Add(._Day)
                 End If
 
                 If (._TypeEstekhdam <> String.Empty) Then
@@ -1779,8 +1779,8 @@ Partial Public Class ClsTbH580Access
                     _First = True
                     _STRField = _STRField & "Col789"
                     _STRValue = _STRValue & "@TypeEstekhdam"
-                    _A._lstParameterName.Add("@TypeEstekhdam")
-                    _A._lstParameterValue.Add(._TypeEstekhdam)
+                    _objData._lstParameterName.Add("@TypeEstekhdam")
+                    _objData._lstParameterValue.Add(._TypeEstekhdam)
                 End If
 
                 If (._MBorn <> String.Empty) Then
@@ -1791,8 +1791,8 @@ Partial Public Class ClsTbH580Access
                     _First = True
                     _STRField = _STRField & "Col788"
                     _STRValue = _STRValue & "@Mborn"
-                    _A._lstParameterName.Add("@Mborn")
-                    _A._lstParameterValue.Add(._MBorn)
+                    _objData._lstParameterName.Add("@Mborn")
+                    _objData._lstParameterValue.Add(._MBorn)
                 End If
 
                 If (._SeriHarf <> String.Empty) Then
@@ -1803,8 +1803,8 @@ Partial Public Class ClsTbH580Access
                     _First = True
                     _STRField = _STRField & "Col785"
                     _STRValue = _STRValue & "@SeriHarf"
-                    _A._lstParameterName.Add("@SeriHarf")
-                    _A._lstParameterValue.Add(._SeriHarf)
+                    _objData._lstParameterName.Add("@SeriHarf")
+                    _objData._lstParameterValue.Add(._SeriHarf)
                 End If
 
                 If (._SeriNumber <> String.Empty) Then
@@ -1815,8 +1815,8 @@ Partial Public Class ClsTbH580Access
                     _First = True
                     _STRField = _STRField & "Col786"
                     _STRValue = _STRValue & "@SeriNumber"
-                    _A._lstParameterName.Add("@SeriNumber")
-                    _A._lstParameterValue.Add(._SeriNumber)
+                    _objData._lstParameterName.Add("@SeriNumber")
+                    _objData._lstParameterValue.Add(._SeriNumber)
                 End If
 
                 If (._SnDaftarKol <> String.Empty) Then
@@ -1827,8 +1827,8 @@ Partial Public Class ClsTbH580Access
                     _First = True
                     _STRField = _STRField & "Col796"
                     _STRValue = _STRValue & "@SnDaftarKol"
-                    _A._lstParameterName.Add("@SnDaftarKol")
-                    _A._lstParameterValue.Add(._SnDaftarKol)
+                    _objData._lstParameterName.Add("@SnDaftarKol")
+                    _objData._lstParameterValue.Add(._SnDaftarKol)
                 End If
 
                 If (._SnForm <> String.Empty) Then
@@ -1839,8 +1839,8 @@ Partial Public Class ClsTbH580Access
                     _First = True
                     _STRField = _STRField & "Col790"
                     _STRValue = _STRValue & "@Sn_Form"
-                    _A._lstParameterName.Add("@Sn_Form")
-                    _A._lstParameterValue.Add(._SnForm)
+                    _objData._lstParameterName.Add("@Sn_Form")
+                    _objData._lstParameterValue.Add(._SnForm)
                 End If
 
                 If (._DtForm <> String.Empty) Then
@@ -1851,8 +1851,8 @@ Partial Public Class ClsTbH580Access
                     _First = True
                     _STRField = _STRField & "Col791"
                     _STRValue = _STRValue & "@Dt_Form"
-                    _A._lstParameterName.Add("@Dt_Form")
-                    _A._lstParameterValue.Add(._DtForm)
+                    _objData._lstParameterName.Add("@Dt_Form")
+                    _objData._lstParameterValue.Add(._DtForm)
                 End If
 
                 If (._GorohErfaghi <> 0) Then
@@ -1863,8 +1863,8 @@ Partial Public Class ClsTbH580Access
                     _First = True
                     _STRField = _STRField & "Col793"
                     _STRValue = _STRValue & "@GorohErfaghi"
-                    _A._lstParameterName.Add("@GorohErfaghi")
-                    _A._lstParameterValue.Add(._GorohErfaghi)
+                    _objData._lstParameterName.Add("@GorohErfaghi")
+                    _objData._lstParameterValue.Add(._GorohErfaghi)
                 End If
 
                 If (._GorohTashvighi <> 0) Then
@@ -1875,8 +1875,8 @@ Partial Public Class ClsTbH580Access
                     _First = True
                     _STRField = _STRField & "Col792"
                     _STRValue = _STRValue & "@GorohTashvighi"
-                    _A._lstParameterName.Add("@GorohTashvighi")
-                    _A._lstParameterValue.Add(._GorohTashvighi)
+                    _objData._lstParameterName.Add("@GorohTashvighi")
+                    _objData._lstParameterValue.Add(._GorohTashvighi)
                 End If
 
                 If (._TabagheTashvighi <> 0) Then
@@ -1887,8 +1887,8 @@ Partial Public Class ClsTbH580Access
                     _First = True
                     _STRField = _STRField & "Col794"
                     _STRValue = _STRValue & "@TabagheTashvighi"
-                    _A._lstParameterName.Add("@TabagheTashvighi")
-                    _A._lstParameterValue.Add(._TabagheTashvighi)
+                    _objData._lstParameterName.Add("@TabagheTashvighi")
+                    _objData._lstParameterValue.Add(._TabagheTashvighi)
                 End If
 
                 If ((._Type_TbH580 <> 0)) Then
@@ -1899,8 +1899,8 @@ Partial Public Class ClsTbH580Access
                     _First = True
                     _STRField = _STRField & "Col799"
                     _STRValue = _STRValue & "@Type_TbH580"
-                    _A._lstParameterName.Add("@Type_TbH580")
-                    _A._lstParameterValue.Add(._Type_TbH580)
+                    _objData._lstParameterName.Add("@Type_TbH580")
+                    _objData._lstParameterValue.Add(._Type_TbH580)
                 End If
 
                 If ((._ID_TbPrs <> 0)) Then
@@ -1913,8 +1913,8 @@ Partial Public Class ClsTbH580Access
 
                     _STRField = _STRField & "Col746"
                     _STRValue = _STRValue & "@ID_TbPrs"
-                    _A._lstParameterName.Add("@ID_TbPrs")
-                    _A._lstParameterValue.Add(._ID_TbPrs)
+                    _objData._lstParameterName.Add("@ID_TbPrs")
+                    _objData._lstParameterValue.Add(._ID_TbPrs)
 
                 End If
 
@@ -1928,8 +1928,8 @@ Partial Public Class ClsTbH580Access
 
                     _STRField = _STRField & "Col745"
                     _STRValue = _STRValue & "@ID_Log_TbH580"
-                    _A._lstParameterName.Add("@ID_Log_TbH580")
-                    _A._lstParameterValue.Add(._ID_Log_TbH580)
+                    _objData._lstParameterName.Add("@ID_Log_TbH580")
+                    _objData._lstParameterValue.Add(._ID_Log_TbH580)
 
                 End If
 
@@ -1945,8 +1945,8 @@ Partial Public Class ClsTbH580Access
 
                     _STRField = _STRField & "Col798"
                     _STRValue = _STRValue & "@Status_TbH580"
-                    _A._lstParameterName.Add("@Status_TbH580")
-                    _A._lstParameterValue.Add(CInt(._Status_TbH580))
+                    _objData._lstParameterName.Add("@Status_TbH580")
+                    _objData._lstParameterValue.Add(CInt(._Status_TbH580))
 
                 End If
 
@@ -1960,8 +1960,8 @@ Partial Public Class ClsTbH580Access
 
                     _STRField = _STRField & "Col797"
                     _STRValue = _STRValue & "@User_Modified"
-                    _A._lstParameterName.Add("@User_Modified")
-                    _A._lstParameterValue.Add(._User_Modified)
+                    _objData._lstParameterName.Add("@User_Modified")
+                    _objData._lstParameterValue.Add(._User_Modified)
 
                 End If
 
@@ -1975,8 +1975,8 @@ Partial Public Class ClsTbH580Access
 
                     _STRField = _STRField & "Col747"
                     _STRValue = _STRValue & "@DtRegister_TbH580"
-                    _A._lstParameterName.Add("@DtRegister_TbH580")
-                    _A._lstParameterValue.Add(._DtRegister_TbH580)
+                    _objData._lstParameterName.Add("@DtRegister_TbH580")
+                    _objData._lstParameterValue.Add(._DtRegister_TbH580)
 
                 End If
 
@@ -1990,8 +1990,8 @@ Partial Public Class ClsTbH580Access
 
                     _STRField = _STRField & "Col812"
                     _STRValue = _STRValue & "@TimeRegister_TbH580"
-                    _A._lstParameterName.Add("@TimeRegister_TbH580")
-                    _A._lstParameterValue.Add(._TimeRegister_TbH580)
+                    _objData._lstParameterName.Add("@TimeRegister_TbH580")
+                    _objData._lstParameterValue.Add(._TimeRegister_TbH580)
 
                 End If
 
@@ -2005,8 +2005,8 @@ Partial Public Class ClsTbH580Access
 
                     _STRField = _STRField & "Col819"
                     _STRValue = _STRValue & "@Sal_Tajil_TbH580"
-                    _A._lstParameterName.Add("@Sal_Tajil_TbH580")
-                    _A._lstParameterValue.Add(._Sal_Tajil_TbH580)
+                    _objData._lstParameterName.Add("@Sal_Tajil_TbH580")
+                    _objData._lstParameterValue.Add(._Sal_Tajil_TbH580)
 
                 End If
 
@@ -2020,8 +2020,8 @@ Partial Public Class ClsTbH580Access
 
                     _STRField = _STRField & "Col820"
                     _STRValue = _STRValue & "@Mah_Tajil_TbH580"
-                    _A._lstParameterName.Add("@Mah_Tajil_TbH580")
-                    _A._lstParameterValue.Add(._Mah_Tajil_TbH580)
+                    _objData._lstParameterName.Add("@Mah_Tajil_TbH580")
+                    _objData._lstParameterValue.Add(._Mah_Tajil_TbH580)
 
                 End If
 
@@ -2035,8 +2035,8 @@ Partial Public Class ClsTbH580Access
 
                     _STRField = _STRField & "Col821"
                     _STRValue = _STRValue & "@Roz_Tajil_TbH580"
-                    _A._lstParameterName.Add("@Roz_Tajil_TbH580")
-                    _A._lstParameterValue.Add(._Roz_Tajil_TbH580)
+                    _objData._lstParameterName.Add("@Roz_Tajil_TbH580")
+                    _objData._lstParameterValue.Add(._Roz_Tajil_TbH580)
 
                 End If
 
@@ -2052,8 +2052,8 @@ Partial Public Class ClsTbH580Access
                     ' The placeholder @Modiriat_TbH580 matches the name added to the list below,
                     ' even though the property is _SabegheModiriat_TbH580.
                     _STRValue = _STRValue & "@Modiriat_TbH580"
-                    _A._lstParameterName.Add("@Modiriat_TbH580")
-                    _A._lstParameterValue.Add(._SabegheModiriat_TbH580)
+                    _objData._lstParameterName.Add("@Modiriat_TbH580")
+                    _objData._lstParameterValue.Add(._SabegheModiriat_TbH580)
 
                 End If
 
@@ -2067,8 +2067,8 @@ Partial Public Class ClsTbH580Access
 
                     _STRField = _STRField & "Col823"
                     _STRValue = _STRValue & "@Ave_TbH580"
-                    _A._lstParameterName.Add("@Ave_TbH580")
-                    _A._lstParameterValue.Add(._Ave_TbH580)
+                    _objData._lstParameterName.Add("@Ave_TbH580")
+                    _objData._lstParameterValue.Add(._Ave_TbH580)
 
                 End If
 
@@ -2082,8 +2082,8 @@ Partial Public Class ClsTbH580Access
 
                     _STRField = _STRField & "Col824"
                     _STRValue = _STRValue & "@Hogh_TbH580"
-                    _A._lstParameterName.Add("@Hogh_TbH580")
-                    _A._lstParameterValue.Add(._Hogh_TbH580)
+                    _objData._lstParameterName.Add("@Hogh_TbH580")
+                    _objData._lstParameterValue.Add(._Hogh_TbH580)
 
                 End If
 
@@ -2098,8 +2098,8 @@ Partial Public Class ClsTbH580Access
 
                     _STRField = _STRField & "Col825"
                     _STRValue = _STRValue & "@Serial_TbH580"
-                    _A._lstParameterName.Add("@Serial_TbH580")
-                    _A._lstParameterValue.Add(._Serial_TbH580)
+                    _objData._lstParameterName.Add("@Serial_TbH580")
+                    _objData._lstParameterValue.Add(._Serial_TbH580)
 
                 End If
 
@@ -2111,8 +2111,8 @@ Partial Public Class ClsTbH580Access
                     _First = True
                     _STRField = _STRField & "Col839"
                     _STRValue = _STRValue & "@ID_TbUser"
-                    _A._lstParameterName.Add("@ID_TbUser")
-                    _A._lstParameterValue.Add(._ID_TbUser)
+                    _objData._lstParameterName.Add("@ID_TbUser")
+                    _objData._lstParameterValue.Add(._ID_TbUser)
                 End If
 
                 ' Only Send mode writes the record's own identifier into Col744. Send never
@@ -2130,8 +2130,8 @@ Partial Public Class ClsTbH580Access
                         _First = True
                         _STRField = _STRField & "Col744"
                         _STRValue = _STRValue & "@ID_TbH580"
-                        _A._lstParameterName.Add("@ID_TbH580")
-                        _A._lstParameterValue.Add(._ID_TbH580)
+                        _objData._lstParameterName.Add("@ID_TbH580")
+                        _objData._lstParameterValue.Add(._ID_TbH580)
                     End If
 
 
@@ -2143,12 +2143,12 @@ Partial Public Class ClsTbH580Access
 
         ' The target is Tb69 in every mode. The column and value lists are appended below only
         ' when at least one field qualified.
-        _A._StrSql = "Insert Into Tb69 ( "
+        _objData._StrSql = "Insert Into Tb69 ( "
 
         ' If no field qualified, _First is still False and _StrSql stays as the bare "Insert Into
         ' Tb69 ( " prefix. That prefix is still passed to _InsertData.
         If _First Then
-            With _A
+            With _objData
                 ' The lists are joined in block order. For example, with only Family and Name set
                 ' on the plain path: "Insert Into Tb69 ( Col749,Col748 ) Values ( @Family,@Name)".
                 ' Family comes first because its block runs before Name's.
@@ -2159,7 +2159,7 @@ Partial Public Class ClsTbH580Access
         ' _InsertData receives the same _Var_TypeDatabase and _StrPath the caller passed, so one
         ' argument both chooses the branch above and reaches the insert call. Its Long result is
         ' returned unchanged.
-        Return (_A._InsertData(_Var_TypeDatabase, _StrPath))
+        Return (_objData._InsertData(_Var_TypeDatabase, _StrPath))
 
     End Function
 
