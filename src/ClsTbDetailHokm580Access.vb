@@ -216,8 +216,8 @@ Public Class ClsTbDetailHokm580Access
         ' source is a derived table with up to five left outer joins of @Temp_Tb05, one join per
         ' position. For example, with positions 1 to 12, J takes the values 1, 6 and 11, and the
         ' last pass covers only positions 11 and 12.
-        Dim i1 As Integer = 5
-        For J As Integer = 1 To ClsGlobal._GetPosition_For_CodePardakht_All(CodePardakht._None) - 1 Step i1
+        Dim intStep As Integer = 5
+        For J As Integer = 1 To ClsGlobal._GetPosition_For_CodePardakht_All(CodePardakht._None) - 1 Step intStep
             strWhere = String.Empty
             Dim str_update_Field As String = String.Empty
             Dim str_Field_Select As String = String.Empty
@@ -225,7 +225,7 @@ Public Class ClsTbDetailHokm580Access
             str_Select &= " From @Temp_Tb85 as Tb85"
             str_Field_Select = "Tb85.ID_TbHeaderHokm580 as Col1454"
             I = 1
-            While I + J - 1 < ClsGlobal._GetPosition_For_CodePardakht_All(CodePardakht._None) And Not (I Mod (i1 + 1) = 0)
+            While I + J - 1 < ClsGlobal._GetPosition_For_CodePardakht_All(CodePardakht._None) And Not (I Mod (intStep + 1) = 0)
                 Dim TB05_Name As String = ""
                 Dim FiName As String = ""
                 Dim Score As String = ""
