@@ -86,7 +86,7 @@ Public Class ClsEblaghAccess
             ' With no field filled, the Where clause is left off and every row of Tb_Eblagh is
             ' returned.
             If _wh Then db._StrSql += " Where " & _strWhere
-            Return CType(db._ReadData(New ClsEblaghData, ClsGlobal._TypeDataBase.None, "", False), ClsEblaghData)
+            Return db._ReadData(New ClsEblaghData, ClsGlobal._TypeDataBase.None, "", False)
         End With
     End Function
     ''' <summary>
@@ -234,7 +234,7 @@ Public Class ClsEblaghAccess
             End If
             ' With no field filled, the Where clause is left off and every joined row is returned.
             If _wh Then db._StrSql += " Where " & _strWhere
-            Return CType(db._ReadData(New ClsPrs_EnteghalView, ClsGlobal._TypeDataBase.None, "", False), ClsPrs_EnteghalView)
+            Return db._ReadData(New ClsPrs_EnteghalView, ClsGlobal._TypeDataBase.None, "", False)
         End With
     End Function
     ''' <summary>
