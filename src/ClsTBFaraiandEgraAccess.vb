@@ -55,7 +55,7 @@ Public Class ClsTBFaraiandEgraAccess
             Db._StrSql &= " Where " & _WhereString
         End If
 
-        Return CType(Db._ReadData(New ClsTBFaraiandEgraData, ClsGlobal._TypeDataBase.None, "", False), ClsTBFaraiandEgraData)
+        Return Db._ReadData(New ClsTBFaraiandEgraData, ClsGlobal._TypeDataBase.None, "", False)
     End Function
     Public Function _Insert(ByVal _info As ClsTBFaraiandEgraData.InfoTable) As Int64
         Dim Db As New ClsDataBase
