@@ -454,7 +454,7 @@ Public Class ClsTbFourAccess
         ' DtStart_TbFour is resolved against the derived table's columns, so the inner select of
         ' either branch must expose that name.
         db._StrSql &= " order by DtStart_TbFour"
-        Return DirectCast(db._ReadData(New ClsTbFour, _Var_TypeDataBase, _StrPath), ClsTbFour)
+        Return db._ReadData(New ClsTbFour, _Var_TypeDataBase, _StrPath)
     End Function
     ''' <summary>
     ''' Adds one row to Tb26 holding only the fields that are set. The encrypted form is chosen
