@@ -224,9 +224,9 @@ Partial Public Class ClsTbH580Access
             dbObj._StrSql &= " ) as Domain_MostanadBazneshastegi on "
             dbObj._StrSql &= "Domain_MostanadBazneshastegi.Id_Domain"
             dbObj._StrSql &= "=coalesce(Tb69.MsBargharari,-1)"
-            ' Runs the SQL with the collected parameter lists. The result is cast back to the
+            ' Runs the SQL with the collected parameter lists. The result comes back as the
             ' export view type.
-            Return DirectCast(dbObj._ReadData(New ClsTbH580ExportView, ClsGlobal._TypeDataBase.None, "", False), ClsTbH580ExportView)
+            Return dbObj._ReadData(New ClsTbH580ExportView, ClsGlobal._TypeDataBase.None, "", False)
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Information, "خطا در خواندن اطلاعات")
             Return New ClsTbH580ExportView
