@@ -732,9 +732,9 @@ Partial Public Class ClsTbH580Access
 
         ' With no criteria at all, no Where is added and every joined row is returned.
         If Where Then db._StrSql &= " Where " & RunLetter
-        ' The object from _ReadData is cast back to ClsTbH580View. A new ClsTbH580View is passed
+        ' _ReadData returns a ClsTbH580View. A new ClsTbH580View is passed
         ' in to receive the rows.
-        Return CType(db._ReadData(New ClsTbH580View, ClsGlobal._TypeDataBase.None, "", False), ClsTbH580View)
+        Return db._ReadData(New ClsTbH580View, ClsGlobal._TypeDataBase.None, "", False)
     End Function
 #End Region
 
