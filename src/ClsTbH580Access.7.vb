@@ -40,7 +40,7 @@ Partial Public Class ClsTbH580Access
             End With
             ' With no condition, every joined entry is returned.
             If _StrWhere <> String.Empty Then _Db._StrSql &= " where " & _StrWhere
-            Return CType(_Db._ReadData(New ClsTbH580HistoryView, _TypeDataBase.None, "", False), ClsTbH580HistoryView)
+            Return _Db._ReadData(New ClsTbH580HistoryView, _TypeDataBase.None, "", False)
         Catch ex As Exception
             ' Any failure shows a message and returns an empty view instead of throwing.
             MsgBox("دریافت اطلاعات با خطا مواجه شد", MsgBoxStyle.Critical, "خطا در دریافت اطلاعات")
