@@ -228,7 +228,7 @@ Public Class ClsTbDetailFormFiveOneAccess
             ' the last is removed, which leaves two unions between three selects. With no domain
             ' rows the string is empty, the start index becomes -7 and Remove throws, so the catch
             ' returns an empty view.
-            Db._StrSql = Db._StrSql.Remove(Db._StrSql.Length - CStr(" union ").Length, CStr(" union ").Length)
+            Db._StrSql = Db._StrSql.Remove(Db._StrSql.Length - " union ".Length, " union ".Length)
             ' This wrap must come after the trailing union is removed, because everything built so
             ' far becomes the derived table named Domain.
             Db._StrSql = " Select " & ClsTbDetailFormFiveOneView._GetSqlCommand("TbDetailFormFiveOneView", False) & " From (" & Db._StrSql
