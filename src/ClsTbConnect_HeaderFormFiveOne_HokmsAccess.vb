@@ -123,8 +123,7 @@ Public Class ClsTbConnect_HeaderFormFiveOne_HokmsAccess
             ' filters combine with AND.
             If StrConect = True Then strSql &= " WHERE " & strWhere
             _Class._StrSql = strSql
-            Dim _Result As ClsTbConnect_HeaderFormFiveOne_HokmsData = _Class._ReadData(New ClsTbConnect_HeaderFormFiveOne_HokmsData)
-            Return _Result
+            Return _Class._ReadData(New ClsTbConnect_HeaderFormFiveOne_HokmsData)
 
         Catch ex As Exception
             ' Any failure is shown to the user and an empty result is returned, so callers cannot
@@ -623,8 +622,7 @@ Public Class ClsTbConnect_HeaderFormFiveOne_HokmsAccess
             End With
 
             _Class._StrSql = strSql
-            Dim _Result As ClsTbConnect_HeaderFormFiveOne_HokmsView = _Class._ReadData(New ClsTbConnect_HeaderFormFiveOne_HokmsView)
-            Return _Result
+            Return _Class._ReadData(New ClsTbConnect_HeaderFormFiveOne_HokmsView)
 
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Information, "خطا در خواندن اطلاعات")
@@ -752,8 +750,7 @@ Public Class ClsTbConnect_HeaderFormFiveOne_HokmsAccess
 
             _Class._StrSql = _str
 
-            Dim _result As Long = _Class._InsertData()
-            Return _result
+            Return _Class._InsertData()
 
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Information, "خطا در وارد کردن اطلاعات")
@@ -862,8 +859,7 @@ Public Class ClsTbConnect_HeaderFormFiveOne_HokmsAccess
 
             _Class._StrSql = strSql
 
-            Dim _result As Boolean = _Class._ExecuteData()
-            Return _result
+            Return _Class._ExecuteData()
 
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Information, "خطا در ویرایش اطلاعات")
@@ -880,8 +876,7 @@ Public Class ClsTbConnect_HeaderFormFiveOne_HokmsAccess
             Dim _Class As New ClsDataBase
             _Class._StrSql = " Delete From Tb74 Where Col1006  = " & NSerial
 
-            Dim _result As Boolean = _Class._ExecuteData()
-            Return _result
+            Return _Class._ExecuteData()
 
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Information, "خطا در حذف اطلاعات")
@@ -946,8 +941,7 @@ Public Class ClsTbConnect_HeaderFormFiveOne_HokmsAccess
                 _Class._StrSql &= "Col1010  = " & NSerial
             End If
 
-            Dim _result As Boolean = _Class._ExecuteData()
-            Return _result
+            Return _Class._ExecuteData()
 
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Information, "خطا در حذف اطلاعات")
@@ -971,8 +965,7 @@ Public Class ClsTbConnect_HeaderFormFiveOne_HokmsAccess
                 _Class._StrSql &= "Col1011  = " & NSerial
             End If
 
-            Dim _result As Boolean = _Class._ExecuteData()
-            Return _result
+            Return _Class._ExecuteData()
 
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Information, "خطا در حذف اطلاعات")
