@@ -220,9 +220,9 @@ Partial Public Class ClsPrsAccess
             Dim Reval As New EmployeesView
             Dim strSql As String = String.Empty
             Dim strPartStrSql As String = String.Empty
-            ' Err becomes true once any condition has been written. It only decides whether the
+            ' _HasCondition becomes true once any condition has been written. It only decides whether the
             ' next condition needs " And ".
-            Dim Err As Boolean = False
+            Dim _HasCondition As Boolean = False
             Dim _DB As New ClsDataBase
 
             strSql = " Select " & ClstbPrs_MatchBy_EmployeesView.GetSqlCommand() & " From ("
@@ -234,10 +234,10 @@ Partial Public Class ClsPrsAccess
                 If _Current_DataBase = _TypeDataBase.Network Or _Current_DataBase = _TypeDataBase.Local_SqlExperss Then
                     strSql &= " Select " & ClsPrs._GetSqlCommand(_Type_Value_Return._Select_Source_By_DecryptByPassPhrase, _AllTypeHokm._Test, ClsGlobal._StateHokm._None) & " From Tb22"
                     If ._Family <> String.Empty Then
-                        If Err Then
+                        If _HasCondition Then
                             strPartStrSql &= " And "
                         End If
-                        Err = True
+                        _HasCondition = True
                         strPartStrSql &= _GetString_DecryptByPassPhrase("Col137", "Family", _TypeItem._Select_Condition, False)
                         ' Each name added to _lstParameterName pairs by position with the value
                         ' added right after it to _lstParameterValue, so the two Add calls must
@@ -246,28 +246,28 @@ Partial Public Class ClsPrsAccess
                         _DB._lstParameterValue.Add(._Family)
                     End If
                     If ._Name <> String.Empty Then
-                        If Err Then
+                        If _HasCondition Then
                             strPartStrSql &= " And "
                         End If
-                        Err = True
+                        _HasCondition = True
                         strPartStrSql &= _GetString_DecryptByPassPhrase("Col136", "Name", _TypeItem._Select_Condition, False)
                         _DB._lstParameterName.Add("@Name")
                         _DB._lstParameterValue.Add(._Name)
                     End If
                     If ._NFather <> String.Empty Then
-                        If Err Then
+                        If _HasCondition Then
                             strPartStrSql &= " And "
                         End If
-                        Err = True
+                        _HasCondition = True
                         strPartStrSql &= _GetString_DecryptByPassPhrase("Col138", "NFather", _TypeItem._Select_Condition, False)
                         _DB._lstParameterName.Add("@NFather")
                         _DB._lstParameterValue.Add(._NFather)
                     End If
                     If ._MBorn <> String.Empty Then
-                        If Err Then
+                        If _HasCondition Then
                             strPartStrSql &= " And "
                         End If
-                        Err = True
+                        _HasCondition = True
                         ' The name given here, "Mborn", must match the "@Mborn" parameter added
                         ' below, not the field name _MBorn. The same holds for "serialSh".
                         strPartStrSql &= _GetString_DecryptByPassPhrase("Col177", "Mborn", _TypeItem._Select_Condition, False)
@@ -275,73 +275,73 @@ Partial Public Class ClsPrsAccess
                         _DB._lstParameterValue.Add(._MBorn)
                     End If
                     If ._MSodor <> String.Empty Then
-                        If Err Then
+                        If _HasCondition Then
                             strPartStrSql &= " And "
                         End If
-                        Err = True
+                        _HasCondition = True
                         strPartStrSql &= _GetString_DecryptByPassPhrase("Col143", "MSodor", _TypeItem._Select_Condition, False)
                         _DB._lstParameterName.Add("@MSodor")
                         _DB._lstParameterValue.Add(._MSodor)
                     End If
                     If ._DtBorn <> String.Empty Then
-                        If Err Then
+                        If _HasCondition Then
                             strPartStrSql &= " And "
                         End If
-                        Err = True
+                        _HasCondition = True
                         strPartStrSql &= _GetString_DecryptByPassPhrase("Col142", "DtBorn", _TypeItem._Select_Condition, False)
                         _DB._lstParameterName.Add("@DtBorn")
                         _DB._lstParameterValue.Add(._DtBorn)
                     End If
                     If ._ShSh <> String.Empty Then
-                        If Err Then
+                        If _HasCondition Then
                             strPartStrSql &= " And "
                         End If
-                        Err = True
+                        _HasCondition = True
                         strPartStrSql &= _GetString_DecryptByPassPhrase("Col140", "ShSh", _TypeItem._Select_Condition, False)
                         _DB._lstParameterName.Add("@ShSh")
                         _DB._lstParameterValue.Add(._ShSh)
                     End If
                     If ._CMeli <> String.Empty Then
-                        If Err Then
+                        If _HasCondition Then
                             strPartStrSql &= " And "
                         End If
-                        Err = True
+                        _HasCondition = True
                         strPartStrSql &= _GetString_DecryptByPassPhrase("Col139", "CMeli", _TypeItem._Select_Condition, False)
                         _DB._lstParameterName.Add("@CMeli")
                         _DB._lstParameterValue.Add(._CMeli)
                     End If
                     If ._SeriHarf <> String.Empty Then
-                        If Err Then
+                        If _HasCondition Then
                             strPartStrSql &= " And "
                         End If
-                        Err = True
+                        _HasCondition = True
                         strPartStrSql &= _GetString_DecryptByPassPhrase("Col174", "SeriHarf", _TypeItem._Select_Condition, False)
                         _DB._lstParameterName.Add("@SeriHarf")
                         _DB._lstParameterValue.Add(._SeriHarf)
                     End If
                     If ._SerialSh <> String.Empty Then
-                        If Err Then
+                        If _HasCondition Then
                             strPartStrSql &= " And "
                         End If
-                        Err = True
+                        _HasCondition = True
                         strPartStrSql &= _GetString_DecryptByPassPhrase("Col141", "serialSh", _TypeItem._Select_Condition, False)
                         _DB._lstParameterName.Add("@serialSh")
                         _DB._lstParameterValue.Add(._SerialSh)
                     End If
                     If ._Jensiat <> String.Empty Then
-                        If Err Then
+                        If _HasCondition Then
                             strPartStrSql &= " And "
                         End If
-                        Err = True
+                        _HasCondition = True
                         strPartStrSql &= _GetString_DecryptByPassPhrase("Col144", "Jensiat", _TypeItem._Select_Condition, False)
                         _DB._lstParameterName.Add("@Jensiat")
                         _DB._lstParameterValue.Add(._Jensiat)
                     End If
                     If ._SeriNumber <> String.Empty Then
-                        If Err Then
+                        If _HasCondition Then
                             strPartStrSql &= " And "
                         End If
-                        Err = True
+                        _HasCondition = True
                         strPartStrSql &= _GetString_DecryptByPassPhrase("Col175", "SeriNumber", _TypeItem._Select_Condition, False)
                         _DB._lstParameterName.Add("@SeriNumber")
                         _DB._lstParameterValue.Add(._SeriNumber)
@@ -349,119 +349,119 @@ Partial Public Class ClsPrsAccess
                 Else
                     strSql &= " Select " & ClsPrs._GetSqlCommand(_Type_Value_Return._Select_Source_By_Caption, _AllTypeHokm._Test, ClsGlobal._StateHokm._None) & " From Tb22"
                     If ._Family <> String.Empty Then
-                        If Err Then
+                        If _HasCondition Then
                             strPartStrSql &= " And "
                         End If
-                        Err = True
+                        _HasCondition = True
                         strPartStrSql &= "Col137=@Family"
                         _DB._lstParameterName.Add("@Family")
                         _DB._lstParameterValue.Add(._Family)
                     End If
                     If ._Name <> String.Empty Then
-                        If Err Then
+                        If _HasCondition Then
                             strPartStrSql &= " And "
                         End If
-                        Err = True
+                        _HasCondition = True
                         strPartStrSql &= "Col136=@Name"
                         _DB._lstParameterName.Add("@Name")
                         _DB._lstParameterValue.Add(._Name)
                     End If
                     If ._NFather <> String.Empty Then
-                        If Err Then
+                        If _HasCondition Then
                             strPartStrSql &= " And "
                         End If
-                        Err = True
+                        _HasCondition = True
                         strPartStrSql &= "Col138=@NFather"
                         _DB._lstParameterName.Add("@NFather")
                         _DB._lstParameterValue.Add(._NFather)
                     End If
                     If ._MBorn <> String.Empty Then
-                        If Err Then
+                        If _HasCondition Then
                             strPartStrSql &= " And "
                         End If
-                        Err = True
+                        _HasCondition = True
                         strPartStrSql &= "Col177=@Mborn"
                         _DB._lstParameterName.Add("@Mborn")
                         _DB._lstParameterValue.Add(._MBorn)
                     End If
                     If ._MSodor <> String.Empty Then
-                        If Err Then
+                        If _HasCondition Then
                             strPartStrSql &= " And "
                         End If
-                        Err = True
+                        _HasCondition = True
                         strPartStrSql &= "Col143=@MSodor"
                         _DB._lstParameterName.Add("@MSodor")
                         _DB._lstParameterValue.Add(._MSodor)
                     End If
                     If ._DtBorn <> String.Empty Then
-                        If Err Then
+                        If _HasCondition Then
                             strPartStrSql &= " And "
                         End If
-                        Err = True
+                        _HasCondition = True
                         strPartStrSql &= "Col142=@DtBorn"
                         _DB._lstParameterName.Add("@DtBorn")
                         _DB._lstParameterValue.Add(._DtBorn)
                     End If
                     If ._ShSh <> String.Empty Then
-                        If Err Then
+                        If _HasCondition Then
                             strPartStrSql &= " And "
                         End If
-                        Err = True
+                        _HasCondition = True
                         strPartStrSql &= "Col140=@ShSh"
                         _DB._lstParameterName.Add("@ShSh")
                         _DB._lstParameterValue.Add(._ShSh)
                     End If
                     If ._CMeli <> String.Empty Then
-                        If Err Then
+                        If _HasCondition Then
                             strPartStrSql &= " And "
                         End If
-                        Err = True
+                        _HasCondition = True
                         strPartStrSql &= "Col139=@CMeli"
                         _DB._lstParameterName.Add("@CMeli")
                         _DB._lstParameterValue.Add(._CMeli)
                     End If
                     If ._SeriHarf <> String.Empty Then
-                        If Err Then
+                        If _HasCondition Then
                             strPartStrSql &= " And "
                         End If
-                        Err = True
+                        _HasCondition = True
                         strPartStrSql &= "Col174=@SeriHarf"
                         _DB._lstParameterName.Add("@SeriHarf")
                         _DB._lstParameterValue.Add(._SeriHarf)
                     End If
                     If ._SerialSh <> String.Empty Then
-                        If Err Then
+                        If _HasCondition Then
                             strPartStrSql &= " And "
                         End If
-                        Err = True
+                        _HasCondition = True
                         strPartStrSql &= "Col141=@serialSh"
                         _DB._lstParameterName.Add("@serialSh")
                         _DB._lstParameterValue.Add(._SerialSh)
                     End If
                     If ._Jensiat <> String.Empty Then
-                        If Err Then
+                        If _HasCondition Then
                             strPartStrSql &= " And "
                         End If
-                        Err = True
+                        _HasCondition = True
                         strPartStrSql &= "Col144=@Jensiat"
                         _DB._lstParameterName.Add("@Jensiat")
                         _DB._lstParameterValue.Add(._Jensiat)
                     End If
                     If ._SeriNumber <> String.Empty Then
-                        If Err Then
+                        If _HasCondition Then
                             strPartStrSql &= " And "
                         End If
-                        Err = True
+                        _HasCondition = True
                         strPartStrSql &= "Col175=@SeriNumber"
                         _DB._lstParameterName.Add("@SeriNumber")
                         _DB._lstParameterValue.Add(._SeriNumber)
                     End If
                 End If
                 If ._ID_TbPrs <> 0 Then
-                    If Err Then
+                    If _HasCondition Then
                         strPartStrSql &= " And "
                     End If
-                    Err = True
+                    _HasCondition = True
                     strPartStrSql &= "Col170=@ID_TbPrs"
                     _DB._lstParameterName.Add("@ID_TbPrs")
                     ' _ID_TbPrs goes in as text. Because of the check against 0, an ID of 0 can
@@ -470,7 +470,7 @@ Partial Public Class ClsPrsAccess
                 End If
             End With
 
-            If Err Then
+            If _HasCondition Then
                 strSql &= " WHERE " & strPartStrSql
             End If
             ' The filtered query is wrapped and aliased Tb22 so the column list from GetSqlCommand
