@@ -21,11 +21,11 @@ Partial Public Class ClsTbH580Access
 
         ' Used only as the index for the id list loop.
         Dim i As Integer
-        ' BlnChak records whether Str_Where already holds a condition. Every block checks it
+        ' BlnHasCondition records whether Str_Where already holds a condition. Every block checks it
         ' before writing " and " and sets it after appending. The first condition therefore gets
         ' no separator and each later one gets exactly one. A block that skipped either step would
         ' yield text such as "Col748=@NameCol749=@Family" or a leading " and ".
-        Dim BlnChak As Boolean = False
+        Dim BlnHasCondition As Boolean = False
 
         With _info
             ' The decrypting query is used only when the caller leaves the database type at None
@@ -39,7 +39,7 @@ Partial Public Class ClsTbH580Access
 
                 'Output: Col776
                 If (._Adress = String.Empty) = False Then
-                    BlnChak = True
+                    BlnHasCondition = True
                     Str_Where = Str_Where & _
                         _GetString_DecryptByPassPhrase("Col776", "Address", _TypeItem._Select_Condition)
                     _DB._lstParameterName.Add("@Address")
@@ -48,10 +48,10 @@ Partial Public Class ClsTbH580Access
                 End If
                 'Output: Col936
                 If (._Calculated_Parameter_TbH580 = String.Empty) = False Then
-                    If BlnChak = True Then
+                    If BlnHasCondition = True Then
                         Str_Where &= " and "
                     End If
-                    BlnChak = True
+                    BlnHasCondition = True
                     Str_Where = Str_Where & _
                         _GetString_DecryptByPassPhrase("Col936", "Calculated_Parameter_TbH580", _TypeItem._Select_Condition)
                     ' From this block on, each filter adds its parameter name and its value in the
@@ -61,10 +61,10 @@ Partial Public Class ClsTbH580Access
                 End If
                 'Output: Col937
                 If (._Current_Parameter_TbH580 = String.Empty) = False Then
-                    If BlnChak = True Then
+                    If BlnHasCondition = True Then
                         Str_Where &= " and "
                     End If
-                    BlnChak = True
+                    BlnHasCondition = True
                     Str_Where = Str_Where & _
                         _GetString_DecryptByPassPhrase("Col937", "Current_Parameter_TbH580", _TypeItem._Select_Condition)
                     _DB._lstParameterName.Add("@Current_Parameter_TbH580")
@@ -72,10 +72,10 @@ Partial Public Class ClsTbH580Access
                 End If
                 'Output: Col767
                 If (._Bimeh = String.Empty) = False Then
-                    If BlnChak = True Then
+                    If BlnHasCondition = True Then
                         Str_Where &= " and "
                     End If
-                    BlnChak = True
+                    BlnHasCondition = True
                     Str_Where = Str_Where & _
                         _GetString_DecryptByPassPhrase("Col767", "Bimeh", _TypeItem._Select_Condition)
                     _DB._lstParameterName.Add("@Bimeh")
@@ -83,10 +83,10 @@ Partial Public Class ClsTbH580Access
                 End If
                 'Output: Col795
                 If (._ID_Mantaghe = 0) = False Then
-                    If BlnChak = True Then
+                    If BlnHasCondition = True Then
                         Str_Where &= " and "
                     End If
-                    BlnChak = True
+                    BlnHasCondition = True
                     Str_Where = Str_Where & _
                         _GetString_DecryptByPassPhrase("Col795", "ID_Mantaghe", _TypeItem._Select_Condition)
                     _DB._lstParameterName.Add("@ID_Mantaghe")
@@ -94,10 +94,10 @@ Partial Public Class ClsTbH580Access
                 End If
                 'Output: Col2157
                 If (._ID_Mantaghe_Sodor = 0) = False Then
-                    If BlnChak = True Then
+                    If BlnHasCondition = True Then
                         Str_Where &= " and "
                     End If
-                    BlnChak = True
+                    BlnHasCondition = True
                     Str_Where = Str_Where & _
                         _GetString_DecryptByPassPhrase("Col2157", "ID_Mantaghe_Sodor", _TypeItem._Select_Condition)
                     _DB._lstParameterName.Add("@ID_Mantaghe_Sodor")
@@ -105,10 +105,10 @@ Partial Public Class ClsTbH580Access
                 End If
                 'Output: Col967
                 If (._ChildNo = 0) = False Then
-                    If BlnChak = True Then
+                    If BlnHasCondition = True Then
                         Str_Where &= " and "
                     End If
-                    BlnChak = True
+                    BlnHasCondition = True
                     Str_Where = Str_Where & _
                         _GetString_DecryptByPassPhrase("Col967", "ChildNo", _TypeItem._Select_Condition)
                     _DB._lstParameterName.Add("@ChildNo")
@@ -117,10 +117,10 @@ Partial Public Class ClsTbH580Access
 
                 'Output: Col854
                 If (._ID_TbH580_Transfer = 0) = False Then
-                    If BlnChak = True Then
+                    If BlnHasCondition = True Then
                         Str_Where &= " and "
                     End If
-                    BlnChak = True
+                    BlnHasCondition = True
                     Str_Where = Str_Where & _
                         _GetString_DecryptByPassPhrase("Col854", "ID_TbH580_Transfer", _TypeItem._Select_Condition)
                     _DB._lstParameterName.Add("@ID_TbH580_Transfer")
@@ -128,10 +128,10 @@ Partial Public Class ClsTbH580Access
                 End If
                 'Output: Col751
                 If (._CMeli = String.Empty) = False Then
-                    If BlnChak = True Then
+                    If BlnHasCondition = True Then
                         Str_Where &= " and "
                     End If
-                    BlnChak = True
+                    BlnHasCondition = True
                     Str_Where = Str_Where & _
                         _GetString_DecryptByPassPhrase("Col751", "CMeli", _TypeItem._Select_Condition)
                     _DB._lstParameterName.Add("@CMeli")
@@ -139,10 +139,10 @@ Partial Public Class ClsTbH580Access
                 End If
                 'Output: Col775
                 If (._Cshobe = String.Empty) = False Then
-                    If BlnChak = True Then
+                    If BlnHasCondition = True Then
                         Str_Where &= " and "
                     End If
-                    BlnChak = True
+                    BlnHasCondition = True
                     Str_Where = Str_Where & _
                         _GetString_DecryptByPassPhrase("Col775", "Cshobe", _TypeItem._Select_Condition)
                     _DB._lstParameterName.Add("@Cshobe")
@@ -150,10 +150,10 @@ Partial Public Class ClsTbH580Access
                 End If
                 'Output: Col770
                 If (._DtBargharari = String.Empty) = False Then
-                    If BlnChak = True Then
+                    If BlnHasCondition = True Then
                         Str_Where &= " and "
                     End If
-                    BlnChak = True
+                    BlnHasCondition = True
                     Str_Where = Str_Where & _
                         _GetString_DecryptByPassPhrase("Col770", "DtBargharari", _TypeItem._Select_Condition)
                     _DB._lstParameterName.Add("@DtBargharari")
@@ -161,10 +161,10 @@ Partial Public Class ClsTbH580Access
                 End If
                 'Output: Col769
                 If (._dtEjra = String.Empty) = False Then
-                    If BlnChak = True Then
+                    If BlnHasCondition = True Then
                         Str_Where &= " and "
                     End If
-                    BlnChak = True
+                    BlnHasCondition = True
                     Str_Where = Str_Where & _
                         _GetString_DecryptByPassPhrase("Col769", "dtEjra", _TypeItem._Select_Condition)
                     _DB._lstParameterName.Add("@dtEjra")
@@ -172,10 +172,10 @@ Partial Public Class ClsTbH580Access
                 End If
                 'Output: Col754
                 If (._DtBorn = String.Empty) = False Then
-                    If BlnChak = True Then
+                    If BlnHasCondition = True Then
                         Str_Where &= " and "
                     End If
-                    BlnChak = True
+                    BlnHasCondition = True
                     Str_Where = Str_Where & _
                         _GetString_DecryptByPassPhrase("Col754", "DtBorn", _TypeItem._Select_Condition)
                     _DB._lstParameterName.Add("@DtBorn")
@@ -183,10 +183,10 @@ Partial Public Class ClsTbH580Access
                 End If
                 'Output: Col762
                 If (._dtEstekhdam = String.Empty) = False Then
-                    If BlnChak = True Then
+                    If BlnHasCondition = True Then
                         Str_Where &= " and "
                     End If
-                    BlnChak = True
+                    BlnHasCondition = True
                     Str_Where = Str_Where & _
                         _GetString_DecryptByPassPhrase("Col762", "dtEstekhdam", _TypeItem._Select_Condition)
                     _DB._lstParameterName.Add("@dtEstekhdam")
@@ -194,10 +194,10 @@ Partial Public Class ClsTbH580Access
                 End If
                 'Output: Col758
                 If (._DtMadrak = String.Empty) = False Then
-                    If BlnChak = True Then
+                    If BlnHasCondition = True Then
                         Str_Where &= " and "
                     End If
-                    BlnChak = True
+                    BlnHasCondition = True
                     Str_Where = Str_Where & _
                         _GetString_DecryptByPassPhrase("Col758", "DtMadrak", _TypeItem._Select_Condition)
                     _DB._lstParameterName.Add("@DtMadrak")
@@ -205,10 +205,10 @@ Partial Public Class ClsTbH580Access
                 End If
                 'Output: Col761
                 If (._TypeSandoughBazneshastegi = String.Empty) = False Then
-                    If BlnChak = True Then
+                    If BlnHasCondition = True Then
                         Str_Where &= " and "
                     End If
-                    BlnChak = True
+                    BlnHasCondition = True
                     Str_Where = Str_Where & _
                         _GetString_DecryptByPassPhrase("Col761", "TypeSandoughBazneshastegi", _TypeItem._Select_Condition)
                     _DB._lstParameterName.Add("@TypeSandoughBazneshastegi")
@@ -216,10 +216,10 @@ Partial Public Class ClsTbH580Access
                 End If
                 'Output: Col749
                 If (._Family = String.Empty) = False Then
-                    If BlnChak = True Then
+                    If BlnHasCondition = True Then
                         Str_Where &= " and "
                     End If
-                    BlnChak = True
+                    BlnHasCondition = True
                     Str_Where = Str_Where & _
                         _GetString_DecryptByPassPhrase("Col749", "Family", _TypeItem._Select_Condition)
                     _DB._lstParameterName.Add("@Family")
@@ -227,10 +227,10 @@ Partial Public Class ClsTbH580Access
                 End If
                 'Output: Col760
                 If (._Isar = 0) = False Then
-                    If BlnChak = True Then
+                    If BlnHasCondition = True Then
                         Str_Where &= " and "
                     End If
-                    BlnChak = True
+                    BlnHasCondition = True
                     Str_Where = Str_Where & _
                         _GetString_DecryptByPassPhrase("Col760", "Isar", _TypeItem._Select_Condition)
                     _DB._lstParameterName.Add("@Isar")
@@ -238,10 +238,10 @@ Partial Public Class ClsTbH580Access
                 End If
                 'Output: Col1044
                 If (._Rank = 0) = False Then
-                    If BlnChak = True Then
+                    If BlnHasCondition = True Then
                         Str_Where &= " and "
                     End If
-                    BlnChak = True
+                    BlnHasCondition = True
                     Str_Where = Str_Where & _
                         _GetString_DecryptByPassPhrase("Col1044", "Rank", _TypeItem._Select_Condition)
                     _DB._lstParameterName.Add("@Rank")
@@ -249,10 +249,10 @@ Partial Public Class ClsTbH580Access
                 End If
                 'Output: Col1043
                 If (._GradeRotbe = 0) = False Then
-                    If BlnChak = True Then
+                    If BlnHasCondition = True Then
                         Str_Where &= " and "
                     End If
-                    BlnChak = True
+                    BlnHasCondition = True
                     Str_Where = Str_Where & _
                         _GetString_DecryptByPassPhrase("Col1043", "GradeRotbe", _TypeItem._Select_Condition)
                     _DB._lstParameterName.Add("@GradeRotbe")
@@ -260,10 +260,10 @@ Partial Public Class ClsTbH580Access
                 End If
                 'Output: Col756
                 If (._Jensiat = String.Empty) = False Then
-                    If BlnChak = True Then
+                    If BlnHasCondition = True Then
                         Str_Where &= " and "
                     End If
-                    BlnChak = True
+                    BlnHasCondition = True
                     Str_Where = Str_Where & _
                         _GetString_DecryptByPassPhrase("Col756", "Jensiat", _TypeItem._Select_Condition)
                     _DB._lstParameterName.Add("@Jensiat")
@@ -271,10 +271,10 @@ Partial Public Class ClsTbH580Access
                 End If
                 'Output: Col779
                 If (._kPosti = String.Empty) = False Then
-                    If BlnChak = True Then
+                    If BlnHasCondition = True Then
                         Str_Where &= " and "
                     End If
-                    BlnChak = True
+                    BlnHasCondition = True
                     Str_Where = Str_Where & _
                         _GetString_DecryptByPassPhrase("Col779", "kPosti", _TypeItem._Select_Condition)
                     _DB._lstParameterName.Add("@kPosti")
@@ -282,10 +282,10 @@ Partial Public Class ClsTbH580Access
                 End If
                 'Output: Col757
                 If (._madrak = 0) = False Then
-                    If BlnChak = True Then
+                    If BlnHasCondition = True Then
                         Str_Where &= " and "
                     End If
-                    BlnChak = True
+                    BlnHasCondition = True
                     Str_Where = Str_Where & _
                         _GetString_DecryptByPassPhrase("Col757", "madrak", _TypeItem._Select_Condition)
                     _DB._lstParameterName.Add("@madrak")
@@ -293,10 +293,10 @@ Partial Public Class ClsTbH580Access
                 End If
                 'Output: Col771
                 If (._mBargharariHoghogh = String.Empty) = False Then
-                    If BlnChak = True Then
+                    If BlnHasCondition = True Then
                         Str_Where &= " and "
                     End If
-                    BlnChak = True
+                    BlnHasCondition = True
                     Str_Where = Str_Where & _
                         _GetString_DecryptByPassPhrase("Col771", "mBargharariHoghogh", _TypeItem._Select_Condition)
                     _DB._lstParameterName.Add("@mBargharariHoghogh")
@@ -304,10 +304,10 @@ Partial Public Class ClsTbH580Access
                 End If
                 'Output: Col778
                 If (._Mob = String.Empty) = False Then
-                    If BlnChak = True Then
+                    If BlnHasCondition = True Then
                         Str_Where &= " and "
                     End If
-                    BlnChak = True
+                    BlnHasCondition = True
                     Str_Where = Str_Where & _
                         _GetString_DecryptByPassPhrase("Col778", "Mob", _TypeItem._Select_Condition)
                     _DB._lstParameterName.Add("@Mob")
@@ -315,10 +315,10 @@ Partial Public Class ClsTbH580Access
                 End If
                 'Output: Col768
                 If (._MsBargharari = String.Empty) = False Then
-                    If BlnChak = True Then
+                    If BlnHasCondition = True Then
                         Str_Where &= " and "
                     End If
-                    BlnChak = True
+                    BlnHasCondition = True
                     Str_Where = Str_Where & _
                         _GetString_DecryptByPassPhrase("Col768", "MsBargharari", _TypeItem._Select_Condition)
                     _DB._lstParameterName.Add("@MsBargharari")
@@ -326,10 +326,10 @@ Partial Public Class ClsTbH580Access
                 End If
                 'Output: Col755
                 If (._MSodor = String.Empty) = False Then
-                    If BlnChak = True Then
+                    If BlnHasCondition = True Then
                         Str_Where &= " and "
                     End If
-                    BlnChak = True
+                    BlnHasCondition = True
                     Str_Where = Str_Where & _
                         _GetString_DecryptByPassPhrase("Col755", "MSodor", _TypeItem._Select_Condition)
                     _DB._lstParameterName.Add("@MSodor")
@@ -337,10 +337,10 @@ Partial Public Class ClsTbH580Access
                 End If
                 'Output: Col748
                 If (._Name = String.Empty) = False Then
-                    If BlnChak = True Then
+                    If BlnHasCondition = True Then
                         Str_Where &= " and "
                     End If
-                    BlnChak = True
+                    BlnHasCondition = True
                     Str_Where = Str_Where & _
                         _GetString_DecryptByPassPhrase("Col748", "Name", _TypeItem._Select_Condition)
                     _DB._lstParameterName.Add("@Name")
@@ -348,10 +348,10 @@ Partial Public Class ClsTbH580Access
                 End If
                 'Output: Col772
                 If (._Nbank = String.Empty) = False Then
-                    If BlnChak = True Then
+                    If BlnHasCondition = True Then
                         Str_Where &= " and "
                     End If
-                    BlnChak = True
+                    BlnHasCondition = True
                     Str_Where = Str_Where & _
                         _GetString_DecryptByPassPhrase("Col772", "Nbank", _TypeItem._Select_Condition)
                     _DB._lstParameterName.Add("@Nbank")
@@ -359,10 +359,10 @@ Partial Public Class ClsTbH580Access
                 End If
                 'Output: Col750
                 If (._NFather = String.Empty) = False Then
-                    If BlnChak = True Then
+                    If BlnHasCondition = True Then
                         Str_Where &= " and "
                     End If
-                    BlnChak = True
+                    BlnHasCondition = True
                     Str_Where = Str_Where & _
                         _GetString_DecryptByPassPhrase("Col750", "NFather", _TypeItem._Select_Condition)
                     _DB._lstParameterName.Add("@NFather")
@@ -370,10 +370,10 @@ Partial Public Class ClsTbH580Access
                 End If
                 'Output: Col774
                 If (._Nshobe = String.Empty) = False Then
-                    If BlnChak = True Then
+                    If BlnHasCondition = True Then
                         Str_Where &= " and "
                     End If
-                    BlnChak = True
+                    BlnHasCondition = True
                     Str_Where = Str_Where & _
                         _GetString_DecryptByPassPhrase("Col774", "Nshobe", _TypeItem._Select_Condition)
                     _DB._lstParameterName.Add("@Nshobe")
@@ -381,10 +381,10 @@ Partial Public Class ClsTbH580Access
                 End If
                 'Output: Co2128
                 If (._ID_TbPost = 0) = False Then
-                    If BlnChak = True Then
+                    If BlnHasCondition = True Then
                         Str_Where &= " and "
                     End If
-                    BlnChak = True
+                    BlnHasCondition = True
                     Str_Where = Str_Where & _
                         _GetString_DecryptByPassPhrase("Co2128", "ID_TbPost", _TypeItem._Select_Condition)
                     _DB._lstParameterName.Add("@ID_TbPost")
@@ -392,10 +392,10 @@ Partial Public Class ClsTbH580Access
                 End If
                 'Output: Col764
                 If (._Post = String.Empty) = False Then
-                    If BlnChak = True Then
+                    If BlnHasCondition = True Then
                         Str_Where &= " and "
                     End If
-                    BlnChak = True
+                    BlnHasCondition = True
                     Str_Where = Str_Where & _
                         _GetString_DecryptByPassPhrase("Col764", "Post", _TypeItem._Select_Condition)
                     _DB._lstParameterName.Add("@Post")
@@ -403,10 +403,10 @@ Partial Public Class ClsTbH580Access
                 End If
                 'Output: Col2118
                 If (._CodeMSodor_Calrorio <> -1L) Then
-                    If BlnChak = True Then
+                    If BlnHasCondition = True Then
                         Str_Where &= " and "
                     End If
-                    BlnChak = True
+                    BlnHasCondition = True
                     Str_Where = Str_Where & _
                         _GetString_DecryptByPassPhrase("Col2118", "CodeMSodor_Calrorio", _TypeItem._Select_Condition)
                     _DB._lstParameterName.Add("@CodeMSodor_Calrorio")
@@ -414,10 +414,10 @@ Partial Public Class ClsTbH580Access
                 End If
                 'Output: Col2116
                 If (._CodeDastgah_Calrorio <> -1L) Then
-                    If BlnChak = True Then
+                    If BlnHasCondition = True Then
                         Str_Where &= " and "
                     End If
-                    BlnChak = True
+                    BlnHasCondition = True
                     Str_Where = Str_Where & _
                             _GetString_DecryptByPassPhrase("Col2116", "CodeDastgah_Calrorio", _TypeItem._Select_Condition)
                     _DB._lstParameterName.Add("@CodeDastgah_Calrorio")
@@ -425,10 +425,10 @@ Partial Public Class ClsTbH580Access
                 End If
                 'Output: Col2117
                 If (._CodeShahresatanMahalKhedmat_Calrorio <> -1L) Then
-                    If BlnChak = True Then
+                    If BlnHasCondition = True Then
                         Str_Where &= " and "
                     End If
-                    BlnChak = True
+                    BlnHasCondition = True
                     Str_Where = Str_Where & _
                             _GetString_DecryptByPassPhrase("Col2117", "CodeShahresatanMahalKhedmat_Calrorio", _TypeItem._Select_Condition)
                     _DB._lstParameterName.Add("@CodeShahresatanMahalKhedmat_Calrorio")
@@ -436,10 +436,10 @@ Partial Public Class ClsTbH580Access
                 End If
                 'Output: Col2119
                 If (._CodeMadrak_Calrorio <> -1L) Then
-                    If BlnChak = True Then
+                    If BlnHasCondition = True Then
                         Str_Where &= " and "
                     End If
-                    BlnChak = True
+                    BlnHasCondition = True
                     Str_Where = Str_Where & _
                         _GetString_DecryptByPassPhrase("Col2119", "CodeMadrak_Calrorio", _TypeItem._Select_Condition)
                     _DB._lstParameterName.Add("@CodeMadrak_Calrorio")
@@ -447,10 +447,10 @@ Partial Public Class ClsTbH580Access
                 End If
                 'Output: Col2120
                 If (._CodeReshtehMadrak_Calrorio <> -1L) Then
-                    If BlnChak = True Then
+                    If BlnHasCondition = True Then
                         Str_Where &= " and "
                     End If
-                    BlnChak = True
+                    BlnHasCondition = True
                     Str_Where = Str_Where & _
                         _GetString_DecryptByPassPhrase("Col2120", "CodeReshtehMadrak_Calrorio", _TypeItem._Select_Condition)
                     _DB._lstParameterName.Add("@CodeReshtehMadrak_Calrorio")
@@ -458,10 +458,10 @@ Partial Public Class ClsTbH580Access
                 End If
                 'Output: Col2306
                 If (._Registered_Calrorio <> 0L) Then
-                    If BlnChak = True Then
+                    If BlnHasCondition = True Then
                         Str_Where &= " and "
                     End If
-                    BlnChak = True
+                    BlnHasCondition = True
                     Str_Where = Str_Where & _
                         _GetString_DecryptByPassPhrase("Col2306", "Registered_Calrorio", _TypeItem._Select_Condition)
                     _DB._lstParameterName.Add("@Registered_Calrorio")
@@ -469,10 +469,10 @@ Partial Public Class ClsTbH580Access
                 End If
                 'Output: Col763
                 If (._Raste = String.Empty) = False Then
-                    If BlnChak = True Then
+                    If BlnHasCondition = True Then
                         Str_Where &= " and "
                     End If
-                    BlnChak = True
+                    BlnHasCondition = True
                     Str_Where = Str_Where & _
                         _GetString_DecryptByPassPhrase("Col763", "Raste", _TypeItem._Select_Condition)
                     _DB._lstParameterName.Add("@Raste")
@@ -480,10 +480,10 @@ Partial Public Class ClsTbH580Access
                 End If
                 'Output: Col759
                 If (._ReshteMadrak = String.Empty) = False Then
-                    If BlnChak = True Then
+                    If BlnHasCondition = True Then
                         Str_Where &= " and "
                     End If
-                    BlnChak = True
+                    BlnHasCondition = True
                     Str_Where = Str_Where & _
                         _GetString_DecryptByPassPhrase("Col759", "ReshteMadrak", _TypeItem._Select_Condition)
                     _DB._lstParameterName.Add("@ReshteMadrak")
@@ -491,10 +491,10 @@ Partial Public Class ClsTbH580Access
                 End If
                 'Output: Col765
                 If (._Rotbe = 0) = False Then
-                    If BlnChak = True Then
+                    If BlnHasCondition = True Then
                         Str_Where &= " and "
                     End If
-                    BlnChak = True
+                    BlnHasCondition = True
                     ' The field is ._Rotbe but the parameter is @RotbeShoghli. The helper argument
                     ' and the list entry carry that same name, and the plain branch binds it to
                     ' Col765 the same way.
@@ -505,10 +505,10 @@ Partial Public Class ClsTbH580Access
                 End If
                 'Output: Col2131
                 If (._PerfectTalent = 0) = False Then
-                    If BlnChak = True Then
+                    If BlnHasCondition = True Then
                         Str_Where &= " and "
                     End If
-                    BlnChak = True
+                    BlnHasCondition = True
                     Str_Where = Str_Where & _
                         _GetString_DecryptByPassPhrase("Col2131", "PerfectTalent", _TypeItem._Select_Condition)
                     _DB._lstParameterName.Add("@PerfectTalent")
@@ -516,10 +516,10 @@ Partial Public Class ClsTbH580Access
                 End If
                 'Output: Col781
                 If (._Sabghe = 0) = False Then
-                    If BlnChak = True Then
+                    If BlnHasCondition = True Then
                         Str_Where &= " and "
                     End If
-                    BlnChak = True
+                    BlnHasCondition = True
                     Str_Where = Str_Where & _
                         _GetString_DecryptByPassPhrase("Col781", "Sabghe", _TypeItem._Select_Condition)
                     _DB._lstParameterName.Add("@Sabghe")
@@ -527,10 +527,10 @@ Partial Public Class ClsTbH580Access
                 End If
                 'Output: Col753
                 If (._serialSh = String.Empty) = False Then
-                    If BlnChak = True Then
+                    If BlnHasCondition = True Then
                         Str_Where &= " and "
                     End If
-                    BlnChak = True
+                    BlnHasCondition = True
                     Str_Where = Str_Where & _
                         _GetString_DecryptByPassPhrase("Col753", "serialSh", _TypeItem._Select_Condition)
                     _DB._lstParameterName.Add("@serialSh")
@@ -538,10 +538,10 @@ Partial Public Class ClsTbH580Access
                 End If
                 'Output: Col773
                 If (._ShHesab = String.Empty) = False Then
-                    If BlnChak = True Then
+                    If BlnHasCondition = True Then
                         Str_Where &= " and "
                     End If
-                    BlnChak = True
+                    BlnHasCondition = True
                     Str_Where = Str_Where & _
                         _GetString_DecryptByPassPhrase("Col773", "ShHesab", _TypeItem._Select_Condition)
                     _DB._lstParameterName.Add("@ShHesab")
@@ -549,10 +549,10 @@ Partial Public Class ClsTbH580Access
                 End If
                 'Output: Col780
                 If (._ShMostakhdem = String.Empty) = False Then
-                    If BlnChak = True Then
+                    If BlnHasCondition = True Then
                         Str_Where &= " and "
                     End If
-                    BlnChak = True
+                    BlnHasCondition = True
                     Str_Where = Str_Where & _
                         _GetString_DecryptByPassPhrase("Col780", "ShMostakhdem", _TypeItem._Select_Condition)
                     _DB._lstParameterName.Add("@ShMostakhdem")
@@ -560,10 +560,10 @@ Partial Public Class ClsTbH580Access
                 End If
                 'Output: Col752
                 If (._ShSh = String.Empty) = False Then
-                    If BlnChak = True Then
+                    If BlnHasCondition = True Then
                         Str_Where &= " and "
                     End If
-                    BlnChak = True
+                    BlnHasCondition = True
                     Str_Where = Str_Where & _
                         _GetString_DecryptByPassPhrase("Col752", "ShSh", _TypeItem._Select_Condition)
                     _DB._lstParameterName.Add("@ShSh")
@@ -571,10 +571,10 @@ Partial Public Class ClsTbH580Access
                 End If
                 'Output: Col766
                 If (._Tabaghe = 0) = False Then
-                    If BlnChak = True Then
+                    If BlnHasCondition = True Then
                         Str_Where &= " and "
                     End If
-                    BlnChak = True
+                    BlnHasCondition = True
                     Str_Where = Str_Where & _
                         _GetString_DecryptByPassPhrase("Col766", "Tabaghe", _TypeItem._Select_Condition)
                     _DB._lstParameterName.Add("@Tabaghe")
@@ -582,10 +582,10 @@ Partial Public Class ClsTbH580Access
                 End If
                 'Output: Col777
                 If (._Tel = String.Empty) = False Then
-                    If BlnChak = True Then
+                    If BlnHasCondition = True Then
                         Str_Where &= " and "
                     End If
-                    BlnChak = True
+                    BlnHasCondition = True
                     Str_Where = Str_Where & _
                         _GetString_DecryptByPassPhrase("Col777", "Tel", _TypeItem._Select_Condition)
                     _DB._lstParameterName.Add("@Tel")
@@ -593,10 +593,10 @@ Partial Public Class ClsTbH580Access
                 End If
                 'Output: Col782
                 If (._tedad = String.Empty) = False Then
-                    If BlnChak = True Then
+                    If BlnHasCondition = True Then
                         Str_Where &= " and "
                     End If
-                    BlnChak = True
+                    BlnHasCondition = True
                     Str_Where = Str_Where & _
                         _GetString_DecryptByPassPhrase("Col782", "Tedad", _TypeItem._Select_Condition)
                     _DB._lstParameterName.Add("@Tedad")
@@ -604,10 +604,10 @@ Partial Public Class ClsTbH580Access
                 End If
                 'Output: Col783
                 If (._Month = 0) = False Then
-                    If BlnChak = True Then
+                    If BlnHasCondition = True Then
                         Str_Where &= " and "
                     End If
-                    BlnChak = True
+                    BlnHasCondition = True
                     Str_Where = Str_Where & _
                         _GetString_DecryptByPassPhrase("Col783", "Month", _TypeItem._Select_Condition)
                     _DB._lstParameterName.Add("@Month")
@@ -615,10 +615,10 @@ Partial Public Class ClsTbH580Access
                 End If
                 'Output: Col784
                 If (._Day = 0) = False Then
-                    If BlnChak = True Then
+                    If BlnHasCondition = True Then
                         Str_Where &= " and "
                     End If
-                    BlnChak = True
+                    BlnHasCondition = True
                     Str_Where = Str_Where & _
                         _GetString_DecryptByPassPhrase("Col784", "Day", _TypeItem._Select_Condition)
                     _DB._lstParameterName.Add("@Day")
@@ -626,10 +626,10 @@ Partial Public Class ClsTbH580Access
                 End If
                 'Output: Col788
                 If (._MBorn = String.Empty) = False Then
-                    If BlnChak = True Then
+                    If BlnHasCondition = True Then
                         Str_Where &= " and "
                     End If
-                    BlnChak = True
+                    BlnHasCondition = True
                     Str_Where = Str_Where & _
                         _GetString_DecryptByPassPhrase("Col788", "Mborn", _TypeItem._Select_Condition)
                     _DB._lstParameterName.Add("@Mborn")
@@ -637,10 +637,10 @@ Partial Public Class ClsTbH580Access
                 End If
                 'Output: Col789
                 If (._TypeEstekhdam = String.Empty) = False Then
-                    If BlnChak = True Then
+                    If BlnHasCondition = True Then
                         Str_Where &= " and "
                     End If
-                    BlnChak = True
+                    BlnHasCondition = True
                     Str_Where = Str_Where & _
                         _GetString_DecryptByPassPhrase("Col789", "TypeEstekhdam", _TypeItem._Select_Condition)
                     _DB._lstParameterName.Add("@TypeEstekhdam")
@@ -648,10 +648,10 @@ Partial Public Class ClsTbH580Access
                 End If
                 'Output: Col785
                 If (._SeriHarf = String.Empty) = False Then
-                    If BlnChak = True Then
+                    If BlnHasCondition = True Then
                         Str_Where &= " and "
                     End If
-                    BlnChak = True
+                    BlnHasCondition = True
                     Str_Where = Str_Where & _
                         _GetString_DecryptByPassPhrase("Col785", "SeriHarf", _TypeItem._Select_Condition)
                     _DB._lstParameterName.Add("@SeriHarf")
@@ -659,10 +659,10 @@ Partial Public Class ClsTbH580Access
                 End If
                 'Output: Col786
                 If (._SeriNumber = String.Empty) = False Then
-                    If BlnChak = True Then
+                    If BlnHasCondition = True Then
                         Str_Where &= " and "
                     End If
-                    BlnChak = True
+                    BlnHasCondition = True
                     Str_Where = Str_Where & _
                         _GetString_DecryptByPassPhrase("Col786", "SeriNumber", _TypeItem._Select_Condition)
                     _DB._lstParameterName.Add("@SeriNumber")
@@ -670,10 +670,10 @@ Partial Public Class ClsTbH580Access
                 End If
                 'Output: Col796
                 If (._SnDaftarKol = String.Empty) = False Then
-                    If BlnChak = True Then
+                    If BlnHasCondition = True Then
                         Str_Where &= " and "
                     End If
-                    BlnChak = True
+                    BlnHasCondition = True
                     Str_Where = Str_Where & _
                         _GetString_DecryptByPassPhrase("Col796", "SnDaftarKol", _TypeItem._Select_Condition)
                     _DB._lstParameterName.Add("@SnDaftarKol")
@@ -681,10 +681,10 @@ Partial Public Class ClsTbH580Access
                 End If
                 'Output: Col790
                 If (._SnForm = String.Empty) = False Then
-                    If BlnChak = True Then
+                    If BlnHasCondition = True Then
                         Str_Where &= " and "
                     End If
-                    BlnChak = True
+                    BlnHasCondition = True
                     ' The parameter is spelled Sn_Form while the field is SnForm. The plain branch
                     ' uses the same spelling for Col790, so a rename has to touch both places.
                     Str_Where = Str_Where & _
@@ -694,10 +694,10 @@ Partial Public Class ClsTbH580Access
                 End If
                 'Output: Col791
                 If (._DtForm = String.Empty) = False Then
-                    If BlnChak = True Then
+                    If BlnHasCondition = True Then
                         Str_Where &= " and "
                     End If
-                    BlnChak = True
+                    BlnHasCondition = True
                     ' The parameter is spelled Dt_Form while the field is DtForm. The plain branch
                     ' binds the same name to Col791.
                     Str_Where = Str_Where & _
@@ -707,10 +707,10 @@ Partial Public Class ClsTbH580Access
                 End If
                 'Output: Col793
                 If (._GorohErfaghi = 0) = False Then
-                    If BlnChak = True Then
+                    If BlnHasCondition = True Then
                         Str_Where &= " and "
                     End If
-                    BlnChak = True
+                    BlnHasCondition = True
                     Str_Where = Str_Where & _
                         _GetString_DecryptByPassPhrase("Col793", "GorohErfaghi", _TypeItem._Select_Condition)
                     _DB._lstParameterName.Add("@GorohErfaghi")
@@ -718,10 +718,10 @@ Partial Public Class ClsTbH580Access
                 End If
                 'Output: Col792
                 If (._GorohTashvighi = 0) = False Then
-                    If BlnChak = True Then
+                    If BlnHasCondition = True Then
                         Str_Where &= " and "
                     End If
-                    BlnChak = True
+                    BlnHasCondition = True
                     Str_Where = Str_Where & _
                         _GetString_DecryptByPassPhrase("Col792", "GorohTashvighi", _TypeItem._Select_Condition)
                     _DB._lstParameterName.Add("@GorohTashvighi")
@@ -729,10 +729,10 @@ Partial Public Class ClsTbH580Access
                 End If
                 'Output: Col794
                 If (._TabagheTashvighi = 0) = False Then
-                    If BlnChak = True Then
+                    If BlnHasCondition = True Then
                         Str_Where &= " and "
                     End If
-                    BlnChak = True
+                    BlnHasCondition = True
                     Str_Where = Str_Where & _
                         _GetString_DecryptByPassPhrase("Col794", "TabagheTashvighi", _TypeItem._Select_Condition)
                     _DB._lstParameterName.Add("@TabagheTashvighi")
@@ -740,10 +740,10 @@ Partial Public Class ClsTbH580Access
                 End If
                 'Output: Type_TbH580
                 If (._Type_TbH580 = 0) = False Then
-                    If BlnChak = True Then
+                    If BlnHasCondition = True Then
                         Str_Where &= " and "
                     End If
-                    BlnChak = True
+                    BlnHasCondition = True
                     ' The type is held in Col799. The _Form580 selection below filters the same
                     ' column with its own fixed list of values.
                     Str_Where = Str_Where & _
@@ -753,10 +753,10 @@ Partial Public Class ClsTbH580Access
                 End If
                 'Output: Col746
                 If (._ID_TbPrs = 0) = False Then
-                    If BlnChak = True Then
+                    If BlnHasCondition = True Then
                         Str_Where &= " and "
                     End If
-                    BlnChak = True
+                    BlnHasCondition = True
                     Str_Where = Str_Where & _
                         _GetString_DecryptByPassPhrase("Col746", "ID_TbPrs", _TypeItem._Select_Condition)
                     _DB._lstParameterName.Add("@ID_TbPrs")
@@ -764,10 +764,10 @@ Partial Public Class ClsTbH580Access
                 End If
                 'Output: Col745
                 If (._ID_Log_TbH580 = 0) = False Then
-                    If BlnChak = True Then
+                    If BlnHasCondition = True Then
                         Str_Where &= " and "
                     End If
-                    BlnChak = True
+                    BlnHasCondition = True
                     Str_Where = Str_Where & _
                         _GetString_DecryptByPassPhrase("Col745", "ID_Log_TbH580", _TypeItem._Select_Condition)
                     _DB._lstParameterName.Add("@ID_Log_TbH580")
@@ -775,10 +775,10 @@ Partial Public Class ClsTbH580Access
                 End If
                 'Output: Col798
                 If (._Status_TbH580 = _StateHokm._None) = False Then
-                    If BlnChak = True Then
+                    If BlnHasCondition = True Then
                         Str_Where &= " and "
                     End If
-                    BlnChak = True
+                    BlnHasCondition = True
                     Str_Where = Str_Where & _
                         _GetString_DecryptByPassPhrase("Col798", "Status_TbH580", _TypeItem._Select_Condition)
                     _DB._lstParameterName.Add("@Status_TbH580")
@@ -786,10 +786,10 @@ Partial Public Class ClsTbH580Access
                 End If
                 'Output: Col747
                 If (._DtRegister_TbH580 = String.Empty) = False Then
-                    If BlnChak = True Then
+                    If BlnHasCondition = True Then
                         Str_Where &= " and "
                     End If
-                    BlnChak = True
+                    BlnHasCondition = True
                     Str_Where = Str_Where & _
                         _GetString_DecryptByPassPhrase("Col747", "DtRegister_TbH580", _TypeItem._Select_Condition)
                     _DB._lstParameterName.Add("@DtRegister_TbH580")
@@ -798,10 +798,10 @@ Partial Public Class ClsTbH580Access
 
                 'Output: Col797
                 If (._User_Modified = String.Empty) = False Then
-                    If BlnChak = True Then
+                    If BlnHasCondition = True Then
                         Str_Where &= " and "
                     End If
-                    BlnChak = True
+                    BlnHasCondition = True
                     Str_Where = Str_Where & _
                         _GetString_DecryptByPassPhrase("Col797", "User_Modified", _TypeItem._Select_Condition)
                     _DB._lstParameterName.Add("@User_Modified")
@@ -809,10 +809,10 @@ Partial Public Class ClsTbH580Access
                 End If
                 'Output: Col812
                 If (._TimeRegister_TbH580 = String.Empty) = False Then
-                    If BlnChak = True Then
+                    If BlnHasCondition = True Then
                         Str_Where &= " and "
                     End If
-                    BlnChak = True
+                    BlnHasCondition = True
                     Str_Where = Str_Where & _
                         _GetString_DecryptByPassPhrase("Col812", "TimeRegister_TbH580", _TypeItem._Select_Condition)
                     _DB._lstParameterName.Add("@TimeRegister_TbH580")
@@ -820,10 +820,10 @@ Partial Public Class ClsTbH580Access
                 End If
                 'Output: Col819
                 If (._Sal_Tajil_TbH580 = 0) = False Then
-                    If BlnChak = True Then
+                    If BlnHasCondition = True Then
                         Str_Where &= " and "
                     End If
-                    BlnChak = True
+                    BlnHasCondition = True
                     Str_Where = Str_Where & _
                         _GetString_DecryptByPassPhrase("Col819", "Sal_Tajil_TbH580", _TypeItem._Select_Condition)
                     _DB._lstParameterName.Add("@Sal_Tajil_TbH580")
@@ -831,10 +831,10 @@ Partial Public Class ClsTbH580Access
                 End If
                 'Output: Col820
                 If (._Mah_Tajil_TbH580 = 0) = False Then
-                    If BlnChak = True Then
+                    If BlnHasCondition = True Then
                         Str_Where &= " and "
                     End If
-                    BlnChak = True
+                    BlnHasCondition = True
                     Str_Where = Str_Where & _
                         _GetString_DecryptByPassPhrase("Col820", "Mah_Tajil_TbH580", _TypeItem._Select_Condition)
                     _DB._lstParameterName.Add("@Mah_Tajil_TbH580")
@@ -842,10 +842,10 @@ Partial Public Class ClsTbH580Access
                 End If
                 'Output: Col821
                 If (._Roz_Tajil_TbH580 = 0) = False Then
-                    If BlnChak = True Then
+                    If BlnHasCondition = True Then
                         Str_Where &= " and "
                     End If
-                    BlnChak = True
+                    BlnHasCondition = True
                     Str_Where = Str_Where & _
                         _GetString_DecryptByPassPhrase("Col821", "Roz_Tajil_TbH580", _TypeItem._Select_Condition)
                     _DB._lstParameterName.Add("@Roz_Tajil_TbH580")
@@ -853,10 +853,10 @@ Partial Public Class ClsTbH580Access
                 End If
                 'Output: Col822
                 If (._SabegheModiriat_TbH580 = 0) = False Then
-                    If BlnChak = True Then
+                    If BlnHasCondition = True Then
                         Str_Where &= " and "
                     End If
-                    BlnChak = True
+                    BlnHasCondition = True
                     Str_Where = Str_Where & _
                         _GetString_DecryptByPassPhrase("Col822", "Modiriat_TbH580", _TypeItem._Select_Condition)
                     ' The parameter is named Modiriat_TbH580 though the field is
@@ -866,10 +866,10 @@ Partial Public Class ClsTbH580Access
                 End If
                 'Output: Col823
                 If (._Ave_TbH580 = 0) = False Then
-                    If BlnChak = True Then
+                    If BlnHasCondition = True Then
                         Str_Where &= " and "
                     End If
-                    BlnChak = True
+                    BlnHasCondition = True
                     Str_Where = Str_Where & _
                         _GetString_DecryptByPassPhrase("Col823", "Ave_TbH580", _TypeItem._Select_Condition)
                     _DB._lstParameterName.Add("@Ave_TbH580")
@@ -877,10 +877,10 @@ Partial Public Class ClsTbH580Access
                 End If
                 'Output: Col824
                 If (._Hogh_TbH580 = 0) = False Then
-                    If BlnChak = True Then
+                    If BlnHasCondition = True Then
                         Str_Where &= " and "
                     End If
-                    BlnChak = True
+                    BlnHasCondition = True
                     Str_Where = Str_Where & _
                         _GetString_DecryptByPassPhrase("Col824", "Hogh_TbH580", _TypeItem._Select_Condition)
                     _DB._lstParameterName.Add("@Hogh_TbH580")
@@ -888,10 +888,10 @@ Partial Public Class ClsTbH580Access
                 End If
                 'Output: Col744
                 If (._ID_TbH580 = 0) = False Then
-                    If BlnChak = True Then
+                    If BlnHasCondition = True Then
                         Str_Where &= " and "
                     End If
-                    BlnChak = True
+                    BlnHasCondition = True
                     ' Col744 is compared as stored, without DecryptByPassPhrase, here and in the
                     ' id list below, even though this is the decrypting branch.
                     Str_Where = Str_Where & _
@@ -901,10 +901,10 @@ Partial Public Class ClsTbH580Access
                 End If
                 'Output: Col825
                 If (._Serial_TbH580 = 0) = False Or (._Update_Serial_TbH580 = _Updated._Yes) = True Then
-                    If BlnChak = True Then
+                    If BlnHasCondition = True Then
                         Str_Where &= " and "
                     End If
-                    BlnChak = True
+                    BlnHasCondition = True
                     Str_Where = Str_Where & _
                         _GetString_DecryptByPassPhrase("Col825", "Serial_TbH580", _TypeItem._Select_Condition)
                     _DB._lstParameterName.Add("@Serial_TbH580")
@@ -912,10 +912,10 @@ Partial Public Class ClsTbH580Access
                 End If
                 'Output: Col839
                 If (._ID_TbUser = 0) = False Then
-                    If BlnChak = True Then
+                    If BlnHasCondition = True Then
                         Str_Where &= " and "
                     End If
-                    BlnChak = True
+                    BlnHasCondition = True
                     Str_Where = Str_Where & _
                         _GetString_DecryptByPassPhrase("Col839", "ID_TbUser", _TypeItem._Select_Condition)
                     _DB._lstParameterName.Add("@ID_TbUser")
@@ -930,10 +930,10 @@ Partial Public Class ClsTbH580Access
                     ' holds at least one id. The first id is written before the loop, which is why
                     ' the loop starts at 1 and every later id is preceded by a comma.
                     If _lst.Count = 0 = False Then
-                        If BlnChak = True Then
+                        If BlnHasCondition = True Then
                             Str_Where &= " And "
                         End If
-                        BlnChak = True
+                        BlnHasCondition = True
                         Str_Where &= "Col744 in ( " & _lst(0)
                         For i = 1 To _lst.Count - 1
                             Str_Where &= "," & _lst(i)
@@ -956,7 +956,7 @@ Partial Public Class ClsTbH580Access
                         _DB._lstParameterName.Clear()
                         _DB._lstParameterValue.Clear()
                         Str_Where = String.Empty
-                        BlnChak = True
+                        BlnHasCondition = True
                         If (._dtEjra = String.Empty) = False And (._DtRegister_TbH580 = String.Empty) = True Then
                             ' With dtEjra "1234/05/06", this compares the first four characters of
                             ' the decrypted Col769 with "1234". The decrypted bytes are converted
@@ -977,7 +977,7 @@ Partial Public Class ClsTbH580Access
                         ' it goes onto Str_Where, which is placed after " Where " at the end. With
                         ' none, it goes onto the statement itself. An empty Str_Where adds no
                         ' Where clause, so an ORDER BY put there would be lost.
-                        If BlnChak = True Then
+                        If BlnHasCondition = True Then
                             Str_Where &= " order by Col825"
                         Else
                             _DB._StrSql &= " order by Col825"
@@ -989,7 +989,7 @@ Partial Public Class ClsTbH580Access
                         _DB._lstParameterName.Clear()
                         _DB._lstParameterValue.Clear()
                         Str_Where = String.Empty
-                        BlnChak = True
+                        BlnHasCondition = True
                         Str_Where &= "convert(nvarchar(MAX),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Col746))=@ID_TbPrs and "
                         ' Both dates are turned into yyyymmdd numbers before comparing: characters
                         ' 1-4 times 10000, plus characters 6-7 times 100, plus characters 9-10.
@@ -1019,7 +1019,7 @@ Partial Public Class ClsTbH580Access
                     ' rows whose decrypted Col798 is not 5, returned under the name Serial_TbH580.
                     ' Str_Where is emptied, so none of the filters above reach this statement.
                     Case ClsTbH580Data.Selection._serial
-                        BlnChak = False
+                        BlnHasCondition = False
                         Str_Where = String.Empty
                         _DB._StrSql = "Select Count(Col825) as Serial_TbH580 From Tb69"
                         ' The decrypted status is text and 5 is a number. SQL Server converts the
@@ -1040,7 +1040,7 @@ Partial Public Class ClsTbH580Access
                         _DB._lstParameterName.Clear()
                         _DB._lstParameterValue.Clear()
                         Str_Where = String.Empty
-                        BlnChak = True
+                        BlnHasCondition = True
                         Str_Where &= "convert(nvarchar(MAX),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Col746))=@ID_TbPrs"
                         Str_Where &= " and "
                         Str_Where &= "convert(nvarchar(MAX),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Col798))=" & 1 & ""
@@ -1062,7 +1062,7 @@ Partial Public Class ClsTbH580Access
                         _DB._lstParameterName.Clear()
                         _DB._lstParameterValue.Clear()
                         Str_Where = String.Empty
-                        BlnChak = True
+                        BlnHasCondition = True
                         Str_Where &= "convert(nvarchar(MAX),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Col746))=@ID_TbPrs and ("
                         Str_Where &= " convert(nvarchar(MAX),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Col798))=" & 5 & " or "
                         Str_Where &= " convert(nvarchar(MAX),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Col798))=" & 0 & " or "
@@ -1090,10 +1090,10 @@ Partial Public Class ClsTbH580Access
                     ' is 1, 3 or 2. The & operator turns the integers into text, giving " in(
                     ' 1,3,2)".
                     Case ClsTbH580Data.Selection._Form580
-                        If BlnChak = True Then
+                        If BlnHasCondition = True Then
                             Str_Where &= " and "
                         End If
-                        BlnChak = True
+                        BlnHasCondition = True
                         Str_Where &= " convert(nvarchar(MAX),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Col799)) in( "
                         Str_Where &= 1
                         Str_Where &= "," & 3
@@ -1102,20 +1102,20 @@ Partial Public Class ClsTbH580Access
                     ' NULL decrypt result into 0, and the decrypted value is compared as a number,
                     ' so the row needs a non-zero log id.
                     Case ClsTbH580Data.Selection.Logged
-                        If BlnChak = True Then
+                        If BlnHasCondition = True Then
                             Str_Where &= " And "
                         End If
-                        BlnChak = True
+                        BlnHasCondition = True
                         Str_Where &= "Col745 IS NOT NULL "
                         Str_Where &= " And "
                         Str_Where &= "coalesce(convert(nvarchar(MAX),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Col745)),0) <> 0 "
                     ' The stored Col745 must be NULL. coalesce then maps the NULL decrypt result
                     ' to 0, so the second condition also holds for those rows.
                     Case ClsTbH580Data.Selection.NotLogged
-                        If BlnChak = True Then
+                        If BlnHasCondition = True Then
                             Str_Where &= " And "
                         End If
-                        BlnChak = True
+                        BlnHasCondition = True
                         Str_Where &= "Col745 IS  NULL "
                         Str_Where &= " And "
                         Str_Where &= "coalesce(convert(nvarchar(max),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Col745)),0) = 0 "
@@ -1130,7 +1130,7 @@ Partial Public Class ClsTbH580Access
 
                 'Output: Col776
                 If (._Adress = String.Empty) = False Then
-                    BlnChak = True
+                    BlnHasCondition = True
                     Str_Where &= "Col776=@Address"
                     _DB._lstParameterName.Add("@Address")
                     _DB._lstParameterValue.Add(._Adress)
@@ -1138,670 +1138,670 @@ Partial Public Class ClsTbH580Access
                 End If
                 'Output: Col936
                 If (._Calculated_Parameter_TbH580 = String.Empty) = False Then
-                    If BlnChak = True Then
+                    If BlnHasCondition = True Then
                         Str_Where &= " and "
                     End If
-                    BlnChak = True
+                    BlnHasCondition = True
                     Str_Where &= "Col936=@Calculated_Parameter_TbH580"
                     _DB._lstParameterName.Add("@Calculated_Parameter_TbH580")
                     _DB._lstParameterValue.Add(._Calculated_Parameter_TbH580)
                 End If
                 'Output: Col937
                 If (._Current_Parameter_TbH580 = String.Empty) = False Then
-                    If BlnChak = True Then
+                    If BlnHasCondition = True Then
                         Str_Where &= " and "
                     End If
-                    BlnChak = True
+                    BlnHasCondition = True
                     Str_Where &= "Col937=@Current_Parameter_TbH580"
                     _DB._lstParameterName.Add("@Current_Parameter_TbH580")
                     _DB._lstParameterValue.Add(._Current_Parameter_TbH580)
                 End If
                 'Output: Col767
                 If (._Bimeh = String.Empty) = False Then
-                    If BlnChak = True Then
+                    If BlnHasCondition = True Then
                         Str_Where &= " and "
                     End If
-                    BlnChak = True
+                    BlnHasCondition = True
                     Str_Where &= "Col767=@Bimeh"
                     _DB._lstParameterName.Add("@Bimeh")
                     _DB._lstParameterValue.Add(._Bimeh)
                 End If
                 'Output: Col795
                 If (._ID_Mantaghe = 0) = False Then
-                    If BlnChak = True Then
+                    If BlnHasCondition = True Then
                         Str_Where &= " and "
                     End If
-                    BlnChak = True
+                    BlnHasCondition = True
                     Str_Where &= "Col795=@ID_Mantaghe"
                     _DB._lstParameterName.Add("@ID_Mantaghe")
                     _DB._lstParameterValue.Add(._ID_Mantaghe)
                 End If
                 'Output: Col967
                 If (._ChildNo = 0) = False Then
-                    If BlnChak = True Then
+                    If BlnHasCondition = True Then
                         Str_Where &= " and "
                     End If
-                    BlnChak = True
+                    BlnHasCondition = True
                     Str_Where &= "Col967=@ChildNo"
                     _DB._lstParameterName.Add("@ChildNo")
                     _DB._lstParameterValue.Add(._ChildNo)
                 End If
                 'Output: Col2157
                 If (._ID_Mantaghe_Sodor = 0) = False Then
-                    If BlnChak = True Then
+                    If BlnHasCondition = True Then
                         Str_Where &= " and "
                     End If
-                    BlnChak = True
+                    BlnHasCondition = True
                     Str_Where &= "Col2157=@ID_Mantaghe_Sodor"
                     _DB._lstParameterName.Add("@ID_Mantaghe_Sodor")
                     _DB._lstParameterValue.Add(._ID_Mantaghe_Sodor)
                 End If
                 'Output: Col854
                 If (._ID_TbH580_Transfer = 0) = False Then
-                    If BlnChak = True Then
+                    If BlnHasCondition = True Then
                         Str_Where &= " and "
                     End If
-                    BlnChak = True
+                    BlnHasCondition = True
                     Str_Where &= "Col854=@ID_TbH580_Transfer"
                     _DB._lstParameterName.Add("@ID_TbH580_Transfer")
                     _DB._lstParameterValue.Add(._ID_TbH580_Transfer)
                 End If
                 'Output: Col751
                 If (._CMeli = String.Empty) = False Then
-                    If BlnChak = True Then
+                    If BlnHasCondition = True Then
                         Str_Where &= " and "
                     End If
-                    BlnChak = True
+                    BlnHasCondition = True
                     Str_Where &= "Col751=@CMeli"
                     _DB._lstParameterName.Add("@CMeli")
                     _DB._lstParameterValue.Add(._CMeli)
                 End If
                 'Output: Col775
                 If (._Cshobe = String.Empty) = False Then
-                    If BlnChak = True Then
+                    If BlnHasCondition = True Then
                         Str_Where &= " and "
                     End If
-                    BlnChak = True
+                    BlnHasCondition = True
                     Str_Where &= "Col775=@Cshobe"
                     _DB._lstParameterName.Add("@Cshobe")
                     _DB._lstParameterValue.Add(._Cshobe)
                 End If
                 'Output: Col770
                 If (._DtBargharari = String.Empty) = False Then
-                    If BlnChak = True Then
+                    If BlnHasCondition = True Then
                         Str_Where &= " and "
                     End If
-                    BlnChak = True
+                    BlnHasCondition = True
                     Str_Where &= "Col770=@DtBargharari"
                     _DB._lstParameterName.Add("@DtBargharari")
                     _DB._lstParameterValue.Add(._DtBargharari)
                 End If
                 'Output: Col769
                 If (._dtEjra = String.Empty) = False Then
-                    If BlnChak = True Then
+                    If BlnHasCondition = True Then
                         Str_Where &= " and "
                     End If
-                    BlnChak = True
+                    BlnHasCondition = True
                     Str_Where &= "Col769=@dtEjra"
                     _DB._lstParameterName.Add("@dtEjra")
                     _DB._lstParameterValue.Add(._dtEjra)
                 End If
                 'Output: Col754
                 If (._DtBorn = String.Empty) = False Then
-                    If BlnChak = True Then
+                    If BlnHasCondition = True Then
                         Str_Where &= " and "
                     End If
-                    BlnChak = True
+                    BlnHasCondition = True
                     Str_Where &= "Col754=@DtBorn"
                     _DB._lstParameterName.Add("@DtBorn")
                     _DB._lstParameterValue.Add(._DtBorn)
                 End If
                 'Output: Col762
                 If (._dtEstekhdam = String.Empty) = False Then
-                    If BlnChak = True Then
+                    If BlnHasCondition = True Then
                         Str_Where &= " and "
                     End If
-                    BlnChak = True
+                    BlnHasCondition = True
                     Str_Where &= "Col762=@dtEstekhdam"
                     _DB._lstParameterName.Add("@dtEstekhdam")
                     _DB._lstParameterValue.Add(._dtEstekhdam)
                 End If
                 'Output: Col758
                 If (._DtMadrak = String.Empty) = False Then
-                    If BlnChak = True Then
+                    If BlnHasCondition = True Then
                         Str_Where &= " and "
                     End If
-                    BlnChak = True
+                    BlnHasCondition = True
                     Str_Where &= "Col758=@DtMadrak"
                     _DB._lstParameterName.Add("@DtMadrak")
                     _DB._lstParameterValue.Add(._DtMadrak)
                 End If
                 'Output: Col761
                 If (._TypeSandoughBazneshastegi = String.Empty) = False Then
-                    If BlnChak = True Then
+                    If BlnHasCondition = True Then
                         Str_Where &= " and "
                     End If
-                    BlnChak = True
+                    BlnHasCondition = True
                     Str_Where &= "Col761=@TypeSandoughBazneshastegi"
                     _DB._lstParameterName.Add("@TypeSandoughBazneshastegi")
                     _DB._lstParameterValue.Add(._TypeSandoughBazneshastegi)
                 End If
                 'Output: Col749
                 If (._Family = String.Empty) = False Then
-                    If BlnChak = True Then
+                    If BlnHasCondition = True Then
                         Str_Where &= " and "
                     End If
-                    BlnChak = True
+                    BlnHasCondition = True
                     Str_Where &= "Col749=@Family"
                     _DB._lstParameterName.Add("@Family")
                     _DB._lstParameterValue.Add(._Family)
                 End If
                 'Output: Col760
                 If (._Isar = 0) = False Then
-                    If BlnChak = True Then
+                    If BlnHasCondition = True Then
                         Str_Where &= " and "
                     End If
-                    BlnChak = True
+                    BlnHasCondition = True
                     Str_Where &= "Col760=@Isar"
                     _DB._lstParameterName.Add("@Isar")
                     _DB._lstParameterValue.Add(._Isar)
                 End If
                 'Output: Col1044
                 If (._Rank = 0) = False Then
-                    If BlnChak = True Then
+                    If BlnHasCondition = True Then
                         Str_Where &= " and "
                     End If
-                    BlnChak = True
+                    BlnHasCondition = True
                     Str_Where &= "Col1044=@Rank"
                     _DB._lstParameterName.Add("@Rank")
                     _DB._lstParameterValue.Add(._Rank)
                 End If
                 'Output: Col1043
                 If (._GradeRotbe = 0) = False Then
-                    If BlnChak = True Then
+                    If BlnHasCondition = True Then
                         Str_Where &= " and "
                     End If
-                    BlnChak = True
+                    BlnHasCondition = True
                     Str_Where &= "Col1043=@GradeRotbe"
                     _DB._lstParameterName.Add("@GradeRotbe")
                     _DB._lstParameterValue.Add(._GradeRotbe)
                 End If
                 'Output: Col756
                 If (._Jensiat = String.Empty) = False Then
-                    If BlnChak = True Then
+                    If BlnHasCondition = True Then
                         Str_Where &= " and "
                     End If
-                    BlnChak = True
+                    BlnHasCondition = True
                     Str_Where &= "Col756=@Jensiat"
                     _DB._lstParameterName.Add("@Jensiat")
                     _DB._lstParameterValue.Add(._Jensiat)
                 End If
                 'Output: Col779
                 If (._kPosti = String.Empty) = False Then
-                    If BlnChak = True Then
+                    If BlnHasCondition = True Then
                         Str_Where &= " and "
                     End If
-                    BlnChak = True
+                    BlnHasCondition = True
                     Str_Where &= "Col779=@kPosti"
                     _DB._lstParameterName.Add("@kPosti")
                     _DB._lstParameterValue.Add(._kPosti)
                 End If
                 'Output: Col757
                 If (._madrak = 0) = False Then
-                    If BlnChak = True Then
+                    If BlnHasCondition = True Then
                         Str_Where &= " and "
                     End If
-                    BlnChak = True
+                    BlnHasCondition = True
                     Str_Where &= "Col757=@madrak"
                     _DB._lstParameterName.Add("@madrak")
                     _DB._lstParameterValue.Add(._madrak)
                 End If
                 'Output: Col771
                 If (._mBargharariHoghogh = String.Empty) = False Then
-                    If BlnChak = True Then
+                    If BlnHasCondition = True Then
                         Str_Where &= " and "
                     End If
-                    BlnChak = True
+                    BlnHasCondition = True
                     Str_Where &= "Col771=@mBargharariHoghogh"
                     _DB._lstParameterName.Add("@mBargharariHoghogh")
                     _DB._lstParameterValue.Add(._mBargharariHoghogh)
                 End If
                 'Output: Col778
                 If (._Mob = String.Empty) = False Then
-                    If BlnChak = True Then
+                    If BlnHasCondition = True Then
                         Str_Where &= " and "
                     End If
-                    BlnChak = True
+                    BlnHasCondition = True
                     Str_Where &= "Col778=@Mob"
                     _DB._lstParameterName.Add("@Mob")
                     _DB._lstParameterValue.Add(._Mob)
                 End If
                 'Output: Col768
                 If (._MsBargharari = String.Empty) = False Then
-                    If BlnChak = True Then
+                    If BlnHasCondition = True Then
                         Str_Where &= " and "
                     End If
-                    BlnChak = True
+                    BlnHasCondition = True
                     Str_Where &= "Col768=@MsBargharari"
                     _DB._lstParameterName.Add("@MsBargharari")
                     _DB._lstParameterValue.Add(._MsBargharari)
                 End If
                 'Output: Col755
                 If (._MSodor = String.Empty) = False Then
-                    If BlnChak = True Then
+                    If BlnHasCondition = True Then
                         Str_Where &= " and "
                     End If
-                    BlnChak = True
+                    BlnHasCondition = True
                     Str_Where &= "Col755=@MSodor"
                     _DB._lstParameterName.Add("@MSodor")
                     _DB._lstParameterValue.Add(._MSodor)
                 End If
                 'Output: Col748
                 If (._Name = String.Empty) = False Then
-                    If BlnChak = True Then
+                    If BlnHasCondition = True Then
                         Str_Where &= " and "
                     End If
-                    BlnChak = True
+                    BlnHasCondition = True
                     Str_Where &= "Col748=@Name"
                     _DB._lstParameterName.Add("@Name")
                     _DB._lstParameterValue.Add(._Name)
                 End If
                 'Output: Col772
                 If (._Nbank = String.Empty) = False Then
-                    If BlnChak = True Then
+                    If BlnHasCondition = True Then
                         Str_Where &= " and "
                     End If
-                    BlnChak = True
+                    BlnHasCondition = True
                     Str_Where &= "Col772=@Nbank"
                     _DB._lstParameterName.Add("@Nbank")
                     _DB._lstParameterValue.Add(._Nbank)
                 End If
                 'Output: Col750
                 If (._NFather = String.Empty) = False Then
-                    If BlnChak = True Then
+                    If BlnHasCondition = True Then
                         Str_Where &= " and "
                     End If
-                    BlnChak = True
+                    BlnHasCondition = True
                     Str_Where &= "Col750=@NFather"
                     _DB._lstParameterName.Add("@NFather")
                     _DB._lstParameterValue.Add(._NFather)
                 End If
                 'Output: Col774
                 If (._Nshobe = String.Empty) = False Then
-                    If BlnChak = True Then
+                    If BlnHasCondition = True Then
                         Str_Where &= " and "
                     End If
-                    BlnChak = True
+                    BlnHasCondition = True
                     Str_Where &= "Col774=@Nshobe"
                     _DB._lstParameterName.Add("@Nshobe")
                     _DB._lstParameterValue.Add(._Nshobe)
                 End If
                 'Output: Co2128
                 If (._ID_TbPost = 0) = False Then
-                    If BlnChak = True Then
+                    If BlnHasCondition = True Then
                         Str_Where &= " and "
                     End If
-                    BlnChak = True
+                    BlnHasCondition = True
                     Str_Where &= "Co2128=@ID_TbPost"
                     _DB._lstParameterName.Add("@ID_TbPost")
                     _DB._lstParameterValue.Add(._ID_TbPost)
                 End If
                 'Output: Col764
                 If (._Post = String.Empty) = False Then
-                    If BlnChak = True Then
+                    If BlnHasCondition = True Then
                         Str_Where &= " and "
                     End If
-                    BlnChak = True
+                    BlnHasCondition = True
                     Str_Where &= "Col764=@Post"
                     _DB._lstParameterName.Add("@Post")
                     _DB._lstParameterValue.Add(._Post)
                 End If
                 'Output: Col2118
                 If (._CodeMSodor_Calrorio <> -1L) Then
-                    If BlnChak = True Then
+                    If BlnHasCondition = True Then
                         Str_Where &= " and "
                     End If
-                    BlnChak = True
+                    BlnHasCondition = True
                     Str_Where &= "Col2118=@CodeMSodor_Calrorio"
                     _DB._lstParameterName.Add("@CodeMSodor_Calrorio")
                     _DB._lstParameterValue.Add(._CodeMSodor_Calrorio)
                 End If
                 'Output: Col2116
                 If (._CodeDastgah_Calrorio <> -1L) Then
-                    If BlnChak = True Then
+                    If BlnHasCondition = True Then
                         Str_Where &= " and "
                     End If
-                    BlnChak = True
+                    BlnHasCondition = True
                     Str_Where &= "Col2116=@CodeDastgah_Calrorio"
                     _DB._lstParameterName.Add("@CodeDastgah_Calrorio")
                     _DB._lstParameterValue.Add(._CodeDastgah_Calrorio)
                 End If
                 'Output: Col2117
                 If (._CodeShahresatanMahalKhedmat_Calrorio <> -1L) Then
-                    If BlnChak = True Then
+                    If BlnHasCondition = True Then
                         Str_Where &= " and "
                     End If
-                    BlnChak = True
+                    BlnHasCondition = True
                     Str_Where &= "Col2117=@CodeShahresatanMahalKhedmat_Calrorio"
                     _DB._lstParameterName.Add("@CodeShahresatanMahalKhedmat_Calrorio")
                     _DB._lstParameterValue.Add(._CodeShahresatanMahalKhedmat_Calrorio)
                 End If
                 'Output: Col2119
                 If (._CodeMadrak_Calrorio <> -1L) Then
-                    If BlnChak = True Then
+                    If BlnHasCondition = True Then
                         Str_Where &= " and "
                     End If
-                    BlnChak = True
+                    BlnHasCondition = True
                     Str_Where &= "Col2119=@CodeMadrak_Calrorio"
                     _DB._lstParameterName.Add("@CodeMadrak_Calrorio")
                     _DB._lstParameterValue.Add(._CodeMadrak_Calrorio)
                 End If
                 'Output: Col2120
                 If (._CodeReshtehMadrak_Calrorio <> -1L) Then
-                    If BlnChak = True Then
+                    If BlnHasCondition = True Then
                         Str_Where &= " and "
                     End If
-                    BlnChak = True
+                    BlnHasCondition = True
                     Str_Where &= "Col2120=@CodeReshtehMadrak_Calrorio"
                     _DB._lstParameterName.Add("@CodeReshtehMadrak_Calrorio")
                     _DB._lstParameterValue.Add(._CodeReshtehMadrak_Calrorio)
                 End If
                 'Output: Col2306
                 If (._Registered_Calrorio <> 0L) Then
-                    If BlnChak = True Then
+                    If BlnHasCondition = True Then
                         Str_Where &= " and "
                     End If
-                    BlnChak = True
+                    BlnHasCondition = True
                     Str_Where &= "Col2306=@Registered_Calrorio"
                     _DB._lstParameterName.Add("@Registered_Calrorio")
                     _DB._lstParameterValue.Add(._Registered_Calrorio)
                 End If
                 'Output: Col763
                 If (._Raste = String.Empty) = False Then
-                    If BlnChak = True Then
+                    If BlnHasCondition = True Then
                         Str_Where &= " and "
                     End If
-                    BlnChak = True
+                    BlnHasCondition = True
                     Str_Where &= "Col763=@Raste"
                     _DB._lstParameterName.Add("@Raste")
                     _DB._lstParameterValue.Add(._Raste)
                 End If
                 'Output: Col759
                 If (._ReshteMadrak = String.Empty) = False Then
-                    If BlnChak = True Then
+                    If BlnHasCondition = True Then
                         Str_Where &= " and "
                     End If
-                    BlnChak = True
+                    BlnHasCondition = True
                     Str_Where &= "Col759=@ReshteMadrak"
                     _DB._lstParameterName.Add("@ReshteMadrak")
                     _DB._lstParameterValue.Add(._ReshteMadrak)
                 End If
                 'Output: Col765
                 If (._Rotbe = 0) = False Then
-                    If BlnChak = True Then
+                    If BlnHasCondition = True Then
                         Str_Where &= " and "
                     End If
-                    BlnChak = True
+                    BlnHasCondition = True
                     Str_Where &= "Col765=@RotbeShoghli"
                     _DB._lstParameterName.Add("@RotbeShoghli")
                     _DB._lstParameterValue.Add(._Rotbe)
                 End If
                 'Output: Col2131
                 If (._PerfectTalent = 0) = False Then
-                    If BlnChak = True Then
+                    If BlnHasCondition = True Then
                         Str_Where &= " and "
                     End If
-                    BlnChak = True
+                    BlnHasCondition = True
                     Str_Where &= "Col2131=@PerfectTalent"
                     _DB._lstParameterName.Add("@PerfectTalent")
                     _DB._lstParameterValue.Add(._PerfectTalent)
                 End If
                 'Output: Col781
                 If (._Sabghe = 0) = False Then
-                    If BlnChak = True Then
+                    If BlnHasCondition = True Then
                         Str_Where &= " and "
                     End If
-                    BlnChak = True
+                    BlnHasCondition = True
                     Str_Where &= "Col781=@Sabghe"
                     _DB._lstParameterName.Add("@Sabghe")
                     _DB._lstParameterValue.Add(._Sabghe)
                 End If
                 'Output: Col753
                 If (._serialSh = String.Empty) = False Then
-                    If BlnChak = True Then
+                    If BlnHasCondition = True Then
                         Str_Where &= " and "
                     End If
-                    BlnChak = True
+                    BlnHasCondition = True
                     Str_Where &= "Col753=@serialSh"
                     _DB._lstParameterName.Add("@serialSh")
                     _DB._lstParameterValue.Add(._serialSh)
                 End If
                 'Output: Col773
                 If (._ShHesab = String.Empty) = False Then
-                    If BlnChak = True Then
+                    If BlnHasCondition = True Then
                         Str_Where &= " and "
                     End If
-                    BlnChak = True
+                    BlnHasCondition = True
                     Str_Where &= "Col773=@ShHesab"
                     _DB._lstParameterName.Add("@ShHesab")
                     _DB._lstParameterValue.Add(._ShHesab)
                 End If
                 'Output: Col780
                 If (._ShMostakhdem = String.Empty) = False Then
-                    If BlnChak = True Then
+                    If BlnHasCondition = True Then
                         Str_Where &= " and "
                     End If
-                    BlnChak = True
+                    BlnHasCondition = True
                     Str_Where &= "Col780=@ShMostakhdem"
                     _DB._lstParameterName.Add("@ShMostakhdem")
                     _DB._lstParameterValue.Add(._ShMostakhdem)
                 End If
                 'Output: Col752
                 If (._ShSh = String.Empty) = False Then
-                    If BlnChak = True Then
+                    If BlnHasCondition = True Then
                         Str_Where &= " and "
                     End If
-                    BlnChak = True
+                    BlnHasCondition = True
                     Str_Where &= "Col752=@ShSh"
                     _DB._lstParameterName.Add("@ShSh")
                     _DB._lstParameterValue.Add(._ShSh)
                 End If
                 'Output: Col766
                 If (._Tabaghe = 0) = False Then
-                    If BlnChak = True Then
+                    If BlnHasCondition = True Then
                         Str_Where &= " and "
                     End If
-                    BlnChak = True
+                    BlnHasCondition = True
                     Str_Where &= "Col766=@Tabaghe"
                     _DB._lstParameterName.Add("@Tabaghe")
                     _DB._lstParameterValue.Add(._Tabaghe)
                 End If
                 'Output: Col777
                 If (._Tel = String.Empty) = False Then
-                    If BlnChak = True Then
+                    If BlnHasCondition = True Then
                         Str_Where &= " and "
                     End If
-                    BlnChak = True
+                    BlnHasCondition = True
                     Str_Where &= "Col777=@Tel"
                     _DB._lstParameterName.Add("@Tel")
                     _DB._lstParameterValue.Add(._Tel)
                 End If
                 'Output: Col782
                 If (._tedad = String.Empty) = False Then
-                    If BlnChak = True Then
+                    If BlnHasCondition = True Then
                         Str_Where &= " and "
                     End If
-                    BlnChak = True
+                    BlnHasCondition = True
                     Str_Where &= "Col782=@Tedad"
                     _DB._lstParameterName.Add("@Tedad")
                     _DB._lstParameterValue.Add(._tedad)
                 End If
                 'Output: Col783
                 If (._Month = 0) = False Then
-                    If BlnChak = True Then
+                    If BlnHasCondition = True Then
                         Str_Where &= " and "
                     End If
-                    BlnChak = True
+                    BlnHasCondition = True
                     Str_Where &= "Col783=@Month"
                     _DB._lstParameterName.Add("@Month")
                     _DB._lstParameterValue.Add(._Month)
                 End If
                 'Output: Col784
                 If (._Day = 0) = False Then
-                    If BlnChak = True Then
+                    If BlnHasCondition = True Then
                         Str_Where &= " and "
                     End If
-                    BlnChak = True
+                    BlnHasCondition = True
                     Str_Where &= "Col784=@Day"
                     _DB._lstParameterName.Add("@Day")
                     _DB._lstParameterValue.Add(._Day)
                 End If
                 'Output: Col788
                 If (._MBorn = String.Empty) = False Then
-                    If BlnChak = True Then
+                    If BlnHasCondition = True Then
                         Str_Where &= " and "
                     End If
-                    BlnChak = True
+                    BlnHasCondition = True
                     Str_Where &= "Col788=@Mborn"
                     _DB._lstParameterName.Add("@Mborn")
                     _DB._lstParameterValue.Add(._MBorn)
                 End If
                 'Output: Col789
                 If (._TypeEstekhdam = String.Empty) = False Then
-                    If BlnChak = True Then
+                    If BlnHasCondition = True Then
                         Str_Where &= " and "
                     End If
-                    BlnChak = True
+                    BlnHasCondition = True
                     Str_Where &= "Col789=@TypeEstekhdam"
                     _DB._lstParameterName.Add("@TypeEstekhdam")
                     _DB._lstParameterValue.Add(._TypeEstekhdam)
                 End If
                 'Output: Col785
                 If (._SeriHarf = String.Empty) = False Then
-                    If BlnChak = True Then
+                    If BlnHasCondition = True Then
                         Str_Where &= " and "
                     End If
-                    BlnChak = True
+                    BlnHasCondition = True
                     Str_Where &= "Col785=@SeriHarf"
                     _DB._lstParameterName.Add("@SeriHarf")
                     _DB._lstParameterValue.Add(._SeriHarf)
                 End If
                 'Output: Col786
                 If (._SeriNumber = String.Empty) = False Then
-                    If BlnChak = True Then
+                    If BlnHasCondition = True Then
                         Str_Where &= " and "
                     End If
-                    BlnChak = True
+                    BlnHasCondition = True
                     Str_Where &= "Col786=@SeriNumber"
                     _DB._lstParameterName.Add("@SeriNumber")
                     _DB._lstParameterValue.Add(._SeriNumber)
                 End If
                 'Output: Col796
                 If (._SnDaftarKol = String.Empty) = False Then
-                    If BlnChak = True Then
+                    If BlnHasCondition = True Then
                         Str_Where &= " and "
                     End If
-                    BlnChak = True
+                    BlnHasCondition = True
                     Str_Where &= "Col796=@SnDaftarKol"
                     _DB._lstParameterName.Add("@SnDaftarKol")
                     _DB._lstParameterValue.Add(._SnDaftarKol)
                 End If
                 'Output: Col790
                 If (._SnForm = String.Empty) = False Then
-                    If BlnChak = True Then
+                    If BlnHasCondition = True Then
                         Str_Where &= " and "
                     End If
-                    BlnChak = True
+                    BlnHasCondition = True
                     Str_Where &= "Col790=@Sn_Form"
                     _DB._lstParameterName.Add("@Sn_Form")
                     _DB._lstParameterValue.Add(._SnForm)
                 End If
                 'Output: Col791
                 If (._DtForm = String.Empty) = False Then
-                    If BlnChak = True Then
+                    If BlnHasCondition = True Then
                         Str_Where &= " and "
                     End If
-                    BlnChak = True
+                    BlnHasCondition = True
                     Str_Where &= "Col791=@Dt_Form"
                     _DB._lstParameterName.Add("@Dt_Form")
                     _DB._lstParameterValue.Add(._DtForm)
                 End If
                 'Output: Col793
                 If (._GorohErfaghi = 0) = False Then
-                    If BlnChak = True Then
+                    If BlnHasCondition = True Then
                         Str_Where &= " and "
                     End If
-                    BlnChak = True
+                    BlnHasCondition = True
                     Str_Where &= "Col793=@GorohErfaghi"
                     _DB._lstParameterName.Add("@GorohErfaghi")
                     _DB._lstParameterValue.Add(._GorohErfaghi)
                 End If
                 'Output: Col792
                 If (._GorohTashvighi = 0) = False Then
-                    If BlnChak = True Then
+                    If BlnHasCondition = True Then
                         Str_Where &= " and "
                     End If
-                    BlnChak = True
+                    BlnHasCondition = True
                     Str_Where &= "Col792=@GorohTashvighi"
                     _DB._lstParameterName.Add("@GorohTashvighi")
                     _DB._lstParameterValue.Add(._GorohTashvighi)
                 End If
                 'Output: Col794
                 If (._TabagheTashvighi = 0) = False Then
-                    If BlnChak = True Then
+                    If BlnHasCondition = True Then
                         Str_Where &= " and "
                     End If
-                    BlnChak = True
+                    BlnHasCondition = True
                     Str_Where &= "Col794=@TabagheTashvighi"
                     _DB._lstParameterName.Add("@TabagheTashvighi")
                     _DB._lstParameterValue.Add(._TabagheTashvighi)
                 End If
                 'Output: Type_TbH580
                 If (._Type_TbH580 = 0) = False Then
-                    If BlnChak = True Then
+                    If BlnHasCondition = True Then
                         Str_Where &= " and "
                     End If
-                    BlnChak = True
+                    BlnHasCondition = True
                     Str_Where &= "Col799=@Type_TbH580"
                     _DB._lstParameterName.Add("@Type_TbH580")
                     _DB._lstParameterValue.Add(._Type_TbH580)
                 End If
                 'Output: Col746
                 If (._ID_TbPrs = 0) = False Then
-                    If BlnChak = True Then
+                    If BlnHasCondition = True Then
                         Str_Where &= " and "
                     End If
-                    BlnChak = True
+                    BlnHasCondition = True
                     Str_Where &= "Col746=@ID_TbPrs"
                     _DB._lstParameterName.Add("@ID_TbPrs")
                     _DB._lstParameterValue.Add(._ID_TbPrs)
                 End If
                 'Output: Col745
                 If (._ID_Log_TbH580 = 0) = False Then
-                    If BlnChak = True Then
+                    If BlnHasCondition = True Then
                         Str_Where &= " and "
                     End If
-                    BlnChak = True
+                    BlnHasCondition = True
                     Str_Where &= "Col745=@ID_Log_TbH580"
                     _DB._lstParameterName.Add("@ID_Log_TbH580")
                     _DB._lstParameterValue.Add(._ID_Log_TbH580)
                 End If
                 'Output: Col798
                 If (._Status_TbH580 = _StateHokm._None) = False Then
-                    If BlnChak = True Then
+                    If BlnHasCondition = True Then
                         Str_Where &= " and "
                     End If
-                    BlnChak = True
+                    BlnHasCondition = True
                     Str_Where &= "Col798=@Status_TbH580"
                     _DB._lstParameterName.Add("@Status_TbH580")
                     _DB._lstParameterValue.Add(._Status_TbH580)
                 End If
                 'Output: Col747
                 If (._DtRegister_TbH580 = String.Empty) = False Then
-                    If BlnChak = True Then
+                    If BlnHasCondition = True Then
                         Str_Where &= " and "
                     End If
-                    BlnChak = True
+                    BlnHasCondition = True
                     Str_Where &= "Col747=@DtRegister_TbH580"
                     _DB._lstParameterName.Add("@DtRegister_TbH580")
                     _DB._lstParameterValue.Add(._DtRegister_TbH580)
@@ -1810,110 +1810,110 @@ Partial Public Class ClsTbH580Access
 
                 'Output: Col797
                 If (._User_Modified = String.Empty) = False Then
-                    If BlnChak = True Then
+                    If BlnHasCondition = True Then
                         Str_Where &= " and "
                     End If
-                    BlnChak = True
+                    BlnHasCondition = True
                     Str_Where &= "Col797=@User_Modified"
                     _DB._lstParameterName.Add("@User_Modified")
                     _DB._lstParameterValue.Add(._User_Modified)
                 End If
                 'Output: Col812
                 If (._TimeRegister_TbH580 = String.Empty) = False Then
-                    If BlnChak = True Then
+                    If BlnHasCondition = True Then
                         Str_Where &= " and "
                     End If
-                    BlnChak = True
+                    BlnHasCondition = True
                     Str_Where &= "Col812=@TimeRegister_TbH580"
                     _DB._lstParameterName.Add("@TimeRegister_TbH580")
                     _DB._lstParameterValue.Add(._TimeRegister_TbH580)
                 End If
                 'Output: Col819
                 If (._Sal_Tajil_TbH580 = 0) = False Then
-                    If BlnChak = True Then
+                    If BlnHasCondition = True Then
                         Str_Where &= " and "
                     End If
-                    BlnChak = True
+                    BlnHasCondition = True
                     Str_Where &= "Col819=@Sal_Tajil_TbH580"
                     _DB._lstParameterName.Add("@Sal_Tajil_TbH580")
                     _DB._lstParameterValue.Add(._Sal_Tajil_TbH580)
                 End If
                 'Output: Col820
                 If (._Mah_Tajil_TbH580 = 0) = False Then
-                    If BlnChak = True Then
+                    If BlnHasCondition = True Then
                         Str_Where &= " and "
                     End If
-                    BlnChak = True
+                    BlnHasCondition = True
                     Str_Where &= "Col820=@Mah_Tajil_TbH580"
                     _DB._lstParameterName.Add("@Mah_Tajil_TbH580")
                     _DB._lstParameterValue.Add(._Mah_Tajil_TbH580)
                 End If
                 'Output: Col821
                 If (._Roz_Tajil_TbH580 = 0) = False Then
-                    If BlnChak = True Then
+                    If BlnHasCondition = True Then
                         Str_Where &= " and "
                     End If
-                    BlnChak = True
+                    BlnHasCondition = True
                     Str_Where &= "Col821=@Roz_Tajil_TbH580"
                     _DB._lstParameterName.Add("@Roz_Tajil_TbH580")
                     _DB._lstParameterValue.Add(._Roz_Tajil_TbH580)
                 End If
                 'Output: Col822
                 If (._SabegheModiriat_TbH580 = 0) = False Then
-                    If BlnChak = True Then
+                    If BlnHasCondition = True Then
                         Str_Where &= " and "
                     End If
-                    BlnChak = True
+                    BlnHasCondition = True
                     Str_Where &= "Col822=@Modiriat_TbH580"
                     _DB._lstParameterName.Add("@Modiriat_TbH580")
                     _DB._lstParameterValue.Add(._SabegheModiriat_TbH580)
                 End If
                 'Output: Col823
                 If (._Ave_TbH580 = 0) = False Then
-                    If BlnChak = True Then
+                    If BlnHasCondition = True Then
                         Str_Where &= " and "
                     End If
-                    BlnChak = True
+                    BlnHasCondition = True
                     Str_Where &= "Col823=@Ave_TbH580"
                     _DB._lstParameterName.Add("@Ave_TbH580")
                     _DB._lstParameterValue.Add(._Ave_TbH580)
                 End If
                 'Output: Col824
                 If (._Hogh_TbH580 = 0) = False Then
-                    If BlnChak = True Then
+                    If BlnHasCondition = True Then
                         Str_Where &= " and "
                     End If
-                    BlnChak = True
+                    BlnHasCondition = True
                     Str_Where &= "Col824=@Hogh_TbH580"
                     _DB._lstParameterName.Add("@Hogh_TbH580")
                     _DB._lstParameterValue.Add(._Hogh_TbH580)
                 End If
                 'Output: Col744
                 If (._ID_TbH580 = 0) = False Then
-                    If BlnChak = True Then
+                    If BlnHasCondition = True Then
                         Str_Where &= " and "
                     End If
-                    BlnChak = True
+                    BlnHasCondition = True
                     Str_Where &= "Col744=@ID_TbH580"
                     _DB._lstParameterName.Add("@ID_TbH580")
                     _DB._lstParameterValue.Add(._ID_TbH580)
                 End If
                 'Output: Col825
                 If (._Serial_TbH580 = 0) = False Or (._Update_Serial_TbH580 = _Updated._Yes) = True Then
-                    If BlnChak = True Then
+                    If BlnHasCondition = True Then
                         Str_Where &= " and "
                     End If
-                    BlnChak = True
+                    BlnHasCondition = True
                     Str_Where &= "Col825=@Serial_TbH580"
                     _DB._lstParameterName.Add("@Serial_TbH580")
                     _DB._lstParameterValue.Add(._Serial_TbH580)
                 End If
                 'Output: Col839
                 If (._ID_TbUser = 0) = False Then
-                    If BlnChak = True Then
+                    If BlnHasCondition = True Then
                         Str_Where &= " and "
                     End If
-                    BlnChak = True
+                    BlnHasCondition = True
                     Str_Where &= "Col839=@ID_TbUser"
                     _DB._lstParameterName.Add("@ID_TbUser")
                     _DB._lstParameterValue.Add(._ID_TbUser)
@@ -1923,10 +1923,10 @@ Partial Public Class ClsTbH580Access
                 ' into the text as numbers.
                 If IsNothing(_lst) = False Then
                     If _lst.Count = 0 = False Then
-                        If BlnChak = True Then
+                        If BlnHasCondition = True Then
                             Str_Where &= " And "
                         End If
-                        BlnChak = True
+                        BlnHasCondition = True
                         Str_Where &= "Col744 in ( " & _lst(0)
                         For i = 1 To _lst.Count - 1
                             Str_Where &= "," & _lst(i)
@@ -1941,7 +1941,7 @@ Partial Public Class ClsTbH580Access
                         _DB._lstParameterName.Clear()
                         _DB._lstParameterValue.Clear()
                         Str_Where = String.Empty
-                        BlnChak = True
+                        BlnHasCondition = True
                         If (._dtEjra = String.Empty) = False And (._DtRegister_TbH580 = String.Empty) = True Then
                             ' Same year test on the stored text. dtEjra "1234/05/06" compares
                             ' "1234" with the first four characters of each row's Col769.
@@ -1959,7 +1959,7 @@ Partial Public Class ClsTbH580Access
                     ' As above, the ORDER BY goes onto Str_Where only when there is a condition,
                     ' so it lands after the Where clause.
                     Case ClsTbH580Data.Selection.None
-                        If BlnChak = True Then
+                        If BlnHasCondition = True Then
                             Str_Where &= " order by Col825"
                         Else
                             _DB._StrSql &= " order by Col825"
@@ -1971,7 +1971,7 @@ Partial Public Class ClsTbH580Access
                         _DB._lstParameterName.Clear()
                         _DB._lstParameterValue.Clear()
                         Str_Where = String.Empty
-                        BlnChak = True
+                        BlnHasCondition = True
                         Str_Where &= "Col746 = @ID_TbPrs and "
                         ' Same yyyymmdd arithmetic on the stored Col769 text. A row holding
                         ' "1234/05/07" (12340507) follows a given "1234/05/06" (12340506).
@@ -1994,7 +1994,7 @@ Partial Public Class ClsTbH580Access
                     ' final step adds no second Where. With only ._Name set, the statement ends
                     ' "...Col746=@ID_TbPrs_Serial and Col748=@Name".
                     Case ClsTbH580Data.Selection._serial
-                        BlnChak = False
+                        BlnHasCondition = False
                         ' The select list built above is discarded. Only the count of the person's
                         ' rows whose status is not 5 is read.
                         _DB._StrSql = "Select Count(Col825) as Serial_TbH580 From Tb69"
@@ -2011,7 +2011,7 @@ Partial Public Class ClsTbH580Access
                         _DB._lstParameterName.Clear()
                         _DB._lstParameterValue.Clear()
                         Str_Where = String.Empty
-                        BlnChak = True
+                        BlnHasCondition = True
                         Str_Where &= "Col746=@ID_TbPrs"
                         Str_Where &= " and "
                         Str_Where &= "Col798=" & 1 & ""
@@ -2029,7 +2029,7 @@ Partial Public Class ClsTbH580Access
                         _DB._lstParameterName.Clear()
                         _DB._lstParameterValue.Clear()
                         Str_Where = String.Empty
-                        BlnChak = True
+                        BlnHasCondition = True
                         Str_Where &= "Col746=@ID_TbPrs and ("
                         Str_Where &= "Col798=" & 5 & " or "
                         Str_Where &= "Col798=" & 0 & " or "
@@ -2050,10 +2050,10 @@ Partial Public Class ClsTbH580Access
                         _DB._lstParameterValue.Add(._ID_TbPrs)
 
                     Case ClsTbH580Data.Selection._Form580
-                        If BlnChak = True Then
+                        If BlnHasCondition = True Then
                             Str_Where &= " and "
                         End If
-                        BlnChak = True
+                        BlnHasCondition = True
                         ' Same fixed list as the decrypting branch, on the stored Col799: 1, 3 or
                         ' 2.
                         Str_Where &= "Col799 in ("
@@ -2063,18 +2063,18 @@ Partial Public Class ClsTbH580Access
                     ' Col745 <> 0 is not true for NULL in SQL, so together with IS NOT NULL the
                     ' row needs a stored, non-zero log id.
                     Case ClsTbH580Data.Selection.Logged
-                        If BlnChak = True Then
+                        If BlnHasCondition = True Then
                             Str_Where &= " And "
                         End If
-                        BlnChak = True
+                        BlnHasCondition = True
                         Str_Where &= "Col745 IS NOT NULL "
                         Str_Where &= " And "
                         Str_Where &= "Col745 <> 0 "
                     Case ClsTbH580Data.Selection.NotLogged
-                        If BlnChak = True Then
+                        If BlnHasCondition = True Then
                             Str_Where &= " And "
                         End If
-                        BlnChak = True
+                        BlnHasCondition = True
                         Str_Where &= "(Col745 IS  NULL "
                         Str_Where &= " Or "
                         Str_Where &= "Col745 = 0) "
