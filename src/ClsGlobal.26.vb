@@ -382,11 +382,11 @@ Partial Public Class ClsGlobal
                                      Optional ByRef _Var_Str As String = "") As Boolean
 
         Dim Index As Integer = 0
-        Dim _Var_Test As Boolean = True
+        Dim _Var_No_Overlap As Boolean = True
 
         ' The loop stops at the first overlapping row, so _Var_Str names only that row. A return
         ' of True means no row overlaps.
-        While Index < ObjTable.Rows.Count And _Var_Test
+        While Index < ObjTable.Rows.Count And _Var_No_Overlap
 
             ' Rows with a null or empty start or end date are skipped and never count as
             ' overlapping.
@@ -403,21 +403,21 @@ Partial Public Class ClsGlobal
 
                 ' The bounds are exclusive, so a range that starts or ends exactly on a row's
                 ' start or end date is not reported as an overlap.
-                If _Var_Start > _Var_Date_Start And _Var_Start < _Var_Date_end And _Var_Test = True Then
-                    _Var_Test = False
+                If _Var_Start > _Var_Date_Start And _Var_Start < _Var_Date_end And _Var_No_Overlap = True Then
+                    _Var_No_Overlap = False
                     _Var_Str = _Var_Caption_One & "ردیف" & CStr(Index + 1) & "با" & _Var_Caption_Two & " هم پوشانی دارد ." & Chr(13) & "یکی از آنها را تغییر دهید"
                 End If
 
-                If _Var_end > _Var_Date_Start And _Var_end < _Var_Date_end And _Var_Test = True Then
+                If _Var_end > _Var_Date_Start And _Var_end < _Var_Date_end And _Var_No_Overlap = True Then
 
-                    _Var_Test = False
+                    _Var_No_Overlap = False
                     _Var_Str = _Var_Caption_One & "ردیف" & CStr(Index + 1) & "با" & _Var_Caption_Two & " هم پوشانی دارد ." & Chr(13) & "یکی از آنها را تغییر دهید"
                 End If
 
                 ' This catches a row lying strictly inside the new range, which the two endpoint
                 ' checks above miss.
-                If _Var_Date_Start > _Var_Start And _Var_Date_Start < _Var_end And _Var_Date_end > _Var_Start And _Var_Date_end < _Var_end And _Var_Test = True Then
-                    _Var_Test = False
+                If _Var_Date_Start > _Var_Start And _Var_Date_Start < _Var_end And _Var_Date_end > _Var_Start And _Var_Date_end < _Var_end And _Var_No_Overlap = True Then
+                    _Var_No_Overlap = False
                     _Var_Str = _Var_Caption_One & "ردیف" & CStr(Index + 1) & "با" & _Var_Caption_Two & " هم پوشانی دارد ." & Chr(13) & "یکی از آنها را تغییر دهید"
                 End If
 
@@ -426,7 +426,7 @@ Partial Public Class ClsGlobal
             Index += 1
         End While
 
-        Return _Var_Test
+        Return _Var_No_Overlap
 
     End Function
 End Class
