@@ -313,7 +313,7 @@ Partial Public Class ClsGlobal
                     ' The length tested is that of the whole text, not of the character. So in any
                     ' text longer than one character every non-digit counts as a separator, and
                     ' two in a row multiply by 100 twice, e.g. "1..2" gives 10002.
-                    If _Str_in.ToString.Length > 1 Then
+                    If _Str_in.Length > 1 Then
                         _Int_temp = (_Int_temp * 100)
                         _Int_Return = _Int_temp
                         _Flag_isPrevNum = True
