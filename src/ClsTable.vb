@@ -49,8 +49,7 @@ Public Class ClsTbSnDabirkhaneData
     ''' does any unknown name.
     ''' </summary>
     Public Shared Function _AddColumns(ByVal _str As String) As String
-        Dim _Col As String = _str
-        Select Case _Col
+        Select Case _str
             Case ClsTbSnDabirkhaneData._Sn
                 Return ClsTbSnDabirkhaneData._Col_Sn
             Case ClsTbSnDabirkhaneData._sal
