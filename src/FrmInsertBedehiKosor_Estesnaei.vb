@@ -84,10 +84,10 @@ Public Class FrmInsertBedehiKosor_Estesnaei
             _shart = False
         End If
         If _shart = True Then
-            Dim _var As Integer = 0
-            Dim _var1 As Integer = 0
-            Dim _var2 As Integer = 0
-            Dim _Per As Integer = ClsGlobal.Calc_Per_Bazneshastegi(TxtDtStart.Text, TxtDtEnd.Text, _var, _var1, _var2, False)
+            Dim _Sal As Integer = 0
+            Dim _Mah As Integer = 0
+            Dim _Roz As Integer = 0
+            Dim _Per As Integer = ClsGlobal.Calc_Per_Bazneshastegi(TxtDtStart.Text, TxtDtEnd.Text, _Sal, _Mah, _Roz, False)
             ' The leniency limit is a fifth of the period, rounded up. For example, a period of 31
             ' gives 6.2, so up to 7 days are allowed. This check runs only when both dates passed.
             If numPer.Value > Math.Ceiling(_Per * 0.2R) Then
