@@ -28,7 +28,7 @@ Partial Public Class FrmInsertHokm580
                     ' multiplies the calculated score by 0.8.
                     NumEmtiazShoghl_Hokm.Value = ClsGlobal.Calc_Emtiaz_Shoghl(NumTabaghe_Hokm.Value, CmbRotbe_Hokm.SelectedValue, _
                     CmbRotbeHerfei_Hokm.SelectedValue, CmbRaste_Hokm.SelectedValue, NumGeradeRotbe_Hokm.Value, TxtDtStart.Text, CmbCourse_Hokm.SelectedValue, False, NumFogholadeVige_Hokm.Value, CmbPost_Maghamat_Hokm.SelectedValue _
-                        , cmbTypeHokm.SelectedValue, True) * CDbl(NumDarsadZarib.Value) * CDbl(0.01)
+                        , cmbTypeHokm.SelectedValue, True) * CDbl(NumDarsadZarib.Value) * 0.01
 
                     If _Form_State = ClsGlobal._state._insert Or info._Show_None_Calc < 1000 Then
                         CmbPost_Maghamat.SelectedValue = CmbPost_Maghamat_Hokm.SelectedValue
