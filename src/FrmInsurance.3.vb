@@ -148,7 +148,7 @@ Partial Public Class FrmInsurance
             IsValid = False
         End If
         ''!-منطقه شهرداری محل سکونت کد 
-        If CType(info._RegionShahrdari_TbPrs, Integer) = 0 Then
+        If info._RegionShahrdari_TbPrs = 0 Then
             Khata.SetError(Me.CmbRegionShahrdari_TbPrs, "وارد کردن مقدار الزامی می باشد")
             IsValid = False
         ElseIf Not IsNumeric(info._RegionShahrdari_TbPrs) Then
