@@ -870,7 +870,7 @@ Public Class FrmInsertTakafol
         ' chosen", and the status box is disabled.
         If Not IsNothing(CmbJensiat.SelectedValue) And Not IsDBNull(CmbJensiat.SelectedValue) And Not IsNothing(CmbNesbat.SelectedValue) And Not IsDBNull(CmbNesbat.SelectedValue) Then
 
-            If CDbl(_info._Jensiat) = 2 And _info._Status_Taahol = ClsGlobal._Taahol.Motakafel And CmbJensiat.SelectedValue = ClsGlobal._Jensiat.Mard And CmbNesbat.SelectedValue = ClsGlobal._Nesbat.wife Then
+            If CDbl(_info._Jensiat) = ClsGlobal._Jensiat.Zan And _info._Status_Taahol = ClsGlobal._Taahol.Motakafel And CmbJensiat.SelectedValue = ClsGlobal._Jensiat.Mard And CmbNesbat.SelectedValue = ClsGlobal._Nesbat.wife Then
                 CmbStatusWife.Enabled = True
             Else
                 CmbStatusWife.Enabled = False
@@ -893,10 +893,10 @@ Public Class FrmInsertTakafol
             ' A wife entry gets marital code 2 and the gender opposite to the employee's.
             If CmbNesbat.SelectedValue = ClsGlobal._Nesbat.wife Then
                 CmbTaahol.SelectedValue = 2
-                If CDbl(_info._Jensiat) = 1 Then
+                If CDbl(_info._Jensiat) = ClsGlobal._Jensiat.Mard Then
                     CmbJensiat.SelectedValue = 2
 
-                ElseIf CDbl(_info._Jensiat) = 2 Then
+                ElseIf CDbl(_info._Jensiat) = ClsGlobal._Jensiat.Zan Then
                     CmbJensiat.SelectedValue = 1
 
                 End If
@@ -934,7 +934,7 @@ Public Class FrmInsertTakafol
         ' rechecked here with the new relation.
         If Not IsNothing(CmbJensiat.SelectedValue) And Not IsDBNull(CmbJensiat.SelectedValue) And Not IsNothing(CmbNesbat.SelectedValue) And Not IsDBNull(CmbNesbat.SelectedValue) Then
 
-            If CDbl(_info._Jensiat) = 2 And _info._Status_Taahol = ClsGlobal._Taahol.Motakafel And CmbJensiat.SelectedValue = ClsGlobal._Jensiat.Mard And CmbNesbat.SelectedValue = ClsGlobal._Nesbat.wife Then
+            If CDbl(_info._Jensiat) = ClsGlobal._Jensiat.Zan And _info._Status_Taahol = ClsGlobal._Taahol.Motakafel And CmbJensiat.SelectedValue = ClsGlobal._Jensiat.Mard And CmbNesbat.SelectedValue = ClsGlobal._Nesbat.wife Then
                 CmbStatusWife.Enabled = True
             Else
                 CmbStatusWife.Enabled = False
