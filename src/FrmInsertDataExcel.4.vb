@@ -5,9 +5,9 @@ Partial Public Class FrmInsertDataExcel
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' Builds the column-mapping grid. t2 is the empty grid data source, and t1 feeds the value
-    ''' list that shows Col_Caption for each stored Col_Name, filled from the record class matching
-    ''' _Selection. A _Selection with no Case here leaves the value list unfilled.
+    ''' Builds the column-mapping grid. GridTable is the empty grid data source, and ValueListTable
+    ''' feeds the value list that shows Col_Caption for each stored Col_Name, filled from the record
+    ''' class matching _Selection. A _Selection with no Case here leaves the value list unfilled.
     ''' </summary>
     Public Sub _Inialize()
 
@@ -15,21 +15,21 @@ Partial Public Class FrmInsertDataExcel
         If _Current_Software = _Faraiand.Official Then CkbInsert.Visible = True
 
         ' ______________________initial grid________________________
-        Dim t1 As New DataTable
-        t1.Columns.Add(_Col_Name)
-        t1.Columns.Add(_Col_Caption)
+        Dim ValueListTable As New DataTable
+        ValueListTable.Columns.Add(_Col_Name)
+        ValueListTable.Columns.Add(_Col_Caption)
 
-        Dim t2 As New DataTable
-        t2.Columns.Add(_Col_Name)
-        t2.Columns.Add(_Col_Caption)
-        grdinfo.DataSource = t2
+        Dim GridTable As New DataTable
+        GridTable.Columns.Add(_Col_Name)
+        GridTable.Columns.Add(_Col_Caption)
+        grdinfo.DataSource = GridTable
 
         ' ______________________initial value list_____________________
         Select Case _Selection
             Case _Select.Prs
                 Dim t As New ClsPrs
                 For i11 As Integer = 0 To t.Columns.Count - 1
-                    Dim r As DataRow = t1.NewRow
+                    Dim r As DataRow = ValueListTable.NewRow
                     r(_Col_Caption) = ClsPrs._GetStringName(t.Columns(i11).ColumnName)
                     r(_Col_Name) = ClsPrs._AddColumns(t.Columns(i11).ColumnName)
 
@@ -37,159 +37,159 @@ Partial Public Class FrmInsertDataExcel
                     ' list. And evaluates all four tests every time.
                     If Not IsNothing(r(_Col_Name)) And Not IsDBNull(r(_Col_Name)) And _
                         Not IsNothing(r(_Col_Caption)) And Not IsDBNull(r(_Col_Caption)) _
-                    Then t1.Rows.Add(r)
+                    Then ValueListTable.Rows.Add(r)
                 Next
 
-                grdinfo.RootTable.Columns(_Col_Name).ValueList.PopulateValueList(t1.DefaultView, _Col_Name, _Col_Caption)
+                grdinfo.RootTable.Columns(_Col_Name).ValueList.PopulateValueList(ValueListTable.DefaultView, _Col_Name, _Col_Caption)
             Case _Select.Transfer
                 Dim t As New ClsTbPrsEnteghalData
                 For i11 As Integer = 0 To t.Columns.Count - 1
-                    Dim r As DataRow = t1.NewRow
+                    Dim r As DataRow = ValueListTable.NewRow
                     r(_Col_Caption) = ClsTbPrsEnteghalData._GetStringName(t.Columns(i11).ColumnName)
                     r(_Col_Name) = ClsTbPrsEnteghalData._AddColumns(t.Columns(i11).ColumnName)
 
                     ' Only the name is checked here, so a row with a null caption is still listed.
-                    If Not IsNothing(r(_Col_Name)) And Not IsDBNull(r(_Col_Name)) Then t1.Rows.Add(r)
+                    If Not IsNothing(r(_Col_Name)) And Not IsDBNull(r(_Col_Name)) Then ValueListTable.Rows.Add(r)
                 Next
 
-                grdinfo.RootTable.Columns(_Col_Name).ValueList.PopulateValueList(t1.DefaultView, _Col_Name, _Col_Caption)
+                grdinfo.RootTable.Columns(_Col_Name).ValueList.PopulateValueList(ValueListTable.DefaultView, _Col_Name, _Col_Caption)
 
             Case _Select.Header_by_Item_Hokm_TafavotTatbigh, _Select.Header_by_Item_Hokm_Form580_DeleteAll, _Select.Header_by_Item_Hokm_Form580_UpdateAll, _Select.Header_by_Item_Hokm_BedehiKosor_DeleteAll, _Select.Header_by_Item_Hokm_BedehiKosor_UpdateAll
                 Dim t As New ClsTbInputFiHokmBazneshastegiView
                 For i11 As Integer = 0 To t.Columns.Count - 1
-                    Dim r As DataRow = t1.NewRow
+                    Dim r As DataRow = ValueListTable.NewRow
                     r(_Col_Caption) = ClsTbInputFiHokmBazneshastegiView._GetStringName(t.Columns(i11).ColumnName)
                     r(_Col_Name) = ClsTbInputFiHokmBazneshastegiView._AddColumns(t.Columns(i11).ColumnName)
 
                     If Not IsNothing(r(_Col_Name)) And Not IsDBNull(r(_Col_Name)) And _
                         Not IsNothing(r(_Col_Caption)) And Not IsDBNull(r(_Col_Caption)) _
-                    Then t1.Rows.Add(r)
+                    Then ValueListTable.Rows.Add(r)
                 Next
 
-                grdinfo.RootTable.Columns(_Col_Name).ValueList.PopulateValueList(t1.DefaultView, _Col_Name, _Col_Caption)
+                grdinfo.RootTable.Columns(_Col_Name).ValueList.PopulateValueList(ValueListTable.DefaultView, _Col_Name, _Col_Caption)
 
             Case _Select.RowHokm_Khadamat
                 Dim t As New ClsTbInputRowHokm_ForForm580Data
                 For i11 As Integer = 0 To t.Columns.Count - 1
-                    Dim r As DataRow = t1.NewRow
+                    Dim r As DataRow = ValueListTable.NewRow
                     r(_Col_Caption) = ClsTbInputRowHokm_ForForm580Data._GetStringName(t.Columns(i11).ColumnName)
                     r(_Col_Name) = ClsTbInputRowHokm_ForForm580Data._AddColumns(t.Columns(i11).ColumnName)
 
                     If Not IsNothing(r(_Col_Name)) And Not IsDBNull(r(_Col_Name)) And _
                         Not IsNothing(r(_Col_Caption)) And Not IsDBNull(r(_Col_Caption)) _
-                    Then t1.Rows.Add(r)
+                    Then ValueListTable.Rows.Add(r)
                 Next
 
-                grdinfo.RootTable.Columns(_Col_Name).ValueList.PopulateValueList(t1.DefaultView, _Col_Name, _Col_Caption)
+                grdinfo.RootTable.Columns(_Col_Name).ValueList.PopulateValueList(ValueListTable.DefaultView, _Col_Name, _Col_Caption)
 
             Case _Select.RowHokm_Full
                 Dim t As New ClsTbInputRowHokm_FullItemData
                 For i11 As Integer = 0 To t.Columns.Count - 1
-                    Dim r As DataRow = t1.NewRow
+                    Dim r As DataRow = ValueListTable.NewRow
                     r(_Col_Caption) = ClsTbInputRowHokm_FullItemData._GetStringName(t.Columns(i11).ColumnName)
                     r(_Col_Name) = ClsTbInputRowHokm_FullItemData._AddColumns(t.Columns(i11).ColumnName)
 
                     If Not IsNothing(r(_Col_Name)) And Not IsDBNull(r(_Col_Name)) And _
                         Not IsNothing(r(_Col_Caption)) And Not IsDBNull(r(_Col_Caption)) _
-                    Then t1.Rows.Add(r)
+                    Then ValueListTable.Rows.Add(r)
                 Next
 
-                grdinfo.RootTable.Columns(_Col_Name).ValueList.PopulateValueList(t1.DefaultView, _Col_Name, _Col_Caption)
+                grdinfo.RootTable.Columns(_Col_Name).ValueList.PopulateValueList(ValueListTable.DefaultView, _Col_Name, _Col_Caption)
 
             Case _Select.Maghta
                 Dim t As New ClsTbMaghtaData
                 For i11 As Integer = 0 To t.Columns.Count - 1
-                    Dim r As DataRow = t1.NewRow
+                    Dim r As DataRow = ValueListTable.NewRow
                     r(_Col_Caption) = ClsTbMaghtaData._GetStringName(t.Columns(i11).ColumnName)
                     r(_Col_Name) = ClsTbMaghtaData._AddColumns(t.Columns(i11).ColumnName)
 
                     If Not IsNothing(r(_Col_Name)) And Not IsDBNull(r(_Col_Name)) And _
                         Not IsNothing(r(_Col_Caption)) And Not IsDBNull(r(_Col_Caption)) _
-                    Then t1.Rows.Add(r)
+                    Then ValueListTable.Rows.Add(r)
                 Next
 
-                grdinfo.RootTable.Columns(_Col_Name).ValueList.PopulateValueList(t1.DefaultView, _Col_Name, _Col_Caption)
+                grdinfo.RootTable.Columns(_Col_Name).ValueList.PopulateValueList(ValueListTable.DefaultView, _Col_Name, _Col_Caption)
             Case _Select.Eblagh
                 Dim t As New ClsTbDetailEblaghData
                 For i11 As Integer = 0 To t.Columns.Count - 1
-                    Dim r As DataRow = t1.NewRow
+                    Dim r As DataRow = ValueListTable.NewRow
                     r(_Col_Caption) = ClsTbDetailEblaghData._GetStringName(t.Columns(i11).ColumnName)
                     r(_Col_Name) = ClsTbDetailEblaghData._AddColumns(t.Columns(i11).ColumnName)
 
                     If Not IsNothing(r(_Col_Name)) And Not IsDBNull(r(_Col_Name)) And _
                         Not IsNothing(r(_Col_Caption)) And Not IsDBNull(r(_Col_Caption)) _
-                    Then t1.Rows.Add(r)
+                    Then ValueListTable.Rows.Add(r)
                 Next
 
-                grdinfo.RootTable.Columns(_Col_Name).ValueList.PopulateValueList(t1.DefaultView, _Col_Name, _Col_Caption)
+                grdinfo.RootTable.Columns(_Col_Name).ValueList.PopulateValueList(ValueListTable.DefaultView, _Col_Name, _Col_Caption)
             Case _Select.VahedSazmani
                 Dim t As New ClsTbVahedData
                 For i11 As Integer = 0 To t.Columns.Count - 1
-                    Dim r As DataRow = t1.NewRow
+                    Dim r As DataRow = ValueListTable.NewRow
                     r(_Col_Caption) = ClsTbVahedData._GetStringName(t.Columns(i11).ColumnName)
                     r(_Col_Name) = ClsTbVahedData._AddColumns(t.Columns(i11).ColumnName)
 
                     If Not IsNothing(r(_Col_Name)) And Not IsDBNull(r(_Col_Name)) And _
                         Not IsNothing(r(_Col_Caption)) And Not IsDBNull(r(_Col_Caption)) _
-                    Then t1.Rows.Add(r)
+                    Then ValueListTable.Rows.Add(r)
                 Next
 
-                grdinfo.RootTable.Columns(_Col_Name).ValueList.PopulateValueList(t1.DefaultView, _Col_Name, _Col_Caption)
+                grdinfo.RootTable.Columns(_Col_Name).ValueList.PopulateValueList(ValueListTable.DefaultView, _Col_Name, _Col_Caption)
             Case _Select.Savabegh502
                 Dim t As New ClsTbSavabegh502Data
                 For i11 As Integer = 0 To t.Columns.Count - 1
-                    Dim r As DataRow = t1.NewRow
+                    Dim r As DataRow = ValueListTable.NewRow
                     r(_Col_Caption) = ClsTbSavabegh502Data._GetStringName(t.Columns(i11).ColumnName)
                     r(_Col_Name) = ClsTbSavabegh502Data._AddColumns(t.Columns(i11).ColumnName)
 
                     If Not IsNothing(r(_Col_Name)) And Not IsDBNull(r(_Col_Name)) And _
                         Not IsNothing(r(_Col_Caption)) And Not IsDBNull(r(_Col_Caption)) _
-                    Then t1.Rows.Add(r)
+                    Then ValueListTable.Rows.Add(r)
                 Next
 
-                grdinfo.RootTable.Columns(_Col_Name).ValueList.PopulateValueList(t1.DefaultView, _Col_Name, _Col_Caption)
+                grdinfo.RootTable.Columns(_Col_Name).ValueList.PopulateValueList(ValueListTable.DefaultView, _Col_Name, _Col_Caption)
 
             Case _Select.SakhtiKar
                 Dim t As New ClsTbSakhtikarData
                 For i11 As Integer = 0 To t.Columns.Count - 1
-                    Dim r As DataRow = t1.NewRow
+                    Dim r As DataRow = ValueListTable.NewRow
                     r(_Col_Caption) = ClsTbSakhtikarData._GetStringName(t.Columns(i11).ColumnName)
                     r(_Col_Name) = ClsTbSakhtikarData._AddColumns(t.Columns(i11).ColumnName)
 
                     If Not IsNothing(r(_Col_Name)) And Not IsDBNull(r(_Col_Name)) And _
                         Not IsNothing(r(_Col_Caption)) And Not IsDBNull(r(_Col_Caption)) _
-                    Then t1.Rows.Add(r)
+                    Then ValueListTable.Rows.Add(r)
                 Next
 
-                grdinfo.RootTable.Columns(_Col_Name).ValueList.PopulateValueList(t1.DefaultView, _Col_Name, _Col_Caption)
+                grdinfo.RootTable.Columns(_Col_Name).ValueList.PopulateValueList(ValueListTable.DefaultView, _Col_Name, _Col_Caption)
 
             Case _Select.TempInsurance
                 Dim t As New ClsTbTempInsuranceData
                 For i11 As Integer = 0 To t.Columns.Count - 1
-                    Dim r As DataRow = t1.NewRow
+                    Dim r As DataRow = ValueListTable.NewRow
                     r(_Col_Caption) = ClsTbTempInsuranceData._GetStringName(t.Columns(i11).ColumnName)
                     r(_Col_Name) = ClsTbTempInsuranceData._AddColumns(t.Columns(i11).ColumnName)
 
                     If Not IsNothing(r(_Col_Name)) And Not IsDBNull(r(_Col_Name)) And _
                         Not IsNothing(r(_Col_Caption)) And Not IsDBNull(r(_Col_Caption)) _
-                    Then t1.Rows.Add(r)
+                    Then ValueListTable.Rows.Add(r)
                 Next
 
-                grdinfo.RootTable.Columns(_Col_Name).ValueList.PopulateValueList(t1.DefaultView, _Col_Name, _Col_Caption)
+                grdinfo.RootTable.Columns(_Col_Name).ValueList.PopulateValueList(ValueListTable.DefaultView, _Col_Name, _Col_Caption)
 
             Case _Select.TempTakafol
                 Dim t As New ClsTbTempTakafolData
                 For i11 As Integer = 0 To t.Columns.Count - 1
-                    Dim r As DataRow = t1.NewRow
+                    Dim r As DataRow = ValueListTable.NewRow
                     r(_Col_Caption) = ClsTbTempTakafolData._GetStringName(t.Columns(i11).ColumnName)
                     r(_Col_Name) = ClsTbTempTakafolData._AddColumns(t.Columns(i11).ColumnName)
 
                     If Not IsNothing(r(_Col_Name)) And Not IsDBNull(r(_Col_Name)) And _
                         Not IsNothing(r(_Col_Caption)) And Not IsDBNull(r(_Col_Caption)) _
-                    Then t1.Rows.Add(r)
+                    Then ValueListTable.Rows.Add(r)
                 Next
 
-                grdinfo.RootTable.Columns(_Col_Name).ValueList.PopulateValueList(t1.DefaultView, _Col_Name, _Col_Caption)
+                grdinfo.RootTable.Columns(_Col_Name).ValueList.PopulateValueList(ValueListTable.DefaultView, _Col_Name, _Col_Caption)
         End Select
 
     End Sub
