@@ -143,22 +143,22 @@ Partial Public Class FrmInsertHokm580
     End Sub
 
     Function _Cal_FogholadeModiriat() As Integer
-        Dim Va As Integer
-        Va = IIf(GrpForm580.Enabled, NumEmtiazFogholadeModiriat.Value, NumEmtiazFogholadeModiriat_Hokm.Value)
+        Dim _EmtiazModiriat As Integer
+        _EmtiazModiriat = IIf(GrpForm580.Enabled, NumEmtiazFogholadeModiriat.Value, NumEmtiazFogholadeModiriat_Hokm.Value)
         If GrpForm580.Enabled And Not _Form_State = ClsGlobal._state._None And ClsGlobal._Form580_FogholadeModiriat_Defined And _Form_Loaded And Not _Form_Closed _
             And ClsGlobal.Validate_Date(TxtDtStart.Text, "", ClsGlobal._TypeHokm_Bazneshastehi580._Shaghel) = ClsGlobal.ValidationResult.Valid Then
             ' The post's hardship and management scores, each stored under its own kind.
             For Each _Score As KeyValuePair(Of ClsGlobal._Type_Paramrter_Score_Hokm, NumericUpDown) In New Dictionary(Of ClsGlobal._Type_Paramrter_Score_Hokm, NumericUpDown) From {
                 {ClsGlobal._Type_Paramrter_Score_Hokm._FogholadeSakhtikar, NumEmtiazFogholadeSakhtiKar}, {ClsGlobal._Type_Paramrter_Score_Hokm._FogholadeModiriat, NumEmtiazFogholadeModiriat}}
-                Dim In_ As ClsTBSakhtiKarPostView.InfoTable = New ClsTBSakhtiKarPostView.InfoTable
-                In_._NamePost = ClsGlobal._FixFarsi_Hokm(CmbNamePost.Text)
-                In_._Type_TbSakhtiKarPost = _Score.Key
+                Dim _InfoSakhtiKarPost As ClsTBSakhtiKarPostView.InfoTable = New ClsTBSakhtiKarPostView.InfoTable
+                _InfoSakhtiKarPost._NamePost = ClsGlobal._FixFarsi_Hokm(CmbNamePost.Text)
+                _InfoSakhtiKarPost._Type_TbSakhtiKarPost = _Score.Key
                 ' The date key is packed as FrmInsertSakhtiKarPost stores it: year*10000 + month*100 +
                 ' day. For example, 1400/06/31 gives 14000631.
-                In_._DateStart = CDbl(TxtDtStart.Text.Substring(0, 4)) * 10000 + (CDbl(TxtDtStart.Text.Substring(5, 2)) * 100 + (CDbl(TxtDtStart.Text.Substring(8, 2))))
-                Dim CAC As ClsTBSakhtiKarPostAccess = New ClsTBSakhtiKarPostAccess
+                _InfoSakhtiKarPost._DateStart = CDbl(TxtDtStart.Text.Substring(0, 4)) * 10000 + (CDbl(TxtDtStart.Text.Substring(5, 2)) * 100 + (CDbl(TxtDtStart.Text.Substring(8, 2))))
+                Dim _AccessSakhtiKarPost As ClsTBSakhtiKarPostAccess = New ClsTBSakhtiKarPostAccess
                 Dim dt As ClsTBSakhtiKarPostView
-                dt = CAC._SearchView(In_, ClsGlobal._TypeDataBase.None, "")
+                dt = _AccessSakhtiKarPost._SearchView(_InfoSakhtiKarPost, ClsGlobal._TypeDataBase.None, "")
                 ' Only exactly one matching row can trigger the prompt. No rows or several rows leave
                 ' the score unchanged.
                 If dt.Rows.Count() = 1 Then
@@ -174,7 +174,7 @@ Partial Public Class FrmInsertHokm580
                 End If
             Next
         End If
-        Return Va
+        Return _EmtiazModiriat
     End Function
 #End Region
 
