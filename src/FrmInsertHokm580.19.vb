@@ -41,8 +41,8 @@ Partial Public Class FrmInsertHokm580
         ' Validation and the decree-side resets read from these.
         Dim _Row As DataRow = _Fill_Var_Row(_Code_Employee, _Var_Row)
         'Its form setting.
-        Dim _Is_V1 As Boolean = GrpForm580.Enabled
-        Dim _Is_V2 As Boolean = GrpHokm.Enabled
+        Dim _Is_Form580 As Boolean = GrpForm580.Enabled
+        Dim _Is_Hokm As Boolean = GrpHokm.Enabled
         Dim _Var_Row_For_Check_DatesInfo As ClsHokm.InfoTable = _Var_Row
         Dim _Err_Provider As System.Windows.Forms.ErrorProvider = Nothing
         Dim _Mablagh_Daryafti_Hokm As Double = 1
@@ -51,7 +51,7 @@ Partial Public Class FrmInsertHokm580
         ' Everything below, including closing with OK, happens only when validation returns True.
         ' On False the dialog stays open for correction.
         If _Validation_Hokm(_Tbl_Check, _Index_Selected, _Dt_Ejra, _Row,
-                            _Is_V1, _Is_V2, _Var_Row_For_Check_DatesInfo, _Err_Provider, _
+                            _Is_Form580, _Is_Hokm, _Var_Row_For_Check_DatesInfo, _Err_Provider, _
                             _Mablagh_Daryafti_Hokm, _Mablagh_Daryafti_amd_JobName) = True Then
 
 

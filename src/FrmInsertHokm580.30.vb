@@ -169,11 +169,11 @@ Partial Public Class FrmInsertHokm580
     ''' (Show above 1000), a decree type and, for a paid decree, a job amount. Each fault is marked
     ''' on its control through _Err_Provider (created here when Nothing) and listed together.
     ''' _Tbl_Check receives the faults (Field, Msg); the two amounts return the decree total and
-    ''' the job amount. _Is_V1 / _Is_V2 tell whether the form-side and decree-side groups are in
-    ''' use; _Index_Selected and _Var_Row_For_Check_DatesInfo are kept for the callers.
+    ''' the job amount. _Is_Form580 / _Is_Hokm tell whether the form-side and decree-side groups are
+    ''' in use; _Index_Selected and _Var_Row_For_Check_DatesInfo are kept for the callers.
     ''' </summary>
     Public Function _Validation_Hokm(ByRef _Tbl_Check As DataTable, ByVal _Index_Selected As Integer, ByVal _Dt_Ejra As String, ByVal _Row As DataRow,
-                                     ByVal _Is_V1 As Boolean, ByVal _Is_V2 As Boolean, ByVal _Var_Row_For_Check_DatesInfo As ClsHokm.InfoTable,
+                                     ByVal _Is_Form580 As Boolean, ByVal _Is_Hokm As Boolean, ByVal _Var_Row_For_Check_DatesInfo As ClsHokm.InfoTable,
                                      ByRef _Err_Provider As System.Windows.Forms.ErrorProvider,
                                      ByRef _Mablagh_Daryafti_Hokm As Double, ByRef _Mablagh_Daryafti_amd_JobName As Double) As Boolean
         If IsNothing(_Err_Provider) Then _Err_Provider = New System.Windows.Forms.ErrorProvider
@@ -203,9 +203,9 @@ Partial Public Class FrmInsertHokm580
         End If
         If cmbTypeHokm.SelectedIndex = -1 Then _Add(cmbTypeHokm, "نوع حكم را انتخاب كنید")
         _Mablagh_Daryafti_Hokm = _Nz(_Row, "MSum")
-        _Mablagh_Daryafti_amd_JobName = IIf(_Is_V2, _Nz(_Row, "Shoghl_Hokm"), _Nz(_Row, "Shoghl"))
-        If (_Is_V1 Or _Is_V2) And Not _Is_NoPay(_Row) And _Nz(_Row, "Type") <> _TypeHokm_Bazneshastehi580._AzKarOftadegi And _Mablagh_Daryafti_amd_JobName = 0 Then
-            _Add(IIf(_Is_V2, NumShoghl_Hokm, NumShoghl), "مبلغ شغل صفر است")
+        _Mablagh_Daryafti_amd_JobName = IIf(_Is_Hokm, _Nz(_Row, "Shoghl_Hokm"), _Nz(_Row, "Shoghl"))
+        If (_Is_Form580 Or _Is_Hokm) And Not _Is_NoPay(_Row) And _Nz(_Row, "Type") <> _TypeHokm_Bazneshastehi580._AzKarOftadegi And _Mablagh_Daryafti_amd_JobName = 0 Then
+            _Add(IIf(_Is_Hokm, NumShoghl_Hokm, NumShoghl), "مبلغ شغل صفر است")
         End If
 
         If _Tbl_Check.Rows.Count <> 0 Then
