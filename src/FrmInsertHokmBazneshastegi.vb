@@ -12,8 +12,7 @@ Public Class FrmInsertHokmBazneshastegi
     Public info As New ClsHokm.InfoTable
     Public Function _Validation() As Boolean
         Dim i As Integer = 0
-        Dim bln As Boolean = True
-        Return bln
+        Return True
     End Function
     ''' <summary>
     ''' Load does not call this. It must run after InitializeComponent so that both layout columns
