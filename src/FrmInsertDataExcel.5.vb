@@ -309,12 +309,12 @@ Partial Public Class FrmInsertDataExcel
                     ' Validation_File runs.
                     _FindSheets(_Sheets)
                     If _Sheets.Count > 1 Then
-                        Dim a As New FrmSelectSheet
+                        Dim _FrmSelectSheet As New FrmSelectSheet
                         For y As Integer = 0 To _Sheets.Count - 1
-                            a.CmbSelect.Items.Add(_Sheets.Item(y))
+                            _FrmSelectSheet.CmbSelect.Items.Add(_Sheets.Item(y))
                         Next
-                        If a.ShowDialog = Windows.Forms.DialogResult.OK Then
-                            _ActiveSheet = a.CmbSelect.Text
+                        If _FrmSelectSheet.ShowDialog = Windows.Forms.DialogResult.OK Then
+                            _ActiveSheet = _FrmSelectSheet.CmbSelect.Text
                         Else
                             Bool = False
                         End If

@@ -83,14 +83,14 @@ Partial Public Class FrmInsertDataExcel
     End Sub
 
     Private Sub BtnSelect_Click(ByVal sender As Object, ByVal e As EventArgs) Handles BtnSelect.Click
-        Dim O As New OpenFileDialog
-        O.Multiselect = False
+        Dim _OpenFile As New OpenFileDialog
+        _OpenFile.Multiselect = False
         ' The filter order decides the index of each entry. Every pattern here is either .txt or
         ' one of the Excel or .csv extensions.
-        O.Filter = "Text File|*.Txt|Excel Files|*.xlsx;*.xls;*.csv|All Accept Files|*.Txt;*.xlsx;*.xls;*.csv"
+        _OpenFile.Filter = "Text File|*.Txt|Excel Files|*.xlsx;*.xls;*.csv|All Accept Files|*.Txt;*.xlsx;*.xls;*.csv"
 
-        If O.ShowDialog = Windows.Forms.DialogResult.OK Then
-            TxtFile.Text = O.FileName
+        If _OpenFile.ShowDialog = Windows.Forms.DialogResult.OK Then
+            TxtFile.Text = _OpenFile.FileName
 
             ' Split always returns at least one element, so the last element is the text after the
             ' final dot, or the whole path when there is no dot. "D:\in\a.TXT" gives "TXT", which
