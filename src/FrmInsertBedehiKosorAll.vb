@@ -132,9 +132,7 @@ Public Class FrmInsertBedehiKosorAll
 
         Dim objClsTbHokms As New ClsTbHokmsAccess
 
-        Dim _DT As DataTable = objClsTbHokms._Search_ClsTbHokms_For_BedehiKosor(_Seaech_For_Hokm, ClsGlobal._TypeDataBase.None, "", Nothing)
-
-        Grdinfo_Hokm.DataSource = _DT
+        Grdinfo_Hokm.DataSource = objClsTbHokms._Search_ClsTbHokms_For_BedehiKosor(_Seaech_For_Hokm, ClsGlobal._TypeDataBase.None, "", Nothing)
     End Sub
     Private Sub BtnOk_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnOk.Click
         ' The dialog closes with OK only after validation passes. Otherwise the error marks stay

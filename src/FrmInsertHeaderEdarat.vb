@@ -38,16 +38,14 @@ Public Class FrmInsertHeaderEdarat
         Dim InfoTableMaghta As New ClsTbMaghtaData.InfoTable
         Dim CMaghtaAccess As New ClsTbMaghtaAccess
 
-        Dim C1MQuery As ClsTbMaghtaData = CMaghtaAccess._Search(InfoTableMaghta)
-        CmbMaghta.DataSource = C1MQuery
+        CmbMaghta.DataSource = CMaghtaAccess._Search(InfoTableMaghta)
         CmbMaghta.DisplayMember = "NameMaghta"
         CmbMaghta.ValueMember = "ID_TbMaghta"
 
         Dim InfoTableMantaghe As New ClsTbMantagheData.InfoTable
         Dim CMantagheAccess As New ClsTbMantagheAccess
 
-        Dim C2MQuery As ClsTbMantagheData = CMantagheAccess._Search(InfoTableMantaghe, ClsGlobal._TypeDataBase.None, "")
-        CmbMantaghe.DataSource = C2MQuery
+        CmbMantaghe.DataSource = CMantagheAccess._Search(InfoTableMantaghe, ClsGlobal._TypeDataBase.None, "")
         CmbMantaghe.DisplayMember = "CodeMantaghe"
         CmbMantaghe.ValueMember = "ID_TbMantaghe"
     End Sub
