@@ -442,22 +442,22 @@ Partial Public Class FrmInsertHokm580
                         ' re-applied at the new one. For example, 1,000,000 / 400 / 2500 = 1, then
                         ' 1 × 2750 × 420 = 1,155,000. The inner CLng rounds the unit value to a
                         ' whole number first. A zero previous score gives 0.
-                        NumAeleMandi.Value = CLng(CLng(IIf(emtiaz_ghbl_Aelemandi = 0, 0, dv(0)("Aelemandi") / emtiaz_ghbl_Aelemandi) / ClsGlobal.Calc_Zarib(dv(0)("Dtstart").ToString.Substring(0, 4), 0)) * ClsGlobal.Calc_Zarib(TxtDtStart.Text.ToString.Substring(0, 4), 0) * Malik_Emtiaz_Aelemandi)
+                        NumAeleMandi.Value = CLng(CLng(IIf(emtiaz_ghbl_Aelemandi = 0, 0, dv(0)("Aelemandi") / emtiaz_ghbl_Aelemandi) / ClsGlobal.Calc_Zarib(dv(0)("Dtstart").ToString.Substring(0, 4), 0)) * ClsGlobal.Calc_Zarib(TxtDtStart.Text.Substring(0, 4), 0) * Malik_Emtiaz_Aelemandi)
                         ' The score shown is the new amount divided by the new year's coefficient.
-                        NumEmtiazAeleMandi.Value = Decimal.Divide(NumAeleMandi.Value, ClsGlobal.Calc_Zarib(TxtDtStart.Text.ToString.Substring(0, 4), 0))
+                        NumEmtiazAeleMandi.Value = Decimal.Divide(NumAeleMandi.Value, ClsGlobal.Calc_Zarib(TxtDtStart.Text.Substring(0, 4), 0))
                     End If
                     If Not IsDBNull(dv(0)("Aelemandi_Hokm")) Then ' Aelemandi_Hokm = (Aelemandi / emtiaz_Aelemandi / old zarib) * new zarib * Malik_Emtiaz_Aelemandi
-                        NumAeleMandi_Hokm.Value = CLng(CLng(IIf(emtiaz_ghbl_Aelemandi = 0, 0, dv(0)("Aelemandi") / emtiaz_ghbl_Aelemandi) / ClsGlobal.Calc_Zarib(dv(0)("Dtstart").ToString.Substring(0, 4), 0)) * ClsGlobal.Calc_Zarib(TxtDtStart.Text.ToString.Substring(0, 4), 0) * Malik_Emtiaz_Aelemandi)
-                        NumEmtiazAeleMandi_Hokm.Value = Decimal.Divide(NumAeleMandi_Hokm.Value, ClsGlobal.Calc_Zarib(TxtDtStart.Text.ToString.Substring(0, 4), 0))
+                        NumAeleMandi_Hokm.Value = CLng(CLng(IIf(emtiaz_ghbl_Aelemandi = 0, 0, dv(0)("Aelemandi") / emtiaz_ghbl_Aelemandi) / ClsGlobal.Calc_Zarib(dv(0)("Dtstart").ToString.Substring(0, 4), 0)) * ClsGlobal.Calc_Zarib(TxtDtStart.Text.Substring(0, 4), 0) * Malik_Emtiaz_Aelemandi)
+                        NumEmtiazAeleMandi_Hokm.Value = Decimal.Divide(NumAeleMandi_Hokm.Value, ClsGlobal.Calc_Zarib(TxtDtStart.Text.Substring(0, 4), 0))
                     End If
                     If Not IsDBNull(dv(0)("Olad")) Then ' Olad = (Olad / emtiaz_olad / old zarib) * new zarib * Malik_Emtiaz_Olad
                         ' Same rescaling as Aelemandi, using the Olad scores.
-                        NumOlad.Value = CLng(CLng(IIf(emtiaz_ghbl_olad = 0, 0, dv(0)("Olad") / emtiaz_ghbl_olad) / ClsGlobal.Calc_Zarib(dv(0)("Dtstart").ToString.Substring(0, 4), 0)) * ClsGlobal.Calc_Zarib(TxtDtStart.Text.ToString.Substring(0, 4), 0) * Malik_Emtiaz_Olad)
-                        NumEmtiazOlad.Value = Decimal.Divide(NumOlad.Value, ClsGlobal.Calc_Zarib(TxtDtStart.Text.ToString.Substring(0, 4), 0))
+                        NumOlad.Value = CLng(CLng(IIf(emtiaz_ghbl_olad = 0, 0, dv(0)("Olad") / emtiaz_ghbl_olad) / ClsGlobal.Calc_Zarib(dv(0)("Dtstart").ToString.Substring(0, 4), 0)) * ClsGlobal.Calc_Zarib(TxtDtStart.Text.Substring(0, 4), 0) * Malik_Emtiaz_Olad)
+                        NumEmtiazOlad.Value = Decimal.Divide(NumOlad.Value, ClsGlobal.Calc_Zarib(TxtDtStart.Text.Substring(0, 4), 0))
                     End If
                     If Not IsDBNull(dv(0)("Olad_Hokm")) Then ' Olad_Hokm = (Olad / emtiaz_olad / old zarib) * new zarib * Malik_Emtiaz_Olad
-                        NumOlad_Hokm.Value = CLng(CLng(IIf(emtiaz_ghbl_olad = 0, 0, dv(0)("Olad") / emtiaz_ghbl_olad) / ClsGlobal.Calc_Zarib(dv(0)("Dtstart").ToString.Substring(0, 4), 0)) * ClsGlobal.Calc_Zarib(TxtDtStart.Text.ToString.Substring(0, 4), 0) * Malik_Emtiaz_Olad)
-                        NumEmtiazOlad_Hokm.Value = Decimal.Divide(NumOlad_Hokm.Value, ClsGlobal.Calc_Zarib(TxtDtStart.Text.ToString.Substring(0, 4), 0))
+                        NumOlad_Hokm.Value = CLng(CLng(IIf(emtiaz_ghbl_olad = 0, 0, dv(0)("Olad") / emtiaz_ghbl_olad) / ClsGlobal.Calc_Zarib(dv(0)("Dtstart").ToString.Substring(0, 4), 0)) * ClsGlobal.Calc_Zarib(TxtDtStart.Text.Substring(0, 4), 0) * Malik_Emtiaz_Olad)
+                        NumEmtiazOlad_Hokm.Value = Decimal.Divide(NumOlad_Hokm.Value, ClsGlobal.Calc_Zarib(TxtDtStart.Text.Substring(0, 4), 0))
                     End If
                     If IsDBNull(dv(0)("Dtstart").ToString.Substring(0, 4)) = False Then
                         If CDbl(TxtDtStart.Text.Substring(0, 4)) = 1397 Then
