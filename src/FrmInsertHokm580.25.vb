@@ -202,19 +202,19 @@ Partial Public Class FrmInsertHokm580
                 ' scaling the stored amounts already carry, so it can be divided out again. Types
                 ' not listed keep 1 for both factors.
                 Select Case .info._Type
-                    Case 7
+                    Case ClsGlobal._TypeHokm_Bazneshastehi580._PanjahDarsad_Variz_No_Full
                         Zarib_KaheshNashiazAjraie_J_1_B_Alef_T_12_1400 = 0.5
                         Zarib_Hokm = 0.5
-                    Case 4
+                    Case ClsGlobal._TypeHokm_Bazneshastehi580._PanjahDarsad_Variz_Full
                         Zarib_KaheshNashiazAjraie_J_1_B_Alef_T_12_1400 = 1
                         Zarib_Hokm = 0.5
-                    Case 12
+                    Case ClsGlobal._TypeHokm_Bazneshastehi580._HaftadoPanjDarsad_Variz_Full
                         Zarib_KaheshNashiazAjraie_J_1_B_Alef_T_12_1400 = 1
                         Zarib_Hokm = 0.75
-                    Case 11
+                    Case ClsGlobal._TypeHokm_Bazneshastehi580._HaftadoPanjDarsad_Variz_No_Full
                         Zarib_KaheshNashiazAjraie_J_1_B_Alef_T_12_1400 = 0.75
                         Zarib_Hokm = 0.75
-                    Case 2, 3, 5
+                    Case ClsGlobal._TypeHokm_Bazneshastehi580._BedoneHoghogh_Variz_Full_None_View_Fi, ClsGlobal._TypeHokm_Bazneshastehi580._BedoneHoghogh_Variz_No, ClsGlobal._TypeHokm_Bazneshastehi580._Ghebat
                         Zarib_KaheshNashiazAjraie_J_1_B_Alef_T_12_1400 = 0
                         Zarib_Hokm = 0
                 End Select
@@ -352,7 +352,7 @@ Partial Public Class FrmInsertHokm580
                 ' becomes 1000, and then 500 again if the new factor is 0.5. A zero old factor
                 ' (types 2, 3, 5) is replaced by 1 to avoid dividing by zero. Type 9 keeps the
                 ' recalculated values unchanged.
-                If .info._Type <> 9 Then
+                If .info._Type <> ClsGlobal._TypeHokm_Bazneshastehi580._AzKarOftadegi Then
                     .NumKaheshNashiazAjraie_J_1_B_Alef_T_12_1400.Value = Math.Floor(.info._KaheshNashiazAjraie_J_1_B_Alef_T_12_1400 / IIf(Zarib_KaheshNashiazAjraie_J_1_B_Alef_T_12_1400 = 0, 1, Zarib_KaheshNashiazAjraie_J_1_B_Alef_T_12_1400)) * ._Zarib_For_Calc_Hoghogh_Form580
                     .NumTafavotTatbigh.Value = Math.Floor(.info._TafavotTatbigh / IIf(Zarib_KaheshNashiazAjraie_J_1_B_Alef_T_12_1400 = 0, 1, Zarib_KaheshNashiazAjraie_J_1_B_Alef_T_12_1400)) * ._Zarib_For_Calc_Hoghogh_Form580
                     .NumIsargari51.Value = Math.Floor(.info._FogholadeIsargari51 / IIf(Zarib_KaheshNashiazAjraie_J_1_B_Alef_T_12_1400 = 0, 1, Zarib_KaheshNashiazAjraie_J_1_B_Alef_T_12_1400)) * ._Zarib_For_Calc_Hoghogh_Form580
@@ -380,7 +380,7 @@ Partial Public Class FrmInsertHokm580
                 ' The snapshot scores are written back over whatever _Calc_All left in the score
                 ' fields, so a type change does not alter the entered scores. Type 8 skips this
                 ' and keeps the recalculated scores.
-                If Not .info._Type = 8 Then
+                If Not .info._Type = ClsGlobal._TypeHokm_Bazneshastehi580._band_j_made_9_takalofat Then
                     .NumEmtiazShaghel_Hokm.Value = .info._Score_Shaghel_Hokm
                     .NumEmtiazFogholadeModiriat_Hokm.Value = .info._Score_FogholadeModiriat_Hokm
                     .NumEmtiazFogholAdeShoghl_Hokm.Value = .info._Score_FogholadeShoghl_Hokm
