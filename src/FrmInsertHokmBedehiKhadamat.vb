@@ -14,35 +14,35 @@ Public Class FrmInsertHokmBedehiKhadamat
     Public Sub _intialize()
 
         '======================Madrak=======================
-        Dim Objm As New ClsDomain(_Enum._Madrak_View, False)
+        Dim ObjMadrak As New ClsDomain(_Enum._Madrak_View, False)
         CmbMadrak.ValueMember = "Id_Domain"
         CmbMadrak.DisplayMember = "Name_Domain"
-        CmbMadrak.DataSource = Objm
+        CmbMadrak.DataSource = ObjMadrak
         '=======================Post=======================
-        Dim ObjV As New ClsDomain(_Enum._Post, False)
+        Dim ObjPost As New ClsDomain(_Enum._Post, False)
         CmbPost.ValueMember = "Id_Domain"
         CmbPost.DisplayMember = "Name_Domain"
-        CmbPost.DataSource = ObjV
+        CmbPost.DataSource = ObjPost
         '=====================Rasteh=================
-        Dim Objch As New ClsDomain(_Enum._Rasteh, False)
+        Dim ObjRasteh As New ClsDomain(_Enum._Rasteh, False)
         CmbRasteh.ValueMember = "Id_Domain"
         CmbRasteh.DisplayMember = "Name_Domain"
-        CmbRasteh.DataSource = Objch
+        CmbRasteh.DataSource = ObjRasteh
         '====================Reshteh Shoghli===============
-        Dim ObjN As New ClsDomain(_Enum._ReshtehShoghli, False)
+        Dim ObjReshtehShoghli As New ClsDomain(_Enum._ReshtehShoghli, False)
         CmbReshtehShoghli.ValueMember = "Id_Domain"
         CmbReshtehShoghli.DisplayMember = "Name_Domain"
-        CmbReshtehShoghli.DataSource = ObjN
+        CmbReshtehShoghli.DataSource = ObjReshtehShoghli
         '=====================Rotbe Shoghli=============
-        Dim ObjR As New ClsDomain(_Enum._Rotbe, False)
+        Dim ObjRotbe As New ClsDomain(_Enum._Rotbe, False)
         CmbRotbe.ValueMember = "Id_Domain"
         CmbRotbe.DisplayMember = "Name_Domain"
-        CmbRotbe.DataSource = ObjR
+        CmbRotbe.DataSource = ObjRotbe
         '=====================Maghta=============
-        Dim ObjRH As New ClsDomain(_Enum._Maghta, False)
+        Dim ObjMaghta As New ClsDomain(_Enum._Maghta, False)
         CmbMaghta.ValueMember = "Id_Domain"
         CmbMaghta.DisplayMember = "Name_Domain"
-        CmbMaghta.DataSource = ObjRH
+        CmbMaghta.DataSource = ObjMaghta
         '====================Grd Info=============
         Dim DVItem As New DataView
         DVItem.Table = New ClsDomain(_Enum._Item_CodePardakht_MashmolKosor, False)
