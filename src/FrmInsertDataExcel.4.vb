@@ -274,7 +274,7 @@ Partial Public Class FrmInsertDataExcel
 
                 'list sheet in xlsx   
             ElseIf _FileNames.Split(New [Char]() {"."c})(_FileNames.Split(New [Char]() {"."c}).Length - 1).Trim.ToLower = "xlsx" Then
-                Dim ChekT As Boolean = False
+                Dim SheetFound As Boolean = False
                 ' Strips the extension and its dot, e.g. "C:\data\staff.xlsx" becomes
                 ' "C:\data\staff".
                 Dim _TablName As String = _FileNames.Remove(_FileNames.Length - (_FileNames.Split(New [Char]() {"."c})(_FileNames.Split(New [Char]() {"."c}).Length - 1).Length) - 1, _FileNames.Split(New [Char]() {"."c})(_FileNames.Split(New [Char]() {"."c}).Length - 1).Length + 1)
@@ -297,7 +297,7 @@ Partial Public Class FrmInsertDataExcel
                         _LstSheet.Add(_TablName)
                         Cnn.Close()
 
-                        ChekT = True
+                        SheetFound = True
                     Catch ex As Exception
                         If ex.Message.Contains("because it is being used by another process.") Then
                             MsgBox("فایل انتخاب شده توسط نرم افزار دیگری در حال استفاده می باشد . ابتدا نرم افزار ای که فایل در آن در حال استفاده می باشد را بسته و دوباره امتحان نمایید", MsgBoxStyle.Critical, "")
@@ -306,7 +306,7 @@ Partial Public Class FrmInsertDataExcel
                 End If
 
                 ' Runs when the file-named sheet was not found or the probe failed.
-                If ChekT = False Then
+                If SheetFound = False Then
                     Try
 
                         Dim Ds As New DataSet
@@ -318,7 +318,7 @@ Partial Public Class FrmInsertDataExcel
                         ' Records the literal name Sheet1, whatever _ActiveSheet held for the
                         ' query above.
                         _LstSheet.Add("Sheet1")
-                        ChekT = True
+                        SheetFound = True
                         Cnn.Close()
                     Catch ex As Exception
                         If ex.Message.Contains("because it is being used by another process.") Then
