@@ -20,15 +20,15 @@ Partial Class FrmInsertPrsJanus
     ''' value is read on OK.
     ''' </summary>
     Public Sub _intialiaze()
-        Dim _ds As New ClsDomain(ClsGlobal._Enum._Madrak_View, False)
+        Dim _ds_Madrak As New ClsDomain(ClsGlobal._Enum._Madrak_View, False)
 
-        cmbMadrak.DataSource = _ds
+        cmbMadrak.DataSource = _ds_Madrak
         cmbMadrak.ValueMember = "Id_Domain"
         cmbMadrak.DisplayMember = "Name_Domain"
         '............................................................................
-        Dim _ds1 As New ClsDomain(ClsGlobal._Enum._Jensiat, False)
+        Dim _ds_Jensiat As New ClsDomain(ClsGlobal._Enum._Jensiat, False)
 
-        CmbJensiat.DataSource = _ds1
+        CmbJensiat.DataSource = _ds_Jensiat
 
         CmbJensiat.ValueMember = "Id_Domain"
         CmbJensiat.DisplayMember = "Name_Domain"
