@@ -220,8 +220,8 @@ Partial Public Class FrmInsertHokm580
                 End Select
 
                 ' Falls back to _Shaghel when there is no usable type value.
-                Dim C = IIf(cmbTypeHokm.SelectedIndex = -1, ClsGlobal._TypeHokm_Bazneshastehi580._Shaghel, IIf(Not IsDBNull(cmbTypeHokm.SelectedValue) And Not IsNothing(cmbTypeHokm.SelectedValue), cmbTypeHokm.SelectedValue, ClsGlobal._TypeHokm_Bazneshastehi580._Shaghel))
-                If C = ClsGlobal._TypeHokm_Bazneshastehi580._PanjahDarsad_Variz_No_Full Then    '0.5
+                Dim _Selected_TypeHokm = IIf(cmbTypeHokm.SelectedIndex = -1, ClsGlobal._TypeHokm_Bazneshastehi580._Shaghel, IIf(Not IsDBNull(cmbTypeHokm.SelectedValue) And Not IsNothing(cmbTypeHokm.SelectedValue), cmbTypeHokm.SelectedValue, ClsGlobal._TypeHokm_Bazneshastehi580._Shaghel))
+                If _Selected_TypeHokm = ClsGlobal._TypeHokm_Bazneshastehi580._PanjahDarsad_Variz_No_Full Then    '0.5
                     ' Half-pay type: amounts are calculated at factor 0.5 and the percent is reset
                     ' to 100.
                     ._Zarib_For_Calc_Hoghogh_Form580 = 0.5
@@ -229,13 +229,13 @@ Partial Public Class FrmInsertHokm580
                     ._Calc_Item = True
                     ._Calc_All()
                     .info._Type = Me.cmbTypeHokm.SelectedValue
-                ElseIf C = ClsGlobal._TypeHokm_Bazneshastehi580._PanjahDarsad_Variz_Full Then
+                ElseIf _Selected_TypeHokm = ClsGlobal._TypeHokm_Bazneshastehi580._PanjahDarsad_Variz_Full Then
                     ._Zarib_For_Calc_Hoghogh_Form580 = 1
                     .NumDarsadZarib.Value = 100
                     ._Calc_Item = True
                     ._Calc_All()
                     .info._Type = Me.cmbTypeHokm.SelectedValue
-                ElseIf C = ClsGlobal._TypeHokm_Bazneshastehi580._BedoneHoghogh_Variz_No OrElse C = ClsGlobal._TypeHokm_Bazneshastehi580._Ghebat OrElse C = ClsGlobal._TypeHokm_Bazneshastehi580._BedoneHoghogh_Variz_Full_None_View_Fi Then
+                ElseIf _Selected_TypeHokm = ClsGlobal._TypeHokm_Bazneshastehi580._BedoneHoghogh_Variz_No OrElse _Selected_TypeHokm = ClsGlobal._TypeHokm_Bazneshastehi580._Ghebat OrElse _Selected_TypeHokm = ClsGlobal._TypeHokm_Bazneshastehi580._BedoneHoghogh_Variz_Full_None_View_Fi Then
                     ._Zarib_For_Calc_Hoghogh_Form580 = 0
                     .NumDarsadZarib.Value = 100
                     .NumShaghel.Value = 0
@@ -308,7 +308,7 @@ Partial Public Class FrmInsertHokm580
                     End If
                     .info._Type = Me.cmbTypeHokm.SelectedValue
 
-                ElseIf C = ClsGlobal._TypeHokm_Bazneshastehi580._Sayer_Nahadha_GhavaninPardakht_MKK OrElse C = ClsGlobal._TypeHokm_Bazneshastehi580._band_j_made_9_takalofat OrElse C = ClsGlobal._TypeHokm_Bazneshastehi580._ModifyScoreHaghShoghl Then
+                ElseIf _Selected_TypeHokm = ClsGlobal._TypeHokm_Bazneshastehi580._Sayer_Nahadha_GhavaninPardakht_MKK OrElse _Selected_TypeHokm = ClsGlobal._TypeHokm_Bazneshastehi580._band_j_made_9_takalofat OrElse _Selected_TypeHokm = ClsGlobal._TypeHokm_Bazneshastehi580._ModifyScoreHaghShoghl Then
                     ._Zarib_For_Calc_Hoghogh_Form580 = 1
                     ' For these three types the percent becomes editable and keeps its current
                     ' value instead of being reset to 100.
@@ -317,7 +317,7 @@ Partial Public Class FrmInsertHokm580
                     ._Calc_Item = True
                     ._Calc_All()
                     .info._Type = Me.cmbTypeHokm.SelectedValue
-                ElseIf C = ClsGlobal._TypeHokm_Bazneshastehi580._Maghamat Then
+                ElseIf _Selected_TypeHokm = ClsGlobal._TypeHokm_Bazneshastehi580._Maghamat Then
                     ._Zarib_For_Calc_Hoghogh_Form580 = 1
                     .NumDarsadZarib.Value = 100
                     ' Only _Maghamat enables the post selectors, which were disabled at the top of
@@ -327,13 +327,13 @@ Partial Public Class FrmInsertHokm580
                     ._Calc_Item = True
                     ._Calc_All()
                     .info._Type = Me.cmbTypeHokm.SelectedValue
-                ElseIf C = ClsGlobal._TypeHokm_Bazneshastehi580._AzKarOftadegi Then
+                ElseIf _Selected_TypeHokm = ClsGlobal._TypeHokm_Bazneshastehi580._AzKarOftadegi Then
                     ._Zarib_For_Calc_Hoghogh_Form580 = 1
                     .NumDarsadZarib.Value = 100
                     ._Calc_Item = True
                     ._Calc_All()
                     .info._Type = Me.cmbTypeHokm.SelectedValue
-                ElseIf C = ClsGlobal._TypeHokm_Bazneshastehi580._AmadehBekhedmat Then
+                ElseIf _Selected_TypeHokm = ClsGlobal._TypeHokm_Bazneshastehi580._AmadehBekhedmat Then
                     ._Zarib_For_Calc_Hoghogh_Form580 = 1
                     .NumDarsadZarib.Value = 100
                     ._Calc_Item = True
