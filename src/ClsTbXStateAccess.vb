@@ -76,68 +76,68 @@ Public Class ClsTbXStateAccess
     End Function
 
     Public Function _Insert(ByVal InfoClsTbXStateData As ClsTbXStateData.InfoTable, Optional ByVal _Var_TypeDataBase As ClsGlobal._TypeDataBase = ClsGlobal._TypeDataBase.None, Optional ByVal _StrPath As String = "") As Long
-        Dim Sgh As Boolean = False
-        Const Sqll As String = " , "
+        Dim HasField As Boolean = False
+        Const Comma As String = " , "
         Try
             Dim ObjDb As New ClsDataBase
-            Dim Str1 As String = String.Empty
-            Dim Str2 As String = String.Empty
+            Dim StrField As String = String.Empty
+            Dim StrValue As String = String.Empty
             With InfoClsTbXStateData
                 If _Var_TypeDataBase = ClsGlobal._TypeDataBase.None And (ClsGlobal._Current_DataBase = ClsGlobal._TypeDataBase.Network Or ClsGlobal._Current_DataBase = ClsGlobal._TypeDataBase.Local_SqlExperss) Then
                     If ._Code_TbXState <> -1 Then
                         ' Both lists get their separator together, so columns and values stay in
                         ' the same order. For example, code and text set gives "Col2104 , Col2105"
                         ' and "@Code_TbXState , @Text_TbXState".
-                        If Sgh Then : Str1 &= Sqll : Str2 &= Sqll : End If
-                        Sgh = True
-                        Str1 &= "Col2104"
-                        Str2 &= ClsGlobal._GetString_EncryptByPassPhrase("Code_TbXState", "Code_TbXState", ClsGlobal._TypeItem._Insert_Value)
+                        If HasField Then : StrField &= Comma : StrValue &= Comma : End If
+                        HasField = True
+                        StrField &= "Col2104"
+                        StrValue &= ClsGlobal._GetString_EncryptByPassPhrase("Code_TbXState", "Code_TbXState", ClsGlobal._TypeItem._Insert_Value)
                         ObjDb._lstParameterName.Add("@Code_TbXState") : ObjDb._lstParameterValue.Add(._Code_TbXState)
                     End If
                     If ._Text_TbXState <> String.Empty Then
-                        If Sgh Then : Str1 &= Sqll : Str2 &= Sqll : End If
-                        Sgh = True
-                        Str1 &= "Col2105"
-                        Str2 &= ClsGlobal._GetString_EncryptByPassPhrase("Text_TbXState", "Text_TbXState", ClsGlobal._TypeItem._Insert_Value)
+                        If HasField Then : StrField &= Comma : StrValue &= Comma : End If
+                        HasField = True
+                        StrField &= "Col2105"
+                        StrValue &= ClsGlobal._GetString_EncryptByPassPhrase("Text_TbXState", "Text_TbXState", ClsGlobal._TypeItem._Insert_Value)
                         ObjDb._lstParameterName.Add("@Text_TbXState") : ObjDb._lstParameterValue.Add(ClsGlobal._FixFarsi_Hokm(._Text_TbXState))
                     End If
                     If ._Index_TbXState <> String.Empty Then
-                        If Sgh Then : Str1 &= Sqll : Str2 &= Sqll : End If
-                        Sgh = True
-                        Str1 &= "Col2106"
-                        Str2 &= ClsGlobal._GetString_EncryptByPassPhrase("Index_TbXState", "Index_TbXState", ClsGlobal._TypeItem._Insert_Value)
+                        If HasField Then : StrField &= Comma : StrValue &= Comma : End If
+                        HasField = True
+                        StrField &= "Col2106"
+                        StrValue &= ClsGlobal._GetString_EncryptByPassPhrase("Index_TbXState", "Index_TbXState", ClsGlobal._TypeItem._Insert_Value)
                         ObjDb._lstParameterName.Add("@Index_TbXState") : ObjDb._lstParameterValue.Add(ClsGlobal._FixFarsi_Hokm(._Index_TbXState))
                     End If
                 Else
                     If ._Code_TbXState <> -1 Then
-                        If Sgh Then : Str1 &= Sqll : Str2 &= Sqll : End If
-                        Sgh = True
-                        Str1 &= "Col2104"
-                        Str2 &= "@Code_TbXState"
+                        If HasField Then : StrField &= Comma : StrValue &= Comma : End If
+                        HasField = True
+                        StrField &= "Col2104"
+                        StrValue &= "@Code_TbXState"
                         ObjDb._lstParameterName.Add("@Code_TbXState") : ObjDb._lstParameterValue.Add(._Code_TbXState)
                     End If
                     If ._Text_TbXState <> String.Empty Then
-                        If Sgh Then : Str1 &= Sqll : Str2 &= Sqll : End If
-                        Sgh = True
-                        Str1 &= "Col2105"
-                        Str2 &= "@Text_TbXState"
+                        If HasField Then : StrField &= Comma : StrValue &= Comma : End If
+                        HasField = True
+                        StrField &= "Col2105"
+                        StrValue &= "@Text_TbXState"
                         ObjDb._lstParameterName.Add("@Text_TbXState") : ObjDb._lstParameterValue.Add(ClsGlobal._FixFarsi_Hokm(._Text_TbXState))
                     End If
                     If ._Index_TbXState <> String.Empty Then
-                        If Sgh Then : Str1 &= Sqll : Str2 &= Sqll : End If
-                        Sgh = True
-                        Str1 &= "Col2106"
-                        Str2 &= "@Index_TbXState"
+                        If HasField Then : StrField &= Comma : StrValue &= Comma : End If
+                        HasField = True
+                        StrField &= "Col2106"
+                        StrValue &= "@Index_TbXState"
                         ObjDb._lstParameterName.Add("@Index_TbXState") : ObjDb._lstParameterValue.Add(ClsGlobal._FixFarsi_Hokm(._Index_TbXState))
                     End If
                 End If
             End With
             ' Nothing is sent to the database when no field was set. -1 is also what a failed
             ' insert returns, so callers cannot tell the two cases apart.
-            If Str1.Trim = String.Empty Or Str2.Trim = String.Empty Then Return -1
+            If StrField.Trim = String.Empty Or StrValue.Trim = String.Empty Then Return -1
             Dim Str As String = String.Empty
             Str &= " Insert into Tb110"
-            Str &= " ( " & Str1 & " ) values ( " & Str2 & " )"
+            Str &= " ( " & StrField & " ) values ( " & StrValue & " )"
             ObjDb._StrSql = Str
             Return ObjDb._InsertData(_Var_TypeDataBase, IIf(_Var_TypeDataBase = ClsGlobal._TypeDataBase.None, "", _StrPath), False)
         Catch ex As Exception
@@ -148,66 +148,66 @@ Public Class ClsTbXStateAccess
     End Function
 
     Public Function _Update(ByVal InfoClsTbXStateData As ClsTbXStateData.InfoTable, Optional ByVal _Var_TypeDataBase As ClsGlobal._TypeDataBase = ClsGlobal._TypeDataBase.None, Optional ByVal _StrPath As String = "") As Boolean
-        Const sqll As String = " , "
+        Const Comma As String = " , "
         Try
             Dim Str As String = String.Empty
-            Dim Sgh As Boolean = False
+            Dim HasField As Boolean = False
             Dim ObjDb As New ClsDataBase
             Str &= " Update Tb110 " & "Set "
             With InfoClsTbXStateData
                 If _Var_TypeDataBase = ClsGlobal._TypeDataBase.None And (ClsGlobal._Current_DataBase = ClsGlobal._TypeDataBase.Network Or ClsGlobal._Current_DataBase = ClsGlobal._TypeDataBase.Local_SqlExperss) Then
                     If ._Code_TbXState <> -1 Then
-                        If Sgh = True Then
-                            Str &= sqll
+                        If HasField = True Then
+                            Str &= Comma
                         End If
-                        Sgh = True
+                        HasField = True
                         Str &= ClsGlobal._GetString_EncryptByPassPhrase("Col2104", "Code_TbXState", ClsGlobal._TypeItem._Update_Value)
                         ObjDb._lstParameterName.Add("@Code_TbXState") : ObjDb._lstParameterValue.Add(._Code_TbXState)
                     End If
                     If ._Text_TbXState <> String.Empty Then
-                        If Sgh = True Then
-                            Str &= sqll
+                        If HasField = True Then
+                            Str &= Comma
                         End If
-                        Sgh = True
+                        HasField = True
                         Str &= ClsGlobal._GetString_EncryptByPassPhrase("Col2105", "Text_TbXState", ClsGlobal._TypeItem._Update_Value)
                         ObjDb._lstParameterName.Add("@Text_TbXState") : ObjDb._lstParameterValue.Add(ClsGlobal._FixFarsi_Hokm(._Text_TbXState))
                     End If
                     If ._Index_TbXState <> String.Empty Then
-                        If Sgh = True Then
-                            Str &= sqll
+                        If HasField = True Then
+                            Str &= Comma
                         End If
-                        Sgh = True
+                        HasField = True
                         Str &= ClsGlobal._GetString_EncryptByPassPhrase("Col2106", "Index_TbXState", ClsGlobal._TypeItem._Update_Value)
                         ObjDb._lstParameterName.Add("@Index_TbXState") : ObjDb._lstParameterValue.Add(ClsGlobal._FixFarsi_Hokm(._Index_TbXState))
                     End If
 
                 Else
                     If ._Code_TbXState <> -1 Then
-                        If Sgh = True Then
-                            Str &= sqll
+                        If HasField = True Then
+                            Str &= Comma
                         End If
-                        Sgh = True
+                        HasField = True
                         Str &= "Col2104=@Code_TbXState"
                         ObjDb._lstParameterName.Add("@Code_TbXState") : ObjDb._lstParameterValue.Add(._Code_TbXState)
                     End If
                     If ._Text_TbXState <> String.Empty Then
-                        If Sgh = True Then
-                            Str &= sqll
+                        If HasField = True Then
+                            Str &= Comma
                         End If
-                        Sgh = True
+                        HasField = True
                         Str &= "Col2105=@Text_TbXState"
                         ObjDb._lstParameterName.Add("@Text_TbXState") : ObjDb._lstParameterValue.Add(ClsGlobal._FixFarsi_Hokm(._Text_TbXState))
                     End If
                     If ._Index_TbXState <> String.Empty Then
-                        If Sgh = True Then
-                            Str &= sqll
+                        If HasField = True Then
+                            Str &= Comma
                         End If
-                        Sgh = True
+                        HasField = True
                         Str &= "Col2106=@Index_TbXState"
                         ObjDb._lstParameterName.Add("@Index_TbXState") : ObjDb._lstParameterValue.Add(ClsGlobal._FixFarsi_Hokm(._Index_TbXState))
                     End If
                 End If
-                If Not Sgh Then Return False
+                If Not HasField Then Return False
                 ' The row to change is picked only by Col2103, taken from the ID field. The
                 ' parameter here is named @Col2103, not @ID_TbXState as in the search.
                 Str &= " Where Col2103=@Col2103"
