@@ -115,8 +115,8 @@ Public Class ClsTbXRESHJOBAccess
     ''' </summary>
     Public Function _Insert(ByVal InfoClsTbXRESHJOBData As ClsTbXRESHJOBData.InfoTable, Optional ByVal _Var_TypeDataBase As _TypeDataBase = _TypeDataBase.None, Optional ByVal _StrPath As String = "") As Long
         Try
-            Dim Stop_ As Boolean = False
-            Dim St As String = " , "
+            Dim HasField As Boolean = False
+            Dim Comma As String = " , "
             Dim objDB As New ClsDataBase
 
             Dim StrField As String = String.Empty
@@ -126,37 +126,37 @@ Public Class ClsTbXRESHJOBAccess
                 If _Var_TypeDataBase = _TypeDataBase.None And (_Current_DataBase = _TypeDataBase.Network Or _Current_DataBase = _TypeDataBase.Local_SqlExperss) Then
 
                     If ._Code_TbXRESHJOB <> -1 Then
-                        ' Stop_ records that a column has already been written, so the separator
+                        ' HasField records that a column has already been written, so the separator
                         ' only goes before the second and later items. Example: Code=5, Text set,
                         ' Index empty gives "Col2089 , Col2090" and "@Code_TbXRESHJOB ,
                         ' @Text_TbXRESHJOB".
-                        If Stop_ Then
-                            StrField &= St
-                            StrValue &= St
+                        If HasField Then
+                            StrField &= Comma
+                            StrValue &= Comma
                         End If
-                        Stop_ = True
+                        HasField = True
                         StrField &= "Col2089"
                         StrValue &= _GetString_EncryptByPassPhrase("Code_TbXRESHJOB", "Code_TbXRESHJOB", _TypeItem._Insert_Value)
                         objDB._lstParameterName.Add("@Code_TbXRESHJOB")
                         objDB._lstParameterValue.Add(._Code_TbXRESHJOB)
                     End If
                     If Not ._Text_TbXRESHJOB = String.Empty Then
-                        If Stop_ Then
-                            StrField &= St
-                            StrValue &= St
+                        If HasField Then
+                            StrField &= Comma
+                            StrValue &= Comma
                         End If
-                        Stop_ = True
+                        HasField = True
                         StrField &= "Col2090"
                         StrValue &= _GetString_EncryptByPassPhrase("Text_TbXRESHJOB", "Text_TbXRESHJOB", _TypeItem._Insert_Value)
                         objDB._lstParameterName.Add("@Text_TbXRESHJOB")
                         objDB._lstParameterValue.Add(_FixFarsi_Hokm(._Text_TbXRESHJOB))
                     End If
                     If Not ._Index_TbXRESHJOB = String.Empty Then
-                        If Stop_ Then
-                            StrField &= St
-                            StrValue &= St
+                        If HasField Then
+                            StrField &= Comma
+                            StrValue &= Comma
                         End If
-                        Stop_ = True
+                        HasField = True
                         StrField &= "Col2091"
                         StrValue &= _GetString_EncryptByPassPhrase("Index_TbXRESHJOB", "Index_TbXRESHJOB", _TypeItem._Insert_Value)
                         objDB._lstParameterName.Add("@Index_TbXRESHJOB")
@@ -165,33 +165,33 @@ Public Class ClsTbXRESHJOBAccess
 
                 Else
                     If ._Code_TbXRESHJOB <> -1 Then
-                        If Stop_ Then
-                            StrField &= St
-                            StrValue &= St
+                        If HasField Then
+                            StrField &= Comma
+                            StrValue &= Comma
                         End If
-                        Stop_ = True
+                        HasField = True
                         StrField &= "Col2089"
                         StrValue &= "@Code_TbXRESHJOB"
                         objDB._lstParameterName.Add("@Code_TbXRESHJOB")
                         objDB._lstParameterValue.Add(._Code_TbXRESHJOB)
                     End If
                     If Not ._Text_TbXRESHJOB = String.Empty Then
-                        If Stop_ Then
-                            StrField &= St
-                            StrValue &= St
+                        If HasField Then
+                            StrField &= Comma
+                            StrValue &= Comma
                         End If
-                        Stop_ = True
+                        HasField = True
                         StrField &= "Col2090"
                         StrValue &= "@Text_TbXRESHJOB"
                         objDB._lstParameterName.Add("@Text_TbXRESHJOB")
                         objDB._lstParameterValue.Add(_FixFarsi_Hokm(._Text_TbXRESHJOB))
                     End If
                     If Not ._Index_TbXRESHJOB = String.Empty Then
-                        If Stop_ Then
-                            StrField &= St
-                            StrValue &= St
+                        If HasField Then
+                            StrField &= Comma
+                            StrValue &= Comma
                         End If
-                        Stop_ = True
+                        HasField = True
                         StrField &= "Col2091"
                         StrValue &= "@Index_TbXRESHJOB"
                         objDB._lstParameterName.Add("@Index_TbXRESHJOB")
@@ -224,17 +224,17 @@ Public Class ClsTbXRESHJOBAccess
     Public Function _Update(ByVal InfoClsTbXRESHJOBData As ClsTbXRESHJOBData.InfoTable, Optional ByVal _Var_TypeDataBase As _TypeDataBase = _TypeDataBase.None, Optional ByVal _StrPath As String = "") As Boolean
         Try
             Dim StrUpdate As String = String.Empty
-            Dim Stop_ As Boolean = False
-            Dim St As String = " , "
+            Dim HasField As Boolean = False
+            Dim Comma As String = " , "
             Dim objDB As New ClsDataBase
             StrUpdate &= " Update Tb106 Set "
             With InfoClsTbXRESHJOBData
                 If _Var_TypeDataBase = _TypeDataBase.None And (_Current_DataBase = _TypeDataBase.Network Or _Current_DataBase = _TypeDataBase.Local_SqlExperss) Then
                     If ._Code_TbXRESHJOB <> -1 Then
-                        If Stop_ Then
-                            StrUpdate &= St
+                        If HasField Then
+                            StrUpdate &= Comma
                         End If
-                        Stop_ = True
+                        HasField = True
                         ' The column name and the parameter are passed together so the helper can
                         ' build the whole assignment with encryption.
                         StrUpdate &= _GetString_EncryptByPassPhrase("Col2089", "Code_TbXRESHJOB", _TypeItem._Update_Value)
@@ -243,20 +243,20 @@ Public Class ClsTbXRESHJOBAccess
                     End If
 
                     If Not ._Text_TbXRESHJOB = String.Empty Then
-                        If Stop_ Then
-                            StrUpdate &= St
+                        If HasField Then
+                            StrUpdate &= Comma
                         End If
-                        Stop_ = True
+                        HasField = True
                         StrUpdate &= _GetString_EncryptByPassPhrase("Col2090", "Text_TbXRESHJOB", _TypeItem._Update_Value)
                         objDB._lstParameterName.Add("@Text_TbXRESHJOB")
                         objDB._lstParameterValue.Add(_FixFarsi_Hokm(._Text_TbXRESHJOB))
                     End If
 
                     If Not ._Index_TbXRESHJOB = String.Empty Then
-                        If Stop_ Then
-                            StrUpdate &= St
+                        If HasField Then
+                            StrUpdate &= Comma
                         End If
-                        Stop_ = True
+                        HasField = True
                         StrUpdate &= _GetString_EncryptByPassPhrase("Col2091", "Index_TbXRESHJOB", _TypeItem._Update_Value)
                         objDB._lstParameterName.Add("@Index_TbXRESHJOB")
                         objDB._lstParameterValue.Add(_FixFarsi_Hokm(._Index_TbXRESHJOB))
@@ -264,30 +264,30 @@ Public Class ClsTbXRESHJOBAccess
 
                 Else
                     If ._Code_TbXRESHJOB <> -1 Then
-                        If Stop_ Then
-                            StrUpdate &= St
+                        If HasField Then
+                            StrUpdate &= Comma
                         End If
-                        Stop_ = True
+                        HasField = True
                         StrUpdate &= "Col2089=@Code_TbXRESHJOB"
                         objDB._lstParameterName.Add("@Code_TbXRESHJOB")
                         objDB._lstParameterValue.Add(._Code_TbXRESHJOB)
                     End If
 
                     If Not ._Text_TbXRESHJOB = String.Empty Then
-                        If Stop_ Then
-                            StrUpdate &= St
+                        If HasField Then
+                            StrUpdate &= Comma
                         End If
-                        Stop_ = True
+                        HasField = True
                         StrUpdate &= "Col2090=@Text_TbXRESHJOB"
                         objDB._lstParameterName.Add("@Text_TbXRESHJOB")
                         objDB._lstParameterValue.Add(_FixFarsi_Hokm(._Text_TbXRESHJOB))
                     End If
 
                     If Not ._Index_TbXRESHJOB = String.Empty Then
-                        If Stop_ Then
-                            StrUpdate &= St
+                        If HasField Then
+                            StrUpdate &= Comma
                         End If
-                        Stop_ = True
+                        HasField = True
                         StrUpdate &= "Col2091=@Index_TbXRESHJOB"
                         objDB._lstParameterName.Add("@Index_TbXRESHJOB")
                         objDB._lstParameterValue.Add(_FixFarsi_Hokm(._Index_TbXRESHJOB))
@@ -295,7 +295,7 @@ Public Class ClsTbXRESHJOBAccess
 
                 End If
 
-                If Not Stop_ Then Return False
+                If Not HasField Then Return False
                 ' The key uses its own parameter name, @Col2088, and is added last to match its
                 ' place after the Set list. It is compared unencrypted in both branches.
                 StrUpdate &= " Where Col2088=@Col2088"
