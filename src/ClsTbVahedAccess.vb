@@ -8,7 +8,7 @@ Public Class ClsTbVahedAccess
         Dim _ClsDataBase As New ClsDataBase
         _ClsDataBase._StrSql = " Select " & ClsTbVahedData._GetSqlCommand() & " From Tb48"
 
-        Dim strstrWhere As String = String.Empty
+        Dim strWhere As String = String.Empty
         Dim chkwhere As Boolean = False
 
         ' Each branch adds a parameter name and its value together, so both lists stay in step at
@@ -16,7 +16,7 @@ Public Class ClsTbVahedAccess
         With _info
             If ._CodeVahed <> 0 Then
                 chkwhere = True
-                strstrWhere &= "Col409=@Col409"
+                strWhere &= "Col409=@Col409"
                 _ClsDataBase._lstParameterName.Add("@Col409")
                 _ClsDataBase._lstParameterValue.Add(CStr(._CodeVahed))
             End If
@@ -24,25 +24,25 @@ Public Class ClsTbVahedAccess
             If ._NameVahed <> String.Empty Then
                 ' " and " is added only after an earlier condition. For example, code 5 and region
                 ' 3 give "Col409=@Col409 and Col414=@Col414".
-                If chkwhere = True Then strstrWhere &= " and "
+                If chkwhere = True Then strWhere &= " and "
                 chkwhere = True
-                strstrWhere &= "Col410=@Col410"
+                strWhere &= "Col410=@Col410"
                 _ClsDataBase._lstParameterName.Add("@Col410")
                 _ClsDataBase._lstParameterValue.Add(._NameVahed)
             End If
 
             If ._ID_TbMantagh <> 0 Then
-                If chkwhere = True Then strstrWhere &= " and "
+                If chkwhere = True Then strWhere &= " and "
                 chkwhere = True
-                strstrWhere &= "Col414=@Col414"
+                strWhere &= "Col414=@Col414"
                 _ClsDataBase._lstParameterName.Add("@Col414")
                 _ClsDataBase._lstParameterValue.Add(CStr(._ID_TbMantagh))
             End If
 
             If ._ID_TbVahed <> 0 Then
-                If chkwhere = True Then strstrWhere &= " and "
+                If chkwhere = True Then strWhere &= " and "
                 chkwhere = True
-                strstrWhere &= "Col411=@Col411"
+                strWhere &= "Col411=@Col411"
                 _ClsDataBase._lstParameterName.Add("@Col411")
                 _ClsDataBase._lstParameterValue.Add(CStr(._ID_TbVahed))
             End If
@@ -50,7 +50,7 @@ Public Class ClsTbVahedAccess
 
         ' With no field filled there is no Where clause, and every row of Tb48 is returned.
         If chkwhere = True Then
-            _ClsDataBase._StrSql &= " Where " & strstrWhere
+            _ClsDataBase._StrSql &= " Where " & strWhere
         End If
 
         Return _ClsDataBase._ReadData(New ClsTbVahedData, ClsGlobal._TypeDataBase.None, "", False)
