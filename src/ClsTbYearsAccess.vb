@@ -7,13 +7,13 @@ Public Class ClsTbYearsAccess
         Dim _ClsDataBase As New ClsDataBase
         _ClsDataBase._StrSql = " Select " & ClsTbYearsData._GetSqlCommand() & " From Tb36"
 
-        Dim strstrWhere As String = String.Empty
+        Dim strWhere As String = String.Empty
         Dim chkwhere As Boolean = False
 
         With _info
             If ._Status <> 0 Then
                 chkwhere = True
-                strstrWhere &= "Col373=@Col373"
+                strWhere &= "Col373=@Col373"
                 _ClsDataBase._lstParameterName.Add("@Col373")
                 _ClsDataBase._lstParameterValue.Add(CStr(._Status))
             End If
@@ -21,17 +21,17 @@ Public Class ClsTbYearsAccess
             If ._Name <> String.Empty Then
                 ' Conditions are joined with " and ". For example, status 1 and name "X" give
                 ' "Col373=@Col373 and Col374=@Col374".
-                If chkwhere = True Then strstrWhere &= " and "
+                If chkwhere = True Then strWhere &= " and "
                 chkwhere = True
-                strstrWhere &= "Col374=@Col374"
+                strWhere &= "Col374=@Col374"
                 _ClsDataBase._lstParameterName.Add("@Col374")
                 _ClsDataBase._lstParameterValue.Add(._Name)
             End If
 
             If ._ID_TbYears <> 0 Then
-                If chkwhere = True Then strstrWhere &= " and "
+                If chkwhere = True Then strWhere &= " and "
                 chkwhere = True
-                strstrWhere &= "Col375=@Col375"
+                strWhere &= "Col375=@Col375"
                 _ClsDataBase._lstParameterName.Add("@Col375")
                 _ClsDataBase._lstParameterValue.Add(CStr(._ID_TbYears))
             End If
@@ -39,7 +39,7 @@ Public Class ClsTbYearsAccess
 
         ' With no filled field the search returns all rows of Tb36.
         If chkwhere = True Then
-            _ClsDataBase._StrSql &= " Where " & strstrWhere
+            _ClsDataBase._StrSql &= " Where " & strWhere
         End If
 
         Return _ClsDataBase._ReadData(New ClsTbYearsData, ClsGlobal._TypeDataBase.None, "", False)
