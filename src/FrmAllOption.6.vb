@@ -160,32 +160,32 @@ Partial Public Class FrmAllOption
         Cmb_Form580_Average_Hoghogh_RoundType.DisplayMember = "Name_Domain"
         ' 1 is the starting round type for each of these boxes. A saved value read below replaces
         ' it when its row exists.
-        Cmb_Form580_Average_Hoghogh_RoundType.SelectedValue = CInt(1)
+        Cmb_Form580_Average_Hoghogh_RoundType.SelectedValue = CInt(_TypeRound._Round)
 
         Cmb_Form580_FogholAdeModiriat_RoundType.DataSource = New ClsDomain(_Enum._TypeRound, False).DefaultView
         Cmb_Form580_FogholAdeModiriat_RoundType.ValueMember = "Id_Domain"
         Cmb_Form580_FogholAdeModiriat_RoundType.DisplayMember = "Name_Domain"
-        Cmb_Form580_FogholAdeModiriat_RoundType.SelectedValue = CInt(1)
+        Cmb_Form580_FogholAdeModiriat_RoundType.SelectedValue = CInt(_TypeRound._Round)
 
         Cmb_Form580_FogholAdeIsargari_RoundType.DataSource = New ClsDomain(_Enum._TypeRound, False).DefaultView
         Cmb_Form580_FogholAdeIsargari_RoundType.ValueMember = "Id_Domain"
         Cmb_Form580_FogholAdeIsargari_RoundType.DisplayMember = "Name_Domain"
-        Cmb_Form580_FogholAdeIsargari_RoundType.SelectedValue = CInt(1)
+        Cmb_Form580_FogholAdeIsargari_RoundType.SelectedValue = CInt(_TypeRound._Round)
 
         Cmb_Form580_RotbeBandi_RoundType.DataSource = New ClsDomain(_Enum._TypeRound, False).DefaultView
         Cmb_Form580_RotbeBandi_RoundType.ValueMember = "Id_Domain"
         Cmb_Form580_RotbeBandi_RoundType.DisplayMember = "Name_Domain"
-        Cmb_Form580_RotbeBandi_RoundType.SelectedValue = CInt(1)
+        Cmb_Form580_RotbeBandi_RoundType.SelectedValue = CInt(_TypeRound._Round)
 
         Cmb_Form580_Shaghel_RoundType.DataSource = New ClsDomain(_Enum._TypeRound, False).DefaultView
         Cmb_Form580_Shaghel_RoundType.ValueMember = "Id_Domain"
         Cmb_Form580_Shaghel_RoundType.DisplayMember = "Name_Domain"
-        Cmb_Form580_Shaghel_RoundType.SelectedValue = CInt(1)
+        Cmb_Form580_Shaghel_RoundType.SelectedValue = CInt(_TypeRound._Round)
 
         Cmb_Form580_Shoghl_RoundType.DataSource = New ClsDomain(_Enum._TypeRound, False).DefaultView
         Cmb_Form580_Shoghl_RoundType.ValueMember = "Id_Domain"
         Cmb_Form580_Shoghl_RoundType.DisplayMember = "Name_Domain"
-        Cmb_Form580_Shoghl_RoundType.SelectedValue = CInt(1)
+        Cmb_Form580_Shoghl_RoundType.SelectedValue = CInt(_TypeRound._Round)
 
         'Calrorio
         Cmb_Calrorio_CodePardakht_Sayer1.DataSource = New ClsDomain(_Enum._Type_Sayer_Calrorio, False).DefaultView
@@ -231,12 +231,12 @@ Partial Public Class FrmAllOption
         Cmb_Form580_Tadil_Or_BandAlef_Zarib_RoundType.DataSource = New ClsDomain(_Enum._TypeRound, False).DefaultView
         Cmb_Form580_Tadil_Or_BandAlef_Zarib_RoundType.ValueMember = "Id_Domain"
         Cmb_Form580_Tadil_Or_BandAlef_Zarib_RoundType.DisplayMember = "Name_Domain"
-        Cmb_Form580_Tadil_Or_BandAlef_Zarib_RoundType.SelectedValue = CInt(1)
+        Cmb_Form580_Tadil_Or_BandAlef_Zarib_RoundType.SelectedValue = CInt(_TypeRound._Round)
 
         Cmb_Form580_Vige_RoundType.DataSource = New ClsDomain(_Enum._TypeRound, False).DefaultView
         Cmb_Form580_Vige_RoundType.ValueMember = "Id_Domain"
         Cmb_Form580_Vige_RoundType.DisplayMember = "Name_Domain"
-        Cmb_Form580_Vige_RoundType.SelectedValue = CInt(1)
+        Cmb_Form580_Vige_RoundType.SelectedValue = CInt(_TypeRound._Round)
 
         ' 0 is the starting selection for the three Type_Fi boxes. The stored rows for types 206,
         ' 204 and 205 replace it.
@@ -435,37 +435,37 @@ Partial Public Class FrmAllOption
                     ' directly. Every round-type branch below works the same way.
                     Cmb_Form580_Shoghl_RoundType.SelectedValue = CInt(IIf(IIf(IsDBNull(_Dv(I)("Value_TbPara")), CInt(1), _Dv(I)("Value_TbPara")), _Dv(I)("Value_TbPara"), _TypeRound._Round))
                 Else
-                    Cmb_Form580_Shoghl_RoundType.SelectedValue = CInt(1)
+                    Cmb_Form580_Shoghl_RoundType.SelectedValue = CInt(_TypeRound._Round)
                 End If
             ElseIf _Dv(I)("Type_TbPara") = Parameter._Form580_Vige_RoundType Then
                 If Not IsDBNull(_Dv(I)("Value_TbPara")) Then
                     Cmb_Form580_Vige_RoundType.SelectedValue = CInt(IIf(IIf(IsDBNull(_Dv(I)("Value_TbPara")), CInt(1), _Dv(I)("Value_TbPara")), _Dv(I)("Value_TbPara"), _TypeRound._Round))
                 Else
-                    Cmb_Form580_Vige_RoundType.SelectedValue = CInt(1)
+                    Cmb_Form580_Vige_RoundType.SelectedValue = CInt(_TypeRound._Round)
                 End If
             ElseIf _Dv(I)("Type_TbPara") = Parameter._Form580_RotbeBandi_RoundType Then
                 If Not IsDBNull(_Dv(I)("Value_TbPara")) Then
                     Cmb_Form580_RotbeBandi_RoundType.SelectedValue = CInt(IIf(IIf(IsDBNull(_Dv(I)("Value_TbPara")), CInt(1), _Dv(I)("Value_TbPara")), _Dv(I)("Value_TbPara"), _TypeRound._Round))
                 Else
-                    Cmb_Form580_RotbeBandi_RoundType.SelectedValue = CInt(1)
+                    Cmb_Form580_RotbeBandi_RoundType.SelectedValue = CInt(_TypeRound._Round)
                 End If
             ElseIf _Dv(I)("Type_TbPara") = Parameter._Form580_Shaghel_RoundType Then
                 If Not IsDBNull(_Dv(I)("Value_TbPara")) Then
                     Cmb_Form580_Shaghel_RoundType.SelectedValue = CInt(IIf(IIf(IsDBNull(_Dv(I)("Value_TbPara")), CInt(1), _Dv(I)("Value_TbPara")), _Dv(I)("Value_TbPara"), _TypeRound._Round))
                 Else
-                    Cmb_Form580_Shaghel_RoundType.SelectedValue = CInt(1)
+                    Cmb_Form580_Shaghel_RoundType.SelectedValue = CInt(_TypeRound._Round)
                 End If
             ElseIf _Dv(I)("Type_TbPara") = Parameter._Form580_FogholAdeModiriat_RoundType Then
                 If Not IsDBNull(_Dv(I)("Value_TbPara")) Then
                     Cmb_Form580_FogholAdeModiriat_RoundType.SelectedValue = CInt(IIf(IIf(IsDBNull(_Dv(I)("Value_TbPara")), CInt(1), _Dv(I)("Value_TbPara")), _Dv(I)("Value_TbPara"), _TypeRound._Round))
                 Else
-                    Cmb_Form580_FogholAdeModiriat_RoundType.SelectedValue = CInt(1)
+                    Cmb_Form580_FogholAdeModiriat_RoundType.SelectedValue = CInt(_TypeRound._Round)
                 End If
             ElseIf _Dv(I)("Type_TbPara") = Parameter._Form580_FogholAdeIsargari_RoundType Then
                 If Not IsDBNull(_Dv(I)("Value_TbPara")) Then
                     Cmb_Form580_FogholAdeIsargari_RoundType.SelectedValue = CInt(IIf(IIf(IsDBNull(_Dv(I)("Value_TbPara")), CInt(1), _Dv(I)("Value_TbPara")), _Dv(I)("Value_TbPara"), _TypeRound._Round))
                 Else
-                    Cmb_Form580_FogholAdeIsargari_RoundType.SelectedValue = CInt(1)
+                    Cmb_Form580_FogholAdeIsargari_RoundType.SelectedValue = CInt(_TypeRound._Round)
                 End If
             ElseIf _Dv(I)("Type_TbPara") = Parameter._Form580_Calc_All_By_Amozeshi Then
                 Ckb_Form580_Calc_All_By_Amozeshi.Checked = IIf(IIf(IsDBNull(_Dv(I)("Value_TbPara")), False, _Dv(I)("Value_TbPara")), _Dv(I)("Value_TbPara"), False)
@@ -662,13 +662,13 @@ Partial Public Class FrmAllOption
                 If Not IsDBNull(_Dv(I)("Value_TbPara")) Then
                     Cmb_Form580_Average_Hoghogh_RoundType.SelectedValue = CInt(IIf(IIf(IsDBNull(_Dv(I)("Value_TbPara")), CInt(1), _Dv(I)("Value_TbPara")), _Dv(I)("Value_TbPara"), _TypeRound._Round))
                 Else
-                    Cmb_Form580_Average_Hoghogh_RoundType.SelectedValue = CInt(1)
+                    Cmb_Form580_Average_Hoghogh_RoundType.SelectedValue = CInt(_TypeRound._Round)
                 End If
             ElseIf _Dv(I)("Type_TbPara") = Parameter._Form580_Tadil_Or_BandAlef_Zarib_RoundType Then
                 If Not IsDBNull(_Dv(I)("Value_TbPara")) Then
                     Cmb_Form580_Tadil_Or_BandAlef_Zarib_RoundType.SelectedValue = CInt(IIf(IIf(IsDBNull(_Dv(I)("Value_TbPara")), CInt(1), _Dv(I)("Value_TbPara")), _Dv(I)("Value_TbPara"), _TypeRound._Round))
                 Else
-                    Cmb_Form580_Tadil_Or_BandAlef_Zarib_RoundType.SelectedValue = CInt(1)
+                    Cmb_Form580_Tadil_Or_BandAlef_Zarib_RoundType.SelectedValue = CInt(_TypeRound._Round)
                 End If
             ElseIf _Dv(I)("Type_TbPara") = Parameter._Form580_Tadil_Or_BandAlef_Zarib_Table_RoundType Then
                 If Not IsDBNull(_Dv(I)("Value_TbPara")) Then
