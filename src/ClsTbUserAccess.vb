@@ -505,8 +505,7 @@ Public Class ClsTbUserAccess
             _SqlComand._StrSql &= _strFields & " ) " & " Values ( " & _strValue & ")"
         End If
 
-        Dim _Result As Long = _SqlComand._InsertData(ClsGlobal._TypeDataBase.None, "", False)
-        Return _Result
+        Return _SqlComand._InsertData(ClsGlobal._TypeDataBase.None, "", False)
     End Function
     ''' <summary>
     ''' Sets the given fields on the row whose Col86 equals _info._ID_TbUser and returns the result
@@ -691,8 +690,7 @@ Public Class ClsTbUserAccess
         _SqlComand._lstParameterName.Add(("@ID_TbUser"))
         _SqlComand._lstParameterValue.Add(_info._ID_TbUser)
 
-        Dim _Result As Boolean = _SqlComand._ExecuteData(ClsGlobal._TypeDataBase.None, "", False)
-        Return _Result
+        Return _SqlComand._ExecuteData(ClsGlobal._TypeDataBase.None, "", False)
     End Function
     ''' <summary>
     ''' Deletes the row whose Col86 equals _Nserial and returns the result of _ExecuteData. It uses
@@ -705,7 +703,6 @@ Public Class ClsTbUserAccess
         _SqlComand._StrSql &= " Where Col86=@ID_TbUser"
         _SqlComand._lstParameterName.Add(("@ID_TbUser"))
         _SqlComand._lstParameterValue.Add(_Nserial)
-        Dim _Result As Boolean = _SqlComand._ExecuteData(ClsGlobal._TypeDataBase.None, "", False)
-        Return _Result
+        Return _SqlComand._ExecuteData(ClsGlobal._TypeDataBase.None, "", False)
     End Function
 End Class
