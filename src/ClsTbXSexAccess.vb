@@ -85,8 +85,7 @@ Public Class ClsTbXSexAccess
 
             ' The path is forwarded only with an explicit database type; with None an empty path
             ' is passed.
-            Dim myDt As ClsTbXSexData = CType(_ClsDataBase._ReadData(New ClsTbXSexData, _Var_TypeDataBase, CStr(IIf(_Var_TypeDataBase = ClsGlobal._TypeDataBase.None, "", _StrPath)), False), ClsTbXSexData)
-            Return myDt
+            Return CType(_ClsDataBase._ReadData(New ClsTbXSexData, _Var_TypeDataBase, CStr(IIf(_Var_TypeDataBase = ClsGlobal._TypeDataBase.None, "", _StrPath)), False), ClsTbXSexData)
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Information, "خطا در خواندن اطلاعات")
             Return New ClsTbXSexData
