@@ -66,8 +66,7 @@ Public Class ClsTbXSortAccess
             If _Str_Condition <> String.Empty Then _ClsDataBase._StrSql += " WHERE " & _Str_Condition
 
             ' The path is forwarded only with an explicit database type.
-            Dim myDt As ClsTbXSortData = CType(_ClsDataBase._ReadData(New ClsTbXSortData, _Var_TypeDataBase, CStr(IIf(_Var_TypeDataBase = ClsGlobal._TypeDataBase.None, "", _StrPath)), False), ClsTbXSortData)
-            Return myDt
+            Return CType(_ClsDataBase._ReadData(New ClsTbXSortData, _Var_TypeDataBase, CStr(IIf(_Var_TypeDataBase = ClsGlobal._TypeDataBase.None, "", _StrPath)), False), ClsTbXSortData)
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Information, "خطا در خواندن اطلاعات")
             Return New ClsTbXSortData
