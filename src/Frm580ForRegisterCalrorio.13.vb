@@ -18,7 +18,7 @@ Partial Public Class Frm580ForRegisterCalrorio
     ''' stages. _Var_New and _Var_old are set only by the decree stage.
     ''' </summary>
     Function _Compare_Contian_Page_Load(Optional ByVal _Var_Index As Integer = 0, Optional ByRef _Var_New As String = "", Optional ByRef _Var_old As String = "") As Boolean
-        Dim gh As New DataView
+        Dim dvGrid As New DataView
 
         ' The result starts as True, so a level not handled below, or a page that has not yet
         ' shown the expected button, counts as a match.
@@ -196,23 +196,23 @@ Partial Public Class Frm580ForRegisterCalrorio
                     objClsHokm_CalrorioView = New ClsHokm_CalrorioView()
                 End If
 
-                gh = grdinfo.DataSource
+                dvGrid = grdinfo.DataSource
                 ' This filter is set on the view the grid is bound to, so it also changes the rows
                 ' the grid shows. Regions other than the three listed keep rows whose Show equals
                 ' "1" followed by the region number; for example, region 5 gives Show = 15. The
                 ' three listed regions keep Show above 1000. In a row filter AND binds tighter
                 ' than OR, so Shoghl<>0 applies only to the second alternative, and rows with a
                 ' null Show pass whatever their Shoghl.
-                gh.RowFilter = "Show is null " & IIf(_CurrentMantaghe <> _Manategh._Tehran_Shahr_Bazneshastegi And _CurrentMantaghe <> _Manategh._Setad_MadaresGhir And _CurrentMantaghe <> _Manategh._Test, " or Show = 1" & CInt(_CurrentMantaghe), " or Show > 1000") & " and " & "Shoghl" & "<>0"
+                dvGrid.RowFilter = "Show is null " & IIf(_CurrentMantaghe <> _Manategh._Tehran_Shahr_Bazneshastegi And _CurrentMantaghe <> _Manategh._Setad_MadaresGhir And _CurrentMantaghe <> _Manategh._Test, " or Show = 1" & CInt(_CurrentMantaghe), " or Show > 1000") & " and " & "Shoghl" & "<>0"
                 ' Rows are compared by position: row i of the filtered grid against row i of
                 ' objClsHokm_CalrorioView. Both lists must therefore hold the decrees in the same
-                ' order, and _Var_Index must be below gh.Count for the row read here.
-                _Var_Index = IIf(_Var_Index > gh.Count, _Var_Index - 1, _Var_Index)
+                ' order, and _Var_Index must be below dvGrid.Count for the row read here.
+                _Var_Index = IIf(_Var_Index > dvGrid.Count, _Var_Index - 1, _Var_Index)
                 ' Dates are read as fixed "yyyy/mm/dd" text and packed into yyyymmdd, e.g.
                 ' "1392/05/17" becomes 13920517. A null local date becomes 10000101 while a null
                 ' CALRORIO date reads as 0, so two missing dates never compare equal. The end dates
                 ' below follow the same rule.
-                Dim _Var_Dt As String = IIf(IsDBNull(gh(_Var_Index)("Dtstart")), "1000/01/01", gh(_Var_Index)("Dtstart"))
+                Dim _Var_Dt As String = IIf(IsDBNull(dvGrid(_Var_Index)("Dtstart")), "1000/01/01", dvGrid(_Var_Index)("Dtstart"))
                 Dim _Var_DtIntStart As Integer = _Var_Dt.Substring(0, 4) * 10000 _
                                         + _Var_Dt.Substring(5, 2) * 100 + _Var_Dt.Substring(8, 2)
 
@@ -226,7 +226,7 @@ Partial Public Class Frm580ForRegisterCalrorio
                     _Var_old = IIf(IsDBNull(objClsHokm_CalrorioView.Rows(_Var_Index)("Dtstart")), "1000/01/01", objClsHokm_CalrorioView.Rows(_Var_Index)("Dtstart"))
 
                 Else
-                    _Var_Dt = IIf(IsDBNull(gh(_Var_Index)("DtEnd")), "1000/01/01", gh(_Var_Index)("DtEnd"))
+                    _Var_Dt = IIf(IsDBNull(dvGrid(_Var_Index)("DtEnd")), "1000/01/01", dvGrid(_Var_Index)("DtEnd"))
                     Dim _Var_DtIntEnd As Integer = _Var_Dt.Substring(0, 4) * 10000 _
                                             + _Var_Dt.Substring(5, 2) * 100 + _Var_Dt.Substring(8, 2)
 
@@ -236,51 +236,51 @@ Partial Public Class Frm580ForRegisterCalrorio
                         ' Each field is compared with a null on either side read as 0, so a null
                         ' matches a stored zero. The first differing field decides, and later
                         ' fields are not checked.
-                        If IIf(IsDBNull(gh(_Var_Index)("Per")), 0, gh(_Var_Index)("Per")) <> IIf(IsDBNull(objClsHokm_CalrorioView.Rows(_Var_Index)("Per")), 0, objClsHokm_CalrorioView.Rows(_Var_Index)("Per")) Then
+                        If IIf(IsDBNull(dvGrid(_Var_Index)("Per")), 0, dvGrid(_Var_Index)("Per")) <> IIf(IsDBNull(objClsHokm_CalrorioView.Rows(_Var_Index)("Per")), 0, objClsHokm_CalrorioView.Rows(_Var_Index)("Per")) Then
                             _Compare_Contian_Page_Load = False
-                        ElseIf IIf(IsDBNull(gh(_Var_Index)("RotbeShoghli")), 0, gh(_Var_Index)("RotbeShoghli")) <> IIf(IsDBNull(objClsHokm_CalrorioView.Rows(_Var_Index)("RotbeShoghli")), 0, objClsHokm_CalrorioView.Rows(_Var_Index)("RotbeShoghli")) Then
+                        ElseIf IIf(IsDBNull(dvGrid(_Var_Index)("RotbeShoghli")), 0, dvGrid(_Var_Index)("RotbeShoghli")) <> IIf(IsDBNull(objClsHokm_CalrorioView.Rows(_Var_Index)("RotbeShoghli")), 0, objClsHokm_CalrorioView.Rows(_Var_Index)("RotbeShoghli")) Then
                             _Compare_Contian_Page_Load = False
-                        ElseIf IIf(IsDBNull(gh(_Var_Index)("Tabaghe")), 0, gh(_Var_Index)("Tabaghe")) <> IIf(IsDBNull(objClsHokm_CalrorioView.Rows(_Var_Index)("Tabaghe")), 0, objClsHokm_CalrorioView.Rows(_Var_Index)("Tabaghe")) Then
+                        ElseIf IIf(IsDBNull(dvGrid(_Var_Index)("Tabaghe")), 0, dvGrid(_Var_Index)("Tabaghe")) <> IIf(IsDBNull(objClsHokm_CalrorioView.Rows(_Var_Index)("Tabaghe")), 0, objClsHokm_CalrorioView.Rows(_Var_Index)("Tabaghe")) Then
                             _Compare_Contian_Page_Load = False
-                        ElseIf _FixFarsi_For_Calrorio(IIf(IsDBNull(gh(_Var_Index)("Text_TbXPost")), "", gh(_Var_Index)("Text_TbXPost"))) <> _FixFarsi_For_Calrorio(IIf(IsDBNull(objClsHokm_CalrorioView.Rows(_Var_Index)("Text_TbXPost")), "", objClsHokm_CalrorioView.Rows(_Var_Index)("Text_TbXPost"))) Then
+                        ElseIf _FixFarsi_For_Calrorio(IIf(IsDBNull(dvGrid(_Var_Index)("Text_TbXPost")), "", dvGrid(_Var_Index)("Text_TbXPost"))) <> _FixFarsi_For_Calrorio(IIf(IsDBNull(objClsHokm_CalrorioView.Rows(_Var_Index)("Text_TbXPost")), "", objClsHokm_CalrorioView.Rows(_Var_Index)("Text_TbXPost"))) Then
                             _Compare_Contian_Page_Load = False
-                        ElseIf False And IIf(IsDBNull(gh(_Var_Index)("Rank")), 0, gh(_Var_Index)("Rank")) <> IIf(IsDBNull(objClsHokm_CalrorioView.Rows(_Var_Index)("Rank")), 0, objClsHokm_CalrorioView.Rows(_Var_Index)("Rank")) Then
+                        ElseIf False And IIf(IsDBNull(dvGrid(_Var_Index)("Rank")), 0, dvGrid(_Var_Index)("Rank")) <> IIf(IsDBNull(objClsHokm_CalrorioView.Rows(_Var_Index)("Rank")), 0, objClsHokm_CalrorioView.Rows(_Var_Index)("Rank")) Then
                             _Compare_Contian_Page_Load = False
-                        ElseIf IIf(IsDBNull(gh(_Var_Index)("Shoghl")), 0, gh(_Var_Index)("Shoghl")) <> IIf(IsDBNull(objClsHokm_CalrorioView.Rows(_Var_Index)("Shoghl")), 0, objClsHokm_CalrorioView.Rows(_Var_Index)("Shoghl")) Then
+                        ElseIf IIf(IsDBNull(dvGrid(_Var_Index)("Shoghl")), 0, dvGrid(_Var_Index)("Shoghl")) <> IIf(IsDBNull(objClsHokm_CalrorioView.Rows(_Var_Index)("Shoghl")), 0, objClsHokm_CalrorioView.Rows(_Var_Index)("Shoghl")) Then
                             _Compare_Contian_Page_Load = False
-                        ElseIf IIf(IsDBNull(gh(_Var_Index)("FogholadeModiriat")), 0, gh(_Var_Index)("FogholadeModiriat")) <> IIf(IsDBNull(objClsHokm_CalrorioView.Rows(_Var_Index)("FogholadeModiriat")), 0, objClsHokm_CalrorioView.Rows(_Var_Index)("FogholadeModiriat")) Then
+                        ElseIf IIf(IsDBNull(dvGrid(_Var_Index)("FogholadeModiriat")), 0, dvGrid(_Var_Index)("FogholadeModiriat")) <> IIf(IsDBNull(objClsHokm_CalrorioView.Rows(_Var_Index)("FogholadeModiriat")), 0, objClsHokm_CalrorioView.Rows(_Var_Index)("FogholadeModiriat")) Then
                             _Compare_Contian_Page_Load = False
-                        ElseIf IIf(IsDBNull(gh(_Var_Index)("Shaghel")), 0, gh(_Var_Index)("Shaghel")) <> IIf(IsDBNull(objClsHokm_CalrorioView.Rows(_Var_Index)("Shaghel")), 0, objClsHokm_CalrorioView.Rows(_Var_Index)("Shaghel")) Then
+                        ElseIf IIf(IsDBNull(dvGrid(_Var_Index)("Shaghel")), 0, dvGrid(_Var_Index)("Shaghel")) <> IIf(IsDBNull(objClsHokm_CalrorioView.Rows(_Var_Index)("Shaghel")), 0, objClsHokm_CalrorioView.Rows(_Var_Index)("Shaghel")) Then
                             _Compare_Contian_Page_Load = False
-                        ElseIf IIf(IsDBNull(gh(_Var_Index)("TafavotTatbigh")), 0, gh(_Var_Index)("TafavotTatbigh")) <> IIf(IsDBNull(objClsHokm_CalrorioView.Rows(_Var_Index)("TafavotTatbigh")), 0, objClsHokm_CalrorioView.Rows(_Var_Index)("TafavotTatbigh")) Then
+                        ElseIf IIf(IsDBNull(dvGrid(_Var_Index)("TafavotTatbigh")), 0, dvGrid(_Var_Index)("TafavotTatbigh")) <> IIf(IsDBNull(objClsHokm_CalrorioView.Rows(_Var_Index)("TafavotTatbigh")), 0, objClsHokm_CalrorioView.Rows(_Var_Index)("TafavotTatbigh")) Then
                             _Compare_Contian_Page_Load = False
-                        ElseIf IIf(IsDBNull(gh(_Var_Index)("FogholadeIsarGari")), 0, gh(_Var_Index)("FogholadeIsarGari")) <> IIf(IsDBNull(objClsHokm_CalrorioView.Rows(_Var_Index)("FogholadeIsarGari")), 0, objClsHokm_CalrorioView.Rows(_Var_Index)("FogholadeIsarGari")) Then
+                        ElseIf IIf(IsDBNull(dvGrid(_Var_Index)("FogholadeIsarGari")), 0, dvGrid(_Var_Index)("FogholadeIsarGari")) <> IIf(IsDBNull(objClsHokm_CalrorioView.Rows(_Var_Index)("FogholadeIsarGari")), 0, objClsHokm_CalrorioView.Rows(_Var_Index)("FogholadeIsarGari")) Then
                             _Compare_Contian_Page_Load = False
-                        ElseIf IIf(IsDBNull(gh(_Var_Index)("KhGang")), 0, gh(_Var_Index)("KhGang")) <> IIf(IsDBNull(objClsHokm_CalrorioView.Rows(_Var_Index)("KhGang")), 0, objClsHokm_CalrorioView.Rows(_Var_Index)("KhGang")) Then
+                        ElseIf IIf(IsDBNull(dvGrid(_Var_Index)("KhGang")), 0, dvGrid(_Var_Index)("KhGang")) <> IIf(IsDBNull(objClsHokm_CalrorioView.Rows(_Var_Index)("KhGang")), 0, objClsHokm_CalrorioView.Rows(_Var_Index)("KhGang")) Then
                             _Compare_Contian_Page_Load = False
-                        ElseIf IIf(IsDBNull(gh(_Var_Index)("FogholAdeNeshanhaiDolai")), 0, gh(_Var_Index)("FogholAdeNeshanhaiDolai")) <> IIf(IsDBNull(objClsHokm_CalrorioView.Rows(_Var_Index)("FogholAdeNeshanhaiDolai")), 0, objClsHokm_CalrorioView.Rows(_Var_Index)("FogholAdeNeshanhaiDolai")) Then
+                        ElseIf IIf(IsDBNull(dvGrid(_Var_Index)("FogholAdeNeshanhaiDolai")), 0, dvGrid(_Var_Index)("FogholAdeNeshanhaiDolai")) <> IIf(IsDBNull(objClsHokm_CalrorioView.Rows(_Var_Index)("FogholAdeNeshanhaiDolai")), 0, objClsHokm_CalrorioView.Rows(_Var_Index)("FogholAdeNeshanhaiDolai")) Then
                             _Compare_Contian_Page_Load = False
-                        ElseIf IIf(IsDBNull(gh(_Var_Index)("FogholadeShoghl")), 0, gh(_Var_Index)("FogholadeShoghl")) <> IIf(IsDBNull(objClsHokm_CalrorioView.Rows(_Var_Index)("FogholadeShoghl")), 0, objClsHokm_CalrorioView.Rows(_Var_Index)("FogholadeShoghl")) Then
+                        ElseIf IIf(IsDBNull(dvGrid(_Var_Index)("FogholadeShoghl")), 0, dvGrid(_Var_Index)("FogholadeShoghl")) <> IIf(IsDBNull(objClsHokm_CalrorioView.Rows(_Var_Index)("FogholadeShoghl")), 0, objClsHokm_CalrorioView.Rows(_Var_Index)("FogholadeShoghl")) Then
                             _Compare_Contian_Page_Load = False
-                        ElseIf IIf(IsDBNull(gh(_Var_Index)("FogholadeSakhtiKar")), 0, gh(_Var_Index)("FogholadeSakhtiKar")) <> IIf(IsDBNull(objClsHokm_CalrorioView.Rows(_Var_Index)("FogholadeSakhtiKar")), 0, objClsHokm_CalrorioView.Rows(_Var_Index)("FogholadeSakhtiKar")) Then
+                        ElseIf IIf(IsDBNull(dvGrid(_Var_Index)("FogholadeSakhtiKar")), 0, dvGrid(_Var_Index)("FogholadeSakhtiKar")) <> IIf(IsDBNull(objClsHokm_CalrorioView.Rows(_Var_Index)("FogholadeSakhtiKar")), 0, objClsHokm_CalrorioView.Rows(_Var_Index)("FogholadeSakhtiKar")) Then
                             _Compare_Contian_Page_Load = False
-                        ElseIf IIf(IsDBNull(gh(_Var_Index)("Vige")), 0, gh(_Var_Index)("Vige")) <> IIf(IsDBNull(objClsHokm_CalrorioView.Rows(_Var_Index)("Vige")), 0, objClsHokm_CalrorioView.Rows(_Var_Index)("Vige")) Then
+                        ElseIf IIf(IsDBNull(dvGrid(_Var_Index)("Vige")), 0, dvGrid(_Var_Index)("Vige")) <> IIf(IsDBNull(objClsHokm_CalrorioView.Rows(_Var_Index)("Vige")), 0, objClsHokm_CalrorioView.Rows(_Var_Index)("Vige")) Then
                             _Compare_Contian_Page_Load = False
-                        ElseIf IIf(IsDBNull(gh(_Var_Index)("Tadil")), 0, gh(_Var_Index)("Tadil")) <> IIf(IsDBNull(objClsHokm_CalrorioView.Rows(_Var_Index)("Tadil")), 0, objClsHokm_CalrorioView.Rows(_Var_Index)("Tadil")) Then
+                        ElseIf IIf(IsDBNull(dvGrid(_Var_Index)("Tadil")), 0, dvGrid(_Var_Index)("Tadil")) <> IIf(IsDBNull(objClsHokm_CalrorioView.Rows(_Var_Index)("Tadil")), 0, objClsHokm_CalrorioView.Rows(_Var_Index)("Tadil")) Then
                             _Compare_Contian_Page_Load = False
-                        ElseIf IIf(IsDBNull(gh(_Var_Index)("TafavotBandYe98")), 0, gh(_Var_Index)("TafavotBandYe98")) <> IIf(IsDBNull(objClsHokm_CalrorioView.Rows(_Var_Index)("TafavotBandYe98")), 0, objClsHokm_CalrorioView.Rows(_Var_Index)("TafavotBandYe98")) Then
+                        ElseIf IIf(IsDBNull(dvGrid(_Var_Index)("TafavotBandYe98")), 0, dvGrid(_Var_Index)("TafavotBandYe98")) <> IIf(IsDBNull(objClsHokm_CalrorioView.Rows(_Var_Index)("TafavotBandYe98")), 0, objClsHokm_CalrorioView.Rows(_Var_Index)("TafavotBandYe98")) Then
                             _Compare_Contian_Page_Load = False
-                        ElseIf IIf(IsDBNull(gh(_Var_Index)("FogholadeRotbeBandi")), 0, gh(_Var_Index)("FogholadeRotbeBandi")) <> IIf(IsDBNull(objClsHokm_CalrorioView.Rows(_Var_Index)("FogholadeRotbeBandi")), 0, objClsHokm_CalrorioView.Rows(_Var_Index)("FogholadeRotbeBandi")) Then
+                        ElseIf IIf(IsDBNull(dvGrid(_Var_Index)("FogholadeRotbeBandi")), 0, dvGrid(_Var_Index)("FogholadeRotbeBandi")) <> IIf(IsDBNull(objClsHokm_CalrorioView.Rows(_Var_Index)("FogholadeRotbeBandi")), 0, objClsHokm_CalrorioView.Rows(_Var_Index)("FogholadeRotbeBandi")) Then
                             _Compare_Contian_Page_Load = False
-                        ElseIf IIf(IsDBNull(gh(_Var_Index)("FogholadeKhas")), 0, gh(_Var_Index)("FogholadeKhas")) <> IIf(IsDBNull(objClsHokm_CalrorioView.Rows(_Var_Index)("FogholadeKhas")), 0, objClsHokm_CalrorioView.Rows(_Var_Index)("FogholadeKhas")) Then
+                        ElseIf IIf(IsDBNull(dvGrid(_Var_Index)("FogholadeKhas")), 0, dvGrid(_Var_Index)("FogholadeKhas")) <> IIf(IsDBNull(objClsHokm_CalrorioView.Rows(_Var_Index)("FogholadeKhas")), 0, objClsHokm_CalrorioView.Rows(_Var_Index)("FogholadeKhas")) Then
                             _Compare_Contian_Page_Load = False
-                        ElseIf IIf(IsDBNull(gh(_Var_Index)("Sayer_1")), 0, gh(_Var_Index)("Sayer_1")) <> IIf(IsDBNull(objClsHokm_CalrorioView.Rows(_Var_Index)("Sayer_1")), 0, objClsHokm_CalrorioView.Rows(_Var_Index)("Sayer_1")) Then
+                        ElseIf IIf(IsDBNull(dvGrid(_Var_Index)("Sayer_1")), 0, dvGrid(_Var_Index)("Sayer_1")) <> IIf(IsDBNull(objClsHokm_CalrorioView.Rows(_Var_Index)("Sayer_1")), 0, objClsHokm_CalrorioView.Rows(_Var_Index)("Sayer_1")) Then
                             _Compare_Contian_Page_Load = False
-                        ElseIf IIf(IsDBNull(gh(_Var_Index)("Sayer_2")), 0, gh(_Var_Index)("Sayer_2")) <> IIf(IsDBNull(objClsHokm_CalrorioView.Rows(_Var_Index)("Sayer_2")), 0, objClsHokm_CalrorioView.Rows(_Var_Index)("Sayer_2")) Then
+                        ElseIf IIf(IsDBNull(dvGrid(_Var_Index)("Sayer_2")), 0, dvGrid(_Var_Index)("Sayer_2")) <> IIf(IsDBNull(objClsHokm_CalrorioView.Rows(_Var_Index)("Sayer_2")), 0, objClsHokm_CalrorioView.Rows(_Var_Index)("Sayer_2")) Then
                             _Compare_Contian_Page_Load = False
-                        ElseIf IIf(IsDBNull(gh(_Var_Index)("Sayer_3")), 0, gh(_Var_Index)("Sayer_3")) <> IIf(IsDBNull(objClsHokm_CalrorioView.Rows(_Var_Index)("Sayer_3")), 0, objClsHokm_CalrorioView.Rows(_Var_Index)("Sayer_3")) Then
+                        ElseIf IIf(IsDBNull(dvGrid(_Var_Index)("Sayer_3")), 0, dvGrid(_Var_Index)("Sayer_3")) <> IIf(IsDBNull(objClsHokm_CalrorioView.Rows(_Var_Index)("Sayer_3")), 0, objClsHokm_CalrorioView.Rows(_Var_Index)("Sayer_3")) Then
                             _Compare_Contian_Page_Load = False
-                        ElseIf IIf(IsDBNull(gh(_Var_Index)("Sayer_4")), 0, gh(_Var_Index)("Sayer_4")) <> IIf(IsDBNull(objClsHokm_CalrorioView.Rows(_Var_Index)("Sayer_4")), 0, objClsHokm_CalrorioView.Rows(_Var_Index)("Sayer_4")) Then
+                        ElseIf IIf(IsDBNull(dvGrid(_Var_Index)("Sayer_4")), 0, dvGrid(_Var_Index)("Sayer_4")) <> IIf(IsDBNull(objClsHokm_CalrorioView.Rows(_Var_Index)("Sayer_4")), 0, objClsHokm_CalrorioView.Rows(_Var_Index)("Sayer_4")) Then
                             _Compare_Contian_Page_Load = False
                         End If
                     End If
@@ -290,16 +290,16 @@ Partial Public Class Frm580ForRegisterCalrorio
                 ' Unlike the decree stage, a new view is built over the grid's table, so the
                 ' filter and sort here do not change the grid. The grid's DataSource must be a
                 ' DataTable for this assignment.
-                gh.Table = grdInfoOne.DataSource
+                dvGrid.Table = grdInfoOne.DataSource
                 ' Rows whose description contains "ارفاقی" in either spelling are left out of this
                 ' stage. The view is sorted by start date, and position i is compared with row i
                 ' of objClsTbOne, so both must follow the same order.
-                gh.RowFilter = " not (Sharhe_TbOne like '%ارفاقی%' or Sharhe_TbOne like '%ارفاقي%')"
-                gh.Sort = "StartDate_TbOne"
-                _Var_Index = IIf(_Var_Index > gh.Count, _Var_Index - 1, _Var_Index)
+                dvGrid.RowFilter = " not (Sharhe_TbOne like '%ارفاقی%' or Sharhe_TbOne like '%ارفاقي%')"
+                dvGrid.Sort = "StartDate_TbOne"
+                _Var_Index = IIf(_Var_Index > dvGrid.Count, _Var_Index - 1, _Var_Index)
                 ' Same packing and null rule as the decree dates: a null on both sides never
                 ' matches.
-                Dim _Var_Dt As String = IIf(IsDBNull(gh(_Var_Index)("StartDate_TbOne")), "1000/01/01", gh(_Var_Index)("StartDate_TbOne"))
+                Dim _Var_Dt As String = IIf(IsDBNull(dvGrid(_Var_Index)("StartDate_TbOne")), "1000/01/01", dvGrid(_Var_Index)("StartDate_TbOne"))
                 Dim _Var_DtIntStart As Integer = _Var_Dt.Substring(0, 4) * 10000 _
                             + _Var_Dt.Substring(5, 2) * 100 + _Var_Dt.Substring(8, 2)
                 ' A local period with no CALRORIO row at the same position fails the stage.
@@ -308,7 +308,7 @@ Partial Public Class Frm580ForRegisterCalrorio
                 ElseIf _Var_DtIntStart <> IIf(IsDBNull(objClsTbOne.Rows(_Var_Index)("StartDate_TbOne")), 0, objClsTbOne.Rows(_Var_Index)("StartDate_TbOne")) Then
                     _Compare_Contian_Page_Load = False
                 Else
-                    _Var_Dt = IIf(IsDBNull(gh(_Var_Index)("EndDate_TbOne")), "1000/01/01", gh(_Var_Index)("EndDate_TbOne"))
+                    _Var_Dt = IIf(IsDBNull(dvGrid(_Var_Index)("EndDate_TbOne")), "1000/01/01", dvGrid(_Var_Index)("EndDate_TbOne"))
                     Dim _Var_DtIntEnd As Integer = _Var_Dt.Substring(0, 4) * 10000 _
                                             + _Var_Dt.Substring(5, 2) * 100 + _Var_Dt.Substring(8, 2)
 
@@ -322,8 +322,8 @@ Partial Public Class Frm580ForRegisterCalrorio
                         ' Spaces are removed by splitting on single spaces and joining the
                         ' normalised words. Runs of spaces leave empty pieces that add nothing, so
                         ' "a  b" becomes "ab". A null description becomes "0".
-                        While _Var_Cntr < IIf(IsDBNull(gh(_Var_Index)("Sharhe_TbOne")), 0, gh(_Var_Index)("Sharhe_TbOne")).ToString.Split(" ").Length
-                            _Var_Str_New += _FixFarsi_For_Calrorio(IIf(IsDBNull(gh(_Var_Index)("Sharhe_TbOne")), 0, gh(_Var_Index)("Sharhe_TbOne")).ToString.Split(" ")(_Var_Cntr).Trim())
+                        While _Var_Cntr < IIf(IsDBNull(dvGrid(_Var_Index)("Sharhe_TbOne")), 0, dvGrid(_Var_Index)("Sharhe_TbOne")).ToString.Split(" ").Length
+                            _Var_Str_New += _FixFarsi_For_Calrorio(IIf(IsDBNull(dvGrid(_Var_Index)("Sharhe_TbOne")), 0, dvGrid(_Var_Index)("Sharhe_TbOne")).ToString.Split(" ")(_Var_Cntr).Trim())
                             _Var_Cntr += 1
                         End While
 
@@ -354,11 +354,11 @@ Partial Public Class Frm580ForRegisterCalrorio
 
                         If _FixFarsi_For_Calrorio(_Var_Str_New) <> _FixFarsi_For_Calrorio(_Var_Str_Odl) Then
                             _Compare_Contian_Page_Load = False : Exit Function
-                        ElseIf IIf(IsDBNull(gh(_Var_Index)("Days_TbOne")), 0, gh(_Var_Index)("Days_TbOne")) <> IIf(IsDBNull(objClsTbOne.Rows(_Var_Index)("DaysBime_TbOne")), 0, objClsTbOne.Rows(_Var_Index)("DaysBime_TbOne")) Then
+                        ElseIf IIf(IsDBNull(dvGrid(_Var_Index)("Days_TbOne")), 0, dvGrid(_Var_Index)("Days_TbOne")) <> IIf(IsDBNull(objClsTbOne.Rows(_Var_Index)("DaysBime_TbOne")), 0, objClsTbOne.Rows(_Var_Index)("DaysBime_TbOne")) Then
                             _Compare_Contian_Page_Load = False : Exit Function
-                        ElseIf IIf(IsDBNull(gh(_Var_Index)("Month_TbOne")), 0, gh(_Var_Index)("Month_TbOne")) <> IIf(IsDBNull(objClsTbOne.Rows(_Var_Index)("MonthsBime_TbOne")), 0, objClsTbOne.Rows(_Var_Index)("MonthsBime_TbOne")) Then
+                        ElseIf IIf(IsDBNull(dvGrid(_Var_Index)("Month_TbOne")), 0, dvGrid(_Var_Index)("Month_TbOne")) <> IIf(IsDBNull(objClsTbOne.Rows(_Var_Index)("MonthsBime_TbOne")), 0, objClsTbOne.Rows(_Var_Index)("MonthsBime_TbOne")) Then
                             _Compare_Contian_Page_Load = False : Exit Function
-                        ElseIf IIf(IsDBNull(gh(_Var_Index)("Years_TbOne")), 0, gh(_Var_Index)("Years_TbOne")) <> IIf(IsDBNull(objClsTbOne.Rows(_Var_Index)("YearsBime_TbOne")), 0, objClsTbOne.Rows(_Var_Index)("YearsBime_TbOne")) Then
+                        ElseIf IIf(IsDBNull(dvGrid(_Var_Index)("Years_TbOne")), 0, dvGrid(_Var_Index)("Years_TbOne")) <> IIf(IsDBNull(objClsTbOne.Rows(_Var_Index)("YearsBime_TbOne")), 0, objClsTbOne.Rows(_Var_Index)("YearsBime_TbOne")) Then
                             _Compare_Contian_Page_Load = False : Exit Function
                         End If
                     End If
@@ -368,10 +368,10 @@ Partial Public Class Frm580ForRegisterCalrorio
 
                 ' A new view over the grid's table, sorted by start date and compared by position
                 ' with objClsTbTwo. Unlike the previous stage, no rows are filtered out.
-                gh.Table = GrdinfoTwo.DataSource
-                gh.Sort = "StartDate_TbTwo"
-                _Var_Index = IIf(_Var_Index > gh.Count, _Var_Index - 1, _Var_Index)
-                Dim _Var_Dt As String = IIf(IsDBNull(gh(_Var_Index)("StartDate_TbTwo")), "1000/01/01", gh(_Var_Index)("StartDate_TbTwo"))
+                dvGrid.Table = GrdinfoTwo.DataSource
+                dvGrid.Sort = "StartDate_TbTwo"
+                _Var_Index = IIf(_Var_Index > dvGrid.Count, _Var_Index - 1, _Var_Index)
+                Dim _Var_Dt As String = IIf(IsDBNull(dvGrid(_Var_Index)("StartDate_TbTwo")), "1000/01/01", dvGrid(_Var_Index)("StartDate_TbTwo"))
                 Dim _Var_DtIntStart As Integer = _Var_Dt.Substring(0, 4) * 10000 _
                             + _Var_Dt.Substring(5, 2) * 100 + _Var_Dt.Substring(8, 2)
                 If _Var_Index > objClsTbTwo.Rows.Count - 1 Then
@@ -379,7 +379,7 @@ Partial Public Class Frm580ForRegisterCalrorio
                 ElseIf _Var_DtIntStart <> IIf(IsDBNull(objClsTbTwo.Rows(_Var_Index)("StartDate_TbTwo")), 0, objClsTbTwo.Rows(_Var_Index)("StartDate_TbTwo")) Then
                     _Compare_Contian_Page_Load = False
                 Else
-                    _Var_Dt = IIf(IsDBNull(gh(_Var_Index)("EndDate_TbTwo")), "1000/01/01", gh(_Var_Index)("EndDate_TbTwo"))
+                    _Var_Dt = IIf(IsDBNull(dvGrid(_Var_Index)("EndDate_TbTwo")), "1000/01/01", dvGrid(_Var_Index)("EndDate_TbTwo"))
                     Dim _Var_DtIntEnd As Integer = _Var_Dt.Substring(0, 4) * 10000 _
                                             + _Var_Dt.Substring(5, 2) * 100 + _Var_Dt.Substring(8, 2)
                     If _Var_DtIntEnd <> IIf(IsDBNull(objClsTbTwo.Rows(_Var_Index)("EndDate_TbTwo")), 0, objClsTbTwo.Rows(_Var_Index)("EndDate_TbTwo")) Then
@@ -389,8 +389,8 @@ Partial Public Class Frm580ForRegisterCalrorio
                         Dim _Var_Str_New As String = String.Empty
                         Dim _Var_Cntr As Integer = Nothing
 
-                        While _Var_Cntr < IIf(IsDBNull(gh(_Var_Index)("Sharhe_TbTwo")), 0, gh(_Var_Index)("Sharhe_TbTwo")).ToString.Split(" ").Length
-                            _Var_Str_New += _FixFarsi_For_Calrorio(IIf(IsDBNull(gh(_Var_Index)("Sharhe_TbTwo")), 0, gh(_Var_Index)("Sharhe_TbTwo")).ToString.Split(" ")(_Var_Cntr).Trim())
+                        While _Var_Cntr < IIf(IsDBNull(dvGrid(_Var_Index)("Sharhe_TbTwo")), 0, dvGrid(_Var_Index)("Sharhe_TbTwo")).ToString.Split(" ").Length
+                            _Var_Str_New += _FixFarsi_For_Calrorio(IIf(IsDBNull(dvGrid(_Var_Index)("Sharhe_TbTwo")), 0, dvGrid(_Var_Index)("Sharhe_TbTwo")).ToString.Split(" ")(_Var_Cntr).Trim())
                             _Var_Cntr += 1
                         End While
 
@@ -419,11 +419,11 @@ Partial Public Class Frm580ForRegisterCalrorio
 
                         If _FixFarsi_For_Calrorio(_Var_Str_New) <> _FixFarsi_For_Calrorio(_Var_Str_Odl) Then
                             _Compare_Contian_Page_Load = False : Exit Function
-                        ElseIf IIf(IsDBNull(gh(_Var_Index)("Days_TbTwo")), 0, gh(_Var_Index)("Days_TbTwo")) <> IIf(IsDBNull(objClsTbTwo.Rows(_Var_Index)("Days_TbTwo")), 0, objClsTbTwo.Rows(_Var_Index)("Days_TbTwo")) Then
+                        ElseIf IIf(IsDBNull(dvGrid(_Var_Index)("Days_TbTwo")), 0, dvGrid(_Var_Index)("Days_TbTwo")) <> IIf(IsDBNull(objClsTbTwo.Rows(_Var_Index)("Days_TbTwo")), 0, objClsTbTwo.Rows(_Var_Index)("Days_TbTwo")) Then
                             _Compare_Contian_Page_Load = False : Exit Function
-                        ElseIf IIf(IsDBNull(gh(_Var_Index)("Months_TbTwo")), 0, gh(_Var_Index)("Months_TbTwo")) <> IIf(IsDBNull(objClsTbTwo.Rows(_Var_Index)("Months_TbTwo")), 0, objClsTbTwo.Rows(_Var_Index)("Months_TbTwo")) Then
+                        ElseIf IIf(IsDBNull(dvGrid(_Var_Index)("Months_TbTwo")), 0, dvGrid(_Var_Index)("Months_TbTwo")) <> IIf(IsDBNull(objClsTbTwo.Rows(_Var_Index)("Months_TbTwo")), 0, objClsTbTwo.Rows(_Var_Index)("Months_TbTwo")) Then
                             _Compare_Contian_Page_Load = False : Exit Function
-                        ElseIf IIf(IsDBNull(gh(_Var_Index)("Years_TbTwo")), 0, gh(_Var_Index)("Years_TbTwo")) <> IIf(IsDBNull(objClsTbTwo.Rows(_Var_Index)("Years_TbTwo")), 0, objClsTbTwo.Rows(_Var_Index)("Years_TbTwo")) Then
+                        ElseIf IIf(IsDBNull(dvGrid(_Var_Index)("Years_TbTwo")), 0, dvGrid(_Var_Index)("Years_TbTwo")) <> IIf(IsDBNull(objClsTbTwo.Rows(_Var_Index)("Years_TbTwo")), 0, objClsTbTwo.Rows(_Var_Index)("Years_TbTwo")) Then
                             _Compare_Contian_Page_Load = False : Exit Function
                         End If
                     End If
@@ -432,10 +432,10 @@ Partial Public Class Frm580ForRegisterCalrorio
             Case _Level._Info_S38
                 ' Sorted by start date and compared by position with objClsTbThree, with no rows
                 ' filtered out.
-                gh.Table = GrdinfoThree.DataSource
-                gh.Sort = "StartDate_TbThree"
-                _Var_Index = IIf(_Var_Index > gh.Count, _Var_Index - 1, _Var_Index)
-                Dim _Var_Dt As String = IIf(IsDBNull(gh(_Var_Index)("StartDate_TbThree")), "1000/01/01", gh(_Var_Index)("StartDate_TbThree"))
+                dvGrid.Table = GrdinfoThree.DataSource
+                dvGrid.Sort = "StartDate_TbThree"
+                _Var_Index = IIf(_Var_Index > dvGrid.Count, _Var_Index - 1, _Var_Index)
+                Dim _Var_Dt As String = IIf(IsDBNull(dvGrid(_Var_Index)("StartDate_TbThree")), "1000/01/01", dvGrid(_Var_Index)("StartDate_TbThree"))
                 Dim _Var_DtIntStart As Integer = _Var_Dt.Substring(0, 4) * 10000 _
                             + _Var_Dt.Substring(5, 2) * 100 + _Var_Dt.Substring(8, 2)
                 If _Var_Index > objClsTbThree.Rows.Count - 1 Then
@@ -443,7 +443,7 @@ Partial Public Class Frm580ForRegisterCalrorio
                 ElseIf _Var_DtIntStart <> IIf(IsDBNull(objClsTbThree.Rows(_Var_Index)("StartDate_TbThree")), 0, objClsTbThree.Rows(_Var_Index)("StartDate_TbThree")) Then
                     _Compare_Contian_Page_Load = False
                 Else
-                    _Var_Dt = IIf(IsDBNull(gh(_Var_Index)("EndDate_TbThree")), "1000/01/01", gh(_Var_Index)("EndDate_TbThree"))
+                    _Var_Dt = IIf(IsDBNull(dvGrid(_Var_Index)("EndDate_TbThree")), "1000/01/01", dvGrid(_Var_Index)("EndDate_TbThree"))
                     Dim _Var_DtIntEnd As Integer = _Var_Dt.Substring(0, 4) * 10000 _
                                             + _Var_Dt.Substring(5, 2) * 100 + _Var_Dt.Substring(8, 2)
                     If _Var_DtIntEnd <> IIf(IsDBNull(objClsTbThree.Rows(_Var_Index)("EndDate_TbThree")), 0, objClsTbThree.Rows(_Var_Index)("EndDate_TbThree")) Then
@@ -454,8 +454,8 @@ Partial Public Class Frm580ForRegisterCalrorio
                         Dim _Var_Sharh_New As String = String.Empty
                         Dim _Var_Cntr As Integer = Nothing
 
-                        While _Var_Cntr < IIf(IsDBNull(gh(_Var_Index)("Sharhe_TbThree")), 0, gh(_Var_Index)("Sharhe_TbThree")).ToString.Split(" ").Length
-                            _Var_Sharh_New += _FixFarsi_For_Calrorio(IIf(IsDBNull(gh(_Var_Index)("Sharhe_TbThree")), 0, gh(_Var_Index)("Sharhe_TbThree")).ToString.Split(" ")(_Var_Cntr).Trim())
+                        While _Var_Cntr < IIf(IsDBNull(dvGrid(_Var_Index)("Sharhe_TbThree")), 0, dvGrid(_Var_Index)("Sharhe_TbThree")).ToString.Split(" ").Length
+                            _Var_Sharh_New += _FixFarsi_For_Calrorio(IIf(IsDBNull(dvGrid(_Var_Index)("Sharhe_TbThree")), 0, dvGrid(_Var_Index)("Sharhe_TbThree")).ToString.Split(" ")(_Var_Cntr).Trim())
                             _Var_Cntr += 1
                         End While
 
@@ -480,11 +480,11 @@ Partial Public Class Frm580ForRegisterCalrorio
 
                         If _FixFarsi_For_Calrorio(_Var_Sharh_New) <> _FixFarsi_For_Calrorio(_Var_Sharh_Odl) Then
                             _Compare_Contian_Page_Load = False : Exit Function
-                        ElseIf IIf(IsDBNull(gh(_Var_Index)("Days_TbThree")), 0, gh(_Var_Index)("Days_TbThree")) <> IIf(IsDBNull(objClsTbThree.Rows(_Var_Index)("Days_TbThree")), 0, objClsTbThree.Rows(_Var_Index)("Days_TbThree")) Then
+                        ElseIf IIf(IsDBNull(dvGrid(_Var_Index)("Days_TbThree")), 0, dvGrid(_Var_Index)("Days_TbThree")) <> IIf(IsDBNull(objClsTbThree.Rows(_Var_Index)("Days_TbThree")), 0, objClsTbThree.Rows(_Var_Index)("Days_TbThree")) Then
                             _Compare_Contian_Page_Load = False : Exit Function
-                        ElseIf IIf(IsDBNull(gh(_Var_Index)("Months_TbThree")), 0, gh(_Var_Index)("Months_TbThree")) <> IIf(IsDBNull(objClsTbThree.Rows(_Var_Index)("Months_TbThree")), 0, objClsTbThree.Rows(_Var_Index)("Months_TbThree")) Then
+                        ElseIf IIf(IsDBNull(dvGrid(_Var_Index)("Months_TbThree")), 0, dvGrid(_Var_Index)("Months_TbThree")) <> IIf(IsDBNull(objClsTbThree.Rows(_Var_Index)("Months_TbThree")), 0, objClsTbThree.Rows(_Var_Index)("Months_TbThree")) Then
                             _Compare_Contian_Page_Load = False : Exit Function
-                        ElseIf IIf(IsDBNull(gh(_Var_Index)("Years_TbThree")), 0, gh(_Var_Index)("Years_TbThree")) <> IIf(IsDBNull(objClsTbThree.Rows(_Var_Index)("Years_TbThree")), 0, objClsTbThree.Rows(_Var_Index)("Years_TbThree")) Then
+                        ElseIf IIf(IsDBNull(dvGrid(_Var_Index)("Years_TbThree")), 0, dvGrid(_Var_Index)("Years_TbThree")) <> IIf(IsDBNull(objClsTbThree.Rows(_Var_Index)("Years_TbThree")), 0, objClsTbThree.Rows(_Var_Index)("Years_TbThree")) Then
                             _Compare_Contian_Page_Load = False : Exit Function
                         End If
                     End If
@@ -493,10 +493,10 @@ Partial Public Class Frm580ForRegisterCalrorio
             Case _Level._Info_S39
 
                 ' Sorted by DtStart_TbFour and compared by position with objClsTbFour.
-                gh.Table = grdInfoFour.DataSource
-                gh.Sort = "DtStart_TbFour"
-                _Var_Index = IIf(_Var_Index > gh.Count, _Var_Index - 1, _Var_Index)
-                Dim _Var_Dt As String = IIf(IsDBNull(gh(_Var_Index)("DtStart_TbFour")), "1000/01/01", gh(_Var_Index)("DtStart_TbFour"))
+                dvGrid.Table = grdInfoFour.DataSource
+                dvGrid.Sort = "DtStart_TbFour"
+                _Var_Index = IIf(_Var_Index > dvGrid.Count, _Var_Index - 1, _Var_Index)
+                Dim _Var_Dt As String = IIf(IsDBNull(dvGrid(_Var_Index)("DtStart_TbFour")), "1000/01/01", dvGrid(_Var_Index)("DtStart_TbFour"))
                 Dim _Var_DtIntStart As Integer = _Var_Dt.Substring(0, 4) * 10000 _
                             + _Var_Dt.Substring(5, 2) * 100 + _Var_Dt.Substring(8, 2)
                 If _Var_Index > objClsTbFour.Rows.Count - 1 Then
@@ -504,7 +504,7 @@ Partial Public Class Frm580ForRegisterCalrorio
                 ElseIf _Var_DtIntStart <> IIf(IsDBNull(objClsTbFour.Rows(_Var_Index)("DtStart_TbFour")), 0, objClsTbFour.Rows(_Var_Index)("DtStart_TbFour")) Then
                     _Compare_Contian_Page_Load = False
                 Else
-                    _Var_Dt = IIf(IsDBNull(gh(_Var_Index)("DtEnd_TbFour")), "1000/01/01", gh(_Var_Index)("DtEnd_TbFour"))
+                    _Var_Dt = IIf(IsDBNull(dvGrid(_Var_Index)("DtEnd_TbFour")), "1000/01/01", dvGrid(_Var_Index)("DtEnd_TbFour"))
                     Dim _Var_DtIntEnd As Integer = _Var_Dt.Substring(0, 4) * 10000 _
                                             + _Var_Dt.Substring(5, 2) * 100 + _Var_Dt.Substring(8, 2)
                     If _Var_DtIntEnd <> IIf(IsDBNull(objClsTbFour.Rows(_Var_Index)("DtEnd_TbFour")), 0, objClsTbFour.Rows(_Var_Index)("DtEnd_TbFour")) Then
@@ -513,8 +513,8 @@ Partial Public Class Frm580ForRegisterCalrorio
                         Dim _Var_Sharh_New As String = String.Empty
                         Dim _Var_Cntr As Integer = Nothing
 
-                        While _Var_Cntr < IIf(IsDBNull(gh(_Var_Index)("Sharh_TbFour")), 0, gh(_Var_Index)("Sharh_TbFour")).ToString.Split(" ").Length
-                            _Var_Sharh_New += _FixFarsi_For_Calrorio(IIf(IsDBNull(gh(_Var_Index)("Sharh_TbFour")), 0, gh(_Var_Index)("Sharh_TbFour")).ToString.Split(" ")(_Var_Cntr).Trim())
+                        While _Var_Cntr < IIf(IsDBNull(dvGrid(_Var_Index)("Sharh_TbFour")), 0, dvGrid(_Var_Index)("Sharh_TbFour")).ToString.Split(" ").Length
+                            _Var_Sharh_New += _FixFarsi_For_Calrorio(IIf(IsDBNull(dvGrid(_Var_Index)("Sharh_TbFour")), 0, dvGrid(_Var_Index)("Sharh_TbFour")).ToString.Split(" ")(_Var_Cntr).Trim())
                             _Var_Cntr += 1
                         End While
 
@@ -543,42 +543,42 @@ Partial Public Class Frm580ForRegisterCalrorio
 
                         If _FixFarsi_For_Calrorio(_Var_Sharh_New) <> _FixFarsi_For_Calrorio(_Var_Sharh_Odl) Then
                             _Compare_Contian_Page_Load = False : Exit Function
-                        ElseIf IIf(IsDBNull(gh(_Var_Index)("Day_TbFour")), 0, gh(_Var_Index)("Day_TbFour")) <> IIf(IsDBNull(objClsTbFour.Rows(_Var_Index)("Day_TbFour")), 0, objClsTbFour.Rows(_Var_Index)("Day_TbFour")) Then
+                        ElseIf IIf(IsDBNull(dvGrid(_Var_Index)("Day_TbFour")), 0, dvGrid(_Var_Index)("Day_TbFour")) <> IIf(IsDBNull(objClsTbFour.Rows(_Var_Index)("Day_TbFour")), 0, objClsTbFour.Rows(_Var_Index)("Day_TbFour")) Then
                             _Compare_Contian_Page_Load = False : Exit Function
-                        ElseIf IIf(IsDBNull(gh(_Var_Index)("Month_TbFour")), 0, gh(_Var_Index)("Month_TbFour")) <> IIf(IsDBNull(objClsTbFour.Rows(_Var_Index)("Month_TbFour")), 0, objClsTbFour.Rows(_Var_Index)("Month_TbFour")) Then
+                        ElseIf IIf(IsDBNull(dvGrid(_Var_Index)("Month_TbFour")), 0, dvGrid(_Var_Index)("Month_TbFour")) <> IIf(IsDBNull(objClsTbFour.Rows(_Var_Index)("Month_TbFour")), 0, objClsTbFour.Rows(_Var_Index)("Month_TbFour")) Then
                             _Compare_Contian_Page_Load = False : Exit Function
-                        ElseIf False And IIf(IsDBNull(gh(_Var_Index)("Year_TbFour")), 0, gh(_Var_Index)("Year_TbFour")) <> IIf(IsDBNull(objClsTbFour.Rows(_Var_Index)("Year_TbFour")), 0, objClsTbFour.Rows(_Var_Index)("Year_TbFour")) Then
+                        ElseIf False And IIf(IsDBNull(dvGrid(_Var_Index)("Year_TbFour")), 0, dvGrid(_Var_Index)("Year_TbFour")) <> IIf(IsDBNull(objClsTbFour.Rows(_Var_Index)("Year_TbFour")), 0, objClsTbFour.Rows(_Var_Index)("Year_TbFour")) Then
                             _Compare_Contian_Page_Load = False : Exit Function
-                        ElseIf False And IIf(IsDBNull(gh(_Var_Index)("DayToDay_TbFour")), 0, gh(_Var_Index)("DayToDay_TbFour")) <> IIf(IsDBNull(objClsTbFour.Rows(_Var_Index)("DayToDay_TbFour")), 0, objClsTbFour.Rows(_Var_Index)("DayToDay_TbFour")) Then
+                        ElseIf False And IIf(IsDBNull(dvGrid(_Var_Index)("DayToDay_TbFour")), 0, dvGrid(_Var_Index)("DayToDay_TbFour")) <> IIf(IsDBNull(objClsTbFour.Rows(_Var_Index)("DayToDay_TbFour")), 0, objClsTbFour.Rows(_Var_Index)("DayToDay_TbFour")) Then
                             _Compare_Contian_Page_Load = False : Exit Function
-                        ElseIf False And IIf(IsDBNull(gh(_Var_Index)("MabKsr_TbFour")), 0, gh(_Var_Index)("MabKsr_TbFour")) <> IIf(IsDBNull(objClsTbFour.Rows(_Var_Index)("MabKsr_TbFour")), 0, objClsTbFour.Rows(_Var_Index)("MabKsr_TbFour")) Then
+                        ElseIf False And IIf(IsDBNull(dvGrid(_Var_Index)("MabKsr_TbFour")), 0, dvGrid(_Var_Index)("MabKsr_TbFour")) <> IIf(IsDBNull(objClsTbFour.Rows(_Var_Index)("MabKsr_TbFour")), 0, objClsTbFour.Rows(_Var_Index)("MabKsr_TbFour")) Then
                             _Compare_Contian_Page_Load = False : Exit Function
-                        ElseIf False And IIf(IsDBNull(gh(_Var_Index)("bedhi_TbFour")), 0, gh(_Var_Index)("bedhi_TbFour")) <> IIf(IsDBNull(objClsTbFour.Rows(_Var_Index)("bedhi_TbFour")), 0, objClsTbFour.Rows(_Var_Index)("bedhi_TbFour")) Then
+                        ElseIf False And IIf(IsDBNull(dvGrid(_Var_Index)("bedhi_TbFour")), 0, dvGrid(_Var_Index)("bedhi_TbFour")) <> IIf(IsDBNull(objClsTbFour.Rows(_Var_Index)("bedhi_TbFour")), 0, objClsTbFour.Rows(_Var_Index)("bedhi_TbFour")) Then
                             _Compare_Contian_Page_Load = False : Exit Function
-                        ElseIf False And IIf(IsDBNull(gh(_Var_Index)("SnMadrak_TbFour")), 0, gh(_Var_Index)("SnMadrak_TbFour")) <> IIf(IsDBNull(objClsTbFour.Rows(_Var_Index)("SnMadrak_TbFour")), 0, objClsTbFour.Rows(_Var_Index)("SnMadrak_TbFour")) Then
+                        ElseIf False And IIf(IsDBNull(dvGrid(_Var_Index)("SnMadrak_TbFour")), 0, dvGrid(_Var_Index)("SnMadrak_TbFour")) <> IIf(IsDBNull(objClsTbFour.Rows(_Var_Index)("SnMadrak_TbFour")), 0, objClsTbFour.Rows(_Var_Index)("SnMadrak_TbFour")) Then
                             _Compare_Contian_Page_Load = False : Exit Function
-                        ElseIf False And IIf(IsDBNull(gh(_Var_Index)("DtMadrak_TbFour")), "1388/01/01", gh(_Var_Index)("DtMadrak_TbFour")) <> IIf(IsDBNull(objClsTbFour.Rows(_Var_Index)("DtMadrak_TbFour")), "1388/01/01", objClsTbFour.Rows(_Var_Index)("DtMadrak_TbFour")) Then
+                        ElseIf False And IIf(IsDBNull(dvGrid(_Var_Index)("DtMadrak_TbFour")), "1388/01/01", dvGrid(_Var_Index)("DtMadrak_TbFour")) <> IIf(IsDBNull(objClsTbFour.Rows(_Var_Index)("DtMadrak_TbFour")), "1388/01/01", objClsTbFour.Rows(_Var_Index)("DtMadrak_TbFour")) Then
                             _Compare_Contian_Page_Load = False : Exit Function
                         End If
                     End If
                 End If
 
             Case _Level._Info_Vares
-                gh.Table = GrdInfoVares.DataSource
+                dvGrid.Table = GrdInfoVares.DataSource
                 ' Heirs are sorted by Code_TbVares and compared by position with
                 ' objClsTbVares_CalrorioView, so both lists must be in the same code order.
-                gh.Sort = "Code_TbVares"
-                _Var_Index = IIf(_Var_Index > gh.Count, _Var_Index - 1, _Var_Index)
+                dvGrid.Sort = "Code_TbVares"
+                _Var_Index = IIf(_Var_Index > dvGrid.Count, _Var_Index - 1, _Var_Index)
                 ' The birth date is packed as yyyymmdd like the other stages. A null local date
                 ' becomes 10000101 and never equals a null CALRORIO date, which reads as 0.
-                Dim _Var_Dt As String = IIf(IsDBNull(gh(_Var_Index)("DtBorn_TbVares")), "1000/01/01", gh(_Var_Index)("DtBorn_TbVares"))
+                Dim _Var_Dt As String = IIf(IsDBNull(dvGrid(_Var_Index)("DtBorn_TbVares")), "1000/01/01", dvGrid(_Var_Index)("DtBorn_TbVares"))
                 Dim _Var_DtIntStart As Integer = _Var_Dt.Substring(0, 4) * 10000 _
                             + _Var_Dt.Substring(5, 2) * 100 + _Var_Dt.Substring(8, 2)
 
                 Dim _Var_Tahsil As String = String.Empty
                 ' Local flags become yes/no words, and a null flag counts as no. A null CALRORIO value
                 ' also counts as no, so the CALRORIO side must hold the same yes/no words to match.
-                If IIf(IsDBNull(gh(_Var_Index)("Danesh_TbVares")), False, gh(_Var_Index)("Danesh_TbVares")) Then
+                If IIf(IsDBNull(dvGrid(_Var_Index)("Danesh_TbVares")), False, dvGrid(_Var_Index)("Danesh_TbVares")) Then
                     _Var_Tahsil = _FixFarsi_For_Calrorio("بله")
                 Else
                     _Var_Tahsil = _FixFarsi_For_Calrorio("خیر")
@@ -593,7 +593,7 @@ Partial Public Class Frm580ForRegisterCalrorio
                 _Var_Tahsil_Odl = _FixFarsi_For_Calrorio(IIf(IsDBNull(objClsTbVares_CalrorioView.Rows(_Var_Index)("Danesh_TbVares")), "خیر", objClsTbVares_CalrorioView.Rows(_Var_Index)("Danesh_TbVares")).ToString())
 
                 Dim _Var_Bangi As String = String.Empty
-                If IIf(IsDBNull(gh(_Var_Index)("Bandg_TbVares")), False, gh(_Var_Index)("Bandg_TbVares")) Then
+                If IIf(IsDBNull(dvGrid(_Var_Index)("Bandg_TbVares")), False, dvGrid(_Var_Index)("Bandg_TbVares")) Then
                     _Var_Bangi = _FixFarsi_For_Calrorio("بله")
                 Else
                     _Var_Bangi = _FixFarsi_For_Calrorio("خیر")
@@ -603,7 +603,7 @@ Partial Public Class Frm580ForRegisterCalrorio
                 _Var_BanGi_Odl = _FixFarsi_For_Calrorio(IIf(IsDBNull(objClsTbVares_CalrorioView.Rows(_Var_Index)("Bandg_TbVares")), "خیر", objClsTbVares_CalrorioView.Rows(_Var_Index)("Bandg_TbVares")).ToString())
 
                 Dim _Var_Malol As String = String.Empty
-                If IIf(IsDBNull(gh(_Var_Index)("Malol_TbVares")), False, gh(_Var_Index)("Malol_TbVares")) Then
+                If IIf(IsDBNull(dvGrid(_Var_Index)("Malol_TbVares")), False, dvGrid(_Var_Index)("Malol_TbVares")) Then
                     _Var_Malol = _FixFarsi_For_Calrorio("بله")
                 Else
                     _Var_Malol = _FixFarsi_For_Calrorio("خیر")
@@ -617,23 +617,23 @@ Partial Public Class Frm580ForRegisterCalrorio
                 ' Child_Alil give the same word, as do navade and navade_Alil, so those
                 ' distinctions are not compared. Blank, null and unknown relations all give empty
                 ' text.
-                If Not IsDBNull(gh(_Var_Index)("Nesbat_TbVares")) Then
-                    If gh(_Var_Index)("Nesbat_TbVares") = ClsGlobal._Nesbat.Blank Then
+                If Not IsDBNull(dvGrid(_Var_Index)("Nesbat_TbVares")) Then
+                    If dvGrid(_Var_Index)("Nesbat_TbVares") = ClsGlobal._Nesbat.Blank Then
                         _Var_Nesbat = ""
-                    ElseIf gh(_Var_Index)("Nesbat_TbVares") = ClsGlobal._Nesbat.Child _
-                            Or gh(_Var_Index)("Nesbat_TbVares") = ClsGlobal._Nesbat.Child_Alil Then
+                    ElseIf dvGrid(_Var_Index)("Nesbat_TbVares") = ClsGlobal._Nesbat.Child _
+                            Or dvGrid(_Var_Index)("Nesbat_TbVares") = ClsGlobal._Nesbat.Child_Alil Then
                         _Var_Nesbat = _FixFarsi_For_Calrorio("فرزند")
-                    ElseIf gh(_Var_Index)("Nesbat_TbVares") = ClsGlobal._Nesbat.father Then
+                    ElseIf dvGrid(_Var_Index)("Nesbat_TbVares") = ClsGlobal._Nesbat.father Then
                         _Var_Nesbat = _FixFarsi_For_Calrorio("پدر")
-                    ElseIf gh(_Var_Index)("Nesbat_TbVares") = ClsGlobal._Nesbat.Mother Then
+                    ElseIf dvGrid(_Var_Index)("Nesbat_TbVares") = ClsGlobal._Nesbat.Mother Then
                         _Var_Nesbat = _FixFarsi_For_Calrorio("مادر")
-                    ElseIf gh(_Var_Index)("Nesbat_TbVares") = ClsGlobal._Nesbat.wife Then
+                    ElseIf dvGrid(_Var_Index)("Nesbat_TbVares") = ClsGlobal._Nesbat.wife Then
                         _Var_Nesbat = _FixFarsi_For_Calrorio("همسر")
-                    ElseIf gh(_Var_Index)("Nesbat_TbVares") = ClsGlobal._Nesbat.brother Then
+                    ElseIf dvGrid(_Var_Index)("Nesbat_TbVares") = ClsGlobal._Nesbat.brother Then
                         _Var_Nesbat = _FixFarsi_For_Calrorio("برادر")
-                    ElseIf gh(_Var_Index)("Nesbat_TbVares") = ClsGlobal._Nesbat.sister Then
+                    ElseIf dvGrid(_Var_Index)("Nesbat_TbVares") = ClsGlobal._Nesbat.sister Then
                         _Var_Nesbat = _FixFarsi_For_Calrorio("خواهر")
-                    ElseIf gh(_Var_Index)("Nesbat_TbVares") = ClsGlobal._Nesbat.navade Or gh(_Var_Index)("Nesbat_TbVares") = ClsGlobal._Nesbat.navade_Alil Then
+                    ElseIf dvGrid(_Var_Index)("Nesbat_TbVares") = ClsGlobal._Nesbat.navade Or dvGrid(_Var_Index)("Nesbat_TbVares") = ClsGlobal._Nesbat.navade_Alil Then
                         _Var_Nesbat = _FixFarsi_For_Calrorio("نواده")
                     Else
                         _Var_Nesbat = _FixFarsi_For_Calrorio("")
@@ -648,12 +648,12 @@ Partial Public Class Frm580ForRegisterCalrorio
                 Dim _Var_Jens As String = String.Empty
                 ' Same mapping for Jens_TbVares: Blank, null and unknown values all give empty
                 ' text.
-                If Not IsDBNull(gh(_Var_Index)("Jens_TbVares")) Then
-                    If gh(_Var_Index)("Jens_TbVares") = 0 Then
+                If Not IsDBNull(dvGrid(_Var_Index)("Jens_TbVares")) Then
+                    If dvGrid(_Var_Index)("Jens_TbVares") = 0 Then
                         _Var_Jens = ""
-                    ElseIf gh(_Var_Index)("Jens_TbVares") = ClsGlobal._Jensiat.Mard Then
+                    ElseIf dvGrid(_Var_Index)("Jens_TbVares") = ClsGlobal._Jensiat.Mard Then
                         _Var_Jens = _FixFarsi_For_Calrorio("مرد")
-                    ElseIf gh(_Var_Index)("Jens_TbVares") = ClsGlobal._Jensiat.Zan Then
+                    ElseIf dvGrid(_Var_Index)("Jens_TbVares") = ClsGlobal._Jensiat.Zan Then
                         _Var_Jens = _FixFarsi_For_Calrorio("زن")
                     Else
                         _Var_Jens = _FixFarsi_For_Calrorio("")
@@ -671,22 +671,22 @@ Partial Public Class Frm580ForRegisterCalrorio
 
                 ElseIf _Var_DtIntStart <> IIf(IsDBNull(objClsTbVares_CalrorioView.Rows(_Var_Index)("DtBorn_TbVares")), 0, objClsTbVares_CalrorioView.Rows(_Var_Index)("DtBorn_TbVares")) Then
                     _Compare_Contian_Page_Load = False
-                ElseIf IIf(IsDBNull(gh(_Var_Index)("Name_TbVares")), "", gh(_Var_Index)("Name_TbVares")) _
+                ElseIf IIf(IsDBNull(dvGrid(_Var_Index)("Name_TbVares")), "", dvGrid(_Var_Index)("Name_TbVares")) _
                                     <> IIf(IsDBNull(objClsTbVares_CalrorioView.Rows(_Var_Index)("Name_TbVares")), "", objClsTbVares_CalrorioView.Rows(_Var_Index)("Name_TbVares")) Then
                     _Compare_Contian_Page_Load = False
-                ElseIf IIf(IsDBNull(gh(_Var_Index)("Family_TbVares")), "", gh(_Var_Index)("Family_TbVares")) _
+                ElseIf IIf(IsDBNull(dvGrid(_Var_Index)("Family_TbVares")), "", dvGrid(_Var_Index)("Family_TbVares")) _
                         <> IIf(IsDBNull(objClsTbVares_CalrorioView.Rows(_Var_Index)("Family_TbVares")), "", objClsTbVares_CalrorioView.Rows(_Var_Index)("Family_TbVares")) Then
                     _Compare_Contian_Page_Load = False
-                ElseIf IIf(IsDBNull(gh(_Var_Index)("NFather_TbVares")), "", gh(_Var_Index)("NFather_TbVares")) _
+                ElseIf IIf(IsDBNull(dvGrid(_Var_Index)("NFather_TbVares")), "", dvGrid(_Var_Index)("NFather_TbVares")) _
                       <> IIf(IsDBNull(objClsTbVares_CalrorioView.Rows(_Var_Index)("NFather_TbVares")), "", objClsTbVares_CalrorioView.Rows(_Var_Index)("NFather_TbVares")) Then
                     _Compare_Contian_Page_Load = False
-                ElseIf IIf(IsDBNull(gh(_Var_Index)("Code_TbVares")), 0, gh(_Var_Index)("Code_TbVares")) _
+                ElseIf IIf(IsDBNull(dvGrid(_Var_Index)("Code_TbVares")), 0, dvGrid(_Var_Index)("Code_TbVares")) _
                      <> IIf(IsDBNull(objClsTbVares_CalrorioView.Rows(_Var_Index)("Code_TbVares")), 0, objClsTbVares_CalrorioView.Rows(_Var_Index)("Code_TbVares")) Then
                     _Compare_Contian_Page_Load = False
-                ElseIf IIf(IsDBNull(gh(_Var_Index)("ShSh_TbVares")), 0, gh(_Var_Index)("ShSh_TbVares")) _
+                ElseIf IIf(IsDBNull(dvGrid(_Var_Index)("ShSh_TbVares")), 0, dvGrid(_Var_Index)("ShSh_TbVares")) _
                       <> IIf(IsDBNull(objClsTbVares_CalrorioView.Rows(_Var_Index)("ShSh_TbVares")), 0, objClsTbVares_CalrorioView.Rows(_Var_Index)("ShSh_TbVares")) Then
                     _Compare_Contian_Page_Load = False
-                ElseIf IIf(IsDBNull(gh(_Var_Index)("TeXt_TbXCity")), "", gh(_Var_Index)("TeXt_TbXCity")) _
+                ElseIf IIf(IsDBNull(dvGrid(_Var_Index)("TeXt_TbXCity")), "", dvGrid(_Var_Index)("TeXt_TbXCity")) _
                       <> IIf(IsDBNull(objClsTbVares_CalrorioView.Rows(_Var_Index)("TeXt_TbXCity")), "", objClsTbVares_CalrorioView.Rows(_Var_Index)("TeXt_TbXCity")) Then
                     _Compare_Contian_Page_Load = False
                 ElseIf _Var_Nesbat <> _Var_NesbatOdl Then
@@ -697,10 +697,10 @@ Partial Public Class Frm580ForRegisterCalrorio
                     _Compare_Contian_Page_Load = False
                 ElseIf _Var_Bangi <> _Var_BanGi_Odl Then
                     _Compare_Contian_Page_Load = False
-                ElseIf IIf(IsDBNull(gh(_Var_Index)("ShHesab_TbVares")), 0, gh(_Var_Index)("ShHesab_TbVares")) _
+                ElseIf IIf(IsDBNull(dvGrid(_Var_Index)("ShHesab_TbVares")), 0, dvGrid(_Var_Index)("ShHesab_TbVares")) _
                      <> IIf(IsDBNull(objClsTbVares_CalrorioView.Rows(_Var_Index)("ShHesab_TbVares")), 0, objClsTbVares_CalrorioView.Rows(_Var_Index)("ShHesab_TbVares")) Then
                     _Compare_Contian_Page_Load = False
-                ElseIf False And IIf(IsDBNull(gh(_Var_Index)("Shobe_TbVares")), 0, gh(_Var_Index)("Shobe_TbVares")) <> IIf(IsDBNull(objClsTbVares_CalrorioView.Rows(_Var_Index)("Shobe_TbVares")), 0, objClsTbVares_CalrorioView.Rows(_Var_Index)("Shobe_TbVares")) Then
+                ElseIf False And IIf(IsDBNull(dvGrid(_Var_Index)("Shobe_TbVares")), 0, dvGrid(_Var_Index)("Shobe_TbVares")) <> IIf(IsDBNull(objClsTbVares_CalrorioView.Rows(_Var_Index)("Shobe_TbVares")), 0, objClsTbVares_CalrorioView.Rows(_Var_Index)("Shobe_TbVares")) Then
                     _Compare_Contian_Page_Load = False
                 End If
 
