@@ -21,13 +21,13 @@ Partial Public Class Frm580ForRegisterCalrorio
     Sub _Fill_TableHoghogh(ByVal _Var_Str As String)
         ' The loops below stop when the text left after a row is empty, or is exactly the closing
         ' "</tbody></table>".
-        Dim avr_I_Web As String = _Var_Str.Substring(0, _Var_Str.Length)
+        Dim _Str_Web_Rest As String = _Var_Str.Substring(0, _Var_Str.Length)
         ' The row before the first "</tr>" is treated as the header and is never stored. This flag
         ' makes that skip happen once. It is local, so each call skips one header again.
         Dim _Get_First_Date_Web_Page As Boolean = False
         ' This gives sequential transfer ids in page order: 0, 1, 2 and so on. It restarts at 0 on
         ' every call.
-        Dim Intr As Integer = 0
+        Dim _Id_Transfer As Integer = 0
         ' Only the branch for the current level runs, and every branch parses the same string
         ' argument.
         Select Case _Current_Level
@@ -46,7 +46,7 @@ Partial Public Class Frm580ForRegisterCalrorio
                     End If
                     ' Unlike the other sections, this loop also checks on every row that the
                     ' element is still in the document.
-                    Do While Not avr_I_Web.Length = 0 And Not IsNothing(WbrMain.Document.GetElementById(_str_Web_Hokm))
+                    Do While Not _Str_Web_Rest.Length = 0 And Not IsNothing(WbrMain.Document.GetElementById(_str_Web_Hokm))
                         objdtrow = objClsHokm_CalrorioView.NewRow()
                         Dim _Str_Temp_Web As String = String.Empty
                         ' InStr is 1-based and returns 0 when the tag is absent. If p is the
@@ -54,31 +54,31 @@ Partial Public Class Frm580ForRegisterCalrorio
                         ' so p + 4 is the index just past the tag. Remove(0, p + 4) drops
                         ' everything through the tag, and Substring(0, p + 4) keeps everything
                         ' through it.
-                        Dim _Indx_Position As Integer = InStr(avr_I_Web.ToLower, "</TR>".ToLower)
+                        Dim _Indx_Position As Integer = InStr(_Str_Web_Rest.ToLower, "</TR>".ToLower)
                         If _Get_First_Date_Web_Page = False Then
                             ' The remaining text is lower-cased here and again on every later cut,
                             ' so the whole row is lower case before any field is read. That is why
                             ' the lower-cased tag literals match. It also means Latin letters in
                             ' stored values arrive in lower case, whichever ToLower calls a field
                             ' line uses.
-                            avr_I_Web = avr_I_Web.ToLower.Remove(0, _Indx_Position + 4).Trim
+                            _Str_Web_Rest = _Str_Web_Rest.ToLower.Remove(0, _Indx_Position + 4).Trim
                             ' This is recomputed because the header row was just removed. Without
                             ' it, the cut below would use the header's end position.
-                            _Indx_Position = InStr(avr_I_Web.ToLower, "</TR>".ToLower)
+                            _Indx_Position = InStr(_Str_Web_Rest.ToLower, "</TR>".ToLower)
                             _Get_First_Date_Web_Page = True
                         End If
                         ' This is one whole row, up to and including its "</tr>".
-                        _Str_Temp_Web = avr_I_Web.Substring(0, _Indx_Position + 4)
+                        _Str_Temp_Web = _Str_Web_Rest.Substring(0, _Indx_Position + 4)
                         ' The section text moves past this row now, before any field is read. From
                         ' here on, only the row copy is cut down.
-                        avr_I_Web = avr_I_Web.ToLower.Remove(0, _Indx_Position + 4).Trim
+                        _Str_Web_Rest = _Str_Web_Rest.ToLower.Remove(0, _Indx_Position + 4).Trim
                         ' The first two cells of every row are skipped unread. The row's own id is
                         ' in the third cell.
                         _Indx_Position = InStr(_Str_Temp_Web.ToLower, "</TD>".ToLower)
                         _Str_Temp_Web = _Str_Temp_Web.Remove(0, _Indx_Position + 4).Trim
                         _Indx_Position = InStr(_Str_Temp_Web.ToLower, "</TD>".ToLower)
                         _Str_Temp_Web = _Str_Temp_Web.Remove(0, _Indx_Position + 4).Trim
-                        objdtrow("ID_TbHokm_Transfer") = Intr : Intr += 1
+                        objdtrow("ID_TbHokm_Transfer") = _Id_Transfer : _Id_Transfer += 1
                         _Indx_Position = InStr(_Str_Temp_Web.ToLower, "</TD>".ToLower)
                         ' This is the text before the third cell's "</td>". For "<td>12</td>x", p
                         ' is 7, so Substring(0, 6) gives "<td>12" and Remove(0, 11) drops the
@@ -473,8 +473,8 @@ Partial Public Class Frm580ForRegisterCalrorio
                         _Str_Temp_Web = _Str_Temp_Web.Remove(0, _Indx_Position + 4).Trim
                         ' When only the closing tags remain after a row, clearing the text ends
                         ' the loop. The comparison works because the text is already lower case.
-                        If avr_I_Web = "</TBODY></Table>".ToLower Then
-                            avr_I_Web = String.Empty
+                        If _Str_Web_Rest = "</TBODY></Table>".ToLower Then
+                            _Str_Web_Rest = String.Empty
                         End If
                     Loop
                 End If
@@ -490,17 +490,17 @@ Partial Public Class Frm580ForRegisterCalrorio
                     End If
                     ' Option Strict Off lets the length convert to Boolean, so the loop runs while
                     ' any text remains.
-                    Do While avr_I_Web.Length
+                    Do While _Str_Web_Rest.Length
                         objdtrow = objClsTbOne.NewRow()
                         Dim _Str_Temp_Web As String = String.Empty
-                        Dim _Indx_Position As Integer = InStr(avr_I_Web.ToLower, "</TR>".ToLower)
+                        Dim _Indx_Position As Integer = InStr(_Str_Web_Rest.ToLower, "</TR>".ToLower)
                         If _Get_First_Date_Web_Page = False Then
-                            avr_I_Web = avr_I_Web.ToLower.Remove(0, _Indx_Position + 4).Trim
-                            _Indx_Position = InStr(avr_I_Web.ToLower, "</TR>".ToLower)
+                            _Str_Web_Rest = _Str_Web_Rest.ToLower.Remove(0, _Indx_Position + 4).Trim
+                            _Indx_Position = InStr(_Str_Web_Rest.ToLower, "</TR>".ToLower)
                             _Get_First_Date_Web_Page = True
                         End If
-                        _Str_Temp_Web = avr_I_Web.Substring(0, _Indx_Position + 4)
-                        avr_I_Web = avr_I_Web.ToLower.Remove(0, _Indx_Position + 4).Trim
+                        _Str_Temp_Web = _Str_Web_Rest.Substring(0, _Indx_Position + 4)
+                        _Str_Web_Rest = _Str_Web_Rest.ToLower.Remove(0, _Indx_Position + 4).Trim
                         _Indx_Position = InStr(_Str_Temp_Web.ToLower, "</TD>".ToLower)
                         _Str_Temp_Web = _Str_Temp_Web.Remove(0, _Indx_Position + 4).Trim
                         _Indx_Position = InStr(_Str_Temp_Web.ToLower, "</TD>".ToLower)
@@ -513,7 +513,7 @@ Partial Public Class Frm580ForRegisterCalrorio
                         _Indx_Position = InStr(_Str_Temp.ToLower, ">".ToLower)
                         objdtrow("ID_TabOne") = _Str_Temp.ToLower.Substring(_Indx_Position, _Str_Temp.Length - _Indx_Position)
                         ' The transfer id counts from 0 within this call only.
-                        objdtrow("ID_TabOne_Transfer") = Intr : Intr += 1
+                        objdtrow("ID_TabOne_Transfer") = _Id_Transfer : _Id_Transfer += 1
                         _Indx_Position = InStr(_Str_Temp_Web.ToLower, "</TD>".ToLower)
                         _Str_Temp = _Str_Temp_Web.ToLower.Substring(0, _Indx_Position - 1)
                         _Str_Temp_Web = _Str_Temp_Web.Remove(0, _Indx_Position + 4).Trim
@@ -573,8 +573,8 @@ Partial Public Class Frm580ForRegisterCalrorio
                         _Str_Temp = _Str_Temp_Web.Substring(0, _Indx_Position - 1)
                         objClsTbOne.Rows.Add(objdtrow)
                         _Str_Temp_Web = _Str_Temp_Web.Remove(0, _Indx_Position + 4).Trim
-                        If avr_I_Web = "</TBODY></Table>".ToLower Then
-                            avr_I_Web = String.Empty
+                        If _Str_Web_Rest = "</TBODY></Table>".ToLower Then
+                            _Str_Web_Rest = String.Empty
                         End If
                     Loop
                 End If
@@ -588,17 +588,17 @@ Partial Public Class Frm580ForRegisterCalrorio
                     If ClsGlobal._FixFarsi_For_Calrorio(_html) = ClsGlobal._FixFarsi_For_Calrorio("در حال حاضر اين بخش بدون اطلاعات می باشد") Then
                         Exit Select
                     End If
-                    Do While avr_I_Web.Length
+                    Do While _Str_Web_Rest.Length
                         objdtrow = objClsTbTwo.NewRow()
                         Dim _Str_Temp_Web As String = String.Empty
-                        Dim _Indx_Position As Integer = InStr(avr_I_Web.ToLower, "</TR>".ToLower)
+                        Dim _Indx_Position As Integer = InStr(_Str_Web_Rest.ToLower, "</TR>".ToLower)
                         If _Get_First_Date_Web_Page = False Then
-                            avr_I_Web = avr_I_Web.ToLower.Remove(0, _Indx_Position + 4).Trim
-                            _Indx_Position = InStr(avr_I_Web.ToLower, "</TR>".ToLower)
+                            _Str_Web_Rest = _Str_Web_Rest.ToLower.Remove(0, _Indx_Position + 4).Trim
+                            _Indx_Position = InStr(_Str_Web_Rest.ToLower, "</TR>".ToLower)
                             _Get_First_Date_Web_Page = True
                         End If
-                        _Str_Temp_Web = avr_I_Web.Substring(0, _Indx_Position + 4)
-                        avr_I_Web = avr_I_Web.ToLower.Remove(0, _Indx_Position + 4).Trim
+                        _Str_Temp_Web = _Str_Web_Rest.Substring(0, _Indx_Position + 4)
+                        _Str_Web_Rest = _Str_Web_Rest.ToLower.Remove(0, _Indx_Position + 4).Trim
                         _Indx_Position = InStr(_Str_Temp_Web.ToLower, "</TD>".ToLower)
                         _Str_Temp_Web = _Str_Temp_Web.Remove(0, _Indx_Position + 4).Trim
                         _Indx_Position = InStr(_Str_Temp_Web.ToLower, "</TD>".ToLower)
@@ -610,7 +610,7 @@ Partial Public Class Frm580ForRegisterCalrorio
                         ' The third cell, read past its first ">", is the only id cell in this
                         ' section.
                         objdtrow("ID_TbTwo") = _Str_Temp.ToLower.Substring(_Indx_Position, _Str_Temp.Length - _Indx_Position)
-                        objdtrow("ID_TbTwo_Transfer") = Intr : Intr += 1
+                        objdtrow("ID_TbTwo_Transfer") = _Id_Transfer : _Id_Transfer += 1
                         _Indx_Position = InStr(_Str_Temp_Web.ToLower, "</TD>".ToLower)
                         _Str_Temp = _Str_Temp_Web.ToLower.Substring(0, _Indx_Position - 1)
                         objdtrow("Sharhe_TbTwo") = _Str_Temp.Replace("<TD>".ToLower, "").Trim
@@ -639,8 +639,8 @@ Partial Public Class Frm580ForRegisterCalrorio
                         _Str_Temp = _Str_Temp_Web.Substring(0, _Indx_Position - 1)
                         objClsTbTwo.Rows.Add(objdtrow)
                         _Str_Temp_Web = _Str_Temp_Web.Remove(0, _Indx_Position + 4).Trim
-                        If avr_I_Web = "</TBODY></Table>".ToLower Then
-                            avr_I_Web = String.Empty
+                        If _Str_Web_Rest = "</TBODY></Table>".ToLower Then
+                            _Str_Web_Rest = String.Empty
                         End If
                     Loop
                 End If
@@ -653,17 +653,17 @@ Partial Public Class Frm580ForRegisterCalrorio
                     If ClsGlobal._FixFarsi_For_Calrorio(_html) = ClsGlobal._FixFarsi_For_Calrorio("در حال حاضر اين بخش بدون اطلاعات می باشد") Then
                         Exit Select
                     End If
-                    Do While avr_I_Web.Length
+                    Do While _Str_Web_Rest.Length
                         objdtrow = objClsTbThree.NewRow()
                         Dim _Str_Temp_Web As String = String.Empty
-                        Dim _Indx_Position As Integer = InStr(avr_I_Web.ToLower, "</TR>".ToLower)
+                        Dim _Indx_Position As Integer = InStr(_Str_Web_Rest.ToLower, "</TR>".ToLower)
                         If _Get_First_Date_Web_Page = False Then
-                            avr_I_Web = avr_I_Web.ToLower.Remove(0, _Indx_Position + 4).Trim
-                            _Indx_Position = InStr(avr_I_Web.ToLower, "</TR>".ToLower)
+                            _Str_Web_Rest = _Str_Web_Rest.ToLower.Remove(0, _Indx_Position + 4).Trim
+                            _Indx_Position = InStr(_Str_Web_Rest.ToLower, "</TR>".ToLower)
                             _Get_First_Date_Web_Page = True
                         End If
-                        _Str_Temp_Web = avr_I_Web.Substring(0, _Indx_Position + 4)
-                        avr_I_Web = avr_I_Web.ToLower.Remove(0, _Indx_Position + 4).Trim
+                        _Str_Temp_Web = _Str_Web_Rest.Substring(0, _Indx_Position + 4)
+                        _Str_Web_Rest = _Str_Web_Rest.ToLower.Remove(0, _Indx_Position + 4).Trim
                         _Indx_Position = InStr(_Str_Temp_Web.ToLower, "</TD>".ToLower)
                         _Str_Temp_Web = _Str_Temp_Web.Remove(0, _Indx_Position + 4).Trim
                         _Indx_Position = InStr(_Str_Temp_Web.ToLower, "</TD>".ToLower)
@@ -673,7 +673,7 @@ Partial Public Class Frm580ForRegisterCalrorio
                         _Str_Temp_Web = _Str_Temp_Web.Remove(0, _Indx_Position + 4).Trim
                         _Indx_Position = InStr(_Str_Temp.ToLower, ">".ToLower)
                         objdtrow("ID_TbThree") = _Str_Temp.ToLower.Substring(_Indx_Position, _Str_Temp.Length - _Indx_Position)
-                        objdtrow("ID_TbThree_Transfer") = Intr : Intr += 1
+                        objdtrow("ID_TbThree_Transfer") = _Id_Transfer : _Id_Transfer += 1
                         _Indx_Position = InStr(_Str_Temp_Web.ToLower, "</TD>".ToLower)
                         _Str_Temp = _Str_Temp_Web.ToLower.Substring(0, _Indx_Position - 1)
                         objdtrow("Sharhe_TbThree") = _Str_Temp.Replace("<TD>".ToLower, "").Trim
@@ -702,8 +702,8 @@ Partial Public Class Frm580ForRegisterCalrorio
                         _Str_Temp = _Str_Temp_Web.Substring(0, _Indx_Position - 1)
                         objClsTbThree.Rows.Add(objdtrow)
                         _Str_Temp_Web = _Str_Temp_Web.Remove(0, _Indx_Position + 4).Trim
-                        If avr_I_Web = "</TBODY></Table>".ToLower Then
-                            avr_I_Web = String.Empty
+                        If _Str_Web_Rest = "</TBODY></Table>".ToLower Then
+                            _Str_Web_Rest = String.Empty
                         End If
                     Loop
                 End If
@@ -717,17 +717,17 @@ Partial Public Class Frm580ForRegisterCalrorio
                     If ClsGlobal._FixFarsi_For_Calrorio(_html) = ClsGlobal._FixFarsi_For_Calrorio("در حال حاضر اين بخش بدون اطلاعات می باشد") Then
                         Exit Select
                     End If
-                    Do While avr_I_Web.Length
+                    Do While _Str_Web_Rest.Length
                         objdtrow = objClsTbFour.NewRow()
                         Dim _Str_Temp_Web As String = String.Empty
-                        Dim _Indx_Position As Integer = InStr(avr_I_Web.ToLower, "</TR>".ToLower)
+                        Dim _Indx_Position As Integer = InStr(_Str_Web_Rest.ToLower, "</TR>".ToLower)
                         If _Get_First_Date_Web_Page = False Then
-                            avr_I_Web = avr_I_Web.ToLower.Remove(0, _Indx_Position + 4).Trim
-                            _Indx_Position = InStr(avr_I_Web.ToLower, "</TR>".ToLower)
+                            _Str_Web_Rest = _Str_Web_Rest.ToLower.Remove(0, _Indx_Position + 4).Trim
+                            _Indx_Position = InStr(_Str_Web_Rest.ToLower, "</TR>".ToLower)
                             _Get_First_Date_Web_Page = True
                         End If
-                        _Str_Temp_Web = avr_I_Web.Substring(0, _Indx_Position + 4)
-                        avr_I_Web = avr_I_Web.ToLower.Remove(0, _Indx_Position + 4).Trim
+                        _Str_Temp_Web = _Str_Web_Rest.Substring(0, _Indx_Position + 4)
+                        _Str_Web_Rest = _Str_Web_Rest.ToLower.Remove(0, _Indx_Position + 4).Trim
                         _Indx_Position = InStr(_Str_Temp_Web.ToLower, "</TD>".ToLower)
                         _Str_Temp_Web = _Str_Temp_Web.Remove(0, _Indx_Position + 4).Trim
                         _Indx_Position = InStr(_Str_Temp_Web.ToLower, "</TD>".ToLower)
@@ -739,7 +739,7 @@ Partial Public Class Frm580ForRegisterCalrorio
                         ' The third cell, read past its first ">", is the only id cell in this
                         ' section; the rest are read plainly.
                         objdtrow("ID_TbFour") = _Str_Temp.ToLower.Substring(_Indx_Position, _Str_Temp.Length - _Indx_Position)
-                        objdtrow("ID_TbFour_Transfer") = Intr : Intr += 1
+                        objdtrow("ID_TbFour_Transfer") = _Id_Transfer : _Id_Transfer += 1
                         _Indx_Position = InStr(_Str_Temp_Web.ToLower, "</TD>".ToLower)
                         _Str_Temp = _Str_Temp_Web.ToLower.Substring(0, _Indx_Position - 1)
                         objdtrow("Sharh_TbFour") = _Str_Temp.Replace("<TD>".ToLower, "").Trim
@@ -789,8 +789,8 @@ Partial Public Class Frm580ForRegisterCalrorio
                         _Str_Temp = _Str_Temp_Web.Substring(0, _Indx_Position - 1)
                         objClsTbFour.Rows.Add(objdtrow)
                         _Str_Temp_Web = _Str_Temp_Web.Remove(0, _Indx_Position + 4).Trim
-                        If avr_I_Web = "</TBODY></Table>".ToLower Then
-                            avr_I_Web = String.Empty
+                        If _Str_Web_Rest = "</TBODY></Table>".ToLower Then
+                            _Str_Web_Rest = String.Empty
                         End If
                     Loop
                 End If
@@ -804,17 +804,17 @@ Partial Public Class Frm580ForRegisterCalrorio
                     If ClsGlobal._FixFarsi_For_Calrorio(_html) = ClsGlobal._FixFarsi_For_Calrorio("در حال حاضر اين بخش بدون اطلاعات می باشد") Then
                         Exit Select
                     End If
-                    Do While avr_I_Web.Length
+                    Do While _Str_Web_Rest.Length
                         objdtrow = objClsTbVares_CalrorioView.NewRow()
                         Dim _Str_Temp_Web As String = String.Empty
-                        Dim _Indx_Position As Integer = InStr(avr_I_Web.ToLower, "</TR>".ToLower)
+                        Dim _Indx_Position As Integer = InStr(_Str_Web_Rest.ToLower, "</TR>".ToLower)
                         If _Get_First_Date_Web_Page = False Then
-                            avr_I_Web = avr_I_Web.ToLower.Remove(0, _Indx_Position + 4).Trim
-                            _Indx_Position = InStr(avr_I_Web.ToLower, "</TR>".ToLower)
+                            _Str_Web_Rest = _Str_Web_Rest.ToLower.Remove(0, _Indx_Position + 4).Trim
+                            _Indx_Position = InStr(_Str_Web_Rest.ToLower, "</TR>".ToLower)
                             _Get_First_Date_Web_Page = True
                         End If
-                        _Str_Temp_Web = avr_I_Web.Substring(0, _Indx_Position + 4)
-                        avr_I_Web = avr_I_Web.ToLower.Remove(0, _Indx_Position + 4).Trim
+                        _Str_Temp_Web = _Str_Web_Rest.Substring(0, _Indx_Position + 4)
+                        _Str_Web_Rest = _Str_Web_Rest.ToLower.Remove(0, _Indx_Position + 4).Trim
                         _Indx_Position = InStr(_Str_Temp_Web.ToLower, "</TD>".ToLower)
                         _Str_Temp_Web = _Str_Temp_Web.Remove(0, _Indx_Position + 4).Trim
                         _Indx_Position = InStr(_Str_Temp_Web.ToLower, "</TD>".ToLower)
@@ -824,7 +824,7 @@ Partial Public Class Frm580ForRegisterCalrorio
                         _Str_Temp_Web = _Str_Temp_Web.Remove(0, _Indx_Position + 4).Trim
                         _Indx_Position = InStr(_Str_Temp.ToLower, ">".ToLower)
                         objdtrow("ID_TbVares") = _Str_Temp.ToLower.Substring(_Indx_Position, _Str_Temp.Length - _Indx_Position)
-                        objdtrow("ID_TbVares_Transfer") = Intr : Intr += 1
+                        objdtrow("ID_TbVares_Transfer") = _Id_Transfer : _Id_Transfer += 1
                         _Indx_Position = InStr(_Str_Temp_Web.ToLower, "</TD>".ToLower)
                         _Str_Temp = _Str_Temp_Web.ToLower.Substring(0, _Indx_Position - 1)
                         ' ID_TbUser here is the plain cell text. In the S36 section, _ID_TbUser is
@@ -893,8 +893,8 @@ Partial Public Class Frm580ForRegisterCalrorio
                         ' The row is added only after all its cells are read.
                         objClsTbVares_CalrorioView.Rows.Add(objdtrow)
                         _Str_Temp_Web = _Str_Temp_Web.Remove(0, _Indx_Position + 4).Trim
-                        If avr_I_Web = "</TBODY></Table>".ToLower Then
-                            avr_I_Web = String.Empty
+                        If _Str_Web_Rest = "</TBODY></Table>".ToLower Then
+                            _Str_Web_Rest = String.Empty
                         End If
                     Loop
                 End If
