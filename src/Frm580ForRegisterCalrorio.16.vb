@@ -185,9 +185,9 @@ Partial Public Class Frm580ForRegisterCalrorio
                                 ' branches, so "99/1/5" becomes "139915". This reads the cell's
                                 ' display Text, while the checks above read its Value.
                                 If DtEjraCalrorio.Length = 6 Then
-                                    DtEjra = "13" & CType(DtEjraCalrorio.Split(ClsGlobal._Dt_Seplator)(0).ToString, String) & CType(DtEjraCalrorio.Split(ClsGlobal._Dt_Seplator)(1).ToString, String) & CType(DtEjraCalrorio.Split(ClsGlobal._Dt_Seplator)(2).ToString, String)
+                                    DtEjra = "13" & DtEjraCalrorio.Split(ClsGlobal._Dt_Seplator)(0) & DtEjraCalrorio.Split(ClsGlobal._Dt_Seplator)(1) & DtEjraCalrorio.Split(ClsGlobal._Dt_Seplator)(2)
                                 Else
-                                    DtEjra = CType(DtEjraCalrorio.Split(ClsGlobal._Dt_Seplator)(0).ToString, String) & CType(DtEjraCalrorio.Split(ClsGlobal._Dt_Seplator)(1).ToString, String) & CType(DtEjraCalrorio.Split(ClsGlobal._Dt_Seplator)(2).ToString, String)
+                                    DtEjra = DtEjraCalrorio.Split(ClsGlobal._Dt_Seplator)(0) & DtEjraCalrorio.Split(ClsGlobal._Dt_Seplator)(1) & DtEjraCalrorio.Split(ClsGlobal._Dt_Seplator)(2)
                                 End If
                             End If
                             _DtEjra_Global = DtEjra
