@@ -40,13 +40,13 @@ Public Class ClsTbVaresAccess
                     If Boo_Condition = True Then Str_Condition &= " and "
                     Boo_Condition = True
                     Str_Condition &= ClsGlobal._GetString_DecryptByPassPhrase("Col214", "Code_TbVares", ClsGlobal._TypeItem._Select_Condition)
-                    _Cls_DB._lstParameterName.Add("@Code_TbVares") : _Cls_DB._lstParameterValue.Add(CStr(._Code))
+                    _Cls_DB._lstParameterName.Add("@Code_TbVares") : _Cls_DB._lstParameterValue.Add(._Code)
                 End If
                 If ._CShobe <> String.Empty Then
                     If Boo_Condition = True Then Str_Condition &= " and "
                     Boo_Condition = True
                     Str_Condition &= ClsGlobal._GetString_DecryptByPassPhrase("Col225", "CShobe_TbVares", ClsGlobal._TypeItem._Select_Condition)
-                    _Cls_DB._lstParameterName.Add("@CShobe_TbVares") : _Cls_DB._lstParameterValue.Add(CStr(._CShobe))
+                    _Cls_DB._lstParameterName.Add("@CShobe_TbVares") : _Cls_DB._lstParameterValue.Add(._CShobe)
                 End If
                 If ._Danesh <> 0 Then
                     If Boo_Condition = True Then Str_Condition &= " and "
@@ -66,13 +66,13 @@ Public Class ClsTbVaresAccess
                     If Boo_Condition = True Then Str_Condition &= " and "
                     Boo_Condition = True
                     Str_Condition &= ClsGlobal._GetString_DecryptByPassPhrase("Col217", "DtBorn_TbVares", ClsGlobal._TypeItem._Select_Condition)
-                    _Cls_DB._lstParameterName.Add("@DtBorn_TbVares") : _Cls_DB._lstParameterValue.Add(CStr(._DtBorn))
+                    _Cls_DB._lstParameterName.Add("@DtBorn_TbVares") : _Cls_DB._lstParameterValue.Add(._DtBorn)
                 End If
                 If ._Family <> String.Empty Then
                     If Boo_Condition = True Then Str_Condition &= " and "
                     Boo_Condition = True
                     Str_Condition &= ClsGlobal._GetString_DecryptByPassPhrase("Col212", "Family_TbVares", ClsGlobal._TypeItem._Select_Condition)
-                    _Cls_DB._lstParameterName.Add("@Family_TbVares") : _Cls_DB._lstParameterValue.Add(CStr(._Family))
+                    _Cls_DB._lstParameterName.Add("@Family_TbVares") : _Cls_DB._lstParameterValue.Add(._Family)
                 End If
                 If ._Jensiat <> 0 Then
                     If Boo_Condition = True Then Str_Condition &= " and "
@@ -84,7 +84,7 @@ Public Class ClsTbVaresAccess
                     If Boo_Condition = True Then Str_Condition &= " and "
                     Boo_Condition = True
                     Str_Condition &= ClsGlobal._GetString_DecryptByPassPhrase("Col216", "Msodor_TbVares", ClsGlobal._TypeItem._Select_Condition)
-                    _Cls_DB._lstParameterName.Add("@Msodor_TbVares") : _Cls_DB._lstParameterValue.Add(CStr(._MSodor))
+                    _Cls_DB._lstParameterName.Add("@Msodor_TbVares") : _Cls_DB._lstParameterValue.Add(._MSodor)
                 End If
                 If ._MSodor_Calrorio <> 0 Then
                     If Boo_Condition = True Then Str_Condition &= " and "
@@ -96,13 +96,13 @@ Public Class ClsTbVaresAccess
                     If Boo_Condition = True Then Str_Condition &= " and "
                     Boo_Condition = True
                     Str_Condition &= ClsGlobal._GetString_DecryptByPassPhrase("Col211", "Name_TbVares", ClsGlobal._TypeItem._Select_Condition)
-                    _Cls_DB._lstParameterName.Add("@Name_TbVares") : _Cls_DB._lstParameterValue.Add(CStr(._Name))
+                    _Cls_DB._lstParameterName.Add("@Name_TbVares") : _Cls_DB._lstParameterValue.Add(._Name)
                 End If
                 If ._Nbank <> String.Empty Then
                     If Boo_Condition = True Then Str_Condition &= " and "
                     Boo_Condition = True
                     Str_Condition &= ClsGlobal._GetString_DecryptByPassPhrase("Col222", "Nbank_TbVares", ClsGlobal._TypeItem._Select_Condition)
-                    _Cls_DB._lstParameterName.Add("@Nbank_TbVares") : _Cls_DB._lstParameterValue.Add(CStr(._Nbank))
+                    _Cls_DB._lstParameterName.Add("@Nbank_TbVares") : _Cls_DB._lstParameterValue.Add(._Nbank)
                 End If
                 If ._Nesbat <> 0 Then
                     If Boo_Condition = True Then Str_Condition &= " and "
@@ -114,7 +114,7 @@ Public Class ClsTbVaresAccess
                     If Boo_Condition = True Then Str_Condition &= " and "
                     Boo_Condition = True
                     Str_Condition &= ClsGlobal._GetString_DecryptByPassPhrase("Col213", "NFather_TbVares", ClsGlobal._TypeItem._Select_Condition)
-                    _Cls_DB._lstParameterName.Add("@NFather_TbVares") : _Cls_DB._lstParameterValue.Add(CStr(._NFather))
+                    _Cls_DB._lstParameterName.Add("@NFather_TbVares") : _Cls_DB._lstParameterValue.Add(._NFather)
                 End If
                 If ._Sahm <> 0 Then
                     If Boo_Condition = True Then Str_Condition &= " and "
@@ -126,25 +126,25 @@ Public Class ClsTbVaresAccess
                     If Boo_Condition = True Then Str_Condition &= " and "
                     Boo_Condition = True
                     Str_Condition &= ClsGlobal._GetString_DecryptByPassPhrase("Col226", "Shahrestan_TbVares", ClsGlobal._TypeItem._Select_Condition)
-                    _Cls_DB._lstParameterName.Add("@Shahrestan_TbVares") : _Cls_DB._lstParameterValue.Add(CStr(._Shahrestan))
+                    _Cls_DB._lstParameterName.Add("@Shahrestan_TbVares") : _Cls_DB._lstParameterValue.Add(._Shahrestan)
                 End If
                 If ._ShHesab <> String.Empty Then
                     If Boo_Condition = True Then Str_Condition &= " and "
                     Boo_Condition = True
                     Str_Condition &= ClsGlobal._GetString_DecryptByPassPhrase("Col223", "ShHesab_TbVares", ClsGlobal._TypeItem._Select_Condition)
-                    _Cls_DB._lstParameterName.Add("@ShHesab_TbVares") : _Cls_DB._lstParameterValue.Add(CStr(._ShHesab))
+                    _Cls_DB._lstParameterName.Add("@ShHesab_TbVares") : _Cls_DB._lstParameterValue.Add(._ShHesab)
                 End If
                 If ._Shobe <> String.Empty Then
                     If Boo_Condition = True Then Str_Condition &= " and "
                     Boo_Condition = True
                     Str_Condition &= ClsGlobal._GetString_DecryptByPassPhrase("Col224", "Shobe_TbVares", ClsGlobal._TypeItem._Select_Condition)
-                    _Cls_DB._lstParameterName.Add("@Shobe_TbVares") : _Cls_DB._lstParameterValue.Add(CStr(._Shobe))
+                    _Cls_DB._lstParameterName.Add("@Shobe_TbVares") : _Cls_DB._lstParameterValue.Add(._Shobe)
                 End If
                 If ._ShSh <> String.Empty Then
                     If Boo_Condition = True Then Str_Condition &= " and "
                     Boo_Condition = True
                     Str_Condition &= ClsGlobal._GetString_DecryptByPassPhrase("Col215", "ShSh_TbVares", ClsGlobal._TypeItem._Select_Condition)
-                    _Cls_DB._lstParameterName.Add("@ShSh_TbVares") : _Cls_DB._lstParameterValue.Add(CStr(._ShSh))
+                    _Cls_DB._lstParameterName.Add("@ShSh_TbVares") : _Cls_DB._lstParameterValue.Add(._ShSh)
                 End If
 
                 ' Id_TbPrs filters on Col228, the same column that _Delete_Prs and
@@ -226,12 +226,12 @@ Public Class ClsTbVaresAccess
                 If ._Code <> String.Empty Then
                     If Boo_Condition = True Then Str_Condition &= " and "
                     Boo_Condition = True : Str_Condition &= "Col214=@Code_TbVares"
-                    _Cls_DB._lstParameterName.Add("@Code_TbVares") : _Cls_DB._lstParameterValue.Add(CStr(._Code))
+                    _Cls_DB._lstParameterName.Add("@Code_TbVares") : _Cls_DB._lstParameterValue.Add(._Code)
                 End If
                 If ._CShobe <> String.Empty Then
                     If Boo_Condition = True Then Str_Condition &= " and "
                     Boo_Condition = True : Str_Condition &= "Col225=@CShobe_TbVares"
-                    _Cls_DB._lstParameterName.Add("@CShobe_TbVares") : _Cls_DB._lstParameterValue.Add(CStr(._CShobe))
+                    _Cls_DB._lstParameterName.Add("@CShobe_TbVares") : _Cls_DB._lstParameterValue.Add(._CShobe)
                 End If
                 If ._Danesh <> 0 Then
                     If Boo_Condition = True Then Str_Condition &= " and "
@@ -246,12 +246,12 @@ Public Class ClsTbVaresAccess
                 If ._DtBorn <> String.Empty Then
                     If Boo_Condition = True Then Str_Condition &= " and "
                     Boo_Condition = True : Str_Condition &= "Col217=@DtBorn_TbVares"
-                    _Cls_DB._lstParameterName.Add("@DtBorn_TbVares") : _Cls_DB._lstParameterValue.Add(CStr(._DtBorn))
+                    _Cls_DB._lstParameterName.Add("@DtBorn_TbVares") : _Cls_DB._lstParameterValue.Add(._DtBorn)
                 End If
                 If ._Family <> String.Empty Then
                     If Boo_Condition = True Then Str_Condition &= " and "
                     Boo_Condition = True : Str_Condition &= "Col212=@Family_TbVares"
-                    _Cls_DB._lstParameterName.Add("@Family_TbVares") : _Cls_DB._lstParameterValue.Add(CStr(._Family))
+                    _Cls_DB._lstParameterName.Add("@Family_TbVares") : _Cls_DB._lstParameterValue.Add(._Family)
                 End If
                 If ._Jensiat <> 0 Then
                     If Boo_Condition = True Then Str_Condition &= " and "
@@ -261,7 +261,7 @@ Public Class ClsTbVaresAccess
                 If ._MSodor <> String.Empty Then
                     If Boo_Condition = True Then Str_Condition &= " and "
                     Boo_Condition = True : Str_Condition &= "Col216=@Msodor_TbVares"
-                    _Cls_DB._lstParameterName.Add("@Msodor_TbVares") : _Cls_DB._lstParameterValue.Add(CStr(._MSodor))
+                    _Cls_DB._lstParameterName.Add("@Msodor_TbVares") : _Cls_DB._lstParameterValue.Add(._MSodor)
                 End If
                 If ._MSodor_Calrorio <> 0 Then
                     If Boo_Condition = True Then Str_Condition &= " and "
@@ -271,12 +271,12 @@ Public Class ClsTbVaresAccess
                 If ._Name <> String.Empty Then
                     If Boo_Condition = True Then Str_Condition &= " and "
                     Boo_Condition = True : Str_Condition &= "Col211=@Name_TbVares"
-                    _Cls_DB._lstParameterName.Add("@Name_TbVares") : _Cls_DB._lstParameterValue.Add(CStr(._Name))
+                    _Cls_DB._lstParameterName.Add("@Name_TbVares") : _Cls_DB._lstParameterValue.Add(._Name)
                 End If
                 If ._Nbank <> String.Empty Then
                     If Boo_Condition = True Then Str_Condition &= " and "
                     Boo_Condition = True : Str_Condition &= "Col222=@Nbank_TbVares"
-                    _Cls_DB._lstParameterName.Add("@Nbank_TbVares") : _Cls_DB._lstParameterValue.Add(CStr(._Nbank))
+                    _Cls_DB._lstParameterName.Add("@Nbank_TbVares") : _Cls_DB._lstParameterValue.Add(._Nbank)
                 End If
                 If ._Nesbat <> 0 Then
                     If Boo_Condition = True Then Str_Condition &= " and "
@@ -286,7 +286,7 @@ Public Class ClsTbVaresAccess
                 If ._NFather <> String.Empty Then
                     If Boo_Condition = True Then Str_Condition &= " and "
                     Boo_Condition = True : Str_Condition &= "Col213=@NFather_TbVares"
-                    _Cls_DB._lstParameterName.Add("@NFather_TbVares") : _Cls_DB._lstParameterValue.Add(CStr(._NFather))
+                    _Cls_DB._lstParameterName.Add("@NFather_TbVares") : _Cls_DB._lstParameterValue.Add(._NFather)
                 End If
                 If ._Sahm <> 0 Then
                     If Boo_Condition = True Then Str_Condition &= " and "
@@ -296,22 +296,22 @@ Public Class ClsTbVaresAccess
                 If ._Shahrestan <> String.Empty Then
                     If Boo_Condition = True Then Str_Condition &= " and "
                     Boo_Condition = True : Str_Condition &= "Col226=@Shahrestan_TbVares"
-                    _Cls_DB._lstParameterName.Add("@Shahrestan_TbVares") : _Cls_DB._lstParameterValue.Add(CStr(._Shahrestan))
+                    _Cls_DB._lstParameterName.Add("@Shahrestan_TbVares") : _Cls_DB._lstParameterValue.Add(._Shahrestan)
                 End If
                 If ._ShHesab <> String.Empty Then
                     If Boo_Condition = True Then Str_Condition &= " and "
                     Boo_Condition = True : Str_Condition &= "Col223=@ShHesab_TbVares"
-                    _Cls_DB._lstParameterName.Add("@ShHesab_TbVares") : _Cls_DB._lstParameterValue.Add(CStr(._ShHesab))
+                    _Cls_DB._lstParameterName.Add("@ShHesab_TbVares") : _Cls_DB._lstParameterValue.Add(._ShHesab)
                 End If
                 If ._Shobe <> String.Empty Then
                     If Boo_Condition = True Then Str_Condition &= " and "
                     Boo_Condition = True : Str_Condition &= "Col224=@Shobe_TbVares"
-                    _Cls_DB._lstParameterName.Add("@Shobe_TbVares") : _Cls_DB._lstParameterValue.Add(CStr(._Shobe))
+                    _Cls_DB._lstParameterName.Add("@Shobe_TbVares") : _Cls_DB._lstParameterValue.Add(._Shobe)
                 End If
                 If ._ShSh <> String.Empty Then
                     If Boo_Condition = True Then Str_Condition &= " and "
                     Boo_Condition = True : Str_Condition &= "Col215=@ShSh_TbVares"
-                    _Cls_DB._lstParameterName.Add("@ShSh_TbVares") : _Cls_DB._lstParameterValue.Add(CStr(._ShSh))
+                    _Cls_DB._lstParameterName.Add("@ShSh_TbVares") : _Cls_DB._lstParameterValue.Add(._ShSh)
                 End If
 
                 If ._Id_TbPrs <> 0 Then
@@ -440,14 +440,14 @@ Public Class ClsTbVaresAccess
                     Boo_Field = True
                     Str_Field_Name &= "Col214"
                     Str_Field_Value &= ClsGlobal._GetString_EncryptByPassPhrase("Code_TbVares", "Code_TbVares", ClsGlobal._TypeItem._Insert_Value)
-                    _Cls_DB._lstParameterName.Add("@Code_TbVares") : _Cls_DB._lstParameterValue.Add(CStr(._Code))
+                    _Cls_DB._lstParameterName.Add("@Code_TbVares") : _Cls_DB._lstParameterValue.Add(._Code)
                 End If
                 If ._CShobe <> String.Empty Then
                     If Boo_Field = True Then : Str_Field_Name &= "," : Str_Field_Value &= "," : End If
                     Boo_Field = True
                     Str_Field_Name &= "Col225"
                     Str_Field_Value &= ClsGlobal._GetString_EncryptByPassPhrase("CShobe_TbVares", "CShobe_TbVares", ClsGlobal._TypeItem._Insert_Value)
-                    _Cls_DB._lstParameterName.Add("@CShobe_TbVares") : _Cls_DB._lstParameterValue.Add(CStr(._CShobe))
+                    _Cls_DB._lstParameterName.Add("@CShobe_TbVares") : _Cls_DB._lstParameterValue.Add(._CShobe)
                 End If
                 If ._Danesh <> 0 Then
                     If Boo_Field = True Then : Str_Field_Name &= "," : Str_Field_Value &= "," : End If
@@ -468,14 +468,14 @@ Public Class ClsTbVaresAccess
                     Boo_Field = True
                     Str_Field_Name &= "Col217"
                     Str_Field_Value &= ClsGlobal._GetString_EncryptByPassPhrase("DtBorn_TbVares", "DtBorn_TbVares", ClsGlobal._TypeItem._Insert_Value)
-                    _Cls_DB._lstParameterName.Add("@DtBorn_TbVares") : _Cls_DB._lstParameterValue.Add(CStr(._DtBorn))
+                    _Cls_DB._lstParameterName.Add("@DtBorn_TbVares") : _Cls_DB._lstParameterValue.Add(._DtBorn)
                 End If
                 If ._Family <> String.Empty Then
                     If Boo_Field = True Then : Str_Field_Name &= "," : Str_Field_Value &= "," : End If
                     Boo_Field = True
                     Str_Field_Name &= "Col212"
                     Str_Field_Value &= ClsGlobal._GetString_EncryptByPassPhrase("Family_TbVares", "Family_TbVares", ClsGlobal._TypeItem._Insert_Value)
-                    _Cls_DB._lstParameterName.Add("@Family_TbVares") : _Cls_DB._lstParameterValue.Add(CStr(._Family))
+                    _Cls_DB._lstParameterName.Add("@Family_TbVares") : _Cls_DB._lstParameterValue.Add(._Family)
                 End If
                 If ._Jensiat <> 0 Then
                     If Boo_Field = True Then : Str_Field_Name &= "," : Str_Field_Value &= "," : End If
@@ -489,7 +489,7 @@ Public Class ClsTbVaresAccess
                     Boo_Field = True
                     Str_Field_Name &= "Col216"
                     Str_Field_Value &= ClsGlobal._GetString_EncryptByPassPhrase("Msodor_TbVares", "Msodor_TbVares", ClsGlobal._TypeItem._Insert_Value)
-                    _Cls_DB._lstParameterName.Add("@Msodor_TbVares") : _Cls_DB._lstParameterValue.Add(CStr(._MSodor))
+                    _Cls_DB._lstParameterName.Add("@Msodor_TbVares") : _Cls_DB._lstParameterValue.Add(._MSodor)
                 End If
                 ' Written when nonzero or when _Update_MSodor_Calrorio is _Yes, so a caller can store
                 ' an explicit 0. Every other field with a 0 or empty value is left out.
@@ -505,14 +505,14 @@ Public Class ClsTbVaresAccess
                     Boo_Field = True
                     Str_Field_Name &= "Col211"
                     Str_Field_Value &= ClsGlobal._GetString_EncryptByPassPhrase("Name_TbVares", "Name_TbVares", ClsGlobal._TypeItem._Insert_Value)
-                    _Cls_DB._lstParameterName.Add("@Name_TbVares") : _Cls_DB._lstParameterValue.Add(CStr(._Name))
+                    _Cls_DB._lstParameterName.Add("@Name_TbVares") : _Cls_DB._lstParameterValue.Add(._Name)
                 End If
                 If ._Nbank <> String.Empty Then
                     If Boo_Field = True Then : Str_Field_Name &= "," : Str_Field_Value &= "," : End If
                     Boo_Field = True
                     Str_Field_Name &= "Col222"
                     Str_Field_Value &= ClsGlobal._GetString_EncryptByPassPhrase("Nbank_TbVares", "Nbank_TbVares", ClsGlobal._TypeItem._Insert_Value)
-                    _Cls_DB._lstParameterName.Add("@Nbank_TbVares") : _Cls_DB._lstParameterValue.Add(CStr(._Nbank))
+                    _Cls_DB._lstParameterName.Add("@Nbank_TbVares") : _Cls_DB._lstParameterValue.Add(._Nbank)
                 End If
                 If ._Nesbat <> 0 Then
                     If Boo_Field = True Then : Str_Field_Name &= "," : Str_Field_Value &= "," : End If
@@ -526,7 +526,7 @@ Public Class ClsTbVaresAccess
                     Boo_Field = True
                     Str_Field_Name &= "Col213"
                     Str_Field_Value &= ClsGlobal._GetString_EncryptByPassPhrase("NFather_TbVares", "NFather_TbVares", ClsGlobal._TypeItem._Insert_Value)
-                    _Cls_DB._lstParameterName.Add("@NFather_TbVares") : _Cls_DB._lstParameterValue.Add(CStr(._NFather))
+                    _Cls_DB._lstParameterName.Add("@NFather_TbVares") : _Cls_DB._lstParameterValue.Add(._NFather)
                 End If
                 If ._Sahm <> 0 Then
                     If Boo_Field = True Then : Str_Field_Name &= "," : Str_Field_Value &= "," : End If
@@ -540,28 +540,28 @@ Public Class ClsTbVaresAccess
                     Boo_Field = True
                     Str_Field_Name &= "Col226"
                     Str_Field_Value &= ClsGlobal._GetString_EncryptByPassPhrase("Shahrestan_TbVares", "Shahrestan_TbVares", ClsGlobal._TypeItem._Insert_Value)
-                    _Cls_DB._lstParameterName.Add("@Shahrestan_TbVares") : _Cls_DB._lstParameterValue.Add(CStr(._Shahrestan))
+                    _Cls_DB._lstParameterName.Add("@Shahrestan_TbVares") : _Cls_DB._lstParameterValue.Add(._Shahrestan)
                 End If
                 If ._ShHesab <> String.Empty Then
                     If Boo_Field = True Then : Str_Field_Name &= "," : Str_Field_Value &= "," : End If
                     Boo_Field = True
                     Str_Field_Name &= "Col223"
                     Str_Field_Value &= ClsGlobal._GetString_EncryptByPassPhrase("ShHesab_TbVares", "ShHesab_TbVares", ClsGlobal._TypeItem._Insert_Value)
-                    _Cls_DB._lstParameterName.Add("@ShHesab_TbVares") : _Cls_DB._lstParameterValue.Add(CStr(._ShHesab))
+                    _Cls_DB._lstParameterName.Add("@ShHesab_TbVares") : _Cls_DB._lstParameterValue.Add(._ShHesab)
                 End If
                 If ._Shobe <> String.Empty Then
                     If Boo_Field = True Then : Str_Field_Name &= "," : Str_Field_Value &= "," : End If
                     Boo_Field = True
                     Str_Field_Name &= "Col224"
                     Str_Field_Value &= ClsGlobal._GetString_EncryptByPassPhrase("Shobe_TbVares", "Shobe_TbVares", ClsGlobal._TypeItem._Insert_Value)
-                    _Cls_DB._lstParameterName.Add("@Shobe_TbVares") : _Cls_DB._lstParameterValue.Add(CStr(._Shobe))
+                    _Cls_DB._lstParameterName.Add("@Shobe_TbVares") : _Cls_DB._lstParameterValue.Add(._Shobe)
                 End If
                 If ._ShSh <> String.Empty Then
                     If Boo_Field = True Then : Str_Field_Name &= "," : Str_Field_Value &= "," : End If
                     Boo_Field = True
                     Str_Field_Name &= "Col215"
                     Str_Field_Value &= ClsGlobal._GetString_EncryptByPassPhrase("ShSh_TbVares", "ShSh_TbVares", ClsGlobal._TypeItem._Insert_Value)
-                    _Cls_DB._lstParameterName.Add("@ShSh_TbVares") : _Cls_DB._lstParameterValue.Add(CStr(._ShSh))
+                    _Cls_DB._lstParameterName.Add("@ShSh_TbVares") : _Cls_DB._lstParameterValue.Add(._ShSh)
                 End If
 
                 ' The four ID fields below have no _Update_ flag, so a value of 0 always means the
@@ -613,14 +613,14 @@ Public Class ClsTbVaresAccess
                     Boo_Field = True
                     Str_Field_Name &= "Col214"
                     Str_Field_Value &= "@Code_TbVares"
-                    _Cls_DB._lstParameterName.Add("@Code_TbVares") : _Cls_DB._lstParameterValue.Add(CStr(._Code))
+                    _Cls_DB._lstParameterName.Add("@Code_TbVares") : _Cls_DB._lstParameterValue.Add(._Code)
                 End If
                 If ._CShobe <> String.Empty Then
                     If Boo_Field = True Then : Str_Field_Name &= "," : Str_Field_Value &= "," : End If
                     Boo_Field = True
                     Str_Field_Name &= "Col225"
                     Str_Field_Value &= "@CShobe_TbVares"
-                    _Cls_DB._lstParameterName.Add("@CShobe_TbVares") : _Cls_DB._lstParameterValue.Add(CStr(._CShobe))
+                    _Cls_DB._lstParameterName.Add("@CShobe_TbVares") : _Cls_DB._lstParameterValue.Add(._CShobe)
                 End If
                 If ._Danesh <> 0 Then
                     If Boo_Field = True Then : Str_Field_Name &= "," : Str_Field_Value &= "," : End If
@@ -641,14 +641,14 @@ Public Class ClsTbVaresAccess
                     Boo_Field = True
                     Str_Field_Name &= "Col217"
                     Str_Field_Value &= "@DtBorn_TbVares"
-                    _Cls_DB._lstParameterName.Add("@DtBorn_TbVares") : _Cls_DB._lstParameterValue.Add(CStr(._DtBorn))
+                    _Cls_DB._lstParameterName.Add("@DtBorn_TbVares") : _Cls_DB._lstParameterValue.Add(._DtBorn)
                 End If
                 If ._Family <> String.Empty Then
                     If Boo_Field = True Then : Str_Field_Name &= "," : Str_Field_Value &= "," : End If
                     Boo_Field = True
                     Str_Field_Name &= "Col212"
                     Str_Field_Value &= "@Family_TbVares"
-                    _Cls_DB._lstParameterName.Add("@Family_TbVares") : _Cls_DB._lstParameterValue.Add(CStr(._Family))
+                    _Cls_DB._lstParameterName.Add("@Family_TbVares") : _Cls_DB._lstParameterValue.Add(._Family)
                 End If
                 If ._Jensiat <> 0 Then
                     If Boo_Field = True Then : Str_Field_Name &= "," : Str_Field_Value &= "," : End If
@@ -662,7 +662,7 @@ Public Class ClsTbVaresAccess
                     Boo_Field = True
                     Str_Field_Name &= "Col216"
                     Str_Field_Value &= "@Msodor_TbVares"
-                    _Cls_DB._lstParameterName.Add("@Msodor_TbVares") : _Cls_DB._lstParameterValue.Add(CStr(._MSodor))
+                    _Cls_DB._lstParameterName.Add("@Msodor_TbVares") : _Cls_DB._lstParameterValue.Add(._MSodor)
                 End If
                 ' Same rule as the encrypted branch: an explicit 0 is stored when
                 ' _Update_MSodor_Calrorio is _Yes.
@@ -678,14 +678,14 @@ Public Class ClsTbVaresAccess
                     Boo_Field = True
                     Str_Field_Name &= "Col211"
                     Str_Field_Value &= "@Name_TbVares"
-                    _Cls_DB._lstParameterName.Add("@Name_TbVares") : _Cls_DB._lstParameterValue.Add(CStr(._Name))
+                    _Cls_DB._lstParameterName.Add("@Name_TbVares") : _Cls_DB._lstParameterValue.Add(._Name)
                 End If
                 If ._Nbank <> String.Empty Then
                     If Boo_Field = True Then : Str_Field_Name &= "," : Str_Field_Value &= "," : End If
                     Boo_Field = True
                     Str_Field_Name &= "Col222"
                     Str_Field_Value &= "@Nbank_TbVares"
-                    _Cls_DB._lstParameterName.Add("@Nbank_TbVares") : _Cls_DB._lstParameterValue.Add(CStr(._Nbank))
+                    _Cls_DB._lstParameterName.Add("@Nbank_TbVares") : _Cls_DB._lstParameterValue.Add(._Nbank)
                 End If
                 If ._Nesbat <> 0 Then
                     If Boo_Field = True Then : Str_Field_Name &= "," : Str_Field_Value &= "," : End If
@@ -699,7 +699,7 @@ Public Class ClsTbVaresAccess
                     Boo_Field = True
                     Str_Field_Name &= "Col213"
                     Str_Field_Value &= "@NFather_TbVares"
-                    _Cls_DB._lstParameterName.Add("@NFather_TbVares") : _Cls_DB._lstParameterValue.Add(CStr(._NFather))
+                    _Cls_DB._lstParameterName.Add("@NFather_TbVares") : _Cls_DB._lstParameterValue.Add(._NFather)
                 End If
                 If ._Sahm <> 0 Then
                     If Boo_Field = True Then : Str_Field_Name &= "," : Str_Field_Value &= "," : End If
@@ -713,28 +713,28 @@ Public Class ClsTbVaresAccess
                     Boo_Field = True
                     Str_Field_Name &= "Col226"
                     Str_Field_Value &= "@Shahrestan_TbVares"
-                    _Cls_DB._lstParameterName.Add("@Shahrestan_TbVares") : _Cls_DB._lstParameterValue.Add(CStr(._Shahrestan))
+                    _Cls_DB._lstParameterName.Add("@Shahrestan_TbVares") : _Cls_DB._lstParameterValue.Add(._Shahrestan)
                 End If
                 If ._ShHesab <> String.Empty Then
                     If Boo_Field = True Then : Str_Field_Name &= "," : Str_Field_Value &= "," : End If
                     Boo_Field = True
                     Str_Field_Name &= "Col223"
                     Str_Field_Value &= "@ShHesab_TbVares"
-                    _Cls_DB._lstParameterName.Add("@ShHesab_TbVares") : _Cls_DB._lstParameterValue.Add(CStr(._ShHesab))
+                    _Cls_DB._lstParameterName.Add("@ShHesab_TbVares") : _Cls_DB._lstParameterValue.Add(._ShHesab)
                 End If
                 If ._Shobe <> String.Empty Then
                     If Boo_Field = True Then : Str_Field_Name &= "," : Str_Field_Value &= "," : End If
                     Boo_Field = True
                     Str_Field_Name &= "Col224"
                     Str_Field_Value &= "@Shobe_TbVares"
-                    _Cls_DB._lstParameterName.Add("@Shobe_TbVares") : _Cls_DB._lstParameterValue.Add(CStr(._Shobe))
+                    _Cls_DB._lstParameterName.Add("@Shobe_TbVares") : _Cls_DB._lstParameterValue.Add(._Shobe)
                 End If
                 If ._ShSh <> String.Empty Then
                     If Boo_Field = True Then : Str_Field_Name &= "," : Str_Field_Value &= "," : End If
                     Boo_Field = True
                     Str_Field_Name &= "Col215"
                     Str_Field_Value &= "@ShSh_TbVares"
-                    _Cls_DB._lstParameterName.Add("@ShSh_TbVares") : _Cls_DB._lstParameterValue.Add(CStr(._ShSh))
+                    _Cls_DB._lstParameterName.Add("@ShSh_TbVares") : _Cls_DB._lstParameterValue.Add(._ShSh)
                 End If
 
                 If ._Id_TbPrs <> 0 Then
@@ -813,13 +813,13 @@ Public Class ClsTbVaresAccess
                     If Boo_Field = True Then _Cls_DB._StrSql &= ","
                     Boo_Field = True
                     _Cls_DB._StrSql &= ClsGlobal._GetString_EncryptByPassPhrase("Col214", "Code_TbVares", ClsGlobal._TypeItem._Update_Value)
-                    _Cls_DB._lstParameterName.Add("@Code_TbVares") : _Cls_DB._lstParameterValue.Add(CStr(._Code))
+                    _Cls_DB._lstParameterName.Add("@Code_TbVares") : _Cls_DB._lstParameterValue.Add(._Code)
                 End If
                 If ._CShobe <> String.Empty Or ._Update_CShobe = ClsGlobal._Updated._Yes Then
                     If Boo_Field = True Then _Cls_DB._StrSql &= ","
                     Boo_Field = True
                     _Cls_DB._StrSql &= ClsGlobal._GetString_EncryptByPassPhrase("Col225", "CShobe_TbVares", ClsGlobal._TypeItem._Update_Value)
-                    _Cls_DB._lstParameterName.Add("@CShobe_TbVares") : _Cls_DB._lstParameterValue.Add(CStr(._CShobe))
+                    _Cls_DB._lstParameterName.Add("@CShobe_TbVares") : _Cls_DB._lstParameterValue.Add(._CShobe)
                 End If
                 If ._Danesh <> 0 Or ._Update_Danesh = ClsGlobal._Updated._Yes Then
                     If Boo_Field = True Then _Cls_DB._StrSql &= ","
@@ -837,13 +837,13 @@ Public Class ClsTbVaresAccess
                     If Boo_Field = True Then _Cls_DB._StrSql &= ","
                     Boo_Field = True
                     _Cls_DB._StrSql &= ClsGlobal._GetString_EncryptByPassPhrase("Col217", "DtBorn_TbVares", ClsGlobal._TypeItem._Update_Value)
-                    _Cls_DB._lstParameterName.Add("@DtBorn_TbVares") : _Cls_DB._lstParameterValue.Add(CStr(._DtBorn))
+                    _Cls_DB._lstParameterName.Add("@DtBorn_TbVares") : _Cls_DB._lstParameterValue.Add(._DtBorn)
                 End If
                 If ._Family <> String.Empty Or ._Update_Family = ClsGlobal._Updated._Yes Then
                     If Boo_Field = True Then _Cls_DB._StrSql &= ","
                     Boo_Field = True
                     _Cls_DB._StrSql &= ClsGlobal._GetString_EncryptByPassPhrase("Col212", "Family_TbVares", ClsGlobal._TypeItem._Update_Value)
-                    _Cls_DB._lstParameterName.Add("@Family_TbVares") : _Cls_DB._lstParameterValue.Add(CStr(._Family))
+                    _Cls_DB._lstParameterName.Add("@Family_TbVares") : _Cls_DB._lstParameterValue.Add(._Family)
                 End If
                 If ._Jensiat <> 0 Or ._Update_Jensiat = ClsGlobal._Updated._Yes Then
                     If Boo_Field = True Then _Cls_DB._StrSql &= ","
@@ -855,7 +855,7 @@ Public Class ClsTbVaresAccess
                     If Boo_Field = True Then _Cls_DB._StrSql &= ","
                     Boo_Field = True
                     _Cls_DB._StrSql &= ClsGlobal._GetString_EncryptByPassPhrase("Col216", "Msodor_TbVares", ClsGlobal._TypeItem._Update_Value)
-                    _Cls_DB._lstParameterName.Add("@Msodor_TbVares") : _Cls_DB._lstParameterValue.Add(CStr(._MSodor))
+                    _Cls_DB._lstParameterName.Add("@Msodor_TbVares") : _Cls_DB._lstParameterValue.Add(._MSodor)
                 End If
                 If ._MSodor_Calrorio <> 0 Or ._Update_MSodor_Calrorio = ClsGlobal._Updated._Yes Then
                     If Boo_Field = True Then _Cls_DB._StrSql &= ","
@@ -867,13 +867,13 @@ Public Class ClsTbVaresAccess
                     If Boo_Field = True Then _Cls_DB._StrSql &= ","
                     Boo_Field = True
                     _Cls_DB._StrSql &= ClsGlobal._GetString_EncryptByPassPhrase("Col211", "Name_TbVares", ClsGlobal._TypeItem._Update_Value)
-                    _Cls_DB._lstParameterName.Add("@Name_TbVares") : _Cls_DB._lstParameterValue.Add(CStr(._Name))
+                    _Cls_DB._lstParameterName.Add("@Name_TbVares") : _Cls_DB._lstParameterValue.Add(._Name)
                 End If
                 If ._Nbank <> String.Empty Or ._Update_Nbank = ClsGlobal._Updated._Yes Then
                     If Boo_Field = True Then _Cls_DB._StrSql &= ","
                     Boo_Field = True
                     _Cls_DB._StrSql &= ClsGlobal._GetString_EncryptByPassPhrase("Col222", "Nbank_TbVares", ClsGlobal._TypeItem._Update_Value)
-                    _Cls_DB._lstParameterName.Add("@Nbank_TbVares") : _Cls_DB._lstParameterValue.Add(CStr(._Nbank))
+                    _Cls_DB._lstParameterName.Add("@Nbank_TbVares") : _Cls_DB._lstParameterValue.Add(._Nbank)
                 End If
                 ' NFather comes before Nesbat here, the reverse of _Search and _Insert. A SET list
                 ' does not depend on order, and each name is added next to its own value, so the
@@ -882,7 +882,7 @@ Public Class ClsTbVaresAccess
                     If Boo_Field = True Then _Cls_DB._StrSql &= ","
                     Boo_Field = True
                     _Cls_DB._StrSql &= ClsGlobal._GetString_EncryptByPassPhrase("Col213", "NFather_TbVares", ClsGlobal._TypeItem._Update_Value)
-                    _Cls_DB._lstParameterName.Add("@NFather_TbVares") : _Cls_DB._lstParameterValue.Add(CStr(._NFather))
+                    _Cls_DB._lstParameterName.Add("@NFather_TbVares") : _Cls_DB._lstParameterValue.Add(._NFather)
                 End If
                 If ._Nesbat <> 0 Or ._Update_Nesbat = ClsGlobal._Updated._Yes Then
                     If Boo_Field = True Then _Cls_DB._StrSql &= ","
@@ -900,25 +900,25 @@ Public Class ClsTbVaresAccess
                     If Boo_Field = True Then _Cls_DB._StrSql &= ","
                     Boo_Field = True
                     _Cls_DB._StrSql &= ClsGlobal._GetString_EncryptByPassPhrase("Col226", "Shahrestan_TbVares", ClsGlobal._TypeItem._Update_Value)
-                    _Cls_DB._lstParameterName.Add("@Shahrestan_TbVares") : _Cls_DB._lstParameterValue.Add(CStr(._Shahrestan))
+                    _Cls_DB._lstParameterName.Add("@Shahrestan_TbVares") : _Cls_DB._lstParameterValue.Add(._Shahrestan)
                 End If
                 If ._ShHesab <> String.Empty Or ._Update_ShHesab = ClsGlobal._Updated._Yes Then
                     If Boo_Field = True Then _Cls_DB._StrSql &= ","
                     Boo_Field = True
                     _Cls_DB._StrSql &= ClsGlobal._GetString_EncryptByPassPhrase("Col223", "ShHesab_TbVares", ClsGlobal._TypeItem._Update_Value)
-                    _Cls_DB._lstParameterName.Add("@ShHesab_TbVares") : _Cls_DB._lstParameterValue.Add(CStr(._ShHesab))
+                    _Cls_DB._lstParameterName.Add("@ShHesab_TbVares") : _Cls_DB._lstParameterValue.Add(._ShHesab)
                 End If
                 If ._Shobe <> String.Empty Or ._Update_Shobe = ClsGlobal._Updated._Yes Then
                     If Boo_Field = True Then _Cls_DB._StrSql &= ","
                     Boo_Field = True
                     _Cls_DB._StrSql &= ClsGlobal._GetString_EncryptByPassPhrase("Col224", "Shobe_TbVares", ClsGlobal._TypeItem._Update_Value)
-                    _Cls_DB._lstParameterName.Add("@Shobe_TbVares") : _Cls_DB._lstParameterValue.Add(CStr(._Shobe))
+                    _Cls_DB._lstParameterName.Add("@Shobe_TbVares") : _Cls_DB._lstParameterValue.Add(._Shobe)
                 End If
                 If ._ShSh <> String.Empty Or ._Update_ShSh = ClsGlobal._Updated._Yes Then
                     If Boo_Field = True Then _Cls_DB._StrSql &= ","
                     Boo_Field = True
                     _Cls_DB._StrSql &= ClsGlobal._GetString_EncryptByPassPhrase("Col215", "ShSh_TbVares", ClsGlobal._TypeItem._Update_Value)
-                    _Cls_DB._lstParameterName.Add("@ShSh_TbVares") : _Cls_DB._lstParameterValue.Add(CStr(._ShSh))
+                    _Cls_DB._lstParameterName.Add("@ShSh_TbVares") : _Cls_DB._lstParameterValue.Add(._ShSh)
                 End If
                 'Start_To_Update_Contition_Insert In Tb69
                 If ._ID_TbVares_Transfer <> 0 Then
@@ -958,13 +958,13 @@ Public Class ClsTbVaresAccess
                     If Boo_Field = True Then _Cls_DB._StrSql &= ","
                     Boo_Field = True
                     _Cls_DB._StrSql &= "Col214=@Code_TbVares"
-                    _Cls_DB._lstParameterName.Add("@Code_TbVares") : _Cls_DB._lstParameterValue.Add(CStr(._Code))
+                    _Cls_DB._lstParameterName.Add("@Code_TbVares") : _Cls_DB._lstParameterValue.Add(._Code)
                 End If
                 If ._CShobe <> String.Empty Or ._Update_CShobe = ClsGlobal._Updated._Yes Then
                     If Boo_Field = True Then _Cls_DB._StrSql &= ","
                     Boo_Field = True
                     _Cls_DB._StrSql &= "Col225=@CShobe_TbVares"
-                    _Cls_DB._lstParameterName.Add("@CShobe_TbVares") : _Cls_DB._lstParameterValue.Add(CStr(._CShobe))
+                    _Cls_DB._lstParameterName.Add("@CShobe_TbVares") : _Cls_DB._lstParameterValue.Add(._CShobe)
                 End If
                 If ._Danesh <> 0 Or ._Update_Danesh = ClsGlobal._Updated._Yes Then
                     If Boo_Field = True Then _Cls_DB._StrSql &= ","
@@ -982,13 +982,13 @@ Public Class ClsTbVaresAccess
                     If Boo_Field = True Then _Cls_DB._StrSql &= ","
                     Boo_Field = True
                     _Cls_DB._StrSql &= "Col217=@DtBorn_TbVares"
-                    _Cls_DB._lstParameterName.Add("@DtBorn_TbVares") : _Cls_DB._lstParameterValue.Add(CStr(._DtBorn))
+                    _Cls_DB._lstParameterName.Add("@DtBorn_TbVares") : _Cls_DB._lstParameterValue.Add(._DtBorn)
                 End If
                 If ._Family <> String.Empty Or ._Update_Family = ClsGlobal._Updated._Yes Then
                     If Boo_Field = True Then _Cls_DB._StrSql &= ","
                     Boo_Field = True
                     _Cls_DB._StrSql &= "Col212=@Family_TbVares"
-                    _Cls_DB._lstParameterName.Add("@Family_TbVares") : _Cls_DB._lstParameterValue.Add(CStr(._Family))
+                    _Cls_DB._lstParameterName.Add("@Family_TbVares") : _Cls_DB._lstParameterValue.Add(._Family)
                 End If
                 If ._Jensiat <> 0 Or ._Update_Jensiat = ClsGlobal._Updated._Yes Then
                     If Boo_Field = True Then _Cls_DB._StrSql &= ","
@@ -1000,7 +1000,7 @@ Public Class ClsTbVaresAccess
                     If Boo_Field = True Then _Cls_DB._StrSql &= ","
                     Boo_Field = True
                     _Cls_DB._StrSql &= "Col216=@Msodor_TbVares"
-                    _Cls_DB._lstParameterName.Add("@Msodor_TbVares") : _Cls_DB._lstParameterValue.Add(CStr(._MSodor))
+                    _Cls_DB._lstParameterName.Add("@Msodor_TbVares") : _Cls_DB._lstParameterValue.Add(._MSodor)
                 End If
                 If ._MSodor_Calrorio <> 0 Or ._Update_MSodor_Calrorio = ClsGlobal._Updated._Yes Then
                     If Boo_Field = True Then _Cls_DB._StrSql &= ","
@@ -1012,19 +1012,19 @@ Public Class ClsTbVaresAccess
                     If Boo_Field = True Then _Cls_DB._StrSql &= ","
                     Boo_Field = True
                     _Cls_DB._StrSql &= "Col211=@Name_TbVares"
-                    _Cls_DB._lstParameterName.Add("@Name_TbVares") : _Cls_DB._lstParameterValue.Add(CStr(._Name))
+                    _Cls_DB._lstParameterName.Add("@Name_TbVares") : _Cls_DB._lstParameterValue.Add(._Name)
                 End If
                 If ._Nbank <> String.Empty Or ._Update_Nbank = ClsGlobal._Updated._Yes Then
                     If Boo_Field = True Then _Cls_DB._StrSql &= ","
                     Boo_Field = True
                     _Cls_DB._StrSql &= "Col222=@Nbank_TbVares"
-                    _Cls_DB._lstParameterName.Add("@Nbank_TbVares") : _Cls_DB._lstParameterValue.Add(CStr(._Nbank))
+                    _Cls_DB._lstParameterName.Add("@Nbank_TbVares") : _Cls_DB._lstParameterValue.Add(._Nbank)
                 End If
                 If ._NFather <> String.Empty Or ._Update_NFather = ClsGlobal._Updated._Yes Then
                     If Boo_Field = True Then _Cls_DB._StrSql &= ","
                     Boo_Field = True
                     _Cls_DB._StrSql &= "Col213=@NFather_TbVares"
-                    _Cls_DB._lstParameterName.Add("@NFather_TbVares") : _Cls_DB._lstParameterValue.Add(CStr(._NFather))
+                    _Cls_DB._lstParameterName.Add("@NFather_TbVares") : _Cls_DB._lstParameterValue.Add(._NFather)
                 End If
                 If ._Nesbat <> 0 Or ._Update_Nesbat = ClsGlobal._Updated._Yes Then
                     If Boo_Field = True Then _Cls_DB._StrSql &= ","
@@ -1042,25 +1042,25 @@ Public Class ClsTbVaresAccess
                     If Boo_Field = True Then _Cls_DB._StrSql &= ","
                     Boo_Field = True
                     _Cls_DB._StrSql &= "Col226=@Shahrestan_TbVares"
-                    _Cls_DB._lstParameterName.Add("@Shahrestan_TbVares") : _Cls_DB._lstParameterValue.Add(CStr(._Shahrestan))
+                    _Cls_DB._lstParameterName.Add("@Shahrestan_TbVares") : _Cls_DB._lstParameterValue.Add(._Shahrestan)
                 End If
                 If ._ShHesab <> String.Empty Or ._Update_ShHesab = ClsGlobal._Updated._Yes Then
                     If Boo_Field = True Then _Cls_DB._StrSql &= ","
                     Boo_Field = True
                     _Cls_DB._StrSql &= "Col223=@ShHesab_TbVares"
-                    _Cls_DB._lstParameterName.Add("@ShHesab_TbVares") : _Cls_DB._lstParameterValue.Add(CStr(._ShHesab))
+                    _Cls_DB._lstParameterName.Add("@ShHesab_TbVares") : _Cls_DB._lstParameterValue.Add(._ShHesab)
                 End If
                 If ._Shobe <> String.Empty Or ._Update_Shobe = ClsGlobal._Updated._Yes Then
                     If Boo_Field = True Then _Cls_DB._StrSql &= ","
                     Boo_Field = True
                     _Cls_DB._StrSql &= "Col224=@Shobe_TbVares"
-                    _Cls_DB._lstParameterName.Add("@Shobe_TbVares") : _Cls_DB._lstParameterValue.Add(CStr(._Shobe))
+                    _Cls_DB._lstParameterName.Add("@Shobe_TbVares") : _Cls_DB._lstParameterValue.Add(._Shobe)
                 End If
                 If ._ShSh <> String.Empty Or ._Update_ShSh = ClsGlobal._Updated._Yes Then
                     If Boo_Field = True Then _Cls_DB._StrSql &= ","
                     Boo_Field = True
                     _Cls_DB._StrSql &= "Col215=@ShSh_TbVares"
-                    _Cls_DB._lstParameterName.Add("@ShSh_TbVares") : _Cls_DB._lstParameterValue.Add(CStr(._ShSh))
+                    _Cls_DB._lstParameterName.Add("@ShSh_TbVares") : _Cls_DB._lstParameterValue.Add(._ShSh)
                 End If
                 'Start_To_Update_Contition_Insert In Tb69
                 If ._ID_TbVares_Transfer <> 0 Then
