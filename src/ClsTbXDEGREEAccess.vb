@@ -316,13 +316,13 @@ Public Class ClsTbXDEGREEAccess
     ''' <returns>True or False</returns>	
     Public Function _Delete(ByVal NSerial As Long, Optional ByVal _Var_TypeDataBase As ClsGlobal._TypeDataBase = ClsGlobal._TypeDataBase.None, Optional ByVal _StrPath As String = "") As Boolean
         Try
-            Dim Str As New ClsDataBase
+            Dim _ClsDataBase As New ClsDataBase
             ' The serial is a Long, so only a number is concatenated into the statement. No
             ' parameter list is used here.
-            Str._StrSql = " Delete From Tb89 Where Col2017  =  " & NSerial
+            _ClsDataBase._StrSql = " Delete From Tb89 Where Col2017  =  " & NSerial
             ' Unlike the other methods, _StrPath is passed as given, even when the database type
             ' is None.
-            Return Str._ExecuteData(_Var_TypeDataBase, _StrPath, False)
+            Return _ClsDataBase._ExecuteData(_Var_TypeDataBase, _StrPath, False)
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Information, "خطا در حذف اطلاعات")
             Return False
