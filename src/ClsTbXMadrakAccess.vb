@@ -193,7 +193,7 @@ Public Class ClsTbXMadrakAccess
     Function _Insert(ByVal InfoClsTbXMadrakData As ClsTbXMadrakData.InfoTable, Optional ByVal _Var_TypeDataBase As ClsGlobal._TypeDataBase = ClsGlobal._TypeDataBase.None, Optional ByVal _StrPath As String = "") As Long
         Try
             Dim _ItemAdded As Boolean = False
-            Dim _Dot As String = " , "
+            Dim _Comma As String = " , "
             Dim _DataBase As New ClsDataBase
 
             Dim Insert_field As String = String.Empty
@@ -208,8 +208,8 @@ Public Class ClsTbXMadrakAccess
                         ' The separator goes in front of every item except the first. Example: if
                         ' only code 5 and flag 1 are set, the plain branch builds "Col2054 ,
                         ' Col2057" and "@Code_TbXMadrak , @Need_TbXMadrak".
-                        If _ItemAdded Then Insert_field &= _Dot
-                        If _ItemAdded Then Insert_value &= _Dot
+                        If _ItemAdded Then Insert_field &= _Comma
+                        If _ItemAdded Then Insert_value &= _Comma
                         _ItemAdded = True
 
                         Insert_field &= "Col2054"
@@ -222,8 +222,8 @@ Public Class ClsTbXMadrakAccess
 
                     If ._Text_TbXMadrak <> String.Empty Then
 
-                        If _ItemAdded Then Insert_field &= _Dot
-                        If _ItemAdded Then Insert_value &= _Dot
+                        If _ItemAdded Then Insert_field &= _Comma
+                        If _ItemAdded Then Insert_value &= _Comma
                         _ItemAdded = True
 
                         Insert_field &= "Col2055"
@@ -236,8 +236,8 @@ Public Class ClsTbXMadrakAccess
 
                     If ._Index_TbXMadrak <> String.Empty Then
 
-                        If _ItemAdded Then Insert_field &= _Dot
-                        If _ItemAdded Then Insert_value &= _Dot
+                        If _ItemAdded Then Insert_field &= _Comma
+                        If _ItemAdded Then Insert_value &= _Comma
                         _ItemAdded = True
 
                         Insert_field &= "Col2056"
@@ -251,8 +251,8 @@ Public Class ClsTbXMadrakAccess
                     ' Only -1 is skipped, so a flag of 0 is still written.
                     If ._Need_TbXMadrak <> -1 Then
 
-                        If _ItemAdded Then Insert_field &= _Dot
-                        If _ItemAdded Then Insert_value &= _Dot
+                        If _ItemAdded Then Insert_field &= _Comma
+                        If _ItemAdded Then Insert_value &= _Comma
                         _ItemAdded = True
 
                         Insert_field &= "Col2057"
@@ -269,8 +269,8 @@ Public Class ClsTbXMadrakAccess
                     ' match the value order built alongside it.
                     If ._Code_TbXMadrak <> -1 Then
 
-                        If _ItemAdded Then Insert_field &= _Dot
-                        If _ItemAdded Then Insert_value &= _Dot
+                        If _ItemAdded Then Insert_field &= _Comma
+                        If _ItemAdded Then Insert_value &= _Comma
                         _ItemAdded = True
 
                         Insert_field &= "Col2054"
@@ -283,8 +283,8 @@ Public Class ClsTbXMadrakAccess
 
                     If ._Text_TbXMadrak <> String.Empty Then
 
-                        If _ItemAdded Then Insert_field &= _Dot
-                        If _ItemAdded Then Insert_value &= _Dot
+                        If _ItemAdded Then Insert_field &= _Comma
+                        If _ItemAdded Then Insert_value &= _Comma
                         _ItemAdded = True
 
                         Insert_field &= "Col2055"
@@ -297,8 +297,8 @@ Public Class ClsTbXMadrakAccess
 
                     If ._Index_TbXMadrak <> String.Empty Then
 
-                        If _ItemAdded Then Insert_field &= _Dot
-                        If _ItemAdded Then Insert_value &= _Dot
+                        If _ItemAdded Then Insert_field &= _Comma
+                        If _ItemAdded Then Insert_value &= _Comma
                         _ItemAdded = True
 
                         Insert_field &= "Col2056"
@@ -311,8 +311,8 @@ Public Class ClsTbXMadrakAccess
 
                     If ._Need_TbXMadrak <> -1 Then
 
-                        If _ItemAdded Then Insert_field &= _Dot
-                        If _ItemAdded Then Insert_value &= _Dot
+                        If _ItemAdded Then Insert_field &= _Comma
+                        If _ItemAdded Then Insert_value &= _Comma
                         _ItemAdded = True
 
                         Insert_field &= "Col2057"
@@ -361,7 +361,7 @@ Public Class ClsTbXMadrakAccess
         Try
             Dim Update_value As String = String.Empty
             Dim _ItemAdded As Boolean = False
-            Dim _Dot As String = " , "
+            Dim _Comma As String = " , "
             Dim _DataBase As New ClsDataBase
 
             ' With no field set the SET list would be empty, so nothing is sent and False is
@@ -376,7 +376,7 @@ Public Class ClsTbXMadrakAccess
                     ' title and index.
                     If ._Code_TbXMadrak <> -1 Then
 
-                        If _ItemAdded Then Update_value &= _Dot
+                        If _ItemAdded Then Update_value &= _Comma
                         _ItemAdded = True
 
                         Update_value &= ClsGlobal._GetString_EncryptByPassPhrase("Col2054", "Code_TbXMadrak", ClsGlobal._TypeItem._Update_Value)
@@ -388,7 +388,7 @@ Public Class ClsTbXMadrakAccess
 
                     If ._Text_TbXMadrak <> String.Empty Then
 
-                        If _ItemAdded Then Update_value &= _Dot
+                        If _ItemAdded Then Update_value &= _Comma
                         _ItemAdded = True
 
                         Update_value &= ClsGlobal._GetString_EncryptByPassPhrase("Col2055", "Text_TbXMadrak", ClsGlobal._TypeItem._Update_Value)
@@ -400,7 +400,7 @@ Public Class ClsTbXMadrakAccess
 
                     If ._Index_TbXMadrak <> String.Empty Then
 
-                        If _ItemAdded Then Update_value &= _Dot
+                        If _ItemAdded Then Update_value &= _Comma
                         _ItemAdded = True
 
                         Update_value &= ClsGlobal._GetString_EncryptByPassPhrase("Col2056", "Index_TbXMadrak", ClsGlobal._TypeItem._Update_Value)
@@ -412,7 +412,7 @@ Public Class ClsTbXMadrakAccess
 
                     If ._Need_TbXMadrak <> -1 Then
 
-                        If _ItemAdded Then Update_value &= _Dot
+                        If _ItemAdded Then Update_value &= _Comma
                         _ItemAdded = True
 
                         Update_value &= ClsGlobal._GetString_EncryptByPassPhrase("Col2057", "Need_TbXMadrak", ClsGlobal._TypeItem._Update_Value)
@@ -426,7 +426,7 @@ Public Class ClsTbXMadrakAccess
 
                     If ._Code_TbXMadrak <> -1 Then
 
-                        If _ItemAdded Then Update_value &= _Dot
+                        If _ItemAdded Then Update_value &= _Comma
                         _ItemAdded = True
 
                         Update_value &= "Col2054=@Code_TbXMadrak"
@@ -438,7 +438,7 @@ Public Class ClsTbXMadrakAccess
 
                     If ._Text_TbXMadrak <> String.Empty Then
 
-                        If _ItemAdded Then Update_value &= _Dot
+                        If _ItemAdded Then Update_value &= _Comma
                         _ItemAdded = True
 
                         Update_value &= "Col2055=@Text_TbXMadrak"
@@ -450,7 +450,7 @@ Public Class ClsTbXMadrakAccess
 
                     If ._Index_TbXMadrak <> String.Empty Then
 
-                        If _ItemAdded Then Update_value &= _Dot
+                        If _ItemAdded Then Update_value &= _Comma
                         _ItemAdded = True
 
                         Update_value &= "Col2056=@Index_TbXMadrak"
@@ -462,7 +462,7 @@ Public Class ClsTbXMadrakAccess
 
                     If ._Need_TbXMadrak <> -1 Then
 
-                        If _ItemAdded Then Update_value &= _Dot
+                        If _ItemAdded Then Update_value &= _Comma
                         _ItemAdded = True
 
                         Update_value &= "Col2057=@Need_TbXMadrak"
