@@ -113,7 +113,7 @@ Public Class ClsTbXMadrakExtraAccess
     Public Function _Insert(ByVal InfoClsTbXMadrakExtraData As ClsTbXMadrakExtraData.InfoTable, Optional ByVal _Var_TypeDataBase As ClsGlobal._TypeDataBase = ClsGlobal._TypeDataBase.None, Optional ByVal _StrPath As String = "") As Long
         Try
             Dim _Check As Boolean = False
-            Dim _Dot As String = " , "
+            Dim _Comma As String = " , "
             Dim _DB As New ClsDataBase
             Dim _ExStrFiald As String = "", _ExStrValue As String = ""
             With InfoClsTbXMadrakExtraData
@@ -121,7 +121,7 @@ Public Class ClsTbXMadrakExtraAccess
                     If ._Code_TbXMadrakExtra <> -1 Then
                         ' _Check puts the separator only between items. The column list and the
                         ' value list grow in the same order and must stay the same length.
-                        If _Check Then _ExStrFiald &= _Dot : _ExStrValue &= _Dot
+                        If _Check Then _ExStrFiald &= _Comma : _ExStrValue &= _Comma
                         _Check = True
                         _ExStrFiald &= "Col2059"
                         _ExStrValue &= ClsGlobal._GetString_EncryptByPassPhrase("Code_TbXMadrakExtra", "Code_TbXMadrakExtra", ClsGlobal._TypeItem._Insert_Value)
@@ -130,7 +130,7 @@ Public Class ClsTbXMadrakExtraAccess
                     End If
 
                     If ._Text_TbXMadrakExtra <> "" Then
-                        If _Check Then _ExStrFiald &= _Dot : _ExStrValue &= _Dot
+                        If _Check Then _ExStrFiald &= _Comma : _ExStrValue &= _Comma
                         _Check = True
                         _ExStrFiald &= "Col2060"
                         _ExStrValue &= ClsGlobal._GetString_EncryptByPassPhrase("Text_TbXMadrakExtra", "Text_TbXMadrakExtra", ClsGlobal._TypeItem._Insert_Value)
@@ -139,7 +139,7 @@ Public Class ClsTbXMadrakExtraAccess
                     End If
 
                     If ._Index_TbXMadrakExtra <> "" Then
-                        If _Check Then _ExStrFiald &= _Dot : _ExStrValue &= _Dot
+                        If _Check Then _ExStrFiald &= _Comma : _ExStrValue &= _Comma
                         _Check = True
                         _ExStrFiald &= "Col2061"
                         _ExStrValue &= ClsGlobal._GetString_EncryptByPassPhrase("Index_TbXMadrakExtra", "Index_TbXMadrakExtra", ClsGlobal._TypeItem._Insert_Value)
@@ -149,7 +149,7 @@ Public Class ClsTbXMadrakExtraAccess
 
                 Else
                     If ._Code_TbXMadrakExtra <> -1 Then
-                        If _Check Then _ExStrFiald &= _Dot : _ExStrValue &= _Dot
+                        If _Check Then _ExStrFiald &= _Comma : _ExStrValue &= _Comma
                         _Check = True
                         _ExStrFiald &= "Col2059"
                         _ExStrValue &= "@Code_TbXMadrakExtra"
@@ -158,7 +158,7 @@ Public Class ClsTbXMadrakExtraAccess
                     End If
 
                     If ._Text_TbXMadrakExtra <> "" Then
-                        If _Check Then _ExStrFiald &= _Dot : _ExStrValue &= _Dot
+                        If _Check Then _ExStrFiald &= _Comma : _ExStrValue &= _Comma
                         _Check = True
                         _ExStrFiald &= "Col2060"
                         _ExStrValue &= "@Text_TbXMadrakExtra"
@@ -167,7 +167,7 @@ Public Class ClsTbXMadrakExtraAccess
                     End If
 
                     If ._Index_TbXMadrakExtra <> "" Then
-                        If _Check Then _ExStrFiald &= _Dot : _ExStrValue &= _Dot
+                        If _Check Then _ExStrFiald &= _Comma : _ExStrValue &= _Comma
                         _Check = True
                         _ExStrFiald &= "Col2061"
                         _ExStrValue &= "@Index_TbXMadrakExtra"
@@ -201,14 +201,14 @@ Public Class ClsTbXMadrakExtraAccess
         Try
             Dim _ExStr As String = ""
             Dim _Check As Boolean = False
-            Dim _Dot As String = " , "
+            Dim _Comma As String = " , "
             Dim _DB As New ClsDataBase
             _ExStr &= " Update Tb99 Set "
             With InfoClsTbXMadrakExtraData
 
                 If _Var_TypeDataBase = ClsGlobal._TypeDataBase.None And (ClsGlobal._Current_DataBase = ClsGlobal._TypeDataBase.Network Or ClsGlobal._Current_DataBase = ClsGlobal._TypeDataBase.Local_SqlExperss) Then
                     If ._Code_TbXMadrakExtra <> -1 Then
-                        If _Check Then _ExStr &= _Dot
+                        If _Check Then _ExStr &= _Comma
                         _Check = True
                         _ExStr &= ClsGlobal._GetString_EncryptByPassPhrase("Col2059", "Code_TbXMadrakExtra", ClsGlobal._TypeItem._Update_Value)
                         _DB._lstParameterName.Add("@Code_TbXMadrakExtra")
@@ -216,7 +216,7 @@ Public Class ClsTbXMadrakExtraAccess
                     End If
 
                     If ._Text_TbXMadrakExtra <> "" Then
-                        If _Check Then _ExStr &= _Dot
+                        If _Check Then _ExStr &= _Comma
                         _Check = True
                         _ExStr &= ClsGlobal._GetString_EncryptByPassPhrase("Col2060", "Text_TbXMadrakExtra", ClsGlobal._TypeItem._Update_Value)
                         _DB._lstParameterName.Add("@Text_TbXMadrakExtra")
@@ -224,7 +224,7 @@ Public Class ClsTbXMadrakExtraAccess
                     End If
 
                     If ._Index_TbXMadrakExtra <> "" Then
-                        If _Check Then _ExStr &= _Dot
+                        If _Check Then _ExStr &= _Comma
                         _Check = True
                         _ExStr &= ClsGlobal._GetString_EncryptByPassPhrase("Col2061", "Index_TbXMadrakExtra", ClsGlobal._TypeItem._Update_Value)
                         _DB._lstParameterName.Add("@Index_TbXMadrakExtra")
@@ -233,7 +233,7 @@ Public Class ClsTbXMadrakExtraAccess
 
                 Else
                     If ._Code_TbXMadrakExtra <> -1 Then
-                        If _Check Then _ExStr &= _Dot
+                        If _Check Then _ExStr &= _Comma
                         _Check = True
                         _ExStr &= "Col2059=@Code_TbXMadrakExtra"
                         _DB._lstParameterName.Add("@Code_TbXMadrakExtra")
@@ -241,7 +241,7 @@ Public Class ClsTbXMadrakExtraAccess
                     End If
 
                     If ._Text_TbXMadrakExtra <> "" Then
-                        If _Check Then _ExStr &= _Dot
+                        If _Check Then _ExStr &= _Comma
                         _Check = True
                         _ExStr &= "Col2060=@Text_TbXMadrakExtra"
                         _DB._lstParameterName.Add("@Text_TbXMadrakExtra")
@@ -249,7 +249,7 @@ Public Class ClsTbXMadrakExtraAccess
                     End If
 
                     If ._Index_TbXMadrakExtra <> "" Then
-                        If _Check Then _ExStr &= _Dot
+                        If _Check Then _ExStr &= _Comma
                         _Check = True
                         _ExStr &= "Col2061=@Index_TbXMadrakExtra"
                         _DB._lstParameterName.Add("@Index_TbXMadrakExtra")
