@@ -128,7 +128,7 @@ Public Class ClsTbXIsarAccess
         Try
 
             Dim _Flag As Boolean = False
-            Dim _StrDot As String = " , "
+            Dim _StrComma As String = " , "
             Dim _ClsDataBase As New ClsDataBase
             Dim _StrField As String = String.Empty
             Dim _StrValue As String = String.Empty
@@ -140,8 +140,8 @@ Public Class ClsTbXIsarAccess
                     ' is "Col2041 , Col2042" and the two matching values.
                     If ._Code_TbXIsar <> -1 Then
                         If _Flag = True Then
-                            _StrField &= _StrDot
-                            _StrValue &= _StrDot
+                            _StrField &= _StrComma
+                            _StrValue &= _StrComma
                         End If
                         _Flag = True
                         _StrField &= "Col2040"
@@ -151,8 +151,8 @@ Public Class ClsTbXIsarAccess
                     End If
                     If ._Text_TbXIsar <> String.Empty Then
                         If _Flag = True Then
-                            _StrField &= _StrDot
-                            _StrValue &= _StrDot
+                            _StrField &= _StrComma
+                            _StrValue &= _StrComma
                         End If
                         _Flag = True
                         _StrField &= "Col2041"
@@ -162,8 +162,8 @@ Public Class ClsTbXIsarAccess
                     End If
                     If ._Index_TbXIsar <> String.Empty Then
                         If _Flag = True Then
-                            _StrField &= _StrDot
-                            _StrValue &= _StrDot
+                            _StrField &= _StrComma
+                            _StrValue &= _StrComma
                         End If
                         _Flag = True
                         _StrField &= "Col2042"
@@ -175,8 +175,8 @@ Public Class ClsTbXIsarAccess
 
                     If ._Code_TbXIsar <> -1 Then
                         If _Flag = True Then
-                            _StrField &= _StrDot
-                            _StrValue &= _StrDot
+                            _StrField &= _StrComma
+                            _StrValue &= _StrComma
                         End If
                         _Flag = True
                         _StrField &= "Col2040"
@@ -187,8 +187,8 @@ Public Class ClsTbXIsarAccess
 
                     If ._Text_TbXIsar <> String.Empty Then
                         If _Flag = True Then
-                            _StrField &= _StrDot
-                            _StrValue &= _StrDot
+                            _StrField &= _StrComma
+                            _StrValue &= _StrComma
                         End If
                         _Flag = True
                         _StrField &= "Col2041"
@@ -199,8 +199,8 @@ Public Class ClsTbXIsarAccess
 
                     If ._Index_TbXIsar <> String.Empty Then
                         If _Flag = True Then
-                            _StrField &= _StrDot
-                            _StrValue &= _StrDot
+                            _StrField &= _StrComma
+                            _StrValue &= _StrComma
                         End If
                         _Flag = True
                         _StrField &= "Col2042"
@@ -240,14 +240,14 @@ Public Class ClsTbXIsarAccess
         Try
             Dim _StrSql As String = String.Empty
             Dim _Flag As Boolean = False
-            Dim _StrDot As String = " , "
+            Dim _StrComma As String = " , "
             Dim _ClsDataBase As New ClsDataBase
             _StrSql &= " Update Tb95 Set "
             With InfoClsTbXIsarData
                 If _Var_TypeDataBase = _TypeDataBase.None And (_Current_DataBase = _TypeDataBase.Network Or _Current_DataBase = _TypeDataBase.Local_SqlExperss) Then
                     If ._Code_TbXIsar <> -1 Then
                         If _Flag = True Then
-                            _StrSql &= _StrDot
+                            _StrSql &= _StrComma
                         End If
                         _Flag = True
                         _StrSql &= _GetString_EncryptByPassPhrase("Col2040", "Code_TbXIsar", _TypeItem._Update_Value)
@@ -256,7 +256,7 @@ Public Class ClsTbXIsarAccess
                     End If
                     If ._Text_TbXIsar <> String.Empty Then
                         If _Flag = True Then
-                            _StrSql &= _StrDot
+                            _StrSql &= _StrComma
                         End If
                         _Flag = True
                         _StrSql &= _GetString_EncryptByPassPhrase("Col2041", "Text_TbXIsar", _TypeItem._Update_Value)
@@ -265,7 +265,7 @@ Public Class ClsTbXIsarAccess
                     End If
                     If ._Index_TbXIsar <> String.Empty Then
                         If _Flag = True Then
-                            _StrSql &= _StrDot
+                            _StrSql &= _StrComma
                         End If
                         _Flag = True
                         _StrSql &= _GetString_EncryptByPassPhrase("Col2042", "Index_TbXIsar", _TypeItem._Update_Value)
@@ -275,7 +275,7 @@ Public Class ClsTbXIsarAccess
                 Else
                 If ._Code_TbXIsar <> -1 Then
                     If _Flag = True Then
-                        _StrSql &= _StrDot
+                        _StrSql &= _StrComma
                     End If
                     _Flag = True
                     _StrSql &= "Col2040=@Code_TbXIsar"
@@ -284,7 +284,7 @@ Public Class ClsTbXIsarAccess
                 End If
                 If ._Text_TbXIsar <> String.Empty Then
                     If _Flag = True Then
-                        _StrSql &= _StrDot
+                        _StrSql &= _StrComma
                     End If
                     _Flag = True
                     _StrSql &= "Col2041=@Text_TbXIsar"
@@ -293,7 +293,7 @@ Public Class ClsTbXIsarAccess
                 End If
                 If ._Index_TbXIsar <> String.Empty Then
                     If _Flag = True Then
-                        _StrSql &= _StrDot
+                        _StrSql &= _StrComma
                     End If
                     _Flag = True
                     _StrSql &= "Col2042=@Index_TbXIsar"
