@@ -99,7 +99,6 @@ Public Class ClsTbXRastehAccess
                 End If
             End With
 
-            Dim _Obj As Object
             ' With no field set, no WHERE clause is added and the whole table is returned.
             If _StrCondition <> String.Empty Then
                 _ClsDataBase._StrSql &= " WHERE " & _StrCondition
@@ -107,8 +106,7 @@ Public Class ClsTbXRastehAccess
 
             ' _StrPath is used only when a database type is given. With None, an empty path is
             ' passed and any _StrPath from the caller is ignored.
-            _Obj = _ClsDataBase._ReadData(New ClsTbXRastehData, _Var_TypeDataBase, IIf(_Var_TypeDataBase = ClsGlobal._TypeDataBase.None, "", _StrPath), False)
-            Return _Obj
+            Return _ClsDataBase._ReadData(New ClsTbXRastehData, _Var_TypeDataBase, IIf(_Var_TypeDataBase = ClsGlobal._TypeDataBase.None, "", _StrPath), False)
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Information, "خطا در خواندن اطلاعات")
             Return New ClsTbXRastehData
