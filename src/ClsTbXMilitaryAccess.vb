@@ -95,7 +95,7 @@ Public Class ClsTbXMilitaryAccess
     Public Function _Insert(ByVal InfoClsTbXMilitaryData As ClsTbXMilitaryData.InfoTable, Optional ByVal _Var_TypeDataBase As ClsGlobal._TypeDataBase = ClsGlobal._TypeDataBase.None, Optional ByVal _StrPath As String = "") As Long
         Try
             Dim _Status As Boolean = False
-            Dim _Add As String = " , "
+            Dim _Comma As String = " , "
             Dim _DB As New ClsDataBase()
             Dim Str_Field As String = String.Empty
             Dim Str_Value As String = String.Empty
@@ -108,8 +108,8 @@ Public Class ClsTbXMilitaryAccess
                         ' get a leading " , ". Example: code 5 and index set with empty text gives
                         ' "Col2067 , Col2069".
                         If _Status = True Then
-                            Str_Field &= _Add
-                            Str_Value &= _Add
+                            Str_Field &= _Comma
+                            Str_Value &= _Comma
                         End If
                         _Status = True
                         Str_Field &= "Col2067"
@@ -122,8 +122,8 @@ Public Class ClsTbXMilitaryAccess
                     End If
                     If ._Text_TbXMilitary <> String.Empty Then
                         If _Status = True Then
-                            Str_Field &= _Add
-                            Str_Value &= _Add
+                            Str_Field &= _Comma
+                            Str_Value &= _Comma
                         End If
                         _Status = True
                         Str_Field &= "Col2068"
@@ -133,8 +133,8 @@ Public Class ClsTbXMilitaryAccess
                     End If
                     If ._Index_TbXMilitary <> String.Empty Then
                         If _Status = True Then
-                            Str_Field &= _Add
-                            Str_Value &= _Add
+                            Str_Field &= _Comma
+                            Str_Value &= _Comma
                         End If
                         _Status = True
                         Str_Field &= "Col2069"
@@ -145,8 +145,8 @@ Public Class ClsTbXMilitaryAccess
                 Else
                     If ._Code_TbXMilitary <> -1 Then
                         If _Status = True Then
-                            Str_Field &= _Add
-                            Str_Value &= _Add
+                            Str_Field &= _Comma
+                            Str_Value &= _Comma
                         End If
                         _Status = True
                         Str_Field &= "Col2067"
@@ -156,8 +156,8 @@ Public Class ClsTbXMilitaryAccess
                     End If
                     If ._Text_TbXMilitary <> String.Empty Then
                         If _Status = True Then
-                            Str_Field &= _Add
-                            Str_Value &= _Add
+                            Str_Field &= _Comma
+                            Str_Value &= _Comma
                         End If
                         _Status = True
                         Str_Field &= "Col2068"
@@ -167,8 +167,8 @@ Public Class ClsTbXMilitaryAccess
                     End If
                     If ._Index_TbXMilitary <> String.Empty Then
                         If _Status = True Then
-                            Str_Field &= _Add
-                            Str_Value &= _Add
+                            Str_Field &= _Comma
+                            Str_Value &= _Comma
                         End If
                         _Status = True
                         Str_Field &= "Col2069"
@@ -203,7 +203,7 @@ Public Class ClsTbXMilitaryAccess
         Try
             Dim StrCol As String = String.Empty
             Dim _Status As Boolean = False
-            Dim _Add As String = " , "
+            Dim _Comma As String = " , "
             Dim _DB As New ClsDataBase()
 
             StrCol &= " Update Tb101 Set "
@@ -212,7 +212,7 @@ Public Class ClsTbXMilitaryAccess
                 If _Var_TypeDataBase = ClsGlobal._TypeDataBase.None And (ClsGlobal._Current_DataBase = ClsGlobal._TypeDataBase.Network Or ClsGlobal._Current_DataBase = ClsGlobal._TypeDataBase.Local_SqlExperss) Then
                     If ._Code_TbXMilitary <> -1 Then
                         If _Status = True Then
-                            StrCol &= _Add
+                            StrCol &= _Comma
                         End If
                         _Status = True
                         ' The encrypted branch writes each column through an encrypt-by-passphrase
@@ -225,7 +225,7 @@ Public Class ClsTbXMilitaryAccess
                     ' Text_TbXMilitary
                     If ._Text_TbXMilitary <> String.Empty Then
                         If _Status = True Then
-                            StrCol &= _Add
+                            StrCol &= _Comma
                         End If
                         _Status = True
 
@@ -237,7 +237,7 @@ Public Class ClsTbXMilitaryAccess
                     ' Index_TbXMilitary
                     If ._Index_TbXMilitary <> String.Empty Then
                         If _Status = True Then
-                            StrCol &= _Add
+                            StrCol &= _Comma
                         End If
                         _Status = True
 
@@ -250,7 +250,7 @@ Public Class ClsTbXMilitaryAccess
                     ' Code_TbXMilitary
                     If ._Code_TbXMilitary <> -1 Then
                         If _Status = True Then
-                            StrCol &= _Add
+                            StrCol &= _Comma
                         End If
                         _Status = True
 
@@ -262,7 +262,7 @@ Public Class ClsTbXMilitaryAccess
                     ' Text_TbXMilitary
                     If ._Text_TbXMilitary <> String.Empty Then
                         If _Status = True Then
-                            StrCol &= _Add
+                            StrCol &= _Comma
                         End If
                         _Status = True
 
@@ -274,7 +274,7 @@ Public Class ClsTbXMilitaryAccess
                     ' Index_TbXMilitary
                     If ._Index_TbXMilitary <> String.Empty Then
                         If _Status = True Then
-                            StrCol &= _Add
+                            StrCol &= _Comma
                         End If
                         _Status = True
 
