@@ -134,7 +134,7 @@ Partial Public Class FrmAllOption
         'By All
         _row = _Dt_Combo.NewRow
         ' 0 is the all-years entry. A null saved default year selects it further down.
-        _row("Value") = CInt(0)
+        _row("Value") = 0
         _row("Msg") = "همه سال ها"
         _Dt_Combo.Rows.Add(_row)
         'By Real year
@@ -193,17 +193,17 @@ Partial Public Class FrmAllOption
         Cmb_Calrorio_CodePardakht_Sayer1.DisplayMember = "Name_Domain"
         ' These are the starting payment codes for the four Sayer boxes. Saved parameters below
         ' replace them, and they are forced back at the end while GrpSayer is disabled.
-        Cmb_Calrorio_CodePardakht_Sayer1.SelectedValue = CInt(11)
+        Cmb_Calrorio_CodePardakht_Sayer1.SelectedValue = 11
 
         Cmb_Calrorio_CodePardakht_Sayer2.DataSource = New ClsDomain(_Enum._Type_Sayer_Calrorio, False).DefaultView
         Cmb_Calrorio_CodePardakht_Sayer2.ValueMember = "Id_Domain"
         Cmb_Calrorio_CodePardakht_Sayer2.DisplayMember = "Name_Domain"
-        Cmb_Calrorio_CodePardakht_Sayer2.SelectedValue = CInt(15)
+        Cmb_Calrorio_CodePardakht_Sayer2.SelectedValue = 15
 
         Cmb_Calrorio_CodePardakht_Sayer3.DataSource = New ClsDomain(_Enum._Type_Sayer_Calrorio, False).DefaultView
         Cmb_Calrorio_CodePardakht_Sayer3.ValueMember = "Id_Domain"
         Cmb_Calrorio_CodePardakht_Sayer3.DisplayMember = "Name_Domain"
-        Cmb_Calrorio_CodePardakht_Sayer3.SelectedValue = CInt(17)
+        Cmb_Calrorio_CodePardakht_Sayer3.SelectedValue = 17
 
         Cmb_Calrorio_CodePardakht_Sayer4.DataSource = New ClsDomain(_Enum._Type_Sayer_Calrorio, False).DefaultView
         Cmb_Calrorio_CodePardakht_Sayer4.ValueMember = "Id_Domain"
@@ -214,19 +214,19 @@ Partial Public Class FrmAllOption
         ' 0 in a shared list would relabel that entry in every box bound to it. It assumes the
         ' domain has at least one row.
         Dim _Dom As New ClsDomain(_Enum._TypeRound, False)
-        _Dom.Rows(CInt(0)).Item("Name_Domain") = "بدون تغییر"
+        _Dom.Rows(0).Item("Name_Domain") = "بدون تغییر"
         Cmb_Form580_Shoghl_Score_RoundType.DataSource = _Dom.DefaultView
         Cmb_Form580_Shoghl_Score_RoundType.ValueMember = "Id_Domain"
         Cmb_Form580_Shoghl_Score_RoundType.DisplayMember = "Name_Domain"
-        Cmb_Form580_Shoghl_Score_RoundType.SelectedValue = CInt(1)
+        Cmb_Form580_Shoghl_Score_RoundType.SelectedValue = 1
 
         ' This is the same relabelling as above, done on its own instance for the same reason.
         Dim _DomZarib As New ClsDomain(_Enum._TypeRound, False)
-        _DomZarib.Rows(CInt(0)).Item("Name_Domain") = "بدون تغییر"
+        _DomZarib.Rows(0).Item("Name_Domain") = "بدون تغییر"
         Cmb_Form580_Tadil_Or_BandAlef_Zarib_Table_RoundType.DataSource = _DomZarib.DefaultView
         Cmb_Form580_Tadil_Or_BandAlef_Zarib_Table_RoundType.ValueMember = "Id_Domain"
         Cmb_Form580_Tadil_Or_BandAlef_Zarib_Table_RoundType.DisplayMember = "Name_Domain"
-        Cmb_Form580_Tadil_Or_BandAlef_Zarib_Table_RoundType.SelectedValue = CInt(1)
+        Cmb_Form580_Tadil_Or_BandAlef_Zarib_Table_RoundType.SelectedValue = 1
 
         Cmb_Form580_Tadil_Or_BandAlef_Zarib_RoundType.DataSource = New ClsDomain(_Enum._TypeRound, False).DefaultView
         Cmb_Form580_Tadil_Or_BandAlef_Zarib_RoundType.ValueMember = "Id_Domain"
@@ -243,17 +243,17 @@ Partial Public Class FrmAllOption
         Cmb_BedehiKosor_Set_Type_Fi_For_Estesnaii.DataSource = New ClsDomain(_Enum._Type_Fi_Hokm_Calc_For_Calc_Bedehi, False).DefaultView
         Cmb_BedehiKosor_Set_Type_Fi_For_Estesnaii.ValueMember = "Id_Domain"
         Cmb_BedehiKosor_Set_Type_Fi_For_Estesnaii.DisplayMember = "Name_Domain"
-        Cmb_BedehiKosor_Set_Type_Fi_For_Estesnaii.SelectedValue = CInt(0)
+        Cmb_BedehiKosor_Set_Type_Fi_For_Estesnaii.SelectedValue = 0
 
         Cmb_BedehiKosor_Set_Type_Fi_For_Janbazan.DataSource = New ClsDomain(_Enum._Type_Fi_Hokm_Calc_For_Calc_Bedehi, False).DefaultView
         Cmb_BedehiKosor_Set_Type_Fi_For_Janbazan.ValueMember = "Id_Domain"
         Cmb_BedehiKosor_Set_Type_Fi_For_Janbazan.DisplayMember = "Name_Domain"
-        Cmb_BedehiKosor_Set_Type_Fi_For_Janbazan.SelectedValue = CInt(0)
+        Cmb_BedehiKosor_Set_Type_Fi_For_Janbazan.SelectedValue = 0
 
         Cmb_BedehiKosor_Set_Type_Fi_For_Razmandegan.DataSource = New ClsDomain(_Enum._Type_Fi_Hokm_Calc_For_Calc_Bedehi, False).DefaultView
         Cmb_BedehiKosor_Set_Type_Fi_For_Razmandegan.ValueMember = "Id_Domain"
         Cmb_BedehiKosor_Set_Type_Fi_For_Razmandegan.DisplayMember = "Name_Domain"
-        Cmb_BedehiKosor_Set_Type_Fi_For_Razmandegan.SelectedValue = CInt(0)
+        Cmb_BedehiKosor_Set_Type_Fi_For_Razmandegan.SelectedValue = 0
 
         ' This picks the parameter group to load for the current view. _Main and _All both load
         ' every group. A view not listed here keeps whatever _Selection the new InfoTable starts
@@ -359,19 +359,19 @@ Partial Public Class FrmAllOption
                     ' and selects _Type_Fi_Hokm_Calc_For_Calc_Bedehi._LastHokm instead. Any other
                     ' stored value is selected as it is. The rows for 204 and 205 below follow the
                     ' same rule.
-                    Cmb_BedehiKosor_Set_Type_Fi_For_Estesnaii.SelectedValue = CInt(IIf(IIf(IsDBNull(_Dv(I)("Value_TbPara")), CInt(0), _Dv(I)("Value_TbPara")), _Dv(I)("Value_TbPara"), _Type_Fi_Hokm_Calc_For_Calc_Bedehi._LastHokm))
+                    Cmb_BedehiKosor_Set_Type_Fi_For_Estesnaii.SelectedValue = CInt(IIf(IIf(IsDBNull(_Dv(I)("Value_TbPara")), 0, _Dv(I)("Value_TbPara")), _Dv(I)("Value_TbPara"), _Type_Fi_Hokm_Calc_For_Calc_Bedehi._LastHokm))
                 Else
                     Cmb_BedehiKosor_Set_Type_Fi_For_Estesnaii.SelectedValue = 0
                 End If
             ElseIf _Dv(I)("Type_TbPara") = 204 Then
                 If Not IsDBNull(_Dv(I)("Value_TbPara")) Then
-                    Cmb_BedehiKosor_Set_Type_Fi_For_Janbazan.SelectedValue = CInt(IIf(IIf(IsDBNull(_Dv(I)("Value_TbPara")), CInt(0), _Dv(I)("Value_TbPara")), _Dv(I)("Value_TbPara"), _Type_Fi_Hokm_Calc_For_Calc_Bedehi._LastHokm))
+                    Cmb_BedehiKosor_Set_Type_Fi_For_Janbazan.SelectedValue = CInt(IIf(IIf(IsDBNull(_Dv(I)("Value_TbPara")), 0, _Dv(I)("Value_TbPara")), _Dv(I)("Value_TbPara"), _Type_Fi_Hokm_Calc_For_Calc_Bedehi._LastHokm))
                 Else
                     Cmb_BedehiKosor_Set_Type_Fi_For_Janbazan.SelectedValue = 0
                 End If
             ElseIf _Dv(I)("Type_TbPara") = 205 Then
                 If Not IsDBNull(_Dv(I)("Value_TbPara")) Then
-                    Cmb_BedehiKosor_Set_Type_Fi_For_Razmandegan.SelectedValue = CInt(IIf(IIf(IsDBNull(_Dv(I)("Value_TbPara")), CInt(0), _Dv(I)("Value_TbPara")), _Dv(I)("Value_TbPara"), _Type_Fi_Hokm_Calc_For_Calc_Bedehi._LastHokm))
+                    Cmb_BedehiKosor_Set_Type_Fi_For_Razmandegan.SelectedValue = CInt(IIf(IIf(IsDBNull(_Dv(I)("Value_TbPara")), 0, _Dv(I)("Value_TbPara")), _Dv(I)("Value_TbPara"), _Type_Fi_Hokm_Calc_For_Calc_Bedehi._LastHokm))
                 Else
                     Cmb_BedehiKosor_Set_Type_Fi_For_Razmandegan.SelectedValue = 0
                 End If
@@ -433,37 +433,37 @@ Partial Public Class FrmAllOption
                     ' Round types follow this rule: a null row selects 1 through the Else branch,
                     ' a stored 0 selects _TypeRound._Round, and any other stored value is selected
                     ' directly. Every round-type branch below works the same way.
-                    Cmb_Form580_Shoghl_RoundType.SelectedValue = CInt(IIf(IIf(IsDBNull(_Dv(I)("Value_TbPara")), CInt(1), _Dv(I)("Value_TbPara")), _Dv(I)("Value_TbPara"), _TypeRound._Round))
+                    Cmb_Form580_Shoghl_RoundType.SelectedValue = CInt(IIf(IIf(IsDBNull(_Dv(I)("Value_TbPara")), 1, _Dv(I)("Value_TbPara")), _Dv(I)("Value_TbPara"), _TypeRound._Round))
                 Else
                     Cmb_Form580_Shoghl_RoundType.SelectedValue = CInt(_TypeRound._Round)
                 End If
             ElseIf _Dv(I)("Type_TbPara") = Parameter._Form580_Vige_RoundType Then
                 If Not IsDBNull(_Dv(I)("Value_TbPara")) Then
-                    Cmb_Form580_Vige_RoundType.SelectedValue = CInt(IIf(IIf(IsDBNull(_Dv(I)("Value_TbPara")), CInt(1), _Dv(I)("Value_TbPara")), _Dv(I)("Value_TbPara"), _TypeRound._Round))
+                    Cmb_Form580_Vige_RoundType.SelectedValue = CInt(IIf(IIf(IsDBNull(_Dv(I)("Value_TbPara")), 1, _Dv(I)("Value_TbPara")), _Dv(I)("Value_TbPara"), _TypeRound._Round))
                 Else
                     Cmb_Form580_Vige_RoundType.SelectedValue = CInt(_TypeRound._Round)
                 End If
             ElseIf _Dv(I)("Type_TbPara") = Parameter._Form580_RotbeBandi_RoundType Then
                 If Not IsDBNull(_Dv(I)("Value_TbPara")) Then
-                    Cmb_Form580_RotbeBandi_RoundType.SelectedValue = CInt(IIf(IIf(IsDBNull(_Dv(I)("Value_TbPara")), CInt(1), _Dv(I)("Value_TbPara")), _Dv(I)("Value_TbPara"), _TypeRound._Round))
+                    Cmb_Form580_RotbeBandi_RoundType.SelectedValue = CInt(IIf(IIf(IsDBNull(_Dv(I)("Value_TbPara")), 1, _Dv(I)("Value_TbPara")), _Dv(I)("Value_TbPara"), _TypeRound._Round))
                 Else
                     Cmb_Form580_RotbeBandi_RoundType.SelectedValue = CInt(_TypeRound._Round)
                 End If
             ElseIf _Dv(I)("Type_TbPara") = Parameter._Form580_Shaghel_RoundType Then
                 If Not IsDBNull(_Dv(I)("Value_TbPara")) Then
-                    Cmb_Form580_Shaghel_RoundType.SelectedValue = CInt(IIf(IIf(IsDBNull(_Dv(I)("Value_TbPara")), CInt(1), _Dv(I)("Value_TbPara")), _Dv(I)("Value_TbPara"), _TypeRound._Round))
+                    Cmb_Form580_Shaghel_RoundType.SelectedValue = CInt(IIf(IIf(IsDBNull(_Dv(I)("Value_TbPara")), 1, _Dv(I)("Value_TbPara")), _Dv(I)("Value_TbPara"), _TypeRound._Round))
                 Else
                     Cmb_Form580_Shaghel_RoundType.SelectedValue = CInt(_TypeRound._Round)
                 End If
             ElseIf _Dv(I)("Type_TbPara") = Parameter._Form580_FogholAdeModiriat_RoundType Then
                 If Not IsDBNull(_Dv(I)("Value_TbPara")) Then
-                    Cmb_Form580_FogholAdeModiriat_RoundType.SelectedValue = CInt(IIf(IIf(IsDBNull(_Dv(I)("Value_TbPara")), CInt(1), _Dv(I)("Value_TbPara")), _Dv(I)("Value_TbPara"), _TypeRound._Round))
+                    Cmb_Form580_FogholAdeModiriat_RoundType.SelectedValue = CInt(IIf(IIf(IsDBNull(_Dv(I)("Value_TbPara")), 1, _Dv(I)("Value_TbPara")), _Dv(I)("Value_TbPara"), _TypeRound._Round))
                 Else
                     Cmb_Form580_FogholAdeModiriat_RoundType.SelectedValue = CInt(_TypeRound._Round)
                 End If
             ElseIf _Dv(I)("Type_TbPara") = Parameter._Form580_FogholAdeIsargari_RoundType Then
                 If Not IsDBNull(_Dv(I)("Value_TbPara")) Then
-                    Cmb_Form580_FogholAdeIsargari_RoundType.SelectedValue = CInt(IIf(IIf(IsDBNull(_Dv(I)("Value_TbPara")), CInt(1), _Dv(I)("Value_TbPara")), _Dv(I)("Value_TbPara"), _TypeRound._Round))
+                    Cmb_Form580_FogholAdeIsargari_RoundType.SelectedValue = CInt(IIf(IIf(IsDBNull(_Dv(I)("Value_TbPara")), 1, _Dv(I)("Value_TbPara")), _Dv(I)("Value_TbPara"), _TypeRound._Round))
                 Else
                     Cmb_Form580_FogholAdeIsargari_RoundType.SelectedValue = CInt(_TypeRound._Round)
                 End If
@@ -483,13 +483,13 @@ Partial Public Class FrmAllOption
                 ' Unlike the round types, a null or 0 here selects 0. That replaces the starting
                 ' payment codes set above. They come back only through the GrpSayer block at the
                 ' end of the method.
-                Cmb_Calrorio_CodePardakht_Sayer1.SelectedValue = CInt(IIf(IIf(IsDBNull(_Dv(I)("Value_TbPara")), CInt(0), _Dv(I)("Value_TbPara")), _Dv(I)("Value_TbPara"), CInt(0)))
+                Cmb_Calrorio_CodePardakht_Sayer1.SelectedValue = CInt(IIf(IIf(IsDBNull(_Dv(I)("Value_TbPara")), 0, _Dv(I)("Value_TbPara")), _Dv(I)("Value_TbPara"), 0))
             ElseIf _Dv(I)("Type_TbPara") = Parameter._Calrorio_CodePardakht_Sayer2 Then
-                Cmb_Calrorio_CodePardakht_Sayer2.SelectedValue = CInt(IIf(IIf(IsDBNull(_Dv(I)("Value_TbPara")), CInt(0), _Dv(I)("Value_TbPara")), _Dv(I)("Value_TbPara"), CInt(0)))
+                Cmb_Calrorio_CodePardakht_Sayer2.SelectedValue = CInt(IIf(IIf(IsDBNull(_Dv(I)("Value_TbPara")), 0, _Dv(I)("Value_TbPara")), _Dv(I)("Value_TbPara"), 0))
             ElseIf _Dv(I)("Type_TbPara") = Parameter._Calrorio_CodePardakht_Sayer3 Then
-                Cmb_Calrorio_CodePardakht_Sayer3.SelectedValue = CInt(IIf(IIf(IsDBNull(_Dv(I)("Value_TbPara")), CInt(0), _Dv(I)("Value_TbPara")), _Dv(I)("Value_TbPara"), CInt(0)))
+                Cmb_Calrorio_CodePardakht_Sayer3.SelectedValue = CInt(IIf(IIf(IsDBNull(_Dv(I)("Value_TbPara")), 0, _Dv(I)("Value_TbPara")), _Dv(I)("Value_TbPara"), 0))
             ElseIf _Dv(I)("Type_TbPara") = Parameter._Calrorio_CodePardakht_Sayer4 Then
-                Cmb_Calrorio_CodePardakht_Sayer4.SelectedValue = CInt(IIf(IIf(IsDBNull(_Dv(I)("Value_TbPara")), CInt(0), _Dv(I)("Value_TbPara")), _Dv(I)("Value_TbPara"), CInt(0)))
+                Cmb_Calrorio_CodePardakht_Sayer4.SelectedValue = CInt(IIf(IIf(IsDBNull(_Dv(I)("Value_TbPara")), 0, _Dv(I)("Value_TbPara")), _Dv(I)("Value_TbPara"), 0))
             ElseIf _Dv(I)("Type_TbPara") = Parameter._Form580_FogholadeTakhassosi_Show Then
                 Ckb_Form580_FogholadeTakhassosi_Show.Checked = IIf(IIf(IsDBNull(_Dv(I)("Value_TbPara")), False, _Dv(I)("Value_TbPara")), _Dv(I)("Value_TbPara"), False)
             ElseIf _Dv(I)("Type_TbPara") = Parameter._Form580_FogholadeTakhassosi_From_Date Then
@@ -638,7 +638,7 @@ Partial Public Class FrmAllOption
             ElseIf _Dv(I)("Type_TbPara") = Parameter._Default_Year Then
                 If IsDBNull(_Dv(I)("Value_TbPara")) Then
                     ' A null saved year selects the all-years row (Value 0).
-                    Cmb_Default_Year.SelectedValue = CInt(0)
+                    Cmb_Default_Year.SelectedValue = 0
                 Else
                     ' A non-numeric stored year falls back to the first four characters of
                     ' _CurrentDate. For example, "14020512" gives "1402".
@@ -654,40 +654,40 @@ Partial Public Class FrmAllOption
                 Ckb_Form580_Shoghl_Khadamat_Calc_By_Mutiply_1_1.Checked = IIf(IIf(IsDBNull(_Dv(I)("Value_TbPara")), False, _Dv(I)("Value_TbPara")), _Dv(I)("Value_TbPara"), False)
             ElseIf _Dv(I)("Type_TbPara") = Parameter._Form580_Shoghl_Score_RoundType Then
                 If Not IsDBNull(_Dv(I)("Value_TbPara")) Then
-                    Cmb_Form580_Shoghl_Score_RoundType.SelectedValue = CInt(IIf(IIf(IsDBNull(_Dv(I)("Value_TbPara")), CInt(1), _Dv(I)("Value_TbPara")), _Dv(I)("Value_TbPara"), _TypeRound._Round))
+                    Cmb_Form580_Shoghl_Score_RoundType.SelectedValue = CInt(IIf(IIf(IsDBNull(_Dv(I)("Value_TbPara")), 1, _Dv(I)("Value_TbPara")), _Dv(I)("Value_TbPara"), _TypeRound._Round))
                 Else
-                    Cmb_Form580_Shoghl_Score_RoundType.SelectedValue = CInt(1)
+                    Cmb_Form580_Shoghl_Score_RoundType.SelectedValue = 1
                 End If
             ElseIf _Dv(I)("Type_TbPara") = Parameter._Form580_Average_Hoghogh_RoundType Then
                 If Not IsDBNull(_Dv(I)("Value_TbPara")) Then
-                    Cmb_Form580_Average_Hoghogh_RoundType.SelectedValue = CInt(IIf(IIf(IsDBNull(_Dv(I)("Value_TbPara")), CInt(1), _Dv(I)("Value_TbPara")), _Dv(I)("Value_TbPara"), _TypeRound._Round))
+                    Cmb_Form580_Average_Hoghogh_RoundType.SelectedValue = CInt(IIf(IIf(IsDBNull(_Dv(I)("Value_TbPara")), 1, _Dv(I)("Value_TbPara")), _Dv(I)("Value_TbPara"), _TypeRound._Round))
                 Else
                     Cmb_Form580_Average_Hoghogh_RoundType.SelectedValue = CInt(_TypeRound._Round)
                 End If
             ElseIf _Dv(I)("Type_TbPara") = Parameter._Form580_Tadil_Or_BandAlef_Zarib_RoundType Then
                 If Not IsDBNull(_Dv(I)("Value_TbPara")) Then
-                    Cmb_Form580_Tadil_Or_BandAlef_Zarib_RoundType.SelectedValue = CInt(IIf(IIf(IsDBNull(_Dv(I)("Value_TbPara")), CInt(1), _Dv(I)("Value_TbPara")), _Dv(I)("Value_TbPara"), _TypeRound._Round))
+                    Cmb_Form580_Tadil_Or_BandAlef_Zarib_RoundType.SelectedValue = CInt(IIf(IIf(IsDBNull(_Dv(I)("Value_TbPara")), 1, _Dv(I)("Value_TbPara")), _Dv(I)("Value_TbPara"), _TypeRound._Round))
                 Else
                     Cmb_Form580_Tadil_Or_BandAlef_Zarib_RoundType.SelectedValue = CInt(_TypeRound._Round)
                 End If
             ElseIf _Dv(I)("Type_TbPara") = Parameter._Form580_Tadil_Or_BandAlef_Zarib_Table_RoundType Then
                 If Not IsDBNull(_Dv(I)("Value_TbPara")) Then
-                    Cmb_Form580_Tadil_Or_BandAlef_Zarib_Table_RoundType.SelectedValue = CInt(IIf(IIf(IsDBNull(_Dv(I)("Value_TbPara")), CInt(1), _Dv(I)("Value_TbPara")), _Dv(I)("Value_TbPara"), _TypeRound._Round))
+                    Cmb_Form580_Tadil_Or_BandAlef_Zarib_Table_RoundType.SelectedValue = CInt(IIf(IIf(IsDBNull(_Dv(I)("Value_TbPara")), 1, _Dv(I)("Value_TbPara")), _Dv(I)("Value_TbPara"), _TypeRound._Round))
                 Else
-                    Cmb_Form580_Tadil_Or_BandAlef_Zarib_Table_RoundType.SelectedValue = CInt(1)
+                    Cmb_Form580_Tadil_Or_BandAlef_Zarib_Table_RoundType.SelectedValue = 1
                 End If
             ElseIf _Dv(I)("Type_TbPara") = Parameter._Form580_Tadil_Or_BandAlef_Zarib_Round_Digit Then
                 If Not IsDBNull(_Dv(I)("Value_TbPara")) Then
                     ' A null value or a stored 0 sets the control to its Minimum. Any other stored
                     ' value is used as it is.
-                    Num_Form580_Tadil_Or_BandAlef_Zarib_Round_Digit.Value = CInt(IIf(IIf(IsDBNull(_Dv(I)("Value_TbPara")), CInt(1), _Dv(I)("Value_TbPara")), _Dv(I)("Value_TbPara"), Num_Form580_Tadil_Or_BandAlef_Zarib_Round_Digit.Minimum))
+                    Num_Form580_Tadil_Or_BandAlef_Zarib_Round_Digit.Value = CInt(IIf(IIf(IsDBNull(_Dv(I)("Value_TbPara")), 1, _Dv(I)("Value_TbPara")), _Dv(I)("Value_TbPara"), Num_Form580_Tadil_Or_BandAlef_Zarib_Round_Digit.Minimum))
                 Else
                     Num_Form580_Tadil_Or_BandAlef_Zarib_Round_Digit.Value = Num_Form580_Tadil_Or_BandAlef_Zarib_Round_Digit.Minimum
                 End If
             ElseIf _Dv(I)("Type_TbPara") = Parameter._Form580_HadeaghlDaryafti_By_Last_Year Then
                 Ckb_Form580_HadeaghlDaryafti_By_Last_Year.Checked = IIf(IIf(IsDBNull(_Dv(I)("Value_TbPara")), False, _Dv(I)("Value_TbPara")), _Dv(I)("Value_TbPara"), False)
             ElseIf _Dv(I)("Type_TbPara") = Parameter._Form580_Tadil_Or_BandAlef_Zarib_Round_Digit Then
-                Num_Form580_Tadil_Or_BandAlef_Zarib_Round_Digit.Value = CInt(IIf(IIf(IsDBNull(_Dv(I)("Value_TbPara")), CInt(0), _Dv(I)("Value_TbPara")), _Dv(I)("Value_TbPara"), CInt(0)))
+                Num_Form580_Tadil_Or_BandAlef_Zarib_Round_Digit.Value = CInt(IIf(IIf(IsDBNull(_Dv(I)("Value_TbPara")), 0, _Dv(I)("Value_TbPara")), _Dv(I)("Value_TbPara"), 0))
             ElseIf _Dv(I)("Type_TbPara") = Parameter._Form580_FogholadeSakhtiKar_Defined Then
                 Ckb_Form580_FogholadeSakhtiKar_Defined.Checked = IIf(IIf(IsDBNull(_Dv(I)("Value_TbPara")), False, _Dv(I)("Value_TbPara")), _Dv(I)("Value_TbPara"), False)
             ElseIf _Dv(I)("Type_TbPara") = Parameter._Form580_FogholadeModiriat_Defined Then
@@ -764,19 +764,19 @@ Partial Public Class FrmAllOption
         For J = 0 To _Dv.Count - 1
             If _Dv(J)("Type_TbPara") = Parameter._Darsad_Badi_Ab_O_Hava Then
                 ' A null percentage shows as 0.
-                Me.NumDarsadBadiAboHava.Value = IIf(IsDBNull(_Dv(J)("Value_TbPara")), CInt(0), _Dv(J)("Value_TbPara"))
+                Me.NumDarsadBadiAboHava.Value = IIf(IsDBNull(_Dv(J)("Value_TbPara")), 0, _Dv(J)("Value_TbPara"))
             ElseIf _Dv(J)("Type_TbPara") = Parameter._Darsad_FogholadeBarjestegi Then
-                Me.NumDarsadBarjastegi.Value = IIf(IsDBNull(_Dv(J)("Value_TbPara")), CInt(0), _Dv(J)("Value_TbPara"))
+                Me.NumDarsadBarjastegi.Value = IIf(IsDBNull(_Dv(J)("Value_TbPara")), 0, _Dv(J)("Value_TbPara"))
             ElseIf _Dv(J)("Type_TbPara") = Parameter._Darsad_FogholadeSakhtiKar Then
-                Me.NumDarsadShakhtiKar.Value = IIf(IsDBNull(_Dv(J)("Value_TbPara")), CInt(0), _Dv(J)("Value_TbPara"))
+                Me.NumDarsadShakhtiKar.Value = IIf(IsDBNull(_Dv(J)("Value_TbPara")), 0, _Dv(J)("Value_TbPara"))
             ElseIf _Dv(J)("Type_TbPara") = Parameter._Darsad_Mahromiat_Az_Tashilat Then
-                Me.NumDarsadMahromiatAzTashilat.Value = IIf(IsDBNull(_Dv(J)("Value_TbPara")), CInt(0), _Dv(J)("Value_TbPara"))
+                Me.NumDarsadMahromiatAzTashilat.Value = IIf(IsDBNull(_Dv(J)("Value_TbPara")), 0, _Dv(J)("Value_TbPara"))
             ElseIf _Dv(J)("Type_TbPara") = Parameter._Darsad_Navar_Marzi Then
-                Me.NumDarsadNavarMarzi.Value = IIf(IsDBNull(_Dv(J)("Value_TbPara")), CInt(0), _Dv(J)("Value_TbPara"))
+                Me.NumDarsadNavarMarzi.Value = IIf(IsDBNull(_Dv(J)("Value_TbPara")), 0, _Dv(J)("Value_TbPara"))
             ElseIf _Dv(J)("Type_TbPara") = Parameter._Darsad_Rosta Then
-                Me.NumDarsadRosta.Value = IIf(IsDBNull(_Dv(J)("Value_TbPara")), CInt(0), _Dv(J)("Value_TbPara"))
+                Me.NumDarsadRosta.Value = IIf(IsDBNull(_Dv(J)("Value_TbPara")), 0, _Dv(J)("Value_TbPara"))
             ElseIf _Dv(J)("Type_TbPara") = Parameter._Darsad_JazbManteghMahrom Then
-                Me.NumDarsadManateghMahrom.Value = IIf(IsDBNull(_Dv(J)("Value_TbPara")), CInt(0), _Dv(J)("Value_TbPara"))
+                Me.NumDarsadManateghMahrom.Value = IIf(IsDBNull(_Dv(J)("Value_TbPara")), 0, _Dv(J)("Value_TbPara"))
             End If
         Next
 
@@ -787,15 +787,15 @@ Partial Public Class FrmAllOption
         For K = 0 To _Dv.Count - 1
             If _Dv(K)("Type_TbPara") = Parameter._EndSn Then
                 ' A null start or end number becomes 0.
-                Num_EndSn.Value = CInt(IIf(IsDBNull(_Dv(K)("Value_TbPara")), CInt(0), _Dv(K)("Value_TbPara")))
+                Num_EndSn.Value = CInt(IIf(IsDBNull(_Dv(K)("Value_TbPara")), 0, _Dv(K)("Value_TbPara")))
             ElseIf _Dv(K)("Type_TbPara") = Parameter._StartSn Then
-                Num_StartSn.Value = CInt(IIf(IsDBNull(_Dv(K)("Value_TbPara")), CInt(0), _Dv(K)("Value_TbPara")))
+                Num_StartSn.Value = CInt(IIf(IsDBNull(_Dv(K)("Value_TbPara")), 0, _Dv(K)("Value_TbPara")))
             ElseIf _Dv(K)("Type_TbPara") = Parameter._PasvandSn Then
                 ' A null prefix or suffix shows the text "0", not an empty box, because the null
                 ' fallback is the number 0.
-                Txt_PasvandSn.Text = IIf(IsDBNull(_Dv(K)("Value_TbPara")), CInt(0), _Dv(K)("Value_TbPara"))
+                Txt_PasvandSn.Text = IIf(IsDBNull(_Dv(K)("Value_TbPara")), 0, _Dv(K)("Value_TbPara"))
             ElseIf _Dv(K)("Type_TbPara") = Parameter._PishvandSn Then
-                Txt_PishvandSn.Text = IIf(IsDBNull(_Dv(K)("Value_TbPara")), CInt(0), _Dv(K)("Value_TbPara"))
+                Txt_PishvandSn.Text = IIf(IsDBNull(_Dv(K)("Value_TbPara")), 0, _Dv(K)("Value_TbPara"))
             End If
         Next
 
@@ -826,10 +826,10 @@ Partial Public Class FrmAllOption
         ' codes always end on these fixed values, whatever was stored. If it moved above the loop,
         ' the stored values would win.
         If GrpSayer.Enabled = False Then
-            Cmb_Calrorio_CodePardakht_Sayer1.SelectedValue = CInt(11)
-            Cmb_Calrorio_CodePardakht_Sayer2.SelectedValue = CInt(15)
-            Cmb_Calrorio_CodePardakht_Sayer3.SelectedValue = CInt(17)
-            Cmb_Calrorio_CodePardakht_Sayer4.SelectedValue = CInt(57)
+            Cmb_Calrorio_CodePardakht_Sayer1.SelectedValue = 11
+            Cmb_Calrorio_CodePardakht_Sayer2.SelectedValue = 15
+            Cmb_Calrorio_CodePardakht_Sayer3.SelectedValue = 17
+            Cmb_Calrorio_CodePardakht_Sayer4.SelectedValue = 57
         End If
 
 
