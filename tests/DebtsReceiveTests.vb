@@ -2,7 +2,7 @@ Imports System.IO
 Imports System.Reflection
 Imports System.Windows.Forms
 
-' Received decrees in the debts forms (issue 26), from FrmMain's BtnPishForms on a Local database,
+' Received decrees in the debts forms, from FrmMain's BtnPishForms on a Local database,
 ' for each of two persons: FrmBedhiOKosorAll's New enters a service period, Next the decree step
 ' (its offered import cancelled), BtnReload of the grid's menu takes a decree workbook in, the
 ' person's decree of the period's kind is listed, and Next works out the debt from it.

@@ -1,6 +1,6 @@
 Imports System.Windows.Forms
 
-' The debts stage form (issue 26, items 3 and 4; issue 32, items 2 and 3): the hub's test kind,
+' The debts stage form: the hub's test kind,
 ' listed in the region _Setad_MadaresGhir, opens FrmBedhiOKosorStage; its service periods are
 ' added, edited and deleted through the period dialog and the grid, and the debt shown follows
 ' the periods left; a form saved and approved is listed in the debts report.

@@ -1,7 +1,7 @@
 Imports System.Windows.Forms
 Imports System.Text.RegularExpressions
 
-' The lists the program builds from enums (issue 17, causes 3 and 4): each member once, under its
+' The lists the program builds from enums: each member once, under its
 ' Persian title.
 Public Class EnumListTests
 

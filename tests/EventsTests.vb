@@ -1,7 +1,7 @@
 Imports System.IO
 Imports System.Windows.Forms
 
-' Issue 12: the events of FrmAllOption, FrmBedhiOKosorAll, FrmBedhiOKosorStage, FrmHokm,
+' The events of FrmAllOption, FrmBedhiOKosorAll, FrmBedhiOKosorStage, FrmHokm,
 ' FrmInsertDataExcel and FrmStage580 run their code when the user acts, behind the licence check,
 ' on a Local database holding one person. Each form is opened as its caller opens it.
 Public Class EventsTests

@@ -3,7 +3,7 @@ Imports System.IO.Compression
 Imports System.Reflection
 Imports System.Windows.Forms
 
-' Excel imports (issue 20): the receive commands read an .xlsx the test writes, through the Excel
+' Excel imports: the receive commands read an .xlsx the test writes, through the Excel
 ' OLE DB stand-in (stubs/ExcelOleDb), and the rows go on as the program joins them.
 Public Class ExcelImportTests
 
@@ -269,7 +269,7 @@ Public Class ExcelImportTests
         End Try
     End Sub
 
-    ' Issue 48: a received decree row with six-digit number cells for its dates gets "13" in
+    ' A received decree row with six-digit number cells for its dates gets "13" in
     ' front of them; a degree name with an apostrophe matches no degree and is stored as 0.
     <Fact>
     Public Sub SixDigitDatesAndApostropheInDegree()

@@ -1,6 +1,6 @@
 Imports System.Windows.Forms
 
-' Issue 18: faults found by use, each driven as the user meets it on a Local database behind the
+' Faults found by use, each driven as the user meets it on a Local database behind the
 ' licence check.
 Public Class FaultsTests
 

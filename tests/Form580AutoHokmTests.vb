@@ -2,11 +2,11 @@ Imports System.IO
 Imports System.Reflection
 Imports System.Windows.Forms
 
-' Form 580's decrees from the received decree file (issue 25, item 3): BtnPishForms → the hub →
+' Form 580's decrees from the received decree file: BtnPishForms → the hub →
 ' FrmStage580, Next to the decree page; there BtnAutoHokm finds no received decree, offers the
 ' import, takes a decree workbook in (FrmInsertDataExcel, as ExcelImportTests works it) and shows
 ' the received decrees as the form's decree rows beside one typed by hand; pressed again, it adds
-' none (issue 31, item 1); New then types a decree after them (issue 36). Two persons.
+' none; New then types a decree after them. Two persons.
 Public Class Form580AutoHokmTests
     Implements IDisposable
 
@@ -102,9 +102,9 @@ Public Class Form580AutoHokmTests
     ' A workbook of two decrees a person (job pay 5,000,000 / 7,000,000 from 1402/01/01, 6,000,000 /
     ' 8,000,000 from 1402/07/01): beside the decree typed by hand (1402/10/01 to the form's date
     ' 1403/01/01), the 1403/01/01 form takes the first as a row of 180 days at 100 %, and not the
-    ' second, which overlaps it (issue 36, item 2); a second press leaves the rows, the days and the
-    ' average as they are (issue 31, item 1). A decree then typed in the gap (New, 1402/07/01) opens
-    ' at 100 % with the received amounts, is saved, and the average follows (issue 36, item 1).
+    ' second, which overlaps it; a second press leaves the rows, the days and the
+    ' average as they are. A decree then typed in the gap (New, 1402/07/01) opens
+    ' at 100 % with the received amounts, is saved, and the average follows.
     <Fact>
     Public Sub AutoHokmTakesTheReceivedDecreesIn()
         Dim dir = Path.Combine(Path.GetTempPath(), "autohokm")

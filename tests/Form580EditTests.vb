@@ -1,6 +1,6 @@
 Imports System.Windows.Forms
 
-' Form 580 (issue 25), worked as a user does through BtnPishForms, the hub and FrmStage580, in the
+' Form 580, worked as a user does through BtnPishForms, the hub and FrmStage580, in the
 ' way of Form580Tests: the toolbar's Edit and Delete on the grid that has the focus, and a draft
 ' reopened from the hub. On a Local database, for two persons.
 Public Class Form580EditTests

@@ -1,6 +1,6 @@
 Imports System.Windows.Forms
 
-' Form 580 (issue 17), issued as a user does: BtnPishForms → the hub (kind 1, person, date, OK) →
+' Form 580, issued as a user does: BtnPishForms → the hub (kind 1, person, date, OK) →
 ' FrmStage580: the person's details, Next; a service period (New on the periods grid,
 ' FrmInsert580One) and a leave without pay (New on the third grid, FrmInsert580TwoThree), Next;
 ' a paid decree row (New on the decree grid, FrmInsertHokm580: type, dates, job class and a

@@ -1,6 +1,6 @@
 Imports System.Windows.Forms
 
-' The retirement-forms hub (issue 17): BtnPishForms opens FrmInsertBazneshastegi, the user picks
+' The retirement-forms hub: BtnPishForms opens FrmInsertBazneshastegi, the user picks
 ' a kind, a person and a date and presses OK, and the hub opens the stage form of that kind. On a
 ' Local database with two persons, as a user of every retirement permission.
 Public Class FormsHubTests

@@ -1,6 +1,6 @@
 Imports System.Windows.Forms
 
-' Issue 24, item 1: grids without a stored layout keep their columns readable.
+' Grids without a stored layout keep their columns readable.
 Public Class GridWidthTests
 
     ' The person list that BtnEditInfo opens (about 60 columns) shows each person's code and name

@@ -1,6 +1,6 @@
 Imports System.Windows.Forms
 
-' A decree row of Form 580 (issue 17): FrmStage580, opened through BtnPishForms and the hub for
+' A decree row of Form 580: FrmStage580, opened through BtnPishForms and the hub for
 ' a person, adds a decree through BtnNew on its decree page; the decree dialog FrmInsertHokm580
 ' computes the amounts from the scores the user enters, and OK stores the row in the decree
 ' table and lists it in the stage form's decree grid.

@@ -1,6 +1,6 @@
 Imports System.Windows.Forms
 
-' Input as a user gives it (issues 28 and 25): the main window's ribbon commands within reach at
+' Input as a user gives it: the main window's ribbon commands within reach at
 ' its designed width; in Form 580's decree dialog (BtnPishForms → the hub → FrmStage580, New on
 ' its decree page → FrmInsertHokm580) a start date typed key by key, and the family and child
 ' scores brought to the year's step when the user enters their boxes.

@@ -1,6 +1,6 @@
 Imports System.Windows.Forms
 
-' The retirement-form commands of FrmMain (issue 10), clicked as the user does on a Local
+' The retirement-form commands of FrmMain, clicked as the user does on a Local
 ' database holding one person and their forms. The dialogs they open are answered as a user
 ' would: every row ticked and OK; each report FrmPrint shows is kept and the window closed.
 Public Class Main2Tests

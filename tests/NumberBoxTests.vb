@@ -1,6 +1,6 @@
 Imports System.Windows.Forms
 
-' Issue 24 item 2, issue 28 items 3 and 4, issue 33 item 1, issue 38 item 1: number boxes and two
+' Number boxes and two
 ' settings the user could not read under Mono in right-to-left forms.
 Public Class NumberBoxTests
 
