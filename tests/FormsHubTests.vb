@@ -317,7 +317,7 @@ Public Class FormsHubTests
         Assert.True({"18000", "13500", "145800", "Sumi = 45000", "Sumi = 243000"}.All(Function(a) If(_Report, "").Contains(a)), If(_Report, String.Join(" | ", TestEnv.Messages)))
     End Sub
 
-    ' The two persons' exceptional forms issued and approved (Main2Tests' report reads them).
+    ' The two persons' exceptional forms issued and approved (MainRetirementFormsTests' report reads them).
     Friend Sub IssueExceptionalForms()
         _Kind = ClsGlobal._AllTypeHokm._BedehiKosor_Erfaghi_Estesnaii
         _Basis = ClsGlobal._Selected_Hokm_For_Bedehi._Last_Hokm

@@ -4,7 +4,7 @@ Imports System.Windows.Forms
 
 ' FrmMain's receive, transfer, export, pension-fund and database commands (FrmMain.27), clicked
 ' as a user whose permissions enable them.
-Public Class Main3Tests
+Public Class MainDataTransferTests
 
     Private Shared ReadOnly Dir As String = Path.Combine(Path.GetTempPath(), "main3")
 

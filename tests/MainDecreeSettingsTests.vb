@@ -2,7 +2,7 @@ Imports System.Windows.Forms
 
 ' FrmMain's decree, settings, user and licence-screen commands (FrmMain.25), clicked as a user
 ' whose permissions show them.
-Public Class Main1Tests
+Public Class MainDecreeSettingsTests
 
     ' A user of the current software with the given permission rows (software 4), signed in.
     Private Shared Sub SignIn(name As String, ParamArray perms() As Integer)

@@ -3,7 +3,7 @@ Imports System.Windows.Forms
 ' The retirement-form commands of FrmMain, clicked as the user does on a Local
 ' database holding one person and their forms. The dialogs they open are answered as a user
 ' would: every row ticked and OK; each report FrmPrint shows is kept and the window closed.
-Public Class Main2Tests
+Public Class MainRetirementFormsTests
     Implements IDisposable
 
     Private WithEvents _Tmr As New Timer With {.Interval = 100}

@@ -2,7 +2,7 @@ Imports System.Windows.Forms
 
 ' The prints and reports, clicked on FrmMain as the user does, on a Local database
 ' holding two persons and their forms (made through the program's Access classes). Dialogs are
-' answered as in Main2Tests: every row ticked and OK, the file named, each report kept.
+' answered as in MainRetirementFormsTests: every row ticked and OK, the file named, each report kept.
 Public Class PrintsTests
     Implements IDisposable
 
