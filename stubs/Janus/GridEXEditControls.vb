@@ -12,7 +12,7 @@ Namespace Janus.Windows.GridEX.EditControls
 
         Public Property TextAlignment As TextAlignment
             Get
-                Return CType(If(TextAlign = HorizontalAlignment.Center, 1, If(TextAlign = HorizontalAlignment.Right, 2, 0)), TextAlignment)
+                Return If(TextAlign = HorizontalAlignment.Center, TextAlignment.Center, If(TextAlign = HorizontalAlignment.Right, TextAlignment.Far, TextAlignment.Near))
             End Get
             Set(value As TextAlignment)
                 TextAlign = If(value = TextAlignment.Center, HorizontalAlignment.Center, If(value = TextAlignment.Far, HorizontalAlignment.Right, HorizontalAlignment.Left))
