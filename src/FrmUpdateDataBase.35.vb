@@ -9,7 +9,7 @@ Partial Public Class FrmUpdateDataBase
     Public Function _Alter_ClsTbItemHokmPadashPaianKhedmatVaZakhireMorkhasiData(Optional ByVal _Var_Type_DataBase As _TypeDataBase = _TypeDataBase.None, Optional ByVal _strPath As String = "") As Boolean
         ' Only its Columns list is used: each logical column name is mapped to its physical name
         ' through _ColumnName.
-        Dim _EmployeeTmp As New ClsTbItemHokmPadashPaianKhedmatVaZakhireMorkhasiData
+        Dim _TbSchema As New ClsTbItemHokmPadashPaianKhedmatVaZakhireMorkhasiData
         Dim _DS As Boolean
         Dim _DataBase As New ClsDataBase
         If _Var_Type_DataBase = _TypeDataBase.None Then _Var_Type_DataBase = _Current_DataBase
@@ -104,15 +104,15 @@ Partial Public Class FrmUpdateDataBase
                 Dim i As Integer = 0
                 ' The loop stops at the first failed statement, because the condition also
                 ' requires _DS.
-                While i < _EmployeeTmp.Columns.Count And _DS = True
+                While i < _TbSchema.Columns.Count And _DS = True
                     ' The outcome of this select decides whether the column is altered in place or
                     ' added.
-                    _DataBase._StrSql = "Select " & ClsTbItemHokmPadashPaianKhedmatVaZakhireMorkhasiData._ColumnName(_EmployeeTmp.Columns(i).ColumnName) & " From Tb118"
+                    _DataBase._StrSql = "Select " & ClsTbItemHokmPadashPaianKhedmatVaZakhireMorkhasiData._ColumnName(_TbSchema.Columns(i).ColumnName) & " From Tb118"
                     _DS = _DataBase._ExecuteDatabase(IIf(_Var_Type_DataBase = _TypeDataBase.None, _Current_DataBase, _Var_Type_DataBase), _strPath, False)
 
                     ' Network and Local_SqlExperss use "Add", every other kind uses "Add Column".
-                    _DataBase._StrSql = " Alter Table Tb118" + IIf(_DS = True, " alter Column ", IIf(_Var_Type_DataBase = _TypeDataBase.Network Or _Var_Type_DataBase = _TypeDataBase.Local_SqlExperss, " Add ", " Add Column ")) + ClsTbItemHokmPadashPaianKhedmatVaZakhireMorkhasiData._ColumnName(_EmployeeTmp.Columns(i).ColumnName)
-                    Select Case _EmployeeTmp.Columns(i).ColumnName
+                    _DataBase._StrSql = " Alter Table Tb118" + IIf(_DS = True, " alter Column ", IIf(_Var_Type_DataBase = _TypeDataBase.Network Or _Var_Type_DataBase = _TypeDataBase.Local_SqlExperss, " Add ", " Add Column ")) + ClsTbItemHokmPadashPaianKhedmatVaZakhireMorkhasiData._ColumnName(_TbSchema.Columns(i).ColumnName)
+                    Select Case _TbSchema.Columns(i).ColumnName
                         Case "ID_TbItemHokmPadashPaianKhedmatVaZakhireMorkhasi"
                             Select Case _Var_Type_DataBase
                                 Case _TypeDataBase.Network, _TypeDataBase.Local_SqlExperss
@@ -128,9 +128,9 @@ Partial Public Class FrmUpdateDataBase
 
                     ' The key column is never altered in place. For Receive the _Transfer column
                     ' is skipped entirely.
-                    If _EmployeeTmp.Columns(i).ColumnName.ToLower <> "ID_TbItemHokmPadashPaianKhedmatVaZakhireMorkhasi".ToLower And (_Var_Type_DataBase <> _TypeDataBase.Receive Or (_Var_Type_DataBase = _TypeDataBase.Receive And _EmployeeTmp.Columns(i).ColumnName.ToLower <> "ID_TbItemHokmPadashPaianKhedmatVaZakhireMorkhasi_Transfer".ToLower)) Then
+                    If _TbSchema.Columns(i).ColumnName.ToLower <> "ID_TbItemHokmPadashPaianKhedmatVaZakhireMorkhasi".ToLower And (_Var_Type_DataBase <> _TypeDataBase.Receive Or (_Var_Type_DataBase = _TypeDataBase.Receive And _TbSchema.Columns(i).ColumnName.ToLower <> "ID_TbItemHokmPadashPaianKhedmatVaZakhireMorkhasi_Transfer".ToLower)) Then
                         _DS = _DataBase._ExecuteDatabase(IIf(_Var_Type_DataBase = _TypeDataBase.None, _Current_DataBase, _Var_Type_DataBase), _strPath, False)
-                    ElseIf _DS = False And _EmployeeTmp.Columns(i).ColumnName.ToLower = "ID_TbItemHokmPadashPaianKhedmatVaZakhireMorkhasi".ToLower Then
+                    ElseIf _DS = False And _TbSchema.Columns(i).ColumnName.ToLower = "ID_TbItemHokmPadashPaianKhedmatVaZakhireMorkhasi".ToLower Then
                         _DS = _DataBase._ExecuteDatabase(IIf(_Var_Type_DataBase = _TypeDataBase.None, _Current_DataBase, _Var_Type_DataBase), _strPath, False)
 
                     End If
@@ -177,15 +177,15 @@ Partial Public Class FrmUpdateDataBase
                 Dim i As Integer = 0
                 ' Same probe, alter-or-add and skip rules as the varbinary loop above, but each
                 ' column gets its typed definition.
-                While i < _EmployeeTmp.Columns.Count And _DS = True
-                    _DataBase._StrSql = "Select " & ClsTbItemHokmPadashPaianKhedmatVaZakhireMorkhasiData._ColumnName(_EmployeeTmp.Columns(i).ColumnName) & " From Tb118"
+                While i < _TbSchema.Columns.Count And _DS = True
+                    _DataBase._StrSql = "Select " & ClsTbItemHokmPadashPaianKhedmatVaZakhireMorkhasiData._ColumnName(_TbSchema.Columns(i).ColumnName) & " From Tb118"
                     _DS = _DataBase._ExecuteDatabase(IIf(_Var_Type_DataBase = _TypeDataBase.None, _Current_DataBase, _Var_Type_DataBase), _strPath, False)
 
                     ' The outcome of the select above picks "alter Column" when the column exists,
                     ' otherwise "Add" or "Add Column".
-                    _DataBase._StrSql = " Alter Table Tb118" + IIf(_DS = True, " alter Column ", IIf(_Var_Type_DataBase = _TypeDataBase.Network Or _Var_Type_DataBase = _TypeDataBase.Local_SqlExperss, " Add ", " Add Column ")) + ClsTbItemHokmPadashPaianKhedmatVaZakhireMorkhasiData._ColumnName(_EmployeeTmp.Columns(i).ColumnName)
+                    _DataBase._StrSql = " Alter Table Tb118" + IIf(_DS = True, " alter Column ", IIf(_Var_Type_DataBase = _TypeDataBase.Network Or _Var_Type_DataBase = _TypeDataBase.Local_SqlExperss, " Add ", " Add Column ")) + ClsTbItemHokmPadashPaianKhedmatVaZakhireMorkhasiData._ColumnName(_TbSchema.Columns(i).ColumnName)
 
-                    Select Case _EmployeeTmp.Columns(i).ColumnName
+                    Select Case _TbSchema.Columns(i).ColumnName
                         Case "CodePardakht_TbItemHokmPadashPaianKhedmatVaZakhireMorkhasi", "Id_TbUser_TbItemHokmPadashPaianKhedmatVaZakhireMorkhasi"
                             _DataBase._StrSql &= " Numeric(18,0) null "
                         Case "IsGhanon_TbItemHokmPadashPaianKhedmatVaZakhireMorkhasi", "IsOptions_TbItemHokmPadashPaianKhedmatVaZakhireMorkhasi", "IsMisarel_TbItemHokmPadashPaianKhedmatVaZakhireMorkhasi"
@@ -223,9 +223,9 @@ Partial Public Class FrmUpdateDataBase
                     End Select
                     ' The key column is never altered in place. For Receive the _Transfer column
                     ' is left untouched.
-                    If _EmployeeTmp.Columns(i).ColumnName.ToLower <> "ID_TbItemHokmPadashPaianKhedmatVaZakhireMorkhasi".ToLower And (_Var_Type_DataBase <> _TypeDataBase.Receive Or (_Var_Type_DataBase = _TypeDataBase.Receive And _EmployeeTmp.Columns(i).ColumnName.ToLower <> "ID_TbItemHokmPadashPaianKhedmatVaZakhireMorkhasi_Transfer".ToLower)) Then
+                    If _TbSchema.Columns(i).ColumnName.ToLower <> "ID_TbItemHokmPadashPaianKhedmatVaZakhireMorkhasi".ToLower And (_Var_Type_DataBase <> _TypeDataBase.Receive Or (_Var_Type_DataBase = _TypeDataBase.Receive And _TbSchema.Columns(i).ColumnName.ToLower <> "ID_TbItemHokmPadashPaianKhedmatVaZakhireMorkhasi_Transfer".ToLower)) Then
                         _DS = _DataBase._ExecuteDatabase(IIf(_Var_Type_DataBase = _TypeDataBase.None, _Current_DataBase, _Var_Type_DataBase), _strPath, False)
-                    ElseIf _DS = False And _EmployeeTmp.Columns(i).ColumnName.ToLower = "ID_TbItemHokmPadashPaianKhedmatVaZakhireMorkhasi".ToLower Then
+                    ElseIf _DS = False And _TbSchema.Columns(i).ColumnName.ToLower = "ID_TbItemHokmPadashPaianKhedmatVaZakhireMorkhasi".ToLower Then
                         _DS = _DataBase._ExecuteDatabase(IIf(_Var_Type_DataBase = _TypeDataBase.None, _Current_DataBase, _Var_Type_DataBase), _strPath, False)
 
                     End If
