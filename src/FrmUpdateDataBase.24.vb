@@ -167,7 +167,7 @@ Partial Public Class FrmUpdateDataBase
                     i += 1
                 End While
             End If 'if of  get column
-            Dim _TbTest As DataTable
+            Dim _TbDuplicates As DataTable
             ' First this counts rows per Col397. The costlier id lookup and the deletes run
             ' only when some value occurs more than once.
             If (_IsOK) Then
@@ -180,9 +180,9 @@ Partial Public Class FrmUpdateDataBase
 
                 Dim dr As DataRow
 
-                _TbTest = New DataTable("fdf")
-                _ClsDataBase._ReadData(_TbTest, _Var_Type_DataBase, _strPath, False)
-                If (_TbTest.Rows.Count <> 0) Then
+                _TbDuplicates = New DataTable("fdf")
+                _ClsDataBase._ReadData(_TbDuplicates, _Var_Type_DataBase, _strPath, False)
+                If (_TbDuplicates.Rows.Count <> 0) Then
                     _ClsDataBase._StrSql = "Select Col398 From Tb40 where "
                     _ClsDataBase._StrSql &= "Col398 not in (  "
                     _ClsDataBase._StrSql &= "Select ID_TbPost From ("
@@ -192,10 +192,10 @@ Partial Public Class FrmUpdateDataBase
                     _ClsDataBase._StrSql &= ",Col397"
                     _ClsDataBase._StrSql &= " from  Tb40"
                     _ClsDataBase._StrSql &= " Group By Col397)as tab)"
-                    _TbTest = New DataTable("fdf")
-                    _ClsDataBase._ReadData(_TbTest, _Var_Type_DataBase, _strPath, False)
+                    _TbDuplicates = New DataTable("fdf")
+                    _ClsDataBase._ReadData(_TbDuplicates, _Var_Type_DataBase, _strPath, False)
 
-                    For Each dr In _TbTest.Rows
+                    For Each dr In _TbDuplicates.Rows
                         _ClsDataBase._StrSql = " Delete  From Tb40"
                         ' Rows are deleted one at a time by id, so _IsOK ends up holding only
                         ' the result of the last delete.
