@@ -127,15 +127,15 @@ Partial Public Class FrmUpdateDataBase
             dv_TbHokms_Null_Update.Table = New ClsTbHokmsAccess()._Search(New ClsTbHokms.InfoTable, ClsGlobal._TypeDataBase.None, "", Nothing)
             dv_TbHokms_Null_Update.RowFilter = "ID_TbHBedehiKosor is null"
             For Each dvRow As DataRowView In dv_TbHokms_Null_Update
-                Dim info_test As New ClsTbHBedehiKosorData.infoTable
-                info_test._ID_TbHokms = dvRow("Id_TbHokms")
-                Dim dtest = New ClsTbHBedehiKosorAccess()._Search(info_test, ClsGlobal._TypeDataBase.None, "")
+                Dim info_HBedehiKosor As New ClsTbHBedehiKosorData.infoTable
+                info_HBedehiKosor._ID_TbHokms = dvRow("Id_TbHokms")
+                Dim dt_HBedehiKosor = New ClsTbHBedehiKosorAccess()._Search(info_HBedehiKosor, ClsGlobal._TypeDataBase.None, "")
                 ' A ruling is linked only when exactly one debt record matches it. With zero or
                 ' several matches, its link stays null.
-                If dtest.Rows.Count = 1 Then
+                If dt_HBedehiKosor.Rows.Count = 1 Then
                     Dim info_hokms As New ClsTbHokms.InfoTable
                     info_hokms._Id_TbHokms = dvRow("Id_TbHokms")
-                    info_hokms._ID_TbHBedehiKosor = dtest.Rows(0)("ID_TbHBedehiKosor")
+                    info_hokms._ID_TbHBedehiKosor = dt_HBedehiKosor.Rows(0)("ID_TbHBedehiKosor")
                     ' The result reflects only the last update made. It stays True if nothing was
                     ' updated.
                     _Update_TbHBedehiKosor_TbHokms = New ClsTbHokmsAccess()._Update(info_hokms)
