@@ -26,7 +26,7 @@ Partial Public Class FrmUpdateDataBase
         Dim _dvColumns As DataView
         Dim Count_Col As Integer
         Dim Count_Col2 As Integer
-        If _Var_Type_DaTabase = _TypeDataBase.None Then _Var_Type_DaTabase = CType(_Current_DataBase, _TypeDataBase)
+        If _Var_Type_DaTabase = _TypeDataBase.None Then _Var_Type_DaTabase = _Current_DataBase
         ' For these two types, every data column is stored as varbinary(max). Every other type
         ' stores the same columns as numeric(18,0).
         If _Var_Type_DaTabase = _TypeDataBase.Network Or _Var_Type_DaTabase = _TypeDataBase.Local_SqlExperss Then

@@ -11,7 +11,7 @@ Partial Public Class FrmUpdateDataBase
         Dim _DataBase As ClsDataBase
         Dim _ClsTbDetailFormFiveOneData As New ClsTbDetailFormFiveOneData(True)
         _DataBase = New ClsDataBase
-        If _Var_Type_DaTabase = ClsGlobal._TypeDataBase.None Then _Var_Type_DaTabase = CType(ClsGlobal._Current_DataBase, ClsGlobal._TypeDataBase)
+        If _Var_Type_DaTabase = ClsGlobal._TypeDataBase.None Then _Var_Type_DaTabase = ClsGlobal._Current_DataBase
         _DataBase._StrSql = "Select * From Tb76"
         ' This probe only checks whether Tb76 exists. A failure here means the table is created
         ' below rather than altered.

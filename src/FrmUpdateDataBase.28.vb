@@ -12,7 +12,7 @@ Partial Public Class FrmUpdateDataBase
         Dim _Var_Res As Boolean
         Dim _Var_Obj As New ClsTbInputRowHokm_FullItemData
         Dim _ObjDb As New ClsDataBase
-        If _Var_Type_DataBase = _TypeDataBase.None Then _Var_Type_DataBase = CType(_Current_DataBase, _TypeDataBase)
+        If _Var_Type_DataBase = _TypeDataBase.None Then _Var_Type_DataBase = _Current_DataBase
 
         '----------------------------------------------------------------------------------------------------------------------
         If _Var_Type_DataBase = _TypeDataBase.FromTemp Then

@@ -14,7 +14,7 @@ Partial Public Class FrmUpdateDataBase
         ' A successful select means Tb57 already exists, and the rest of the method decides
         ' between creating and adjusting on that result.
         _flag = _DB._ExecuteDatabase(IIf(_Var_Type_DataBase = ClsGlobal._TypeDataBase.None, ClsGlobal._Current_DataBase, _Var_Type_DataBase), _strPath, False)
-        If _Var_Type_DataBase = ClsGlobal._TypeDataBase.None Then _Var_Type_DataBase = CType(ClsGlobal._Current_DataBase, ClsGlobal._TypeDataBase)
+        If _Var_Type_DataBase = ClsGlobal._TypeDataBase.None Then _Var_Type_DataBase = ClsGlobal._Current_DataBase
         ' Server and SQL Express databases store the three data columns as varbinary(max), while
         ' other types use nvarchar and numeric.
         If _Var_Type_DataBase = ClsGlobal._TypeDataBase.Network Or _Var_Type_DataBase = ClsGlobal._TypeDataBase.Local_SqlExperss Then

@@ -16,7 +16,7 @@ Partial Public Class FrmUpdateDataBase
         Dim _Dtv As System.Data.DataView
 
         Dim mCounter, mCounter1 As Integer
-        If _Var_Type_DataBase = ClsGlobal._TypeDataBase.None Then _Var_Type_DataBase = CType(ClsGlobal._Current_DataBase, ClsGlobal._TypeDataBase)
+        If _Var_Type_DataBase = ClsGlobal._TypeDataBase.None Then _Var_Type_DataBase = ClsGlobal._Current_DataBase
 
         ' A failing select means the table is missing, which leads to creating it below.
         _Cls_DataBase._StrSql = "Select * From Tb05"

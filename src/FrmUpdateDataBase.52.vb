@@ -11,7 +11,7 @@ Partial Public Class FrmUpdateDataBase
     Public Function _Alter_ClsTbSakhtiKar(Optional ByVal _Var_Type_DataBase As ClsGlobal._TypeDataBase = ClsGlobal._TypeDataBase.None, Optional ByVal _strPath As String = "") As Boolean
         Dim _Result As Boolean
         Dim _TbSchema As New ClsTbSakhtikarData
-        If _Var_Type_DataBase = _TypeDataBase.None Then _Var_Type_DataBase = CType(_Current_DataBase, _TypeDataBase)
+        If _Var_Type_DataBase = _TypeDataBase.None Then _Var_Type_DataBase = _Current_DataBase
         Dim _Data As New ClsDataBase
         ' A failing select is taken to mean the table is missing, so the whole table is created in
         ' one statement. Otherwise each column is checked in turn.
@@ -82,7 +82,7 @@ Partial Public Class FrmUpdateDataBase
     Public Function _Alter_ClsTbUserPermission(Optional ByVal _Var_Type_DataBase As ClsGlobal._TypeDataBase = ClsGlobal._TypeDataBase.None, Optional ByVal _strPath As String = "") As Boolean
         Dim _Result As Boolean
         Dim _TbSchema As New ClsTbUserPermissionData
-        If _Var_Type_DataBase = _TypeDataBase.None Then _Var_Type_DataBase = CType(_Current_DataBase, _TypeDataBase)
+        If _Var_Type_DataBase = _TypeDataBase.None Then _Var_Type_DataBase = _Current_DataBase
         Dim _Data As New ClsDataBase
         _Data._StrSql = "Select * From Tb19"
         _Result = _Data._ExecuteDatabase(CType(IIf(_Var_Type_DataBase = _TypeDataBase.None, _Current_DataBase, _Var_Type_DataBase), _TypeDataBase), _strPath, False)
