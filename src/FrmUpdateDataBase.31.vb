@@ -225,7 +225,7 @@ Partial Public Class FrmUpdateDataBase
                                 ' digits, so the result is still shorter than 10 characters and is
                                 ' selected again on the next run.
                                 If _Dr("DtEjra_TbHBedehiKosor").ToString.Length = 6 Then
-                                    _strDate = _Dr("DtEjra_TbHBedehiKosor").ToString.Substring(0, 2) & ClsGlobal._Dt_Seplator & ((IIf(_Dr("DtEjra_TbHBedehiKosor").ToString.Substring(2, 2).ToString.Length < 2, "0" & _Dr("DtEjra_TbHBedehiKosor").ToString.Substring(2, 2), _Dr("DtEjra_TbHBedehiKosor").ToString.Substring(2, 2))) & ClsGlobal._Dt_Seplator & (IIf(_Dr("DtEjra_TbHBedehiKosor").ToString.Substring(4, 2).ToString.Length < 2, "0" & _Dr("DtEjra_TbHBedehiKosor").ToString.Substring(4, 2), _Dr("DtEjra_TbHBedehiKosor").ToString.Substring(4, 2))))
+                                    _strDate = _Dr("DtEjra_TbHBedehiKosor").ToString.Substring(0, 2) & ClsGlobal._Dt_Seplator & ((IIf(_Dr("DtEjra_TbHBedehiKosor").ToString.Substring(2, 2).Length < 2, "0" & _Dr("DtEjra_TbHBedehiKosor").ToString.Substring(2, 2), _Dr("DtEjra_TbHBedehiKosor").ToString.Substring(2, 2))) & ClsGlobal._Dt_Seplator & (IIf(_Dr("DtEjra_TbHBedehiKosor").ToString.Substring(4, 2).Length < 2, "0" & _Dr("DtEjra_TbHBedehiKosor").ToString.Substring(4, 2), _Dr("DtEjra_TbHBedehiKosor").ToString.Substring(4, 2))))
                                 End If
                             Else
                                 If IsDate(_Dr.Item("DtEjra_TbHBedehiKosor")) Then
@@ -285,7 +285,7 @@ Partial Public Class FrmUpdateDataBase
                         If Not IsDBNull(_Dr("Dt_HBedehiKosor")) Then
                             If IsNumeric(_Dr("Dt_HBedehiKosor")) Then
                                 If _Dr("Dt_HBedehiKosor").ToString.Length = 6 Then
-                                    _strDate = _Dr("Dt_HBedehiKosor").ToString.Substring(0, 2) & ClsGlobal._Dt_Seplator & ((IIf(_Dr("Dt_HBedehiKosor").ToString.Substring(2, 2).ToString.Length < 2, "0" & _Dr("Dt_HBedehiKosor").ToString.Substring(2, 2), _Dr("Dt_HBedehiKosor").ToString.Substring(2, 2))) & ClsGlobal._Dt_Seplator & (IIf(_Dr("Dt_HBedehiKosor").ToString.Substring(4, 2).ToString.Length < 2, "0" & _Dr("Dt_HBedehiKosor").ToString.Substring(4, 2), _Dr("Dt_HBedehiKosor").ToString.Substring(4, 2))))
+                                    _strDate = _Dr("Dt_HBedehiKosor").ToString.Substring(0, 2) & ClsGlobal._Dt_Seplator & ((IIf(_Dr("Dt_HBedehiKosor").ToString.Substring(2, 2).Length < 2, "0" & _Dr("Dt_HBedehiKosor").ToString.Substring(2, 2), _Dr("Dt_HBedehiKosor").ToString.Substring(2, 2))) & ClsGlobal._Dt_Seplator & (IIf(_Dr("Dt_HBedehiKosor").ToString.Substring(4, 2).Length < 2, "0" & _Dr("Dt_HBedehiKosor").ToString.Substring(4, 2), _Dr("Dt_HBedehiKosor").ToString.Substring(4, 2))))
                                 End If
                             Else
                                 If IsDate(_Dr.Item("Dt_HBedehiKosor")) Then
@@ -344,7 +344,7 @@ Partial Public Class FrmUpdateDataBase
 
                             If IsNumeric(_Dr("DtSodor_HBedehiKosor")) Then
                                 If _Dr("DtSodor_HBedehiKosor").ToString.Length = 6 Then
-                                    _strDate = _Dr("DtSodor_HBedehiKosor").ToString.Substring(0, 2) & ClsGlobal._Dt_Seplator & ((IIf(_Dr("DtSodor_HBedehiKosor").ToString.Substring(2, 2).ToString.Length < 2, "0" & _Dr("DtSodor_HBedehiKosor").ToString.Substring(2, 2), _Dr("DtSodor_HBedehiKosor").ToString.Substring(2, 2))) & ClsGlobal._Dt_Seplator & (IIf(_Dr("DtSodor_HBedehiKosor").ToString.Substring(4, 2).ToString.Length < 2, "0" & _Dr("DtSodor_HBedehiKosor").ToString.Substring(4, 2), _Dr("DtSodor_HBedehiKosor").ToString.Substring(4, 2))))
+                                    _strDate = _Dr("DtSodor_HBedehiKosor").ToString.Substring(0, 2) & ClsGlobal._Dt_Seplator & ((IIf(_Dr("DtSodor_HBedehiKosor").ToString.Substring(2, 2).Length < 2, "0" & _Dr("DtSodor_HBedehiKosor").ToString.Substring(2, 2), _Dr("DtSodor_HBedehiKosor").ToString.Substring(2, 2))) & ClsGlobal._Dt_Seplator & (IIf(_Dr("DtSodor_HBedehiKosor").ToString.Substring(4, 2).Length < 2, "0" & _Dr("DtSodor_HBedehiKosor").ToString.Substring(4, 2), _Dr("DtSodor_HBedehiKosor").ToString.Substring(4, 2))))
                                 End If
                             Else
                                 If IsDate(_Dr.Item("DtSodor_HBedehiKosor")) Then
@@ -557,7 +557,7 @@ Partial Public Class FrmUpdateDataBase
 
                             If IsNumeric(_Dr.Item(1)) Then
                                 If _Dr.Item(1).ToString.Length = 6 Then
-                                    _strDate = _Dr.Item(1).ToString.Substring(0, 2) & ClsGlobal._Dt_Seplator & ((IIf(_Dr.Item(1).ToString.Substring(2, 2).ToString.Length < 2, "0" & _Dr.Item(1).ToString.Substring(2, 2), _Dr.Item(1).ToString.Substring(2, 2))) & ClsGlobal._Dt_Seplator & (IIf(_Dr.Item(1).ToString.Substring(4, 2).ToString.Length < 2, "0" & _Dr.Item(1).ToString.Substring(4, 2), _Dr.Item(1).ToString.Substring(4, 2))))
+                                    _strDate = _Dr.Item(1).ToString.Substring(0, 2) & ClsGlobal._Dt_Seplator & ((IIf(_Dr.Item(1).ToString.Substring(2, 2).Length < 2, "0" & _Dr.Item(1).ToString.Substring(2, 2), _Dr.Item(1).ToString.Substring(2, 2))) & ClsGlobal._Dt_Seplator & (IIf(_Dr.Item(1).ToString.Substring(4, 2).Length < 2, "0" & _Dr.Item(1).ToString.Substring(4, 2), _Dr.Item(1).ToString.Substring(4, 2))))
                                 End If
                             Else
                                 ' Unlike the encrypted branch there is no IsDate check. Any
@@ -596,7 +596,7 @@ Partial Public Class FrmUpdateDataBase
                         If Not IsDBNull(_Dr.Item(1)) Then
                             If IsNumeric(_Dr.Item(1)) Then
                                 If _Dr.Item(1).ToString.Length = 6 Then
-                                    _strDate = _Dr.Item(1).ToString.Substring(0, 2) & ClsGlobal._Dt_Seplator & ((IIf(_Dr.Item(1).ToString.Substring(2, 2).ToString.Length < 2, "0" & _Dr.Item(1).ToString.Substring(2, 2), _Dr.Item(1).ToString.Substring(2, 2))) & ClsGlobal._Dt_Seplator & (IIf(_Dr.Item(1).ToString.Substring(4, 2).ToString.Length < 2, "0" & _Dr.Item(1).ToString.Substring(4, 2), _Dr.Item(1).ToString.Substring(4, 2))))
+                                    _strDate = _Dr.Item(1).ToString.Substring(0, 2) & ClsGlobal._Dt_Seplator & ((IIf(_Dr.Item(1).ToString.Substring(2, 2).Length < 2, "0" & _Dr.Item(1).ToString.Substring(2, 2), _Dr.Item(1).ToString.Substring(2, 2))) & ClsGlobal._Dt_Seplator & (IIf(_Dr.Item(1).ToString.Substring(4, 2).Length < 2, "0" & _Dr.Item(1).ToString.Substring(4, 2), _Dr.Item(1).ToString.Substring(4, 2))))
                                 End If
                             Else
                                 ' Blank text keeps the default. Three parts are padded as in the
@@ -653,7 +653,7 @@ Partial Public Class FrmUpdateDataBase
 
                             If IsNumeric(_Dr.Item(1)) Then
                                 If _Dr.Item(1).ToString.Length = 6 Then
-                                    _strDate = _Dr.Item(1).ToString.Substring(0, 2) & ClsGlobal._Dt_Seplator & ((IIf(_Dr.Item(1).ToString.Substring(2, 2).ToString.Length < 2, "0" & _Dr.Item(1).ToString.Substring(2, 2), _Dr.Item(1).ToString.Substring(2, 2))) & ClsGlobal._Dt_Seplator & (IIf(_Dr.Item(1).ToString.Substring(4, 2).ToString.Length < 2, "0" & _Dr.Item(1).ToString.Substring(4, 2), _Dr.Item(1).ToString.Substring(4, 2))))
+                                    _strDate = _Dr.Item(1).ToString.Substring(0, 2) & ClsGlobal._Dt_Seplator & ((IIf(_Dr.Item(1).ToString.Substring(2, 2).Length < 2, "0" & _Dr.Item(1).ToString.Substring(2, 2), _Dr.Item(1).ToString.Substring(2, 2))) & ClsGlobal._Dt_Seplator & (IIf(_Dr.Item(1).ToString.Substring(4, 2).Length < 2, "0" & _Dr.Item(1).ToString.Substring(4, 2), _Dr.Item(1).ToString.Substring(4, 2))))
 
                                 End If
                             Else
