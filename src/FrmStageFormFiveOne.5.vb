@@ -449,7 +449,7 @@ Partial Public Class FrmStageFormFiveOne
                         If (RowNum < MyView_TableHokm.Count - 1) Then
                             DtEjra = CStr(MyView_TableHokm.Item(RowNum + 1)("DtEjra"))
                         Else
-                            DtEjra = CStr(TxtDtEnd.Text)
+                            DtEjra = TxtDtEnd.Text
                         End If
 
                         Dim TmpYearNow As Integer = CInt(DtEjra.Substring(0, 4))
