@@ -8,9 +8,7 @@ Public Class FrmUser
 
 
         Dim AccDb As New ClsTbUserAccess
-        Dim Res As ClsTbUserData = AccDb._Search(_Info)
-
-        Me.GrdInfo.DataSource = Res
+        Me.GrdInfo.DataSource = AccDb._Search(_Info)
 
 
     End Sub
