@@ -33,7 +33,7 @@ Partial Public Class FrmUpdateDataBase
                 _Obj_Database._StrSql += "Col1100 Varbinary(max) not Null ) "
                 _Alter_ClsTbHeaderHistoryModiriatData = _Obj_Database._ExecuteDatabase(IIf(_Var_Type_DaTabase = ClsGlobal._TypeDataBase.None, ClsGlobal._Current_DataBase, _Var_Type_DaTabase), _strPath, False)
             Else
-                Dim Com_Home As Boolean
+                Dim _Result As Boolean
 
                 ' The schema view is read from the database named "misarele" plus
                 ' _CurrentMantaghe. For example, a value of 3 reads [misarele3].
@@ -61,11 +61,11 @@ Partial Public Class FrmUpdateDataBase
                     _Obj_Database._StrSql += "Col1103 numeric(18,0) not Null,"
                     _Obj_Database._StrSql += "Col1101 numeric(18,0) not Null,"
                     _Obj_Database._StrSql += "Col1100 numeric(18,0) not Null ) "
-                    Com_Home = _Obj_Database._ExecuteDatabase(ClsGlobal._TypeDataBase.None, "", False)
-                    If Com_Home Then
-                        Com_Home = _Modify_Table("Tb81", "Col1096", View_Table.Table, Nothing)
+                    _Result = _Obj_Database._ExecuteDatabase(ClsGlobal._TypeDataBase.None, "", False)
+                    If _Result Then
+                        _Result = _Modify_Table("Tb81", "Col1096", View_Table.Table, Nothing)
                     End If
-                    Return Com_Home
+                    Return _Result
                 Else
                     ' The loop stops after the first failing column, because its condition checks
                     ' the running result.
