@@ -7,29 +7,29 @@ Partial Public Class FrmUpdateDataBase
     ''' </summary>
     Public Shared Function _Alter_ClsTbSavabeghForCalcPadashPaianKhedmat(Optional ByVal _Var_Type_DataBase As ClsGlobal._TypeDataBase = ClsGlobal._TypeDataBase.None, Optional ByVal _strPath As String = "") As Boolean
 
-        Dim _Fun As Boolean
+        Dim _Result As Boolean
         Dim _Class As New ClsTbSavabeghForCalcPadashPaianKhedmatData
         Dim _Cls As New ClsDataBase
         If _Var_Type_DataBase = ClsGlobal._TypeDataBase.None Then _Var_Type_DataBase = ClsGlobal._Current_DataBase
         ' A failing select here means the column is absent. Any probe failure is read the same
         ' way, so it is not treated as an error.
         _Cls._StrSql = "Select Col2169 From Tb119"
-        _Fun = _Cls._ExecuteDatabase(IIf(_Var_Type_DataBase = ClsGlobal._TypeDataBase.None, ClsGlobal._Current_DataBase, _Var_Type_DataBase), _strPath, False)
-        If _Fun Then
+        _Result = _Cls._ExecuteDatabase(IIf(_Var_Type_DataBase = ClsGlobal._TypeDataBase.None, ClsGlobal._Current_DataBase, _Var_Type_DataBase), _strPath, False)
+        If _Result Then
             _Cls._StrSql = "Drop Table Tb119"
             ' The result of this drop is overwritten by the next probe, so a failed drop is not
             ' reported.
-            _Fun = _Cls._ExecuteDatabase(IIf(_Var_Type_DataBase = ClsGlobal._TypeDataBase.None, ClsGlobal._Current_DataBase, _Var_Type_DataBase), _strPath, False)
+            _Result = _Cls._ExecuteDatabase(IIf(_Var_Type_DataBase = ClsGlobal._TypeDataBase.None, ClsGlobal._Current_DataBase, _Var_Type_DataBase), _strPath, False)
         End If
         ' Re-probes after the possible drop. Success means the table exists and only needs
         ' altering, failure means it must be created.
         _Cls._StrSql = "Select * From Tb119"
-        _Fun = _Cls._ExecuteDatabase(IIf(_Var_Type_DataBase = ClsGlobal._TypeDataBase.None, ClsGlobal._Current_DataBase, _Var_Type_DataBase), _strPath, False)
+        _Result = _Cls._ExecuteDatabase(IIf(_Var_Type_DataBase = ClsGlobal._TypeDataBase.None, ClsGlobal._Current_DataBase, _Var_Type_DataBase), _strPath, False)
         ' Only the SQL Server kinds use the encrypted layout. Every other kind takes the plain
         ' typed layout in the else branch.
         If _Var_Type_DataBase = ClsGlobal._TypeDataBase.Network Or _Var_Type_DataBase = ClsGlobal._TypeDataBase.Local_SqlExperss Then
 
-            If Not _Fun Then
+            If Not _Result Then
                 _Cls._StrSql = " create Table Tb119 ( "
                 Select Case _Var_Type_DataBase
                     Case ClsGlobal._TypeDataBase.Network, ClsGlobal._TypeDataBase.Local_SqlExperss
@@ -54,7 +54,7 @@ Partial Public Class FrmUpdateDataBase
                 _Cls._StrSql &= "Col2177 varbinary(max) Null,"
                 _Cls._StrSql &= "Col2379 varbinary(max) null,"
                 _Cls._StrSql &= "Col2378 varbinary(max) Null ) "
-                _Fun = _Cls._ExecuteDatabase(IIf(_Var_Type_DataBase = ClsGlobal._TypeDataBase.None, ClsGlobal._Current_DataBase, _Var_Type_DataBase), _strPath, False)
+                _Result = _Cls._ExecuteDatabase(IIf(_Var_Type_DataBase = ClsGlobal._TypeDataBase.None, ClsGlobal._Current_DataBase, _Var_Type_DataBase), _strPath, False)
             Else
 
                 ' Reads the schema of the database named from ClsGlobal._CurrentMantaghe rather
@@ -101,17 +101,17 @@ Partial Public Class FrmUpdateDataBase
                     ' Col2378 is NULL are kept.
                     _Cls._StrSql &= " where isnumeric(convert(nvarchar(max),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Col2378)))=0"
                     _Cls._StrSql &= " and Col2378 is not NULL "
-                    _Fun = _Cls._ExecuteDatabase(IIf(_Var_Type_DataBase = ClsGlobal._TypeDataBase.None, ClsGlobal._Current_DataBase, _Var_Type_DataBase), _strPath, False)
+                    _Result = _Cls._ExecuteDatabase(IIf(_Var_Type_DataBase = ClsGlobal._TypeDataBase.None, ClsGlobal._Current_DataBase, _Var_Type_DataBase), _strPath, False)
                     Dim i As Integer = 0
                     ' Stops at the first failed statement, so later columns are left as they were.
-                    Do While i < _Class.Columns.Count And _Fun
+                    Do While i < _Class.Columns.Count And _Result
                         ' Columns for which _AddColumns gives Nothing are not touched.
                         If Not IsNothing(ClsTbSavabeghForCalcPadashPaianKhedmatData._AddColumns(_Class.Columns(i).ColumnName)) Then
                             _Cls._StrSql = "Select " & ClsTbSavabeghForCalcPadashPaianKhedmatData._AddColumns(_Class.Columns(i).ColumnName) & " From Tb119"
-                            _Fun = _Cls._ExecuteDatabase(IIf(_Var_Type_DataBase = ClsGlobal._TypeDataBase.None, ClsGlobal._Current_DataBase, _Var_Type_DataBase), _strPath, False)
+                            _Result = _Cls._ExecuteDatabase(IIf(_Var_Type_DataBase = ClsGlobal._TypeDataBase.None, ClsGlobal._Current_DataBase, _Var_Type_DataBase), _strPath, False)
                             ' An existing column is altered in place, a missing one is added. SQL
                             ' Server takes "Add" and the other kinds take "Add Column".
-                            _Cls._StrSql = " Alter Table Tb119" + IIf(_Fun, " alter Column ", IIf(_Var_Type_DataBase = ClsGlobal._TypeDataBase.Network Or _Var_Type_DataBase = ClsGlobal._TypeDataBase.Local_SqlExperss, " Add ", " Add Column ")) + ClsTbSavabeghForCalcPadashPaianKhedmatData._AddColumns(_Class.Columns(i).ColumnName)
+                            _Cls._StrSql = " Alter Table Tb119" + IIf(_Result, " alter Column ", IIf(_Var_Type_DataBase = ClsGlobal._TypeDataBase.Network Or _Var_Type_DataBase = ClsGlobal._TypeDataBase.Local_SqlExperss, " Add ", " Add Column ")) + ClsTbSavabeghForCalcPadashPaianKhedmatData._AddColumns(_Class.Columns(i).ColumnName)
 
                             Select Case _Class.Columns(i).ColumnName
 
@@ -146,11 +146,11 @@ Partial Public Class FrmUpdateDataBase
                             ' each kind leaves its identity column alone.
                             If _Class.Columns(i).ColumnName.ToLower = "ID_TbSavabeghForCalcPadashPaianKhedmat".ToLower = False And Not _Var_Type_DataBase = ClsGlobal._TypeDataBase.Receive _
                                 Or _Var_Type_DataBase = ClsGlobal._TypeDataBase.Receive And _Class.Columns(i).ColumnName.ToLower <> "ID_TbSavabeghForCalcPadashPaianKhedmat_Transfer".ToLower Then
-                                _Fun = _Cls._ExecuteDatabase(IIf(_Var_Type_DataBase = ClsGlobal._TypeDataBase.None, ClsGlobal._Current_DataBase, _Var_Type_DataBase), _strPath, False)
+                                _Result = _Cls._ExecuteDatabase(IIf(_Var_Type_DataBase = ClsGlobal._TypeDataBase.None, ClsGlobal._Current_DataBase, _Var_Type_DataBase), _strPath, False)
                             End If
                         End If
-                        ' The message appears once, because _Fun is now False and the loop ends.
-                        If Not _Fun Then
+                        ' The message appears once, because _Result is now False and the loop ends.
+                        If Not _Result Then
                             MsgBox("خطا در به روزرسانی اطلاعات سوابق سنوات پاداش پایان خدمت")
                         End If
                         i += 1
@@ -160,7 +160,7 @@ Partial Public Class FrmUpdateDataBase
 
             End If
         Else
-            If Not _Fun Then
+            If Not _Result Then
                 _Cls._StrSql = " create Table Tb119 ( "
                 Select Case _Var_Type_DataBase
                     Case ClsGlobal._TypeDataBase.Network, ClsGlobal._TypeDataBase.Local_SqlExperss
@@ -185,14 +185,14 @@ Partial Public Class FrmUpdateDataBase
                 _Cls._StrSql &= "Col2177 numeric(18,0) null,"
                 _Cls._StrSql &= "Col2379 numeric(18,0) null,"
                 _Cls._StrSql &= "Col2378 numeric(18,0) null   ) "
-                _Fun = _Cls._ExecuteDatabase(IIf(_Var_Type_DataBase = ClsGlobal._TypeDataBase.None, ClsGlobal._Current_DataBase, _Var_Type_DataBase), _strPath, False)
+                _Result = _Cls._ExecuteDatabase(IIf(_Var_Type_DataBase = ClsGlobal._TypeDataBase.None, ClsGlobal._Current_DataBase, _Var_Type_DataBase), _strPath, False)
             Else
                 Dim i As Integer = 0
-                Do While i < _Class.Columns.Count And _Fun
+                Do While i < _Class.Columns.Count And _Result
                     If Not IsNothing(ClsTbSavabeghForCalcPadashPaianKhedmatData._AddColumns(_Class.Columns(i).ColumnName)) Then
                         _Cls._StrSql = "Select " & ClsTbSavabeghForCalcPadashPaianKhedmatData._AddColumns(_Class.Columns(i).ColumnName) & " From Tb119"
-                        _Fun = _Cls._ExecuteDatabase(IIf(_Var_Type_DataBase = ClsGlobal._TypeDataBase.None, ClsGlobal._Current_DataBase, _Var_Type_DataBase), _strPath, False)
-                        _Cls._StrSql = " Alter Table Tb119" + IIf(_Fun, " alter Column ", IIf(_Var_Type_DataBase = ClsGlobal._TypeDataBase.Network Or _Var_Type_DataBase = ClsGlobal._TypeDataBase.Local_SqlExperss, " Add ", " Add Column ")) + ClsTbSavabeghForCalcPadashPaianKhedmatData._AddColumns(_Class.Columns(i).ColumnName)
+                        _Result = _Cls._ExecuteDatabase(IIf(_Var_Type_DataBase = ClsGlobal._TypeDataBase.None, ClsGlobal._Current_DataBase, _Var_Type_DataBase), _strPath, False)
+                        _Cls._StrSql = " Alter Table Tb119" + IIf(_Result, " alter Column ", IIf(_Var_Type_DataBase = ClsGlobal._TypeDataBase.Network Or _Var_Type_DataBase = ClsGlobal._TypeDataBase.Local_SqlExperss, " Add ", " Add Column ")) + ClsTbSavabeghForCalcPadashPaianKhedmatData._AddColumns(_Class.Columns(i).ColumnName)
 
                         ' A column name not listed below gets no type, so its alter statement ends
                         ' at the column name.
@@ -230,10 +230,10 @@ Partial Public Class FrmUpdateDataBase
                         End Select
                         If _Class.Columns(i).ColumnName.ToLower = "ID_TbSavabeghForCalcPadashPaianKhedmat".ToLower = False And Not _Var_Type_DataBase = ClsGlobal._TypeDataBase.Receive _
                             Or _Var_Type_DataBase = ClsGlobal._TypeDataBase.Receive And _Class.Columns(i).ColumnName.ToLower <> "ID_TbSavabeghForCalcPadashPaianKhedmat_Transfer".ToLower Then
-                            _Fun = _Cls._ExecuteDatabase(IIf(_Var_Type_DataBase = ClsGlobal._TypeDataBase.None, ClsGlobal._Current_DataBase, _Var_Type_DataBase), _strPath, False)
+                            _Result = _Cls._ExecuteDatabase(IIf(_Var_Type_DataBase = ClsGlobal._TypeDataBase.None, ClsGlobal._Current_DataBase, _Var_Type_DataBase), _strPath, False)
                         End If
                     End If
-                    If Not _Fun Then
+                    If Not _Result Then
                         MsgBox("خطا در به روزرسانی اطلاعات سوابق سنوات پاداش پایان خدمت")
                     End If
                     i += 1
@@ -242,7 +242,7 @@ Partial Public Class FrmUpdateDataBase
         End If
         ' Only the last statement's result is returned. Earlier failures show a message but are
         ' masked if a later step succeeds.
-        Return _Fun
+        Return _Result
 
     End Function
 
