@@ -11,18 +11,18 @@ Partial Public Class FrmUpdateDataBase
     ''' </summary>
     Public Shared Function _Alter_ClsTbH580(Optional ByVal _Var_Type_DataBase As ClsGlobal._TypeDataBase = ClsGlobal._TypeDataBase.None, Optional ByVal _strPath As String = "") As Boolean
         Dim _Cls As New ClsTbH580Data
-        Dim _GetBl As Boolean
+        Dim _Result As Boolean
         Dim _DataBase As New ClsDataBase
         _DataBase._StrSql = "Select * From Tb69"
         ' The select only tests whether Tb69 exists. A failure here is taken to mean the table is
         ' missing and must be created.
-        _GetBl = _DataBase._ExecuteDatabase(IIf(_Var_Type_DataBase = ClsGlobal._TypeDataBase.None, ClsGlobal._Current_DataBase, _Var_Type_DataBase), _strPath, False)
+        _Result = _DataBase._ExecuteDatabase(IIf(_Var_Type_DataBase = ClsGlobal._TypeDataBase.None, ClsGlobal._Current_DataBase, _Var_Type_DataBase), _strPath, False)
         ' Only Network and Local_SqlExperss store every column except Col744 as varbinary(max),
         ' encrypted with EncryptByPassPhrase. Every other kind keeps plain numeric and nvarchar
         ' columns. A None argument is resolved to ClsGlobal._Current_DataBase first.
         If _Var_Type_DataBase = ClsGlobal._TypeDataBase.None Then _Var_Type_DataBase = ClsGlobal._Current_DataBase
         If _Var_Type_DataBase = ClsGlobal._TypeDataBase.Network Or _Var_Type_DataBase = ClsGlobal._TypeDataBase.Local_SqlExperss Then
-            If Not _GetBl Then
+            If Not _Result Then
                 ' Creating the table on a server kind sets every column except Col744 to
                 ' varbinary(max) null, so values can be stored encrypted.
                 _DataBase._StrSql = " create Table Tb69 ( "
@@ -116,7 +116,7 @@ Partial Public Class FrmUpdateDataBase
                 _DataBase._StrSql &= "Col1044 varbinary(max) null,"
                 _DataBase._StrSql &= "Col1045 varbinary(max) null,"
                 _DataBase._StrSql &= "Col789 varbinary(max)  null) "
-                _GetBl = _DataBase._ExecuteDatabase(IIf(_Var_Type_DataBase = ClsGlobal._TypeDataBase.None, ClsGlobal._Current_DataBase, _Var_Type_DataBase), _strPath, False)
+                _Result = _DataBase._ExecuteDatabase(IIf(_Var_Type_DataBase = ClsGlobal._TypeDataBase.None, ClsGlobal._Current_DataBase, _Var_Type_DataBase), _strPath, False)
             Else
                 Dim _Dt As New DataTable("Tb69")
                 ' Columns are read from the INFORMATION_SCHEMA of the database whose name is
@@ -223,18 +223,18 @@ Partial Public Class FrmUpdateDataBase
                     Return _DataBase._ExecuteDatabase(_Var_Type_DataBase, _strPath, False) AndAlso _Modify_Table("Tb69", "Col744", _Dv.Table, Nothing, _Var_Type_DataBase, _strPath)
                 End If
                 Dim _Int As Integer = 0
-                ' The loop stops at the first column whose statement fails, because _GetBl is part
+                ' The loop stops at the first column whose statement fails, because _Result is part
                 ' of the loop condition. The columns after it are left unchanged until the next
                 ' run.
-                Do While _Int < _Cls.Columns.Count And _GetBl
+                Do While _Int < _Cls.Columns.Count And _Result
                     ' This probes whether the column exists. Success leads to ALTER COLUMN and
                     ' failure to ADD. Server kinds use "Add" and the others "Add Column".
                     _DataBase._StrSql = "Select " & ClsTbH580Data._AddColumns(_Cls.Columns(_Int).ColumnName) & " From Tb69"
-                    _GetBl = _DataBase._ExecuteDatabase(IIf(_Var_Type_DataBase = ClsGlobal._TypeDataBase.None, ClsGlobal._Current_DataBase, _Var_Type_DataBase), _strPath, False)
-                    ' For a column the probe finds missing, _GetBl is False at this point. It is
+                    _Result = _DataBase._ExecuteDatabase(IIf(_Var_Type_DataBase = ClsGlobal._TypeDataBase.None, ClsGlobal._Current_DataBase, _Var_Type_DataBase), _strPath, False)
+                    ' For a column the probe finds missing, _Result is False at this point. It is
                     ' set again by the execute below, which is why the loop does not stop on a
                     ' column that is merely absent.
-                    _DataBase._StrSql = " Alter Table Tb69" + IIf(_GetBl, " alter Column ", IIf(_Var_Type_DataBase = ClsGlobal._TypeDataBase.Network Or _Var_Type_DataBase = ClsGlobal._TypeDataBase.Local_SqlExperss, " Add ", " Add Column ")) + ClsTbH580Data._AddColumns(_Cls.Columns(_Int).ColumnName)
+                    _DataBase._StrSql = " Alter Table Tb69" + IIf(_Result, " alter Column ", IIf(_Var_Type_DataBase = ClsGlobal._TypeDataBase.Network Or _Var_Type_DataBase = ClsGlobal._TypeDataBase.Local_SqlExperss, " Add ", " Add Column ")) + ClsTbH580Data._AddColumns(_Cls.Columns(_Int).ColumnName)
                     Select Case _Cls.Columns(_Int).ColumnName
                         Case "ID_TbH580"
                             Select Case _Var_Type_DataBase
@@ -261,21 +261,21 @@ Partial Public Class FrmUpdateDataBase
                     ' and primary key. It is only added when the probe fails (the ElseIf below).
                     ' On a Receive database ID_TbH580_Transfer is skipped.
                     If _Cls.Columns(_Int).ColumnName.ToLower <> "ID_TbH580".ToLower And ((_Var_Type_DataBase <> ClsGlobal._TypeDataBase.Receive) Or (_Var_Type_DataBase = ClsGlobal._TypeDataBase.Receive And _Cls.Columns(_Int).ColumnName.ToLower <> "ID_TbH580_Transfer".ToLower)) Then
-                        _GetBl = _DataBase._ExecuteDatabase(IIf(_Var_Type_DataBase = ClsGlobal._TypeDataBase.None, ClsGlobal._Current_DataBase, _Var_Type_DataBase), _strPath, False)
-                        If Not _GetBl Then
+                        _Result = _DataBase._ExecuteDatabase(IIf(_Var_Type_DataBase = ClsGlobal._TypeDataBase.None, ClsGlobal._Current_DataBase, _Var_Type_DataBase), _strPath, False)
+                        If Not _Result Then
                             MsgBox("بروز رسانی ساختار در جدول یوزر مشکل دارد")
                         End If
-                    ElseIf Not _GetBl And _Cls.Columns(_Int).ColumnName.ToLower = "ID_TbH580".ToLower Then
-                        _GetBl = _DataBase._ExecuteDatabase(IIf(_Var_Type_DataBase = ClsGlobal._TypeDataBase.None, ClsGlobal._Current_DataBase, _Var_Type_DataBase), _strPath, False)
+                    ElseIf Not _Result And _Cls.Columns(_Int).ColumnName.ToLower = "ID_TbH580".ToLower Then
+                        _Result = _DataBase._ExecuteDatabase(IIf(_Var_Type_DataBase = ClsGlobal._TypeDataBase.None, ClsGlobal._Current_DataBase, _Var_Type_DataBase), _strPath, False)
                     End If
                     ' When a statement fails, this message follows the one above, and the loop
                     ' then ends.
-                    If Not _GetBl Then MsgBox("خطا در به روزرسانی سربرگ فرم 580")
+                    If Not _Result Then MsgBox("خطا در به روزرسانی سربرگ فرم 580")
                     _Int += 1
                 Loop
             End If
         Else
-            If Not _GetBl Then
+            If Not _Result Then
                 ' On non-server kinds the table is created with plain numeric and nvarchar
                 ' columns. Col744 is the identity key.
                 _DataBase._StrSql = " create Table Tb69 ( "
@@ -368,15 +368,15 @@ Partial Public Class FrmUpdateDataBase
                 _DataBase._StrSql &= "Col1044 numeric(2,0) null,"
                 _DataBase._StrSql &= "Col1045 numeric(2,0) null,"
                 _DataBase._StrSql &= "Col789 nvarchar(100)  null) "
-                _GetBl = _DataBase._ExecuteDatabase(IIf(_Var_Type_DataBase = ClsGlobal._TypeDataBase.None, ClsGlobal._Current_DataBase, _Var_Type_DataBase), _strPath, False)
+                _Result = _DataBase._ExecuteDatabase(IIf(_Var_Type_DataBase = ClsGlobal._TypeDataBase.None, ClsGlobal._Current_DataBase, _Var_Type_DataBase), _strPath, False)
             Else
                 ' This is the same add-or-alter loop as the server branch, but each column gets
                 ' its plain type from the Case list below.
                 Dim _Int As Integer = 0
-                Do While _Int < _Cls.Columns.Count And _GetBl
+                Do While _Int < _Cls.Columns.Count And _Result
                     _DataBase._StrSql = "Select " & ClsTbH580Data._AddColumns(_Cls.Columns(_Int).ColumnName) & " From Tb69"
-                    _GetBl = _DataBase._ExecuteDatabase(IIf(_Var_Type_DataBase = ClsGlobal._TypeDataBase.None, ClsGlobal._Current_DataBase, _Var_Type_DataBase), _strPath, False)
-                    _DataBase._StrSql = " Alter Table Tb69" + IIf(_GetBl, " alter Column ", IIf(_Var_Type_DataBase = ClsGlobal._TypeDataBase.Network Or _Var_Type_DataBase = ClsGlobal._TypeDataBase.Local_SqlExperss, " Add ", " Add Column ")) + ClsTbH580Data._AddColumns(_Cls.Columns(_Int).ColumnName)
+                    _Result = _DataBase._ExecuteDatabase(IIf(_Var_Type_DataBase = ClsGlobal._TypeDataBase.None, ClsGlobal._Current_DataBase, _Var_Type_DataBase), _strPath, False)
+                    _DataBase._StrSql = " Alter Table Tb69" + IIf(_Result, " alter Column ", IIf(_Var_Type_DataBase = ClsGlobal._TypeDataBase.Network Or _Var_Type_DataBase = ClsGlobal._TypeDataBase.Local_SqlExperss, " Add ", " Add Column ")) + ClsTbH580Data._AddColumns(_Cls.Columns(_Int).ColumnName)
                     ' Each column of ClsTbH580Data needs a Case here. Without one the statement
                     ' ends at the column name and carries no type. Matching is on the exact,
                     ' case-sensitive name.
@@ -530,22 +530,22 @@ Partial Public Class FrmUpdateDataBase
                         Case "GradeRotbe", "Rank", "Rank_Hokm"
                             _DataBase._StrSql &= " numeric(2,0) null  "
                     End Select
-                    If _Cls.Columns(_Int).ColumnName.ToLower <> "ID_TbH580".ToLower And ((_Var_Type_DataBase <> ClsGlobal._TypeDataBase.Receive) Or (_Var_Type_DataBase = ClsGlobal._TypeDataBase.Receive And _Cls.Columns(_Int).ColumnName.ToLower <> "ID_TbH580_Transfer".ToLower)) And Not (_GetBl And _Var_Type_DataBase = ClsGlobal._TypeDataBase.Send And _Cls.Columns(_Int).ColumnName.ToLower = "ID_TbH580_Transfer".ToLower) Then
-                        _GetBl = _DataBase._ExecuteDatabase(IIf(_Var_Type_DataBase = ClsGlobal._TypeDataBase.None, ClsGlobal._Current_DataBase, _Var_Type_DataBase), _strPath, False)
-                        If Not _GetBl Then
+                    If _Cls.Columns(_Int).ColumnName.ToLower <> "ID_TbH580".ToLower And ((_Var_Type_DataBase <> ClsGlobal._TypeDataBase.Receive) Or (_Var_Type_DataBase = ClsGlobal._TypeDataBase.Receive And _Cls.Columns(_Int).ColumnName.ToLower <> "ID_TbH580_Transfer".ToLower)) And Not (_Result And _Var_Type_DataBase = ClsGlobal._TypeDataBase.Send And _Cls.Columns(_Int).ColumnName.ToLower = "ID_TbH580_Transfer".ToLower) Then
+                        _Result = _DataBase._ExecuteDatabase(IIf(_Var_Type_DataBase = ClsGlobal._TypeDataBase.None, ClsGlobal._Current_DataBase, _Var_Type_DataBase), _strPath, False)
+                        If Not _Result Then
                             MsgBox("بروز رسانی ساختار در جدول یوزر مشکل دارد")
                         End If
-                    ElseIf Not _GetBl And _Cls.Columns(_Int).ColumnName.ToLower = "ID_TbH580".ToLower Then
-                        _GetBl = _DataBase._ExecuteDatabase(IIf(_Var_Type_DataBase = ClsGlobal._TypeDataBase.None, ClsGlobal._Current_DataBase, _Var_Type_DataBase), _strPath, False)
+                    ElseIf Not _Result And _Cls.Columns(_Int).ColumnName.ToLower = "ID_TbH580".ToLower Then
+                        _Result = _DataBase._ExecuteDatabase(IIf(_Var_Type_DataBase = ClsGlobal._TypeDataBase.None, ClsGlobal._Current_DataBase, _Var_Type_DataBase), _strPath, False)
                     End If
-                    If Not _GetBl Then MsgBox("خطا در به روزرسانی سربرگ فرم 580")
+                    If Not _Result Then MsgBox("خطا در به روزرسانی سربرگ فرم 580")
                     _Int += 1
                 Loop
             End If
         End If
-        ' Data clean-up runs only when the structure step ended with _GetBl True. A create or
+        ' Data clean-up runs only when the structure step ended with _Result True. A create or
         ' alter failure leaves the rows untouched.
-        If _GetBl Then
+        If _Result Then
 
             Dim _Dt As New DataTable("New")
             Dim _Row As Object
@@ -567,7 +567,7 @@ Partial Public Class FrmUpdateDataBase
                 _DataBase._StrSql &= " or convert(nvarchar(MAX),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Col798))='0' "
                 _DataBase._StrSql &= " or convert(nvarchar(MAX),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Col798))='" & 6 & "'"
                 _DataBase._StrSql &= " or convert(nvarchar(MAX),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Col798))='" & 5 & "' )"
-                _GetBl = _DataBase._ExecuteDatabase(IIf(_Var_Type_DataBase = ClsGlobal._TypeDataBase.None, ClsGlobal._Current_DataBase, _Var_Type_DataBase), _strPath, False)
+                _Result = _DataBase._ExecuteDatabase(IIf(_Var_Type_DataBase = ClsGlobal._TypeDataBase.None, ClsGlobal._Current_DataBase, _Var_Type_DataBase), _strPath, False)
                 ' The plaintext goes through an nvarchar variable so that the encrypted bytes are
                 ' nvarchar bytes. Every read converts DecryptByPassPhrase output to nvarchar, and
                 ' a plain '5' literal is varchar, so it would not read back as '5'.
@@ -581,14 +581,14 @@ Partial Public Class FrmUpdateDataBase
                 _DataBase._StrSql &= " or convert(nvarchar(MAX),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Col798)) = '0' "
                 _DataBase._StrSql &= " or convert(nvarchar(MAX),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Col798)) = '" & 6 & "'"
                 _DataBase._StrSql &= " or convert(nvarchar(MAX),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Col798)) = '" & 5 & "'"
-                _GetBl = _DataBase._ExecuteDatabase(IIf(_Var_Type_DataBase = ClsGlobal._TypeDataBase.None, ClsGlobal._Current_DataBase, _Var_Type_DataBase), _strPath, False)
+                _Result = _DataBase._ExecuteDatabase(IIf(_Var_Type_DataBase = ClsGlobal._TypeDataBase.None, ClsGlobal._Current_DataBase, _Var_Type_DataBase), _strPath, False)
                 ' Empty or '0' values in Col760 become NULL, so later reads treat them the same as
                 ' a missing value.
                 _DataBase._StrSql = " Update Tb69 Set Col760 = NULL "
                 _DataBase._StrSql &= " where convert(nvarchar(MAX),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Col760)) = ''"
                 _DataBase._StrSql &= " or convert(nvarchar(MAX),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Col760))='0'"
-                _GetBl = _DataBase._ExecuteDatabase(IIf(_Var_Type_DataBase = ClsGlobal._TypeDataBase.None, ClsGlobal._Current_DataBase, _Var_Type_DataBase), _strPath, False)
-                If _GetBl Then
+                _Result = _DataBase._ExecuteDatabase(IIf(_Var_Type_DataBase = ClsGlobal._TypeDataBase.None, ClsGlobal._Current_DataBase, _Var_Type_DataBase), _strPath, False)
+                If _Result Then
                     _DataBase._StrSql = " Select Col744 as ID_TbH580"
                     _DataBase._StrSql &= ",convert(nvarchar(MAX),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Col747)) as DtRegister_TbH580"
                     _DataBase._StrSql &= "  From Tb69"
@@ -639,13 +639,13 @@ Partial Public Class FrmUpdateDataBase
                             ' Col744 comes from this table's numeric key, so it is appended
                             ' without quotes.
                             _DataBase._StrSql &= " where Col744 = " & _Rowcmb("ID_TbH580")
-                            _GetBl = _DataBase._ExecuteDatabase(IIf(_Var_Type_DataBase = ClsGlobal._TypeDataBase.None, ClsGlobal._Current_DataBase, _Var_Type_DataBase), _strPath, False)
+                            _Result = _DataBase._ExecuteDatabase(IIf(_Var_Type_DataBase = ClsGlobal._TypeDataBase.None, ClsGlobal._Current_DataBase, _Var_Type_DataBase), _strPath, False)
                         End If
                     Next
                 End If
-                ' This runs only when the previous step ended with _GetBl True. A failed Col747
+                ' This runs only when the previous step ended with _Result True. A failed Col747
                 ' update skips the execution-date step.
-                If _GetBl Then
+                If _Result Then
                     _DataBase._StrSql = " Select Col744 as ID_TbH580"
                     _DataBase._StrSql &= ",convert(nvarchar(MAX),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Col769)) as dtEjra"
                     _DataBase._StrSql &= "  From Tb69"
@@ -676,7 +676,7 @@ Partial Public Class FrmUpdateDataBase
                             _DataBase._StrSql &= "set @str='" & _StrEjra.Replace("'", "''") & "';"
                             _DataBase._StrSql &= " Update Tb69 Set Col769 = EncryptByPassPhrase('" & ClsDataBase._Keys & "',@str)"
                             _DataBase._StrSql &= " where Col744 = " & _Rowcmb("ID_TbH580")
-                            _GetBl = _DataBase._ExecuteDatabase(IIf(_Var_Type_DataBase = ClsGlobal._TypeDataBase.None, ClsGlobal._Current_DataBase, _Var_Type_DataBase), _strPath, False)
+                            _Result = _DataBase._ExecuteDatabase(IIf(_Var_Type_DataBase = ClsGlobal._TypeDataBase.None, ClsGlobal._Current_DataBase, _Var_Type_DataBase), _strPath, False)
                         End If
                     Next
                 End If
@@ -685,7 +685,7 @@ Partial Public Class FrmUpdateDataBase
                 _DataBase._StrSql &= " Update Tb69 Set Col825 = EncryptByPassPhrase('" & ClsDataBase._Keys & "',@str)"
                 _DataBase._StrSql &= " where convert(nvarchar(MAX),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Col825)) = 0"
                 _DataBase._StrSql &= " and convert(nvarchar(MAX),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Col798)) = " & 1
-                _GetBl = IIf(_GetBl, _DataBase._ExecuteDatabase(IIf(_Var_Type_DataBase = ClsGlobal._TypeDataBase.None, ClsGlobal._Current_DataBase, _Var_Type_DataBase), _strPath, False), _GetBl)
+                _Result = IIf(_Result, _DataBase._ExecuteDatabase(IIf(_Var_Type_DataBase = ClsGlobal._TypeDataBase.None, ClsGlobal._Current_DataBase, _Var_Type_DataBase), _strPath, False), _Result)
             Else
                 ' The columns are declared as Long before reading, so the ids are read into Long
                 ' columns. Rows with a NULL id are skipped below.
@@ -724,7 +724,7 @@ Partial Public Class FrmUpdateDataBase
                 _DataBase._StrSql &= " or Col798 = 0 "
                 _DataBase._StrSql &= " or Col798 = " & 6
                 _DataBase._StrSql &= " or Col798 = " & 5 & " )"
-                _GetBl = _DataBase._ExecuteDatabase(IIf(_Var_Type_DataBase = ClsGlobal._TypeDataBase.None, ClsGlobal._Current_DataBase, _Var_Type_DataBase), _strPath, False)
+                _Result = _DataBase._ExecuteDatabase(IIf(_Var_Type_DataBase = ClsGlobal._TypeDataBase.None, ClsGlobal._Current_DataBase, _Var_Type_DataBase), _strPath, False)
                 ' This runs after the delete, so every surviving row of the status set ends with
                 ' Col798 = 5. Running the delete after this update would change which rows
                 ' survive.
@@ -733,14 +733,14 @@ Partial Public Class FrmUpdateDataBase
                 _DataBase._StrSql &= " or Col798 = 0 "
                 _DataBase._StrSql &= " or Col798 = " & 6
                 _DataBase._StrSql &= " or Col798 = " & 5
-                _GetBl = _DataBase._ExecuteDatabase(IIf(_Var_Type_DataBase = ClsGlobal._TypeDataBase.None, ClsGlobal._Current_DataBase, _Var_Type_DataBase), _strPath, False)
+                _Result = _DataBase._ExecuteDatabase(IIf(_Var_Type_DataBase = ClsGlobal._TypeDataBase.None, ClsGlobal._Current_DataBase, _Var_Type_DataBase), _strPath, False)
                 _DataBase._StrSql = " Update Tb69 Set Col760 = NULL "
                 _DataBase._StrSql &= " where Col760 = '' or Col760='0'"
-                _GetBl = _DataBase._ExecuteDatabase(IIf(_Var_Type_DataBase = ClsGlobal._TypeDataBase.None, ClsGlobal._Current_DataBase, _Var_Type_DataBase), _strPath, False)
+                _Result = _DataBase._ExecuteDatabase(IIf(_Var_Type_DataBase = ClsGlobal._TypeDataBase.None, ClsGlobal._Current_DataBase, _Var_Type_DataBase), _strPath, False)
             End If
             ' The plain-column date clean-up runs for every non-server kind after the status and
             ' Col760 updates, and only if the last of them succeeded.
-            If _GetBl Then
+            If _Result Then
                 _DataBase._StrSql = " Select Col744 as ID_TbH580"
                 _DataBase._StrSql &= ",Col747 as DtRegister_TbH580"
                 _DataBase._StrSql &= "  From Tb69"
@@ -769,11 +769,11 @@ Partial Public Class FrmUpdateDataBase
                         ' "1388/5/3" becomes "1388/05/03".
                         _DataBase._StrSql = " Update Tb69 Set Col747 = '" & _String.Replace("'", "''") & "' "
                         _DataBase._StrSql &= " where Col744 = " & _Rowcmb("ID_TbH580")
-                        _GetBl = _DataBase._ExecuteDatabase(IIf(_Var_Type_DataBase = ClsGlobal._TypeDataBase.None, ClsGlobal._Current_DataBase, _Var_Type_DataBase), _strPath, False)
+                        _Result = _DataBase._ExecuteDatabase(IIf(_Var_Type_DataBase = ClsGlobal._TypeDataBase.None, ClsGlobal._Current_DataBase, _Var_Type_DataBase), _strPath, False)
                     End If
                 Next
             End If
-            If _GetBl Then
+            If _Result Then
                 _DataBase._StrSql = " Select Col744 as ID_TbH580"
                 _DataBase._StrSql &= ",Col769 as dtEjra"
                 _DataBase._StrSql &= "  From Tb69"
@@ -802,7 +802,7 @@ Partial Public Class FrmUpdateDataBase
                         End If
                         _DataBase._StrSql = " Update Tb69 Set Col769 = '" & _StrEjra.Replace("'", "''") & "' "
                         _DataBase._StrSql &= " where Col744 = " & _Rowcmb("ID_TbH580")
-                        _GetBl = _DataBase._ExecuteDatabase(IIf(_Var_Type_DataBase = ClsGlobal._TypeDataBase.None, ClsGlobal._Current_DataBase, _Var_Type_DataBase), _strPath, False)
+                        _Result = _DataBase._ExecuteDatabase(IIf(_Var_Type_DataBase = ClsGlobal._TypeDataBase.None, ClsGlobal._Current_DataBase, _Var_Type_DataBase), _strPath, False)
                     End If
                 Next
             End If
@@ -810,7 +810,7 @@ Partial Public Class FrmUpdateDataBase
         ' Decrypting data that was not encrypted with this pass phrase gives NULL. So rows whose
         ' Col839 and Col746 do not decrypt, and are not both NULL, are treated as still holding
         ' plain values, and every column is rewritten as its own encrypted value.
-        If _GetBl Then
+        If _Result Then
             _DataBase._StrSql = " Update Tb69 set "
             ' Col854 is copied as it is and not encrypted, and Col744 is the join key, so neither
             ' appears in the encrypted list.
@@ -899,14 +899,14 @@ Partial Public Class FrmUpdateDataBase
                 _DataBase._StrSql &= " and "
                 _DataBase._StrSql &= " convert(nvarchar(4000),DecryptByPassPhrase('" & ClsDataBase._Keys & "',TbTemp.Col746)) is null "
                 _DataBase._StrSql &= " and (TbTemp.Col839 is not null or TbTemp.Col746 is not null) "
-                _GetBl = _DataBase._ExecuteDatabase(IIf(_Var_Type_DataBase = ClsGlobal._TypeDataBase.None, ClsGlobal._Current_DataBase, _Var_Type_DataBase), _strPath, False)
+                _Result = _DataBase._ExecuteDatabase(IIf(_Var_Type_DataBase = ClsGlobal._TypeDataBase.None, ClsGlobal._Current_DataBase, _Var_Type_DataBase), _strPath, False)
             End If
         End If
         If _Var_Type_DataBase <> ClsGlobal._TypeDataBase.Network And _Var_Type_DataBase <> ClsGlobal._TypeDataBase.Local_SqlExperss Then
             _DataBase._StrSql = " Update Tb69 Set Col825 = 1"
             _DataBase._StrSql &= " where Col825 = 0"
             _DataBase._StrSql &= " and Col798 = " & 1
-            _GetBl = IIf(_GetBl, _DataBase._ExecuteDatabase(IIf(_Var_Type_DataBase = ClsGlobal._TypeDataBase.None, ClsGlobal._Current_DataBase, _Var_Type_DataBase), _strPath, False), _GetBl)
+            _Result = IIf(_Result, _DataBase._ExecuteDatabase(IIf(_Var_Type_DataBase = ClsGlobal._TypeDataBase.None, ClsGlobal._Current_DataBase, _Var_Type_DataBase), _strPath, False), _Result)
         End If
         ' This clears Col770 on every row whose Col799 is 1. On the server path both values are
         ' compared after decrypting, so the test uses the text '1'.
@@ -914,17 +914,17 @@ Partial Public Class FrmUpdateDataBase
             _DataBase._StrSql = " Update Tb69 Set Col770 = NULL "
             _DataBase._StrSql &= " where convert(nvarchar(4000),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Col770)) is not NULL "
             _DataBase._StrSql &= " and convert(nvarchar(4000),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Col799)) =  '" & 1 & "'"
-            _GetBl = _DataBase._ExecuteDatabase(IIf(_Var_Type_DataBase = ClsGlobal._TypeDataBase.None, ClsGlobal._Current_DataBase, _Var_Type_DataBase), _strPath, False)
+            _Result = _DataBase._ExecuteDatabase(IIf(_Var_Type_DataBase = ClsGlobal._TypeDataBase.None, ClsGlobal._Current_DataBase, _Var_Type_DataBase), _strPath, False)
         Else
             ' Plain columns are compared directly, so Col799 is tested as a number here.
             _DataBase._StrSql = " Update Tb69 Set Col770 = NULL "
             _DataBase._StrSql &= " where Col770 is not NULL "
             _DataBase._StrSql &= " and Col799 = " & 1
-            _GetBl = _DataBase._ExecuteDatabase(IIf(_Var_Type_DataBase = ClsGlobal._TypeDataBase.None, ClsGlobal._Current_DataBase, _Var_Type_DataBase), _strPath, False)
+            _Result = _DataBase._ExecuteDatabase(IIf(_Var_Type_DataBase = ClsGlobal._TypeDataBase.None, ClsGlobal._Current_DataBase, _Var_Type_DataBase), _strPath, False)
         End If
-        ' _GetBl is reassigned by each statement, and the Col770 update above always runs. So the
+        ' _Result is reassigned by each statement, and the Col770 update above always runs. So the
         ' value returned is that statement's result, unless the method already returned at the
         ' Temp_Tb69 step.
-        Return _GetBl
+        Return _Result
     End Function
 End Class
