@@ -1032,15 +1032,15 @@ Partial Public Class FrmUpdateDataBase
                     l_ClsDataBase._StrSql += ",Tb20.Col108"
                     Dim dt_Check_Duplicate_Parameter As New DataTable("ASS")
                     l_ClsDataBase._ReadData(dt_Check_Duplicate_Parameter, IIf(_Var_Type_DataBase = _TypeDataBase.None, _Current_DataBase, _Var_Type_DataBase), "", False)
-                    Dim Temp_Status As Integer
+                    Dim Row_Index As Integer
                     ' Each row that matches the row before it is deleted, so the first row of each
                     ' run, the one with the lowest Col108, survives. Example: three rows of one
                     ' type and owner with Col108 5, 9 and 12 lose 9 and 12. _Success ends as the
                     ' result of the last delete only.
-                    For Temp_Status = 0 To dt_Check_Duplicate_Parameter.Rows.Count - 2
-                        If dt_Check_Duplicate_Parameter.Rows(Temp_Status).Item("Id_TbUser") = dt_Check_Duplicate_Parameter.Rows(Temp_Status + 1).Item("Id_TbUser") And dt_Check_Duplicate_Parameter.Rows(Temp_Status).Item("Type_TbPara") = dt_Check_Duplicate_Parameter.Rows(Temp_Status + 1).Item("Type_TbPara") Then
+                    For Row_Index = 0 To dt_Check_Duplicate_Parameter.Rows.Count - 2
+                        If dt_Check_Duplicate_Parameter.Rows(Row_Index).Item("Id_TbUser") = dt_Check_Duplicate_Parameter.Rows(Row_Index + 1).Item("Id_TbUser") And dt_Check_Duplicate_Parameter.Rows(Row_Index).Item("Type_TbPara") = dt_Check_Duplicate_Parameter.Rows(Row_Index + 1).Item("Type_TbPara") Then
                             l_ClsDataBase._StrSql = " Delete From Tb20"
-                            l_ClsDataBase._StrSql += " where Col108=" & dt_Check_Duplicate_Parameter.Rows(Temp_Status + 1).Item("Id_TbPara")
+                            l_ClsDataBase._StrSql += " where Col108=" & dt_Check_Duplicate_Parameter.Rows(Row_Index + 1).Item("Id_TbPara")
                             _Success = l_ClsDataBase._ExecuteDatabase(IIf(_Var_Type_DataBase = _TypeDataBase.None, _Current_DataBase, _Var_Type_DataBase), _strPath, False)
                         End If
                     Next
@@ -1151,11 +1151,11 @@ Partial Public Class FrmUpdateDataBase
                     End If
                     Dim dt_Check_System_Picker As New DataTable("ASS")
                     l_ClsDataBase._ReadData(dt_Check_System_Picker, IIf(_Var_Type_DataBase = _TypeDataBase.None, _Current_DataBase, _Var_Type_DataBase), "", False)
-                    Dim Temp_Status As Integer
-                    For Temp_Status = 1 To dt_Check_System_Picker.Rows.Count - 2
-                        If dt_Check_System_Picker.Rows(Temp_Status).Item("Id_TbPara") = dt_Check_System_Picker.Rows(Temp_Status).Item("Id_TbPara") Then
+                    Dim Row_Index As Integer
+                    For Row_Index = 1 To dt_Check_System_Picker.Rows.Count - 2
+                        If dt_Check_System_Picker.Rows(Row_Index).Item("Id_TbPara") = dt_Check_System_Picker.Rows(Row_Index).Item("Id_TbPara") Then
                             l_ClsDataBase._StrSql = " Delete From Tb20"
-                            l_ClsDataBase._StrSql += " where Col108=" & dt_Check_System_Picker.Rows(Temp_Status).Item("Id_TbPara")
+                            l_ClsDataBase._StrSql += " where Col108=" & dt_Check_System_Picker.Rows(Row_Index).Item("Id_TbPara")
                             _Success = l_ClsDataBase._ExecuteDatabase(IIf(_Var_Type_DataBase = _TypeDataBase.None, _Current_DataBase, _Var_Type_DataBase), _strPath, False)
                         End If
                     Next
@@ -1176,11 +1176,11 @@ Partial Public Class FrmUpdateDataBase
                     End If
                     Dim dt_Check_TypeListDefult As New DataTable("ASS")
                     l_ClsDataBase._ReadData(dt_Check_TypeListDefult, IIf(_Var_Type_DataBase = _TypeDataBase.None, _Current_DataBase, _Var_Type_DataBase), "", False)
-                    Dim Temp_Status As Integer
-                    For Temp_Status = 1 To dt_Check_TypeListDefult.Rows.Count - 2
-                        If dt_Check_TypeListDefult.Rows(Temp_Status).Item("Id_TbPara") = dt_Check_TypeListDefult.Rows(Temp_Status).Item("Id_TbPara") Then
+                    Dim Row_Index As Integer
+                    For Row_Index = 1 To dt_Check_TypeListDefult.Rows.Count - 2
+                        If dt_Check_TypeListDefult.Rows(Row_Index).Item("Id_TbPara") = dt_Check_TypeListDefult.Rows(Row_Index).Item("Id_TbPara") Then
                             l_ClsDataBase._StrSql = " Delete From Tb20"
-                            l_ClsDataBase._StrSql += " where Col108=" & dt_Check_TypeListDefult.Rows(Temp_Status).Item("Id_TbPara")
+                            l_ClsDataBase._StrSql += " where Col108=" & dt_Check_TypeListDefult.Rows(Row_Index).Item("Id_TbPara")
                             _Success = l_ClsDataBase._ExecuteDatabase(IIf(_Var_Type_DataBase = _TypeDataBase.None, _Current_DataBase, _Var_Type_DataBase), _strPath, False)
                         End If
                     Next
@@ -1212,12 +1212,12 @@ Partial Public Class FrmUpdateDataBase
                         l_ClsDataBase._StrSql += " where " & _GetString_DecryptByPassPhrase("Col106", 174, _TypeItem._Select_Condition, True, "long", True)
                         Dim dt_CheckTypeListBefore As New DataTable("ASS")
                         l_ClsDataBase._ReadData(dt_CheckTypeListBefore, IIf(_Var_Type_DataBase = _TypeDataBase.None, _Current_DataBase, _Var_Type_DataBase), "", False)
-                        Dim Temp_Status As Integer = 0
+                        Dim Row_Index As Integer = 0
                         Dim Temp_dv As New DataView
-                        While Temp_Status < dt_CheckTypeListBefore.Rows.Count
+                        While Row_Index < dt_CheckTypeListBefore.Rows.Count
                             ' A missing value counts as False here. Each such type-174 row removes
                             ' its owner's rows of the listed types.
-                            If IIf(IsDBNull(dt_CheckTypeListBefore.Rows(Temp_Status).Item("Value_TbPara")), "False", dt_CheckTypeListBefore.Rows(Temp_Status).Item("Value_TbPara")).ToString = "False" Then
+                            If IIf(IsDBNull(dt_CheckTypeListBefore.Rows(Row_Index).Item("Value_TbPara")), "False", dt_CheckTypeListBefore.Rows(Row_Index).Item("Value_TbPara")).ToString = "False" Then
                                 l_ClsDataBase._StrSql = " Delete From Tb20"
                                 l_ClsDataBase._StrSql += " where (" & _GetString_DecryptByPassPhrase("Col106", 156, _TypeItem._Select_Condition, True, "long", True)
                                 l_ClsDataBase._StrSql += " or " & _GetString_DecryptByPassPhrase("Col106", 159, _TypeItem._Select_Condition, True, "long", True)
@@ -1238,10 +1238,10 @@ Partial Public Class FrmUpdateDataBase
                                 l_ClsDataBase._StrSql += " or " & _GetString_DecryptByPassPhrase("Col106", 72, _TypeItem._Select_Condition, True, "long", True)
                                 l_ClsDataBase._StrSql += " or " & _GetString_DecryptByPassPhrase("Col106", 155, _TypeItem._Select_Condition, True, "long", True)
                                 l_ClsDataBase._StrSql += " or " & _GetString_DecryptByPassPhrase("Col106", 120, _TypeItem._Select_Condition, True, "long", True) & ")"
-                                l_ClsDataBase._StrSql += " and " & _GetString_DecryptByPassPhrase("Col1179", IIf(IsDBNull(dt_CheckTypeListBefore.Rows(Temp_Status).Item("Id_TbUser")), "NULL", dt_CheckTypeListBefore.Rows(Temp_Status).Item("Id_TbUser")), _TypeItem._Select_Condition, True, "string", True)
+                                l_ClsDataBase._StrSql += " and " & _GetString_DecryptByPassPhrase("Col1179", IIf(IsDBNull(dt_CheckTypeListBefore.Rows(Row_Index).Item("Id_TbUser")), "NULL", dt_CheckTypeListBefore.Rows(Row_Index).Item("Id_TbUser")), _TypeItem._Select_Condition, True, "string", True)
                                 _Success = l_ClsDataBase._ExecuteDatabase(IIf(_Var_Type_DataBase = _TypeDataBase.None, _Current_DataBase, _Var_Type_DataBase), _strPath, False)
                             End If
-                            Temp_Status += 1
+                            Row_Index += 1
                         End While
                     Else
                         l_ClsDataBase._StrSql = " sELECT Col106 as Type_TbPara"
@@ -1252,10 +1252,10 @@ Partial Public Class FrmUpdateDataBase
                         l_ClsDataBase._StrSql += " where Col106=" & 174
                         Dim dt_CheckTypeListBefore As New DataTable("ASS")
                         l_ClsDataBase._ReadData(dt_CheckTypeListBefore, IIf(_Var_Type_DataBase = _TypeDataBase.None, _Current_DataBase, _Var_Type_DataBase), "", False)
-                        Dim Temp_Status As Integer = 0
+                        Dim Row_Index As Integer = 0
                         Dim Temp_dv As New DataView
-                        While Temp_Status < dt_CheckTypeListBefore.Rows.Count
-                            If IIf(IsDBNull(dt_CheckTypeListBefore.Rows(Temp_Status).Item("Value_TbPara")), "False", dt_CheckTypeListBefore.Rows(Temp_Status).Item("Value_TbPara")).ToString = "False" Then
+                        While Row_Index < dt_CheckTypeListBefore.Rows.Count
+                            If IIf(IsDBNull(dt_CheckTypeListBefore.Rows(Row_Index).Item("Value_TbPara")), "False", dt_CheckTypeListBefore.Rows(Row_Index).Item("Value_TbPara")).ToString = "False" Then
                                 l_ClsDataBase._StrSql = " Delete From Tb20"
                                 l_ClsDataBase._StrSql += " where (Col106=" & 156
                                 l_ClsDataBase._StrSql += " or Col106=" & 159
@@ -1279,10 +1279,10 @@ Partial Public Class FrmUpdateDataBase
                                 ' A DBNull owner is written as the text NULL. Under the default
                                 ' ANSI_NULLS setting, Col1179=NULL matches no row, so an ownerless
                                 ' type-174 row deletes nothing.
-                                l_ClsDataBase._StrSql += " and Col1179=" & IIf(IsDBNull(dt_CheckTypeListBefore.Rows(Temp_Status).Item("Id_TbUser")), "NULL", dt_CheckTypeListBefore.Rows(Temp_Status).Item("Id_TbUser"))
+                                l_ClsDataBase._StrSql += " and Col1179=" & IIf(IsDBNull(dt_CheckTypeListBefore.Rows(Row_Index).Item("Id_TbUser")), "NULL", dt_CheckTypeListBefore.Rows(Row_Index).Item("Id_TbUser"))
                                 _Success = l_ClsDataBase._ExecuteDatabase(IIf(_Var_Type_DataBase = _TypeDataBase.None, _Current_DataBase, _Var_Type_DataBase), _strPath, False)
                             End If
-                            Temp_Status += 1
+                            Row_Index += 1
                         End While
                     End If
                 End If
