@@ -13,7 +13,7 @@ Partial Public Class FrmUpdateDataBase
         _Alter_ClsTbHHazineSafarTransferData = Nothing
 
 
-        Dim Ojb As New ClsTbHHazineSafarTransferData
+        Dim _TbSchema As New ClsTbHHazineSafarTransferData
         Dim _db As New ClsDataBase
         If _Var_Type_DaTabase = _TypeDataBase.None Then _Var_Type_DaTabase = _Current_DataBase
 
@@ -110,20 +110,20 @@ Partial Public Class FrmUpdateDataBase
                     Dim i As Integer = 0
                     ' The result is part of the loop condition, so the first failed column stops
                     ' the loop.
-                    While i < Ojb.Columns.Count And _Alter_ClsTbHHazineSafarTransferData
+                    While i < _TbSchema.Columns.Count And _Alter_ClsTbHHazineSafarTransferData
 
                         ' Probes one column: success means it exists, failure means it must be
                         ' added.
-                        _db._StrSql = "Select " & Ojb._AddColumns(Ojb.Columns(i).ColumnName) & " From Tb120"
+                        _db._StrSql = "Select " & _TbSchema._AddColumns(_TbSchema.Columns(i).ColumnName) & " From Tb120"
 
                         _Alter_ClsTbHHazineSafarTransferData = _db._ExecuteDatabase(IIf(_Var_Type_DaTabase = _TypeDataBase.None, _Current_DataBase, _Var_Type_DaTabase), _strPath, False)
 
 
                         ' An existing column is altered and a missing one is added. Here the kind
                         ' is always Network or Local_SqlExperss, so the " Add " form is used.
-                        _db._StrSql = " Alter Table Tb120" & IIf(_Alter_ClsTbHHazineSafarTransferData, " alter Column ", IIf(_Var_Type_DaTabase = _TypeDataBase.Network Or _Var_Type_DaTabase = _TypeDataBase.Local_SqlExperss, " Add ", " Add Column ")) & Ojb._AddColumns(Ojb.Columns(i).ColumnName)
+                        _db._StrSql = " Alter Table Tb120" & IIf(_Alter_ClsTbHHazineSafarTransferData, " alter Column ", IIf(_Var_Type_DaTabase = _TypeDataBase.Network Or _Var_Type_DaTabase = _TypeDataBase.Local_SqlExperss, " Add ", " Add Column ")) & _TbSchema._AddColumns(_TbSchema.Columns(i).ColumnName)
 
-                        Select Case Ojb.Columns(i).ColumnName
+                        Select Case _TbSchema.Columns(i).ColumnName
                             Case "ID_TbHHazineSafarTransfer"
                                 _db._StrSql &= " numeric(18,0) identity(1,1) primary key "
                             Case Else
@@ -133,10 +133,10 @@ Partial Public Class FrmUpdateDataBase
                         ' The key column is only ever added when missing and is never altered.
                         ' Every other column is always executed, as an alter if it exists or an
                         ' add if it is missing.
-                        If Ojb.Columns(i).ColumnName.ToLower <> "ID_TbHHazineSafarTransfer".ToLower Then
+                        If _TbSchema.Columns(i).ColumnName.ToLower <> "ID_TbHHazineSafarTransfer".ToLower Then
 
                             _Alter_ClsTbHHazineSafarTransferData = _db._ExecuteDatabase(IIf(_Var_Type_DaTabase = _TypeDataBase.None, _Current_DataBase, _Var_Type_DaTabase), _strPath, False)
-                        ElseIf _Alter_ClsTbHHazineSafarTransferData = False And Ojb.Columns(i).ColumnName.ToLower = "ID_TbHHazineSafarTransfer".ToLower Then
+                        ElseIf _Alter_ClsTbHHazineSafarTransferData = False And _TbSchema.Columns(i).ColumnName.ToLower = "ID_TbHHazineSafarTransfer".ToLower Then
                             _Alter_ClsTbHHazineSafarTransferData = _db._ExecuteDatabase(IIf(_Var_Type_DaTabase = _TypeDataBase.None, _Current_DataBase, _Var_Type_DaTabase), _strPath, False)
                         End If
                         ' At most one message appears per run, because the loop ends after this
@@ -199,19 +199,19 @@ Partial Public Class FrmUpdateDataBase
                 Dim i As Integer = 0
                 ' Same per-column probe and alter as the server branch, but with types chosen per
                 ' database kind.
-                While i < Ojb.Columns.Count And _Alter_ClsTbHHazineSafarTransferData
+                While i < _TbSchema.Columns.Count And _Alter_ClsTbHHazineSafarTransferData
 
-                    _db._StrSql = "Select " & Ojb._AddColumns(Ojb.Columns(i).ColumnName) & " From Tb120"
+                    _db._StrSql = "Select " & _TbSchema._AddColumns(_TbSchema.Columns(i).ColumnName) & " From Tb120"
 
                     _Alter_ClsTbHHazineSafarTransferData = _db._ExecuteDatabase(IIf(_Var_Type_DaTabase = _TypeDataBase.None, _Current_DataBase, _Var_Type_DaTabase), _strPath, False)
 
 
                     ' Local, Transfer and Send use the " Add Column " form for missing columns.
-                    _db._StrSql = " Alter Table Tb120" & IIf(_Alter_ClsTbHHazineSafarTransferData, " alter Column ", IIf(_Var_Type_DaTabase = _TypeDataBase.Network Or _Var_Type_DaTabase = _TypeDataBase.Local_SqlExperss, " Add ", " Add Column ")) & Ojb._AddColumns(Ojb.Columns(i).ColumnName)
+                    _db._StrSql = " Alter Table Tb120" & IIf(_Alter_ClsTbHHazineSafarTransferData, " alter Column ", IIf(_Var_Type_DaTabase = _TypeDataBase.Network Or _Var_Type_DaTabase = _TypeDataBase.Local_SqlExperss, " Add ", " Add Column ")) & _TbSchema._AddColumns(_TbSchema.Columns(i).ColumnName)
 
                     ' A column name with no matching case gets no type appended, so the statement
                     ' ends right after the column name.
-                    Select Case Ojb.Columns(i).ColumnName
+                    Select Case _TbSchema.Columns(i).ColumnName
                         Case "ID_TbHHazineSafarTransfer"
                             ' Only Local, Transfer and Send reach here, so the Network case is
                             ' unreachable. Under Send this column is a plain bigint, not a key.
@@ -270,7 +270,7 @@ Partial Public Class FrmUpdateDataBase
 
                     ' As in the server branch, an existing key column (and, for Send, the existing
                     ' _Transfer identity key) is left untouched and is only added when its probe failed.
-                    If Ojb.Columns(i).ColumnName.ToLower <> "ID_TbHHazineSafarTransfer".ToLower And Not (_Var_Type_DaTabase = _TypeDataBase.Send And Ojb.Columns(i).ColumnName.ToLower = "ID_TbHHazineSafarTransfer_Transfer".ToLower) Then
+                    If _TbSchema.Columns(i).ColumnName.ToLower <> "ID_TbHHazineSafarTransfer".ToLower And Not (_Var_Type_DaTabase = _TypeDataBase.Send And _TbSchema.Columns(i).ColumnName.ToLower = "ID_TbHHazineSafarTransfer_Transfer".ToLower) Then
 
                         _Alter_ClsTbHHazineSafarTransferData = _db._ExecuteDatabase(IIf(_Var_Type_DaTabase = _TypeDataBase.None, _Current_DataBase, _Var_Type_DaTabase), _strPath, False)
                     ElseIf _Alter_ClsTbHHazineSafarTransferData = False Then
