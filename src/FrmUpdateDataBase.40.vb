@@ -8,7 +8,7 @@ Partial Public Class FrmUpdateDataBase
     ''' targets ClsGlobal._Current_DataBase.
     ''' </summary>
     Public Function _Alter_ClsTbHokmBazneshastegiConfirmed_ForForm580Data(Optional ByVal _Var_Type_DataBase As ClsGlobal._TypeDataBase = ClsGlobal._TypeDataBase.None, Optional ByVal _strPath As String = "") As Boolean
-        Dim _Class1 As New ClsTbHokmBazneshastegiConfirmed_ForForm580Data
+        Dim _TbSchema As New ClsTbHokmBazneshastegiConfirmed_ForForm580Data
         Dim _Class As New ClsDataBase
         Dim _Result As Boolean
         Dim i As Integer
@@ -126,18 +126,18 @@ Partial Public Class FrmUpdateDataBase
             i = 0
             ' The loop stops after the first failed step, because _Result is part of the
             ' condition. Columns after a failure are left untouched.
-            While i < _Class1.Columns.Count And _Result
+            While i < _TbSchema.Columns.Count And _Result
                 ' Probes one column. Success means it exists and is retyped below; failure means
                 ' it is added.
-                _Class._StrSql = "Select " & ClsTbHokmBazneshastegiConfirmed_ForForm580Data._ColumnName(_Class1.Columns(i).ColumnName) & " From Tb62"
+                _Class._StrSql = "Select " & ClsTbHokmBazneshastegiConfirmed_ForForm580Data._ColumnName(_TbSchema.Columns(i).ColumnName) & " From Tb62"
                 _Result = _Class._ExecuteDatabase(IIf(_Var_Type_DataBase = ClsGlobal._TypeDataBase.None, ClsGlobal._Current_DataBase, _Var_Type_DataBase), _strPath, False)
                 ' SQL Server kinds take "Add" and the other kinds take "Add Column". An existing
                 ' column always gets "alter Column", whatever the engine.
-                _Class._StrSql = " Alter Table Tb62" + IIf(_Result, " alter Column ", IIf(_Var_Type_DataBase = ClsGlobal._TypeDataBase.Network Or _Var_Type_DataBase = ClsGlobal._TypeDataBase.Local_SqlExperss, " Add ", " Add Column ")) + ClsTbHokmBazneshastegiConfirmed_ForForm580Data._ColumnName(_Class1.Columns(i).ColumnName)
+                _Class._StrSql = " Alter Table Tb62" + IIf(_Result, " alter Column ", IIf(_Var_Type_DataBase = ClsGlobal._TypeDataBase.Network Or _Var_Type_DataBase = ClsGlobal._TypeDataBase.Local_SqlExperss, " Add ", " Add Column ")) + ClsTbHokmBazneshastegiConfirmed_ForForm580Data._ColumnName(_TbSchema.Columns(i).ColumnName)
                 ' The types here must match those in the CREATE TABLE above, or existing and new
                 ' databases will end up with different column types. Only the first matching Case
                 ' is used.
-                Select Case _Class1.Columns(i).ColumnName
+                Select Case _TbSchema.Columns(i).ColumnName
                     Case "Fi_Barjestegi"
                         _Class._StrSql &= " Numeric(18,0) null "
                     Case "DtEnd"
@@ -210,9 +210,9 @@ Partial Public Class FrmUpdateDataBase
                 End Select
                 ' If the key column already exists, no statement runs and _Result stays True from
                 ' the probe.
-                If Not _Class1.Columns(i).ColumnName.ToLower = "ID_TbHokmBazneshastegiConfirmed_ForForm580".ToLower Then
+                If Not _TbSchema.Columns(i).ColumnName.ToLower = "ID_TbHokmBazneshastegiConfirmed_ForForm580".ToLower Then
                     _Result = _Class._ExecuteDatabase(IIf(_Var_Type_DataBase = ClsGlobal._TypeDataBase.None, ClsGlobal._Current_DataBase, _Var_Type_DataBase), _strPath, False)
-                ElseIf Not _Result And _Class1.Columns(i).ColumnName.ToLower = "ID_TbHokmBazneshastegiConfirmed_ForForm580".ToLower Then
+                ElseIf Not _Result And _TbSchema.Columns(i).ColumnName.ToLower = "ID_TbHokmBazneshastegiConfirmed_ForForm580".ToLower Then
                     _Result = _Class._ExecuteDatabase(IIf(_Var_Type_DataBase = ClsGlobal._TypeDataBase.None, ClsGlobal._Current_DataBase, _Var_Type_DataBase), _strPath, False)
                 End If
                 ' The message appears once, for the failing column, and the loop then ends.
