@@ -11,7 +11,7 @@ Partial Public Class FrmUpdateDataBase
     ''' when an encrypted database still holds the plain layout.
     ''' </summary>
     Public Shared Function _Alter_ClsTbHBedehiKosorData(Optional ByVal _Var_Type_DataBase As ClsGlobal._TypeDataBase = ClsGlobal._TypeDataBase.None, Optional ByVal _strPath As String = "") As Boolean
-        Dim CTopic As New ClsTbHBedehiKosorData
+        Dim _TbSchema As New ClsTbHBedehiKosorData
         Dim Cn As New ClsDataBase
         Dim _Bl As Boolean
         Dim _Dt As New DataTable("Tb32")
@@ -125,15 +125,15 @@ Partial Public Class FrmUpdateDataBase
                     ' ALTER COLUMN, failure means it is added. _Bl is then overwritten by the
                     ' ALTER or ADD, so the loop stops at the first column whose statement fails
                     ' and later columns stay unchecked.
-                    While CTopic.Columns.Count > cnt And _Bl = True
-                        Cn._StrSql = "Select " & ClsTbHBedehiKosorData._ColumnName(CTopic.Columns(cnt).ColumnName) & " From Tb32"
+                    While _TbSchema.Columns.Count > cnt And _Bl = True
+                        Cn._StrSql = "Select " & ClsTbHBedehiKosorData._ColumnName(_TbSchema.Columns(cnt).ColumnName) & " From Tb32"
 
                         _Bl = Cn._ExecuteDatabase(IIf(_Var_Type_DataBase = ClsGlobal._TypeDataBase.None, ClsGlobal._Current_DataBase, _Var_Type_DataBase), _strPath)
                         ' Within this branch the type is always Network or Local_SqlExperss, so
                         ' the plain " Add " form is the one chosen.
-                        Cn._StrSql = " Alter Table Tb32" & IIf(_Bl, " alter Column ", IIf(_Var_Type_DataBase = ClsGlobal._TypeDataBase.Network Or _Var_Type_DataBase = ClsGlobal._TypeDataBase.Local_SqlExperss, " Add ", " Add Column ")) & ClsTbHBedehiKosorData._ColumnName(CTopic.Columns(cnt).ColumnName)
+                        Cn._StrSql = " Alter Table Tb32" & IIf(_Bl, " alter Column ", IIf(_Var_Type_DataBase = ClsGlobal._TypeDataBase.Network Or _Var_Type_DataBase = ClsGlobal._TypeDataBase.Local_SqlExperss, " Add ", " Add Column ")) & ClsTbHBedehiKosorData._ColumnName(_TbSchema.Columns(cnt).ColumnName)
 
-                        Select Case CTopic.Columns(cnt).ColumnName
+                        Select Case _TbSchema.Columns(cnt).ColumnName
                             Case "ID_TbHBedehiKosor"
 
                                 Select Case _Var_Type_DataBase
@@ -153,9 +153,9 @@ Partial Public Class FrmUpdateDataBase
 
                         ' The key column ID_TbHBedehiKosor is only added when the probe found it
                         ' missing, never altered; an existing key keeps its definition.
-                        If CTopic.Columns(cnt).ColumnName.ToLower <> "ID_TbHBedehiKosor".ToLower And (_Var_Type_DataBase <> ClsGlobal._TypeDataBase.Receive Or (_Var_Type_DataBase = ClsGlobal._TypeDataBase.Receive And CTopic.Columns(cnt).ColumnName.ToLower <> "ID_TbHBedehiKosor_Transfer".ToLower)) Then
+                        If _TbSchema.Columns(cnt).ColumnName.ToLower <> "ID_TbHBedehiKosor".ToLower And (_Var_Type_DataBase <> ClsGlobal._TypeDataBase.Receive Or (_Var_Type_DataBase = ClsGlobal._TypeDataBase.Receive And _TbSchema.Columns(cnt).ColumnName.ToLower <> "ID_TbHBedehiKosor_Transfer".ToLower)) Then
                             _Bl = Cn._ExecuteDatabase(IIf(_Var_Type_DataBase = ClsGlobal._TypeDataBase.None, ClsGlobal._Current_DataBase, _Var_Type_DataBase), _strPath)
-                        ElseIf Not _Bl And CTopic.Columns(cnt).ColumnName.ToLower = "ID_TbHBedehiKosor".ToLower Then
+                        ElseIf Not _Bl And _TbSchema.Columns(cnt).ColumnName.ToLower = "ID_TbHBedehiKosor".ToLower Then
                             _Bl = Cn._ExecuteDatabase(IIf(_Var_Type_DataBase = ClsGlobal._TypeDataBase.None, ClsGlobal._Current_DataBase, _Var_Type_DataBase), _strPath)
                         End If
                         ' The message appears once, for the failing column; _Bl is then False and
@@ -441,13 +441,13 @@ Partial Public Class FrmUpdateDataBase
                 Cn._StrSql = "Delete from Tb32 Where Col309=-1"
                 _Bl = Cn._ExecuteDatabase(IIf(_Var_Type_DataBase = ClsGlobal._TypeDataBase.None, ClsGlobal._Current_DataBase, _Var_Type_DataBase), _strPath)
                 Dim cnt As Integer = 0
-                While CTopic.Columns.Count > cnt And _Bl = True
-                    Cn._StrSql = "Select " & ClsTbHBedehiKosorData._ColumnName(CTopic.Columns(cnt).ColumnName) & " From Tb32"
+                While _TbSchema.Columns.Count > cnt And _Bl = True
+                    Cn._StrSql = "Select " & ClsTbHBedehiKosorData._ColumnName(_TbSchema.Columns(cnt).ColumnName) & " From Tb32"
 
                     _Bl = Cn._ExecuteDatabase(IIf(_Var_Type_DataBase = ClsGlobal._TypeDataBase.None, ClsGlobal._Current_DataBase, _Var_Type_DataBase), _strPath)
-                    Cn._StrSql = " Alter Table Tb32" & IIf(_Bl, " alter Column ", IIf(_Var_Type_DataBase = ClsGlobal._TypeDataBase.Network Or _Var_Type_DataBase = ClsGlobal._TypeDataBase.Local_SqlExperss, " Add ", " Add Column ")) & ClsTbHBedehiKosorData._ColumnName(CTopic.Columns(cnt).ColumnName)
+                    Cn._StrSql = " Alter Table Tb32" & IIf(_Bl, " alter Column ", IIf(_Var_Type_DataBase = ClsGlobal._TypeDataBase.Network Or _Var_Type_DataBase = ClsGlobal._TypeDataBase.Local_SqlExperss, " Add ", " Add Column ")) & ClsTbHBedehiKosorData._ColumnName(_TbSchema.Columns(cnt).ColumnName)
 
-                    Select Case CTopic.Columns(cnt).ColumnName
+                    Select Case _TbSchema.Columns(cnt).ColumnName
                         Case "ID_TbHBedehiKosor"
 
                             Select Case _Var_Type_DataBase
@@ -526,9 +526,9 @@ Partial Public Class FrmUpdateDataBase
                     ' missing, never altered. On a Receive database, or on Send once it exists,
                     ' ID_TbHBedehiKosor_Transfer is left alone; on Receive, when the probe finds it
                     ' missing, _Bl stays False, the message shows and the loop ends.
-                    If CTopic.Columns(cnt).ColumnName.ToLower <> "ID_TbHBedehiKosor".ToLower And (Not (_Var_Type_DataBase = ClsGlobal._TypeDataBase.Receive Or (_Var_Type_DataBase = ClsGlobal._TypeDataBase.Send And _Bl)) Or CTopic.Columns(cnt).ColumnName.ToLower <> "ID_TbHBedehiKosor_Transfer".ToLower) Then
+                    If _TbSchema.Columns(cnt).ColumnName.ToLower <> "ID_TbHBedehiKosor".ToLower And (Not (_Var_Type_DataBase = ClsGlobal._TypeDataBase.Receive Or (_Var_Type_DataBase = ClsGlobal._TypeDataBase.Send And _Bl)) Or _TbSchema.Columns(cnt).ColumnName.ToLower <> "ID_TbHBedehiKosor_Transfer".ToLower) Then
                         _Bl = Cn._ExecuteDatabase(IIf(_Var_Type_DataBase = ClsGlobal._TypeDataBase.None, ClsGlobal._Current_DataBase, _Var_Type_DataBase), _strPath)
-                    ElseIf Not _Bl And CTopic.Columns(cnt).ColumnName.ToLower = "ID_TbHBedehiKosor".ToLower Then
+                    ElseIf Not _Bl And _TbSchema.Columns(cnt).ColumnName.ToLower = "ID_TbHBedehiKosor".ToLower Then
                         _Bl = Cn._ExecuteDatabase(IIf(_Var_Type_DataBase = ClsGlobal._TypeDataBase.None, ClsGlobal._Current_DataBase, _Var_Type_DataBase), _strPath)
                     End If
                     If Not _Bl Then MsgBox("خطا در به روزرسانی سربرگ بدهی کسور")
