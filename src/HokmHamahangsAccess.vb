@@ -764,7 +764,7 @@ Public Class HokmHamahangsAccess
             ' DirectCast requires _ReadData to return a HokmHamahangsData. Any other type throws
             ' InvalidCastException, which the Catch below turns into the message box and an empty
             ' result.
-            Return DirectCast(_obj._ReadData(New HokmHamahangsData, ClsGlobal._TypeDataBase.None, "", False), HokmHamahangsData)
+            Return _obj._ReadData(New HokmHamahangsData, ClsGlobal._TypeDataBase.None, "", False)
         Catch ex As Exception
             ' The message box is raised here in the data layer, so every caller gets a modal
             ' dialog on failure, including callers that only want data. The exception is not
