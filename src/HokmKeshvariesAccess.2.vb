@@ -1402,7 +1402,7 @@ Partial Public Class HokmKeshvariesAccess
                 ' which returns the instance it passed in. CType throws InvalidCastException when
                 ' that value is another type, which the Catch below reports, and lets Nothing
                 ' through as Nothing.
-                Return CType(cls._ReadData(New HokmKeshvariesView, ClsGlobal._TypeDataBase.Network_Read, "", False), HokmKeshvariesView)
+                Return cls._ReadData(New HokmKeshvariesView, ClsGlobal._TypeDataBase.Network_Read, "", False)
             End With
             Catch ex As Exception
                 ' Failures are reported to the user here and turned into Nothing, so callers must
