@@ -98,7 +98,7 @@ Public Class HokmRowHamahangsAccess
                 strSql &= " WHERE " & strWhere
             End If
             impl._StrSql = strSql
-            Return CType(impl._ReadData(New HokmRowHamahangsData, ClsGlobal._TypeDataBase.None, "", False), HokmRowHamahangsData)
+            Return impl._ReadData(New HokmRowHamahangsData, ClsGlobal._TypeDataBase.None, "", False)
         Catch exp As Exception
             MsgBox(exp.Message, MsgBoxStyle.Information, "خطا در خواندن اطلاعات")
             Return New HokmRowHamahangsData
@@ -230,7 +230,7 @@ Public Class HokmRowHamahangsAccess
 
         ' Unlike Search_HokmRowHamahangsData there is no Try here, so a failing query throws to
         ' the caller.
-        Return CType(Q._ReadData(New HokmRowHamahangsView, ClsGlobal._TypeDataBase.Network_Read, "", False), HokmRowHamahangsView)
+        Return Q._ReadData(New HokmRowHamahangsView, ClsGlobal._TypeDataBase.Network_Read, "", False)
 
 
     End Function
