@@ -188,7 +188,7 @@ Public Class TakafolsAccess
             If flag Then cmd._StrSql &= " where " & Factor
             ' The value returned by _ReadData is converted to TakafolsData with CType. If that
             ' conversion fails, the exception is caught below like any read error.
-            Return (CType(cmd._ReadData(New TakafolsData, ClsGlobal._TypeDataBase.Network_Read, "", False), TakafolsData))
+            Return cmd._ReadData(New TakafolsData, ClsGlobal._TypeDataBase.Network_Read, "", False)
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Information, "خطا در خواندن اطلاعات")
             Return Nothing
