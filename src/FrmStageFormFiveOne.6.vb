@@ -18,7 +18,7 @@ Partial Public Class FrmStageFormFiveOne
                     ._DtStart_TbHeaderFormFiveOne = TxtDtStart.Text
                     ._DtRegister_TbHeaderFormFiveOne = ClsGlobal._CurrentDate
                     ._ID_TbRegion = ClsGlobal._CurrentMantaghe
-                    ._Status_TbHeaderFormFiveOne = 5
+                    ._Status_TbHeaderFormFiveOne = ClsGlobal._StateHokm._Pish
                     ._Type_TbHeaderFormFiveOne = _Type_FormFiveOne
                     ._ID_TbHeaderFormFiveOne = _NSerial_TbHeaderFormFiveOne
                     ._ID_TbUser_TbHeaderFormFiveOne = ClsGlobal._CurrentUser

@@ -24,7 +24,7 @@ Partial Public Class FrmStageFormFiveOne
                         InfoHeaderFormFiveOne._DtStart_TbHeaderFormFiveOne = TxtDtStart.Text
                         InfoHeaderFormFiveOne._DtRegister_TbHeaderFormFiveOne = ClsGlobal._CurrentDate
                         InfoHeaderFormFiveOne._ID_TbRegion = ClsGlobal._CurrentMantaghe
-                        InfoHeaderFormFiveOne._Status_TbHeaderFormFiveOne = 5
+                        InfoHeaderFormFiveOne._Status_TbHeaderFormFiveOne = ClsGlobal._StateHokm._Pish
                         InfoHeaderFormFiveOne._Type_TbHeaderFormFiveOne = _Type_FormFiveOne
                         InfoHeaderFormFiveOne._ID_TbHeaderFormFiveOne = _NSerial_TbHeaderFormFiveOne
                         InfoHeaderFormFiveOne._ID_TbUser_TbHeaderFormFiveOne = ClsGlobal._CurrentUser
@@ -184,7 +184,7 @@ Partial Public Class FrmStageFormFiveOne
                             InfoHeaderFormFiveOne._DtStart_TbHeaderFormFiveOne = TxtDtStart.Text
                             InfoHeaderFormFiveOne._DtRegister_TbHeaderFormFiveOne = ClsGlobal._CurrentDate
                             InfoHeaderFormFiveOne._ID_TbRegion = ClsGlobal._CurrentMantaghe
-                            InfoHeaderFormFiveOne._Status_TbHeaderFormFiveOne = 5
+                            InfoHeaderFormFiveOne._Status_TbHeaderFormFiveOne = ClsGlobal._StateHokm._Pish
                             InfoHeaderFormFiveOne._Type_TbHeaderFormFiveOne = _Type_FormFiveOne
                             InfoHeaderFormFiveOne._ID_TbHeaderFormFiveOne = _NSerial_TbHeaderFormFiveOne
                             InfoHeaderFormFiveOne._ID_TbUser_TbHeaderFormFiveOne = ClsGlobal._CurrentUser
