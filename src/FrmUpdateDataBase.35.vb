@@ -10,28 +10,28 @@ Partial Public Class FrmUpdateDataBase
         ' Only its Columns list is used: each logical column name is mapped to its physical name
         ' through _ColumnName.
         Dim _TbSchema As New ClsTbItemHokmPadashPaianKhedmatVaZakhireMorkhasiData
-        Dim _DS As Boolean
+        Dim _Result As Boolean
         Dim _DataBase As New ClsDataBase
         If _Var_Type_DataBase = _TypeDataBase.None Then _Var_Type_DataBase = _Current_DataBase
         ' If Col2161 can be selected, the table is dropped so that it is rebuilt from scratch
         ' below.
         _DataBase._StrSql = "Select Col2161 From Tb118"
-        _DS = _DataBase._ExecuteDatabase(IIf(_Var_Type_DataBase = _TypeDataBase.None, _Current_DataBase, _Var_Type_DataBase), _strPath, False)
-        If _DS = True Then
+        _Result = _DataBase._ExecuteDatabase(IIf(_Var_Type_DataBase = _TypeDataBase.None, _Current_DataBase, _Var_Type_DataBase), _strPath, False)
+        If _Result = True Then
             _DataBase._StrSql = "Drop Table Tb118"
-            _DS = _DataBase._ExecuteDatabase(IIf(_Var_Type_DataBase = _TypeDataBase.None, _Current_DataBase, _Var_Type_DataBase), _strPath, False)
+            _Result = _DataBase._ExecuteDatabase(IIf(_Var_Type_DataBase = _TypeDataBase.None, _Current_DataBase, _Var_Type_DataBase), _strPath, False)
         End If
 
         ' The outcome of this probe chooses between creating the table and updating its columns.
         _DataBase._StrSql = "Select * From Tb118"
-        _DS = _DataBase._ExecuteDatabase(IIf(_Var_Type_DataBase = _TypeDataBase.None, _Current_DataBase, _Var_Type_DataBase), _strPath, False)
+        _Result = _DataBase._ExecuteDatabase(IIf(_Var_Type_DataBase = _TypeDataBase.None, _Current_DataBase, _Var_Type_DataBase), _strPath, False)
 
 
         ' In these deployment kinds every data column is stored as varbinary(max); the other kinds
         ' use numeric, nvarchar and bit columns.
         If _Var_Type_DataBase = _TypeDataBase.Network Or _Var_Type_DataBase = _TypeDataBase.Local_SqlExperss Then
 
-            If _DS = False Then
+            If _Result = False Then
                 _DataBase._StrSql = "Create Table Tb118("
                 Select Case _Var_Type_DataBase
                     Case _TypeDataBase.Network, _TypeDataBase.Local_SqlExperss
@@ -56,7 +56,7 @@ Partial Public Class FrmUpdateDataBase
                 _DataBase._StrSql &= "Col2367 varbinary(max) Null ,"
                 _DataBase._StrSql &= "Col2368 varbinary(max) Null ,"
                 _DataBase._StrSql &= "Col2422 varbinary(max) Null )"
-                _DS = _DataBase._ExecuteDatabase(IIf(_Var_Type_DataBase = _TypeDataBase.None, _Current_DataBase, _Var_Type_DataBase), _strPath, False)
+                _Result = _DataBase._ExecuteDatabase(IIf(_Var_Type_DataBase = _TypeDataBase.None, _Current_DataBase, _Var_Type_DataBase), _strPath, False)
 
             Else
 
@@ -103,15 +103,15 @@ Partial Public Class FrmUpdateDataBase
 
                 Dim i As Integer = 0
                 ' The loop stops at the first failed statement, because the condition also
-                ' requires _DS.
-                While i < _TbSchema.Columns.Count And _DS = True
+                ' requires _Result.
+                While i < _TbSchema.Columns.Count And _Result = True
                     ' The outcome of this select decides whether the column is altered in place or
                     ' added.
                     _DataBase._StrSql = "Select " & ClsTbItemHokmPadashPaianKhedmatVaZakhireMorkhasiData._ColumnName(_TbSchema.Columns(i).ColumnName) & " From Tb118"
-                    _DS = _DataBase._ExecuteDatabase(IIf(_Var_Type_DataBase = _TypeDataBase.None, _Current_DataBase, _Var_Type_DataBase), _strPath, False)
+                    _Result = _DataBase._ExecuteDatabase(IIf(_Var_Type_DataBase = _TypeDataBase.None, _Current_DataBase, _Var_Type_DataBase), _strPath, False)
 
                     ' Network and Local_SqlExperss use "Add", every other kind uses "Add Column".
-                    _DataBase._StrSql = " Alter Table Tb118" + IIf(_DS = True, " alter Column ", IIf(_Var_Type_DataBase = _TypeDataBase.Network Or _Var_Type_DataBase = _TypeDataBase.Local_SqlExperss, " Add ", " Add Column ")) + ClsTbItemHokmPadashPaianKhedmatVaZakhireMorkhasiData._ColumnName(_TbSchema.Columns(i).ColumnName)
+                    _DataBase._StrSql = " Alter Table Tb118" + IIf(_Result = True, " alter Column ", IIf(_Var_Type_DataBase = _TypeDataBase.Network Or _Var_Type_DataBase = _TypeDataBase.Local_SqlExperss, " Add ", " Add Column ")) + ClsTbItemHokmPadashPaianKhedmatVaZakhireMorkhasiData._ColumnName(_TbSchema.Columns(i).ColumnName)
                     Select Case _TbSchema.Columns(i).ColumnName
                         Case "ID_TbItemHokmPadashPaianKhedmatVaZakhireMorkhasi"
                             Select Case _Var_Type_DataBase
@@ -129,13 +129,13 @@ Partial Public Class FrmUpdateDataBase
                     ' The key column is never altered in place. For Receive the _Transfer column
                     ' is skipped entirely.
                     If _TbSchema.Columns(i).ColumnName.ToLower <> "ID_TbItemHokmPadashPaianKhedmatVaZakhireMorkhasi".ToLower And (_Var_Type_DataBase <> _TypeDataBase.Receive Or (_Var_Type_DataBase = _TypeDataBase.Receive And _TbSchema.Columns(i).ColumnName.ToLower <> "ID_TbItemHokmPadashPaianKhedmatVaZakhireMorkhasi_Transfer".ToLower)) Then
-                        _DS = _DataBase._ExecuteDatabase(IIf(_Var_Type_DataBase = _TypeDataBase.None, _Current_DataBase, _Var_Type_DataBase), _strPath, False)
-                    ElseIf _DS = False And _TbSchema.Columns(i).ColumnName.ToLower = "ID_TbItemHokmPadashPaianKhedmatVaZakhireMorkhasi".ToLower Then
-                        _DS = _DataBase._ExecuteDatabase(IIf(_Var_Type_DataBase = _TypeDataBase.None, _Current_DataBase, _Var_Type_DataBase), _strPath, False)
+                        _Result = _DataBase._ExecuteDatabase(IIf(_Var_Type_DataBase = _TypeDataBase.None, _Current_DataBase, _Var_Type_DataBase), _strPath, False)
+                    ElseIf _Result = False And _TbSchema.Columns(i).ColumnName.ToLower = "ID_TbItemHokmPadashPaianKhedmatVaZakhireMorkhasi".ToLower Then
+                        _Result = _DataBase._ExecuteDatabase(IIf(_Var_Type_DataBase = _TypeDataBase.None, _Current_DataBase, _Var_Type_DataBase), _strPath, False)
 
                     End If
                     ' After a failure the loop ends; the check at the end shows the message.
-                    If _DS = False Then
+                    If _Result = False Then
                         Exit While
                     End If
                     i += 1
@@ -146,7 +146,7 @@ Partial Public Class FrmUpdateDataBase
 
             ' Builds the typed layout. The Select Case below gives Send a different key: Col2362
             ' becomes the identity column and Col2361 a plain bigint.
-            If _DS = False Then
+            If _Result = False Then
                 _DataBase._StrSql = "Create Table Tb118("
                 Select Case _Var_Type_DataBase
                     Case _TypeDataBase.Network, _TypeDataBase.Local_SqlExperss
@@ -171,19 +171,19 @@ Partial Public Class FrmUpdateDataBase
                 _DataBase._StrSql &= "Col2368 bit null,"
                 _DataBase._StrSql &= "Col2360 Numeric(18,0) null,"
                 _DataBase._StrSql &= "Col2422 Numeric(18,0) null)"
-                _DS = _DataBase._ExecuteDatabase(IIf(_Var_Type_DataBase = _TypeDataBase.None, _Current_DataBase, _Var_Type_DataBase), _strPath, False)
+                _Result = _DataBase._ExecuteDatabase(IIf(_Var_Type_DataBase = _TypeDataBase.None, _Current_DataBase, _Var_Type_DataBase), _strPath, False)
 
             Else
                 Dim i As Integer = 0
                 ' Same probe, alter-or-add and skip rules as the varbinary loop above, but each
                 ' column gets its typed definition.
-                While i < _TbSchema.Columns.Count And _DS = True
+                While i < _TbSchema.Columns.Count And _Result = True
                     _DataBase._StrSql = "Select " & ClsTbItemHokmPadashPaianKhedmatVaZakhireMorkhasiData._ColumnName(_TbSchema.Columns(i).ColumnName) & " From Tb118"
-                    _DS = _DataBase._ExecuteDatabase(IIf(_Var_Type_DataBase = _TypeDataBase.None, _Current_DataBase, _Var_Type_DataBase), _strPath, False)
+                    _Result = _DataBase._ExecuteDatabase(IIf(_Var_Type_DataBase = _TypeDataBase.None, _Current_DataBase, _Var_Type_DataBase), _strPath, False)
 
                     ' The outcome of the select above picks "alter Column" when the column exists,
                     ' otherwise "Add" or "Add Column".
-                    _DataBase._StrSql = " Alter Table Tb118" + IIf(_DS = True, " alter Column ", IIf(_Var_Type_DataBase = _TypeDataBase.Network Or _Var_Type_DataBase = _TypeDataBase.Local_SqlExperss, " Add ", " Add Column ")) + ClsTbItemHokmPadashPaianKhedmatVaZakhireMorkhasiData._ColumnName(_TbSchema.Columns(i).ColumnName)
+                    _DataBase._StrSql = " Alter Table Tb118" + IIf(_Result = True, " alter Column ", IIf(_Var_Type_DataBase = _TypeDataBase.Network Or _Var_Type_DataBase = _TypeDataBase.Local_SqlExperss, " Add ", " Add Column ")) + ClsTbItemHokmPadashPaianKhedmatVaZakhireMorkhasiData._ColumnName(_TbSchema.Columns(i).ColumnName)
 
                     Select Case _TbSchema.Columns(i).ColumnName
                         Case "CodePardakht_TbItemHokmPadashPaianKhedmatVaZakhireMorkhasi", "Id_TbUser_TbItemHokmPadashPaianKhedmatVaZakhireMorkhasi"
@@ -224,12 +224,12 @@ Partial Public Class FrmUpdateDataBase
                     ' The key column is never altered in place. For Receive the _Transfer column
                     ' is left untouched.
                     If _TbSchema.Columns(i).ColumnName.ToLower <> "ID_TbItemHokmPadashPaianKhedmatVaZakhireMorkhasi".ToLower And (_Var_Type_DataBase <> _TypeDataBase.Receive Or (_Var_Type_DataBase = _TypeDataBase.Receive And _TbSchema.Columns(i).ColumnName.ToLower <> "ID_TbItemHokmPadashPaianKhedmatVaZakhireMorkhasi_Transfer".ToLower)) Then
-                        _DS = _DataBase._ExecuteDatabase(IIf(_Var_Type_DataBase = _TypeDataBase.None, _Current_DataBase, _Var_Type_DataBase), _strPath, False)
-                    ElseIf _DS = False And _TbSchema.Columns(i).ColumnName.ToLower = "ID_TbItemHokmPadashPaianKhedmatVaZakhireMorkhasi".ToLower Then
-                        _DS = _DataBase._ExecuteDatabase(IIf(_Var_Type_DataBase = _TypeDataBase.None, _Current_DataBase, _Var_Type_DataBase), _strPath, False)
+                        _Result = _DataBase._ExecuteDatabase(IIf(_Var_Type_DataBase = _TypeDataBase.None, _Current_DataBase, _Var_Type_DataBase), _strPath, False)
+                    ElseIf _Result = False And _TbSchema.Columns(i).ColumnName.ToLower = "ID_TbItemHokmPadashPaianKhedmatVaZakhireMorkhasi".ToLower Then
+                        _Result = _DataBase._ExecuteDatabase(IIf(_Var_Type_DataBase = _TypeDataBase.None, _Current_DataBase, _Var_Type_DataBase), _strPath, False)
 
                     End If
-                    If _DS = False Then
+                    If _Result = False Then
                         Exit While
                     End If
                     i += 1
@@ -239,10 +239,10 @@ Partial Public Class FrmUpdateDataBase
 
         ' Reports a failure of the last statement run on every path except the early return after
         ' the temporary table.
-        If _DS = False Then
+        If _Result = False Then
             MsgBox("خطا در به روزرسانی مبالغ احکام دریافتی")
         End If
-        Return _DS
+        Return _Result
 
     End Function
 
