@@ -33,13 +33,13 @@ Public Class ClsTbReshteShoghliData
     Public Shared Function GetMaxLength(ByVal _ColumnName As String) As Integer
         Select Case _ColumnName
             Case _ID_TbReshteShoghli
-                Return CInt(18)
+                Return 18
             Case _Name_TbReshteShoghli
-                Return CInt(4000)
+                Return 4000
             Case _Code_TbReshteShoghli
-                Return CInt(18)
+                Return 18
             Case _Index_TbReshteShoghli
-                Return CInt(4000)
+                Return 4000
         End Select
     End Function
 
