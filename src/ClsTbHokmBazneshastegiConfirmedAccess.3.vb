@@ -63,7 +63,7 @@ Partial Public Class ClsTbHokmBazneshastegiConfirmedAccess
                 _strCol += "Col676"
                 _strColParam += "@Col676"
                 _DataBase._lstParameterName.Add("@Col676")
-                _DataBase._lstParameterValue.Add(CType(._DtEnd, String))
+                _DataBase._lstParameterValue.Add(._DtEnd)
             End If
 
             If ._DtStart <> String.Empty Then
@@ -75,7 +75,7 @@ Partial Public Class ClsTbHokmBazneshastegiConfirmedAccess
                 _strCol += "Col675"
                 _strColParam += "@Col675"
                 _DataBase._lstParameterName.Add("@Col675")
-                _DataBase._lstParameterValue.Add(CType(._DtStart, String))
+                _DataBase._lstParameterValue.Add(._DtStart)
             End If
 
 
@@ -149,7 +149,7 @@ Partial Public Class ClsTbHokmBazneshastegiConfirmedAccess
                 _strCol += "Col680"
                 _strColParam += "@Col680"
                 _DataBase._lstParameterName.Add("@Col680")
-                _DataBase._lstParameterValue.Add(CType(._Post, String))
+                _DataBase._lstParameterValue.Add(._Post)
             End If
 
             If ._NoSodor <> String.Empty Then
@@ -161,7 +161,7 @@ Partial Public Class ClsTbHokmBazneshastegiConfirmedAccess
                 _strCol += "Col1072"
                 _strColParam += "@Col1072"
                 _DataBase._lstParameterName.Add("@Col1072")
-                _DataBase._lstParameterValue.Add(CType(._NoSodor, String))
+                _DataBase._lstParameterValue.Add(._NoSodor)
             End If
 
             If ._DtSodor <> String.Empty Then
@@ -173,7 +173,7 @@ Partial Public Class ClsTbHokmBazneshastegiConfirmedAccess
                 _strCol += "Col1071"
                 _strColParam += "@Col1071"
                 _DataBase._lstParameterName.Add("@Col1071")
-                _DataBase._lstParameterValue.Add(CType(._DtSodor, String))
+                _DataBase._lstParameterValue.Add(._DtSodor)
             End If
 
             If ._Madrak <> String.Empty Then
@@ -185,7 +185,7 @@ Partial Public Class ClsTbHokmBazneshastegiConfirmedAccess
                 _strCol += "Col1075"
                 _strColParam += "@Col1075"
                 _DataBase._lstParameterName.Add("@Col1075")
-                _DataBase._lstParameterValue.Add(CType(._Madrak, String))
+                _DataBase._lstParameterValue.Add(._Madrak)
             End If
 
             If ._ReshteMadrak <> String.Empty Then
@@ -197,7 +197,7 @@ Partial Public Class ClsTbHokmBazneshastegiConfirmedAccess
                 _strCol += "Col1076"
                 _strColParam += "@Col1076"
                 _DataBase._lstParameterName.Add("@Col1076")
-                _DataBase._lstParameterValue.Add(CType(._ReshteMadrak, String))
+                _DataBase._lstParameterValue.Add(._ReshteMadrak)
             End If
 
             If ._RotbehShoghli <> Nothing Then
