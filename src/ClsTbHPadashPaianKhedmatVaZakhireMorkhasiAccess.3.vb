@@ -123,7 +123,7 @@ Partial Public Class ClsTbHPadashPaianKhedmatVaZakhireMorkhasiAccess
                     StrCol += "Col2342"
                     StrVal += ClsGlobal._GetString_EncryptByPassPhrase("DtEjra_TbHPadashPaianKhedmatVaZakhireMorkhasi", "DtEjra_TbHPadashPaianKhedmatVaZakhireMorkhasi", ClsGlobal._TypeItem._Insert_Value)
                     _DataBase._lstParameterName.Add("@DtEjra_TbHPadashPaianKhedmatVaZakhireMorkhasi")
-                    _DataBase._lstParameterValue.Add(CStr(._DtEjra_TbHPadashPaianKhedmatVaZakhireMorkhasi))
+                    _DataBase._lstParameterValue.Add(._DtEjra_TbHPadashPaianKhedmatVaZakhireMorkhasi)
                 End If
 
                 If ._SumMonthOk_By_OptionsSoftware_TbHPadashPaianKhedmatVaZakhireMorkhasi <> 0 Or ._Update_SumMonthOk_By_OptionsSoftware_TbHPadashPaianKhedmatVaZakhireMorkhasi = ClsGlobal._Updated._Yes Then
@@ -692,7 +692,7 @@ Partial Public Class ClsTbHPadashPaianKhedmatVaZakhireMorkhasiAccess
                     StrCol += "Col2342"
                     StrVal += "@DtEjra_TbHPadashPaianKhedmatVaZakhireMorkhasi"
                     _DataBase._lstParameterName.Add("@DtEjra_TbHPadashPaianKhedmatVaZakhireMorkhasi")
-                    _DataBase._lstParameterValue.Add(CStr(._DtEjra_TbHPadashPaianKhedmatVaZakhireMorkhasi))
+                    _DataBase._lstParameterValue.Add(._DtEjra_TbHPadashPaianKhedmatVaZakhireMorkhasi)
                 End If
 
                 If ._SumMonthOk_By_OptionsSoftware_TbHPadashPaianKhedmatVaZakhireMorkhasi <> 0 Or ._Update_SumMonthOk_By_OptionsSoftware_TbHPadashPaianKhedmatVaZakhireMorkhasi = ClsGlobal._Updated._Yes Then
