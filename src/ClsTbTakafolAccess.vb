@@ -403,7 +403,7 @@ Public Class ClsTbTakafolAccess
 
         Try
             ' _infoo and _info are the same object, and conditions below read from both.
-            Dim _infoo As ClsTbPrsTakafolView.InfoTable = DirectCast(_info, ClsTbPrsTakafolView.InfoTable)
+            Dim _infoo As ClsTbPrsTakafolView.InfoTable = _info
             Dim Data As New ClsDataBase
             Dim n As String
             n = String.Empty
