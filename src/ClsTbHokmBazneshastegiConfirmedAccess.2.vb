@@ -78,7 +78,7 @@ Partial Public Class ClsTbHokmBazneshastegiConfirmedAccess
                                 ' at most six digits (yymmdd) are compared with the last six
                                 ' characters, and longer rows with the full value. For "13970515",
                                 ' short rows must exceed 970515 and long rows must exceed 13970515.
-                                _Db._StrSql += " > " + IIf(._DtStart.Length > 6, ._DtStart.Substring(._DtStart.Length - 6), ._DtStart.ToString())
+                                _Db._StrSql += " > " + IIf(._DtStart.Length > 6, ._DtStart.Substring(._DtStart.Length - 6), ._DtStart)
                                 _Db._StrSql &= " and "
                                 _Db._StrSql &= "len(convert(numeric(18,0),Tb83.Col1197))<7)"
                                 _Db._StrSql &= " or ( "
@@ -95,7 +95,7 @@ Partial Public Class ClsTbHokmBazneshastegiConfirmedAccess
                             If CDbl(._DtEnd) <> 0 Then
                                 _Db._StrSql &= " and  (("
                                 _Db._StrSql &= "Tb83.Col1197"
-                                _Db._StrSql += " <= " + IIf(._DtEnd.Length > 6, ._DtEnd.Substring(._DtEnd.Length - 6), ._DtEnd.ToString())
+                                _Db._StrSql += " <= " + IIf(._DtEnd.Length > 6, ._DtEnd.Substring(._DtEnd.Length - 6), ._DtEnd)
                                 _Db._StrSql &= " and "
                                 _Db._StrSql &= "len(convert(numeric(18,0),Tb83.Col1197))<7)"
                                 _Db._StrSql &= " or ( "
@@ -208,7 +208,7 @@ Partial Public Class ClsTbHokmBazneshastegiConfirmedAccess
                             If CDbl(._DtStart) <> 0 Then
                                 _Db._StrSql &= " and  (("
                                 _Db._StrSql &= "Tb62.Col675"
-                                _Db._StrSql += " > " + IIf(._DtStart.Length > 6, ._DtStart.Substring(._DtStart.Length - 6), ._DtStart.ToString())
+                                _Db._StrSql += " > " + IIf(._DtStart.Length > 6, ._DtStart.Substring(._DtStart.Length - 6), ._DtStart)
                                 _Db._StrSql &= " and "
                                 _Db._StrSql &= "len(convert(numeric(18,0),Tb62.Col675))<7)"
                                 _Db._StrSql &= " or ( "
@@ -222,7 +222,7 @@ Partial Public Class ClsTbHokmBazneshastegiConfirmedAccess
                             If CDbl(._DtEnd) <> 0 Then
                                 _Db._StrSql &= " and  (("
                                 _Db._StrSql &= "Tb62.Col675"
-                                _Db._StrSql += " <= " + IIf(._DtEnd.Length > 6, ._DtEnd.Substring(._DtEnd.Length - 6), ._DtEnd.ToString())
+                                _Db._StrSql += " <= " + IIf(._DtEnd.Length > 6, ._DtEnd.Substring(._DtEnd.Length - 6), ._DtEnd)
                                 _Db._StrSql &= " and "
                                 _Db._StrSql &= "len(convert(numeric(18,0),Tb62.Col675))<7)"
                                 _Db._StrSql &= " or ( "
@@ -330,7 +330,7 @@ Partial Public Class ClsTbHokmBazneshastegiConfirmedAccess
                         If CDbl(._DtStart) <> 0 Then
                             _Db._StrSql &= " and  (("
                             _Db._StrSql &= "Tb83.Col1197"
-                            _Db._StrSql += " > " + IIf(._DtStart.Length > 6, ._DtStart.Substring(._DtStart.Length - 6), ._DtStart.ToString())
+                            _Db._StrSql += " > " + IIf(._DtStart.Length > 6, ._DtStart.Substring(._DtStart.Length - 6), ._DtStart)
                             _Db._StrSql &= " and "
                             _Db._StrSql &= "len(convert(numeric(18,0),Tb83.Col1197))<7)"
                             _Db._StrSql &= " or ( "
@@ -344,7 +344,7 @@ Partial Public Class ClsTbHokmBazneshastegiConfirmedAccess
                         If CDbl(._DtEnd) <> 0 Then
                             _Db._StrSql &= " and  (("
                             _Db._StrSql &= "Tb83.Col1197"
-                            _Db._StrSql += " <= " + IIf(._DtEnd.Length > 6, ._DtEnd.Substring(._DtEnd.Length - 6), ._DtEnd.ToString())
+                            _Db._StrSql += " <= " + IIf(._DtEnd.Length > 6, ._DtEnd.Substring(._DtEnd.Length - 6), ._DtEnd)
                             _Db._StrSql &= " and "
                             _Db._StrSql &= "len(convert(numeric(18,0),Tb83.Col1197))<7)"
                             _Db._StrSql &= " or ( "
@@ -489,7 +489,7 @@ Partial Public Class ClsTbHokmBazneshastegiConfirmedAccess
                         If CDbl(._DtStart) <> 0 Then
                             _Db._StrSql &= " and  (("
                             _Db._StrSql &= "Tb83.Col1197"
-                            _Db._StrSql += " > " + IIf(._DtStart.Length > 6, ._DtStart.Substring(._DtStart.Length - 6), ._DtStart.ToString())
+                            _Db._StrSql += " > " + IIf(._DtStart.Length > 6, ._DtStart.Substring(._DtStart.Length - 6), ._DtStart)
                             _Db._StrSql &= " and "
                             _Db._StrSql &= "len(convert(numeric(18,0),Tb83.Col1197))<7)"
                             _Db._StrSql &= " or ( "
@@ -501,7 +501,7 @@ Partial Public Class ClsTbHokmBazneshastegiConfirmedAccess
                         If CDbl(._DtEnd) <> 0 Then
                             _Db._StrSql &= " and  (("
                             _Db._StrSql &= "Tb83.Col1197"
-                            _Db._StrSql += " <= " + IIf(._DtEnd.Length > 6, ._DtEnd.Substring(._DtEnd.Length - 6), ._DtEnd.ToString())
+                            _Db._StrSql += " <= " + IIf(._DtEnd.Length > 6, ._DtEnd.Substring(._DtEnd.Length - 6), ._DtEnd)
                             _Db._StrSql &= " and "
                             _Db._StrSql &= "len(convert(numeric(18,0),Tb83.Col1197))<7)"
                             _Db._StrSql &= " or ( "
@@ -538,7 +538,7 @@ Partial Public Class ClsTbHokmBazneshastegiConfirmedAccess
                         If CDbl(._DtStart) <> 0 Then
                             _Db._StrSql &= " and  (("
                             _Db._StrSql &= "Tb62.Col675"
-                            _Db._StrSql += " > " + IIf(._DtStart.Length > 6, ._DtStart.Substring(._DtStart.Length - 6), ._DtStart.ToString())
+                            _Db._StrSql += " > " + IIf(._DtStart.Length > 6, ._DtStart.Substring(._DtStart.Length - 6), ._DtStart)
                             _Db._StrSql &= " and "
                             _Db._StrSql &= "len(convert(numeric(18,0),Tb62.Col675))<7)"
                             _Db._StrSql &= " or ( "
@@ -552,7 +552,7 @@ Partial Public Class ClsTbHokmBazneshastegiConfirmedAccess
                         If CDbl(._DtEnd) <> 0 Then
                             _Db._StrSql &= " and  (("
                             _Db._StrSql &= "Tb62.Col675"
-                            _Db._StrSql += " <= " + IIf(._DtEnd.Length > 6, ._DtEnd.Substring(._DtEnd.Length - 6), ._DtEnd.ToString())
+                            _Db._StrSql += " <= " + IIf(._DtEnd.Length > 6, ._DtEnd.Substring(._DtEnd.Length - 6), ._DtEnd)
                             _Db._StrSql &= " and "
                             _Db._StrSql &= "len(convert(numeric(18,0),Tb62.Col675))<7)"
                             _Db._StrSql &= " or ( "
@@ -687,7 +687,7 @@ Partial Public Class ClsTbHokmBazneshastegiConfirmedAccess
                         If CDbl(._DtStart) <> 0 Then
                             _Db._StrSql &= " and  (("
                             _Db._StrSql &= "Tb62.Col675"
-                            _Db._StrSql += " > " + IIf(._DtStart.Length > 6, ._DtStart.Substring(._DtStart.Length - 6), ._DtStart.ToString())
+                            _Db._StrSql += " > " + IIf(._DtStart.Length > 6, ._DtStart.Substring(._DtStart.Length - 6), ._DtStart)
                             _Db._StrSql &= " and "
                             _Db._StrSql &= "len(convert(numeric(18,0),Tb62.Col675))<7)"
                             _Db._StrSql &= " or ( "
@@ -699,7 +699,7 @@ Partial Public Class ClsTbHokmBazneshastegiConfirmedAccess
                         If CDbl(._DtEnd) <> 0 Then
                             _Db._StrSql &= " and  (("
                             _Db._StrSql &= "Tb62.Col675"
-                            _Db._StrSql += " <= " + IIf(._DtEnd.Length > 6, ._DtEnd.Substring(._DtEnd.Length - 6), ._DtEnd.ToString())
+                            _Db._StrSql += " <= " + IIf(._DtEnd.Length > 6, ._DtEnd.Substring(._DtEnd.Length - 6), ._DtEnd)
                             _Db._StrSql &= " and "
                             _Db._StrSql &= "len(convert(numeric(18,0),Tb62.Col675))<7)"
                             _Db._StrSql &= " or ( "
