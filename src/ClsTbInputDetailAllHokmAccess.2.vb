@@ -257,7 +257,7 @@ Partial Public Class ClsTbInputDetailAllHokmAccess
         _str_Create += " AND EventCode<>" + CType(14, String)
         If (_Var_DtEjra) <> 0 Then
             _str_Create += " and (("
-            _str_Create += " Tb37.DtEjra>" + If(_Var_DtEjra.Length > 6, _Var_DtEjra.Substring(2, 6), _Var_DtEjra.ToString)
+            _str_Create += " Tb37.DtEjra>" + If(_Var_DtEjra.Length > 6, _Var_DtEjra.Substring(2, 6), _Var_DtEjra)
             _str_Create += " and "
             _str_Create += "len(convert(numeric(18,0),Tb37.DtEjra))<7)"
 
@@ -268,7 +268,7 @@ Partial Public Class ClsTbInputDetailAllHokmAccess
         End If
         If (_Var_DtEnd) <> 0 Then
             _str_Create += " and (("
-            _str_Create += " Tb37.DtEjra <= " + If(_Var_DtEnd.Length > 6, _Var_DtEnd.Substring(2, 6), _Var_DtEnd.ToString)
+            _str_Create += " Tb37.DtEjra <= " + If(_Var_DtEnd.Length > 6, _Var_DtEnd.Substring(2, 6), _Var_DtEnd)
             _str_Create += " and "
             _str_Create += "len(convert(numeric(18,0),Tb37.DtEjra))<7)"
 
