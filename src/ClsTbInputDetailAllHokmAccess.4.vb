@@ -338,7 +338,7 @@ Partial Public Class ClsTbInputDetailAllHokmAccess
             ' Six-digit DtEjra values are compared with the last six characters of the bound,
             ' longer ones with the whole bound. Example: bound "13990101" gives 990101 for short
             ' dates.
-            objClsDataBase._StrSql &= " > " & IIf(_Var_DtEjra.Length > 6, _Var_DtEjra.Substring(_Var_DtEjra.Length - 6), _Var_DtEjra.ToString)
+            objClsDataBase._StrSql &= " > " & IIf(_Var_DtEjra.Length > 6, _Var_DtEjra.Substring(_Var_DtEjra.Length - 6), _Var_DtEjra)
             objClsDataBase._StrSql &= " and "
             objClsDataBase._StrSql &= "len(convert(numeric(18,0),DtEjra))<7)"
             objClsDataBase._StrSql &= " or ( "
@@ -351,7 +351,7 @@ Partial Public Class ClsTbInputDetailAllHokmAccess
         If _Var_DtEnd <> 0 Then
             objClsDataBase._StrSql &= " and (("
             objClsDataBase._StrSql &= "DtEjra"
-            objClsDataBase._StrSql &= " <= " & IIf(_Var_DtEnd.Length > 6, _Var_DtEnd.Substring(_Var_DtEnd.Length - 6), _Var_DtEnd.ToString)
+            objClsDataBase._StrSql &= " <= " & IIf(_Var_DtEnd.Length > 6, _Var_DtEnd.Substring(_Var_DtEnd.Length - 6), _Var_DtEnd)
             objClsDataBase._StrSql &= " and "
             objClsDataBase._StrSql &= "len(convert(numeric(18,0),DtEjra))<7)"
             objClsDataBase._StrSql &= " or ( "
@@ -787,7 +787,7 @@ Partial Public Class ClsTbInputDetailAllHokmAccess
         objClsDataBase._StrSql &= ",tab.DtEjra"
         ' EndDate is the next decree's raw DtEjra, not the adjusted one. For the last decree it is
         ' _Var_DtEnd as given.
-        objClsDataBase._StrSql &= ",coalesce(Tb37.DtEjra,'" & _Var_DtEnd.ToString & "') as EndDate"
+        objClsDataBase._StrSql &= ",coalesce(Tb37.DtEjra,'" & _Var_DtEnd & "') as EndDate"
         ' Values shorter than eight characters, such as "0", are kept as they are. Day
         ' 31 in months 1–6 becomes day 30 for the day count, e.g. "13990631" → "13990630", while
         ' "13990731" stays.
@@ -795,13 +795,13 @@ Partial Public Class ClsTbInputDetailAllHokmAccess
         ' Per counts days on a 360-day year and 30-day months: (Y2−Y1)*360 + (M2−M1)*30 + (D2−D1).
         ' The first date is the next decree's adjusted date, or _Date_End when there is none.
         ' Example: 13990215 to 13990501 gives 0 + 90 − 14 = 76.
-        objClsDataBase._StrSql &= ",SUBSTRING(CONVERT(NVARCHAR(10),coalesce(Tb37.DtEjra_Calc,'" & _Date_End.ToString & "')) ,1,4) * 360 "
+        objClsDataBase._StrSql &= ",SUBSTRING(CONVERT(NVARCHAR(10),coalesce(Tb37.DtEjra_Calc,'" & _Date_End & "')) ,1,4) * 360 "
         ' The start side is the decree's own adjusted date, so a start of 13990131 counts from day
         ' 30: 13990131 to 13990301 gives 60 − 29 = 31 days.
         objClsDataBase._StrSql &= "-SUBSTRING(CONVERT(NVARCHAR(10),coalesce(tab.DtEjra_Calc,tab.DtEjra)) ,1,4) *360  "
-        objClsDataBase._StrSql &= "+SUBSTRING(CONVERT(NVARCHAR(10),coalesce(Tb37.DtEjra_Calc,'" & _Date_End.ToString & "')) ,5,2) * 30 "
+        objClsDataBase._StrSql &= "+SUBSTRING(CONVERT(NVARCHAR(10),coalesce(Tb37.DtEjra_Calc,'" & _Date_End & "')) ,5,2) * 30 "
         objClsDataBase._StrSql &= "-SUBSTRING(CONVERT(NVARCHAR(10),coalesce(tab.DtEjra_Calc,tab.DtEjra)),5,2) *30 "
-        objClsDataBase._StrSql &= "+SUBSTRING(CONVERT(NVARCHAR(10),coalesce(Tb37.DtEjra_Calc,'" & _Date_End.ToString & "')) ,7,2) "
+        objClsDataBase._StrSql &= "+SUBSTRING(CONVERT(NVARCHAR(10),coalesce(Tb37.DtEjra_Calc,'" & _Date_End & "')) ,7,2) "
         objClsDataBase._StrSql &= "-SUBSTRING(CONVERT(NVARCHAR(10),coalesce(tab.DtEjra_Calc,tab.DtEjra)),7,2)  as  Per"
 
         objClsDataBase._StrSql &= " From "
@@ -1640,7 +1640,7 @@ Partial Public Class ClsTbInputDetailAllHokmAccess
             objClsDataBase._StrSql &= " and  ("
             objClsDataBase._StrSql &= "("
             objClsDataBase._StrSql &= "convert(numeric(18,0),Temp_" & _Nserial & "_" & ClsGlobal._MyComputerName.Replace("-", "_") & "_Tb37.DtEjra"
-            objClsDataBase._StrSql &= ") > " & IIf(_Var_DtEjra.Length > 6, _Var_DtEjra.Substring(_Var_DtEjra.Length - 6), _Var_DtEjra.ToString)
+            objClsDataBase._StrSql &= ") > " & IIf(_Var_DtEjra.Length > 6, _Var_DtEjra.Substring(_Var_DtEjra.Length - 6), _Var_DtEjra)
             objClsDataBase._StrSql &= " and "
             objClsDataBase._StrSql &= "len(convert(numeric(18,0),Temp_" & _Nserial & "_" & ClsGlobal._MyComputerName.Replace("-", "_") & "_Tb37.DtEjra))<7)"
             objClsDataBase._StrSql &= " or ( "
@@ -1654,7 +1654,7 @@ Partial Public Class ClsTbInputDetailAllHokmAccess
             objClsDataBase._StrSql &= " and  ("
             objClsDataBase._StrSql &= "("
             objClsDataBase._StrSql &= "convert(numeric(18,0),Temp_" & _Nserial & "_" & ClsGlobal._MyComputerName.Replace("-", "_") & "_Tb37.DtEjra"
-            objClsDataBase._StrSql &= ") <= " & IIf(_Var_DtEnd.Length > 6, _Var_DtEnd.Substring(_Var_DtEnd.Length - 6), _Var_DtEnd.ToString)
+            objClsDataBase._StrSql &= ") <= " & IIf(_Var_DtEnd.Length > 6, _Var_DtEnd.Substring(_Var_DtEnd.Length - 6), _Var_DtEnd)
             objClsDataBase._StrSql &= " and "
             objClsDataBase._StrSql &= "len(convert(numeric(18,0),Temp_" & _Nserial & "_" & ClsGlobal._MyComputerName.Replace("-", "_") & "_Tb37.DtEjra))<7)"
             objClsDataBase._StrSql &= " or ( "
