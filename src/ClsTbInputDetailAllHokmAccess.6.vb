@@ -95,7 +95,7 @@ Partial Public Class ClsTbInputDetailAllHokmAccess
             ' bound, and longer values with the full bound. For example, a bound of "13990101"
             ' becomes 990101 for short values and stays 13990101 for long ones. The length test in
             ' each branch keeps a value from being judged against the wrong form.
-            objClsDataBase._StrSql += " > " + _ToSqlNumber(CStr(IIf(_Var_DtEjra.Length > 6, _Var_DtEjra.Substring(_Var_DtEjra.Length - 6), _Var_DtEjra.ToString)))
+            objClsDataBase._StrSql += " > " + _ToSqlNumber(CStr(IIf(_Var_DtEjra.Length > 6, _Var_DtEjra.Substring(_Var_DtEjra.Length - 6), _Var_DtEjra)))
             objClsDataBase._StrSql &= " and "
             objClsDataBase._StrSql &= "len(convert(numeric(18,0),Tb37.Col378))<7)"
             objClsDataBase._StrSql &= " or ( "
@@ -112,7 +112,7 @@ Partial Public Class ClsTbInputDetailAllHokmAccess
         If _Var_DtEnd <> 0 Then
             objClsDataBase._StrSql &= " and  (("
             objClsDataBase._StrSql &= "Tb37.Col378"
-            objClsDataBase._StrSql += " <= " + _ToSqlNumber(CStr(IIf(_Var_DtEnd.Length > 6, _Var_DtEnd.Substring(_Var_DtEnd.Length - 6), _Var_DtEnd.ToString)))
+            objClsDataBase._StrSql += " <= " + _ToSqlNumber(CStr(IIf(_Var_DtEnd.Length > 6, _Var_DtEnd.Substring(_Var_DtEnd.Length - 6), _Var_DtEnd)))
             objClsDataBase._StrSql &= " and "
             objClsDataBase._StrSql &= "len(convert(numeric(18,0),Tb37.Col378))<7)"
             objClsDataBase._StrSql &= " or ( "
@@ -241,7 +241,7 @@ Partial Public Class ClsTbInputDetailAllHokmAccess
         If _Var_DtEjra <> "0" Then
             objClsDataBase._StrSql &= " and  (("
             objClsDataBase._StrSql &= "Tb37.Col378"
-            objClsDataBase._StrSql += " > " + _ToSqlNumber(CStr(IIf(_Var_DtEjra.Length > 6, _Var_DtEjra.Substring(_Var_DtEjra.Length - 6), _Var_DtEjra.ToString)))
+            objClsDataBase._StrSql += " > " + _ToSqlNumber(CStr(IIf(_Var_DtEjra.Length > 6, _Var_DtEjra.Substring(_Var_DtEjra.Length - 6), _Var_DtEjra)))
             objClsDataBase._StrSql &= " and "
             objClsDataBase._StrSql &= "len(convert(numeric(18,0),Tb37.Col378))<7)"
             objClsDataBase._StrSql &= " or ( "
@@ -254,7 +254,7 @@ Partial Public Class ClsTbInputDetailAllHokmAccess
         If _Var_DtEnd <> 0 Then
             objClsDataBase._StrSql &= " and  (("
             objClsDataBase._StrSql &= "Tb37.Col378"
-            objClsDataBase._StrSql += " <= " + _ToSqlNumber(CStr(IIf(_Var_DtEnd.Length > 6, _Var_DtEnd.Substring(_Var_DtEnd.Length - 6), _Var_DtEnd.ToString)))
+            objClsDataBase._StrSql += " <= " + _ToSqlNumber(CStr(IIf(_Var_DtEnd.Length > 6, _Var_DtEnd.Substring(_Var_DtEnd.Length - 6), _Var_DtEnd)))
             objClsDataBase._StrSql &= " and "
             objClsDataBase._StrSql &= "len(convert(numeric(18,0),Tb37.Col378))<7)"
             objClsDataBase._StrSql &= " or ( "
