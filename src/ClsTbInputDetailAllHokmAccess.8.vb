@@ -354,14 +354,14 @@ Partial Public Class ClsTbInputDetailAllHokmAccess
             ' ignore them. The lower bound is exclusive, the upper one inclusive, and each is
             ' skipped when it is 0.
             If _Var_DtEjra <> 0 Then
-                ._StrSql &= " and ((" & "DtEjra" & " > " & IIf(_Var_DtEjra.Length > 6, _Var_DtEjra.Substring(_Var_DtEjra.Length - 6), _Var_DtEjra.ToString) _
+                ._StrSql &= " and ((" & "DtEjra" & " > " & IIf(_Var_DtEjra.Length > 6, _Var_DtEjra.Substring(_Var_DtEjra.Length - 6), _Var_DtEjra) _
                                 & " and " & "len(convert(numeric(18,0),DtEjra))<7)" _
                                 & " or ( " & _
                                 "DtEjra" & " > " & _Var_DtEjra _
                                 & " and " & "len(convert(numeric(18,0),DtEjra))>6))"
             End If
             If _Var_DtEnd <> 0 Then
-                ._StrSql &= " and ((" & "DtEjra" & " <= " & IIf(_Var_DtEnd.Length > 6, _Var_DtEnd.Substring(_Var_DtEnd.Length - 6), _Var_DtEnd.ToString) _
+                ._StrSql &= " and ((" & "DtEjra" & " <= " & IIf(_Var_DtEnd.Length > 6, _Var_DtEnd.Substring(_Var_DtEnd.Length - 6), _Var_DtEnd) _
                                 & " and " & "len(convert(numeric(18,0),DtEjra))<7)" _
                                 & " or ( " & _
                                 " Temp_First_" & _Nserial & "_" & _MyComputerName.Replace("-", "_") & "_Tb37.DtEjra" & " <= " & _Var_DtEnd _
@@ -857,7 +857,7 @@ Partial Public Class ClsTbInputDetailAllHokmAccess
             ._StrSql &= ",tab.DtEjra"
             ' EndDate is the following decree's DtEjra, or _Var_DtEnd when this is the person's
             ' last current-region decree.
-            ._StrSql &= ",coalesce(Tb37.DtEjra,'" & _Var_DtEnd.ToString & "') as EndDate"
+            ._StrSql &= ",coalesce(Tb37.DtEjra,'" & _Var_DtEnd & "') as EndDate"
             ' Day 31 of months 1 to 6 is pulled back to 30 so the 30-day month arithmetic below
             ' never counts a 31st day. For example, 14000631 becomes 14000630 while 14001229 stays
             ' as it is. Values shorter than eight characters, such as "0", are kept as they are.
@@ -866,11 +866,11 @@ Partial Public Class ClsTbInputDetailAllHokmAccess
             ' _Mtemp1 for the last decree. It uses a 360-day year and 30-day months built from
             ' characters 1-4, 5-6 and 7-8 of the date. Example: 13990105 to 13990301 gives 0*360 +
             ' (3-1)*30 + (1-5) = 56. Only eight-digit dates split correctly this way.
-            ._StrSql &= ",SUBSTRING(CONVERT(NVARCHAR(10),coalesce(Tb37.DtEjra_Calc,'" & _Mtemp1.ToString & "')) ,1,4) * 360 "
+            ._StrSql &= ",SUBSTRING(CONVERT(NVARCHAR(10),coalesce(Tb37.DtEjra_Calc,'" & _Mtemp1 & "')) ,1,4) * 360 "
             ._StrSql &= "-SUBSTRING(CONVERT(NVARCHAR(10),coalesce(tab.DtEjra_Calc,tab.DtEjra)) ,1,4) *360  "
-            ._StrSql &= "+SUBSTRING(CONVERT(NVARCHAR(10),coalesce(Tb37.DtEjra_Calc,'" & _Mtemp1.ToString & "')) ,5,2) * 30 "
+            ._StrSql &= "+SUBSTRING(CONVERT(NVARCHAR(10),coalesce(Tb37.DtEjra_Calc,'" & _Mtemp1 & "')) ,5,2) * 30 "
             ._StrSql &= "-SUBSTRING(CONVERT(NVARCHAR(10),coalesce(tab.DtEjra_Calc,tab.DtEjra)),5,2) *30 "
-            ._StrSql &= "+SUBSTRING(CONVERT(NVARCHAR(10),coalesce(Tb37.DtEjra_Calc,'" & _Mtemp1.ToString & "')) ,7,2) "
+            ._StrSql &= "+SUBSTRING(CONVERT(NVARCHAR(10),coalesce(Tb37.DtEjra_Calc,'" & _Mtemp1 & "')) ,7,2) "
             ._StrSql &= "-SUBSTRING(CONVERT(NVARCHAR(10),coalesce(tab.DtEjra_Calc,tab.DtEjra)),7,2)  as  Per"
             ._StrSql &= " From "
             ._StrSql &= "(select ID_TbPrs"
@@ -1767,7 +1767,7 @@ Partial Public Class ClsTbInputDetailAllHokmAccess
             ' Uses the same bounds as the first union part of Temp_..._Tb37: lower exclusive,
             ' upper inclusive, each skipped when it is 0.
             If _Var_DtEjra <> "0" Then
-                ._StrSql &= " and  ((" & "convert(numeric(18,0),Temp_" & _Nserial & "_" & _MyComputerName.Replace("-", "_") & "_Tb37.DtEjra" & ") > " & IIf(_Var_DtEjra.Length > 6, _Var_DtEjra.Substring(_Var_DtEjra.Length - 6), _Var_DtEjra.ToString) _
+                ._StrSql &= " and  ((" & "convert(numeric(18,0),Temp_" & _Nserial & "_" & _MyComputerName.Replace("-", "_") & "_Tb37.DtEjra" & ") > " & IIf(_Var_DtEjra.Length > 6, _Var_DtEjra.Substring(_Var_DtEjra.Length - 6), _Var_DtEjra) _
                                 & " and " & "len(convert(numeric(18,0),Temp_" & _Nserial & "_" & _MyComputerName.Replace("-", "_") & "_Tb37.DtEjra" & "))<7)" _
                                 & " or ( " & _
                                 "convert(numeric(18,0),Temp_" & _Nserial & "_" & _MyComputerName.Replace("-", "_") & "_Tb37.DtEjra" & ") > " & _Var_DtEjra _
@@ -1775,7 +1775,7 @@ Partial Public Class ClsTbInputDetailAllHokmAccess
             End If
 
             If _Var_DtEnd <> 0 Then
-                ._StrSql &= " and  ((" & "convert(numeric(18,0),Temp_" & _Nserial & "_" & _MyComputerName.Replace("-", "_") & "_Tb37.DtEjra" & ") <= " & IIf(_Var_DtEnd.Length > 6, _Var_DtEnd.Substring(_Var_DtEnd.Length - 6), _Var_DtEnd.ToString) _
+                ._StrSql &= " and  ((" & "convert(numeric(18,0),Temp_" & _Nserial & "_" & _MyComputerName.Replace("-", "_") & "_Tb37.DtEjra" & ") <= " & IIf(_Var_DtEnd.Length > 6, _Var_DtEnd.Substring(_Var_DtEnd.Length - 6), _Var_DtEnd) _
                                 & " and " & "len(convert(numeric(18,0),Temp_" & _Nserial & "_" & _MyComputerName.Replace("-", "_") & "_Tb37.DtEjra" & "))<7)" _
                                 & " or ( " & _
                                 "convert(numeric(18,0),Temp_" & _Nserial & "_" & _MyComputerName.Replace("-", "_") & "_Tb37.DtEjra" & ") <= " & _Var_DtEnd _
