@@ -18,16 +18,16 @@ Partial Public Class ClsTbHokmBazneshastegiConfirmedAccess
         ' grow in the same order so that the Nth value lands in the Nth column.
         Dim _strCol As String = String.Empty
         Dim _strColParam As String = String.Empty
-        ' A_1 turns True once any column has been written. Each later block checks it to decide
+        ' _HasColumn turns True once any column has been written. Each later block checks it to decide
         ' whether a comma goes before its own column and value.
-        Dim A_1 As Boolean = False
+        Dim _HasColumn As Boolean = False
 
         With _info
             ' In Visual Basic, comparing to Nothing means comparing to the type's default value. A
             ' numeric field holding 0, a False flag or an empty string is therefore treated as
             ' absent and skipped. A real zero can never be stored through this method.
             If ._Barjestegi <> Nothing Then
-                A_1 = True
+                _HasColumn = True
                 _strCol = "Col687"
                 _strColParam = "@Col687"
                 ' Parameter names and values go into two separate lists that are paired by index.
@@ -41,11 +41,11 @@ Partial Public Class ClsTbHokmBazneshastegiConfirmedAccess
             ' written, then the column, the placeholder and the parameter pair. To add a column,
             ' copy a whole block so the comma handling comes with it.
             If ._ID_TbPrs <> Nothing Then
-                If A_1 Then
+                If _HasColumn Then
                     _strCol += ","
                     _strColParam += ","
                 End If
-                A_1 = True
+                _HasColumn = True
                 _strCol += "Col674"
                 _strColParam += "@Col674"
                 _DataBase._lstParameterName.Add("@Col674")
@@ -55,11 +55,11 @@ Partial Public Class ClsTbHokmBazneshastegiConfirmedAccess
             ' Visual Basic string comparison treats Nothing and an empty string as equal. A date
             ' string that was never set is skipped just like one set to "".
             If ._DtEnd <> String.Empty Then
-                If A_1 Then
+                If _HasColumn Then
                     _strCol += ","
                     _strColParam += ","
                 End If
-                A_1 = True
+                _HasColumn = True
                 _strCol += "Col676"
                 _strColParam += "@Col676"
                 _DataBase._lstParameterName.Add("@Col676")
@@ -67,11 +67,11 @@ Partial Public Class ClsTbHokmBazneshastegiConfirmedAccess
             End If
 
             If ._DtStart <> String.Empty Then
-                If A_1 Then
+                If _HasColumn Then
                     _strCol += ","
                     _strColParam += ","
                 End If
-                A_1 = True
+                _HasColumn = True
                 _strCol += "Col675"
                 _strColParam += "@Col675"
                 _DataBase._lstParameterName.Add("@Col675")
@@ -80,11 +80,11 @@ Partial Public Class ClsTbHokmBazneshastegiConfirmedAccess
 
 
             If ._FogholadeSakhtiKar <> Nothing Then
-                If A_1 Then
+                If _HasColumn Then
                     _strCol += ","
                     _strColParam += ","
                 End If
-                A_1 = True
+                _HasColumn = True
                 _strCol += "Col689"
                 _strColParam += "@Col689"
                 _DataBase._lstParameterName.Add("@Col689")
@@ -92,11 +92,11 @@ Partial Public Class ClsTbHokmBazneshastegiConfirmedAccess
             End If
 
             If ._FogholadeShoghl <> Nothing Then
-                If A_1 Then
+                If _HasColumn Then
                     _strCol += ","
                     _strColParam += ","
                 End If
-                A_1 = True
+                _HasColumn = True
                 _strCol += "Col688"
                 _strColParam += "@Col688"
                 _DataBase._lstParameterName.Add("@Col688")
@@ -104,11 +104,11 @@ Partial Public Class ClsTbHokmBazneshastegiConfirmedAccess
             End If
 
             If ._FogholadeIsargari <> Nothing Then
-                If A_1 Then
+                If _HasColumn Then
                     _strCol += ","
                     _strColParam += ","
                 End If
-                A_1 = True
+                _HasColumn = True
                 _strCol += "Col685"
                 _strColParam += "@Col685"
                 _DataBase._lstParameterName.Add("@Col685")
@@ -116,11 +116,11 @@ Partial Public Class ClsTbHokmBazneshastegiConfirmedAccess
             End If
 
             If ._KhGang <> Nothing Then
-                If A_1 Then
+                If _HasColumn Then
                     _strCol += ","
                     _strColParam += ","
                 End If
-                A_1 = True
+                _HasColumn = True
                 _strCol += "Col686"
                 _strColParam += "@Col686"
                 _DataBase._lstParameterName.Add("@Col686")
@@ -129,11 +129,11 @@ Partial Public Class ClsTbHokmBazneshastegiConfirmedAccess
 
             ' The field is tested against its default value but sent to the database as text.
             If ._Per <> Nothing Then
-                If A_1 Then
+                If _HasColumn Then
                     _strCol += ","
                     _strColParam += ","
                 End If
-                A_1 = True
+                _HasColumn = True
                 _strCol += "Col677"
                 _strColParam += "@Col677"
                 _DataBase._lstParameterName.Add("@Col677")
@@ -141,11 +141,11 @@ Partial Public Class ClsTbHokmBazneshastegiConfirmedAccess
             End If
 
             If ._Post <> String.Empty Then
-                If A_1 Then
+                If _HasColumn Then
                     _strCol += ","
                     _strColParam += ","
                 End If
-                A_1 = True
+                _HasColumn = True
                 _strCol += "Col680"
                 _strColParam += "@Col680"
                 _DataBase._lstParameterName.Add("@Col680")
@@ -153,11 +153,11 @@ Partial Public Class ClsTbHokmBazneshastegiConfirmedAccess
             End If
 
             If ._NoSodor <> String.Empty Then
-                If A_1 Then
+                If _HasColumn Then
                     _strCol += ","
                     _strColParam += ","
                 End If
-                A_1 = True
+                _HasColumn = True
                 _strCol += "Col1072"
                 _strColParam += "@Col1072"
                 _DataBase._lstParameterName.Add("@Col1072")
@@ -165,11 +165,11 @@ Partial Public Class ClsTbHokmBazneshastegiConfirmedAccess
             End If
 
             If ._DtSodor <> String.Empty Then
-                If A_1 Then
+                If _HasColumn Then
                     _strCol += ","
                     _strColParam += ","
                 End If
-                A_1 = True
+                _HasColumn = True
                 _strCol += "Col1071"
                 _strColParam += "@Col1071"
                 _DataBase._lstParameterName.Add("@Col1071")
@@ -177,11 +177,11 @@ Partial Public Class ClsTbHokmBazneshastegiConfirmedAccess
             End If
 
             If ._Madrak <> String.Empty Then
-                If A_1 Then
+                If _HasColumn Then
                     _strCol += ","
                     _strColParam += ","
                 End If
-                A_1 = True
+                _HasColumn = True
                 _strCol += "Col1075"
                 _strColParam += "@Col1075"
                 _DataBase._lstParameterName.Add("@Col1075")
@@ -189,11 +189,11 @@ Partial Public Class ClsTbHokmBazneshastegiConfirmedAccess
             End If
 
             If ._ReshteMadrak <> String.Empty Then
-                If A_1 Then
+                If _HasColumn Then
                     _strCol += ","
                     _strColParam += ","
                 End If
-                A_1 = True
+                _HasColumn = True
                 _strCol += "Col1076"
                 _strColParam += "@Col1076"
                 _DataBase._lstParameterName.Add("@Col1076")
@@ -201,11 +201,11 @@ Partial Public Class ClsTbHokmBazneshastegiConfirmedAccess
             End If
 
             If ._RotbehShoghli <> Nothing Then
-                If A_1 Then
+                If _HasColumn Then
                     _strCol += ","
                     _strColParam += ","
                 End If
-                A_1 = True
+                _HasColumn = True
                 _strCol += "Col679"
                 _strColParam += "@Col679"
                 _DataBase._lstParameterName.Add("@Col679")
@@ -213,11 +213,11 @@ Partial Public Class ClsTbHokmBazneshastegiConfirmedAccess
             End If
 
             If ._FogholadeIsargari51 <> Nothing Then
-                If A_1 Then
+                If _HasColumn Then
                     _strCol += ","
                     _strColParam += ","
                 End If
-                A_1 = True
+                _HasColumn = True
                 _strCol += "Col691"
                 _strColParam += "@Col691"
                 _DataBase._lstParameterName.Add("@Col691")
@@ -225,11 +225,11 @@ Partial Public Class ClsTbHokmBazneshastegiConfirmedAccess
             End If
 
             If ._MabeoTefavoteT2BandZM87Isaragran <> Nothing Then
-                If A_1 Then
+                If _HasColumn Then
                     _strCol += ","
                     _strColParam += ","
                 End If
-                A_1 = True
+                _HasColumn = True
                 _strCol += "Col692"
                 _strColParam += "@Col692"
                 _DataBase._lstParameterName.Add("@Col692")
@@ -237,11 +237,11 @@ Partial Public Class ClsTbHokmBazneshastegiConfirmedAccess
             End If
 
             If ._Shaghel <> Nothing Then
-                If A_1 Then
+                If _HasColumn Then
                     _strCol += ","
                     _strColParam += ","
                 End If
-                A_1 = True
+                _HasColumn = True
                 _strCol += "Col683"
                 _strColParam += "@Col683"
                 _DataBase._lstParameterName.Add("@Col683")
@@ -249,11 +249,11 @@ Partial Public Class ClsTbHokmBazneshastegiConfirmedAccess
             End If
 
             If ._Shoghl <> Nothing Then
-                If A_1 Then
+                If _HasColumn Then
                     _strCol += ","
                     _strColParam += ","
                 End If
-                A_1 = True
+                _HasColumn = True
                 _strCol += "Col681"
                 _strColParam += "@Col681"
                 _DataBase._lstParameterName.Add("@Col681")
@@ -261,11 +261,11 @@ Partial Public Class ClsTbHokmBazneshastegiConfirmedAccess
             End If
 
             If ._Tadil <> Nothing Then
-                If A_1 Then
+                If _HasColumn Then
                     _strCol += ","
                     _strColParam += ","
                 End If
-                A_1 = True
+                _HasColumn = True
                 _strCol += "Col690"
                 _strColParam += "@Col690"
                 _DataBase._lstParameterName.Add("@Col690")
@@ -273,11 +273,11 @@ Partial Public Class ClsTbHokmBazneshastegiConfirmedAccess
             End If
 
             If ._TafavotBandYe98 <> Nothing Then
-                If A_1 Then
+                If _HasColumn Then
                     _strCol += ","
                     _strColParam += ","
                 End If
-                A_1 = True
+                _HasColumn = True
                 _strCol += "Col899"
                 _strColParam += "@Col899"
                 _DataBase._lstParameterName.Add("@Col899")
@@ -285,11 +285,11 @@ Partial Public Class ClsTbHokmBazneshastegiConfirmedAccess
             End If
 
             If ._FogholadeHemayatGhazai <> Nothing Then
-                If A_1 Then
+                If _HasColumn Then
                     _strCol += ","
                     _strColParam += ","
                 End If
-                A_1 = True
+                _HasColumn = True
                 ' This column gets the plain parameter with no '/' conversion, so the text must
                 ' already be in a form the column accepts.
                 _strCol += "Col2000"
@@ -299,11 +299,11 @@ Partial Public Class ClsTbHokmBazneshastegiConfirmedAccess
             End If
 
             If ._Score_FogholadeHemayatGhazai <> Nothing Then
-                If A_1 Then
+                If _HasColumn Then
                     _strCol += ","
                     _strColParam += ","
                 End If
-                A_1 = True
+                _HasColumn = True
                 ' Unlike most Score columns, this one is sent without the '/'-to-'.' conversion.
                 _strCol += "Col2001"
                 _strColParam += "@Col2001"
@@ -312,11 +312,11 @@ Partial Public Class ClsTbHokmBazneshastegiConfirmedAccess
             End If
 
             If ._TafavotTatbigh <> Nothing Then
-                If A_1 Then
+                If _HasColumn Then
                     _strCol += ","
                     _strColParam += ","
                 End If
-                A_1 = True
+                _HasColumn = True
                 _strCol += "Col684"
                 _strColParam += "@Col684"
                 _DataBase._lstParameterName.Add("@Col684")
@@ -324,11 +324,11 @@ Partial Public Class ClsTbHokmBazneshastegiConfirmedAccess
             End If
 
             If ._TafavotTatbigh_J_1_B_Alef_T_12_1402 <> Nothing Then
-                If A_1 Then
+                If _HasColumn Then
                     _strCol += ","
                     _strColParam += ","
                 End If
-                A_1 = True
+                _HasColumn = True
                 _strCol += "Col1077"
                 _strColParam += "@Col1077"
                 _DataBase._lstParameterName.Add("@Col1077")
@@ -336,11 +336,11 @@ Partial Public Class ClsTbHokmBazneshastegiConfirmedAccess
             End If
 
             If ._TafavotTatbigh_J_1_B_Alef_T_12_1401 <> Nothing Then
-                If A_1 Then
+                If _HasColumn Then
                     _strCol += ","
                     _strColParam += ","
                 End If
-                A_1 = True
+                _HasColumn = True
                 _strCol += "Col1186"
                 _strColParam += "@Col1186"
                 _DataBase._lstParameterName.Add("@Col1186")
@@ -348,11 +348,11 @@ Partial Public Class ClsTbHokmBazneshastegiConfirmedAccess
             End If
 
             If ._TafavotTatbigh_J_1_B_Alef_T_12_1400 <> Nothing Then
-                If A_1 Then
+                If _HasColumn Then
                     _strCol += ","
                     _strColParam += ","
                 End If
-                A_1 = True
+                _HasColumn = True
                 _strCol += "Col1187"
                 _strColParam += "@Col1187"
                 _DataBase._lstParameterName.Add("@Col1187")
@@ -360,11 +360,11 @@ Partial Public Class ClsTbHokmBazneshastegiConfirmedAccess
             End If
 
             If ._TafavotTatbigh_J_1_B_Alef_T_12_1399 <> Nothing Then
-                If A_1 Then
+                If _HasColumn Then
                     _strCol += ","
                     _strColParam += ","
                 End If
-                A_1 = True
+                _HasColumn = True
                 _strCol += "Col1188"
                 _strColParam += "@Col1188"
                 _DataBase._lstParameterName.Add("@Col1188")
@@ -372,11 +372,11 @@ Partial Public Class ClsTbHokmBazneshastegiConfirmedAccess
             End If
 
             If ._Tabaghe <> Nothing Then
-                If A_1 Then
+                If _HasColumn Then
                     _strCol += ","
                     _strColParam += ","
                 End If
-                A_1 = True
+                _HasColumn = True
                 _strCol += "Col678"
                 _strColParam += "@Col678"
                 _DataBase._lstParameterName.Add("@Col678")
@@ -384,11 +384,11 @@ Partial Public Class ClsTbHokmBazneshastegiConfirmedAccess
             End If
 
             If ._Vige <> Nothing Then
-                If A_1 Then
+                If _HasColumn Then
                     _strCol += ","
                     _strColParam += ","
                 End If
-                A_1 = True
+                _HasColumn = True
                 _strCol += "Col693"
                 _strColParam += "@Col693"
                 _DataBase._lstParameterName.Add("@Col693")
@@ -396,11 +396,11 @@ Partial Public Class ClsTbHokmBazneshastegiConfirmedAccess
             End If
 
             If ._FogholadeModiriat <> Nothing Then
-                If A_1 Then
+                If _HasColumn Then
                     _strCol += ","
                     _strColParam += ","
                 End If
-                A_1 = True
+                _HasColumn = True
                 _strCol += "Col682"
                 _strColParam += "@Col682"
                 _DataBase._lstParameterName.Add("@Col682")
@@ -408,11 +408,11 @@ Partial Public Class ClsTbHokmBazneshastegiConfirmedAccess
             End If
 
             If ._Serial <> Nothing Then
-                If A_1 Then
+                If _HasColumn Then
                     _strCol += ","
                     _strColParam += ","
                 End If
-                A_1 = True
+                _HasColumn = True
                 _strCol += "Col695"
                 _strColParam += "@Col695"
                 _DataBase._lstParameterName.Add("@Col695")
@@ -420,11 +420,11 @@ Partial Public Class ClsTbHokmBazneshastegiConfirmedAccess
             End If
 
             If ._TafavotTatbighHedeaghlAfzayesh <> Nothing Then
-                If A_1 Then
+                If _HasColumn Then
                     _strCol += ","
                     _strColParam += ","
                 End If
-                A_1 = True
+                _HasColumn = True
                 _strCol += "Col707"
                 _strColParam += "@Col707"
                 _DataBase._lstParameterName.Add("@Col707")
@@ -432,11 +432,11 @@ Partial Public Class ClsTbHokmBazneshastegiConfirmedAccess
             End If
 
             If ._TafavotTatbighIsargaran <> Nothing Then
-                If A_1 Then
+                If _HasColumn Then
                     _strCol += ","
                     _strColParam += ","
                 End If
-                A_1 = True
+                _HasColumn = True
                 _strCol += "Col708"
                 _strColParam += "@Col708"
                 _DataBase._lstParameterName.Add("@Col708")
@@ -444,11 +444,11 @@ Partial Public Class ClsTbHokmBazneshastegiConfirmedAccess
             End If
 
             If ._TafavotTatbighModiriat <> Nothing Then
-                If A_1 Then
+                If _HasColumn Then
                     _strCol += ","
                     _strColParam += ","
                 End If
-                A_1 = True
+                _HasColumn = True
                 _strCol += "Col709"
                 _strColParam += "@Col709"
                 _DataBase._lstParameterName.Add("@Col709")
@@ -456,11 +456,11 @@ Partial Public Class ClsTbHokmBazneshastegiConfirmedAccess
             End If
 
             If ._AfzayeshJezeBBand11 <> Nothing Then
-                If A_1 Then
+                If _HasColumn Then
                     _strCol += ","
                     _strColParam += ","
                 End If
-                A_1 = True
+                _HasColumn = True
                 _strCol += "Col710"
                 _strColParam += "@Col710"
                 _DataBase._lstParameterName.Add("@Col710")
@@ -468,11 +468,11 @@ Partial Public Class ClsTbHokmBazneshastegiConfirmedAccess
             End If
 
             If ._Raste_TbItemHokmBazneshastegiConfirmed <> Nothing Then
-                If A_1 Then
+                If _HasColumn Then
                     _strCol += ","
                     _strColParam += ","
                 End If
-                A_1 = True
+                _HasColumn = True
                 _strCol += "Col809"
                 _strColParam += "@Col809"
                 _DataBase._lstParameterName.Add("@Col809")
@@ -480,11 +480,11 @@ Partial Public Class ClsTbHokmBazneshastegiConfirmedAccess
             End If
 
             If ._TypeEstekhdam_TbItemHokmBazneshastegiConfirmed <> Nothing Then
-                If A_1 Then
+                If _HasColumn Then
                     _strCol += ","
                     _strColParam += ","
                 End If
-                A_1 = True
+                _HasColumn = True
                 _strCol += "Col810"
                 _strColParam += "@Col810"
                 _DataBase._lstParameterName.Add("@Col810")
@@ -492,11 +492,11 @@ Partial Public Class ClsTbHokmBazneshastegiConfirmedAccess
             End If
 
             If ._TypeIsar_TbItemHokmBazneshastegiConfirmed <> Nothing Then
-                If A_1 Then
+                If _HasColumn Then
                     _strCol += ","
                     _strColParam += ","
                 End If
-                A_1 = True
+                _HasColumn = True
                 _strCol += "Col811"
                 _strColParam += "@Col811"
                 _DataBase._lstParameterName.Add("@Col811")
@@ -504,11 +504,11 @@ Partial Public Class ClsTbHokmBazneshastegiConfirmedAccess
             End If
 
             If ._RotbeHerfei <> Nothing Then
-                If A_1 Then
+                If _HasColumn Then
                     _strCol += ","
                     _strColParam += ","
                 End If
-                A_1 = True
+                _HasColumn = True
                 _strCol += "Col831"
                 _strColParam += "@Col831"
                 _DataBase._lstParameterName.Add("@Col831")
@@ -516,11 +516,11 @@ Partial Public Class ClsTbHokmBazneshastegiConfirmedAccess
             End If
 
             If ._FogholAdeNeshanhaiDolai <> Nothing Then
-                If A_1 Then
+                If _HasColumn Then
                     _strCol += ","
                     _strColParam += ","
                 End If
-                A_1 = True
+                _HasColumn = True
                 _strCol += "Col896"
                 _strColParam += "@Col896"
                 _DataBase._lstParameterName.Add("@Col896")
@@ -528,11 +528,11 @@ Partial Public Class ClsTbHokmBazneshastegiConfirmedAccess
             End If
 
             If ._KaheshNashiazAjraie_J_1_B_Alef_T_12_1400 <> Nothing Then
-                If A_1 Then
+                If _HasColumn Then
                     _strCol += ","
                     _strColParam += ","
                 End If
-                A_1 = True
+                _HasColumn = True
                 _strCol += "Col897"
                 _strColParam += "@Col897"
                 _DataBase._lstParameterName.Add("@Col897")
@@ -540,11 +540,11 @@ Partial Public Class ClsTbHokmBazneshastegiConfirmedAccess
             End If
 
             If ._HadeaghlDaryafti <> Nothing Then
-                If A_1 Then
+                If _HasColumn Then
                     _strCol += ","
                     _strColParam += ","
                 End If
-                A_1 = True
+                _HasColumn = True
                 _strCol += "Col898"
                 _strColParam += "@Col898"
                 _DataBase._lstParameterName.Add("@Col898")
@@ -552,11 +552,11 @@ Partial Public Class ClsTbHokmBazneshastegiConfirmedAccess
             End If
 
             If ._EventCode <> Nothing Then
-                If A_1 Then
+                If _HasColumn Then
                     _strCol += ","
                     _strColParam += ","
                 End If
-                A_1 = True
+                _HasColumn = True
                 _strCol += "Col1062"
                 _strColParam += "@Col1062"
                 _DataBase._lstParameterName.Add("@Col1062")
@@ -564,11 +564,11 @@ Partial Public Class ClsTbHokmBazneshastegiConfirmedAccess
             End If
 
             If ._Rank <> Nothing Then
-                If A_1 Then
+                If _HasColumn Then
                     _strCol += ","
                     _strColParam += ","
                 End If
-                A_1 = True
+                _HasColumn = True
                 _strCol += "Col1052"
                 _strColParam += "@Col1052"
                 _DataBase._lstParameterName.Add("@Col1052")
@@ -576,11 +576,11 @@ Partial Public Class ClsTbHokmBazneshastegiConfirmedAccess
             End If
 
             If ._Shoghl_Herfei <> Nothing Then
-                If A_1 Then
+                If _HasColumn Then
                     _strCol += ","
                     _strColParam += ","
                 End If
-                A_1 = True
+                _HasColumn = True
                 _strCol += "Col834"
                 _strColParam += "@Col834"
                 _DataBase._lstParameterName.Add("@Col834")
@@ -588,11 +588,11 @@ Partial Public Class ClsTbHokmBazneshastegiConfirmedAccess
             End If
 
             If ._Score_Tadil <> Nothing Then
-                If A_1 Then
+                If _HasColumn Then
                     _strCol += ","
                     _strColParam += ","
                 End If
-                A_1 = True
+                _HasColumn = True
                 _strCol += "Col942"
                 ' In this column and the other Score columns that use it, the value is sent as
                 ' text. Every '/' becomes '.' before SQL Server converts it, so "2/5" is stored as
@@ -606,11 +606,11 @@ Partial Public Class ClsTbHokmBazneshastegiConfirmedAccess
 
             ' Uses the same '/'-to-'.' conversion into numeric(18,11) as Col942 above.
             If ._Score_TafavotBandYe98 <> Nothing Then
-                If A_1 Then
+                If _HasColumn Then
                     _strCol += ","
                     _strColParam += ","
                 End If
-                A_1 = True
+                _HasColumn = True
                 _strCol += "Col901"
                 _strColParam += " convert(numeric(18,11),REPLACE(@Col901,'/','.'))"
                 _DataBase._lstParameterName.Add("@Col901")
@@ -618,11 +618,11 @@ Partial Public Class ClsTbHokmBazneshastegiConfirmedAccess
             End If
 
             If ._Aelemandi <> Nothing Then
-                If A_1 Then
+                If _HasColumn Then
                     _strCol += ","
                     _strColParam += ","
                 End If
-                A_1 = True
+                _HasColumn = True
                 _strCol += "Col943"
                 _strColParam += "@Col943"
                 _DataBase._lstParameterName.Add("@Col943")
@@ -630,11 +630,11 @@ Partial Public Class ClsTbHokmBazneshastegiConfirmedAccess
             End If
 
             If ._Olad <> Nothing Then
-                If A_1 Then
+                If _HasColumn Then
                     _strCol += ","
                     _strColParam += ","
                 End If
-                A_1 = True
+                _HasColumn = True
                 _strCol += "Col944"
                 _strColParam += "@Col944"
                 _DataBase._lstParameterName.Add("@Col944")
@@ -642,11 +642,11 @@ Partial Public Class ClsTbHokmBazneshastegiConfirmedAccess
             End If
 
             If ._ToseaYafteh <> Nothing Then
-                If A_1 Then
+                If _HasColumn Then
                     _strCol += ","
                     _strColParam += ","
                 End If
-                A_1 = True
+                _HasColumn = True
                 _strCol += "Col945"
                 _strColParam += "@Col945"
                 _DataBase._lstParameterName.Add("@Col945")
@@ -654,11 +654,11 @@ Partial Public Class ClsTbHokmBazneshastegiConfirmedAccess
             End If
 
             If ._BadiAbohava <> Nothing Then
-                If A_1 Then
+                If _HasColumn Then
                     _strCol += ","
                     _strColParam += ","
                 End If
-                A_1 = True
+                _HasColumn = True
                 _strCol += "Col946"
                 _strColParam += "@Col946"
                 _DataBase._lstParameterName.Add("@Col946")
@@ -666,11 +666,11 @@ Partial Public Class ClsTbHokmBazneshastegiConfirmedAccess
             End If
 
             If ._Score_Shoghl <> Nothing Then
-                If A_1 Then
+                If _HasColumn Then
                     _strCol += ","
                     _strColParam += ","
                 End If
-                A_1 = True
+                _HasColumn = True
                 _strCol += "Col947"
                 _strColParam += " convert(numeric(18,11),REPLACE(@Col947,'/','.'))"
                 _DataBase._lstParameterName.Add("@Col947")
@@ -678,11 +678,11 @@ Partial Public Class ClsTbHokmBazneshastegiConfirmedAccess
             End If
 
             If ._Score_Shoghl_Herfei <> Nothing Then
-                If A_1 Then
+                If _HasColumn Then
                     _strCol += ","
                     _strColParam += ","
                 End If
-                A_1 = True
+                _HasColumn = True
                 _strCol += "Col948"
                 _strColParam += " convert(numeric(18,11),REPLACE(@Col948,'/','.'))"
                 _DataBase._lstParameterName.Add("@Col948")
@@ -690,11 +690,11 @@ Partial Public Class ClsTbHokmBazneshastegiConfirmedAccess
             End If
 
             If ._Score_FogholadeModiriat <> Nothing Then
-                If A_1 Then
+                If _HasColumn Then
                     _strCol += ","
                     _strColParam += ","
                 End If
-                A_1 = True
+                _HasColumn = True
                 _strCol += "Col949"
                 _strColParam += " convert(numeric(18,11),REPLACE(@Col949,'/','.'))"
                 _DataBase._lstParameterName.Add("@Col949")
@@ -702,11 +702,11 @@ Partial Public Class ClsTbHokmBazneshastegiConfirmedAccess
             End If
 
             If ._Score_Shaghel <> Nothing Then
-                If A_1 Then
+                If _HasColumn Then
                     _strCol += ","
                     _strColParam += ","
                 End If
-                A_1 = True
+                _HasColumn = True
                 _strCol += "Col950"
                 _strColParam += " convert(numeric(18,11),REPLACE(@Col950,'/','.'))"
                 _DataBase._lstParameterName.Add("@Col950")
@@ -714,11 +714,11 @@ Partial Public Class ClsTbHokmBazneshastegiConfirmedAccess
             End If
 
             If ._Score_FogholadeIsargari <> Nothing Then
-                If A_1 Then
+                If _HasColumn Then
                     _strCol += ","
                     _strColParam += ","
                 End If
-                A_1 = True
+                _HasColumn = True
                 _strCol += "Col951"
                 _strColParam += " convert(numeric(18,11),REPLACE(@Col951,'/','.'))"
                 _DataBase._lstParameterName.Add("@Col951")
@@ -726,11 +726,11 @@ Partial Public Class ClsTbHokmBazneshastegiConfirmedAccess
             End If
 
             If ._Score_FogholadeShoghl <> Nothing Then
-                If A_1 Then
+                If _HasColumn Then
                     _strCol += ","
                     _strColParam += ","
                 End If
-                A_1 = True
+                _HasColumn = True
                 _strCol += "Col952"
                 _strColParam += " convert(numeric(18,11),REPLACE(@Col952,'/','.'))"
                 _DataBase._lstParameterName.Add("@Col952")
@@ -738,11 +738,11 @@ Partial Public Class ClsTbHokmBazneshastegiConfirmedAccess
             End If
 
             If ._Score_FogholadeSakhtiKar <> Nothing Then
-                If A_1 Then
+                If _HasColumn Then
                     _strCol += ","
                     _strColParam += ","
                 End If
-                A_1 = True
+                _HasColumn = True
                 _strCol += "Col953"
                 _strColParam += " convert(numeric(18,11),REPLACE(@Col953,'/','.'))"
                 _DataBase._lstParameterName.Add("@Col953")
@@ -750,11 +750,11 @@ Partial Public Class ClsTbHokmBazneshastegiConfirmedAccess
             End If
 
             If ._Score_KhGang <> Nothing Then
-                If A_1 Then
+                If _HasColumn Then
                     _strCol += ","
                     _strColParam += ","
                 End If
-                A_1 = True
+                _HasColumn = True
                 _strCol += "Col954"
                 _strColParam += " convert(numeric(18,11),REPLACE(@Col954,'/','.'))"
                 _DataBase._lstParameterName.Add("@Col954")
@@ -762,11 +762,11 @@ Partial Public Class ClsTbHokmBazneshastegiConfirmedAccess
             End If
 
             If ._Score_KaheshNashiazAjraie_J_1_B_Alef_T_12_1400 <> Nothing Then
-                If A_1 Then
+                If _HasColumn Then
                     _strCol += ","
                     _strColParam += ","
                 End If
-                A_1 = True
+                _HasColumn = True
                 _strCol += "Col955"
                 _strColParam += " convert(numeric(18,11),REPLACE(@Col955,'/','.'))"
                 _DataBase._lstParameterName.Add("@Col955")
@@ -774,11 +774,11 @@ Partial Public Class ClsTbHokmBazneshastegiConfirmedAccess
             End If
 
             If ._Score_FogholAdeNeshanhaiDolai <> Nothing Then
-                If A_1 Then
+                If _HasColumn Then
                     _strCol += ","
                     _strColParam += ","
                 End If
-                A_1 = True
+                _HasColumn = True
                 _strCol += "Col956"
                 _strColParam += " convert(numeric(18,11),REPLACE(@Col956,'/','.'))"
                 _DataBase._lstParameterName.Add("@Col956")
@@ -786,11 +786,11 @@ Partial Public Class ClsTbHokmBazneshastegiConfirmedAccess
             End If
 
             If ._Score_Aelemandi <> Nothing Then
-                If A_1 Then
+                If _HasColumn Then
                     _strCol += ","
                     _strColParam += ","
                 End If
-                A_1 = True
+                _HasColumn = True
                 _strCol += "Col957"
                 _strColParam += " convert(numeric(18,11),REPLACE(@Col957,'/','.'))"
                 _DataBase._lstParameterName.Add("@Col957")
@@ -798,11 +798,11 @@ Partial Public Class ClsTbHokmBazneshastegiConfirmedAccess
             End If
 
             If ._Score_Olad <> Nothing Then
-                If A_1 Then
+                If _HasColumn Then
                     _strCol += ","
                     _strColParam += ","
                 End If
-                A_1 = True
+                _HasColumn = True
                 _strCol += "Col958"
                 _strColParam += " convert(numeric(18,11),REPLACE(@Col958,'/','.'))"
                 _DataBase._lstParameterName.Add("@Col958")
@@ -810,11 +810,11 @@ Partial Public Class ClsTbHokmBazneshastegiConfirmedAccess
             End If
 
             If ._GradeRotbe <> Nothing Then
-                If A_1 Then
+                If _HasColumn Then
                     _strCol += ","
                     _strColParam += ","
                 End If
-                A_1 = True
+                _HasColumn = True
                 _strCol += "Col959"
                 _strColParam += "@Col959"
                 _DataBase._lstParameterName.Add("@Col959")
@@ -822,11 +822,11 @@ Partial Public Class ClsTbHokmBazneshastegiConfirmedAccess
             End If
 
             If ._Course <> Nothing Then
-                If A_1 Then
+                If _HasColumn Then
                     _strCol += ","
                     _strColParam += ","
                 End If
-                A_1 = True
+                _HasColumn = True
                 _strCol += "Col960"
                 _strColParam += "@Col960"
                 _DataBase._lstParameterName.Add("@Col960")
@@ -834,11 +834,11 @@ Partial Public Class ClsTbHokmBazneshastegiConfirmedAccess
             End If
 
             If ._TafavotTatbighMaghamat <> Nothing Then
-                If A_1 Then
+                If _HasColumn Then
                     _strCol += ","
                     _strColParam += ","
                 End If
-                A_1 = True
+                _HasColumn = True
                 _strCol += "Col961"
                 _strColParam += "@Col961"
                 _DataBase._lstParameterName.Add("@Col961")
@@ -847,11 +847,11 @@ Partial Public Class ClsTbHokmBazneshastegiConfirmedAccess
 
 
             If ._Tarmim <> Nothing Then
-                If A_1 Then
+                If _HasColumn Then
                     _strCol += ","
                     _strColParam += ","
                 End If
-                A_1 = True
+                _HasColumn = True
                 _strCol += "Col1053"
                 _strColParam += "@Col1053"
                 _DataBase._lstParameterName.Add("@Col1053")
@@ -862,11 +862,11 @@ Partial Public Class ClsTbHokmBazneshastegiConfirmedAccess
             ' from Col2239 to Col2243 and for Col1057 below, none of which get the numeric
             ' conversion.
             If ._Score_Tarmim <> Nothing Then
-                If A_1 Then
+                If _HasColumn Then
                     _strCol += ","
                     _strColParam += ","
                 End If
-                A_1 = True
+                _HasColumn = True
                 _strCol += "Col1054"
                 _strColParam += "@Col1054"
                 _DataBase._lstParameterName.Add("@Col1054")
@@ -874,11 +874,11 @@ Partial Public Class ClsTbHokmBazneshastegiConfirmedAccess
             End If
 
             If ._FogholadeTakhassosi <> Nothing Then
-                If A_1 Then
+                If _HasColumn Then
                     _strCol += ","
                     _strColParam += ","
                 End If
-                A_1 = True
+                _HasColumn = True
                 _strCol += "Col2238"
                 _strColParam += "@Col2238"
                 _DataBase._lstParameterName.Add("@Col2238")
@@ -886,11 +886,11 @@ Partial Public Class ClsTbHokmBazneshastegiConfirmedAccess
             End If
 
             If ._Score_FogholadeTakhassosi <> Nothing Then
-                If A_1 Then
+                If _HasColumn Then
                     _strCol += ","
                     _strColParam += ","
                 End If
-                A_1 = True
+                _HasColumn = True
                 _strCol += "Col2239"
                 _strColParam += "@Col2239"
                 _DataBase._lstParameterName.Add("@Col2239")
@@ -898,11 +898,11 @@ Partial Public Class ClsTbHokmBazneshastegiConfirmedAccess
             End If
 
             If ._FogholadeKhas <> Nothing Then
-                If A_1 Then
+                If _HasColumn Then
                     _strCol += ","
                     _strColParam += ","
                 End If
-                A_1 = True
+                _HasColumn = True
                 _strCol += "Col2240"
                 _strColParam += "@Col2240"
                 _DataBase._lstParameterName.Add("@Col2240")
@@ -910,11 +910,11 @@ Partial Public Class ClsTbHokmBazneshastegiConfirmedAccess
             End If
 
             If ._Score_FogholadeKhas <> Nothing Then
-                If A_1 Then
+                If _HasColumn Then
                     _strCol += ","
                     _strColParam += ","
                 End If
-                A_1 = True
+                _HasColumn = True
                 _strCol += "Col2241"
                 _strColParam += "@Col2241"
                 _DataBase._lstParameterName.Add("@Col2241")
@@ -922,11 +922,11 @@ Partial Public Class ClsTbHokmBazneshastegiConfirmedAccess
             End If
 
             If ._FogholadeMashaghelKhadamati <> Nothing Then
-                If A_1 Then
+                If _HasColumn Then
                     _strCol += ","
                     _strColParam += ","
                 End If
-                A_1 = True
+                _HasColumn = True
                 _strCol += "Col2242"
                 _strColParam += "@Col2242"
                 _DataBase._lstParameterName.Add("@Col2242")
@@ -934,11 +934,11 @@ Partial Public Class ClsTbHokmBazneshastegiConfirmedAccess
             End If
 
             If ._Score_FogholadeMashaghelKhadamati <> Nothing Then
-                If A_1 Then
+                If _HasColumn Then
                     _strCol += ","
                     _strColParam += ","
                 End If
-                A_1 = True
+                _HasColumn = True
                 _strCol += "Col2243"
                 _strColParam += "@Col2243"
                 _DataBase._lstParameterName.Add("@Col2243")
@@ -946,11 +946,11 @@ Partial Public Class ClsTbHokmBazneshastegiConfirmedAccess
             End If
 
             If ._Rotbebandi <> Nothing Then
-                If A_1 Then
+                If _HasColumn Then
                     _strCol += ","
                     _strColParam += ","
                 End If
-                A_1 = True
+                _HasColumn = True
                 _strCol += "Col1056"
                 _strColParam += "@Col1056"
                 _DataBase._lstParameterName.Add("@Col1056")
@@ -958,11 +958,11 @@ Partial Public Class ClsTbHokmBazneshastegiConfirmedAccess
             End If
 
             If ._Score_RotbeBandi <> Nothing Then
-                If A_1 Then
+                If _HasColumn Then
                     _strCol += ","
                     _strColParam += ","
                 End If
-                A_1 = True
+                _HasColumn = True
                 _strCol += "Col1057"
                 _strColParam += "@Col1057"
                 _DataBase._lstParameterName.Add("@Col1057")
@@ -974,11 +974,11 @@ Partial Public Class ClsTbHokmBazneshastegiConfirmedAccess
             ' other than its default. This holds even in the branches below that never read its
             ' value.
             If ._DtTimeModified <> Nothing Then
-                If A_1 Then
+                If _HasColumn Then
                     _strCol += ","
                     _strColParam += ","
                 End If
-                A_1 = True
+                _HasColumn = True
 
                 ' The local branch builds the timestamp on the client as a single number with the
                 ' digits yyyyMMddHHmmss followed by four digits of milliseconds.
@@ -1025,7 +1025,7 @@ Partial Public Class ClsTbHokmBazneshastegiConfirmedAccess
         End With
 
         ' The column list and VALUES clause are only closed when at least one field was written.
-        If A_1 Then
+        If _HasColumn Then
             _DataBase._StrSql += _strCol + " ) Values ( " + _strColParam + ")"
         End If
         ' The first argument is None for Network and Local_SqlExperss and FromTemp for every other
