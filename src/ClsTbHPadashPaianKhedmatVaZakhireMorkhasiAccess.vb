@@ -20,7 +20,7 @@ Partial Public Class ClsTbHPadashPaianKhedmatVaZakhireMorkhasiAccess
         ' Becomes True once any condition has been written. Each later condition checks it first
         ' so that " and " goes only between conditions, never before the first one. Any new filter
         ' block has to read and set it the same way, or the SQL gets a leading or doubled AND.
-        Dim _O As Boolean = False
+        Dim _HasCondition As Boolean = False
 
         ' The passphrase-decrypting query is used only when the caller leaves the source as None
         ' and the current database is Network or Local_SqlExperss. Any other case takes the
@@ -45,12 +45,12 @@ Partial Public Class ClsTbHPadashPaianKhedmatVaZakhireMorkhasiAccess
                 ' 0 alone means "not filled in". The same two-part test repeats for every field
                 ' that has such a flag.
                 If _Info1._Zarib_By_Ghavanin_TbHPadashPaianKhedmatVaZakhireMorkhasi <> 0 Or _Info1._Update_Zarib_By_Ghavanin_TbHPadashPaianKhedmatVaZakhireMorkhasi = _Updated._Yes Then
-                    ' This is the first block, so _O is still False here and no AND is written.
+                    ' This is the first block, so _HasCondition is still False here and no AND is written.
                     ' The check is kept so the blocks can be reordered without breaking the SQL.
-                    If _O Then
+                    If _HasCondition Then
                         _StrSql = _StrSql & " and "
                     End If
-                    _O = True
+                    _HasCondition = True
                     ' The condition text comes from _GetString_DecryptByPassPhrase, given the
                     ' encrypted column, the parameter name without its "@", and _Select_Condition.
                     ' The value itself never enters the SQL text and travels only as a parameter.
@@ -69,10 +69,10 @@ Partial Public Class ClsTbHPadashPaianKhedmatVaZakhireMorkhasiAccess
                 ' _ID_TbHPadashPaianKhedmatVaZakhireMorkhasi_Transfer, _Type_, _ID_TbPrs,
                 ' _ID_TbUser_ and the record ID.
                 If _Info1._ID_Mantaghe_TbHPadashPaianKhedmatVaZakhireMorkhasi <> 0 Then
-                    If _O Then
+                    If _HasCondition Then
                         _StrSql = _StrSql & " and "
                     End If
-                    _O = True
+                    _HasCondition = True
                     _StrSql = _StrSql & _GetString_DecryptByPassPhrase("Col2349", "ID_Mantaghe_TbHPadashPaianKhedmatVaZakhireMorkhasi", _TypeItem._Select_Condition, False, "", False)
                     _ClsDataBase._lstParameterName.Add("@ID_Mantaghe_TbHPadashPaianKhedmatVaZakhireMorkhasi")
                     _ClsDataBase._lstParameterValue.Add(_Info1._ID_Mantaghe_TbHPadashPaianKhedmatVaZakhireMorkhasi)
@@ -80,30 +80,30 @@ Partial Public Class ClsTbHPadashPaianKhedmatVaZakhireMorkhasiAccess
 
                 ' Filters on the transfer ID column Col2355. Only a nonzero value applies.
                 If _Info1._ID_TbHPadashPaianKhedmatVaZakhireMorkhasi_Transfer <> 0 Then
-                    If _O Then
+                    If _HasCondition Then
                         _StrSql = _StrSql & " and "
                     End If
-                    _O = True
+                    _HasCondition = True
                     _StrSql = _StrSql & _GetString_DecryptByPassPhrase("Col2355", "ID_TbHPadashPaianKhedmatVaZakhireMorkhasi_Transfer", _TypeItem._Select_Condition, False, "", False)
                     _ClsDataBase._lstParameterName.Add("@ID_TbHPadashPaianKhedmatVaZakhireMorkhasi_Transfer")
                     _ClsDataBase._lstParameterValue.Add(_Info1._ID_TbHPadashPaianKhedmatVaZakhireMorkhasi_Transfer)
                 End If
 
                 If _Info1._SumDayOk_By_Ghavanin_TbHPadashPaianKhedmatVaZakhireMorkhasi <> 0 Or _Info1._Update_SumDayOk_By_Ghavanin_TbHPadashPaianKhedmatVaZakhireMorkhasi = _Updated._Yes Then
-                    If _O Then
+                    If _HasCondition Then
                         _StrSql = _StrSql & " and "
                     End If
-                    _O = True
+                    _HasCondition = True
                     _StrSql = _StrSql & _GetString_DecryptByPassPhrase("Col2322", "SumDayOk_By_Ghavanin_TbHPadashPaianKhedmatVaZakhireMorkhasi", _TypeItem._Select_Condition, False, "", False)
                     _ClsDataBase._lstParameterName.Add("@SumDayOk_By_Ghavanin_TbHPadashPaianKhedmatVaZakhireMorkhasi")
                     _ClsDataBase._lstParameterValue.Add(_Info1._SumDayOk_By_Ghavanin_TbHPadashPaianKhedmatVaZakhireMorkhasi)
                 End If
 
                 If _Info1._Zarib_By_Misarel_TbHPadashPaianKhedmatVaZakhireMorkhasi <> 0 Or _Info1._Update_Zarib_By_Misarel_TbHPadashPaianKhedmatVaZakhireMorkhasi = _Updated._Yes Then
-                    If _O Then
+                    If _HasCondition Then
                         _StrSql = _StrSql & " and "
                     End If
-                    _O = True
+                    _HasCondition = True
                     _StrSql = _StrSql & _GetString_DecryptByPassPhrase("Col2343", "Zarib_By_Misarel_TbHPadashPaianKhedmatVaZakhireMorkhasi", _TypeItem._Select_Condition, False, "", False)
                     _ClsDataBase._lstParameterName.Add("@Zarib_By_Misarel_TbHPadashPaianKhedmatVaZakhireMorkhasi")
                     _ClsDataBase._lstParameterValue.Add(_Info1._Zarib_By_Misarel_TbHPadashPaianKhedmatVaZakhireMorkhasi)
@@ -114,150 +114,150 @@ Partial Public Class ClsTbHPadashPaianKhedmatVaZakhireMorkhasiAccess
                 ' VB, a string that is Nothing compares equal to String.Empty, so Nothing adds no
                 ' condition either.
                 If _Info1._DtEjra_TbHPadashPaianKhedmatVaZakhireMorkhasi <> String.Empty Then
-                    If _O Then
+                    If _HasCondition Then
                         _StrSql = _StrSql & " and "
                     End If
-                    _O = True
+                    _HasCondition = True
                     _StrSql = _StrSql & _GetString_DecryptByPassPhrase("Col2342", "DtEjra_TbHPadashPaianKhedmatVaZakhireMorkhasi", _TypeItem._Select_Condition, False, "", False)
                     _ClsDataBase._lstParameterName.Add("@DtEjra_TbHPadashPaianKhedmatVaZakhireMorkhasi")
                     _ClsDataBase._lstParameterValue.Add(_Info1._DtEjra_TbHPadashPaianKhedmatVaZakhireMorkhasi)
                 End If
 
                 If _Info1._SumMonthOk_By_OptionsSoftware_TbHPadashPaianKhedmatVaZakhireMorkhasi <> 0 Or _Info1._Update_SumMonthOk_By_OptionsSoftware_TbHPadashPaianKhedmatVaZakhireMorkhasi = _Updated._Yes Then
-                    If _O Then
+                    If _HasCondition Then
                         _StrSql = _StrSql & " and "
                     End If
-                    _O = True
+                    _HasCondition = True
                     _StrSql = _StrSql & _GetString_DecryptByPassPhrase("Col2325", "SumMonthOk_By_OptionsSoftware_TbHPadashPaianKhedmatVaZakhireMorkhasi", _TypeItem._Select_Condition, False, "", False)
                     _ClsDataBase._lstParameterName.Add("@SumMonthOk_By_OptionsSoftware_TbHPadashPaianKhedmatVaZakhireMorkhasi")
                     _ClsDataBase._lstParameterValue.Add(_Info1._SumMonthOk_By_OptionsSoftware_TbHPadashPaianKhedmatVaZakhireMorkhasi)
                 End If
 
                 If _Info1._SumHokm_TbHPadashPaianKhedmatVaZakhireMorkhasi <> 0 Or _Info1._Update_SumHokm_TbHPadashPaianKhedmatVaZakhireMorkhasi = _Updated._Yes Then
-                    If _O Then
+                    If _HasCondition Then
                         _StrSql = _StrSql & " and "
                     End If
-                    _O = True
+                    _HasCondition = True
                     _StrSql = _StrSql & _GetString_DecryptByPassPhrase("Col2333", "SumHokm_TbHPadashPaianKhedmatVaZakhireMorkhasi", _TypeItem._Select_Condition, False, "", False)
                     _ClsDataBase._lstParameterName.Add("@SumHokm_TbHPadashPaianKhedmatVaZakhireMorkhasi")
                     _ClsDataBase._lstParameterValue.Add(_Info1._SumHokm_TbHPadashPaianKhedmatVaZakhireMorkhasi)
                 End If
 
                 If _Info1._SumDay_Final_Morakhasi_TbHPadashPaianKhedmatVaZakhireMorkhasi <> 0 Or _Info1._Update_SumDay_Final_Morakhasi_TbHPadashPaianKhedmatVaZakhireMorkhasi = _Updated._Yes Then
-                    If _O Then
+                    If _HasCondition Then
                         _StrSql = _StrSql & " and "
                     End If
-                    _O = True
+                    _HasCondition = True
                     _StrSql = _StrSql & _GetString_DecryptByPassPhrase("Col2329", "SumDay_Final_Morakhasi_TbHPadashPaianKhedmatVaZakhireMorkhasi", _TypeItem._Select_Condition, False, "", False)
                     _ClsDataBase._lstParameterName.Add("@SumDay_Final_Morakhasi_TbHPadashPaianKhedmatVaZakhireMorkhasi")
                     _ClsDataBase._lstParameterValue.Add(_Info1._SumDay_Final_Morakhasi_TbHPadashPaianKhedmatVaZakhireMorkhasi)
                 End If
 
                 If _Info1._SumHour_MorkhasiOk_By_Misarel_TbHPadashPaianKhedmatVaZakhireMorkhasi <> 0 Or _Info1._Update_SumHour_MorkhasiOk_By_Misarel_TbHPadashPaianKhedmatVaZakhireMorkhasi = _Updated._Yes Then
-                    If _O Then
+                    If _HasCondition Then
                         _StrSql = _StrSql & " and "
                     End If
-                    _O = True
+                    _HasCondition = True
                     _StrSql = _StrSql & _GetString_DecryptByPassPhrase("Col2332", "SumHour_MorkhasiOk_By_Misarel_TbHPadashPaianKhedmatVaZakhireMorkhasi", _TypeItem._Select_Condition, False, "", False)
                     _ClsDataBase._lstParameterName.Add("@SumHour_MorkhasiOk_By_Misarel_TbHPadashPaianKhedmatVaZakhireMorkhasi")
                     _ClsDataBase._lstParameterValue.Add(_Info1._SumHour_MorkhasiOk_By_Misarel_TbHPadashPaianKhedmatVaZakhireMorkhasi)
                 End If
 
                 If _Info1._SumYearOk_By_Ghavanin_TbHPadashPaianKhedmatVaZakhireMorkhasi <> 0 Or _Info1._Update_SumYearOk_By_Ghavanin_TbHPadashPaianKhedmatVaZakhireMorkhasi = _Updated._Yes Then
-                    If _O Then
+                    If _HasCondition Then
                         _StrSql = _StrSql & " and "
                     End If
-                    _O = True
+                    _HasCondition = True
                     _StrSql = _StrSql & _GetString_DecryptByPassPhrase("Col2320", "SumYearOk_By_Ghavanin_TbHPadashPaianKhedmatVaZakhireMorkhasi", _TypeItem._Select_Condition, False, "", False)
                     _ClsDataBase._lstParameterName.Add("@SumYearOk_By_Ghavanin_TbHPadashPaianKhedmatVaZakhireMorkhasi")
                     _ClsDataBase._lstParameterValue.Add(_Info1._SumYearOk_By_Ghavanin_TbHPadashPaianKhedmatVaZakhireMorkhasi)
                 End If
 
                 If _Info1._SumDay_MorkhasiOk_By_Misarel_TbHPadashPaianKhedmatVaZakhireMorkhasi <> 0 Or _Info1._Update_SumDay_MorkhasiOk_By_Misarel_TbHPadashPaianKhedmatVaZakhireMorkhasi = _Updated._Yes Then
-                    If _O Then
+                    If _HasCondition Then
                         _StrSql = _StrSql & " and "
                     End If
-                    _O = True
+                    _HasCondition = True
                     _StrSql = _StrSql & _GetString_DecryptByPassPhrase("Col2331", "SumDay_MorkhasiOk_By_Misarel_TbHPadashPaianKhedmatVaZakhireMorkhasi", _TypeItem._Select_Condition, False, "", False)
                     _ClsDataBase._lstParameterName.Add("@SumDay_MorkhasiOk_By_Misarel_TbHPadashPaianKhedmatVaZakhireMorkhasi")
                     _ClsDataBase._lstParameterValue.Add(_Info1._SumDay_MorkhasiOk_By_Misarel_TbHPadashPaianKhedmatVaZakhireMorkhasi)
                 End If
 
                 If _Info1._SumMonthOk_By_Misarel_TbHPadashPaianKhedmatVaZakhireMorkhasi <> 0 Or _Info1._Update_SumMonthOk_By_Misarel_TbHPadashPaianKhedmatVaZakhireMorkhasi = _Updated._Yes Then
-                    If _O Then
+                    If _HasCondition Then
                         _StrSql = _StrSql & " and "
                     End If
-                    _O = True
+                    _HasCondition = True
                     _StrSql = _StrSql & _GetString_DecryptByPassPhrase("Col2327", "SumMonthOk_By_Misarel_TbHPadashPaianKhedmatVaZakhireMorkhasi", _TypeItem._Select_Condition, False, "", False)
                     _ClsDataBase._lstParameterName.Add("@SumMonthOk_By_Misarel_TbHPadashPaianKhedmatVaZakhireMorkhasi")
                     _ClsDataBase._lstParameterValue.Add(_Info1._SumMonthOk_By_Misarel_TbHPadashPaianKhedmatVaZakhireMorkhasi)
                 End If
 
                 If _Info1._SumDayOk_By_Misarel_TbHPadashPaianKhedmatVaZakhireMorkhasi <> 0 Or _Info1._Update_SumDayOk_By_Misarel_TbHPadashPaianKhedmatVaZakhireMorkhasi = _Updated._Yes Then
-                    If _O Then
+                    If _HasCondition Then
                         _StrSql = _StrSql & " and "
                     End If
-                    _O = True
+                    _HasCondition = True
                     _StrSql = _StrSql & _GetString_DecryptByPassPhrase("Col2328", "SumDayOk_By_Misarel_TbHPadashPaianKhedmatVaZakhireMorkhasi", _TypeItem._Select_Condition, False, "", False)
                     _ClsDataBase._lstParameterName.Add("@SumDayOk_By_Misarel_TbHPadashPaianKhedmatVaZakhireMorkhasi")
                     _ClsDataBase._lstParameterValue.Add(_Info1._SumDayOk_By_Misarel_TbHPadashPaianKhedmatVaZakhireMorkhasi)
                 End If
 
                 If _Info1._SumMonth_Final_TbHPadashPaianKhedmatVaZakhireMorkhasi <> 0 Or _Info1._Update_SumMonth_Final_TbHPadashPaianKhedmatVaZakhireMorkhasi = _Updated._Yes Then
-                    If _O Then
+                    If _HasCondition Then
                         _StrSql = _StrSql & " and "
                     End If
-                    _O = True
+                    _HasCondition = True
                     _StrSql = _StrSql & _GetString_DecryptByPassPhrase("Col2383", "SumMonth_Final_TbHPadashPaianKhedmatVaZakhireMorkhasi", _TypeItem._Select_Condition, False, "", False)
                     _ClsDataBase._lstParameterName.Add("@SumMonth_Final_TbHPadashPaianKhedmatVaZakhireMorkhasi")
                     _ClsDataBase._lstParameterValue.Add(_Info1._SumMonth_Final_TbHPadashPaianKhedmatVaZakhireMorkhasi)
                 End If
 
                 If _Info1._SumDay_Final_TbHPadashPaianKhedmatVaZakhireMorkhasi <> 0 Or _Info1._Update_SumDay_Final_TbHPadashPaianKhedmatVaZakhireMorkhasi = _Updated._Yes Then
-                    If _O Then
+                    If _HasCondition Then
                         _StrSql = _StrSql & " and "
                     End If
-                    _O = True
+                    _HasCondition = True
                     _StrSql = _StrSql & _GetString_DecryptByPassPhrase("Col2384", "SumDay_Final_TbHPadashPaianKhedmatVaZakhireMorkhasi", _TypeItem._Select_Condition, False, "", False)
                     _ClsDataBase._lstParameterName.Add("@SumDay_Final_TbHPadashPaianKhedmatVaZakhireMorkhasi")
                     _ClsDataBase._lstParameterValue.Add(_Info1._SumDay_Final_TbHPadashPaianKhedmatVaZakhireMorkhasi)
                 End If
 
                 If _Info1._Zarib_By_OptionsSoftware_TbHPadashPaianKhedmatVaZakhireMorkhasi <> 0 Or _Info1._Update_Zarib_By_OptionsSoftware_TbHPadashPaianKhedmatVaZakhireMorkhasi = _Updated._Yes Then
-                    If _O Then
+                    If _HasCondition Then
                         _StrSql = _StrSql & " and "
                     End If
-                    _O = True
+                    _HasCondition = True
                     _StrSql = _StrSql & _GetString_DecryptByPassPhrase("Col2341", "Zarib_By_OptionsSoftware_TbHPadashPaianKhedmatVaZakhireMorkhasi", _TypeItem._Select_Condition, False, "", False)
                     _ClsDataBase._lstParameterName.Add("@Zarib_By_OptionsSoftware_TbHPadashPaianKhedmatVaZakhireMorkhasi")
                     _ClsDataBase._lstParameterValue.Add(_Info1._Zarib_By_OptionsSoftware_TbHPadashPaianKhedmatVaZakhireMorkhasi)
                 End If
 
                 If _Info1._SumYearOk_By_Misarel_TbHPadashPaianKhedmatVaZakhireMorkhasi <> 0 Or _Info1._Update_SumYearOk_By_Misarel_TbHPadashPaianKhedmatVaZakhireMorkhasi = _Updated._Yes Then
-                    If _O Then
+                    If _HasCondition Then
                         _StrSql = _StrSql & " and "
                     End If
-                    _O = True
+                    _HasCondition = True
                     _StrSql = _StrSql & _GetString_DecryptByPassPhrase("Col2326", "SumYearOk_By_Misarel_TbHPadashPaianKhedmatVaZakhireMorkhasi", _TypeItem._Select_Condition, False, "", False)
                     _ClsDataBase._lstParameterName.Add("@SumYearOk_By_Misarel_TbHPadashPaianKhedmatVaZakhireMorkhasi")
                     _ClsDataBase._lstParameterValue.Add(_Info1._SumYearOk_By_Misarel_TbHPadashPaianKhedmatVaZakhireMorkhasi)
                 End If
 
                 If _Info1._SumYear_Final_TbHPadashPaianKhedmatVaZakhireMorkhasi <> 0 Or _Info1._Update_SumYear_Final_TbHPadashPaianKhedmatVaZakhireMorkhasi = _Updated._Yes Then
-                    If _O Then
+                    If _HasCondition Then
                         _StrSql = _StrSql & " and "
                     End If
-                    _O = True
+                    _HasCondition = True
                     _StrSql = _StrSql & _GetString_DecryptByPassPhrase("Col2381", "SumYear_Final_TbHPadashPaianKhedmatVaZakhireMorkhasi", _TypeItem._Select_Condition, False, "", False)
                     _ClsDataBase._lstParameterName.Add("@SumYear_Final_TbHPadashPaianKhedmatVaZakhireMorkhasi")
                     _ClsDataBase._lstParameterValue.Add(_Info1._SumYear_Final_TbHPadashPaianKhedmatVaZakhireMorkhasi)
                 End If
 
                 If _Info1._SumDayAll_TbHPadashPaianKhedmatVaZakhireMorkhasi <> 0 Or _Info1._Update_SumDayAll_TbHPadashPaianKhedmatVaZakhireMorkhasi = _Updated._Yes Then
-                    If _O Then
+                    If _HasCondition Then
                         _StrSql = _StrSql & " and "
                     End If
-                    _O = True
+                    _HasCondition = True
                     _StrSql = _StrSql & _GetString_DecryptByPassPhrase("Col2319", "SumDayAll_TbHPadashPaianKhedmatVaZakhireMorkhasi", _TypeItem._Select_Condition, False, "", False)
                     _ClsDataBase._lstParameterName.Add("@SumDayAll_TbHPadashPaianKhedmatVaZakhireMorkhasi")
                     _ClsDataBase._lstParameterValue.Add(_Info1._SumDayAll_TbHPadashPaianKhedmatVaZakhireMorkhasi)
@@ -267,120 +267,120 @@ Partial Public Class ClsTbHPadashPaianKhedmatVaZakhireMorkhasiAccess
                 ' _Yes. In that case the empty value is sent as the parameter. _ShHesab_ follows
                 ' the same rule.
                 If _Info1._Nbank_TbHPadashPaianKhedmatVaZakhireMorkhasi <> String.Empty Or _Info1._Update_Nbank_TbHPadashPaianKhedmatVaZakhireMorkhasi = _Updated._Yes Then
-                    If _O Then
+                    If _HasCondition Then
                         _StrSql = _StrSql & " and "
                     End If
-                    _O = True
+                    _HasCondition = True
                     _StrSql = _StrSql & _GetString_DecryptByPassPhrase("Col2344", "Nbank_TbHPadashPaianKhedmatVaZakhireMorkhasi", _TypeItem._Select_Condition, False, "", False)
                     _ClsDataBase._lstParameterName.Add("@Nbank_TbHPadashPaianKhedmatVaZakhireMorkhasi")
                     _ClsDataBase._lstParameterValue.Add(_Info1._Nbank_TbHPadashPaianKhedmatVaZakhireMorkhasi)
                 End If
 
                 If _Info1._SumMonthOk_By_Ghavanin_TbHPadashPaianKhedmatVaZakhireMorkhasi <> 0 Or _Info1._Update_SumMonthOk_By_Ghavanin_TbHPadashPaianKhedmatVaZakhireMorkhasi = _Updated._Yes Then
-                    If _O Then
+                    If _HasCondition Then
                         _StrSql = _StrSql & " and "
                     End If
-                    _O = True
+                    _HasCondition = True
                     _StrSql = _StrSql & _GetString_DecryptByPassPhrase("Col2321", "SumMonthOk_By_Ghavanin_TbHPadashPaianKhedmatVaZakhireMorkhasi", _TypeItem._Select_Condition, False, "", False)
                     _ClsDataBase._lstParameterName.Add("@SumMonthOk_By_Ghavanin_TbHPadashPaianKhedmatVaZakhireMorkhasi")
                     _ClsDataBase._lstParameterValue.Add(_Info1._SumMonthOk_By_Ghavanin_TbHPadashPaianKhedmatVaZakhireMorkhasi)
                 End If
 
                 If _Info1._SumHokmOk_By_Misarel_TbHPadashPaianKhedmatVaZakhireMorkhasi <> 0 Or _Info1._Update_SumHokmOk_By_Misarel_TbHPadashPaianKhedmatVaZakhireMorkhasi = _Updated._Yes Then
-                    If _O Then
+                    If _HasCondition Then
                         _StrSql = _StrSql & " and "
                     End If
-                    _O = True
+                    _HasCondition = True
                     _StrSql = _StrSql & _GetString_DecryptByPassPhrase("Col2336", "SumHokmOk_By_Misarel_TbHPadashPaianKhedmatVaZakhireMorkhasi", _TypeItem._Select_Condition, False, "", False)
                     _ClsDataBase._lstParameterName.Add("@SumHokmOk_By_Misarel_TbHPadashPaianKhedmatVaZakhireMorkhasi")
                     _ClsDataBase._lstParameterValue.Add(_Info1._SumHokmOk_By_Misarel_TbHPadashPaianKhedmatVaZakhireMorkhasi)
                 End If
 
                 If _Info1._SumHokmOk_By_OptionsSoftware_TbHPadashPaianKhedmatVaZakhireMorkhasi <> 0 Or _Info1._Update_SumHokmOk_By_OptionsSoftware_TbHPadashPaianKhedmatVaZakhireMorkhasi = _Updated._Yes Then
-                    If _O Then
+                    If _HasCondition Then
                         _StrSql = _StrSql & " and "
                     End If
-                    _O = True
+                    _HasCondition = True
                     _StrSql = _StrSql & _GetString_DecryptByPassPhrase("Col2335", "SumHokmOk_By_OptionsSoftware_TbHPadashPaianKhedmatVaZakhireMorkhasi", _TypeItem._Select_Condition, False, "", False)
                     _ClsDataBase._lstParameterName.Add("@SumHokmOk_By_OptionsSoftware_TbHPadashPaianKhedmatVaZakhireMorkhasi")
                     _ClsDataBase._lstParameterValue.Add(_Info1._SumHokmOk_By_OptionsSoftware_TbHPadashPaianKhedmatVaZakhireMorkhasi)
                 End If
 
                 If _Info1._SumHokmOk_By_Ghavanin_TbHPadashPaianKhedmatVaZakhireMorkhasi <> 0 Or _Info1._Update_SumHokmOk_By_Ghavanin_TbHPadashPaianKhedmatVaZakhireMorkhasi = _Updated._Yes Then
-                    If _O Then
+                    If _HasCondition Then
                         _StrSql = _StrSql & " and "
                     End If
-                    _O = True
+                    _HasCondition = True
                     _StrSql = _StrSql & _GetString_DecryptByPassPhrase("Col2334", "SumHokmOk_By_Ghavanin_TbHPadashPaianKhedmatVaZakhireMorkhasi", _TypeItem._Select_Condition, False, "", False)
                     _ClsDataBase._lstParameterName.Add("@SumHokmOk_By_Ghavanin_TbHPadashPaianKhedmatVaZakhireMorkhasi")
                     _ClsDataBase._lstParameterValue.Add(_Info1._SumHokmOk_By_Ghavanin_TbHPadashPaianKhedmatVaZakhireMorkhasi)
                 End If
 
                 If _Info1._SumHour_Final_Morakhasi_TbHPadashPaianKhedmatVaZakhireMorkhasi <> 0 Or _Info1._Update_SumHour_Final_Morakhasi_TbHPadashPaianKhedmatVaZakhireMorkhasi = _Updated._Yes Then
-                    If _O Then
+                    If _HasCondition Then
                         _StrSql = _StrSql & " and "
                     End If
-                    _O = True
+                    _HasCondition = True
                     _StrSql = _StrSql & _GetString_DecryptByPassPhrase("Col2330", "SumHour_Final_Morakhasi_TbHPadashPaianKhedmatVaZakhireMorkhasi", _TypeItem._Select_Condition, False, "", False)
                     _ClsDataBase._lstParameterName.Add("@SumHour_Final_Morakhasi_TbHPadashPaianKhedmatVaZakhireMorkhasi")
                     _ClsDataBase._lstParameterValue.Add(_Info1._SumHour_Final_Morakhasi_TbHPadashPaianKhedmatVaZakhireMorkhasi)
                 End If
 
                 If _Info1._PadashPaianKhedmat_TbHPadashPaianKhedmatVaZakhireMorkhasi <> 0 Or _Info1._Update_PadashPaianKhedmat_TbHPadashPaianKhedmatVaZakhireMorkhasi = _Updated._Yes Then
-                    If _O Then
+                    If _HasCondition Then
                         _StrSql = _StrSql & " and "
                     End If
-                    _O = True
+                    _HasCondition = True
                     _StrSql = _StrSql & _GetString_DecryptByPassPhrase("Col2337", "PadashPaianKhedmat_TbHPadashPaianKhedmatVaZakhireMorkhasi", _TypeItem._Select_Condition, False, "", False)
                     _ClsDataBase._lstParameterName.Add("@PadashPaianKhedmat_TbHPadashPaianKhedmatVaZakhireMorkhasi")
                     _ClsDataBase._lstParameterValue.Add(_Info1._PadashPaianKhedmat_TbHPadashPaianKhedmatVaZakhireMorkhasi)
                 End If
 
                 If _Info1._PadashPaianKhedmat_Final_TbHPadashPaianKhedmatVaZakhireMorkhasi <> 0 Or _Info1._Update_PadashPaianKhedmat_Final_TbHPadashPaianKhedmatVaZakhireMorkhasi = _Updated._Yes Then
-                    If _O Then
+                    If _HasCondition Then
                         _StrSql = _StrSql & " and "
                     End If
-                    _O = True
+                    _HasCondition = True
                     _StrSql = _StrSql & _GetString_DecryptByPassPhrase("Col2432", "PadashPaianKhedmat_Final_TbHPadashPaianKhedmatVaZakhireMorkhasi", _TypeItem._Select_Condition, False, "", False)
                     _ClsDataBase._lstParameterName.Add("@PadashPaianKhedmat_Final_TbHPadashPaianKhedmatVaZakhireMorkhasi")
                     _ClsDataBase._lstParameterValue.Add(_Info1._PadashPaianKhedmat_Final_TbHPadashPaianKhedmatVaZakhireMorkhasi)
                 End If
 
                 If _Info1._PadashMorkhasi_TbHPadashPaianKhedmatVaZakhireMorkhasi <> 0 Or _Info1._Update_PadashMorkhasi_TbHPadashPaianKhedmatVaZakhireMorkhasi = _Updated._Yes Then
-                    If _O Then
+                    If _HasCondition Then
                         _StrSql = _StrSql & " and "
                     End If
-                    _O = True
+                    _HasCondition = True
                     _StrSql = _StrSql & _GetString_DecryptByPassPhrase("Col2338", "PadashMorkhasi_TbHPadashPaianKhedmatVaZakhireMorkhasi", _TypeItem._Select_Condition, False, "", False)
                     _ClsDataBase._lstParameterName.Add("@PadashMorkhasi_TbHPadashPaianKhedmatVaZakhireMorkhasi")
                     _ClsDataBase._lstParameterValue.Add(_Info1._PadashMorkhasi_TbHPadashPaianKhedmatVaZakhireMorkhasi)
                 End If
 
                 If _Info1._SumYearOk_By_OptionsSoftware_TbHPadashPaianKhedmatVaZakhireMorkhasi <> 0 Or _Info1._Update_SumYearOk_By_OptionsSoftware_TbHPadashPaianKhedmatVaZakhireMorkhasi = _Updated._Yes Then
-                    If _O Then
+                    If _HasCondition Then
                         _StrSql = _StrSql & " and "
                     End If
-                    _O = True
+                    _HasCondition = True
                     _StrSql = _StrSql & _GetString_DecryptByPassPhrase("Col2324", "SumYearOk_By_OptionsSoftware_TbHPadashPaianKhedmatVaZakhireMorkhasi", _TypeItem._Select_Condition, False, "", False)
                     _ClsDataBase._lstParameterName.Add("@SumYearOk_By_OptionsSoftware_TbHPadashPaianKhedmatVaZakhireMorkhasi")
                     _ClsDataBase._lstParameterValue.Add(_Info1._SumYearOk_By_OptionsSoftware_TbHPadashPaianKhedmatVaZakhireMorkhasi)
                 End If
 
                 If _Info1._ShHesab_TbHPadashPaianKhedmatVaZakhireMorkhasi <> String.Empty Or _Info1._Update_ShHesab_TbHPadashPaianKhedmatVaZakhireMorkhasi = _Updated._Yes Then
-                    If _O Then
+                    If _HasCondition Then
                         _StrSql = _StrSql & " and "
                     End If
-                    _O = True
+                    _HasCondition = True
                     _StrSql = _StrSql & _GetString_DecryptByPassPhrase("Col2345", "ShHesab_TbHPadashPaianKhedmatVaZakhireMorkhasi", _TypeItem._Select_Condition, False, "", False)
                     _ClsDataBase._lstParameterName.Add("@ShHesab_TbHPadashPaianKhedmatVaZakhireMorkhasi")
                     _ClsDataBase._lstParameterValue.Add(_Info1._ShHesab_TbHPadashPaianKhedmatVaZakhireMorkhasi)
                 End If
 
                 If _Info1._SumDayOk_By_OptionsSoftware_TbHPadashPaianKhedmatVaZakhireMorkhasi <> 0 Or _Info1._Update_SumDayOk_By_OptionsSoftware_TbHPadashPaianKhedmatVaZakhireMorkhasi = _Updated._Yes Then
-                    If _O Then
+                    If _HasCondition Then
                         _StrSql = _StrSql & " and "
                     End If
-                    _O = True
+                    _HasCondition = True
                     _StrSql = _StrSql & _GetString_DecryptByPassPhrase("Col2323", "SumDayOk_By_OptionsSoftware_TbHPadashPaianKhedmatVaZakhireMorkhasi", _TypeItem._Select_Condition, False, "", False)
                     _ClsDataBase._lstParameterName.Add("@SumDayOk_By_OptionsSoftware_TbHPadashPaianKhedmatVaZakhireMorkhasi")
                     _ClsDataBase._lstParameterValue.Add(_Info1._SumDayOk_By_OptionsSoftware_TbHPadashPaianKhedmatVaZakhireMorkhasi)
@@ -388,10 +388,10 @@ Partial Public Class ClsTbHPadashPaianKhedmatVaZakhireMorkhasiAccess
 
                 ' The type filter applies only when nonzero. No _Update_ flag exists for it.
                 If _Info1._Type_TbHPadashPaianKhedmatVaZakhireMorkhasi <> 0 Then
-                    If _O Then
+                    If _HasCondition Then
                         _StrSql = _StrSql & " and "
                     End If
-                    _O = True
+                    _HasCondition = True
                     _StrSql = _StrSql & _GetString_DecryptByPassPhrase("Col2339", "Type_TbHPadashPaianKhedmatVaZakhireMorkhasi", _TypeItem._Select_Condition, False, "", False)
                     _ClsDataBase._lstParameterName.Add("@Type_TbHPadashPaianKhedmatVaZakhireMorkhasi")
                     _ClsDataBase._lstParameterValue.Add(_Info1._Type_TbHPadashPaianKhedmatVaZakhireMorkhasi)
@@ -402,10 +402,10 @@ Partial Public Class ClsTbHPadashPaianKhedmatVaZakhireMorkhasiAccess
                 ' parameter name added below, or the condition refers to a parameter that was
                 ' never added.
                 If _Info1._SnForm_TbHPadashPaianKhedmatVaZakhireMorkhasi <> String.Empty Then
-                    If _O Then
+                    If _HasCondition Then
                         _StrSql = _StrSql & " and "
                     End If
-                    _O = True
+                    _HasCondition = True
                     ' Uses "Sn_Form" with no "@". The "@Sn_Form" added next must stay the same
                     ' name.
                     _StrSql = _StrSql & _GetString_DecryptByPassPhrase("Col2346", "Sn_Form", _TypeItem._Select_Condition, False, "", False)
@@ -414,10 +414,10 @@ Partial Public Class ClsTbHPadashPaianKhedmatVaZakhireMorkhasiAccess
                 End If
 
                 If _Info1._DtForm_TbHPadashPaianKhedmatVaZakhireMorkhasi <> String.Empty Then
-                    If _O Then
+                    If _HasCondition Then
                         _StrSql = _StrSql & " and "
                     End If
-                    _O = True
+                    _HasCondition = True
                     ' Same short-name rule as Sn_Form: "Dt_Form" here must match the "@Dt_Form"
                     ' parameter.
                     _StrSql = _StrSql & _GetString_DecryptByPassPhrase("Col2347", "Dt_Form", _TypeItem._Select_Condition, False, "", False)
@@ -426,20 +426,20 @@ Partial Public Class ClsTbHPadashPaianKhedmatVaZakhireMorkhasiAccess
                 End If
 
                 If _Info1._SumYearAll_TbHPadashPaianKhedmatVaZakhireMorkhasi <> 0 Or _Info1._Update_SumYearAll_TbHPadashPaianKhedmatVaZakhireMorkhasi = _Updated._Yes Then
-                    If _O Then
+                    If _HasCondition Then
                         _StrSql = _StrSql & " and "
                     End If
-                    _O = True
+                    _HasCondition = True
                     _StrSql = _StrSql & _GetString_DecryptByPassPhrase("Col2348", "SumYearAll_TbHPadashPaianKhedmatVaZakhireMorkhasi", _TypeItem._Select_Condition, False, "", False)
                     _ClsDataBase._lstParameterName.Add("@SumYearAll_TbHPadashPaianKhedmatVaZakhireMorkhasi")
                     _ClsDataBase._lstParameterValue.Add(_Info1._SumYearAll_TbHPadashPaianKhedmatVaZakhireMorkhasi)
                 End If
 
                 If _Info1._SumMonthAll_TbHPadashPaianKhedmatVaZakhireMorkhasi <> 0 Or _Info1._Update_SumMonthAll_TbHPadashPaianKhedmatVaZakhireMorkhasi = _Updated._Yes Then
-                    If _O Then
+                    If _HasCondition Then
                         _StrSql = _StrSql & " and "
                     End If
-                    _O = True
+                    _HasCondition = True
                     _StrSql = _StrSql & _GetString_DecryptByPassPhrase("Col2351", "SumMonthAll_TbHPadashPaianKhedmatVaZakhireMorkhasi", _TypeItem._Select_Condition, False, "", False)
                     _ClsDataBase._lstParameterName.Add("@SumMonthAll_TbHPadashPaianKhedmatVaZakhireMorkhasi")
                     _ClsDataBase._lstParameterValue.Add(_Info1._SumMonthAll_TbHPadashPaianKhedmatVaZakhireMorkhasi)
@@ -447,10 +447,10 @@ Partial Public Class ClsTbHPadashPaianKhedmatVaZakhireMorkhasiAccess
 
                 ' Person filter on Col2385, applied only when the person ID is nonzero.
                 If _Info1._ID_TbPrs <> 0 Then
-                    If _O Then
+                    If _HasCondition Then
                         _StrSql = _StrSql & " and "
                     End If
-                    _O = True
+                    _HasCondition = True
                     _StrSql = _StrSql & _GetString_DecryptByPassPhrase("Col2385", "ID_TbPrs", _TypeItem._Select_Condition, False, "", False)
                     _ClsDataBase._lstParameterName.Add("@ID_TbPrs")
                     _ClsDataBase._lstParameterValue.Add(_Info1._ID_TbPrs)
@@ -460,10 +460,10 @@ Partial Public Class ClsTbHPadashPaianKhedmatVaZakhireMorkhasiAccess
                 ' also reads Col2317. When both are set, both conditions apply and are joined by
                 ' AND.
                 If _Info1._ID_Log_TbHPadashPaianKhedmatVaZakhireMorkhasi <> 0 Or _Info1._Update_ID_Log_TbHPadashPaianKhedmatVaZakhireMorkhasi = _Updated._Yes Then
-                    If _O Then
+                    If _HasCondition Then
                         _StrSql = _StrSql & " and "
                     End If
-                    _O = True
+                    _HasCondition = True
                     _StrSql = _StrSql & _GetString_DecryptByPassPhrase("Col2317", "ID_Log_TbHPadashPaianKhedmatVaZakhireMorkhasi", _TypeItem._Select_Condition, False, "", False)
                     _ClsDataBase._lstParameterName.Add("@ID_Log_TbHPadashPaianKhedmatVaZakhireMorkhasi")
                     _ClsDataBase._lstParameterValue.Add(_Info1._ID_Log_TbHPadashPaianKhedmatVaZakhireMorkhasi)
@@ -472,30 +472,30 @@ Partial Public Class ClsTbHPadashPaianKhedmatVaZakhireMorkhasiAccess
                 ' Status uses _StateHokm._None as its "not filled in" value instead of 0.
                 ' Searching for _None itself needs the _Update_ flag set to _Yes.
                 If _Info1._Status_TbHPadashPaianKhedmatVaZakhireMorkhasi <> _StateHokm._None Or _Info1._Update_Status_TbHPadashPaianKhedmatVaZakhireMorkhasi = _Updated._Yes Then
-                    If _O Then
+                    If _HasCondition Then
                         _StrSql = _StrSql & " and "
                     End If
-                    _O = True
+                    _HasCondition = True
                     _StrSql = _StrSql & _GetString_DecryptByPassPhrase("Col2350", "Status_TbHPadashPaianKhedmatVaZakhireMorkhasi", _TypeItem._Select_Condition, False, "", False)
                     _ClsDataBase._lstParameterName.Add("@Status_TbHPadashPaianKhedmatVaZakhireMorkhasi")
                     _ClsDataBase._lstParameterValue.Add(_Info1._Status_TbHPadashPaianKhedmatVaZakhireMorkhasi)
                 End If
 
                 If _Info1._DtRegister_TbHPadashPaianKhedmatVaZakhireMorkhasi <> String.Empty Then
-                    If _O Then
+                    If _HasCondition Then
                         _StrSql = _StrSql & " and "
                     End If
-                    _O = True
+                    _HasCondition = True
                     _StrSql = _StrSql & _GetString_DecryptByPassPhrase("Col2318", "DtRegister_TbHPadashPaianKhedmatVaZakhireMorkhasi", _TypeItem._Select_Condition, False, "", False)
                     _ClsDataBase._lstParameterName.Add("@DtRegister_TbHPadashPaianKhedmatVaZakhireMorkhasi")
                     _ClsDataBase._lstParameterValue.Add(_Info1._DtRegister_TbHPadashPaianKhedmatVaZakhireMorkhasi)
                 End If
 
                 If _Info1._TimeRegister_TbHPadashPaianKhedmatVaZakhireMorkhasi <> String.Empty Then
-                    If _O Then
+                    If _HasCondition Then
                         _StrSql = _StrSql & " and "
                     End If
-                    _O = True
+                    _HasCondition = True
                     _StrSql = _StrSql & _GetString_DecryptByPassPhrase("Col2352", "TimeRegister_TbHPadashPaianKhedmatVaZakhireMorkhasi", _TypeItem._Select_Condition, False, "", False)
                     _ClsDataBase._lstParameterName.Add("@TimeRegister_TbHPadashPaianKhedmatVaZakhireMorkhasi")
                     _ClsDataBase._lstParameterValue.Add(_Info1._TimeRegister_TbHPadashPaianKhedmatVaZakhireMorkhasi)
@@ -504,10 +504,10 @@ Partial Public Class ClsTbHPadashPaianKhedmatVaZakhireMorkhasiAccess
                 ' Only a nonzero record ID adds this condition. An ID list passed in _lst is
                 ' applied on its own further down.
                 If _Info1._ID_TbHPadashPaianKhedmatVaZakhireMorkhasi <> 0 Then
-                    If _O Then
+                    If _HasCondition Then
                         _StrSql = _StrSql & " and "
                     End If
-                    _O = True
+                    _HasCondition = True
                     ' Unlike the other fields in this branch, the record ID column Col2316 is
                     ' compared as stored, with no passphrase decryption. The ID list below
                     ' compares Col2316 the same way. Both the plain and the encrypted branch write
@@ -520,10 +520,10 @@ Partial Public Class ClsTbHPadashPaianKhedmatVaZakhireMorkhasiAccess
                 ' The serial number, like the counts, can be searched as 0 only through its
                 ' _Update_ flag.
                 If _Info1._Serial_TbHPadashPaianKhedmatVaZakhireMorkhasi <> 0 Or _Info1._Update_Serial_TbHPadashPaianKhedmatVaZakhireMorkhasi = _Updated._Yes Then
-                    If _O Then
+                    If _HasCondition Then
                         _StrSql = _StrSql & " and "
                     End If
-                    _O = True
+                    _HasCondition = True
                     _StrSql = _StrSql & _GetString_DecryptByPassPhrase("Col2353", "Serial_TbHPadashPaianKhedmatVaZakhireMorkhasi", _TypeItem._Select_Condition, False, "", False)
                     _ClsDataBase._lstParameterName.Add("@Serial_TbHPadashPaianKhedmatVaZakhireMorkhasi")
                     _ClsDataBase._lstParameterValue.Add(_Info1._Serial_TbHPadashPaianKhedmatVaZakhireMorkhasi)
@@ -532,10 +532,10 @@ Partial Public Class ClsTbHPadashPaianKhedmatVaZakhireMorkhasiAccess
                 ' The user filter applies only when the user ID is nonzero. No _Update_ flag
                 ' exists for it.
                 If _Info1._ID_TbUser_TbHPadashPaianKhedmatVaZakhireMorkhasi <> 0 Then
-                    If _O Then
+                    If _HasCondition Then
                         _StrSql = _StrSql & " and "
                     End If
-                    _O = True
+                    _HasCondition = True
                     _StrSql = _StrSql & _GetString_DecryptByPassPhrase("Col2354", "ID_TbUser_TbHPadashPaianKhedmatVaZakhireMorkhasi", _TypeItem._Select_Condition, False, "", False)
                     _ClsDataBase._lstParameterName.Add("@ID_TbUser_TbHPadashPaianKhedmatVaZakhireMorkhasi")
                     _ClsDataBase._lstParameterValue.Add(_Info1._ID_TbUser_TbHPadashPaianKhedmatVaZakhireMorkhasi)
@@ -546,10 +546,10 @@ Partial Public Class ClsTbHPadashPaianKhedmatVaZakhireMorkhasiAccess
                 ' field filter above.
                 If Not IsNothing(_lst) Then
                     If _lst.Count <> 0 Then
-                        If _O Then
+                        If _HasCondition Then
                             _StrSql = _StrSql & " And "
                         End If
-                        _O = True
+                        _HasCondition = True
 
                         ' The IDs are written into the SQL as literal numbers, not as parameters.
                         ' They are Long values, so each one renders as digits with an optional
@@ -571,10 +571,10 @@ Partial Public Class ClsTbHPadashPaianKhedmatVaZakhireMorkhasiAccess
                 ' other _Selection value adds nothing here.
                 Select Case _Info1._Selection
                     Case _Selection_Log._Logged
-                        If _O Then
+                        If _HasCondition Then
                             _StrSql = _StrSql & " And "
                         End If
-                        _O = True
+                        _HasCondition = True
                         ' The passphrase from ClsDataBase._Keys is placed inside the SQL text
                         ' between single quotes. A row counts as logged only if Col2317 decrypts
                         ' to a non-null value with those keys. DecryptByPassPhrase returns NULL
@@ -582,10 +582,10 @@ Partial Public Class ClsTbHPadashPaianKhedmatVaZakhireMorkhasiAccess
                         ' with the current keys is not treated as logged.
                         _StrSql = _StrSql & " convert(nvarchar(max),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Col2317)) is not null "
                     Case _Selection_Log._No_Logged
-                        If _O Then
+                        If _HasCondition Then
                             _StrSql = _StrSql & " And "
                         End If
-                        _O = True
+                        _HasCondition = True
                         ' The opening parenthesis keeps the two alternatives together. Without it,
                         ' the OR would bind against the whole chain of ANDed filters before it and
                         ' return rows that fail those filters.
@@ -610,298 +610,298 @@ Partial Public Class ClsTbHPadashPaianKhedmatVaZakhireMorkhasiAccess
                 ' added to one branch has to be added to the other for both sources to filter
                 ' alike.
                 If ._Zarib_By_Ghavanin_TbHPadashPaianKhedmatVaZakhireMorkhasi <> 0 Or ._Update_Zarib_By_Ghavanin_TbHPadashPaianKhedmatVaZakhireMorkhasi = _Updated._Yes Then
-                    If _O Then
+                    If _HasCondition Then
                         _StrSql = _StrSql & " and "
                     End If
-                    _O = True
+                    _HasCondition = True
                     _StrSql = _StrSql & "Col2340=@Zarib_By_Ghavanin_TbHPadashPaianKhedmatVaZakhireMorkhasi"
                     _ClsDataBase._lstParameterName.Add("@Zarib_By_Ghavanin_TbHPadashPaianKhedmatVaZakhireMorkhasi")
                     _ClsDataBase._lstParameterValue.Add(._Zarib_By_Ghavanin_TbHPadashPaianKhedmatVaZakhireMorkhasi)
                 End If
                 If ._ID_Mantaghe_TbHPadashPaianKhedmatVaZakhireMorkhasi <> 0 Then
-                    If _O Then
+                    If _HasCondition Then
                         _StrSql = _StrSql & " and "
                     End If
-                    _O = True
+                    _HasCondition = True
                     _StrSql = _StrSql & "Col2349=@ID_Mantaghe_TbHPadashPaianKhedmatVaZakhireMorkhasi"
                     _ClsDataBase._lstParameterName.Add("@ID_Mantaghe_TbHPadashPaianKhedmatVaZakhireMorkhasi")
                     _ClsDataBase._lstParameterValue.Add(._ID_Mantaghe_TbHPadashPaianKhedmatVaZakhireMorkhasi)
                 End If
                 If ._ID_TbHPadashPaianKhedmatVaZakhireMorkhasi_Transfer <> 0 Then
-                    If _O Then
+                    If _HasCondition Then
                         _StrSql = _StrSql & " and "
                     End If
-                    _O = True
+                    _HasCondition = True
                     _StrSql = _StrSql & "Col2355=@ID_TbHPadashPaianKhedmatVaZakhireMorkhasi_Transfer"
                     _ClsDataBase._lstParameterName.Add("@ID_TbHPadashPaianKhedmatVaZakhireMorkhasi_Transfer")
                     _ClsDataBase._lstParameterValue.Add(._ID_TbHPadashPaianKhedmatVaZakhireMorkhasi_Transfer)
                 End If
                 If ._SumDayOk_By_Ghavanin_TbHPadashPaianKhedmatVaZakhireMorkhasi <> 0 Or ._Update_SumDayOk_By_Ghavanin_TbHPadashPaianKhedmatVaZakhireMorkhasi = _Updated._Yes Then
-                    If _O Then
+                    If _HasCondition Then
                         _StrSql = _StrSql & " and "
                     End If
-                    _O = True
+                    _HasCondition = True
                     _StrSql = _StrSql & "Col2322=@SumDayOk_By_Ghavanin_TbHPadashPaianKhedmatVaZakhireMorkhasi"
                     _ClsDataBase._lstParameterName.Add("@SumDayOk_By_Ghavanin_TbHPadashPaianKhedmatVaZakhireMorkhasi")
                     _ClsDataBase._lstParameterValue.Add(._SumDayOk_By_Ghavanin_TbHPadashPaianKhedmatVaZakhireMorkhasi)
                 End If
                 If ._Zarib_By_Misarel_TbHPadashPaianKhedmatVaZakhireMorkhasi <> 0 Or ._Update_Zarib_By_Misarel_TbHPadashPaianKhedmatVaZakhireMorkhasi = _Updated._Yes Then
-                    If _O Then
+                    If _HasCondition Then
                         _StrSql = _StrSql & " and "
                     End If
-                    _O = True
+                    _HasCondition = True
                     _StrSql = _StrSql & "Col2343=@Zarib_By_Misarel_TbHPadashPaianKhedmatVaZakhireMorkhasi"
                     _ClsDataBase._lstParameterName.Add("@Zarib_By_Misarel_TbHPadashPaianKhedmatVaZakhireMorkhasi")
                     _ClsDataBase._lstParameterValue.Add(._Zarib_By_Misarel_TbHPadashPaianKhedmatVaZakhireMorkhasi)
                 End If
                 If ._DtEjra_TbHPadashPaianKhedmatVaZakhireMorkhasi <> String.Empty Then
-                    If _O Then
+                    If _HasCondition Then
                         _StrSql = _StrSql & " and "
                     End If
-                    _O = True
+                    _HasCondition = True
                     _StrSql = _StrSql & "Col2342=@DtEjra_TbHPadashPaianKhedmatVaZakhireMorkhasi"
                     _ClsDataBase._lstParameterName.Add("@DtEjra_TbHPadashPaianKhedmatVaZakhireMorkhasi")
                     _ClsDataBase._lstParameterValue.Add(._DtEjra_TbHPadashPaianKhedmatVaZakhireMorkhasi)
                 End If
                 If ._SumMonthOk_By_OptionsSoftware_TbHPadashPaianKhedmatVaZakhireMorkhasi <> 0 Or ._Update_SumMonthOk_By_OptionsSoftware_TbHPadashPaianKhedmatVaZakhireMorkhasi = _Updated._Yes Then
-                    If _O Then
+                    If _HasCondition Then
                         _StrSql = _StrSql & " and "
                     End If
-                    _O = True
+                    _HasCondition = True
                     _StrSql = _StrSql & "Col2325=@SumMonthOk_By_OptionsSoftware_TbHPadashPaianKhedmatVaZakhireMorkhasi"
                     _ClsDataBase._lstParameterName.Add("@SumMonthOk_By_OptionsSoftware_TbHPadashPaianKhedmatVaZakhireMorkhasi")
                     _ClsDataBase._lstParameterValue.Add(._SumMonthOk_By_OptionsSoftware_TbHPadashPaianKhedmatVaZakhireMorkhasi)
                 End If
                 If ._SumHokm_TbHPadashPaianKhedmatVaZakhireMorkhasi <> 0 Or ._Update_SumHokm_TbHPadashPaianKhedmatVaZakhireMorkhasi = _Updated._Yes Then
-                    If _O Then
+                    If _HasCondition Then
                         _StrSql = _StrSql & " and "
                     End If
-                    _O = True
+                    _HasCondition = True
                     _StrSql = _StrSql & "Col2333=@SumHokm_TbHPadashPaianKhedmatVaZakhireMorkhasi"
                     _ClsDataBase._lstParameterName.Add("@SumHokm_TbHPadashPaianKhedmatVaZakhireMorkhasi")
                     _ClsDataBase._lstParameterValue.Add(._SumHokm_TbHPadashPaianKhedmatVaZakhireMorkhasi)
                 End If
                 If ._SumDay_Final_Morakhasi_TbHPadashPaianKhedmatVaZakhireMorkhasi <> 0 Or ._Update_SumDay_Final_Morakhasi_TbHPadashPaianKhedmatVaZakhireMorkhasi = _Updated._Yes Then
-                    If _O Then
+                    If _HasCondition Then
                         _StrSql = _StrSql & " and "
                     End If
-                    _O = True
+                    _HasCondition = True
                     _StrSql = _StrSql & "Col2329=@SumDay_Final_Morakhasi_TbHPadashPaianKhedmatVaZakhireMorkhasi"
                     _ClsDataBase._lstParameterName.Add("@SumDay_Final_Morakhasi_TbHPadashPaianKhedmatVaZakhireMorkhasi")
                     _ClsDataBase._lstParameterValue.Add(._SumDay_Final_Morakhasi_TbHPadashPaianKhedmatVaZakhireMorkhasi)
                 End If
                 If ._SumHour_MorkhasiOk_By_Misarel_TbHPadashPaianKhedmatVaZakhireMorkhasi <> 0 Or ._Update_SumHour_MorkhasiOk_By_Misarel_TbHPadashPaianKhedmatVaZakhireMorkhasi = _Updated._Yes Then
-                    If _O Then
+                    If _HasCondition Then
                         _StrSql = _StrSql & " and "
                     End If
-                    _O = True
+                    _HasCondition = True
                     _StrSql = _StrSql & "Col2332=@SumHour_MorkhasiOk_By_Misarel_TbHPadashPaianKhedmatVaZakhireMorkhasi"
                     _ClsDataBase._lstParameterName.Add("@SumHour_MorkhasiOk_By_Misarel_TbHPadashPaianKhedmatVaZakhireMorkhasi")
                     _ClsDataBase._lstParameterValue.Add(._SumHour_MorkhasiOk_By_Misarel_TbHPadashPaianKhedmatVaZakhireMorkhasi)
                 End If
                 If ._SumYearOk_By_Ghavanin_TbHPadashPaianKhedmatVaZakhireMorkhasi <> 0 Or ._Update_SumYearOk_By_Ghavanin_TbHPadashPaianKhedmatVaZakhireMorkhasi = _Updated._Yes Then
-                    If _O Then
+                    If _HasCondition Then
                         _StrSql = _StrSql & " and "
                     End If
-                    _O = True
+                    _HasCondition = True
                     _StrSql = _StrSql & "Col2320=@SumYearOk_By_Ghavanin_TbHPadashPaianKhedmatVaZakhireMorkhasi"
                     _ClsDataBase._lstParameterName.Add("@SumYearOk_By_Ghavanin_TbHPadashPaianKhedmatVaZakhireMorkhasi")
                     _ClsDataBase._lstParameterValue.Add(._SumYearOk_By_Ghavanin_TbHPadashPaianKhedmatVaZakhireMorkhasi)
                 End If
                 If ._SumDay_MorkhasiOk_By_Misarel_TbHPadashPaianKhedmatVaZakhireMorkhasi <> 0 Or ._Update_SumDay_MorkhasiOk_By_Misarel_TbHPadashPaianKhedmatVaZakhireMorkhasi = _Updated._Yes Then
-                    If _O Then
+                    If _HasCondition Then
                         _StrSql = _StrSql & " and "
                     End If
-                    _O = True
+                    _HasCondition = True
                     _StrSql = _StrSql & "Col2331=@SumDay_MorkhasiOk_By_Misarel_TbHPadashPaianKhedmatVaZakhireMorkhasi"
                     _ClsDataBase._lstParameterName.Add("@SumDay_MorkhasiOk_By_Misarel_TbHPadashPaianKhedmatVaZakhireMorkhasi")
                     _ClsDataBase._lstParameterValue.Add(._SumDay_MorkhasiOk_By_Misarel_TbHPadashPaianKhedmatVaZakhireMorkhasi)
                 End If
                 If ._SumMonthOk_By_Misarel_TbHPadashPaianKhedmatVaZakhireMorkhasi <> 0 Or ._Update_SumMonthOk_By_Misarel_TbHPadashPaianKhedmatVaZakhireMorkhasi = _Updated._Yes Then
-                    If _O Then
+                    If _HasCondition Then
                         _StrSql = _StrSql & " and "
                     End If
-                    _O = True
+                    _HasCondition = True
                     _StrSql = _StrSql & "Col2327=@SumMonthOk_By_Misarel_TbHPadashPaianKhedmatVaZakhireMorkhasi"
                     _ClsDataBase._lstParameterName.Add("@SumMonthOk_By_Misarel_TbHPadashPaianKhedmatVaZakhireMorkhasi")
                     _ClsDataBase._lstParameterValue.Add(._SumMonthOk_By_Misarel_TbHPadashPaianKhedmatVaZakhireMorkhasi)
                 End If
                 If ._SumDayOk_By_Misarel_TbHPadashPaianKhedmatVaZakhireMorkhasi <> 0 Or ._Update_SumDayOk_By_Misarel_TbHPadashPaianKhedmatVaZakhireMorkhasi = _Updated._Yes Then
-                    If _O Then
+                    If _HasCondition Then
                         _StrSql = _StrSql & " and "
                     End If
-                    _O = True
+                    _HasCondition = True
                     _StrSql = _StrSql & "Col2328=@SumDayOk_By_Misarel_TbHPadashPaianKhedmatVaZakhireMorkhasi"
                     _ClsDataBase._lstParameterName.Add("@SumDayOk_By_Misarel_TbHPadashPaianKhedmatVaZakhireMorkhasi")
                     _ClsDataBase._lstParameterValue.Add(._SumDayOk_By_Misarel_TbHPadashPaianKhedmatVaZakhireMorkhasi)
                 End If
                 If ._SumMonth_Final_TbHPadashPaianKhedmatVaZakhireMorkhasi <> 0 Or ._Update_SumMonth_Final_TbHPadashPaianKhedmatVaZakhireMorkhasi = _Updated._Yes Then
-                    If _O Then
+                    If _HasCondition Then
                         _StrSql = _StrSql & " and "
                     End If
-                    _O = True
+                    _HasCondition = True
                     _StrSql = _StrSql & "Col2383=@SumMonth_Final_TbHPadashPaianKhedmatVaZakhireMorkhasi"
                     _ClsDataBase._lstParameterName.Add("@SumMonth_Final_TbHPadashPaianKhedmatVaZakhireMorkhasi")
                     _ClsDataBase._lstParameterValue.Add(._SumMonth_Final_TbHPadashPaianKhedmatVaZakhireMorkhasi)
                 End If
                 If ._SumDay_Final_TbHPadashPaianKhedmatVaZakhireMorkhasi <> 0 Or ._Update_SumDay_Final_TbHPadashPaianKhedmatVaZakhireMorkhasi = _Updated._Yes Then
-                    If _O Then
+                    If _HasCondition Then
                         _StrSql = _StrSql & " and "
                     End If
-                    _O = True
+                    _HasCondition = True
                     _StrSql = _StrSql & "Col2384=@SumDay_Final_TbHPadashPaianKhedmatVaZakhireMorkhasi"
                     _ClsDataBase._lstParameterName.Add("@SumDay_Final_TbHPadashPaianKhedmatVaZakhireMorkhasi")
                     _ClsDataBase._lstParameterValue.Add(._SumDay_Final_TbHPadashPaianKhedmatVaZakhireMorkhasi)
                 End If
                 If ._Zarib_By_OptionsSoftware_TbHPadashPaianKhedmatVaZakhireMorkhasi <> 0 Or ._Update_Zarib_By_OptionsSoftware_TbHPadashPaianKhedmatVaZakhireMorkhasi = _Updated._Yes Then
-                    If _O Then
+                    If _HasCondition Then
                         _StrSql = _StrSql & " and "
                     End If
-                    _O = True
+                    _HasCondition = True
                     _StrSql = _StrSql & "Col2341=@Zarib_By_OptionsSoftware_TbHPadashPaianKhedmatVaZakhireMorkhasi"
                     _ClsDataBase._lstParameterName.Add("@Zarib_By_OptionsSoftware_TbHPadashPaianKhedmatVaZakhireMorkhasi")
                     _ClsDataBase._lstParameterValue.Add(._Zarib_By_OptionsSoftware_TbHPadashPaianKhedmatVaZakhireMorkhasi)
                 End If
                 If ._SumYearOk_By_Misarel_TbHPadashPaianKhedmatVaZakhireMorkhasi <> 0 Or ._Update_SumYearOk_By_Misarel_TbHPadashPaianKhedmatVaZakhireMorkhasi = _Updated._Yes Then
-                    If _O Then
+                    If _HasCondition Then
                         _StrSql = _StrSql & " and "
                     End If
-                    _O = True
+                    _HasCondition = True
                     _StrSql = _StrSql & "Col2326=@SumYearOk_By_Misarel_TbHPadashPaianKhedmatVaZakhireMorkhasi"
                     _ClsDataBase._lstParameterName.Add("@SumYearOk_By_Misarel_TbHPadashPaianKhedmatVaZakhireMorkhasi")
                     _ClsDataBase._lstParameterValue.Add(._SumYearOk_By_Misarel_TbHPadashPaianKhedmatVaZakhireMorkhasi)
                 End If
                 If ._SumYear_Final_TbHPadashPaianKhedmatVaZakhireMorkhasi <> 0 Or ._Update_SumYear_Final_TbHPadashPaianKhedmatVaZakhireMorkhasi = _Updated._Yes Then
-                    If _O Then
+                    If _HasCondition Then
                         _StrSql = _StrSql & " and "
                     End If
-                    _O = True
+                    _HasCondition = True
                     _StrSql = _StrSql & "Col2381=@SumYear_Final_TbHPadashPaianKhedmatVaZakhireMorkhasi"
                     _ClsDataBase._lstParameterName.Add("@SumYear_Final_TbHPadashPaianKhedmatVaZakhireMorkhasi")
                     _ClsDataBase._lstParameterValue.Add(._SumYear_Final_TbHPadashPaianKhedmatVaZakhireMorkhasi)
                 End If
                 If ._SumDayAll_TbHPadashPaianKhedmatVaZakhireMorkhasi <> 0 Or ._Update_SumDayAll_TbHPadashPaianKhedmatVaZakhireMorkhasi = _Updated._Yes Then
-                    If _O Then
+                    If _HasCondition Then
                         _StrSql = _StrSql & " and "
                     End If
-                    _O = True
+                    _HasCondition = True
                     _StrSql = _StrSql & "Col2319=@SumDayAll_TbHPadashPaianKhedmatVaZakhireMorkhasi"
                     _ClsDataBase._lstParameterName.Add("@SumDayAll_TbHPadashPaianKhedmatVaZakhireMorkhasi")
                     _ClsDataBase._lstParameterValue.Add(._SumDayAll_TbHPadashPaianKhedmatVaZakhireMorkhasi)
                 End If
                 If ._Nbank_TbHPadashPaianKhedmatVaZakhireMorkhasi <> String.Empty Or ._Update_Nbank_TbHPadashPaianKhedmatVaZakhireMorkhasi = _Updated._Yes Then
-                    If _O Then
+                    If _HasCondition Then
                         _StrSql = _StrSql & " and "
                     End If
-                    _O = True
+                    _HasCondition = True
                     _StrSql = _StrSql & "Col2344=@Nbank_TbHPadashPaianKhedmatVaZakhireMorkhasi"
                     _ClsDataBase._lstParameterName.Add("@Nbank_TbHPadashPaianKhedmatVaZakhireMorkhasi")
                     _ClsDataBase._lstParameterValue.Add(._Nbank_TbHPadashPaianKhedmatVaZakhireMorkhasi)
                 End If
                 If ._SumMonthOk_By_Ghavanin_TbHPadashPaianKhedmatVaZakhireMorkhasi <> 0 Or ._Update_SumMonthOk_By_Ghavanin_TbHPadashPaianKhedmatVaZakhireMorkhasi = _Updated._Yes Then
-                    If _O Then
+                    If _HasCondition Then
                         _StrSql = _StrSql & " and "
                     End If
-                    _O = True
+                    _HasCondition = True
                     _StrSql = _StrSql & "Col2321=@SumMonthOk_By_Ghavanin_TbHPadashPaianKhedmatVaZakhireMorkhasi"
                     _ClsDataBase._lstParameterName.Add("@SumMonthOk_By_Ghavanin_TbHPadashPaianKhedmatVaZakhireMorkhasi")
                     _ClsDataBase._lstParameterValue.Add(._SumMonthOk_By_Ghavanin_TbHPadashPaianKhedmatVaZakhireMorkhasi)
                 End If
                 If ._SumHokmOk_By_Misarel_TbHPadashPaianKhedmatVaZakhireMorkhasi <> 0 Or ._Update_SumHokmOk_By_Misarel_TbHPadashPaianKhedmatVaZakhireMorkhasi = _Updated._Yes Then
-                    If _O Then
+                    If _HasCondition Then
                         _StrSql = _StrSql & " and "
                     End If
-                    _O = True
+                    _HasCondition = True
                     _StrSql = _StrSql & "Col2336=@SumHokmOk_By_Misarel_TbHPadashPaianKhedmatVaZakhireMorkhasi"
                     _ClsDataBase._lstParameterName.Add("@SumHokmOk_By_Misarel_TbHPadashPaianKhedmatVaZakhireMorkhasi")
                     _ClsDataBase._lstParameterValue.Add(._SumHokmOk_By_Misarel_TbHPadashPaianKhedmatVaZakhireMorkhasi)
                 End If
                 If ._SumHokmOk_By_OptionsSoftware_TbHPadashPaianKhedmatVaZakhireMorkhasi <> 0 Or ._Update_SumHokmOk_By_OptionsSoftware_TbHPadashPaianKhedmatVaZakhireMorkhasi = _Updated._Yes Then
-                    If _O Then
+                    If _HasCondition Then
                         _StrSql = _StrSql & " and "
                     End If
-                    _O = True
+                    _HasCondition = True
                     _StrSql = _StrSql & "Col2335=@SumHokmOk_By_OptionsSoftware_TbHPadashPaianKhedmatVaZakhireMorkhasi"
                     _ClsDataBase._lstParameterName.Add("@SumHokmOk_By_OptionsSoftware_TbHPadashPaianKhedmatVaZakhireMorkhasi")
                     _ClsDataBase._lstParameterValue.Add(._SumHokmOk_By_OptionsSoftware_TbHPadashPaianKhedmatVaZakhireMorkhasi)
                 End If
                 If ._SumHokmOk_By_Ghavanin_TbHPadashPaianKhedmatVaZakhireMorkhasi <> 0 Or ._Update_SumHokmOk_By_Ghavanin_TbHPadashPaianKhedmatVaZakhireMorkhasi = _Updated._Yes Then
-                    If _O Then
+                    If _HasCondition Then
                         _StrSql = _StrSql & " and "
                     End If
-                    _O = True
+                    _HasCondition = True
                     _StrSql = _StrSql & "Col2334=@SumHokmOk_By_Ghavanin_TbHPadashPaianKhedmatVaZakhireMorkhasi"
                     _ClsDataBase._lstParameterName.Add("@SumHokmOk_By_Ghavanin_TbHPadashPaianKhedmatVaZakhireMorkhasi")
                     _ClsDataBase._lstParameterValue.Add(._SumHokmOk_By_Ghavanin_TbHPadashPaianKhedmatVaZakhireMorkhasi)
                 End If
                 If ._SumHour_Final_Morakhasi_TbHPadashPaianKhedmatVaZakhireMorkhasi <> 0 Or ._Update_SumHour_Final_Morakhasi_TbHPadashPaianKhedmatVaZakhireMorkhasi = _Updated._Yes Then
-                    If _O Then
+                    If _HasCondition Then
                         _StrSql = _StrSql & " and "
                     End If
-                    _O = True
+                    _HasCondition = True
                     _StrSql = _StrSql & "Col2330=@SumHour_Final_Morakhasi_TbHPadashPaianKhedmatVaZakhireMorkhasi"
                     _ClsDataBase._lstParameterName.Add("@SumHour_Final_Morakhasi_TbHPadashPaianKhedmatVaZakhireMorkhasi")
                     _ClsDataBase._lstParameterValue.Add(._SumHour_Final_Morakhasi_TbHPadashPaianKhedmatVaZakhireMorkhasi)
                 End If
                 If ._PadashPaianKhedmat_TbHPadashPaianKhedmatVaZakhireMorkhasi <> 0 Or ._Update_PadashPaianKhedmat_TbHPadashPaianKhedmatVaZakhireMorkhasi = _Updated._Yes Then
-                    If _O Then
+                    If _HasCondition Then
                         _StrSql = _StrSql & " and "
                     End If
-                    _O = True
+                    _HasCondition = True
                     _StrSql = _StrSql & "Col2337=@PadashPaianKhedmat_TbHPadashPaianKhedmatVaZakhireMorkhasi"
                     _ClsDataBase._lstParameterName.Add("@PadashPaianKhedmat_TbHPadashPaianKhedmatVaZakhireMorkhasi")
                     _ClsDataBase._lstParameterValue.Add(._PadashPaianKhedmat_TbHPadashPaianKhedmatVaZakhireMorkhasi)
                 End If
                 If ._PadashPaianKhedmat_Final_TbHPadashPaianKhedmatVaZakhireMorkhasi <> 0 Or ._Update_PadashPaianKhedmat_Final_TbHPadashPaianKhedmatVaZakhireMorkhasi = _Updated._Yes Then
-                    If _O Then
+                    If _HasCondition Then
                         _StrSql = _StrSql & " and "
                     End If
-                    _O = True
+                    _HasCondition = True
                     _StrSql = _StrSql & "Col2432=@PadashPaianKhedmat_Final_TbHPadashPaianKhedmatVaZakhireMorkhasi"
                     _ClsDataBase._lstParameterName.Add("@PadashPaianKhedmat_Final_TbHPadashPaianKhedmatVaZakhireMorkhasi")
                     _ClsDataBase._lstParameterValue.Add(._PadashPaianKhedmat_Final_TbHPadashPaianKhedmatVaZakhireMorkhasi)
                 End If
                 If ._PadashMorkhasi_TbHPadashPaianKhedmatVaZakhireMorkhasi <> 0 Or ._Update_PadashMorkhasi_TbHPadashPaianKhedmatVaZakhireMorkhasi = _Updated._Yes Then
-                    If _O Then
+                    If _HasCondition Then
                         _StrSql = _StrSql & " and "
                     End If
-                    _O = True
+                    _HasCondition = True
                     _StrSql = _StrSql & "Col2338=@PadashMorkhasi_TbHPadashPaianKhedmatVaZakhireMorkhasi"
                     _ClsDataBase._lstParameterName.Add("@PadashMorkhasi_TbHPadashPaianKhedmatVaZakhireMorkhasi")
                     _ClsDataBase._lstParameterValue.Add(._PadashMorkhasi_TbHPadashPaianKhedmatVaZakhireMorkhasi)
                 End If
                 If ._SumYearOk_By_OptionsSoftware_TbHPadashPaianKhedmatVaZakhireMorkhasi <> 0 Or ._Update_SumYearOk_By_OptionsSoftware_TbHPadashPaianKhedmatVaZakhireMorkhasi = _Updated._Yes Then
-                    If _O Then
+                    If _HasCondition Then
                         _StrSql = _StrSql & " and "
                     End If
-                    _O = True
+                    _HasCondition = True
                     _StrSql = _StrSql & "Col2324=@SumYearOk_By_OptionsSoftware_TbHPadashPaianKhedmatVaZakhireMorkhasi"
                     _ClsDataBase._lstParameterName.Add("@SumYearOk_By_OptionsSoftware_TbHPadashPaianKhedmatVaZakhireMorkhasi")
                     _ClsDataBase._lstParameterValue.Add(._SumYearOk_By_OptionsSoftware_TbHPadashPaianKhedmatVaZakhireMorkhasi)
                 End If
                 If ._ShHesab_TbHPadashPaianKhedmatVaZakhireMorkhasi <> String.Empty Or ._Update_ShHesab_TbHPadashPaianKhedmatVaZakhireMorkhasi = _Updated._Yes Then
-                    If _O Then
+                    If _HasCondition Then
                         _StrSql = _StrSql & " and "
                     End If
-                    _O = True
+                    _HasCondition = True
                     _StrSql = _StrSql & "Col2345=@ShHesab_TbHPadashPaianKhedmatVaZakhireMorkhasi"
                     _ClsDataBase._lstParameterName.Add("@ShHesab_TbHPadashPaianKhedmatVaZakhireMorkhasi")
                     _ClsDataBase._lstParameterValue.Add(._ShHesab_TbHPadashPaianKhedmatVaZakhireMorkhasi)
                 End If
                 If ._SumDayOk_By_OptionsSoftware_TbHPadashPaianKhedmatVaZakhireMorkhasi <> 0 Or ._Update_SumDayOk_By_OptionsSoftware_TbHPadashPaianKhedmatVaZakhireMorkhasi = _Updated._Yes Then
-                    If _O Then
+                    If _HasCondition Then
                         _StrSql = _StrSql & " and "
                     End If
-                    _O = True
+                    _HasCondition = True
                     _StrSql = _StrSql & "Col2323=@SumDayOk_By_OptionsSoftware_TbHPadashPaianKhedmatVaZakhireMorkhasi"
                     _ClsDataBase._lstParameterName.Add("@SumDayOk_By_OptionsSoftware_TbHPadashPaianKhedmatVaZakhireMorkhasi")
                     _ClsDataBase._lstParameterValue.Add(._SumDayOk_By_OptionsSoftware_TbHPadashPaianKhedmatVaZakhireMorkhasi)
                 End If
                 If ._Type_TbHPadashPaianKhedmatVaZakhireMorkhasi <> 0 Then
-                    If _O Then
+                    If _HasCondition Then
                         _StrSql = _StrSql & " and "
                     End If
-                    _O = True
+                    _HasCondition = True
                     _StrSql = _StrSql & "Col2339=@Type_TbHPadashPaianKhedmatVaZakhireMorkhasi"
                     _ClsDataBase._lstParameterName.Add("@Type_TbHPadashPaianKhedmatVaZakhireMorkhasi")
                     _ClsDataBase._lstParameterValue.Add(._Type_TbHPadashPaianKhedmatVaZakhireMorkhasi)
@@ -909,46 +909,46 @@ Partial Public Class ClsTbHPadashPaianKhedmatVaZakhireMorkhasiAccess
                 ' The column name stays Col2346, while the parameter keeps the short name
                 ' "@Sn_Form", as in the encrypted branch.
                 If ._SnForm_TbHPadashPaianKhedmatVaZakhireMorkhasi <> String.Empty Then
-                    If _O Then
+                    If _HasCondition Then
                         _StrSql = _StrSql & " and "
                     End If
-                    _O = True
+                    _HasCondition = True
                     _StrSql = _StrSql & "Col2346=@Sn_Form"
                     _ClsDataBase._lstParameterName.Add("@Sn_Form")
                     _ClsDataBase._lstParameterValue.Add(._SnForm_TbHPadashPaianKhedmatVaZakhireMorkhasi)
                 End If
                 If ._DtForm_TbHPadashPaianKhedmatVaZakhireMorkhasi <> String.Empty Then
-                    If _O Then
+                    If _HasCondition Then
                         _StrSql = _StrSql & " and "
                     End If
-                    _O = True
+                    _HasCondition = True
                     _StrSql = _StrSql & "Col2347=@Dt_Form"
                     _ClsDataBase._lstParameterName.Add("@Dt_Form")
                     _ClsDataBase._lstParameterValue.Add(._DtForm_TbHPadashPaianKhedmatVaZakhireMorkhasi)
                 End If
                 If ._SumYearAll_TbHPadashPaianKhedmatVaZakhireMorkhasi <> 0 Or ._Update_SumYearAll_TbHPadashPaianKhedmatVaZakhireMorkhasi = _Updated._Yes Then
-                    If _O Then
+                    If _HasCondition Then
                         _StrSql = _StrSql & " and "
                     End If
-                    _O = True
+                    _HasCondition = True
                     _StrSql = _StrSql & "Col2348=@SumYearAll_TbHPadashPaianKhedmatVaZakhireMorkhasi"
                     _ClsDataBase._lstParameterName.Add("@SumYearAll_TbHPadashPaianKhedmatVaZakhireMorkhasi")
                     _ClsDataBase._lstParameterValue.Add(._SumYearAll_TbHPadashPaianKhedmatVaZakhireMorkhasi)
                 End If
                 If ._SumMonthAll_TbHPadashPaianKhedmatVaZakhireMorkhasi <> 0 Or ._Update_SumMonthAll_TbHPadashPaianKhedmatVaZakhireMorkhasi = _Updated._Yes Then
-                    If _O Then
+                    If _HasCondition Then
                         _StrSql = _StrSql & " and "
                     End If
-                    _O = True
+                    _HasCondition = True
                     _StrSql = _StrSql & "Col2351=@SumMonthAll_TbHPadashPaianKhedmatVaZakhireMorkhasi"
                     _ClsDataBase._lstParameterName.Add("@SumMonthAll_TbHPadashPaianKhedmatVaZakhireMorkhasi")
                     _ClsDataBase._lstParameterValue.Add(._SumMonthAll_TbHPadashPaianKhedmatVaZakhireMorkhasi)
                 End If
                 If ._ID_TbPrs <> 0 Then
-                    If _O Then
+                    If _HasCondition Then
                         _StrSql = _StrSql & " and "
                     End If
-                    _O = True
+                    _HasCondition = True
                     _StrSql = _StrSql & "Col2385=@ID_TbPrs"
                     _ClsDataBase._lstParameterName.Add("@ID_TbPrs")
                     _ClsDataBase._lstParameterValue.Add(._ID_TbPrs)
@@ -956,64 +956,64 @@ Partial Public Class ClsTbHPadashPaianKhedmatVaZakhireMorkhasiAccess
                 ' As in the encrypted branch, an exact log ID filter and the _Selection test below
                 ' both act on Col2317 and are ANDed.
                 If ._ID_Log_TbHPadashPaianKhedmatVaZakhireMorkhasi <> 0 Or ._Update_ID_Log_TbHPadashPaianKhedmatVaZakhireMorkhasi = _Updated._Yes Then
-                    If _O Then
+                    If _HasCondition Then
                         _StrSql = _StrSql & " and "
                     End If
-                    _O = True
+                    _HasCondition = True
                     _StrSql = _StrSql & "Col2317=@ID_Log_TbHPadashPaianKhedmatVaZakhireMorkhasi"
                     _ClsDataBase._lstParameterName.Add("@ID_Log_TbHPadashPaianKhedmatVaZakhireMorkhasi")
                     _ClsDataBase._lstParameterValue.Add(._ID_Log_TbHPadashPaianKhedmatVaZakhireMorkhasi)
                 End If
                 If ._Status_TbHPadashPaianKhedmatVaZakhireMorkhasi <> _StateHokm._None Or ._Update_Status_TbHPadashPaianKhedmatVaZakhireMorkhasi = _Updated._Yes Then
-                    If _O Then
+                    If _HasCondition Then
                         _StrSql = _StrSql & " and "
                     End If
-                    _O = True
+                    _HasCondition = True
                     _StrSql = _StrSql & "Col2350=@Status_TbHPadashPaianKhedmatVaZakhireMorkhasi"
                     _ClsDataBase._lstParameterName.Add("@Status_TbHPadashPaianKhedmatVaZakhireMorkhasi")
                     _ClsDataBase._lstParameterValue.Add(._Status_TbHPadashPaianKhedmatVaZakhireMorkhasi)
                 End If
                 If ._DtRegister_TbHPadashPaianKhedmatVaZakhireMorkhasi <> String.Empty Then
-                    If _O Then
+                    If _HasCondition Then
                         _StrSql = _StrSql & " and "
                     End If
-                    _O = True
+                    _HasCondition = True
                     _StrSql = _StrSql & "Col2318=@DtRegister_TbHPadashPaianKhedmatVaZakhireMorkhasi"
                     _ClsDataBase._lstParameterName.Add("@DtRegister_TbHPadashPaianKhedmatVaZakhireMorkhasi")
                     _ClsDataBase._lstParameterValue.Add(._DtRegister_TbHPadashPaianKhedmatVaZakhireMorkhasi)
                 End If
                 If ._TimeRegister_TbHPadashPaianKhedmatVaZakhireMorkhasi <> String.Empty Then
-                    If _O Then
+                    If _HasCondition Then
                         _StrSql = _StrSql & " and "
                     End If
-                    _O = True
+                    _HasCondition = True
                     _StrSql = _StrSql & "Col2352=@TimeRegister_TbHPadashPaianKhedmatVaZakhireMorkhasi"
                     _ClsDataBase._lstParameterName.Add("@TimeRegister_TbHPadashPaianKhedmatVaZakhireMorkhasi")
                     _ClsDataBase._lstParameterValue.Add(._TimeRegister_TbHPadashPaianKhedmatVaZakhireMorkhasi)
                 End If
                 If ._ID_TbHPadashPaianKhedmatVaZakhireMorkhasi <> 0 Then
-                    If _O Then
+                    If _HasCondition Then
                         _StrSql = _StrSql & " and "
                     End If
-                    _O = True
+                    _HasCondition = True
                     _StrSql = _StrSql & "Col2316=@ID_TbHPadashPaianKhedmatVaZakhireMorkhasi"
                     _ClsDataBase._lstParameterName.Add("@ID_TbHPadashPaianKhedmatVaZakhireMorkhasi")
                     _ClsDataBase._lstParameterValue.Add(._ID_TbHPadashPaianKhedmatVaZakhireMorkhasi)
                 End If
                 If ._Serial_TbHPadashPaianKhedmatVaZakhireMorkhasi <> 0 Or ._Update_Serial_TbHPadashPaianKhedmatVaZakhireMorkhasi = _Updated._Yes Then
-                    If _O Then
+                    If _HasCondition Then
                         _StrSql = _StrSql & " and "
                     End If
-                    _O = True
+                    _HasCondition = True
                     _StrSql = _StrSql & "Col2353=@Serial_TbHPadashPaianKhedmatVaZakhireMorkhasi"
                     _ClsDataBase._lstParameterName.Add("@Serial_TbHPadashPaianKhedmatVaZakhireMorkhasi")
                     _ClsDataBase._lstParameterValue.Add(._Serial_TbHPadashPaianKhedmatVaZakhireMorkhasi)
                 End If
                 If ._ID_TbUser_TbHPadashPaianKhedmatVaZakhireMorkhasi <> 0 Then
-                    If _O Then
+                    If _HasCondition Then
                         _StrSql = _StrSql & " and "
                     End If
-                    _O = True
+                    _HasCondition = True
                     _StrSql = _StrSql & "Col2354=@ID_TbUser_TbHPadashPaianKhedmatVaZakhireMorkhasi"
                     _ClsDataBase._lstParameterName.Add("@ID_TbUser_TbHPadashPaianKhedmatVaZakhireMorkhasi")
                     _ClsDataBase._lstParameterValue.Add(._ID_TbUser_TbHPadashPaianKhedmatVaZakhireMorkhasi)
@@ -1022,10 +1022,10 @@ Partial Public Class ClsTbHPadashPaianKhedmatVaZakhireMorkhasiAccess
                 ' empty, and the numbers are written as literals into "Col2316 in (...)".
                 If Not IsNothing(_lst) Then
                     If _lst.Count <> 0 Then
-                        If _O Then
+                        If _HasCondition Then
                             _StrSql = _StrSql & " And "
                         End If
-                        _O = True
+                        _HasCondition = True
 
                         _StrSql = _StrSql & "Col2316 in ( " & _lst(0)
                         For i As Integer = 1 To _lst.Count - 1
@@ -1039,17 +1039,17 @@ Partial Public Class ClsTbHPadashPaianKhedmatVaZakhireMorkhasiAccess
                 ' encrypted branch also requires that the value decrypts with the current keys.
                 Select Case ._Selection
                     Case _Selection_Log._Logged
-                        If _O Then
+                        If _HasCondition Then
                             _StrSql = _StrSql & " And "
                         End If
-                        _O = True
+                        _HasCondition = True
                         ' Rows with any non-null Col2317 count as logged.
                         _StrSql = _StrSql & "Col2317 is not null "
                     Case _Selection_Log._No_Logged
-                        If _O Then
+                        If _HasCondition Then
                             _StrSql = _StrSql & " And "
                         End If
-                        _O = True
+                        _HasCondition = True
                         ' No parenthesis is needed here because this is a single condition with no
                         ' OR.
                         _StrSql = _StrSql & "Col2317 is null "
