@@ -3,7 +3,7 @@
 ''' SQL forms. When the current database is Network or Local_SqlExperss, columns other than Col190
 ''' are written through EncryptByPassPhrase with ClsDataBase._Keys and read through
 ''' DecryptByPassPhrase. Otherwise they are plain values. Parameter names are added to
-''' X._lstParameterName and X._lstParameterValue in pairs, so both lists stay the same length and
+''' _DataBase._lstParameterName and _DataBase._lstParameterValue in pairs, so both lists stay the same length and
 ''' order.
 ''' </summary>
 Public Class ClsTbOneAccess
@@ -13,7 +13,7 @@ Public Class ClsTbOneAccess
     ''' overlap, header/person selection and id list. Results come ordered by StartDate_TbOne.
     ''' </summary>
     Public Function _Search(ByVal _info As ClsTbOne.InfoTable, Optional ByVal _lst As List(Of Long) = Nothing, Optional ByVal _Var_TypeDataBase As ClsGlobal._TypeDataBase = ClsGlobal._TypeDataBase.None, Optional ByVal _StrPath As String = "") As ClsTbOne
-        Dim X As New ClsDataBase
+        Dim _DataBase As New ClsDataBase
         Dim Str As String = String.Empty
         Dim Add As Boolean = False
         Dim _ClsInfo As ClsTbOne.InfoTable = _info
@@ -21,21 +21,21 @@ Public Class ClsTbOneAccess
         ' database is Network or Local_SqlExperss. Passing any _Var_TypeDataBase, such as a file
         ' at _StrPath, makes every column compare as plain values.
         If _Var_TypeDataBase = ClsGlobal._TypeDataBase.None And (ClsGlobal._Current_DataBase = ClsGlobal._TypeDataBase.Network Or ClsGlobal._Current_DataBase = ClsGlobal._TypeDataBase.Local_SqlExperss) Then
-            X._StrSql = " Select " & ClsTbOne._GetSqlCommand(ClsGlobal._Type_Value_Return._Select_Source_By_DecryptByPassPhrase, False) & " From Tb23"
+            _DataBase._StrSql = " Select " & ClsTbOne._GetSqlCommand(ClsGlobal._Type_Value_Return._Select_Source_By_DecryptByPassPhrase, False) & " From Tb23"
             ' A field of 0 or an empty string means "no filter". A search therefore cannot ask for
             ' records whose value is exactly 0.
             If _ClsInfo._Days <> 0 Then
                 Add = True
                 Str &= ClsGlobal._GetString_DecryptByPassPhrase("Col182", "Days_TbOne", ClsGlobal._TypeItem._Select_Condition, False, "", False)
-                X._lstParameterName.Add("@Days_TbOne")
-                X._lstParameterValue.Add(_ClsInfo._Days)
+                _DataBase._lstParameterName.Add("@Days_TbOne")
+                _DataBase._lstParameterValue.Add(_ClsInfo._Days)
             End If
             If _ClsInfo._DaysBime <> 0 Then
                 If Add Then Str &= " and "
                 Add = True
                 Str &= ClsGlobal._GetString_DecryptByPassPhrase("Col186", "DaysBime_TbOne", ClsGlobal._TypeItem._Select_Condition, False, "", False)
-                X._lstParameterName.Add("@DaysBime_TbOne")
-                X._lstParameterValue.Add(_ClsInfo._DaysBime)
+                _DataBase._lstParameterName.Add("@DaysBime_TbOne")
+                _DataBase._lstParameterValue.Add(_ClsInfo._DaysBime)
             End If
             ' The start/end equality filters apply only when _Selected is _None. With _Hamposhani
             ' the same parameter names carry the integer range bounds instead.
@@ -43,8 +43,8 @@ Public Class ClsTbOneAccess
                 If Add Then Str &= " and "
                 Add = True
                 Str &= ClsGlobal._GetString_DecryptByPassPhrase("Col181", "EndDate_TbOne", ClsGlobal._TypeItem._Select_Condition, False, "", False)
-                X._lstParameterName.Add("@EndDate_TbOne")
-                X._lstParameterValue.Add(_ClsInfo._EndDate)
+                _DataBase._lstParameterName.Add("@EndDate_TbOne")
+                _DataBase._lstParameterValue.Add(_ClsInfo._EndDate)
             End If
             If _ClsInfo._ID_TabOne <> 0 Then
                 If Add Then Str &= " and "
@@ -52,36 +52,36 @@ Public Class ClsTbOneAccess
                 ' Col190 is compared without decryption even in the encrypted form. The same holds
                 ' for the Col190 conditions in _Update and the delete methods.
                 Str &= "Col190=@ID_TabOne"
-                X._lstParameterName.Add("@ID_TabOne")
-                X._lstParameterValue.Add(_ClsInfo._ID_TabOne)
+                _DataBase._lstParameterName.Add("@ID_TabOne")
+                _DataBase._lstParameterValue.Add(_ClsInfo._ID_TabOne)
             End If
             If _ClsInfo._Id_TbPrs <> 0 Then
                 If Add Then Str &= " and "
                 Add = True
                 Str &= ClsGlobal._GetString_DecryptByPassPhrase("Col189", "Id_TbPrs", ClsGlobal._TypeItem._Select_Condition, False, "", False)
-                X._lstParameterName.Add("@Id_TbPrs")
-                X._lstParameterValue.Add(_ClsInfo._Id_TbPrs)
+                _DataBase._lstParameterName.Add("@Id_TbPrs")
+                _DataBase._lstParameterValue.Add(_ClsInfo._Id_TbPrs)
             End If
             If _ClsInfo._ID_TabOne_Transfer <> 0 Then
                 If Add Then Str &= " and "
                 Add = True
                 Str &= ClsGlobal._GetString_DecryptByPassPhrase("Col846", "ID_TabOne_Transfer", ClsGlobal._TypeItem._Select_Condition, False, "", False)
-                X._lstParameterName.Add("@ID_TabOne_Transfer")
-                X._lstParameterValue.Add(_ClsInfo._ID_TabOne_Transfer)
+                _DataBase._lstParameterName.Add("@ID_TabOne_Transfer")
+                _DataBase._lstParameterValue.Add(_ClsInfo._ID_TabOne_Transfer)
             End If
             If _ClsInfo._Month <> 0 Then
                 If Add Then Str &= " and "
                 Add = True
                 Str &= ClsGlobal._GetString_DecryptByPassPhrase("Col183", "Month_TbOne", ClsGlobal._TypeItem._Select_Condition, False, "", False)
-                X._lstParameterName.Add("@Month_TbOne")
-                X._lstParameterValue.Add(_ClsInfo._Month)
+                _DataBase._lstParameterName.Add("@Month_TbOne")
+                _DataBase._lstParameterValue.Add(_ClsInfo._Month)
             End If
             If _ClsInfo._MonthsBime <> 0 Then
                 If Add Then Str &= " and "
                 Add = True
                 Str &= ClsGlobal._GetString_DecryptByPassPhrase("Col187", "MonthsBime_TbOne", ClsGlobal._TypeItem._Select_Condition, False, "", False)
-                X._lstParameterName.Add("@MonthsBime_TbOne")
-                X._lstParameterValue.Add(_ClsInfo._MonthsBime)
+                _DataBase._lstParameterName.Add("@MonthsBime_TbOne")
+                _DataBase._lstParameterValue.Add(_ClsInfo._MonthsBime)
             End If
             ' The description is matched both as trimmed and as returned by _FixFarsi, so a row
             ' stored in either form is found.
@@ -93,67 +93,67 @@ Public Class ClsTbOneAccess
                 Str &= " or "
                 Str &= ClsGlobal._GetString_DecryptByPassPhrase("Col179", "Sharhe_TbOne_1", ClsGlobal._TypeItem._Select_Condition, False, "", False)
                 Str &= ")"
-                X._lstParameterName.Add("@Sharhe_TbOne")
-                X._lstParameterValue.Add(_ClsInfo._Sharhe.Trim)
-                X._lstParameterName.Add("@Sharhe_TbOne_1")
-                X._lstParameterValue.Add(ClsGlobal._FixFarsi(_ClsInfo._Sharhe.Trim))
+                _DataBase._lstParameterName.Add("@Sharhe_TbOne")
+                _DataBase._lstParameterValue.Add(_ClsInfo._Sharhe.Trim)
+                _DataBase._lstParameterName.Add("@Sharhe_TbOne_1")
+                _DataBase._lstParameterValue.Add(ClsGlobal._FixFarsi(_ClsInfo._Sharhe.Trim))
             End If
             ' Unlike _Sharhe this value is not trimmed, so a string of spaces still adds a filter.
             If _ClsInfo._SharheBime <> String.Empty Then
                 If Add Then Str &= " and "
                 Add = True
                 Str &= ClsGlobal._GetString_DecryptByPassPhrase("Col185", "SharheBime_TbOne", ClsGlobal._TypeItem._Select_Condition, False, "", False)
-                X._lstParameterName.Add("@SharheBime_TbOne")
-                X._lstParameterValue.Add(_ClsInfo._SharheBime)
+                _DataBase._lstParameterName.Add("@SharheBime_TbOne")
+                _DataBase._lstParameterValue.Add(_ClsInfo._SharheBime)
             End If
             If _ClsInfo._StartDate <> String.Empty And _ClsInfo._Selected = ClsGlobal._Select_Date._None Then
                 If Add Then Str &= " and "
                 Add = True
                 Str &= ClsGlobal._GetString_DecryptByPassPhrase("Col180", "StartDate_TbOne", ClsGlobal._TypeItem._Select_Condition, False, "", False)
-                X._lstParameterName.Add("@StartDate_TbOne")
-                X._lstParameterValue.Add(_ClsInfo._StartDate)
+                _DataBase._lstParameterName.Add("@StartDate_TbOne")
+                _DataBase._lstParameterValue.Add(_ClsInfo._StartDate)
             End If
             If _ClsInfo._Type_For_Form_TbOne <> 0 Then
                 If Add Then Str &= " and "
                 Add = True
                 Str &= ClsGlobal._GetString_DecryptByPassPhrase("Col2173", "Type_For_Form_TbOne", ClsGlobal._TypeItem._Select_Condition, False, "", False)
-                X._lstParameterName.Add("@Type_For_Form_TbOne")
-                X._lstParameterValue.Add(_ClsInfo._Type_For_Form_TbOne)
+                _DataBase._lstParameterName.Add("@Type_For_Form_TbOne")
+                _DataBase._lstParameterValue.Add(_ClsInfo._Type_For_Form_TbOne)
             End If
             If _ClsInfo._By_Sanavat_Bime_TbOne <> 0 Then
                 If Add Then Str &= " and "
                 Add = True
                 Str &= ClsGlobal._GetString_DecryptByPassPhrase("Col2382", "By_Bime_TbOne", ClsGlobal._TypeItem._Select_Condition, False, "", False)
-                X._lstParameterName.Add("@By_Bime_TbOne")
-                X._lstParameterValue.Add(_ClsInfo._By_Sanavat_Bime_TbOne)
+                _DataBase._lstParameterName.Add("@By_Bime_TbOne")
+                _DataBase._lstParameterValue.Add(_ClsInfo._By_Sanavat_Bime_TbOne)
             End If
             If _ClsInfo._Years <> 0 Then
                 If Add Then Str &= " and "
                 Add = True
                 Str &= ClsGlobal._GetString_DecryptByPassPhrase("Col184", "Years_TbOne", ClsGlobal._TypeItem._Select_Condition, False, "", False)
-                X._lstParameterName.Add("@Years_TbOne")
-                X._lstParameterValue.Add(_ClsInfo._Years)
+                _DataBase._lstParameterName.Add("@Years_TbOne")
+                _DataBase._lstParameterValue.Add(_ClsInfo._Years)
             End If
             If _ClsInfo._YearsBime <> 0 Then
                 If Add Then Str &= " and "
                 Add = True
                 Str &= ClsGlobal._GetString_DecryptByPassPhrase("Col188", "YearsBime_TbOne", ClsGlobal._TypeItem._Select_Condition, False, "", False)
-                X._lstParameterName.Add("@YearsBime_TbOne")
-                X._lstParameterValue.Add(_ClsInfo._YearsBime)
+                _DataBase._lstParameterName.Add("@YearsBime_TbOne")
+                _DataBase._lstParameterValue.Add(_ClsInfo._YearsBime)
             End If
             If _ClsInfo._ID_TbH580 <> 0 Then
                 If Add Then Str &= " and "
                 Add = True
                 Str &= ClsGlobal._GetString_DecryptByPassPhrase("Col817", "ID_TbH580", ClsGlobal._TypeItem._Select_Condition, False, "", False)
-                X._lstParameterName.Add("@ID_TbH580")
-                X._lstParameterValue.Add(_ClsInfo._ID_TbH580)
+                _DataBase._lstParameterName.Add("@ID_TbH580")
+                _DataBase._lstParameterValue.Add(_ClsInfo._ID_TbH580)
             End If
             If _ClsInfo._ID_TBUser <> 0 Then
                 If Add Then Str &= " and "
                 Add = True
                 Str &= ClsGlobal._GetString_DecryptByPassPhrase("Col835", "_ID_TbUser", ClsGlobal._TypeItem._Select_Condition, False, "", False)
-                X._lstParameterName.Add("@_ID_TbUser")
-                X._lstParameterValue.Add(_ClsInfo._ID_TBUser)
+                _DataBase._lstParameterName.Add("@_ID_TbUser")
+                _DataBase._lstParameterValue.Add(_ClsInfo._ID_TBUser)
             End If
             ' Header records carry an id in Col817 and personal records leave it null.
             ' DecryptByPassPhrase of a null column is null, so the IS NULL tests still work on the
@@ -234,8 +234,8 @@ Public Class ClsTbOneAccess
                 Str &= "))"
                 ' The two names are added here only. The equality filters above skip both dates
                 ' unless _Selected is _None, so the names are never added twice.
-                X._lstParameterName.Add("@StartDate_TbOne")
-                X._lstParameterName.Add("@EndDate_TbOne")
+                _DataBase._lstParameterName.Add("@StartDate_TbOne")
+                _DataBase._lstParameterName.Add("@EndDate_TbOne")
                 ' When either date fails Validate_Date, both parameters are set to 0 instead of
                 ' throwing on Substring. The overlap conditions are then compared against 0.
                 If ClsGlobal.Validate_Date(_ClsInfo._StartDate, "", ClsGlobal._TypeHokm_Bazneshastehi580._Shaghel) = ClsGlobal.ValidationResult.Valid And ClsGlobal.Validate_Date(_ClsInfo._EndDate, "", ClsGlobal._TypeHokm_Bazneshastehi580._Shaghel) = ClsGlobal.ValidationResult.Valid Then
@@ -243,11 +243,11 @@ Public Class ClsTbOneAccess
                     ' 12340506. The string parts are turned into numbers by Visual Basic's
                     ' implicit conversion. This conversion is only reached after both dates passed
                     ' Validate_Date.
-                    X._lstParameterValue.Add(_ClsInfo._StartDate.Substring(0, 4) * 10000 + _ClsInfo._StartDate.Substring(5, 2) * 100 + _ClsInfo._StartDate.Substring(8, 2))
-                    X._lstParameterValue.Add(_ClsInfo._EndDate.Substring(0, 4) * 10000 + _ClsInfo._EndDate.Substring(5, 2) * 100 + _ClsInfo._EndDate.Substring(8, 2))
+                    _DataBase._lstParameterValue.Add(_ClsInfo._StartDate.Substring(0, 4) * 10000 + _ClsInfo._StartDate.Substring(5, 2) * 100 + _ClsInfo._StartDate.Substring(8, 2))
+                    _DataBase._lstParameterValue.Add(_ClsInfo._EndDate.Substring(0, 4) * 10000 + _ClsInfo._EndDate.Substring(5, 2) * 100 + _ClsInfo._EndDate.Substring(8, 2))
                 Else
-                    X._lstParameterValue.Add(0)
-                    X._lstParameterValue.Add(0)
+                    _DataBase._lstParameterValue.Add(0)
+                    _DataBase._lstParameterValue.Add(0)
                 End If
             End If
             ' The ids are written into the SQL as numeric literals, not parameters; a null or
@@ -274,62 +274,62 @@ Public Class ClsTbOneAccess
         Else
             ' Plain form: columns are compared directly against parameters, with no encryption
             ' functions.
-            X._StrSql = " Select " & ClsTbOne._GetSqlCommand(ClsGlobal._Type_Value_Return._Select_Source_By_Caption, False) & " From Tb23"
+            _DataBase._StrSql = " Select " & ClsTbOne._GetSqlCommand(ClsGlobal._Type_Value_Return._Select_Source_By_Caption, False) & " From Tb23"
 
             If _ClsInfo._Days <> 0 Then
                 Add = True
                 Str &= "Col182=@Days_TbOne"
-                X._lstParameterName.Add("@Days_TbOne")
-                X._lstParameterValue.Add(_ClsInfo._Days)
+                _DataBase._lstParameterName.Add("@Days_TbOne")
+                _DataBase._lstParameterValue.Add(_ClsInfo._Days)
             End If
             If _ClsInfo._DaysBime <> 0 Then
                 If Add Then Str &= " and "
                 Add = True
                 Str &= "Col186=@DaysBime_TbOne"
-                X._lstParameterName.Add("@DaysBime_TbOne")
-                X._lstParameterValue.Add(_ClsInfo._DaysBime)
+                _DataBase._lstParameterName.Add("@DaysBime_TbOne")
+                _DataBase._lstParameterValue.Add(_ClsInfo._DaysBime)
             End If
             If _ClsInfo._EndDate <> String.Empty And _ClsInfo._Selected = ClsGlobal._Select_Date._None Then
                 If Add Then Str &= " and "
                 Add = True
                 Str &= "Col181=@EndDate_TbOne"
-                X._lstParameterName.Add("@EndDate_TbOne")
-                X._lstParameterValue.Add(_ClsInfo._EndDate)
+                _DataBase._lstParameterName.Add("@EndDate_TbOne")
+                _DataBase._lstParameterValue.Add(_ClsInfo._EndDate)
             End If
             If _ClsInfo._ID_TabOne <> 0 Then
                 If Add Then Str &= " and "
                 Add = True
                 Str &= "Col190=@ID_TabOne"
-                X._lstParameterName.Add("@ID_TabOne")
-                X._lstParameterValue.Add(_ClsInfo._ID_TabOne)
+                _DataBase._lstParameterName.Add("@ID_TabOne")
+                _DataBase._lstParameterValue.Add(_ClsInfo._ID_TabOne)
             End If
             If _ClsInfo._Id_TbPrs <> 0 Then
                 If Add Then Str &= " and "
                 Add = True
                 Str &= "Col189=@Id_TbPrs"
-                X._lstParameterName.Add("@Id_TbPrs")
-                X._lstParameterValue.Add(_ClsInfo._Id_TbPrs)
+                _DataBase._lstParameterName.Add("@Id_TbPrs")
+                _DataBase._lstParameterValue.Add(_ClsInfo._Id_TbPrs)
             End If
             If _ClsInfo._ID_TabOne_Transfer <> 0 Then
                 If Add Then Str &= " and "
                 Add = True
                 Str &= "Col846=@ID_TabOne_Transfer"
-                X._lstParameterName.Add("@ID_TabOne_Transfer")
-                X._lstParameterValue.Add(_ClsInfo._ID_TabOne_Transfer)
+                _DataBase._lstParameterName.Add("@ID_TabOne_Transfer")
+                _DataBase._lstParameterValue.Add(_ClsInfo._ID_TabOne_Transfer)
             End If
             If _ClsInfo._Month <> 0 Then
                 If Add Then Str &= " and "
                 Add = True
                 Str &= "Col183=@Month_TbOne"
-                X._lstParameterName.Add("@Month_TbOne")
-                X._lstParameterValue.Add(_ClsInfo._Month)
+                _DataBase._lstParameterName.Add("@Month_TbOne")
+                _DataBase._lstParameterValue.Add(_ClsInfo._Month)
             End If
             If _ClsInfo._MonthsBime <> 0 Then
                 If Add Then Str &= " and "
                 Add = True
                 Str &= "Col187=@MonthsBime_TbOne"
-                X._lstParameterName.Add("@MonthsBime_TbOne")
-                X._lstParameterValue.Add(_ClsInfo._MonthsBime)
+                _DataBase._lstParameterName.Add("@MonthsBime_TbOne")
+                _DataBase._lstParameterValue.Add(_ClsInfo._MonthsBime)
             End If
             If _ClsInfo._Sharhe.Trim <> String.Empty Then
                 If Add Then Str &= " and "
@@ -339,66 +339,66 @@ Public Class ClsTbOneAccess
                 Str &= " or "
                 Str &= "Col179=@Sharhe_TbOne_1"
                 Str &= ")"
-                X._lstParameterName.Add("@Sharhe_TbOne")
-                X._lstParameterValue.Add(_ClsInfo._Sharhe.Trim)
-                X._lstParameterName.Add("@Sharhe_TbOne_1")
-                X._lstParameterValue.Add(ClsGlobal._FixFarsi(_ClsInfo._Sharhe.Trim))
+                _DataBase._lstParameterName.Add("@Sharhe_TbOne")
+                _DataBase._lstParameterValue.Add(_ClsInfo._Sharhe.Trim)
+                _DataBase._lstParameterName.Add("@Sharhe_TbOne_1")
+                _DataBase._lstParameterValue.Add(ClsGlobal._FixFarsi(_ClsInfo._Sharhe.Trim))
             End If
             If _ClsInfo._SharheBime <> String.Empty Then
                 If Add Then Str &= " and "
                 Add = True
                 Str &= "Col185=@SharheBime_TbOne"
-                X._lstParameterName.Add("@SharheBime_TbOne")
-                X._lstParameterValue.Add(_ClsInfo._SharheBime)
+                _DataBase._lstParameterName.Add("@SharheBime_TbOne")
+                _DataBase._lstParameterValue.Add(_ClsInfo._SharheBime)
             End If
             If _ClsInfo._StartDate <> String.Empty And _ClsInfo._Selected = ClsGlobal._Select_Date._None Then
                 If Add Then Str &= " and "
                 Add = True
                 Str &= "Col180=@StartDate_TbOne"
-                X._lstParameterName.Add("@StartDate_TbOne")
-                X._lstParameterValue.Add(_ClsInfo._StartDate)
+                _DataBase._lstParameterName.Add("@StartDate_TbOne")
+                _DataBase._lstParameterValue.Add(_ClsInfo._StartDate)
             End If
             If _ClsInfo._Type_For_Form_TbOne <> 0 Then
                 If Add Then Str &= " and "
                 Add = True
                 Str &= "Col2173=@Type_For_Form_TbOne"
-                X._lstParameterName.Add("@Type_For_Form_TbOne")
-                X._lstParameterValue.Add(_ClsInfo._Type_For_Form_TbOne)
+                _DataBase._lstParameterName.Add("@Type_For_Form_TbOne")
+                _DataBase._lstParameterValue.Add(_ClsInfo._Type_For_Form_TbOne)
             End If
             If _ClsInfo._By_Sanavat_Bime_TbOne <> 0 Then
                 If Add Then Str &= " and "
                 Add = True
                 Str &= "Col2382=@By_Bime_TbOne"
-                X._lstParameterName.Add("@By_Bime_TbOne")
-                X._lstParameterValue.Add(_ClsInfo._By_Sanavat_Bime_TbOne)
+                _DataBase._lstParameterName.Add("@By_Bime_TbOne")
+                _DataBase._lstParameterValue.Add(_ClsInfo._By_Sanavat_Bime_TbOne)
             End If
             If _ClsInfo._Years <> 0 Then
                 If Add Then Str &= " and "
                 Add = True
                 Str &= "Col184=@Years_TbOne"
-                X._lstParameterName.Add("@Years_TbOne")
-                X._lstParameterValue.Add(_ClsInfo._Years)
+                _DataBase._lstParameterName.Add("@Years_TbOne")
+                _DataBase._lstParameterValue.Add(_ClsInfo._Years)
             End If
             If _ClsInfo._YearsBime <> 0 Then
                 If Add Then Str &= " and "
                 Add = True
                 Str &= "Col188=@YearsBime_TbOne"
-                X._lstParameterName.Add("@YearsBime_TbOne")
-                X._lstParameterValue.Add(_ClsInfo._YearsBime)
+                _DataBase._lstParameterName.Add("@YearsBime_TbOne")
+                _DataBase._lstParameterValue.Add(_ClsInfo._YearsBime)
             End If
             If _ClsInfo._ID_TbH580 <> 0 Then
                 If Add Then Str &= " and "
                 Add = True
                 Str &= "Col817=@ID_TbH580"
-                X._lstParameterName.Add("@ID_TbH580")
-                X._lstParameterValue.Add(_ClsInfo._ID_TbH580)
+                _DataBase._lstParameterName.Add("@ID_TbH580")
+                _DataBase._lstParameterValue.Add(_ClsInfo._ID_TbH580)
             End If
             If _ClsInfo._ID_TBUser <> 0 Then
                 If Add Then Str &= " and "
                 Add = True
                 Str &= "Col835=@_ID_TbUser"
-                X._lstParameterName.Add("@_ID_TbUser")
-                X._lstParameterValue.Add(_ClsInfo._ID_TBUser)
+                _DataBase._lstParameterName.Add("@_ID_TbUser")
+                _DataBase._lstParameterValue.Add(_ClsInfo._ID_TBUser)
             End If
             If _ClsInfo._Selected = ClsGlobal._Select_Date._Hamposhani Then
                 Str += IIf(Str <> String.Empty, " And ", String.Empty)
@@ -454,14 +454,14 @@ Public Class ClsTbOneAccess
                 Str &= "+substring(Col181,9,2)"
                 Str &= ">=@EndDate_TbOne"
                 Str &= "))"
-                X._lstParameterName.Add("@StartDate_TbOne")
-                X._lstParameterName.Add("@EndDate_TbOne")
+                _DataBase._lstParameterName.Add("@StartDate_TbOne")
+                _DataBase._lstParameterName.Add("@EndDate_TbOne")
                 If ClsGlobal.Validate_Date(_ClsInfo._StartDate, "", ClsGlobal._TypeHokm_Bazneshastehi580._Shaghel) = ClsGlobal.ValidationResult.Valid And ClsGlobal.Validate_Date(_ClsInfo._EndDate, "", ClsGlobal._TypeHokm_Bazneshastehi580._Shaghel) = ClsGlobal.ValidationResult.Valid Then
-                    X._lstParameterValue.Add(_ClsInfo._StartDate.Substring(0, 4) * 10000 + _ClsInfo._StartDate.Substring(5, 2) * 100 + _ClsInfo._StartDate.Substring(8, 2))
-                    X._lstParameterValue.Add(_ClsInfo._EndDate.Substring(0, 4) * 10000 + _ClsInfo._EndDate.Substring(5, 2) * 100 + _ClsInfo._EndDate.Substring(8, 2))
+                    _DataBase._lstParameterValue.Add(_ClsInfo._StartDate.Substring(0, 4) * 10000 + _ClsInfo._StartDate.Substring(5, 2) * 100 + _ClsInfo._StartDate.Substring(8, 2))
+                    _DataBase._lstParameterValue.Add(_ClsInfo._EndDate.Substring(0, 4) * 10000 + _ClsInfo._EndDate.Substring(5, 2) * 100 + _ClsInfo._EndDate.Substring(8, 2))
                 Else
-                    X._lstParameterValue.Add(0)
-                    X._lstParameterValue.Add(0)
+                    _DataBase._lstParameterValue.Add(0)
+                    _DataBase._lstParameterValue.Add(0)
                 End If
             End If
             Select Case _ClsInfo._Selection
@@ -493,12 +493,12 @@ Public Class ClsTbOneAccess
             End If
         End If
         ' WHERE is only added when at least one condition set Add.
-        If Add Then X._StrSql &= " Where " & Str
+        If Add Then _DataBase._StrSql &= " Where " & Str
         ' The filtered query is wrapped and aliased Tb23 again, so the outer select can list
         ' header column names and order by StartDate_TbOne in both storage forms.
-        X._StrSql = " select " & ClsTbOne._GetSqlCommand(ClsGlobal._Type_Value_Return._Select_Header, False) & " from (" & X._StrSql & ") as  Tb23"
-        X._StrSql &= " order by StartDate_TbOne"
-        Return X._ReadData(New ClsTbOne, _Var_TypeDataBase, _StrPath, False)
+        _DataBase._StrSql = " select " & ClsTbOne._GetSqlCommand(ClsGlobal._Type_Value_Return._Select_Header, False) & " from (" & _DataBase._StrSql & ") as  Tb23"
+        _DataBase._StrSql &= " order by StartDate_TbOne"
+        Return _DataBase._ReadData(New ClsTbOne, _Var_TypeDataBase, _StrPath, False)
     End Function
     ''' <summary>
     ''' Returns Tb23 records attached to qualifying Tb69 headers, joined to the _Type_Savabegh_One
@@ -508,7 +508,7 @@ Public Class ClsTbOneAccess
     ''' </summary>
     Public Function _Search_PadashPaianKhedmat(ByVal _info As ClsTbOne_PadashPaianKhedmatView.InfoTable, Optional ByVal _lst As List(Of Long) = Nothing, Optional ByVal _Var_TypeDataBase As ClsGlobal._TypeDataBase = ClsGlobal._TypeDataBase.None, Optional ByVal _StrPath As String = "") As ClsTbOne_PadashPaianKhedmatView
 
-        Dim X As New ClsDataBase
+        Dim _DataBase As New ClsDataBase
         Dim Str As String = String.Empty
         Dim Add As Boolean = False
 
@@ -548,55 +548,55 @@ Public Class ClsTbOneAccess
         TbRefer_Header_Domain = TbRefer_Header_Domain.Remove(TbRefer_Header_Domain.Length - "union ".Length - 1, "union ".Length)
         TbRefer_Ghanon = TbRefer_Ghanon.Remove(TbRefer_Ghanon.Length - "union ".Length - 1, "union ".Length)
 
-        ' X._StrSql is used temporarily to build the join tail (options and Ghanon joins). That
+        ' _DataBase._StrSql is used temporarily to build the join tail (options and Ghanon joins). That
         ' text is moved into TbRefer_Header_Domain before the main statement starts.
-        X._StrSql = " left outer join "
+        _DataBase._StrSql = " left outer join "
 
-        X._StrSql &= "( Select Col_Options"
-        X._StrSql &= ",TbRefer.Name_Domain"
-        X._StrSql &= " From "
-        X._StrSql &= "(" & TbRefer_Header_Domain & ") as TbRefer "
-        X._StrSql &= " inner join "
+        _DataBase._StrSql &= "( Select Col_Options"
+        _DataBase._StrSql &= ",TbRefer.Name_Domain"
+        _DataBase._StrSql &= " From "
+        _DataBase._StrSql &= "(" & TbRefer_Header_Domain & ") as TbRefer "
+        _DataBase._StrSql &= " inner join "
         ' Options are the Tb20 parameters of type _Type_Savabegh_One. The inner join keeps only
         ' domain ids that appear there as Value_TbPara, and flags them Col_Options = 'True'.
         If _Var_TypeDataBase = ClsGlobal._TypeDataBase.None And (ClsGlobal._Current_DataBase = ClsGlobal._TypeDataBase.Network Or ClsGlobal._Current_DataBase = ClsGlobal._TypeDataBase.Local_SqlExperss) Then
-            X._StrSql &= "( Select " & ClsParameter._GetSqlCommand(ClsGlobal._Type_Value_Return._Select_Source_By_DecryptByPassPhrase) & ", 'True' as  Col_Options From Tb20"
-            X._StrSql &= " where "
-            X._StrSql &= " convert(nvarchar(max),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Col106))=" & ClsGlobal._Enum._Type_Savabegh_One
+            _DataBase._StrSql &= "( Select " & ClsParameter._GetSqlCommand(ClsGlobal._Type_Value_Return._Select_Source_By_DecryptByPassPhrase) & ", 'True' as  Col_Options From Tb20"
+            _DataBase._StrSql &= " where "
+            _DataBase._StrSql &= " convert(nvarchar(max),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Col106))=" & ClsGlobal._Enum._Type_Savabegh_One
         Else
-            X._StrSql &= "( Select " & ClsParameter._GetSqlCommand(ClsGlobal._Type_Value_Return._Select_Source_By_Caption) & ", 'True' as Col_Options From Tb20"
-            X._StrSql &= " where "
-            X._StrSql &= "Col106=" & ClsGlobal._Enum._Type_Savabegh_One
+            _DataBase._StrSql &= "( Select " & ClsParameter._GetSqlCommand(ClsGlobal._Type_Value_Return._Select_Source_By_Caption) & ", 'True' as Col_Options From Tb20"
+            _DataBase._StrSql &= " where "
+            _DataBase._StrSql &= "Col106=" & ClsGlobal._Enum._Type_Savabegh_One
         End If
-        X._StrSql &= " ) as Tb_Options  on "
-        X._StrSql &= "TbRefer.Id_Domain"
-        X._StrSql &= "=Tb_Options.Value_TbPara"
+        _DataBase._StrSql &= " ) as Tb_Options  on "
+        _DataBase._StrSql &= "TbRefer.Id_Domain"
+        _DataBase._StrSql &= "=Tb_Options.Value_TbPara"
         ' Records are matched to domain entries by description text, not by id. A Sharhe_TbOne
         ' that differs from Name_Domain in any character gets null Col_Options and Name_Domain,
         ' and the left join still keeps the record.
-        X._StrSql &= " ) as Tb_Options  on "
-        X._StrSql &= "Tb23.Sharhe_TbOne"
-        X._StrSql &= "=Tb_Options.Name_Domain"
+        _DataBase._StrSql &= " ) as Tb_Options  on "
+        _DataBase._StrSql &= "Tb23.Sharhe_TbOne"
+        _DataBase._StrSql &= "=Tb_Options.Name_Domain"
         ' Col_Ghanon is 'True' only for descriptions whose domain entry passed the validity check
         ' above; for all other records it is null. The 0/'' row can only match an empty
         ' description.
-        X._StrSql &= " left outer join "
-        X._StrSql &= " ( " & TbRefer_Ghanon & ") as Tb_Ghanon on "
-        X._StrSql &= "Tb23.Sharhe_TbOne"
-        X._StrSql &= "=Tb_Ghanon.Name_Domain"
+        _DataBase._StrSql &= " left outer join "
+        _DataBase._StrSql &= " ( " & TbRefer_Ghanon & ") as Tb_Ghanon on "
+        _DataBase._StrSql &= "Tb23.Sharhe_TbOne"
+        _DataBase._StrSql &= "=Tb_Ghanon.Name_Domain"
 
         ' From here on TbRefer_Header_Domain holds the join tail, not the domain union. It is
         ' appended after the Tb69/Tb23 join.
-        TbRefer_Header_Domain = X._StrSql
-        X._StrSql = " Select " & ClsTbOne_PadashPaianKhedmatView._GetSqlCommand() & " From "
+        TbRefer_Header_Domain = _DataBase._StrSql
+        _DataBase._StrSql = " Select " & ClsTbOne_PadashPaianKhedmatView._GetSqlCommand() & " From "
         Dim _ClsInfo As ClsTbOne_PadashPaianKhedmatView.InfoTable = _info
         If _Var_TypeDataBase = ClsGlobal._TypeDataBase.None And (ClsGlobal._Current_DataBase = ClsGlobal._TypeDataBase.Network Or ClsGlobal._Current_DataBase = ClsGlobal._TypeDataBase.Local_SqlExperss) Then
             ' Tb69 is limited to headers that own at least one Tb23 row with Col2173 equal to 1,
             ' narrowed to the person when _Id_TbPrs is set. The header must also have Col798 = '1'
             ' and Col799 = '1' or '2'.
-            X._StrSql &= "( Select Col744 as ID_TbH580"
-            X._StrSql &= "," & ClsGlobal._GetString_DecryptByPassPhrase("Col825", "Serial_TbH580", ClsGlobal._TypeItem._Select_Hedear, False, "", False)
-            X._StrSql &= " From Tb69"
+            _DataBase._StrSql &= "( Select Col744 as ID_TbH580"
+            _DataBase._StrSql &= "," & ClsGlobal._GetString_DecryptByPassPhrase("Col825", "Serial_TbH580", ClsGlobal._TypeItem._Select_Hedear, False, "", False)
+            _DataBase._StrSql &= " From Tb69"
 
             Str &= "Col744 in ("
             Str &= " Select " & ClsGlobal._GetString_DecryptByPassPhrase("Col817", "ID_TbH580", ClsGlobal._TypeItem._Select_Hedear, False, "", False) & " From Tb23"
@@ -606,8 +606,8 @@ Public Class ClsTbOneAccess
             Str &= " coalesce(convert(nvarchar(max),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Col2173)),'0')='" & 1 & "'"
             If _ClsInfo._Id_TbPrs <> 0 Then
                 Str &= " and " & ClsGlobal._GetString_DecryptByPassPhrase("Col189", "Id_TbPrs", ClsGlobal._TypeItem._Select_Condition, False, "", False)
-                X._lstParameterName.Add("@Id_TbPrs")
-                X._lstParameterValue.Add(_ClsInfo._Id_TbPrs)
+                _DataBase._lstParameterName.Add("@Id_TbPrs")
+                _DataBase._lstParameterValue.Add(_ClsInfo._Id_TbPrs)
             End If
             Str &= ")"
             Str &= " and "
@@ -616,37 +616,37 @@ Public Class ClsTbOneAccess
             Str &= " ( coalesce(convert(nvarchar(max),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Col799)),'0')='" & 1 & "'"
             Str &= " or coalesce(convert(nvarchar(max),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Col799)),'0')='" & 2 & "'"
             Str &= ")"
-            X._StrSql &= " where " & Str
-            X._StrSql &= ") as  Tb69"
+            _DataBase._StrSql &= " where " & Str
+            _DataBase._StrSql &= ") as  Tb69"
             ' Str is cleared because it is reused for the Tb23 filter. The Tb69 condition is
-            ' already in X._StrSql.
+            ' already in _DataBase._StrSql.
             Str = String.Empty
-            X._StrSql &= " inner join "
-            X._StrSql &= "( Select " & ClsTbOne._GetSqlCommand(ClsGlobal._Type_Value_Return._Select_Source_By_DecryptByPassPhrase, False) & " From Tb23"
+            _DataBase._StrSql &= " inner join "
+            _DataBase._StrSql &= "( Select " & ClsTbOne._GetSqlCommand(ClsGlobal._Type_Value_Return._Select_Source_By_DecryptByPassPhrase, False) & " From Tb23"
             If _ClsInfo._Days <> 0 Then
                 Str &= ClsGlobal._GetString_DecryptByPassPhrase("Col182", "Days_TbOne", ClsGlobal._TypeItem._Select_Condition, False, "", False)
-                X._lstParameterName.Add("@Days_TbOne")
-                X._lstParameterValue.Add(_ClsInfo._Days)
+                _DataBase._lstParameterName.Add("@Days_TbOne")
+                _DataBase._lstParameterValue.Add(_ClsInfo._Days)
             End If
             If _ClsInfo._DaysBime <> 0 Then
                 Str += IIf(Str <> String.Empty, " And ", "")
                 Str &= ClsGlobal._GetString_DecryptByPassPhrase("Col186", "DaysBime_TbOne", ClsGlobal._TypeItem._Select_Condition, False, "", False)
-                X._lstParameterName.Add("@DaysBime_TbOne")
-                X._lstParameterValue.Add(_ClsInfo._DaysBime)
+                _DataBase._lstParameterName.Add("@DaysBime_TbOne")
+                _DataBase._lstParameterValue.Add(_ClsInfo._DaysBime)
             End If
             ' This method has no range form, so with _Selected set to anything other than _None
             ' the dates are not filtered at all.
             If _ClsInfo._EndDate <> String.Empty And _ClsInfo._Selected = ClsGlobal._Select_Date._None Then
                 Str += IIf(Str <> String.Empty, " And ", "")
                 Str &= ClsGlobal._GetString_DecryptByPassPhrase("Col181", "EndDate_TbOne", ClsGlobal._TypeItem._Select_Condition, False, "", False)
-                X._lstParameterName.Add("@EndDate_TbOne")
-                X._lstParameterValue.Add(_ClsInfo._EndDate)
+                _DataBase._lstParameterName.Add("@EndDate_TbOne")
+                _DataBase._lstParameterValue.Add(_ClsInfo._EndDate)
             End If
             If _ClsInfo._ID_TabOne <> 0 Then
                 Str += IIf(Str <> String.Empty, " And ", "")
                 Str &= "Col190=@ID_TabOne"
-                X._lstParameterName.Add("@ID_TabOne")
-                X._lstParameterValue.Add(_ClsInfo._ID_TabOne)
+                _DataBase._lstParameterName.Add("@ID_TabOne")
+                _DataBase._lstParameterValue.Add(_ClsInfo._ID_TabOne)
             End If
             ' @Id_TbPrs was already added to the parameter lists in the Tb69 subquery above. Here
             ' it is only referenced again, because the same parameter serves both conditions.
@@ -657,62 +657,62 @@ Public Class ClsTbOneAccess
             If _ClsInfo._ID_TabOne_Transfer <> 0 Then
                 Str += IIf(Str <> String.Empty, " And ", "")
                 Str &= ClsGlobal._GetString_DecryptByPassPhrase("Col846", "ID_TabOne_Transfer", ClsGlobal._TypeItem._Select_Condition, False, "", False)
-                X._lstParameterName.Add("@ID_TabOne_Transfer")
-                X._lstParameterValue.Add(_ClsInfo._ID_TabOne_Transfer)
+                _DataBase._lstParameterName.Add("@ID_TabOne_Transfer")
+                _DataBase._lstParameterValue.Add(_ClsInfo._ID_TabOne_Transfer)
             End If
             If _ClsInfo._Month <> 0 Then
                 Str += IIf(Str <> String.Empty, " And ", "")
                 Str &= ClsGlobal._GetString_DecryptByPassPhrase("Col183", "Month_TbOne", ClsGlobal._TypeItem._Select_Condition, False, "", False)
-                X._lstParameterName.Add("@Month_TbOne")
-                X._lstParameterValue.Add(_ClsInfo._Month)
+                _DataBase._lstParameterName.Add("@Month_TbOne")
+                _DataBase._lstParameterValue.Add(_ClsInfo._Month)
             End If
             If _ClsInfo._MonthsBime <> 0 Then
                 Str += IIf(Str <> String.Empty, " And ", "")
                 Str &= ClsGlobal._GetString_DecryptByPassPhrase("Col187", "MonthsBime_TbOne", ClsGlobal._TypeItem._Select_Condition, False, "", False)
-                X._lstParameterName.Add("@MonthsBime_TbOne")
-                X._lstParameterValue.Add(_ClsInfo._MonthsBime)
+                _DataBase._lstParameterName.Add("@MonthsBime_TbOne")
+                _DataBase._lstParameterValue.Add(_ClsInfo._MonthsBime)
             End If
             If _ClsInfo._StartDate <> String.Empty And _ClsInfo._Selected = ClsGlobal._Select_Date._None Then
                 Str += IIf(Str <> String.Empty, " And ", "")
                 Str &= ClsGlobal._GetString_DecryptByPassPhrase("Col180", "StartDate_TbOne", ClsGlobal._TypeItem._Select_Condition, False, "", False)
-                X._lstParameterName.Add("@StartDate_TbOne")
-                X._lstParameterValue.Add(_ClsInfo._StartDate)
+                _DataBase._lstParameterName.Add("@StartDate_TbOne")
+                _DataBase._lstParameterValue.Add(_ClsInfo._StartDate)
             End If
             If _ClsInfo._Type_For_Form_TbOne <> 0 Then
                 Str += IIf(Str <> String.Empty, " And ", "")
                 Str &= ClsGlobal._GetString_DecryptByPassPhrase("Col2173", "Type_For_Form_TbOne", ClsGlobal._TypeItem._Select_Condition, False, "", False)
-                X._lstParameterName.Add("@Type_For_Form_TbOne")
-                X._lstParameterValue.Add(_ClsInfo._Type_For_Form_TbOne)
+                _DataBase._lstParameterName.Add("@Type_For_Form_TbOne")
+                _DataBase._lstParameterValue.Add(_ClsInfo._Type_For_Form_TbOne)
             End If
             If _ClsInfo._By_Sanavat_Bime_TbOne <> 0 Then
                 Str += IIf(Str <> String.Empty, " And ", "")
                 Str &= ClsGlobal._GetString_DecryptByPassPhrase("Col2382", "By_Bime_TbOne", ClsGlobal._TypeItem._Select_Condition, False, "", False)
-                X._lstParameterName.Add("@By_Bime_TbOne")
-                X._lstParameterValue.Add(_ClsInfo._By_Sanavat_Bime_TbOne)
+                _DataBase._lstParameterName.Add("@By_Bime_TbOne")
+                _DataBase._lstParameterValue.Add(_ClsInfo._By_Sanavat_Bime_TbOne)
             End If
             If _ClsInfo._Years <> 0 Then
                 Str += IIf(Str <> String.Empty, " And ", "")
                 Str &= ClsGlobal._GetString_DecryptByPassPhrase("Col184", "Years_TbOne", ClsGlobal._TypeItem._Select_Condition, False, "", False)
-                X._lstParameterName.Add("@Years_TbOne")
-                X._lstParameterValue.Add(_ClsInfo._Years)
+                _DataBase._lstParameterName.Add("@Years_TbOne")
+                _DataBase._lstParameterValue.Add(_ClsInfo._Years)
             End If
             If _ClsInfo._YearsBime <> 0 Then
                 Str += IIf(Str <> String.Empty, " And ", "")
                 Str &= ClsGlobal._GetString_DecryptByPassPhrase("Col188", "YearsBime_TbOne", ClsGlobal._TypeItem._Select_Condition, False, "", False)
-                X._lstParameterName.Add("@YearsBime_TbOne")
-                X._lstParameterValue.Add(_ClsInfo._YearsBime)
+                _DataBase._lstParameterName.Add("@YearsBime_TbOne")
+                _DataBase._lstParameterValue.Add(_ClsInfo._YearsBime)
             End If
             If _ClsInfo._ID_TbH580 <> 0 Then
                 Str += IIf(Str <> String.Empty, " And ", "")
                 Str &= ClsGlobal._GetString_DecryptByPassPhrase("Col817", "ID_TbH580", ClsGlobal._TypeItem._Select_Condition, False, "", False)
-                X._lstParameterName.Add("@ID_TbH580")
-                X._lstParameterValue.Add(_ClsInfo._ID_TbH580)
+                _DataBase._lstParameterName.Add("@ID_TbH580")
+                _DataBase._lstParameterValue.Add(_ClsInfo._ID_TbH580)
             End If
             If _ClsInfo._ID_TBUser <> 0 Then
                 Str += IIf(Str <> String.Empty, " And ", "")
                 Str &= ClsGlobal._GetString_DecryptByPassPhrase("Col835", "_ID_TbUser", ClsGlobal._TypeItem._Select_Condition, False, "", False)
-                X._lstParameterName.Add("@_ID_TbUser")
-                X._lstParameterValue.Add(_ClsInfo._ID_TBUser)
+                _DataBase._lstParameterName.Add("@_ID_TbUser")
+                _DataBase._lstParameterValue.Add(_ClsInfo._ID_TBUser)
             End If
 
             If IsNothing(_lst) = False Then
@@ -731,17 +731,17 @@ Public Class ClsTbOneAccess
                 End If
             End If
             ' WHERE is only written when some filter was added; Str is empty otherwise.
-            X._StrSql += IIf(Str <> String.Empty, " where ", "") + Str
-            X._StrSql &= ") as Tb23"
+            _DataBase._StrSql += IIf(Str <> String.Empty, " where ", "") + Str
+            _DataBase._StrSql &= ") as Tb23"
             ' The inner join on ID_TbH580 drops every record without a header. Personal rows with
             ' a null Col817 never appear in this result.
-            X._StrSql &= " on Tb69.ID_TbH580"
-            X._StrSql &= " = Tb23.ID_TbH580"
+            _DataBase._StrSql &= " on Tb69.ID_TbH580"
+            _DataBase._StrSql &= " = Tb23.ID_TbH580"
             Str = String.Empty
         Else
-            X._StrSql &= "( Select Col744 as ID_TbH580"
-            X._StrSql &= ",Col825 as Serial_TbH580"
-            X._StrSql &= " From Tb69"
+            _DataBase._StrSql &= "( Select Col744 as ID_TbH580"
+            _DataBase._StrSql &= ",Col825 as Serial_TbH580"
+            _DataBase._StrSql &= " From Tb69"
 
             Str &= "Col744 in ("
             Str &= " Select Col817 as ID_TbH580 From Tb23"
@@ -749,8 +749,8 @@ Public Class ClsTbOneAccess
             Str &= " coalesce(Col2173,'0')='" & 1 & "'"
             If _ClsInfo._Id_TbPrs <> 0 Then
                 Str &= " and Col189=@Id_TbPrs"
-                X._lstParameterName.Add("@Id_TbPrs")
-                X._lstParameterValue.Add(_ClsInfo._Id_TbPrs)
+                _DataBase._lstParameterName.Add("@Id_TbPrs")
+                _DataBase._lstParameterValue.Add(_ClsInfo._Id_TbPrs)
             End If
             Str &= ")"
             Str &= " and "
@@ -759,33 +759,33 @@ Public Class ClsTbOneAccess
             Str &= " ( coalesce(Col799,'0')='" & 1 & "'"
             Str &= " or coalesce(Col799,'0')='" & 2 & "'"
             Str &= ")"
-            X._StrSql &= " where " & Str
-            X._StrSql &= ") as  Tb69"
+            _DataBase._StrSql &= " where " & Str
+            _DataBase._StrSql &= ") as  Tb69"
             Str = String.Empty
-            X._StrSql &= " inner join "
-            X._StrSql &= "( Select " & ClsTbOne._GetSqlCommand(ClsGlobal._Type_Value_Return._Select_Source_By_Caption, False) & " From Tb23"
+            _DataBase._StrSql &= " inner join "
+            _DataBase._StrSql &= "( Select " & ClsTbOne._GetSqlCommand(ClsGlobal._Type_Value_Return._Select_Source_By_Caption, False) & " From Tb23"
             If _ClsInfo._Days <> 0 Then
                 Str &= "Col182=@Days_TbOne"
-                X._lstParameterName.Add("@Days_TbOne")
-                X._lstParameterValue.Add(_ClsInfo._Days)
+                _DataBase._lstParameterName.Add("@Days_TbOne")
+                _DataBase._lstParameterValue.Add(_ClsInfo._Days)
             End If
             If _ClsInfo._DaysBime <> 0 Then
                 Str += IIf(Str <> String.Empty, " And ", "")
                 Str &= "Col186=@DaysBime_TbOne"
-                X._lstParameterName.Add("@DaysBime_TbOne")
-                X._lstParameterValue.Add(_ClsInfo._DaysBime)
+                _DataBase._lstParameterName.Add("@DaysBime_TbOne")
+                _DataBase._lstParameterValue.Add(_ClsInfo._DaysBime)
             End If
             If _ClsInfo._EndDate <> String.Empty And _ClsInfo._Selected = ClsGlobal._Select_Date._None Then
                 Str += IIf(Str <> String.Empty, " And ", "")
                 Str &= "Col181=@EndDate_TbOne"
-                X._lstParameterName.Add("@EndDate_TbOne")
-                X._lstParameterValue.Add(_ClsInfo._EndDate)
+                _DataBase._lstParameterName.Add("@EndDate_TbOne")
+                _DataBase._lstParameterValue.Add(_ClsInfo._EndDate)
             End If
             If _ClsInfo._ID_TabOne <> 0 Then
                 Str += IIf(Str <> String.Empty, " And ", "")
                 Str &= "Col190=@ID_TabOne"
-                X._lstParameterName.Add("@ID_TabOne")
-                X._lstParameterValue.Add(_ClsInfo._ID_TabOne)
+                _DataBase._lstParameterName.Add("@ID_TabOne")
+                _DataBase._lstParameterValue.Add(_ClsInfo._ID_TabOne)
             End If
             If _ClsInfo._Id_TbPrs <> 0 Then
                 Str += IIf(Str <> String.Empty, " And ", "")
@@ -794,62 +794,62 @@ Public Class ClsTbOneAccess
             If _ClsInfo._ID_TabOne_Transfer <> 0 Then
                 Str += IIf(Str <> String.Empty, " And ", "")
                 Str &= "Col846=@ID_TabOne_Transfer"
-                X._lstParameterName.Add("@ID_TabOne_Transfer")
-                X._lstParameterValue.Add(_ClsInfo._ID_TabOne_Transfer)
+                _DataBase._lstParameterName.Add("@ID_TabOne_Transfer")
+                _DataBase._lstParameterValue.Add(_ClsInfo._ID_TabOne_Transfer)
             End If
             If _ClsInfo._Month <> 0 Then
                 Str += IIf(Str <> String.Empty, " And ", "")
                 Str &= "Col183=@Month_TbOne"
-                X._lstParameterName.Add("@Month_TbOne")
-                X._lstParameterValue.Add(_ClsInfo._Month)
+                _DataBase._lstParameterName.Add("@Month_TbOne")
+                _DataBase._lstParameterValue.Add(_ClsInfo._Month)
             End If
             If _ClsInfo._MonthsBime <> 0 Then
                 Str += IIf(Str <> String.Empty, " And ", "")
                 Str &= "Col187=@MonthsBime_TbOne"
-                X._lstParameterName.Add("@MonthsBime_TbOne")
-                X._lstParameterValue.Add(_ClsInfo._MonthsBime)
+                _DataBase._lstParameterName.Add("@MonthsBime_TbOne")
+                _DataBase._lstParameterValue.Add(_ClsInfo._MonthsBime)
             End If
             If _ClsInfo._StartDate <> String.Empty And _ClsInfo._Selected = ClsGlobal._Select_Date._None Then
                 Str += IIf(Str <> String.Empty, " And ", "")
                 Str &= "Col180=@StartDate_TbOne"
-                X._lstParameterName.Add("@StartDate_TbOne")
-                X._lstParameterValue.Add(_ClsInfo._StartDate)
+                _DataBase._lstParameterName.Add("@StartDate_TbOne")
+                _DataBase._lstParameterValue.Add(_ClsInfo._StartDate)
             End If
             If _ClsInfo._Type_For_Form_TbOne <> 0 Then
                 Str += IIf(Str <> String.Empty, " And ", "")
                 Str &= "Col2173=@Type_For_Form_TbOne"
-                X._lstParameterName.Add("@Type_For_Form_TbOne")
-                X._lstParameterValue.Add(_ClsInfo._Type_For_Form_TbOne)
+                _DataBase._lstParameterName.Add("@Type_For_Form_TbOne")
+                _DataBase._lstParameterValue.Add(_ClsInfo._Type_For_Form_TbOne)
             End If
             If _ClsInfo._By_Sanavat_Bime_TbOne <> 0 Then
                 Str += IIf(Str <> String.Empty, " And ", "")
                 Str &= "Col2382=@By_Bime_TbOne"
-                X._lstParameterName.Add("@By_Bime_TbOne")
-                X._lstParameterValue.Add(_ClsInfo._By_Sanavat_Bime_TbOne)
+                _DataBase._lstParameterName.Add("@By_Bime_TbOne")
+                _DataBase._lstParameterValue.Add(_ClsInfo._By_Sanavat_Bime_TbOne)
             End If
             If _ClsInfo._Years <> 0 Then
                 Str += IIf(Str <> String.Empty, " And ", "")
                 Str &= "Col184=@Years_TbOne"
-                X._lstParameterName.Add("@Years_TbOne")
-                X._lstParameterValue.Add(_ClsInfo._Years)
+                _DataBase._lstParameterName.Add("@Years_TbOne")
+                _DataBase._lstParameterValue.Add(_ClsInfo._Years)
             End If
             If _ClsInfo._YearsBime <> 0 Then
                 Str += IIf(Str <> String.Empty, " And ", "")
                 Str &= "Col188=@YearsBime_TbOne"
-                X._lstParameterName.Add("@YearsBime_TbOne")
-                X._lstParameterValue.Add(_ClsInfo._YearsBime)
+                _DataBase._lstParameterName.Add("@YearsBime_TbOne")
+                _DataBase._lstParameterValue.Add(_ClsInfo._YearsBime)
             End If
             If _ClsInfo._ID_TbH580 <> 0 Then
                 Str += IIf(Str <> String.Empty, " And ", "")
                 Str &= "Col817=@ID_TbH580"
-                X._lstParameterName.Add("@ID_TbH580")
-                X._lstParameterValue.Add(_ClsInfo._ID_TbH580)
+                _DataBase._lstParameterName.Add("@ID_TbH580")
+                _DataBase._lstParameterValue.Add(_ClsInfo._ID_TbH580)
             End If
             If _ClsInfo._ID_TBUser <> 0 Then
                 Str += IIf(Str <> String.Empty, " And ", "")
                 Str &= "Col835=@_ID_TbUser"
-                X._lstParameterName.Add("@_ID_TbUser")
-                X._lstParameterValue.Add(_ClsInfo._ID_TBUser)
+                _DataBase._lstParameterName.Add("@_ID_TbUser")
+                _DataBase._lstParameterValue.Add(_ClsInfo._ID_TBUser)
             End If
 
             If IsNothing(_lst) = False Then
@@ -867,16 +867,16 @@ Public Class ClsTbOneAccess
                     Str &= ")"
                 End If
             End If
-            X._StrSql += IIf(Str <> String.Empty, " where ", "") + Str
-            X._StrSql &= ") as Tb23"
-            X._StrSql &= " on Tb69.ID_TbH580"
-            X._StrSql &= " = Tb23.ID_TbH580"
+            _DataBase._StrSql += IIf(Str <> String.Empty, " where ", "") + Str
+            _DataBase._StrSql &= ") as Tb23"
+            _DataBase._StrSql &= " on Tb69.ID_TbH580"
+            _DataBase._StrSql &= " = Tb23.ID_TbH580"
             Str = String.Empty
         End If
         ' The join tail refers to Tb23.Sharhe_TbOne, so it must come after the inner select
         ' aliased Tb23.
-        X._StrSql &= TbRefer_Header_Domain
-        Return X._ReadData(New ClsTbOne_PadashPaianKhedmatView, _Var_TypeDataBase, _StrPath, False)
+        _DataBase._StrSql &= TbRefer_Header_Domain
+        Return _DataBase._ReadData(New ClsTbOne_PadashPaianKhedmatView, _Var_TypeDataBase, _StrPath, False)
     End Function
 #End Region
 
@@ -888,8 +888,8 @@ Public Class ClsTbOneAccess
     ''' returned unchanged.
     ''' </summary>
     Public Function _Insert(ByVal _info As ClsTbOne.InfoTable, Optional ByVal _Var_TypeDatabase As ClsGlobal._TypeDataBase = ClsGlobal._TypeDataBase.None, Optional ByVal _StrPath As String = "") As Long
-        Dim X As New ClsDataBase
-        X._StrSql = "Insert Into Tb23 ( "
+        Dim _DataBase As New ClsDataBase
+        _DataBase._StrSql = "Insert Into Tb23 ( "
         Dim Str As String = String.Empty
         Dim Str_Vlue As String = String.Empty
         Dim Add As Boolean = False
@@ -901,8 +901,8 @@ Public Class ClsTbOneAccess
                 Add = True
                 Str &= "Col182"
                 Str_Vlue &= ClsGlobal._GetString_EncryptByPassPhrase("Days_TbOne", "Days_TbOne", ClsGlobal._TypeItem._Insert_Value)
-                X._lstParameterName.Add("@Days_TbOne")
-                X._lstParameterValue.Add(_ClsInfo._Days)
+                _DataBase._lstParameterName.Add("@Days_TbOne")
+                _DataBase._lstParameterValue.Add(_ClsInfo._Days)
             End If
             If _ClsInfo._DaysBime <> 0 Or _ClsInfo._Update_DaysBime = ClsGlobal._Updated._Yes Then
                 If Add Then
@@ -912,8 +912,8 @@ Public Class ClsTbOneAccess
                 Add = True
                 Str &= "Col186"
                 Str_Vlue &= ClsGlobal._GetString_EncryptByPassPhrase("DaysBime_TbOne", "DaysBime_TbOne", ClsGlobal._TypeItem._Insert_Value)
-                X._lstParameterName.Add("@DaysBime_TbOne")
-                X._lstParameterValue.Add(_ClsInfo._DaysBime)
+                _DataBase._lstParameterName.Add("@DaysBime_TbOne")
+                _DataBase._lstParameterValue.Add(_ClsInfo._DaysBime)
             End If
             If _ClsInfo._EndDate <> String.Empty Or _ClsInfo._Update_EndDate = ClsGlobal._Updated._Yes Then
                 If Add Then
@@ -923,8 +923,8 @@ Public Class ClsTbOneAccess
                 Add = True
                 Str &= "Col181"
                 Str_Vlue &= ClsGlobal._GetString_EncryptByPassPhrase("EndDate_TbOne", "EndDate_TbOne", ClsGlobal._TypeItem._Insert_Value)
-                X._lstParameterName.Add("@EndDate_TbOne")
-                X._lstParameterValue.Add(_ClsInfo._EndDate)
+                _DataBase._lstParameterName.Add("@EndDate_TbOne")
+                _DataBase._lstParameterValue.Add(_ClsInfo._EndDate)
             End If
             If _ClsInfo._Month <> 0 Or _ClsInfo._Update_Month = ClsGlobal._Updated._Yes Then
                 If Add Then
@@ -934,8 +934,8 @@ Public Class ClsTbOneAccess
                 Add = True
                 Str &= "Col183"
                 Str_Vlue &= ClsGlobal._GetString_EncryptByPassPhrase("Month_TbOne", "Month_TbOne", ClsGlobal._TypeItem._Insert_Value)
-                X._lstParameterName.Add("@Month_TbOne")
-                X._lstParameterValue.Add(_ClsInfo._Month)
+                _DataBase._lstParameterName.Add("@Month_TbOne")
+                _DataBase._lstParameterValue.Add(_ClsInfo._Month)
             End If
             If _ClsInfo._MonthsBime <> 0 Or _ClsInfo._Update_MonthsBime = ClsGlobal._Updated._Yes Then
                 If Add Then
@@ -945,8 +945,8 @@ Public Class ClsTbOneAccess
                 Add = True
                 Str &= "Col187"
                 Str_Vlue &= ClsGlobal._GetString_EncryptByPassPhrase("MonthsBime_TbOne", "MonthsBime_TbOne", ClsGlobal._TypeItem._Insert_Value)
-                X._lstParameterName.Add("@MonthsBime_TbOne")
-                X._lstParameterValue.Add(_ClsInfo._MonthsBime)
+                _DataBase._lstParameterName.Add("@MonthsBime_TbOne")
+                _DataBase._lstParameterValue.Add(_ClsInfo._MonthsBime)
             End If
             If _ClsInfo._Sharhe.Trim <> String.Empty Or _ClsInfo._Update_Sharhe = ClsGlobal._Updated._Yes Then
                 If Add Then
@@ -956,10 +956,10 @@ Public Class ClsTbOneAccess
                 Add = True
                 Str &= "Col179"
                 Str_Vlue &= ClsGlobal._GetString_EncryptByPassPhrase("Sharhe_TbOne", "Sharhe_TbOne", ClsGlobal._TypeItem._Insert_Value)
-                X._lstParameterName.Add("@Sharhe_TbOne")
+                _DataBase._lstParameterName.Add("@Sharhe_TbOne")
                 ' The emptiness test trims, but the stored value is the untrimmed text passed
                 ' through _FixFarsi_Hokm. Searches match the trimmed text and its _FixFarsi form.
-                X._lstParameterValue.Add(ClsGlobal._FixFarsi_Hokm(_ClsInfo._Sharhe))
+                _DataBase._lstParameterValue.Add(ClsGlobal._FixFarsi_Hokm(_ClsInfo._Sharhe))
             End If
             If _ClsInfo._SharheBime <> String.Empty Or _ClsInfo._Update_SharheBime = ClsGlobal._Updated._Yes Then
                 If Add Then
@@ -969,8 +969,8 @@ Public Class ClsTbOneAccess
                 Add = True
                 Str &= "Col185"
                 Str_Vlue &= ClsGlobal._GetString_EncryptByPassPhrase("SharheBime_TbOne", "SharheBime_TbOne", ClsGlobal._TypeItem._Insert_Value)
-                X._lstParameterName.Add("@SharheBime_TbOne")
-                X._lstParameterValue.Add(_ClsInfo._SharheBime)
+                _DataBase._lstParameterName.Add("@SharheBime_TbOne")
+                _DataBase._lstParameterValue.Add(_ClsInfo._SharheBime)
             End If
             If _ClsInfo._StartDate <> String.Empty Or _ClsInfo._Update_StartDate = ClsGlobal._Updated._Yes Then
                 If Add Then
@@ -980,8 +980,8 @@ Public Class ClsTbOneAccess
                 Add = True
                 Str &= "Col180"
                 Str_Vlue &= ClsGlobal._GetString_EncryptByPassPhrase("StartDate_TbOne", "StartDate_TbOne", ClsGlobal._TypeItem._Insert_Value)
-                X._lstParameterName.Add("@StartDate_TbOne")
-                X._lstParameterValue.Add(_ClsInfo._StartDate)
+                _DataBase._lstParameterName.Add("@StartDate_TbOne")
+                _DataBase._lstParameterValue.Add(_ClsInfo._StartDate)
             End If
             If _ClsInfo._Type_For_Form_TbOne <> 0 Or _ClsInfo._Update_Type_For_Form_TbOne = ClsGlobal._Updated._Yes Then
                 If Add Then
@@ -991,8 +991,8 @@ Public Class ClsTbOneAccess
                 Add = True
                 Str &= "Col2173"
                 Str_Vlue &= ClsGlobal._GetString_EncryptByPassPhrase("Type_For_Form_TbOne", "Type_For_Form_TbOne", ClsGlobal._TypeItem._Insert_Value)
-                X._lstParameterName.Add("@Type_For_Form_TbOne")
-                X._lstParameterValue.Add(_ClsInfo._Type_For_Form_TbOne)
+                _DataBase._lstParameterName.Add("@Type_For_Form_TbOne")
+                _DataBase._lstParameterValue.Add(_ClsInfo._Type_For_Form_TbOne)
             End If
             If _ClsInfo._By_Sanavat_Bime_TbOne <> 0 Or _ClsInfo._Update_By_Sanavat_Bime_TbOne = ClsGlobal._Updated._Yes Then
                 If Add Then
@@ -1002,8 +1002,8 @@ Public Class ClsTbOneAccess
                 Add = True
                 Str &= "Col2382"
                 Str_Vlue &= ClsGlobal._GetString_EncryptByPassPhrase("By_Bime_TbOne", "By_Bime_TbOne", ClsGlobal._TypeItem._Insert_Value)
-                X._lstParameterName.Add("@By_Bime_TbOne")
-                X._lstParameterValue.Add(_ClsInfo._By_Sanavat_Bime_TbOne)
+                _DataBase._lstParameterName.Add("@By_Bime_TbOne")
+                _DataBase._lstParameterValue.Add(_ClsInfo._By_Sanavat_Bime_TbOne)
             End If
             If _ClsInfo._Years <> 0 Or _ClsInfo._Update_Years = ClsGlobal._Updated._Yes Then
                 If Add Then
@@ -1013,8 +1013,8 @@ Public Class ClsTbOneAccess
                 Add = True
                 Str &= "Col184"
                 Str_Vlue &= ClsGlobal._GetString_EncryptByPassPhrase("Years_TbOne", "Years_TbOne", ClsGlobal._TypeItem._Insert_Value)
-                X._lstParameterName.Add("@Years_TbOne")
-                X._lstParameterValue.Add(_ClsInfo._Years)
+                _DataBase._lstParameterName.Add("@Years_TbOne")
+                _DataBase._lstParameterValue.Add(_ClsInfo._Years)
             End If
             If _ClsInfo._YearsBime <> 0 Or _ClsInfo._Update_YearsBime = ClsGlobal._Updated._Yes Then
                 If Add Then
@@ -1024,8 +1024,8 @@ Public Class ClsTbOneAccess
                 Add = True
                 Str &= "Col188"
                 Str_Vlue &= ClsGlobal._GetString_EncryptByPassPhrase("YearsBime_TbOne", "YearsBime_TbOne", ClsGlobal._TypeItem._Insert_Value)
-                X._lstParameterName.Add("@YearsBime_TbOne")
-                X._lstParameterValue.Add(_ClsInfo._YearsBime)
+                _DataBase._lstParameterName.Add("@YearsBime_TbOne")
+                _DataBase._lstParameterValue.Add(_ClsInfo._YearsBime)
             End If
             ' Id columns have no update flag, so an insert can never store 0 in them; a zero id
             ' leaves the column out of the insert.
@@ -1037,8 +1037,8 @@ Public Class ClsTbOneAccess
                 Add = True
                 Str &= "Col817"
                 Str_Vlue &= ClsGlobal._GetString_EncryptByPassPhrase("ID_TbH580", "ID_TbH580", ClsGlobal._TypeItem._Insert_Value)
-                X._lstParameterName.Add("@ID_TbH580")
-                X._lstParameterValue.Add(_ClsInfo._ID_TbH580)
+                _DataBase._lstParameterName.Add("@ID_TbH580")
+                _DataBase._lstParameterValue.Add(_ClsInfo._ID_TbH580)
             End If
             If _ClsInfo._ID_TBUser <> 0 Then
                 If Add Then
@@ -1048,8 +1048,8 @@ Public Class ClsTbOneAccess
                 Add = True
                 Str &= "Col835"
                 Str_Vlue &= ClsGlobal._GetString_EncryptByPassPhrase("_ID_TbUser", "_ID_TbUser", ClsGlobal._TypeItem._Insert_Value)
-                X._lstParameterName.Add("@_ID_TbUser")
-                X._lstParameterValue.Add(_ClsInfo._ID_TBUser)
+                _DataBase._lstParameterName.Add("@_ID_TbUser")
+                _DataBase._lstParameterValue.Add(_ClsInfo._ID_TBUser)
             End If
             If _ClsInfo._Id_TbPrs <> 0 Then
                 If Add Then
@@ -1059,8 +1059,8 @@ Public Class ClsTbOneAccess
                 Add = True
                 Str &= "Col189"
                 Str_Vlue &= ClsGlobal._GetString_EncryptByPassPhrase("Id_TbPrs", "Id_TbPrs", ClsGlobal._TypeItem._Insert_Value)
-                X._lstParameterName.Add("@Id_TbPrs")
-                X._lstParameterValue.Add(_ClsInfo._Id_TbPrs)
+                _DataBase._lstParameterName.Add("@Id_TbPrs")
+                _DataBase._lstParameterValue.Add(_ClsInfo._Id_TbPrs)
             End If
             If _ClsInfo._ID_TabOne_Transfer <> 0 Then
                 If Add Then
@@ -1070,16 +1070,16 @@ Public Class ClsTbOneAccess
                 Add = True
                 Str &= "Col846"
                 Str_Vlue &= ClsGlobal._GetString_EncryptByPassPhrase("ID_TabOne_Transfer", "ID_TabOne_Transfer", ClsGlobal._TypeItem._Insert_Value)
-                X._lstParameterName.Add("@ID_TabOne_Transfer")
-                X._lstParameterValue.Add(_ClsInfo._ID_TabOne_Transfer)
+                _DataBase._lstParameterName.Add("@ID_TabOne_Transfer")
+                _DataBase._lstParameterValue.Add(_ClsInfo._ID_TabOne_Transfer)
             End If
         Else
             If _ClsInfo._Days <> 0 Or _ClsInfo._Update_Days = ClsGlobal._Updated._Yes Then
                 Add = True
                 Str = "Col182"
                 Str_Vlue &= "@Days_TbOne"
-                X._lstParameterName.Add("@Days_TbOne")
-                X._lstParameterValue.Add(_ClsInfo._Days)
+                _DataBase._lstParameterName.Add("@Days_TbOne")
+                _DataBase._lstParameterValue.Add(_ClsInfo._Days)
             End If
             If _ClsInfo._DaysBime <> 0 Or _ClsInfo._Update_DaysBime = ClsGlobal._Updated._Yes Then
                 If Add Then
@@ -1089,8 +1089,8 @@ Public Class ClsTbOneAccess
                 Add = True
                 Str &= "Col186"
                 Str_Vlue &= "@DaysBime_TbOne"
-                X._lstParameterName.Add("@DaysBime_TbOne")
-                X._lstParameterValue.Add(_ClsInfo._DaysBime)
+                _DataBase._lstParameterName.Add("@DaysBime_TbOne")
+                _DataBase._lstParameterValue.Add(_ClsInfo._DaysBime)
             End If
             If _ClsInfo._EndDate <> String.Empty Or _ClsInfo._Update_EndDate = ClsGlobal._Updated._Yes Then
                 If Add Then
@@ -1100,8 +1100,8 @@ Public Class ClsTbOneAccess
                 Add = True
                 Str &= "Col181"
                 Str_Vlue &= "@EndDate_TbOne"
-                X._lstParameterName.Add("@EndDate_TbOne")
-                X._lstParameterValue.Add(_ClsInfo._EndDate)
+                _DataBase._lstParameterName.Add("@EndDate_TbOne")
+                _DataBase._lstParameterValue.Add(_ClsInfo._EndDate)
             End If
             If _ClsInfo._Month <> 0 Or _ClsInfo._Update_Month = ClsGlobal._Updated._Yes Then
                 If Add Then
@@ -1111,8 +1111,8 @@ Public Class ClsTbOneAccess
                 Add = True
                 Str &= "Col183"
                 Str_Vlue &= "@Month_TbOne"
-                X._lstParameterName.Add("@Month_TbOne")
-                X._lstParameterValue.Add(_ClsInfo._Month)
+                _DataBase._lstParameterName.Add("@Month_TbOne")
+                _DataBase._lstParameterValue.Add(_ClsInfo._Month)
             End If
             If _ClsInfo._MonthsBime <> 0 Or _ClsInfo._Update_MonthsBime = ClsGlobal._Updated._Yes Then
                 If Add Then
@@ -1122,8 +1122,8 @@ Public Class ClsTbOneAccess
                 Add = True
                 Str &= "Col187"
                 Str_Vlue &= "@MonthsBime_TbOne"
-                X._lstParameterName.Add("@MonthsBime_TbOne")
-                X._lstParameterValue.Add(_ClsInfo._MonthsBime)
+                _DataBase._lstParameterName.Add("@MonthsBime_TbOne")
+                _DataBase._lstParameterValue.Add(_ClsInfo._MonthsBime)
             End If
             If _ClsInfo._Sharhe.Trim <> String.Empty Or _ClsInfo._Update_Sharhe = ClsGlobal._Updated._Yes Then
                 If Add Then
@@ -1133,8 +1133,8 @@ Public Class ClsTbOneAccess
                 Add = True
                 Str &= "Col179"
                 Str_Vlue &= "@Sharhe_TbOne"
-                X._lstParameterName.Add("@Sharhe_TbOne")
-                X._lstParameterValue.Add(ClsGlobal._FixFarsi_Hokm(_ClsInfo._Sharhe))
+                _DataBase._lstParameterName.Add("@Sharhe_TbOne")
+                _DataBase._lstParameterValue.Add(ClsGlobal._FixFarsi_Hokm(_ClsInfo._Sharhe))
             End If
             If _ClsInfo._SharheBime <> String.Empty Or _ClsInfo._Update_SharheBime = ClsGlobal._Updated._Yes Then
                 If Add Then
@@ -1144,8 +1144,8 @@ Public Class ClsTbOneAccess
                 Add = True
                 Str &= "Col185"
                 Str_Vlue &= "@SharheBime_TbOne"
-                X._lstParameterName.Add("@SharheBime_TbOne")
-                X._lstParameterValue.Add(_ClsInfo._SharheBime)
+                _DataBase._lstParameterName.Add("@SharheBime_TbOne")
+                _DataBase._lstParameterValue.Add(_ClsInfo._SharheBime)
             End If
             If _ClsInfo._StartDate <> String.Empty Or _ClsInfo._Update_StartDate = ClsGlobal._Updated._Yes Then
                 If Add Then
@@ -1155,8 +1155,8 @@ Public Class ClsTbOneAccess
                 Add = True
                 Str &= "Col180"
                 Str_Vlue &= "@StartDate_TbOne"
-                X._lstParameterName.Add("@StartDate_TbOne")
-                X._lstParameterValue.Add(_ClsInfo._StartDate)
+                _DataBase._lstParameterName.Add("@StartDate_TbOne")
+                _DataBase._lstParameterValue.Add(_ClsInfo._StartDate)
             End If
             If _ClsInfo._Type_For_Form_TbOne <> 0 Or _ClsInfo._Update_Type_For_Form_TbOne = ClsGlobal._Updated._Yes Then
                 If Add Then
@@ -1166,8 +1166,8 @@ Public Class ClsTbOneAccess
                 Add = True
                 Str &= "Col2173"
                 Str_Vlue &= "@Type_For_Form_TbOne"
-                X._lstParameterName.Add("@Type_For_Form_TbOne")
-                X._lstParameterValue.Add(_ClsInfo._Type_For_Form_TbOne)
+                _DataBase._lstParameterName.Add("@Type_For_Form_TbOne")
+                _DataBase._lstParameterValue.Add(_ClsInfo._Type_For_Form_TbOne)
             End If
             If _ClsInfo._By_Sanavat_Bime_TbOne <> 0 Or _ClsInfo._Update_By_Sanavat_Bime_TbOne = ClsGlobal._Updated._Yes Then
                 If Add Then
@@ -1177,8 +1177,8 @@ Public Class ClsTbOneAccess
                 Add = True
                 Str &= "Col2382"
                 Str_Vlue &= "@By_Bime_TbOne"
-                X._lstParameterName.Add("@By_Bime_TbOne")
-                X._lstParameterValue.Add(_ClsInfo._By_Sanavat_Bime_TbOne)
+                _DataBase._lstParameterName.Add("@By_Bime_TbOne")
+                _DataBase._lstParameterValue.Add(_ClsInfo._By_Sanavat_Bime_TbOne)
             End If
             If _ClsInfo._Years <> 0 Or _ClsInfo._Update_Years = ClsGlobal._Updated._Yes Then
                 If Add Then
@@ -1188,8 +1188,8 @@ Public Class ClsTbOneAccess
                 Add = True
                 Str &= "Col184"
                 Str_Vlue &= "@Years_TbOne"
-                X._lstParameterName.Add("@Years_TbOne")
-                X._lstParameterValue.Add(_ClsInfo._Years)
+                _DataBase._lstParameterName.Add("@Years_TbOne")
+                _DataBase._lstParameterValue.Add(_ClsInfo._Years)
             End If
             If _ClsInfo._YearsBime <> 0 Or _ClsInfo._Update_YearsBime = ClsGlobal._Updated._Yes Then
                 If Add Then
@@ -1199,8 +1199,8 @@ Public Class ClsTbOneAccess
                 Add = True
                 Str &= "Col188"
                 Str_Vlue &= "@YearsBime_TbOne"
-                X._lstParameterName.Add("@YearsBime_TbOne")
-                X._lstParameterValue.Add(_ClsInfo._YearsBime)
+                _DataBase._lstParameterName.Add("@YearsBime_TbOne")
+                _DataBase._lstParameterValue.Add(_ClsInfo._YearsBime)
             End If
             If _ClsInfo._ID_TbH580 <> 0 Then
                 If Add Then
@@ -1210,8 +1210,8 @@ Public Class ClsTbOneAccess
                 Add = True
                 Str &= "Col817"
                 Str_Vlue &= "@ID_TbH580"
-                X._lstParameterName.Add("@ID_TbH580")
-                X._lstParameterValue.Add(_ClsInfo._ID_TbH580)
+                _DataBase._lstParameterName.Add("@ID_TbH580")
+                _DataBase._lstParameterValue.Add(_ClsInfo._ID_TbH580)
             End If
             If _ClsInfo._ID_TBUser <> 0 Then
                 If Add Then
@@ -1221,8 +1221,8 @@ Public Class ClsTbOneAccess
                 Add = True
                 Str &= "Col835"
                 Str_Vlue &= "@_ID_TbUser"
-                X._lstParameterName.Add("@_ID_TbUser")
-                X._lstParameterValue.Add(_ClsInfo._ID_TBUser)
+                _DataBase._lstParameterName.Add("@_ID_TbUser")
+                _DataBase._lstParameterValue.Add(_ClsInfo._ID_TBUser)
             End If
             If _ClsInfo._Id_TbPrs <> 0 Then
                 If Add Then
@@ -1232,8 +1232,8 @@ Public Class ClsTbOneAccess
                 Add = True
                 Str &= "Col189"
                 Str_Vlue &= "@Id_TbPrs"
-                X._lstParameterName.Add("@Id_TbPrs")
-                X._lstParameterValue.Add(_ClsInfo._Id_TbPrs)
+                _DataBase._lstParameterName.Add("@Id_TbPrs")
+                _DataBase._lstParameterValue.Add(_ClsInfo._Id_TbPrs)
             End If
             If _ClsInfo._ID_TabOne_Transfer <> 0 Then
                 If Add Then
@@ -1243,8 +1243,8 @@ Public Class ClsTbOneAccess
                 Add = True
                 Str &= "Col846"
                 Str_Vlue &= "@ID_TabOne_Transfer"
-                X._lstParameterName.Add("@ID_TabOne_Transfer")
-                X._lstParameterValue.Add(_ClsInfo._ID_TabOne_Transfer)
+                _DataBase._lstParameterName.Add("@ID_TabOne_Transfer")
+                _DataBase._lstParameterValue.Add(_ClsInfo._ID_TabOne_Transfer)
             End If
 
             ' Col190 is written explicitly only for a Send target with a non-zero id; otherwise it
@@ -1259,8 +1259,8 @@ Public Class ClsTbOneAccess
                     Add = True
                     Str &= "Col190"
                     Str_Vlue &= "@ID_TabOne"
-                    X._lstParameterName.Add("@ID_TabOne")
-                    X._lstParameterValue.Add(_ClsInfo._ID_TabOne)
+                    _DataBase._lstParameterName.Add("@ID_TabOne")
+                    _DataBase._lstParameterValue.Add(_ClsInfo._ID_TabOne)
                 End If
             End If
         End If
@@ -1269,8 +1269,8 @@ Public Class ClsTbOneAccess
         _ClsInfo = Nothing
         ' The column list and value list are closed together because they were built with matching
         ' separators.
-        If Add Then X._StrSql &= Str & " ) Values ( " & Str_Vlue & ")"
-        Return X._InsertData(_Var_TypeDatabase, _StrPath, False)
+        If Add Then _DataBase._StrSql &= Str & " ) Values ( " & Str_Vlue & ")"
+        Return _DataBase._InsertData(_Var_TypeDatabase, _StrPath, False)
     End Function
     ''' <summary>
     ''' Rewrites one record chosen by Col190. Each field is written when it is non-zero or
@@ -1278,8 +1278,8 @@ Public Class ClsTbOneAccess
     ''' database, and the statement always runs on it.
     ''' </summary>
     Public Function _Update(ByVal _info As ClsTbOne.InfoTable) As Boolean
-        Dim X As New ClsDataBase
-        X._StrSql = "Update Tb23 Set "
+        Dim _DataBase As New ClsDataBase
+        _DataBase._StrSql = "Update Tb23 Set "
         Dim Add As Boolean = False
         Dim _ClsInfo As ClsTbOne.InfoTable = _info
         If ClsGlobal._Current_DataBase = ClsGlobal._TypeDataBase.Network Or ClsGlobal._Current_DataBase = ClsGlobal._TypeDataBase.Local_SqlExperss Then
@@ -1288,233 +1288,233 @@ Public Class ClsTbOneAccess
             ' values besides _Yes and _No.
             If _ClsInfo._Days <> 0 Or _ClsInfo._Update_Days <> ClsGlobal._Updated._No Then
                 Add = True
-                X._StrSql &= ClsGlobal._GetString_EncryptByPassPhrase("Col182", "Days_TbOne", ClsGlobal._TypeItem._Update_Value)
-                X._lstParameterName.Add("@Days_TbOne")
-                X._lstParameterValue.Add(_ClsInfo._Days)
+                _DataBase._StrSql &= ClsGlobal._GetString_EncryptByPassPhrase("Col182", "Days_TbOne", ClsGlobal._TypeItem._Update_Value)
+                _DataBase._lstParameterName.Add("@Days_TbOne")
+                _DataBase._lstParameterValue.Add(_ClsInfo._Days)
             End If
             If _ClsInfo._DaysBime <> 0 Or _ClsInfo._Update_DaysBime <> ClsGlobal._Updated._No Then
-                If Add Then X._StrSql &= ","
+                If Add Then _DataBase._StrSql &= ","
                 Add = True
-                X._StrSql &= ClsGlobal._GetString_EncryptByPassPhrase("Col186", "DaysBime_TbOne", ClsGlobal._TypeItem._Update_Value)
-                X._lstParameterName.Add("@DaysBime_TbOne")
-                X._lstParameterValue.Add(_ClsInfo._DaysBime)
+                _DataBase._StrSql &= ClsGlobal._GetString_EncryptByPassPhrase("Col186", "DaysBime_TbOne", ClsGlobal._TypeItem._Update_Value)
+                _DataBase._lstParameterName.Add("@DaysBime_TbOne")
+                _DataBase._lstParameterValue.Add(_ClsInfo._DaysBime)
             End If
             If _ClsInfo._EndDate <> String.Empty Or _ClsInfo._Update_EndDate = ClsGlobal._Updated._Yes Then
-                If Add Then X._StrSql &= ","
+                If Add Then _DataBase._StrSql &= ","
                 Add = True
-                X._StrSql &= ClsGlobal._GetString_EncryptByPassPhrase("Col181", "EndDate_TbOne", ClsGlobal._TypeItem._Update_Value)
-                X._lstParameterName.Add("@EndDate_TbOne")
-                X._lstParameterValue.Add(_ClsInfo._EndDate)
+                _DataBase._StrSql &= ClsGlobal._GetString_EncryptByPassPhrase("Col181", "EndDate_TbOne", ClsGlobal._TypeItem._Update_Value)
+                _DataBase._lstParameterName.Add("@EndDate_TbOne")
+                _DataBase._lstParameterValue.Add(_ClsInfo._EndDate)
             End If
             If _ClsInfo._Month <> 0 Or _ClsInfo._Update_Month = ClsGlobal._Updated._Yes Then
-                If Add Then X._StrSql &= ","
+                If Add Then _DataBase._StrSql &= ","
                 Add = True
-                X._StrSql &= ClsGlobal._GetString_EncryptByPassPhrase("Col183", "Month_TbOne", ClsGlobal._TypeItem._Update_Value)
-                X._lstParameterName.Add("@Month_TbOne")
-                X._lstParameterValue.Add(_ClsInfo._Month)
+                _DataBase._StrSql &= ClsGlobal._GetString_EncryptByPassPhrase("Col183", "Month_TbOne", ClsGlobal._TypeItem._Update_Value)
+                _DataBase._lstParameterName.Add("@Month_TbOne")
+                _DataBase._lstParameterValue.Add(_ClsInfo._Month)
             End If
             If _ClsInfo._MonthsBime <> 0 Or _ClsInfo._Update_MonthsBime = ClsGlobal._Updated._Yes Then
-                If Add Then X._StrSql &= ","
+                If Add Then _DataBase._StrSql &= ","
                 Add = True
-                X._StrSql &= ClsGlobal._GetString_EncryptByPassPhrase("Col187", "MonthsBime_TbOne", ClsGlobal._TypeItem._Update_Value)
-                X._lstParameterName.Add("@MonthsBime_TbOne")
-                X._lstParameterValue.Add(_ClsInfo._MonthsBime)
+                _DataBase._StrSql &= ClsGlobal._GetString_EncryptByPassPhrase("Col187", "MonthsBime_TbOne", ClsGlobal._TypeItem._Update_Value)
+                _DataBase._lstParameterName.Add("@MonthsBime_TbOne")
+                _DataBase._lstParameterValue.Add(_ClsInfo._MonthsBime)
             End If
             If _ClsInfo._Sharhe.Trim <> String.Empty Or _ClsInfo._Update_Sharhe = ClsGlobal._Updated._Yes Then
-                If Add Then X._StrSql &= ","
+                If Add Then _DataBase._StrSql &= ","
                 Add = True
-                X._StrSql &= ClsGlobal._GetString_EncryptByPassPhrase("Col179", "Sharhe_TbOne", ClsGlobal._TypeItem._Update_Value)
-                X._lstParameterName.Add("@Sharhe_TbOne")
-                X._lstParameterValue.Add(ClsGlobal._FixFarsi_Hokm(_ClsInfo._Sharhe))
+                _DataBase._StrSql &= ClsGlobal._GetString_EncryptByPassPhrase("Col179", "Sharhe_TbOne", ClsGlobal._TypeItem._Update_Value)
+                _DataBase._lstParameterName.Add("@Sharhe_TbOne")
+                _DataBase._lstParameterValue.Add(ClsGlobal._FixFarsi_Hokm(_ClsInfo._Sharhe))
             End If
             If _ClsInfo._SharheBime <> String.Empty Or _ClsInfo._Update_SharheBime = ClsGlobal._Updated._Yes Then
-                If Add Then X._StrSql &= ","
+                If Add Then _DataBase._StrSql &= ","
                 Add = True
-                X._StrSql &= ClsGlobal._GetString_EncryptByPassPhrase("Col185", "SharheBime_TbOne", ClsGlobal._TypeItem._Update_Value)
-                X._lstParameterName.Add("@SharheBime_TbOne")
-                X._lstParameterValue.Add(_ClsInfo._SharheBime)
+                _DataBase._StrSql &= ClsGlobal._GetString_EncryptByPassPhrase("Col185", "SharheBime_TbOne", ClsGlobal._TypeItem._Update_Value)
+                _DataBase._lstParameterName.Add("@SharheBime_TbOne")
+                _DataBase._lstParameterValue.Add(_ClsInfo._SharheBime)
             End If
             If _ClsInfo._StartDate <> String.Empty Or _ClsInfo._Update_StartDate = ClsGlobal._Updated._Yes Then
-                If Add Then X._StrSql &= ","
+                If Add Then _DataBase._StrSql &= ","
                 Add = True
-                X._StrSql &= ClsGlobal._GetString_EncryptByPassPhrase("Col180", "StartDate_TbOne", ClsGlobal._TypeItem._Update_Value)
-                X._lstParameterName.Add("@StartDate_TbOne")
-                X._lstParameterValue.Add(_ClsInfo._StartDate)
+                _DataBase._StrSql &= ClsGlobal._GetString_EncryptByPassPhrase("Col180", "StartDate_TbOne", ClsGlobal._TypeItem._Update_Value)
+                _DataBase._lstParameterName.Add("@StartDate_TbOne")
+                _DataBase._lstParameterValue.Add(_ClsInfo._StartDate)
             End If
             If _ClsInfo._Type_For_Form_TbOne <> 0 Or _ClsInfo._Update_Type_For_Form_TbOne = ClsGlobal._Updated._Yes Then
-                If Add Then X._StrSql &= ","
+                If Add Then _DataBase._StrSql &= ","
                 Add = True
-                X._StrSql &= ClsGlobal._GetString_EncryptByPassPhrase("Col2173", "Type_For_Form_TbOne", ClsGlobal._TypeItem._Update_Value)
-                X._lstParameterName.Add("@Type_For_Form_TbOne")
-                X._lstParameterValue.Add(_ClsInfo._Type_For_Form_TbOne)
+                _DataBase._StrSql &= ClsGlobal._GetString_EncryptByPassPhrase("Col2173", "Type_For_Form_TbOne", ClsGlobal._TypeItem._Update_Value)
+                _DataBase._lstParameterName.Add("@Type_For_Form_TbOne")
+                _DataBase._lstParameterValue.Add(_ClsInfo._Type_For_Form_TbOne)
             End If
             If _ClsInfo._By_Sanavat_Bime_TbOne <> 0 Or _ClsInfo._Update_By_Sanavat_Bime_TbOne = ClsGlobal._Updated._Yes Then
-                If Add Then X._StrSql &= ","
+                If Add Then _DataBase._StrSql &= ","
                 Add = True
-                X._StrSql &= ClsGlobal._GetString_EncryptByPassPhrase("Col2382", "By_Bime_TbOne", ClsGlobal._TypeItem._Update_Value)
-                X._lstParameterName.Add("@By_Bime_TbOne")
-                X._lstParameterValue.Add(_ClsInfo._By_Sanavat_Bime_TbOne)
+                _DataBase._StrSql &= ClsGlobal._GetString_EncryptByPassPhrase("Col2382", "By_Bime_TbOne", ClsGlobal._TypeItem._Update_Value)
+                _DataBase._lstParameterName.Add("@By_Bime_TbOne")
+                _DataBase._lstParameterValue.Add(_ClsInfo._By_Sanavat_Bime_TbOne)
             End If
             If _ClsInfo._Years <> 0 Or _ClsInfo._Update_Years = ClsGlobal._Updated._Yes Then
-                If Add Then X._StrSql &= ","
+                If Add Then _DataBase._StrSql &= ","
                 Add = True
-                X._StrSql &= ClsGlobal._GetString_EncryptByPassPhrase("Col184", "Years_TbOne", ClsGlobal._TypeItem._Update_Value)
-                X._lstParameterName.Add("@Years_TbOne")
-                X._lstParameterValue.Add(_ClsInfo._Years)
+                _DataBase._StrSql &= ClsGlobal._GetString_EncryptByPassPhrase("Col184", "Years_TbOne", ClsGlobal._TypeItem._Update_Value)
+                _DataBase._lstParameterName.Add("@Years_TbOne")
+                _DataBase._lstParameterValue.Add(_ClsInfo._Years)
             End If
             If _ClsInfo._YearsBime <> 0 Or _ClsInfo._Update_YearsBime = ClsGlobal._Updated._Yes Then
-                If Add Then X._StrSql &= ","
+                If Add Then _DataBase._StrSql &= ","
                 Add = True
-                X._StrSql &= ClsGlobal._GetString_EncryptByPassPhrase("Col188", "YearsBime_TbOne", ClsGlobal._TypeItem._Update_Value)
-                X._lstParameterName.Add("@YearsBime_TbOne")
-                X._lstParameterValue.Add(_ClsInfo._YearsBime)
+                _DataBase._StrSql &= ClsGlobal._GetString_EncryptByPassPhrase("Col188", "YearsBime_TbOne", ClsGlobal._TypeItem._Update_Value)
+                _DataBase._lstParameterName.Add("@YearsBime_TbOne")
+                _DataBase._lstParameterValue.Add(_ClsInfo._YearsBime)
             End If
             If _ClsInfo._ID_TbH580 <> 0 Then
-                If Add Then X._StrSql &= ","
+                If Add Then _DataBase._StrSql &= ","
                 Add = True
-                X._StrSql &= ClsGlobal._GetString_EncryptByPassPhrase("Col817", "ID_TbH580", ClsGlobal._TypeItem._Update_Value)
-                X._lstParameterName.Add("@ID_TbH580")
-                X._lstParameterValue.Add(_ClsInfo._ID_TbH580)
+                _DataBase._StrSql &= ClsGlobal._GetString_EncryptByPassPhrase("Col817", "ID_TbH580", ClsGlobal._TypeItem._Update_Value)
+                _DataBase._lstParameterName.Add("@ID_TbH580")
+                _DataBase._lstParameterValue.Add(_ClsInfo._ID_TbH580)
             End If
             If _ClsInfo._Id_TbPrs <> 0 Then
-                If Add Then X._StrSql &= ","
+                If Add Then _DataBase._StrSql &= ","
                 Add = True
-                X._StrSql &= ClsGlobal._GetString_EncryptByPassPhrase("Col189", "Id_TbPrs", ClsGlobal._TypeItem._Update_Value)
-                X._lstParameterName.Add("@Id_TbPrs")
-                X._lstParameterValue.Add(_ClsInfo._Id_TbPrs)
+                _DataBase._StrSql &= ClsGlobal._GetString_EncryptByPassPhrase("Col189", "Id_TbPrs", ClsGlobal._TypeItem._Update_Value)
+                _DataBase._lstParameterName.Add("@Id_TbPrs")
+                _DataBase._lstParameterValue.Add(_ClsInfo._Id_TbPrs)
             End If
             If _ClsInfo._ID_TabOne_Transfer <> 0 Then
-                If Add Then X._StrSql &= ","
+                If Add Then _DataBase._StrSql &= ","
                 Add = True
-                X._StrSql &= ClsGlobal._GetString_EncryptByPassPhrase("Col846", "ID_TabOne_Transfer", ClsGlobal._TypeItem._Update_Value)
-                X._lstParameterName.Add("@ID_TabOne_Transfer")
-                X._lstParameterValue.Add(_ClsInfo._ID_TabOne_Transfer)
+                _DataBase._StrSql &= ClsGlobal._GetString_EncryptByPassPhrase("Col846", "ID_TabOne_Transfer", ClsGlobal._TypeItem._Update_Value)
+                _DataBase._lstParameterName.Add("@ID_TabOne_Transfer")
+                _DataBase._lstParameterValue.Add(_ClsInfo._ID_TabOne_Transfer)
             End If
             If _ClsInfo._ID_TBUser <> 0 Then
-                If Add Then X._StrSql &= ","
+                If Add Then _DataBase._StrSql &= ","
                 Add = True
-                X._StrSql &= ClsGlobal._GetString_EncryptByPassPhrase("Col835", "_ID_TbUser", ClsGlobal._TypeItem._Update_Value)
-                X._lstParameterName.Add("@_ID_TbUser")
-                X._lstParameterValue.Add(_ClsInfo._ID_TBUser)
+                _DataBase._StrSql &= ClsGlobal._GetString_EncryptByPassPhrase("Col835", "_ID_TbUser", ClsGlobal._TypeItem._Update_Value)
+                _DataBase._lstParameterName.Add("@_ID_TbUser")
+                _DataBase._lstParameterValue.Add(_ClsInfo._ID_TBUser)
             End If
         Else
             If _ClsInfo._Days <> 0 Or _ClsInfo._Update_Days <> ClsGlobal._Updated._No Then
                 Add = True
-                X._StrSql &= "Col182=@Days_TbOne"
-                X._lstParameterName.Add("@Days_TbOne")
-                X._lstParameterValue.Add(_ClsInfo._Days)
+                _DataBase._StrSql &= "Col182=@Days_TbOne"
+                _DataBase._lstParameterName.Add("@Days_TbOne")
+                _DataBase._lstParameterValue.Add(_ClsInfo._Days)
             End If
             If _ClsInfo._DaysBime <> 0 Or _ClsInfo._Update_DaysBime <> ClsGlobal._Updated._No Then
-                If Add Then X._StrSql &= ","
+                If Add Then _DataBase._StrSql &= ","
                 Add = True
-                X._StrSql &= "Col186=@DaysBime_TbOne"
-                X._lstParameterName.Add("@DaysBime_TbOne")
-                X._lstParameterValue.Add(_ClsInfo._DaysBime)
+                _DataBase._StrSql &= "Col186=@DaysBime_TbOne"
+                _DataBase._lstParameterName.Add("@DaysBime_TbOne")
+                _DataBase._lstParameterValue.Add(_ClsInfo._DaysBime)
             End If
             If _ClsInfo._EndDate <> String.Empty Or _ClsInfo._Update_EndDate = ClsGlobal._Updated._Yes Then
-                If Add Then X._StrSql &= ","
+                If Add Then _DataBase._StrSql &= ","
                 Add = True
-                X._StrSql &= "Col181=@EndDate_TbOne"
-                X._lstParameterName.Add("@EndDate_TbOne")
-                X._lstParameterValue.Add(_ClsInfo._EndDate)
+                _DataBase._StrSql &= "Col181=@EndDate_TbOne"
+                _DataBase._lstParameterName.Add("@EndDate_TbOne")
+                _DataBase._lstParameterValue.Add(_ClsInfo._EndDate)
             End If
             If _ClsInfo._Month <> 0 Or _ClsInfo._Update_Month = ClsGlobal._Updated._Yes Then
-                If Add Then X._StrSql &= ","
+                If Add Then _DataBase._StrSql &= ","
                 Add = True
-                X._StrSql &= "Col183=@Month_TbOne"
-                X._lstParameterName.Add("@Month_TbOne")
-                X._lstParameterValue.Add(_ClsInfo._Month)
+                _DataBase._StrSql &= "Col183=@Month_TbOne"
+                _DataBase._lstParameterName.Add("@Month_TbOne")
+                _DataBase._lstParameterValue.Add(_ClsInfo._Month)
             End If
             If _ClsInfo._MonthsBime <> 0 Or _ClsInfo._Update_MonthsBime = ClsGlobal._Updated._Yes Then
-                If Add Then X._StrSql &= ","
+                If Add Then _DataBase._StrSql &= ","
                 Add = True
-                X._StrSql &= "Col187=@MonthsBime_TbOne"
-                X._lstParameterName.Add("@MonthsBime_TbOne")
-                X._lstParameterValue.Add(_ClsInfo._MonthsBime)
+                _DataBase._StrSql &= "Col187=@MonthsBime_TbOne"
+                _DataBase._lstParameterName.Add("@MonthsBime_TbOne")
+                _DataBase._lstParameterValue.Add(_ClsInfo._MonthsBime)
             End If
             If _ClsInfo._Sharhe.Trim <> String.Empty Or _ClsInfo._Update_Sharhe = ClsGlobal._Updated._Yes Then
-                If Add Then X._StrSql &= ","
+                If Add Then _DataBase._StrSql &= ","
                 Add = True
-                X._StrSql &= "Col179=@Sharhe_TbOne"
-                X._lstParameterName.Add("@Sharhe_TbOne")
-                X._lstParameterValue.Add(ClsGlobal._FixFarsi_Hokm(_ClsInfo._Sharhe))
+                _DataBase._StrSql &= "Col179=@Sharhe_TbOne"
+                _DataBase._lstParameterName.Add("@Sharhe_TbOne")
+                _DataBase._lstParameterValue.Add(ClsGlobal._FixFarsi_Hokm(_ClsInfo._Sharhe))
             End If
             If _ClsInfo._SharheBime <> String.Empty Or _ClsInfo._Update_SharheBime = ClsGlobal._Updated._Yes Then
-                If Add Then X._StrSql &= ","
+                If Add Then _DataBase._StrSql &= ","
                 Add = True
-                X._StrSql &= "Col185=@SharheBime_TbOne"
-                X._lstParameterName.Add("@SharheBime_TbOne")
-                X._lstParameterValue.Add(_ClsInfo._SharheBime)
+                _DataBase._StrSql &= "Col185=@SharheBime_TbOne"
+                _DataBase._lstParameterName.Add("@SharheBime_TbOne")
+                _DataBase._lstParameterValue.Add(_ClsInfo._SharheBime)
             End If
             If _ClsInfo._StartDate <> String.Empty Or _ClsInfo._Update_StartDate = ClsGlobal._Updated._Yes Then
-                If Add Then X._StrSql &= ","
+                If Add Then _DataBase._StrSql &= ","
                 Add = True
-                X._StrSql &= "Col180=@StartDate_TbOne"
-                X._lstParameterName.Add("@StartDate_TbOne")
-                X._lstParameterValue.Add(_ClsInfo._StartDate)
+                _DataBase._StrSql &= "Col180=@StartDate_TbOne"
+                _DataBase._lstParameterName.Add("@StartDate_TbOne")
+                _DataBase._lstParameterValue.Add(_ClsInfo._StartDate)
             End If
             If _ClsInfo._Type_For_Form_TbOne <> 0 Or _ClsInfo._Update_Type_For_Form_TbOne = ClsGlobal._Updated._Yes Then
-                If Add Then X._StrSql &= ","
+                If Add Then _DataBase._StrSql &= ","
                 Add = True
-                X._StrSql &= "Col2173=@Type_For_Form_TbOne"
-                X._lstParameterName.Add("@Type_For_Form_TbOne")
-                X._lstParameterValue.Add(_ClsInfo._Type_For_Form_TbOne)
+                _DataBase._StrSql &= "Col2173=@Type_For_Form_TbOne"
+                _DataBase._lstParameterName.Add("@Type_For_Form_TbOne")
+                _DataBase._lstParameterValue.Add(_ClsInfo._Type_For_Form_TbOne)
             End If
             If _ClsInfo._By_Sanavat_Bime_TbOne <> 0 Or _ClsInfo._Update_By_Sanavat_Bime_TbOne = ClsGlobal._Updated._Yes Then
-                If Add Then X._StrSql &= ","
+                If Add Then _DataBase._StrSql &= ","
                 Add = True
-                X._StrSql &= "Col2382=@By_Bime_TbOne"
-                X._lstParameterName.Add("@By_Bime_TbOne")
-                X._lstParameterValue.Add(_ClsInfo._By_Sanavat_Bime_TbOne)
+                _DataBase._StrSql &= "Col2382=@By_Bime_TbOne"
+                _DataBase._lstParameterName.Add("@By_Bime_TbOne")
+                _DataBase._lstParameterValue.Add(_ClsInfo._By_Sanavat_Bime_TbOne)
             End If
             If _ClsInfo._Years <> 0 Or _ClsInfo._Update_Years = ClsGlobal._Updated._Yes Then
-                If Add Then X._StrSql &= ","
+                If Add Then _DataBase._StrSql &= ","
                 Add = True
-                X._StrSql &= "Col184=@Years_TbOne"
-                X._lstParameterName.Add("@Years_TbOne")
-                X._lstParameterValue.Add(_ClsInfo._Years)
+                _DataBase._StrSql &= "Col184=@Years_TbOne"
+                _DataBase._lstParameterName.Add("@Years_TbOne")
+                _DataBase._lstParameterValue.Add(_ClsInfo._Years)
             End If
             If _ClsInfo._YearsBime <> 0 Or _ClsInfo._Update_YearsBime = ClsGlobal._Updated._Yes Then
-                If Add Then X._StrSql &= ","
+                If Add Then _DataBase._StrSql &= ","
                 Add = True
-                X._StrSql &= "Col188=@YearsBime_TbOne"
-                X._lstParameterName.Add("@YearsBime_TbOne")
-                X._lstParameterValue.Add(_ClsInfo._YearsBime)
+                _DataBase._StrSql &= "Col188=@YearsBime_TbOne"
+                _DataBase._lstParameterName.Add("@YearsBime_TbOne")
+                _DataBase._lstParameterValue.Add(_ClsInfo._YearsBime)
             End If
             If _ClsInfo._ID_TbH580 <> 0 Then
-                If Add Then X._StrSql &= ","
+                If Add Then _DataBase._StrSql &= ","
                 Add = True
-                X._StrSql &= "Col817=@ID_TbH580"
-                X._lstParameterName.Add("@ID_TbH580")
-                X._lstParameterValue.Add(_ClsInfo._ID_TbH580)
+                _DataBase._StrSql &= "Col817=@ID_TbH580"
+                _DataBase._lstParameterName.Add("@ID_TbH580")
+                _DataBase._lstParameterValue.Add(_ClsInfo._ID_TbH580)
             End If
             If _ClsInfo._Id_TbPrs <> 0 Then
-                If Add Then X._StrSql &= ","
+                If Add Then _DataBase._StrSql &= ","
                 Add = True
-                X._StrSql &= "Col189=@Id_TbPrs"
-                X._lstParameterName.Add("@Id_TbPrs")
-                X._lstParameterValue.Add(_ClsInfo._Id_TbPrs)
+                _DataBase._StrSql &= "Col189=@Id_TbPrs"
+                _DataBase._lstParameterName.Add("@Id_TbPrs")
+                _DataBase._lstParameterValue.Add(_ClsInfo._Id_TbPrs)
             End If
             If _ClsInfo._ID_TabOne_Transfer <> 0 Then
-                If Add Then X._StrSql &= ","
+                If Add Then _DataBase._StrSql &= ","
                 Add = True
-                X._StrSql &= "Col846=@ID_TabOne_Transfer"
-                X._lstParameterName.Add("@ID_TabOne_Transfer")
-                X._lstParameterValue.Add(_ClsInfo._ID_TabOne_Transfer)
+                _DataBase._StrSql &= "Col846=@ID_TabOne_Transfer"
+                _DataBase._lstParameterName.Add("@ID_TabOne_Transfer")
+                _DataBase._lstParameterValue.Add(_ClsInfo._ID_TabOne_Transfer)
             End If
             If _ClsInfo._ID_TBUser <> 0 Then
-                If Add Then X._StrSql &= ","
+                If Add Then _DataBase._StrSql &= ","
                 Add = True
-                X._StrSql &= "Col835=@_ID_TbUser"
-                X._lstParameterName.Add("@_ID_TbUser")
-                X._lstParameterValue.Add(_ClsInfo._ID_TBUser)
+                _DataBase._StrSql &= "Col835=@_ID_TbUser"
+                _DataBase._lstParameterName.Add("@_ID_TbUser")
+                _DataBase._lstParameterValue.Add(_ClsInfo._ID_TBUser)
             End If
         End If
         ' The key goes last in both the SQL and the parameter lists, after all SET values.
-        X._StrSql &= " Where Col190=@ID_TabOne"
-        X._lstParameterName.Add("@ID_TabOne")
-        X._lstParameterValue.Add(_ClsInfo._ID_TabOne)
-        Return X._ExecuteData(ClsGlobal._TypeDataBase.None, "", False)
+        _DataBase._StrSql &= " Where Col190=@ID_TabOne"
+        _DataBase._lstParameterName.Add("@ID_TabOne")
+        _DataBase._lstParameterValue.Add(_ClsInfo._ID_TabOne)
+        Return _DataBase._ExecuteData(ClsGlobal._TypeDataBase.None, "", False)
     End Function
 #End Region
 
@@ -1523,73 +1523,73 @@ Public Class ClsTbOneAccess
     ''' Deletes the single record whose Col190 equals nserial.
     ''' </summary>
     Public Function _Delete(ByVal nserial As Long) As Boolean
-        Dim X As New ClsDataBase
-        X._StrSql &= " Delete From Tb23"
-        X._StrSql &= " Where Col190=@ID_TabOne"
-        X._lstParameterName.Add("@ID_TabOne")
-        X._lstParameterValue.Add(nserial)
-        Return X._ExecuteData(ClsGlobal._TypeDataBase.None, "", False)
+        Dim _DataBase As New ClsDataBase
+        _DataBase._StrSql &= " Delete From Tb23"
+        _DataBase._StrSql &= " Where Col190=@ID_TabOne"
+        _DataBase._lstParameterName.Add("@ID_TabOne")
+        _DataBase._lstParameterValue.Add(nserial)
+        Return _DataBase._ExecuteData(ClsGlobal._TypeDataBase.None, "", False)
     End Function
     ''' <summary>
     ''' Deletes every record of the person nserial, header and personal rows alike.
     ''' </summary>
     Public Function _Delete_Prs(ByVal nserial As Long) As Boolean
-        Dim X As New ClsDataBase
-        X._StrSql &= " Delete From Tb23"
+        Dim _DataBase As New ClsDataBase
+        _DataBase._StrSql &= " Delete From Tb23"
         If ClsGlobal._Current_DataBase = ClsGlobal._TypeDataBase.Network Or ClsGlobal._Current_DataBase = ClsGlobal._TypeDataBase.Local_SqlExperss Then
-            X._StrSql &= " Where " & ClsGlobal._GetString_DecryptByPassPhrase("Col189", "Id_TbPrs", ClsGlobal._TypeItem._Select_Condition, False, "", False)
+            _DataBase._StrSql &= " Where " & ClsGlobal._GetString_DecryptByPassPhrase("Col189", "Id_TbPrs", ClsGlobal._TypeItem._Select_Condition, False, "", False)
         Else
-            X._StrSql &= " Where Col189=@Id_TbPrs"
+            _DataBase._StrSql &= " Where Col189=@Id_TbPrs"
         End If
-        X._lstParameterName.Add("@Id_TbPrs")
-        X._lstParameterValue.Add(nserial)
-        Return X._ExecuteData(ClsGlobal._TypeDataBase.None, "", False)
+        _DataBase._lstParameterName.Add("@Id_TbPrs")
+        _DataBase._lstParameterValue.Add(nserial)
+        Return _DataBase._ExecuteData(ClsGlobal._TypeDataBase.None, "", False)
     End Function
     ''' <summary>
     ''' Deletes the person's rows except those whose Col190 is in _lst. The ids are written into the
     ''' SQL as literals, and _Nserial is passed as the person parameter as given.
     ''' </summary>
     Public Function _Delete_List(ByVal _lst As List(Of Long), ByVal _Nserial As String, Optional ByVal _Var_TypeDataBase As ClsGlobal._TypeDataBase = ClsGlobal._TypeDataBase.None, Optional ByVal _StrPath As String = "") As Boolean
-        Dim X As New ClsDataBase
-        X._StrSql &= " Delete From Tb23"
+        Dim _DataBase As New ClsDataBase
+        _DataBase._StrSql &= " Delete From Tb23"
         If _Var_TypeDataBase = ClsGlobal._TypeDataBase.None And (ClsGlobal._Current_DataBase = ClsGlobal._TypeDataBase.Network Or ClsGlobal._Current_DataBase = ClsGlobal._TypeDataBase.Local_SqlExperss) Then
-            X._StrSql &= " Where " & ClsGlobal._GetString_DecryptByPassPhrase("Col189", "Id_TbPrs", ClsGlobal._TypeItem._Select_Condition, False, "", False)
+            _DataBase._StrSql &= " Where " & ClsGlobal._GetString_DecryptByPassPhrase("Col189", "Id_TbPrs", ClsGlobal._TypeItem._Select_Condition, False, "", False)
         Else
-            X._StrSql &= " Where Col189=@Id_TbPrs"
+            _DataBase._StrSql &= " Where Col189=@Id_TbPrs"
         End If
-        X._lstParameterName.Add("@Id_TbPrs")
-        X._lstParameterValue.Add(_Nserial)
-        If _lst.Count = 0 Then Return X._ExecuteData(_Var_TypeDataBase, _StrPath, False)
-        X._StrSql &= " and Col190 not in ("
+        _DataBase._lstParameterName.Add("@Id_TbPrs")
+        _DataBase._lstParameterValue.Add(_Nserial)
+        If _lst.Count = 0 Then Return _DataBase._ExecuteData(_Var_TypeDataBase, _StrPath, False)
+        _DataBase._StrSql &= " and Col190 not in ("
         If _lst.Count <> 0 Then
-            X._StrSql &= _lst(0)
+            _DataBase._StrSql &= _lst(0)
         End If
         For n As Integer = 1 To _lst.Count - 1
-            X._StrSql &= "," & _lst(n)
+            _DataBase._StrSql &= "," & _lst(n)
         Next
-        X._StrSql &= " ) "
-        Return X._ExecuteData(_Var_TypeDataBase, _StrPath, False)
+        _DataBase._StrSql &= " ) "
+        Return _DataBase._ExecuteData(_Var_TypeDataBase, _StrPath, False)
     End Function
     ''' <summary>
     ''' Deletes the rows of one header that also carry the given form type. Rows of the same header
     ''' with another form type are kept.
     ''' </summary>
     Public Function _Delete_TBH580(ByVal nserial As Long, ByVal _Var_Type_For_Form As ClsGlobal._Type_For_Form) As Boolean
-        Dim X As New ClsDataBase
-        X._StrSql &= " Delete From Tb23"
+        Dim _DataBase As New ClsDataBase
+        _DataBase._StrSql &= " Delete From Tb23"
         If ClsGlobal._Current_DataBase = ClsGlobal._TypeDataBase.Network Or ClsGlobal._Current_DataBase = ClsGlobal._TypeDataBase.Local_SqlExperss Then
-            X._StrSql &= " Where " & ClsGlobal._GetString_DecryptByPassPhrase("Col817", "ID_TbH580", ClsGlobal._TypeItem._Select_Condition, False, "", False)
-            X._StrSql &= " and " & ClsGlobal._GetString_DecryptByPassPhrase("Col2173", "Type_For_Form_TbOne", ClsGlobal._TypeItem._Select_Condition, False, "", False)
+            _DataBase._StrSql &= " Where " & ClsGlobal._GetString_DecryptByPassPhrase("Col817", "ID_TbH580", ClsGlobal._TypeItem._Select_Condition, False, "", False)
+            _DataBase._StrSql &= " and " & ClsGlobal._GetString_DecryptByPassPhrase("Col2173", "Type_For_Form_TbOne", ClsGlobal._TypeItem._Select_Condition, False, "", False)
         Else
-            X._StrSql &= " Where Col817=@ID_TbH580"
-            X._StrSql &= " and Col2173=@Type_For_Form_TbOne"
+            _DataBase._StrSql &= " Where Col817=@ID_TbH580"
+            _DataBase._StrSql &= " and Col2173=@Type_For_Form_TbOne"
         End If
-        X._lstParameterName.Add("@ID_TbH580")
-        X._lstParameterName.Add("@Type_For_Form_TbOne")
-        X._lstParameterValue.Add(nserial)
-        X._lstParameterValue.Add(_Var_Type_For_Form)
+        _DataBase._lstParameterName.Add("@ID_TbH580")
+        _DataBase._lstParameterName.Add("@Type_For_Form_TbOne")
+        _DataBase._lstParameterValue.Add(nserial)
+        _DataBase._lstParameterValue.Add(_Var_Type_For_Form)
 
-        Return X._ExecuteData(ClsGlobal._TypeDataBase.None, "", False)
+        Return _DataBase._ExecuteData(ClsGlobal._TypeDataBase.None, "", False)
     End Function
     ''' <summary>
     ''' Deletes rows whose Col817 names a header no longer present in Tb69.Col744. Rows with a null
@@ -1597,18 +1597,18 @@ Public Class ClsTbOneAccess
     ''' match nothing and no row would be deleted.
     ''' </summary>
     Public Function _Delete_Version(Optional ByVal _Var_TypeDataBase As ClsGlobal._TypeDataBase = ClsGlobal._TypeDataBase.None, Optional ByVal _StrPath As String = "") As Boolean
-        Dim X As New ClsDataBase
-        X._StrSql &= " Delete From Tb23"
+        Dim _DataBase As New ClsDataBase
+        _DataBase._StrSql &= " Delete From Tb23"
         If _Var_TypeDataBase = ClsGlobal._TypeDataBase.None And (ClsGlobal._Current_DataBase = ClsGlobal._TypeDataBase.Network Or ClsGlobal._Current_DataBase = ClsGlobal._TypeDataBase.Local_SqlExperss) Then
-            X._StrSql &= " Where  (convert(nvarchar(MAX),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Col817)) not in "
-            X._StrSql &= " (Select Col744 From Tb69 ) "
-            X._StrSql &= "  And convert(nvarchar(MAX),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Col817)) Is NOT NULL)"
+            _DataBase._StrSql &= " Where  (convert(nvarchar(MAX),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Col817)) not in "
+            _DataBase._StrSql &= " (Select Col744 From Tb69 ) "
+            _DataBase._StrSql &= "  And convert(nvarchar(MAX),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Col817)) Is NOT NULL)"
         Else
-            X._StrSql &= " Where (Col817"
-            X._StrSql &= " Not in(Select Col744 From Tb69"
-            X._StrSql &= " ) And Col817  Is  NOT NULL)"
+            _DataBase._StrSql &= " Where (Col817"
+            _DataBase._StrSql &= " Not in(Select Col744 From Tb69"
+            _DataBase._StrSql &= " ) And Col817  Is  NOT NULL)"
         End If
-        Return X._ExecuteData(_Var_TypeDataBase, _StrPath, False)
+        Return _DataBase._ExecuteData(_Var_TypeDataBase, _StrPath, False)
     End Function
 
     ''' <summary>
@@ -1617,12 +1617,12 @@ Public Class ClsTbOneAccess
     ''' values.
     ''' </summary>
     Public Function _Delete_All_Transfer(ByVal _strPath As String) As Boolean
-        Dim X As New ClsDataBase
-        X._StrSql &= " Delete From Tb23"
-        X._StrSql &= " Where Col189"
-        X._StrSql &= " not in ( Select Col170 From "
-        X._StrSql &= "Tb22)"
-        Return X._ExecuteData(ClsGlobal._TypeDataBase.Transfer, _strPath, False)
+        Dim _DataBase As New ClsDataBase
+        _DataBase._StrSql &= " Delete From Tb23"
+        _DataBase._StrSql &= " Where Col189"
+        _DataBase._StrSql &= " not in ( Select Col170 From "
+        _DataBase._StrSql &= "Tb22)"
+        Return _DataBase._ExecuteData(ClsGlobal._TypeDataBase.Transfer, _strPath, False)
     End Function
 #End Region
 
@@ -1638,47 +1638,47 @@ Public Class ClsTbOneAccess
         ' new header id is supplied. The removal matches "Col817,", so it only takes effect when
         ' Col817 is followed by a comma in that list.
         Dim st As String = ClsTbOne._GetSqlCommand(ClsGlobal._Type_Value_Return._Insert_Header, False).Replace("Col817,", "")
-        Dim X As New ClsDataBase
-        X._StrSql = "Insert Into Tb23 ( "
-        X._StrSql &= st & ",Col817 )"
+        Dim _DataBase As New ClsDataBase
+        _DataBase._StrSql = "Insert Into Tb23 ( "
+        _DataBase._StrSql &= st & ",Col817 )"
         ' Positional copy. The column list is st followed by Col817, but in the
         ' _For_insert_From_Moafiat_To_Form580 case ",Col2173" is dropped from the select list and
         ' a literal 1 is pushed in before the new header id. The values only land in the right
         ' columns if Col2173 is the last item of st. Example: insert columns (A, B, Col2173,
         ' Col817) take select values (A, B, 1, _Nserial_Insert).
-        X._StrSql += " Select " + IIf(_For_insert_From_Moafiat_To_Form580, st.Replace(",Col2173", ""), st) + ","
+        _DataBase._StrSql += " Select " + IIf(_For_insert_From_Moafiat_To_Form580, st.Replace(",Col2173", ""), st) + ","
         If ClsGlobal._Current_DataBase = ClsGlobal._TypeDataBase.Network Or ClsGlobal._Current_DataBase = ClsGlobal._TypeDataBase.Local_SqlExperss Then
             ' The literal 1 and the new header id are encrypted from their nvarchar form, so
             ' reading them back with convert(nvarchar) after decryption yields the same text as
             ' the other values.
-            If _For_insert_From_Moafiat_To_Form580 Then X._StrSql &= "EncryptByPassPhrase('" & ClsDataBase._Keys & "',convert(nvarchar(max)," & 1 & ")) ,"
-            X._StrSql &= "EncryptByPassPhrase('" & ClsDataBase._Keys & "',convert(nvarchar(max)," & _Nserial_Insert & "))  From "
-            X._StrSql &= "Tb23"
+            If _For_insert_From_Moafiat_To_Form580 Then _DataBase._StrSql &= "EncryptByPassPhrase('" & ClsDataBase._Keys & "',convert(nvarchar(max)," & 1 & ")) ,"
+            _DataBase._StrSql &= "EncryptByPassPhrase('" & ClsDataBase._Keys & "',convert(nvarchar(max)," & _Nserial_Insert & "))  From "
+            _DataBase._StrSql &= "Tb23"
             If _Nserial_Select <> -1 Then
-                X._StrSql &= " where " & ClsGlobal._GetString_DecryptByPassPhrase("Col817", "ID_TbH580", ClsGlobal._TypeItem._Select_Condition, False, "", False)
+                _DataBase._StrSql &= " where " & ClsGlobal._GetString_DecryptByPassPhrase("Col817", "ID_TbH580", ClsGlobal._TypeItem._Select_Condition, False, "", False)
 
-                X._lstParameterName.Add("@ID_TbH580")
-                X._lstParameterValue.Add(_Nserial_Select)
+                _DataBase._lstParameterName.Add("@ID_TbH580")
+                _DataBase._lstParameterValue.Add(_Nserial_Select)
             End If
             ' The form type filter always applies. The Col817 condition precedes it only when a
             ' header id was given, hence the " and " versus " where " choice.
-            X._StrSql &= If(_Nserial_Select <> -1, " and ", " where ") & ClsGlobal._GetString_DecryptByPassPhrase("Col2173", "Type_For_Form_TbOne", ClsGlobal._TypeItem._Select_Condition, False, "", False)
-            X._lstParameterName.Add("@Type_For_Form_TbOne")
-            X._lstParameterValue.Add(_var_Type_For_Form)
+            _DataBase._StrSql &= If(_Nserial_Select <> -1, " and ", " where ") & ClsGlobal._GetString_DecryptByPassPhrase("Col2173", "Type_For_Form_TbOne", ClsGlobal._TypeItem._Select_Condition, False, "", False)
+            _DataBase._lstParameterName.Add("@Type_For_Form_TbOne")
+            _DataBase._lstParameterValue.Add(_var_Type_For_Form)
         Else
-            If _For_insert_From_Moafiat_To_Form580 Then X._StrSql &= 1 & ","
-            X._StrSql &= _Nserial_Insert & " From "
-            X._StrSql &= "Tb23"
+            If _For_insert_From_Moafiat_To_Form580 Then _DataBase._StrSql &= 1 & ","
+            _DataBase._StrSql &= _Nserial_Insert & " From "
+            _DataBase._StrSql &= "Tb23"
             If _Nserial_Select <> -1 Then
-                X._StrSql &= " where Col817=@ID_TbH580"
-                X._lstParameterName.Add("@ID_TbH580")
-                X._lstParameterValue.Add(_Nserial_Select)
+                _DataBase._StrSql &= " where Col817=@ID_TbH580"
+                _DataBase._lstParameterName.Add("@ID_TbH580")
+                _DataBase._lstParameterValue.Add(_Nserial_Select)
             End If
-            X._StrSql &= If(_Nserial_Select <> -1, " and ", " where ") & "Col2173=@Type_For_Form_TbOne"
-            X._lstParameterName.Add("@Type_For_Form_TbOne")
-            X._lstParameterValue.Add(_var_Type_For_Form)
+            _DataBase._StrSql &= If(_Nserial_Select <> -1, " and ", " where ") & "Col2173=@Type_For_Form_TbOne"
+            _DataBase._lstParameterName.Add("@Type_For_Form_TbOne")
+            _DataBase._lstParameterValue.Add(_var_Type_For_Form)
         End If
-        Return X._ExecuteData(ClsGlobal._TypeDataBase.None, "", False)
+        Return _DataBase._ExecuteData(ClsGlobal._TypeDataBase.None, "", False)
     End Function
     ''' <summary>
     ''' Copies a person's rows that have no header (Col817 null) into new rows under header
@@ -1686,32 +1686,32 @@ Public Class ClsTbOneAccess
     ''' included, is copied.
     ''' </summary>
     Public Function _Insert_All_Version(ByVal _Nserial_Select As Long, ByVal _Nserial_Insert As Long) As Boolean
-        Dim X As New ClsDataBase
-        X._StrSql = "Insert Into Tb23 ( "
+        Dim _DataBase As New ClsDataBase
+        _DataBase._StrSql = "Insert Into Tb23 ( "
         ' Here ",Col817" is removed from both generated lists and then re-added last, so the new
         ' header id is the final select value. The match needs a comma before Col817.
-        X._StrSql &= ClsTbOne._GetSqlCommand(ClsGlobal._Type_Value_Return._Insert_Header, False).Replace(",Col817", "") & ",Col817 )"
-        X._StrSql &= " Select " & ClsTbOne._GetSqlCommand(ClsGlobal._Type_Value_Return._insert_Value, False).Replace(",Col817", "")
+        _DataBase._StrSql &= ClsTbOne._GetSqlCommand(ClsGlobal._Type_Value_Return._Insert_Header, False).Replace(",Col817", "") & ",Col817 )"
+        _DataBase._StrSql &= " Select " & ClsTbOne._GetSqlCommand(ClsGlobal._Type_Value_Return._insert_Value, False).Replace(",Col817", "")
         If ClsGlobal._Current_DataBase = ClsGlobal._TypeDataBase.Network Or ClsGlobal._Current_DataBase = ClsGlobal._TypeDataBase.Local_SqlExperss Then
-            X._StrSql &= ",EncryptByPassPhrase('" & ClsDataBase._Keys & "',convert(nvarchar(max)," & _Nserial_Insert & ")) From "
-            X._StrSql &= "Tb23"
+            _DataBase._StrSql &= ",EncryptByPassPhrase('" & ClsDataBase._Keys & "',convert(nvarchar(max)," & _Nserial_Insert & ")) From "
+            _DataBase._StrSql &= "Tb23"
             If _Nserial_Select <> -1 Then
-                X._StrSql &= " where " & ClsGlobal._GetString_DecryptByPassPhrase("Col189", "Id_TbPrs", ClsGlobal._TypeItem._Select_Condition, False, "", False)
-                X._StrSql &= " and convert(nvarchar(MAX),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Col817)) is null "
-                X._lstParameterName.Add("@Id_TbPrs")
-                X._lstParameterValue.Add(_Nserial_Select)
+                _DataBase._StrSql &= " where " & ClsGlobal._GetString_DecryptByPassPhrase("Col189", "Id_TbPrs", ClsGlobal._TypeItem._Select_Condition, False, "", False)
+                _DataBase._StrSql &= " and convert(nvarchar(MAX),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Col817)) is null "
+                _DataBase._lstParameterName.Add("@Id_TbPrs")
+                _DataBase._lstParameterValue.Add(_Nserial_Select)
             End If
         Else
-            X._StrSql &= "," & _Nserial_Insert & " From "
-            X._StrSql &= "Tb23"
+            _DataBase._StrSql &= "," & _Nserial_Insert & " From "
+            _DataBase._StrSql &= "Tb23"
             If _Nserial_Select <> -1 Then
-                X._StrSql &= " where Col189=@Id_TbPrs"
-                X._StrSql &= " and Col817 is null "
-                X._lstParameterName.Add("@Id_TbPrs")
-                X._lstParameterValue.Add(_Nserial_Select)
+                _DataBase._StrSql &= " where Col189=@Id_TbPrs"
+                _DataBase._StrSql &= " and Col817 is null "
+                _DataBase._lstParameterName.Add("@Id_TbPrs")
+                _DataBase._lstParameterValue.Add(_Nserial_Select)
             End If
         End If
-        Return X._ExecuteData(ClsGlobal._TypeDataBase.None, "", False)
+        Return _DataBase._ExecuteData(ClsGlobal._TypeDataBase.None, "", False)
     End Function
 #End Region
 
