@@ -94,20 +94,20 @@ Public Class ClsTbHdrReportAccess
         Dim _ObjDatabase As New ClsDataBase
 
         _ObjDatabase._StrSql = "Insert Into Tb65 ( "
-        Dim _X1 As String = String.Empty
-        Dim _X2 As String = String.Empty
+        Dim _strCol As String = String.Empty
+        Dim _strColParam As String = String.Empty
         Dim _Flag As Boolean = False
 
         With _info
             If (._SharhReport <> String.Empty) Or (._Update_SharhReport = ClsGlobal._Updated._Yes) Then
                 If (_Flag = True) Then
-                    _X1 &= ","
-                    _X2 &= ","
+                    _strCol &= ","
+                    _strColParam &= ","
                 End If
                 _Flag = True
-                ' _X1 and _X2 grow in step, so column i lines up with parameter i.
-                _X1 &= "Col725"
-                _X2 &= "@Col725"
+                ' _strCol and _strColParam grow in step, so column i lines up with parameter i.
+                _strCol &= "Col725"
+                _strColParam &= "@Col725"
                 _ObjDatabase._lstParameterName.Add("@Col725")
                 _ObjDatabase._lstParameterValue.Add(._SharhReport)
             End If
@@ -115,12 +115,12 @@ Public Class ClsTbHdrReportAccess
 
             If (._NameReport <> String.Empty) Or (._Update_NameReport = ClsGlobal._Updated._Yes) Then
                 If (_Flag = True) Then
-                    _X1 &= ","
-                    _X2 &= ","
+                    _strCol &= ","
+                    _strColParam &= ","
                 End If
                 _Flag = True
-                _X1 &= "Col724"
-                _X2 &= "@Col724"
+                _strCol &= "Col724"
+                _strColParam &= "@Col724"
                 _ObjDatabase._lstParameterName.Add("@Col724")
                 _ObjDatabase._lstParameterValue.Add(._NameReport)
             End If
@@ -128,12 +128,12 @@ Public Class ClsTbHdrReportAccess
 
             If (._CodeReport <> 0) Or (._Update_CodeReport <> ClsGlobal._Updated._No) Then
                 If (_Flag = True) Then
-                    _X1 &= ","
-                    _X2 &= ","
+                    _strCol &= ","
+                    _strColParam &= ","
                 End If
                 _Flag = True
-                _X1 &= "Col726"
-                _X2 &= "@Col726"
+                _strCol &= "Col726"
+                _strColParam &= "@Col726"
                 _ObjDatabase._lstParameterName.Add("@Col726")
                 _ObjDatabase._lstParameterValue.Add(._CodeReport)
             End If
@@ -142,7 +142,7 @@ Public Class ClsTbHdrReportAccess
         End With
 
         If (_Flag = True) Then
-            _ObjDatabase._StrSql &= _X1 & " ) Values ( " & _X2 & ")"
+            _ObjDatabase._StrSql &= _strCol & " ) Values ( " & _strColParam & ")"
         End If
 
         Return _ObjDatabase._InsertData(ClsGlobal._TypeDataBase.None, "", False)
