@@ -1617,15 +1617,15 @@ Public Class ClsTbItemHokmAccess
                     If Not CStr(._ScoreNew).Contains("E") Then
                         ObjectClsDataBase._lstParameterValue.Add(._ScoreNew)
                     Else
-                        Dim _Stre As String = "0."
+                        Dim _StrScoreNew As String = "0."
                         ' A score whose text holds "E" has its digits expanded the same way as in
                         ' the local branch below. For 1.5E-05 the loop adds four zeros after "0.",
                         ' then "15".
                         For i = 1 To CInt(CDbl(._ScoreNew.ToString.Split("E")(1)) * -1 - 1)
-                            _Stre += "0"
+                            _StrScoreNew += "0"
                         Next
-                        _Stre += ._ScoreNew.ToString.Split("E")(0).Replace(".", "").Replace("/", "").ToLower
-                        ObjectClsDataBase._lstParameterValue.Add(_Stre)
+                        _StrScoreNew += ._ScoreNew.ToString.Split("E")(0).Replace(".", "").Replace("/", "").ToLower
+                        ObjectClsDataBase._lstParameterValue.Add(_StrScoreNew)
                     End If
                 End If
 
@@ -1639,13 +1639,13 @@ Public Class ClsTbItemHokmAccess
                     If Not CStr(._ScoreOld).Contains("E") Then
                         ObjectClsDataBase._lstParameterValue.Add(._ScoreOld)
                     Else
-                        Dim _Strh As String = "0."
+                        Dim _StrScoreOld As String = "0."
                         ' Same expansion as for ScoreNew above, applied to ScoreOld.
                         For i = 1 To CInt(CDbl(._ScoreOld.ToString.Split("E")(1)) * -1 - 1)
-                            _Strh += "0"
+                            _StrScoreOld += "0"
                         Next
-                        _Strh += ._ScoreOld.ToString.Split("E")(0).Replace(".", "").Replace("/", "").ToLower
-                        ObjectClsDataBase._lstParameterValue.Add(_Strh)
+                        _StrScoreOld += ._ScoreOld.ToString.Split("E")(0).Replace(".", "").Replace("/", "").ToLower
+                        ObjectClsDataBase._lstParameterValue.Add(_StrScoreOld)
                     End If
                 End If
 
@@ -1714,7 +1714,7 @@ Public Class ClsTbItemHokmAccess
                     If Not CStr(._ScoreNew).Contains("E") Then
                         ObjectClsDataBase._lstParameterValue.Add(._ScoreNew)
                     Else
-                        Dim _Stre As String = "0."
+                        Dim _StrScoreNew As String = "0."
                         ' Converting a string in E notation straight to numeric(18,11) fails in
                         ' SQL Server. A Double this small prints in that form, so the digits are
                         ' rebuilt as a plain decimal. The exponent sets how many zeros follow the
@@ -1724,10 +1724,10 @@ Public Class ClsTbItemHokmAccess
                         ' works the same way: 1E-06 becomes "0.000001". The expansion assumes a
                         ' negative exponent.
                         For i = 1 To CInt(CDbl(._ScoreNew.ToString.Split("E")(1)) * -1 - 1)
-                            _Stre += "0"
+                            _StrScoreNew += "0"
                         Next
-                        _Stre += ._ScoreNew.ToString.Split("E")(0).Replace(".", "").Replace("/", "").ToLower
-                        ObjectClsDataBase._lstParameterValue.Add(_Stre)
+                        _StrScoreNew += ._ScoreNew.ToString.Split("E")(0).Replace(".", "").Replace("/", "").ToLower
+                        ObjectClsDataBase._lstParameterValue.Add(_StrScoreNew)
                     End If
                 End If
 
@@ -1740,14 +1740,14 @@ Public Class ClsTbItemHokmAccess
                     If Not CStr(._ScoreOld).Contains("E") Then
                         ObjectClsDataBase._lstParameterValue.Add(._ScoreOld)
                     Else
-                        Dim _Strh As String = "0."
+                        Dim _StrScoreOld As String = "0."
                         ' Same expansion as for ScoreNew. For 2.5E-07 the loop adds 7 - 1 = 6
                         ' zeros after "0.", then "25", giving "0.00000025".
                         For i = 1 To CInt(CDbl(._ScoreOld.ToString.Split("E")(1)) * -1 - 1)
-                            _Strh += "0"
+                            _StrScoreOld += "0"
                         Next
-                        _Strh += ._ScoreOld.ToString.Split("E")(0).Replace(".", "").Replace("/", "").ToLower
-                        ObjectClsDataBase._lstParameterValue.Add(_Strh)
+                        _StrScoreOld += ._ScoreOld.ToString.Split("E")(0).Replace(".", "").Replace("/", "").ToLower
+                        ObjectClsDataBase._lstParameterValue.Add(_StrScoreOld)
                     End If
                 End If
 
@@ -1999,14 +1999,14 @@ Public Class ClsTbItemHokmAccess
                     If Not CStr(._ScoreNew).Contains("E") Then
                         ObjectClsDataBase._lstParameterValue.Add(._ScoreNew)
                     Else
-                        Dim _Stre As String = "0."
+                        Dim _StrScoreNew As String = "0."
                         ' E-notation scores are expanded to plain digits as in _Insert. For
                         ' 1.5E-05 the loop adds four zeros and then "15".
                         For i = 1 To CInt(CDbl(._ScoreNew.ToString.Split("E")(1)) * -1 - 1)
-                            _Stre += "0"
+                            _StrScoreNew += "0"
                         Next
-                        _Stre += ._ScoreNew.ToString.Split("E")(0).Replace(".", "").Replace("/", "").ToLower
-                        ObjectClsDataBase._lstParameterValue.Add(_Stre)
+                        _StrScoreNew += ._ScoreNew.ToString.Split("E")(0).Replace(".", "").Replace("/", "").ToLower
+                        ObjectClsDataBase._lstParameterValue.Add(_StrScoreNew)
                     End If
                 End If
 
@@ -2018,13 +2018,13 @@ Public Class ClsTbItemHokmAccess
                     If Not CStr(._ScoreOld).Contains("E") Then
                         ObjectClsDataBase._lstParameterValue.Add(._ScoreOld)
                     Else
-                        Dim _Stre As String = "0."
+                        Dim _StrScoreNew As String = "0."
                         ' Same expansion as for ScoreNew above, applied to ScoreOld.
                         For i = 1 To CInt(CDbl(._ScoreOld.ToString.Split("E")(1)) * -1 - 1)
-                            _Stre += "0"
+                            _StrScoreNew += "0"
                         Next
-                        _Stre += ._ScoreOld.ToString.Split("E")(0).Replace(".", "").Replace("/", "").ToLower
-                        ObjectClsDataBase._lstParameterValue.Add(_Stre)
+                        _StrScoreNew += ._ScoreOld.ToString.Split("E")(0).Replace(".", "").Replace("/", "").ToLower
+                        ObjectClsDataBase._lstParameterValue.Add(_StrScoreNew)
                     End If
                 End If
 
@@ -2087,14 +2087,14 @@ Public Class ClsTbItemHokmAccess
                     If Not CStr(._ScoreNew).Contains("E") Then
                         ObjectClsDataBase._lstParameterValue.Add(._ScoreNew)
                     Else
-                        Dim _Stre As String = "0."
+                        Dim _StrScoreNew As String = "0."
                         ' Same E-notation expansion as in _Insert. 3E-06 becomes "0." plus five
                         ' zeros plus "3", which is "0.000003".
                         For i = 1 To CInt(CDbl(._ScoreNew.ToString.Split("E")(1)) * -1 - 1)
-                            _Stre += "0"
+                            _StrScoreNew += "0"
                         Next
-                        _Stre += ._ScoreNew.ToString.Split("E")(0).Replace(".", "").Replace("/", "").ToLower
-                        ObjectClsDataBase._lstParameterValue.Add(_Stre)
+                        _StrScoreNew += ._ScoreNew.ToString.Split("E")(0).Replace(".", "").Replace("/", "").ToLower
+                        ObjectClsDataBase._lstParameterValue.Add(_StrScoreNew)
                     End If
                 End If
 
@@ -2106,13 +2106,13 @@ Public Class ClsTbItemHokmAccess
                     If Not CStr(._ScoreOld).Contains("E") Then
                         ObjectClsDataBase._lstParameterValue.Add(._ScoreOld)
                     Else
-                        Dim _Stre As String = "0."
+                        Dim _StrScoreNew As String = "0."
                         ' Same E-notation expansion as for ScoreNew above.
                         For i = 1 To CInt(CDbl(._ScoreOld.ToString.Split("E")(1)) * -1 - 1)
-                            _Stre += "0"
+                            _StrScoreNew += "0"
                         Next
-                        _Stre += ._ScoreOld.ToString.Split("E")(0).Replace(".", "").Replace("/", "").ToLower
-                        ObjectClsDataBase._lstParameterValue.Add(_Stre)
+                        _StrScoreNew += ._ScoreOld.ToString.Split("E")(0).Replace(".", "").Replace("/", "").ToLower
+                        ObjectClsDataBase._lstParameterValue.Add(_StrScoreNew)
                     End If
                 End If
 
