@@ -215,7 +215,7 @@ Public Class ClsTbMatch_Post_By_XpostAccess
     Public Function Insert(ByVal InfoClsTbMatch_Post_By_XpostData As ClsTbMatch_Post_By_XpostData.InfoTable) As Long
         Try
             Dim _Into As String = String.Empty, _Value As String = String.Empty
-            Dim _Boll As Boolean = False
+            Dim _HasColumn As Boolean = False
             Dim _jodakonande As String = ","
             Dim ClsDtb As New ClsDataBase
 
@@ -223,11 +223,11 @@ Public Class ClsTbMatch_Post_By_XpostAccess
 
                 If ClsGlobal._Current_DataBase = ClsGlobal._TypeDataBase.Network Or ClsGlobal._Current_DataBase = ClsGlobal._TypeDataBase.Local_SqlExperss Then
                     If ._ID_TbPost <> 0 Then
-                        If _Boll Then
+                        If _HasColumn Then
                             _Into &= _jodakonande
                             _Value &= _jodakonande
                         End If
-                        _Boll = True
+                        _HasColumn = True
                         _Into &= "Col2125"
                         ' The value text comes from _GetString_EncryptByPassPhrase, while
                         ' @ID_TbPost still carries the plain ID.
@@ -238,11 +238,11 @@ Public Class ClsTbMatch_Post_By_XpostAccess
                     End If
 
                     If ._ID_TbXPost <> 0 Then
-                        If _Boll Then
+                        If _HasColumn Then
                             _Into &= _jodakonande
                             _Value &= _jodakonande
                         End If
-                        _Boll = True
+                        _HasColumn = True
                         _Into &= "Col2126"
                         _Value &= ClsGlobal._GetString_EncryptByPassPhrase("ID_TbXPost", "ID_TbXPost", ClsGlobal._TypeItem._Insert_Value)
 
@@ -252,11 +252,11 @@ Public Class ClsTbMatch_Post_By_XpostAccess
 
                 Else
                     If ._ID_TbPost <> 0 Then
-                        If _Boll Then
+                        If _HasColumn Then
                             _Into &= _jodakonande
                             _Value &= _jodakonande
                         End If
-                        _Boll = True
+                        _HasColumn = True
                         _Into &= "Col2125"
                         _Value &= "@ID_TbPost"
 
@@ -265,11 +265,11 @@ Public Class ClsTbMatch_Post_By_XpostAccess
                     End If
 
                     If ._ID_TbXPost <> 0 Then
-                        If _Boll Then
+                        If _HasColumn Then
                             _Into &= _jodakonande
                             _Value &= _jodakonande
                         End If
-                        _Boll = True
+                        _HasColumn = True
                         _Into &= "Col2126"
                         _Value &= "@ID_TbXPost"
 
@@ -305,7 +305,7 @@ Public Class ClsTbMatch_Post_By_XpostAccess
     Public Function Update(ByVal InfoClsTbMatch_Post_By_XpostData As ClsTbMatch_Post_By_XpostData.InfoTable) As Boolean
         Try
             Dim _Select As String = String.Empty
-            Dim _Boll As Boolean = False
+            Dim _HasColumn As Boolean = False
             Dim _jodakonande As String = ","
             Dim ClsDtb As New ClsDataBase
 
@@ -316,10 +316,10 @@ Public Class ClsTbMatch_Post_By_XpostAccess
                 If ClsGlobal._Current_DataBase = ClsGlobal._TypeDataBase.Network Or ClsGlobal._Current_DataBase = ClsGlobal._TypeDataBase.Local_SqlExperss Then
 
                     If ._ID_TbPost <> 0 Then
-                        If _Boll Then
+                        If _HasColumn Then
                             _Select &= _jodakonande
                         End If
-                        _Boll = True
+                        _HasColumn = True
                         ' The SET text comes from the helper, and @ID_TbPost holds the plain
                         ' value.
                         _Select &= ClsGlobal._GetString_EncryptByPassPhrase("Col2125", "ID_TbPost", ClsGlobal._TypeItem._Update_Value)
@@ -329,10 +329,10 @@ Public Class ClsTbMatch_Post_By_XpostAccess
                     End If
 
                     If ._ID_TbXPost <> 0 Then
-                        If _Boll Then
+                        If _HasColumn Then
                             _Select &= _jodakonande
                         End If
-                        _Boll = True
+                        _HasColumn = True
                         _Select &= ClsGlobal._GetString_EncryptByPassPhrase("Col2126", "ID_TbXPost", ClsGlobal._TypeItem._Update_Value)
 
                         ClsDtb._lstParameterName.Add("@ID_TbXPost")
@@ -342,10 +342,10 @@ Public Class ClsTbMatch_Post_By_XpostAccess
 
                 Else
                     If ._ID_TbPost <> 0 Then
-                        If _Boll Then
+                        If _HasColumn Then
                             _Select &= _jodakonande
                         End If
-                        _Boll = True
+                        _HasColumn = True
                         _Select &= "Col2125=@ID_TbPost"
 
                         ClsDtb._lstParameterName.Add("@ID_TbPost")
@@ -353,10 +353,10 @@ Public Class ClsTbMatch_Post_By_XpostAccess
                     End If
 
                     If ._ID_TbXPost <> 0 Then
-                        If _Boll Then
+                        If _HasColumn Then
                             _Select &= _jodakonande
                         End If
-                        _Boll = True
+                        _HasColumn = True
                         _Select &= "Col2126=@ID_TbXPost"
 
                         ClsDtb._lstParameterName.Add("@ID_TbXPost")
