@@ -7,25 +7,25 @@ Public Class ClstbPermissionAccess
         Dim _DB As New ClsDataBase
         _DB._StrSql = " Select " & ClsTbPermissionData._GetSqlCommand & " From Tb8"
         Dim _StrSql As String = String.Empty
-        Dim _Colse As Boolean = False
+        Dim _HasCondition As Boolean = False
         With _info
             If ._Name <> String.Empty Then
-                _Colse = True
+                _HasCondition = True
                 _StrSql &= "Col37=@Col37"
                 _DB._lstParameterName.Add("@Col37")
                 _DB._lstParameterValue.Add(._Name)
             End If
             If ._Id_TbPermission <> 0 Then
-                ' _Colse marks that a condition is already written, so " and " only ever joins two
+                ' _HasCondition marks that a condition is already written, so " and " only ever joins two
                 ' conditions.
-                If _Colse = True Then _StrSql &= " and "
-                _Colse = True
+                If _HasCondition = True Then _StrSql &= " and "
+                _HasCondition = True
                 _StrSql &= "Col38=@Col38"
                 _DB._lstParameterName.Add("@Col38")
                 _DB._lstParameterValue.Add(._Id_TbPermission)
             End If
         End With
-        If _Colse Then
+        If _HasCondition Then
             _DB._StrSql &= " Where " & _StrSql
         End If
 
@@ -40,18 +40,18 @@ Public Class ClstbPermissionAccess
         _DB._StrSql = "Insert Into Tb8 ( "
         Dim _Fild As String = String.Empty
         Dim _Value As String = String.Empty
-        Dim _Colse As Boolean = False
+        Dim _HasColumn As Boolean = False
 
         With _info
             If ._Name <> String.Empty Then
-                _Colse = True
+                _HasColumn = True
                 _Fild = "Col37"
                 _Value = "@Col37"
                 _DB._lstParameterName.Add("@Col37")
                 _DB._lstParameterValue.Add(._Name)
             End If
         End With
-        If Not _Colse Then Return -1
+        If Not _HasColumn Then Return -1
         _DB._StrSql &= _Fild & " ) Values ( " & _Value & ")"
         Return _DB._InsertData
     End Function
@@ -62,16 +62,16 @@ Public Class ClstbPermissionAccess
     Public Function _Update(ByVal _info As ClsTbPermissionData.InfoTable) As Boolean
         Dim _DB As New ClsDataBase
         _DB._StrSql = "Update Tb8 Set "
-        Dim _Colse As Boolean = False
+        Dim _HasColumn As Boolean = False
         With _info
             If ._Name <> String.Empty Then
-                _Colse = True
+                _HasColumn = True
                 _DB._StrSql &= "Col37=@Col37"
                 _DB._lstParameterName.Add("@Col37")
                 _DB._lstParameterValue.Add(._Name)
 
             End If
-            If _Colse Then
+            If _HasColumn Then
                 _DB._StrSql &= " Where Col38=@Col38"
                 _DB._lstParameterName.Add("@Col38")
                 _DB._lstParameterValue.Add(._Id_TbPermission)
