@@ -8,7 +8,7 @@ Partial Public Class ClsTbInputDetailAllHokmAccess
                                                   Optional _lst As List(Of Long) = Nothing) As String
 
         Dim _StrWhere As String = System.String.Empty, _Dt As DataTable, _Query As String = System.String.Empty
-        Dim _Mtemp1 As String
+        Dim _Date_End As String
         Dim _FlgExist As Boolean = False
         Const _YearHDataMin As String = "1388"
         Dim _Ri As Integer
@@ -861,16 +861,16 @@ Partial Public Class ClsTbInputDetailAllHokmAccess
             ' Day 31 of months 1 to 6 is pulled back to 30 so the 30-day month arithmetic below
             ' never counts a 31st day. For example, 14000631 becomes 14000630 while 14001229 stays
             ' as it is. Values shorter than eight characters, such as "0", are kept as they are.
-            _Mtemp1 = If(_Var_DtEnd.Length > 7 AndAlso _Var_DtEnd.Substring(4, 2) < 7 AndAlso _Var_DtEnd.Substring(6, 2) = 31, _Var_DtEnd.Substring(0, 7) & "0", _Var_DtEnd)
+            _Date_End = If(_Var_DtEnd.Length > 7 AndAlso _Var_DtEnd.Substring(4, 2) < 7 AndAlso _Var_DtEnd.Substring(6, 2) = 31, _Var_DtEnd.Substring(0, 7) & "0", _Var_DtEnd)
             ' Per counts the days from this decree's start to the following decree's start, or to
-            ' _Mtemp1 for the last decree. It uses a 360-day year and 30-day months built from
+            ' _Date_End for the last decree. It uses a 360-day year and 30-day months built from
             ' characters 1-4, 5-6 and 7-8 of the date. Example: 13990105 to 13990301 gives 0*360 +
             ' (3-1)*30 + (1-5) = 56. Only eight-digit dates split correctly this way.
-            ._StrSql &= ",SUBSTRING(CONVERT(NVARCHAR(10),coalesce(Tb37.DtEjra_Calc,'" & _Mtemp1 & "')) ,1,4) * 360 "
+            ._StrSql &= ",SUBSTRING(CONVERT(NVARCHAR(10),coalesce(Tb37.DtEjra_Calc,'" & _Date_End & "')) ,1,4) * 360 "
             ._StrSql &= "-SUBSTRING(CONVERT(NVARCHAR(10),coalesce(tab.DtEjra_Calc,tab.DtEjra)) ,1,4) *360  "
-            ._StrSql &= "+SUBSTRING(CONVERT(NVARCHAR(10),coalesce(Tb37.DtEjra_Calc,'" & _Mtemp1 & "')) ,5,2) * 30 "
+            ._StrSql &= "+SUBSTRING(CONVERT(NVARCHAR(10),coalesce(Tb37.DtEjra_Calc,'" & _Date_End & "')) ,5,2) * 30 "
             ._StrSql &= "-SUBSTRING(CONVERT(NVARCHAR(10),coalesce(tab.DtEjra_Calc,tab.DtEjra)),5,2) *30 "
-            ._StrSql &= "+SUBSTRING(CONVERT(NVARCHAR(10),coalesce(Tb37.DtEjra_Calc,'" & _Mtemp1 & "')) ,7,2) "
+            ._StrSql &= "+SUBSTRING(CONVERT(NVARCHAR(10),coalesce(Tb37.DtEjra_Calc,'" & _Date_End & "')) ,7,2) "
             ._StrSql &= "-SUBSTRING(CONVERT(NVARCHAR(10),coalesce(tab.DtEjra_Calc,tab.DtEjra)),7,2)  as  Per"
             ._StrSql &= " From "
             ._StrSql &= "(select ID_TbPrs"
