@@ -540,8 +540,7 @@ Partial Public Class ClsTbHokmsAccess
 
             ' Placeholders in the text are bound from the parameter lists carried by
             ' _Class_DataBase, so every @name used above needs an entry in those lists.
-            Dim VAR_Tb34 As ClsHokmPrintView = _Class_DataBase._ReadData(New ClsHokmPrintView, _Var_TypeDataBase, _StrPath, False)
-            Return VAR_Tb34
+            Return _Class_DataBase._ReadData(New ClsHokmPrintView, _Var_TypeDataBase, _StrPath, False)
 
         End With
     End Function
