@@ -43,10 +43,7 @@ Partial Public Class ClsTbHokmsAccess
                     cDB._StrSql = _Create_Temp_View_Hokm(CStr(InfoClsTbHokms._Id_TbPrs), cDB, ._DtEjra, ._DtSodor, Nothing, True, "")
 
 
-                    Dim dtTbHokms As DataTable = cDB._ReadData(New HokmRowKeshvarisView, ClsGlobal._TypeDataBase.None, "", False)
-
-
-                    Return dtTbHokms
+                    Return cDB._ReadData(New HokmRowKeshvarisView, ClsGlobal._TypeDataBase.None, "", False)
                 Else
 
                     cDB._StrSql = _Create_Temp_View_Hokm_Local(CStr(InfoClsTbHokms._Id_TbPrs), cDB, ._DtEjra, ._DtSodor, _Lst_Prs, _lst_TablesTemp, True, "")
