@@ -151,8 +151,7 @@ Public Class ClsTbItemHokmBazneshastegiTempAccess
         If _boolWhere = True Then
             _DB._StrSql += " Where " & _strWhere
         End If
-        Dim _Rec As ClsTbItemHokmBazneshastegiTempData = _DB._ReadData(New ClsTbItemHokmBazneshastegiTempData)
-        Return _Rec
+        Return _DB._ReadData(New ClsTbItemHokmBazneshastegiTempData)
     End Function
 
     ''' <summary>
@@ -427,8 +426,7 @@ Public Class ClsTbItemHokmBazneshastegiTempAccess
         If _boolWhere = True Then
             _DB._StrSql += " Where " & _strWhere
         End If
-        Dim _Rec As ClsTbItemHokmBazneshastegiTempView = _DB._ReadData(New ClsTbItemHokmBazneshastegiTempView)
-        Return _Rec
+        Return _DB._ReadData(New ClsTbItemHokmBazneshastegiTempView)
     End Function
 
     ''' <summary>
