@@ -83,8 +83,7 @@ Public Class ClsTbSnDabirkhaneAccess
             ' two conditions.
             If _flag Then ._StrSql &= " Where " & _strTmp
         End With
-        Dim _dt = _Cl._ReadData(New ClsTbSnDabirkhaneData, ClsGlobal._TypeDataBase.None, "", False)
-        Return _dt
+        Return _Cl._ReadData(New ClsTbSnDabirkhaneData, ClsGlobal._TypeDataBase.None, "", False)
     End Function
 
     ''' <summary>
@@ -148,8 +147,7 @@ Public Class ClsTbSnDabirkhaneAccess
 
             End If
         End With
-        Dim _Return = _Cl._InsertData(ClsGlobal._TypeDataBase.None, "", False)
-        Return _Return
+        Return _Cl._InsertData(ClsGlobal._TypeDataBase.None, "", False)
     End Function
 
     Function _Update(ByVal _info As ClsTbSnDabirkhaneData.infoTable) As Boolean
@@ -205,8 +203,7 @@ Public Class ClsTbSnDabirkhaneAccess
                 ._StrSql = ._StrSql & " Where Col673=@Col673"
                 _Cl._lstParameterName.Add("@Col673")
                 _Cl._lstParameterValue.Add(_info._ID_TbSnDabirkhane)
-                Dim _Return As Boolean = _Cl._ExecuteData(ClsGlobal._TypeDataBase.None, "", False)
-                Return _Return
+                Return _Cl._ExecuteData(ClsGlobal._TypeDataBase.None, "", False)
             End If
         End With
     End Function
@@ -221,8 +218,7 @@ Public Class ClsTbSnDabirkhaneAccess
             ._StrSql &= " Where Col673=@Col673"
             ._lstParameterName.Add("@Col673")
             ._lstParameterValue.Add(nserial)
-            Dim _Return = ._ExecuteData(ClsGlobal._TypeDataBase.None, "", False)
-            Return _Return
+            Return ._ExecuteData(ClsGlobal._TypeDataBase.None, "", False)
         End With
     End Function
 
@@ -237,8 +233,7 @@ Public Class ClsTbSnDabirkhaneAccess
             ._StrSql &= " Where Col672=@Col672"
             ._lstParameterName.Add("@Col672")
             ._lstParameterValue.Add(nserial)
-            Dim _Return = ._ExecuteData(ClsGlobal._TypeDataBase.None, "", False)
-            Return _Return
+            Return ._ExecuteData(ClsGlobal._TypeDataBase.None, "", False)
         End With
     End Function
 End Class
