@@ -47,8 +47,7 @@ Public Class ClsTbTadrisAccess
         With _Cl
             If _flag Then ._StrSql &= " Where " & _strTmp
         End With
-        Dim _dt = _Cl._ReadData(New ClsTbTadrisData, ClsGlobal._TypeDataBase.None, "", False)
-        Return _dt
+        Return _Cl._ReadData(New ClsTbTadrisData, ClsGlobal._TypeDataBase.None, "", False)
     End Function
 
     ''' <summary>
@@ -90,8 +89,7 @@ Public Class ClsTbTadrisAccess
 
             End If
         End With
-        Dim _Return = _Cl._InsertData(ClsGlobal._TypeDataBase.None, "", False)
-        Return _Return
+        Return _Cl._InsertData(ClsGlobal._TypeDataBase.None, "", False)
     End Function
 
     ''' <summary>
@@ -128,8 +126,7 @@ Public Class ClsTbTadrisAccess
                 ._StrSql = ._StrSql & " Where Col411=@Col411"
                 _Cl._lstParameterName.Add("@Col411")
                 _Cl._lstParameterValue.Add(_info._ID_TbTadris)
-                Dim _Return As Boolean = _Cl._ExecuteData(ClsGlobal._TypeDataBase.None, "", False)
-                Return _Return
+                Return _Cl._ExecuteData(ClsGlobal._TypeDataBase.None, "", False)
             End If
         End With
     End Function
