@@ -249,7 +249,7 @@ Partial Public Class ClsTbHokmsAccess
         ' The last position handled is one less than the count returned for position 0. For
         ' example, a count of 13 gives positions 1 to 12 and blocks starting at 1, 6 and 11;
         ' the last block holds only positions 11 and 12.
-        Dim _Num_cols As Integer = ClsGlobal._GetPosition_For_CodePardakht_All(0) - 1
+        Dim _Num_cols As Integer = ClsGlobal._GetPosition_For_CodePardakht_All(ClsGlobal.CodePardakht._None) - 1
 
         For _For_j = _For_Start To _Num_cols Step _Step
             ' The block table name is Tb35 followed directly by the block's first position.
@@ -275,7 +275,7 @@ Partial Public Class ClsTbHokmsAccess
             ' The position p = _For_j + _For_i - 1 must stay below the position count, and
             ' _For_i stops at 5 because 6 Mod 6 is 0. Each block therefore covers positions
             ' _For_j to _For_j + 4, or fewer in the last block.
-            Do While _For_i + _For_j - 1 < ClsGlobal._GetPosition_For_CodePardakht_All(0) And Not _For_i Mod (_Step + 1) = 0
+            Do While _For_i + _For_j - 1 < ClsGlobal._GetPosition_For_CodePardakht_All(ClsGlobal.CodePardakht._None) And Not _For_i Mod (_Step + 1) = 0
                 ' TablesName becomes the alias of a separate join of the temp Tb35 table, so
                 ' positions within one block need distinct TablesName values. The Fi, Score
                 ' and Code names become column names. They must be unique across all blocks,
