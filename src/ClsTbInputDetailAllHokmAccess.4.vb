@@ -1275,7 +1275,7 @@ Partial Public Class ClsTbInputDetailAllHokmAccess
         Dim _FrmPos As Integer = 1
         ' The same bound limits the zero-column loop of the second part, so both union parts cover
         ' the same positions.
-        Dim _ToPos As Integer = ClsGlobal._GetPosition_For_CodePardakht_All(0) - 1
+        Dim _ToPos As Integer = ClsGlobal._GetPosition_For_CodePardakht_All(ClsGlobal.CodePardakht._None) - 1
         Dim _Pos_I As Integer
 
         Dim _CreateTable As String
@@ -1330,7 +1330,7 @@ Partial Public Class ClsTbInputDetailAllHokmAccess
             For J As Integer = 1 To _CountItem
                 ' Stops the final batch at the last position, so a partial batch creates fewer
                 ' column groups.
-                If I + J - 1 < ClsGlobal._GetPosition_For_CodePardakht_All(0) AndAlso J Mod (_CountItem + 1) <> 0 Then
+                If I + J - 1 < ClsGlobal._GetPosition_For_CodePardakht_All(ClsGlobal.CodePardakht._None) AndAlso J Mod (_CountItem + 1) <> 0 Then
                     _Pos_I = I + J - 1
                     _NamesItem_TablesName = ClsGlobal._GetNamesItem_For_Position(_Pos_I, "TablesName", False)
                     _NamesItem_Fi = ClsGlobal._GetNamesItem_For_Position(_Pos_I, "Fi", True)
@@ -1586,7 +1586,7 @@ Partial Public Class ClsTbInputDetailAllHokmAccess
         objClsDataBase._StrSql &= ",ReshteShoghli"
         objClsDataBase._StrSql &= ",ReshteMadrak"
         objClsDataBase._StrSql &= ",0 as Madrak"
-        For I As Integer = 1 To ClsGlobal._GetPosition_For_CodePardakht_All(0) - 1
+        For I As Integer = 1 To ClsGlobal._GetPosition_For_CodePardakht_All(ClsGlobal.CodePardakht._None) - 1
             _NamesItem_Fi = ClsGlobal._GetNamesItem_For_Position(I, "Fi", True)
             _NamesItem_Score = ClsGlobal._GetNamesItem_For_Position(I, "Score", True)
             ' A position without a Fi name adds no columns, so the column count follows the names
