@@ -2018,13 +2018,13 @@ Public Class ClsTbItemHokmAccess
                     If Not CStr(._ScoreOld).Contains("E") Then
                         ObjectClsDataBase._lstParameterValue.Add(._ScoreOld)
                     Else
-                        Dim _StrScoreNew As String = "0."
+                        Dim _StrScoreOld As String = "0."
                         ' Same expansion as for ScoreNew above, applied to ScoreOld.
                         For i = 1 To CInt(CDbl(._ScoreOld.ToString.Split("E")(1)) * -1 - 1)
-                            _StrScoreNew += "0"
+                            _StrScoreOld += "0"
                         Next
-                        _StrScoreNew += ._ScoreOld.ToString.Split("E")(0).Replace(".", "").Replace("/", "").ToLower
-                        ObjectClsDataBase._lstParameterValue.Add(_StrScoreNew)
+                        _StrScoreOld += ._ScoreOld.ToString.Split("E")(0).Replace(".", "").Replace("/", "").ToLower
+                        ObjectClsDataBase._lstParameterValue.Add(_StrScoreOld)
                     End If
                 End If
 
@@ -2106,13 +2106,13 @@ Public Class ClsTbItemHokmAccess
                     If Not CStr(._ScoreOld).Contains("E") Then
                         ObjectClsDataBase._lstParameterValue.Add(._ScoreOld)
                     Else
-                        Dim _StrScoreNew As String = "0."
+                        Dim _StrScoreOld As String = "0."
                         ' Same E-notation expansion as for ScoreNew above.
                         For i = 1 To CInt(CDbl(._ScoreOld.ToString.Split("E")(1)) * -1 - 1)
-                            _StrScoreNew += "0"
+                            _StrScoreOld += "0"
                         Next
-                        _StrScoreNew += ._ScoreOld.ToString.Split("E")(0).Replace(".", "").Replace("/", "").ToLower
-                        ObjectClsDataBase._lstParameterValue.Add(_StrScoreNew)
+                        _StrScoreOld += ._ScoreOld.ToString.Split("E")(0).Replace(".", "").Replace("/", "").ToLower
+                        ObjectClsDataBase._lstParameterValue.Add(_StrScoreOld)
                     End If
                 End If
 
