@@ -1116,12 +1116,12 @@ Public Class ClsTbItemHokmPadashPaianKhedmatVaZakhireMorkhasiAccess
                     If Not CStr(._ScoreNew_TbItemHokmPadashPaianKhedmatVaZakhireMorkhasi).Contains("E") Then
                         _db._lstParameterValue.Add(CStr(._ScoreNew_TbItemHokmPadashPaianKhedmatVaZakhireMorkhasi))
                     Else
-                        Dim _Count As String = "0."
+                        Dim _StrScoreNew As String = "0."
                         For i As Integer = 1 To CInt((CDbl(._ScoreNew_TbItemHokmPadashPaianKhedmatVaZakhireMorkhasi.ToString().Split("E"c)(1)) * -1) - 1)
-                            _Count &= "0"
+                            _StrScoreNew &= "0"
                         Next
-                        _Count &= ._ScoreNew_TbItemHokmPadashPaianKhedmatVaZakhireMorkhasi.ToString().Split("E"c)(0).Replace(".", "").ToLower
-                        _db._lstParameterValue.Add(_Count)
+                        _StrScoreNew &= ._ScoreNew_TbItemHokmPadashPaianKhedmatVaZakhireMorkhasi.ToString().Split("E"c)(0).Replace(".", "").ToLower
+                        _db._lstParameterValue.Add(_StrScoreNew)
                     End If
                 End If
 
@@ -1137,12 +1137,12 @@ Public Class ClsTbItemHokmPadashPaianKhedmatVaZakhireMorkhasiAccess
                     If Not CStr(._ScoreOld_TbItemHokmPadashPaianKhedmatVaZakhireMorkhasi).Contains("E") Then
                         _db._lstParameterValue.Add(CStr(._ScoreOld_TbItemHokmPadashPaianKhedmatVaZakhireMorkhasi))
                     Else
-                        Dim _Count2 As String = "0."
+                        Dim _StrScoreOld As String = "0."
                         For i As Integer = 1 To CInt((CDbl(._ScoreOld_TbItemHokmPadashPaianKhedmatVaZakhireMorkhasi.ToString().Split("E"c)(1)) * -1) - 1)
-                            _Count2 &= "0"
+                            _StrScoreOld &= "0"
                         Next
-                        _Count2 &= ._ScoreOld_TbItemHokmPadashPaianKhedmatVaZakhireMorkhasi.ToString().Split("E"c)(0).Replace(".", "").ToLower
-                        _db._lstParameterValue.Add(_Count2)
+                        _StrScoreOld &= ._ScoreOld_TbItemHokmPadashPaianKhedmatVaZakhireMorkhasi.ToString().Split("E"c)(0).Replace(".", "").ToLower
+                        _db._lstParameterValue.Add(_StrScoreOld)
                     End If
                 End If
 
@@ -1277,12 +1277,12 @@ Public Class ClsTbItemHokmPadashPaianKhedmatVaZakhireMorkhasiAccess
                         ' text. For 1.5E-05 the exponent is -05, so the loop adds 5 − 1 = 4 zeros
                         ' after "0.", giving "0.0000". The mantissa "1.5" with its point removed,
                         ' "15", is then appended, giving "0.000015".
-                        Dim _Count As String = "0."
+                        Dim _StrScoreNew As String = "0."
                         For i As Integer = 1 To CInt((CDbl(._ScoreNew_TbItemHokmPadashPaianKhedmatVaZakhireMorkhasi.ToString().Split("E"c)(1)) * -1) - 1)
-                            _Count &= "0"
+                            _StrScoreNew &= "0"
                         Next
-                        _Count &= ._ScoreNew_TbItemHokmPadashPaianKhedmatVaZakhireMorkhasi.ToString().Split("E"c)(0).Replace(".", "").ToLower
-                        _db._lstParameterValue.Add(_Count)
+                        _StrScoreNew &= ._ScoreNew_TbItemHokmPadashPaianKhedmatVaZakhireMorkhasi.ToString().Split("E"c)(0).Replace(".", "").ToLower
+                        _db._lstParameterValue.Add(_StrScoreNew)
                     End If
                 End If
 
@@ -1300,12 +1300,12 @@ Public Class ClsTbItemHokmPadashPaianKhedmatVaZakhireMorkhasiAccess
                     Else
                         ' This is the same expansion as for the new score. For 2.5E-06 the loop
                         ' adds 5 zeros and the result is "0.0000025".
-                        Dim _Count2 As String = "0."
+                        Dim _StrScoreOld As String = "0."
                         For i As Integer = 1 To CInt((CDbl(._ScoreOld_TbItemHokmPadashPaianKhedmatVaZakhireMorkhasi.ToString().Split("E"c)(1)) * -1) - 1)
-                            _Count2 &= "0"
+                            _StrScoreOld &= "0"
                         Next
-                        _Count2 &= ._ScoreOld_TbItemHokmPadashPaianKhedmatVaZakhireMorkhasi.ToString().Split("E"c)(0).Replace(".", "").ToLower
-                        _db._lstParameterValue.Add(_Count2)
+                        _StrScoreOld &= ._ScoreOld_TbItemHokmPadashPaianKhedmatVaZakhireMorkhasi.ToString().Split("E"c)(0).Replace(".", "").ToLower
+                        _db._lstParameterValue.Add(_StrScoreOld)
                     End If
                 End If
 
@@ -1604,12 +1604,12 @@ Public Class ClsTbItemHokmPadashPaianKhedmatVaZakhireMorkhasiAccess
                     If Not CStr(._ScoreNew_TbItemHokmPadashPaianKhedmatVaZakhireMorkhasi).Contains("E") Then
                         _db._lstParameterValue.Add(CStr(._ScoreNew_TbItemHokmPadashPaianKhedmatVaZakhireMorkhasi))
                     Else
-                        Dim _Count As String = "0."
+                        Dim _StrScoreNew As String = "0."
                         For i As Integer = 1 To CInt((CDbl(._ScoreNew_TbItemHokmPadashPaianKhedmatVaZakhireMorkhasi.ToString.Split("E"c)(1)) * -1) - 1)
-                            _Count &= "0"
+                            _StrScoreNew &= "0"
                         Next
-                        _Count &= ._ScoreNew_TbItemHokmPadashPaianKhedmatVaZakhireMorkhasi.ToString().Split("E"c)(0).Replace(".", "").ToLower
-                        _db._lstParameterValue.Add(_Count)
+                        _StrScoreNew &= ._ScoreNew_TbItemHokmPadashPaianKhedmatVaZakhireMorkhasi.ToString().Split("E"c)(0).Replace(".", "").ToLower
+                        _db._lstParameterValue.Add(_StrScoreNew)
                     End If
                 End If
 
@@ -1623,12 +1623,12 @@ Public Class ClsTbItemHokmPadashPaianKhedmatVaZakhireMorkhasiAccess
                     If Not CStr(._ScoreOld_TbItemHokmPadashPaianKhedmatVaZakhireMorkhasi).Contains("E") Then
                         _db._lstParameterValue.Add(CStr(._ScoreOld_TbItemHokmPadashPaianKhedmatVaZakhireMorkhasi))
                     Else
-                        Dim _Count As String = "0."
+                        Dim _StrScoreOld As String = "0."
                         For i As Integer = 1 To CInt((CDbl(._ScoreOld_TbItemHokmPadashPaianKhedmatVaZakhireMorkhasi.ToString.Split("E"c)(1)) * -1) - 1)
-                            _Count &= "0"
+                            _StrScoreOld &= "0"
                         Next
-                        _Count &= ._ScoreOld_TbItemHokmPadashPaianKhedmatVaZakhireMorkhasi.ToString().Split("E"c)(0).Replace(".", "").ToLower
-                        _db._lstParameterValue.Add(_Count)
+                        _StrScoreOld &= ._ScoreOld_TbItemHokmPadashPaianKhedmatVaZakhireMorkhasi.ToString().Split("E"c)(0).Replace(".", "").ToLower
+                        _db._lstParameterValue.Add(_StrScoreOld)
                     End If
                 End If
 
@@ -1734,12 +1734,12 @@ Public Class ClsTbItemHokmPadashPaianKhedmatVaZakhireMorkhasiAccess
                     Else
                         ' This is the same expansion as in _Insert. For 1.5E-05 the text becomes
                         ' "0." plus four zeros plus "15", which is "0.000015".
-                        Dim _Count As String = "0."
+                        Dim _StrScoreNew As String = "0."
                         For i As Integer = 1 To CInt((CDbl(._ScoreNew_TbItemHokmPadashPaianKhedmatVaZakhireMorkhasi.ToString().Split("E"c)(1)) * -1) - 1)
-                            _Count &= "0"
+                            _StrScoreNew &= "0"
                         Next
-                        _Count &= ._ScoreNew_TbItemHokmPadashPaianKhedmatVaZakhireMorkhasi.ToString().Split("E"c)(0).Replace(".", "").ToLower
-                        _db._lstParameterValue.Add(_Count)
+                        _StrScoreNew &= ._ScoreNew_TbItemHokmPadashPaianKhedmatVaZakhireMorkhasi.ToString().Split("E"c)(0).Replace(".", "").ToLower
+                        _db._lstParameterValue.Add(_StrScoreNew)
                     End If
                 End If
 
@@ -1755,12 +1755,12 @@ Public Class ClsTbItemHokmPadashPaianKhedmatVaZakhireMorkhasiAccess
                     Else
                         ' This is the same expansion for the old score: the exponent sets the
                         ' number of zeros, and the mantissa digits follow them.
-                        Dim _Count2 As String = "0."
+                        Dim _StrScoreOld As String = "0."
                         For i As Integer = 1 To CInt((CDbl(._ScoreOld_TbItemHokmPadashPaianKhedmatVaZakhireMorkhasi.ToString().Split("E"c)(1)) * -1) - 1)
-                            _Count2 &= "0"
+                            _StrScoreOld &= "0"
                         Next
-                        _Count2 &= ._ScoreOld_TbItemHokmPadashPaianKhedmatVaZakhireMorkhasi.ToString().Split("E"c)(0).Replace(".", "").ToLower
-                        _db._lstParameterValue.Add(_Count2)
+                        _StrScoreOld &= ._ScoreOld_TbItemHokmPadashPaianKhedmatVaZakhireMorkhasi.ToString().Split("E"c)(0).Replace(".", "").ToLower
+                        _db._lstParameterValue.Add(_StrScoreOld)
                     End If
                 End If
 
