@@ -168,7 +168,7 @@ Partial Public Class FrmBedhiOKosorStage
                             ' and start with digits, or Substring or the conversion throws.
                             ' Example: "1383/01/01" gives 1383, which is above 1382, so a rank is
                             ' required; "1382/12/29" does not require one.
-                            If CStr(TxtEjraHokm.Text.Substring(0, 4)) > 1382 _
+                            If TxtEjraHokm.Text.Substring(0, 4) > 1382 _
                                     AndAlso CmbRotbe.SelectedIndex = -1 Then
                                 Err.SetError(CmbRotbe, Get_Msg_Validation(ValidationResult.IsNull, "", ""))
                                 x = False
@@ -184,7 +184,7 @@ Partial Public Class FrmBedhiOKosorStage
                             ' ones are corrected.
                             If x = False Then Exit Select
                             ' Marital status is required only when the year is exactly 1381.
-                            If CStr(TxtEjraHokm.Text.Substring(0, 4)) = 1381 _
+                            If TxtEjraHokm.Text.Substring(0, 4) = 1381 _
                                 AndAlso CmbTaahol.SelectedIndex = -1 Then
                                 Err.SetError(CmbTaahol, Get_Msg_Validation(ValidationResult.IsNull, "", ""))
                                 x = False
@@ -350,7 +350,7 @@ Partial Public Class FrmBedhiOKosorStage
                                     ' Code 66 is expected only when the year is after 1383 and the
                                     ' rank index is above 1. The <> -1 test is already covered by
                                     ' > 1. The rule depends on the item order of CmbRotbe.
-                                    If CStr(TxtEjraHokm.Text.Substring(0, 4)) > 1383 And CmbRotbe.SelectedIndex <> -1 And CmbRotbe.SelectedIndex > 1 Then
+                                    If TxtEjraHokm.Text.Substring(0, 4) > 1383 And CmbRotbe.SelectedIndex <> -1 And CmbRotbe.SelectedIndex > 1 Then
                                         If DvHokm.Count = 0 Then
                                             Row = DtTable.NewRow
                                             Row("Msg") = "فوق العاده ویژه یكی از آیتم های محاسباتی در محاسبه بدهی كسور می باشد. این آیتم را ثبت نمایید."
@@ -746,7 +746,7 @@ Partial Public Class FrmBedhiOKosorStage
                                 ' 1394/12 onward: "1394/12/01" qualifies, "1394/11/30" does not.
                                 ' For earlier dates both flags are preset True, so no code 66
                                 ' message is produced.
-                                If CStr(Me.TxtEjraHokm.Text.Substring(0, 4)) > 1394 Or (CStr(Me.TxtEjraHokm.Text.Substring(0, 4)) = 1394 And CStr(Me.TxtEjraHokm.Text.Substring(5, 2)) > 11) Then
+                                If Me.TxtEjraHokm.Text.Substring(0, 4) > 1394 Or (Me.TxtEjraHokm.Text.Substring(0, 4) = 1394 And Me.TxtEjraHokm.Text.Substring(5, 2) > 11) Then
                                     HavayekGheyreAvaliyatFog_atadris = True
                                     Dv.RowFilter = "CodePardakht=" & 66
                                     ' Exactly one row is needed. Two or more code 66 rows take the
@@ -773,7 +773,7 @@ Partial Public Class FrmBedhiOKosorStage
                                 ' From 1389/10 onward, exactly one code 4 row with a nonzero
                                 ' amount is needed. For earlier dates both flags are preset True,
                                 ' so the hard-work report below stays silent.
-                                If CStr(Me.TxtEjraHokm.Text.Substring(0, 4)) > 1389 Or (CStr(Me.TxtEjraHokm.Text.Substring(0, 4)) = 1389 And CStr(Me.TxtEjraHokm.Text.Substring(5, 2)) > 9) Then
+                                If Me.TxtEjraHokm.Text.Substring(0, 4) > 1389 Or (Me.TxtEjraHokm.Text.Substring(0, 4) = 1389 And Me.TxtEjraHokm.Text.Substring(5, 2) > 9) Then
                                     hayek_ayitem_fog_aheyat_elmi = True
                                     Dv.RowFilter = "CodePardakht=" & 4
                                     If Dv.Count = 1 Then
@@ -807,9 +807,9 @@ Partial Public Class FrmBedhiOKosorStage
                                 ' _FixFarsi, contains the word tested here. Otherwise both flags
                                 ' are preset True. Example: "1392/03/27" requires it; "1392/03/26"
                                 ' does not.
-                                If _FixFarsi(Me.TxtPost.Text).Contains("دانشجو") = False And (CStr(Me.TxtEjraHokm.Text.Substring(0, 4)) > 1392 _
-                                 Or (CStr(Me.TxtEjraHokm.Text.Substring(0, 4)) = 1392 And CStr(Me.TxtEjraHokm.Text.Substring(5, 2)) > 3 _
-                                 Or (CStr(Me.TxtEjraHokm.Text.Substring(0, 4)) = 1392 And CStr(Me.TxtEjraHokm.Text.Substring(5, 2)) = 3 And CStr(Me.TxtEjraHokm.Text.Substring(8, 2)) > 26))) Then
+                                If _FixFarsi(Me.TxtPost.Text).Contains("دانشجو") = False And (Me.TxtEjraHokm.Text.Substring(0, 4) > 1392 _
+                                 Or (Me.TxtEjraHokm.Text.Substring(0, 4) = 1392 And Me.TxtEjraHokm.Text.Substring(5, 2) > 3 _
+                                 Or (Me.TxtEjraHokm.Text.Substring(0, 4) = 1392 And Me.TxtEjraHokm.Text.Substring(5, 2) = 3 And Me.TxtEjraHokm.Text.Substring(8, 2) > 26))) Then
                                     Dv.RowFilter = "CodePardakht=" & 2
                                     If Dv.Count = 1 Then
                                         If Not IsDBNull(Dv(0)("FiNew")) Then
@@ -1026,9 +1026,9 @@ Partial Public Class FrmBedhiOKosorStage
                                     ' "1394/07/01" and "1398/11/30" qualify; "1394/06/31" and
                                     ' "1398/12/01" do not. Here a null or zero amount is logged as
                                     ' _Alert.khata, unlike most items in the Hamahang branch.
-                                    If ((CStr(Me.TxtEjraHokm.Text.Substring(0, 4)) > 1394 _
-                              Or (CStr(Me.TxtEjraHokm.Text.Substring(0, 4)) = 1394 And CStr(Me.TxtEjraHokm.Text.Substring(5, 2)) > 6)) And (CStr(Me.TxtEjraHokm.Text.Substring(0, 4)) < 1398 _
-         Or (CStr(Me.TxtEjraHokm.Text.Substring(0, 4)) = 1398 And CStr(Me.TxtEjraHokm.Text.Substring(5, 2)) < 12))) Then
+                                    If ((Me.TxtEjraHokm.Text.Substring(0, 4) > 1394 _
+                              Or (Me.TxtEjraHokm.Text.Substring(0, 4) = 1394 And Me.TxtEjraHokm.Text.Substring(5, 2) > 6)) And (Me.TxtEjraHokm.Text.Substring(0, 4) < 1398 _
+         Or (Me.TxtEjraHokm.Text.Substring(0, 4) = 1398 And Me.TxtEjraHokm.Text.Substring(5, 2) < 12))) Then
                                         Dv.RowFilter = "CodePardakht=" & 48
                                         If Dv.Count = 0 Then
                                             Row = DtTable.NewRow
@@ -1072,7 +1072,7 @@ Partial Public Class FrmBedhiOKosorStage
 
                                     ' Code 116 is expected from year 1397 onward, because the year
                                     ' must be above 1396. Code 115 below follows from 1398 onward.
-                                    If CStr(Me.TxtEjraHokm.Text.Substring(0, 4)) > 1396 Then
+                                    If Me.TxtEjraHokm.Text.Substring(0, 4) > 1396 Then
                                         Dv.RowFilter = "CodePardakht=" & 116
                                         If Dv.Count = 0 Then
                                             Row = DtTable.NewRow
@@ -1115,7 +1115,7 @@ Partial Public Class FrmBedhiOKosorStage
 
                                     End If
                                     ' Same pattern as code 116, for years above 1397.
-                                    If CStr(Me.TxtEjraHokm.Text.Substring(0, 4)) > 1397 Then
+                                    If Me.TxtEjraHokm.Text.Substring(0, 4) > 1397 Then
                                         Dv.RowFilter = "CodePardakht=" & 115
                                         If Dv.Count = 0 Then
                                             Row = DtTable.NewRow
