@@ -51,13 +51,13 @@ Partial Public Class FrmHokm
     ''' old-amount box is active and non-zero.
     ''' </summary>
     Private Sub NumMasoliatOld_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles NumHaghMasoliatold.GotFocus
-        Dim x As Integer
+        Dim _Old_Entered As Integer
         If IsNothing(ActiveControl.Name) OrElse NumHaghMasoliatold.Value = 0 Then
-            x = 0
+            _Old_Entered = 0
         Else
-            x = 1
+            _Old_Entered = 1
         End If
-        If x = 1 And ActiveControl.Name = NumHaghMasoliatold.Name Then
+        If _Old_Entered = 1 And ActiveControl.Name = NumHaghMasoliatold.Name Then
             ' The old base year comes from DtEjra only when objClsTbHokms has exactly one row,
             ' otherwise "0". Floor truncates: 1,260,000 on a base of 5,000,000 gives 25.2, stored
             ' as 25. A change here raises NumDarsadHaghMasoliat_ValueChanged, which rewrites both
@@ -105,13 +105,13 @@ Partial Public Class FrmHokm
     ''' </summary>
     Private Sub NumRostaOld_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles NumMahromiatRostaold.ValueChanged
 
-        Dim x As Integer
+        Dim _Old_Entered As Integer
         If IsNothing(ActiveControl.Name) OrElse NumMahromiatRostaold.Value = 0 Then
-            x = 0
+            _Old_Entered = 0
         Else
-            x = 1
+            _Old_Entered = 1
         End If
-        If x = 1 And ActiveControl.Name = NumMahromiatRostaold.Name Then
+        If _Old_Entered = 1 And ActiveControl.Name = NumMahromiatRostaold.Name Then
             NumDarsadMahromiatRosta.Value = Math.Floor(100 * NumMahromiatRostaold.Value / _Calc_Mabna(NumGorohPast.Value, TxtDtNew.Text.Substring(0, 4)))
             ' While the village allowance is ticked, the new amount stays as typed and is not
             ' derived.
@@ -337,29 +337,29 @@ Partial Public Class FrmHokm
     End Sub
     ''' <summary>
     ''' The base here is not the grade base. It is the new and old totals that _Calc_Sum_Jazb writes
-    ''' into y and x from the grid's data and the full decree date.
+    ''' into _HoghNew and _HoghOld from the grid's data and the full decree date.
     ''' </summary>
     Private Sub NumDarsadJazb_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles NumDarsadJazb.ValueChanged
-        Dim y As Long = 0, x As Long = 0
-        _Calc_Sum_Jazb(TxtDtNew.Text, y, x, GrdInfoNew.DataSource)
+        Dim _HoghNew As Long = 0, _HoghOld As Long = 0
+        _Calc_Sum_Jazb(TxtDtNew.Text, _HoghNew, _HoghOld, GrdInfoNew.DataSource)
         ' CLng rounds to the nearest whole number, with halves going to the even one. For example,
         ' 8,000,000 at 15% gives 1,200,000.
-        NumJazbNew.Value = CLng(y * 0.01 * CDbl(NumDarsadJazb.Value))
-        NumJazbold.Value = CLng(x * 0.01 * CDbl(NumDarsadJazb.Value))
+        NumJazbNew.Value = CLng(_HoghNew * 0.01 * CDbl(NumDarsadJazb.Value))
+        NumJazbold.Value = CLng(_HoghOld * 0.01 * CDbl(NumDarsadJazb.Value))
     End Sub
     Private Sub NumDarsadJazbModiran_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles NumDarsadJazbModiran.ValueChanged
-        Dim y As Long = 0, x As Long = 0
-        _Calc_Sum_Jazb(TxtDtNew.Text, y, x, GrdInfoNew.DataSource)
-        NumJazbmodiranNew.Value = CLng(y * 0.01 * CDbl(NumDarsadJazbModiran.Value))
-        NumJazbModiranOld.Value = CLng(x * 0.01 * CDbl(NumDarsadJazbModiran.Value))
+        Dim _HoghNew As Long = 0, _HoghOld As Long = 0
+        _Calc_Sum_Jazb(TxtDtNew.Text, _HoghNew, _HoghOld, GrdInfoNew.DataSource)
+        NumJazbmodiranNew.Value = CLng(_HoghNew * 0.01 * CDbl(NumDarsadJazbModiran.Value))
+        NumJazbModiranOld.Value = CLng(_HoghOld * 0.01 * CDbl(NumDarsadJazbModiran.Value))
     End Sub
     Private Sub NumDarsadEstesnaii_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles NumDarsadEstesnaii.ValueChanged
         NumEstesnaiiNew.Value = _Calc_Mabna(NumGorohNew.Value, CInt(TxtDtNew.Text.Substring(0, 4))) * 0.01 * CDbl(NumDarsadEstesnaii.Value)
         NumEstesnaiiold.Value = _Calc_Mabna(NumGorohPast.Value, CInt(TxtDtNew.Text.Substring(0, 4))) * 0.01 * CDbl(NumDarsadEstesnaii.Value)
     End Sub
     Private Sub NumDarsadMaskan_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles NumDarsadMaskan.ValueChanged
-        Dim y As Long = 0, x As Long = 0
-        _Calc_Sum_Estesnaii(y, x, GrdInfoNew.DataSource)
+        Dim _HoghNew As Long = 0, _HoghOld As Long = 0
+        _Calc_Sum_Estesnaii(_HoghNew, _HoghOld, GrdInfoNew.DataSource)
         ' The housing amounts use the grade base, like the other percentage allowances.
         NumMaskanNew.Value = _Calc_Mabna(NumGorohNew.Value, CInt(TxtDtNew.Text.Substring(0, 4))) * 0.01 * CDbl(NumDarsadMaskan.Value)
         NumMaskanOld.Value = _Calc_Mabna(NumGorohPast.Value, CInt(TxtDtNew.Text.Substring(0, 4))) * 0.01 * CDbl(NumDarsadMaskan.Value)
