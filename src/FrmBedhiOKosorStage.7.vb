@@ -7,13 +7,13 @@ Partial Public Class FrmBedhiOKosorStage
 
     ''' <summary>
     ''' Validates the form for the current stage. Each problem becomes a row in DtTable, and most
-    ''' are also marked on their control with Err.SetError. x starts True and any failed check
+    ''' are also marked on their control with Err.SetError. _Result starts True and any failed check
     ''' clears it. After the stage checks, _Fi_Type and the record count run for every stage.
-    ''' FrmKhata may then be shown, and it can turn x back to True when no blocking row remains.
+    ''' FrmKhata may then be shown, and it can turn _Result back to True when no blocking row remains.
     ''' Returns True when the caller may go on.
     ''' </summary>
     Public Function _Validation() As Boolean
-        Dim x As Boolean = True
+        Dim _Result As Boolean = True
         Dim _Reason As String
         ' Clears marks left on controls by an earlier run, so only this run's problems are
         ' flagged.
@@ -31,11 +31,11 @@ Partial Public Class FrmBedhiOKosorStage
         DtTable.Columns.Add("Type", GetType(Integer))
         Select Case _Var_Stage
             Case _Stage.One
-                ' In stage One this only clears x and adds no row. The message the user sees comes
+                ' In stage One this only clears _Result and adds no row. The message the user sees comes
                 ' from the record-count check after the Select, which runs for every stage.
                 If GrdInfo.RecordCount = 0 Then
                     Err.SetError(GrdInfo, ClsGlobal.Get_Msg_Validation(ValidationResult.IsNull, "", ""))
-                    x = False
+                    _Result = False
                 End If
             Case _Stage.Two
                 Dim DvHokm As DataView
@@ -50,7 +50,7 @@ Partial Public Class FrmBedhiOKosorStage
                     Row = DtTable.NewRow
                     Row("Msg") = "با توجه به وجود سوابق غیررسمی خدمت نظام وظیفه از تاریخ 1403/05/01 باید بر اساس آخرین حکم زمان تقاضا محاسبه گردد"
                     Row("Field") = "نحوه محاسبه"
-                    ' This notice does not clear x. It appears only when the dialog opens for
+                    ' This notice does not clear _Result. It appears only when the dialog opens for
                     ' another reason or the law type is Hamahang.
                     Row("Type") = _Alert.None
                     DtTable.Rows.Add(Row)
@@ -61,7 +61,7 @@ Partial Public Class FrmBedhiOKosorStage
 
                 If Me.NumGoroh.Value = 0 Then
                     Err.SetError(Me.NumGoroh, Get_Msg_Validation(ValidationResult.IsNull, "", ""))
-                    x = False
+                    _Result = False
                     Row = DtTable.NewRow
                     Row("Msg") = " وارد كردن گروه الزامی می باشد"
                     Row("Type") = _Alert.khata
@@ -74,14 +74,14 @@ Partial Public Class FrmBedhiOKosorStage
                 A = Validate_Date(Me.TxtSodorHokm.Text, "", _TypeHokm_Bazneshastehi580._Shaghel)
                 If A = ValidationResult.InVaild Then
                     Err.SetError(Me.TxtSodorHokm, " مقدار تاریخ صدور حكم نامعتبر است")
-                    x = False
+                    _Result = False
                     Row = DtTable.NewRow
                     Row("Msg") = " مقدار تاریخ صدور حكم نامعتبر است"
                     Row("Type") = _Alert.khata
                     DtTable.Rows.Add(Row)
                 ElseIf A = ValidationResult.IsNull Then
                     Err.SetError(Me.TxtSodorHokm, " وارد كردن مقدار تاریخ صدور حكم الزامی است")
-                    x = False
+                    _Result = False
                     Row = DtTable.NewRow
                     Row("Msg") = "وارد كردن مقدار تاریخ صدور حكم الزامی است"
                     Row("Type") = _Alert.khata
@@ -90,7 +90,7 @@ Partial Public Class FrmBedhiOKosorStage
                 'broresy shomare hokm
                 If Me.TxtSnHokm.Text.Trim = String.Empty Then
                     Err.SetError(Me.TxtSnHokm, " وارد كردن مقدار شماره حكم الزامی است")
-                    x = False
+                    _Result = False
                     Row = DtTable.NewRow
                     Row("Msg") = "وارد كردن مقدار شماره حكم الزامی است"
                     Row("Type") = _Alert.khata
@@ -101,7 +101,7 @@ Partial Public Class FrmBedhiOKosorStage
                 '-7-اعتبار سنجی مقطع تحصیلی
                 If Me.CmbMadrak.SelectedIndex = -1 Then
                     Err.SetError(Me.CmbMadrak, Get_Msg_Validation(ValidationResult.IsNull, "", ""))
-                    x = False
+                    _Result = False
                     Row = DtTable.NewRow
                     Row("Msg") = " وارد كردن مدرك تحصیلی الزامی می باشد"
                     Row("Type") = _Alert.khata
@@ -111,7 +111,7 @@ Partial Public Class FrmBedhiOKosorStage
                     ' requires a field of study; degrees below it do not.
                     If (Me.TxtReshteMadrak.Text.Trim = String.Empty And CmbMadrak.SelectedValue >= ClsGlobal._Madrak.Diplom) Then
                         Err.SetError(Me.TxtReshteMadrak, Get_Msg_Validation(ValidationResult.IsNull, "", ""))
-                        x = False
+                        _Result = False
                         Row = DtTable.NewRow
                         Row("Msg") = " وارد كردن رشته تحصیلی الزامی می باشد"
                         Row("Type") = _Alert.khata
@@ -129,7 +129,7 @@ Partial Public Class FrmBedhiOKosorStage
                             ' treated as missing.
                             If Me.numPaye.Value = Nothing Then
                                 Err.SetError(Me.numPaye, Get_Msg_Validation(ValidationResult.IsNull, "", ""))
-                                x = False
+                                _Result = False
                                 Row = DtTable.NewRow
                                 Row("Msg") = " وارد كردن پایه الزامی می باشد"
                                 Row("Type") = _Alert.khata
@@ -141,7 +141,7 @@ Partial Public Class FrmBedhiOKosorStage
                             ' items depend on the date.
                             If Me.CmbMaghta.SelectedIndex = -1 Then
                                 Err.SetError(Me.CmbMaghta, Get_Msg_Validation(ValidationResult.IsNull, "", ""))
-                                x = False
+                                _Result = False
                                 Row = DtTable.NewRow
                                 Row("Msg") = " وارد كردن مقطع محل خدمت الزامی می باشد"
                                 Row("Type") = _Alert.khata
@@ -149,7 +149,7 @@ Partial Public Class FrmBedhiOKosorStage
                             End If
                             If Me.CmbRasteh.SelectedIndex = -1 Then
                                 Err.SetError(Me.CmbRasteh, Get_Msg_Validation(ValidationResult.IsNull, "", ""))
-                                x = False
+                                _Result = False
                                 Row = DtTable.NewRow
                                 Row("Msg") = " وارد كردن رسته شغلی الزامی می باشد"
                                 Row("Type") = _Alert.khata
@@ -157,7 +157,7 @@ Partial Public Class FrmBedhiOKosorStage
                             End If
                             If Me.CmbReshtehShoghli.SelectedIndex = -1 Then
                                 Err.SetError(Me.CmbReshtehShoghli, Get_Msg_Validation(ValidationResult.IsNull, "", ""))
-                                x = False
+                                _Result = False
                                 Row = DtTable.NewRow
                                 Row("Msg") = " وارد كردن رشته شغلی الزامی می باشد"
                                 Row("Type") = _Alert.khata
@@ -171,23 +171,23 @@ Partial Public Class FrmBedhiOKosorStage
                             If TxtEjraHokm.Text.Substring(0, 4) > 1382 _
                                     AndAlso CmbRotbe.SelectedIndex = -1 Then
                                 Err.SetError(CmbRotbe, Get_Msg_Validation(ValidationResult.IsNull, "", ""))
-                                x = False
+                                _Result = False
                                 Row = DtTable.NewRow
                                 Row("Msg") = " وارد كردن رتبه شغلی الزامی می باشد"
                                 Row("Type") = _Alert.khata
                                 DtTable.Rows.Add(Row)
                             End If
-                            ' By this point x also holds the results of the general stage Two
+                            ' By this point _Result also holds the results of the general stage Two
                             ' checks above: group, decree date, decree number and education. Any
                             ' failure there skips the marital status check and every salary item
                             ' check for Hamahang, so those problems show up only after the earlier
                             ' ones are corrected.
-                            If x = False Then Exit Select
+                            If _Result = False Then Exit Select
                             ' Marital status is required only when the year is exactly 1381.
                             If TxtEjraHokm.Text.Substring(0, 4) = 1381 _
                                 AndAlso CmbTaahol.SelectedIndex = -1 Then
                                 Err.SetError(CmbTaahol, Get_Msg_Validation(ValidationResult.IsNull, "", ""))
-                                x = False
+                                _Result = False
                                 Row = DtTable.NewRow
                                 Row("Msg") = " وارد كردن وضعیت تاهل الزامی می باشد"
                                 Row("Type") = _Alert.khata
@@ -207,14 +207,14 @@ Partial Public Class FrmBedhiOKosorStage
                                     Row("Type") = _Alert.khata
                                     DtTable.Rows.Add(Row)
                                     Err.SetError(GrdInfo, "حقوق مبنا یكی از آیتم های محاسباتی در محاسبه بدهی كسور می باشد. این آیتم را ثبت نمایید.")
-                                    x = False
+                                    _Result = False
                                 ElseIf DvHokm.Count > 1 Then
                                     Row = DtTable.NewRow
                                     Row("Msg") = "حقوق مبنا را بیش از یک بار ثبت نموده اید."
                                     Row("Type") = _Alert.khata
                                     DtTable.Rows.Add(Row)
                                     Err.SetError(GrdInfo, "حقوق مبنا را بیش از یک بار ثبت نموده اید.")
-                                    x = False
+                                    _Result = False
                                 Else
                                     ' These checks must run in this order. FiNew is compared
                                     ' late-bound, and comparing DBNull or a non-numeric value with
@@ -227,21 +227,21 @@ Partial Public Class FrmBedhiOKosorStage
                                         Row("Type") = _Alert.khata
                                         DtTable.Rows.Add(Row)
                                         Err.SetError(GrdInfo, "مبلغ حقوق مبنا را ثبت نمایید.")
-                                        x = False
+                                        _Result = False
                                     ElseIf Not IsNumeric(DvHokm(0)("FiNew")) Then
                                         Row = DtTable.NewRow
                                         Row("Msg") = "مبلغ حقوق مبنا باید مقداری عددی باشد."
                                         Row("Type") = _Alert.khata
                                         DtTable.Rows.Add(Row)
                                         Err.SetError(GrdInfo, "مبلغ حقوق مبنا باید مقداری عددی باشد.")
-                                        x = False
+                                        _Result = False
                                     ElseIf DvHokm(0)("FiNew") = 0 Then
                                         Row = DtTable.NewRow
                                         Row("Msg") = "مبلغ حقوق مبنا را ثبت نمایید."
                                         Row("Type") = _Alert.khata
                                         DtTable.Rows.Add(Row)
                                         Err.SetError(GrdInfo, "مبلغ حقوق مبنا را ثبت نمایید.")
-                                        x = False
+                                        _Result = False
                                     End If
                                 End If
                                 '----------------------------------------------
@@ -254,14 +254,14 @@ Partial Public Class FrmBedhiOKosorStage
                                     Row("Type") = _Alert.khata
                                     DtTable.Rows.Add(Row)
                                     Err.SetError(GrdInfo, "فوق العاده شغل یكی از آیتم های محاسباتی در محاسبه بدهی كسور می باشد. این آیتم را ثبت نمایید.")
-                                    x = False
+                                    _Result = False
                                 ElseIf DvHokm.Count > 1 Then
                                     Row = DtTable.NewRow
                                     Row("Msg") = "فوق العاده شغل را بیش از یک بار ثبت نموده اید."
                                     Row("Type") = _Alert.khata
                                     DtTable.Rows.Add(Row)
                                     Err.SetError(GrdInfo, "فوق العاده شغل را بیش از یک بار ثبت نموده اید.")
-                                    x = False
+                                    _Result = False
                                 Else
                                     If IsDBNull(DvHokm(0)("FiNew")) Then
                                         Row = DtTable.NewRow
@@ -269,7 +269,7 @@ Partial Public Class FrmBedhiOKosorStage
                                         Row("Type") = _Alert.khata
                                         DtTable.Rows.Add(Row)
                                         Err.SetError(GrdInfo, "مبلغ فوق العاده شغل را ثبت نمایید.")
-                                        x = False
+                                        _Result = False
                                     ElseIf Not IsNumeric(DvHokm(0)("FiNew")) Then
                                         Row = DtTable.NewRow
                                         Row("Msg") = "مبلغ فوق العاده شغل باید مقداری عددی باشد."
@@ -277,14 +277,14 @@ Partial Public Class FrmBedhiOKosorStage
                                         DtTable.Rows.Add(Row)
                                         Err.SetError(GrdInfo, "مبلغ فوق العاده شغل باید مقداری عددی باشد.")
 
-                                        x = False
+                                        _Result = False
                                     ElseIf DvHokm(0)("FiNew") = 0 Then
                                         Row = DtTable.NewRow
                                         Row("Msg") = "مبلغ فوق العاده شغل را ثبت نمایید."
                                         Row("Type") = _Alert.khata
                                         DtTable.Rows.Add(Row)
                                         Err.SetError(GrdInfo, "مبلغ فوق العاده شغل را ثبت نمایید.")
-                                        x = False
+                                        _Result = False
                                     End If
                                 End If
                                 ' When the post is empty, none of the items from code 63/57 onward
@@ -296,14 +296,14 @@ Partial Public Class FrmBedhiOKosorStage
                                     Row("Type") = _Alert.khata
                                     DtTable.Rows.Add(Row)
                                     Err.SetError(TxtPost, "وارد کردن پست سازمانی الزامی می باشد")
-                                    x = False
+                                    _Result = False
                                 Else
                                     '-پایان اعتبار سنجی ثبت  فوق العاده شغل
                                     '-اعتبار سنجی ثبت  فوق العاده جذب
                                     DvHokm.RowFilter = "CodePardakht=" & 63 & " or CodePardakht=" & 57
                                     ' From here on, a missing item or a missing or zero amount is
                                     ' logged as _Alert.None. Duplicates and non-numeric amounts
-                                    ' use _Alert.khata. Both still clear x, so the dialog is
+                                    ' use _Alert.khata. Both still clear _Result, so the dialog is
                                     ' shown. The items for codes 1/44 and 2/45 above use
                                     ' _Alert.khata in every case.
                                     If DvHokm.Count = 0 Then
@@ -312,14 +312,14 @@ Partial Public Class FrmBedhiOKosorStage
                                         Row("Type") = _Alert.None
                                         DtTable.Rows.Add(Row)
                                         Err.SetError(GrdInfo, "فوق العاده جذب یكی از آیتم های محاسباتی در محاسبه بدهی كسور می باشد. این آیتم را ثبت نمایید.")
-                                        x = False
+                                        _Result = False
                                     ElseIf DvHokm.Count > 1 Then
                                         Row = DtTable.NewRow
                                         Row("Msg") = "فوق العاده جذب را بیش از یک بار ثبت نموده اید."
                                         Row("Type") = _Alert.khata
                                         DtTable.Rows.Add(Row)
                                         Err.SetError(GrdInfo, "فوق العاده جذب را بیش از یک بار ثبت نموده اید.")
-                                        x = False
+                                        _Result = False
                                     Else
                                         If IsDBNull(DvHokm(0)("FiNew")) Then
                                             Row = DtTable.NewRow
@@ -327,21 +327,21 @@ Partial Public Class FrmBedhiOKosorStage
                                             Row("Type") = _Alert.None
                                             DtTable.Rows.Add(Row)
                                             Err.SetError(GrdInfo, "مبلغ فوق العاده جذب را ثبت نمایید.")
-                                            x = False
+                                            _Result = False
                                         ElseIf Not IsNumeric(DvHokm(0)("FiNew")) Then
                                             Row = DtTable.NewRow
                                             Row("Msg") = "مبلغ فوق العاده جذب باید مقداری عددی باشد."
                                             Row("Type") = _Alert.khata
                                             DtTable.Rows.Add(Row)
                                             Err.SetError(GrdInfo, "مبلغ فوق العاده جذب باید مقداری عددی باشد.")
-                                            x = False
+                                            _Result = False
                                         ElseIf DvHokm(0)("FiNew") = 0 Then
                                             Row = DtTable.NewRow
                                             Row("Msg") = "مبلغ فوق العاده جذب را ثبت نمایید."
                                             Row("Type") = _Alert.None
                                             DtTable.Rows.Add(Row)
                                             Err.SetError(GrdInfo, "مبلغ فوق العاده جذب را ثبت نمایید.")
-                                            x = False
+                                            _Result = False
                                         End If
                                     End If
                                     '-پایان اعتبار سنجی ثبت  فوق العاده جذب
@@ -357,14 +357,14 @@ Partial Public Class FrmBedhiOKosorStage
                                             Row("Type") = _Alert.None
                                             DtTable.Rows.Add(Row)
                                             Err.SetError(GrdInfo, "فوق العاده ویژه یكی از آیتم های محاسباتی در محاسبه بدهی كسور می باشد. این آیتم را ثبت نمایید.")
-                                            x = False
+                                            _Result = False
                                         ElseIf DvHokm.Count > 1 Then
                                             Row = DtTable.NewRow
                                             Row("Msg") = "فوق العاده ویژه را بیش از یک بار ثبت نموده اید."
                                             Row("Type") = _Alert.khata
                                             DtTable.Rows.Add(Row)
                                             Err.SetError(GrdInfo, "فوق العاده ویژه را بیش از یک بار ثبت نموده اید.")
-                                            x = False
+                                            _Result = False
                                         Else
                                             If IsDBNull(DvHokm(0)("FiNew")) Then
                                                 Row = DtTable.NewRow
@@ -372,21 +372,21 @@ Partial Public Class FrmBedhiOKosorStage
                                                 Row("Type") = _Alert.None
                                                 DtTable.Rows.Add(Row)
                                                 Err.SetError(GrdInfo, "مبلغ فوق العاده ویژه را ثبت نمایید.")
-                                                x = False
+                                                _Result = False
                                             ElseIf Not IsNumeric(DvHokm(0)("FiNew")) Then
                                                 Row = DtTable.NewRow
                                                 Row("Msg") = "مبلغ فوق العاده ویژه باید مقداری عددی باشد."
                                                 Row("Type") = _Alert.khata
                                                 DtTable.Rows.Add(Row)
                                                 Err.SetError(GrdInfo, "مبلغ فوق العاده ویژه باید مقداری عددی باشد.")
-                                                x = False
+                                                _Result = False
                                             ElseIf DvHokm(0)("FiNew") = 0 Then
                                                 Row = DtTable.NewRow
                                                 Row("Msg") = "مبلغ فوق العاده ویژه را ثبت نمایید."
                                                 Row("Type") = _Alert.None
                                                 DtTable.Rows.Add(Row)
                                                 Err.SetError(GrdInfo, "مبلغ فوق العاده ویژه را ثبت نمایید.")
-                                                x = False
+                                                _Result = False
                                             End If
                                         End If
                                     ElseIf CmbRotbe.SelectedIndex < 2 And DvHokm.Count <> 0 Then
@@ -395,7 +395,7 @@ Partial Public Class FrmBedhiOKosorStage
                                         Row("Type") = _Alert.None
                                         DtTable.Rows.Add(Row)
                                         Err.SetError(GrdInfo, "با توجه به رتبه به پرسنل فوق العاده ویژه تعلق نمی گیرد و باید آن را حذف نمایید.")
-                                        x = False
+                                        _Result = False
                                     End If
                                     '-پایان اعتبار سنجی ثبت  فوق العاده ویژه
                                     '-اعتبار سنجی ثبت  فوق العاده سختی کار
@@ -409,14 +409,14 @@ Partial Public Class FrmBedhiOKosorStage
                                         Row("Type") = _Alert.None
                                         DtTable.Rows.Add(Row)
                                         Err.SetError(GrdInfo, "فوق العاده سختی کار یكی از آیتم های محاسباتی در محاسبه بدهی كسور می باشد.چنانچه فوق العاده سختی کار در حکم وجود دارد این آیتم را ثبت نمایید.")
-                                        x = False
+                                        _Result = False
                                     ElseIf DvHokm.Count > 1 Then
                                         Row = DtTable.NewRow
                                         Row("Msg") = "فوق العاده سختی کار را بیش از یک بار ثبت نموده اید."
                                         Row("Type") = _Alert.khata
                                         DtTable.Rows.Add(Row)
                                         Err.SetError(GrdInfo, "فوق العاده سختی کار را بیش از یک بار ثبت نموده اید.")
-                                        x = False
+                                        _Result = False
                                     Else
                                         If IsDBNull(DvHokm(0)("FiNew")) Then
                                             Row = DtTable.NewRow
@@ -424,7 +424,7 @@ Partial Public Class FrmBedhiOKosorStage
                                             Row("Type") = _Alert.None
                                             DtTable.Rows.Add(Row)
                                             Err.SetError(GrdInfo, "مبلغ فوق العاده سختی کار را ثبت نمایید.")
-                                            x = False
+                                            _Result = False
                                         ElseIf Not IsNumeric(DvHokm(0)("FiNew")) Then
                                             Row = DtTable.NewRow
                                             Row("Msg") = "مبلغ فوق العاده سختی کار باید مقداری عددی باشد."
@@ -432,14 +432,14 @@ Partial Public Class FrmBedhiOKosorStage
                                             DtTable.Rows.Add(Row)
                                             Err.SetError(GrdInfo, "مبلغ فوق العاده سختی کار باید مقداری عددی باشد.")
 
-                                            x = False
+                                            _Result = False
                                         ElseIf DvHokm(0)("FiNew") = 0 Then
                                             Row = DtTable.NewRow
                                             Row("Msg") = "مبلغ فوق العاده سختی کار را ثبت نمایید."
                                             Row("Type") = _Alert.None
                                             DtTable.Rows.Add(Row)
                                             Err.SetError(GrdInfo, "مبلغ فوق العاده سختی کار را ثبت نمایید.")
-                                            x = False
+                                            _Result = False
                                         End If
                                     End If
                                     '-پایان اعتبار سنجی ثبت  فوق العاده سختی کار
@@ -451,14 +451,14 @@ Partial Public Class FrmBedhiOKosorStage
                                         Row("Type") = _Alert.None
                                         DtTable.Rows.Add(Row)
                                         Err.SetError(GrdInfo, "فوق العاده برجستگی یكی از آیتم های محاسباتی در محاسبه بدهی كسور می باشد.چنانچه فوق العاده برجستگی در حکم وجود دارد این آیتم را ثبت نمایید.")
-                                        x = False
+                                        _Result = False
                                     ElseIf DvHokm.Count > 1 Then
                                         Row = DtTable.NewRow
                                         Row("Msg") = "فوق العاده برجستگی را بیش از یک بار ثبت نموده اید."
                                         Row("Type") = _Alert.khata
                                         DtTable.Rows.Add(Row)
                                         Err.SetError(GrdInfo, "فوق العاده برجستگی را بیش از یک بار ثبت نموده اید.")
-                                        x = False
+                                        _Result = False
                                     Else
                                         If IsDBNull(DvHokm(0)("FiNew")) Then
                                             Row = DtTable.NewRow
@@ -466,7 +466,7 @@ Partial Public Class FrmBedhiOKosorStage
                                             Row("Type") = _Alert.None
                                             DtTable.Rows.Add(Row)
                                             Err.SetError(GrdInfo, "مبلغ فوق العاده برجستگی را ثبت نمایید.")
-                                            x = False
+                                            _Result = False
                                         ElseIf Not IsNumeric(DvHokm(0)("FiNew")) Then
                                             Row = DtTable.NewRow
                                             Row("Msg") = "مبلغ فوق العاده برجستگی باید مقداری عددی باشد."
@@ -474,7 +474,7 @@ Partial Public Class FrmBedhiOKosorStage
                                             DtTable.Rows.Add(Row)
                                             Err.SetError(GrdInfo, "مبلغ فوق العاده برجستگی باید مقداری عددی باشد.")
 
-                                            x = False
+                                            _Result = False
                                         ElseIf DvHokm(0)("FiNew") = 0 Then
                                             Row = DtTable.NewRow
                                             Row("Msg") = "مبلغ فوق العاده برجستگی را ثبت نمایید."
@@ -482,7 +482,7 @@ Partial Public Class FrmBedhiOKosorStage
                                             DtTable.Rows.Add(Row)
                                             Err.SetError(GrdInfo, "مبلغ فوق العاده برجستگی را ثبت نمایید.")
 
-                                            x = False
+                                            _Result = False
                                         End If
                                     End If
                                     '-پایان اعتبار سنجی ثبت  فوق العاده برجستگی
@@ -495,14 +495,14 @@ Partial Public Class FrmBedhiOKosorStage
                                         Row("Type") = _Alert.None
                                         DtTable.Rows.Add(Row)
                                         Err.SetError(GrdInfo, " ترمیم فوق العاده جذب یكی از آیتم های محاسباتی در محاسبه بدهی كسور می باشد.چنانچه  ترمیم فوق العاده جذب در حکم وجود دارد این آیتم را ثبت نمایید.")
-                                        x = False
+                                        _Result = False
                                     ElseIf DvHokm.Count > 1 Then
                                         Row = DtTable.NewRow
                                         Row("Msg") = " ترمیم فوق العاده جذب را بیش از یک بار ثبت نموده اید."
                                         Row("Type") = _Alert.khata
                                         DtTable.Rows.Add(Row)
                                         Err.SetError(GrdInfo, " ترمیم فوق العاده جذب را بیش از یک بار ثبت نموده اید.")
-                                        x = False
+                                        _Result = False
                                     Else
                                         If IsDBNull(DvHokm(0)("FiNew")) Then
                                             Row = DtTable.NewRow
@@ -510,7 +510,7 @@ Partial Public Class FrmBedhiOKosorStage
                                             Row("Type") = _Alert.None
                                             DtTable.Rows.Add(Row)
                                             Err.SetError(GrdInfo, "مبلغ  ترمیم فوق العاده جذب را ثبت نمایید.")
-                                            x = False
+                                            _Result = False
                                         ElseIf Not IsNumeric(DvHokm(0)("FiNew")) Then
                                             Row = DtTable.NewRow
                                             Row("Msg") = "مبلغ  ترمیم فوق العاده جذب باید مقداری عددی باشد."
@@ -518,7 +518,7 @@ Partial Public Class FrmBedhiOKosorStage
                                             DtTable.Rows.Add(Row)
                                             Err.SetError(GrdInfo, "مبلغ  ترمیم فوق العاده جذب باید مقداری عددی باشد.")
 
-                                            x = False
+                                            _Result = False
                                         ElseIf DvHokm(0)("FiNew") = 0 Then
                                             Row = DtTable.NewRow
                                             Row("Msg") = "مبلغ  ترمیم فوق العاده جذب را ثبت نمایید."
@@ -526,7 +526,7 @@ Partial Public Class FrmBedhiOKosorStage
                                             DtTable.Rows.Add(Row)
                                             Err.SetError(GrdInfo, "مبلغ  ترمیم فوق العاده جذب را ثبت نمایید.")
 
-                                            x = False
+                                            _Result = False
                                         End If
                                     End If
                                     '-پایان اعتبار سنجی ثبت   ترمیم فوق العاده جذب
@@ -538,14 +538,14 @@ Partial Public Class FrmBedhiOKosorStage
                                         Row("Type") = _Alert.None
                                         DtTable.Rows.Add(Row)
                                         Err.SetError(GrdInfo, "فوق العاده استثنائی یكی از آیتم های محاسباتی در محاسبه بدهی كسور می باشد.چنانچه فوق العاده استثنائی در حکم وجود دارد این آیتم را ثبت نمایید.")
-                                        x = False
+                                        _Result = False
                                     ElseIf DvHokm.Count > 1 Then
                                         Row = DtTable.NewRow
                                         Row("Msg") = "فوق العاده استثنائی را بیش از یک بار ثبت نموده اید."
                                         Row("Type") = _Alert.khata
                                         DtTable.Rows.Add(Row)
                                         Err.SetError(GrdInfo, "فوق العاده استثنائی را بیش از یک بار ثبت نموده اید.")
-                                        x = False
+                                        _Result = False
                                     Else
                                         If IsDBNull(DvHokm(0)("FiNew")) Then
                                             Row = DtTable.NewRow
@@ -553,7 +553,7 @@ Partial Public Class FrmBedhiOKosorStage
                                             Row("Type") = _Alert.None
                                             DtTable.Rows.Add(Row)
                                             Err.SetError(GrdInfo, "مبلغ فوق العاده استثنائی را ثبت نمایید.")
-                                            x = False
+                                            _Result = False
                                         ElseIf Not IsNumeric(DvHokm(0)("FiNew")) Then
                                             Row = DtTable.NewRow
                                             Row("Msg") = "مبلغ فوق العاده استثنائی باید مقداری عددی باشد."
@@ -561,7 +561,7 @@ Partial Public Class FrmBedhiOKosorStage
                                             DtTable.Rows.Add(Row)
                                             Err.SetError(GrdInfo, "مبلغ فوق العاده استثنائی باید مقداری عددی باشد.")
 
-                                            x = False
+                                            _Result = False
                                         ElseIf DvHokm(0)("FiNew") = 0 Then
                                             Row = DtTable.NewRow
                                             Row("Msg") = "مبلغ فوق العاده استثنائی را ثبت نمایید."
@@ -569,7 +569,7 @@ Partial Public Class FrmBedhiOKosorStage
                                             DtTable.Rows.Add(Row)
                                             Err.SetError(GrdInfo, "مبلغ فوق العاده استثنائی را ثبت نمایید.")
 
-                                            x = False
+                                            _Result = False
                                         End If
                                     End If
                                     '-پایان اعتبار سنجی ثبت  فوق العاده استثنائی
@@ -581,14 +581,14 @@ Partial Public Class FrmBedhiOKosorStage
                                         Row("Type") = _Alert.None
                                         DtTable.Rows.Add(Row)
                                         Err.SetError(GrdInfo, "تفاوت حقوق باهیئت علمی یكی از آیتم های محاسباتی در محاسبه بدهی كسور می باشد.چنانچه تفاوت حقوق باهیئت علمی در حکم وجود دارد این آیتم را ثبت نمایید.")
-                                        x = False
+                                        _Result = False
                                     ElseIf DvHokm.Count > 1 Then
                                         Row = DtTable.NewRow
                                         Row("Msg") = "تفاوت حقوق باهیئت علمی را بیش از یک بار ثبت نموده اید."
                                         Row("Type") = _Alert.khata
                                         DtTable.Rows.Add(Row)
                                         Err.SetError(GrdInfo, "تفاوت حقوق باهیئت علمی را بیش از یک بار ثبت نموده اید.")
-                                        x = False
+                                        _Result = False
                                     Else
                                         If IsDBNull(DvHokm(0)("FiNew")) Then
                                             Row = DtTable.NewRow
@@ -596,21 +596,21 @@ Partial Public Class FrmBedhiOKosorStage
                                             Row("Type") = _Alert.None
                                             DtTable.Rows.Add(Row)
                                             Err.SetError(GrdInfo, "مبلغ تفاوت حقوق باهیئت علمی را ثبت نمایید.")
-                                            x = False
+                                            _Result = False
                                         ElseIf Not IsNumeric(DvHokm(0)("FiNew")) Then
                                             Row = DtTable.NewRow
                                             Row("Msg") = "مبلغ تفاوت حقوق باهیئت علمی باید مقداری عددی باشد."
                                             Row("Type") = _Alert.khata
                                             DtTable.Rows.Add(Row)
                                             Err.SetError(GrdInfo, "مبلغ تفاوت حقوق باهیئت علمی باید مقداری عددی باشد.")
-                                            x = False
+                                            _Result = False
                                         ElseIf DvHokm(0)("FiNew") = 0 Then
                                             Row = DtTable.NewRow
                                             Row("Msg") = "مبلغ تفاوت حقوق باهیئت علمی را ثبت نمایید."
                                             Row("Type") = _Alert.None
                                             DtTable.Rows.Add(Row)
                                             Err.SetError(GrdInfo, "مبلغ تفاوت حقوق باهیئت علمی را ثبت نمایید.")
-                                            x = False
+                                            _Result = False
                                         End If
                                     End If
                                     '-پایان اعتبار سنجی ثبت   تفاوت حقوق باهیئت علمی
@@ -622,14 +622,14 @@ Partial Public Class FrmBedhiOKosorStage
                                         Row("Type") = _Alert.None
                                         DtTable.Rows.Add(Row)
                                         Err.SetError(GrdInfo, "حق مسئولیت  یكی از آیتم های محاسباتی در محاسبه بدهی كسور می باشد.چنانچه حق مسئولیت  در حکم وجود دارد این آیتم را ثبت نمایید.")
-                                        x = False
+                                        _Result = False
                                     ElseIf DvHokm.Count > 1 Then
                                         Row = DtTable.NewRow
                                         Row("Msg") = "حق مسئولیت  را بیش از یک بار ثبت نموده اید."
                                         Row("Type") = _Alert.khata
                                         DtTable.Rows.Add(Row)
                                         Err.SetError(GrdInfo, "حق مسئولیت  را بیش از یک بار ثبت نموده اید.")
-                                        x = False
+                                        _Result = False
                                     Else
                                         If IsDBNull(DvHokm(0)("FiNew")) Then
                                             Row = DtTable.NewRow
@@ -637,21 +637,21 @@ Partial Public Class FrmBedhiOKosorStage
                                             Row("Type") = _Alert.None
                                             DtTable.Rows.Add(Row)
                                             Err.SetError(GrdInfo, "مبلغ حق مسئولیت  را ثبت نمایید.")
-                                            x = False
+                                            _Result = False
                                         ElseIf Not IsNumeric(DvHokm(0)("FiNew")) Then
                                             Row = DtTable.NewRow
                                             Row("Msg") = "مبلغ حق مسئولیت  باید مقداری عددی باشد."
                                             Row("Type") = _Alert.khata
                                             DtTable.Rows.Add(Row)
                                             Err.SetError(GrdInfo, "مبلغ حق مسئولیت  باید مقداری عددی باشد.")
-                                            x = False
+                                            _Result = False
                                         ElseIf DvHokm(0)("FiNew") = 0 Then
                                             Row = DtTable.NewRow
                                             Row("Msg") = "مبلغ حق مسئولیت  را ثبت نمایید."
                                             Row("Type") = _Alert.None
                                             DtTable.Rows.Add(Row)
                                             Err.SetError(GrdInfo, "مبلغ حق مسئولیت  را ثبت نمایید.")
-                                            x = False
+                                            _Result = False
                                         End If
                                     End If
                                     '-پایان اعتبار سنجی ثبت   حق مسئولیت
@@ -662,7 +662,7 @@ Partial Public Class FrmBedhiOKosorStage
                         Case _TypeGhanon.Khadamat
                             If CmbMaghta.SelectedIndex = -1 Then
                                 Err.SetError(Me.CmbMaghta, Get_Msg_Validation(ValidationResult.IsNull, "", ""))
-                                x = False
+                                _Result = False
                                 Row = DtTable.NewRow
                                 Row("Msg") = " وارد كردن مقطع محل خدمت الزامی می باشد"
                                 Row("Type") = _Alert.khata
@@ -670,7 +670,7 @@ Partial Public Class FrmBedhiOKosorStage
                             End If
                             If CmbRasteh.SelectedIndex = -1 Then
                                 Err.SetError(Me.CmbRasteh, Get_Msg_Validation(ValidationResult.IsNull, "", ""))
-                                x = False
+                                _Result = False
                                 Row = DtTable.NewRow
                                 Row("Msg") = " وارد كردن رسته شغلی الزامی می باشد"
                                 Row("Type") = _Alert.khata
@@ -678,7 +678,7 @@ Partial Public Class FrmBedhiOKosorStage
                             End If
                             If CmbReshtehShoghli.SelectedIndex = -1 Then
                                 Err.SetError(Me.CmbReshtehShoghli, Get_Msg_Validation(ValidationResult.IsNull, "", ""))
-                                x = False
+                                _Result = False
                                 Row = DtTable.NewRow
                                 ' Typed text that matches no list item leaves SelectedIndex at -1.
                                 ' In that case the message says the job field is not defined in
@@ -693,7 +693,7 @@ Partial Public Class FrmBedhiOKosorStage
                             End If
                             If TxtPost.Text = String.Empty Then
                                 Err.SetError(Me.TxtPost, Get_Msg_Validation(ValidationResult.IsNull, "", ""))
-                                x = False
+                                _Result = False
                                 Row = DtTable.NewRow
                                 Row("Msg") = " وارد كردن پست سازمانی الزامی می باشد"
                                 Row("Type") = _Alert.khata
@@ -702,7 +702,7 @@ Partial Public Class FrmBedhiOKosorStage
 
                             If CmbRotbe.SelectedIndex = -1 Then
                                 Err.SetError(CmbRotbe, Get_Msg_Validation(ValidationResult.IsNull, "", ""))
-                                x = False
+                                _Result = False
                                 Row = DtTable.NewRow
                                 Row("Msg") = " وارد كردن رتبه شغلی الزامی می باشد"
                                 Row("Type") = _Alert.khata
@@ -757,13 +757,13 @@ Partial Public Class FrmBedhiOKosorStage
                                                 havaGheyreHalavalFog_aTadris = True
 
                                             Else
-                                                x = False
+                                                _Result = False
                                                 havayekGheyreAvaliyat = False
 
                                             End If
                                         End If
                                     Else
-                                        x = False
+                                        _Result = False
                                         havaGheyreHalavalFog_aTadris = False
                                     End If
                                 Else
@@ -783,12 +783,12 @@ Partial Public Class FrmBedhiOKosorStage
                                             If Dv(0)("FiNew") <> 0 Then
                                                 havayekGheyreAvaliyat = True
                                             Else
-                                                x = False
+                                                _Result = False
                                                 havayekGheyreAvaliyat = False
                                             End If
                                         Else
 
-                                            x = False
+                                            _Result = False
                                             hayek_ayitem_fog_aheyat_elmi = False
 
 
@@ -796,7 +796,7 @@ Partial Public Class FrmBedhiOKosorStage
 
                                     Else
 
-                                        x = False
+                                        _Result = False
                                         hayek_ayitem_fog_aheyat_elmi = False
                                     End If
                                 Else
@@ -818,17 +818,17 @@ Partial Public Class FrmBedhiOKosorStage
 
                                                 HavayekHalaval = True
                                             Else
-                                                x = False
+                                                _Result = False
                                                 HavayekHalaval = False
                                             End If
                                         Else
 
-                                            x = False
+                                            _Result = False
                                             havayekAvaliyat = False
                                         End If
                                     Else
 
-                                        x = False
+                                        _Result = False
                                         havayekAvaliyat = False
                                     End If
                                 Else
@@ -848,16 +848,16 @@ Partial Public Class FrmBedhiOKosorStage
                                             ' converted to Long on assignment.
                                             mablagh_ayesograftegi = Dv(0)("FiNew")
                                         Else
-                                            x = False
+                                            _Result = False
 
                                         End If
                                     Else
-                                        x = False
+                                        _Result = False
                                         havayekAvliayatVijeh = False
                                     End If
                                 Else
 
-                                    x = False
+                                    _Result = False
                                     havayekAvliayatVijeh = False
                                 End If
                                 Dv.RowFilter = "CodePardakht=" & 88
@@ -868,16 +868,16 @@ Partial Public Class FrmBedhiOKosorStage
 
                                             mablagh_fog_aheyat_elmi = Dv(0)("FiNew")
                                         Else
-                                            x = False
+                                            _Result = False
 
                                         End If
                                     Else
-                                        x = False
+                                        _Result = False
                                         havayekHalavalVijeh = False
                                     End If
                                 Else
 
-                                    x = False
+                                    _Result = False
                                     havayekHalavalVijeh = False
                                 End If
                                 ' This report is not date-gated. Because the flags were preset
@@ -888,14 +888,14 @@ Partial Public Class FrmBedhiOKosorStage
                                     Row("Type") = _Alert.khata
                                     DtTable.Rows.Add(Row)
                                     Err.SetError(GrdInfo, "فوق العاده سختی كار یكی از آیتم های محاسباتی در محاسبه بدهی كسور می باشد. این آیتم را ثبت نمایید.")
-                                    x = False
+                                    _Result = False
                                 ElseIf havayekGheyreAvaliyat = False Then
                                     Row = DtTable.NewRow
                                     Row("Msg") = "فوق العاده سختی كار یكی از آیتم های محاسباتی در محاسبه بدهی كسور می باشد. مبلغ  این آیتم را ثبت نمایید."
                                     Row("Type") = _Alert.khata
                                     DtTable.Rows.Add(Row)
                                     Err.SetError(GrdInfo, "فوق العاده سختی كار یكی از آیتم های محاسباتی در محاسبه بدهی كسور می باشد. این آیتم را ثبت نمایید.")
-                                    x = False
+                                    _Result = False
                                 End If
                                 ' Uses the same threshold as the code 2 lookup, but parses with
                                 ' Split and CLng. The text must therefore have three numeric parts
@@ -909,14 +909,14 @@ Partial Public Class FrmBedhiOKosorStage
                                         Row("Type") = _Alert.khata
                                         DtTable.Rows.Add(Row)
                                         Err.SetError(GrdInfo, "فوق العاده شغل یكی از آیتم های محاسباتی در محاسبه بدهی كسور می باشد. این آیم را ثبت نمایید.")
-                                        x = False
+                                        _Result = False
                                     ElseIf HavayekHalaval = False Then
                                         Row = DtTable.NewRow
                                         Row("Msg") = "فوق العاده شغل یكی از آیتم های محاسباتی در محاسبه بدهی كسور می باشد. مبلغ  این آیتم را ثبت نمایید."
                                         Row("Type") = _Alert.khata
                                         DtTable.Rows.Add(Row)
                                         Err.SetError(GrdInfo, "فوق العاده شغل یكی از آیتم های محاسباتی در محاسبه بدهی كسور می باشد. این آیتم را ثبت نمایید.")
-                                        x = False
+                                        _Result = False
                                     End If
                                 End If
                                 ' Reports on code 66 and on codes 86 and 88, only for dates from
@@ -928,14 +928,14 @@ Partial Public Class FrmBedhiOKosorStage
                                         Row("Type") = _Alert.None
                                         DtTable.Rows.Add(Row)
                                         Err.SetError(GrdInfo, "فوق العاده ویژه یكی از آیتم های محاسباتی در محاسبه بدهی كسور می باشد. آیا این آیتم در حكم وجود دارد.")
-                                        x = False
+                                        _Result = False
                                     ElseIf havaGheyreHalavalFog_aTadris = False Then
                                         Row = DtTable.NewRow
                                         Row("Msg") = "فوق العاده ویژه یكی از آیتم های محاسباتی در محاسبه بدهی كسور می باشد. آیا این آیتم در حكم وجود دارد."
                                         Row("Type") = _Alert.None
                                         DtTable.Rows.Add(Row)
                                         Err.SetError(GrdInfo, "فوق العاده ویژه یكی از آیتم های محاسباتی در محاسبه بدهی كسور می باشد. آیا این آیتم در حكم وجود دارد.")
-                                        x = False
+                                        _Result = False
                                     End If
 
 
@@ -945,14 +945,14 @@ Partial Public Class FrmBedhiOKosorStage
                                         Row("Type") = _Alert.khata
                                         DtTable.Rows.Add(Row)
                                         Err.SetError(GrdInfo, "حق شغل یكی از آیتم های محاسباتی در محاسبه بدهی كسور می باشد. این آیتم را ثبت نمایید.")
-                                        x = False
+                                        _Result = False
                                     ElseIf mablagh_ayesograftegi = 0 Then
                                         Row = DtTable.NewRow
                                         Row("Msg") = "حق شغل یكی از آیتم های محاسباتی در محاسبه بدهی كسور می باشد. مبلغ  این آیتم را ثبت نمایید."
                                         Row("Type") = _Alert.khata
                                         DtTable.Rows.Add(Row)
                                         Err.SetError(GrdInfo, "حق شغل یكی از آیتم های محاسباتی در محاسبه بدهی كسور می باشد. این آیتم را ثبت نمایید.")
-                                        x = False
+                                        _Result = False
                                     End If
                                     If havayekHalavalVijeh = False Then
                                         Row = DtTable.NewRow
@@ -960,14 +960,14 @@ Partial Public Class FrmBedhiOKosorStage
                                         Row("Type") = _Alert.khata
                                         DtTable.Rows.Add(Row)
                                         Err.SetError(GrdInfo, "حق شاغل یكی از آیتم های محاسباتی در محاسبه بدهی كسور می باشد. این آیتم را ثبت نمایید.")
-                                        x = False
+                                        _Result = False
                                     ElseIf mablagh_fog_aheyat_elmi = 0 Then
                                         Row = DtTable.NewRow
                                         Row("Msg") = "حق شاغل یكی از آیتم های محاسباتی در محاسبه بدهی كسور می باشد. مبلغ  این آیتم را ثبت نمایید."
                                         Row("Type") = _Alert.khata
                                         DtTable.Rows.Add(Row)
                                         Err.SetError(GrdInfo, "حق شاغل یكی از آیتم های محاسباتی در محاسبه بدهی كسور می باشد. این آیتم را ثبت نمایید.")
-                                        x = False
+                                        _Result = False
                                     End If
                                     ' The ratio check needs both amounts to be nonzero. A missing
                                     ' or zero amount is reported by the checks just above instead.
@@ -983,7 +983,7 @@ Partial Public Class FrmBedhiOKosorStage
                                             Row("Type") = _Alert.khata
                                             DtTable.Rows.Add(Row)
                                             Err.SetError(GrdInfo, "حق شاغل نباید  از 75 درصد حق شغل بیش تر باشد. مبلغ  این آیتم را تصحیح نمایید.")
-                                            x = False
+                                            _Result = False
                                         End If
                                     End If
                                     ' Dv is pointed at the informal records to count Type 9
@@ -993,7 +993,7 @@ Partial Public Class FrmBedhiOKosorStage
                                     Dv.Table = GrdInfo.DataSource
                                     Dv.RowFilter = "Type=" & 9
                                     ' Exactly one Type 9 record triggers the code 91 check. The
-                                    ' rows added here neither clear x nor mark GrdInfo, so they
+                                    ' rows added here neither clear _Result nor mark GrdInfo, so they
                                     ' appear only if the dialog opens for some other reason.
                                     If Dv.Count = 1 Then
                                         Dv.Table = GrdinfoHokm.DataSource
@@ -1036,14 +1036,14 @@ Partial Public Class FrmBedhiOKosorStage
                                             Row("Type") = _Alert.None
                                             DtTable.Rows.Add(Row)
                                             Err.SetError(GrdInfo, "حق شغل حرفه ای  یكی از آیتم های محاسباتی در محاسبه بدهی كسور می باشد. این آیتم را ثبت نمایید.")
-                                            x = False
+                                            _Result = False
                                         ElseIf Dv.Count > 1 Then
                                             Row = DtTable.NewRow
                                             Row("Msg") = "حق شغل حرفه ای  را بیش از یک بار ثبت نموده اید."
                                             Row("Type") = _Alert.khata
                                             DtTable.Rows.Add(Row)
                                             Err.SetError(GrdInfo, "حق شغل حرفه ای  را بیش از یک بار ثبت نموده اید.")
-                                            x = False
+                                            _Result = False
                                         Else
                                             If IsDBNull(Dv(0)("FiNew")) Then
                                                 Row = DtTable.NewRow
@@ -1051,21 +1051,21 @@ Partial Public Class FrmBedhiOKosorStage
                                                 Row("Type") = _Alert.khata
                                                 DtTable.Rows.Add(Row)
                                                 Err.SetError(GrdInfo, "مبلغ حق شغل حرفه ای  را ثبت نمایید.")
-                                                x = False
+                                                _Result = False
                                             ElseIf Not IsNumeric(Dv(0)("FiNew")) Then
                                                 Row = DtTable.NewRow
                                                 Row("Msg") = "مبلغ حق شغل حرفه ای  باید مقداری عددی باشد."
                                                 Row("Type") = _Alert.khata
                                                 DtTable.Rows.Add(Row)
                                                 Err.SetError(GrdInfo, "مبلغ حق شغل حرفه ای  باید مقداری عددی باشد.")
-                                                x = False
+                                                _Result = False
                                             ElseIf Dv(0)("FiNew") = 0 Then
                                                 Row = DtTable.NewRow
                                                 Row("Msg") = "مبلغ حق شغل حرفه ای  را ثبت نمایید."
                                                 Row("Type") = _Alert.khata
                                                 DtTable.Rows.Add(Row)
                                                 Err.SetError(GrdInfo, "مبلغ حق شغل حرفه ای  را ثبت نمایید.")
-                                                x = False
+                                                _Result = False
                                             End If
                                         End If
                                     End If
@@ -1080,14 +1080,14 @@ Partial Public Class FrmBedhiOKosorStage
                                             Row("Type") = _Alert.None
                                             DtTable.Rows.Add(Row)
                                             Err.SetError(GrdInfo, "تفاوت جزء(1) بند الف تبصره 12 ق ب سال 97  یكی از آیتم های محاسباتی در محاسبه بدهی كسور می باشد. این آیتم را ثبت نمایید.")
-                                            x = False
+                                            _Result = False
                                         ElseIf Dv.Count > 1 Then
                                             Row = DtTable.NewRow
                                             Row("Msg") = "تفاوت جزء(1) بند الف تبصره 12 ق ب سال 97  را بیش از یک بار ثبت نموده اید."
                                             Row("Type") = _Alert.khata
                                             DtTable.Rows.Add(Row)
                                             Err.SetError(GrdInfo, "تفاوت جزء(1) بند الف تبصره 12 ق ب سال 97  را بیش از یک بار ثبت نموده اید.")
-                                            x = False
+                                            _Result = False
                                         Else
                                             If IsDBNull(Dv(0)("FiNew")) Then
                                                 Row = DtTable.NewRow
@@ -1095,21 +1095,21 @@ Partial Public Class FrmBedhiOKosorStage
                                                 Row("Type") = _Alert.khata
                                                 DtTable.Rows.Add(Row)
                                                 Err.SetError(GrdInfo, "مبلغ تفاوت جزء(1) بند الف تبصره 12 ق ب سال 97  را ثبت نمایید.")
-                                                x = False
+                                                _Result = False
                                             ElseIf Not IsNumeric(Dv(0)("FiNew")) Then
                                                 Row = DtTable.NewRow
                                                 Row("Msg") = "مبلغ تفاوت جزء(1) بند الف تبصره 12 ق ب سال 97  باید مقداری عددی باشد."
                                                 Row("Type") = _Alert.khata
                                                 DtTable.Rows.Add(Row)
                                                 Err.SetError(GrdInfo, "مبلغ تفاوت جزء(1) بند الف تبصره 12 ق ب سال 97  باید مقداری عددی باشد.")
-                                                x = False
+                                                _Result = False
                                             ElseIf Dv(0)("FiNew") = 0 Then
                                                 Row = DtTable.NewRow
                                                 Row("Msg") = "مبلغ تفاوت جزء(1) بند الف تبصره 12 ق ب سال 97  را ثبت نمایید."
                                                 Row("Type") = _Alert.khata
                                                 DtTable.Rows.Add(Row)
                                                 Err.SetError(GrdInfo, "مبلغ تفاوت جزء(1) بند الف تبصره 12 ق ب سال 97  را ثبت نمایید.")
-                                                x = False
+                                                _Result = False
                                             End If
                                         End If
 
@@ -1123,14 +1123,14 @@ Partial Public Class FrmBedhiOKosorStage
                                             Row("Type") = _Alert.None
                                             DtTable.Rows.Add(Row)
                                             Err.SetError(GrdInfo, "تفاوت بند (ی) تبصره 12 ق ب سال 98   یكی از آیتم های محاسباتی در محاسبه بدهی كسور می باشد. این آیتم را ثبت نمایید.")
-                                            x = False
+                                            _Result = False
                                         ElseIf Dv.Count > 1 Then
                                             Row = DtTable.NewRow
                                             Row("Msg") = "تفاوت بند (ی) تبصره 12 ق ب سال 98   را بیش از یک بار ثبت نموده اید."
                                             Row("Type") = _Alert.khata
                                             DtTable.Rows.Add(Row)
                                             Err.SetError(GrdInfo, "تفاوت بند (ی) تبصره 12 ق ب سال 98   را بیش از یک بار ثبت نموده اید.")
-                                            x = False
+                                            _Result = False
                                         Else
                                             If IsDBNull(Dv(0)("FiNew")) Then
                                                 Row = DtTable.NewRow
@@ -1138,21 +1138,21 @@ Partial Public Class FrmBedhiOKosorStage
                                                 Row("Type") = _Alert.khata
                                                 DtTable.Rows.Add(Row)
                                                 Err.SetError(GrdInfo, "مبلغ تفاوت بند (ی) تبصره 12 ق ب سال 98   را ثبت نمایید.")
-                                                x = False
+                                                _Result = False
                                             ElseIf Not IsNumeric(Dv(0)("FiNew")) Then
                                                 Row = DtTable.NewRow
                                                 Row("Msg") = "مبلغ تفاوت بند (ی) تبصره 12 ق ب سال 98   باید مقداری عددی باشد."
                                                 Row("Type") = _Alert.khata
                                                 DtTable.Rows.Add(Row)
                                                 Err.SetError(GrdInfo, "مبلغ تفاوت بند (ی) تبصره 12 ق ب سال 98   باید مقداری عددی باشد.")
-                                                x = False
+                                                _Result = False
                                             ElseIf Dv(0)("FiNew") = 0 Then
                                                 Row = DtTable.NewRow
                                                 Row("Msg") = "مبلغ تفاوت بند (ی) تبصره 12 ق ب سال 98   را ثبت نمایید."
                                                 Row("Type") = _Alert.khata
                                                 DtTable.Rows.Add(Row)
                                                 Err.SetError(GrdInfo, "مبلغ تفاوت بند (ی) تبصره 12 ق ب سال 98   را ثبت نمایید.")
-                                                x = False
+                                                _Result = False
                                             End If
                                         End If
 
@@ -1164,11 +1164,11 @@ Partial Public Class FrmBedhiOKosorStage
                                 Row("Type") = _Alert.khata
                                 DtTable.Rows.Add(Row)
                                 Err.SetError(GrdInfo, "در جدول سوابق غیر رسمی ، سوابقی وجود دارند که مبنای محاسبه آن ها با هم متفاوت است . لذا نیاز به صدور فرم های جداگانه دارند")
-                                x = False
+                                _Result = False
                             ElseIf HavaYek42 = False Then
                                 If Me.GrdinfoHokm.RecordCount = 0 Then
                                     Err.SetError(GrdinfoHokm, Get_Msg_Validation(ValidationResult.IsNull, "", ""))
-                                    x = False
+                                    _Result = False
                                     Row = DtTable.NewRow
                                     Row("Msg") = " وارد كردن ردیف های دریافتی در حكم الزامی می باشد"
                                     Row("Type") = _Alert.khata
@@ -1192,7 +1192,7 @@ Partial Public Class FrmBedhiOKosorStage
             Row("Type") = _Alert.khata
             DtTable.Rows.Add(Row)
             Err.SetError(GrdInfo, _Reason)
-            x = False
+            _Result = False
         End If
 
         ' This is the only message row for an empty record grid, in stage One as well as stage
@@ -1203,12 +1203,12 @@ Partial Public Class FrmBedhiOKosorStage
             Row("Type") = _Alert.khata
             DtTable.Rows.Add(Row)
             Err.SetError(GrdInfo, "در جدول سوابق غیر رسمی ، سوابقی وجود ندارد ")
-            x = False
+            _Result = False
         End If
 
         ' Hamahang always opens the dialog, so its notices and warnings are shown even when every
         ' check passed.
-        If x = False Or _Var_TypeGhanon = _TypeGhanon.Hamahang Then
+        If _Result = False Or _Var_TypeGhanon = _TypeGhanon.Hamahang Then
             FrmK.StartPosition = FormStartPosition.CenterScreen
             FrmK.Grdinfo.DataSource = DtTable
             FrmK.BtnCancel.Text = "بستن"
@@ -1224,7 +1224,7 @@ Partial Public Class FrmBedhiOKosorStage
             DtTable.TableName = "ObjTable"
             Dv.Table = DtTable
             Dv.RowFilter = "Type=" & 2
-            ' Any row with Type 2 makes the dialog close-only, and x keeps the value it already
+            ' Any row with Type 2 makes the dialog close-only, and _Result keeps the value it already
             ' has.
             If Dv.Count Then
 
@@ -1234,24 +1234,24 @@ Partial Public Class FrmBedhiOKosorStage
             Else
                 Dv.RowFilter = String.Empty
                 ' Only rows of other types remain at this point. With no rows at all, nothing is
-                ' shown and x is returned unchanged.
+                ' shown and _Result is returned unchanged.
                 If Dv.Count Then
                     FrmK.Text = "نمایش هشدار"
                     ' Makes Continue close the dialog with OK, which the stage Two branch below
                     ' reads.
                     FrmK.BtnContinue.DialogResult = DialogResult.OK
-                    ' In stage Two the user's answer replaces x. Pressing Continue turns a failure
+                    ' In stage Two the user's answer replaces _Result. Pressing Continue turns a failure
                     ' made only of warning rows into success. Closing the dialog any other way
                     ' returns False, even when every check passed.
                     If _Var_Stage = _Stage.Two Then
                         If FrmK.ShowDialog = Windows.Forms.DialogResult.OK Then
-                            x = True
+                            _Result = True
                         Else
-                            x = False
+                            _Result = False
                         End If
                     Else
                         ' Outside stage Two, rows without Type 2 never block.
-                        x = True
+                        _Result = True
                     End If
                 End If
 
@@ -1261,7 +1261,7 @@ Partial Public Class FrmBedhiOKosorStage
         End If
 
         FrmK.Dispose()
-        Return x
+        Return _Result
     End Function
 
 End Class
