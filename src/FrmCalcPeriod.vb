@@ -30,31 +30,31 @@ Public Class FrmCalcPeriod
     ''' Returns 0 when no case or window matches.
     ''' </summary>
     Function _Full_Period(ByVal _Var_post As Int64, ByVal _Start As Int64, ByVal _end As Int64) As Integer
-        Dim _Temp As Integer = 0
+        Dim _Full As Integer = 0
         Select Case _Var_post
             Case 1010, 160001
                 ' Both ends must fall before 13890701; a span crossing that date matches neither
                 ' branch and gets 0.
                 If _Start < 13890701 And _end < 13890701 Then
-                    _Temp = 28
+                    _Full = 28
                 ElseIf _Start >= 13890701 And _end < 13960701 Then
-                    _Temp = 24
+                    _Full = 24
                 End If
             Case 1057, 1451, 160002, 160003
-                _Temp = 24
+                _Full = 24
             Case 4160
                 ' Each window includes its start bound and excludes its end bound.
                 If _Start >= 13830928 And _end < 13920701 Then
-                    _Temp = 30
+                    _Full = 30
                 ElseIf _Start >= 13920701 And _end < 13960701 Then
-                    _Temp = 24
+                    _Full = 24
                 End If
             Case 4644 'Muraghabes
                 If _Start >= 13840906 Then
-                    _Temp = 24
+                    _Full = 24
                 End If
         End Select
-        Return _Temp
+        Return _Full
     End Function
     ''' <summary>
     ''' Filters by HBedehiKosor when set, passing the person ID too, otherwise by person alone; with
