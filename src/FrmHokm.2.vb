@@ -28,50 +28,42 @@ Partial Public Class FrmHokm
             TbpViewHokm.TabVisible = False
 
             'Column Madrrak
-            Dim cls1 As New ClsDomain(ClsGlobal._Enum._Madrak_View, False)
-            CmbMadrak.DataSource = cls1
+            CmbMadrak.DataSource = New ClsDomain(ClsGlobal._Enum._Madrak_View, False)
             CmbMadrak.ValueMember = "Id_Domain"
             CmbMadrak.DisplayMember = "Name_Domain"
 
             'Column Maghta
-            Dim cls2 As New ClsDomain(ClsGlobal._Enum._Maghta, False)
-            CmbMaghta.DataSource = cls2
+            CmbMaghta.DataSource = New ClsDomain(ClsGlobal._Enum._Maghta, False)
             CmbMaghta.ValueMember = "Id_Domain"
             CmbMaghta.DisplayMember = "Name_Domain"
 
             'Column Rasteh
-            Dim cls3 As New ClsDomain(ClsGlobal._Enum._Rasteh, False)
-            CmbRasteh.DataSource = cls3
+            CmbRasteh.DataSource = New ClsDomain(ClsGlobal._Enum._Rasteh, False)
             CmbRasteh.ValueMember = "Id_Domain"
             CmbRasteh.DisplayMember = "Name_Domain"
 
             'Column Rotbe
-            Dim cls4 As New ClsDomain(ClsGlobal._Enum._Rotbe, False)
-            CmbRotbe.DataSource = cls4
+            CmbRotbe.DataSource = New ClsDomain(ClsGlobal._Enum._Rotbe, False)
             CmbRotbe.ValueMember = "Id_Domain"
             CmbRotbe.DisplayMember = "Name_Domain"
 
             'Column Post
-            Dim cls5 As New ClsDomain(ClsGlobal._Enum._Post, False)
-            CmbPost.DataSource = cls5
+            CmbPost.DataSource = New ClsDomain(ClsGlobal._Enum._Post, False)
             CmbPost.ValueMember = "Id_Domain"
             CmbPost.DisplayMember = "Name_Domain"
 
             'Column Taahol
-            Dim cls6 As New ClsDomain(ClsGlobal._Enum._Taahol, False)
-            CmbTaahol.DataSource = cls6
+            CmbTaahol.DataSource = New ClsDomain(ClsGlobal._Enum._Taahol, False)
             CmbTaahol.ValueMember = "Id_Domain"
             CmbTaahol.DisplayMember = "Name_Domain"
 
-            Dim cls7 As New ClsDomain(ClsGlobal._Enum._ReshtehShoghli, False)
             'Column ReshtehShoghli
-            CmbReshtehShoghli.DataSource = cls7
+            CmbReshtehShoghli.DataSource = New ClsDomain(ClsGlobal._Enum._ReshtehShoghli, False)
             CmbReshtehShoghli.ValueMember = "Id_Domain"
             CmbReshtehShoghli.DisplayMember = "Name_Domain"
 
-            Dim cls8 As New ClsDomain(ClsGlobal._Enum._TypeEstekhdam, False)
             'Column Estekhdam
-            cmbTypeEsteKhdam.DataSource = cls8
+            cmbTypeEsteKhdam.DataSource = New ClsDomain(ClsGlobal._Enum._TypeEstekhdam, False)
             cmbTypeEsteKhdam.ValueMember = "Id_Domain"
             cmbTypeEsteKhdam.DisplayMember = "Name_Domain"
 
@@ -148,46 +140,39 @@ Partial Public Class FrmHokm
             TbpScoreKhadamat.TabVisible = False
 
             'Column Madrrak
-            Dim cls1 As New ClsDomain(ClsGlobal._Enum._Madrak_View, False)
-            CmbMadrakKh.DataSource = cls1
+            CmbMadrakKh.DataSource = New ClsDomain(ClsGlobal._Enum._Madrak_View, False)
             CmbMadrakKh.ValueMember = "Id_Domain"
             CmbMadrakKh.DisplayMember = "Name_Domain"
 
             'Column Maghta
-            Dim cls2 As New ClsDomain(ClsGlobal._Enum._Maghta, False)
-            CmbMaghtaKh.DataSource = cls2
+            CmbMaghtaKh.DataSource = New ClsDomain(ClsGlobal._Enum._Maghta, False)
             CmbMaghtaKh.ValueMember = "Id_Domain"
             CmbMaghtaKh.DisplayMember = "Name_Domain"
 
             'Column Rasteh
-            Dim cls3 As New ClsDomain(ClsGlobal._Enum._Rasteh, False)
-            CmbRastehKh.DataSource = cls3
+            CmbRastehKh.DataSource = New ClsDomain(ClsGlobal._Enum._Rasteh, False)
             CmbRastehKh.ValueMember = "Id_Domain"
             CmbRastehKh.DisplayMember = "Name_Domain"
 
             'Column Rotbe Kh New
-            Dim cls4 As New ClsDomain(ClsGlobal._Enum._Rotbe, False)
-            CmbRotbeKhNew.DataSource = cls4
+            CmbRotbeKhNew.DataSource = New ClsDomain(ClsGlobal._Enum._Rotbe, False)
             CmbRotbeKhNew.ValueMember = "Id_Domain"
             CmbRotbeKhNew.DisplayMember = "Name_Domain"
 
             'Column Rotbe Kh old
-            Dim cls41 As New ClsDomain(ClsGlobal._Enum._Rotbe, False)
             ' Each combo gets its own ClsDomain instance. If New and Old shared one source, they
             ' would share a binding position and selecting in one would move the other.
-            CmbRotbeKhOld.DataSource = cls41
+            CmbRotbeKhOld.DataSource = New ClsDomain(ClsGlobal._Enum._Rotbe, False)
             CmbRotbeKhOld.ValueMember = "Id_Domain"
             CmbRotbeKhOld.DisplayMember = "Name_Domain"
 
             'Column Rotbe Herfei
-            Dim cls411 As New ClsDomain(ClsGlobal._Enum._RotbeHerfei, False)
-            CmbRotbeHerfeiKhNew.DataSource = cls411
+            CmbRotbeHerfeiKhNew.DataSource = New ClsDomain(ClsGlobal._Enum._RotbeHerfei, False)
             CmbRotbeHerfeiKhNew.ValueMember = "Id_Domain"
             CmbRotbeHerfeiKhNew.DisplayMember = "Name_Domain"
 
             'Column Rotbe Herfei old
-            Dim cls412 As New ClsDomain(ClsGlobal._Enum._RotbeHerfei, False)
-            CmbRotbeHerfeiKhOld.DataSource = cls412
+            CmbRotbeHerfeiKhOld.DataSource = New ClsDomain(ClsGlobal._Enum._RotbeHerfei, False)
             CmbRotbeHerfeiKhOld.ValueMember = "Id_Domain"
             CmbRotbeHerfeiKhOld.DisplayMember = "Name_Domain"
 
@@ -197,8 +182,7 @@ Partial Public Class FrmHokm
             CmbPostKh.DisplayMember = "Name_TbPost"
 
             'Column Taahol
-            Dim cls6 As New ClsDomain(ClsGlobal._Enum._Taahol, False)
-            CmbTaaholKh.DataSource = cls6
+            CmbTaaholKh.DataSource = New ClsDomain(ClsGlobal._Enum._Taahol, False)
             CmbTaaholKh.ValueMember = "Id_Domain"
             CmbTaaholKh.DisplayMember = "Name_Domain"
 
