@@ -23,19 +23,17 @@ Partial Public Class FrmBedhiOKosorAll
                                 ' The parent row is deleted first. Only if that succeeds is every
                                 ' Type 19 row of this header looked up and deleted, so a failed
                                 ' parent delete leaves its linked rows in place.
-                                Dim NewCls As New ClsTbDBedehiKosorAccess
-                                If NewCls._Delete(GrdInfo_History.CurrentRow.Cells("ID_TbDBedehiKosor").Value) Then
+                                If New ClsTbDBedehiKosorAccess()._Delete(GrdInfo_History.CurrentRow.Cells("ID_TbDBedehiKosor").Value) Then
                                     Dim infoTable As New ClsTbDBedehiKosorData.infoTable
                                     infoTable._ID_TbHBedehiKosor = _Nserial_HBedehiKosor
                                     infoTable._Type = 19
-                                    Dim NewCls2 As New ClsTbDBedehiKosorAccess
-                                    Dim Info As ClsTbDBedehiKosorData = NewCls2._Search(infoTable, Nothing, ClsGlobal._TypeDataBase.None, "")
+                                    Dim Info As ClsTbDBedehiKosorData = New ClsTbDBedehiKosorAccess()._Search(infoTable, Nothing, ClsGlobal._TypeDataBase.None, "")
                                     Dim i As Integer
                                     For i = 0 To Info.Rows.Count - 1
-                                        Dim NewCls3 As New ClsTbDBedehiKosorAccess
+                                        Dim _Access_Linked As New ClsTbDBedehiKosorAccess
                                         ' Each linked delete's result is ignored, and a DBNull ID
                                         ' is passed as 0.
-                                        NewCls3._Delete(IIf(IsDBNull(Info.Rows(i).Item("ID_TbDBedehiKosor")) = True, 0, Info.Rows(i).Item("ID_TbDBedehiKosor")))
+                                        _Access_Linked._Delete(IIf(IsDBNull(Info.Rows(i).Item("ID_TbDBedehiKosor")) = True, 0, Info.Rows(i).Item("ID_TbDBedehiKosor")))
                                     Next
                                     ' Reload so the grid drops the parent and all of its linked
                                     ' rows together.
@@ -44,25 +42,22 @@ Partial Public Class FrmBedhiOKosorAll
                             ElseIf IIf(IsDBNull(GrdInfo_History.CurrentRow.Cells("Type").Value), 0, GrdInfo_History.CurrentRow.Cells("Type").Value) = ClsGlobal._TypeGovahiBedehiKosor._Esarat Then
                                 ' This mirrors the _Jebhe_27 branch, but removes the Type 21 rows
                                 ' linked to this _Esarat row after it is deleted.
-                                Dim NewCls As New ClsTbDBedehiKosorAccess
-                                If NewCls._Delete(GrdInfo_History.CurrentRow.Cells("ID_TbDBedehiKosor").Value) Then
+                                If New ClsTbDBedehiKosorAccess()._Delete(GrdInfo_History.CurrentRow.Cells("ID_TbDBedehiKosor").Value) Then
                                     Dim infoTable As New ClsTbDBedehiKosorData.infoTable
                                     infoTable._ID_TbHBedehiKosor = _Nserial_HBedehiKosor
                                     infoTable._Type = 21
-                                    Dim NewCls2 As New ClsTbDBedehiKosorAccess
-                                    Dim Info As ClsTbDBedehiKosorData = NewCls2._Search(infoTable, Nothing, ClsGlobal._TypeDataBase.None, "")
+                                    Dim Info As ClsTbDBedehiKosorData = New ClsTbDBedehiKosorAccess()._Search(infoTable, Nothing, ClsGlobal._TypeDataBase.None, "")
                                     Dim i As Integer
                                     For i = 0 To Info.Rows.Count - 1
-                                        Dim NewCls3 As New ClsTbDBedehiKosorAccess
-                                        NewCls3._Delete(IIf(IsDBNull(Info.Rows(i).Item("ID_TbDBedehiKosor")) = True, 0, Info.Rows(i).Item("ID_TbDBedehiKosor")))
+                                        Dim _Access_Linked As New ClsTbDBedehiKosorAccess
+                                        _Access_Linked._Delete(IIf(IsDBNull(Info.Rows(i).Item("ID_TbDBedehiKosor")) = True, 0, Info.Rows(i).Item("ID_TbDBedehiKosor")))
                                     Next
                                     _LoadData_Detail(_Nserial_HBedehiKosor)
                                 End If
                             Else
                                 ' Rows of any other type have no linked rows, so a single delete
                                 ' is enough. A failure is reported and the list is not reloaded.
-                                Dim NewCls2 As New ClsTbDBedehiKosorAccess
-                                If NewCls2._Delete(GrdInfo_History.CurrentRow.Cells("ID_TbDBedehiKosor").Value) = False Then
+                                If New ClsTbDBedehiKosorAccess()._Delete(GrdInfo_History.CurrentRow.Cells("ID_TbDBedehiKosor").Value) = False Then
                                     MsgBox("حذف اطلاعات با مشكل مواجه شد", MsgBoxStyle.Critical, "خطا در حذف")
                                 Else
                                     _LoadData_Detail(_Nserial_HBedehiKosor)
@@ -82,8 +77,7 @@ Partial Public Class FrmBedhiOKosorAll
             Case TbpHokm.Name
                 If Not IsDBNull(Grdinfo_Hokm.CurrentRow) And Not IsNothing(Grdinfo_Hokm.CurrentRow) Then
                     If Not IsDBNull(Grdinfo_Hokm.CurrentRow.Cells("Id_TbHokms").Value) And Not IsNothing(Grdinfo_Hokm.CurrentRow.Cells("Id_TbHokms").Value) Then
-                        Dim NewCls As New ClsTbHokmsAccess
-                        If NewCls._Delete(Grdinfo_Hokm.CurrentRow.Cells("Id_TbHokms").Value) = False Then
+                        If New ClsTbHokmsAccess()._Delete(Grdinfo_Hokm.CurrentRow.Cells("Id_TbHokms").Value) = False Then
                             MsgBox("حذف اطلاعات با مشكل مواجه شد", MsgBoxStyle.Critical, "خطا در حذف")
                         Else
                             ' Hokm rows are loaded by both the header serial and the person
@@ -98,8 +92,7 @@ Partial Public Class FrmBedhiOKosorAll
                         ' Rows belonging to another header are only removed from the grid, just as
                         ' on the history tab.
                         If _Nserial_HBedehiKosor = CLng(GrdInfo_Bedhi.CurrentRow.Cells("ID_TbHBedehiKosor").Value) Then
-                            Dim NewCls As New ClsTbFiBedehiKosorAccess
-                            If NewCls._Delete(GrdInfo_Bedhi.CurrentRow.Cells("ID_TbFiBedehiKosor").Value) = False Then
+                            If New ClsTbFiBedehiKosorAccess()._Delete(GrdInfo_Bedhi.CurrentRow.Cells("ID_TbFiBedehiKosor").Value) = False Then
                                 MsgBox("حذف اطلاعات با مشكل مواجه شد", MsgBoxStyle.Critical, "خطا در حذف")
                             Else
                                 ' The list is reloaded only after a successful delete, so a failed
@@ -120,8 +113,7 @@ Partial Public Class FrmBedhiOKosorAll
     Private Sub Grdinfo_Hokm_DeletingRecord(ByVal sender As System.Object, ByVal e As Janus.Windows.GridEX.RowActionCancelEventArgs)
         If Not IsDBNull(Grdinfo_Hokm.CurrentRow) And Not IsNothing(Grdinfo_Hokm.CurrentRow) Then
             If Not IsDBNull(Grdinfo_Hokm.CurrentRow.Cells("Id_TbHokms").Value) And Not IsNothing(Grdinfo_Hokm.CurrentRow.Cells("Id_TbHokms").Value) Then
-                Dim NewCls As New ClsTbHokmsAccess
-                If NewCls._Delete(Grdinfo_Hokm.CurrentRow.Cells("Id_TbHokms").Value) = False Then
+                If New ClsTbHokmsAccess()._Delete(Grdinfo_Hokm.CurrentRow.Cells("Id_TbHokms").Value) = False Then
                     MsgBox("حذف اطلاعات با مشكل مواجه شد", MsgBoxStyle.Critical, "خطا در حذف")
                     e.Cancel = True
                 End If
