@@ -68,50 +68,50 @@ Partial Public Class FrmBedhiOKosorAll
                             FrmInsertDaramd._Nserial_prs = _Nserial_Prs
                             '//////////////////////////////
                             If FrmInsertDaramd.ShowDialog() = Windows.Forms.DialogResult.OK Then
-                                Dim Vi As New ClsTbDBedehiKosorData.infoTable
-                                Vi._Type = FrmInsertDaramd.CmbTypeBedehi.SelectedValue
-                                Dim Vl_Result As Boolean = False
+                                Dim _Info As New ClsTbDBedehiKosorData.infoTable
+                                _Info._Type = FrmInsertDaramd.CmbTypeBedehi.SelectedValue
+                                Dim _Saved As Boolean = False
                                 ' For Harf_Yek, nothing is written and the detail list is only
-                                ' reloaded. Vl_Result stays False, so the derived-row blocks and
+                                ' reloaded. _Saved stays False, so the derived-row blocks and
                                 ' the final reload are skipped.
-                                If Vi._Type = ClsTbDBedehiKosorData._TypeBedehiKosor.Harf_Yek Then
+                                If _Info._Type = ClsTbDBedehiKosorData._TypeBedehiKosor.Harf_Yek Then
                                     _LoadData_Detail(_Nserial_HBedehiKosor)
                                 Else
-                                    ' Vi is rebuilt from the dialog. Every field that is set has
+                                    ' _Info is rebuilt from the dialog. Every field that is set has
                                     ' its _Update_ flag set to _Yes.
-                                    Vi = New ClsTbDBedehiKosorData.infoTable
-                                    Vi._Dt_Register = ClsGlobal._CurrentDate
-                                    Vi._Update_Dt_Register = ClsGlobal._Updated._Yes
-                                    Vi._Dt_Sodor_Govahi = FrmInsertDaramd.TxtDtGovahi.Text
-                                    Vi._Update_Dt_Sodor_Govahi = ClsGlobal._Updated._Yes
-                                    Vi._DtEnd = FrmInsertDaramd.TxtDtEnd.Text
-                                    Vi._Update_DtEnd = ClsGlobal._Updated._Yes
-                                    Vi._DtStart = FrmInsertDaramd.TxtDtStart.Text
-                                    Vi._Update_DtStart = ClsGlobal._Updated._Yes
-                                    Vi._mah_TbDBedehiKosor = FrmInsertDaramd.NumMah.Value
-                                    Vi._Update_mah_TbDBedehiKosor = ClsGlobal._Updated._Yes
-                                    Vi._roz_TbDBedehiKosor = FrmInsertDaramd.NumRoz.Value
-                                    Vi._Update_roz_TbDBedehiKosor = ClsGlobal._Updated._Yes
-                                    Vi._sal_TbDBedehiKosor = FrmInsertDaramd.numSal.Value
-                                    Vi._Update_sal_TbDBedehiKosor = ClsGlobal._Updated._Yes
-                                    Vi._Sn_Govahi = FrmInsertDaramd.TxtSnGovahi.Text
-                                    Vi._Update_Sn_Govahi = ClsGlobal._Updated._Yes
-                                    Vi._Type = FrmInsertDaramd.CmbTypeBedehi.SelectedValue
-                                    Vi._Update_Type = ClsGlobal._Updated._Yes
+                                    _Info = New ClsTbDBedehiKosorData.infoTable
+                                    _Info._Dt_Register = ClsGlobal._CurrentDate
+                                    _Info._Update_Dt_Register = ClsGlobal._Updated._Yes
+                                    _Info._Dt_Sodor_Govahi = FrmInsertDaramd.TxtDtGovahi.Text
+                                    _Info._Update_Dt_Sodor_Govahi = ClsGlobal._Updated._Yes
+                                    _Info._DtEnd = FrmInsertDaramd.TxtDtEnd.Text
+                                    _Info._Update_DtEnd = ClsGlobal._Updated._Yes
+                                    _Info._DtStart = FrmInsertDaramd.TxtDtStart.Text
+                                    _Info._Update_DtStart = ClsGlobal._Updated._Yes
+                                    _Info._mah_TbDBedehiKosor = FrmInsertDaramd.NumMah.Value
+                                    _Info._Update_mah_TbDBedehiKosor = ClsGlobal._Updated._Yes
+                                    _Info._roz_TbDBedehiKosor = FrmInsertDaramd.NumRoz.Value
+                                    _Info._Update_roz_TbDBedehiKosor = ClsGlobal._Updated._Yes
+                                    _Info._sal_TbDBedehiKosor = FrmInsertDaramd.numSal.Value
+                                    _Info._Update_sal_TbDBedehiKosor = ClsGlobal._Updated._Yes
+                                    _Info._Sn_Govahi = FrmInsertDaramd.TxtSnGovahi.Text
+                                    _Info._Update_Sn_Govahi = ClsGlobal._Updated._Yes
+                                    _Info._Type = FrmInsertDaramd.CmbTypeBedehi.SelectedValue
+                                    _Info._Update_Type = ClsGlobal._Updated._Yes
                                     ' Assarat and HozorJabhe periods always use _Last_Hokm,
                                     ' whatever the combo shows.
-                                    If Vi._Type = ClsTbDBedehiKosorData._TypeBedehiKosor.Assarat Or Vi._Type = ClsTbDBedehiKosorData._TypeBedehiKosor.HozorJabhe Then
-                                        Vi._For_TypeBedehi_TbDBedehiKosor = ClsGlobal._Selected_Hokm_For_Bedehi._Last_Hokm
+                                    If _Info._Type = ClsTbDBedehiKosorData._TypeBedehiKosor.Assarat Or _Info._Type = ClsTbDBedehiKosorData._TypeBedehiKosor.HozorJabhe Then
+                                        _Info._For_TypeBedehi_TbDBedehiKosor = ClsGlobal._Selected_Hokm_For_Bedehi._Last_Hokm
                                     Else
-                                        Vi._For_TypeBedehi_TbDBedehiKosor = FrmInsertDaramd.CmbFor_TypeBedehi.SelectedValue
+                                        _Info._For_TypeBedehi_TbDBedehiKosor = FrmInsertDaramd.CmbFor_TypeBedehi.SelectedValue
                                     End If
 
-                                    Vi._Update_For_TypeBedehi_TbDBedehiKosor = ClsGlobal._Updated._Yes
-                                    Vi._ID_TbHBedehiKosor = _Nserial_HBedehiKosor
+                                    _Info._Update_For_TypeBedehi_TbDBedehiKosor = ClsGlobal._Updated._Yes
+                                    _Info._ID_TbHBedehiKosor = _Nserial_HBedehiKosor
                                     ' This ID is read from the grid cell with no DBNull check.
-                                    Vi._ID_TbDBedehiKosor = GrdInfo_History.CurrentRow.Cells("ID_TbDBedehiKosor").Value
+                                    _Info._ID_TbDBedehiKosor = GrdInfo_History.CurrentRow.Cells("ID_TbDBedehiKosor").Value
                                     ' If validation fails, nothing is saved and no message is
-                                    ' shown here. Vl_Result stays False, so the derived rows and
+                                    ' shown here. _Saved stays False, so the derived rows and
                                     ' the reload below are skipped.
                                     If Validation_Date(FrmInsertDaramd.TxtDtStart.Text, FrmInsertDaramd.TxtDtEnd.Text, ClsGlobal._StateHokm._Edit, "") Then
                                         ' If the form's current header differs from the row's
@@ -119,18 +119,18 @@ Partial Public Class FrmBedhiOKosorAll
                                         ' current header. Otherwise the existing detail is updated
                                         ' in place.
                                         If _Nserial_HBedehiKosor <> GrdInfo_History.CurrentRow.Cells("ID_TbHBedehiKosor").Value Then
-                                            Dim Va_Result As Long = New ClsTbDBedehiKosorAccess()._Insert(Vi, ClsGlobal._TypeDataBase.None, "")
+                                            Dim _Result As Long = New ClsTbDBedehiKosorAccess()._Insert(_Info, ClsGlobal._TypeDataBase.None, "")
                                             ' _Insert returns -1 on failure.
-                                            If Va_Result <> -1 Then
-                                                Vl_Result = True
+                                            If _Result <> -1 Then
+                                                _Saved = True
                                             End If
                                         Else
-                                            Dim Va_Result As Boolean = New ClsTbDBedehiKosorAccess()._Update(Vi)
-                                            If Va_Result Then
-                                                Vl_Result = True
+                                            Dim _Result As Boolean = New ClsTbDBedehiKosorAccess()._Update(_Info)
+                                            If _Result Then
+                                                _Saved = True
                                             End If
                                         End If
-                                        If Not Vl_Result Then
+                                        If Not _Saved Then
                                             MsgBox("ثبت اطلاعات با مشكل مواجه شد", MsgBoxStyle.Critical, "خطا در ویرایش")
                                         End If
                                     End If
@@ -139,117 +139,117 @@ Partial Public Class FrmBedhiOKosorAll
                                 ' the header. The search matches by header and type. All but the
                                 ' first match are deleted, and the first gets half the saved
                                 ' period. If nothing matches, a new row is inserted.
-                                If Vi._Type = ClsTbDBedehiKosorData._TypeBedehiKosor.HozorJabhe And Vl_Result Then
-                                    Dim Vc As New ClsTbDBedehiKosorData.infoTable
-                                    Vc._ID_TbHBedehiKosor = _Nserial_HBedehiKosor
-                                    Vc._Type = ClsTbDBedehiKosorData._TypeBedehiKosor.HozorJabhe
-                                    Dim Vd As ClsTbDBedehiKosorData = New ClsTbDBedehiKosorAccess()._Search(Vc, Nothing, ClsGlobal._TypeDataBase.None, "")
+                                If _Info._Type = ClsTbDBedehiKosorData._TypeBedehiKosor.HozorJabhe And _Saved Then
+                                    Dim _Derived As New ClsTbDBedehiKosorData.infoTable
+                                    _Derived._ID_TbHBedehiKosor = _Nserial_HBedehiKosor
+                                    _Derived._Type = ClsTbDBedehiKosorData._TypeBedehiKosor.HozorJabhe
+                                    Dim _Found As ClsTbDBedehiKosorData = New ClsTbDBedehiKosorAccess()._Search(_Derived, Nothing, ClsGlobal._TypeDataBase.None, "")
                                     ' A nonzero count is True here. The ElseIf branch handles a
                                     ' header with no derived row yet.
-                                    If Vd.Rows.Count Then
+                                    If _Found.Rows.Count Then
                                         ' The loop starts at 1, so row 0 survives and is reused by
                                         ' the update below. An ID that is DBNull is passed to
                                         ' _Delete as 0.
-                                        For i As Integer = 1 To Vd.Rows.Count - 1
-                                            Call New ClsTbDBedehiKosorAccess()._Delete(IIf(IsDBNull(Vd.Rows(i)("ID_TbDBedehiKosor")), 0, Vd.Rows(i)("ID_TbDBedehiKosor")))
+                                        For i As Integer = 1 To _Found.Rows.Count - 1
+                                            Call New ClsTbDBedehiKosorAccess()._Delete(IIf(IsDBNull(_Found.Rows(i)("ID_TbDBedehiKosor")), 0, _Found.Rows(i)("ID_TbDBedehiKosor")))
                                         Next
                                         ' Front-service credit is half the saved period, counted
                                         ' in 360-day years and 30-day months. Example: 3 years 5
                                         ' months 10 days = 1080 + 150 + 10 = 1240 days; half is
                                         ' 620, which gives 1 year (360), leaving 260, which gives
                                         ' 8 months (240) and 20 days.
-                                        Vc._roz_TbDBedehiKosor = ((Vi._sal_TbDBedehiKosor * 360) + (Vi._mah_TbDBedehiKosor * 30) + (Vi._roz_TbDBedehiKosor))
+                                        _Derived._roz_TbDBedehiKosor = ((_Info._sal_TbDBedehiKosor * 360) + (_Info._mah_TbDBedehiKosor * 30) + (_Info._roz_TbDBedehiKosor))
                                         ' The / operator gives a fraction when the total is odd,
                                         ' such as 1241 / 2 = 620.5. What is kept then depends on
                                         ' the type of _roz_TbDBedehiKosor.
-                                        Vc._roz_TbDBedehiKosor = (Vc._roz_TbDBedehiKosor / 2)
-                                        Vc._sal_TbDBedehiKosor = (Vc._roz_TbDBedehiKosor \ 360)
-                                        Vc._roz_TbDBedehiKosor = Vc._roz_TbDBedehiKosor - (Vc._sal_TbDBedehiKosor * 360)
-                                        Vc._mah_TbDBedehiKosor = (Vc._roz_TbDBedehiKosor \ 30)
-                                        Vc._roz_TbDBedehiKosor = Vc._roz_TbDBedehiKosor - (Vc._mah_TbDBedehiKosor * 30)
-                                        Vc._Type = ClsTbDBedehiKosorData._TypeBedehiKosor.HozorJabhe
-                                        ' This comes from the combo, not from Vi. For HozorJabhe,
-                                        ' Vi was given _Last_Hokm instead.
-                                        Vc._For_TypeBedehi_TbDBedehiKosor = FrmInsertDaramd.CmbFor_TypeBedehi.SelectedValue
+                                        _Derived._roz_TbDBedehiKosor = (_Derived._roz_TbDBedehiKosor / 2)
+                                        _Derived._sal_TbDBedehiKosor = (_Derived._roz_TbDBedehiKosor \ 360)
+                                        _Derived._roz_TbDBedehiKosor = _Derived._roz_TbDBedehiKosor - (_Derived._sal_TbDBedehiKosor * 360)
+                                        _Derived._mah_TbDBedehiKosor = (_Derived._roz_TbDBedehiKosor \ 30)
+                                        _Derived._roz_TbDBedehiKosor = _Derived._roz_TbDBedehiKosor - (_Derived._mah_TbDBedehiKosor * 30)
+                                        _Derived._Type = ClsTbDBedehiKosorData._TypeBedehiKosor.HozorJabhe
+                                        ' This comes from the combo, not from _Info. For HozorJabhe,
+                                        ' _Info was given _Last_Hokm instead.
+                                        _Derived._For_TypeBedehi_TbDBedehiKosor = FrmInsertDaramd.CmbFor_TypeBedehi.SelectedValue
                                         ' Row 0 is the row kept by the loop above. A DBNull ID
                                         ' becomes 0.
-                                        Vc._ID_TbDBedehiKosor = IIf(IsDBNull(Vd.Rows(0)("ID_TbDBedehiKosor")), 0, Vd.Rows(0)("ID_TbDBedehiKosor"))
-                                        Vc._Update_For_TypeBedehi_TbDBedehiKosor = ClsGlobal._Updated._Yes
-                                        Vc._Update_sal_TbDBedehiKosor = ClsGlobal._Updated._Yes
-                                        Vc._Update_mah_TbDBedehiKosor = ClsGlobal._Updated._Yes
-                                        Vc._Update_roz_TbDBedehiKosor = ClsGlobal._Updated._Yes
-                                        If Not New ClsTbDBedehiKosorAccess()._Update(Vc) Then
+                                        _Derived._ID_TbDBedehiKosor = IIf(IsDBNull(_Found.Rows(0)("ID_TbDBedehiKosor")), 0, _Found.Rows(0)("ID_TbDBedehiKosor"))
+                                        _Derived._Update_For_TypeBedehi_TbDBedehiKosor = ClsGlobal._Updated._Yes
+                                        _Derived._Update_sal_TbDBedehiKosor = ClsGlobal._Updated._Yes
+                                        _Derived._Update_mah_TbDBedehiKosor = ClsGlobal._Updated._Yes
+                                        _Derived._Update_roz_TbDBedehiKosor = ClsGlobal._Updated._Yes
+                                        If Not New ClsTbDBedehiKosorAccess()._Update(_Derived) Then
                                             MsgBox("خطا در بروزرسانی اطلاعات سنوات ارفاقی حضور در جبهه", MsgBoxStyle.Critical, "خطا در درج")
                                         End If
-                                    ElseIf Vd.Rows.Count = 0 Then
-                                        ' Vi._ID_TbHBedehiKosor was set from
+                                    ElseIf _Found.Rows.Count = 0 Then
+                                        ' _Info._ID_TbHBedehiKosor was set from
                                         ' _Nserial_HBedehiKosor, so the new derived row belongs to
                                         ' the current header.
-                                        Vc._ID_TbHBedehiKosor = Vi._ID_TbHBedehiKosor
-                                        Vc._roz_TbDBedehiKosor = ((Vi._sal_TbDBedehiKosor * 360) + (Vi._mah_TbDBedehiKosor * 30) + (Vi._roz_TbDBedehiKosor))
-                                        Vc._roz_TbDBedehiKosor = (Vc._roz_TbDBedehiKosor / 2)
-                                        Vc._sal_TbDBedehiKosor = (Vc._roz_TbDBedehiKosor \ 360)
-                                        Vc._roz_TbDBedehiKosor = Vc._roz_TbDBedehiKosor - (Vc._sal_TbDBedehiKosor * 360)
-                                        Vc._mah_TbDBedehiKosor = (Vc._roz_TbDBedehiKosor \ 30)
-                                        Vc._roz_TbDBedehiKosor = Vc._roz_TbDBedehiKosor - (Vc._mah_TbDBedehiKosor * 30)
-                                        Vc._Type = ClsTbDBedehiKosorData._TypeBedehiKosor.HozorJabhe
-                                        Vc._For_TypeBedehi_TbDBedehiKosor = FrmInsertDaramd.CmbFor_TypeBedehi.SelectedValue
-                                        Vc._Update_For_TypeBedehi_TbDBedehiKosor = ClsGlobal._Updated._Yes
-                                        Vc._Update_sal_TbDBedehiKosor = ClsGlobal._Updated._Yes
-                                        Vc._Update_mah_TbDBedehiKosor = ClsGlobal._Updated._Yes
-                                        Vc._Update_roz_TbDBedehiKosor = ClsGlobal._Updated._Yes
+                                        _Derived._ID_TbHBedehiKosor = _Info._ID_TbHBedehiKosor
+                                        _Derived._roz_TbDBedehiKosor = ((_Info._sal_TbDBedehiKosor * 360) + (_Info._mah_TbDBedehiKosor * 30) + (_Info._roz_TbDBedehiKosor))
+                                        _Derived._roz_TbDBedehiKosor = (_Derived._roz_TbDBedehiKosor / 2)
+                                        _Derived._sal_TbDBedehiKosor = (_Derived._roz_TbDBedehiKosor \ 360)
+                                        _Derived._roz_TbDBedehiKosor = _Derived._roz_TbDBedehiKosor - (_Derived._sal_TbDBedehiKosor * 360)
+                                        _Derived._mah_TbDBedehiKosor = (_Derived._roz_TbDBedehiKosor \ 30)
+                                        _Derived._roz_TbDBedehiKosor = _Derived._roz_TbDBedehiKosor - (_Derived._mah_TbDBedehiKosor * 30)
+                                        _Derived._Type = ClsTbDBedehiKosorData._TypeBedehiKosor.HozorJabhe
+                                        _Derived._For_TypeBedehi_TbDBedehiKosor = FrmInsertDaramd.CmbFor_TypeBedehi.SelectedValue
+                                        _Derived._Update_For_TypeBedehi_TbDBedehiKosor = ClsGlobal._Updated._Yes
+                                        _Derived._Update_sal_TbDBedehiKosor = ClsGlobal._Updated._Yes
+                                        _Derived._Update_mah_TbDBedehiKosor = ClsGlobal._Updated._Yes
+                                        _Derived._Update_roz_TbDBedehiKosor = ClsGlobal._Updated._Yes
                                         ' _Insert returns -1 on failure. On success there is
                                         ' nothing more to do, so the Then branch is empty.
-                                        If Not New ClsTbDBedehiKosorAccess()._Insert(Vc, ClsGlobal._TypeDataBase.None, "") = -1 Then
+                                        If Not New ClsTbDBedehiKosorAccess()._Insert(_Derived, ClsGlobal._TypeDataBase.None, "") = -1 Then
 
                                         Else
                                             MsgBox("خطا در درج اطلاعات سنوات ارفاقی حضور در جبهه", MsgBoxStyle.Critical, "خطا در درج")
                                         End If
                                     End If
-                                ElseIf Vi._Type = ClsTbDBedehiKosorData._TypeBedehiKosor.Assarat And Vl_Result Then
-                                    Dim Vc As New ClsTbDBedehiKosorData.infoTable
-                                    Vc._ID_TbHBedehiKosor = _Nserial_HBedehiKosor
-                                    Vc._Type = ClsTbDBedehiKosorData._TypeBedehiKosor.Asareti
-                                    Dim Vd As ClsTbDBedehiKosorData = New ClsTbDBedehiKosorAccess()._Search(Vc, Nothing, ClsGlobal._TypeDataBase.None, "")
-                                    If Vd.Rows.Count Then
-                                        For i As Integer = 1 To Vd.Rows.Count - 1
-                                            Call New ClsTbDBedehiKosorAccess()._Delete(IIf(IsDBNull(Vd.Rows(i)("ID_TbDBedehiKosor")), 0, Vd.Rows(i)("ID_TbDBedehiKosor")))
+                                ElseIf _Info._Type = ClsTbDBedehiKosorData._TypeBedehiKosor.Assarat And _Saved Then
+                                    Dim _Derived As New ClsTbDBedehiKosorData.infoTable
+                                    _Derived._ID_TbHBedehiKosor = _Nserial_HBedehiKosor
+                                    _Derived._Type = ClsTbDBedehiKosorData._TypeBedehiKosor.Asareti
+                                    Dim _Found As ClsTbDBedehiKosorData = New ClsTbDBedehiKosorAccess()._Search(_Derived, Nothing, ClsGlobal._TypeDataBase.None, "")
+                                    If _Found.Rows.Count Then
+                                        For i As Integer = 1 To _Found.Rows.Count - 1
+                                            Call New ClsTbDBedehiKosorAccess()._Delete(IIf(IsDBNull(_Found.Rows(i)("ID_TbDBedehiKosor")), 0, _Found.Rows(i)("ID_TbDBedehiKosor")))
                                         Next
 
-                                        Vc._DtStart = Vi._DtStart
-                                        Vc._DtEnd = Vi._DtEnd
-                                        Vc._For_TypeBedehi_TbDBedehiKosor = Vi._For_TypeBedehi_TbDBedehiKosor
-                                        Vc._sal_TbDBedehiKosor = Vi._sal_TbDBedehiKosor
-                                        Vc._mah_TbDBedehiKosor = Vi._mah_TbDBedehiKosor
-                                        Vc._roz_TbDBedehiKosor = Vi._roz_TbDBedehiKosor
-                                        Vc._Type = ClsTbDBedehiKosorData._TypeBedehiKosor.Asareti
-                                        Vc._ID_TbDBedehiKosor = IIf(IsDBNull(Vd.Rows(0)("ID_TbDBedehiKosor")), 0, Vd.Rows(0)("ID_TbDBedehiKosor"))
-                                        ' This replaces the value copied from Vi above. The
+                                        _Derived._DtStart = _Info._DtStart
+                                        _Derived._DtEnd = _Info._DtEnd
+                                        _Derived._For_TypeBedehi_TbDBedehiKosor = _Info._For_TypeBedehi_TbDBedehiKosor
+                                        _Derived._sal_TbDBedehiKosor = _Info._sal_TbDBedehiKosor
+                                        _Derived._mah_TbDBedehiKosor = _Info._mah_TbDBedehiKosor
+                                        _Derived._roz_TbDBedehiKosor = _Info._roz_TbDBedehiKosor
+                                        _Derived._Type = ClsTbDBedehiKosorData._TypeBedehiKosor.Asareti
+                                        _Derived._ID_TbDBedehiKosor = IIf(IsDBNull(_Found.Rows(0)("ID_TbDBedehiKosor")), 0, _Found.Rows(0)("ID_TbDBedehiKosor"))
+                                        ' This replaces the value copied from _Info above. The
                                         ' derived Asareti row gets the combo's value, even though
-                                        ' Vi itself was given _Last_Hokm.
-                                        Vc._For_TypeBedehi_TbDBedehiKosor = FrmInsertDaramd.CmbFor_TypeBedehi.SelectedValue
-                                        Vc._Update_For_TypeBedehi_TbDBedehiKosor = ClsGlobal._Updated._Yes
-                                        Vc._Update_sal_TbDBedehiKosor = ClsGlobal._Updated._Yes
-                                        Vc._Update_mah_TbDBedehiKosor = ClsGlobal._Updated._Yes
-                                        Vc._Update_roz_TbDBedehiKosor = ClsGlobal._Updated._Yes
-                                        If Not New ClsTbDBedehiKosorAccess()._Update(Vc) Then
+                                        ' _Info itself was given _Last_Hokm.
+                                        _Derived._For_TypeBedehi_TbDBedehiKosor = FrmInsertDaramd.CmbFor_TypeBedehi.SelectedValue
+                                        _Derived._Update_For_TypeBedehi_TbDBedehiKosor = ClsGlobal._Updated._Yes
+                                        _Derived._Update_sal_TbDBedehiKosor = ClsGlobal._Updated._Yes
+                                        _Derived._Update_mah_TbDBedehiKosor = ClsGlobal._Updated._Yes
+                                        _Derived._Update_roz_TbDBedehiKosor = ClsGlobal._Updated._Yes
+                                        If Not New ClsTbDBedehiKosorAccess()._Update(_Derived) Then
                                             MsgBox("خطا در بروزرسانی اطلاعات سنوات ارفاقی اسارت", MsgBoxStyle.Critical, "خطا در درج")
                                         End If
-                                    ElseIf Vd.Rows.Count = 0 Then
-                                        Vc._ID_TbHBedehiKosor = Vi._ID_TbHBedehiKosor
-                                        Vc._DtStart = Vi._DtStart
-                                        Vc._DtEnd = Vi._DtEnd
-                                        Vc._For_TypeBedehi_TbDBedehiKosor = Vi._For_TypeBedehi_TbDBedehiKosor
-                                        Vc._sal_TbDBedehiKosor = Vi._sal_TbDBedehiKosor
-                                        Vc._mah_TbDBedehiKosor = Vi._mah_TbDBedehiKosor
-                                        Vc._roz_TbDBedehiKosor = Vi._roz_TbDBedehiKosor
-                                        Vc._Type = ClsTbDBedehiKosorData._TypeBedehiKosor.Asareti
-                                        Vc._For_TypeBedehi_TbDBedehiKosor = FrmInsertDaramd.CmbFor_TypeBedehi.SelectedValue
-                                        Vc._Update_For_TypeBedehi_TbDBedehiKosor = ClsGlobal._Updated._Yes
-                                        Vc._Update_sal_TbDBedehiKosor = ClsGlobal._Updated._Yes
-                                        Vc._Update_mah_TbDBedehiKosor = ClsGlobal._Updated._Yes
-                                        Vc._Update_roz_TbDBedehiKosor = ClsGlobal._Updated._Yes
-                                        If Not New ClsTbDBedehiKosorAccess()._Insert(Vc, ClsGlobal._TypeDataBase.None, "") = -1 Then
+                                    ElseIf _Found.Rows.Count = 0 Then
+                                        _Derived._ID_TbHBedehiKosor = _Info._ID_TbHBedehiKosor
+                                        _Derived._DtStart = _Info._DtStart
+                                        _Derived._DtEnd = _Info._DtEnd
+                                        _Derived._For_TypeBedehi_TbDBedehiKosor = _Info._For_TypeBedehi_TbDBedehiKosor
+                                        _Derived._sal_TbDBedehiKosor = _Info._sal_TbDBedehiKosor
+                                        _Derived._mah_TbDBedehiKosor = _Info._mah_TbDBedehiKosor
+                                        _Derived._roz_TbDBedehiKosor = _Info._roz_TbDBedehiKosor
+                                        _Derived._Type = ClsTbDBedehiKosorData._TypeBedehiKosor.Asareti
+                                        _Derived._For_TypeBedehi_TbDBedehiKosor = FrmInsertDaramd.CmbFor_TypeBedehi.SelectedValue
+                                        _Derived._Update_For_TypeBedehi_TbDBedehiKosor = ClsGlobal._Updated._Yes
+                                        _Derived._Update_sal_TbDBedehiKosor = ClsGlobal._Updated._Yes
+                                        _Derived._Update_mah_TbDBedehiKosor = ClsGlobal._Updated._Yes
+                                        _Derived._Update_roz_TbDBedehiKosor = ClsGlobal._Updated._Yes
+                                        If Not New ClsTbDBedehiKosorAccess()._Insert(_Derived, ClsGlobal._TypeDataBase.None, "") = -1 Then
                                         Else
                                             MsgBox("خطا در درج اطلاعات سنوات ارفاقی اسارت", MsgBoxStyle.Critical, "خطا در درج")
                                         End If
@@ -259,7 +259,7 @@ Partial Public Class FrmBedhiOKosorAll
 
                                 ' Only the main save decides the reload. A failure while saving a
                                 ' derived row shows its own message but still reaches this reload.
-                                If Vl_Result Then
+                                If _Saved Then
                                     _LoadData_Detail(_Nserial_HBedehiKosor)
                                 End If
                             End If
@@ -285,21 +285,21 @@ Partial Public Class FrmBedhiOKosorAll
                                     ' delete fails, nothing is inserted and the old items stay. If
                                     ' an insert fails, the deleted items are not restored.
                                     If New ClsTbItemHokmAccess()._Delete_All(Grdinfo_Hokm.CurrentRow.Cells("Id_TbHokms").Value) = True Then
-                                        Dim Vl_Result As Boolean = True
-                                        For Each Vg_ItmRow As GridEXRow In _FrmInsert.Grdinfo_ItemHokm.GetRows
-                                            Dim Vm_Info As New ClsTbItemHokm.InfoTable
+                                        Dim _Saved As Boolean = True
+                                        For Each _ItemRow As GridEXRow In _FrmInsert.Grdinfo_ItemHokm.GetRows
+                                            Dim _ItemInfo As New ClsTbItemHokm.InfoTable
                                             ' DBNull cells in the item grid are saved as 0.
-                                            Vm_Info._CodePardakht = IIf(IsDBNull(Vg_ItmRow.Cells("CodePardakht").Value), 0, Vg_ItmRow.Cells("CodePardakht").Value)
-                                            Vm_Info._FiNew = IIf(IsDBNull(Vg_ItmRow.Cells("FiNew").Value), 0, Vg_ItmRow.Cells("FiNew").Value)
-                                            Vm_Info._FiOld = IIf(IsDBNull(Vg_ItmRow.Cells("FiOld").Value), 0, Vg_ItmRow.Cells("FiOld").Value)
-                                            Vm_Info._ID_TbHokm = Grdinfo_Hokm.CurrentRow.Cells("Id_TbHokms").Value
-                                            Vm_Info._ScoreNew = IIf(IsDBNull(Vg_ItmRow.Cells("ScoreNew").Value), 0, Vg_ItmRow.Cells("ScoreNew").Value)
-                                            Vm_Info._ScoreOld = IIf(IsDBNull(Vg_ItmRow.Cells("ScoreOld").Value), 0, Vg_ItmRow.Cells("ScoreOld").Value)
-                                            If New ClsTbItemHokmAccess()._Insert(Vm_Info, ClsGlobal._TypeDataBase.None, "") = -1 Then
-                                                Vl_Result = False
+                                            _ItemInfo._CodePardakht = IIf(IsDBNull(_ItemRow.Cells("CodePardakht").Value), 0, _ItemRow.Cells("CodePardakht").Value)
+                                            _ItemInfo._FiNew = IIf(IsDBNull(_ItemRow.Cells("FiNew").Value), 0, _ItemRow.Cells("FiNew").Value)
+                                            _ItemInfo._FiOld = IIf(IsDBNull(_ItemRow.Cells("FiOld").Value), 0, _ItemRow.Cells("FiOld").Value)
+                                            _ItemInfo._ID_TbHokm = Grdinfo_Hokm.CurrentRow.Cells("Id_TbHokms").Value
+                                            _ItemInfo._ScoreNew = IIf(IsDBNull(_ItemRow.Cells("ScoreNew").Value), 0, _ItemRow.Cells("ScoreNew").Value)
+                                            _ItemInfo._ScoreOld = IIf(IsDBNull(_ItemRow.Cells("ScoreOld").Value), 0, _ItemRow.Cells("ScoreOld").Value)
+                                            If New ClsTbItemHokmAccess()._Insert(_ItemInfo, ClsGlobal._TypeDataBase.None, "") = -1 Then
+                                                _Saved = False
                                             End If
                                         Next
-                                        If Not Vl_Result Then
+                                        If Not _Saved Then
                                             MsgBox("ثبت اطلاعات با مشكل مواجه شد", MsgBoxStyle.Critical, "خطا در ویرایش")
                                         End If
                                     End If
@@ -388,43 +388,43 @@ Partial Public Class FrmBedhiOKosorAll
                         If FrmInsertBedehi.ShowDialog() = Windows.Forms.DialogResult.OK Then
                             ' Only the figures from the debt dialog are written here. Its dates
                             ' are used only for validation below.
-                            Dim Vg_FiInfo As New ClsTbFiBedehiKosorData.infoTable
-                            Vg_FiInfo._FiGhest = FrmInsertBedehi.NumFiGhest.Text
-                            Vg_FiInfo._Update_FiGhest = ClsGlobal._Updated._Yes
-                            Vg_FiInfo._ID_TbDBedehiKosor = FrmInsertBedehi._Nserial_DBedehiKosor
+                            Dim _FiInfo As New ClsTbFiBedehiKosorData.infoTable
+                            _FiInfo._FiGhest = FrmInsertBedehi.NumFiGhest.Text
+                            _FiInfo._Update_FiGhest = ClsGlobal._Updated._Yes
+                            _FiInfo._ID_TbDBedehiKosor = FrmInsertBedehi._Nserial_DBedehiKosor
                             ' The IDs are read from the dialog after it closes, not from the grid
                             ' row.
-                            Vg_FiInfo._ID_TbFiBedehiKosor = FrmInsertBedehi._Nserial_FiBedehiKosor
-                            Vg_FiInfo._ID_TbHBedehiKosor = FrmInsertBedehi._Nserial_HBedehiKosor
-                            Vg_FiInfo._ID_TbUser = ClsGlobal._CurrentUser
+                            _FiInfo._ID_TbFiBedehiKosor = FrmInsertBedehi._Nserial_FiBedehiKosor
+                            _FiInfo._ID_TbHBedehiKosor = FrmInsertBedehi._Nserial_HBedehiKosor
+                            _FiInfo._ID_TbUser = ClsGlobal._CurrentUser
                             ' Mabna, Nerkh and TedadGhest are set without an _Update_ flag, unlike
                             ' FiGhest and the two shares.
-                            Vg_FiInfo._Mabna = FrmInsertBedehi.NumMabna.Text
-                            Vg_FiInfo._Nerkh = FrmInsertBedehi.NumNerkh.Value
-                            Vg_FiInfo._Sahm_Karfarma = FrmInsertBedehi.NumSahmKarfarma.Text
-                            Vg_FiInfo._Update_Sahm_Karfarma = ClsGlobal._Updated._Yes
-                            Vg_FiInfo._Sahm_Mostakhdem = FrmInsertBedehi.NumSahmMostakhdem.Text
-                            Vg_FiInfo._Update_Sahm_Mostakhdem = ClsGlobal._Updated._Yes
-                            Vg_FiInfo._TedadGhest = FrmInsertBedehi.NumTedadGhest.Text
+                            _FiInfo._Mabna = FrmInsertBedehi.NumMabna.Text
+                            _FiInfo._Nerkh = FrmInsertBedehi.NumNerkh.Value
+                            _FiInfo._Sahm_Karfarma = FrmInsertBedehi.NumSahmKarfarma.Text
+                            _FiInfo._Update_Sahm_Karfarma = ClsGlobal._Updated._Yes
+                            _FiInfo._Sahm_Mostakhdem = FrmInsertBedehi.NumSahmMostakhdem.Text
+                            _FiInfo._Update_Sahm_Mostakhdem = ClsGlobal._Updated._Yes
+                            _FiInfo._TedadGhest = FrmInsertBedehi.NumTedadGhest.Text
                             ' If validation fails, nothing is saved and the list is not reloaded.
                             If Validation_Date(FrmInsertBedehi.TxtDtStart.Text, FrmInsertBedehi.TxtDtEnd.Text, ClsGlobal._StateHokm._Edit, "") Then
 
-                                Dim Vg_Result As Boolean = False
+                                Dim _Saved As Boolean = False
                                 ' The same rule applies as for shortfall periods: a row from
                                 ' another header is inserted under the current one, and a row from
                                 ' the current header is updated.
                                 If _Nserial_HBedehiKosor <> GrdInfo_Bedhi.CurrentRow.Cells("ID_TbHBedehiKosor").Value Then
-                                    Dim Va_Result As Long = New ClsTbFiBedehiKosorAccess()._Insert(Vg_FiInfo, ClsGlobal._TypeDataBase.None, "")
-                                    If Va_Result <> -1 Then
-                                        Vg_Result = True
+                                    Dim _Result As Long = New ClsTbFiBedehiKosorAccess()._Insert(_FiInfo, ClsGlobal._TypeDataBase.None, "")
+                                    If _Result <> -1 Then
+                                        _Saved = True
                                     End If
                                 Else
-                                    Dim Va_Result As Boolean = New ClsTbFiBedehiKosorAccess()._Update(Vg_FiInfo)
-                                    If Va_Result Then
-                                        Vg_Result = True
+                                    Dim _Result As Boolean = New ClsTbFiBedehiKosorAccess()._Update(_FiInfo)
+                                    If _Result Then
+                                        _Saved = True
                                     End If
                                 End If
-                                If Not Vg_Result Then
+                                If Not _Saved Then
                                     MsgBox("ثبت اطلاعات با مشكل مواجه شد", MsgBoxStyle.Critical, "خطا در ویرایش")
                                 Else
                                     _LoadData_FiBedehiKosor(_Nserial_HBedehiKosor, False)

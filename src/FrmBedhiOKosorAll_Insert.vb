@@ -175,7 +175,7 @@ Partial Public Class FrmBedhiOKosorAll
                             ' are written again, so repeated saves do not duplicate them. If the
                             ' clear fails, the grid rows are not written.
                             If New ClsTbItemHokmAccess()._Delete_All(New_Id_HHokm) Then
-                                Dim Vl_Result As Boolean = True
+                                Dim _Saved As Boolean = True
                                 For Each Row As Janus.Windows.GridEX.GridEXRow In Frm.Grdinfo_ItemHokm.GetRows
                                     Dim Info As New ClsTbItemHokm.InfoTable
                                     ' Empty grid cells are stored as 0.
@@ -186,10 +186,10 @@ Partial Public Class FrmBedhiOKosorAll
                                     Info._ScoreNew = IIf(IsDBNull(Row.Cells("ScoreNew").Value) = True, 0, Row.Cells("ScoreNew").Value)
                                     Info._ScoreOld = IIf(IsDBNull(Row.Cells("ScoreOld").Value) = True, 0, Row.Cells("ScoreOld").Value)
                                     If New ClsTbItemHokmAccess()._Insert(Info, ClsGlobal._TypeDataBase.None, "") = -1 Then
-                                        Vl_Result = False
+                                        _Saved = False
                                     End If
                                 Next
-                                If Not Vl_Result Then MsgBox("ثبت اطلاعات با مشكل مواجه شد", MsgBoxStyle.Critical, "خطا در درج")
+                                If Not _Saved Then MsgBox("ثبت اطلاعات با مشكل مواجه شد", MsgBoxStyle.Critical, "خطا در درج")
                             End If
                         End If
                         ' The ruling list is refreshed whenever the ruling itself was saved,
