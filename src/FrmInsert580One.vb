@@ -23,10 +23,10 @@ Public Class FrmInsert580One
     ''' allows only listed types, which CmbSharhe_TextChanged depends on.
     ''' </summary>
     Public Sub _Initializ()
-        Dim VIw As New DataView
-        VIw.Table = New ClsDomain(_Enum._Type_Savabegh_One, False)
-        VIw.Sort = "Name_Domain"
-        CmbSharhe.DataSource = VIw
+        Dim _View As New DataView
+        _View.Table = New ClsDomain(_Enum._Type_Savabegh_One, False)
+        _View.Sort = "Name_Domain"
+        CmbSharhe.DataSource = _View
         CmbSharhe.ValueMember = "Id_Domain"
         CmbSharhe.DisplayMember = "Name_Domain"
         If _Var_Type_For_Form = _Type_For_Form._BedehiKosor Then
@@ -288,11 +288,11 @@ Public Class FrmInsert580One
         End If
         If success = 1 And Not _FixFarsi_Hokm(CmbSharhe.Text).Contains(_FixFarsi_Hokm("پرچم")) And Not _FixFarsi_Hokm(CmbSharhe.Text).Contains(_FixFarsi_Hokm("نظام")) And Not _FixFarsi_Hokm(CmbSharhe.Text).Contains(_FixFarsi_Hokm("وظیفه")) Then
             Dim yearsum As Long
-            Dim hafhsum As Long
+            Dim monthsum As Long
             Dim daysum As Long
 
             yearsum = NumYear.Value
-            hafhsum = NumMonth.Value
+            monthsum = NumMonth.Value
             daysum = NumDay.Value
             ' For غیررسمی and غیردولتی types, the start is subtracted from the end field by field
             ' instead of going through Calc_Per_Bazneshastegi.
@@ -302,17 +302,17 @@ Public Class FrmInsert580One
                 Dim d_start As Integer = CInt(TxtStartDate.Text.Substring(8, 2))
 
                 yearsum = CLng(TxtEndDate.Text.Substring(0, 4))
-                hafhsum = CLng(TxtEndDate.Text.Substring(5, 2))
+                monthsum = CLng(TxtEndDate.Text.Substring(5, 2))
                 daysum = CLng(TxtEndDate.Text.Substring(8, 2))
-                _Subract_Sabeghe_Bazneshastegi(yearsum, hafhsum, daysum, y_start, m_start, d_start, False)
+                _Subract_Sabeghe_Bazneshastegi(yearsum, monthsum, daysum, y_start, m_start, d_start, False)
             Else
-                Calc_Per_Bazneshastegi(TxtStartDate.Text, TxtEndDate.Text, yearsum, hafhsum, daysum, False)
+                Calc_Per_Bazneshastegi(TxtStartDate.Text, TxtEndDate.Text, yearsum, monthsum, daysum, False)
 
             End If
 
 
             If _FixFarsi_Hokm(CmbSharhe.Text).Contains(_FixFarsi_Hokm("اسارت")) Then
-                Sum_Sanavat(yearsum * 2, hafhsum * 2, daysum * 2, 1)
+                Sum_Sanavat(yearsum * 2, monthsum * 2, daysum * 2, 1)
             End If
 
             If yearsum > NumYear.Maximum Then
@@ -331,11 +331,11 @@ Public Class FrmInsert580One
 
             End If
 
-            If hafhsum > NumMonth.Maximum Then
+            If monthsum > NumMonth.Maximum Then
                 MsgBox("سقف ماه 12  می باشد", MsgBoxStyle.Critical, "")
                 NumMonth.Value = 12
-            ElseIf hafhsum >= 0 Then
-                NumMonth.Value = CInt(hafhsum)
+            ElseIf monthsum >= 0 Then
+                NumMonth.Value = CInt(monthsum)
 
             End If
             If daysum > NumDay.Maximum Then
