@@ -1847,21 +1847,21 @@ Partial Public Class FrmInsertBazneshastegi
                                 ' row, and null cells are skipped. Rows of 0-8-20 and 1-7-15
                                 ' give 1 year, 15 months and 35 days; these raw totals are
                                 ' what Sum_Sanavat receives.
-                                Dim For_ As Integer = 0
-                                While For_ < NewFerest.GrdInfo.RecordCount And Action_Add_BedehiKosor
-                                    If Not IsDBNull(NewFerest.GrdInfo.GetRow(For_).Cells("sal_TbDBedehiKosor").Value) Then
-                                        Calc_Bardasht_Year_i += NewFerest.GrdInfo.GetRow(For_).Cells("sal_TbDBedehiKosor").Value
+                                Dim _Row_Index As Integer = 0
+                                While _Row_Index < NewFerest.GrdInfo.RecordCount And Action_Add_BedehiKosor
+                                    If Not IsDBNull(NewFerest.GrdInfo.GetRow(_Row_Index).Cells("sal_TbDBedehiKosor").Value) Then
+                                        Calc_Bardasht_Year_i += NewFerest.GrdInfo.GetRow(_Row_Index).Cells("sal_TbDBedehiKosor").Value
                                     End If
-                                    If Not IsDBNull(NewFerest.GrdInfo.GetRow(For_).Cells("mah_TbDBedehiKosor").Value) Then
-                                        Calc_Bardasht_Month_i += NewFerest.GrdInfo.GetRow(For_).Cells("mah_TbDBedehiKosor").Value
-                                    End If
-
-                                    If Not IsDBNull(NewFerest.GrdInfo.GetRow(For_).Cells("roz_TbDBedehiKosor").Value) Then
-                                        Calc_Bardasht_Day_i += NewFerest.GrdInfo.GetRow(For_).Cells("roz_TbDBedehiKosor").Value
+                                    If Not IsDBNull(NewFerest.GrdInfo.GetRow(_Row_Index).Cells("mah_TbDBedehiKosor").Value) Then
+                                        Calc_Bardasht_Month_i += NewFerest.GrdInfo.GetRow(_Row_Index).Cells("mah_TbDBedehiKosor").Value
                                     End If
 
+                                    If Not IsDBNull(NewFerest.GrdInfo.GetRow(_Row_Index).Cells("roz_TbDBedehiKosor").Value) Then
+                                        Calc_Bardasht_Day_i += NewFerest.GrdInfo.GetRow(_Row_Index).Cells("roz_TbDBedehiKosor").Value
+                                    End If
 
-                                    For_ += 1
+
+                                    _Row_Index += 1
                                 End While
                                 ' The totals are passed to Sum_Sanavat before being stored on
                                 ' the header.
@@ -1908,44 +1908,44 @@ Partial Public Class FrmInsertBazneshastegi
                                 End If
 
 
-                                For_ = 0
+                                _Row_Index = 0
                                 ' One detail row is written per grid row, against the header
                                 ' id. A search by header and detail id decides between insert
                                 ' and update. The loop stops at the first failed insert
                                 ' (result -1) or failed update, so rows after it stay unsaved.
-                                While For_ < NewFerest.GrdInfo.RecordCount And Action_Add_BedehiKosor
+                                While _Row_Index < NewFerest.GrdInfo.RecordCount And Action_Add_BedehiKosor
                                     Dim In_DBedehiKosor As New ClsTbDBedehiKosorData.infoTable
                                     In_DBedehiKosor._ID_TbHBedehiKosor = Nserial_HBedehiKosor
                                     ' The detail id comes from the grid. A row with no stored
                                     ' id finds no match and is inserted.
-                                    In_DBedehiKosor._ID_TbDBedehiKosor = NewFerest.GrdInfo.GetRow(For_).Cells("ID_TbDBedehiKosor").Value
+                                    In_DBedehiKosor._ID_TbDBedehiKosor = NewFerest.GrdInfo.GetRow(_Row_Index).Cells("ID_TbDBedehiKosor").Value
                                     Dim New_All_DBedehi As ClsTbDBedehiKosorData = New ClsTbDBedehiKosorAccess()._Search(In_DBedehiKosor, Nothing, ClsGlobal._TypeDataBase.None, "")
                                     ' Every saved detail row is stamped with the current date
                                     ' as its registration date.
                                     In_DBedehiKosor._Dt_Register = ClsGlobal._CurrentDate
-                                    If Not IsDBNull(NewFerest.GrdInfo.GetRow(For_).Cells("Dt_Sodor_Govahi").Value) Then
-                                        In_DBedehiKosor._Dt_Sodor_Govahi = NewFerest.GrdInfo.GetRow(For_).Cells("Dt_Sodor_Govahi").Value
+                                    If Not IsDBNull(NewFerest.GrdInfo.GetRow(_Row_Index).Cells("Dt_Sodor_Govahi").Value) Then
+                                        In_DBedehiKosor._Dt_Sodor_Govahi = NewFerest.GrdInfo.GetRow(_Row_Index).Cells("Dt_Sodor_Govahi").Value
                                     End If
-                                    If Not IsDBNull(NewFerest.GrdInfo.GetRow(For_).Cells("DtEnd").Value) Then
-                                        In_DBedehiKosor._DtEnd = NewFerest.GrdInfo.GetRow(For_).Cells("DtEnd").Value
+                                    If Not IsDBNull(NewFerest.GrdInfo.GetRow(_Row_Index).Cells("DtEnd").Value) Then
+                                        In_DBedehiKosor._DtEnd = NewFerest.GrdInfo.GetRow(_Row_Index).Cells("DtEnd").Value
                                     End If
-                                    If Not IsDBNull(NewFerest.GrdInfo.GetRow(For_).Cells("DtStart").Value) Then
-                                        In_DBedehiKosor._DtStart = NewFerest.GrdInfo.GetRow(For_).Cells("DtStart").Value
+                                    If Not IsDBNull(NewFerest.GrdInfo.GetRow(_Row_Index).Cells("DtStart").Value) Then
+                                        In_DBedehiKosor._DtStart = NewFerest.GrdInfo.GetRow(_Row_Index).Cells("DtStart").Value
                                     End If
-                                    If Not IsDBNull(NewFerest.GrdInfo.GetRow(For_).Cells("mah_TbDBedehiKosor").Value) Then
-                                        In_DBedehiKosor._mah_TbDBedehiKosor = NewFerest.GrdInfo.GetRow(For_).Cells("mah_TbDBedehiKosor").Value
+                                    If Not IsDBNull(NewFerest.GrdInfo.GetRow(_Row_Index).Cells("mah_TbDBedehiKosor").Value) Then
+                                        In_DBedehiKosor._mah_TbDBedehiKosor = NewFerest.GrdInfo.GetRow(_Row_Index).Cells("mah_TbDBedehiKosor").Value
                                     End If
-                                    If Not IsDBNull(NewFerest.GrdInfo.GetRow(For_).Cells("roz_TbDBedehiKosor").Value) Then
-                                        In_DBedehiKosor._roz_TbDBedehiKosor = NewFerest.GrdInfo.GetRow(For_).Cells("roz_TbDBedehiKosor").Value
+                                    If Not IsDBNull(NewFerest.GrdInfo.GetRow(_Row_Index).Cells("roz_TbDBedehiKosor").Value) Then
+                                        In_DBedehiKosor._roz_TbDBedehiKosor = NewFerest.GrdInfo.GetRow(_Row_Index).Cells("roz_TbDBedehiKosor").Value
                                     End If
-                                    If Not IsDBNull(NewFerest.GrdInfo.GetRow(For_).Cells("sal_TbDBedehiKosor").Value) Then
-                                        In_DBedehiKosor._sal_TbDBedehiKosor = NewFerest.GrdInfo.GetRow(For_).Cells("sal_TbDBedehiKosor").Value
+                                    If Not IsDBNull(NewFerest.GrdInfo.GetRow(_Row_Index).Cells("sal_TbDBedehiKosor").Value) Then
+                                        In_DBedehiKosor._sal_TbDBedehiKosor = NewFerest.GrdInfo.GetRow(_Row_Index).Cells("sal_TbDBedehiKosor").Value
                                     End If
-                                    If Not IsDBNull(NewFerest.GrdInfo.GetRow(For_).Cells("Sn_Govahi").Value) Then
-                                        In_DBedehiKosor._Sn_Govahi = NewFerest.GrdInfo.GetRow(For_).Cells("Sn_Govahi").Value
+                                    If Not IsDBNull(NewFerest.GrdInfo.GetRow(_Row_Index).Cells("Sn_Govahi").Value) Then
+                                        In_DBedehiKosor._Sn_Govahi = NewFerest.GrdInfo.GetRow(_Row_Index).Cells("Sn_Govahi").Value
                                     End If
-                                    If Not IsDBNull(NewFerest.GrdInfo.GetRow(For_).Cells("Type").Value) Then
-                                        In_DBedehiKosor._Type = NewFerest.GrdInfo.GetRow(For_).Cells("Type").Value
+                                    If Not IsDBNull(NewFerest.GrdInfo.GetRow(_Row_Index).Cells("Type").Value) Then
+                                        In_DBedehiKosor._Type = NewFerest.GrdInfo.GetRow(_Row_Index).Cells("Type").Value
                                     End If
                                     If New_All_DBedehi.Rows.Count = 0 Then
                                         If New ClsTbDBedehiKosorAccess()._Insert(In_DBedehiKosor, ClsGlobal._TypeDataBase.None, "") = -1 Then
@@ -1955,7 +1955,7 @@ Partial Public Class FrmInsertBazneshastegi
                                         Action_Add_BedehiKosor = New ClsTbDBedehiKosorAccess()._Update(In_DBedehiKosor)
                                     End If
 
-                                    For_ += 1
+                                    _Row_Index += 1
                                 End While
                                 ' Printed only when _BedehiKosor_Print_Pish is on. The view is
                                 ' read back from the database, so the report shows what was
@@ -2216,23 +2216,23 @@ Partial Public Class FrmInsertBazneshastegi
                             Frm_BedehiKosorAll._intialize()
 
                             If Frm_BedehiKosorAll.ShowDialog = Windows.Forms.DialogResult.OK Then
-                                Dim For_ As Integer = 0
+                                Dim _Row_Index As Integer = 0
                                 ' Sums the history grid of the combined form the same way as
                                 ' the stage-form branch: years, months and days separately.
-                                While For_ < Frm_BedehiKosorAll.GrdInfo_History.RecordCount And Action_Add_BedehiKosor
-                                    If Not IsDBNull(Frm_BedehiKosorAll.GrdInfo_History.GetRow(For_).Cells("sal_TbDBedehiKosor").Value) Then
-                                        Calc_Bardasht_Year_i += Frm_BedehiKosorAll.GrdInfo_History.GetRow(For_).Cells("sal_TbDBedehiKosor").Value
+                                While _Row_Index < Frm_BedehiKosorAll.GrdInfo_History.RecordCount And Action_Add_BedehiKosor
+                                    If Not IsDBNull(Frm_BedehiKosorAll.GrdInfo_History.GetRow(_Row_Index).Cells("sal_TbDBedehiKosor").Value) Then
+                                        Calc_Bardasht_Year_i += Frm_BedehiKosorAll.GrdInfo_History.GetRow(_Row_Index).Cells("sal_TbDBedehiKosor").Value
                                     End If
-                                    If Not IsDBNull(Frm_BedehiKosorAll.GrdInfo_History.GetRow(For_).Cells("mah_TbDBedehiKosor").Value) Then
-                                        Calc_Bardasht_Month_i += Frm_BedehiKosorAll.GrdInfo_History.GetRow(For_).Cells("mah_TbDBedehiKosor").Value
-                                    End If
-
-                                    If Not IsDBNull(Frm_BedehiKosorAll.GrdInfo_History.GetRow(For_).Cells("roz_TbDBedehiKosor").Value) Then
-                                        Calc_Bardasht_Day_i += Frm_BedehiKosorAll.GrdInfo_History.GetRow(For_).Cells("roz_TbDBedehiKosor").Value
+                                    If Not IsDBNull(Frm_BedehiKosorAll.GrdInfo_History.GetRow(_Row_Index).Cells("mah_TbDBedehiKosor").Value) Then
+                                        Calc_Bardasht_Month_i += Frm_BedehiKosorAll.GrdInfo_History.GetRow(_Row_Index).Cells("mah_TbDBedehiKosor").Value
                                     End If
 
+                                    If Not IsDBNull(Frm_BedehiKosorAll.GrdInfo_History.GetRow(_Row_Index).Cells("roz_TbDBedehiKosor").Value) Then
+                                        Calc_Bardasht_Day_i += Frm_BedehiKosorAll.GrdInfo_History.GetRow(_Row_Index).Cells("roz_TbDBedehiKosor").Value
+                                    End If
 
-                                    For_ += 1
+
+                                    _Row_Index += 1
                                 End While
                                 ClsGlobal.Sum_Sanavat(Calc_Bardasht_Year_i, Calc_Bardasht_Month_i, Calc_Bardasht_Day_i, 1)
                                 'Add Bedehi Kosor To Database
@@ -2266,7 +2266,7 @@ Partial Public Class FrmInsertBazneshastegi
                                     End If
                                 End If
 
-                                For_ = 0
+                                _Row_Index = 0
                                 ' Printing goes through FrmMain with a one-element id list,
                                 ' using the Type_Bedhi held on In_Info.
                                 If ClsGlobal._BedehiKosor_Print_Pish Then
@@ -2459,7 +2459,7 @@ Partial Public Class FrmInsertBazneshastegi
                                 Nama._Intiallize()
 
                                 If Nama.ShowDialog = Windows.Forms.DialogResult.OK Then
-                                    Dim For_ As Integer = 0
+                                    Dim _Row_Index As Integer = 0
                                     ' Unlike the disability and travel cases, In_Info is not
                                     ' filled from the form here. Only the date, the ids, the
                                     ' user and the status are set before saving.
@@ -2484,7 +2484,7 @@ Partial Public Class FrmInsertBazneshastegi
                                         End If
                                     End If
 
-                                    For_ = 0
+                                    _Row_Index = 0
 
                                 End If
 
@@ -2611,7 +2611,7 @@ Partial Public Class FrmInsertBazneshastegi
                             End If
 
                             If Nama.ShowDialog = Windows.Forms.DialogResult.OK Then
-                                Dim For_ As Integer = 0
+                                Dim _Row_Index As Integer = 0
                                 ' The record is built from the form's fields by
                                 ' _Fill_infoClsTbHFormAzKarOftadegiData. The date, ids, user
                                 ' and status are then laid over it.
@@ -2640,7 +2640,7 @@ Partial Public Class FrmInsertBazneshastegi
 
 
 
-                                For_ = 0
+                                _Row_Index = 0
 
                             End If
 
@@ -2762,7 +2762,7 @@ Partial Public Class FrmInsertBazneshastegi
                                 End If
 
                                 If Nama.ShowDialog = Windows.Forms.DialogResult.OK Then
-                                    Dim For_ As Integer = 0
+                                    Dim _Row_Index As Integer = 0
                                     ' The record is read back from the form's fields, then the
                                     ' date, ids, user and status are overlaid.
                                     In_Info = FrmHazineSafarTransfer._Fill_InfoClsTbHHazineSafarTransferData(Nama)
@@ -2788,7 +2788,7 @@ Partial Public Class FrmInsertBazneshastegi
                                         End If
                                     End If
 
-                                    For_ = 0
+                                    _Row_Index = 0
 
                                 End If
 
@@ -2951,22 +2951,22 @@ Partial Public Class FrmInsertBazneshastegi
 
                         ' Nothing is written unless the combined debt form returns OK.
                         If Frm_BedhiOKosorAll.ShowDialog = Windows.Forms.DialogResult.OK Then
-                            Dim For_ As Integer = 0
+                            Dim _Row_Index As Integer = 0
 
-                            While For_ < Frm_BedhiOKosorAll.GrdInfo_History.RecordCount And Action_Add_BedehiKosor
-                                If Not IsDBNull(Frm_BedhiOKosorAll.GrdInfo_History.GetRow(For_).Cells("sal_TbDBedehiKosor").Value) Then
-                                    Calc_Bardasht_Year_i += Frm_BedhiOKosorAll.GrdInfo_History.GetRow(For_).Cells("sal_TbDBedehiKosor").Value
+                            While _Row_Index < Frm_BedhiOKosorAll.GrdInfo_History.RecordCount And Action_Add_BedehiKosor
+                                If Not IsDBNull(Frm_BedhiOKosorAll.GrdInfo_History.GetRow(_Row_Index).Cells("sal_TbDBedehiKosor").Value) Then
+                                    Calc_Bardasht_Year_i += Frm_BedhiOKosorAll.GrdInfo_History.GetRow(_Row_Index).Cells("sal_TbDBedehiKosor").Value
                                 End If
-                                If Not IsDBNull(Frm_BedhiOKosorAll.GrdInfo_History.GetRow(For_).Cells("mah_TbDBedehiKosor").Value) Then
-                                    Calc_Bardasht_Month_i += Frm_BedhiOKosorAll.GrdInfo_History.GetRow(For_).Cells("mah_TbDBedehiKosor").Value
-                                End If
-
-                                If Not IsDBNull(Frm_BedhiOKosorAll.GrdInfo_History.GetRow(For_).Cells("roz_TbDBedehiKosor").Value) Then
-                                    Calc_Bardasht_Day_i += Frm_BedhiOKosorAll.GrdInfo_History.GetRow(For_).Cells("roz_TbDBedehiKosor").Value
+                                If Not IsDBNull(Frm_BedhiOKosorAll.GrdInfo_History.GetRow(_Row_Index).Cells("mah_TbDBedehiKosor").Value) Then
+                                    Calc_Bardasht_Month_i += Frm_BedhiOKosorAll.GrdInfo_History.GetRow(_Row_Index).Cells("mah_TbDBedehiKosor").Value
                                 End If
 
+                                If Not IsDBNull(Frm_BedhiOKosorAll.GrdInfo_History.GetRow(_Row_Index).Cells("roz_TbDBedehiKosor").Value) Then
+                                    Calc_Bardasht_Day_i += Frm_BedhiOKosorAll.GrdInfo_History.GetRow(_Row_Index).Cells("roz_TbDBedehiKosor").Value
+                                End If
 
-                                For_ += 1
+
+                                _Row_Index += 1
                             End While
                             ' The summed years, months and days go through Sum_Sanavat before
                             ' being stored on the header.
@@ -3000,38 +3000,38 @@ Partial Public Class FrmInsertBazneshastegi
                             End If
 
 
-                            For_ = 0
+                            _Row_Index = 0
                             ' Same detail insert-or-update loop as the stage-form branch. It
                             ' stops at the first failure.
-                            While For_ < Frm_BedhiOKosorAll.GrdInfo_History.RecordCount And Action_Add_BedehiKosor
+                            While _Row_Index < Frm_BedhiOKosorAll.GrdInfo_History.RecordCount And Action_Add_BedehiKosor
                                 Dim In_DBedehiKosor As New ClsTbDBedehiKosorData.infoTable
                                 In_DBedehiKosor._ID_TbHBedehiKosor = Nserial_HBedehiKosor
-                                In_DBedehiKosor._ID_TbDBedehiKosor = Frm_BedhiOKosorAll.GrdInfo_History.GetRow(For_).Cells("ID_TbDBedehiKosor").Value
+                                In_DBedehiKosor._ID_TbDBedehiKosor = Frm_BedhiOKosorAll.GrdInfo_History.GetRow(_Row_Index).Cells("ID_TbDBedehiKosor").Value
                                 Dim New_All_DBedehi As ClsTbDBedehiKosorData = New ClsTbDBedehiKosorAccess()._Search(In_DBedehiKosor, Nothing, ClsGlobal._TypeDataBase.None, "")
                                 In_DBedehiKosor._Dt_Register = ClsGlobal._CurrentDate
-                                If Not IsDBNull(Frm_BedhiOKosorAll.GrdInfo_History.GetRow(For_).Cells("Dt_Sodor_Govahi").Value) Then
-                                    In_DBedehiKosor._Dt_Sodor_Govahi = Frm_BedhiOKosorAll.GrdInfo_History.GetRow(For_).Cells("Dt_Sodor_Govahi").Value
+                                If Not IsDBNull(Frm_BedhiOKosorAll.GrdInfo_History.GetRow(_Row_Index).Cells("Dt_Sodor_Govahi").Value) Then
+                                    In_DBedehiKosor._Dt_Sodor_Govahi = Frm_BedhiOKosorAll.GrdInfo_History.GetRow(_Row_Index).Cells("Dt_Sodor_Govahi").Value
                                 End If
-                                If Not IsDBNull(Frm_BedhiOKosorAll.GrdInfo_History.GetRow(For_).Cells("DtEnd").Value) Then
-                                    In_DBedehiKosor._DtEnd = Frm_BedhiOKosorAll.GrdInfo_History.GetRow(For_).Cells("DtEnd").Value
+                                If Not IsDBNull(Frm_BedhiOKosorAll.GrdInfo_History.GetRow(_Row_Index).Cells("DtEnd").Value) Then
+                                    In_DBedehiKosor._DtEnd = Frm_BedhiOKosorAll.GrdInfo_History.GetRow(_Row_Index).Cells("DtEnd").Value
                                 End If
-                                If Not IsDBNull(Frm_BedhiOKosorAll.GrdInfo_History.GetRow(For_).Cells("DtStart").Value) Then
-                                    In_DBedehiKosor._DtStart = Frm_BedhiOKosorAll.GrdInfo_History.GetRow(For_).Cells("DtStart").Value
+                                If Not IsDBNull(Frm_BedhiOKosorAll.GrdInfo_History.GetRow(_Row_Index).Cells("DtStart").Value) Then
+                                    In_DBedehiKosor._DtStart = Frm_BedhiOKosorAll.GrdInfo_History.GetRow(_Row_Index).Cells("DtStart").Value
                                 End If
-                                If Not IsDBNull(Frm_BedhiOKosorAll.GrdInfo_History.GetRow(For_).Cells("mah_TbDBedehiKosor").Value) Then
-                                    In_DBedehiKosor._mah_TbDBedehiKosor = Frm_BedhiOKosorAll.GrdInfo_History.GetRow(For_).Cells("mah_TbDBedehiKosor").Value
+                                If Not IsDBNull(Frm_BedhiOKosorAll.GrdInfo_History.GetRow(_Row_Index).Cells("mah_TbDBedehiKosor").Value) Then
+                                    In_DBedehiKosor._mah_TbDBedehiKosor = Frm_BedhiOKosorAll.GrdInfo_History.GetRow(_Row_Index).Cells("mah_TbDBedehiKosor").Value
                                 End If
-                                If Not IsDBNull(Frm_BedhiOKosorAll.GrdInfo_History.GetRow(For_).Cells("roz_TbDBedehiKosor").Value) Then
-                                    In_DBedehiKosor._roz_TbDBedehiKosor = Frm_BedhiOKosorAll.GrdInfo_History.GetRow(For_).Cells("roz_TbDBedehiKosor").Value
+                                If Not IsDBNull(Frm_BedhiOKosorAll.GrdInfo_History.GetRow(_Row_Index).Cells("roz_TbDBedehiKosor").Value) Then
+                                    In_DBedehiKosor._roz_TbDBedehiKosor = Frm_BedhiOKosorAll.GrdInfo_History.GetRow(_Row_Index).Cells("roz_TbDBedehiKosor").Value
                                 End If
-                                If Not IsDBNull(Frm_BedhiOKosorAll.GrdInfo_History.GetRow(For_).Cells("sal_TbDBedehiKosor").Value) Then
-                                    In_DBedehiKosor._sal_TbDBedehiKosor = Frm_BedhiOKosorAll.GrdInfo_History.GetRow(For_).Cells("sal_TbDBedehiKosor").Value
+                                If Not IsDBNull(Frm_BedhiOKosorAll.GrdInfo_History.GetRow(_Row_Index).Cells("sal_TbDBedehiKosor").Value) Then
+                                    In_DBedehiKosor._sal_TbDBedehiKosor = Frm_BedhiOKosorAll.GrdInfo_History.GetRow(_Row_Index).Cells("sal_TbDBedehiKosor").Value
                                 End If
-                                If Not IsDBNull(Frm_BedhiOKosorAll.GrdInfo_History.GetRow(For_).Cells("Sn_Govahi").Value) Then
-                                    In_DBedehiKosor._Sn_Govahi = Frm_BedhiOKosorAll.GrdInfo_History.GetRow(For_).Cells("Sn_Govahi").Value
+                                If Not IsDBNull(Frm_BedhiOKosorAll.GrdInfo_History.GetRow(_Row_Index).Cells("Sn_Govahi").Value) Then
+                                    In_DBedehiKosor._Sn_Govahi = Frm_BedhiOKosorAll.GrdInfo_History.GetRow(_Row_Index).Cells("Sn_Govahi").Value
                                 End If
-                                If Not IsDBNull(Frm_BedhiOKosorAll.GrdInfo_History.GetRow(For_).Cells("Type").Value) Then
-                                    In_DBedehiKosor._Type = Frm_BedhiOKosorAll.GrdInfo_History.GetRow(For_).Cells("Type").Value
+                                If Not IsDBNull(Frm_BedhiOKosorAll.GrdInfo_History.GetRow(_Row_Index).Cells("Type").Value) Then
+                                    In_DBedehiKosor._Type = Frm_BedhiOKosorAll.GrdInfo_History.GetRow(_Row_Index).Cells("Type").Value
                                 End If
                                 If New_All_DBedehi.Rows.Count = 0 Then
                                     If New ClsTbDBedehiKosorAccess()._Insert(In_DBedehiKosor, ClsGlobal._TypeDataBase.None, "") = -1 Then
@@ -3041,7 +3041,7 @@ Partial Public Class FrmInsertBazneshastegi
                                     Action_Add_BedehiKosor = New ClsTbDBedehiKosorAccess()._Update(In_DBedehiKosor)
                                 End If
 
-                                For_ += 1
+                                _Row_Index += 1
                             End While
                             ' Same report preparation as the stage-form branch, reading back
                             ' the rows just saved.
