@@ -70,8 +70,8 @@ Partial Public Class FrmBedhiOKosorAll
         Dim _Header As Object = GrdInfo_History.CurrentRow.Cells("ID_TbHBedehiKosor").Value
         If IsDBNull(_Id) OrElse IsNothing(_Id) OrElse IsDBNull(_Header) OrElse IsNothing(_Header) OrElse CLng(_Header) <> _Nserial_HBedehiKosor Then Exit Sub
         Dim _Type As Integer = IIf(IsDBNull(GrdInfo_History.CurrentRow.Cells("Type").Value), 0, GrdInfo_History.CurrentRow.Cells("Type").Value)
-        If _Type = 19 Or _Type = ClsGlobal._TypeGovahiBedehiKosor._Erfaghi_Esarat Then
-            MsgBox("این ردیف قابل حذف کردن نمی باشد. برای حذف آن باید سوابق ردیف " & ClsGlobal.GetString_TypeGovahiBedehiKosor(IIf(_Type = 19, ClsGlobal._TypeGovahiBedehiKosor._Jebhe_27, ClsGlobal._TypeGovahiBedehiKosor._Esarat), False) & " را نیز حذف نمایید", MsgBoxStyle.Critical, "")
+        If _Type = ClsGlobal._TypeGovahiBedehiKosor._Erfaghi_Jebhe_27 Or _Type = ClsGlobal._TypeGovahiBedehiKosor._Erfaghi_Esarat Then
+            MsgBox("این ردیف قابل حذف کردن نمی باشد. برای حذف آن باید سوابق ردیف " & ClsGlobal.GetString_TypeGovahiBedehiKosor(IIf(_Type = ClsGlobal._TypeGovahiBedehiKosor._Erfaghi_Jebhe_27, ClsGlobal._TypeGovahiBedehiKosor._Jebhe_27, ClsGlobal._TypeGovahiBedehiKosor._Esarat), False) & " را نیز حذف نمایید", MsgBoxStyle.Critical, "")
             e.Cancel = True
             Exit Sub
         End If
@@ -83,7 +83,7 @@ Partial Public Class FrmBedhiOKosorAll
         If _Type = ClsGlobal._TypeGovahiBedehiKosor._Jebhe_27 Or _Type = ClsGlobal._TypeGovahiBedehiKosor._Esarat Then
             Dim _Info As New ClsTbDBedehiKosorData.infoTable
             _Info._ID_TbHBedehiKosor = _Nserial_HBedehiKosor
-            _Info._Type = IIf(_Type = ClsGlobal._TypeGovahiBedehiKosor._Jebhe_27, 19, 21)
+            _Info._Type = IIf(_Type = ClsGlobal._TypeGovahiBedehiKosor._Jebhe_27, ClsGlobal._TypeGovahiBedehiKosor._Erfaghi_Jebhe_27, ClsGlobal._TypeGovahiBedehiKosor._Erfaghi_Esarat)
             For Each _Row As DataRow In New ClsTbDBedehiKosorAccess()._Search(_Info, Nothing, ClsGlobal._TypeDataBase.None, "").Rows
                 Call New ClsTbDBedehiKosorAccess()._Delete(IIf(IsDBNull(_Row("ID_TbDBedehiKosor")), 0, _Row("ID_TbDBedehiKosor")))
             Next

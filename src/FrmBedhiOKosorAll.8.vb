@@ -13,7 +13,7 @@ Partial Public Class FrmBedhiOKosorAll
                             ' Type 19 rows are never deleted on their own. They go only when their
                             ' _Jebhe_27 row is deleted, which is what the message tells the user
                             ' to do.
-                            If IIf(IsDBNull(GrdInfo_History.CurrentRow.Cells("Type").Value), 0, GrdInfo_History.CurrentRow.Cells("Type").Value) = 19 Then
+                            If IIf(IsDBNull(GrdInfo_History.CurrentRow.Cells("Type").Value), 0, GrdInfo_History.CurrentRow.Cells("Type").Value) = ClsGlobal._TypeGovahiBedehiKosor._Erfaghi_Jebhe_27 Then
                                 MsgBox("این ردیف قابل حذف کردن نمی باشد. برای حذف آن باید سوابق ردیف " & ClsGlobal.GetString_TypeGovahiBedehiKosor(ClsGlobal._TypeGovahiBedehiKosor._Jebhe_27, False) & " را نیز حذف نمایید", MsgBoxStyle.Critical, "")
                                 Exit Sub
                             ElseIf IIf(IsDBNull(GrdInfo_History.CurrentRow.Cells("Type").Value), 0, GrdInfo_History.CurrentRow.Cells("Type").Value) = ClsGlobal._TypeGovahiBedehiKosor._Erfaghi_Esarat Then
@@ -26,7 +26,7 @@ Partial Public Class FrmBedhiOKosorAll
                                 If New ClsTbDBedehiKosorAccess()._Delete(GrdInfo_History.CurrentRow.Cells("ID_TbDBedehiKosor").Value) Then
                                     Dim infoTable As New ClsTbDBedehiKosorData.infoTable
                                     infoTable._ID_TbHBedehiKosor = _Nserial_HBedehiKosor
-                                    infoTable._Type = 19
+                                    infoTable._Type = ClsGlobal._TypeGovahiBedehiKosor._Erfaghi_Jebhe_27
                                     Dim Info As ClsTbDBedehiKosorData = New ClsTbDBedehiKosorAccess()._Search(infoTable, Nothing, ClsGlobal._TypeDataBase.None, "")
                                     Dim i As Integer
                                     For i = 0 To Info.Rows.Count - 1
@@ -45,7 +45,7 @@ Partial Public Class FrmBedhiOKosorAll
                                 If New ClsTbDBedehiKosorAccess()._Delete(GrdInfo_History.CurrentRow.Cells("ID_TbDBedehiKosor").Value) Then
                                     Dim infoTable As New ClsTbDBedehiKosorData.infoTable
                                     infoTable._ID_TbHBedehiKosor = _Nserial_HBedehiKosor
-                                    infoTable._Type = 21
+                                    infoTable._Type = ClsGlobal._TypeGovahiBedehiKosor._Erfaghi_Esarat
                                     Dim Info As ClsTbDBedehiKosorData = New ClsTbDBedehiKosorAccess()._Search(infoTable, Nothing, ClsGlobal._TypeDataBase.None, "")
                                     Dim i As Integer
                                     For i = 0 To Info.Rows.Count - 1
