@@ -411,7 +411,7 @@ Partial Public Class FrmFormAzKarOftadegi
         ' Type 2 rows block saving and Type 1 rows are warnings. Any Type 2 row hides Continue and
         ' forces a False result. If there are only warnings, the user's choice in the dialog
         ' decides the result.
-        _DataView.RowFilter = "Type=" & CInt(2)
+        _DataView.RowFilter = "Type=" & 2
         If _DataView.Count = 0 Then
             _DataView.RowFilter = String.Empty
             ' With no rows at all no dialog is shown and `_Rslt` stays True. Each warning also set
