@@ -277,7 +277,7 @@ Partial Public Class FrmBedhiOKosorAll
                         ' any other execution year and always leads to the check.
                         If DV_Hokm_For_Bedehi.Count = 1 AndAlso IIf(IsDBNull(DV_Hokm_For_Bedehi(0).Item("DtEjra")), "1300/01/01", DV_Hokm_For_Bedehi(0).Item("DtEjra")).ToString.Substring(0, 4) <> _DtEjra.Substring(0, 4) Then
 
-                            Dim msg As String = IIf(IsDBNull(DV_Hokm_For_Bedehi(0).Item("DtEjra")), "1300/01/01", DV_Hokm_For_Bedehi(0).Item("DtEjra"))
+                            Dim _DtEjra_Last As String = IIf(IsDBNull(DV_Hokm_For_Bedehi(0).Item("DtEjra")), "1300/01/01", DV_Hokm_For_Bedehi(0).Item("DtEjra"))
 
                             ' The filter is switched before asking, so the Count test below asks
                             ' only when an order of that kind exists. If none exists, the
@@ -289,7 +289,7 @@ Partial Public Class FrmBedhiOKosorAll
                                 ' The prompt is modal and is shown once per matching history row.
                                 ' Yes keeps the alternative order as the base, and No goes back to
                                 ' the last order.
-                                If MsgBox("تاریخ اجرای فرم بدهی کسور به مقدار " & _DtEjra & " می باشد . در حالی که تاریخ آخرین حکم " & msg & " می باشد. آیا می خواهید آخرین حکم قبل از درخواست مبنای محاسبه بدهی کسور بازنشستگی قرار گیرد؟", MsgBoxStyle.YesNo, "") = MsgBoxResult.Yes Then
+                                If MsgBox("تاریخ اجرای فرم بدهی کسور به مقدار " & _DtEjra & " می باشد . در حالی که تاریخ آخرین حکم " & _DtEjra_Last & " می باشد. آیا می خواهید آخرین حکم قبل از درخواست مبنای محاسبه بدهی کسور بازنشستگی قرار گیرد؟", MsgBoxStyle.YesNo, "") = MsgBoxResult.Yes Then
 
                                     DV_Hokm_For_Bedehi.RowFilter = "For_TypeBedehi=" & ClsGlobal._Selected_Hokm_For_Bedehi._Last_Hokm_Berfore_Request
 
@@ -841,13 +841,13 @@ Partial Public Class FrmBedhiOKosorAll
 
                         If DV_Hokm_For_Bedehi.Count = 1 AndAlso IIf(IsDBNull(DV_Hokm_For_Bedehi(0).Item("DtEjra")), "1300/01/01", DV_Hokm_For_Bedehi(0).Item("DtEjra")).ToString.Substring(0, 4) <> _DtEjra.Substring(0, 4) Then
 
-                            Dim msg As String = IIf(IsDBNull(DV_Hokm_For_Bedehi(0).Item("DtEjra")), "1300/01/01", DV_Hokm_For_Bedehi(0).Item("DtEjra"))
+                            Dim _DtEjra_Last As String = IIf(IsDBNull(DV_Hokm_For_Bedehi(0).Item("DtEjra")), "1300/01/01", DV_Hokm_For_Bedehi(0).Item("DtEjra"))
 
                             DV_Hokm_For_Bedehi.RowFilter = "For_TypeBedehi=" & ClsGlobal._Selected_Hokm_For_Bedehi._Last_Hokm_Berfore_Request
 
                             If DV_Hokm_For_Bedehi.Count = 1 Then
 
-                                If MsgBox("تاریخ اجرای فرم بدهی کسور به مقدار " & _DtEjra & " می باشد . در حالی که تاریخ آخرین حکم " & msg & " می باشد. آیا می خواهید آخرین حکم قبل از درخواست مبنای محاسبه بدهی کسور بازنشستگی قرار گیرد؟", MsgBoxStyle.YesNo, "") = MsgBoxResult.Yes Then
+                                If MsgBox("تاریخ اجرای فرم بدهی کسور به مقدار " & _DtEjra & " می باشد . در حالی که تاریخ آخرین حکم " & _DtEjra_Last & " می باشد. آیا می خواهید آخرین حکم قبل از درخواست مبنای محاسبه بدهی کسور بازنشستگی قرار گیرد؟", MsgBoxStyle.YesNo, "") = MsgBoxResult.Yes Then
 
                                     DV_Hokm_For_Bedehi.RowFilter = "For_TypeBedehi=" & ClsGlobal._Selected_Hokm_For_Bedehi._Last_Hokm_Berfore_Request
 
