@@ -216,14 +216,14 @@ Partial Public Class FrmHokm
                         ' the header message is shown and the dialog stays open at step 3.
                         If New ClsTbHokmsAccess()._Update(objClsTbHokms_FiHokm) = True Then
                             Dim i As Integer = 0
-                            Dim j As Boolean = True
+                            Dim _Ok As Boolean = True
 
                             ' Existing items of this ruling are removed first, so the grid rows
                             ' replace them instead of being added next to them.
                             Call New ClsTbItemHokmAccess()._Delete_All(objClsTbHokms_FiHokm._Id_TbHokms)
                             ' The loop stops at the first failed item insert, after one message.
                             ' Items already inserted remain, and the dialog still closes with OK.
-                            While i < GrdInfoNew.RowCount And j = True
+                            While i < GrdInfoNew.RowCount And _Ok = True
                                 Dim objClsTbItemHokm As New ClsTbItemHokm.InfoTable
                                 objClsTbItemHokm._ID_TbHokm = objClsTbHokms_FiHokm._Id_TbHokms
 
@@ -249,7 +249,7 @@ Partial Public Class FrmHokm
 
                                 If New ClsTbItemHokmAccess()._Insert(objClsTbItemHokm, ClsGlobal._TypeDataBase.None, "") = -1 Then
                                     MsgBox("خطا در درج اطلاعات حكم ، لطفا دوباره سعی كنید .", MsgBoxStyle.Critical, "خطا")
-                                    j = False
+                                    _Ok = False
                                 End If
                                 i += 1
                             End While
@@ -262,15 +262,15 @@ Partial Public Class FrmHokm
                     Else
 
                         Dim i As Integer = 0
-                        Dim j As Boolean = True
+                        Dim _Ok As Boolean = True
 
                         ' A header is deleted before its items. The first failed delete, of a
-                        ' header or of an item, clears j and stops both loops. Rulings deleted
+                        ' header or of an item, clears _Ok and stops both loops. Rulings deleted
                         ' before that point stay deleted, and nothing new is inserted.
-                        While i < objClsTbhokms_Fi.Rows.Count And j = True
+                        While i < objClsTbhokms_Fi.Rows.Count And _Ok = True
 
                             If Not New ClsTbHokmsAccess()._Delete(CStr(objClsTbhokms_Fi.Rows(i)("Id_TbHokms"))) Then
-                                j = False
+                                _Ok = False
                                 Exit While
                             Else
                                 Dim objClsTbItemHokm_Last As New ClsTbItemHokm.InfoTable
@@ -280,9 +280,9 @@ Partial Public Class FrmHokm
                                 ' removed one at a time.
                                 Dim Dt_CodePardakht As ClsTbItemHokm = New ClsTbItemHokmAccess()._Search(objClsTbItemHokm_Last, ClsGlobal._TypeDataBase.None, "", Nothing)
                                 Dim k As Integer = 0
-                                While k < Dt_CodePardakht.Rows.Count And j = True
+                                While k < Dt_CodePardakht.Rows.Count And _Ok = True
                                     If Not New ClsTbItemHokmAccess()._Delete(CLng(Dt_CodePardakht.Rows(k)("ID_TbItemHokm"))) Then
-                                        j = False
+                                        _Ok = False
                                         Exit While
                                     End If
                                     k += 1
@@ -294,7 +294,7 @@ Partial Public Class FrmHokm
                         ' The new ruling is inserted only when every delete above succeeded.
                         ' Otherwise the message in the Else branch is shown and the dialog stays
                         ' on this step.
-                        If j = True Then
+                        If _Ok = True Then
                             objClsTbHokms_FiHokm._DtEjra = TxtDtNew.Text
                             objClsTbHokms_FiHokm._DtRegister = ClsGlobal._CurrentDate
                             objClsTbHokms_FiHokm._Id_TbPrs = _Nserial_Prs
@@ -402,8 +402,8 @@ Partial Public Class FrmHokm
 
                                 Call New ClsTbItemHokmAccess()._Delete_All(objClsTbHokms_FiHokm._Id_TbHokms)
                                 Dim m As Integer = 0
-                                Dim n As Boolean = True
-                                While m < GrdInfoNew.RowCount And n = True
+                                Dim _Insert_Ok As Boolean = True
+                                While m < GrdInfoNew.RowCount And _Insert_Ok = True
                                     Dim objClsTbItemHokm As New ClsTbItemHokm.InfoTable
                                     objClsTbItemHokm._ID_TbHokm = objClsTbHokms_FiHokm._Id_TbHokms
 
@@ -425,7 +425,7 @@ Partial Public Class FrmHokm
 
                                     If New ClsTbItemHokmAccess()._Insert(objClsTbItemHokm, ClsGlobal._TypeDataBase.None, "") = -1 Then
                                         MsgBox("خطا در درج اطلاعات حكم ، لطفا دوباره سعی كنید .", MsgBoxStyle.Critical, "خطا")
-                                        n = False
+                                        _Insert_Ok = False
                                     End If
                                     m += 1
                                 End While
