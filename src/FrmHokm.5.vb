@@ -127,13 +127,13 @@ Partial Public Class FrmHokm
     ''' father's name shown here.
     ''' </summary>
     Private Sub Cit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cit.Click
-        Dim N As New FrmPrs()
-        N.nserial = _Nserial_Prs
-        N.TxtFamily.Text = TxtFamily.Text
-        N.TxtName.Text = TxtName.Text
-        N.TxtCode.Text = txtCode.Text
-        N.TxtNFather.Text = TxtFather.Text
-        N.ShowDialog()
+        Dim _Frm As New FrmPrs()
+        _Frm.nserial = _Nserial_Prs
+        _Frm.TxtFamily.Text = TxtFamily.Text
+        _Frm.TxtName.Text = TxtName.Text
+        _Frm.TxtCode.Text = txtCode.Text
+        _Frm.TxtNFather.Text = TxtFather.Text
+        _Frm.ShowDialog()
     End Sub
 
     ''' <summary>
