@@ -12,14 +12,14 @@ Partial Public Class FrmInsertBazneshastegi
 
             Dim arg As New EmployeesView.InfoTable
             arg._EmpID = CLng(TxtCode.Text)
-            Dim dt1 As EmployeesView
+            Dim DTEmployees As EmployeesView
             ' Without the central connection the view is empty, so no fields are copied and no
             ' insert can happen. Only an existing local record can then be loaded.
             If ClsGlobal._IsConnectPajohesh Then
                 Dim objapp As New EmployeesAccess
-                dt1 = objapp.Search_EmployeesView(arg)
+                DTEmployees = objapp.Search_EmployeesView(arg)
             Else
-                dt1 = New EmployeesView
+                DTEmployees = New EmployeesView
             End If
 
             Dim obj As ClsPrs.InfoTable
@@ -27,58 +27,58 @@ Partial Public Class FrmInsertBazneshastegi
             obj._Code = TxtCode.Text
             With obj
                 ' Only the first central row is read, even if more match.
-                If dt1.Rows.Count <> 0 Then
+                If DTEmployees.Rows.Count <> 0 Then
                     ' IsNumeric is checked first because CInt would throw on a non-numeric value.
-                    If Not IsDBNull(dt1.Rows(0)("EducationDocCode")) AndAlso IsNumeric(dt1.Rows(0)("EducationDocCode")) Then _
-                       ._madrak = CInt(dt1.Rows(0)("EducationDocCode"))
-                    If Not IsDBNull(dt1.Rows(0)("MajorCode")) Then _
-                        ._ReshteMadrak = CStr(dt1.Rows(0)("MajorCode"))
-                    If Not IsDBNull(dt1.Rows(0)("Date")) Then _
-                        ._DtMadrak = CStr(dt1.Rows(0)("Date"))
+                    If Not IsDBNull(DTEmployees.Rows(0)("EducationDocCode")) AndAlso IsNumeric(DTEmployees.Rows(0)("EducationDocCode")) Then _
+                       ._madrak = CInt(DTEmployees.Rows(0)("EducationDocCode"))
+                    If Not IsDBNull(DTEmployees.Rows(0)("MajorCode")) Then _
+                        ._ReshteMadrak = CStr(DTEmployees.Rows(0)("MajorCode"))
+                    If Not IsDBNull(DTEmployees.Rows(0)("Date")) Then _
+                        ._DtMadrak = CStr(DTEmployees.Rows(0)("Date"))
 
-                    If Not IsDBNull(dt1.Rows(0)("EmpID")) Then _
-                        ._Code = CStr(dt1.Rows(0)("EmpID"))
-                    If Not IsDBNull(dt1.Rows(0)("Name")) Then _
-                        ._Name = CStr(dt1.Rows(0)("Name"))
-                    If Not IsDBNull(dt1.Rows(0)("LastName")) Then _
-                        ._Family = CStr(dt1.Rows(0)("LastName"))
-                    If Not IsDBNull(dt1.Rows(0)("FatherName")) Then _
-                        ._NFather = CStr(dt1.Rows(0)("FatherName"))
-                    If Not IsDBNull(dt1.Rows(0)("NationalCode")) Then _
-                        ._CMeli = CStr(dt1.Rows(0)("NationalCode"))
+                    If Not IsDBNull(DTEmployees.Rows(0)("EmpID")) Then _
+                        ._Code = CStr(DTEmployees.Rows(0)("EmpID"))
+                    If Not IsDBNull(DTEmployees.Rows(0)("Name")) Then _
+                        ._Name = CStr(DTEmployees.Rows(0)("Name"))
+                    If Not IsDBNull(DTEmployees.Rows(0)("LastName")) Then _
+                        ._Family = CStr(DTEmployees.Rows(0)("LastName"))
+                    If Not IsDBNull(DTEmployees.Rows(0)("FatherName")) Then _
+                        ._NFather = CStr(DTEmployees.Rows(0)("FatherName"))
+                    If Not IsDBNull(DTEmployees.Rows(0)("NationalCode")) Then _
+                        ._CMeli = CStr(DTEmployees.Rows(0)("NationalCode"))
 
-                    If Not IsDBNull(dt1.Rows(0)("BirthDate")) Then _
-                        ._DtBorn = CStr(dt1.Rows(0)("BirthDate"))
-                    If Not IsDBNull(dt1.Rows(0)("IssuePlace")) Then _
-                        ._MSodor = CStr(dt1.Rows(0)("IssuePlace"))
-                    If Not IsDBNull(dt1.Rows(0)("Birthplace")) Then _
-                        ._MBorn = CStr(dt1.Rows(0)("Birthplace"))
+                    If Not IsDBNull(DTEmployees.Rows(0)("BirthDate")) Then _
+                        ._DtBorn = CStr(DTEmployees.Rows(0)("BirthDate"))
+                    If Not IsDBNull(DTEmployees.Rows(0)("IssuePlace")) Then _
+                        ._MSodor = CStr(DTEmployees.Rows(0)("IssuePlace"))
+                    If Not IsDBNull(DTEmployees.Rows(0)("Birthplace")) Then _
+                        ._MBorn = CStr(DTEmployees.Rows(0)("Birthplace"))
 
-                    If Not IsDBNull(dt1.Rows(0)("IdNo")) Then _
-                        ._ShSh = CStr(dt1.Rows(0)("IdNo"))
-                    If Not IsDBNull(dt1.Rows(0)("Seri")) Then _
-                        ._SeriHarf = CStr(dt1.Rows(0)("Seri"))
-                    If Not IsDBNull(dt1.Rows(0)("SerialId")) Then _
-                        ._SerialSh = CStr(dt1.Rows(0)("SerialId"))
+                    If Not IsDBNull(DTEmployees.Rows(0)("IdNo")) Then _
+                        ._ShSh = CStr(DTEmployees.Rows(0)("IdNo"))
+                    If Not IsDBNull(DTEmployees.Rows(0)("Seri")) Then _
+                        ._SeriHarf = CStr(DTEmployees.Rows(0)("Seri"))
+                    If Not IsDBNull(DTEmployees.Rows(0)("SerialId")) Then _
+                        ._SerialSh = CStr(DTEmployees.Rows(0)("SerialId"))
 
-                    If Not IsDBNull(dt1.Rows(0)("Gender")) Then _
-                        ._Jensiat = CStr(dt1.Rows(0)("Gender"))
-                    If Not IsDBNull(dt1.Rows(0)("SeriID")) Then _
-                        ._SeriNumber = CStr(dt1.Rows(0)("SeriID"))
-                    If Not IsDBNull(dt1.Rows(0)("MostakhdemNo")) Then _
-                      ._ShMostakhdem = CStr(dt1.Rows(0)("MostakhdemNo"))
+                    If Not IsDBNull(DTEmployees.Rows(0)("Gender")) Then _
+                        ._Jensiat = CStr(DTEmployees.Rows(0)("Gender"))
+                    If Not IsDBNull(DTEmployees.Rows(0)("SeriID")) Then _
+                        ._SeriNumber = CStr(DTEmployees.Rows(0)("SeriID"))
+                    If Not IsDBNull(DTEmployees.Rows(0)("MostakhdemNo")) Then _
+                      ._ShMostakhdem = CStr(DTEmployees.Rows(0)("MostakhdemNo"))
 
-                    If Not IsDBNull(dt1.Rows(0)("Tabageh")) AndAlso IsNumeric(dt1.Rows(0)("Tabageh")) Then _
-                        ._Tabaghe = CInt(dt1.Rows(0)("Tabageh"))
-                    If Not IsDBNull(dt1.Rows(0)("RotbehShoghli")) Then _
-                        ._Rotbe = dt1.Rows(0)("RotbehShoghli")
-                    If Not IsDBNull(dt1.Rows(0)("ExpertPersonel")) Then _
-                        ._PerfectTalent = dt1.Rows(0)("ExpertPersonel")
-                    If Not IsDBNull(dt1.Rows(0)("Rank")) Then
-                        ._Rank = dt1.Rows(0)("Rank")
+                    If Not IsDBNull(DTEmployees.Rows(0)("Tabageh")) AndAlso IsNumeric(DTEmployees.Rows(0)("Tabageh")) Then _
+                        ._Tabaghe = CInt(DTEmployees.Rows(0)("Tabageh"))
+                    If Not IsDBNull(DTEmployees.Rows(0)("RotbehShoghli")) Then _
+                        ._Rotbe = DTEmployees.Rows(0)("RotbehShoghli")
+                    If Not IsDBNull(DTEmployees.Rows(0)("ExpertPersonel")) Then _
+                        ._PerfectTalent = DTEmployees.Rows(0)("ExpertPersonel")
+                    If Not IsDBNull(DTEmployees.Rows(0)("Rank")) Then
+                        ._Rank = DTEmployees.Rows(0)("Rank")
                     End If
-                    If Not IsDBNull(dt1.Rows(0)("Rotbe")) Then
-                        ._GradeRotbe = dt1.Rows(0)("Rotbe")
+                    If Not IsDBNull(DTEmployees.Rows(0)("Rotbe")) Then
+                        ._GradeRotbe = DTEmployees.Rows(0)("Rotbe")
                     End If
 
                     ' The central post code is looked up among the local posts, and the post name
@@ -86,9 +86,9 @@ Partial Public Class FrmInsertBazneshastegi
                     ' only when exactly one post matches; zero or several leave _ID_TbPost unset.
                     Dim OBjetemp_TbPost As New ClsTbPostData.InfoTable
                     Dim DtTempTbPost As ClsTbPostData
-                    If IsDBNull(dt1.Rows(0)("SazPostCode")) Then
-                        If Not IsDBNull(dt1.Rows(0)("SazPostDescription")) Then
-                            OBjetemp_TbPost._Name_TbPost = ClsGlobal._FixFarsi_Hokm(CStr(dt1.Rows(0)("SazPostDescription")))
+                    If IsDBNull(DTEmployees.Rows(0)("SazPostCode")) Then
+                        If Not IsDBNull(DTEmployees.Rows(0)("SazPostDescription")) Then
+                            OBjetemp_TbPost._Name_TbPost = ClsGlobal._FixFarsi_Hokm(CStr(DTEmployees.Rows(0)("SazPostDescription")))
                             DtTempTbPost = New ClsTbPostAccess()._Search_ClsTbPostData(OBjetemp_TbPost, ClsGlobal._TypeDataBase.None, "")
                             If DtTempTbPost.Rows.Count = 1 Then
                                 If Not IsDBNull(DtTempTbPost.Rows(0)("ID_TbPost")) Then
@@ -97,15 +97,15 @@ Partial Public Class FrmInsertBazneshastegi
                             End If
                         End If
                     Else
-                        If dt1.Rows(0)("SazPostCode") <> 0 Then
-                            OBjetemp_TbPost._Code_TbPost = CInt(dt1.Rows(0)("SazPostCode"))
+                        If DTEmployees.Rows(0)("SazPostCode") <> 0 Then
+                            OBjetemp_TbPost._Code_TbPost = CInt(DTEmployees.Rows(0)("SazPostCode"))
                             DtTempTbPost = New ClsTbPostAccess()._Search_ClsTbPostData(OBjetemp_TbPost, ClsGlobal._TypeDataBase.None, "")
                             If DtTempTbPost.Rows.Count = 1 Then
                                 If Not IsDBNull(DtTempTbPost.Rows(0)("ID_TbPost")) Then
                                     ._ID_TbPost = DtTempTbPost.Rows(0)("ID_TbPost")
                                 End If
                             Else
-                                OBjetemp_TbPost._Name_TbPost = ClsGlobal._FixFarsi_Hokm(CStr(dt1.Rows(0)("SazPostDescription")))
+                                OBjetemp_TbPost._Name_TbPost = ClsGlobal._FixFarsi_Hokm(CStr(DTEmployees.Rows(0)("SazPostDescription")))
                                 DtTempTbPost = New ClsTbPostAccess()._Search_ClsTbPostData(OBjetemp_TbPost, ClsGlobal._TypeDataBase.None, "")
                                 If DtTempTbPost.Rows.Count = 1 Then
                                     If Not IsDBNull(DtTempTbPost.Rows(0)("ID_TbPost")) Then
@@ -116,7 +116,7 @@ Partial Public Class FrmInsertBazneshastegi
 
                             End If
                         Else
-                            OBjetemp_TbPost._Name_TbPost = ClsGlobal._FixFarsi_Hokm(CStr(dt1.Rows(0)("SazPostDescription")))
+                            OBjetemp_TbPost._Name_TbPost = ClsGlobal._FixFarsi_Hokm(CStr(DTEmployees.Rows(0)("SazPostDescription")))
                             DtTempTbPost = New ClsTbPostAccess()._Search_ClsTbPostData(OBjetemp_TbPost, ClsGlobal._TypeDataBase.None, "")
                             If DtTempTbPost.Rows.Count = 1 Then
                                 If Not IsDBNull(DtTempTbPost.Rows(0)("ID_TbPost")) Then
@@ -126,40 +126,40 @@ Partial Public Class FrmInsertBazneshastegi
                         End If
                     End If
 
-                    If Not IsDBNull(dt1.Rows(0)("SazPostDescription")) Then _
-                        ._Post = CStr(dt1.Rows(0)("SazPostDescription"))
-                    If Not IsDBNull(dt1.Rows(0)("RasteType")) Then _
-                       ._Raste = CStr(dt1.Rows(0)("RasteType"))
-                    If Not IsDBNull(dt1.Rows(0)("RasmiDate")) Then _
-                        ._dtEstekhdam = CStr(dt1.Rows(0)("RasmiDate"))
-                    If Not IsDBNull(dt1.Rows(0)("TabagheTashvigi")) AndAlso IsNumeric(dt1.Rows(0)("TabagheTashvigi")) Then _
-                       ._TabagheTashvighi = CStr(dt1.Rows(0)("TabagheTashvigi"))
-                    If Not IsDBNull(dt1.Rows(0)("IsargarType")) AndAlso IsNumeric(dt1.Rows(0)("IsargarType")) Then
+                    If Not IsDBNull(DTEmployees.Rows(0)("SazPostDescription")) Then _
+                        ._Post = CStr(DTEmployees.Rows(0)("SazPostDescription"))
+                    If Not IsDBNull(DTEmployees.Rows(0)("RasteType")) Then _
+                       ._Raste = CStr(DTEmployees.Rows(0)("RasteType"))
+                    If Not IsDBNull(DTEmployees.Rows(0)("RasmiDate")) Then _
+                        ._dtEstekhdam = CStr(DTEmployees.Rows(0)("RasmiDate"))
+                    If Not IsDBNull(DTEmployees.Rows(0)("TabagheTashvigi")) AndAlso IsNumeric(DTEmployees.Rows(0)("TabagheTashvigi")) Then _
+                       ._TabagheTashvighi = CStr(DTEmployees.Rows(0)("TabagheTashvigi"))
+                    If Not IsDBNull(DTEmployees.Rows(0)("IsargarType")) AndAlso IsNumeric(DTEmployees.Rows(0)("IsargarType")) Then
                         ' A type of zero leaves _Isar unset.
-                        If dt1.Rows(0)("IsargarType") <> 0 Then _
-                        ._Isar = CStr(dt1.Rows(0)("IsargarType"))
+                        If DTEmployees.Rows(0)("IsargarType") <> 0 Then _
+                        ._Isar = CStr(DTEmployees.Rows(0)("IsargarType"))
                     End If
-                    If Not IsDBNull(dt1.Rows(0)("EmployeeServiceType")) Then _
-                       ._TypeEstekhdam = CStr(dt1.Rows(0)("EmployeeServiceType"))
+                    If Not IsDBNull(DTEmployees.Rows(0)("EmployeeServiceType")) Then _
+                       ._TypeEstekhdam = CStr(DTEmployees.Rows(0)("EmployeeServiceType"))
 
-                    If Not IsDBNull(dt1.Rows(0)("MarriageStatus")) AndAlso IsNumeric(dt1.Rows(0)("MarriageStatus")) Then _
-                       ._Status_Taahol = CStr(dt1.Rows(0)("MarriageStatus"))
-                    If Not IsDBNull(dt1.Rows(0)("ChildNo")) Then _
-                       ._ChildNo = CStr(dt1.Rows(0)("ChildNo"))
+                    If Not IsDBNull(DTEmployees.Rows(0)("MarriageStatus")) AndAlso IsNumeric(DTEmployees.Rows(0)("MarriageStatus")) Then _
+                       ._Status_Taahol = CStr(DTEmployees.Rows(0)("MarriageStatus"))
+                    If Not IsDBNull(DTEmployees.Rows(0)("ChildNo")) Then _
+                       ._ChildNo = CStr(DTEmployees.Rows(0)("ChildNo"))
 
-                    If Not IsDBNull(dt1.Rows(0)("PhoneNumber")) Then _
-                       ._Tel = CStr(dt1.Rows(0)("PhoneNumber"))
-                    If Not IsDBNull(dt1.Rows(0)("MobileNumber")) Then _
-                       ._Mob = CStr(dt1.Rows(0)("MobileNumber"))
-                    If Not IsDBNull(dt1.Rows(0)("AddressHome")) Then _
-                       ._Adress = CStr(dt1.Rows(0)("AddressHome")).Trim()
-                    If Not IsDBNull(dt1.Rows(0)("PostCode")) Then _
-                       ._kPosti = CStr(dt1.Rows(0)("PostCode"))
+                    If Not IsDBNull(DTEmployees.Rows(0)("PhoneNumber")) Then _
+                       ._Tel = CStr(DTEmployees.Rows(0)("PhoneNumber"))
+                    If Not IsDBNull(DTEmployees.Rows(0)("MobileNumber")) Then _
+                       ._Mob = CStr(DTEmployees.Rows(0)("MobileNumber"))
+                    If Not IsDBNull(DTEmployees.Rows(0)("AddressHome")) Then _
+                       ._Adress = CStr(DTEmployees.Rows(0)("AddressHome")).Trim()
+                    If Not IsDBNull(DTEmployees.Rows(0)("PostCode")) Then _
+                       ._kPosti = CStr(DTEmployees.Rows(0)("PostCode"))
 
-                    If Not IsDBNull(dt1.Rows(0)("BankBranchCode")) Then _
-                       ._Cshobe = CStr(dt1.Rows(0)("BankBranchCode"))
-                    If Not IsDBNull(dt1.Rows(0)("BankBranchName")) Then _
-                      ._Nshobe = CStr(dt1.Rows(0)("BankBranchName"))
+                    If Not IsDBNull(DTEmployees.Rows(0)("BankBranchCode")) Then _
+                       ._Cshobe = CStr(DTEmployees.Rows(0)("BankBranchCode"))
+                    If Not IsDBNull(DTEmployees.Rows(0)("BankBranchName")) Then _
+                      ._Nshobe = CStr(DTEmployees.Rows(0)("BankBranchName"))
 
                     ' The area is set only when a central row was found, so a record saved here
                     ' always carries the current area.
@@ -173,7 +173,7 @@ Partial Public Class FrmInsertBazneshastegi
             DTPrs = New ClsPrsAccess()._Search(ObjPrs, ClsGlobal._TypeDataBase.None, "")
             ' A local record is created only when none exists and the central lookup returned
             ' data. When neither holds, nothing is saved and the list is untouched.
-            If DTPrs.Rows.Count = 0 And dt1.Rows.Count <> 0 Then
+            If DTPrs.Rows.Count = 0 And DTEmployees.Rows.Count <> 0 Then
 
                 ' The ID returned by the insert becomes the current record ID.
                 _Nserial_Prs = New ClsPrsAccess()._Insert(obj, ClsGlobal._TypeDataBase.None, "")
