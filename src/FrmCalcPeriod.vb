@@ -557,10 +557,10 @@ Public Class FrmCalcPeriod
     ''' Returns False, after an error box, when ClsGlobal._HamPoshani_Date rejects the start and end
     ''' against the rows bound to the grid.
     ''' </summary>
-    Function _Validation(ByVal TmpS As String, ByVal TmpE As String, Optional ByRef _Str As String = "") As Boolean
+    Function _Validation(ByVal _DtS As String, ByVal _DtE As String, Optional ByRef _Str As String = "") As Boolean
         Dim _Msg As String = String.Empty
         Dim _Ans As Boolean = True
-        If ClsGlobal._HamPoshani_Date(Me.GrdInfo.DataSource, TmpS, TmpE, "DtStart", "DtEnd", Me.GrdInfo.RootTable.Columns.Item("DtStart").Caption, Me.GrdInfo.RootTable.Columns.Item("DtEnd").Caption, _Msg) = False Then
+        If ClsGlobal._HamPoshani_Date(Me.GrdInfo.DataSource, _DtS, _DtE, "DtStart", "DtEnd", Me.GrdInfo.RootTable.Columns.Item("DtStart").Caption, Me.GrdInfo.RootTable.Columns.Item("DtEnd").Caption, _Msg) = False Then
             MsgBox(_Msg, MsgBoxStyle.Critical, "")
             _Ans = False
         End If
