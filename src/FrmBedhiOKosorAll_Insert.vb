@@ -41,10 +41,10 @@ Partial Public Class FrmBedhiOKosorAll
                 ' Dates are checked only after the dialog closes. A failed check ends the handler
                 ' before anything is inserted.
                 If Validation_Date(Frm.TxtDtStart.Text, Frm.TxtDtEnd.Text, ClsGlobal._StateHokm._New, "") = False Then Exit Sub
-                If Insert_Info._Type = 14 Then
+                If Insert_Info._Type = ClsGlobal._TypeGovahiBedehiKosor._Erfaghi_Estesnaii Then
                     ' The dialog's OK has already stored the exceptional ranges; they are only shown.
                     _LoadData_Detail(_Nserial_HBedehiKosor)
-                ElseIf Insert_Info._Type = 13 Then
+                ElseIf Insert_Info._Type = ClsGlobal._TypeGovahiBedehiKosor._Jebhe_27 Then
                     ' For type 13, the combo selection is replaced by the last ruling, and the
                     ' derived entry uses the same value.
                     Insert_Info._For_TypeBedehi_TbDBedehiKosor = ClsGlobal._Selected_Hokm_For_Bedehi._Last_Hokm
@@ -53,7 +53,7 @@ Partial Public Class FrmBedhiOKosorAll
                     If New ClsTbDBedehiKosorAccess()._Insert(Insert_Info, ClsGlobal._TypeDataBase.None, "") <> -1 Then
                         Dim Info_Sel As New ClsTbDBedehiKosorData.infoTable
                         Info_Sel._ID_TbHBedehiKosor = _Nserial_HBedehiKosor
-                        Info_Sel._Type = 19
+                        Info_Sel._Type = ClsGlobal._TypeGovahiBedehiKosor._Erfaghi_Jebhe_27
                         Dim DtSel As ClsTbDBedehiKosorData = New ClsTbDBedehiKosorAccess()._Search(Info_Sel, Nothing, ClsGlobal._TypeDataBase.None, "")
                         Dim i As Integer
                         ' Any nonzero row count counts as True here.
@@ -73,7 +73,7 @@ Partial Public Class FrmBedhiOKosorAll
                             Info_Sel._roz_TbDBedehiKosor = Info_Sel._roz_TbDBedehiKosor - (Info_Sel._sal_TbDBedehiKosor * 360)
                             Info_Sel._mah_TbDBedehiKosor = Math.Floor(Info_Sel._roz_TbDBedehiKosor / 30)
                             Info_Sel._roz_TbDBedehiKosor = Info_Sel._roz_TbDBedehiKosor - (Info_Sel._mah_TbDBedehiKosor * 30)
-                            Info_Sel._Type = 19
+                            Info_Sel._Type = ClsGlobal._TypeGovahiBedehiKosor._Erfaghi_Jebhe_27
                             Info_Sel._For_TypeBedehi_TbDBedehiKosor = ClsGlobal._Selected_Hokm_For_Bedehi._Last_Hokm
                             ' A null key becomes 0, and that value is what the update runs
                             ' against.
@@ -90,7 +90,7 @@ Partial Public Class FrmBedhiOKosorAll
                             Info_Sel._roz_TbDBedehiKosor = Info_Sel._roz_TbDBedehiKosor - (Info_Sel._sal_TbDBedehiKosor * 360)
                             Info_Sel._mah_TbDBedehiKosor = Math.Floor(Info_Sel._roz_TbDBedehiKosor / 30)
                             Info_Sel._roz_TbDBedehiKosor = Info_Sel._roz_TbDBedehiKosor - (Info_Sel._mah_TbDBedehiKosor * 30)
-                            Info_Sel._Type = 19
+                            Info_Sel._Type = ClsGlobal._TypeGovahiBedehiKosor._Erfaghi_Jebhe_27
                             Info_Sel._For_TypeBedehi_TbDBedehiKosor = ClsGlobal._Selected_Hokm_For_Bedehi._Last_Hokm
                             Info_Sel._Update_sal_TbDBedehiKosor = ClsGlobal._Updated._Yes
                             Info_Sel._Update_mah_TbDBedehiKosor = ClsGlobal._Updated._Yes
@@ -103,14 +103,14 @@ Partial Public Class FrmBedhiOKosorAll
                     Else
                         MsgBox("درج اطلاعات با مشكل مواجه شد", MsgBoxStyle.Critical, "خطا در درج")
                     End If
-                ElseIf Insert_Info._Type = 20 Then
+                ElseIf Insert_Info._Type = ClsGlobal._TypeGovahiBedehiKosor._Esarat Then
                     ' Type 20 is paired with a derived type 21 entry. That entry copies the dates
                     ' and the year, month and day values unchanged, with no halving.
                     Insert_Info._For_TypeBedehi_TbDBedehiKosor = ClsGlobal._Selected_Hokm_For_Bedehi._Last_Hokm
                     If New ClsTbDBedehiKosorAccess()._Insert(Insert_Info, ClsGlobal._TypeDataBase.None, "") <> -1 Then
                         Dim Info_Sel As New ClsTbDBedehiKosorData.infoTable
                         Info_Sel._ID_TbHBedehiKosor = _Nserial_HBedehiKosor
-                        Info_Sel._Type = 21
+                        Info_Sel._Type = ClsGlobal._TypeGovahiBedehiKosor._Erfaghi_Esarat
                         Dim DtSel As ClsTbDBedehiKosorData = New ClsTbDBedehiKosorAccess()._Search(Info_Sel, Nothing, ClsGlobal._TypeDataBase.None, "")
                         Dim i As Integer
                         If DtSel.Rows.Count Then
@@ -125,7 +125,7 @@ Partial Public Class FrmBedhiOKosorAll
                             Info_Sel._sal_TbDBedehiKosor = Insert_Info._sal_TbDBedehiKosor
                             Info_Sel._mah_TbDBedehiKosor = Insert_Info._mah_TbDBedehiKosor
                             Info_Sel._roz_TbDBedehiKosor = Insert_Info._roz_TbDBedehiKosor
-                            Info_Sel._Type = 21
+                            Info_Sel._Type = ClsGlobal._TypeGovahiBedehiKosor._Erfaghi_Esarat
                             Info_Sel._For_TypeBedehi_TbDBedehiKosor = ClsGlobal._Selected_Hokm_For_Bedehi._Last_Hokm
                             Info_Sel._ID_TbDBedehiKosor = IIf(IsDBNull(DtSel.Rows(0)("ID_TbDBedehiKosor")) = True, 0, DtSel.Rows(0)("ID_TbDBedehiKosor"))
                             Info_Sel._Update_sal_TbDBedehiKosor = ClsGlobal._Updated._Yes
@@ -140,7 +140,7 @@ Partial Public Class FrmBedhiOKosorAll
                             Info_Sel._sal_TbDBedehiKosor = Insert_Info._sal_TbDBedehiKosor
                             Info_Sel._mah_TbDBedehiKosor = Insert_Info._mah_TbDBedehiKosor
                             Info_Sel._roz_TbDBedehiKosor = Insert_Info._roz_TbDBedehiKosor
-                            Info_Sel._Type = 21
+                            Info_Sel._Type = ClsGlobal._TypeGovahiBedehiKosor._Erfaghi_Esarat
                             Info_Sel._For_TypeBedehi_TbDBedehiKosor = ClsGlobal._Selected_Hokm_For_Bedehi._Last_Hokm
                             Info_Sel._Update_sal_TbDBedehiKosor = ClsGlobal._Updated._Yes
                             Info_Sel._Update_mah_TbDBedehiKosor = ClsGlobal._Updated._Yes
