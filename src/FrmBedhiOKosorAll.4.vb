@@ -60,7 +60,7 @@ Partial Public Class FrmBedhiOKosorAll
                 ' Once any row has type 14 this flag stays True for the rest of the loop, so the
                 ' start and end limits below also apply to every later row, whatever its type.
                 ' Rows before the first type-14 row are not checked against them.
-                If IIf(IsDBNull(_GRowHistory.Cells("Type").Value), 0, _GRowHistory.Cells("Type").Value) = 14 Then     'بررسی سوابق استثنائی
+                If IIf(IsDBNull(_GRowHistory.Cells("Type").Value), 0, _GRowHistory.Cells("Type").Value) = ClsGlobal._TypeGovahiBedehiKosor._Erfaghi_Estesnaii Then     'بررسی سوابق استثنائی
                     Val_Sodor_bedehi_Bazneshastegi = True
                     _Esarat += 1
                     ' Sums the day column of type-14 rows, null as 0; only whether the total stays
