@@ -1096,10 +1096,10 @@ Partial Public Class FrmInsertBazneshastegi
 
 
                             If CInt(TxtCodeType.Text) = ClsGlobal._AllTypeHokm._BedehiKosor_All Then
-                                Stage._Var_TypeBazneshastegi = 0
+                                Stage._Var_TypeBazneshastegi = ClsGlobal._TypeBazneshastegi._None
                                 Stage._Var_Type_For_Form = ClsGlobal._Type_For_Form._BedehiKosor
                             Else
-                                Stage._Var_TypeBazneshastegi = 0
+                                Stage._Var_TypeBazneshastegi = ClsGlobal._TypeBazneshastegi._None
                                 Stage._Var_Type_For_Form = ClsGlobal._Type_For_Form._MoafiatAzKosor
                             End If
 
