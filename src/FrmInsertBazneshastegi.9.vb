@@ -8,7 +8,7 @@ Partial Public Class FrmInsertBazneshastegi
     ''' and items are copied into the new one, in order: header, rulings, ruling items, detail
     ''' lines, items.
     ''' </summary>
-    Public Sub _Fill_FormBedhiOKosorAll_History(ByRef ObjFrmBedhiOKosorAll As FrmBedhiOKosorAll, ByVal ObjView As DataView, Optional ByVal _Var_Replaced As Boolean = False, Optional ByVal _Var_TypeBazneshastegi As ClsGlobal._TypeBazneshastegi = 0, Optional ByVal _var_ClsPrs As ClsPrs = Nothing)
+    Public Sub _Fill_FormBedhiOKosorAll_History(ByRef ObjFrmBedhiOKosorAll As FrmBedhiOKosorAll, ByVal ObjView As DataView, Optional ByVal _Var_Replaced As Boolean = False, Optional ByVal _Var_TypeBazneshastegi As ClsGlobal._TypeBazneshastegi = ClsGlobal._TypeBazneshastegi._None, Optional ByVal _var_ClsPrs As ClsPrs = Nothing)
         Dim _ID_BHB_Pish As Long
         _ID_BHB_Pish = -1
         If ObjView.Count > 0 AndAlso Not IsDBNull(ObjView(0)("ID_TbHBedehiKosor")) Then
