@@ -111,11 +111,11 @@ Public Class FrmPrepaeAhkam
                     ' Every value of the Type enum is visited. A value with no Case below is still
                     ' queried, but nothing is written for it, so a new enum member needs its own
                     ' Case.
-                    For Each aaaa As ClsTbItemHokmBazneshastegiConfirmedView.Type In [Enum].GetValues(GetType(ClsTbItemHokmBazneshastegiConfirmedView.Type))
+                    For Each objItemType As ClsTbItemHokmBazneshastegiConfirmedView.Type In [Enum].GetValues(GetType(ClsTbItemHokmBazneshastegiConfirmedView.Type))
                         If BgwMain.CancellationPending Then e.Cancel = True : Exit For
                         Dim objInfoView As New ClsTbItemHokmBazneshastegiConfirmedView.InfoTable
 
-                        objInfoView._Type = aaaa
+                        objInfoView._Type = objItemType
 
 
                         ' Network and Local_SqlExperss read with None, and any other database type
@@ -123,7 +123,7 @@ Public Class FrmPrepaeAhkam
                         ' in the Prs branch.
                         Dim objView = New ClsTbHokmBazneshastegiConfirmedAccess()._SearchView(objInfoView, IIf(ClsGlobal._Current_DataBase = ClsGlobal._TypeDataBase.Network Or ClsGlobal._Current_DataBase = ClsGlobal._TypeDataBase.Local_SqlExperss, ClsGlobal._TypeDataBase.None, ClsGlobal._TypeDataBase.FromTemp), "")
 
-                        Select Case aaaa
+                        Select Case objItemType
 
                             Case Is = ClsTbItemHokmBazneshastegiConfirmedView.Type._shoghl
                                 For i As Integer = 0 To objView.Rows.Count - 1
@@ -135,7 +135,7 @@ Public Class FrmPrepaeAhkam
                                     Call New ClsTbHokmBazneshastegiConfirmedAccess()._Update(objInfo, ClsGlobal._TypeDataBase.None, "")
                                     ' The enum value goes out as the progress percentage and the
                                     ' row index as the state.
-                                    BgwMain.ReportProgress(aaaa, i)
+                                    BgwMain.ReportProgress(objItemType, i)
                                 Next
 
                             Case Is = ClsTbItemHokmBazneshastegiConfirmedView.Type._shaghel
@@ -144,7 +144,7 @@ Public Class FrmPrepaeAhkam
                                     objInfo._ID_TbHokmBazneshastegiConfirmed_ForForm580 = CLng(objView.Rows(i)("ID_TbHokmBazneshastegiConfirmed_ForForm580"))
                                     objInfo._Shaghel = CLng(objView.Rows(i)("Fi"))
                                     Call New ClsTbHokmBazneshastegiConfirmedAccess()._Update(objInfo, ClsGlobal._TypeDataBase.None, "")
-                                    BgwMain.ReportProgress(aaaa, i)
+                                    BgwMain.ReportProgress(objItemType, i)
                                 Next
 
                             Case Is = ClsTbItemHokmBazneshastegiConfirmedView.Type._foghadeShoghl
@@ -153,7 +153,7 @@ Public Class FrmPrepaeAhkam
                                     objInfo._ID_TbHokmBazneshastegiConfirmed_ForForm580 = CLng(objView.Rows(i)("ID_TbHokmBazneshastegiConfirmed_ForForm580"))
                                     objInfo._FogholadeShoghl = CLng(objView.Rows(i)("Fi"))
                                     Call New ClsTbHokmBazneshastegiConfirmedAccess()._Update(objInfo, ClsGlobal._TypeDataBase.None, "")
-                                    BgwMain.ReportProgress(aaaa, i)
+                                    BgwMain.ReportProgress(objItemType, i)
                                 Next
 
                             Case Is = ClsTbItemHokmBazneshastegiConfirmedView.Type._FogholadeIsargari
@@ -162,7 +162,7 @@ Public Class FrmPrepaeAhkam
                                     objInfo._ID_TbHokmBazneshastegiConfirmed_ForForm580 = CLng(objView.Rows(i)("ID_TbHokmBazneshastegiConfirmed_ForForm580"))
                                     objInfo._FogholadeIsargari = CLng(objView.Rows(i)("Fi"))
                                     Call New ClsTbHokmBazneshastegiConfirmedAccess()._Update(objInfo, ClsGlobal._TypeDataBase.None, "")
-                                    BgwMain.ReportProgress(aaaa, i)
+                                    BgwMain.ReportProgress(objItemType, i)
                                 Next
 
                             Case Is = ClsTbItemHokmBazneshastegiConfirmedView.Type._FogholadeModiriat
@@ -171,7 +171,7 @@ Public Class FrmPrepaeAhkam
                                     objInfo._ID_TbHokmBazneshastegiConfirmed_ForForm580 = CLng(objView.Rows(i)("ID_TbHokmBazneshastegiConfirmed_ForForm580"))
                                     objInfo._FogholadeModiriat = CLng(objView.Rows(i)("Fi"))
                                     Call New ClsTbHokmBazneshastegiConfirmedAccess()._Update(objInfo, ClsGlobal._TypeDataBase.None, "")
-                                    BgwMain.ReportProgress(aaaa, i)
+                                    BgwMain.ReportProgress(objItemType, i)
                                 Next
 
                             Case Is = ClsTbItemHokmBazneshastegiConfirmedView.Type._FogholadeSakhtiKar
@@ -180,7 +180,7 @@ Public Class FrmPrepaeAhkam
                                     objInfo._ID_TbHokmBazneshastegiConfirmed_ForForm580 = CLng(objView.Rows(i)("ID_TbHokmBazneshastegiConfirmed_ForForm580"))
                                     objInfo._FogholadeSakhtiKar = CLng(objView.Rows(i)("Fi"))
                                     Call New ClsTbHokmBazneshastegiConfirmedAccess()._Update(objInfo, ClsGlobal._TypeDataBase.None, "")
-                                    BgwMain.ReportProgress(aaaa, i)
+                                    BgwMain.ReportProgress(objItemType, i)
                                 Next
 
                             Case Is = ClsTbItemHokmBazneshastegiConfirmedView.Type._TafavotTatbigh
@@ -189,7 +189,7 @@ Public Class FrmPrepaeAhkam
                                     objInfo._ID_TbHokmBazneshastegiConfirmed_ForForm580 = CLng(objView.Rows(i)("ID_TbHokmBazneshastegiConfirmed_ForForm580"))
                                     objInfo._TafavotTatbigh = CLng(objView.Rows(i)("Fi"))
                                     Call New ClsTbHokmBazneshastegiConfirmedAccess()._Update(objInfo, ClsGlobal._TypeDataBase.None, "")
-                                    BgwMain.ReportProgress(aaaa, i)
+                                    BgwMain.ReportProgress(objItemType, i)
                                 Next
 
                             Case Is = ClsTbItemHokmBazneshastegiConfirmedView.Type._TafavotTatbigh_J_1_B_Alef_T_12_1402
@@ -198,7 +198,7 @@ Public Class FrmPrepaeAhkam
                                     objInfo._ID_TbHokmBazneshastegiConfirmed_ForForm580 = CLng(objView.Rows(i)("ID_TbHokmBazneshastegiConfirmed_ForForm580"))
                                     objInfo._TafavotTatbigh_J_1_B_Alef_T_12_1402 = CLng(objView.Rows(i)("Fi"))
                                     Call New ClsTbHokmBazneshastegiConfirmedAccess()._Update(objInfo, ClsGlobal._TypeDataBase.None, "")
-                                    BgwMain.ReportProgress(aaaa, i)
+                                    BgwMain.ReportProgress(objItemType, i)
                                 Next
 
                             Case Is = ClsTbItemHokmBazneshastegiConfirmedView.Type._TafavotTatbigh_J_1_B_Alef_T_12_1401
@@ -207,7 +207,7 @@ Public Class FrmPrepaeAhkam
                                     objInfo._ID_TbHokmBazneshastegiConfirmed_ForForm580 = CLng(objView.Rows(i)("ID_TbHokmBazneshastegiConfirmed_ForForm580"))
                                     objInfo._TafavotTatbigh_J_1_B_Alef_T_12_1401 = CLng(objView.Rows(i)("Fi"))
                                     Call New ClsTbHokmBazneshastegiConfirmedAccess()._Update(objInfo, ClsGlobal._TypeDataBase.None, "")
-                                    BgwMain.ReportProgress(aaaa, i)
+                                    BgwMain.ReportProgress(objItemType, i)
                                 Next
 
                             Case Is = ClsTbItemHokmBazneshastegiConfirmedView.Type._TafavotTatbigh_J_1_B_Alef_T_12_1400
@@ -216,7 +216,7 @@ Public Class FrmPrepaeAhkam
                                     objInfo._ID_TbHokmBazneshastegiConfirmed_ForForm580 = CLng(objView.Rows(i)("ID_TbHokmBazneshastegiConfirmed_ForForm580"))
                                     objInfo._TafavotTatbigh_J_1_B_Alef_T_12_1400 = CLng(objView.Rows(i)("Fi"))
                                     Call New ClsTbHokmBazneshastegiConfirmedAccess()._Update(objInfo, ClsGlobal._TypeDataBase.None, "")
-                                    BgwMain.ReportProgress(aaaa, i)
+                                    BgwMain.ReportProgress(objItemType, i)
                                 Next
 
                             Case Is = ClsTbItemHokmBazneshastegiConfirmedView.Type._TafavotTatbigh_J_1_B_Alef_T_12_1399
@@ -225,7 +225,7 @@ Public Class FrmPrepaeAhkam
                                     objInfo._ID_TbHokmBazneshastegiConfirmed_ForForm580 = CLng(objView.Rows(i)("ID_TbHokmBazneshastegiConfirmed_ForForm580"))
                                     objInfo._TafavotTatbigh_J_1_B_Alef_T_12_1399 = CLng(objView.Rows(i)("Fi"))
                                     Call New ClsTbHokmBazneshastegiConfirmedAccess()._Update(objInfo, ClsGlobal._TypeDataBase.None, "")
-                                    BgwMain.ReportProgress(aaaa, i)
+                                    BgwMain.ReportProgress(objItemType, i)
                                 Next
 
                             Case Is = ClsTbItemHokmBazneshastegiConfirmedView.Type._TafavotTatbighHedeaghlAfzayesh
@@ -234,7 +234,7 @@ Public Class FrmPrepaeAhkam
                                     objInfo._ID_TbHokmBazneshastegiConfirmed_ForForm580 = CLng(objView.Rows(i)("ID_TbHokmBazneshastegiConfirmed_ForForm580"))
                                     objInfo._TafavotTatbighHedeaghlAfzayesh = CLng(objView.Rows(i)("Fi"))
                                     Call New ClsTbHokmBazneshastegiConfirmedAccess()._Update(objInfo, ClsGlobal._TypeDataBase.None, "")
-                                    BgwMain.ReportProgress(aaaa, i)
+                                    BgwMain.ReportProgress(objItemType, i)
                                 Next
 
                             Case Is = ClsTbItemHokmBazneshastegiConfirmedView.Type._TafavotTatbighIsargaran
@@ -243,7 +243,7 @@ Public Class FrmPrepaeAhkam
                                     objInfo._ID_TbHokmBazneshastegiConfirmed_ForForm580 = CLng(objView.Rows(i)("ID_TbHokmBazneshastegiConfirmed_ForForm580"))
                                     objInfo._TafavotTatbighIsargaran = CLng(objView.Rows(i)("Fi"))
                                     Call New ClsTbHokmBazneshastegiConfirmedAccess()._Update(objInfo, ClsGlobal._TypeDataBase.None, "")
-                                    BgwMain.ReportProgress(aaaa, i)
+                                    BgwMain.ReportProgress(objItemType, i)
                                 Next
 
                             Case Is = ClsTbItemHokmBazneshastegiConfirmedView.Type._AfzayeshJezeBBand11
@@ -254,7 +254,7 @@ Public Class FrmPrepaeAhkam
                                     objInfo._ID_TbHokmBazneshastegiConfirmed_ForForm580 = CLng(objView.Rows(i)("ID_TbHokmBazneshastegiConfirmed_ForForm580"))
                                     objInfo._AfzayeshJezeBBand11 = CLng(objView.Rows(i)("Fi"))
                                     Call New ClsTbHokmBazneshastegiConfirmedAccess()._Update(objInfo, ClsGlobal._TypeDataBase.None, "")
-                                    BgwMain.ReportProgress(aaaa, i)
+                                    BgwMain.ReportProgress(objItemType, i)
                                 Next
 
 
@@ -461,8 +461,8 @@ Public Class FrmPrepaeAhkam
                                 End If
 
                             ElseIf ObjCheckInsert.Rows.Count > 1 Then
-                                For Each aaa As DataRow In ObjCheckInsert.Rows
-                                    Call New ClsTbHokmBazneshastegiConfirmedAccess()._Delete(aaa("ID_TbHokmBazneshastegiConfirmed_ForForm580"), ClsGlobal._TypeDataBase.None, "")
+                                For Each objRowDelete As DataRow In ObjCheckInsert.Rows
+                                    Call New ClsTbHokmBazneshastegiConfirmedAccess()._Delete(objRowDelete("ID_TbHokmBazneshastegiConfirmed_ForForm580"), ClsGlobal._TypeDataBase.None, "")
                                 Next
                                 Dim objResult2 = New ClsTbHokmBazneshastegiConfirmedAccess()._Insert(objInfoInsert, ClsGlobal._TypeDataBase.None, "")
                                 If objResult2 <> -1 Then
