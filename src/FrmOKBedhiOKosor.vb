@@ -437,7 +437,7 @@ Public Class FrmOKBedhiOKosor
         _loadData()
 
 
-        Dim tmp As New ClsTbSnDabirkhaneData.infoTable
+        Dim infSn As New ClsTbSnDabirkhaneData.infoTable
         ' The issue date and register number are filled in only in _OK mode. Other modes keep
         ' whatever the caller put in the boxes.
         If _TypeForm = _state._OK Then
@@ -461,12 +461,12 @@ Public Class FrmOKBedhiOKosor
                     End If
                 End If
             End If
-            tmp._Selection = ClsTbSnDabirkhaneData.Selection.LastSn
+            infSn._Selection = ClsTbSnDabirkhaneData.Selection.LastSn
             ' The register number runs per year, taken from the first four characters of
             ' _CurrentDate.
-            tmp._sal = _CurrentDate.Substring(0, 4)
+            infSn._sal = _CurrentDate.Substring(0, 4)
             Dim accToTbSnDabirkhane As New ClsTbSnDabirkhaneAccess()
-            DbTbSnDabirkhane = accToTbSnDabirkhane._Search(tmp)
+            DbTbSnDabirkhane = accToTbSnDabirkhane._Search(infSn)
 
             V.RowFilter = "Type_TbPara=" & 43
             If DbTbSnDabirkhane.Rows.Count = 1 Then
