@@ -321,8 +321,7 @@ Partial Public Class FrmStage580
         Catch ex As Exception
             ' The message is shown and then swallowed, so the caller gets no sign of failure and
             ' keeps whatever fields were already written.
-            Dim _Msg As String = ex.Message
-            MsgBox(_Msg)
+            MsgBox(ex.Message)
         End Try
     End Sub
 
