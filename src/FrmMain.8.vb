@@ -776,8 +776,7 @@ Partial Friend Class FrmMain
             FrmPrintViewVag.Dispose()
 
         Catch ex As Exception
-            Dim StrMassege As String = ex.Message
-            Select Case StrMassege
+            Select Case ex.Message
                 Case "The type initializer for 'CrystalDecisions.CrystalReports.Engine.ReportDocument' threw an exception."
                     MsgBox("نرم افزار بررسی چاپ فرم های نرم افزار به درستی بر روی رایانه شما نصب نشده است", MsgBoxStyle.Critical, "")
                 Case Else
