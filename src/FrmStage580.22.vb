@@ -101,9 +101,8 @@ redo_New:
                 ' Inside the second tab page, the grid that has focus on that page decides which
                 ' of the four history tables is edited. When the page's active control is none of
                 ' the four grids, nothing happens.
-                Dim Grd_Name As String = TbpTwo.ActiveControl.Name
 
-                Select Case Grd_Name
+                Select Case TbpTwo.ActiveControl.Name
                     Case grdInfoOne.Name
                         If IsDBNull(grdInfoOne.CurrentRow) = False And IsNothing(grdInfoOne.CurrentRow) = False Then
                             Dim R As Boolean
