@@ -1026,8 +1026,7 @@ Partial Public Class FrmStage580
                             ElseIf _Var_Type_For_Form = _Type_For_Form._MoafiatAzKosor Then
                                 ' _MoafiatAzKosor has its confirmation and save on TbpTwo rather
                                 ' than TbpOne. Any answer other than Yes writes nothing.
-                                Dim rs As DialogResult = MessageBox.Show("آيا صحت اطلاعات را تاييد مي نماييد؟", "هشدار", MessageBoxButtons.YesNo, MessageBoxIcon.Warning, MessageBoxDefaultButton.Button1)
-                                Select Case rs
+                                Select Case MessageBox.Show("آيا صحت اطلاعات را تاييد مي نماييد؟", "هشدار", MessageBoxButtons.YesNo, MessageBoxIcon.Warning, MessageBoxDefaultButton.Button1)
                                     Case Windows.Forms.DialogResult.Yes
                                         Dim InfoHMoafiatAzKosor As New ClsTbHMoafiatAzKosorData.infoTable
                                         Dim FlgErr As Boolean
