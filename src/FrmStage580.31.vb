@@ -37,8 +37,7 @@ Partial Public Class FrmStage580
 
     Private Sub BtnSelectPost_Click(ByVal sender As Object, ByVal e As EventArgs) Handles BtnSelectPost.Click
         Dim _Selectform As New FrmSelectBaseTable With {._Current_Tables = ClsGlobal._BaseTables._Post}
-        Dim _DialogResult As DialogResult = _Selectform.ShowDialog
-        If _DialogResult = Windows.Forms.DialogResult.OK Then
+        If _Selectform.ShowDialog = Windows.Forms.DialogResult.OK Then
             ' Assigning the code raises CmbCodePost_SelectedValueChanged, which also fills the
             ' post name and the central post. On Cancel, nothing changes.
             CmbCodePost.SelectedValue = _Selectform.GrdInfo.CurrentRow.Cells("ID").Value
@@ -48,8 +47,7 @@ Partial Public Class FrmStage580
 
     Private Sub BtnSelectXPost_Click(ByVal sender As Object, ByVal e As EventArgs) Handles BtnSelectXPost.Click
         Dim _Selectform As New FrmSelectBaseTable With {._Current_Tables = ClsGlobal._BaseTables._XPost}
-        Dim _DialogResult As DialogResult = _Selectform.ShowDialog
-        If _DialogResult = Windows.Forms.DialogResult.OK Then
+        If _Selectform.ShowDialog = Windows.Forms.DialogResult.OK Then
             ' Sets the central post directly, bypassing the match done when a local post is
             ' chosen.
             CmbCodePostCalrorio.SelectedValue = _Selectform.GrdInfo.CurrentRow.Cells("ID").Value
@@ -59,8 +57,7 @@ Partial Public Class FrmStage580
 
     Private Sub BtnSelectXCity_Click(ByVal sender As Object, ByVal e As EventArgs) Handles BtnSelectXCity.Click
         Dim _Selectform As New FrmSelectBaseTable With {._Current_Tables = ClsGlobal._BaseTables._XCity}
-        Dim _DialogResult As DialogResult = _Selectform.ShowDialog
-        If _DialogResult = Windows.Forms.DialogResult.OK Then
+        If _Selectform.ShowDialog = Windows.Forms.DialogResult.OK Then
             CmbCodeMsodorCalrorio.SelectedValue = _Selectform.GrdInfo.CurrentRow.Cells("ID").Value
         End If
         _Selectform.Dispose()
@@ -68,8 +65,7 @@ Partial Public Class FrmStage580
 
     Private Sub BtnSelectXmadrak_Click(ByVal sender As Object, ByVal e As EventArgs) Handles BtnSelectXMadrak.Click
         Dim _Selectform As New FrmSelectBaseTable With {._Current_Tables = ClsGlobal._BaseTables._XMadrak}
-        Dim _DialogResult As DialogResult = _Selectform.ShowDialog
-        If _DialogResult = Windows.Forms.DialogResult.OK Then
+        If _Selectform.ShowDialog = Windows.Forms.DialogResult.OK Then
             CmbCodeMadrakCalrorio.SelectedValue = _Selectform.GrdInfo.CurrentRow.Cells("ID").Value
         End If
         _Selectform.Dispose()
@@ -77,8 +73,7 @@ Partial Public Class FrmStage580
 
     Private Sub BtnSelectXedufield_Click(ByVal sender As Object, ByVal e As EventArgs) Handles BtnSelectXEduField.Click
         Dim _Selectform As New FrmSelectBaseTable With {._Current_Tables = ClsGlobal._BaseTables._XEduField}
-        Dim _DialogResult As DialogResult = _Selectform.ShowDialog
-        If _DialogResult = Windows.Forms.DialogResult.OK Then
+        If _Selectform.ShowDialog = Windows.Forms.DialogResult.OK Then
             CmbCodeReshteMadrakCalrorio.SelectedValue = _Selectform.GrdInfo.CurrentRow.Cells("ID").Value
         End If
         _Selectform.Dispose()
