@@ -93,8 +93,7 @@ Partial Friend Class FrmMain
                                     _Info_TableHokm_580._Status_TbH580 = ClsGlobal._StateHokm._New
                                     _Info_TableHokm_580._Type_For_Form_Hokm = ClsGlobal._Type_For_Form._Form580
                                     Dim _ClsTbH580HokmAccess As New ClsTbH580Access
-                                    Dim _ClsTbH580HokmView As ClstbH580HokmView = _ClsTbH580HokmAccess._SearchView(_Info_TableHokm_580, List_ID_ClsPrintAllForm, List_ID_TbPrs)
-                                    _Print_Form580(List_ID_ClsPrintAllForm, _ClsTbH580HokmView, _ClsTbH580View, ClsGlobal._TypeBazneshastegi._Fot)
+                                    _Print_Form580(List_ID_ClsPrintAllForm, _ClsTbH580HokmAccess._SearchView(_Info_TableHokm_580, List_ID_ClsPrintAllForm, List_ID_TbPrs), _ClsTbH580View, ClsGlobal._TypeBazneshastegi._Fot)
                                 ' These two selections print from the general 580 view alone, with
                                 ' no hokm search.
                                 Case ClsPrintAllFormView.Selection.Fot_Bazneshasteh, ClsPrintAllFormView.Selection.ChangeVares
@@ -113,8 +112,7 @@ Partial Friend Class FrmMain
                             Dim _ClsTbHMoafiatAzKosorAccess As New ClsTbHMoafiatAzKosorAccess
                             ' Only the form IDs filter this search; the personnel list is not
                             ' passed.
-                            Dim _ClsTbHMoafiatAzKosorView As ClsTbHMoafiatAzKosorView = _ClsTbHMoafiatAzKosorAccess._SearchView(_Info_TableMoafiatAzKosor, List_ID_ClsPrintAllForm, Nothing)
-                            _Print_Form_MoafiatAzKosor(List_ID_ClsPrintAllForm, _ClsTbHMoafiatAzKosorView)
+                            _Print_Form_MoafiatAzKosor(List_ID_ClsPrintAllForm, _ClsTbHMoafiatAzKosorAccess._SearchView(_Info_TableMoafiatAzKosor, List_ID_ClsPrintAllForm, Nothing))
                         Case ClsPrintAllFormView.Selection.PadashPaianKhedmatVaZakhireMorkhasi
                             Dim _Info_Table As New ClsTbHPadashPaianKhedmatVaZakhireMorkhasiView.InfoTable
                             _Info_Table._Status_TbHPadashPaianKhedmatVaZakhireMorkhasi = ClsGlobal._StateHokm._New
