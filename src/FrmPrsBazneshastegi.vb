@@ -104,8 +104,7 @@ Public Class FrmPrsBazneshastegi
     Dim _InfoVares As ClsTbVares.InfoTable
 
 
-    Dim _Data As ClsHokm = New ClsHokmAccess()._Search(_Info, Nothing, ClsGlobal._TypeDataBase.None, "")
-    grdinfo.DataSource = _Data
+    grdinfo.DataSource = New ClsHokmAccess()._Search(_Info, Nothing, ClsGlobal._TypeDataBase.None, "")
     ' Must follow binding grdinfo, because the sum reads its rows.
     Calc_Hoghogh()
 
