@@ -494,8 +494,7 @@ Public Class FrmOkHokm
                         If dtOKhokmLastEdit.Rows.Count = 1 Then
                             Dim infoItemHokm As New ClsTbItemHokm.InfoTable
                             infoItemHokm._ID_TbHokm = dtOKhokmLastEdit.Rows(0).Item("Id_TbHokms")
-                            Dim infoItemOldHokm As ClsTbItemHokm = New ClsTbItemHokmAccess()._Search(infoItemHokm, ClsGlobal._TypeDataBase.None, "", Nothing)
-                            objOktasviyat.GrdinfoOld.DataSource = infoItemOldHokm
+                            objOktasviyat.GrdinfoOld.DataSource = New ClsTbItemHokmAccess()._Search(infoItemHokm, ClsGlobal._TypeDataBase.None, "", Nothing)
 
                         End If
 
