@@ -120,11 +120,11 @@ Partial Friend Class FrmMain
                             Dim _ClsTbHPadashPaianKhedmatVaZakhireMorkhasiView As ClsTbHPadashPaianKhedmatVaZakhireMorkhasiView = _ClsTbHPadashPaianKhedmatVaZakhireMorkhasiAccess._SearchView_Print(_Info_Table, List_ID_ClsPrintAllForm, Nothing, ClsGlobal._TypeDataBase.None, "")
                             ' 1 prints only the end-of-service pay, 2 only the leave reserve, and
                             ' 3 both.
-                            If _Selection_Two = 3 Then
+                            If _Selection_Two = ClsGlobal._Select_Type_PadashPaianKhedmat_For_Print._Both Then
                                 _Print_PadashPaianKhedmatVaZakhireMorkhasi_All(ClsGlobal._TypePadashPaianKhedmat._Bazneshastegi, ClsGlobal._Select_Type_PadashPaianKhedmat_For_Print._Both, List_ID_ClsPrintAllForm, List_ID_TbPrs)
-                            ElseIf _Selection_Two = 1 Then
+                            ElseIf _Selection_Two = ClsGlobal._Select_Type_PadashPaianKhedmat_For_Print._Only_PadashPaianKhedmat Then
                                 _Print_PadashPaianKhedmatVaZakhireMorkhasi_All(ClsGlobal._TypePadashPaianKhedmat._Bazneshastegi, ClsGlobal._Select_Type_PadashPaianKhedmat_For_Print._Only_PadashPaianKhedmat, List_ID_ClsPrintAllForm, List_ID_TbPrs)
-                            ElseIf _Selection_Two = 2 Then
+                            ElseIf _Selection_Two = ClsGlobal._Select_Type_PadashPaianKhedmat_For_Print._Only_ZakhireMorkhasi Then
                                 _Print_PadashPaianKhedmatVaZakhireMorkhasi_All(ClsGlobal._TypePadashPaianKhedmat._Bazneshastegi, ClsGlobal._Select_Type_PadashPaianKhedmat_For_Print._Only_ZakhireMorkhasi, List_ID_ClsPrintAllForm, List_ID_TbPrs)
                             End If
                         Case ClsPrintAllFormView.Selection.FormAzKarOftadegi
