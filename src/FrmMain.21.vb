@@ -110,7 +110,7 @@ Partial Friend Class FrmMain
                     ' IDs gathered above.
                     Dim tbl As ClsTbHBedehiKosor_JanbazanView = (New ClsTbHBedehiKosorAccess)._SearchViewـClsTbHBedehiKosor_JanbazanView(info, LstCurrent_Pk_ClsPrintAllFormWithOutPrs, LstCurrent_Pk_TbPrs)
                     Dim infoHokm As New ClsHokm.InfoTable
-                    infoHokm._Type_For_Form_Hokm = 2
+                    infoHokm._Type_For_Form_Hokm = ClsGlobal._Type_For_Form._BedehiKosor
                     infoHokm._selected = ClsGlobal._Selection._By_Header
                     ' The hokm search gets only the print-form IDs, not the personnel IDs.
                     Dim CurrentTblHokm As ClsHokm = (New ClsHokmAccess)._Search(infoHokm, LstCurrent_Pk_ClsPrintAllFormWithOutPrs, ClsGlobal._TypeDataBase.None, "")
