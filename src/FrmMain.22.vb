@@ -234,7 +234,7 @@ Partial Class FrmMain
                     Dim _InfoHokm As New ClsHokm.InfoTable
                     _InfoHokm._selected = ClsGlobal._Selection._By_Header
                     _InfoHokm._ID_TbH580 = CType(_Frm.GrdInfo.CurrentRow.Cells("ID_ClsPrintAllForm").Value, Long)
-                    _InfoHokm._Type_For_Form_Hokm = 1
+                    _InfoHokm._Type_For_Form_Hokm = ClsGlobal._Type_For_Form._Form580
                     Dim Pu As New ClsHokmAccess
                     Dim _Rows As ClsHokm = Pu._Search(_InfoHokm, Nothing, ClsGlobal._TypeDataBase.None, "")
                     ' With no history rows, the file holds only the header and the closing tag.
