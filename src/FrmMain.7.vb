@@ -20,14 +20,14 @@ Partial Friend Class FrmMain
             Dim MyTbOneCls As New ClsTbOne.InfoTable
             ' All four header searches use the same selection, type value 3 and id list.
             MyTbOneCls._Selection = ClsGlobal._Selection._By_Header
-            MyTbOneCls._Type_For_Form_TbOne = 3
+            MyTbOneCls._Type_For_Form_TbOne = ClsGlobal._Type_For_Form._MoafiatAzKosor
 
             Dim ClsAccess As New ClsTbOneAccess
             MyTbOne = ClsAccess._Search(MyTbOneCls, _lst, ClsGlobal._TypeDataBase.None, "")
 
             Dim MyTbTwoCls As New ClsTbTwo.InfoTable
             MyTbTwoCls._selection = ClsGlobal._Selection._By_Header
-            MyTbTwoCls._Type_For_Form_TbTwo = 3
+            MyTbTwoCls._Type_For_Form_TbTwo = ClsGlobal._Type_For_Form._MoafiatAzKosor
 
             Dim ClsAcessTwo As New ClsTbTwoAccess
             MyTbTwo = ClsAcessTwo._Search(MyTbTwoCls, _lst, ClsGlobal._TypeDataBase.None, "")
@@ -35,14 +35,14 @@ Partial Friend Class FrmMain
 
             Dim MyTbThreeCls As New ClsTbThree.InfoTable
             MyTbThreeCls._selection = ClsGlobal._Selection._By_Header
-            MyTbThreeCls._Type_For_Form_TbThree = 3
+            MyTbThreeCls._Type_For_Form_TbThree = ClsGlobal._Type_For_Form._MoafiatAzKosor
 
             Dim ClsAcessThree As New ClsTbThreeAccess
             MyTbThree = ClsAcessThree._Search(MyTbThreeCls, _lst, ClsGlobal._TypeDataBase.None, "")
 
             Dim MyTbFourCls As New ClsTbFour.InfoTable
             MyTbFourCls._Selection = ClsGlobal._Selection._By_Header
-            MyTbFourCls._Type_For_Form_TbFour = 3
+            MyTbFourCls._Type_For_Form_TbFour = ClsGlobal._Type_For_Form._MoafiatAzKosor
 
             Dim ClsAcessFour As New ClsTbFourAccess
             MyTbFour = ClsAcessFour._Search(MyTbFourCls, _lst, ClsGlobal._TypeDataBase.None, "")
