@@ -132,7 +132,7 @@ Partial Public Class FrmPadashPaianKhedmatVaZakhireMorkhasi
 
                 Dim _Info As New ClsTbOne_PadashPaianKhedmatView.InfoTable
                 _Info._Id_TbPrs = Me._Nserial_Prs
-                _Info._Type_For_Form_TbOne = 1
+                _Info._Type_For_Form_TbOne = ClsGlobal._Type_For_Form._Form580
                 Dim _Access As New ClsTbOneAccess
                 Dim _TbOne As ClsTbOne_PadashPaianKhedmatView = _Access._Search_PadashPaianKhedmat(_Info, Nothing, _TypeDataBase.None, "")
                 For Each _Row As DataRow In _TbOne.Rows
