@@ -142,7 +142,7 @@ Partial Public Class FrmSelectViewAllForm
 
                                 ' This branch sets only the status field and has no update-status
                                 ' field.
-                                TbhObj._Status_TbHeaderHistoryModiriat = 4
+                                TbhObj._Status_TbHeaderHistoryModiriat = ClsGlobal._StateHokm._Delete
 
                                 Dim TbhAccess As New ClsTbHeaderHistoryModiriatAccess
 
@@ -189,9 +189,9 @@ Partial Public Class FrmSelectViewAllForm
 
                                 TbhObj._ID_TbHeaderFormFiveOne = Me.GrdInfo.CurrentRow.Cells("ID_ClsPrintAllForm").Value
 
-                                ' Like the management-history branch, this uses the literal status
-                                ' 4 instead of a _StateHokm member.
-                                TbhObj._Status_TbHeaderFormFiveOne = 4
+                                ' Like the management-history branch, this sets only the status
+                                ' field.
+                                TbhObj._Status_TbHeaderFormFiveOne = ClsGlobal._StateHokm._Delete
 
                                 TbhObj._Update_Status_TbHeaderFormFiveOne = ClsGlobal._Updated._Yes
 
