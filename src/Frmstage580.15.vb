@@ -13,10 +13,10 @@ Partial Public Class FrmStage580
         Dim i As Integer = 0
         Dim R1 As DataRow
         Dim R2 As DataRow
-        Dim s1 As String = String.Empty
-        Dim s2 As String = String.Empty
-        Dim s3 As String = String.Empty
-        Dim s4 As String = String.Empty
+        Dim _Two_Start As String = String.Empty
+        Dim _Two_End As String = String.Empty
+        Dim _Three_Start As String = String.Empty
+        Dim _Three_End As String = String.Empty
         Dim InfoTableTwo = New ClsTbTwo.InfoTable
         InfoTableTwo._ID_TbH580 = _Nserial_TbH580
         InfoTableTwo._selection = ClsGlobal._Selection._By_Header
@@ -36,33 +36,33 @@ Partial Public Class FrmStage580
         While chkOK And i < RSTwo.Rows.Count
             If Not RSTwo.Rows.Item(i).Item("StartDate_TbTwo").ToString = String.Empty Then
                 ' A date such as "2001/05/12" becomes 20010512, so comparisons follow calendar
-                ' order. s1 to s4 are Strings, so the comparisons are textual and match numeric
+                ' order. _Two_Start to _Three_End are Strings, so the comparisons are textual and match numeric
                 ' order only while every value has eight digits.
-                s1 = CDbl(RSTwo.Rows.Item(i).Item("StartDate_TbTwo").ToString.Substring(0, 4)) * 10000 + CDbl(RSTwo.Rows.Item(i).Item("StartDate_TbTwo").ToString.Substring(5, 2)) * 100 + CDbl(RSTwo.Rows.Item(i).Item("StartDate_TbTwo").ToString.Substring(8, 2))
+                _Two_Start = CDbl(RSTwo.Rows.Item(i).Item("StartDate_TbTwo").ToString.Substring(0, 4)) * 10000 + CDbl(RSTwo.Rows.Item(i).Item("StartDate_TbTwo").ToString.Substring(5, 2)) * 100 + CDbl(RSTwo.Rows.Item(i).Item("StartDate_TbTwo").ToString.Substring(8, 2))
             Else
-                s1 = "00000000"
+                _Two_Start = "00000000"
             End If
             If Not RSTwo.Rows.Item(i).Item("EndDate_TbTwo").ToString = String.Empty Then
-                s2 = CDbl(RSTwo.Rows.Item(i).Item("EndDate_TbTwo").ToString.Substring(0, 4)) * 10000 + CDbl(RSTwo.Rows.Item(i).Item("EndDate_TbTwo").ToString.Substring(5, 2)) * 100 + CDbl(RSTwo.Rows.Item(i).Item("EndDate_TbTwo").ToString.Substring(8, 2))
+                _Two_End = CDbl(RSTwo.Rows.Item(i).Item("EndDate_TbTwo").ToString.Substring(0, 4)) * 10000 + CDbl(RSTwo.Rows.Item(i).Item("EndDate_TbTwo").ToString.Substring(5, 2)) * 100 + CDbl(RSTwo.Rows.Item(i).Item("EndDate_TbTwo").ToString.Substring(8, 2))
             Else
-                s2 = "99999999"
+                _Two_End = "99999999"
             End If
             Dim j As Integer = 0
             While chkOK And j < RSThree.Rows.Count
                 If Not RSThree.Rows.Item(j).Item("StartDate_TbThree").ToString = String.Empty Then
-                    s3 = CDbl(RSThree.Rows.Item(j).Item("StartDate_TbThree").ToString.Substring(0, 4)) * 10000 + CDbl(RSThree.Rows.Item(j).Item("StartDate_TbThree").ToString.Substring(5, 2)) * 100 + CDbl(RSThree.Rows.Item(j).Item("StartDate_TbThree").ToString.Substring(8, 2))
+                    _Three_Start = CDbl(RSThree.Rows.Item(j).Item("StartDate_TbThree").ToString.Substring(0, 4)) * 10000 + CDbl(RSThree.Rows.Item(j).Item("StartDate_TbThree").ToString.Substring(5, 2)) * 100 + CDbl(RSThree.Rows.Item(j).Item("StartDate_TbThree").ToString.Substring(8, 2))
                 Else
-                    s3 = "00000000"
+                    _Three_Start = "00000000"
                 End If
                 If Not RSThree.Rows.Item(j).Item("EndDate_TbThree").ToString = String.Empty Then
-                    s4 = RSThree.Rows.Item(j).Item("EndDate_TbThree").substring(0, 4) * 10000 + CDbl(RSThree.Rows.Item(j).Item("EndDate_TbThree").ToString.Substring(5, 2)) * 100 + RSThree.Rows.Item(j).Item("EndDate_TbThree").ToString.Substring(8, 2)
+                    _Three_End = RSThree.Rows.Item(j).Item("EndDate_TbThree").substring(0, 4) * 10000 + CDbl(RSThree.Rows.Item(j).Item("EndDate_TbThree").ToString.Substring(5, 2)) * 100 + RSThree.Rows.Item(j).Item("EndDate_TbThree").ToString.Substring(8, 2)
                 Else
-                    s4 = "99999999"
+                    _Three_End = "99999999"
                 End If
 
-                ' Interruption start inside the half-open history period [s1, s2); a start equal
-                ' to s2 only touches the period and passes.
-                If s3 >= s1 And s3 < s2 And chkOK Then
+                ' Interruption start inside the half-open history period [_Two_Start, _Two_End); a start equal
+                ' to _Two_End only touches the period and passes.
+                If _Three_Start >= _Two_Start And _Three_Start < _Two_End And chkOK Then
                     chkOK = False
 
                     R1 = objTable.NewRow
@@ -70,9 +70,9 @@ Partial Public Class FrmStage580
                     R1.Item("Msg") = " تاریخ شروع " + RSTwo.Rows.Item(i).Item("Sharhe_TbTwo") + " در ردیف " + CStr(i + 1) + " جدول سوابق خدمت (نیمه وقت و آماده به خدمت ..) با بازه زمانی " + RSThree.Rows.Item(j).Item("Sharhe_TbThree") + " در ردیف " + CStr(j + 1) + "جدول فواصل خدمتی  تداخل دارد" + Chr(13) + "تاریخ شروع را تغییر دهید"
                     objTable.Rows.Add(R1)
                 End If
-                ' Interruption end inside (s1, s2]; an end equal to s1 only touches the period and
+                ' Interruption end inside (_Two_Start, _Two_End]; an end equal to _Two_Start only touches the period and
                 ' passes.
-                If s4 > s1 And s4 <= s2 And chkOK Then
+                If _Three_End > _Two_Start And _Three_End <= _Two_End And chkOK Then
                     chkOK = False
 
                     R2 = objTable.NewRow
@@ -83,7 +83,7 @@ Partial Public Class FrmStage580
 
                 ' Catches a history period lying strictly within the interruption, which neither
                 ' check above matches.
-                If s1 >= s3 And s1 < s4 And s2 > s3 And s2 <= s4 And chkOK Then
+                If _Two_Start >= _Three_Start And _Two_Start < _Three_End And _Two_End > _Three_Start And _Two_End <= _Three_End And chkOK Then
                     chkOK = False
 
                     R2 = objTable.NewRow
