@@ -345,101 +345,101 @@ redo:
                     Case GrdinfoTwo.Name
                         ' For table two, the dialog is created and initialized before the row
                         ' check. With no current row it is never shown.
-                        Dim Tb As New FrmInsert580TwoThree
-                        Tb.StartPosition = FormStartPosition.Manual
+                        Dim frm As New FrmInsert580TwoThree
+                        frm.StartPosition = FormStartPosition.Manual
                         ' One dialog class serves tables two and three. _FormType selects the
                         ' layout, and the keys go into infoClsTbTwo for this table.
-                        Tb._FormType = FrmInsert580TwoThree._Type.Two
-                        Tb._Form_State = ClsGlobal._state._Edit
-                        Tb._Var_Type_For_Form = _Var_Type_For_Form
+                        frm._FormType = FrmInsert580TwoThree._Type.Two
+                        frm._Form_State = ClsGlobal._state._Edit
+                        frm._Var_Type_For_Form = _Var_Type_For_Form
                         ''----------------Initializ Primary Key'''
 
-                        Tb.infoClsTbTwo._Id_TbPrs = _Nserial
-                        Tb.infoClsTbTwo._ID_TbH580 = _Nserial_TbH580
+                        frm.infoClsTbTwo._Id_TbPrs = _Nserial
+                        frm.infoClsTbTwo._ID_TbH580 = _Nserial_TbH580
 
 
-                        Tb._Intialize()
+                        frm._Intialize()
                         ' The not-subtracted checkbox is disabled for table two, so its value
                         ' comes only from AccetedInSanavat_TbTwo and is saved back unchanged.
                         ' Table three does not disable it here.
-                        Tb.CkbNoSubract.Enabled = False
+                        frm.CkbNoSubract.Enabled = False
                         If IsDBNull(GrdinfoTwo.CurrentRow) = False And IsNothing(GrdinfoTwo.CurrentRow) = False Then
 
                             If IsDBNull(GrdinfoTwo.CurrentRow.Cells("ID_TbTwo").Value) = False And IsNothing(GrdinfoTwo.CurrentRow.Cells("ID_TbTwo").Value) = False Then
-                                Tb.infoClsTbTwo._ID_TbTwo = GrdinfoTwo.CurrentRow.Cells("ID_TbTwo").Value
+                                frm.infoClsTbTwo._ID_TbTwo = GrdinfoTwo.CurrentRow.Cells("ID_TbTwo").Value
                             End If
 
                             If IsDBNull(GrdinfoTwo.CurrentRow.Cells("ID_TbTwo_Transfer").Value) = False And IsNothing(GrdinfoTwo.CurrentRow.Cells("ID_TbTwo_Transfer").Value) = False Then
-                                Tb.infoClsTbTwo._ID_TbTwo_Transfer = GrdinfoTwo.CurrentRow.Cells("ID_TbTwo_Transfer").Value
+                                frm.infoClsTbTwo._ID_TbTwo_Transfer = GrdinfoTwo.CurrentRow.Cells("ID_TbTwo_Transfer").Value
                             End If
 
                             If IsDBNull(GrdinfoTwo.CurrentRow.Cells("EndDate_TbTwo").Value) = False And IsNothing(GrdinfoTwo.CurrentRow.Cells("EndDate_TbTwo").Value) = False Then
-                                Tb.TxtEndDate.Text = GrdinfoTwo.CurrentRow.Cells("EndDate_TbTwo").Value
+                                frm.TxtEndDate.Text = GrdinfoTwo.CurrentRow.Cells("EndDate_TbTwo").Value
                             End If
 
                             If IsDBNull(GrdinfoTwo.CurrentRow.Cells("StartDate_TbTwo").Value) = False And IsNothing(GrdinfoTwo.CurrentRow.Cells("StartDate_TbTwo").Value) = False Then
-                                Tb.TxtStartDate.Text = GrdinfoTwo.CurrentRow.Cells("StartDate_TbTwo").Value
+                                frm.TxtStartDate.Text = GrdinfoTwo.CurrentRow.Cells("StartDate_TbTwo").Value
                             End If
                             ''----------------------------------------------------------------------------
                             If IsDBNull(GrdinfoTwo.CurrentRow.Cells("Sharhe_TbTwo").Value) = False And IsNothing(GrdinfoTwo.CurrentRow.Cells("Sharhe_TbTwo").Value) = False Then
                                 If IsNumeric(GrdinfoTwo.CurrentRow.Cells("Sharhe_TbTwo").Value) Then
-                                    Tb.CmbSharhe.SelectedValue = GrdinfoTwo.CurrentRow.Cells("Sharhe_TbTwo").Value
+                                    frm.CmbSharhe.SelectedValue = GrdinfoTwo.CurrentRow.Cells("Sharhe_TbTwo").Value
                                 Else
                                     Dim dv As New DataView
                                     dv.Table = New ClsDomain(ClsGlobal._Enum._Type_Savabegh_Two, False)
                                     dv.RowFilter = "Name_Domain='" + CStr(ClsGlobal._FixFarsi_Hokm(GrdinfoTwo.CurrentRow.Cells("Sharhe_TbTwo").Value)).Replace("'", "''") + "'"
                                     If dv.Count = 1 Then
-                                        Tb.CmbSharhe.SelectedValue = dv.Item(0)("Id_Domain")
+                                        frm.CmbSharhe.SelectedValue = dv.Item(0)("Id_Domain")
                                     Else
                                         Dim R2 As DataRow = dv.Table.NewRow()
                                         R2("Name_Domain") = ClsGlobal._FixFarsi_Hokm(GrdinfoTwo.CurrentRow.Cells("Sharhe_TbTwo").Value)
                                         R2("Id_Domain") = CType([Enum].GetValues(GetType(ClsGlobal._Type_Savabegh_Two)).LongLength, String)
                                         dv.Table.Rows.Add(R2)
-                                        Tb.CmbSharhe.DataSource = dv
-                                        Tb.CmbSharhe.SelectedValue = R2("Id_Domain")
+                                        frm.CmbSharhe.DataSource = dv
+                                        frm.CmbSharhe.SelectedValue = R2("Id_Domain")
                                     End If
                                 End If
                             End If
                             ''---------------------------------------------------------------------------
                             If IsDBNull(GrdinfoTwo.CurrentRow.Cells("Days_TbTwo").Value) = False And IsNothing(GrdinfoTwo.CurrentRow.Cells("Days_TbTwo").Value) = False Then
-                                If GrdinfoTwo.CurrentRow.Cells("Days_TbTwo").Value < Tb.NumDay.Minimum Then
-                                    Tb.NumDay.Value = Tb.NumDay.Minimum
-                                ElseIf GrdinfoTwo.CurrentRow.Cells("Days_TbTwo").Value > Tb.NumDay.Maximum Then
-                                    Tb.NumDay.Value = Tb.NumDay.Maximum
+                                If GrdinfoTwo.CurrentRow.Cells("Days_TbTwo").Value < frm.NumDay.Minimum Then
+                                    frm.NumDay.Value = frm.NumDay.Minimum
+                                ElseIf GrdinfoTwo.CurrentRow.Cells("Days_TbTwo").Value > frm.NumDay.Maximum Then
+                                    frm.NumDay.Value = frm.NumDay.Maximum
                                 Else
-                                    Tb.NumDay.Value = GrdinfoTwo.CurrentRow.Cells("Days_TbTwo").Value
+                                    frm.NumDay.Value = GrdinfoTwo.CurrentRow.Cells("Days_TbTwo").Value
                                 End If
                             End If
 
                             If IsDBNull(GrdinfoTwo.CurrentRow.Cells("Months_TbTwo").Value) = False And IsNothing(GrdinfoTwo.CurrentRow.Cells("Months_TbTwo").Value) = False Then
-                                If GrdinfoTwo.CurrentRow.Cells("Months_TbTwo").Value < Tb.NumMonth.Minimum Then
-                                    Tb.NumMonth.Value = Tb.NumMonth.Minimum
-                                ElseIf GrdinfoTwo.CurrentRow.Cells("Months_TbTwo").Value > Tb.NumMonth.Maximum Then
-                                    Tb.NumMonth.Value = Tb.NumMonth.Maximum
+                                If GrdinfoTwo.CurrentRow.Cells("Months_TbTwo").Value < frm.NumMonth.Minimum Then
+                                    frm.NumMonth.Value = frm.NumMonth.Minimum
+                                ElseIf GrdinfoTwo.CurrentRow.Cells("Months_TbTwo").Value > frm.NumMonth.Maximum Then
+                                    frm.NumMonth.Value = frm.NumMonth.Maximum
                                 Else
-                                    Tb.NumMonth.Value = GrdinfoTwo.CurrentRow.Cells("Months_TbTwo").Value
+                                    frm.NumMonth.Value = GrdinfoTwo.CurrentRow.Cells("Months_TbTwo").Value
                                 End If
                             End If
 
                             If IsDBNull(GrdinfoTwo.CurrentRow.Cells("Years_TbTwo").Value) = False And IsNothing(GrdinfoTwo.CurrentRow.Cells("Years_TbTwo").Value) = False Then
-                                If GrdinfoTwo.CurrentRow.Cells("Years_TbTwo").Value < Tb.NumYear.Minimum Then
-                                    Tb.NumYear.Value = Tb.NumYear.Minimum
-                                ElseIf GrdinfoTwo.CurrentRow.Cells("Years_TbTwo").Value > Tb.NumYear.Maximum Then
-                                    Tb.NumYear.Value = Tb.NumYear.Maximum
+                                If GrdinfoTwo.CurrentRow.Cells("Years_TbTwo").Value < frm.NumYear.Minimum Then
+                                    frm.NumYear.Value = frm.NumYear.Minimum
+                                ElseIf GrdinfoTwo.CurrentRow.Cells("Years_TbTwo").Value > frm.NumYear.Maximum Then
+                                    frm.NumYear.Value = frm.NumYear.Maximum
                                 Else
-                                    Tb.NumYear.Value = GrdinfoTwo.CurrentRow.Cells("Years_TbTwo").Value
+                                    frm.NumYear.Value = GrdinfoTwo.CurrentRow.Cells("Years_TbTwo").Value
                                 End If
                             End If
                             ' The value 1 checks the box; any other value, DBNull or Nothing
                             ' unchecks it.
                             If IsDBNull(GrdinfoTwo.CurrentRow.Cells("AccetedInSanavat_TbTwo").Value) = False And IsNothing(GrdinfoTwo.CurrentRow.Cells("AccetedInSanavat_TbTwo").Value) = False Then
                                 If GrdinfoTwo.CurrentRow.Cells("AccetedInSanavat_TbTwo").Value = 1 Then
-                                    Tb.CkbNoSubract.Checked = True
+                                    frm.CkbNoSubract.Checked = True
                                 Else
-                                    Tb.CkbNoSubract.Checked = False
+                                    frm.CkbNoSubract.Checked = False
                                 End If
                             Else
-                                Tb.CkbNoSubract.Checked = False
+                                frm.CkbNoSubract.Checked = False
                             End If
 
                             '-------------------------------------
@@ -448,17 +448,17 @@ redo:
 
                             If _Form_State = ClsGlobal._state._None Or _Form_State = ClsGlobal._state._OK Then
 
-                                Tb._Form_State = ClsGlobal._state._None
-                                Tb.ShowDialog()
+                                frm._Form_State = ClsGlobal._state._None
+                                frm.ShowDialog()
                             Else
-                                Tb._Form_State = ClsGlobal._state._Edit
-                                If Tb.ShowDialog = Windows.Forms.DialogResult.OK Then
+                                frm._Form_State = ClsGlobal._state._Edit
+                                If frm.ShowDialog = Windows.Forms.DialogResult.OK Then
 redo_TbTwo:
                                     ' Tables two and three are validated with type _Shaghel and an
                                     ' empty description. Tables one and four pass the combo text
                                     ' instead.
-                                    If _Validation(Tb.TxtStartDate.Text, Tb.TxtEndDate.Text, _Fill_Var_Row_ClsTbTwo(Tb.infoClsTbTwo, _Nserial_TbH580, _Nserial), ClsGlobal._TypeHokm_Bazneshastehi580._Shaghel, "") = False Then
-                                        If Tb.ShowDialog <> Windows.Forms.DialogResult.OK Then
+                                    If _Validation(frm.TxtStartDate.Text, frm.TxtEndDate.Text, _Fill_Var_Row_ClsTbTwo(frm.infoClsTbTwo, _Nserial_TbH580, _Nserial), ClsGlobal._TypeHokm_Bazneshastehi580._Shaghel, "") = False Then
+                                        If frm.ShowDialog <> Windows.Forms.DialogResult.OK Then
                                             R = False
                                         Else
                                             GoTo redo_TbTwo
@@ -466,20 +466,20 @@ redo_TbTwo:
                                     End If
                                     If R = True Then
                                         Dim InfoClsTbtwo As New ClsTbTwo.InfoTable
-                                        InfoClsTbtwo._Days = Tb.NumDay.Value
-                                        If Tb.TxtEndDate.Text <> "1   /  /" And Tb.TxtEndDate.Text <> "1   /  /" Then
-                                            InfoClsTbtwo._EndDate = Tb.TxtEndDate.Text
+                                        InfoClsTbtwo._Days = frm.NumDay.Value
+                                        If frm.TxtEndDate.Text <> "1   /  /" And frm.TxtEndDate.Text <> "1   /  /" Then
+                                            InfoClsTbtwo._EndDate = frm.TxtEndDate.Text
                                         End If
-                                        InfoClsTbtwo._Months = Tb.NumMonth.Value
-                                        InfoClsTbtwo._Sharhe = Tb.CmbSharhe.Text
+                                        InfoClsTbtwo._Months = frm.NumMonth.Value
+                                        InfoClsTbtwo._Sharhe = frm.CmbSharhe.Text
 
-                                        If Tb.TxtStartDate.Text <> "1   /  /" And Tb.TxtStartDate.Text <> "1   /  /" Then
-                                            InfoClsTbtwo._StartDate = Tb.TxtStartDate.Text
+                                        If frm.TxtStartDate.Text <> "1   /  /" And frm.TxtStartDate.Text <> "1   /  /" Then
+                                            InfoClsTbtwo._StartDate = frm.TxtStartDate.Text
                                         End If
-                                        InfoClsTbtwo._Years = Tb.NumYear.Value
+                                        InfoClsTbtwo._Years = frm.NumYear.Value
                                         ' The checkbox is stored as 1 when checked and 0
                                         ' otherwise.
-                                        InfoClsTbtwo._AccetedInSanavat_TbTwo = IIf(Tb.CkbNoSubract.Checked = True, 1, 0)
+                                        InfoClsTbtwo._AccetedInSanavat_TbTwo = IIf(frm.CkbNoSubract.Checked = True, 1, 0)
                                         InfoClsTbtwo._Type_For_Form_TbTwo = CInt(_Var_Type_For_Form)
                                         ''------------------Update Fielde Shod'''''''''''''''
 
@@ -524,89 +524,89 @@ redo_TbTwo:
                                 End If
                             End If
                         End If
-                        Tb.Dispose()
+                        frm.Dispose()
                     Case GrdinfoThree.Name
-                        Dim Tb As New FrmInsert580TwoThree
-                        Tb.StartPosition = FormStartPosition.Manual
+                        Dim frm As New FrmInsert580TwoThree
+                        frm.StartPosition = FormStartPosition.Manual
                         ' Same dialog class as table two, switched to the table-three layout. The
                         ' keys go into infoClsTbThree.
-                        Tb._FormType = FrmInsert580TwoThree._Type.Three
-                        Tb._Form_State = ClsGlobal._state._Edit
-                        Tb._Var_Type_For_Form = _Var_Type_For_Form
-                        Tb.infoClsTbThree._Id_TbPrs = _Nserial
-                        Tb.infoClsTbThree._ID_TbH580 = _Nserial_TbH580
+                        frm._FormType = FrmInsert580TwoThree._Type.Three
+                        frm._Form_State = ClsGlobal._state._Edit
+                        frm._Var_Type_For_Form = _Var_Type_For_Form
+                        frm.infoClsTbThree._Id_TbPrs = _Nserial
+                        frm.infoClsTbThree._ID_TbH580 = _Nserial_TbH580
 
-                        Tb._Intialize()
+                        frm._Intialize()
                         If IsDBNull(GrdinfoThree.CurrentRow) = False And IsNothing(GrdinfoThree.CurrentRow) = False Then
 
                             If IsDBNull(GrdinfoThree.CurrentRow.Cells("ID_TbThree").Value) = False And IsNothing(GrdinfoThree.CurrentRow.Cells("ID_TbThree").Value) = False Then
-                                Tb.infoClsTbThree._ID_TbThree = GrdinfoThree.CurrentRow.Cells("ID_TbThree").Value
+                                frm.infoClsTbThree._ID_TbThree = GrdinfoThree.CurrentRow.Cells("ID_TbThree").Value
                             End If
 
                             If IsDBNull(GrdinfoThree.CurrentRow.Cells("ID_TbThree_Transfer").Value) = False And IsNothing(GrdinfoThree.CurrentRow.Cells("ID_TbThree_Transfer").Value) = False Then
-                                Tb.infoClsTbThree._ID_TbThree_Transfer = GrdinfoThree.CurrentRow.Cells("ID_TbThree_Transfer").Value
+                                frm.infoClsTbThree._ID_TbThree_Transfer = GrdinfoThree.CurrentRow.Cells("ID_TbThree_Transfer").Value
                             End If
 
                             If IsDBNull(GrdinfoThree.CurrentRow.Cells("EndDate_TbThree").Value) = False And IsNothing(GrdinfoThree.CurrentRow.Cells("EndDate_TbThree").Value) = False Then
-                                Tb.TxtEndDate.Text = GrdinfoThree.CurrentRow.Cells("EndDate_TbThree").Value
+                                frm.TxtEndDate.Text = GrdinfoThree.CurrentRow.Cells("EndDate_TbThree").Value
                             End If
 
                             If IsDBNull(GrdinfoThree.CurrentRow.Cells("StartDate_TbThree").Value) = False And IsNothing(GrdinfoThree.CurrentRow.Cells("StartDate_TbThree").Value) = False Then
-                                Tb.TxtStartDate.Text = GrdinfoThree.CurrentRow.Cells("StartDate_TbThree").Value
+                                frm.TxtStartDate.Text = GrdinfoThree.CurrentRow.Cells("StartDate_TbThree").Value
                             End If
 
                             If IsDBNull(GrdinfoThree.CurrentRow.Cells("Sharhe_TbThree").Value) = False And IsNothing(GrdinfoThree.CurrentRow.Cells("Sharhe_TbThree").Value) = False Then
                                 If IsNumeric(GrdinfoThree.CurrentRow.Cells("Sharhe_TbThree").Value) Then
-                                    Tb.CmbSharhe.SelectedValue = GrdinfoThree.CurrentRow.Cells("Sharhe_TbThree").Value
+                                    frm.CmbSharhe.SelectedValue = GrdinfoThree.CurrentRow.Cells("Sharhe_TbThree").Value
                                 Else
                                     Dim dv As New DataView
                                     dv.Table = New ClsDomain(ClsGlobal._Enum._Type_Savabegh_Three, False)
                                     dv.RowFilter = "Name_Domain='" + CStr(ClsGlobal._FixFarsi_Hokm(GrdinfoThree.CurrentRow.Cells("Sharhe_TbThree").Value)).Replace("'", "''") + "'"
                                     If dv.Count = 1 Then
-                                        Tb.CmbSharhe.SelectedValue = dv.Item(0)("Id_Domain")
+                                        frm.CmbSharhe.SelectedValue = dv.Item(0)("Id_Domain")
                                     Else
                                         Dim R2 As DataRow = dv.Table.NewRow()
                                         R2("Name_Domain") = ClsGlobal._FixFarsi_Hokm(GrdinfoThree.CurrentRow.Cells("Sharhe_TbThree").Value)
                                         R2("Id_Domain") = CType([Enum].GetValues(GetType(ClsGlobal._Type_Savabegh_Three)).LongLength, String)
                                         dv.Table.Rows.Add(R2)
-                                        Tb.CmbSharhe.DataSource = dv
-                                        Tb.CmbSharhe.SelectedValue = R2("Id_Domain")
+                                        frm.CmbSharhe.DataSource = dv
+                                        frm.CmbSharhe.SelectedValue = R2("Id_Domain")
                                     End If
                                 End If
                             End If
 
                             If IsDBNull(GrdinfoThree.CurrentRow.Cells("Days_TbThree").Value) = False And IsNothing(GrdinfoThree.CurrentRow.Cells("Days_TbThree").Value) = False Then
-                                If GrdinfoThree.CurrentRow.Cells("Days_TbThree").Value < Tb.NumDay.Minimum Then
-                                    Tb.NumDay.Value = Tb.NumDay.Minimum
-                                ElseIf GrdinfoThree.CurrentRow.Cells("Days_TbThree").Value > Tb.NumDay.Maximum Then
-                                    Tb.NumDay.Value = Tb.NumDay.Maximum
+                                If GrdinfoThree.CurrentRow.Cells("Days_TbThree").Value < frm.NumDay.Minimum Then
+                                    frm.NumDay.Value = frm.NumDay.Minimum
+                                ElseIf GrdinfoThree.CurrentRow.Cells("Days_TbThree").Value > frm.NumDay.Maximum Then
+                                    frm.NumDay.Value = frm.NumDay.Maximum
                                 Else
-                                    Tb.NumDay.Value = GrdinfoThree.CurrentRow.Cells("Days_TbThree").Value
+                                    frm.NumDay.Value = GrdinfoThree.CurrentRow.Cells("Days_TbThree").Value
                                 End If
                             End If
                             If IsDBNull(GrdinfoThree.CurrentRow.Cells("Months_TbThree").Value) = False And IsNothing(GrdinfoThree.CurrentRow.Cells("Months_TbThree").Value) = False Then
-                                If GrdinfoThree.CurrentRow.Cells("Months_TbThree").Value < Tb.NumMonth.Minimum Then
-                                    Tb.NumMonth.Value = Tb.NumMonth.Minimum
-                                ElseIf GrdinfoThree.CurrentRow.Cells("Months_TbThree").Value > Tb.NumMonth.Maximum Then
-                                    Tb.NumMonth.Value = Tb.NumMonth.Maximum
+                                If GrdinfoThree.CurrentRow.Cells("Months_TbThree").Value < frm.NumMonth.Minimum Then
+                                    frm.NumMonth.Value = frm.NumMonth.Minimum
+                                ElseIf GrdinfoThree.CurrentRow.Cells("Months_TbThree").Value > frm.NumMonth.Maximum Then
+                                    frm.NumMonth.Value = frm.NumMonth.Maximum
                                 Else
-                                    Tb.NumMonth.Value = GrdinfoThree.CurrentRow.Cells("Months_TbThree").Value
+                                    frm.NumMonth.Value = GrdinfoThree.CurrentRow.Cells("Months_TbThree").Value
                                 End If
                             End If
                             If IsDBNull(GrdinfoThree.CurrentRow.Cells("Years_TbThree").Value) = False And IsNothing(GrdinfoThree.CurrentRow.Cells("Years_TbThree").Value) = False Then
-                                If GrdinfoThree.CurrentRow.Cells("Years_TbThree").Value < Tb.NumYear.Minimum Then
-                                    Tb.NumYear.Value = Tb.NumYear.Minimum
-                                ElseIf GrdinfoThree.CurrentRow.Cells("Years_TbThree").Value > Tb.NumYear.Maximum Then
-                                    Tb.NumYear.Value = Tb.NumYear.Maximum
+                                If GrdinfoThree.CurrentRow.Cells("Years_TbThree").Value < frm.NumYear.Minimum Then
+                                    frm.NumYear.Value = frm.NumYear.Minimum
+                                ElseIf GrdinfoThree.CurrentRow.Cells("Years_TbThree").Value > frm.NumYear.Maximum Then
+                                    frm.NumYear.Value = frm.NumYear.Maximum
                                 Else
-                                    Tb.NumYear.Value = GrdinfoThree.CurrentRow.Cells("Years_TbThree").Value
+                                    frm.NumYear.Value = GrdinfoThree.CurrentRow.Cells("Years_TbThree").Value
                                 End If
                             End If
                             ' Only the value 1 changes the checkbox. Any other stored value leaves
                             ' whatever state _Intialize gave it.
                             If IsDBNull(GrdinfoThree.CurrentRow.Cells("AccetedInSanavat_TbThree").Value) = False And IsNothing(GrdinfoThree.CurrentRow.Cells("AccetedInSanavat_TbThree").Value) = False Then
                                 If GrdinfoThree.CurrentRow.Cells("AccetedInSanavat_TbThree").Value = 1 Then
-                                    Tb.CkbNoSubract.Checked = True
+                                    frm.CkbNoSubract.Checked = True
                                 End If
                             End If
 
@@ -615,14 +615,14 @@ redo_TbTwo:
                             Dim R As Boolean = True
 
                             If _Form_State = ClsGlobal._state._None Or _Form_State = ClsGlobal._state._OK Then
-                                Tb._Form_State = ClsGlobal._state._None
-                                Tb.ShowDialog()
+                                frm._Form_State = ClsGlobal._state._None
+                                frm.ShowDialog()
                             Else
-                                Tb._Form_State = ClsGlobal._state._Edit
-                                If Tb.ShowDialog = Windows.Forms.DialogResult.OK Then
+                                frm._Form_State = ClsGlobal._state._Edit
+                                If frm.ShowDialog = Windows.Forms.DialogResult.OK Then
 redo_TbThree:
-                                    If _Validation(Tb.TxtStartDate.Text, Tb.TxtEndDate.Text, _Fill_Var_Row_ClsTbThree(Tb.infoClsTbThree, _Nserial_TbH580, _Nserial), ClsGlobal._TypeHokm_Bazneshastehi580._Shaghel, "") = False Then
-                                        If Tb.ShowDialog <> Windows.Forms.DialogResult.OK Then
+                                    If _Validation(frm.TxtStartDate.Text, frm.TxtEndDate.Text, _Fill_Var_Row_ClsTbThree(frm.infoClsTbThree, _Nserial_TbH580, _Nserial), ClsGlobal._TypeHokm_Bazneshastehi580._Shaghel, "") = False Then
+                                        If frm.ShowDialog <> Windows.Forms.DialogResult.OK Then
                                             R = False
                                         Else
                                             GoTo redo_TbThree
@@ -630,19 +630,19 @@ redo_TbThree:
                                     End If
                                     If R = True Then
                                         Dim InfoClsTbTree As New ClsTbThree.InfoTable
-                                        InfoClsTbTree._Days = Tb.NumDay.Value
-                                        If Tb.TxtEndDate.Text <> "1   /  /" And Tb.TxtEndDate.Text <> "1   /  /" Then
-                                            InfoClsTbTree._EndDate = Tb.TxtEndDate.Text
+                                        InfoClsTbTree._Days = frm.NumDay.Value
+                                        If frm.TxtEndDate.Text <> "1   /  /" And frm.TxtEndDate.Text <> "1   /  /" Then
+                                            InfoClsTbTree._EndDate = frm.TxtEndDate.Text
                                         End If
-                                        InfoClsTbTree._Months = Tb.NumMonth.Value
-                                        InfoClsTbTree._Sharhe = Tb.CmbSharhe.Text
+                                        InfoClsTbTree._Months = frm.NumMonth.Value
+                                        InfoClsTbTree._Sharhe = frm.CmbSharhe.Text
 
-                                        If Tb.TxtStartDate.Text <> "1   /  /" And Tb.TxtStartDate.Text <> "1   /  /" Then
-                                            InfoClsTbTree._StartDate = Tb.TxtStartDate.Text
+                                        If frm.TxtStartDate.Text <> "1   /  /" And frm.TxtStartDate.Text <> "1   /  /" Then
+                                            InfoClsTbTree._StartDate = frm.TxtStartDate.Text
                                         End If
-                                        InfoClsTbTree._Years = Tb.NumYear.Value
+                                        InfoClsTbTree._Years = frm.NumYear.Value
 
-                                        If Tb.CkbNoSubract.Checked Then
+                                        If frm.CkbNoSubract.Checked Then
                                             InfoClsTbTree._AccetedInSanavat_TbThree = 1
                                         Else
                                             InfoClsTbTree._AccetedInSanavat_TbThree = 0
@@ -682,7 +682,7 @@ redo_TbThree:
                                 _Set_Period()
                             End If
                         End If
-                        Tb.Dispose()
+                        frm.Dispose()
                     Case GrdinfoFour.Name
                         ' Keys, form type and edit state are set before _intialize. The row's
                         ' values are copied into the controls afterwards.
@@ -888,128 +888,128 @@ redo_TbFour:
                 ' Heir branch. There is no period validation loop; an OK result is saved directly.
                 If IsDBNull(GrdVares.CurrentRow) = False And IsNothing(GrdVares.CurrentRow) = False Then
 
-                    Dim Tb As New FrmInsertVares
-                    Tb.info._Id_TbPrs = _Nserial
-                    Tb.info._ID_TbH580 = _Nserial_TbH580
+                    Dim frm As New FrmInsertVares
+                    frm.info._Id_TbPrs = _Nserial
+                    frm.info._ID_TbH580 = _Nserial_TbH580
                     ' The father name and gender come from this form's own person fields, not from
                     ' the heir row.
-                    Tb._NameFather = TxtName.Text
-                    Tb._Gender = CmbJensiat.SelectedValue
+                    frm._NameFather = TxtName.Text
+                    frm._Gender = CmbJensiat.SelectedValue
 
-                    Tb.StartPosition = FormStartPosition.Manual
+                    frm.StartPosition = FormStartPosition.Manual
                     ' _intialize runs before the state is set. The state set here is overwritten
                     ' below by the read-only or edit choice.
-                    Tb._intialize()
-                    Tb._Form_State = ClsGlobal._state._Edit
+                    frm._intialize()
+                    frm._Form_State = ClsGlobal._state._Edit
                     Dim R As Boolean = True
 
 
                     If IsDBNull(GrdVares.CurrentRow.Cells("ID_TbVares").Value) = False And IsNothing(GrdVares.CurrentRow.Cells("ID_TbVares").Value) = False Then
-                        Tb.info._ID_TbVares = GrdVares.CurrentRow.Cells("ID_TbVares").Value
+                        frm.info._ID_TbVares = GrdVares.CurrentRow.Cells("ID_TbVares").Value
                     End If
 
                     If IsDBNull(GrdVares.CurrentRow.Cells("ID_TbVares_Transfer").Value) = False And IsNothing(GrdVares.CurrentRow.Cells("ID_TbVares_Transfer").Value) = False Then
-                        Tb.info._ID_TbVares_Transfer = GrdVares.CurrentRow.Cells("ID_TbVares_Transfer").Value
+                        frm.info._ID_TbVares_Transfer = GrdVares.CurrentRow.Cells("ID_TbVares_Transfer").Value
                     End If
 
                     If IsDBNull(GrdVares.CurrentRow.Cells("Code_TbVares").Value) = False And IsNothing(GrdVares.CurrentRow.Cells("Code_TbVares").Value) = False Then
-                        Tb.TxtCode.Text = GrdVares.CurrentRow.Cells("Code_TbVares").Value
+                        frm.TxtCode.Text = GrdVares.CurrentRow.Cells("Code_TbVares").Value
                     End If
                     If IsDBNull(GrdVares.CurrentRow.Cells("CShobe_TbVares").Value) = False And IsNothing(GrdVares.CurrentRow.Cells("CShobe_TbVares").Value) = False Then
-                        Tb.TxtCShobe.Text = GrdVares.CurrentRow.Cells("CShobe_TbVares").Value
+                        frm.TxtCShobe.Text = GrdVares.CurrentRow.Cells("CShobe_TbVares").Value
                     End If
                     If IsDBNull(GrdVares.CurrentRow.Cells("DtBorn_TbVares").Value) = False And IsNothing(GrdVares.CurrentRow.Cells("DtBorn_TbVares").Value) = False Then
-                        Tb.TxtDtBorn.Text = GrdVares.CurrentRow.Cells("DtBorn_TbVares").Value
+                        frm.TxtDtBorn.Text = GrdVares.CurrentRow.Cells("DtBorn_TbVares").Value
                     End If
                     If IsDBNull(GrdVares.CurrentRow.Cells("Family_TbVares").Value) = False And IsNothing(GrdVares.CurrentRow.Cells("Family_TbVares").Value) = False Then
-                        Tb.TxtFamily.Text = GrdVares.CurrentRow.Cells("Family_TbVares").Value
+                        frm.TxtFamily.Text = GrdVares.CurrentRow.Cells("Family_TbVares").Value
                     End If
                     ' A numeric cell is used as the combo's SelectedValue; text is put into the
                     ' combo's Text. An empty cell clears the selection with index -1. Bank and
                     ' relation follow the same rule.
                     If IsDBNull(GrdVares.CurrentRow.Cells("Jens_TbVares").Value) = False And IsNothing(GrdVares.CurrentRow.Cells("Jens_TbVares").Value) = False Then
                         If IsNumeric(GrdVares.CurrentRow.Cells("Jens_TbVares").Value) Then
-                            Tb.CmbJensiat.SelectedValue = GrdVares.CurrentRow.Cells("Jens_TbVares").Value
+                            frm.CmbJensiat.SelectedValue = GrdVares.CurrentRow.Cells("Jens_TbVares").Value
                         Else
-                            Tb.CmbJensiat.Text = GrdVares.CurrentRow.Cells("Jens_TbVares").Value
+                            frm.CmbJensiat.Text = GrdVares.CurrentRow.Cells("Jens_TbVares").Value
                         End If
                     Else
-                        Tb.CmbJensiat.SelectedIndex = -1
+                        frm.CmbJensiat.SelectedIndex = -1
                     End If
                     If IsDBNull(GrdVares.CurrentRow.Cells("Nbank_TbVares").Value) = False And IsNothing(GrdVares.CurrentRow.Cells("Nbank_TbVares").Value) = False Then
                         If IsNumeric(GrdVares.CurrentRow.Cells("Nbank_TbVares").Value) Then
-                            Tb.CmbBank.SelectedValue = GrdVares.CurrentRow.Cells("Nbank_TbVares").Value
+                            frm.CmbBank.SelectedValue = GrdVares.CurrentRow.Cells("Nbank_TbVares").Value
                         Else
-                            Tb.CmbBank.Text = GrdVares.CurrentRow.Cells("Nbank_TbVares").Value
+                            frm.CmbBank.Text = GrdVares.CurrentRow.Cells("Nbank_TbVares").Value
                         End If
                     Else
-                        Tb.CmbBank.SelectedIndex = -1
+                        frm.CmbBank.SelectedIndex = -1
                     End If
 
                     If IsDBNull(GrdVares.CurrentRow.Cells("Nesbat_TbVares").Value) = False And IsNothing(GrdVares.CurrentRow.Cells("Nesbat_TbVares").Value) = False Then
                         If IsNumeric(GrdVares.CurrentRow.Cells("Nesbat_TbVares").Value) Then
-                            Tb.CmbNesbat.SelectedValue = GrdVares.CurrentRow.Cells("Nesbat_TbVares").Value
+                            frm.CmbNesbat.SelectedValue = GrdVares.CurrentRow.Cells("Nesbat_TbVares").Value
                         Else
-                            Tb.CmbNesbat.Text = GrdVares.CurrentRow.Cells("Nesbat_TbVares").Value
+                            frm.CmbNesbat.Text = GrdVares.CurrentRow.Cells("Nesbat_TbVares").Value
                         End If
                     Else
-                        Tb.CmbNesbat.SelectedIndex = -1
+                        frm.CmbNesbat.SelectedIndex = -1
                     End If
 
                     If IsDBNull(GrdVares.CurrentRow.Cells("Msodor_TbVares").Value) = False And IsNothing(GrdVares.CurrentRow.Cells("Msodor_TbVares").Value) = False Then
-                        Tb.CmbMsodorCalrorio.Text = GrdVares.CurrentRow.Cells("Msodor_TbVares").Value
+                        frm.CmbMsodorCalrorio.Text = GrdVares.CurrentRow.Cells("Msodor_TbVares").Value
                     End If
 
                     If IsDBNull(GrdVares.CurrentRow.Cells("Msodor_Calrorio_TbVares").Value) = False And IsNothing(GrdVares.CurrentRow.Cells("Msodor_Calrorio_TbVares").Value) = False Then
-                        Tb.CmbCodeMsodorCalrorio.Text = GrdVares.CurrentRow.Cells("Msodor_Calrorio_TbVares").Value
+                        frm.CmbCodeMsodorCalrorio.Text = GrdVares.CurrentRow.Cells("Msodor_Calrorio_TbVares").Value
                     End If
                     If IsDBNull(GrdVares.CurrentRow.Cells("Name_TbVares").Value) = False And IsNothing(GrdVares.CurrentRow.Cells("Name_TbVares").Value) = False Then
-                        Tb.TxtFname.Text = GrdVares.CurrentRow.Cells("Name_TbVares").Value
+                        frm.TxtFname.Text = GrdVares.CurrentRow.Cells("Name_TbVares").Value
                     End If
                     If IsDBNull(GrdVares.CurrentRow.Cells("NFather_TbVares").Value) = False And IsNothing(GrdVares.CurrentRow.Cells("NFather_TbVares").Value) = False Then
-                        Tb.TxtNFather.Text = GrdVares.CurrentRow.Cells("NFather_TbVares").Value
+                        frm.TxtNFather.Text = GrdVares.CurrentRow.Cells("NFather_TbVares").Value
                     End If
                     If IsDBNull(GrdVares.CurrentRow.Cells("Sahm_TbVares").Value) = False And IsNothing(GrdVares.CurrentRow.Cells("Sahm_TbVares").Value) = False Then
                         ' Share is assigned without clamping, so the stored value must fit
                         ' NumSahm's range.
-                        Tb.NumSahm.Value = GrdVares.CurrentRow.Cells("Sahm_TbVares").Value
+                        frm.NumSahm.Value = GrdVares.CurrentRow.Cells("Sahm_TbVares").Value
                     End If
                     If IsDBNull(GrdVares.CurrentRow.Cells("Shahrestan_TbVares").Value) = False And IsNothing(GrdVares.CurrentRow.Cells("Shahrestan_TbVares").Value) = False Then
-                        Tb.TxtShahrestan.Text = GrdVares.CurrentRow.Cells("Shahrestan_TbVares").Value
+                        frm.TxtShahrestan.Text = GrdVares.CurrentRow.Cells("Shahrestan_TbVares").Value
                     End If
                     If IsDBNull(GrdVares.CurrentRow.Cells("ShHesab_TbVares").Value) = False And IsNothing(GrdVares.CurrentRow.Cells("ShHesab_TbVares").Value) = False Then
-                        Tb.TxtShHesab.Text = GrdVares.CurrentRow.Cells("ShHesab_TbVares").Value
+                        frm.TxtShHesab.Text = GrdVares.CurrentRow.Cells("ShHesab_TbVares").Value
                     End If
                     If IsDBNull(GrdVares.CurrentRow.Cells("Shobe_TbVares").Value) = False And IsNothing(GrdVares.CurrentRow.Cells("Shobe_TbVares").Value) = False Then
-                        Tb.TxtShobe.Text = GrdVares.CurrentRow.Cells("Shobe_TbVares").Value
+                        frm.TxtShobe.Text = GrdVares.CurrentRow.Cells("Shobe_TbVares").Value
                     End If
                     If IsDBNull(GrdVares.CurrentRow.Cells("ShSh_TbVares").Value) = False And IsNothing(GrdVares.CurrentRow.Cells("ShSh_TbVares").Value) = False Then
-                        Tb.TxtShSh.Text = GrdVares.CurrentRow.Cells("ShSh_TbVares").Value
+                        frm.TxtShSh.Text = GrdVares.CurrentRow.Cells("ShSh_TbVares").Value
                     End If
 
                     If IsDBNull(GrdVares.CurrentRow.Cells("Bandg_TbVares").Value) = False And IsNothing(GrdVares.CurrentRow.Cells("Bandg_TbVares").Value) = False Then
-                        Tb.Ckbbandg.Checked = GrdVares.CurrentRow.Cells(_Col_BandG_TbVares).Value
+                        frm.Ckbbandg.Checked = GrdVares.CurrentRow.Cells(_Col_BandG_TbVares).Value
                     End If
                     If IsDBNull(GrdVares.CurrentRow.Cells("Danesh_TbVares").Value) = False And IsNothing(GrdVares.CurrentRow.Cells("Danesh_TbVares").Value) = False Then
-                        Tb.CkbDanesh.Checked = GrdVares.CurrentRow.Cells(_Col_Danesh_TbVares).Value
+                        frm.CkbDanesh.Checked = GrdVares.CurrentRow.Cells(_Col_Danesh_TbVares).Value
                     End If
                     ' Zero unchecks the box and any other number checks it. An empty cell leaves
                     ' the state set by _intialize.
                     If IsDBNull(GrdVares.CurrentRow.Cells("Malol_TbVares").Value) = False And IsNothing(GrdVares.CurrentRow.Cells("Malol_TbVares").Value) = False Then
                         If GrdVares.CurrentRow.Cells("Malol_TbVares").Value = 0 Then
-                            Tb.CkbMalol.Checked = False
+                            frm.CkbMalol.Checked = False
                         Else
-                            Tb.CkbMalol.Checked = True
+                            frm.CkbMalol.Checked = True
                         End If
                     End If
 
-                    Tb.StartPosition = FormStartPosition.Manual
+                    frm.StartPosition = FormStartPosition.Manual
                     If _Form_State = ClsGlobal._state._None Or _Form_State = ClsGlobal._state._OK Then
-                        Tb._Form_State = ClsGlobal._state._None
-                        Tb.ShowDialog()
+                        frm._Form_State = ClsGlobal._state._None
+                        frm.ShowDialog()
                     Else
-                        Tb._Form_State = ClsGlobal._state._Edit
-                        If Tb.ShowDialog = Windows.Forms.DialogResult.OK Then
+                        frm._Form_State = ClsGlobal._state._Edit
+                        If frm.ShowDialog = Windows.Forms.DialogResult.OK Then
                             Dim InfoClsTbVares As New ClsTbVares.InfoTable
 
                             InfoClsTbVares._Id_TbPrs = _Nserial
@@ -1018,35 +1018,35 @@ redo_TbFour:
                             ' must carry ID_TbVares.
                             InfoClsTbVares._ID_TbVares = CLng(CStr(GrdVares.CurrentRow.Cells("ID_TbVares").Value))
 
-                            InfoClsTbVares._Bandg = IIf(Tb.Ckbbandg.Checked = True, 1, 0)
-                            InfoClsTbVares._Code = Tb.TxtCode.Text
-                            InfoClsTbVares._CShobe = Tb.TxtCShobe.Text
-                            InfoClsTbVares._Danesh = IIf(Tb.CkbDanesh.Checked = True, 1, 0)
-                            InfoClsTbVares._Malol_TbVares = IIf(Tb.CkbMalol.Checked = True, 1, 0)
-                            InfoClsTbVares._DtBorn = Tb.TxtDtBorn.Text
-                            InfoClsTbVares._Family = Tb.TxtFamily.Text
+                            InfoClsTbVares._Bandg = IIf(frm.Ckbbandg.Checked = True, 1, 0)
+                            InfoClsTbVares._Code = frm.TxtCode.Text
+                            InfoClsTbVares._CShobe = frm.TxtCShobe.Text
+                            InfoClsTbVares._Danesh = IIf(frm.CkbDanesh.Checked = True, 1, 0)
+                            InfoClsTbVares._Malol_TbVares = IIf(frm.CkbMalol.Checked = True, 1, 0)
+                            InfoClsTbVares._DtBorn = frm.TxtDtBorn.Text
+                            InfoClsTbVares._Family = frm.TxtFamily.Text
                             ' An empty gender, bank or relation selection leaves that InfoTable
                             ' field at its default, while its update flag is still set to _Yes.
-                            If IsDBNull(Tb.CmbJensiat.SelectedValue) = False And IsNothing(Tb.CmbJensiat.SelectedValue) = False Then
-                                InfoClsTbVares._Jensiat = Tb.CmbJensiat.SelectedValue
+                            If IsDBNull(frm.CmbJensiat.SelectedValue) = False And IsNothing(frm.CmbJensiat.SelectedValue) = False Then
+                                InfoClsTbVares._Jensiat = frm.CmbJensiat.SelectedValue
                             End If
-                            InfoClsTbVares._MSodor = Tb.CmbMsodorCalrorio.Text
-                            InfoClsTbVares._MSodor_Calrorio = Tb.CmbCodeMsodorCalrorio.Text
-                            InfoClsTbVares._Name = Tb.TxtFname.Text
-                            If IsDBNull(Tb.CmbBank.SelectedValue) = False And IsNothing(Tb.CmbBank.SelectedValue) = False Then
-                                InfoClsTbVares._Nbank = Tb.CmbBank.SelectedValue
-                            End If
-
-                            If IsDBNull(Tb.CmbNesbat.SelectedValue) = False And IsNothing(Tb.CmbNesbat.SelectedValue) = False Then
-                                InfoClsTbVares._Nesbat = Tb.CmbNesbat.SelectedValue
+                            InfoClsTbVares._MSodor = frm.CmbMsodorCalrorio.Text
+                            InfoClsTbVares._MSodor_Calrorio = frm.CmbCodeMsodorCalrorio.Text
+                            InfoClsTbVares._Name = frm.TxtFname.Text
+                            If IsDBNull(frm.CmbBank.SelectedValue) = False And IsNothing(frm.CmbBank.SelectedValue) = False Then
+                                InfoClsTbVares._Nbank = frm.CmbBank.SelectedValue
                             End If
 
-                            InfoClsTbVares._NFather = Tb.TxtNFather.Text
-                            InfoClsTbVares._Sahm = Tb.NumSahm.Value
-                            InfoClsTbVares._Shahrestan = Tb.TxtShahrestan.Text
-                            InfoClsTbVares._ShHesab = Tb.TxtShHesab.Text
-                            InfoClsTbVares._Shobe = Tb.TxtShobe.Text
-                            InfoClsTbVares._ShSh = Tb.TxtShSh.Text
+                            If IsDBNull(frm.CmbNesbat.SelectedValue) = False And IsNothing(frm.CmbNesbat.SelectedValue) = False Then
+                                InfoClsTbVares._Nesbat = frm.CmbNesbat.SelectedValue
+                            End If
+
+                            InfoClsTbVares._NFather = frm.TxtNFather.Text
+                            InfoClsTbVares._Sahm = frm.NumSahm.Value
+                            InfoClsTbVares._Shahrestan = frm.TxtShahrestan.Text
+                            InfoClsTbVares._ShHesab = frm.TxtShHesab.Text
+                            InfoClsTbVares._Shobe = frm.TxtShobe.Text
+                            InfoClsTbVares._ShSh = frm.TxtShSh.Text
 
                             ' All heir fields are flagged _Yes, so the whole heir row is sent to
                             ' _Update.
@@ -1088,7 +1088,7 @@ redo_TbFour:
                             LoadData(5, True)
                         End If
                     End If
-                    Tb.Dispose()
+                    frm.Dispose()
                 End If
         End Select ' END SELECT ACTIVE CONTROL
     End Sub
