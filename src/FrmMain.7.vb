@@ -127,13 +127,13 @@ Partial Friend Class FrmMain
             If _Rpt IsNot Nothing Then _Rpt.Close()
             FrmPrint.Dispose()
         Catch ex As Exception
-            Dim dfdd As String = ex.Message
+            Dim _Msg As String = ex.Message
             ' Only this exact message, raised when the Crystal Reports engine cannot initialize,
             ' brings up the installation warning. The text must match character for character.
-            If dfdd = "The type initializer for 'CrystalDecisions.CrystalReports.Engine.ReportDocument' threw an exception." Then
+            If _Msg = "The type initializer for 'CrystalDecisions.CrystalReports.Engine.ReportDocument' threw an exception." Then
                 MsgBox("نرم افزار بررسی چاپ فرم های نرم افزار به درستی بر روی رایانه شما نصب نشده است", MsgBoxStyle.Critical, "")
             Else
-                MsgBox(dfdd, MsgBoxStyle.Critical, "")
+                MsgBox(_Msg, MsgBoxStyle.Critical, "")
             End If
         Finally
             Tmr_CheckDate.Start()
@@ -214,12 +214,12 @@ Partial Friend Class FrmMain
             FrmPrint.Dispose()
 
         Catch ex As Exception
-            Dim dfdd As String = ex.Message
+            Dim _Msg As String = ex.Message
 
-            If dfdd = "The type initializer for 'CrystalDecisions.CrystalReports.Engine.ReportDocument' threw an exception." Then
+            If _Msg = "The type initializer for 'CrystalDecisions.CrystalReports.Engine.ReportDocument' threw an exception." Then
                 MsgBox("نرم افزار بررسی چاپ فرم های نرم افزار به درستی بر روی رایانه شما نصب نشده است", MsgBoxStyle.Critical, "")
             Else
-                MsgBox(dfdd, MsgBoxStyle.Critical, "")
+                MsgBox(_Msg, MsgBoxStyle.Critical, "")
             End If
         Finally
             Tmr_CheckDate.Start()
@@ -277,11 +277,11 @@ Partial Friend Class FrmMain
             FrmPrint.Dispose()
 
         Catch ex As Exception
-            Dim dfdd As String = ex.Message
-            If dfdd = "The type initializer for 'CrystalDecisions.CrystalReports.Engine.ReportDocument' threw an exception." Then
+            Dim _Msg As String = ex.Message
+            If _Msg = "The type initializer for 'CrystalDecisions.CrystalReports.Engine.ReportDocument' threw an exception." Then
                 MsgBox("نرم افزار بررسی چاپ فرم های نرم افزار به درستی بر روی رایانه شما نصب نشده است", MsgBoxStyle.Critical, "")
             Else
-                MsgBox(dfdd, MsgBoxStyle.Critical, "")
+                MsgBox(_Msg, MsgBoxStyle.Critical, "")
             End If
         Finally
             Tmr_CheckDate.Start()
