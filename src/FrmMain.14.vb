@@ -49,7 +49,7 @@ Partial Friend Class FrmMain
             Try
 
                 Dim SumF, SumThree1, SumThree2, SumTwo1, SumTwo2, SumM, SumThree0, SumTwo0 As Long
-                Dim rrr As DataRow
+                Dim objRowSum As DataRow
                 Dim SumF_y, SumOne0, SumOne1, SumOne2, SumOne0_y, SumOne1_y, SumOne2_y As Long
                 Dim SumDayToDay As Long
                 Dim Sum_BedehiDayToDay As Long
@@ -123,16 +123,16 @@ Partial Friend Class FrmMain
                 ' adds one, and 3 or more adds none. The new rows carry ID_TbH580, so the live
                 ' view counts them afterwards.
                 For i1 = dataview.Count To 2
-                    rrr = objClsTbFour.NewRow
-                    rrr("ID_TbH580") = lid(idd)
-                    rrr("ID_TbHMoafiatAzKosor") = lid(idd)
-                    rrr("SumDays") = SumF
-                    rrr("SumMonths") = SumM
-                    rrr("SumYears") = SumF_y
-                    rrr("SumBedehi") = Sum_BedehiDayToDay
-                    rrr("SumDayToDay") = SumDayToDay
-                    rrr("SumMabKsr") = Sum_MabKsr
-                    objClsTbFour.Rows.Add(rrr)
+                    objRowSum = objClsTbFour.NewRow
+                    objRowSum("ID_TbH580") = lid(idd)
+                    objRowSum("ID_TbHMoafiatAzKosor") = lid(idd)
+                    objRowSum("SumDays") = SumF
+                    objRowSum("SumMonths") = SumM
+                    objRowSum("SumYears") = SumF_y
+                    objRowSum("SumBedehi") = Sum_BedehiDayToDay
+                    objRowSum("SumDayToDay") = SumDayToDay
+                    objRowSum("SumMabKsr") = Sum_MabKsr
+                    objClsTbFour.Rows.Add(objRowSum)
                 Next
 
                 dataview.Table = objClsTbThree
@@ -158,13 +158,13 @@ Partial Friend Class FrmMain
                 Next
 
                 For i1 = dataview.Count To 2
-                    rrr = objClsTbThree.NewRow
-                    rrr("ID_TbH580") = lid(idd)
-                    rrr("ID_TbHMoafiatAzKosor") = lid(idd)
-                    rrr("SumDays") = SumThree0
-                    rrr("SumMonths") = SumThree1
-                    rrr("SumYears") = SumThree2
-                    objClsTbThree.Rows.Add(rrr)
+                    objRowSum = objClsTbThree.NewRow
+                    objRowSum("ID_TbH580") = lid(idd)
+                    objRowSum("ID_TbHMoafiatAzKosor") = lid(idd)
+                    objRowSum("SumDays") = SumThree0
+                    objRowSum("SumMonths") = SumThree1
+                    objRowSum("SumYears") = SumThree2
+                    objClsTbThree.Rows.Add(objRowSum)
                 Next
 
 
@@ -191,13 +191,13 @@ Partial Friend Class FrmMain
                 Next
 
                 For i1 = dataview.Count To 2
-                    rrr = objClsTbTwo.NewRow
-                    rrr("ID_TbH580") = lid(idd)
-                    rrr("ID_TbHMoafiatAzKosor") = lid(idd)
-                    rrr("SumYears") = SumTwo2
-                    rrr("SumMonths") = SumTwo1
-                    rrr("SumDays") = SumTwo0
-                    objClsTbTwo.Rows.Add(rrr)
+                    objRowSum = objClsTbTwo.NewRow
+                    objRowSum("ID_TbH580") = lid(idd)
+                    objRowSum("ID_TbHMoafiatAzKosor") = lid(idd)
+                    objRowSum("SumYears") = SumTwo2
+                    objRowSum("SumMonths") = SumTwo1
+                    objRowSum("SumDays") = SumTwo0
+                    objClsTbTwo.Rows.Add(objRowSum)
                 Next
 
 
@@ -244,16 +244,16 @@ Partial Friend Class FrmMain
                 Next
 
                 For i1 = dataview.Count To 2
-                    rrr = objClsTbOne.NewRow
-                    rrr("ID_TbH580") = lid(idd)
-                    rrr("ID_TbHMoafiatAzKosor") = lid(idd)
-                    rrr("SumDays") = SumOne0
-                    rrr("SumMonths") = SumOne1
-                    rrr("SumYears") = SumOne2
-                    rrr("SumDaysBime") = SumOne0_y
-                    rrr("SumMonthsBime") = SumOne1_y
-                    rrr("SumYearsBime") = SumOne2_y
-                    objClsTbOne.Rows.Add(rrr)
+                    objRowSum = objClsTbOne.NewRow
+                    objRowSum("ID_TbH580") = lid(idd)
+                    objRowSum("ID_TbHMoafiatAzKosor") = lid(idd)
+                    objRowSum("SumDays") = SumOne0
+                    objRowSum("SumMonths") = SumOne1
+                    objRowSum("SumYears") = SumOne2
+                    objRowSum("SumDaysBime") = SumOne0_y
+                    objRowSum("SumMonthsBime") = SumOne1_y
+                    objRowSum("SumYearsBime") = SumOne2_y
+                    objClsTbOne.Rows.Add(objRowSum)
                 Next
 
 
@@ -268,31 +268,31 @@ Partial Friend Class FrmMain
                 If dataview.Count <> dataview2.Count Then
                     If dataview.Count > dataview2.Count Then
                         For i = 0 To dataview.Count - dataview2.Count - 1
-                            rrr = objClsTbThree.NewRow
+                            objRowSum = objClsTbThree.NewRow
                             ' Extra rows take their IDs from this employee's last TbTwo row. Their
                             ' sums come from this employee's last row of the table being
                             ' extended. If that ID is DBNull, the
                             ' row is added empty and no ID_TbH580 filter will match it.
                             If Not IsDBNull(dataview(dataview.Count - 1)("ID_TbH580")) Then
-                                rrr("ID_TbH580") = dataview(dataview.Count - 1)("ID_TbH580")
-                                rrr("ID_TbHMoafiatAzKosor") = dataview(dataview.Count - 1)("ID_TbHMoafiatAzKosor")
-                                rrr("SumYears") = dataview2(dataview2.Count - 1)("SumYears")
-                                rrr("SumMonths") = dataview2(dataview2.Count - 1)("SumMonths")
-                                rrr("SumDays") = dataview2(dataview2.Count - 1)("SumDays")
+                                objRowSum("ID_TbH580") = dataview(dataview.Count - 1)("ID_TbH580")
+                                objRowSum("ID_TbHMoafiatAzKosor") = dataview(dataview.Count - 1)("ID_TbHMoafiatAzKosor")
+                                objRowSum("SumYears") = dataview2(dataview2.Count - 1)("SumYears")
+                                objRowSum("SumMonths") = dataview2(dataview2.Count - 1)("SumMonths")
+                                objRowSum("SumDays") = dataview2(dataview2.Count - 1)("SumDays")
                             End If
-                            objClsTbThree.Rows.Add(rrr)
+                            objClsTbThree.Rows.Add(objRowSum)
                         Next
                     Else
                         For i = 0 To dataview2.Count - dataview.Count - 1
-                            rrr = objClsTbTwo.NewRow
+                            objRowSum = objClsTbTwo.NewRow
                             If Not IsDBNull(dataview(dataview.Count - 1)("ID_TbH580")) Then
-                                rrr("ID_TbH580") = dataview(dataview.Count - 1)("ID_TbH580")
-                                rrr("ID_TbHMoafiatAzKosor") = dataview(dataview.Count - 1)("ID_TbHMoafiatAzKosor")
-                                rrr("SumYears") = dataview(dataview.Count - 1)("SumYears")
-                                rrr("SumMonths") = dataview(dataview.Count - 1)("SumMonths")
-                                rrr("SumDays") = dataview(dataview.Count - 1)("SumDays")
+                                objRowSum("ID_TbH580") = dataview(dataview.Count - 1)("ID_TbH580")
+                                objRowSum("ID_TbHMoafiatAzKosor") = dataview(dataview.Count - 1)("ID_TbHMoafiatAzKosor")
+                                objRowSum("SumYears") = dataview(dataview.Count - 1)("SumYears")
+                                objRowSum("SumMonths") = dataview(dataview.Count - 1)("SumMonths")
+                                objRowSum("SumDays") = dataview(dataview.Count - 1)("SumDays")
                             End If
-                            objClsTbTwo.Rows.Add(rrr)
+                            objClsTbTwo.Rows.Add(objRowSum)
                         Next
                     End If
                 End If
