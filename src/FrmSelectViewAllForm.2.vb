@@ -51,20 +51,20 @@ Partial Public Class FrmSelectViewAllForm
             LblDefault_Year.Visible = False
         End If
 
-        Dim rowee As DataRow
+        Dim objRowYear As DataRow
         Dim _ValueTable As New FrmInsertHokm580.ValueTable
-        rowee = _ValueTable.NewRow
+        objRowYear = _ValueTable.NewRow
         ' Value 0 is the all-years choice.
-        rowee.Item("Value") = 0
-        rowee.Item("Msg") = "همه سال ها"
-        _ValueTable.Rows.Add(rowee)
+        objRowYear.Item("Value") = 0
+        objRowYear.Item("Msg") = "همه سال ها"
+        _ValueTable.Rows.Add(objRowYear)
         ' The last year is _Date_Max / 10000 rounded down, e.g. 14030512 gives 1403. If that is
         ' below 1392, the list holds only the all-years row.
         For i As Integer = 1392 To Math.Floor(ClsGlobal._Date_Max / 10000)
-            rowee = _ValueTable.NewRow
-            rowee.Item("Value") = i
-            rowee.Item("Msg") = i
-            _ValueTable.Rows.Add(rowee)
+            objRowYear = _ValueTable.NewRow
+            objRowYear.Item("Value") = i
+            objRowYear.Item("Msg") = i
+            _ValueTable.Rows.Add(objRowYear)
         Next
         CmbDefaulT_YeaR.DataSource = _ValueTable
         CmbDefaulT_YeaR.ValueMember = "Value"
