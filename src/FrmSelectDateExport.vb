@@ -4,14 +4,14 @@ Public Class FrmSelectDateExport
         Dim YearsTable As New DataTable("TbYear")
         YearsTable.Columns.Add("Id_Domain", GetType(Integer))
         YearsTable.Columns.Add("Name_Domain", GetType(String))
-        Dim Rowsd As DataRow
+        Dim RowYear As DataRow
         ' Dividing by 10000 keeps the year part of a yyyymmdd value, e.g. 14030512 gives 1403, so
         ' the list holds 1399 to 1403. If that year is below 1399, the list is empty.
         For i As Double = 1399 To Int(_Date_Max / 10000)
-            Rowsd = YearsTable.NewRow
-            Rowsd.Item("Id_Domain") = i
-            Rowsd.Item("Name_Domain") = CStr(i)
-            YearsTable.Rows.Add(Rowsd)
+            RowYear = YearsTable.NewRow
+            RowYear.Item("Id_Domain") = i
+            RowYear.Item("Name_Domain") = CStr(i)
+            YearsTable.Rows.Add(RowYear)
         Next
         CmbYear.DataSource = YearsTable
         CmbYear.ValueMember = "Id_Domain"
