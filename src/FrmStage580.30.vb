@@ -57,7 +57,7 @@ Partial Public Class FrmStage580
                 objInfo_Takafol._Nesbat_TbTakafol = Frm.CmbNesbat.SelectedValue
             End If
             objInfo_Takafol._NFather_TbTakafol = Frm.TxtNFather.Text
-            objInfo_Takafol._Id_TbPrs = CLng(_Nserial)
+            objInfo_Takafol._Id_TbPrs = _Nserial
             objInfo_Takafol._ID_TbUser = ClsGlobal._CurrentUser
             Dim objAccessTakafol As New ClsTbTakafolAccess
             ' _Insert returns -1 on failure. Any other value counts as a successful insert.
