@@ -267,22 +267,22 @@ Partial Friend Class FrmMain
                     ' Visible to true, so rows add up. Their order does not matter and a duplicate
                     ' row changes nothing. A user with no rows keeps only what was enabled above
                     ' plus the common commands at the end.
-                    Dim t As New ClsTbUserPermissionData.InfoTable
-                    t._ID_TbUser = _CurrentUser
-                    Dim u = New ClsTbUserPermissionAccess()._Search(t, Nothing)
-                    For i = 0 To u.Rows.Count - 1
+                    Dim infoPermission As New ClsTbUserPermissionData.InfoTable
+                    infoPermission._ID_TbUser = _CurrentUser
+                    Dim tblPermission = New ClsTbUserPermissionAccess()._Search(infoPermission, Nothing)
+                    For i = 0 To tblPermission.Rows.Count - 1
                         ' Only Software values 1 and 4 are handled, and rows for any other value
                         ' are ignored. Software is read per row and never compared with
                         ' _Current_Software, so a Software 4 row takes effect whichever subsystem
                         ' is selected.
-                        Select Case u.Rows(i)("Software")
+                        Select Case tblPermission.Rows(i)("Software")
 
                             Case Is = 1
                                 ' Under Software 1 every TypePermission case is empty, so only the
                                 ' conversion has an effect, and CInt throws for a DBNull or
                                 ' non-numeric value. Any row with Software 1 makes the hokm
                                 ' commands below visible but does not enable them.
-                                Select Case CInt(u.Rows(i)("TypePermission"))
+                                Select Case CInt(tblPermission.Rows(i)("TypePermission"))
                                     Case 1
 
                                     Case 35
@@ -353,7 +353,7 @@ Partial Friend Class FrmMain
                                 ' twice would only take effect in the earlier Case. These codes
                                 ' apply only to Software 4 rows, and the same number under
                                 ' Software 1 does nothing.
-                                Select Case CInt(u.Rows(i)("TypePermission"))
+                                Select Case CInt(tblPermission.Rows(i)("TypePermission"))
 
 
                                     Case 40
