@@ -28,8 +28,8 @@ Partial Class FrmMain
                 ' Reads the id from the picker grid's current row after it closed with OK. A
                 ' current row must exist at that point.
                 _InfoTbH580view._ID_TbH580 = CType(_Frm.GrdInfo.CurrentRow.Cells("ID_ClsPrintAllForm").Value, Long)
-                Dim o As New ClsTbH580Access
-                Dim _TbH580view As ClsTbH580View = o._SearchView(_InfoTbH580view, Nothing, Nothing)
+                Dim acc580 As New ClsTbH580Access
+                Dim _TbH580view As ClsTbH580View = acc580._SearchView(_InfoTbH580view, Nothing, Nothing)
                 ' A file is written only when exactly one TbH580 row matches the selected id. With
                 ' zero or several matches the handler ends silently and creates no file.
                 If _TbH580view.Rows.Count = 1 Then
