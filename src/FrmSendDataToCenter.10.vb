@@ -22,11 +22,11 @@ Partial Public Class FrmSendDataToCenter
             _DataView = New DataView
             _Info = New ClsTbHokmBazneshastegiConfirmed_ForForm580Data.InfoTable
             _Info._ID_TbPrs = _Var_NSerial_Prs_Send
-            Dim f As New ClsTbHokmBazneshastegiConfirmedAccess
+            Dim accConfirmed As New ClsTbHokmBazneshastegiConfirmedAccess
             ' In send mode the rows are read from the current database with no path. For any other
             ' transfer type they are read from that source at _StrPath. In both cases the rows
             ' belong to the sending employee.
-            _Result = f._Search(_Info, IIf(_Type_DataTrasfer = ClsGlobal._TypeDataBase.Send, ClsGlobal._TypeDataBase.None, _Type_DataTrasfer), IIf(_Type_DataTrasfer = ClsGlobal._TypeDataBase.Send, String.Empty, _StrPath))
+            _Result = accConfirmed._Search(_Info, IIf(_Type_DataTrasfer = ClsGlobal._TypeDataBase.Send, ClsGlobal._TypeDataBase.None, _Type_DataTrasfer), IIf(_Type_DataTrasfer = ClsGlobal._TypeDataBase.Send, String.Empty, _StrPath))
 
             ' _Current_Table counts rows within this table only. _Max_Table is the row count, so
             ' the bar reaches its end after the last row.
