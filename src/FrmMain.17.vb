@@ -7,7 +7,7 @@ Partial Friend Class FrmMain
 
 #Region " Part One "
 
-    Private Sub FrmMainn_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+    Private Sub FrmMain_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         Me.DialogResult = Windows.Forms.DialogResult.Cancel
 #Region " Part One"
 
@@ -66,7 +66,7 @@ Partial Friend Class FrmMain
 #End Region
     End Sub
 
-    Private Sub FrmMainn_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub FrmMain_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         _CurrentDate = ClsGlobal._Set_String_PersianDate(Date.MinValue)
         stbMain.Panels.Item("StbIDate").Text = _CurrentDate
         stbMain.Panels.Item("StbIView").Text = ""
