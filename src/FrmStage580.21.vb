@@ -217,7 +217,7 @@ Partial Public Class FrmStage580
         End If
     End Sub
 
-    Private Sub FrmAll580Janus_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub FrmStage580_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         '---------- Mantaghe Default --------
         _ID_Mantaghe = IIf(_ID_Mantaghe = 9999, ClsGlobal._Manategh._Setad_MadaresGhir, ClsGlobal._CurrentMantaghe)
 
