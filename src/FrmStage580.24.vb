@@ -195,7 +195,7 @@ Partial Public Class FrmStage580
         End If
     End Sub
 
-    Private Sub TxtCmeli_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtShHesab.KeyPress
+    Private Sub txtShHesab_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtShHesab.KeyPress
         ' Only digits and backspace (Chr(8)) get through; every other key is swallowed. This
         ' handler serves txtShHesab.
         If Not IsNumeric(e.KeyChar.ToString) And Not e.KeyChar = Chr(8) Then
