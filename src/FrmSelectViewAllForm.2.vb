@@ -24,7 +24,7 @@ Partial Public Class FrmSelectViewAllForm
         Return True
     End Function
 
-    Private Sub FrmSelectPrs_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub FrmSelectViewAllForm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Branch order matters: PrintAll with any selection except Takafol or Insurance stops
         ' here, so even SendToUpper keeps the year filter. The first two branches leave it visible
         ' on purpose.
