@@ -44,7 +44,7 @@ Public Class FrmSelectTbh580
             Return True
         End If
     End Function
-    Private Sub FrmSelectPrs_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub FrmSelectTbh580_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         _Loaddata()
         ' The status column is shown only in PrintAll, where orders can have more than one status.
         If _Form_State = ClsGlobal._state._PrintAll Then
