@@ -558,7 +558,7 @@ Public Class FrmPrepaeAhkam
     ''' Only RdoCodePradakht is handled. The two options share a group, so when it is unchecked,
     ''' RdoPrs is the checked one.
     ''' </summary>
-    Private Sub RdoDarsadShoghl_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RdoCodePradakht.CheckedChanged
+    Private Sub RdoCodePradakht_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RdoCodePradakht.CheckedChanged
         If RdoCodePradakht.Checked Then
             _TypedPrepare = _Type.CodePardakht
         Else
