@@ -189,8 +189,8 @@ Partial Public Class FrmSelectViewAllForm
 
                                 TbhObj._ID_TbHeaderFormFiveOne = Me.GrdInfo.CurrentRow.Cells("ID_ClsPrintAllForm").Value
 
-                                ' Like the management-history branch, this sets only the status
-                                ' field.
+                                ' Marked deleted by its status, as in the management-history
+                                ' branch.
                                 TbhObj._Status_TbHeaderFormFiveOne = ClsGlobal._StateHokm._Delete
 
                                 TbhObj._Update_Status_TbHeaderFormFiveOne = ClsGlobal._Updated._Yes
