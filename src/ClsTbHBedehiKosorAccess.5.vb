@@ -16,7 +16,7 @@ Partial Public Class ClsTbHBedehiKosorAccess
     ''' string means no filter on that column. Nothing or an empty list leaves _lst and _lst_Prs
     ''' out. _lst limits records by ID and _lst_Prs limits them by person.
     ''' </summary>
-    Public Function _SearchViewـClsTbHBedehiKosor_JanbazanView(ByVal _info As ClsTbHBedehiKosor_JanbazanView.infoTable _
+    Public Function _SearchView_ClsTbHBedehiKosor_JanbazanView(ByVal _info As ClsTbHBedehiKosor_JanbazanView.infoTable _
                                                                 , Optional ByVal _lst As List(Of Long) = Nothing _
                                                                 , Optional ByVal _lst_Prs As List(Of Long) = Nothing) As ClsTbHBedehiKosor_JanbazanView
         Dim _db As New ClsDataBase

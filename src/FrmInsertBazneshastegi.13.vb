@@ -1458,7 +1458,7 @@ Partial Public Class FrmInsertBazneshastegi
                             In_Info._ID_TBPrs = IIf(IsDBNull(objClsPrs.Rows(0).Item("ID_TbPrs")), String.Empty, objClsPrs.Rows(0).Item("ID_TbPrs"))
                             In_Info._Selection = ClsTbHBedehiKosor_JanbazanView.Selection.None
                             In_Info._Type_Bedhi = ClsGlobal._TypeBedehiKosor.Erfaghi_Janbazan_FarzandShahid
-                            Dim Out_Info As ClsTbHBedehiKosor_JanbazanView = New ClsTbHBedehiKosorAccess()._SearchViewـClsTbHBedehiKosor_JanbazanView(In_Info, Nothing, Nothing)
+                            Dim Out_Info As ClsTbHBedehiKosor_JanbazanView = New ClsTbHBedehiKosorAccess()._SearchView_ClsTbHBedehiKosor_JanbazanView(In_Info, Nothing, Nothing)
                             Dim DV As New DataView
                             DV.Table = Out_Info
 
@@ -1473,7 +1473,7 @@ Partial Public Class FrmInsertBazneshastegi
                                     For II As Integer = 0 To DV.Count - 2
                                         Call New ClsTbHBedehiKosorAccess()._Delete(ClsGlobal._Current_DataBase, DV.Item(II).Item("ID_TbHBedehiKosor"))
                                     Next
-                                    DV.Table = New ClsTbHBedehiKosorAccess()._SearchViewـClsTbHBedehiKosor_JanbazanView(In_Info, Nothing, Nothing)
+                                    DV.Table = New ClsTbHBedehiKosorAccess()._SearchView_ClsTbHBedehiKosor_JanbazanView(In_Info, Nothing, Nothing)
                                 End If
 
                                 DV.RowFilter = "Status=" & ClsGlobal._StateHokm._Pish

@@ -108,7 +108,7 @@ Partial Friend Class FrmMain
 
                     ' The debt rows are filtered by both the print-form IDs and the personnel
                     ' IDs gathered above.
-                    Dim tbl As ClsTbHBedehiKosor_JanbazanView = (New ClsTbHBedehiKosorAccess)._SearchViewـClsTbHBedehiKosor_JanbazanView(info, LstCurrent_Pk_ClsPrintAllFormWithOutPrs, LstCurrent_Pk_TbPrs)
+                    Dim tbl As ClsTbHBedehiKosor_JanbazanView = (New ClsTbHBedehiKosorAccess)._SearchView_ClsTbHBedehiKosor_JanbazanView(info, LstCurrent_Pk_ClsPrintAllFormWithOutPrs, LstCurrent_Pk_TbPrs)
                     Dim infoHokm As New ClsHokm.InfoTable
                     infoHokm._Type_For_Form_Hokm = ClsGlobal._Type_For_Form._BedehiKosor
                     infoHokm._selected = ClsGlobal._Selection._By_Header

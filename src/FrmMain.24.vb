@@ -263,7 +263,7 @@ Partial Friend Class FrmMain
                         Dim _Info_J As New ClsTbHBedehiKosor_JanbazanView.infoTable
                         _Info_J._Selection = ClsTbHBedehiKosor_JanbazanView.Selection.NotLogged
                         _Info_J._Type_Bedhi = ClsGlobal._Type_Bedehi.Erfaghi_Type7
-                        Dim _Data_J As ClsTbHBedehiKosor_JanbazanView = New ClsTbHBedehiKosorAccess()._SearchViewـClsTbHBedehiKosor_JanbazanView(_Info_J, _lst_H, _lst_Prs)
+                        Dim _Data_J As ClsTbHBedehiKosor_JanbazanView = New ClsTbHBedehiKosorAccess()._SearchView_ClsTbHBedehiKosor_JanbazanView(_Info_J, _lst_H, _lst_Prs)
                         Dim _Info_Hokm As New ClsHokm.InfoTable
                         _Info_Hokm._Type_For_Form_Hokm = ClsGlobal._Type_For_Form._BedehiKosor
                         _Info_Hokm._selected = ClsGlobal._Selection._By_Header
