@@ -1,3 +1,0 @@
-Partial Public Class ClsTbTempTakafolData
-    Inherits DataTable
-End Class
