@@ -1,4 +1,0 @@
-Partial Class FrmInsertHokmBedehiKosorErfaghiEstesnaii
-    Inherits System.Windows.Forms.Form
-
-End Class
