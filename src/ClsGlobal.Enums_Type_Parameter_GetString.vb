@@ -500,7 +500,7 @@ Partial Public Class ClsGlobal
         Erfaghi_Type7 = _TypeBedehiKosor.Erfaghi_Janbazan_FarzandShahid
     End Enum
     ''' <summary>
-    ''' Given where _Calc_Hadeaghal_Daryafti_Base takes the marital state (FrmBedhiOKosorall.3).
+    ''' Given where _Calc_Hadeaghal_Daryafti_Base takes the marital state (FrmBedhiOKosorAll.Calc_Bedehi.vb).
     ''' </summary>
     Public Enum _Type_Keshavarzi
         _Tamin_Ejtemaei = _Taahol._None

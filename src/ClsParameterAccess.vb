@@ -4,7 +4,7 @@ Imports CrystalDecisions.ReportSource
 Imports CrystalDecisions.Shared
 Imports System.Data.SqlClient
 Partial Public Class ClsParameterAccess
-    ' Tb20 type ids (Col106) by their number, as ClsParameterAccess.6 reads them (ClsGlobal.Parameter values).
+    ' Tb20 type ids (Col106) by their number, as ClsParameterAccess.Update_User_By_User.vb reads them (ClsGlobal.Parameter values).
     Private Const _Code195_Saat_Vorod_Sabt As Integer = 195
     Private Const _Code196_Trans As Integer = 196
     Private Const _Code210_Savabegh_Khedmat As Integer = 210

@@ -3,7 +3,7 @@ Imports Janus.Windows.GridEX.EditControls
 Partial Public Class FrmHokm
     Inherits System.Windows.Forms.Form
 
-    ' The decree's pay items. _Calc_Hoghogh (FrmHokm.3.vb) calls one routine per item and each
+    ' The decree's pay items. _Calc_Hoghogh (FrmHokm.Calc_Hoghogh.vb) calls one routine per item and each
     ' routine adds (or updates) its row of the item table it is handed, at the rate _Zarib (1 for
     ' full pay, 0.5 for the half-pay decree types). Before 1388 an item is computed from the
     ' information tab by the ClsGlobal rules unless its check box on the Hamahang score tab is

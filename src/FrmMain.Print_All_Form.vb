@@ -80,7 +80,7 @@ Partial Friend Class FrmMain
     End Function
 
     ''' <summary>
-    ''' Lets the user tick the latest forms of one kind, as the siblings in FrmMain.9 do (or the
+    ''' Lets the user tick the latest forms of one kind, as the siblings in FrmMain.Print_Padash_AzkarOftadegi_All.vb do (or the
     ''' forms of _View when given). Only forms within the licence limits go into the lists. False
     ''' when the dialog is not confirmed.
     ''' </summary>
@@ -191,7 +191,7 @@ Partial Friend Class FrmMain
     ''' Prints the debts and deductions forms of one kind (None: all kinds). Without a list the
     ''' user ticks the latest forms first. Header, instalments, decrees and the officials who
     ''' approve are read through the program's access classes and prepared by the
-    ''' _Intialize_Tb*BedehiKosor* routines of FrmMain.15.
+    ''' _Intialize_Tb*BedehiKosor* routines of FrmMain.Intialize_BedehiKosor.vb.
     ''' </summary>
     Public Sub _Print_All_Form_BedehiKosor(ByVal _Var_TypeBedehiKosor As ClsGlobal._TypeBedehiKosor, Optional ByVal _lst_in As List(Of Long) = Nothing, Optional ByVal _lst_Prs As List(Of Long) = Nothing)
         Try

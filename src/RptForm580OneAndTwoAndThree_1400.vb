@@ -1,7 +1,7 @@
 Imports CrystalDecisions.CrystalReports.Engine
 
 ''' <summary>
-''' Form 580, parts one to three, for orders dated 1400/06/31 to 1401/07/01 (Form.Main). Besides the
+''' Form 580, parts one to three, for orders dated 1400/06/31 to 1401/07/01 (FrmMain.Print_Form580.vb). Besides the
 ''' main data the callers set: subreports RptHdrOne/Two/Three/Four.rpt and their _ThreeRow.rpt
 ''' forms, RptDetail5803.rpt (heirs) and Rpt580OneDetail_1400.rpt; parameters PostMisarel,
 ''' MsMisarel, Posthesab, Mshesab, CDastgah, Dastgah, Ostan, Shahrestan, OstanHogh, ShahrestanHogh,

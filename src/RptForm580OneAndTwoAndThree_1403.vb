@@ -1,7 +1,7 @@
 Imports CrystalDecisions.CrystalReports.Engine
 
 ''' <summary>
-''' Form 580, parts one to three, with the specialist or services allowance (Form.Main). Besides the
+''' Form 580, parts one to three, with the specialist or services allowance (FrmMain.Print_Form580.vb). Besides the
 ''' main data the callers set: subreports RptHdrOne/Two/Three/Four.rpt and their _ThreeRow.rpt
 ''' forms, RptDetail5803.rpt (heirs) and Rpt580OneDetail_1403.rpt; parameters PostMisarel,
 ''' MsMisarel, Posthesab, Mshesab, CDastgah, Dastgah, Ostan, Shahrestan, OstanHogh, ShahrestanHogh,

@@ -1,7 +1,7 @@
 Imports CrystalDecisions.CrystalReports.Engine
 
 ''' <summary>
-''' Form 580, parts one to three, with the special allowance (Form.Main). Besides the main data the
+''' Form 580, parts one to three, with the special allowance (FrmMain.Print_Form580.vb). Besides the main data the
 ''' callers set: subreports RptHdrOne/Two/Three/Four.rpt and their _ThreeRow.rpt forms,
 ''' RptDetail5803.rpt (heirs) and Rpt580OneDetail_1404.rpt; parameters PostMisarel, MsMisarel,
 ''' Posthesab, Mshesab, CDastgah, Dastgah, Ostan, Shahrestan, OstanHogh, ShahrestanHogh,

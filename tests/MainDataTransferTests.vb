@@ -2,7 +2,7 @@ Imports System.IO
 Imports System.Reflection
 Imports System.Windows.Forms
 
-' FrmMain's receive, transfer, export, pension-fund and database commands (FrmMain.27), clicked
+' FrmMain's receive, transfer, export, pension-fund and database commands (FrmMain.Recive_Send_Calrorio_BackUp.vb), clicked
 ' as a user whose permissions enable them.
 Public Class MainDataTransferTests
 

@@ -1,6 +1,6 @@
 Imports System.Windows.Forms
 
-' FrmMain's decree, settings, user and licence-screen commands (FrmMain.25), clicked as a user
+' FrmMain's decree, settings, user and licence-screen commands (FrmMain.Hokm_Options_Click.vb), clicked as a user
 ' whose permissions show them.
 Public Class MainDecreeSettingsTests
 
