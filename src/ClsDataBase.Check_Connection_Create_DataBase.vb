@@ -2,13 +2,15 @@ Imports CrystalDecisions.Shared
 Imports Janus.Windows.GridEX
 Imports System.Data.SqlServerCe
 Imports System.Data.SqlClient
+Imports System.Configuration
 
 Partial Public Class ClsDataBase
 
     ''' <summary>
     ''' Maps an office to one connection setting. The catalog is always "misarele" plus
     ''' _CurrentMantaghe; for a value of 7 that gives misarele7. Most offices log in as "misarel"
-    ''' plus the same value with a generated password. A few offices use fixed credentials instead.
+    ''' plus the same value with a generated password. A few offices use the logins set in the
+    ''' program's App.config instead.
     ''' </summary>
     Private Function _Set_DataSource(ByVal _Var_Manategh As _Manategh, ByVal _var_ParameterDataBase As _ParameterDataBase) As String
 
@@ -31,16 +33,16 @@ Partial Public Class ClsDataBase
                     Case _ParameterDataBase._InitialCatalog : Return ("misarele" & _CurrentMantaghe)
                     ' The user and password switch on the same machine test as the server, so all
                     ' three stay consistent.
-                    Case _ParameterDataBase._User : If My.Computer.Name = "DEV-PC.example" Then Return ("sa") Else Return ("appuser")
-                    Case _ParameterDataBase._Password : If My.Computer.Name = "DEV-PC.example" Then Return ("sa") Else Return ("YOUR_DB_PASSWORD")
+                    Case _ParameterDataBase._User : If My.Computer.Name = "DEV-PC.example" Then Return (ConfigurationManager.AppSettings("SqlAdminUser")) Else Return (ConfigurationManager.AppSettings("EslamShahrUser"))
+                    Case _ParameterDataBase._Password : If My.Computer.Name = "DEV-PC.example" Then Return (ConfigurationManager.AppSettings("SqlAdminPassword")) Else Return (ConfigurationManager.AppSettings("EslamShahrPassword"))
                 End Select
 
             Case _Manategh._Tehran_Ostan_Shahriar
                 Select Case _var_ParameterDataBase
                     Case _ParameterDataBase._DataSource : Return ("server02.example")
                     Case _ParameterDataBase._InitialCatalog : Return ("misarele" & _CurrentMantaghe)
-                    Case _ParameterDataBase._User : Return ("sa")
-                    Case _ParameterDataBase._Password : Return ("sa")
+                    Case _ParameterDataBase._User : Return (ConfigurationManager.AppSettings("SqlAdminUser"))
+                    Case _ParameterDataBase._Password : Return (ConfigurationManager.AppSettings("SqlAdminPassword"))
                 End Select
 
             Case _Manategh._Tehran_Ostan_Varamin
@@ -63,8 +65,8 @@ Partial Public Class ClsDataBase
                 Select Case _var_ParameterDataBase
                     Case _ParameterDataBase._DataSource : Return (".")
                     Case _ParameterDataBase._InitialCatalog : Return ("misarele" & _CurrentMantaghe)
-                    Case _ParameterDataBase._User : Return ("sa")
-                    Case _ParameterDataBase._Password : Return ("sa")
+                    Case _ParameterDataBase._User : Return (ConfigurationManager.AppSettings("SqlAdminUser"))
+                    Case _ParameterDataBase._Password : Return (ConfigurationManager.AppSettings("SqlAdminPassword"))
                 End Select
 
             Case _Manategh._Tehran_Shahr_One
@@ -337,8 +339,8 @@ Partial Public Class ClsDataBase
             _Var_StrCn += "Initial Catalog = master;"
             _Var_StrCn += "  packet size =4096 ; "
             If _Var_IntegratedSecurity = False Then
-                _Var_StrCn += "User ID =sa;"
-                _Var_StrCn += "Password =sa;"
+                _Var_StrCn += "User ID =" + ConfigurationManager.AppSettings("SqlAdminUser") + ";"
+                _Var_StrCn += "Password =" + ConfigurationManager.AppSettings("SqlAdminPassword") + ";"
             Else
                 _Var_StrCn += "Integrated Security = True;"
             End If
