@@ -37,6 +37,12 @@ Public Class FrmConnectPajohesh
                 TxtPassword.Text = dv.Item(0).Item("Value_TbPara")
             End If
         End If
+        dv.RowFilter = "Type_TbPara=" & 239 & " and Id_TbMantaghe=" & _CurrentMantaghe
+        If dv.Count = 1 Then
+            If Not IsDBNull(dv.Item(0).Item("Value_TbPara")) Then
+                CkbIntegratedSecurity.Checked = (dv.Item(0).Item("Value_TbPara") = "True")
+            End If
+        End If
         TxtPassword.Enabled = Not CkbIntegratedSecurity.Checked
         TxtUserName.Enabled = Not CkbIntegratedSecurity.Checked
     End Sub
@@ -80,6 +86,24 @@ Public Class FrmConnectPajohesh
             dv.RowFilter = "Type_TbPara=" & 54 & " and Id_TbMantaghe=" & _CurrentMantaghe
             Param._Type_TbPara = 54
             Param._Value_TbPara = TxtServerName.Text
+            If dv.Count = 0 Then
+                Dim Acc As New ClsParameterAccess
+                If Acc._Insert(Param, ClsGlobal._TypeDataBase.None, "") = -1 Then
+                    Key = False
+                End If
+            Else
+                If Not IsDBNull(dv.Item(0).Item("Id_TbPara")) Then
+                    Param._Id_TbPara = dv.Item(0).Item("Id_TbPara")
+                    Dim Acc As New ClsParameterAccess
+                    If Not Acc._Update(Param, ClsGlobal._TypeDataBase.None, "") Then
+                        Key = False
+                    End If
+                End If
+            End If
+
+            dv.RowFilter = "Type_TbPara=" & 239 & " and Id_TbMantaghe=" & _CurrentMantaghe
+            Param._Type_TbPara = 239
+            Param._Value_TbPara = CkbIntegratedSecurity.Checked
             If dv.Count = 0 Then
                 Dim Acc As New ClsParameterAccess
                 If Acc._Insert(Param, ClsGlobal._TypeDataBase.None, "") = -1 Then

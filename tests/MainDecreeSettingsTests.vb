@@ -229,6 +229,34 @@ Public Class MainDecreeSettingsTests
         End Try
     End Sub
 
+    ' BtnConnectPrsPajohesh: the research server's connection saved with integrated security comes
+    ' back with it ticked, its user name and password boxes off, when the form is opened again.
+    <Fact>
+    Public Sub ResearchConnectionKeepsIntegratedSecurity()
+        TestEnv.Fresh()
+        SignIn("clerk", 59)
+        Dim m = TestEnv.OpenMain()
+        Try
+            Assert.True(Opens(Of FrmConnectPajohesh)(Sub() TestEnv.Click(m, "BtnConnectPrsPajohesh"), Sub(f)
+                                                                                                       f.CkbConnectPrs.Checked = True
+                                                                                                       f.TxtServerName.Text = "research-server"
+                                                                                                       f.CkbIntegratedSecurity.Checked = True
+                                                                                                       f.BtnOk.PerformClick()
+                                                                                                       If f.Visible Then f.Close()
+                                                                                                   End Sub))
+            Dim ticked = False, userOn = True
+            Assert.True(Opens(Of FrmConnectPajohesh)(Sub() TestEnv.Click(m, "BtnConnectPrsPajohesh"), Sub(f)
+                                                                                                       ticked = f.CkbIntegratedSecurity.Checked
+                                                                                                       userOn = f.TxtUserName.Enabled
+                                                                                                       f.Close()
+                                                                                                   End Sub))
+            Assert.True(ticked, String.Join(" | ", TestEnv.Messages))
+            Assert.False(userOn)
+        Finally
+            m.Close()
+        End Try
+    End Sub
+
     ' FrmReshteShoghli (BtnViewReshtehShoghli) refuses a new row whose code is already stored
     ' once, and still accepts that stored row itself.
     <Fact>
