@@ -689,9 +689,9 @@ Public Class ClsTbSavabegh502Access
         If _Work = True Then
             _Db._StrSql &= _Col & " ) Values ( " & _Val & ")"
         End If
-        ' The insert target is None when no override is given on a Network or Local_SqlExperss
-        ' database. In every other case _Var_TypeDataBase is passed unchanged.
-        Return _Db._InsertData(IIf(_Var_TypeDataBase = ClsGlobal._TypeDataBase.None And (ClsGlobal._Current_DataBase = ClsGlobal._TypeDataBase.Network Or ClsGlobal._Current_DataBase = ClsGlobal._TypeDataBase.Local_SqlExperss), ClsGlobal._TypeDataBase.None, _Var_TypeDataBase), _StrPath)
+        ' With no override the insert goes where _Search reads: the current database on Network or
+        ' Local_SqlExperss, FromTemp otherwise. An override is passed unchanged.
+        Return _Db._InsertData(IIf(_Var_TypeDataBase = ClsGlobal._TypeDataBase.None, IIf(ClsGlobal._Current_DataBase = ClsGlobal._TypeDataBase.Network Or ClsGlobal._Current_DataBase = ClsGlobal._TypeDataBase.Local_SqlExperss, ClsGlobal._TypeDataBase.None, ClsGlobal._TypeDataBase.FromTemp), _Var_TypeDataBase), _StrPath)
     End Function
     ''' <summary>
     ''' Updates the rows whose Col715 equals _ID_TbSavabegh502. A column is written when its value

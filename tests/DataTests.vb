@@ -32,4 +32,12 @@ Public Class DataTests
         Dim t = New ClsTbThreeAccess()._Search(New ClsTbThree.InfoTable With {._ID_TbH580 = 9, ._selection = ClsGlobal._Selection._By_Header})
         Assert.Equal("1", CStr(t.Rows(0)("Type_For_Form_TbThree")))
     End Sub
+
+    ' A form 502 service record stored with no database named is found by the search.
+    <Fact>
+    Public Sub ServiceRecordStoredWithNoDatabaseNamedIsFound()
+        TestEnv.Fresh()
+        Assert.NotEqual(-1L, New ClsTbSavabegh502Access()._Insert(New ClsTbSavabegh502Data.infoTable With {._ID_TbPrs = 5, ._Code = "1001", ._DtStart = "1370/01/01", ._DtEnd = "1380/12/29", ._Sharh = "Teacher"}))
+        Assert.Equal({"Teacher"}, New ClsTbSavabegh502Access()._Search(New ClsTbSavabegh502Data.infoTable With {._ID_TbPrs = 5}).Rows.Cast(Of DataRow).Select(Function(r) CStr(r("Sharh"))))
+    End Sub
 End Class
