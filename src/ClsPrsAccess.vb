@@ -485,9 +485,9 @@ Partial Public Class ClsPrsAccess
                 If ._RozTagrobe <> 0 Then
                     If _Is_Firt_Time = True Then _Strcondition += " and "
                     _Is_Firt_Time = True
-                    _Strcondition += _GetString_DecryptByPassPhrase("Col243", "MahTagrobe", _TypeItem._Select_Condition, False, "", False)
-                    _db._lstParameterName.Add("@MahTagrobe")
-                    _db._lstParameterValue.Add(._MahTagrobe)
+                    _Strcondition += _GetString_DecryptByPassPhrase("Col244", "RozTagrobe", _TypeItem._Select_Condition, False, "", False)
+                    _db._lstParameterName.Add("@RozTagrobe")
+                    _db._lstParameterValue.Add(._RozTagrobe)
                     _db._lstParameterValueType.Add("varbinery")
                 End If
                 If ._SnDaftarKol <> String.Empty Then
@@ -1135,9 +1135,9 @@ Partial Public Class ClsPrsAccess
                 If ._RozTagrobe <> 0 Then
                     If _Is_Firt_Time = True Then _Strcondition += " and "
                     _Is_Firt_Time = True
-                    _Strcondition += "Col243=@MahTagrobe"
-                    _db._lstParameterName.Add("@MahTagrobe")
-                    _db._lstParameterValue.Add(._MahTagrobe)
+                    _Strcondition += "Col244=@RozTagrobe"
+                    _db._lstParameterName.Add("@RozTagrobe")
+                    _db._lstParameterValue.Add(._RozTagrobe)
                 End If
                 If ._SnDaftarKol <> String.Empty Then
                     If _Is_Firt_Time = True Then _Strcondition += " and "

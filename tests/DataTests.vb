@@ -40,4 +40,15 @@ Public Class DataTests
         Assert.NotEqual(-1L, New ClsTbSavabegh502Access()._Insert(New ClsTbSavabegh502Data.infoTable With {._ID_TbPrs = 5, ._Code = "1001", ._DtStart = "1370/01/01", ._DtEnd = "1380/12/29", ._Sharh = "Teacher"}))
         Assert.Equal({"Teacher"}, New ClsTbSavabegh502Access()._Search(New ClsTbSavabegh502Data.infoTable With {._ID_TbPrs = 5}).Rows.Cast(Of DataRow).Select(Function(r) CStr(r("Sharh"))))
     End Sub
+
+    ' A person is found by the days of his experience, alone and with its months.
+    <Fact>
+    Public Sub PersonIsFoundByDaysOfExperience()
+        TestEnv.Fresh()
+        Call New ClsPrsAccess()._Insert(New ClsPrs.InfoTable With {._Code = "1001", ._Name = "Ali", ._Family = "Karimi", ._NFather = "Reza", ._Jensiat = "1", ._SalTagrobe = 12, ._MahTagrobe = 3, ._RozTagrobe = 5})
+        Call New ClsPrsAccess()._Insert(New ClsPrs.InfoTable With {._Code = "1002", ._Name = "Reza", ._Family = "Rahimi", ._NFather = "Ali", ._Jensiat = "1", ._SalTagrobe = 12, ._MahTagrobe = 3, ._RozTagrobe = 9})
+        For Each i In {New ClsPrs.InfoTable With {._RozTagrobe = 5}, New ClsPrs.InfoTable With {._MahTagrobe = 3, ._RozTagrobe = 5}}
+            Assert.Equal({"Karimi"}, New ClsPrsAccess()._Search(i, ClsGlobal._TypeDataBase.None, "").Rows.Cast(Of DataRow).Select(Function(r) CStr(r("Family"))))
+        Next
+    End Sub
 End Class
