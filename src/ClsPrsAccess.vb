@@ -525,7 +525,7 @@ Partial Public Class ClsPrsAccess
                 If ._GorohTashvighi <> 0 Then
                     If _Is_Firt_Time = True Then _Strcondition += " and "
                     _Is_Firt_Time = True
-                    _Strcondition += _GetString_DecryptByPassPhrase("Col456", "GorohTashvighi", _TypeItem._Select_Condition, False, "", False)
+                    _Strcondition += _GetString_DecryptByPassPhrase("Col593", "GorohTashvighi", _TypeItem._Select_Condition, False, "", False)
                     _db._lstParameterName.Add("@GorohTashvighi")
                     _db._lstParameterValue.Add(._GorohTashvighi)
                     _db._lstParameterValueType.Add("varbinery")
@@ -533,7 +533,7 @@ Partial Public Class ClsPrsAccess
                 If ._TabagheTashvighi <> 0 Then
                     If _Is_Firt_Time = True Then _Strcondition += " and "
                     _Is_Firt_Time = True
-                    _Strcondition += _GetString_DecryptByPassPhrase("Col456", "TabagheTashvighi", _TypeItem._Select_Condition, False, "", False)
+                    _Strcondition += _GetString_DecryptByPassPhrase("Col828", "TabagheTashvighi", _TypeItem._Select_Condition, False, "", False)
                     _db._lstParameterName.Add("@TabagheTashvighi")
                     _db._lstParameterValue.Add(._TabagheTashvighi)
                     _db._lstParameterValueType.Add("varbinery")
@@ -1179,14 +1179,14 @@ Partial Public Class ClsPrsAccess
                 If ._GorohTashvighi <> 0 Then
                     If _Is_Firt_Time = True Then _Strcondition += " and "
                     _Is_Firt_Time = True
-                    _Strcondition += "Col456=@GorohTashvighi"
+                    _Strcondition += "Col593=@GorohTashvighi"
                     _db._lstParameterName.Add("@GorohTashvighi")
                     _db._lstParameterValue.Add(._GorohTashvighi)
                 End If
                 If ._TabagheTashvighi <> 0 Then
                     If _Is_Firt_Time = True Then _Strcondition += " and "
                     _Is_Firt_Time = True
-                    _Strcondition += "Col456=@TabagheTashvighi"
+                    _Strcondition += "Col828=@TabagheTashvighi"
                     _db._lstParameterName.Add("@TabagheTashvighi")
                     _db._lstParameterValue.Add(._TabagheTashvighi)
                 End If

@@ -41,13 +41,15 @@ Public Class DataTests
         Assert.Equal({"Teacher"}, New ClsTbSavabegh502Access()._Search(New ClsTbSavabegh502Data.infoTable With {._ID_TbPrs = 5}).Rows.Cast(Of DataRow).Select(Function(r) CStr(r("Sharh"))))
     End Sub
 
-    ' A person is found by the days of his experience, alone and with its months.
+    ' A person is found by the days of his experience, alone and with its months, and by his
+    ' incentive group and class.
     <Fact>
-    Public Sub PersonIsFoundByDaysOfExperience()
+    Public Sub PersonIsFoundByDaysOfExperienceAndIncentiveGroup()
         TestEnv.Fresh()
-        Call New ClsPrsAccess()._Insert(New ClsPrs.InfoTable With {._Code = "1001", ._Name = "Ali", ._Family = "Karimi", ._NFather = "Reza", ._Jensiat = "1", ._SalTagrobe = 12, ._MahTagrobe = 3, ._RozTagrobe = 5})
+        Call New ClsPrsAccess()._Insert(New ClsPrs.InfoTable With {._Code = "1001", ._Name = "Ali", ._Family = "Karimi", ._NFather = "Reza", ._Jensiat = "1", ._SalTagrobe = 12, ._MahTagrobe = 3, ._RozTagrobe = 5, ._GorohTashvighi = 2, ._TabagheTashvighi = 4})
         Call New ClsPrsAccess()._Insert(New ClsPrs.InfoTable With {._Code = "1002", ._Name = "Reza", ._Family = "Rahimi", ._NFather = "Ali", ._Jensiat = "1", ._SalTagrobe = 12, ._MahTagrobe = 3, ._RozTagrobe = 9})
-        For Each i In {New ClsPrs.InfoTable With {._RozTagrobe = 5}, New ClsPrs.InfoTable With {._MahTagrobe = 3, ._RozTagrobe = 5}}
+        For Each i In {New ClsPrs.InfoTable With {._RozTagrobe = 5}, New ClsPrs.InfoTable With {._MahTagrobe = 3, ._RozTagrobe = 5},
+                       New ClsPrs.InfoTable With {._GorohTashvighi = 2}, New ClsPrs.InfoTable With {._TabagheTashvighi = 4}}
             Assert.Equal({"Karimi"}, New ClsPrsAccess()._Search(i, ClsGlobal._TypeDataBase.None, "").Rows.Cast(Of DataRow).Select(Function(r) CStr(r("Family"))))
         Next
     End Sub
