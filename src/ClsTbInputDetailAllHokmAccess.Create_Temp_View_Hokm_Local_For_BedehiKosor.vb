@@ -115,6 +115,7 @@ Partial Public Class ClsTbInputDetailAllHokmAccess
         '-------------------------------------------------------
 
 
+        If IsNothing(_lst_TablesName) Then _lst_TablesName = New List(Of String)
         _lst_TablesName.Add("Temp_" & _Nserial & "_" & ClsGlobal._MyComputerName.Replace("-", "_") & "_Tb37")
 
 

@@ -53,4 +53,16 @@ Public Class DataTests
             Assert.Equal({"Karimi"}, New ClsPrsAccess()._Search(i, ClsGlobal._TypeDataBase.None, "").Rows.Cast(Of DataRow).Select(Function(r) CStr(r("Family"))))
         Next
     End Sub
+
+    ' The arrears decree query is built when its caller keeps no list of the temp tables.
+    <Fact>
+    Public Sub ArrearsDecreeQueryIsBuiltWithoutATableList()
+        TestEnv.Fresh()
+        Dim db As New ClsDataBase
+        db._lstParameterName.Add("@ID_TbPrs")
+        db._lstParameterValue.Add("1001")
+        db._StrSql = ClsTbInputDetailAllHokmAccess._Create_Temp_View_Hokm_Local_For_BedehiKosor("1001", db, "1399/01/01", Nothing)
+        Assert.Equal(0, db._ReadData(New HokmRowKeshvarisView, ClsGlobal._TypeDataBase.FromTemp, "", False).Rows.Count)
+        Assert.Empty(TestEnv.Messages)
+    End Sub
 End Class
