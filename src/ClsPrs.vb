@@ -954,7 +954,7 @@ Public Class ClsPrs
                     Return _Col_DtBorn & " as " & _DtBorn
                 Case _Columns_Prs._dtEstekhdam
                     Return _Col_dtEstekhdam & " as " & _dtEstekhdam
-                Case _Columns_Prs._DtFot
+                Case _Columns_Prs._DtForm
                     Return _Col_DtForm & " as " & _DtForm
                 Case _Columns_Prs._DtMadrak
                     Return _Col_DtMadrak & " as " & _DtMadrak

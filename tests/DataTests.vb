@@ -65,4 +65,11 @@ Public Class DataTests
         Assert.Equal(0, db._ReadData(New HokmRowKeshvarisView, ClsGlobal._TypeDataBase.FromTemp, "", False).Rows.Count)
         Assert.Empty(TestEnv.Messages)
     End Sub
+
+    ' A person's death date and form date each select their own column under their own name.
+    <Fact>
+    Public Sub PersonsDeathAndFormDatesSelectTheirOwnColumns()
+        Assert.Equal(ClsPrs._Col_DtFot & " as " & ClsPrs._DtFot, ClsPrs._GetString_Value(ClsGlobal._Columns_Prs._DtFot))
+        Assert.Equal(ClsPrs._Col_DtForm & " as " & ClsPrs._DtForm, ClsPrs._GetString_Value(ClsGlobal._Columns_Prs._DtForm))
+    End Sub
 End Class
