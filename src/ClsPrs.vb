@@ -1086,7 +1086,7 @@ Public Class ClsPrs
                     Return _Col_DtBorn
                 Case _Columns_Prs._dtEstekhdam
                     Return _Col_dtEstekhdam
-                Case _Columns_Prs._DtFot
+                Case _Columns_Prs._DtForm
                     Return _Col_DtForm
                 Case _Columns_Prs._DtMadrak
                     Return _Col_DtMadrak

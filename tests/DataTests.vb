@@ -71,5 +71,7 @@ Public Class DataTests
     Public Sub PersonsDeathAndFormDatesSelectTheirOwnColumns()
         Assert.Equal(ClsPrs._Col_DtFot & " as " & ClsPrs._DtFot, ClsPrs._GetString_Value(ClsGlobal._Columns_Prs._DtFot))
         Assert.Equal(ClsPrs._Col_DtForm & " as " & ClsPrs._DtForm, ClsPrs._GetString_Value(ClsGlobal._Columns_Prs._DtForm))
+        Assert.Equal(ClsPrs._Col_DtFot, ClsPrs._GetString_Value(ClsGlobal._Columns_Prs._DtFot, 1))
+        Assert.Equal(ClsPrs._Col_DtForm, ClsPrs._GetString_Value(ClsGlobal._Columns_Prs._DtForm, 1))
     End Sub
 End Class
