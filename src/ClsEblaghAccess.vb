@@ -93,7 +93,7 @@ Public Class ClsEblaghAccess
     ''' Uses the same filter rule as _Search, but over notices joined with the Tb22 row that has the
     ''' same ID_TbPrs. A notice with no matching Tb22 row is not returned.
     ''' </summary>
-    Public Function _SearchView(ByVal _info As ClsEblaghView.InfoTable) As ClsPrs_EnteghalView
+    Public Function _SearchView(ByVal _info As ClsEblaghView.InfoTable) As ClsEblaghView
         Dim db As New ClsDataBase
         db._StrSql = " Select " & ClsEblaghView._GetSqlCommand() & " From Tb_Eblagh"
         db._StrSql &= " inner join Tb22 on "
@@ -234,7 +234,7 @@ Public Class ClsEblaghAccess
             End If
             ' With no field filled, the Where clause is left off and every joined row is returned.
             If _wh Then db._StrSql += " Where " & _strWhere
-            Return db._ReadData(New ClsPrs_EnteghalView, ClsGlobal._TypeDataBase.None, "", False)
+            Return db._ReadData(New ClsEblaghView, ClsGlobal._TypeDataBase.None, "", False)
         End With
     End Function
     ''' <summary>
