@@ -69,8 +69,7 @@ Partial Public Class ClsGlobal
                     Case 1377, 1378 : _var_darsad = 0.55
                     Case 1379, 1380 : _var_darsad = 0.6
                     Case 1381, 1382, 1383 : _var_darsad = 0.68
-                    Case 1384, 1385, 1386 : _var_darsad = 0.93
-                    ' For this post, 1387 carries the same 0.93 as 1384 to 1386.
+                    Case 1384, 1385, 1386 : _var_darsad = 0.88
                     Case 1387 : _var_darsad = 0.93
                 End Select
             Case _Post._karshenasMasolKarshenasi

@@ -118,4 +118,16 @@ Public Class CoreTests
         Assert.Equal(9658000L, _Calc_Hadeaghal_Daryafti_Base("1402", 20000000, _Jensiat.Mard, _Taahol.Moteaahel))
         Assert.Equal(0L, _Calc_Hadeaghal_Daryafti_Base("1402", 30000000, _Jensiat.Mard, _Taahol.Moteaahel))
     End Sub
+
+    ' Attraction allowances: a department head's managers' rate stays 0.05 under the deputy general
+    ' manager's (0.88 against 0.93 in 1384 to 1386, 0.93 against 0.98 in 1387).
+    <Fact>
+    Public Sub AttractionAllowances()
+        Dim rate = Function(sal As Integer, post As _Post) _Calc_FogholAdeJazbModiran(sal, 10, 1000000, _Madrak_View.Bisavad, _Maghta.edari, 1, post, 0, 1, "")
+        For Each sal In {1384, 1385, 1386}
+            Assert.Equal(930000L, rate(sal, _Post._MoaavenModirKol))
+            Assert.Equal(880000L, rate(sal, _Post._ReisEdarAmozeshVaParvaresh))
+        Next
+        Assert.Equal(930000L, rate(1387, _Post._ReisEdarAmozeshVaParvaresh))
+    End Sub
 End Class
