@@ -150,9 +150,9 @@ Partial Public Class ClsGlobal
     End Sub
 
     ''' <summary>
-    ''' Uses the same date rules and code selection as _Calc_Sum_Jazb, but only for FiNew. The year
-    ''' and month passed on come from splitting _DtEjra at "/", so the date must contain at least
-    ''' one slash even when nothing is summed.
+    ''' Uses the same date rules and code selection as _Calc_Sum_Jazb, but only for FiNew. An empty
+    ''' date gives 0. Otherwise the year and month passed on come from splitting _DtEjra at "/", so
+    ''' the date must contain at least one slash.
     ''' </summary>
     Public Shared Function _calc_Hoghogh_FogholadeJazb_Base(ByVal _DtEjra As String, ByVal ObjClsTbItemHokm As DataTable, ByVal _Var_Goroh As Int32, _Var_Madrak_View As ClsGlobal._Madrak_View, _Var_Maghta As _Maghta, ByVal _Var_Post As _Post) As Long
         Dim Var_R As Long = 0
@@ -190,7 +190,7 @@ Partial Public Class ClsGlobal
             End If
         End If
         '*****************************************************************************************************************************
-        Return _Calc_FogholAdeJazb(_DtEjra.Split("/"c)(0), _Var_Goroh, Var_R, _Madrak, _Var_Maghta, _DtEjra.Split("/"c)(1), _Var_Post, "")
+        Return If(_DtEjra = String.Empty, 0, _Calc_FogholAdeJazb(_DtEjra.Split("/"c)(0), _Var_Goroh, Var_R, _Madrak, _Var_Maghta, _DtEjra.Split("/"c)(1), _Var_Post, ""))
     End Function
 
 End Class

@@ -120,7 +120,8 @@ Public Class CoreTests
     End Sub
 
     ' Attraction allowances: a department head's managers' rate stays 0.05 under the deputy general
-    ' manager's (0.88 against 0.93 in 1384 to 1386, 0.93 against 0.98 in 1387).
+    ' manager's (0.88 against 0.93 in 1384 to 1386, 0.93 against 0.98 in 1387); a decree with no
+    ' execution date yet sums no item and gives no attraction allowance.
     <Fact>
     Public Sub AttractionAllowances()
         Dim rate = Function(sal As Integer, post As _Post) _Calc_FogholAdeJazbModiran(sal, 10, 1000000, _Madrak_View.Bisavad, _Maghta.edari, 1, post, 0, 1, "")
@@ -129,5 +130,6 @@ Public Class CoreTests
             Assert.Equal(880000L, rate(sal, _Post._ReisEdarAmozeshVaParvaresh))
         Next
         Assert.Equal(930000L, rate(1387, _Post._ReisEdarAmozeshVaParvaresh))
+        Assert.Equal(0L, _calc_Hoghogh_FogholadeJazb_Base("", New ClsTbItemHokm, 10, _Madrak_View.Bisavad, _Maghta.edari, _Post._Dabir))
     End Sub
 End Class
