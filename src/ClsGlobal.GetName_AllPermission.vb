@@ -271,7 +271,7 @@ Partial Public Class ClsGlobal
             Case _AllPermission._Print_BedehiKosor_SanavatErfaghi_Estesnaii_All
                 Return "_Print_BedehiKosor_SanavatErfaghi_Estesnaii_All"
             Case _AllPermission._Print_BedehiKosor_SanavatErfaghi_Estesnaii_Ok
-                Return "_Print_BedehiKosor_SanavatErfaghi_Estesnaii_Pish"
+                Return "_Print_BedehiKosor_SanavatErfaghi_Estesnaii_Ok"
             Case _AllPermission._Print_BedehiKosor_SanavatErfaghi_Estesnaii_Pish
                 Return "_Print_BedehiKosor_SanavatErfaghi_Estesnaii_Pish"
             ' This family joins Hokm and VaghfeKhedmati with no separator, unlike the
@@ -427,7 +427,7 @@ Partial Public Class ClsGlobal
             Case _AllPermission._Print_HazineSafar_All
                 Return "_Print_HazineSafar_All"
             Case _AllPermission._Print_HazineSafar_Ok
-                Return "_Print_HazineSafar_Pish"
+                Return "_Print_HazineSafar_Ok"
             Case _AllPermission._Print_HazineSafar_Pish
                 Return "_Print_HazineSafar_Pish"
 
@@ -450,7 +450,7 @@ Partial Public Class ClsGlobal
             Case _AllPermission._Print_PadashPaianKhedmatVaZakhireMorkhasi_All
                 Return "_Print_PadashPaianKhedmatVaZakhireMorkhasi_All"
             Case _AllPermission._Print_PadashPaianKhedmatVaZakhireMorkhasi_Ok
-                Return "_Print_PadashPaianKhedmatVaZakhireMorkhasi_Pish"
+                Return "_Print_PadashPaianKhedmatVaZakhireMorkhasi_Ok"
             Case _AllPermission._Print_PadashPaianKhedmatVaZakhireMorkhasi_Pish
                 Return "_Print_PadashPaianKhedmatVaZakhireMorkhasi_Pish"
 
@@ -467,7 +467,7 @@ Partial Public Class ClsGlobal
             Case _AllPermission._Print_MoafiatAzKosor_All
                 Return "_Print_MoafiatAzKosor_All"
             Case _AllPermission._Print_MoafiatAzKosor_Ok
-                Return "_Print_MoafiatAzKosor_Pish"
+                Return "_Print_MoafiatAzKosor_Ok"
             Case _AllPermission._Print_MoafiatAzKosor_Pish
                 Return "_Print_MoafiatAzKosor_Pish"
 
@@ -497,7 +497,7 @@ Partial Public Class ClsGlobal
             Case _AllPermission._Print_FormAzKarOftadegi_All
                 Return "_Print_FormAzKarOftadegi_All"
             Case _AllPermission._Print_FormAzKarOftadegi_Ok
-                Return "_Print_FormAzKarOftadegi_Pish"
+                Return "_Print_FormAzKarOftadegi_Ok"
             Case _AllPermission._Print_FormAzKarOftadegi_Pish
                 Return "_Print_FormAzKarOftadegi_Pish"
             Case _AllPermission._Delete_FormAzKarOftadegi_All
@@ -527,7 +527,7 @@ Partial Public Class ClsGlobal
             Case _AllPermission._Print_BedehiKosor_SanavatErfaghi_Esarat_All
                 Return "_Print_BedehiKosor_SanavatErfaghi_Esarat_All"
             Case _AllPermission._Print_BedehiKosor_SanavatErfaghi_Esarat_Ok
-                Return "_Print_BedehiKosor_SanavatErfaghi_Esarat_Pish"
+                Return "_Print_BedehiKosor_SanavatErfaghi_Esarat_Ok"
             Case _AllPermission._Print_BedehiKosor_SanavatErfaghi_Esarat_Pish
                 Return "_Print_BedehiKosor_SanavatErfaghi_Esarat_Pish"
 

@@ -132,4 +132,14 @@ Public Class CoreTests
         Assert.Equal(930000L, rate(1387, _Post._ReisEdarAmozeshVaParvaresh))
         Assert.Equal(0L, _calc_Hoghogh_FogholadeJazb_Base("", New ClsTbItemHokm, 10, _Madrak_View.Bisavad, _Maghta.edari, _Post._Dabir))
     End Sub
+
+    ' Each final-print permission has a key of its own, apart from its draft-print one.
+    <Fact>
+    Public Sub FinalPrintPermissionsHaveTheirOwnKeys()
+        For Each p In {_AllPermission._Print_BedehiKosor_SanavatErfaghi_Estesnaii_Ok, _AllPermission._Print_HazineSafar_Ok,
+                       _AllPermission._Print_PadashPaianKhedmatVaZakhireMorkhasi_Ok, _AllPermission._Print_MoafiatAzKosor_Ok,
+                       _AllPermission._Print_FormAzKarOftadegi_Ok, _AllPermission._Print_BedehiKosor_SanavatErfaghi_Esarat_Ok}
+            Assert.Equal(p.ToString(), GetName_AllPermission(p))
+        Next
+    End Sub
 End Class
