@@ -116,10 +116,10 @@ Partial Public Class FrmAllOption
         ' Assigning the same value does not raise CheckedChanged on a CheckBox. The partner's
         ' handler copies the value back once, and the echo stops there instead of looping.
         Ckb_Form580_Tadil_Or_BandAlef_Calc_By_Shoghl_1.Checked = Ckb_Form580_Tadil_Or_BandAlef_Calc_By_Shoghl_1_Other.Checked
-        Ckb_Form580_Shoghl_Hokm_Mabna_Calc_by_Option.Enabled = (Ckb_Form580_Shoghl_Calc_All_By_Mutiply_1.Checked Or Ckb_Form580_Shoghl_Calc_By_Mutiply_1_For_Exist_Vige.Checked) And (Ckb_Tadil_Calc_By_Software.Checked Or Ckb_Form580_Tadil_Or_BandAlef_Calc_By_TafavotTatbigh_Other.Checked)
+        Ckb_Form580_Tadil_Or_BandAlef_Hokm_Mabna_Calc_by_Option.Enabled = (Ckb_Form580_Shoghl_Calc_All_By_Mutiply_1.Checked Or Ckb_Form580_Shoghl_Calc_By_Mutiply_1_For_Exist_Vige.Checked) And (Ckb_Tadil_Calc_By_Software.Checked Or Ckb_Form580_Tadil_Or_BandAlef_Calc_By_TafavotTatbigh_Other.Checked)
         ' Clearing only happens when this box goes off. Checking it may enable the basis option
         ' but never checks it.
-        If Not Ckb_Form580_Tadil_Or_BandAlef_Calc_By_Shoghl_1_Other.Checked Then Ckb_Form580_Shoghl_Hokm_Mabna_Calc_by_Option.Checked = IIf(Not Ckb_Form580_Shoghl_Hokm_Mabna_Calc_by_Option.Enabled = True, False, Ckb_Form580_Shoghl_Hokm_Mabna_Calc_by_Option.Checked)
+        If Not Ckb_Form580_Tadil_Or_BandAlef_Calc_By_Shoghl_1_Other.Checked Then Ckb_Form580_Tadil_Or_BandAlef_Hokm_Mabna_Calc_by_Option.Checked = IIf(Not Ckb_Form580_Tadil_Or_BandAlef_Hokm_Mabna_Calc_by_Option.Enabled = True, False, Ckb_Form580_Tadil_Or_BandAlef_Hokm_Mabna_Calc_by_Option.Checked)
     End Sub
 
     ''' <summary>

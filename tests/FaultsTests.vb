@@ -312,4 +312,29 @@ Public Class FaultsTests
             Assert.True(f.Validation(New ClsPrs.InfoTable With {._ID_TbPrs = prs, ._Name = "Ali", ._Family = "Rezaei", ._NFather = "Reza", ._Jensiat = "1", ._Dt_Ejra = "1400/01/01"}, New ClsTbTakafolData.InfoTable With {._Id_TbPrs = prs, ._Code_TbTakafol = "0012345678", ._Name_TbTakafol = "Hasan", ._Family_TbTakafol = "Rezaei", ._NFather_TbTakafol = "Reza", ._Nesbat_TbTakafol = 6, ._Jensiat_TbTakafol = 1, ._Status_Taahol_TbTakafol = 1, ._OccupationState_TbTakafol = 9, ._DtBorn_TbTakafol = "1378/01/01"}, khata), String.Join(" | ", khata.Rows.Cast(Of DataRow).Select(Function(r) CStr(r("Msg")))))
         End Using
     End Sub
+
+    ' 11. Settings: with the "all" multiply option on, turning Tadil software calculation off
+    ' (which clears the Tadil occupation box) leaves the occupation basis option usable and ticked.
+    <Fact>
+    Public Sub TadilSoftwareOffKeepsTheOccupationBasisOption()
+        TestEnv.Fresh()
+        TestEnv.SignIn(36)
+        Dim m = TestEnv.OpenMain()
+        Dim got = ""
+        Try
+            Assert.True(Opens(Of FrmAllOption)(m, "BtnOptionAll", Sub(f)
+                                                                      f.Ckb_Form580_Shoghl_Calc_All_By_Mutiply_1.Checked = True
+                                                                      f.Ckb_Tadil_Calc_By_Software.Checked = True
+                                                                      f.Ckb_Form580_Tadil_Or_BandAlef_Calc_By_Shoghl_1.Checked = True
+                                                                      f.Ckb_Form580_Shoghl_Hokm_Mabna_Calc_by_Option.Checked = True
+                                                                      f.Ckb_Tadil_Calc_By_Software.Checked = False
+                                                                      Dim o = f.Ckb_Form580_Shoghl_Hokm_Mabna_Calc_by_Option
+                                                                      got = f.Ckb_Form580_Tadil_Or_BandAlef_Calc_By_Shoghl_1.Checked & " " & o.Enabled & " " & o.Checked
+                                                                      f.Close()
+                                                                  End Sub))
+        Finally
+            m.Close()
+        End Try
+        Assert.Equal("False True True", got)
+    End Sub
 End Class
