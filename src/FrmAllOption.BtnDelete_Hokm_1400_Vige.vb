@@ -169,7 +169,7 @@ Partial Public Class FrmAllOption
                         MsgBox("خطا در حذف اطلاعات", MsgBoxStyle.Critical, "")
                         Exit Sub
                     End If
-                    _LoadData_FormAzKarOftadegi_Noskhe()
+                    _LoadData_FormAzKarOftadegi_TypeBimari()
                 End If
             End If
 

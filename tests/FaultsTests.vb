@@ -337,4 +337,51 @@ Public Class FaultsTests
         End Try
         Assert.Equal("False True True", got)
     End Sub
+
+    ' 12. Settings: a disease type added from its grid's menu is listed when the settings open
+    ' again; deleted from the same menu (answered Yes), it leaves the database and that grid.
+    <Fact>
+    Public Sub DiseaseTypeDeletedLeavesItsGrid()
+        TestEnv.Fresh()
+        TestEnv.SignIn(36)
+        Dim m = TestEnv.OpenMain()
+        Dim shown As New List(Of Integer)
+        Dim grid = Function(f As FrmAllOption)
+                       f.TbMain.SelectedTab = f.TbpFormAzKaroftadegi
+                       f.GrdInfo_TypeBimari.Focus()
+                       Return f.GrdInfo_TypeBimari
+                   End Function
+        Try
+            Assert.True(Opens(Of FrmAllOption)(m, "BtnOptionAll", Sub(f)
+                                                                      Assert.True(Opens(Of FrmInsertNoskhe)(Sub() Menu(grid(f), "BtnNew2"), Sub(d)
+                                                                                                                                                 d.TxtSharh.Text = "قلبی"
+                                                                                                                                                 d.BtnOk.PerformClick()
+                                                                                                                                                 If d.Visible Then d.Close()
+                                                                                                                                             End Sub))
+                                                                      f.Close()
+                                                                  End Sub))
+            Assert.True(Opens(Of FrmAllOption)(m, "BtnOptionAll", Sub(f)
+                                                                      Dim g = grid(f)
+                                                                      shown.Add(g.RecordCount)
+                                                                      g.Row = 0
+                                                                      Menu(g, "BtnDelete2")
+                                                                      shown.Add(g.RecordCount)
+                                                                      f.Close()
+                                                                  End Sub))
+        Finally
+            m.Close()
+        End Try
+        Assert.Equal({1, 0}, shown)
+        Assert.Equal(0, TestEnv.Rows("Select * From Tb20 Where Col106=" & CInt(ClsGlobal.Parameter._FormAzKarOftadegi_TypeBimari)).Rows.Count)
+    End Sub
+
+    ' Opens a grid's context menu and clicks one of its commands, as the user does.
+    Private Shared Sub Menu(c As Control, item As String)
+        c.ContextMenuStrip.Show(c, New Drawing.Point(1, 1))
+        Application.DoEvents()
+        Dim it = c.ContextMenuStrip.Items.Cast(Of ToolStripItem).First(Function(i) i.Name = item)
+        c.ContextMenuStrip.Close()
+        it.PerformClick()
+        Application.DoEvents()
+    End Sub
 End Class
