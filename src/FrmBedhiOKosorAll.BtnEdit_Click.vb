@@ -135,14 +135,15 @@ Partial Public Class FrmBedhiOKosorAll
                                         End If
                                     End If
                                 End If
-                                ' A saved HozorJabhe period keeps one derived HozorJabhe row under
-                                ' the header. The search matches by header and type. All but the
-                                ' first match are deleted, and the first gets half the saved
-                                ' period. If nothing matches, a new row is inserted.
+                                ' A saved HozorJabhe period keeps one derived _Erfaghi_Jebhe_27 row
+                                ' under the header, as New does. The search matches by header and
+                                ' that type. All but the first match are deleted, and the first
+                                ' gets half the saved period. If nothing matches, a new row is
+                                ' inserted.
                                 If _Info._Type = ClsTbDBedehiKosorData._TypeBedehiKosor.HozorJabhe And _Saved Then
                                     Dim _Derived As New ClsTbDBedehiKosorData.infoTable
                                     _Derived._ID_TbHBedehiKosor = _Nserial_HBedehiKosor
-                                    _Derived._Type = ClsTbDBedehiKosorData._TypeBedehiKosor.HozorJabhe
+                                    _Derived._Type = ClsGlobal._TypeGovahiBedehiKosor._Erfaghi_Jebhe_27
                                     Dim _Found As ClsTbDBedehiKosorData = New ClsTbDBedehiKosorAccess()._Search(_Derived, Nothing, ClsGlobal._TypeDataBase.None, "")
                                     ' A nonzero count is True here. The ElseIf branch handles a
                                     ' header with no derived row yet.
@@ -167,7 +168,7 @@ Partial Public Class FrmBedhiOKosorAll
                                         _Derived._roz_TbDBedehiKosor = _Derived._roz_TbDBedehiKosor - (_Derived._sal_TbDBedehiKosor * 360)
                                         _Derived._mah_TbDBedehiKosor = (_Derived._roz_TbDBedehiKosor \ 30)
                                         _Derived._roz_TbDBedehiKosor = _Derived._roz_TbDBedehiKosor - (_Derived._mah_TbDBedehiKosor * 30)
-                                        _Derived._Type = ClsTbDBedehiKosorData._TypeBedehiKosor.HozorJabhe
+                                        _Derived._Type = ClsGlobal._TypeGovahiBedehiKosor._Erfaghi_Jebhe_27
                                         ' This comes from the combo, not from _Info. For HozorJabhe,
                                         ' _Info was given _Last_Hokm instead.
                                         _Derived._For_TypeBedehi_TbDBedehiKosor = FrmInsertDaramd.CmbFor_TypeBedehi.SelectedValue
@@ -192,7 +193,7 @@ Partial Public Class FrmBedhiOKosorAll
                                         _Derived._roz_TbDBedehiKosor = _Derived._roz_TbDBedehiKosor - (_Derived._sal_TbDBedehiKosor * 360)
                                         _Derived._mah_TbDBedehiKosor = (_Derived._roz_TbDBedehiKosor \ 30)
                                         _Derived._roz_TbDBedehiKosor = _Derived._roz_TbDBedehiKosor - (_Derived._mah_TbDBedehiKosor * 30)
-                                        _Derived._Type = ClsTbDBedehiKosorData._TypeBedehiKosor.HozorJabhe
+                                        _Derived._Type = ClsGlobal._TypeGovahiBedehiKosor._Erfaghi_Jebhe_27
                                         _Derived._For_TypeBedehi_TbDBedehiKosor = FrmInsertDaramd.CmbFor_TypeBedehi.SelectedValue
                                         _Derived._Update_For_TypeBedehi_TbDBedehiKosor = ClsGlobal._Updated._Yes
                                         _Derived._Update_sal_TbDBedehiKosor = ClsGlobal._Updated._Yes

@@ -14,6 +14,9 @@ Public Class DebtsStageTests
     Private _End As String = "1369/01/01"
     Private _Work As Action(Of FrmBedhiOKosorStage) = AddressOf Periods
     Private ReadOnly Listed As New List(Of String)
+    Private _Kind As Integer = ClsGlobal._AllTypeHokm._Test
+    Private _Type As Integer = ClsGlobal._TypeGovahiBedehiKosor._Gharardadi
+    Private _WorkAll As Action(Of FrmBedhiOKosorAll)
 
     Public Sub New()
         TestEnv.RetirementClerk()
@@ -34,12 +37,14 @@ Public Class DebtsStageTests
         If f Is Nothing OrElse Not _Seen.Add(f) Then Return
         If TypeOf f Is FrmInsertBazneshastegi Then
             Dim hub = CType(f, FrmInsertBazneshastegi)
-            hub.CmbTypeHokm.SelectedValue = CInt(ClsGlobal._AllTypeHokm._Test)
+            hub.CmbTypeHokm.SelectedValue = _Kind
             hub.TxtCode.Text = "11111111"
             hub.txtDtEjra.Text = "1369/06/01"
             hub.BeginInvoke(New Action(AddressOf hub.BtnOk.PerformClick))
         ElseIf TypeOf f Is FrmBedhiOKosorStage Then
             f.BeginInvoke(New Action(Sub() _Work(CType(f, FrmBedhiOKosorStage))))
+        ElseIf TypeOf f Is FrmBedhiOKosorAll Then
+            f.BeginInvoke(New Action(Sub() _WorkAll(CType(f, FrmBedhiOKosorAll))))
         ElseIf TypeOf f Is FrmSelectViewAllForm Then
             Dim v = CType(f, FrmSelectViewAllForm)
             f.BeginInvoke(New Action(Sub()
@@ -57,7 +62,7 @@ Public Class DebtsStageTests
         ElseIf TypeOf f Is FrmInsertDBedehiKosor Then
             f.BeginInvoke(New Action(Sub()
                                          Dim d = CType(f, FrmInsertDBedehiKosor)
-                                         d.CmbTypeBedehi.SelectedValue = CInt(ClsGlobal._TypeGovahiBedehiKosor._Gharardadi)
+                                         d.CmbTypeBedehi.SelectedValue = _Type
                                          d.CmbFor_TypeBedehi.SelectedValue = CInt(ClsGlobal._Selected_Hokm_For_Bedehi._Last_Hokm)
                                          d.TxtDtStart.Text = _Start
                                          d.TxtDtEnd.Text = _End
@@ -134,6 +139,32 @@ Public Class DebtsStageTests
         TestEnv.ClickMain("BtnOkForms")
         TestEnv.ClickMain("BtnAmalKardeBedehiKosor")
         Assert.Equal({"11111111 1369/06/01 15900 17172"}, Listed)
+    End Sub
+
+    ' The front-line kind (FrmBedhiOKosorAll): New stores a front-line period of a year and its
+    ' credit of half of it (type 19); Edit to half a year keeps the period, now half a year, and
+    ' halves the credit again.
+    <Fact>
+    Public Sub FrontLinePeriodEditedKeepsItAndItsCredit()
+        Dim stored As New List(Of String)
+        _Kind = ClsGlobal._AllTypeHokm._BedehiKosor_Erfaghi_Razmande
+        _Type = ClsGlobal._TypeGovahiBedehiKosor._Jebhe_27
+        _WorkAll = Sub(all)
+                       Dim rows = Sub() stored.Add(String.Join(" ", New ClsTbDBedehiKosorAccess()._Search(New ClsTbDBedehiKosorData.infoTable With {._ID_TbHBedehiKosor = all._Nserial_HBedehiKosor}, Nothing, ClsGlobal._TypeDataBase.None, "").Rows.Cast(Of DataRow).
+                                      OrderBy(Function(r) CInt(r("Type"))).Select(Function(r) r("Type") & ":" & String.Join("/", {"sal", "mah", "roz"}.Select(Function(c) If(IsDBNull(r(c & "_TbDBedehiKosor")), 0, r(c & "_TbDBedehiKosor")))))))
+                       Try
+                           Click(all.BtnNew)
+                           rows()
+                           _End = "1368/07/01"
+                           all.GrdInfo_History.Row = all.GrdInfo_History.GetRows().First(Function(r) CInt(r.Cells("Type").Value) = ClsGlobal._TypeGovahiBedehiKosor._Jebhe_27).RowIndex
+                           Click(all.BtnEdit)
+                           rows()
+                       Finally
+                           all.Close()
+                       End Try
+                   End Sub
+        TestEnv.ClickMain("BtnPishForms")
+        Assert.Equal({"13:1/0/0 19:0/6/0", "13:0/6/0 19:0/3/0"}, stored)
     End Sub
 
     ' The notice calculator (FrmCalcPeriod) on a teacher's rows of three school years, with more
