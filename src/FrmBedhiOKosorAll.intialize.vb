@@ -109,8 +109,8 @@ Partial Public Class FrmBedhiOKosorAll
                 ' the type 45 row is no longer reachable through it.
                 view_D.RowFilter = "Type_TbPara=" & 43
                 ' The next serial is the last stored Sn plus one, for example 120 gives 121. If Sn
-                ' is null, the type 43 parameter plus one is used instead, and 0 is used when
-                ' neither exists.
+                ' is null or no row comes back, the type 43 parameter plus one is used instead, and
+                ' 0 is used when neither exists.
                 If dtsn.Rows.Count = 1 Then
 
                     If Not IsDBNull(dtsn.Rows(0).Item("Sn")) Then
@@ -126,7 +126,8 @@ Partial Public Class FrmBedhiOKosorAll
                         Me._Sn = 0
                     End If
                 ElseIf view_D.Count = 1 Then
-                    Me.TxtSn.Text += view_D(0).Item("Value_TbPara")
+                    Me.TxtSn.Text &= view_D(0).Item("Value_TbPara") + 1
+                    Me._Sn = view_D(0).Item("Value_TbPara") + 1
                 Else
                     Me.TxtSn.Text += "0"
                 End If
