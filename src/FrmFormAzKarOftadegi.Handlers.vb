@@ -27,13 +27,9 @@ Partial Public Class FrmFormAzKarOftadegi
         Else
             Dim _Flg As Boolean
             Dim _Access_TbItemHokmFormAzKarOftadegiData As New ClsTbItemHokmFormAzKarOftadegiAccess
-            ' Existing items are deleted before the region check. A mismatch outside the test
-            ' region therefore leaves the form with no items. The result of the delete is
-            ' discarded.
-            _Flg = _Access_TbItemHokmFormAzKarOftadegiData._Delete_All_TbHFormAzKarOftadegi(_Nserial_TbHFormAzKarOftadegi)
             Dim _Dv As New DataView
             _Dv.Table = _TbInputDetailAllHokm_PadashPaianKhedmatTable
-            ' From here _Flg means "allowed to import", not the delete result.
+            ' _Flg means "allowed to import".
             _Flg = True
             ' The region is read from the first row only. A null or "0" region skips the check.
             If Not IsDBNull(_TbInputDetailAllHokm_PadashPaianKhedmatTable.Rows(0)("FlgCheck_Id_Mantaghe_TbInputHeaderAllHokm")) Then
@@ -56,6 +52,10 @@ Partial Public Class FrmFormAzKarOftadegi
                 End If
             End If
             If _Flg Then
+                ' Existing items are deleted only when the new ones are imported, so a region
+                ' mismatch outside the test region keeps them. The result of the delete is
+                ' discarded.
+                _Access_TbItemHokmFormAzKarOftadegiData._Delete_All_TbHFormAzKarOftadegi(_Nserial_TbHFormAzKarOftadegi)
 
                 Dim _Nserial As Long
                 For Each _DataRow As DataRow In _TbInputDetailAllHokm_PadashPaianKhedmatTable.Rows

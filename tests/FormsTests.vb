@@ -48,6 +48,33 @@ Public Class FormsTests
         Assert.True(errs.Count = 0, String.Join(vbLf, errs))
     End Sub
 
+    ' A disability form's stored pay items stay when Reload fetches the received decree of a
+    ' person of another region (received region code 2120, region 1022): the message says so
+    ' and nothing is imported.
+    <Fact>
+    Public Sub DisabilityFormKeepsItsItemsOnReloadOfAnotherRegion()
+        TestEnv.Fresh()
+        ClsGlobal._CurrentDate = ClsGlobal._Set_String_PersianDate(Date.MinValue) ' as FrmMain's Load sets it
+        Dim prs = New ClsPrsAccess()._Insert(New ClsPrs.InfoTable With {._Code = "1001", ._Name = "Ali", ._Family = "Rezaei", ._NFather = "Reza", ._Jensiat = "1"})
+        Call New ClsTbInputHeaderAllHokmAccess()._Insert(New ClsTbInputHeaderAllHokmData.InfoTable With {._ID_TbPrs = prs, ._Serial = "7", ._FlgCheck_Id_Mantaghe_TbInputHeaderAllHokm = "2120"}, _TypeDataBase.FromTemp, "")
+        Call New ClsTbInputDetailAllHokmAccess()._Insert(New ClsTbInputDetailAllHokmData.InfoTable With {._ID_TbPrs = prs, ._Serial = 7, ._CodePardakht = 1, ._Fi = 5000}, _TypeDataBase.FromTemp, "")
+        Dim h = New ClsTbHFormAzKarOftadegiAccess()._Insert(New ClsTbHFormAzKarOftadegiData.InfoTable With {._ID_TbPrs = prs, ._Status_TbHFormAzKarOftadegi = _StateHokm._Pish, ._DtEjra_TbHFormAzKarOftadegi = "1403/01/01"}, _TypeDataBase.None, "")
+        Call New ClsTbItemHokmFormAzKarOftadegiAccess()._Insert(New ClsTbItemHokmFormAzKarOftadegiData.InfoTable With {._ID_TbHFormAzKarOftadegi = h, ._CodePardakht_TbItemHokmFormAzKarOftadegi = 1,
+            ._FiNew_TbItemHokmFormAzKarOftadegi = 4000, ._Update_FiNew_TbItemHokmFormAzKarOftadegi = _Updated._Yes, ._ID_TbUser_TbItemHokmFormAzKarOftadegi = _CurrentUser})
+        Dim f As New FrmFormAzKarOftadegi With {._Nserial_Prs = prs, ._Nserial_TbHFormAzKarOftadegi = h, ._Status = _StateHokm._Pish, ._DtEjra = "1403/01/01", ._Form_State = _state._Edit}
+        Try
+            f._Intiallize()
+            f.Show()
+            Application.DoEvents()
+            f.BtnReload.GetType().GetMethod("RaiseClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f.BtnReload, Nothing)
+            Assert.Contains(TestEnv.Messages, Function(m) m.Contains("منطقه شما"))
+            Assert.Equal(1, f.GrdInfo_Hokm.RecordCount)
+            Assert.Equal(1, New ClsTbItemHokmFormAzKarOftadegiAccess()._Search_View(New ClsTbItemHokmFormAzKarOftadegiView.InfoTable With {._ID_TbHFormAzKarOftadegi = h}).Rows.Count)
+        Finally
+            f.Dispose() ' closing would ask to save
+        End Try
+    End Sub
+
     ' A form working in the background (its BackgroundWorker) is left to finish.
     Private Shared Function Busy(f As Form) As Boolean
         Return f.GetType().GetFields(Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Any(Function(x) TypeOf x.GetValue(f) Is System.ComponentModel.BackgroundWorker AndAlso CType(x.GetValue(f), System.ComponentModel.BackgroundWorker).IsBusy)
