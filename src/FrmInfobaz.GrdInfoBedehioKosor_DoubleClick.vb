@@ -76,9 +76,9 @@ Partial Public Class FrmInfobaz
                         ' A numeric code is translated to its display text through the enum. Any
                         ' other stored value is shown as it is.
                         If IsNumeric(dt.Rows(0).Item("TypeEstekhdam")) Then
-                            frm.TxtMadrak.Text = ClsGlobal.GetString_TypeEstekhdam(CType(CInt(dt.Rows(0).Item("TypeEstekhdam")), ClsGlobal._TypeEstekhdam))
+                            frm.TxtEstekhdam.Text = ClsGlobal.GetString_TypeEstekhdam(CType(CInt(dt.Rows(0).Item("TypeEstekhdam")), ClsGlobal._TypeEstekhdam))
                         Else
-                            frm.TxtMadrak.Text = dt.Rows(0).Item("TypeEstekhdam")
+                            frm.TxtEstekhdam.Text = dt.Rows(0).Item("TypeEstekhdam")
                         End If
 
                     End If

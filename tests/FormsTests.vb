@@ -75,6 +75,35 @@ Public Class FormsTests
         End Try
     End Sub
 
+    ' A debt ruling double-clicked on the person's information form shows its decree's
+    ' employment type and degree, each in its own box.
+    <Fact>
+    Public Sub InformationFormRulingShowsEmploymentTypeAndDegree()
+        TestEnv.Fresh()
+        ClsGlobal._CurrentDate = ClsGlobal._Set_String_PersianDate(Date.MinValue) ' as FrmMain's Load sets it
+        Dim prs = New ClsPrsAccess()._Insert(New ClsPrs.InfoTable With {._Code = "1001", ._Name = "Ali", ._Family = "Rezaei", ._NFather = "Reza", ._Jensiat = "1"})
+        Dim h = New ClsTbHBedehiKosorAccess()._Insert(New ClsTbHBedehiKosorData.infoTable With {._ID_TBPrs = prs, ._Dt_HBedehiKosor = "1395/01/01", ._DtEjra_TbHBedehiKosor = "1395/01/01", ._Status = _StateHokm._Pish}, _TypeDataBase.None, "")
+        Call New ClsTbHokmsAccess()._Insert(New ClsTbHokms.InfoTable With {._Id_TbPrs = prs, ._ID_TbHBedehiKosor = h, ._DtEjra = "1395/01/01", ._State = _StateHokm._New,
+            ._TypeEstekhdam = _TypeEstekhdam._Peimani, ._Madrak = CStr(CInt(_Madrak_View.Diplom))}, _TypeDataBase.None, "")
+        Dim f As New FrmInfobaz
+        f._intialize()
+        f._Nserial = prs
+        Try
+            f.Show()
+            Application.DoEvents()
+            f.GrdInfoBedehioKosor.Row = 0
+            Dim shown = ""
+            Assert.True(TestEnv.Opens(Of FrmOKBedhiOKosor)(Sub() GetType(Control).GetMethod("OnDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f.GrdInfoBedehioKosor, {EventArgs.Empty}),
+                                                           Sub(o)
+                                                               shown = o.TxtEstekhdam.Text & " | " & o.TxtMadrak.Text
+                                                               o.Close()
+                                                           End Sub))
+            Assert.Equal(GetString_TypeEstekhdam(_TypeEstekhdam._Peimani) & " | " & GetString_Madrak_View(_Madrak_View.Diplom), shown)
+        Finally
+            f.Close()
+        End Try
+    End Sub
+
     ' A form working in the background (its BackgroundWorker) is left to finish.
     Private Shared Function Busy(f As Form) As Boolean
         Return f.GetType().GetFields(Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Any(Function(x) TypeOf x.GetValue(f) Is System.ComponentModel.BackgroundWorker AndAlso CType(x.GetValue(f), System.ComponentModel.BackgroundWorker).IsBusy)
