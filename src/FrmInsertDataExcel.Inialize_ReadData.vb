@@ -311,12 +311,11 @@ Partial Public Class FrmInsertDataExcel
 
                         Dim Ds As New DataSet
                         Dim Cnn As New OleDb.OleDbConnection("Provider=Microsoft Office 16.0 Access Database Engine OLE DB Provider;Data Source=" & _FileNames & ";Extended Properties=Excel 8.0;")
-                        Dim Dad As New OleDb.OleDbDataAdapter("select * from [" & _ActiveSheet & "$]", Cnn)
+                        Dim Dad As New OleDb.OleDbDataAdapter("select * from [Sheet1$]", Cnn)
                         Dad.TableMappings.Add("Table", "Tb22")
 
                         Dad.Fill(Ds)
-                        ' Records the literal name Sheet1, whatever _ActiveSheet held for the
-                        ' query above.
+                        ' Records Sheet1, the sheet the query above found.
                         _LstSheet.Add("Sheet1")
                         SheetFound = True
                         Cnn.Close()
@@ -368,10 +367,10 @@ Partial Public Class FrmInsertDataExcel
         End Try
 
         If _CheckRead = False Then
-            ' The retry uses the newer provider but the fixed sheet name Sheet1, not _ActiveSheet.
-            ' Its Fill is not guarded, so a failure here reaches the caller.
+            ' The retry uses the newer provider on the same sheet, _ActiveSheet. Its Fill is not
+            ' guarded, so a failure here reaches the caller.
             Cnn = New OleDb.OleDbConnection("Provider=Microsoft Office 16.0 Access Database Engine OLE DB Provider;Data Source=" & _FileNames & ";Extended Properties=Excel 8.0;")
-            Dad = New OleDb.OleDbDataAdapter("select * from [Sheet1$]", Cnn)
+            Dad = New OleDb.OleDbDataAdapter("select * from [" & _ActiveSheet & "$]", Cnn)
             Dad.TableMappings.Add("Table", "Tb22")
             Dad.Fill(Ds)
             _CheckRead = True
