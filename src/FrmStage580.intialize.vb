@@ -95,10 +95,11 @@ Partial Public Class FrmStage580
                     End If
 
                 Else
-                    ' When the counter lookup does not return exactly one row, parameter 43 is
-                    ' appended as stored, without adding one, and _Str_sn is not assigned here.
+                    ' When the counter lookup does not return exactly one row, parameter 43 plus
+                    ' one is used, as for a null serial.
                     If _DvParameter.Count = 1 Then
-                        TxtSn.Text = TxtSn.Text + _DvParameter(0).Item("Value_TbPara")
+                        TxtSn.Text = TxtSn.Text & CStr(_DvParameter(0).Item("Value_TbPara") + 1)
+                        _Str_sn = _DvParameter(0).Item("Value_TbPara") + 1
                     Else
                         TxtSn.Text = TxtSn.Text & "0"
                     End If
