@@ -487,10 +487,11 @@ Public Class FrmOKBedhiOKosor
                     End If
                 End If
             Else
-                ' When the lookup does not return exactly one row, the type 43 value is written
-                ' without adding one and _Sn is not set.
+                ' When the lookup does not return exactly one row, numbering starts one past the
+                ' type 43 value too.
                 If V.Count = 1 Then
-                    Me.TxtSn.Text += V(0)("Value_TbPara")
+                    Me.TxtSn.Text += CStr(V(0)("Value_TbPara") + 1)
+                    _Sn = V(0)("Value_TbPara") + 1
                 Else
                     TxtSn.Text += "0"
                 End If
