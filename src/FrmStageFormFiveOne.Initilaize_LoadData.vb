@@ -88,10 +88,11 @@ Partial Public Class FrmStageFormFiveOne
                     End If
 
                 Else
-                    ' When no row exists for the year, the parameter 43 value is appended as is,
-                    ' without adding one.
+                    ' When no row comes back, the parameter 43 value plus one is used, as for a
+                    ' null serial.
                     If (_dataview_Dabirkhane.Count = 1) Then
-                        Me.TxtSn.Text += _dataview_Dabirkhane(0)("Value_TbPara")
+                        Me.TxtSn.Text += CStr(_dataview_Dabirkhane(0)("Value_TbPara") + 1)
+                        _Str_sn = _dataview_Dabirkhane(0)("Value_TbPara") + 1
                     Else
                         Me.TxtSn.Text += "0"
                     End If
