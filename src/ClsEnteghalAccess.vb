@@ -1,5 +1,5 @@
 ''' <summary>
-''' Has no members; ClsPrs_EnteghalView results are read through ClsEblaghAccess._SearchView.
+''' Has no members.
 ''' </summary>
 Public Class ClsEnteghalAccess
 
