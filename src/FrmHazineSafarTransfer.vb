@@ -408,15 +408,10 @@ Public Class FrmHazineSafarTransfer
         BtnReceiveHokm_Click(Nothing, Nothing)
       End If
     Else
-      ' Existing item rows for this header are removed before the imported set is inserted.
-      Dim _Result As Boolean = (New ClsTbItemHokmHazineSafarTransferAccess)._Delete_All_TbHHazineSafarTransfer(_Nserial_TbHHazineSafarTransfer)
+      ' _Result means "allowed to import" until the delete below.
+      Dim _Result As Boolean = True
       Dim _Dataview As New DataView
       _Dataview.Table = _Table_TbInputDetailAllHokm_PadashPaianKhedmat_View
-
-      ' A failed delete stops insertion, as does the region check below.
-      If Not _Result Then
-        MsgBox("عدم امکان ثبت اطلاعات فرم", MsgBoxStyle.Critical, "")
-      End If
 
       ' Only the first imported row's region flag is checked, and a null or "0" flag skips the
       ' check.
@@ -442,6 +437,14 @@ Public Class FrmHazineSafarTransfer
         End If
       End If
 
+      If _Result Then
+        ' Existing item rows for this header are removed only when the imported set is inserted,
+        ' so a region mismatch outside the test region keeps them. A failed delete stops insertion.
+        _Result = (New ClsTbItemHokmHazineSafarTransferAccess)._Delete_All_TbHHazineSafarTransfer(_Nserial_TbHHazineSafarTransfer)
+        If Not _Result Then
+          MsgBox("عدم امکان ثبت اطلاعات فرم", MsgBoxStyle.Critical, "")
+        End If
+      End If
       If _Result Then
 
         For Each _Row As DataRow In _Table_TbInputDetailAllHokm_PadashPaianKhedmat_View.Rows

@@ -397,4 +397,42 @@ Public Class FormsHubTests
         Dim hdr = New ClsTbHeaderHistoryModiriatAccess().Search_ClsTbHeaderHistoryModiriatData(New ClsTbHeaderHistoryModiriatData.InfoTable With {._ID_TbPrs = Prs(0)}).Rows(0)("ID_TbHeaderHistoryModiriat")
         Assert.Equal({hdr & " 2"}, New ClsTbDetailHistoryModiriatAccess().Search_ClsTbDetailHistoryModiriatData(New ClsTbDetailHistoryModiriatData.InfoTable).Rows.Cast(Of DataRow).Select(Function(r) r("ID_TbHeaderHistoryModiriat") & " " & r("Year_TbDetailHistoryModiriat")))
     End Sub
+
+    ' A decree of person 1 received as the decree receive stores it (FrmInsertDataExcel, delete
+    ' all: the person's earlier decrees go; the temporary database when Local): one pay item,
+    ' under the region code of the office that sent it.
+    Private Sub ReceiveDecree(serial As Integer, region As String, fi As Long)
+        Dim t As ClsGlobal._type_InputHokm = CInt(ClsGlobal._InputType._MainInputType)
+        Call New ClsTbInputHeaderAllHokmAccess()._Delete_By_Prs(Prs(0), t)
+        Call New ClsTbInputDetailAllHokmAccess()._Delete_By_ID_TbPrs(Prs(0), t)
+        Call New ClsTbInputHeaderAllHokmAccess()._Insert(New ClsTbInputHeaderAllHokmData.InfoTable With {._ID_TbPrs = Prs(0), ._Code = 11111111, ._Serial = CStr(serial),
+            ._Type_TbInputHeaderAllHokm = t, ._FlgCheck_Id_Mantaghe_TbInputHeaderAllHokm = region}, ClsGlobal._TypeDataBase.FromTemp, "")
+        Call New ClsTbInputDetailAllHokmAccess()._Insert(New ClsTbInputDetailAllHokmData.InfoTable With {._ID_TbPrs = Prs(0), ._Code = 11111111, ._Serial = serial,
+            ._Type_TbInputDetailAllHokm = t, ._CodePardakht = 1, ._Fi = fi}, ClsGlobal._TypeDataBase.FromTemp, "")
+    End Sub
+
+    ' The transfer-cost form imports the pay items of the person's decree received from this
+    ' region (code 102, region 1200). A decree received later from another region (code 2120,
+    ' region 1022) is refused on Reload: the message says so, and the items imported before stay,
+    ' shown and stored.
+    <Fact>
+    Public Sub TransferCostFormKeepsItsItemsOnReloadOfAnotherRegion()
+        ClsGlobal._CurrentDate = ClsGlobal._Set_String_PersianDate(Date.MinValue) ' as FrmMain's Load sets it
+        ReceiveDecree(7, "102", 5000)
+        Dim f As New FrmHazineSafarTransfer With {._Nserial_Prs = Prs(0), ._Status = ClsGlobal._StateHokm._Pish, ._DtEjra = "1403/01/01", ._Form_State = ClsGlobal._state._insert}
+        Try
+            f._Intiallize()
+            f.Show()
+            Application.DoEvents()
+            Dim items = Function() String.Join(" | ", f.GrdInfo_Hokm.GetRows().Select(Function(r) r.Cells("CodePardakht_TbItemHokmHazineSafarTransfer").Value & " " & r.Cells("FiNew_TbItemHokmHazineSafarTransfer").Value))
+            Assert.Equal("1 5000", items())
+            ReceiveDecree(8, "2120", 6000)
+            f.BtnReload.GetType().GetMethod("RaiseClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f.BtnReload, Nothing)
+            Assert.Contains(TestEnv.Messages, Function(m) m.Contains("منطقه شما"))
+            Assert.Equal("1 5000", items())
+            Assert.Equal(1, New ClsTbItemHokmHazineSafarTransferAccess()._Search_View(New ClsTbItemHokmHazineSafarTransferView.InfoTable With {._ID_TbHHazineSafarTransfer = f._Nserial_TbHHazineSafarTransfer}).Rows.Count)
+        Finally
+            f.Close()
+        End Try
+    End Sub
 End Class
