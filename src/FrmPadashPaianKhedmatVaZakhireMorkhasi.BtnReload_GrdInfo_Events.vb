@@ -29,14 +29,10 @@ Partial Public Class FrmPadashPaianKhedmatVaZakhireMorkhasi
                 ' حذف اسناد ورودی از قبل-------
                 Dim _AccessInput As New ClsTbItemHokmPadashPaianKhedmatVaZakhireMorkhasiAccess
                 Dim _blnInsert As Boolean
-                ' All existing items for this header are deleted before inserting, so a reload
-                ' replaces the items instead of adding duplicates. The delete runs before the
-                ' region check, whatever that check decides.
-                _blnInsert = _AccessInput._Delete_All_TbHPadashPaianKhedmatVaZakhireMorkhasi(_Nserial_TbHPadashPaianKhedmatVaZakhireMorkhasi)
                 '-------------
                 Dim _DV_InputFund_Complete As New DataView
                 _DV_InputFund_Complete.Table = _Tb
-                ' The insert flag is reset to True here, so the delete result does not control
+                ' The insert flag starts True. The result of the delete below does not control
                 ' whether rows are inserted.
                 _blnInsert = True
                 Dim _CodeInhaie_Pard As String = ""
@@ -56,7 +52,7 @@ Partial Public Class FrmPadashPaianKhedmatVaZakhireMorkhasi
                             MessageBox.Show("بر حسب اطلاعات دریافت شده فرد موردنظر پرسنل منطقه شما نمی باشد", "", MessageBoxButtons.OK, MessageBoxIcon.Warning)
                             ' When the regions differ, items are inserted only if the current
                             ' region is the test region. Otherwise the view rows are ignored, and
-                            ' the items deleted above stay deleted.
+                            ' the stored items are kept.
                             _blnInsert = IIf(_CurrentMantaghe = _Manategh._Test, True, False)
 
                             ' Setting the counter to 3 means the next empty reload raises it to 4.
@@ -72,6 +68,10 @@ Partial Public Class FrmPadashPaianKhedmatVaZakhireMorkhasi
                 End If
 
                 If _blnInsert = True Then
+                    ' All existing items for this header are deleted before inserting, so a reload
+                    ' replaces the items instead of adding duplicates. The delete runs only here,
+                    ' after the region check, and its result is discarded.
+                    _AccessInput._Delete_All_TbHPadashPaianKhedmatVaZakhireMorkhasi(_Nserial_TbHPadashPaianKhedmatVaZakhireMorkhasi)
                     Dim _nCodePar1 As Long
                     For Each _Row As DataRow In _Tb.Rows
                         _nCodePar1 = 0

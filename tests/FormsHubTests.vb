@@ -435,4 +435,32 @@ Public Class FormsHubTests
             f.Close()
         End Try
     End Sub
+
+    ' The same on the end-of-service bonus form, whose pay items are on its second step, reached
+    ' (BtnNext) once the service step is saved.
+    <Fact>
+    Public Sub BonusFormKeepsItsItemsOnReloadOfAnotherRegion()
+        ClsGlobal._CurrentDate = ClsGlobal._Set_String_PersianDate(Date.MinValue) ' as FrmMain's Load sets it
+        ReceiveDecree(7, "102", 5000)
+        Dim f As New FrmPadashPaianKhedmatVaZakhireMorkhasi With {._Nserial_Prs = Prs(0), ._Status = ClsGlobal._StateHokm._Pish, ._DtEjra = "1403/01/01", ._Form_State = ClsGlobal._state._insert}
+        Try
+            f._Intiallize()
+            f.Show()
+            Application.DoEvents()
+            ' What BtnNext does once the service step is saved.
+            f.TbpSanavat.TabVisible = False
+            f.TbpPadashPaianKhedmat.TabVisible = True
+            f.TbpPadashPaianKhedmat.Selected = True
+            f._LoadData_Hokm(f._Nserial_TbHPadashPaianKhedmatVaZakhireMorkhasi, f._Nserial_Prs)
+            Dim items = Function() String.Join(" | ", f.GrdInfo_Hokm.GetRows().Select(Function(r) r.Cells("CodePardakht_TbItemHokmPadashPaianKhedmatVaZakhireMorkhasi").Value & " " & r.Cells("FiNew_TbItemHokmPadashPaianKhedmatVaZakhireMorkhasi").Value))
+            Assert.Equal("1 5000", items())
+            ReceiveDecree(8, "2120", 6000)
+            f.BtnReload.GetType().GetMethod("RaiseClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f.BtnReload, Nothing)
+            Assert.Contains(TestEnv.Messages, Function(m) m.Contains("منطقه شما"))
+            Assert.Equal("1 5000", items())
+            Assert.Equal(1, New ClsTbItemHokmPadashPaianKhedmatVaZakhireMorkhasiAccess()._Search_View(New ClsTbItemHokmPadashPaianKhedmatVaZakhireMorkhasiView.InfoTable With {._ID_TbHPadashPaianKhedmatVaZakhireMorkhasi = f._Nserial_TbHPadashPaianKhedmatVaZakhireMorkhasi}).Rows.Count)
+        Finally
+            f.Close()
+        End Try
+    End Sub
 End Class
