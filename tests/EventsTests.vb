@@ -16,7 +16,7 @@ Public Class EventsTests
     End Sub
 
     ' Opens a grid's context menu (its Popup) and clicks one of its commands, as the user does.
-    Private Shared Sub Menu(c As Control, item As String)
+    Friend Shared Sub Menu(c As Control, item As String)
         c.ContextMenuStrip.Show(c, New Drawing.Point(1, 1))
         Application.DoEvents()
         Dim it = c.ContextMenuStrip.Items.Cast(Of ToolStripItem).First(Function(i) i.Name = item)

@@ -353,7 +353,7 @@ Public Class FaultsTests
                    End Function
         Try
             Assert.True(Opens(Of FrmAllOption)(m, "BtnOptionAll", Sub(f)
-                                                                      Assert.True(Opens(Of FrmInsertNoskhe)(Sub() Menu(grid(f), "BtnNew2"), Sub(d)
+                                                                      Assert.True(Opens(Of FrmInsertNoskhe)(Sub() EventsTests.Menu(grid(f), "BtnNew2"), Sub(d)
                                                                                                                                                  d.TxtSharh.Text = "قلبی"
                                                                                                                                                  d.BtnOk.PerformClick()
                                                                                                                                                  If d.Visible Then d.Close()
@@ -364,7 +364,7 @@ Public Class FaultsTests
                                                                       Dim g = grid(f)
                                                                       shown.Add(g.RecordCount)
                                                                       g.Row = 0
-                                                                      Menu(g, "BtnDelete2")
+                                                                      EventsTests.Menu(g, "BtnDelete2")
                                                                       shown.Add(g.RecordCount)
                                                                       f.Close()
                                                                   End Sub))
@@ -373,15 +373,5 @@ Public Class FaultsTests
         End Try
         Assert.Equal({1, 0}, shown)
         Assert.Equal(0, TestEnv.Rows("Select * From Tb20 Where Col106=" & CInt(ClsGlobal.Parameter._FormAzKarOftadegi_TypeBimari)).Rows.Count)
-    End Sub
-
-    ' Opens a grid's context menu and clicks one of its commands, as the user does.
-    Private Shared Sub Menu(c As Control, item As String)
-        c.ContextMenuStrip.Show(c, New Drawing.Point(1, 1))
-        Application.DoEvents()
-        Dim it = c.ContextMenuStrip.Items.Cast(Of ToolStripItem).First(Function(i) i.Name = item)
-        c.ContextMenuStrip.Close()
-        it.PerformClick()
-        Application.DoEvents()
     End Sub
 End Class
