@@ -254,6 +254,7 @@ Public Class MainDecreeSettingsTests
             Assert.False(userOn)
         Finally
             m.Close()
+            ClsGlobal._IsConnectPajohesh = False ' the saved connection stays on for the program's run
         End Try
     End Sub
 
