@@ -19,8 +19,8 @@ Partial Public Class ClsTbH580Access
                     ' Dates are compared as numbers, using the digits at positions 1-4, 6-7 and
                     ' 9-10 of the stored text. For example, "1399/05/12" becomes 1399*10000 +
                     ' 5*100 + 12 = 13990512. Val reads only up to the first non-digit, so _Start
-                    ' and _End must already hold that eight-digit form. The upper bound is applied
-                    ' only when _Start is set, and an empty _End gives 0.
+                    ' and _End must already hold that eight-digit form. The bounds are applied
+                    ' only when _Start is set, and the upper one only when _End is set too.
                     If Info._Start <> String.Empty Then
                         If Where <> String.Empty Then
                             Where &= " and "
@@ -29,11 +29,13 @@ Partial Public Class ClsTbH580Access
                         Where &= "substring(convert(nvarchar(MAX),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Col769)), 6 , 2 ) * 100 + "
                         Where &= "substring(convert(nvarchar(MAX),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Col769)), 9 , 2 ) "
                         Where &= "  >= " & Val(Info._Start)
-                        Where &= " and "
-                        Where &= " substring(convert(nvarchar(MAX),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Col769)), 1 , 4 )* 10000 + "
-                        Where &= "substring(convert(nvarchar(MAX),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Col769)), 6 , 2 ) * 100 + "
-                        Where &= "substring(convert(nvarchar(MAX),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Col769)), 9 , 2 ) "
-                        Where &= "  <= " & Val(Info._End)
+                        If Info._End <> String.Empty Then
+                            Where &= " and "
+                            Where &= " substring(convert(nvarchar(MAX),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Col769)), 1 , 4 )* 10000 + "
+                            Where &= "substring(convert(nvarchar(MAX),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Col769)), 6 , 2 ) * 100 + "
+                            Where &= "substring(convert(nvarchar(MAX),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Col769)), 9 , 2 ) "
+                            Where &= "  <= " & Val(Info._End)
+                        End If
                     End If
                 ElseIf Info._Type_Selected = ClsPrintAllFormView._Selected._Dt_Sodor Then
                     ' Uses the same yyyymmdd arithmetic as the execution-date filter, applied to
@@ -46,11 +48,13 @@ Partial Public Class ClsTbH580Access
                         Where &= "substring(convert(nvarchar(MAX),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Col791)), 6 , 2 ) * 100 + "
                         Where &= "substring(convert(nvarchar(MAX),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Col791)), 9 , 2 ) "
                         Where &= "  >= " & Val(Info._Start)
-                        Where &= " and "
-                        Where &= " substring(convert(nvarchar(MAX),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Col791)), 1 , 4 )* 10000 + "
-                        Where &= "substring(convert(nvarchar(MAX),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Col791)), 6 , 2 ) * 100 + "
-                        Where &= "substring(convert(nvarchar(MAX),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Col791)), 9 , 2 ) "
-                        Where &= "  <= " & Val(Info._End)
+                        If Info._End <> String.Empty Then
+                            Where &= " and "
+                            Where &= " substring(convert(nvarchar(MAX),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Col791)), 1 , 4 )* 10000 + "
+                            Where &= "substring(convert(nvarchar(MAX),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Col791)), 6 , 2 ) * 100 + "
+                            Where &= "substring(convert(nvarchar(MAX),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Col791)), 9 , 2 ) "
+                            Where &= "  <= " & Val(Info._End)
+                        End If
                     End If
                 End If
                 ' Parameter names and values are added in matching order, so each name lines up
@@ -108,11 +112,13 @@ Partial Public Class ClsTbH580Access
                         Where &= "substring(Col769, 6 , 2 ) * 100 + "
                         Where &= "substring(Col769, 9 , 2 ) "
                         Where &= "  >= " & Val(Info._Start)
-                        Where &= " and "
-                        Where &= "substring(Col769, 1 , 4 )* 10000 + "
-                        Where &= "substring(Col769, 6 , 2 ) * 100 + "
-                        Where &= "substring(Col769, 9 , 2 ) "
-                        Where &= "  <= " & Val(Info._End)
+                        If Info._End <> String.Empty Then
+                            Where &= " and "
+                            Where &= "substring(Col769, 1 , 4 )* 10000 + "
+                            Where &= "substring(Col769, 6 , 2 ) * 100 + "
+                            Where &= "substring(Col769, 9 , 2 ) "
+                            Where &= "  <= " & Val(Info._End)
+                        End If
                     End If
                 ElseIf Info._Type_Selected = ClsPrintAllFormView._Selected._Dt_Sodor Then
                     If Info._Start <> String.Empty Then
@@ -123,11 +129,13 @@ Partial Public Class ClsTbH580Access
                         Where &= "substring(Col791, 6 , 2 ) * 100 + "
                         Where &= "substring(Col791, 9 , 2 ) "
                         Where &= "  >= " & Val(Info._Start)
-                        Where &= " and "
-                        Where &= "substring(Col791, 1 , 4 )* 10000 + "
-                        Where &= "substring(Col791, 6 , 2 ) * 100 + "
-                        Where &= "substring(Col791, 9 , 2 ) "
-                        Where &= "  <= " & Val(Info._End)
+                        If Info._End <> String.Empty Then
+                            Where &= " and "
+                            Where &= "substring(Col791, 1 , 4 )* 10000 + "
+                            Where &= "substring(Col791, 6 , 2 ) * 100 + "
+                            Where &= "substring(Col791, 9 , 2 ) "
+                            Where &= "  <= " & Val(Info._End)
+                        End If
                     End If
                 End If
                 If Info._ID_TbPrs <> 0 Then

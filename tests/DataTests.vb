@@ -74,4 +74,18 @@ Public Class DataTests
         Assert.Equal(ClsPrs._Col_DtFot, ClsPrs._GetString_Value(ClsGlobal._Columns_Prs._DtFot, 1))
         Assert.Equal(ClsPrs._Col_DtForm, ClsPrs._GetString_Value(ClsGlobal._Columns_Prs._DtForm, 1))
     End Sub
+
+    ' The export of 580 forms from a start date with no end date keeps the forms executed since.
+    <Fact>
+    Public Sub Form580ExportFromAStartDateAloneKeepsLaterForms()
+        TestEnv.Fresh()
+        Dim prs = TestEnv.TwoPersons()
+        For i = 0 To 1
+            Call New ClsTbH580Access()._Insert(New ClsTbH580Data.InfoTable With {._ID_TbPrs = prs(i), ._Status_TbH580 = ClsGlobal._StateHokm._New,
+                ._Type_TbH580 = ClsGlobal._TypeBazneshastegi._Bazneshastegi, ._dtEjra = "140" & (2 * i) & "/01/01", ._Name = "Ali", ._Family = "Rezaei" & (i + 1)})
+        Next
+        Dim t = New ClsTbH580Access().SearchView_Export(New ClsTbH580ExportView.InfoTable With {._Type_Selected = ClsPrintAllFormView._Selected._Dt_Ejra, ._Start = "14010101", ._End = ""})
+        Assert.Equal({"1402/01/01"}, t.Rows.Cast(Of DataRow).Select(Function(r) CStr(r("dtEjra"))))
+        Assert.Empty(TestEnv.Messages)
+    End Sub
 End Class
