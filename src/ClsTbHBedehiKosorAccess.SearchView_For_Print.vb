@@ -15,8 +15,8 @@ Partial Public Class ClsTbHBedehiKosorAccess
                                    , Optional _lst_prs As List(Of Long) = Nothing) As ClsTbHBedehiKosor_Print
         Dim _DB As New ClsDataBase
         ' The final shape is: Select <print columns> From (filtered Tb32) as Tb32 Left Outer Join
-        ' (filtered Tb22) as Tb22 on the person ID. The two subqueries are appended to this string
-        ' in that order.
+        ' (Inner Join with a person filter) (filtered Tb22) as Tb22 on the person ID. The two
+        ' subqueries are appended to this string in that order.
         _DB._StrSql = " Select " & ClsTbHBedehiKosor_Print._GetSqlCommand & " From "
         Dim _Where As String = String.Empty
 
@@ -223,9 +223,10 @@ Partial Public Class ClsTbHBedehiKosorAccess
             ' Tb32 conditions would repeat inside the person subquery.
             _Where = String.Empty
             _DB._StrSql &= ") as Tb32"
-            ' The join is a left outer join, so debt rows are kept when no person row matches.
-            ' Those rows come back with empty person columns.
-            _DB._StrSql &= " Left Outer Join ("
+            ' Without a person filter the join is a left outer join, so debt rows are kept when
+            ' no person row matches; those rows come back with empty person columns. With one,
+            ' it is an inner join, so only the debts of the persons found are kept.
+            _DB._StrSql &= IIf(_info_1._Name & _info_1._Family & _info_1._NFather & _info_1._Code & _info_1._CMeli & _info_1._ShMostakhdem & _info_1._ShSh & _info_1._MSodor & _info_1._DtBorn = String.Empty, " Left Outer Join (", " Inner Join (")
             '----------------
             _DB._StrSql &= "  select " & ClsPrs._GetSqlCommand(_Type_Value_Return._Select_Source_By_DecryptByPassPhrase, _AllTypeHokm._Test) & " from Tb22"
             '----------------
@@ -237,8 +238,8 @@ Partial Public Class ClsTbHBedehiKosorAccess
             End If
             '================================
             If Not _info_1._Name = String.Empty Then
-                ' The person filters sit inside the right side of the left join. They do not
-                ' remove debt rows; a debt row whose person fails them keeps NULL person columns.
+                ' The person filters sit inside the right side of the join, which is then an
+                ' inner join, so a debt row whose person fails them is left out.
                 _Where &= IIf(_Where <> String.Empty, " and ", "") & _GetString_DecryptByPassPhrase("Tb22.Col136", "Name", _TypeItem._Select_Condition)
                 _DB._lstParameterName.Add("@Name")
                 _DB._lstParameterValue.Add(_info_1._Name)
@@ -498,7 +499,7 @@ Partial Public Class ClsTbHBedehiKosorAccess
             ' This is reset so the Tb22 subquery below does not inherit the Tb32 conditions.
             _Where = String.Empty
             _DB._StrSql &= ") as Tb32"
-            _DB._StrSql &= " Left Outer Join ("
+            _DB._StrSql &= IIf(_info_1._Name & _info_1._Family & _info_1._NFather & _info_1._Code & _info_1._CMeli & _info_1._ShMostakhdem & _info_1._ShSh & _info_1._MSodor & _info_1._DtBorn = String.Empty, " Left Outer Join (", " Inner Join (")
             '----------------
             _DB._StrSql &= "  select " & ClsPrs._GetSqlCommand(_Type_Value_Return._Select_Source_By_Caption, _AllTypeHokm._Test, _StateHokm._None) & " from Tb22"
             '----------------

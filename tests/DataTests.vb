@@ -88,4 +88,16 @@ Public Class DataTests
         Assert.Equal({"1402/01/01"}, t.Rows.Cast(Of DataRow).Select(Function(r) CStr(r("dtEjra"))))
         Assert.Empty(TestEnv.Messages)
     End Sub
+
+    ' The print search of debts by a person's family name gives that person's debts only.
+    <Fact>
+    Public Sub DebtsPrintSearchByFamilyGivesThatPersonsDebts()
+        TestEnv.Fresh()
+        Dim prs = TestEnv.TwoPersons()
+        For Each p In prs
+            Call New ClsTbHBedehiKosorAccess()._Insert(New ClsTbHBedehiKosorData.infoTable With {._ID_TBPrs = p, ._DtEjra_TbHBedehiKosor = "1402/01/01", ._Status = ClsGlobal._StateHokm._New, ._Type_Bedhi = ClsGlobal._TypeBedehiKosor.Erfaghi_Razmande})
+        Next
+        Dim t = New ClsTbHBedehiKosorAccess()._SearchView_For_Print(New ClsTbHBedehiKosor_Print.infoTable With {._Family = "Rezaei2"})
+        Assert.Equal({CStr(prs(1))}, t.Rows.Cast(Of DataRow).Select(Function(r) CStr(r("ID_TBPrs"))))
+    End Sub
 End Class
