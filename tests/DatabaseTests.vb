@@ -39,8 +39,11 @@ Public Class DatabaseTests
             {"Select Col715 From Tb64", Function() f._Alter_ClsTbSavabegh502Data()},
             {"Select Col2369 From Tb119", Function() FrmUpdateDataBase._Alter_ClsTbSavabeghForCalcPadashPaianKhedmat()},
             {"Select Col2176 From Tb115", Function() FrmUpdateDataBase._Alter_ClsTbEncryptDecryptData(ClsGlobal._TypeDataBase.None, "")},
-            {"Select Col043 From Tb04", Function() FrmUpdateDataBase._Alter_ClsTbUserErfaghiSetData()}}
+            {"Select Col043 From Tb04", Function() FrmUpdateDataBase._Alter_ClsTbUserErfaghiSetData()},
+            {"Select Col170 From Tb22", Function() FrmUpdateDataBase._Alter_ClsPrs()},
+            {"Select Col727 From Tb65", Function() f._Alter_ClsTbHdrReport()}}
             Assert.True(s.Value.Invoke(), s.Key & " " & String.Join(" | ", TestEnv.Messages))
+            Assert.True(New ClsDataBase With {._StrSql = s.Key}._ExecuteDatabase(), s.Key)
             Assert.True(s.Value.Invoke(), s.Key & " " & String.Join(" | ", TestEnv.Messages))
             Assert.True(New ClsDataBase With {._StrSql = s.Key}._ExecuteDatabase(), s.Key)
         Next
