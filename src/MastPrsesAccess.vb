@@ -367,8 +367,8 @@ Public Class MastPrsesAccess
                     cls._lstParameterValue.Add(CStr(._InsuranceType))
                 End If
                 ' As with EmpID, the update flag lets a zero SendDate become a real criterion. The
-                ' same pattern is used for JebheTimeInSoldiery, MaskanStatus, AccNo and
-                ' BankBranchCode. The other numeric fields have no flag, so they can never be
+                ' same pattern is used for JebheTimeInSoldiery, MaskanStatus, AccNo (empty rather
+                ' than zero) and BankBranchCode. The other numeric fields have no flag, so they can never be
                 ' searched for 0.
                 If ._SendDate <> 0 Or ._Update_SendDate = ClsGlobal._Updated._Yes Then
                     If IsAddAnd = True Then
@@ -400,7 +400,7 @@ Public Class MastPrsesAccess
                     cls._lstParameterName.Add("@MaskanStatus")
                     cls._lstParameterValue.Add(CStr(._MaskanStatus))
                 End If
-                If ._AccNo <> 0 Or ._Update_AccNo = ClsGlobal._Updated._Yes Then
+                If ._AccNo <> "" Or ._Update_AccNo = ClsGlobal._Updated._Yes Then
                     If IsAddAnd = True Then
                         StrSqlCommandWhere &= " And "
                     End If

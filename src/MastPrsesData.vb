@@ -61,7 +61,7 @@ Public Class MastPrsesData
 
     ''' <summary>
     ''' Every column is added by name only, so each one holds String values, even those kept as Long
-    ''' or Double in InfoTable. Column N here is Validationfield value N.
+    ''' in InfoTable. Column N here is Validationfield value N.
     ''' </summary>
     Public Sub BuildTable()
         Me.TableName = TablesName
@@ -259,8 +259,7 @@ Public Class MastPrsesData
                 GetMaxLength = 10
             Case Validationfield._MaskanStatus
                 GetMaxLength = 10
-            ' AccNo is held as Double in InfoTable. A Double stores whole numbers exactly only up
-            ' to 2^53 = 9,007,199,254,740,992 (16 digits), which is fewer than this limit allows.
+            ' AccNo is held as String in InfoTable, so every digit up to this limit is kept.
             Case Validationfield._AccNo
                 GetMaxLength = 53
             Case Validationfield._BankBranchCode
@@ -361,7 +360,7 @@ Public Class MastPrsesData
 #Region "Infrastructure"
 
     ''' <summary>
-    ''' Typed holder for one row. Text fields are String, AccNo is Double, and the rest are Long.
+    ''' Typed holder for one row. Text fields and AccNo are String, and the rest are Long.
     ''' Unset numeric fields stay 0 and text fields stay empty, so 0 and empty cannot be told apart
     ''' from a stored value of 0 or empty.
     ''' </summary>
@@ -404,9 +403,10 @@ Public Class MastPrsesData
         Public _JebheTimeInSoldiery As Long = 0
         Public _MaskanStatus As Long = 0
         ''' <summary>
-        ''' Double rather than Long. See the AccNo length limit in GetMaxLength for the exact range.
+        ''' String rather than Long, as an account number may be longer than a Long holds (see the
+        ''' AccNo length limit in GetMaxLength).
         ''' </summary>
-        Public _AccNo As Double = 0
+        Public _AccNo As String = String.Empty
         Public _BankBranchCode As Long = 0
         Public _BankBranchName As String = String.Empty
         Public _ServiceStatus As Long = 0
