@@ -254,7 +254,7 @@ Partial Public Class FrmInsertHokmBedehiKosor_All
                             _Var_DataRow = objKhata.NewRow()
                             _Validation = False
                             _Var_DataRow("Field") = IIf(_Var_Position = -1, _Var_TitleKosor, _Var_Position + 1)
-                            _Var_DataRow("Msg") = ClsGlobal.Get_Msg_Validation("با توجه به مقدار وارد شده امتیاز " & _Var_TitleKosor.ToString & " ، مبلغ " & _Var_TitleKosor & " اشتباه می باشد ", _Var_TitleKosor, "")
+                            _Var_DataRow("Msg") = "با توجه به مقدار وارد شده امتیاز " & _Var_TitleKosor.ToString & " ، مبلغ " & _Var_TitleKosor & " اشتباه می باشد "
                             _Var_DataRow("Type") = 2
                             _Var_DataRow(_Control_Name) = "NumFi" & _GetPosition_For_CodePardakht_Contain_bedehi(CodePardakht.HaghShoghl, 1388)
                             objKhata.Rows.Add(_Var_DataRow)
@@ -269,7 +269,7 @@ Partial Public Class FrmInsertHokmBedehiKosor_All
                             _Var_DataRow = objKhata.NewRow()
                             _Validation = False
                             _Var_DataRow("Field") = IIf(_Var_Position = -1, _Var_TitleKosor, _Var_Position + 1)
-                            _Var_DataRow("Msg") = ClsGlobal.Get_Msg_Validation("با توجه به مقدار وارد شده امتیاز " & _Var_TitleKosor.ToString & " ، مبلغ " & _Var_TitleKosor & " اشتباه می باشد ", _Var_TitleKosor, "")
+                            _Var_DataRow("Msg") = "با توجه به مقدار وارد شده امتیاز " & _Var_TitleKosor.ToString & " ، مبلغ " & _Var_TitleKosor & " اشتباه می باشد "
                             _Var_DataRow(_Control_Name) = "NumFi" & _GetPosition_For_CodePardakht_Contain_bedehi(CodePardakht.HaghShoghl, 1388)
                             _Var_DataRow("Type") = 2
                             objKhata.Rows.Add(_Var_DataRow)
@@ -309,7 +309,7 @@ Partial Public Class FrmInsertHokmBedehiKosor_All
                             _Var_DataRow = objKhata.NewRow()
                             _Validation = False
                             _Var_DataRow("Field") = IIf(_Var_Position = -1, _Var_TitleKosor, _Var_Position + 1)
-                            _Var_DataRow("Msg") = ClsGlobal.Get_Msg_Validation("با توجه به مقدار وارد شده امتیاز " & _Var_TitleKosor.ToString & " ، مبلغ " & _Var_TitleKosor & " اشتباه می باشد ", _Var_TitleKosor, "")
+                            _Var_DataRow("Msg") = "با توجه به مقدار وارد شده امتیاز " & _Var_TitleKosor.ToString & " ، مبلغ " & _Var_TitleKosor & " اشتباه می باشد "
                             _Var_DataRow("Type") = 2
                             _Var_DataRow(_Control_Name) = "NumFi" & _GetPosition_For_CodePardakht_Contain_bedehi(CodePardakht.HaghShaghel, 1388)
                             objKhata.Rows.Add(_Var_DataRow)
@@ -319,7 +319,7 @@ Partial Public Class FrmInsertHokmBedehiKosor_All
                             _Var_DataRow = objKhata.NewRow()
                             _Validation = False
                             _Var_DataRow("Field") = IIf(_Var_Position = -1, _Var_TitleKosor, _Var_Position + 1)
-                            _Var_DataRow("Msg") = ClsGlobal.Get_Msg_Validation("با توجه به مقدار وارد شده امتیاز " & _Var_TitleKosor.ToString & " ، مبلغ " & _Var_TitleKosor & " اشتباه می باشد ", _Var_TitleKosor, "")
+                            _Var_DataRow("Msg") = "با توجه به مقدار وارد شده امتیاز " & _Var_TitleKosor.ToString & " ، مبلغ " & _Var_TitleKosor & " اشتباه می باشد "
                             _Var_DataRow("Type") = 2
                             _Var_DataRow(_Control_Name) = "NumFi" & _GetPosition_For_CodePardakht_Contain_bedehi(CodePardakht.HaghShaghel, 1388)
                             objKhata.Rows.Add(_Var_DataRow)
@@ -340,7 +340,7 @@ Partial Public Class FrmInsertHokmBedehiKosor_All
                     _Var_DataRow = objKhata.NewRow()
                     _Validation = False
                     _Var_DataRow("Field") = IIf(_Var_Position = -1, _Var_TitleKosor, _Var_Position + 1)
-                    _Var_DataRow("Msg") = ClsGlobal.Get_Msg_Validation(" یکی از بند های مشمول کسور بازنشستگی می باشد . چنانچه این بند در حکم وجود دارد ، آن را ثبت نمایید " & _Var_TitleKosor, "", "")
+                    _Var_DataRow("Msg") = " یکی از بند های مشمول کسور بازنشستگی می باشد . چنانچه این بند در حکم وجود دارد ، آن را ثبت نمایید " & _Var_TitleKosor
                     _Var_DataRow("Type") = ClsGlobal._Alert.None
                     _Var_DataRow(_Control_Name) = "NumFi" & _GetPosition_For_CodePardakht_Contain_bedehi(ClsGlobal.CodePardakht.TafavotTatbigh, 1388)
                     objKhata.Rows.Add(_Var_DataRow)
@@ -367,7 +367,7 @@ Partial Public Class FrmInsertHokmBedehiKosor_All
                     _Var_DataRow = objKhata.NewRow()
                     _Validation = False
                     _Var_DataRow("Field") = IIf(_Var_Position = -1, _Var_TitleKosor, _Var_Position + 1)
-                    _Var_DataRow("Msg") = ClsGlobal.Get_Msg_Validation(" یکی از بند های مشمول کسور بازنشستگی می باشد . چنانچه این بند در حکم وجود دارد ، آن را ثبت نمایید " & _Var_TitleKosor, "", "")
+                    _Var_DataRow("Msg") = " یکی از بند های مشمول کسور بازنشستگی می باشد . چنانچه این بند در حکم وجود دارد ، آن را ثبت نمایید " & _Var_TitleKosor
                     _Var_DataRow("Type") = ClsGlobal._Alert.None
                     _Var_DataRow(_Control_Name) = "NumFi" & _GetPosition_For_CodePardakht_Contain_bedehi(ClsGlobal.CodePardakht.FogholAdeModiriat, 1388)
                     objKhata.Rows.Add(_Var_DataRow)
@@ -386,7 +386,7 @@ Partial Public Class FrmInsertHokmBedehiKosor_All
                             _Var_DataRow = objKhata.NewRow()
                             _Validation = False
                             _Var_DataRow("Field") = IIf(_Var_Position = -1, _Var_TitleKosor, _Var_Position + 1)
-                            _Var_DataRow("Msg") = ClsGlobal.Get_Msg_Validation("با توجه به مقدار وارد شده امتیاز " & _Var_TitleKosor.ToString & " ، مبلغ " & _Var_TitleKosor & " اشتباه می باشد ", _Var_TitleKosor, "")
+                            _Var_DataRow("Msg") = "با توجه به مقدار وارد شده امتیاز " & _Var_TitleKosor.ToString & " ، مبلغ " & _Var_TitleKosor & " اشتباه می باشد "
                             _Var_DataRow("Type") = 2
                             _Var_DataRow(_Control_Name) = "NumFi" & _GetPosition_For_CodePardakht_Contain_bedehi(ClsGlobal.CodePardakht.FogholAdeModiriat, 1388)
                             objKhata.Rows.Add(_Var_DataRow)
@@ -396,7 +396,7 @@ Partial Public Class FrmInsertHokmBedehiKosor_All
                             _Var_DataRow = objKhata.NewRow()
                             _Validation = False
                             _Var_DataRow("Field") = IIf(_Var_Position = -1, _Var_TitleKosor, _Var_Position + 1)
-                            _Var_DataRow("Msg") = ClsGlobal.Get_Msg_Validation("با توجه به مقدار وارد شده امتیاز " & _Var_TitleKosor.ToString & " ، مبلغ " & _Var_TitleKosor & " اشتباه می باشد ", _Var_TitleKosor, "")
+                            _Var_DataRow("Msg") = "با توجه به مقدار وارد شده امتیاز " & _Var_TitleKosor.ToString & " ، مبلغ " & _Var_TitleKosor & " اشتباه می باشد "
                             _Var_DataRow("Type") = 2
                             _Var_DataRow(_Control_Name) = "NumFi" & _GetPosition_For_CodePardakht_Contain_bedehi(ClsGlobal.CodePardakht.FogholAdeModiriat, 1388)
                             objKhata.Rows.Add(_Var_DataRow)
@@ -417,7 +417,7 @@ Partial Public Class FrmInsertHokmBedehiKosor_All
                     _Var_DataRow = objKhata.NewRow()
                     _Validation = False
                     _Var_DataRow("Field") = IIf(_Var_Position = -1, _Var_TitleKosor, _Var_Position + 1)
-                    _Var_DataRow("Msg") = ClsGlobal.Get_Msg_Validation(" یکی از بند های مشمول کسور بازنشستگی می باشد . چنانچه این بند در حکم وجود دارد ، آن را ثبت نمایید " & _Var_TitleKosor, "", "")
+                    _Var_DataRow("Msg") = " یکی از بند های مشمول کسور بازنشستگی می باشد . چنانچه این بند در حکم وجود دارد ، آن را ثبت نمایید " & _Var_TitleKosor
                     _Var_DataRow("Type") = ClsGlobal._Alert.None
                     _Var_DataRow(_Control_Name) = "NumFi" & _GetPosition_For_CodePardakht_Contain_bedehi(ClsGlobal.CodePardakht.FogholAdeIsargari, 1388)
                     objKhata.Rows.Add(_Var_DataRow)
@@ -436,7 +436,7 @@ Partial Public Class FrmInsertHokmBedehiKosor_All
                             _Var_DataRow = objKhata.NewRow()
                             _Validation = False
                             _Var_DataRow("Field") = IIf(_Var_Position = -1, _Var_TitleKosor, _Var_Position + 1)
-                            _Var_DataRow("Msg") = ClsGlobal.Get_Msg_Validation("با توجه به مقدار وارد شده امتیاز " & _Var_TitleKosor.ToString & " ، مبلغ " & _Var_TitleKosor & " اشتباه می باشد ", _Var_TitleKosor, "")
+                            _Var_DataRow("Msg") = "با توجه به مقدار وارد شده امتیاز " & _Var_TitleKosor.ToString & " ، مبلغ " & _Var_TitleKosor & " اشتباه می باشد "
                             _Var_DataRow("Type") = 2
                             _Var_DataRow(_Control_Name) = "NumFi" & _GetPosition_For_CodePardakht_Contain_bedehi(ClsGlobal.CodePardakht.FogholAdeIsargari, 1388)
                             objKhata.Rows.Add(_Var_DataRow)
@@ -446,7 +446,7 @@ Partial Public Class FrmInsertHokmBedehiKosor_All
                             _Var_DataRow = objKhata.NewRow()
                             _Validation = False
                             _Var_DataRow("Field") = IIf(_Var_Position = -1, _Var_TitleKosor, _Var_Position + 1)
-                            _Var_DataRow("Msg") = ClsGlobal.Get_Msg_Validation("با توجه به مقدار وارد شده امتیاز " & _Var_TitleKosor.ToString & " ، مبلغ " & _Var_TitleKosor & " اشتباه می باشد ", _Var_TitleKosor, "")
+                            _Var_DataRow("Msg") = "با توجه به مقدار وارد شده امتیاز " & _Var_TitleKosor.ToString & " ، مبلغ " & _Var_TitleKosor & " اشتباه می باشد "
                             _Var_DataRow("Type") = 2
                             _Var_DataRow(_Control_Name) = "NumFi" & _GetPosition_For_CodePardakht_Contain_bedehi(ClsGlobal.CodePardakht.FogholAdeIsargari, 1388)
                             objKhata.Rows.Add(_Var_DataRow)
@@ -467,7 +467,7 @@ Partial Public Class FrmInsertHokmBedehiKosor_All
                     _Var_DataRow = objKhata.NewRow()
                     _Validation = False
                     _Var_DataRow("Field") = IIf(_Var_Position = -1, _Var_TitleKosor, _Var_Position + 1)
-                    _Var_DataRow("Msg") = ClsGlobal.Get_Msg_Validation(" یکی از بند های مشمول کسور بازنشستگی می باشد . چنانچه این بند در حکم وجود دارد ، آن را ثبت نمایید " & _Var_TitleKosor, "", "")
+                    _Var_DataRow("Msg") = " یکی از بند های مشمول کسور بازنشستگی می باشد . چنانچه این بند در حکم وجود دارد ، آن را ثبت نمایید " & _Var_TitleKosor
                     _Var_DataRow("Type") = ClsGlobal._Alert.None
                     _Var_DataRow(_Control_Name) = "NumFi" & _GetPosition_For_CodePardakht_Contain_bedehi(ClsGlobal.CodePardakht.FogholAdeNeshanhaiDolai, 1388)
                     objKhata.Rows.Add(_Var_DataRow)
@@ -485,7 +485,7 @@ Partial Public Class FrmInsertHokmBedehiKosor_All
                             _Var_DataRow = objKhata.NewRow()
                             _Validation = False
                             _Var_DataRow("Field") = IIf(_Var_Position = -1, _Var_TitleKosor, _Var_Position + 1)
-                            _Var_DataRow("Msg") = ClsGlobal.Get_Msg_Validation("با توجه به مقدار وارد شده امتیاز " & _Var_TitleKosor.ToString & " ، مبلغ " & _Var_TitleKosor & " اشتباه می باشد ", _Var_TitleKosor, "")
+                            _Var_DataRow("Msg") = "با توجه به مقدار وارد شده امتیاز " & _Var_TitleKosor.ToString & " ، مبلغ " & _Var_TitleKosor & " اشتباه می باشد "
                             _Var_DataRow("Type") = 2
                             _Var_DataRow(_Control_Name) = "NumFi" & _GetPosition_For_CodePardakht_Contain_bedehi(ClsGlobal.CodePardakht.FogholAdeNeshanhaiDolai, 1388)
                             objKhata.Rows.Add(_Var_DataRow)
@@ -495,7 +495,7 @@ Partial Public Class FrmInsertHokmBedehiKosor_All
                             _Var_DataRow = objKhata.NewRow()
                             _Validation = False
                             _Var_DataRow("Field") = IIf(_Var_Position = -1, _Var_TitleKosor, _Var_Position + 1)
-                            _Var_DataRow("Msg") = ClsGlobal.Get_Msg_Validation("با توجه به مقدار وارد شده امتیاز " & _Var_TitleKosor.ToString & " ، مبلغ " & _Var_TitleKosor & " اشتباه می باشد ", _Var_TitleKosor, "")
+                            _Var_DataRow("Msg") = "با توجه به مقدار وارد شده امتیاز " & _Var_TitleKosor.ToString & " ، مبلغ " & _Var_TitleKosor & " اشتباه می باشد "
                             _Var_DataRow("Type") = 2
                             _Var_DataRow(_Control_Name) = "NumFi" & _GetPosition_For_CodePardakht_Contain_bedehi(ClsGlobal.CodePardakht.FogholAdeNeshanhaiDolai, 1388)
                             objKhata.Rows.Add(_Var_DataRow)
@@ -514,7 +514,7 @@ Partial Public Class FrmInsertHokmBedehiKosor_All
                     _Var_DataRow = objKhata.NewRow()
                     _Validation = False
                     _Var_DataRow("Field") = IIf(_Var_Position = -1, _Var_TitleKosor, _Var_Position + 1)
-                    _Var_DataRow("Msg") = ClsGlobal.Get_Msg_Validation(" یکی از بند های مشمول کسور بازنشستگی می باشد . چنانچه این بند در حکم وجود دارد ، آن را ثبت نمایید " & _Var_TitleKosor, "", "")
+                    _Var_DataRow("Msg") = " یکی از بند های مشمول کسور بازنشستگی می باشد . چنانچه این بند در حکم وجود دارد ، آن را ثبت نمایید " & _Var_TitleKosor
                     _Var_DataRow("Type") = ClsGlobal._Alert.None
                     _Var_DataRow(_Control_Name) = "NumFi" & _GetPosition_For_CodePardakht_Contain_bedehi(ClsGlobal.CodePardakht.KhadamatDarManateghJangZadeh, 1388)
                     objKhata.Rows.Add(_Var_DataRow)
@@ -532,7 +532,7 @@ Partial Public Class FrmInsertHokmBedehiKosor_All
                             _Var_DataRow = objKhata.NewRow()
                             _Validation = False
                             _Var_DataRow("Field") = IIf(_Var_Position = -1, _Var_TitleKosor, _Var_Position + 1)
-                            _Var_DataRow("Msg") = ClsGlobal.Get_Msg_Validation("با توجه به مقدار وارد شده امتیاز " & _Var_TitleKosor.ToString & " ، مبلغ " & _Var_TitleKosor & " اشتباه می باشد ", _Var_TitleKosor, "")
+                            _Var_DataRow("Msg") = "با توجه به مقدار وارد شده امتیاز " & _Var_TitleKosor.ToString & " ، مبلغ " & _Var_TitleKosor & " اشتباه می باشد "
                             _Var_DataRow("Type") = 2
                             _Var_DataRow(_Control_Name) = "NumFi" & _GetPosition_For_CodePardakht_Contain_bedehi(ClsGlobal.CodePardakht.KhadamatDarManateghJangZadeh, 1388)
                             objKhata.Rows.Add(_Var_DataRow)
@@ -542,7 +542,7 @@ Partial Public Class FrmInsertHokmBedehiKosor_All
                             _Var_DataRow = objKhata.NewRow()
                             _Validation = False
                             _Var_DataRow("Field") = IIf(_Var_Position = -1, _Var_TitleKosor, _Var_Position + 1)
-                            _Var_DataRow("Msg") = ClsGlobal.Get_Msg_Validation("با توجه به مقدار وارد شده امتیاز " & _Var_TitleKosor.ToString & " ، مبلغ " & _Var_TitleKosor & " اشتباه می باشد ", _Var_TitleKosor, "")
+                            _Var_DataRow("Msg") = "با توجه به مقدار وارد شده امتیاز " & _Var_TitleKosor.ToString & " ، مبلغ " & _Var_TitleKosor & " اشتباه می باشد "
                             _Var_DataRow("Type") = 2
                             _Var_DataRow(_Control_Name) = "NumFi" & _GetPosition_For_CodePardakht_Contain_bedehi(ClsGlobal.CodePardakht.KhadamatDarManateghJangZadeh, 1388)
                             objKhata.Rows.Add(_Var_DataRow)
@@ -562,7 +562,7 @@ Partial Public Class FrmInsertHokmBedehiKosor_All
                     _Var_DataRow = objKhata.NewRow()
                     _Validation = False
                     _Var_DataRow("Field") = IIf(_Var_Position = -1, _Var_TitleKosor, _Var_Position + 1)
-                    _Var_DataRow("Msg") = ClsGlobal.Get_Msg_Validation(" یکی از بند های مشمول کسور بازنشستگی می باشد . چنانچه این بند در حکم وجود دارد ، آن را ثبت نمایید " & _Var_TitleKosor, "", "")
+                    _Var_DataRow("Msg") = " یکی از بند های مشمول کسور بازنشستگی می باشد . چنانچه این بند در حکم وجود دارد ، آن را ثبت نمایید " & _Var_TitleKosor
                     _Var_DataRow("Type") = ClsGlobal._Alert.None
                     _Var_DataRow(_Control_Name) = "NumFi" & _GetPosition_For_CodePardakht_Contain_bedehi(ClsGlobal.CodePardakht.Tadil, 1388)
                     objKhata.Rows.Add(_Var_DataRow)
@@ -580,7 +580,7 @@ Partial Public Class FrmInsertHokmBedehiKosor_All
                             _Var_DataRow = objKhata.NewRow()
                             _Validation = False
                             _Var_DataRow("Field") = IIf(_Var_Position = -1, _Var_TitleKosor, _Var_Position + 1)
-                            _Var_DataRow("Msg") = ClsGlobal.Get_Msg_Validation("با توجه به مقدار وارد شده امتیاز " & _Var_TitleKosor.ToString & " ، مبلغ " & _Var_TitleKosor & " اشتباه می باشد ", _Var_TitleKosor, "")
+                            _Var_DataRow("Msg") = "با توجه به مقدار وارد شده امتیاز " & _Var_TitleKosor.ToString & " ، مبلغ " & _Var_TitleKosor & " اشتباه می باشد "
                             _Var_DataRow("Type") = 2
                             _Var_DataRow(_Control_Name) = "NumFi" & _GetPosition_For_CodePardakht_Contain_bedehi(ClsGlobal.CodePardakht.Tadil, 1388)
                             objKhata.Rows.Add(_Var_DataRow)
@@ -590,7 +590,7 @@ Partial Public Class FrmInsertHokmBedehiKosor_All
                             _Var_DataRow = objKhata.NewRow()
                             _Validation = False
                             _Var_DataRow("Field") = IIf(_Var_Position = -1, _Var_TitleKosor, _Var_Position + 1)
-                            _Var_DataRow("Msg") = ClsGlobal.Get_Msg_Validation("با توجه به مقدار وارد شده امتیاز " & _Var_TitleKosor.ToString & " ، مبلغ " & _Var_TitleKosor & " اشتباه می باشد ", _Var_TitleKosor, "")
+                            _Var_DataRow("Msg") = "با توجه به مقدار وارد شده امتیاز " & _Var_TitleKosor.ToString & " ، مبلغ " & _Var_TitleKosor & " اشتباه می باشد "
                             _Var_DataRow("Type") = 2
                             _Var_DataRow(_Control_Name) = "NumFi" & _GetPosition_For_CodePardakht_Contain_bedehi(ClsGlobal.CodePardakht.Tadil, 1388)
                             objKhata.Rows.Add(_Var_DataRow)
@@ -608,7 +608,7 @@ Partial Public Class FrmInsertHokmBedehiKosor_All
                     _Var_DataRow = objKhata.NewRow()
                     _Validation = False
                     _Var_DataRow("Field") = IIf(_Var_Position = -1, _Var_TitleKosor, _Var_Position + 1)
-                    _Var_DataRow("Msg") = ClsGlobal.Get_Msg_Validation(" یکی از بند های مشمول کسور بازنشستگی می باشد . چنانچه این بند در حکم وجود دارد ، آن را ثبت نمایید " & _Var_TitleKosor, "", "")
+                    _Var_DataRow("Msg") = " یکی از بند های مشمول کسور بازنشستگی می باشد . چنانچه این بند در حکم وجود دارد ، آن را ثبت نمایید " & _Var_TitleKosor
                     _Var_DataRow("Type") = ClsGlobal._Alert.None
                     _Var_DataRow(_Control_Name) = "NumFi" & _GetPosition_For_CodePardakht_Contain_bedehi(ClsGlobal.CodePardakht.TafavotBandYe98, 1388)
                     objKhata.Rows.Add(_Var_DataRow)
@@ -626,7 +626,7 @@ Partial Public Class FrmInsertHokmBedehiKosor_All
                             _Var_DataRow = objKhata.NewRow()
                             _Validation = False
                             _Var_DataRow("Field") = IIf(_Var_Position = -1, _Var_TitleKosor, _Var_Position + 1)
-                            _Var_DataRow("Msg") = ClsGlobal.Get_Msg_Validation("با توجه به مقدار وارد شده امتیاز " & _Var_TitleKosor.ToString & " ، مبلغ " & _Var_TitleKosor & " اشتباه می باشد ", _Var_TitleKosor, "")
+                            _Var_DataRow("Msg") = "با توجه به مقدار وارد شده امتیاز " & _Var_TitleKosor.ToString & " ، مبلغ " & _Var_TitleKosor & " اشتباه می باشد "
                             _Var_DataRow("Type") = 2
                             _Var_DataRow(_Control_Name) = "NumFi" & _GetPosition_For_CodePardakht_Contain_bedehi(ClsGlobal.CodePardakht.TafavotBandYe98, 1388)
                             objKhata.Rows.Add(_Var_DataRow)
@@ -636,7 +636,7 @@ Partial Public Class FrmInsertHokmBedehiKosor_All
                             _Var_DataRow = objKhata.NewRow()
                             _Validation = False
                             _Var_DataRow("Field") = IIf(_Var_Position = -1, _Var_TitleKosor, _Var_Position + 1)
-                            _Var_DataRow("Msg") = ClsGlobal.Get_Msg_Validation("با توجه به مقدار وارد شده امتیاز " & _Var_TitleKosor.ToString & " ، مبلغ " & _Var_TitleKosor & " اشتباه می باشد ", _Var_TitleKosor, "")
+                            _Var_DataRow("Msg") = "با توجه به مقدار وارد شده امتیاز " & _Var_TitleKosor.ToString & " ، مبلغ " & _Var_TitleKosor & " اشتباه می باشد "
                             _Var_DataRow("Type") = 2
                             _Var_DataRow(_Control_Name) = "NumFi" & _GetPosition_For_CodePardakht_Contain_bedehi(ClsGlobal.CodePardakht.TafavotBandYe98, 1388)
                             objKhata.Rows.Add(_Var_DataRow)
@@ -656,7 +656,7 @@ Partial Public Class FrmInsertHokmBedehiKosor_All
                     _Var_DataRow = objKhata.NewRow()
                     _Validation = False
                     _Var_DataRow("Field") = IIf(_Var_Position = -1, _Var_TitleKosor, _Var_Position + 1)
-                    _Var_DataRow("Msg") = ClsGlobal.Get_Msg_Validation(" یکی از بند های مشمول کسور بازنشستگی می باشد . چنانچه این بند در حکم وجود دارد ، آن را ثبت نمایید " & _Var_TitleKosor, "", "")
+                    _Var_DataRow("Msg") = " یکی از بند های مشمول کسور بازنشستگی می باشد . چنانچه این بند در حکم وجود دارد ، آن را ثبت نمایید " & _Var_TitleKosor
                     _Var_DataRow("Type") = ClsGlobal._Alert.None
                     _Var_DataRow(_Control_Name) = "NumFi" & _GetPosition_For_CodePardakht_Contain_bedehi(ClsGlobal.CodePardakht.FogholadeSakhtiKar, 1388)
                     objKhata.Rows.Add(_Var_DataRow)
@@ -674,7 +674,7 @@ Partial Public Class FrmInsertHokmBedehiKosor_All
                             _Var_DataRow = objKhata.NewRow()
                             _Validation = False
                             _Var_DataRow("Field") = IIf(_Var_Position = -1, _Var_TitleKosor, _Var_Position + 1)
-                            _Var_DataRow("Msg") = ClsGlobal.Get_Msg_Validation("با توجه به مقدار وارد شده امتیاز " & _Var_TitleKosor.ToString & " ، مبلغ " & _Var_TitleKosor & " اشتباه می باشد ", _Var_TitleKosor, "")
+                            _Var_DataRow("Msg") = "با توجه به مقدار وارد شده امتیاز " & _Var_TitleKosor.ToString & " ، مبلغ " & _Var_TitleKosor & " اشتباه می باشد "
                             _Var_DataRow("Type") = 2
                             _Var_DataRow(_Control_Name) = "NumFi" & _GetPosition_For_CodePardakht_Contain_bedehi(ClsGlobal.CodePardakht.FogholadeSakhtiKar, 1388)
                             objKhata.Rows.Add(_Var_DataRow)
@@ -684,7 +684,7 @@ Partial Public Class FrmInsertHokmBedehiKosor_All
                             _Var_DataRow = objKhata.NewRow()
                             _Validation = False
                             _Var_DataRow("Field") = IIf(_Var_Position = -1, _Var_TitleKosor, _Var_Position + 1)
-                            _Var_DataRow("Msg") = ClsGlobal.Get_Msg_Validation("با توجه به مقدار وارد شده امتیاز " & _Var_TitleKosor.ToString & " ، مبلغ " & _Var_TitleKosor & " اشتباه می باشد ", _Var_TitleKosor, "")
+                            _Var_DataRow("Msg") = "با توجه به مقدار وارد شده امتیاز " & _Var_TitleKosor.ToString & " ، مبلغ " & _Var_TitleKosor & " اشتباه می باشد "
                             _Var_DataRow("Type") = 2
                             _Var_DataRow(_Control_Name) = "NumFi" & _GetPosition_For_CodePardakht_Contain_bedehi(ClsGlobal.CodePardakht.FogholadeSakhtiKar, 1388)
                             objKhata.Rows.Add(_Var_DataRow)
@@ -704,7 +704,7 @@ Partial Public Class FrmInsertHokmBedehiKosor_All
                     _Var_DataRow = objKhata.NewRow()
                     _Validation = False
                     _Var_DataRow("Field") = IIf(_Var_Position = -1, _Var_TitleKosor, _Var_Position + 1)
-                    _Var_DataRow("Msg") = ClsGlobal.Get_Msg_Validation(" یکی از بند های مشمول کسور بازنشستگی می باشد . چنانچه این بند در حکم وجود دارد ، آن را ثبت نمایید " & _Var_TitleKosor, "", "")
+                    _Var_DataRow("Msg") = " یکی از بند های مشمول کسور بازنشستگی می باشد . چنانچه این بند در حکم وجود دارد ، آن را ثبت نمایید " & _Var_TitleKosor
                     _Var_DataRow("Type") = ClsGlobal._Alert.None
                     _Var_DataRow(_Control_Name) = "NumFi" & _GetPosition_For_CodePardakht_Contain_bedehi(ClsGlobal.CodePardakht.FogholAdeVizheh, 1388)
                     objKhata.Rows.Add(_Var_DataRow)
@@ -727,7 +727,7 @@ Partial Public Class FrmInsertHokmBedehiKosor_All
                             _Var_DataRow = objKhata.NewRow()
                             _Validation = False
                             _Var_DataRow("Field") = IIf(_Var_Position = -1, _Var_TitleKosor, _Var_Position + 1)
-                            _Var_DataRow("Msg") = ClsGlobal.Get_Msg_Validation("با توجه به مقدار وارد شده امتیاز " & _Var_TitleKosor.ToString & " ، مبلغ " & _Var_TitleKosor & " اشتباه می باشد ", _Var_TitleKosor, "")
+                            _Var_DataRow("Msg") = "با توجه به مقدار وارد شده امتیاز " & _Var_TitleKosor.ToString & " ، مبلغ " & _Var_TitleKosor & " اشتباه می باشد "
                             _Var_DataRow("Type") = 2
                             _Var_DataRow(_Control_Name) = "NumFi" & _GetPosition_For_CodePardakht_Contain_bedehi(ClsGlobal.CodePardakht.FogholAdeVizheh, 1388)
                             objKhata.Rows.Add(_Var_DataRow)
@@ -737,7 +737,7 @@ Partial Public Class FrmInsertHokmBedehiKosor_All
                             _Var_DataRow = objKhata.NewRow()
                             _Validation = False
                             _Var_DataRow("Field") = IIf(_Var_Position = -1, _Var_TitleKosor, _Var_Position + 1)
-                            _Var_DataRow("Msg") = ClsGlobal.Get_Msg_Validation("با توجه به مقدار وارد شده امتیاز " & _Var_TitleKosor.ToString & " ، مبلغ " & _Var_TitleKosor & " اشتباه می باشد ", _Var_TitleKosor, "")
+                            _Var_DataRow("Msg") = "با توجه به مقدار وارد شده امتیاز " & _Var_TitleKosor.ToString & " ، مبلغ " & _Var_TitleKosor & " اشتباه می باشد "
                             _Var_DataRow("Type") = 2
                             _Var_DataRow(_Control_Name) = "NumFi" & _GetPosition_For_CodePardakht_Contain_bedehi(ClsGlobal.CodePardakht.FogholAdeVizheh, 1388)
                             objKhata.Rows.Add(_Var_DataRow)
@@ -764,7 +764,7 @@ Partial Public Class FrmInsertHokmBedehiKosor_All
                     ' compared as numbers, so "03" counts as 3. For example, "1392/03/26" gives
                     ' the notice and "1392/03/27" gives the error.
                     If _Var_Row("DtEjra").ToString.Substring(0, 4) < 1392 Or (_Var_Row("DtEjra").ToString.Substring(0, 4) = 1392 And (_Var_Row("DtEjra").ToString.Substring(5, 2) < 3 Or (_Var_Row("DtEjra").ToString.Substring(5, 2) = 3 And _Var_Row("DtEjra").ToString.Substring(8, 2) < 27))) Then
-                        _Var_DataRow("Msg") = ClsGlobal.Get_Msg_Validation(" یکی از بند های مشمول کسور بازنشستگی می باشد . چنانچه این بند در حکم وجود دارد ، آن را ثبت نمایید " & _Var_TitleKosor, "", "")
+                        _Var_DataRow("Msg") = " یکی از بند های مشمول کسور بازنشستگی می باشد . چنانچه این بند در حکم وجود دارد ، آن را ثبت نمایید " & _Var_TitleKosor
                         _Var_DataRow("Type") = ClsGlobal._Alert.None
                     Else
                         _Var_DataRow("Msg") = ClsGlobal.Get_Msg_Validation(ClsGlobal.ValidationResult.IsNull, _Var_TitleKosor, "")
@@ -787,7 +787,7 @@ Partial Public Class FrmInsertHokmBedehiKosor_All
                             _Var_DataRow = objKhata.NewRow()
                             _Validation = False
                             _Var_DataRow("Field") = IIf(_Var_Position = -1, _Var_TitleKosor, _Var_Position + 1)
-                            _Var_DataRow("Msg") = ClsGlobal.Get_Msg_Validation("با توجه به مقدار وارد شده امتیاز " & _Var_TitleKosor.ToString & " ، مبلغ " & _Var_TitleKosor & " اشتباه می باشد ", _Var_TitleKosor, "")
+                            _Var_DataRow("Msg") = "با توجه به مقدار وارد شده امتیاز " & _Var_TitleKosor.ToString & " ، مبلغ " & _Var_TitleKosor & " اشتباه می باشد "
                             _Var_DataRow("Type") = 2
                             _Var_DataRow(_Control_Name) = "NumFi" & _GetPosition_For_CodePardakht_Contain_bedehi(ClsGlobal.CodePardakht.FogholadeShoghl, 1388)
                             objKhata.Rows.Add(_Var_DataRow)
@@ -797,7 +797,7 @@ Partial Public Class FrmInsertHokmBedehiKosor_All
                             _Var_DataRow = objKhata.NewRow()
                             _Validation = False
                             _Var_DataRow("Field") = IIf(_Var_Position = -1, _Var_TitleKosor, _Var_Position + 1)
-                            _Var_DataRow("Msg") = ClsGlobal.Get_Msg_Validation("با توجه به مقدار وارد شده امتیاز " & _Var_TitleKosor.ToString & " ، مبلغ " & _Var_TitleKosor & " اشتباه می باشد ", _Var_TitleKosor, "")
+                            _Var_DataRow("Msg") = "با توجه به مقدار وارد شده امتیاز " & _Var_TitleKosor.ToString & " ، مبلغ " & _Var_TitleKosor & " اشتباه می باشد "
                             _Var_DataRow("Type") = 2
                             _Var_DataRow(_Control_Name) = "NumFi" & _GetPosition_For_CodePardakht_Contain_bedehi(ClsGlobal.CodePardakht.FogholadeShoghl, 1388)
                             objKhata.Rows.Add(_Var_DataRow)
@@ -816,7 +816,7 @@ Partial Public Class FrmInsertHokmBedehiKosor_All
                     _Var_DataRow = objKhata.NewRow()
                     _Validation = False
                     _Var_DataRow("Field") = IIf(_Var_Position = -1, _Var_TitleKosor, _Var_Position + 1)
-                    _Var_DataRow("Msg") = ClsGlobal.Get_Msg_Validation(" یکی از بند های مشمول کسور بازنشستگی می باشد . چنانچه این بند در حکم وجود دارد ، آن را ثبت نمایید " & _Var_TitleKosor, "", "")
+                    _Var_DataRow("Msg") = " یکی از بند های مشمول کسور بازنشستگی می باشد . چنانچه این بند در حکم وجود دارد ، آن را ثبت نمایید " & _Var_TitleKosor
                     _Var_DataRow("Type") = ClsGlobal._Alert.None
                     _Var_DataRow(_Control_Name) = "NumFi" & _GetPosition_For_CodePardakht_Contain_bedehi(ClsGlobal.CodePardakht.TafavotTatbighMaghamat, 1388)
                     objKhata.Rows.Add(_Var_DataRow)
@@ -841,7 +841,7 @@ Partial Public Class FrmInsertHokmBedehiKosor_All
                     _Var_DataRow = objKhata.NewRow()
                     _Validation = False
                     _Var_DataRow("Field") = IIf(_Var_Position = -1, _Var_TitleKosor, _Var_Position + 1)
-                    _Var_DataRow("Msg") = ClsGlobal.Get_Msg_Validation(" یکی از بند های مشمول کسور بازنشستگی می باشد . چنانچه این بند در حکم وجود دارد ، آن را ثبت نمایید " & _Var_TitleKosor, "", "")
+                    _Var_DataRow("Msg") = " یکی از بند های مشمول کسور بازنشستگی می باشد . چنانچه این بند در حکم وجود دارد ، آن را ثبت نمایید " & _Var_TitleKosor
                     _Var_DataRow("Type") = ClsGlobal._Alert.None
                     _Var_DataRow(_Control_Name) = "NumFi" & _GetPosition_For_CodePardakht_Contain_bedehi(ClsGlobal.CodePardakht.MabeoTefavoteT2BandZM87Isaragran, 1388)
                     objKhata.Rows.Add(_Var_DataRow)
@@ -866,7 +866,7 @@ Partial Public Class FrmInsertHokmBedehiKosor_All
                     _Var_DataRow = objKhata.NewRow()
                     _Validation = False
                     _Var_DataRow("Field") = IIf(_Var_Position = -1, _Var_TitleKosor, _Var_Position + 1)
-                    _Var_DataRow("Msg") = ClsGlobal.Get_Msg_Validation(" یکی از بند های مشمول کسور بازنشستگی می باشد . چنانچه این بند در حکم وجود دارد ، آن را ثبت نمایید " & _Var_TitleKosor, "", "")
+                    _Var_DataRow("Msg") = " یکی از بند های مشمول کسور بازنشستگی می باشد . چنانچه این بند در حکم وجود دارد ، آن را ثبت نمایید " & _Var_TitleKosor
                     _Var_DataRow("Type") = ClsGlobal._Alert.None
                     _Var_DataRow(_Control_Name) = "NumFi" & _GetPosition_For_CodePardakht_Contain_bedehi(ClsGlobal.CodePardakht.HadeaghlDaryafti, 1388)
                     objKhata.Rows.Add(_Var_DataRow)
@@ -890,7 +890,7 @@ Partial Public Class FrmInsertHokmBedehiKosor_All
                         _Var_DataRow = objKhata.NewRow()
                         _Validation = False
                         _Var_DataRow("Field") = IIf(_Var_Position = -1, _Var_TitleKosor, _Var_Position + 1)
-                        _Var_DataRow("Msg") = ClsGlobal.Get_Msg_Validation(" یکی از بند های مشمول کسور بازنشستگی می باشد . چنانچه این بند در حکم وجود دارد ، آن را ثبت نمایید " & _Var_TitleKosor, "", "")
+                        _Var_DataRow("Msg") = " یکی از بند های مشمول کسور بازنشستگی می باشد . چنانچه این بند در حکم وجود دارد ، آن را ثبت نمایید " & _Var_TitleKosor
                         _Var_DataRow("Type") = ClsGlobal._Alert.None
                         _Var_DataRow(_Control_Name) = "NumFi" & _GetPosition_For_CodePardakht_Contain_bedehi(ClsGlobal.CodePardakht.FogholadeIsargariMade51, 1388)
                         objKhata.Rows.Add(_Var_DataRow)
@@ -993,7 +993,7 @@ Partial Public Class FrmInsertHokmBedehiKosor_All
                         _Var_DataRow = objKhata.NewRow()
                         _Validation = False
                         _Var_DataRow("Field") = IIf(_Var_Position = -1, _Var_TitleKosor, _Var_Position + 1)
-                        _Var_DataRow("Msg") = ClsGlobal.Get_Msg_Validation(" یکی از بند های مشمول کسور بازنشستگی می باشد . چنانچه این بند در حکم وجود دارد ، آن را ثبت نمایید " & _Var_TitleKosor, "", "")
+                        _Var_DataRow("Msg") = " یکی از بند های مشمول کسور بازنشستگی می باشد . چنانچه این بند در حکم وجود دارد ، آن را ثبت نمایید " & _Var_TitleKosor
                         _Var_DataRow("Type") = ClsGlobal._Alert.None
                         _Var_DataRow(_Control_Name) = "NumFi" & _GetPosition_For_CodePardakht_Contain_bedehi(ClsGlobal.CodePardakht.AfzayeshSanavati, 1370)
                         objKhata.Rows.Add(_Var_DataRow)
@@ -1016,7 +1016,7 @@ Partial Public Class FrmInsertHokmBedehiKosor_All
                         _Var_DataRow = objKhata.NewRow()
                         _Validation = False
                         _Var_DataRow("Field") = IIf(_Var_Position = -1, _Var_TitleKosor, _Var_Position + 1)
-                        _Var_DataRow("Msg") = ClsGlobal.Get_Msg_Validation(" یکی از بند های مشمول کسور بازنشستگی می باشد . چنانچه این بند در حکم وجود دارد ، آن را ثبت نمایید " & _Var_TitleKosor, "", "")
+                        _Var_DataRow("Msg") = " یکی از بند های مشمول کسور بازنشستگی می باشد . چنانچه این بند در حکم وجود دارد ، آن را ثبت نمایید " & _Var_TitleKosor
                         _Var_DataRow("Type") = ClsGlobal._Alert.None
                         _Var_DataRow(_Control_Name) = "NumFi" & _GetPosition_For_CodePardakht_Contain_bedehi(ClsGlobal.CodePardakht.HadeaghlDaryafti, 1370)
                         objKhata.Rows.Add(_Var_DataRow)
@@ -1038,7 +1038,7 @@ Partial Public Class FrmInsertHokmBedehiKosor_All
                         _Var_DataRow = objKhata.NewRow()
                         _Validation = False
                         _Var_DataRow("Field") = IIf(_Var_Position = -1, _Var_TitleKosor, _Var_Position + 1)
-                        _Var_DataRow("Msg") = ClsGlobal.Get_Msg_Validation(" یکی از بند های مشمول کسور بازنشستگی می باشد . چنانچه این بند در حکم وجود دارد ، آن را ثبت نمایید " & _Var_TitleKosor, "", "")
+                        _Var_DataRow("Msg") = " یکی از بند های مشمول کسور بازنشستگی می باشد . چنانچه این بند در حکم وجود دارد ، آن را ثبت نمایید " & _Var_TitleKosor
                         _Var_DataRow("Type") = ClsGlobal._Alert.None
                         _Var_DataRow(_Control_Name) = "NumFi" & _GetPosition_For_CodePardakht_Contain_bedehi(ClsGlobal.CodePardakht.fogholadeJazb, 1370)
                         objKhata.Rows.Add(_Var_DataRow)
@@ -1060,7 +1060,7 @@ Partial Public Class FrmInsertHokmBedehiKosor_All
                         _Var_DataRow = objKhata.NewRow()
                         _Validation = False
                         _Var_DataRow("Field") = IIf(_Var_Position = -1, _Var_TitleKosor, _Var_Position + 1)
-                        _Var_DataRow("Msg") = ClsGlobal.Get_Msg_Validation(" یکی از بند های مشمول کسور بازنشستگی می باشد . چنانچه این بند در حکم وجود دارد ، آن را ثبت نمایید " & _Var_TitleKosor, "", "")
+                        _Var_DataRow("Msg") = " یکی از بند های مشمول کسور بازنشستگی می باشد . چنانچه این بند در حکم وجود دارد ، آن را ثبت نمایید " & _Var_TitleKosor
                         _Var_DataRow("Type") = ClsGlobal._Alert.None
                         _Var_DataRow(_Control_Name) = "NumFi" & _GetPosition_For_CodePardakht_Contain_bedehi(ClsGlobal.CodePardakht.HaghMasoliat, 1370)
                         objKhata.Rows.Add(_Var_DataRow)
@@ -1082,7 +1082,7 @@ Partial Public Class FrmInsertHokmBedehiKosor_All
                         _Var_DataRow = objKhata.NewRow()
                         _Validation = False
                         _Var_DataRow("Field") = IIf(_Var_Position = -1, _Var_TitleKosor, _Var_Position + 1)
-                        _Var_DataRow("Msg") = ClsGlobal.Get_Msg_Validation(" یکی از بند های مشمول کسور بازنشستگی می باشد . چنانچه این بند در حکم وجود دارد ، آن را ثبت نمایید " & _Var_TitleKosor, "", "")
+                        _Var_DataRow("Msg") = " یکی از بند های مشمول کسور بازنشستگی می باشد . چنانچه این بند در حکم وجود دارد ، آن را ثبت نمایید " & _Var_TitleKosor
                         _Var_DataRow("Type") = ClsGlobal._Alert.None
                         _Var_DataRow(_Control_Name) = "NumFi" & _GetPosition_For_CodePardakht_Contain_bedehi(ClsGlobal.CodePardakht.TarmimFogholAdeJazb, 1370)
                         objKhata.Rows.Add(_Var_DataRow)
@@ -1106,7 +1106,7 @@ Partial Public Class FrmInsertHokmBedehiKosor_All
                         _Var_DataRow = objKhata.NewRow()
                         _Validation = False
                         _Var_DataRow("Field") = IIf(_Var_Position = -1, _Var_TitleKosor, _Var_Position + 1)
-                        _Var_DataRow("Msg") = ClsGlobal.Get_Msg_Validation(" یکی از بند های مشمول کسور بازنشستگی می باشد . چنانچه این بند در حکم وجود دارد ، آن را ثبت نمایید " & _Var_TitleKosor, "", "")
+                        _Var_DataRow("Msg") = " یکی از بند های مشمول کسور بازنشستگی می باشد . چنانچه این بند در حکم وجود دارد ، آن را ثبت نمایید " & _Var_TitleKosor
                         _Var_DataRow("Type") = ClsGlobal._Alert.None
                         _Var_DataRow(_Control_Name) = "NumFi" & _GetPosition_For_CodePardakht_Contain_bedehi(ClsGlobal.CodePardakht.FogholadeSakhtiKar, 1370)
                         objKhata.Rows.Add(_Var_DataRow)
@@ -1129,7 +1129,7 @@ Partial Public Class FrmInsertHokmBedehiKosor_All
                         _Var_DataRow = objKhata.NewRow()
                         _Validation = False
                         _Var_DataRow("Field") = IIf(_Var_Position = -1, _Var_TitleKosor, _Var_Position + 1)
-                        _Var_DataRow("Msg") = ClsGlobal.Get_Msg_Validation(" یکی از بند های مشمول کسور بازنشستگی می باشد . چنانچه این بند در حکم وجود دارد ، آن را ثبت نمایید " & _Var_TitleKosor, "", "")
+                        _Var_DataRow("Msg") = " یکی از بند های مشمول کسور بازنشستگی می باشد . چنانچه این بند در حکم وجود دارد ، آن را ثبت نمایید " & _Var_TitleKosor
                         _Var_DataRow("Type") = ClsGlobal._Alert.None
                         _Var_DataRow(_Control_Name) = "NumFi" & _GetPosition_For_CodePardakht_Contain_bedehi(ClsGlobal.CodePardakht.FogholAdeVizheh, 1370)
                         objKhata.Rows.Add(_Var_DataRow)
@@ -1151,7 +1151,7 @@ Partial Public Class FrmInsertHokmBedehiKosor_All
                         _Var_DataRow = objKhata.NewRow()
                         _Validation = False
                         _Var_DataRow("Field") = IIf(_Var_Position = -1, _Var_TitleKosor, _Var_Position + 1)
-                        _Var_DataRow("Msg") = ClsGlobal.Get_Msg_Validation(" یکی از بند های مشمول کسور بازنشستگی می باشد . چنانچه این بند در حکم وجود دارد ، آن را ثبت نمایید " & _Var_TitleKosor, "", "")
+                        _Var_DataRow("Msg") = " یکی از بند های مشمول کسور بازنشستگی می باشد . چنانچه این بند در حکم وجود دارد ، آن را ثبت نمایید " & _Var_TitleKosor
                         _Var_DataRow("Type") = ClsGlobal._Alert.None
                         _Var_DataRow(_Control_Name) = "NumFi" & _GetPosition_For_CodePardakht_Contain_bedehi(ClsGlobal.CodePardakht.FogholAdeBarjestegi, 1370)
                         objKhata.Rows.Add(_Var_DataRow)
@@ -1173,7 +1173,7 @@ Partial Public Class FrmInsertHokmBedehiKosor_All
                         _Var_DataRow = objKhata.NewRow()
                         _Validation = False
                         _Var_DataRow("Field") = IIf(_Var_Position = -1, _Var_TitleKosor, _Var_Position + 1)
-                        _Var_DataRow("Msg") = ClsGlobal.Get_Msg_Validation(" یکی از بند های مشمول کسور بازنشستگی می باشد . چنانچه این بند در حکم وجود دارد ، آن را ثبت نمایید " & _Var_TitleKosor, "", "")
+                        _Var_DataRow("Msg") = " یکی از بند های مشمول کسور بازنشستگی می باشد . چنانچه این بند در حکم وجود دارد ، آن را ثبت نمایید " & _Var_TitleKosor
                         _Var_DataRow("Type") = ClsGlobal._Alert.None
                         _Var_DataRow(_Control_Name) = "NumFi" & _GetPosition_For_CodePardakht_Contain_bedehi(ClsGlobal.CodePardakht.TafavotTabiigh, 1370)
                         objKhata.Rows.Add(_Var_DataRow)
@@ -1195,7 +1195,7 @@ Partial Public Class FrmInsertHokmBedehiKosor_All
                         _Var_DataRow = objKhata.NewRow()
                         _Validation = False
                         _Var_DataRow("Field") = IIf(_Var_Position = -1, _Var_TitleKosor, _Var_Position + 1)
-                        _Var_DataRow("Msg") = ClsGlobal.Get_Msg_Validation(" یکی از بند های مشمول کسور بازنشستگی می باشد . چنانچه این بند در حکم وجود دارد ، آن را ثبت نمایید " & _Var_TitleKosor, "", "")
+                        _Var_DataRow("Msg") = " یکی از بند های مشمول کسور بازنشستگی می باشد . چنانچه این بند در حکم وجود دارد ، آن را ثبت نمایید " & _Var_TitleKosor
                         _Var_DataRow("Type") = ClsGlobal._Alert.None
                         _Var_DataRow(_Control_Name) = "NumFi" & _GetPosition_For_CodePardakht_Contain_bedehi(ClsGlobal.CodePardakht.TafavotHoghoghBaHiatAlemi, 1370)
                         objKhata.Rows.Add(_Var_DataRow)
@@ -1217,7 +1217,7 @@ Partial Public Class FrmInsertHokmBedehiKosor_All
                         _Var_DataRow = objKhata.NewRow()
                         _Validation = False
                         _Var_DataRow("Field") = IIf(_Var_Position = -1, _Var_TitleKosor, _Var_Position + 1)
-                        _Var_DataRow("Msg") = ClsGlobal.Get_Msg_Validation(" یکی از بند های مشمول کسور بازنشستگی می باشد . چنانچه این بند در حکم وجود دارد ، آن را ثبت نمایید " & _Var_TitleKosor, "", "")
+                        _Var_DataRow("Msg") = " یکی از بند های مشمول کسور بازنشستگی می باشد . چنانچه این بند در حکم وجود دارد ، آن را ثبت نمایید " & _Var_TitleKosor
                         _Var_DataRow("Type") = ClsGlobal._Alert.None
                         _Var_DataRow(_Control_Name) = "NumFi" & _GetPosition_For_CodePardakht_Contain_bedehi(ClsGlobal.CodePardakht.MahrimiatRosta, 1370)
                         objKhata.Rows.Add(_Var_DataRow)
@@ -1239,7 +1239,7 @@ Partial Public Class FrmInsertHokmBedehiKosor_All
                         _Var_DataRow = objKhata.NewRow()
                         _Validation = False
                         _Var_DataRow("Field") = IIf(_Var_Position = -1, _Var_TitleKosor, _Var_Position + 1)
-                        _Var_DataRow("Msg") = ClsGlobal.Get_Msg_Validation(" یکی از بند های مشمول کسور بازنشستگی می باشد . چنانچه این بند در حکم وجود دارد ، آن را ثبت نمایید " & _Var_TitleKosor, "", "")
+                        _Var_DataRow("Msg") = " یکی از بند های مشمول کسور بازنشستگی می باشد . چنانچه این بند در حکم وجود دارد ، آن را ثبت نمایید " & _Var_TitleKosor
                         _Var_DataRow("Type") = ClsGlobal._Alert.None
                         _Var_DataRow(_Control_Name) = "NumFi" & _GetPosition_For_CodePardakht_Contain_bedehi(ClsGlobal.CodePardakht.JazbManateghMahrom, 1370)
                         objKhata.Rows.Add(_Var_DataRow)
@@ -1261,7 +1261,7 @@ Partial Public Class FrmInsertHokmBedehiKosor_All
                         _Var_DataRow = objKhata.NewRow()
                         _Validation = False
                         _Var_DataRow("Field") = IIf(_Var_Position = -1, _Var_TitleKosor, _Var_Position + 1)
-                        _Var_DataRow("Msg") = ClsGlobal.Get_Msg_Validation(" یکی از بند های مشمول کسور بازنشستگی می باشد . چنانچه این بند در حکم وجود دارد ، آن را ثبت نمایید " & _Var_TitleKosor, "", "")
+                        _Var_DataRow("Msg") = " یکی از بند های مشمول کسور بازنشستگی می باشد . چنانچه این بند در حکم وجود دارد ، آن را ثبت نمایید " & _Var_TitleKosor
                         _Var_DataRow("Type") = ClsGlobal._Alert.None
                         _Var_DataRow(_Control_Name) = "NumFi" & _GetPosition_For_CodePardakht_Contain_bedehi(ClsGlobal.CodePardakht.haghFani, 1370)
                         objKhata.Rows.Add(_Var_DataRow)
@@ -1283,7 +1283,7 @@ Partial Public Class FrmInsertHokmBedehiKosor_All
                         _Var_DataRow = objKhata.NewRow()
                         _Validation = False
                         _Var_DataRow("Field") = IIf(_Var_Position = -1, _Var_TitleKosor, _Var_Position + 1)
-                        _Var_DataRow("Msg") = ClsGlobal.Get_Msg_Validation(" یکی از بند های مشمول کسور بازنشستگی می باشد . چنانچه این بند در حکم وجود دارد ، آن را ثبت نمایید " & _Var_TitleKosor, "", "")
+                        _Var_DataRow("Msg") = " یکی از بند های مشمول کسور بازنشستگی می باشد . چنانچه این بند در حکم وجود دارد ، آن را ثبت نمایید " & _Var_TitleKosor
                         _Var_DataRow("Type") = ClsGlobal._Alert.None
                         _Var_DataRow(_Control_Name) = "NumFi" & _GetPosition_For_CodePardakht_Contain_bedehi(ClsGlobal.CodePardakht.FogholAdeEstesNai, 1370)
                         objKhata.Rows.Add(_Var_DataRow)
@@ -1305,7 +1305,7 @@ Partial Public Class FrmInsertHokmBedehiKosor_All
                         _Var_DataRow = objKhata.NewRow()
                         _Validation = False
                         _Var_DataRow("Field") = IIf(_Var_Position = -1, _Var_TitleKosor, _Var_Position + 1)
-                        _Var_DataRow("Msg") = ClsGlobal.Get_Msg_Validation(" یکی از بند های مشمول کسور بازنشستگی می باشد . چنانچه این بند در حکم وجود دارد ، آن را ثبت نمایید " & _Var_TitleKosor, "", "")
+                        _Var_DataRow("Msg") = " یکی از بند های مشمول کسور بازنشستگی می باشد . چنانچه این بند در حکم وجود دارد ، آن را ثبت نمایید " & _Var_TitleKosor
                         _Var_DataRow("Type") = ClsGlobal._Alert.None
                         _Var_DataRow(_Control_Name) = "NumFi" & _GetPosition_For_CodePardakht_Contain_bedehi(ClsGlobal.CodePardakht.HaghSarparasti, 1370)
                         objKhata.Rows.Add(_Var_DataRow)
@@ -1327,7 +1327,7 @@ Partial Public Class FrmInsertHokmBedehiKosor_All
                         _Var_DataRow = objKhata.NewRow()
                         _Validation = False
                         _Var_DataRow("Field") = IIf(_Var_Position = -1, _Var_TitleKosor, _Var_Position + 1)
-                        _Var_DataRow("Msg") = ClsGlobal.Get_Msg_Validation(" یکی از بند های مشمول کسور بازنشستگی می باشد . چنانچه این بند در حکم وجود دارد ، آن را ثبت نمایید " & _Var_TitleKosor, "", "")
+                        _Var_DataRow("Msg") = " یکی از بند های مشمول کسور بازنشستگی می باشد . چنانچه این بند در حکم وجود دارد ، آن را ثبت نمایید " & _Var_TitleKosor
                         _Var_DataRow("Type") = ClsGlobal._Alert.None
                         _Var_DataRow(_Control_Name) = "NumFi" & _GetPosition_For_CodePardakht_Contain_bedehi(ClsGlobal.CodePardakht.FogholAdeNobatKari, 1370)
                         objKhata.Rows.Add(_Var_DataRow)

@@ -374,4 +374,29 @@ Public Class FaultsTests
         Assert.Equal({1, 0}, shown)
         Assert.Equal(0, TestEnv.Rows("Select * From Tb20 Where Col106=" & CInt(ClsGlobal.Parameter._FormAzKarOftadegi_TypeBimari)).Rows.Count)
     End Sub
+
+    ' 13. A debt decree row of 1395 with a middle-school degree and no amounts is checked: its
+    ' missing amounts are listed, with a notice for those a decree may lack, rather than the check
+    ' failing.
+    <Fact>
+    Public Sub DebtDecreeWithoutAmountsListsThem()
+        TestEnv.Fresh()
+        Dim errs As DataTable = Nothing
+        Assert.False(FrmInsertHokmBedehiKosor_All._Validation(DebtDecreeRow(ClsGlobal._Madrak.Sicl, ""), errs))
+        Assert.Contains(errs.Rows.Cast(Of DataRow), Function(x) x("Msg").ToString().StartsWith(" یکی از بند های مشمول کسور"))
+    End Sub
+
+    ' A debt decree row of the first kind, of 1395, as FrmInsertHokmBedehiKosor_All._Validation
+    ' reads it: the degree and field of study given, every amount and score empty.
+    Private Shared Function DebtDecreeRow(madrak As ClsGlobal._Madrak, reshte As String) As DataRow
+        Dim t As New DataTable
+        For Each c In {"SnHokm", "DtSodor", "DtEjra_TbHBedehiKosor", "DtEjra", "Selected_Hokm_For_Bedehi", "Madrak", "Reshte_Madrak", "TypeEstekhdam", "Goroh"}
+            t.Columns.Add(c)
+        Next
+        For i = 1 To 40
+            t.Columns.Add("Fi" & i)
+            t.Columns.Add("Score" & i)
+        Next
+        Return t.Rows.Add("100", "1395/01/01", "1395/01/01", "1395/01/01", CInt(ClsGlobal._Selected_Hokm_For_Bedehi._First), CInt(madrak), reshte, 1, 5)
+    End Function
 End Class
