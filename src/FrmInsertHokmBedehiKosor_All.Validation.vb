@@ -132,10 +132,10 @@ Partial Public Class FrmInsertHokmBedehiKosor_All
                 objKhata.Rows.Add(_Var_DataRow)
                 _Validation = False
             Else
-                ' A degree ranked above ClsGlobal._Madrak.Sicl is reported as a missing field of
-                ' study, with focus set to TxtReshteMadrak. The decision here reads only the
-                ' Madrak value.
-                If _Var_Row("Madrak") > ClsGlobal._Madrak.Sicl Then
+                ' A degree ranked above ClsGlobal._Madrak.Sicl with a DBNull or blank
+                ' Reshte_Madrak is reported as a missing field of study, with focus set to
+                ' TxtReshteMadrak.
+                If _Var_Row("Madrak") > ClsGlobal._Madrak.Sicl AndAlso IIf(IsDBNull(_Var_Row("Reshte_Madrak")), String.Empty, _Var_Row("Reshte_Madrak")).ToString.Trim = String.Empty Then
                     _Var_DataRow = objKhata.NewRow()
                     _Validation = False
                     _Var_DataRow("Field") = IIf(_Var_Position = -1, "رشته تحصیلی", _Var_Position + 1)

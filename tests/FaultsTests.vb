@@ -386,6 +386,20 @@ Public Class FaultsTests
         Assert.Contains(errs.Rows.Cast(Of DataRow), Function(x) x("Msg").ToString().StartsWith(" یکی از بند های مشمول کسور"))
     End Sub
 
+    ' 14. A debt decree row of the first kind with a bachelor's degree is reported as missing its
+    ' field of study only while that field is blank.
+    <Fact>
+    Public Sub DebtDecreeWithFieldOfStudyIsNotMissingIt()
+        TestEnv.Fresh()
+        Dim shown As New List(Of Boolean)
+        For Each reshte In {"فیزیک", ""}
+            Dim errs As DataTable = Nothing
+            FrmInsertHokmBedehiKosor_All._Validation(DebtDecreeRow(ClsGlobal._Madrak.Licans, reshte), errs)
+            shown.Add(errs.Rows.Cast(Of DataRow).Any(Function(x) x(FrmInsertHokmBedehiKosor_All._Control_Name).ToString() = "TxtReshteMadrak"))
+        Next
+        Assert.Equal({False, True}, shown)
+    End Sub
+
     ' A debt decree row of the first kind, of 1395, as FrmInsertHokmBedehiKosor_All._Validation
     ' reads it: the degree and field of study given, every amount and score empty.
     Private Shared Function DebtDecreeRow(madrak As ClsGlobal._Madrak, reshte As String) As DataRow
