@@ -73,7 +73,7 @@ Public Class FrmPrs
                 CmbRotbe.Text = GrdHamahang.GetRow(GrdHamahang.RecordCount - 1).Cells("RotbeShoghli").Value
             End If
             If Not IsDBNull(GrdHamahang.GetRow(GrdHamahang.RecordCount - 1).Cells("TypeIsar").Value) Then
-                CmbIsar.Text = ClsGlobal.GetString_Rotbe(GrdHamahang.GetRow(GrdHamahang.RecordCount - 1).Cells("TypeIsar").Value)
+                CmbIsar.Text = ClsGlobal.GetString_Isargari(GrdHamahang.GetRow(GrdHamahang.RecordCount - 1).Cells("TypeIsar").Value)
             End If
 
             Dim dic1 As New ClsTbItemHokm.InfoTable

@@ -48,6 +48,21 @@ Public Class FormsTests
         Assert.True(errs.Count = 0, String.Join(vbLf, errs))
     End Sub
 
+    ' The personnel form shows the sacrifice type of the employee's latest decree (a veteran,
+    ' جانباز) by its name.
+    <Fact>
+    Public Sub PersonnelFormShowsTheSacrificeTypeOfTheLatestDecree()
+        TestEnv.Fresh()
+        Dim prs = New ClsPrsAccess()._Insert(New ClsPrs.InfoTable With {._Code = "1001", ._Name = "Ali", ._Family = "Rezaei", ._NFather = "Reza", ._Jensiat = "1"})
+        Call New ClsTbHokmsAccess()._Insert(New ClsTbHokms.InfoTable With {._Id_TbPrs = prs, ._DtEjra = "1399/01/01", ._DtSodor = "1399/01/01", ._State = _StateHokm._New,
+            ._TypeHokm = 1, ._Serial = 1, ._SnHokm = "100", ._TypeIsar = _Isargari.Janbaz}, _TypeDataBase.None, "")
+        Using f As New FrmPrs With {.nserial = prs}
+            f.Show()
+            Application.DoEvents()
+            Assert.Equal("جانباز", f.CmbIsar.Text)
+        End Using
+    End Sub
+
     ' A disability form's stored pay items stay when Reload fetches the received decree of a
     ' person of another region (received region code 2120, region 1022): the message says so
     ' and nothing is imported.
