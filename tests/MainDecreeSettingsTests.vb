@@ -274,6 +274,25 @@ Public Class MainDecreeSettingsTests
         f.Dispose()
     End Sub
 
+    ' FrmInsertReshteShoghli, as FrmReshteShoghli's New and Edit open it, refuses a new record
+    ' whose code is already stored once, and accepts that stored record edited with its own code.
+    <Fact>
+    Public Sub JobFieldDialogRefusesACodeStoredOnce()
+        TestEnv.Fresh()
+        Dim id = New ClsTbReshteShoghliAccess()._Insert(New ClsTbReshteShoghliData.InfoTable With {._Code_TbReshteShoghli = "12", ._Name_TbReshteShoghli = "Teacher"})
+        Dim shown As New List(Of Boolean)
+        For Each n In {-1L, id}
+            Using f As New FrmInsertReshteShoghli
+                f._Intialize()
+                f._Nserial = n
+                f.TxtCode.Text = "12"
+                f.TxtName.Text = "Teacher"
+                shown.Add(f._Validation())
+            End Using
+        Next
+        Assert.Equal({False, True}, shown)
+    End Sub
+
     ' BtnEditUser: the signed-in administrator changes his password; his name and software stay.
     <Fact>
     Public Sub EditUserChangesThePassword()
