@@ -106,17 +106,19 @@ Partial Public Class ClsTbH580Access
                             Wh &= "substring(Col769, 6 , 2 ) * 100 + "
                             Wh &= "substring(Col769, 9 , 2 ) "
                             Wh &= "  >= @Start"
-                            Wh &= " and "
-                            Wh &= "substring(Col769, 1 , 4 )* 10000 + "
-                            Wh &= "substring(Col769, 6 , 2 ) * 100 + "
-                            Wh &= "substring(Col769, 9 , 2 ) "
-                            Wh &= "  <= @End"
-                            ' @End is added whenever _Start is non-empty, so _End must also be set
-                            ' in that case.
+                            If ._End <> String.Empty Then
+                                Wh &= " and "
+                                Wh &= "substring(Col769, 1 , 4 )* 10000 + "
+                                Wh &= "substring(Col769, 6 , 2 ) * 100 + "
+                                Wh &= "substring(Col769, 9 , 2 ) "
+                                Wh &= "  <= @End"
+                            End If
                             dbObj._lstParameterName.Add("@Start")
                             dbObj._lstParameterValue.Add(._Start)
-                            dbObj._lstParameterName.Add("@End")
-                            dbObj._lstParameterValue.Add(._End)
+                            If ._End <> String.Empty Then
+                                dbObj._lstParameterName.Add("@End")
+                                dbObj._lstParameterValue.Add(._End)
+                            End If
 
                         End If
                        '-------------------------------
@@ -130,15 +132,19 @@ Partial Public Class ClsTbH580Access
                             Wh &= "substring(Col791, 6 , 2 ) * 100 + "
                             Wh &= "substring(Col791, 9 , 2 ) "
                             Wh &= "  >= @Start"
-                            Wh &= " and "
-                            Wh &= "substring(Col791, 1 , 4 )* 10000 + "
-                            Wh &= "substring(Col791, 6 , 2 ) * 100 + "
-                            Wh &= "substring(Col791, 9 , 2 ) "
-                            Wh &= "  <= @End"
+                            If ._End <> String.Empty Then
+                                Wh &= " and "
+                                Wh &= "substring(Col791, 1 , 4 )* 10000 + "
+                                Wh &= "substring(Col791, 6 , 2 ) * 100 + "
+                                Wh &= "substring(Col791, 9 , 2 ) "
+                                Wh &= "  <= @End"
+                            End If
                             dbObj._lstParameterName.Add("@Start")
                             dbObj._lstParameterValue.Add(._Start)
-                            dbObj._lstParameterName.Add("@End")
-                            dbObj._lstParameterValue.Add(._End)
+                            If ._End <> String.Empty Then
+                                dbObj._lstParameterName.Add("@End")
+                                dbObj._lstParameterValue.Add(._End)
+                            End If
 
 
                         End If

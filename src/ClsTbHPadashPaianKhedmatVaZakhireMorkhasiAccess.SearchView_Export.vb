@@ -15,8 +15,8 @@ Partial Public Class ClsTbHPadashPaianKhedmatVaZakhireMorkhasiAccess
                 If _Current_DataBase = _TypeDataBase.Network Or _Current_DataBase = _TypeDataBase.Local_SqlExperss Then
                     _ClsDataBase._StrSql &= "  select " & ClsTbHPadashPaianKhedmatVaZakhireMorkhasiData._GetSqlCommand(_Type_Value_Return._Select_Source_By_DecryptByPassPhrase) & " from Tb117"
                     If ._Type_Selected = ClsPrintAllFormView._Selected._Dt_Ejra Then
-                        ' The date range applies only when _Start is filled in; _End itself is not
-                        ' checked here.
+                        ' The date range applies only when _Start is filled in, its upper bound only
+                        ' when _End is too.
                         If ._Start <> String.Empty Then
                             If Str_Where <> String.Empty Then Str_Where &= " and "
                             ' Reads the date text as YYYY?MM?DD (characters 1-4, 6-7 and 9-10) and
@@ -27,11 +27,13 @@ Partial Public Class ClsTbHPadashPaianKhedmatVaZakhireMorkhasiAccess
                             Str_Where &= "substring(convert(nvarchar(MAX),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Col2342)), 6 , 2 ) * 100 + "
                             Str_Where &= "substring(convert(nvarchar(MAX),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Col2342)), 9 , 2 ) "
                             Str_Where &= "  >= " & Val(._Start)
-                            Str_Where &= " and "
-                            Str_Where &= " substring(convert(nvarchar(MAX),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Col2342)), 1 , 4 )* 10000 + "
-                            Str_Where &= "substring(convert(nvarchar(MAX),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Col2342)), 6 , 2 ) * 100 + "
-                            Str_Where &= "substring(convert(nvarchar(MAX),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Col2342)), 9 , 2 ) "
-                            Str_Where &= "  <= " & Val(._End)
+                            If ._End <> String.Empty Then
+                                Str_Where &= " and "
+                                Str_Where &= " substring(convert(nvarchar(MAX),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Col2342)), 1 , 4 )* 10000 + "
+                                Str_Where &= "substring(convert(nvarchar(MAX),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Col2342)), 6 , 2 ) * 100 + "
+                                Str_Where &= "substring(convert(nvarchar(MAX),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Col2342)), 9 , 2 ) "
+                                Str_Where &= "  <= " & Val(._End)
+                            End If
                         End If
                     ElseIf ._Type_Selected = ClsPrintAllFormView._Selected._Dt_Sodor Then
                         If ._Start <> String.Empty Then
@@ -40,11 +42,13 @@ Partial Public Class ClsTbHPadashPaianKhedmatVaZakhireMorkhasiAccess
                             Str_Where &= "substring(convert(nvarchar(MAX),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Col2347)), 6 , 2 ) * 100 + "
                             Str_Where &= "substring(convert(nvarchar(MAX),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Col2347)), 9 , 2 ) "
                             Str_Where &= "  >= " & Val(._Start)
-                            Str_Where &= " and "
-                            Str_Where &= " substring(convert(nvarchar(MAX),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Col2347)), 1 , 4 )* 10000 + "
-                            Str_Where &= "substring(convert(nvarchar(MAX),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Col2347)), 6 , 2 ) * 100 + "
-                            Str_Where &= "substring(convert(nvarchar(MAX),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Col2347)), 9 , 2 ) "
-                            Str_Where &= "  <= " & Val(._End)
+                            If ._End <> String.Empty Then
+                                Str_Where &= " and "
+                                Str_Where &= " substring(convert(nvarchar(MAX),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Col2347)), 1 , 4 )* 10000 + "
+                                Str_Where &= "substring(convert(nvarchar(MAX),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Col2347)), 6 , 2 ) * 100 + "
+                                Str_Where &= "substring(convert(nvarchar(MAX),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Col2347)), 9 , 2 ) "
+                                Str_Where &= "  <= " & Val(._End)
+                            End If
                         End If
                     End If
                     ' An ID of 0 means all employees.
@@ -108,11 +112,13 @@ Partial Public Class ClsTbHPadashPaianKhedmatVaZakhireMorkhasiAccess
                             Str_Where &= "substring(Col2342, 6 , 2 ) * 100 + "
                             Str_Where &= "substring(Col2342, 9 , 2 ) "
                             Str_Where &= "  >= " & Val(._Start)
-                            Str_Where &= " and "
-                            Str_Where &= "substring(Col2342, 1 , 4 )* 10000 + "
-                            Str_Where &= "substring(Col2342, 6 , 2 ) * 100 + "
-                            Str_Where &= "substring(Col2342, 9 , 2 ) "
-                            Str_Where &= "  <= " & Val(._End)
+                            If ._End <> String.Empty Then
+                                Str_Where &= " and "
+                                Str_Where &= "substring(Col2342, 1 , 4 )* 10000 + "
+                                Str_Where &= "substring(Col2342, 6 , 2 ) * 100 + "
+                                Str_Where &= "substring(Col2342, 9 , 2 ) "
+                                Str_Where &= "  <= " & Val(._End)
+                            End If
                         End If
                     ElseIf ._Type_Selected = ClsPrintAllFormView._Selected._Dt_Sodor Then
                         If ._Start <> String.Empty Then
@@ -121,11 +127,13 @@ Partial Public Class ClsTbHPadashPaianKhedmatVaZakhireMorkhasiAccess
                             Str_Where &= "substring(Col2347, 6 , 2 ) * 100 + "
                             Str_Where &= "substring(Col2347, 9 , 2 ) "
                             Str_Where &= "  >= " & Val(._Start)
-                            Str_Where &= " and "
-                            Str_Where &= "substring(Col2347, 1 , 4 )* 10000 + "
-                            Str_Where &= "substring(Col2347, 6 , 2 ) * 100 + "
-                            Str_Where &= "substring(Col2347, 9 , 2 ) "
-                            Str_Where &= "  <= " & Val(._End)
+                            If ._End <> String.Empty Then
+                                Str_Where &= " and "
+                                Str_Where &= "substring(Col2347, 1 , 4 )* 10000 + "
+                                Str_Where &= "substring(Col2347, 6 , 2 ) * 100 + "
+                                Str_Where &= "substring(Col2347, 9 , 2 ) "
+                                Str_Where &= "  <= " & Val(._End)
+                            End If
                         End If
                     End If
                     If ._ID_TbPrs <> 0 Then
