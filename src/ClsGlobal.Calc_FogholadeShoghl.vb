@@ -146,14 +146,14 @@ Partial Public Class ClsGlobal
                             _Darsad_FogholadeShoghl = 1.3
                         Case _Madrak.Licans
                             _Darsad_FogholadeShoghl = 1.4
-                        Case _Madrak.FoghLicans, _Madrak.Doktora
+                        Case _Madrak.FoghLicans, _Madrak.Doktora, _Madrak.Foghe_Takhasos
                             _Darsad_FogholadeShoghl = 1.5
                     End Select
                 End If
                 '----------
             Case 1380 To 1387
                 ' From 1380 both primary sections use the higher table, and doctorate gets its own
-                ' top rate. A degree not listed leaves the rate at 0.
+                ' top rate, which Foghe_Takhasos shares. A degree not listed leaves the rate at 0.
                 If _Var_Maghta = _Maghta.ebtedaii Or _Var_Maghta = _Maghta.ebtedaiEstesnaii Then
                     Select Case _Var_Madrak
                         Case _Madrak.Bisavad, _Madrak.paiane_Ebtedai, _Madrak.Sicl
@@ -166,7 +166,7 @@ Partial Public Class ClsGlobal
                             _Darsad_FogholadeShoghl = 1.6
                         Case _Madrak.FoghLicans
                             _Darsad_FogholadeShoghl = 1.7
-                        Case _Madrak.Doktora
+                        Case _Madrak.Doktora, _Madrak.Foghe_Takhasos
                             _Darsad_FogholadeShoghl = 1.8
                     End Select
                 Else
@@ -181,7 +181,7 @@ Partial Public Class ClsGlobal
                             _Darsad_FogholadeShoghl = 1.4
                         Case _Madrak.FoghLicans
                             _Darsad_FogholadeShoghl = 1.5
-                        Case _Madrak.Doktora
+                        Case _Madrak.Doktora, _Madrak.Foghe_Takhasos
                             _Darsad_FogholadeShoghl = 1.6
                     End Select
                 End If

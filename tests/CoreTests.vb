@@ -142,4 +142,17 @@ Public Class CoreTests
             Assert.Equal(p.ToString(), GetName_AllPermission(p))
         Next
     End Sub
+
+    ' The job allowance of the top degree (Foghe_Takhasos) takes the top rate of its year, as a
+    ' doctorate does: in 1379 before Bahman 12 and from 1380 on, in a primary and a secondary section.
+    <Fact>
+    Public Sub TopDegreeTakesTheTopJobAllowance()
+        Dim calc = Function(sal As Integer, m As _Madrak_View, maghta As _Maghta) _calc_FogholadeShoghl(sal, 5, 1, m, maghta, 10, _Post._Dabir, _Rasteh.Farhangi, 0, _Faraiand.HoghoghOMazaya, "")
+        Assert.Equal(327750L, calc(1379, _Madrak_View.Foghe_Takhasos, _Maghta.motevasete))
+        For Each sal In {1379, 1385}
+            For Each maghta In {_Maghta.ebtedaii, _Maghta.motevasete}
+                Assert.Equal(calc(sal, _Madrak_View.Doktora, maghta), calc(sal, _Madrak_View.Foghe_Takhasos, maghta))
+            Next
+        Next
+    End Sub
 End Class
