@@ -13,8 +13,9 @@ Imports Janus.Windows.GridEX
 Partial Public Class ClsGlobal
 
     ''' <summary>
-    ''' Settings keys. Only _Dastgah, _Form580_AutomaticSanavat, _NameZiHesab and
-    ''' _PadashPaianKhedmatVaZakhireMorkhasi_Show_Sn_Dt_Form set their value explicitly. Every other
+    ''' Settings keys. Only _Dastgah, _Form580_AutomaticSanavat, _NameZiHesab,
+    ''' _PadashPaianKhedmatVaZakhireMorkhasi_Show_Sn_Dt_Form, _FormAzKarOftadegi_Noskhe and the
+    ''' members from lstParametr on set their value explicitly. Every other
     ''' member is the previous value plus one. Inserting, deleting or reordering a member therefore
     ''' renumbers every member after it, up to the next explicit value. Each member also repeats a
     ''' number as Description text, and the two do not always agree, so check both when adding a
@@ -795,16 +796,16 @@ Partial Public Class ClsGlobal
 
 
         ''' <summary>
-        ''' The explicit 225 repeats the value of _HazineSafar_Show_Sn_Dt_Form, with the same effect
-        ''' as the shared 108: equal comparison, one stored integer, and an ambiguous name for 225.
-        ''' _FormAzKarOftadegi_Noskhe continues at 226.
+        ''' 261, the first number after every Tb20 type in use (Sal_Tahsili is 260), so that this
+        ''' setting is stored apart from _HazineSafar_Show_Sn_Dt_Form (225).
+        ''' _FormAzKarOftadegi_Noskhe is set back to 226.
         ''' </summary>
-        <Description("225")>
-        _PadashPaianKhedmatVaZakhireMorkhasi_Show_Sn_Dt_Form = 225
+        <Description("261")>
+        _PadashPaianKhedmatVaZakhireMorkhasi_Show_Sn_Dt_Form = 261
 
 
         <Description("226")>
-        _FormAzKarOftadegi_Noskhe
+        _FormAzKarOftadegi_Noskhe = 226
 
         <Description("227")>
         _FormAzKarOftadegi_Print_OK

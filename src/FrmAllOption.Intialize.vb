@@ -343,8 +343,8 @@ Partial Public Class FrmAllOption
                 Ckb_Form_Five_One_Show_Sn_Dt_Form.Checked = IIf(IIf(IsDBNull(_Dv(I)("Value_TbPara")), False, _Dv(I)("Value_TbPara")), _Dv(I)("Value_TbPara"), False)
             ElseIf _Dv(I)("Type_TbPara") = Parameter._HazineSafar_Show_Sn_Dt_Form Then
                 Ckb_HazineSafar_Show_Sn_Dt_Form.Checked = IIf(IIf(IsDBNull(_Dv(I)("Value_TbPara")), False, _Dv(I)("Value_TbPara")), _Dv(I)("Value_TbPara"), False)
-                ' The bonus form's option is stored under the same type (225), so it shows the same value.
-                Ckb_PadashPaianKhedmatVaZakhireMorkhasi_Show_Sn_Dt_Form.Checked = Ckb_HazineSafar_Show_Sn_Dt_Form.Checked
+            ElseIf _Dv(I)("Type_TbPara") = Parameter._PadashPaianKhedmatVaZakhireMorkhasi_Show_Sn_Dt_Form Then
+                Ckb_PadashPaianKhedmatVaZakhireMorkhasi_Show_Sn_Dt_Form.Checked = IIf(IIf(IsDBNull(_Dv(I)("Value_TbPara")), False, _Dv(I)("Value_TbPara")), _Dv(I)("Value_TbPara"), False)
             ElseIf _Dv(I)("Type_TbPara") = Parameter._MoafiatAzKosor_Show_Sn_Dt_Form Then
                 Ckb_MoafiatAzKosor_Show_Sn_Dt_Form.Checked = IIf(IIf(IsDBNull(_Dv(I)("Value_TbPara")), False, _Dv(I)("Value_TbPara")), _Dv(I)("Value_TbPara"), False)
             ElseIf _Dv(I)("Type_TbPara") = Parameter._FormAzKarOftadegi_Show_Sn_Dt_Form Then

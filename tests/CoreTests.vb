@@ -155,4 +155,37 @@ Public Class CoreTests
             Next
         Next
     End Sub
+
+    ' Settings: the travel-cost and the end-of-service bonus forms keep their serial-and-date
+    ' options apart.
+    <Fact>
+    Public Sub TravelAndBonusSerialOptionsAreKeptApart()
+        TestEnv.Fresh()
+        Dim dateMax = _Date_Max
+        _Date_Max = 14041229
+        Dim opened = Function()
+                         Dim f As New FrmAllOption
+                         f.Show()
+                         System.Windows.Forms.Application.DoEvents()
+                         Return f
+                     End Function
+        Try
+            Dim a = opened()
+            a.Ckb_HazineSafar_Show_Sn_Dt_Form.Checked = True
+            a.BtnOk.PerformClick()
+            Dim b = opened()
+            Assert.True(b.Ckb_HazineSafar_Show_Sn_Dt_Form.Checked)
+            Assert.False(b.Ckb_PadashPaianKhedmatVaZakhireMorkhasi_Show_Sn_Dt_Form.Checked)
+            b.Ckb_HazineSafar_Show_Sn_Dt_Form.Checked = False
+            b.Ckb_PadashPaianKhedmatVaZakhireMorkhasi_Show_Sn_Dt_Form.Checked = True
+            b.BtnOk.PerformClick()
+            Dim c = opened()
+            Assert.False(c.Ckb_HazineSafar_Show_Sn_Dt_Form.Checked)
+            Assert.True(c.Ckb_PadashPaianKhedmatVaZakhireMorkhasi_Show_Sn_Dt_Form.Checked)
+            c.Close()
+            Assert.Empty(TestEnv.Messages)
+        Finally
+            _Date_Max = dateMax
+        End Try
+    End Sub
 End Class
