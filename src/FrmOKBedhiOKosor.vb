@@ -274,14 +274,12 @@ Public Class FrmOKBedhiOKosor
                                 roz_BedehiKosor_27 = CInt(GrdInfo.GetRow(index).Cells("roz_TbDBedehiKosor").Value)
 
                             End If
-                            ' Fi_FogholadeShoghl first holds the minimum-pay base for the
-                            ' execution year, unmarried rate. Mabna_Tafavot is taken from it
-                            ' before it is turned into the 13.5 percent amount, so these three
-                            ' lines must stay in this order.
-                            Fi_FogholadeShoghl = _Calc_Hadeaghal_Daryafti_Base(_DtEjra.Substring(0, 4), 0, _Jensiat.Mard, _Taahol.mojarrad, "", True)
-                            Mabna_Tafavot = _Mabna - Fi_FogholadeShoghl
-                            Fi_FogholadeShoghl = Fi_FogholadeShoghl / 30 * (sal_BedehiKosor_27 * 360 + mah_BedehiKosor_27 * 30 + roz_BedehiKosor_27) * (13.5 / 100)
-                            Fi_Tafavot = Mabna_Tafavot / 30 * (sal_BedehiKosor_27 * 360 + mah_BedehiKosor_27 * 30 + roz_BedehiKosor_27) * (13.5 / 100)
+                            ' Mabna_Tafavot is the base less the minimum pay for the execution
+                            ' year, unmarried rate. The 13.5 percent amounts on that minimum pay
+                            ' and on the difference are added to what earlier rows gave.
+                            Mabna_Tafavot = _Mabna - _Calc_Hadeaghal_Daryafti_Base(_DtEjra.Substring(0, 4), 0, _Jensiat.Mard, _Taahol.mojarrad, "", True)
+                            Fi_FogholadeShoghl = Fi_FogholadeShoghl + (_Mabna - Mabna_Tafavot) / 30 * (sal_BedehiKosor_27 * 360 + mah_BedehiKosor_27 * 30 + roz_BedehiKosor_27) * (13.5 / 100)
+                            Fi_Tafavot = Fi_Tafavot + Mabna_Tafavot / 30 * (sal_BedehiKosor_27 * 360 + mah_BedehiKosor_27 * 30 + roz_BedehiKosor_27) * (13.5 / 100)
                             Fi_shoghl = Fi_shoghl + _Mabna / 30 * (sal_BedehiKosor_27 * 360 + mah_BedehiKosor_27 * 30 + roz_BedehiKosor_27) * (9 / 100)
                             ' This flag adds the descriptions to the 9 percent and difference
                             ' rows. It also enables the separate 13.5 percent minimum-pay row

@@ -191,4 +191,29 @@ Public Class DebtsStageTests
         Assert.Equal({2.0, 2.0, 15.0}, total("1392/03/01"))
         f.Dispose()
     End Sub
+
+    ' The debts form of a person's record (FrmOKBedhiOKosor) on two military-service periods of a
+    ' month each, executed after month 5 of 1403, on a base of 45589600 (the 1403 minimum pay
+    ' 35589600 and 10000000 more): each share is that of both periods, 9% of the base (8206128),
+    ' 13.5% of the minimum pay (9609192) and 13.5% of the difference (2700000).
+    <Fact>
+    Public Sub MilitaryPeriodsAfterMonthFiveOf1403AreAllCharged()
+        Dim h = New ClsTbHBedehiKosorAccess()._Insert(New ClsTbHBedehiKosorData.infoTable With {._Type_Bedhi = ClsGlobal._TypeBedehiKosor.GhirRasmi_TamamVaght,
+            ._Status = ClsGlobal._StateHokm._Pish, ._DtEjra_TbHBedehiKosor = "1403/06/01", ._Mabna = 45589600}, ClsGlobal._TypeDataBase.None, "")
+        For Each m In {"01", "02"}
+            Call New ClsTbDBedehiKosorAccess()._Insert(New ClsTbDBedehiKosorData.infoTable With {._ID_TbHBedehiKosor = h, ._Type = ClsGlobal._TypeGovahiBedehiKosor._Nezam,
+                ._DtStart = "1380/" & m & "/01", ._DtEnd = "1380/" & m & "/30", ._mah_TbDBedehiKosor = 1}, ClsGlobal._TypeDataBase.None, "")
+        Next
+        Dim f As New FrmOKBedhiOKosor With {._Nserial = h, ._Mabna = 45589600, ._DtEjra = "1403/06/01"}
+        Dim today = ClsGlobal._CurrentDate
+        ClsGlobal._CurrentDate = ClsGlobal._Set_String_PersianDate(Date.MinValue) ' as FrmMain's Load sets it
+        Try
+            f.Show()
+            Application.DoEvents()
+            Assert.Equal({"9 8206128", "13.5 9609192", "13.5 2700000"}, f.GrdBedhi.GetRows().Select(Function(r) r.Cells("Nerkh").Value & " " & r.Cells("Sahm_Mostakhdem").Value))
+        Finally
+            f.Close()
+            ClsGlobal._CurrentDate = today
+        End Try
+    End Sub
 End Class
