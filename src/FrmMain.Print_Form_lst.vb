@@ -203,7 +203,7 @@ Partial Friend Class FrmMain
             RptForm580.SetParameterValue(_NamePostMisarel, Post_MsMisarel1)
             RptForm580.SetParameterValue(_NameMsMisarel, Name_MsMisarel1 + " " + Family_MsMisarel1)
 
-            RptForm580.SetParameterValue(_NamePostMisarel, Post_MsAcount)
+            RptForm580.SetParameterValue(_NamePosthesab, Post_MsAcount)
             RptForm580.SetParameterValue(_NameMshesab, Name_MSAcount + " " + Family_MSAcount)
             RptForm580.SetParameterValue(_NameDastgah, ClsGlobal._Set_Parameter(Parameter._Dastgah, CType(Mantageh, _Manategh)))
             RptForm580.SetParameterValue(_NameCDastgah, IIf(Mantageh >= 3500 And Mantageh < 3600, "12", "") + ClsGlobal._Set_Parameter(Parameter._CodeDastgah, CType(Mantageh, _Manategh)))

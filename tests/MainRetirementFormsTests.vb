@@ -215,4 +215,15 @@ Public Class MainRetirementFormsTests
         Assert.Equal(CInt(ClsGlobal._StateHokm._Delete), Status(other))
         Assert.Equal(CInt(ClsGlobal._StateHokm._New), Status(id))
     End Sub
+
+    ' A change of heirs prints on part three of the 580 form (a clerk of permission 20) with
+    ' both signatories' posts, the first's and the accountant's, each in its own field.
+    <Fact>
+    Public Sub ChangeOfHeirsPrintsEachSignatorysPost()
+        Call New ClsTbUserPermissionAccess()._Insert(New ClsTbUserPermissionData.InfoTable With {._ID_TbUser = ClsGlobal._CurrentUser, ._Software = 4, ._TypePermission = 20})
+        Call New ClsTbH580Access()._Insert(New ClsTbH580Data.InfoTable With {._ID_TbPrs = CStr(_Prs), ._Status_TbH580 = ClsGlobal._StateHokm._New, ._Type_TbH580 = ClsGlobal._TypeBazneshastegi._Change, ._dtEjra = "1402/01/01", ._Name = "Ali", ._Family = "Rezaei"})
+        Dim t = Print("BtnPrintTajamoeiForms_Vares", "RptForm580Three")
+        Assert.Contains(vbCrLf & "PostMisarel = ", t)
+        Assert.Contains(vbCrLf & "Posthesab = ", t)
+    End Sub
 End Class
