@@ -107,11 +107,11 @@ Partial Friend Class FrmMain
             Dim Majmo_Karfarma As Long = 0
 
             For ii As Integer = 0 To objDataView.Count - 1
-                Majmo_Mostakhdem = IIf(IsDBNull(objClsTbFiBedehiKosorView_ForPrint.Rows(ii).Item("Sahm_Mostakhdem")), 0, objClsTbFiBedehiKosorView_ForPrint.Rows(ii).Item("Sahm_Mostakhdem"))
-                Majmo_Mostakhdem = Majmo_Mostakhdem + IIf(IsDBNull(objClsTbFiBedehiKosorView_ForPrint.Rows(ii).Item("Sahm_Karfarma")), 0, objClsTbFiBedehiKosorView_ForPrint.Rows(ii).Item("Sahm_Karfarma"))
+                Majmo_Mostakhdem = IIf(IsDBNull(objDataView.Item(ii).Item("Sahm_Mostakhdem")), 0, objDataView.Item(ii).Item("Sahm_Mostakhdem"))
+                Majmo_Mostakhdem = Majmo_Mostakhdem + IIf(IsDBNull(objDataView.Item(ii).Item("Sahm_Karfarma")), 0, objDataView.Item(ii).Item("Sahm_Karfarma"))
 
-                Majmo_Karfarma = Majmo_Karfarma + IIf(IsDBNull(objClsTbFiBedehiKosorView_ForPrint.Rows(ii).Item("Sahm_Mostakhdem")), 0, objClsTbFiBedehiKosorView_ForPrint.Rows(ii).Item("Sahm_Mostakhdem"))
-                Majmo_Karfarma = Majmo_Karfarma + IIf(IsDBNull(objClsTbFiBedehiKosorView_ForPrint.Rows(ii).Item("Sahm_Karfarma")), 0, objClsTbFiBedehiKosorView_ForPrint.Rows(ii).Item("Sahm_Karfarma"))
+                Majmo_Karfarma = Majmo_Karfarma + IIf(IsDBNull(objDataView.Item(ii).Item("Sahm_Mostakhdem")), 0, objDataView.Item(ii).Item("Sahm_Mostakhdem"))
+                Majmo_Karfarma = Majmo_Karfarma + IIf(IsDBNull(objDataView.Item(ii).Item("Sahm_Karfarma")), 0, objDataView.Item(ii).Item("Sahm_Karfarma"))
 
                 ' A sum of zero or less stores an empty Sumi, while Sumi_H still gets the
                 ' formatted form of "0".
@@ -130,9 +130,9 @@ Partial Friend Class FrmMain
             Next ii
 
 
-            ' A null type counts as 0. Date parts and the total are written only when the type is
-            ' not _Erfaghi_Estesnaii.
-            If IIf(IsDBNull(objClsTbFiBedehiKosorView_ForPrint.Rows(i).Item("Type")), 0, objClsTbFiBedehiKosorView_ForPrint.Rows(i).Item("Type")) <> _
+            ' A null type counts as 0. Date parts and the total are written only when the type of
+            ' the statement's first line is not _Erfaghi_Estesnaii.
+            If IIf(IsDBNull(objDataView.Item(0).Item("Type")), 0, objDataView.Item(0).Item("Type")) <> _
             _TypeGovahiBedehiKosor._Erfaghi_Estesnaii _
             Then
                 objDataView.Item(0).Item("sal") = CStr(objClsTbHBedehiKosor_Print.Rows(i).Item("sal"))
