@@ -88,7 +88,6 @@ Partial Public Class FrmInsertHokm580
                             End If
                             _Var_SumOther += IIf(IsDBNull(_Var_Row("TafavotTatbighSal90_Hokm")), 0, _Var_Row("TafavotTatbighSal90_Hokm"))
                             _Var_SumOther += IIf(IsDBNull(_Var_Row("TafavotTatbighKalanshahr_Hokm")), 0, _Var_Row("TafavotTatbighKalanshahr_Hokm"))
-                            _Var_SumOther += IIf(IsDBNull(_Var_Row("TafavotTatbigh_Maghamat_Hokm")), 0, _Var_Row("TafavotTatbighKalanshahr_Hokm"))
                             _Var_SumOther += CLng(IIf(IsDBNull(_Var_Row("FogholadeHemayatGhazai_Hokm")), 0, _Var_Row("FogholadeHemayatGhazai_Hokm")) / Calc_Zarib(IIf(IsDBNull(_Var_Row("Dtstart")), "1388/01/01", _Var_Row("Dtstart")).ToString.Substring(0, 4), 0) * _Zarib)
                             ' Value is assigned only when the scaled minimum exceeds the sum.
                             ' Otherwise it is left unassigned on this row.
@@ -119,7 +118,6 @@ Partial Public Class FrmInsertHokm580
                             _Var_SumOther += IIf(IsDBNull(_Var_Row("ToseaYafteh_Hokm")), 0, _Var_Row("ToseaYafteh_Hokm"))
                             _Var_SumOther += IIf(IsDBNull(_Var_Row("TafavotTatbighSal90_Hokm")), 0, _Var_Row("TafavotTatbighSal90_Hokm"))
                             _Var_SumOther += IIf(IsDBNull(_Var_Row("TafavotTatbighKalanshahr_Hokm")), 0, _Var_Row("TafavotTatbighKalanshahr_Hokm"))
-                            _Var_SumOther += IIf(IsDBNull(_Var_Row("TafavotTatbigh_Maghamat_Hokm")), 0, _Var_Row("TafavotTatbighKalanshahr_Hokm"))
                             _Var_SumOther += IIf(IsDBNull(_Var_Row("FogholadeHemayatGhazai_Hokm")), 0, _Var_Row("FogholadeHemayatGhazai_Hokm"))
                             ' This branch passes the Dtstart year to the minimum lookup instead of
                             ' Sal.
@@ -164,7 +162,6 @@ Partial Public Class FrmInsertHokm580
                             End If
                             _Sum_HadeaghalDaryafti += IIf(IsDBNull(_Var_Row("TafavotTatbighSal90")), 0, _Var_Row("TafavotTatbighSal90"))
                             _Sum_HadeaghalDaryafti += IIf(IsDBNull(_Var_Row("TafavotTatbighKalanshahr")), 0, _Var_Row("TafavotTatbighKalanshahr"))
-                            _Sum_HadeaghalDaryafti += IIf(IsDBNull(_Var_Row("TafavotTatbigh_Maghamat_Hokm")), 0, _Var_Row("TafavotTatbighKalanshahr_Hokm"))
                             _Sum_HadeaghalDaryafti += CLng(IIf(IsDBNull(_Var_Row("FogholadeHemayatGhazai_Hokm")), 0, _Var_Row("FogholadeHemayatGhazai_Hokm")) / Calc_Zarib(IIf(IsDBNull(_Var_Row("Dtstart")), "1388/01/01", _Var_Row("Dtstart")).ToString.Substring(0, 4), 0) * _Zarib)
                             ' The form side is compared with the Sal minimum, scaled by the same
                             ' factor as the decree side.
@@ -211,7 +208,6 @@ Partial Public Class FrmInsertHokm580
                             End If
                             _Sum_HadeaghalDaryafti += IIf(IsDBNull(_Var_Row("TafavotTatbighSal90")), 0, _Var_Row("TafavotTatbighSal90"))
                             _Sum_HadeaghalDaryafti += IIf(IsDBNull(_Var_Row("TafavotTatbighKalanshahr")), 0, _Var_Row("TafavotTatbighKalanshahr"))
-                            _Sum_HadeaghalDaryafti += IIf(IsDBNull(_Var_Row("TafavotTatbigh_Maghamat_Hokm")), 0, _Var_Row("TafavotTatbighKalanshahr_Hokm"))
                             _Sum_HadeaghalDaryafti += CLng(IIf(IsDBNull(_Var_Row("Score_FogholadeHemayatGhazai_Hokm")), 0, _Var_Row("Score_FogholadeHemayatGhazai_Hokm")) / Calc_Zarib(IIf(IsDBNull(_Var_Row("Dtstart")), "1388/01/01", _Var_Row("Dtstart")).ToString.Substring(0, 4), 0) * _Zarib)
                             ' Unlike the other branches, Value is set to 0 explicitly when the
                             ' minimum is already met.

@@ -228,4 +228,18 @@ Public Class Hokm580RowTests
             ClsGlobal._InputDataTwo = mode
         End Try
     End Sub
+
+
+    ' The shortfall from the year's minimum pay counts a decree's big-city difference once, on
+    ' the decree's amounts and on the form's.
+    <Fact>
+    Public Sub MinimumPayCountsTheCityDifferenceOnce()
+        Dim r = New ClsHokm().NewRow()
+        r("Dtstart") = "1403/01/01" : r("Sal") = 1403 : r("Type") = CInt(ClsGlobal._TypeHokm_Bazneshastehi580._Shaghel)
+        r("Shoghl") = 1000000 : r("Shoghl_Hokm") = 1000000
+        r("TafavotTatbighKalanshahr") = 100000 : r("TafavotTatbighKalanshahr_Hokm") = 100000 : r("TafavotTatbigh_Maghamat_Hokm") = 0
+        Dim m = CDbl(ClsGlobal._Calc_Hadeaghal_Hoghogh("1403", ClsGlobal._Taahol._None, True))
+        Dim t = FrmInsertHokm580._Calc_HadeaghalDaryafti("1403/07/01", r)
+        Assert.Equal({m - 1100000, m - 100000}, t.Rows.Cast(Of DataRow).Select(Function(x) CDbl(x("Value"))).ToArray())
+    End Sub
 End Class
