@@ -242,4 +242,19 @@ Public Class Hokm580RowTests
         Dim t = FrmInsertHokm580._Calc_HadeaghalDaryafti("1403/07/01", r)
         Assert.Equal({m - 1100000, m - 100000}, t.Rows.Cast(Of DataRow).Select(Function(x) CDbl(x("Value"))).ToArray())
     End Sub
+
+    ' The score of a decree's job pay is worked out with the decree's own course (office) where
+    ' the form's course (primary, with the 1.1 factor) differs.
+    <Fact>
+    Public Sub RankingScoreUsesTheDecreeCourse()
+        Dim r = New ClsHokm().NewRow()
+        r("Dtstart") = "1403/01/01" : r("Sal") = 1403 : r("Type") = CInt(ClsGlobal._TypeHokm_Bazneshastehi580._Shaghel)
+        r("Tabaghe_Hokm") = 5 : r("Raste_Hokm") = CInt(ClsGlobal._Rasteh.edari)
+        r("Course_Hokm") = CInt(ClsGlobal._Course._Edari) : r("Course") = CInt(ClsGlobal._Course._Ebtedai)
+        Dim office = ClsGlobal.Calc_Emtiaz_Shoghl(5, 0, 0, ClsGlobal._Rasteh.edari, 0, "1403/01/01", ClsGlobal._Course._Edari, False, 0, 0, ClsGlobal._TypeHokm_Bazneshastehi580._Shaghel, True)
+        Assert.NotEqual(office, ClsGlobal.Calc_Emtiaz_Shoghl(5, 0, 0, ClsGlobal._Rasteh.edari, 0, "1403/01/01", ClsGlobal._Course._Ebtedai, False, 0, 0, ClsGlobal._TypeHokm_Bazneshastehi580._Shaghel, True))
+        r("Shoghl_Hokm") = office * 3 : r("Shoghl") = office * 3
+        FrmInsertHokm580._Calc_RotbeBandi(True, r)
+        Assert.Equal(3.0, CDbl(r("Score")))
+    End Sub
 End Class
