@@ -306,13 +306,13 @@ Partial Public Class FrmInsertHokm580
                             ' The filter matches suggestions whose Value equals the current
                             ' amount.
                             DV.RowFilter = "Value=" & NumFogholadeVige.Value
-                            ' Fields are reset from the table's first row only when exactly one
+                            ' Fields are reset from the matching suggestion only when exactly one
                             ' suggestion matches and the percent field still equals the looked-up
                             ' default percent. DBNull becomes 0.
                             If DV.Count = 1 Then
                                 If CDec(NumEmtiazFogholadeVige.Value) = CDec(Aveed_art_Sanavat * 100) Then
-                                    NumEmtiazFogholadeVige.Value = IIf(IsDBNull(_Table.Rows(0)("Darsad")), 0, _Table.Rows(0)("Darsad"))
-                                    NumFogholadeVige.Value = IIf(IsDBNull(_Table.Rows(0)("Value")), 0, _Table.Rows(0)("Value"))
+                                    NumEmtiazFogholadeVige.Value = IIf(IsDBNull(DV(0)("Darsad")), 0, DV(0)("Darsad"))
+                                    NumFogholadeVige.Value = IIf(IsDBNull(DV(0)("Value")), 0, DV(0)("Value"))
                                 End If
                             ElseIf Not DT.Rows.Count <= 1 And Not _Calc_Vige Then
                                 Dim FrmAlarm As New FrmKhata

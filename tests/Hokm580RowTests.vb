@@ -257,4 +257,29 @@ Public Class Hokm580RowTests
         FrmInsertHokm580._Calc_RotbeBandi(True, r)
         Assert.Equal(3.0, CDbl(r("Score")))
     End Sub
+
+    ' The special allowance of a teacher (primary course, 12 % from 1400 at grade 0): the form's
+    ' management score differs from the decree's, so the allowance on the form's amounts differs
+    ' from the one on the decree's; entered as the form's amount, it stays with its percentage.
+    <Fact>
+    Public Sub SpecialAllowanceKeepsTheMatchingSuggestion()
+        Dim seen As Object() = Nothing
+        _Rows.Add(Sub(h)
+                      h.cmbTypeHokm.SelectedIndex = h.cmbTypeHokm.Items.Cast(Of DataRowView).ToList().FindIndex(Function(r) CStr(r("Id_Domain")) = CStr(CInt(ClsGlobal._TypeHokm_Bazneshastehi580._Shaghel)))
+                      h.TxtDtStart.Text = "1403/01/01"
+                      h.TxtDtEnd.Text = "1403/06/31"
+                      h.CmbRaste_Hokm.SelectedValue = CInt(ClsGlobal._Rasteh.edari) : h.CmbRaste.SelectedValue = CInt(ClsGlobal._Rasteh.edari)
+                      h.CmbCourse.SelectedIndex = h.CmbCourse.Items.Cast(Of DataRowView).ToList().FindIndex(Function(r) CStr(r("Id_Domain")) = CStr(CInt(ClsGlobal._Course._Ebtedai)))
+                      h.NumTabaghe_Hokm.Value = 5
+                      h.NumEmtiazFogholadeModiriat_Hokm.Value = 500
+                      h.NumEmtiazFogholadeModiriat.Value = 600
+                      h.NumEmtiazFogholadeVige.Value = 12
+                      Dim t = h._Fill_All_Fi_FogholadeVige(0, 0.12, h._Fill_Var_Row(0, Nothing), False)
+                      h.NumFogholadeVige.Value = CDec(t.Rows(1)("Value"))
+                      h._Calc_FogholadeVigeh()
+                      seen = {CDec(t.Rows(0)("Value")) <> CDec(t.Rows(1)("Value")), h.NumFogholadeVige.Value - CDec(t.Rows(1)("Value")), h.NumEmtiazFogholadeVige.Value}
+                  End Sub)
+        Issue()
+        Assert.Equal(New Object() {True, 0D, 12D}, seen)
+    End Sub
 End Class
