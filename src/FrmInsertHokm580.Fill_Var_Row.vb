@@ -31,9 +31,9 @@ Partial Public Class FrmInsertHokm580
         InfoTemp._DtStart = TxtDtStart.Text
         InfoTemp._DtEnd = TxtDtEnd.Text
         InfoTemp._Score = Convert.ToDouble(NumDefaultZarib.Value)
-        ' When InfoTemp._DarsadZarib is 0 here, 100 is stored and NumDarsadZarib is not read. The
-        ' DarsadZarib column further down always takes the control value.
-        If InfoTemp._DarsadZarib = 0 Then
+        ' When NumDarsadZarib is 0, 100 is stored. The DarsadZarib column further down always
+        ' takes the control value.
+        If NumDarsadZarib.Value = 0 Then
             InfoTemp._DarsadZarib = 100
         Else
             InfoTemp._DarsadZarib = Convert.ToDouble(NumDarsadZarib.Value)

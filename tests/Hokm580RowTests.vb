@@ -282,4 +282,24 @@ Public Class Hokm580RowTests
         Issue()
         Assert.Equal(New Object() {True, 0D, 12D}, seen)
     End Sub
+
+    ' A decree of the category with the percentage (band j, article 9) at 80 %: the decree row and
+    ' its details, built from the dialog, both carry the 80 % the user entered.
+    <Fact>
+    Public Sub DecreeRowKeepsTheEnteredPercentage()
+        Dim seen As Object() = Nothing
+        _Rows.Add(Sub(h)
+                      h.cmbTypeHokm.SelectedIndex = h.cmbTypeHokm.Items.Cast(Of DataRowView).ToList().FindIndex(Function(r) CStr(r("Id_Domain")) = CStr(CInt(ClsGlobal._TypeHokm_Bazneshastehi580._band_j_made_9_takalofat)))
+                      h.TxtDtStart.Text = "1403/01/01"
+                      h.TxtDtEnd.Text = "1403/06/31"
+                      h.CmbRaste_Hokm.SelectedValue = CInt(ClsGlobal._Rasteh.edari) : h.CmbRaste.SelectedValue = CInt(ClsGlobal._Rasteh.edari)
+                      h.NumTabaghe_Hokm.Value = 5
+                      h.NumDarsadZarib.Value = 80
+                      Dim info As ClsHokm.InfoTable = Nothing
+                      Dim row = h._Fill_Var_Row(0, info)
+                      seen = {info._DarsadZarib, CDbl(row("DarsadZarib"))}
+                  End Sub)
+        Issue()
+        Assert.Equal(New Object() {80.0, 80.0}, seen)
+    End Sub
 End Class
