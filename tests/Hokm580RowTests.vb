@@ -302,4 +302,35 @@ Public Class Hokm580RowTests
         Issue()
         Assert.Equal(New Object() {80.0, 80.0}, seen)
     End Sub
+
+    ' The job-score check of the 230 circular (all job scores without the 1.1 factor): on a
+    ' decree at 80 % whose job score still has the factor (80 % of 5,280), the check asks once;
+    ' the user accepts, the score stands at 80 % of 4,800 and the check asks no more.
+    <Fact>
+    Public Sub JobScoreCheckAsksOnceAtAPercentage()
+        Dim seen As Object() = Nothing
+        ClsGlobal._Form580_Shoghl_Calc_All_By_Mutiply_1 = True
+        Try
+            _Rows.Add(Sub(h)
+                          h.cmbTypeHokm.SelectedIndex = h.cmbTypeHokm.Items.Cast(Of DataRowView).ToList().FindIndex(Function(r) CStr(r("Id_Domain")) = CStr(CInt(ClsGlobal._TypeHokm_Bazneshastehi580._band_j_made_9_takalofat)))
+                          h.TxtDtStart.Text = "1403/01/01"
+                          h.TxtDtEnd.Text = "1403/06/31"
+                          h.CmbRaste.SelectedValue = CInt(ClsGlobal._Rasteh.edari) : h.CmbCourse.SelectedIndex = h.CmbCourse.Items.Cast(Of DataRowView).ToList().FindIndex(Function(r) CStr(r("Id_Domain")) = CStr(CInt(ClsGlobal._Course._Edari)))
+                          h.CmbRaste_Hokm.SelectedValue = CInt(ClsGlobal._Rasteh.edari) : h.NumTabaghe_Hokm.Value = 5 : h.NumTabaghe.Value = 5
+                          h.NumDarsadZarib.Value = 80
+                          h.NumEmtiazShoghl.Value = 4224
+                          Dim asked = Function() TestEnv.Messages.Where(Function(m) m.Contains("230")).Count()
+                          Dim before = asked()
+                          h._CheckShoghl()
+                          Dim first = asked() - before
+                          Dim score = h.NumEmtiazShoghl.Value
+                          h._CheckShoghl()
+                          seen = {first, asked() - before, score}
+                      End Sub)
+            Issue()
+        Finally
+            ClsGlobal._Form580_Shoghl_Calc_All_By_Mutiply_1 = False
+        End Try
+        Assert.Equal(New Object() {1, 1, 3840D}, seen)
+    End Sub
 End Class
