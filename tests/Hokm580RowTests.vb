@@ -229,7 +229,6 @@ Public Class Hokm580RowTests
         End Try
     End Sub
 
-
     ' The shortfall from the year's minimum pay counts a decree's big-city difference once, on
     ' the decree's amounts and on the form's.
     <Fact>
