@@ -242,6 +242,22 @@ Public Class Hokm580RowTests
         Assert.Equal({m - 1100000, m - 100000}, t.Rows.Cast(Of DataRow).Select(Function(x) CDbl(x("Value"))).ToArray())
     End Sub
 
+    ' Set to work the minimum pay out on the year's amounts, the form's shortfall counts the
+    ' form's band-Y difference (TafavotBandYe98) with its other amounts.
+    <Fact>
+    Public Sub MinimumPayOnTheYearCountsTheFormAmounts()
+        Dim r = New ClsHokm().NewRow()
+        r("Dtstart") = "1403/01/01" : r("Sal") = 1403 : r("Type") = CInt(ClsGlobal._TypeHokm_Bazneshastehi580._Shaghel)
+        r("Shoghl") = 1000000 : r("Shoghl_Hokm") = 1000000 : r("TafavotBandYe98") = 100000
+        Dim m = CDbl(ClsGlobal._Calc_Hadeaghal_Hoghogh("1403", ClsGlobal._Taahol._None, True))
+        ClsGlobal._Form580_HadeaghlDaryafti_By_Last_Year = True
+        Try
+            Assert.Equal(m - 1100000, CDbl(FrmInsertHokm580._Calc_HadeaghalDaryafti("1403/07/01", r).Rows(1)("Value")))
+        Finally
+            ClsGlobal._Form580_HadeaghlDaryafti_By_Last_Year = False
+        End Try
+    End Sub
+
     ' The score of a decree's job pay is worked out with the decree's own course (office) where
     ' the form's course (primary, with the 1.1 factor) differs.
     <Fact>
