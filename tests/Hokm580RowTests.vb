@@ -273,6 +273,19 @@ Public Class Hokm580RowTests
         Assert.Equal(3.0, CDbl(r("Score")))
     End Sub
 
+    ' The same for a post of the high offices (Maghamat): the decree's post (code 1) counts where
+    ' the form's (code 2) differs.
+    <Fact>
+    Public Sub RankingScoreUsesTheDecreePost()
+        Dim r = New ClsHokm().NewRow()
+        r("Dtstart") = "1403/01/01" : r("Sal") = 1403 : r("Type") = CInt(ClsGlobal._TypeHokm_Bazneshastehi580._Maghamat)
+        r("Tabaghe_Hokm") = 5 : r("Raste_Hokm") = CInt(ClsGlobal._Rasteh.edari) : r("Course_Hokm") = CInt(ClsGlobal._Course._Edari)
+        r("Post_Maghamat_Hokm") = 1 : r("Post_Maghamat") = 2
+        r("Shoghl_Hokm") = 18000 * 1.5 * 3 : r("Shoghl") = 18000 * 1.5 * 3
+        FrmInsertHokm580._Calc_RotbeBandi(True, r)
+        Assert.Equal(3.0, CDbl(r("Score")))
+    End Sub
+
     ' The special allowance of a teacher (primary course, 12 % from 1400 at grade 0): the form's
     ' management score differs from the decree's, so the allowance on the form's amounts differs
     ' from the one on the decree's; entered as the form's amount, it stays with its percentage.
