@@ -643,12 +643,12 @@ Partial Public Class FrmInsertHokm580
                     End If
 
                     If IIf(IsDBNull(_Var_Row("Type")), ClsGlobal._TypeHokm_Bazneshastehi580._Shaghel, _Var_Row("Type")) = ClsGlobal._TypeHokm_Bazneshastehi580._PanjahDarsad_Variz_No_Full Then
-                        For i As Integer = 1 To Tbl.Rows.Count - 1
-                            Tbl.Rows(0)("Value") = CLng(Tbl.Rows(0)("Value") * 0.5)
+                        For i As Integer = 0 To Tbl.Rows.Count - 1
+                            Tbl.Rows(i)("Value") = CLng(Tbl.Rows(i)("Value") * 0.5)
                         Next
                     ElseIf IIf(IsDBNull(_Var_Row("Type")), ClsGlobal._TypeHokm_Bazneshastehi580._Shaghel, _Var_Row("Type")) = ClsGlobal._TypeHokm_Bazneshastehi580._HaftadoPanjDarsad_Variz_No_Full Then
-                        For i As Integer = 1 To Tbl.Rows.Count - 1
-                            Tbl.Rows(0)("Value") = CLng(Tbl.Rows(0)("Value") * 0.75)
+                        For i As Integer = 0 To Tbl.Rows.Count - 1
+                            Tbl.Rows(i)("Value") = CLng(Tbl.Rows(i)("Value") * 0.75)
                         Next
                     End If
                     ' dv2 holds the result rows whose Value differs from the supplement stored on

@@ -361,4 +361,21 @@ Public Class Hokm580RowTests
         End Try
         Assert.Equal(New Object() {1, 1, 3840D}, seen)
     End Sub
+
+    ' A half-pay decree (50 %, no full payment): the difference of the 12 (1-a) note, worked out
+    ' on its amounts, is taken at half.
+    <Fact>
+    Public Sub HalfPayDecreeHalvesTheNoteDifference()
+        Dim r = New ClsHokm().NewRow()
+        r("Dtstart") = "1403/01/01" : r("Sal") = 1403 : r("Type") = CInt(ClsGlobal._TypeHokm_Bazneshastehi580._PanjahDarsad_Variz_No_Full)
+        r("Shoghl") = 500000 : r("Shoghl_Hokm") = 1000000
+        Dim gap = CLng(ClsGlobal._Calc_TafavotTatbigh_J_1_B_Alef_T_12("1403", ClsGlobal._Taahol._None, True) * 0.5) - 1000000
+        ClsGlobal._Form580_TafavotTatbigh_J_1_B_Alef_T_12_Show = True
+        Try
+            Assert.Equal(CDbl(CLng(gap * 0.5)), CDbl(FrmInsertHokm580._Calc_TafavotTatbigh_J_1_B_Alef_T_12("1403/07/01", r).Rows(0)("Value")))
+        Finally
+            ClsGlobal._Form580_TafavotTatbigh_J_1_B_Alef_T_12_Show = False
+        End Try
+    End Sub
+
 End Class
