@@ -376,8 +376,10 @@ Partial Public Class FrmInsertHokm580
 
                             End If
 
+                            ' With no candidate and no note built above, _DataRow is still the
+                            ' blank row made at the top (no message), which is not offered.
                             _dv.RowFilter = "Value=" & _DataRow("Value")
-                            If _dv.Count = 0 Then
+                            If _dv.Count = 0 And _DataRow("Msg") <> String.Empty Then
                                 _Table.Rows.Add(_DataRow)
                             End If
 

@@ -378,4 +378,22 @@ Public Class Hokm580RowTests
         End Try
     End Sub
 
+    ' Shown but not recalculated, the ranking allowance of a teacher (primary course) whose form
+    ' agrees with the decree offers the decree's amount (its 3 % of the decree's pay) first, not
+    ' a blank zero.
+    <Fact>
+    Public Sub RankingAllowanceOffersTheDecreeAmount()
+        Dim r = New ClsHokm().NewRow()
+        r("Dtstart") = "1403/01/01" : r("Sal") = 1403 : r("Type") = CInt(ClsGlobal._TypeHokm_Bazneshastehi580._Shaghel) : r("Rank") = 1 : r("Rank_Hokm") = 1
+        r("Tabaghe_Hokm") = 5 : r("Raste_Hokm") = CInt(ClsGlobal._Rasteh.edari) : r("Course_Hokm") = CInt(ClsGlobal._Course._Ebtedai) : r("Course") = CInt(ClsGlobal._Course._Ebtedai)
+        r("Shoghl_Hokm") = 1000000 : r("Shoghl") = 1000000 : r("Score_Shoghl_Hokm") = 100 : r("Score_Shoghl") = 100
+        r("FogholadeRotbeBandi_Hokm") = 30000 : r("FogholadeRotbeBandi") = 30000
+        ClsGlobal._Form580_RotbeBandi_Show = True
+        Try
+            Dim t = FrmInsertHokm580._Calc_RotbeBandi(False, r)
+            Assert.Equal(Math.Round(CDbl(r("MSum_Hokm")) * 0.03, MidpointRounding.AwayFromZero), CDbl(t.Rows(0)("Value")))
+        Finally
+            ClsGlobal._Form580_RotbeBandi_Show = False
+        End Try
+    End Sub
 End Class
