@@ -522,7 +522,7 @@ Public Class FrmInsertHokmJanus
             If IIf(IsDBNull(ViewItemHokm(0)("ScoreNew")), 0, ViewItemHokm(0)("ScoreNew")) <> 0 Then
                 ObjFrmHamHokm.NumEmtiazIsargari51New.Value = IIf(IsDBNull(ViewItemHokm(0)("ScoreNew")), 0, ViewItemHokm(0)("ScoreNew"))
             Else
-                ObjFrmHamHokm.NumIsargari51Old.Value = IIf(IsDBNull(ViewItemHokm(0)("FiNew")), 0, ViewItemHokm(0)("FiNew"))
+                ObjFrmHamHokm.NumIsargari51New.Value = IIf(IsDBNull(ViewItemHokm(0)("FiNew")), 0, ViewItemHokm(0)("FiNew"))
             End If
         End If
 

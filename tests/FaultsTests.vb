@@ -400,6 +400,39 @@ Public Class FaultsTests
         Assert.Equal({False, True}, shown)
     End Sub
 
+    ' 15. A new decree taking over the last one (the question answered Yes) opens with the new
+    ' amount of its article-51 sacrifice item (code 27, no score) in the new box, the old in the old.
+    <Fact>
+    Public Sub NewDecreeTakesOverArticle51NewAmount()
+        TestEnv.DecreeClerk()
+        Dim prs = New ClsPrsAccess()._Insert(New ClsPrs.InfoTable With {._Code = "12345678", ._Name = "Ali", ._Family = "Rezaei", ._NFather = "Reza", ._Jensiat = "1"})
+        Dim hokm = New ClsTbHokmsAccess()._Insert(New ClsTbHokms.InfoTable With {._Id_TbPrs = prs, ._DtEjra = "1401/01/01", ._State = ClsGlobal._StateHokm._New, ._Serial = 1}, ClsGlobal._TypeDataBase.None, "")
+        Call New ClsTbItemHokmAccess()._Insert(New ClsTbItemHokm.InfoTable With {._ID_TbHokm = hokm, ._CodePardakht = ClsGlobal.CodePardakht.FogholadeIsargariMade51, ._FiOld = 500, ._FiNew = 700})
+        Dim m = TestEnv.OpenMain()
+        Dim shown As New List(Of Decimal)
+        Dim tm As New Timer With {.Interval = 100}
+        AddHandler tm.Tick, Sub()
+                                Dim h = Application.OpenForms.OfType(Of FrmHokm)().FirstOrDefault(Function(x) x.Visible)
+                                If h Is Nothing OrElse Application.OpenForms.Cast(Of Form).Any(Function(x) x.GetType().Name = "MessageBoxForm") Then Return
+                                shown.AddRange({h.NumIsargari51Old.Value, h.NumIsargari51New.Value})
+                                h.Close()
+                            End Sub
+        tm.Start()
+        Try
+            Assert.True(Opens(Of FrmInsertHokmJanus)(m, "BtnPishHokm", Sub(f)
+                                                                           f.TxtCode.Text = "12345678"
+                                                                           f.txtDtEjra.Text = "1402/01/01"
+                                                                           f.TxtCodeType.Text = CInt(ClsGlobal._TypeHokm.SabtAvalieh).ToString
+                                                                           f.BtnOk.PerformClick()
+                                                                           f.Close()
+                                                                       End Sub))
+        Finally
+            tm.Stop()
+            m.Close()
+        End Try
+        Assert.Equal({500D, 700D}, shown)
+    End Sub
+
     ' A debt decree row of the first kind, of 1395, as FrmInsertHokmBedehiKosor_All._Validation
     ' reads it: the degree and field of study given, every amount and score empty.
     Private Shared Function DebtDecreeRow(madrak As ClsGlobal._Madrak, reshte As String) As DataRow
