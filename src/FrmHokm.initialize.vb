@@ -333,9 +333,9 @@ Partial Public Class FrmHokm
                     End If
                     ' This opens from year 1392 onward.
                     If CDbl(TxtDtNew.Text.Substring(0, 4)) > 1391 Then
+                        NumIsargari51New.ReadOnly = False
                         NumIsargari51Old.ReadOnly = False
-                        NumIsargari51Old.ReadOnly = False
-                        NumIsargari51Old.Enabled = True
+                        NumIsargari51New.Enabled = True
                         NumIsargari51Old.Enabled = True
                     End If
                     ' This opens from year 1398 onward.
