@@ -293,11 +293,11 @@ Public Class FrmInsertDetailHistoryModiriat
                                        _sal, _Mah, _day)
 
             My_Row = objDataTable_Khata.NewRow
-            ' The entry is rejected here only when day, month and year all differ from the
-            ' computed span. If any one of the three matches, this check passes. For example, a
-            ' computed 2 years 3 months 10 days against an entered 2 years 0 months 0 days passes.
-            If Not (infoClsTbDetailHistoryModiriatData._Day_TbDetailHistoryModiriat = _day) And _
-                Not (infoClsTbDetailHistoryModiriatData._Month_TbDetailHistoryModiriat = _Mah) And _
+            ' The entry is rejected when the day, the month or the year differs from the
+            ' computed span. For example, a computed 2 years 3 months 10 days against an entered
+            ' 2 years 0 months 0 days is rejected.
+            If Not (infoClsTbDetailHistoryModiriatData._Day_TbDetailHistoryModiriat = _day) Or _
+                Not (infoClsTbDetailHistoryModiriatData._Month_TbDetailHistoryModiriat = _Mah) Or _
                 Not (infoClsTbDetailHistoryModiriatData._Year_TbDetailHistoryModiriat = _sal) Then
                 My_Row("Type") = GetString_Alert(_Alert.khata)
                 My_Row("Msg") = " مقدار سنوات وارد شده بر حسب تاریخ شروع و پایان نادرست می باشد"
@@ -358,8 +358,10 @@ Public Class FrmInsertDetailHistoryModiriat
                 Dim _EndDay As Integer = CInt(TxtDtEnd.Text.Substring(8, 2))
 
                 ' After this call the _End variables are read as the years, months and days
-                ' between the two dates, no longer as the end date itself.
-                _Subract_Sabeghe_Bazneshastegi(_EndtSal, _EndMah, _EndDay, _startSal, _startMah, _startDay, False)
+                ' between the two dates, no longer as the end date itself. They are counted as
+                ' Validation counts them (Calc_SanavatKhedmat, both days included), so OK keeps them.
+                _EndtSal = 0 : _EndMah = 0 : _EndDay = 0
+                Calc_SanavatKhedmat(TxtDtStart.Text, TxtDtEnd.Text, _EndtSal, _EndMah, _EndDay)
 
                 ' The maxima come from the designer: 40 years, 11 months, 29 days. A larger span
                 ' is clamped to the maximum and a message is shown, so the counts then no longer

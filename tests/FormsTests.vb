@@ -119,6 +119,27 @@ Public Class FormsTests
         End Try
     End Sub
 
+    ' The management-history dialog, left after its dates 1392/07/01 to 1392/12/29, shows 6 months
+    ' and OK keeps them; counts where only the year agrees (2 months) are refused and it stays open.
+    <Fact>
+    Public Sub ManagementPeriodKeepsItsSpanAndRefusesAnother()
+        TestEnv.Fresh()
+        Dim got As New List(Of String)
+        For Each mah In {-1, 2}
+            Using f As New FrmInsertDetailHistoryModiriat
+                f.Show()
+                f.TxtName.Text = "مدیر" : f.TxtSnGovahi.Text = "12" : f.TxtDtGovahi.Text = "1392/07/01"
+                f.TxtDtStart.Text = "1392/07/01" : f.TxtDtEnd.Text = "1392/12/29"
+                f.ValidateChildren()
+                If mah >= 0 Then f.NumMah.Value = mah : f.NumRoz.Value = 0
+                got.Add(f.numSal.Value & "/" & f.NumMah.Value & "/" & f.NumRoz.Value)
+                f.BtnOk.PerformClick()
+                got.Add(f.DialogResult.ToString())
+            End Using
+        Next
+        Assert.Equal({"0/6/0", "OK", "0/2/0", "None"}, got)
+    End Sub
+
     ' A form working in the background (its BackgroundWorker) is left to finish.
     Private Shared Function Busy(f As Form) As Boolean
         Return f.GetType().GetFields(Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Any(Function(x) TypeOf x.GetValue(f) Is System.ComponentModel.BackgroundWorker AndAlso CType(x.GetValue(f), System.ComponentModel.BackgroundWorker).IsBusy)
