@@ -440,8 +440,9 @@ Public Class ClsTbTempInsuranceAccess
                 objDB._lstParameterValue.Add(._ID_TbTempInsurance)
             End With
             objDB._StrSql = _StrSql
-            ' As in Insert, the target comes only from the current database type.
-            Return objDB._ExecuteData(IIf(ClsGlobal._Current_DataBase = ClsGlobal._TypeDataBase.Network Or ClsGlobal._Current_DataBase = ClsGlobal._TypeDataBase.Local_SqlExperss, ClsGlobal._TypeDataBase.None, ClsGlobal._TypeDataBase.FromTemp), _StrPath)
+            ' As in Insert, an explicit _Var_TypeDataBase is used as given, and with None the target
+            ' comes from the current database type.
+            Return objDB._ExecuteData(IIf(_Var_TypeDataBase = ClsGlobal._TypeDataBase.None, IIf(ClsGlobal._Current_DataBase = ClsGlobal._TypeDataBase.Network Or ClsGlobal._Current_DataBase = ClsGlobal._TypeDataBase.Local_SqlExperss, ClsGlobal._TypeDataBase.None, ClsGlobal._TypeDataBase.FromTemp), _Var_TypeDataBase), _StrPath)
         Catch _Err As Exception
             ' The error is shown and False is returned, so callers see a failed update the same
             ' way as any other False from _ExecuteData.
@@ -461,7 +462,7 @@ Public Class ClsTbTempInsuranceAccess
             ' NSerial is a Long, so the text joined into the statement is a plain integer literal
             ' and no parameter is registered. If no row matches, nothing is removed.
             objDB._StrSql = " Delete From Tb03 Where Col031  = " & NSerial
-            Return objDB._ExecuteData(IIf(ClsGlobal._Current_DataBase = ClsGlobal._TypeDataBase.Network Or ClsGlobal._Current_DataBase = ClsGlobal._TypeDataBase.Local_SqlExperss, ClsGlobal._TypeDataBase.None, ClsGlobal._TypeDataBase.FromTemp), _StrPath)
+            Return objDB._ExecuteData(IIf(_Var_TypeDataBase = ClsGlobal._TypeDataBase.None, IIf(ClsGlobal._Current_DataBase = ClsGlobal._TypeDataBase.Network Or ClsGlobal._Current_DataBase = ClsGlobal._TypeDataBase.Local_SqlExperss, ClsGlobal._TypeDataBase.None, ClsGlobal._TypeDataBase.FromTemp), _Var_TypeDataBase), _StrPath)
         Catch _Err As Exception
             ' The error is shown to the user and False is returned instead of throwing.
             MsgBox(_Err.Message, MsgBoxStyle.Information, "خطا در حذف اطلاعات")

@@ -100,4 +100,22 @@ Public Class DataTests
         Dim t = New ClsTbHBedehiKosorAccess()._SearchView_For_Print(New ClsTbHBedehiKosor_Print.infoTable With {._Family = "Rezaei2"})
         Assert.Equal({CStr(prs(1))}, t.Rows.Cast(Of DataRow).Select(Function(r) CStr(r("ID_TBPrs"))))
     End Sub
+
+    ' A temporary insurance row of a transfer file is updated and deleted in that file when the
+    ' file is named.
+    <Fact>
+    Public Sub TempInsuranceRowOfANamedFileIsUpdatedAndDeletedThere()
+        TestEnv.Fresh()
+        Dim file = IO.Path.Combine(TestEnv.ProgramDir, "Transfer.kdt")
+        IO.File.WriteAllBytes(file, New Byte() {})
+        Dim t = ClsGlobal._TypeDataBase.Transfer
+        Assert.True(New FrmUpdateDataBase()._Alter_ClsTbTempInsuranceData(t, file))
+        Dim id = New ClsTbTempInsuranceAccess().Insert(New ClsTbTempInsuranceData.InfoTable With {._Code_TbTempInsurance = 1001, ._One_TbTempInsurance = 1}, t, file)
+        Assert.True(New ClsTbTempInsuranceAccess().Update(New ClsTbTempInsuranceData.InfoTable With {._ID_TbTempInsurance = id, ._One_TbTempInsurance = 5}, t, file))
+        Dim rows = Function() New ClsTbTempInsuranceAccess().Search_ClsTbTempInsuranceData(New ClsTbTempInsuranceData.InfoTable With {._Code_TbTempInsurance = 1001}, t, file).Rows.Cast(Of DataRow).Select(Function(r) CInt(r("One_TbTempInsurance")))
+        Assert.Equal({5}, rows())
+        Assert.True(New ClsTbTempInsuranceAccess().Delete(id, t, file))
+        Assert.Empty(rows())
+        Assert.Empty(TestEnv.Messages)
+    End Sub
 End Class
