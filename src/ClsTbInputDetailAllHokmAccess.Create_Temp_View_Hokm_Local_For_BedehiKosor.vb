@@ -382,7 +382,7 @@ Partial Public Class ClsTbInputDetailAllHokmAccess
         objClsDataBase._StrSql &= " Tab_Zarib.Col_Zarib) as Col380 From ("
         ' The coefficient table is built inline: a year-0 row, then one row per year from 1398 up
         ' to the year part of _Date_Max (14030101 / 10000 floors to 1403). Items whose year has no
-        ' row drop out of the inner join and keep their Score.
+        ' row, or a coefficient of 0 (year 0), drop out of the inner join and keep their Score.
         _StrWhere = " Select 0 as Col_Year , 0 as Col_Zarib"
 
         For k = 1398 To Math.Floor(ClsGlobal._Date_Max / 10000)
@@ -410,6 +410,7 @@ Partial Public Class ClsTbInputDetailAllHokmAccess
         objClsDataBase._StrSql &= " on "
         objClsDataBase._StrSql &= "Tab.Sal_TbInputDetailAllHokm"
         objClsDataBase._StrSql &= " = " & "Tab_Zarib.Col_Year"
+        objClsDataBase._StrSql &= " and Tab_Zarib.Col_Zarib<>0"
 
         dtTarikh = New DataTable("T")
         '------------------------Zakhire Dar Hafezeh--------------

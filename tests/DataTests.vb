@@ -118,4 +118,21 @@ Public Class DataTests
         Assert.Empty(rows())
         Assert.Empty(TestEnv.Messages)
     End Sub
+
+    ' The arrears decree query keeps the score of an item of year 0 (no coefficient) and runs
+    ' without an error.
+    <Fact>
+    Public Sub ArrearsDecreeQueryKeepsTheScoreOfAnItemOfYearZero()
+        TestEnv.Fresh()
+        For Each q In {"Insert into Tb37 (Col381, Col383, Col606, Col378, Col2130) values (1001, 1, 7, '1398/01/01', 1)",
+                       "Insert into Tb77 (Col1059, Col383, Col1061, Col377, Col379, Col380, Col1193, Col2129) values (1001, 1, 7, 15, 5000, 0, 0, 1)"}
+            Assert.True(New ClsDataBase With {._StrSql = q}._ExecuteData(ClsGlobal._TypeDataBase.FromTemp), q)
+        Next
+        Dim db As New ClsDataBase
+        db._lstParameterName.Add("@ID_TbPrs")
+        db._lstParameterValue.Add("1001")
+        db._StrSql = ClsTbInputDetailAllHokmAccess._Create_Temp_View_Hokm_Local_For_BedehiKosor("1001", db, "1399/01/01", Nothing)
+        Assert.Equal({0D}, TestEnv.Rows("Select Score From Temp_1001_" & ClsGlobal._MyComputerName.Replace("-", "_") & "_Tb77", ClsGlobal._TypeDataBase.FromTemp).Rows.Cast(Of DataRow).Select(Function(r) CDec(r(0))))
+        Assert.Empty(TestEnv.Messages)
+    End Sub
 End Class
