@@ -922,12 +922,12 @@ Partial Public Class FrmUpdateDataBase
                 l_ClsDataBase._StrSql += " = ( Select Col86 from Tb17"
                 l_ClsDataBase._StrSql += " where convert(nvarchar(MAX),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Col91))=" & 4
                 l_ClsDataBase._StrSql += " and convert(nvarchar(MAX),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Col87))='Admin' "
-                l_ClsDataBase._StrSql += " and convert(nvarchar(MAX),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Col87)) is null )"
+                l_ClsDataBase._StrSql += " and convert(nvarchar(MAX),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Col844)) is null )"
                 l_ClsDataBase._StrSql += " where convert(nvarchar(MAX),DecryptByPassPhrase('" & ClsDataBase._Keys & "',Col106)) not in ( "
             Else
                 l_ClsDataBase._StrSql = " sELECT Col86 from Tb17"
                 l_ClsDataBase._StrSql += " where Col87='Admin'"
-                l_ClsDataBase._StrSql += " and Col87 is null "
+                l_ClsDataBase._StrSql += " and Col844 is null "
                 l_ClsDataBase._StrSql += " and Col91=" & 4
                 Dim dt_Check17 As New DataTable("ASS")
                 l_ClsDataBase._ReadData(dt_Check17, _TypeDataBase.None, "", False)

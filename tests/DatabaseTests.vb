@@ -122,4 +122,15 @@ Public Class DatabaseTests
         Assert.True(New ClsTbHokmBazneshastegiConfirmedAccess()._Update_Item(ClsGlobal._TypeDataBase.None, ""), String.Join(" | ", TestEnv.Messages))
         Assert.Equal({"4/700"}, TestEnv.Rows("Select Col959, Col681 From Tb62 Where Col674=12 And Col695=3", ClsGlobal._TypeDataBase.FromTemp).Rows.Cast(Of DataRow).Select(Function(r) r(0) & "/" & r(1)))
     End Sub
+
+    ' The update gives a setting without owner the Admin user of the software (Tb17) as owner.
+    <Fact>
+    Public Sub UpdateGivesASettingWithoutOwnerTheAdmin()
+        TestEnv.Fresh()
+        Assert.True(New ClsDataBase With {._StrSql = "Insert Into Tb17 (Col87,Col91) Values ('Admin',4)"}._ExecuteData(ClsGlobal._TypeDataBase.Local))
+        Dim admin = TestEnv.Rows("Select Col86 From Tb17 Where Col87='Admin'").Rows(0)(0).ToString()
+        Assert.True(New ClsDataBase With {._StrSql = "Insert Into Tb20 (Col453,Col106,Col107) Values (1,300,'1')"}._ExecuteData(ClsGlobal._TypeDataBase.Local))
+        FrmUpdateDataBase._Alter_ClsTbParameter(ClsGlobal._TypeDataBase.Local)
+        Assert.Equal({admin}, TestEnv.Rows("Select Col1179 From Tb20 Where Col106=300").Rows.Cast(Of DataRow).Select(Function(r) r(0).ToString()))
+    End Sub
 End Class
