@@ -223,7 +223,7 @@ Partial Public Class ClsTbInputDetailAllHokmAccess
             ' This recomputes Score for pay codes 116 and 115 as Fi divided by the coefficient of
             ' the row's year (Sal_TbInputDetailAllHokm). For example, Fi 5,000,000 over a
             ' coefficient of 2,000 gives 2500. Only rows with Fi above 0 and Score below 1 are
-            ' touched, and only for years that have a coefficient row. The cast matches the Score
+            ' touched, and only for years that have a coefficient row other than 0. The cast matches the Score
             ' column's numeric(18,11).
             ._StrSql = " Select Tab.ID_TbInputDetailAllHokm as Col1060,"
             ._StrSql &= " convert(numeric(18,11), "
@@ -262,6 +262,7 @@ Partial Public Class ClsTbInputDetailAllHokmAccess
             ._StrSql &= " on "
             ._StrSql &= "Tab.Sal_TbInputDetailAllHokm"
             ._StrSql &= " = Tab_Zarib.Col_Year"
+            ._StrSql &= " and Tab_Zarib.Col_Zarib<>0"
 
             ._ReadData(_Dt, _TypeDataBase.FromTemp, "", False)
             ' Each new Score is written back by its detail ID, one update per row.

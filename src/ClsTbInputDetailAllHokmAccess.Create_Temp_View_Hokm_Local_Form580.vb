@@ -236,7 +236,7 @@ Partial Public Class ClsTbInputDetailAllHokmAccess
         objClsDataBase._StrSql &= " Tab_Zarib.Col_Zarib) as Col380 From ("
         _strWhere = " Select 0 as Col_Year , 0 as Col_Zarib"
         ' One coefficient row per year from 1398 to the year part of _Date_Max (e.g. 14030512 →
-        ' 1403). Items from earlier years find no row through the inner join and keep their Score.
+        ' 1403). Items from earlier years, or of year 0, find no row through the inner join and keep their Score.
         ' If the upper year is below 1398, only the starting row exists.
         For i As Integer = 1398 To CInt(Math.Floor(ClsGlobal._Date_Max / 10000))
             _strWhere &= " union Select " & i & " as Col_Year , " & ClsGlobal.Calc_Zarib(ClsGlobal._Set_DefaultZarib_In_Hokm_For_Tadil_Or_BandAlef_TafavotBandYe98(i), 0).ToString & " as Col_Zarib "
@@ -256,6 +256,7 @@ Partial Public Class ClsTbInputDetailAllHokmAccess
         objClsDataBase._StrSql &= " on "
         objClsDataBase._StrSql &= "Tab.Sal_TbInputDetailAllHokm"
         objClsDataBase._StrSql &= " = Tab_Zarib.Col_Year"
+        objClsDataBase._StrSql &= " and Tab_Zarib.Col_Zarib<>0"
         objClsDataBase._ReadData(result, ClsGlobal._TypeDataBase.FromTemp, "", False)
         ' One UPDATE per computed row, keyed by ID_TbInputDetailAllHokm. Both values are pasted
         ' into the SQL text.

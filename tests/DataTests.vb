@@ -134,5 +134,10 @@ Public Class DataTests
         db._StrSql = ClsTbInputDetailAllHokmAccess._Create_Temp_View_Hokm_Local_For_BedehiKosor("1001", db, "1399/01/01", Nothing)
         Assert.Equal({0D}, TestEnv.Rows("Select Score From Temp_1001_" & ClsGlobal._MyComputerName.Replace("-", "_") & "_Tb77", ClsGlobal._TypeDataBase.FromTemp).Rows.Cast(Of DataRow).Select(Function(r) CDec(r(0))))
         Assert.Empty(TestEnv.Messages)
+        ' The retirement form's decree query, on a job-right item (code 86) of year 0.
+        Assert.True(New ClsDataBase With {._StrSql = "Update Tb77 Set Col377=86"}._ExecuteData(ClsGlobal._TypeDataBase.FromTemp))
+        db._StrSql = New ClsTbInputDetailAllHokmAccess()._Create_Temp_View_Hokm_Local_Form580("1001", db, "13990101", "13991229")
+        Assert.Equal({0D}, TestEnv.Rows("Select Score From Temp_1001_" & ClsGlobal._MyComputerName.Replace("-", "_") & "_Tb77", ClsGlobal._TypeDataBase.FromTemp).Rows.Cast(Of DataRow).Select(Function(r) CDec(r(0))))
+        Assert.Empty(TestEnv.Messages)
     End Sub
 End Class
