@@ -405,7 +405,7 @@ Friend Class FrmReportOne
                 ' their debt in the ranges' debt lines, which _SearchView reads; the report's search
                 ' takes the decree and the debt from the form's header.
                 Grdinfo.DataSource = If(_Type_Select = Type_Select._BedehiKosor_Estesnaii_InputData, New ClsTbDBedehiKosorAccess()._SearchView(Cls), New ClsTbDBedehiKosorAccess()._Search_ReportOne(Cls, Nothing))
-            Case Type_Select._Form580_All, Type_Select._BedehiKosor_Estesnaii_Form580Data
+            Case Type_Select._Form580_All, Type_Select._Form580_By_Year, Type_Select._BedehiKosor_Estesnaii_Form580Data
                 Dim Cls As New ClsTbH580HistoryView.InfoTable
 
                 Dim _View As New DataView(New ClsTbH580Access()._SearchView_ClsTbH580HistoryView(Cls, Nothing))

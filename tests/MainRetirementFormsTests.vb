@@ -192,6 +192,18 @@ Public Class MainRetirementFormsTests
         Assert.Equal("Rezaei", g.GetRows()(0).Cells("Family").Value)
     End Sub
 
+    ' The report of the Form 580 forms by year lists the stored forms, as the whole report does.
+    <Fact>
+    Public Sub Form580ReportByYearListsTheForms()
+        Dim id = New ClsTbH580Access()._Insert(New ClsTbH580Data.InfoTable With {._ID_TbPrs = CStr(_Prs), ._Status_TbH580 = ClsGlobal._StateHokm._New, ._Type_TbH580 = ClsGlobal._TypeBazneshastegi._Bazneshastegi, ._dtEjra = "1402/01/01", ._Name = "Ali", ._Family = "Rezaei"})
+        Using f As New FrmReportOne With {._Type_Select = FrmReportOne.Type_Select._Form580_By_Year}
+            f.Show()
+            Application.DoEvents()
+            Assert.Equal({id}, f.Grdinfo.GetRows().Select(Function(x) CLng(x.Cells("ID_TbH580").Value)))
+            Assert.Equal("Rezaei", f.Grdinfo.GetRows()(0).Cells("Family").Value)
+        End Using
+    End Sub
+
     ' A report of the end-of-service forms goes to the Excel file the user names.
     <Fact>
     Public Sub ReportExportsTheListedForms()
