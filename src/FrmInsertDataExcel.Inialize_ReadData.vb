@@ -286,7 +286,7 @@ Partial Public Class FrmInsertDataExcel
                     Try
 
                         Dim Ds As New DataSet
-                        Dim Cnn As New OleDb.OleDbConnection("Provider=Microsoft Office 16.0 Access Database Engine OLE DB Provider;Data Source=" & _FileNames & ";Extended Properties=Excel 8.0;")
+                        Dim Cnn As New OleDb.OleDbConnection("Provider=Microsoft Office 16.0 Access Database Engine OLE DB Provider;Data Source=" & _FileNames & ";Extended Properties=Excel 12.0 Xml;")
                         ' Probes for a sheet named after the file. The filled data set is
                         ' discarded and only success matters; Fill opens and closes the connection
                         ' itself.
@@ -310,7 +310,7 @@ Partial Public Class FrmInsertDataExcel
                     Try
 
                         Dim Ds As New DataSet
-                        Dim Cnn As New OleDb.OleDbConnection("Provider=Microsoft Office 16.0 Access Database Engine OLE DB Provider;Data Source=" & _FileNames & ";Extended Properties=Excel 8.0;")
+                        Dim Cnn As New OleDb.OleDbConnection("Provider=Microsoft Office 16.0 Access Database Engine OLE DB Provider;Data Source=" & _FileNames & ";Extended Properties=Excel 12.0 Xml;")
                         Dim Dad As New OleDb.OleDbDataAdapter("select * from [Sheet1$]", Cnn)
                         Dad.TableMappings.Add("Table", "Tb22")
 
@@ -367,9 +367,10 @@ Partial Public Class FrmInsertDataExcel
         End Try
 
         If _CheckRead = False Then
-            ' The retry uses the newer provider on the same sheet, _ActiveSheet. Its Fill is not
-            ' guarded, so a failure here reaches the caller.
-            Cnn = New OleDb.OleDbConnection("Provider=Microsoft Office 16.0 Access Database Engine OLE DB Provider;Data Source=" & _FileNames & ";Extended Properties=Excel 8.0;")
+            ' The retry uses the newer provider on the same sheet, _ActiveSheet, declaring the
+            ' OpenXML format for an .xlsx. Its Fill is not guarded, so a failure here reaches the
+            ' caller.
+            Cnn = New OleDb.OleDbConnection("Provider=Microsoft Office 16.0 Access Database Engine OLE DB Provider;Data Source=" & _FileNames & ";Extended Properties=" & If(_FileNames.Split(New [Char]() {"."c})(_FileNames.Split(New [Char]() {"."c}).Length - 1).Trim.ToLower = "xlsx", "Excel 12.0 Xml", "Excel 8.0") & ";")
             Dad = New OleDb.OleDbDataAdapter("select * from [" & _ActiveSheet & "$]", Cnn)
             Dad.TableMappings.Add("Table", "Tb22")
             Dad.Fill(Ds)
