@@ -100,7 +100,7 @@ Partial Public Class FrmInsertData_Base
                     ' filling from that sheet succeeds.
                     Try
                         Dim _DS As New DataSet
-                        Dim _OleDbConnection As OleDbConnection = New OleDbConnection("Provider=Microsoft Office 16.0 Access Database Engine OLE DB Provider;Data Source=" & _FileNames & ";Extended Properties=Excel 8.0;")
+                        Dim _OleDbConnection As OleDbConnection = New OleDbConnection("Provider=Microsoft Office 16.0 Access Database Engine OLE DB Provider;Data Source=" & _FileNames & ";Extended Properties=Excel 12.0 Xml;")
                         Dim _OleDbDataAdapter As New OleDbDataAdapter("select * from [" + _SheetName + "$]", _OleDbConnection)
                         _OleDbDataAdapter.TableMappings.Add("Table", "Tb86")
                         _OleDbDataAdapter.Fill(_DS)
@@ -118,7 +118,7 @@ Partial Public Class FrmInsertData_Base
                 If _CheckSheet = False Then
                     Try
                         Dim _DS As New DataSet
-                        Dim _OleDbConnection As OleDbConnection = New OleDbConnection("Provider=Microsoft Office 16.0 Access Database Engine OLE DB Provider;Data Source=" & _FileNames & ";Extended Properties=Excel 8.0;")
+                        Dim _OleDbConnection As OleDbConnection = New OleDbConnection("Provider=Microsoft Office 16.0 Access Database Engine OLE DB Provider;Data Source=" & _FileNames & ";Extended Properties=Excel 12.0 Xml;")
                         Dim _OleDbDataAdapter As New OleDbDataAdapter("select * from [" + _Match_BaseTablesName_By_SheetName(_Current_Tables) + "$]", _OleDbConnection)
                         _OleDbDataAdapter.TableMappings.Add("Table", "Tb86")
                         _OleDbDataAdapter.Fill(_DS)
@@ -188,10 +188,11 @@ Partial Public Class FrmInsertData_Base
 
                 End Try
 
-                ' The retry uses the same sheet name. Only the table mapping name differs, which
-                ' does not matter to the caller because Tables(0) is returned.
+                ' The retry uses the same sheet name, declaring the OpenXML format for an .xlsx. Only
+                ' the table mapping name differs, which does not matter to the caller because
+                ' Tables(0) is returned.
                 If _Checking = False Then
-                    _OleDbConnection = New OleDbConnection("Provider=Microsoft Office 16.0 Access Database Engine OLE DB Provider;Data Source=" & _FileNames & ";Extended Properties=Excel 8.0;")
+                    _OleDbConnection = New OleDbConnection("Provider=Microsoft Office 16.0 Access Database Engine OLE DB Provider;Data Source=" & _FileNames & ";Extended Properties=" & If(My.Computer.FileSystem.GetFileInfo(_FileNames).Extension.ToUpper = ".Xlsx".ToUpper, "Excel 12.0 Xml", "Excel 8.0") & ";")
                     _OleDbDataAdapter = New OleDbDataAdapter("select * from [" + _Match_BaseTablesName_By_SheetName(_Current_Tables) + "$]", _OleDbConnection)
                     _OleDbDataAdapter.TableMappings.Add("Table", _Match_BaseTablesName_By_SheetName(_Current_Tables))
                     _OleDbDataAdapter.Fill(_DtSet)
