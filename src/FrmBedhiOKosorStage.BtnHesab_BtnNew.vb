@@ -89,7 +89,7 @@ Partial Public Class FrmBedhiOKosorStage
 
 
                         _FrmInsertHokmBedehiHamahang._Id_Prs = _Id_Prs
-                        _FrmInsertHokmBedehiHamahang._Nserial = _Nserial_Hokm
+                        _FrmInsertHokmBedehiHamahang._Nserial = _TbHokm.Rows(0)("Id_TbHokms")
                         ' Runs the dialog's own calculation so its item grid is filled before it
                         ' is shown. It must come after _Id_Prs and _Nserial are set, because the
                         ' dialog reads them.
@@ -183,7 +183,7 @@ Partial Public Class FrmBedhiOKosorStage
 
 
                         _FrmInsertHokmBedehiBefore1370._Id_Prs = _Id_Prs
-                        _FrmInsertHokmBedehiBefore1370._Nserial = _Nserial_Hokm
+                        _FrmInsertHokmBedehiBefore1370._Nserial = _TbHokm.Rows(0)("Id_TbHokms")
                         _FrmInsertHokmBedehiBefore1370.BtnHesab.PerformClick()
 
                         Dim _InfoItem As New ClsTbItemHokm.InfoTable
@@ -289,7 +289,7 @@ Partial Public Class FrmBedhiOKosorStage
 
 
                         _FrmInsertHokmBedehiKhadamat._Id_Prs = _Id_Prs
-                        _FrmInsertHokmBedehiKhadamat._Nserial = _Nserial_Hokm
+                        _FrmInsertHokmBedehiKhadamat._Nserial = _TbHokm.Rows(0)("Id_TbHokms")
                         _FrmInsertHokmBedehiKhadamat.BtnHesab.PerformClick()
                         Dim _InfoItem As New ClsTbItemHokm.InfoTable
                         _InfoItem._ID_TbHokm = _Nserial_Hokm

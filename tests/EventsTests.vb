@@ -352,4 +352,41 @@ Public Class EventsTests
         ClsGlobal._Form580_TafavotTatbigh_J_1_B_Alef_T_12_Show = False ' OK loaded it for the session; later tests start without it
     End Sub
 
+    ' The debt form's decree button (not in simple mode), with no decree attached yet and one
+    ' retirement-debt decree stored for the person: each law's decree dialog is given that decree's
+    ' id, so its OK updates it rather than storing a second one.
+    <Theory>
+    <InlineData(ClsGlobal._TypeGhanon.Hamahang)>
+    <InlineData(ClsGlobal._TypeGhanon.Before70)>
+    <InlineData(ClsGlobal._TypeGhanon.Khadamat)>
+    Public Sub FrmBedhiOKosorStage_DecreeDialogTakesThePersonsStoredDecree(law As ClsGlobal._TypeGhanon)
+        Dim id = New ClsTbHokmsAccess()._Insert(New ClsTbHokms.InfoTable With {._Id_TbPrs = _Prs, ._TypeHokm = ClsGlobal._TypeHokm.BedehiBazneshastegi, ._SnHokm = "7", ._Goroh = 5, ._DtEjra = "1369/06/01", ._DtSodor = "1369/06/01"})
+        Dim f As New FrmBedhiOKosorStage With {._DtEjra = "1369/06/01", ._Var_TypeGhanon = law, ._Id_Prs = _Prs, ._Show_FormInsert = True}
+        f.TxtEjraHokm.Text = "1369/06/01"
+        f._intialize()
+        f.Show()
+        Application.DoEvents()
+        Dim given As Object = Nothing
+        Dim tm As New Timer With {.Interval = 100}
+        AddHandler tm.Tick, Sub()
+                                Dim d = TestEnv.TopModal()
+                                If d Is Nothing OrElse d Is f OrElse Application.OpenForms.Cast(Of Form).Any(Function(x) x.GetType().Name = "MessageBoxForm") Then Return
+                                tm.Stop()
+                                given = d.GetType().GetField("_Nserial").GetValue(d)
+                                CObj(d.Controls.Find("BtnOk", True).First()).PerformClick()
+                                If d.Visible Then d.Close()
+                            End Sub
+        ClsGlobal._BedehiKosor_Simple = False
+        Try
+            tm.Start()
+            f.BtnHesab.PerformClick()
+        Finally
+            tm.Stop()
+            ClsGlobal._BedehiKosor_Simple = True
+            f.Close()
+        End Try
+        Assert.Equal({id & " 7"}, New ClsTbHokmsAccess()._Search(New ClsTbHokms.InfoTable With {._Id_TbPrs = _Prs, ._TypeHokm = ClsGlobal._TypeHokm.BedehiBazneshastegi}).Rows.Cast(Of DataRow).Select(Function(r) r("Id_TbHokms") & " " & r("SnHokm")))
+        Assert.Equal(id, CLng(given))
+    End Sub
+
 End Class
