@@ -151,7 +151,7 @@ Partial Public Class FrmAllOption
         ' This formula must stay identical to the one used for the same box in the multiply
         ' handlers. Otherwise, the box's enabled state would depend on which box was clicked last.
         Ckb_Form580_Tadil_Or_BandAlef_Hokm_Mabna_Calc_by_Option.Enabled = (Ckb_Form580_Shoghl_Calc_All_By_Mutiply_1.Checked Or Ckb_Form580_Shoghl_Calc_By_Mutiply_1_For_Exist_Vige.Checked) And (Ckb_Tadil_Calc_By_Software.Checked Or Ckb_Form580_Tadil_Or_BandAlef_Calc_By_TafavotTatbigh_Other.Checked)
-        If Not Ckb_Form580_Tadil_Or_BandAlef_Calc_By_Shoghl_1_Other.Checked Then Ckb_Form580_Tadil_Or_BandAlef_Hokm_Mabna_Calc_by_Option.Checked = IIf(Not Ckb_Form580_Tadil_Or_BandAlef_Hokm_Mabna_Calc_by_Option.Enabled = True, False, Ckb_Form580_Tadil_Or_BandAlef_Hokm_Mabna_Calc_by_Option.Checked)
+        If Not Ckb_Form580_Tadil_Or_BandAlef_Calc_By_TafavotTatbigh_Other.Checked Then Ckb_Form580_Tadil_Or_BandAlef_Hokm_Mabna_Calc_by_Option.Checked = IIf(Not Ckb_Form580_Tadil_Or_BandAlef_Hokm_Mabna_Calc_by_Option.Enabled = True, False, Ckb_Form580_Tadil_Or_BandAlef_Hokm_Mabna_Calc_by_Option.Checked)
     End Sub
 
     ''' <summary>
