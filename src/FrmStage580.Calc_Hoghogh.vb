@@ -204,7 +204,7 @@ Partial Public Class FrmStage580
                 ' Up to 30 years plus the allowance, the average is prorated over the enlarged
                 ' denominator. Beyond that, each year over 30 adds 2.5% of the average, prorated
                 ' per day.
-                If (NumSanavat.Value * 360 + NumMah.Value * 30 + NumRoz.Value) <= 10800 + Vij And Vij > 0 Then
+                If (NumSanavat.Value * 360 + NumMah.Value * 30 + NumRoz.Value) <= 10800 + Vij Then
 
                     Select Case _Form580_Average_Hoghogh_RoundType
                         Case ClsGlobal._TypeRound._Ceiling
@@ -230,9 +230,9 @@ Partial Public Class FrmStage580
 
             Else
 
-                ' The allowance only decides which branch is taken here. It is zeroed first, so
-                ' the proration divides by 10800 alone.
-                If (NumSanavat.Value * 360 + NumMah.Value * 30 + NumRoz.Value) <= 10800 And Vij > 0 Then
+                ' For values other than 1 the allowance does not count: up to 30 years the
+                ' average is prorated over 10800 alone.
+                If (NumSanavat.Value * 360 + NumMah.Value * 30 + NumRoz.Value) <= 10800 Then
                     Vij = 0
                     Select Case _Form580_Average_Hoghogh_RoundType
                         Case ClsGlobal._TypeRound._Ceiling

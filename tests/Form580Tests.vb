@@ -100,8 +100,8 @@ Public Class Form580Tests
     ' end day is not counted). The decree's form total is its job score ((2400 + 200 per class
     ' above 1) × 1.5; class 4, then 5) plus the management score, at the execution year's
     ' coefficient; the form stores the average pay (the totals weighted by their days over two
-    ' 360-day years, rounded) and the pension (the average, less 2.5% a year for the service short
-    ' of 30 years, per day). Both drafts are listed under BtnOkForms.
+    ' 360-day years, rounded) and the pension (the average prorated by the service days over 30
+    ' years, rounded). Both drafts are listed under BtnOkForms.
     <Fact>
     Public Sub Form580IsIssuedForEachPerson()
         For Each c In {"11111111", "22222222"}
@@ -116,10 +116,26 @@ Public Class Form580Tests
             Assert.True(r.Rows.Count = 1, r.Rows.Count & " rows: " & String.Join(", ", Shown) & " | " & String.Join(" | ", TestEnv.Messages))
             Dim sum = ((2400 + 200 * (If(p = Prs(0), 4, 5) - 1)) * 1.5 + 500) * z
             Dim ave = Math.Round(sum * 358 / 720, 0, MidpointRounding.AwayFromZero)
-            Dim pension = ave + Math.Round(ave * ((27 - 30) * 360 + 8 * 30 + 20) * 0.025 / 360, 0, MidpointRounding.AwayFromZero)
+            Dim pension = Math.Round(ave * (27 * 360 + 8 * 30 + 20) / 10800, 0, MidpointRounding.AwayFromZero)
             Assert.Equal("1 5 27 8 20 1375/04/11 1403/01/01 27 1380/01/01 1380/04/01 3 1402/01/01 1402/12/29 1 358 " & sum & " " & ave & " " & pension, String.Join(" ", r.Rows(0).ItemArray.Select(Function(v) Convert.ToString(v))))
         Next
         TestEnv.ClickMain("BtnOkForms")
         Assert.Equal({"1 11111111", "1 22222222"}, _Listed)
+    End Sub
+
+    ' A woman's form, issued the same way, stores the pension prorated by the service days over
+    ' 30 years too.
+    <Fact>
+    Public Sub WomansPensionIsProrated()
+        Dim p = New ClsPrsAccess()._Insert(New ClsPrs.InfoTable With {._Code = "33333333", ._Name = "Zahra", ._Family = "Karimi", ._NFather = "Reza",
+            ._Jensiat = "2", ._DtBorn = "1350/01/01", ._CMeli = "3333333300", ._ShSh = "12", ._dtEstekhdam = "1375/01/01"})
+        _Code = "33333333"
+        _Class = 4
+        TestEnv.ClickMain("BtnPishForms")
+        Dim r = TestEnv.Rows("Select Col823,Col824 From Tb69 Where Col746=" & p)
+        Assert.True(r.Rows.Count = 1, r.Rows.Count & " rows: " & String.Join(", ", Shown) & " | " & String.Join(" | ", TestEnv.Messages))
+        Dim ave = CLng(r.Rows(0)(0))
+        Assert.True(ave > 0)
+        Assert.Equal(Math.Round(ave * (27 * 360 + 8 * 30 + 20) / 10800, 0, MidpointRounding.AwayFromZero), CDbl(r.Rows(0)(1)))
     End Sub
 End Class
