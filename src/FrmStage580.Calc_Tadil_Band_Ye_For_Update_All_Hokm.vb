@@ -133,8 +133,7 @@ Partial Public Class FrmStage580
                                                             IIf(_Form580_Tadil_Or_BandAlef_Calc_ForAfter1400_ByScore1400 And infoClsHokm._Sal > 1401, 1400, _Execute_Year_Last_Tadil)), _
                                                         infoClsHokm._DtStart.Substring(0, 4)))), 0) _
                                         * ClsGlobal.Calc_Zarib(objDataView(_index).Item("Dtstart").Substring(0, 4), 0)) _
-                                    <= CLng(objDataView(_index).Item("Max_Score_Tadil") * ClsGlobal.Calc_Zarib(objDataView(_index).Item("Dtstart").Substring(0, 4), 0)) _
-                                       * ClsGlobal.Calc_Zarib(objDataView(_index).Item("Dtstart").Substring(0, 4), 0) Then
+                                    <= CLng(objDataView(_index).Item("Max_Score_Tadil") * ClsGlobal.Calc_Zarib(objDataView(_index).Item("Dtstart").Substring(0, 4), 0)) Then
                                     ' When the test holds, the amount is Max_Score_Tadil times the
                                     ' chosen-year coefficient and the score is Max_Score_Tadil.
                                     infoClsHokm._Tadil = CLng(objDataView(_index).Item("Max_Score_Tadil") _
@@ -211,8 +210,7 @@ Partial Public Class FrmStage580
                                                                 IIf(_Form580_Tadil_Or_BandAlef_Calc_ForAfter1400_ByScore1400 And infoClsHokm._Sal > 1401, 1400, _Execute_Year_Last_Tadil)), _
                                                             infoClsHokm._DtStart.Substring(0, 4)))), 0) _
                                             * ClsGlobal.Calc_Zarib(objDataView(_index).Item("Dtstart").Substring(0, 4), 0)) _
-                                        <= CLng(objDataView(_index).Item("Max_Score_Tadil") * ClsGlobal.Calc_Zarib(objDataView(_index).Item("Dtstart").Substring(0, 4), 0)) _
-                                           * ClsGlobal.Calc_Zarib(objDataView(_index).Item("Dtstart").Substring(0, 4), 0) Then
+                                        <= CLng(objDataView(_index).Item("Max_Score_Tadil") * ClsGlobal.Calc_Zarib(objDataView(_index).Item("Dtstart").Substring(0, 4), 0)) Then
 
                                         ' Within both limits, the amount stays the computed value
                                         ' and the score is the quotient by the chosen-year
@@ -300,8 +298,7 @@ Partial Public Class FrmStage580
                                                                         infoClsHokm._DtStart.Substring(0, 4)))), 0)
 
                         If CLng(_Tadil_BandYE_forCheck_Last_Max_Score97 * ClsGlobal.Calc_Zarib(objDataView(_index).Item("Dtstart").Substring(0, 4), 0)) _
-                            <= CLng(objDataView(_index).Item("Max_Score_Tadil") * ClsGlobal.Calc_Zarib(objDataView(_index).Item("Dtstart").Substring(0, 4), 0)) _
-                               * ClsGlobal.Calc_Zarib(objDataView(_index).Item("Dtstart").Substring(0, 4), 0) Then
+                            <= CLng(objDataView(_index).Item("Max_Score_Tadil") * ClsGlobal.Calc_Zarib(objDataView(_index).Item("Dtstart").Substring(0, 4), 0)) Then
                             ' When the test holds, the amount and score come from Max_Score_Tadil,
                             ' as in the capped Max_Fi branch above.
                             infoClsHokm._Tadil = CLng(objDataView(_index).Item("Max_Score_Tadil") _

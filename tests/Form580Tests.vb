@@ -16,6 +16,8 @@ Public Class Form580Tests
     Private ReadOnly Shown As New List(Of String)
     Private _Code As String
     Private _Class As Integer
+    ' Tadil scores entered on the decree: the decree's and the form's (0: none).
+    Private _TadilHokm, _Tadil As Integer
     Private _Listed As List(Of String)
     Private ReadOnly Prs As New List(Of Long)
 
@@ -87,6 +89,7 @@ Public Class Form580Tests
             d.CmbRaste_Hokm.SelectedValue = CInt(ClsGlobal._Rasteh.edari) : d.CmbRaste.SelectedValue = CInt(ClsGlobal._Rasteh.edari)
             d.NumTabaghe_Hokm.Value = _Class
             d.NumEmtiazFogholadeModiriat_Hokm.Value = 500
+            If _TadilHokm <> 0 Then d.NumEmtiazTadil_Hokm.Value = _TadilHokm : d.NumEmtiazTadil.Value = _Tadil
             d.Btnok.PerformClick()
         ElseIf TypeOf f Is FrmSelectViewAllForm Then
             _Listed = CType(f, FrmSelectViewAllForm).GrdInfo.GetRows().Select(Function(r) CStr(r.Cells("Type_Event").Value & " " & r.Cells("Code").Value)).ToList()
@@ -137,5 +140,34 @@ Public Class Form580Tests
         Dim ave = CLng(r.Rows(0)(0))
         Assert.True(ave > 0)
         Assert.Equal(Math.Round(ave * (27 * 360 + 8 * 30 + 20) / 10800, 0, MidpointRounding.AwayFromZero), CDbl(r.Rows(0)(1)))
+    End Sub
+
+    ' With the Tadil worked out by the program, a 1402 decree with a decree Tadil score of 200 and
+    ' a form score of 100: with the carried maximum as a floor (Max_Fi), with or without the
+    ' earlier-decree limit, the larger amount is stored, 200 at the 1401 coefficient; without
+    ' Max_Fi the form score caps it, 100 at the 1402 coefficient.
+    <Theory>
+    <InlineData(True, True, 200, "1401")>
+    <InlineData(True, False, 200, "1401")>
+    <InlineData(False, True, 100, "1402")>
+    Public Sub TadilOfTheFormScore(maxFi As Boolean, lastYear As Boolean, score As Integer, year As String)
+        For Each t In {ClsGlobal.Parameter._Form580_Tadil_Or_BandAlef_Calc_By_Software, ClsGlobal.Parameter._Form580_Tadil_Or_BandAlef_Max_Fi, ClsGlobal.Parameter._Form580_Tadil_Or_BandAlef_MaxValue_Equal_LastYear}
+            Dim v = If(t = ClsGlobal.Parameter._Form580_Tadil_Or_BandAlef_Max_Fi, maxFi, If(t = ClsGlobal.Parameter._Form580_Tadil_Or_BandAlef_MaxValue_Equal_LastYear, lastYear, True))
+            Call New ClsParameterAccess()._Insert(New ClsParameter.InfoTable With {._Type_TbPara = t, ._Id_TbUser = ClsGlobal._CurrentUser, ._Id_TbMantaghe = CInt(ClsGlobal._CurrentMantaghe), ._Value_TbPara = v.ToString})
+        Next
+        Try
+            _Code = "11111111"
+            _Class = 4
+            _TadilHokm = 200
+            _Tadil = 100
+            TestEnv.ClickMain("BtnPishForms")
+        Finally
+            ClsGlobal._Form580_Tadil_Or_BandAlef_Calc_By_Software = False
+            ClsGlobal._Form580_Tadil_Or_BandAlef_Max_Fi = False
+            ClsGlobal._Form580_Tadil_Or_BandAlef_MaxValue_Equal_LastYear = True
+        End Try
+        Dim r = TestEnv.Rows("Select Tb21.Col126 From Tb21 inner join Tb69 on Tb21.Col813=Tb69.Col744 Where Tb69.Col746=" & Prs(0))
+        Assert.True(r.Rows.Count = 1, r.Rows.Count & " rows: " & String.Join(", ", Shown) & " | " & String.Join(" | ", TestEnv.Messages))
+        Assert.Equal(CLng(score * ClsGlobal.Calc_Zarib(year, 0)), CLng(r.Rows(0)(0)))
     End Sub
 End Class
