@@ -103,10 +103,10 @@ Partial Public Class FrmStageFormFiveOne
 
                         End With
 
-                        ' Each row overwrites HaveErro, so only the outcome of the last inserted
-                        ' row reaches the message at the end. An empty grid leaves the value from
-                        ' the step before.
-                        HaveErro = Not (New ClsTbRizKosorAccess().Insert(InfoTbRizKosor) = -1)
+                        ' A failed row keeps HaveErro False for the rest of the save, and the later
+                        ' rows are still written (And runs the insert either way). An empty grid
+                        ' leaves the value from the step before.
+                        HaveErro = HaveErro And Not (New ClsTbRizKosorAccess().Insert(InfoTbRizKosor) = -1)
                     Next
 
                     If Not New ClsTbDetailFormFiveOneAccess()._Delete_ID_TbHeaderFormFiveOne(_NSerial_TbHeaderFormFiveOne) = True Then
@@ -140,7 +140,7 @@ Partial Public Class FrmStageFormFiveOne
                             InfoResult._DtRegister_TbDetailFormFiveOne = ClsGlobal._CurrentDate
 
                         End With
-                        HaveErro = Not (New ClsTbDetailFormFiveOneAccess()._Insert(InfoResult) = -1)
+                        HaveErro = HaveErro And Not (New ClsTbDetailFormFiveOneAccess()._Insert(InfoResult) = -1)
                     Next
 
                     ' Ruling links are replaced the same way, with one link row per row of the
@@ -156,12 +156,12 @@ Partial Public Class FrmStageFormFiveOne
                             ' A missing ruling ID is stored as 0.
                             ._ID_TbHokms = IIf(IsDBNull(RowOfGridEX.Cells("ID_TbHokms").Value), 0, RowOfGridEX.Cells("ID_TbHokms").Value)
                         End With
-                        HaveErro = Not (New ClsTbConnect_HeaderFormFiveOne_HokmsAccess().Insert(InfoTbHokms) = -1)
+                        HaveErro = HaveErro And Not (New ClsTbConnect_HeaderFormFiveOne_HokmsAccess().Insert(InfoTbHokms) = -1)
                     Next
                 End If
 
-                ' The success message depends only on the last value of HaveErro, which comes from
-                ' whichever step ran last.
+                ' The success message shows only when the header and every row inserted above were
+                ' saved.
                 If HaveErro = True Then
                     MsgBox("عملیات ذخیره اطلاعات  با موفقیت انجام شد", MsgBoxStyle.Information, "عملیلت موفق")
                 Else
