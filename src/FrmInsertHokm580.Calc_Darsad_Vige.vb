@@ -94,6 +94,7 @@ Partial Public Class FrmInsertHokm580
                     objDataRowClsHokm("MSum") += CDbl(objDataRowClsHokm("HadeaghlDaryafti"))
                     objDataRowClsHokm("MSum") += IIf((CDbl(TxtDtStart.Text.Substring(0, 4))) > 1397, CDbl(objDataRowClsHokm("Tadil")), 0)
                     objDataRowClsHokm("MSum") += IIf((CDbl(TxtDtStart.Text.Substring(0, 4))) > 1397, CDbl(objDataRowClsHokm("TafavotBandYe98")), 0)
+                    _Sum = objDataRowClsHokm("MSum")
 
                     ' Like MSum, MSum_Hokm is set first in this branch, so any value the given
                     ' row already holds is replaced.

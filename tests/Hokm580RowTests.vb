@@ -311,6 +311,26 @@ Public Class Hokm580RowTests
         Assert.Equal(New Object() {True, 0D, 12D}, seen)
     End Sub
 
+    ' The special allowance's percentage worked out on a given decree row, not the dialog's
+    ' fields: 1,545,280 is 32 % of the row's form total (1,000) at the 1403 coefficient, so the
+    ' decree side shows 32, not its 16 % of the decree total.
+    <Fact>
+    Public Sub SpecialAllowancePercentageOnAGivenRow()
+        Dim seen As Decimal = -1
+        _Rows.Add(Sub(h)
+                      h.cmbTypeHokm.SelectedIndex = h.cmbTypeHokm.Items.Cast(Of DataRowView).ToList().FindIndex(Function(r) CStr(r("Id_Domain")) = CStr(CInt(ClsGlobal._TypeHokm_Bazneshastehi580._Shaghel)))
+                      h.TxtDtStart.Text = "1403/01/01"
+                      h.TxtDtEnd.Text = "1403/06/31"
+                      h.NumFogholadeVige.Value = 1
+                      Dim row = New ClsHokm().NewRow()
+                      row("Shoghl") = 1000 : row("Shoghl_Hokm") = 2 * 1000 * ClsGlobal.Calc_Zarib("1403", 0) : row("Vige_Hokm") = 1545280
+                      h._Calc_Darsad_Vige(row)
+                      seen = h.NumEmtiazFogholadeVige_Hokm.Value
+                  End Sub)
+        Issue()
+        Assert.Equal(32D, seen)
+    End Sub
+
     ' A decree of the category with the percentage (band j, article 9) at 80 %: the decree row and
     ' its details, built from the dialog, both carry the 80 % the user entered.
     <Fact>
