@@ -142,12 +142,12 @@ Partial Public Class FrmInsertHokm580
                         If IIf(IsDBNull(dv(0)("Shoghl_Hokm")), 0, dv(0)("Shoghl_Hokm")) <> 0 And IIf(IsDBNull(dv(0)("Score_Shoghl_Hokm")), 0, dv(0)("Score_Shoghl_Hokm")) <> 0 Then
                             ' tadilHM is the previous decree's amount per Shoghl point, scaled by
                             ' the DarsadZarib percent and rounded to a whole number by CLng, e.g.
-                            ' 3,000,000 / 1000 at 100 percent gives 3000. If Shoghl_Hokm is zero
-                            ' or null while its score is not, tadilHM stays 0.
+                            ' 3,000,000 / 1000 at 100 percent gives 3000.
                             tadilHM = CLng(dv(0)("Shoghl_Hokm") / dv(0)("Score_Shoghl_Hokm") * NumDarsadZarib.Value * 0.01)
-                        ElseIf IIf(IsDBNull(dv(0)("Score_Shoghl_Hokm")), 0, dv(0)("Score_Shoghl_Hokm")) = 0 Then
-                            ' With no Shoghl score on the previous decree, the fixed 1797 is used
-                            ' as the per-point amount for 1397 decrees.
+                        Else
+                            ' With no Shoghl score or no Shoghl amount on the previous decree (an
+                            ' unpaid one keeps its score), the fixed 1797 is used as the per-point
+                            ' amount for 1397 decrees.
                             tadilHM = 1797
                         End If
                     Else
@@ -168,7 +168,7 @@ Partial Public Class FrmInsertHokm580
                         End If
                         If IIf(IsDBNull(dv(0)("Shoghl_Hokm")), 0, dv(0)("Shoghl_Hokm")) <> 0 And IIf(IsDBNull(dv(0)("Score_Shoghl_Hokm")), 0, dv(0)("Score_Shoghl_Hokm")) <> 0 Then
                             tadilHM = CLng(dv(0)("Shoghl_Hokm") / dv(0)("Score_Shoghl_Hokm") * NumDarsadZarib.Value * 0.01)
-                        ElseIf IIf(IsDBNull(dv(0)("Score_Shoghl_Hokm")), 0, dv(0)("Score_Shoghl_Hokm")) = 0 Then
+                        Else
                             ' Same fallback for other years, using Calc_Zarib of the previous
                             ' decree's year. Unlike the test above, Dtstart is not checked for
                             ' DBNull here.
@@ -529,14 +529,15 @@ UpdateTadil:            info._Update_Tadil_Hokm = ClsGlobal._Updated._Yes
                         ' An unset or null type counts as 0, so it always takes the percentage
                         ' branch.
                         If IIf(cmbTypeHokm.SelectedIndex <> -1 And Not IsDBNull(cmbTypeHokm.SelectedValue) And Not IsNothing(cmbTypeHokm.SelectedValue), cmbTypeHokm.SelectedValue, 0) <> ClsGlobal._TypeHokm_Bazneshastehi580._Sayer_Nahadha_GhavaninPardakht_MKK Then
-                            ' Base = CLng(emtiaz_hokm × the previous per-point Shoghl amount) +
-                            ' Tadil_Hokm + TafavotBandYe98_Hokm. A zero emtiaz_hokm makes the
-                            ' first term 1. The percentage is Vige_Hokm / base rounded to 3
-                            ' decimals, times 100, e.g. 800,000 / 4,000,000 gives 20.
-                            NumEmtiazFogholadeVige_Hokm.Value = Math.Round(dv(0)("Vige_Hokm") / (CLng(IIf(emtiaz_hokm = 0, 1, emtiaz_hokm * IIf(IIf(IsDBNull(dv(0)("Shoghl_Hokm")), 0, dv(0)("Shoghl_Hokm")) <> 0 And NumEmtiazShoghl_Hokm.Value <> 0, CLng(IIf(IsDBNull(dv(0)("Shoghl_Hokm")), 0, dv(0)("Shoghl_Hokm")) / IIf(NumEmtiazShoghl_Hokm.Value = 0, 1, NumEmtiazShoghl_Hokm.Value)), 0))) + IIf(IsDBNull(dv(0)("Tadil_Hokm")), 0, dv(0)("Tadil_Hokm")) + IIf(IsDBNull(dv(0)("TafavotBandYe98_Hokm")), 0, dv(0)("TafavotBandYe98_Hokm"))), 3, System.MidpointRounding.AwayFromZero) * 100
+                            ' Base = CLng(emtiaz_hokm × the previous per-point Shoghl amount, or
+                            ' tadilHM without a Shoghl amount or score) + Tadil_Hokm +
+                            ' TafavotBandYe98_Hokm. A zero emtiaz_hokm makes the first term 1.
+                            ' The percentage is Vige_Hokm / base rounded to 3 decimals, times
+                            ' 100, e.g. 800,000 / 4,000,000 gives 20.
+                            NumEmtiazFogholadeVige_Hokm.Value = Math.Round(dv(0)("Vige_Hokm") / (CLng(IIf(emtiaz_hokm = 0, 1, emtiaz_hokm * IIf(IIf(IsDBNull(dv(0)("Shoghl_Hokm")), 0, dv(0)("Shoghl_Hokm")) <> 0 And NumEmtiazShoghl_Hokm.Value <> 0, CLng(IIf(IsDBNull(dv(0)("Shoghl_Hokm")), 0, dv(0)("Shoghl_Hokm")) / IIf(NumEmtiazShoghl_Hokm.Value = 0, 1, NumEmtiazShoghl_Hokm.Value)), tadilHM))) + IIf(IsDBNull(dv(0)("Tadil_Hokm")), 0, dv(0)("Tadil_Hokm")) + IIf(IsDBNull(dv(0)("TafavotBandYe98_Hokm")), 0, dv(0)("TafavotBandYe98_Hokm"))), 3, System.MidpointRounding.AwayFromZero) * 100
                             ' The amount is rebuilt from the same base and the rounded percentage,
                             ' so it can differ slightly from the stored Vige_Hokm.
-                            NumFogholadeVige_Hokm.Value = CLng((CLng(IIf(emtiaz_hokm = 0, 1, emtiaz_hokm * IIf(IIf(IsDBNull(dv(0)("Shoghl_Hokm")), 0, dv(0)("Shoghl_Hokm")) <> 0 And NumEmtiazShoghl_Hokm.Value <> 0, CLng(IIf(IsDBNull(dv(0)("Shoghl_Hokm")), 0, dv(0)("Shoghl_Hokm")) / IIf(NumEmtiazShoghl_Hokm.Value = 0, 1, NumEmtiazShoghl_Hokm.Value)), 0))) + IIf(IsDBNull(dv(0)("Tadil_Hokm")), 0, dv(0)("Tadil_Hokm")) + IIf(IsDBNull(dv(0)("TafavotBandYe98_Hokm")), 0, dv(0)("TafavotBandYe98_Hokm"))) * NumEmtiazFogholadeVige_Hokm.Value * 0.01)
+                            NumFogholadeVige_Hokm.Value = CLng((CLng(IIf(emtiaz_hokm = 0, 1, emtiaz_hokm * IIf(IIf(IsDBNull(dv(0)("Shoghl_Hokm")), 0, dv(0)("Shoghl_Hokm")) <> 0 And NumEmtiazShoghl_Hokm.Value <> 0, CLng(IIf(IsDBNull(dv(0)("Shoghl_Hokm")), 0, dv(0)("Shoghl_Hokm")) / IIf(NumEmtiazShoghl_Hokm.Value = 0, 1, NumEmtiazShoghl_Hokm.Value)), tadilHM))) + IIf(IsDBNull(dv(0)("Tadil_Hokm")), 0, dv(0)("Tadil_Hokm")) + IIf(IsDBNull(dv(0)("TafavotBandYe98_Hokm")), 0, dv(0)("TafavotBandYe98_Hokm"))) * NumEmtiazFogholadeVige_Hokm.Value * 0.01)
                         Else
                             NumFogholadeVige_Hokm.Value = CLng(CDbl(dv(0)("Vige_Hokm") / ClsGlobal.Calc_Zarib(dv(0)("Dtstart").ToString.Substring(0, 4), 0) * ClsGlobal.Calc_Zarib(TxtDtStart.Text.Substring(0, 4), 0)))
                         End If

@@ -189,6 +189,30 @@ Public Class InputTests
         Assert.Equal({2900D, 1780D, 2900D, 1780D}, seen)
     End Sub
 
+    ' A decree of class 5 is stored as an absence (Ghebat: its amounts cleared, its scores kept);
+    ' in the next decree's dialog the start date, once set, takes that decree: its type, class,
+    ' job score and (no amount, no score) holder's score.
+    <Fact>
+    Public Sub StartDateAfterAnAbsenceFillsTheDecree()
+        Dim seen As Object() = Nothing, score As Decimal
+        _Steps.Add(Sub(h)
+                       h.TxtDtStart.Text = "1402/01/01"
+                       h.TxtDtEnd.Text = "1402/12/29"
+                       h.NumTabaghe_Hokm.Value = 5
+                       h.cmbTypeHokm.SelectedIndex = h.cmbTypeHokm.Items.Cast(Of DataRowView).ToList().FindIndex(Function(r) CStr(r("Id_Domain")) = CStr(CInt(ClsGlobal._TypeHokm_Bazneshastehi580._Ghebat)))
+                       score = h.NumEmtiazShoghl_Hokm.Value
+                       h.Btnok.PerformClick()
+                   End Sub)
+        _Steps.Add(Sub(h)
+                       h.TxtDtStart.Text = "1403/01/01"
+                       seen = {Convert.ToString(h.cmbTypeHokm.SelectedValue), h.NumTabaghe_Hokm.Value, h.NumEmtiazShoghl_Hokm.Value, h.NumEmtiazShaghel_Hokm.Value}
+                       h.Close()
+                   End Sub)
+        Issue()
+        Assert.NotEqual(0D, score)
+        Assert.Equal(New Object() {CStr(CInt(ClsGlobal._TypeHokm_Bazneshastehi580._Ghebat)), 5D, score, 0D}, seen)
+    End Sub
+
     ' The personnel code box of the personnel form (BtnInsertInfo) takes digits and backspace,
     ' with which the user corrects a mistyped digit, and refuses a letter.
     <Fact>
