@@ -195,7 +195,7 @@ Partial Public Class FrmInsertHokm580
 
                                 ' This is the only place FullTime is set. The trimming step at the
                                 ' end filters and sorts candidates by it.
-                                If (_Form580_Shoghl_Calc_All_By_Mutiply_1 Or (_Form580_Shoghl_Calc_By_Mutiply_1_For_Exist_Vige And _Var_Row("Vige") <> 0 And Not _Form580_Shoghl_Calc_By_Mutiply_1_1_For_Exist_RotbeBandi And _Var_Row("Rank") = 0)) Then
+                                If (_Form580_Shoghl_Calc_All_By_Mutiply_1 Or (_Form580_Shoghl_Calc_By_Mutiply_1_For_Exist_Vige And IIf(IsDBNull(_Var_Row("Vige")), 0, _Var_Row("Vige")) <> 0 And Not _Form580_Shoghl_Calc_By_Mutiply_1_1_For_Exist_RotbeBandi And IIf(IsDBNull(_Var_Row("Rank")), 0, _Var_Row("Rank")) = 0)) Then
                                     _DataRow("FullTime") = 1
                                     _DataRow("TypeError") = 2
                                 Else
@@ -212,7 +212,7 @@ Partial Public Class FrmInsertHokm580
                                 ' Shoghl differs. The form Shoghl inside MSum is replaced by the
                                 ' decree Shoghl rebuilt from its score: score × Calc_Zarib,
                                 ' rounded by the Shoghl setting, without the pay factor.
-                                If (_Form580_Shoghl_Calc_All_By_Mutiply_1 Or (_Form580_Shoghl_Calc_By_Mutiply_1_For_Exist_Vige And _Var_Row("Vige") <> 0 And Not _Form580_Shoghl_Calc_By_Mutiply_1_1_For_Exist_RotbeBandi And _Var_Row("Rank") = 0)) And _list.Contains("Shoghl") Then
+                                If (_Form580_Shoghl_Calc_All_By_Mutiply_1 Or (_Form580_Shoghl_Calc_By_Mutiply_1_For_Exist_Vige And IIf(IsDBNull(_Var_Row("Vige")), 0, _Var_Row("Vige")) <> 0 And Not _Form580_Shoghl_Calc_By_Mutiply_1_1_For_Exist_RotbeBandi And IIf(IsDBNull(_Var_Row("Rank")), 0, _Var_Row("Rank")) = 0)) And _list.Contains("Shoghl") Then
                                     _DataRow = _Table.NewRow()
                                     _DataRow("TypeError") = 1
                                     _DataRow("Msg") = Msg
