@@ -1297,10 +1297,10 @@ Public Class FrmInsertHokmBedehiKosor
     Private Sub Grdinfo_ItemHokm_RecordsDeleted(ByVal sender As Object, ByVal e As System.EventArgs) Handles Grdinfo_ItemHokm.RecordsDeleted
         If (IsDBNull(Grdinfo_ItemHokm.CurrentRow) = False) And (IsNothing(Grdinfo_ItemHokm.CurrentRow) = False) And ActiveControl.Name = Grdinfo_ItemHokm.Name Then
             Dim _ClsTbItemHokmAccess As New ClsTbItemHokmAccess
-            ' This deletes through the access class, using the Id_TbHokm cell of the current row
-            ' (0 when empty). The grid is reloaded unless the call returns -1.
-            Dim _intEffectedRows As Integer = _ClsTbItemHokmAccess._Delete(CType(IIf(IsDBNull(Grdinfo_ItemHokm.CurrentRow.Cells.Item("Id_TbHokm").Value), 0, Grdinfo_ItemHokm.CurrentRow.Cells.Item("Id_TbHokm").Value), Long))
-            If _intEffectedRows <> -1 Then
+            ' This deletes through the access class, using the ID_TbItemHokm cell of the current
+            ' row, the deleted one (0 when empty). The grid is reloaded when the delete succeeds.
+            Dim _intEffectedRows As Boolean = _ClsTbItemHokmAccess._Delete(CType(IIf(IsDBNull(Grdinfo_ItemHokm.CurrentRow.Cells.Item("ID_TbItemHokm").Value), 0, Grdinfo_ItemHokm.CurrentRow.Cells.Item("ID_TbItemHokm").Value), Long))
+            If _intEffectedRows Then
                 _LoadData(_NSerial_Hokm)
             End If
 

@@ -433,6 +433,35 @@ Public Class FaultsTests
         Assert.Equal({500D, 700D}, shown)
     End Sub
 
+    ' 16. In a debt decree's item grid, the user's Delete key on its 300 item removes that item
+    ' from the database, not another, and the total shown drops to the 700 item left.
+    <Fact>
+    Public Sub DebtDecreeItemDeletedIsThatItem()
+        TestEnv.Fresh()
+        Dim prs = TestEnv.TwoPersons()(0)
+        Dim hokm = New ClsTbHokmsAccess()._Insert(New ClsTbHokms.InfoTable With {._Id_TbPrs = prs, ._DtEjra = "1395/01/01", ._TypeHokm = ClsGlobal._TypeHokm.BedehiBazneshastegi}, ClsGlobal._TypeDataBase.None, "")
+        For Each it In {({ClsGlobal.CodePardakht.HaghShoghl, 700}), ({ClsGlobal.CodePardakht.HaghShaghel, 300})}
+            Call New ClsTbItemHokmAccess()._Insert(New ClsTbItemHokm.InfoTable With {._ID_TbHokm = hokm, ._CodePardakht = it(0), ._FiNew = it(1)})
+        Next
+        Dim f As New FrmInsertHokmBedehiKosor With {._State_Form = ClsGlobal._state._Edit, ._NSerial_Hokm = hokm, ._NSerial_Prs = prs}
+        Dim sum As Decimal = -1
+        Try
+            f._Intialize()
+            f.TxtDtEjra.Text = "1395/01/01"
+            f.Show()
+            Application.DoEvents()
+            Dim g = f.Grdinfo_ItemHokm
+            g.Focus()
+            g.Row = Array.FindIndex(g.GetRows(), Function(r) CDec(r.Cells("FiNew").Value) = 300)
+            GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(g.Controls.OfType(Of DataGridView).First(), {New KeyEventArgs(Keys.Delete)})
+            sum = f.NumSum.Value
+        Finally
+            f.Close()
+        End Try
+        Dim left = New ClsTbItemHokmAccess()._Search(New ClsTbItemHokm.InfoTable With {._ID_TbHokm = hokm}).Rows.Cast(Of DataRow).Select(Function(r) CDec(r("FiNew")))
+        Assert.Equal({700D, 700D}, {sum}.Concat(left))
+    End Sub
+
     ' A debt decree row of the first kind, of 1395, as FrmInsertHokmBedehiKosor_All._Validation
     ' reads it: the degree and field of study given, every amount and score empty.
     Private Shared Function DebtDecreeRow(madrak As ClsGlobal._Madrak, reshte As String) As DataRow
