@@ -1309,10 +1309,11 @@ L5:
     End Sub
 
     ''' <summary>
-    ''' Enter (13) or Backspace (8) reruns the type lookup. A text of "0" is skipped.
+    ''' Enter (13) or Backspace (8) reruns the type lookup. A text of "0" is skipped, and so is an
+    ''' empty or non-numeric one, which the filter could not parse.
     ''' </summary>
     Private Sub TxtCodeType_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TxtCodeType.KeyPress
-        If (Asc(e.KeyChar) = 13 Or Asc(e.KeyChar) = 8) AndAlso TxtCodeType.Text <> "0" Then
+        If (Asc(e.KeyChar) = 13 Or Asc(e.KeyChar) = 8) AndAlso TxtCodeType.Text <> "0" AndAlso IsNumeric(TxtCodeType.Text) Then
             Dim objview As New DataView
             objview.Table = New ClsDomain(ClsGlobal._Enum._TypeHokm, False)
             objview.RowFilter = "Id_Domain=" & TxtCodeType.Text

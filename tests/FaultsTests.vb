@@ -462,6 +462,32 @@ Public Class FaultsTests
         Assert.Equal({700D, 700D}, {sum}.Concat(left))
     End Sub
 
+    ' 17. In the decree-draft dialog, the user empties the type code box and presses Enter, then
+    ' Backspace, as to type a code anew: neither key fails.
+    <Fact>
+    Public Sub EmptyDecreeTypeCodeTakesEnterAndBackspace()
+        TestEnv.DecreeClerk()
+        Dim m = TestEnv.OpenMain()
+        Dim err As Exception = Nothing
+        Try
+            Assert.True(Opens(Of FrmInsertHokmJanus)(m, "BtnPishHokm", Sub(f)
+                                                                           f.TxtCodeType.Focus()
+                                                                           f.TxtCodeType.Text = ""
+                                                                           Try
+                                                                               For Each k In {ControlChars.Cr, ControlChars.Back}
+                                                                                   GetType(TextBox).GetMethod("WndProc", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f.TxtCodeType, {Message.Create(f.TxtCodeType.Handle, &H102, New IntPtr(AscW(k)), IntPtr.Zero)})
+                                                                               Next
+                                                                           Catch ex As Exception
+                                                                               err = ex
+                                                                           End Try
+                                                                           f.Close()
+                                                                       End Sub))
+        Finally
+            m.Close()
+        End Try
+        Assert.Null(err)
+    End Sub
+
     ' A debt decree row of the first kind, of 1395, as FrmInsertHokmBedehiKosor_All._Validation
     ' reads it: the degree and field of study given, every amount and score empty.
     Private Shared Function DebtDecreeRow(madrak As ClsGlobal._Madrak, reshte As String) As DataRow
