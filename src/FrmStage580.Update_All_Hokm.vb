@@ -484,7 +484,9 @@ Partial Public Class FrmStage580
                     End If
 
                     If _TmpTafavotTatbigh_Maghamat <> -1 Then
-                        _Hokm_Class._MSum += _TafavotTatbigh_Maghamat_Modify
+                        _Hokm_Class._TafavotTatbigh_Maghamat = Math.Round(_TafavotTatbigh_Maghamat_Modify * _TmpDarsadZarib)
+                        _Hokm_Class._Update_TafavotTatbigh_Maghamat = _Updated._Yes
+                        _Hokm_Class._MSum += _Hokm_Class._TafavotTatbigh_Maghamat
                     ElseIf Not IsDBNull(dv(_Index)("TafavotTatbigh_Maghamat")) Then
                         _Hokm_Class._MSum += dv(_Index)("TafavotTatbigh_Maghamat")
                         _Hokm_Class._TafavotTatbigh_Maghamat = dv(_Index)("TafavotTatbigh_Maghamat")
@@ -1400,7 +1402,7 @@ Partial Public Class FrmStage580
                     ' from its own change flag, so fields that did not change are marked
                     ' _Updated._No. A decree that matches on every field is left untouched.
                     If (_KaheshNashiazAjraie_J_1_B_Alef_T_12_1400_Partai Or _Tadil_Partai Or _TafavotBandYe98_Partai Or _Score_Tadil_Partai Or _Score_TafavotBandYe98_Partai _
-                        Or _TmpTafavotTatbigh <> -1 Or _Tmp_Vige_Shoghl <> _Hokm_Class._Vige _
+                        Or _TmpTafavotTatbigh <> -1 Or _TmpTafavotTatbigh_Maghamat <> -1 Or _Tmp_Vige_Shoghl <> _Hokm_Class._Vige _
                         Or _Tmp_TafavotTatbigh_J_1_B_Alef_T_12_1403 <> _Hokm_Class._TafavotTatbigh_J_1_B_Alef_T_12_1403 _
                         Or _Tmp_TafavotTatbigh_J_1_B_Alef_T_12_1402 <> _Hokm_Class._TafavotTatbigh_J_1_B_Alef_T_12_1402 _
                         Or _Tmp_TafavotTatbigh_J_1_B_Alef_T_12_1401 <> _Hokm_Class._TafavotTatbigh_J_1_B_Alef_T_12_1401 _

@@ -18,6 +18,9 @@ Public Class Form580Tests
     Private _Class As Integer
     ' Tadil scores entered on the decree: the decree's and the form's (0: none).
     Private _TadilHokm, _Tadil As Integer
+    ' A difference for positions entered on the earlier of two decrees (0: one decree), and the
+    ' decrees opened so far.
+    Private _Maghamat, _Decrees As Integer
     Private _Listed As List(Of String)
     Private ReadOnly Prs As New List(Of Long)
 
@@ -59,7 +62,7 @@ Public Class Form580Tests
             Dim s = CType(f, FrmStage580)
             Dim grid = If(s.TbMain.SelectedTab Is s.TbpTwo, If(s.grdInfoOne.RecordCount = 0, s.grdInfoOne, s.GrdinfoThree), If(s.TbMain.SelectedTab Is s.TbpOne, s.grdinfo, Nothing))
             If s.TbMain.SelectedTab Is s.TbpInfo AndAlso s.cmbMostanad.SelectedIndex = -1 Then s.cmbMostanad.SelectedIndex = 0
-            If grid IsNot Nothing AndAlso grid.RecordCount = 0 Then
+            If grid IsNot Nothing AndAlso grid.RecordCount < If(grid Is s.grdinfo AndAlso _Maghamat <> 0, 2, 1) Then
                 grid.Focus()
                 s.BtnNew.GetType().GetMethod("RaiseClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(s.BtnNew, Nothing)
             ElseIf grid IsNot Nothing OrElse s.TbMain.SelectedTab Is s.TbpInfo Then
@@ -82,14 +85,19 @@ Public Class Form580Tests
         ElseIf TypeOf f Is FrmInsertHokm580 Then
             ' A decree in service of the last year: the office and finance category, the person's
             ' job class and a management score of 500; the dialog works out the amounts.
+            ' With a difference for positions: two decrees of the positions type, the second half
+            ' of the year first, then the first half, which carries the difference.
             Dim d = CType(f, FrmInsertHokm580)
-            d.cmbTypeHokm.SelectedIndex = d.cmbTypeHokm.Items.Cast(Of DataRowView).ToList().FindIndex(Function(r) CStr(r("Id_Domain")) = CStr(CInt(ClsGlobal._TypeHokm_Bazneshastehi580._Shaghel)))
-            d.TxtDtStart.Text = "1402/01/01"
-            d.TxtDtEnd.Text = "1402/12/29"
+            Dim half = If(_Maghamat = 0, 0, If(_Decrees = 0, 2, 1))
+            _Decrees += 1
+            d.cmbTypeHokm.SelectedIndex = d.cmbTypeHokm.Items.Cast(Of DataRowView).ToList().FindIndex(Function(r) CStr(r("Id_Domain")) = CStr(CInt(If(half = 0, ClsGlobal._TypeHokm_Bazneshastehi580._Shaghel, ClsGlobal._TypeHokm_Bazneshastehi580._Maghamat))))
+            d.TxtDtStart.Text = If(half = 2, "1402/07/01", "1402/01/01")
+            d.TxtDtEnd.Text = If(half = 1, "1402/06/31", "1402/12/29")
             d.CmbRaste_Hokm.SelectedValue = CInt(ClsGlobal._Rasteh.edari) : d.CmbRaste.SelectedValue = CInt(ClsGlobal._Rasteh.edari)
             d.NumTabaghe_Hokm.Value = _Class
             d.NumEmtiazFogholadeModiriat_Hokm.Value = 500
             If _TadilHokm <> 0 Then d.NumEmtiazTadil_Hokm.Value = _TadilHokm : d.NumEmtiazTadil.Value = _Tadil
+            If half = 1 Then d.numTafavotTatbigh_Maghamat.Value = _Maghamat
             d.Btnok.PerformClick()
         ElseIf TypeOf f Is FrmSelectViewAllForm Then
             _Listed = CType(f, FrmSelectViewAllForm).GrdInfo.GetRows().Select(Function(r) CStr(r.Cells("Type_Event").Value & " " & r.Cells("Code").Value)).ToList()
@@ -169,5 +177,21 @@ Public Class Form580Tests
         Dim r = TestEnv.Rows("Select Tb21.Col126 From Tb21 inner join Tb69 on Tb21.Col813=Tb69.Col744 Where Tb69.Col746=" & Prs(0))
         Assert.True(r.Rows.Count = 1, r.Rows.Count & " rows: " & String.Join(", ", Shown) & " | " & String.Join(" | ", TestEnv.Messages))
         Assert.Equal(CLng(score * ClsGlobal.Calc_Zarib(year, 0)), CLng(r.Rows(0)(0)))
+    End Sub
+
+    ' A difference for positions of 1,000,000 entered on a decree is carried to the later decree
+    ' after it, as the difference for adjustment is: both decrees store it, and their form totals
+    ' (the job score of class 4 plus the management score, at the execution year's coefficient)
+    ' take it in.
+    <Fact>
+    Public Sub PositionsDifferenceReachesTheLaterDecree()
+        _Code = "11111111"
+        _Class = 4
+        _Maghamat = 1000000
+        TestEnv.ClickMain("BtnPishForms")
+        Dim r = TestEnv.Rows("Select Tb21.Col930,Tb21.Col130 From Tb21 inner join Tb69 on Tb21.Col813=Tb69.Col744 Where Tb69.Col746=" & Prs(0) & " Order by Tb21.Col111")
+        Assert.True(r.Rows.Count = 2, r.Rows.Count & " rows: " & String.Join(", ", Shown) & " | " & String.Join(" | ", TestEnv.Messages))
+        Dim sum = ((2400 + 200 * 3) * 1.5 + 500) * ClsGlobal.Calc_Zarib("1403", 0) + 1000000
+        Assert.Equal({"1000000 " & sum, "1000000 " & sum}, r.Rows.Cast(Of DataRow).Select(Function(x) String.Join(" ", x.ItemArray.Select(Function(v) Convert.ToString(v)))).ToArray())
     End Sub
 End Class
