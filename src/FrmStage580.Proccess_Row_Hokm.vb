@@ -251,7 +251,7 @@ Partial Public Class FrmStage580
                     _Var_Row_Proccessed("FogholadeIsarGari51") = _Calc_Hadeaghal_Hoghogh(_Var_Row_Proccessed("Dtstart").ToString.Substring(0, 4), _Taahol.mojarrad, True)
 
                 End If
-                _Row("FogholadeIsarGari_Hokm") = _Var_Row_Proccessed("FogholadeIsarGari51")
+                _Row("FogholadeIsarGari51_Hokm") = _Var_Row_Proccessed("FogholadeIsarGari51")
                 '========================================================
                 _Var_Row_Proccessed("Score_Tarmim") = (_Var_Row_Source("Score_Tarmim") / Zarib_Emp) * 1
                 ' Tarmim is not added to _sum, so it does not affect Vige.

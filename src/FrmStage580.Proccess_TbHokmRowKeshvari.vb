@@ -241,10 +241,10 @@ Partial Public Class FrmStage580
                 ' The Isargari51 amount is only recomputed from the start year when the source
                 ' amount is nonzero.
                 If _Var_Row_Source("Fi_FogholadeIsargari51") <> 0 Then _Var_Row_Proccessed("Fi_FogholadeIsargari51") = ClsGlobal._Calc_Hadeaghal_Hoghogh(_Var_Row_Proccessed("StartDate").ToString().Substring(0, 4), ClsGlobal._Taahol.mojarrad, True)
-                ' This replaces the FogholadeIsarGari_Hokm value written from Fi_FogholadeIsargari
-                ' above, so the summary row keeps the Isargari51 amount. When the source amount is
-                ' 0, that amount is the copied source value.
-                _Info_Row("FogholadeIsarGari_Hokm") = _Var_Row_Proccessed("Fi_FogholadeIsargari51")
+                ' The summary row keeps the Isargari51 amount in its own column, beside the
+                ' FogholadeIsarGari_Hokm value written above. When the source amount is 0, that
+                ' amount is the copied source value.
+                _Info_Row("FogholadeIsarGari51_Hokm") = _Var_Row_Proccessed("Fi_FogholadeIsargari51")
 
                 'Score_Tarmim
                 _Var_Row_Proccessed("Score_Tarmim") = _Var_Row_Source("Score_Tarmim") / _Tafazol_Tatbigh * 1
