@@ -120,8 +120,10 @@ Partial Public Class FrmHokm
                             objClsTbHokms_FiHokm._Reshteh_Shoghli = CStr(CmbReshtehShoghli.SelectedValue)
                             objClsTbHokms_FiHokm._Rotbe = CInt(CmbRotbe.SelectedValue)
                             objClsTbHokms_FiHokm._Taahol = CType(CmbTaahol.SelectedValue, ClsGlobal._Taahol)
+                            objClsTbHokms_FiHokm._Update_Taahol = ClsGlobal._Updated._Yes
                             objClsTbHokms_FiHokm._olad = CInt(NumOlad.Value)
                             objClsTbHokms_FiHokm._Paye = CInt(NumPayeHamtarazi.Value)
+                            objClsTbHokms_FiHokm._Update_Paye = ClsGlobal._Updated._Yes
                             If _Type = ClsGlobal._TypeHokm.EetaieGorohErfaghi Then
                                 ' The counter rises by one over the loaded ruling, with null read
                                 ' as 0. For example, a prior value of 2 is saved as 3. Rows(0) is
@@ -173,28 +175,38 @@ Partial Public Class FrmHokm
                             objClsTbHokms_FiHokm._Reshteh_Shoghli = CStr(CmbReshtehShoghliKh.SelectedValue)
                             objClsTbHokms_FiHokm._Rotbe = CInt(CmbRotbeKhNew.SelectedValue)
                             objClsTbHokms_FiHokm._Rank = CInt(CmbRankNew.SelectedValue)
+                            objClsTbHokms_FiHokm._Update_Rank = ClsGlobal._Updated._Yes
                             objClsTbHokms_FiHokm._Roz = NumRozDol.Value
                             objClsTbHokms_FiHokm._Sal = numSalDol.Value
                             objClsTbHokms_FiHokm._RozExp = NumRozExp.Value
+                            objClsTbHokms_FiHokm._Update_RozExp = ClsGlobal._Updated._Yes
                             objClsTbHokms_FiHokm._SalExp = NumSalExp.Value
+                            objClsTbHokms_FiHokm._Update_SalExp = ClsGlobal._Updated._Yes
                             objClsTbHokms_FiHokm._Taahol = CType(CmbTaaholKh.SelectedValue, ClsGlobal._Taahol)
+                            objClsTbHokms_FiHokm._Update_Taahol = ClsGlobal._Updated._Yes
                             objClsTbHokms_FiHokm._olad = NumOladKh.Value
                             If _Type = ClsGlobal._TypeHokm.EetaieTabagheShoghliTashvighi Then
                                 ' Only this ruling type sets TabagheTashvighi to 1. Other types
                                 ' leave it unset.
                                 objClsTbHokms_FiHokm._TabagheTashvighi = 1
+                                objClsTbHokms_FiHokm._Update_TabagheTashvighi = ClsGlobal._Updated._Yes
                             End If
                             objClsTbHokms_FiHokm._Mah = NumMahDol.Value
                             objClsTbHokms_FiHokm._MahExp = NumMahExp.Value
+                            objClsTbHokms_FiHokm._Update_MahExp = ClsGlobal._Updated._Yes
                             ' Typed text with no list item selected is stored as the post;
                             ' otherwise the combo's selected value is stored.
                             If CmbPostKh.Text <> String.Empty And CmbPostKh.SelectedIndex = -1 Then objClsTbHokms_FiHokm._Post = CmbPostKh.Text Else : objClsTbHokms_FiHokm._Post = CStr(CmbPostKh.SelectedValue)
                             objClsTbHokms_FiHokm._RotbeHerfei = CLng(CmbRotbeHerfeiKhNew.SelectedValue)
+                            objClsTbHokms_FiHokm._Update_RotbeHerfei = ClsGlobal._Updated._Yes
                             objClsTbHokms_FiHokm._Grade = NumGradeKhNew.Value
+                            objClsTbHokms_FiHokm._Update_Grade = ClsGlobal._Updated._Yes
                             objClsTbHokms_FiHokm._SnPost = TxtShPost.Text
                             objClsTbHokms_FiHokm._TypeEstekhdam = CInt(cmbTypeEsteKhdamKh.SelectedValue)
                             objClsTbHokms_FiHokm._NesbatByIsargar = CLng(CmbTypeNesbatIsargarKh.SelectedValue)
+                            objClsTbHokms_FiHokm._Update_NesbatByIsargar = ClsGlobal._Updated._Yes
                             objClsTbHokms_FiHokm._StatusIsargari = CLng(CmbStatusIsargari.SelectedValue)
+                            objClsTbHokms_FiHokm._Update_StatusIsargari = ClsGlobal._Updated._Yes
                             objClsTbHokms_FiHokm._JanbAZI = numDarsadJanbaziKH.Value
                             objClsTbHokms_FiHokm._Azaadegi = NumAzadegi.Value
                             objClsTbHokms_FiHokm._HozorJebhe = NumHJebhe.Value

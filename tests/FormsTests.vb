@@ -140,6 +140,51 @@ Public Class FormsTests
         Assert.Equal({"0/6/0", "OK", "0/2/0", "None"}, got)
     End Sub
 
+    ' A draft decree issued again for its date, with 13 years 5 months 11 days of experience and
+    ' grade 3 in place of 12 years 4 months 10 days and grade 2, keeps what was entered last.
+    <Fact>
+    Public Sub DraftDecreeIssuedAgainKeepsItsNewExperience()
+        TestEnv.DecreeClerk()
+        Dim prs = New ClsPrsAccess()._Insert(New ClsPrs.InfoTable With {._Code = "12345678", ._Name = "Ali", ._Family = "Rezaei", ._NFather = "Reza", ._Jensiat = "1"})
+        Dim m = TestEnv.OpenMain()
+        Dim exp = {12, 4, 10, 2}
+        Dim tm As New Timer With {.Interval = 100}
+        AddHandler tm.Tick, Sub()
+                                If Application.OpenForms.Cast(Of Form).Any(Function(x) x.GetType().Name = "MessageBoxForm") Then Return
+                                Dim h = Application.OpenForms.OfType(Of FrmHokm)().FirstOrDefault(Function(x) x.Visible AndAlso x.Tag Is Nothing)
+                                If h Is Nothing Then Return
+                                h.Tag = "worked"
+                                For Each c In {h.CmbMadrakKh, h.CmbMaghtaKh, h.CmbRastehKh, h.CmbTaaholKh}
+                                    c.SelectedIndex = 0
+                                Next
+                                h.CmbPostKh.Text = "x"
+                                h.NumTabagheNew.Value = 5
+                                h.NumSalExp.Value = exp(0) : h.NumMahExp.Value = exp(1) : h.NumRozExp.Value = exp(2) : h.NumGradeKhNew.Value = exp(3)
+                                For i = 1 To 3
+                                    h.BtnOk.PerformClick()
+                                Next
+                            End Sub
+        tm.Start()
+        Try
+            For Each e In {New Integer() {12, 4, 10, 2}, New Integer() {13, 5, 11, 3}}
+                exp = e
+                Assert.True(TestEnv.Opens(Of FrmInsertHokmJanus)(m, "BtnPishHokm", Sub(f)
+                                                                                        f.TxtCode.Text = "12345678"
+                                                                                        f.txtDtEjra.Text = "1401/07/01"
+                                                                                        f.TxtCodeType.Text = CInt(ClsGlobal._TypeHokm.SabtAvalieh).ToString
+                                                                                        f.BtnOk.PerformClick()
+                                                                                        f.Close()
+                                                                                    End Sub))
+            Next
+        Finally
+            tm.Stop()
+            m.Close()
+        End Try
+        Dim rows = New ClsTbHokmsAccess()._Search(New ClsTbHokms.InfoTable With {._Id_TbPrs = prs}).Rows
+        Assert.Equal(1, rows.Count)
+        Assert.Equal({13, 5, 11, 3}, {"SalExp", "MahExp", "RozExp", "Grade"}.Select(Function(c) CInt(rows(0)(c))).ToArray())
+    End Sub
+
     ' A form working in the background (its BackgroundWorker) is left to finish.
     Private Shared Function Busy(f As Form) As Boolean
         Return f.GetType().GetFields(Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Any(Function(x) TypeOf x.GetValue(f) Is System.ComponentModel.BackgroundWorker AndAlso CType(x.GetValue(f), System.ComponentModel.BackgroundWorker).IsBusy)
