@@ -54,14 +54,13 @@ Partial Public Class FrmUpdateDataBase
                 Cnt._StrSql &= "Col371 varbinary(max) Null )"
                 _Mysucsess = Cnt._ExecuteDatabase(IIf(_Var_Type_DataBase = _TypeDataBase.None, _Current_DataBase, _Var_Type_DataBase), _strPath, False)
             Else
-                ' Reads the schema of the database named misarele plus _CurrentMantaghe over the
-                ' default connection, not through _strPath. The key Col372 is left out of the
-                ' check.
+                ' Reads the schema of the database named misarele plus _CurrentMantaghe through
+                ' the type and path passed. The key Col372 is left out of the check.
                 Cnt._StrSql = "select COLUMN_NAME , DATA_TYPE from[misarele" & _CurrentMantaghe & "].INFORMATION_SCHEMA.COLUMNS "
                 Cnt._StrSql &= " where TABLE_NAME ='Tb35'"
                 Cnt._StrSql &= " and COLUMN_NAME <>'Col372'"
                 Dim _TblSchem As New DataTable("Tb35")
-                Cnt._ReadData(_TblSchem, _TypeDataBase.None, "", False)
+                Cnt._ReadData(_TblSchem, _Var_Type_DataBase, _strPath, False)
                 Dim dv_Schem = New DataView
                 dv_Schem.Table = _TblSchem
                 ' A non-key column not stored as varbinary marks the older typed layout. That
@@ -81,7 +80,7 @@ Partial Public Class FrmUpdateDataBase
                     Cnt._StrSql &= "Col371 Numeric(18,0) null   )"
                     ' Returns at once, so the final message below is skipped. _Modify_Table runs
                     ' only if Temp_Tb35 was created.
-                    Return Cnt._ExecuteDatabase(_TypeDataBase.None, "", False) AndAlso _Modify_Table("Tb35", "Col372", dv_Schem.Table, Nothing)
+                    Return Cnt._ExecuteDatabase(_Var_Type_DataBase, _strPath, False) AndAlso _Modify_Table("Tb35", "Col372", dv_Schem.Table, Nothing, _Var_Type_DataBase, _strPath)
                 Else
                     Dim j As Integer = 0
                     ' Stops at the first failed statement, so later columns are left unchecked.
@@ -140,9 +139,9 @@ Partial Public Class FrmUpdateDataBase
                         Cnt._StrSql &= "Col372 Bigint identity(1,1) primary key,"
                         Cnt._StrSql &= "Col038 Numeric(18,0) null,"
 
-                    Case _TypeDataBase.Send
-                        ' For Send, Col038 is the identity key and Col372 a plain bigint, the
-                        ' reverse of the other types.
+                    Case _TypeDataBase.Send, _TypeDataBase.Receive
+                        ' For Send and Receive, Col038 is the identity key and Col372 a plain
+                        ' bigint, the reverse of the other types.
                         Cnt._StrSql &= "Col038 bigint identity(1,1) primary key,"
                         Cnt._StrSql &= "Col372 bigint,"
 
@@ -187,7 +186,7 @@ Partial Public Class FrmUpdateDataBase
                                 Case _TypeDataBase.Local, _TypeDataBase.Transfer
                                     Cnt._StrSql &= " Bigint identity(1,1) primary key "
 
-                                Case _TypeDataBase.Send
+                                Case _TypeDataBase.Send, _TypeDataBase.Receive
                                     Cnt._StrSql &= " bigint "
 
                             End Select

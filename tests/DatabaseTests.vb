@@ -133,4 +133,18 @@ Public Class DatabaseTests
         FrmUpdateDataBase._Alter_ClsTbParameter(ClsGlobal._TypeDataBase.Local)
         Assert.Equal({admin}, TestEnv.Rows("Select Col1179 From Tb20 Where Col106=300").Rows.Cast(Of DataRow).Select(Function(r) r(0).ToString()))
     End Sub
+
+    ' An update of a received file (Receive) builds its decree items table (Tb35) with the key
+    ' column, and the next update of that file walks the columns without an error.
+    <Fact>
+    Public Sub UpdateOfAReceivedFileKeepsTheItemKey()
+        TestEnv.Fresh(False)
+        Dim p = IO.Path.Combine(IO.Path.GetTempPath(), "Received.kdb")
+        IO.File.WriteAllBytes(p, New Byte() {})
+        Dim f As New FrmUpdateDataBase
+        For Each i In {1, 2}
+            Assert.True(f._Alter_ClsTbItemHokm(ClsGlobal._TypeDataBase.Receive, p), String.Join(" | ", TestEnv.Messages))
+            Assert.True(New ClsDataBase With {._StrSql = "Select Col372 From Tb35"}._ExecuteDatabase(ClsGlobal._TypeDataBase.Receive, p), "run " & i)
+        Next
+    End Sub
 End Class
