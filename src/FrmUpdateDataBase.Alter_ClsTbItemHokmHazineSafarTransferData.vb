@@ -6,8 +6,7 @@ Partial Public Class FrmUpdateDataBase
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' _strPath goes with every statement that passes the resolved kind. The type check and the
-    ''' temp table use None and no path instead.
+    ''' _strPath goes with every statement, together with the resolved kind.
     ''' </summary>
     Public Function _Alter_ClsTbItemHokmHazineSafarTransferData(Optional ByVal _Var_Type_DataBase As ClsGlobal._TypeDataBase = ClsGlobal._TypeDataBase.None, _
                                                                  Optional ByVal _strPath As String = "") As Boolean
@@ -88,10 +87,8 @@ Partial Public Class FrmUpdateDataBase
                 _ClsD._StrSql &= " and COLUMN_NAME <>'Col2413'"
                 '******************************************************************
                 Dim _Table As New DataTable("Tb121")
-                ' This reads with None and an empty path, and the query names database misarele
-                ' plus _CurrentMantaghe. The type check therefore looks at the current database
-                ' even when _strPath points elsewhere.
-                _ClsD._ReadData(_Table, _TypeDataBase.None, "", False)
+                ' The column types are read with the resolved kind and the path passed in.
+                _ClsD._ReadData(_Table, _Var_Type_DataBase, _strPath, False)
                 Dim _View As New DataView
                 _View.Table = _Table
                 _View.RowFilter = "DATA_TYPE<>'varbinary'"
@@ -131,7 +128,7 @@ Partial Public Class FrmUpdateDataBase
                     '********************
                     _ClsD._StrSql &= "Col2421 Numeric(18,0) null)"
                     '--------------------------------------------------------
-                    Return _ClsD._ExecuteDatabase(_TypeDataBase.None, "", False) AndAlso _Modify_Table("Tb121", "Col2413", _View.Table, Nothing)
+                    Return _ClsD._ExecuteDatabase(_Var_Type_DataBase, _strPath, False) AndAlso _Modify_Table("Tb121", "Col2413", _View.Table, Nothing, _Var_Type_DataBase, _strPath)
                 End If
                 '--------------------------------------------------------------------
                 Dim i As Integer = 0
