@@ -64,8 +64,8 @@ Partial Public Class FrmUpdateDataBase
                 _db._StrSql &= " and COLUMN_NAME <>'Col2386'"
 
                 Dim tbl As New DataTable("Tb120")
-                ' This read uses None and an empty path, not the caller's database kind and path.
-                _db._ReadData(tbl, _TypeDataBase.None, "", False)
+                ' This read uses the resolved kind and the path passed in.
+                _db._ReadData(tbl, _Var_Type_DaTabase, _strPath, False)
 
                 Dim dv As New DataView
                 dv.Table = tbl
@@ -102,7 +102,7 @@ Partial Public Class FrmUpdateDataBase
 
                     ' AndAlso runs _Modify_Table only if Temp_Tb120 was created. dv.Table is the
                     ' whole unfiltered column list, not only the non-varbinary rows.
-                    _Alter_ClsTbHHazineSafarTransferData = _db._ExecuteDatabase(_TypeDataBase.None, "", False) AndAlso _Modify_Table("Tb120", "Col2386", dv.Table, Nothing)
+                    _Alter_ClsTbHHazineSafarTransferData = _db._ExecuteDatabase(_Var_Type_DaTabase, _strPath, False) AndAlso _Modify_Table("Tb120", "Col2386", dv.Table, Nothing, _Var_Type_DaTabase, _strPath)
 
 
                 Else
