@@ -50,9 +50,8 @@ Partial Public Class FrmUpdateDataBase
                 _Cls._StrSql &= " where TABLE_NAME ='Tb01'"
                 _Cls._StrSql &= " and COLUMN_NAME <>'Col006'"
                 Dim _TbTemp As New DataTable("Tb01")
-                ' Reads the schema through the default connection; the type and path arguments are
-                ' not used here.
-                _Cls._ReadData(_TbTemp, ClsGlobal._TypeDataBase.None, "", False)
+                ' Reads the schema with the resolved type and the path passed in.
+                _Cls._ReadData(_TbTemp, _Var_Type_DataBase, _strPath, False)
 
                 Dim _DvTemp As New DataView
                 _DvTemp.Table = _TbTemp
@@ -75,9 +74,8 @@ Partial Public Class FrmUpdateDataBase
                     _Cls._StrSql &= "Col012 Numeric(2,0) null,"
                     _Cls._StrSql &= "Col011 Numeric(2,0) null   ) "
                     ' Returns here without running the per-column loop. _Modify_Table runs only if
-                    ' Temp_Tb01 was created, and both run against the current database whatever
-                    ' the arguments are.
-                    Return _Cls._ExecuteDatabase(ClsGlobal._TypeDataBase.None, "", False) AndAlso _Modify_Table("Tb01", "Col006", _DvTemp.Table, Nothing)
+                    ' Temp_Tb01 was created, and both run against the database the arguments name.
+                    Return _Cls._ExecuteDatabase(_Var_Type_DataBase, _strPath, False) AndAlso _Modify_Table("Tb01", "Col006", _DvTemp.Table, Nothing, _Var_Type_DataBase, _strPath)
                 End If
 
                 Dim I As Integer = 0
