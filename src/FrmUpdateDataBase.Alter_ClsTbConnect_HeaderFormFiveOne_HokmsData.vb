@@ -52,7 +52,7 @@ Partial Public Class FrmUpdateDataBase
                 _Obj_DataBase._StrSql += " and COLUMN_NAME <>'Col1006'"
 
                 _DT = New DataTable("Tb74")
-                _Obj_DataBase._ReadData(_DT, _TypeDataBase.None, "", False)
+                _Obj_DataBase._ReadData(_DT, _Var_Type_DaTabase, _strPath, False)
                 _DV = New DataView
                 _DV.Table = _DT
                 ' Any remaining row is a data column not yet converted to varbinary, which marks
@@ -72,7 +72,7 @@ Partial Public Class FrmUpdateDataBase
                     ' AndAlso skips _Modify_Table when the temp table cannot be created. _DV.Table
                     ' is the unfiltered _DT, so every non-key column is passed, not just the
                     ' unconverted ones. The per-column loop below does not run on this path.
-                    Return _Obj_DataBase._ExecuteDatabase(_TypeDataBase.None, "", False) AndAlso _Modify_Table("Tb74", "Col1006", _DV.Table, Nothing)
+                    Return _Obj_DataBase._ExecuteDatabase(_Var_Type_DaTabase, _strPath, False) AndAlso _Modify_Table("Tb74", "Col1006", _DV.Table, Nothing, _Var_Type_DaTabase, _strPath)
                 Else
                     _Int_Index = 0
                     ' The loop stops at the first failed statement, so at most one error message
