@@ -128,15 +128,14 @@ Partial Public Class FrmUpdateDataBase
                 rslt = Db._ExecuteDatabase(IIf(_Var_Type_DataBase = _TypeDataBase.None, _Current_DataBase, _Var_Type_DataBase), _strPath)
             Else
                 ' Lists the existing column types from the catalog of the database named
-                ' "misarele" plus _CurrentMantaghe. If the current region points at another
-                ' database, the list comes from there and not from the one probed above.
+                ' "misarele" plus _CurrentMantaghe, through the type and path passed.
                 Db._StrSql = "select COLUMN_NAME , DATA_TYPE from[misarele" & _CurrentMantaghe & "].INFORMATION_SCHEMA.COLUMNS "
                 Db._StrSql &= " where TABLE_NAME ='Tb115'"
                 ' The key column is left out of the list, so only the value columns decide whether
                 ' a rebuild is needed.
                 Db._StrSql &= " and COLUMN_NAME <>'Col2176'"
                 Dim _dt As New DataTable("Tb115")
-                Db._ReadData(_dt)
+                Db._ReadData(_dt, _Var_Type_DataBase, _strPath)
                 Dim _dv As New DataView()
                 _dv.Table = _dt
                 ' A single value column that is not varbinary, for example one nvarchar column
@@ -242,12 +241,11 @@ Partial Public Class FrmUpdateDataBase
                     Db._StrSql &= "Col2278 nvarchar(4000),"
                     Db._StrSql &= "Col2279 nvarchar(4000))"
 
-                    ' This statement runs against _TypeDataBase.None, meaning the current
-                    ' database, and not against the type or path passed in. AndAlso runs
+                    ' This statement runs against the type and path passed in. AndAlso runs
                     ' _Modify_Table only if the staging table was created. _dv.Table is the whole
                     ' catalog list _dt, because RowFilter does not shrink the underlying table.
                     ' The function returns here, so the column loop never runs after a rebuild.
-                    Return Db._ExecuteDatabase(_TypeDataBase.None) AndAlso _Modify_Table("Tb115", "Col2176", _dv.Table, Nothing)
+                    Return Db._ExecuteDatabase(_Var_Type_DataBase, _strPath) AndAlso _Modify_Table("Tb115", "Col2176", _dv.Table, Nothing, _Var_Type_DataBase, _strPath)
                 End If
                 ' Reached only when all value columns are already varbinary. Each known column is
                 ' then altered in place or added.
