@@ -77,7 +77,7 @@ Partial Public Class FrmUpdateDataBase
                 ' It would otherwise always pass the non-varbinary filter below and force a
                 ' rebuild on every run.
                 Cn._StrSql &= " and COLUMN_NAME <>'Col304'"
-                Cn._ReadData(_Dt)
+                Cn._ReadData(_Dt, _Var_Type_DataBase, _strPath)
                 DS = New DataView()
                 DS.Table = _Dt
                 ' A column that is not varbinary means the table still has the plain layout from
@@ -115,10 +115,8 @@ Partial Public Class FrmUpdateDataBase
                     ' every column but Col304. With AndAlso, _Modify_Table runs only when
                     ' Temp_Tb32 was created; a leftover Temp_Tb32 makes the create fail and
                     ' nothing is modified. This path returns at once, so the column loop and the
-                    ' date, type and region rewrites below do not run on this call. It executes
-                    ' with ClsGlobal._TypeDataBase.None and no path, unlike the other statements
-                    ' here.
-                    Return Cn._ExecuteDatabase(ClsGlobal._TypeDataBase.None) AndAlso _Modify_Table("Tb32", "Col304", DS.Table)
+                    ' date, type and region rewrites below do not run on this call.
+                    Return Cn._ExecuteDatabase(_Var_Type_DataBase, _strPath) AndAlso _Modify_Table("Tb32", "Col304", DS.Table, Nothing, _Var_Type_DataBase, _strPath)
                 Else
                     Dim cnt As Integer = 0
                     ' Each pass probes one column with a SELECT: success means it exists and gets
