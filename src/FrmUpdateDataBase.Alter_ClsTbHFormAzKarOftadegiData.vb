@@ -75,9 +75,8 @@ Partial Public Class FrmUpdateDataBase
                     ._StrSql &= " and COLUMN_NAME <>'Col2433'"
                 End With
                 Dim _Tb_Columns As New DataTable("Tb122")
-                ' This read goes through the default connection (None, empty path), not through
-                ' the kind and path passed in.
-                _Db._ReadData(_Tb_Columns, _TypeDataBase.None, "", False)
+                ' This read goes through the kind and path passed in.
+                _Db._ReadData(_Tb_Columns, _Var_Type_DaTabase, _strPath, False)
                 Dim _DvColma = New DataView
                 _DvColma.Table = _Tb_Columns
                 ' INFORMATION_SCHEMA reports varbinary(max) with DATA_TYPE 'varbinary'. If, for
@@ -133,7 +132,7 @@ Partial Public Class FrmUpdateDataBase
                     ' AndAlso skips _Modify_Table when creating Temp_Tb122 fails. DataView.Table
                     ' is the whole column list, not only the filtered rows. This path returns
                     ' here, so the per-column loop below does not run in the same call.
-                    Return _Db._ExecuteDatabase(_TypeDataBase.None, "", False) AndAlso _Modify_Table("Tb122", "Col2433", _DvColma.Table, Nothing)
+                    Return _Db._ExecuteDatabase(_Var_Type_DaTabase, _strPath, False) AndAlso _Modify_Table("Tb122", "Col2433", _DvColma.Table, Nothing, _Var_Type_DaTabase, _strPath)
                 Else
                     Dim _Index As Integer
                     _Index = 0
