@@ -48,13 +48,13 @@ Partial Public Class FrmUpdateDataBase
                 _ClsDataBase._StrSql &= "Col2305 varbinary(max)  not null)"
                 bool = _ClsDataBase._ExecuteDatabase(IIf(_Var_Type_DataBase = ClsGlobal._TypeDataBase.None, ClsGlobal._Current_DataBase, _Var_Type_DataBase), _strPath, False)
             Else
-                ' The column list always comes from the current database, whatever type and path
-                ' were passed. The database name is "misarele" plus ClsGlobal._CurrentMantaghe,
-                ' and the key column Col2293 is left out.
+                ' The column list comes from the database of the type and path passed. The
+                ' database name is "misarele" plus ClsGlobal._CurrentMantaghe, and the key column
+                ' Col2293 is left out.
                 _ClsDataBase._StrSql = "select COLUMN_NAME , DATA_TYPE from[misarele" & ClsGlobal._CurrentMantaghe & "].INFORMATION_SCHEMA.COLUMNS "
                 _ClsDataBase._StrSql &= " where TABLE_NAME ='Tb116'"
                 _ClsDataBase._StrSql &= " and COLUMN_NAME <>'Col2293'"
-                _ClsDataBase._ReadData(_dt, ClsGlobal._TypeDataBase.None, "", False)
+                _ClsDataBase._ReadData(_dt, _Var_Type_DataBase, _strPath, False)
                 Dim _Dv_Clm As New DataView
                 _Dv_Clm.Table = _dt
                 ' Any remaining non-varbinary column means the table is still in the older
@@ -79,7 +79,7 @@ Partial Public Class FrmUpdateDataBase
                     ' This returns straight away, so the per-column loop below never runs in the
                     ' same call. Because of AndAlso, _Modify_Table runs only if the temp table was
                     ' created.
-                    Return _ClsDataBase._ExecuteDatabase(ClsGlobal._TypeDataBase.None, "", False) AndAlso _Modify_Table("Tb116", "Col2293", _Dv_Clm.Table, Nothing)
+                    Return _ClsDataBase._ExecuteDatabase(_Var_Type_DataBase, _strPath, False) AndAlso _Modify_Table("Tb116", "Col2293", _Dv_Clm.Table, Nothing, _Var_Type_DataBase, _strPath)
                 End If
                 Dim i As Integer = 0
                 ' bool is True on entry. The loop stops after the first column that fails.
