@@ -80,14 +80,14 @@ Partial Public Class FrmUpdateDataBase
                 Result = _ClsDatabse._ExecuteDatabase(IIf(_Var_Type_DaTabase = ClsGlobal._TypeDataBase.None, ClsGlobal._Current_DataBase, _Var_Type_DaTabase), _strPath, False)
             Else
                 ' Reads the column types from the database for the current region
-                ' (ClsGlobal._CurrentMantaghe), not from _strPath.
+                ' (ClsGlobal._CurrentMantaghe), through the type and path passed.
                 _ClsDatabse._StrSql = "select COLUMN_NAME , DATA_TYPE from[misarele" & ClsGlobal._CurrentMantaghe & "].INFORMATION_SCHEMA.COLUMNS "
                 _ClsDatabse._StrSql += " where TABLE_NAME ='Tb117'"
                 ' Col2316 stays numeric in every layout, so it is left out here. Otherwise the
                 ' identity key alone would always trigger a rebuild.
                 _ClsDatabse._StrSql += " and COLUMN_NAME <>'Col2316'"
                 Dim DataTable As New DataTable("Tb117")
-                _ClsDatabse._ReadData(DataTable, ClsGlobal._TypeDataBase.None, "", False)
+                _ClsDatabse._ReadData(DataTable, _Var_Type_DaTabase, _strPath, False)
                 Dim DataView As New DataView
                 DataView.Table = DataTable
                 ' INFORMATION_SCHEMA reports varbinary(max) as 'varbinary'. Any remaining row is a
@@ -146,11 +146,11 @@ Partial Public Class FrmUpdateDataBase
                     _ClsDatabse._StrSql += "Col2345 nvarchar(4000) null)"
                     ' Temp_Tb117 must exist before _Modify_Table runs. If the create fails, the
                     ' function returns False and does not call _Modify_Table.
-                    If _ClsDatabse._ExecuteDatabase(ClsGlobal._TypeDataBase.None, "", False) = True Then
+                    If _ClsDatabse._ExecuteDatabase(_Var_Type_DaTabase, _strPath, False) = True Then
                         ' DataView.Table is the whole DataTable, not only the filtered rows.
                         ' _Modify_Table therefore receives every column except Col2316. On
                         ' success, Result is still True from the first probe.
-                        If _Modify_Table("Tb117", "Col2316", DataView.Table, Nothing) = False Then : Return False : End If
+                        If _Modify_Table("Tb117", "Col2316", DataView.Table, Nothing, _Var_Type_DaTabase, _strPath) = False Then : Return False : End If
                     Else
                         Return False
                     End If
