@@ -42,7 +42,7 @@ Partial Public Class FrmUpdateDataBase
                 ' The key column is left out, so only data columns are type-checked.
                 _Obj_Database._StrSql += " and COLUMN_NAME <>'Col1096'"
                 Dim table_check As New DataTable("Tb81")
-                _Obj_Database._ReadData(table_check, ClsGlobal._TypeDataBase.None, "", False)
+                _Obj_Database._ReadData(table_check, _Var_Type_DaTabase, _strPath, False)
                 Dim View_Table As New DataView
                 View_Table.Table = table_check
                 ' Any data column that is not varbinary marks the table as still in the
@@ -61,9 +61,9 @@ Partial Public Class FrmUpdateDataBase
                     _Obj_Database._StrSql += "Col1103 numeric(18,0) not Null,"
                     _Obj_Database._StrSql += "Col1101 numeric(18,0) not Null,"
                     _Obj_Database._StrSql += "Col1100 numeric(18,0) not Null ) "
-                    _Result = _Obj_Database._ExecuteDatabase(ClsGlobal._TypeDataBase.None, "", False)
+                    _Result = _Obj_Database._ExecuteDatabase(_Var_Type_DaTabase, _strPath, False)
                     If _Result Then
-                        _Result = _Modify_Table("Tb81", "Col1096", View_Table.Table, Nothing)
+                        _Result = _Modify_Table("Tb81", "Col1096", View_Table.Table, Nothing, _Var_Type_DaTabase, _strPath)
                     End If
                     Return _Result
                 Else
