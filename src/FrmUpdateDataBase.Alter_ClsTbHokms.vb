@@ -108,7 +108,7 @@ Partial Public Class FrmUpdateDataBase
                 ' Counting it would make every table look unconverted.
                 _DataBase._StrSql &= " and COLUMN_NAME <>'Col364'"
                 _Table = New DataTable("Tb34")
-                _DataBase._ReadData(_Table)
+                _DataBase._ReadData(_Table, _Var_Type_DataBase, _strPath)
                 _Dv_Col_Name = New DataView
                 _Dv_Col_Name.Table = _Table
                 ' Any column that is not varbinary means the table still has the plain layout. It
@@ -180,8 +180,8 @@ Partial Public Class FrmUpdateDataBase
                     ' _Modify_Table runs only after Temp_Tb34 was created, and it is handed
                     ' _Dv_Col_Name.Table, which is the whole unfiltered column list, not just the
                     ' non-varbinary rows.
-                    Return _DataBase._ExecuteDatabase() _
-                        AndAlso _Modify_Table("Tb34", "Col364", _Dv_Col_Name.Table, Nothing)
+                    Return _DataBase._ExecuteDatabase(_Var_Type_DataBase, _strPath) _
+                        AndAlso _Modify_Table("Tb34", "Col364", _Dv_Col_Name.Table, Nothing, _Var_Type_DataBase, _strPath)
 
                 Else
                     _Loop = 0
