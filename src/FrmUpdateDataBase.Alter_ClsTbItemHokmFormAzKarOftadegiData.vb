@@ -62,7 +62,7 @@ Partial Public Class FrmUpdateDataBase
                 _Var_ClsDB._StrSql += " where TABLE_NAME ='Tb123'"
                 _Var_ClsDB._StrSql += " and COLUMN_NAME <>'Col2478'"
                 Dim tblRaise As New DataTable("Tb123")
-                _Var_ClsDB._ReadData(tblRaise)
+                _Var_ClsDB._ReadData(tblRaise, _Var_Type_DataBase, _strPath)
 
                 Dim dvRaiseB As New DataView
                 dvRaiseB.Table = tblRaise
@@ -87,9 +87,9 @@ Partial Public Class FrmUpdateDataBase
                     _Var_ClsDB._StrSql += "Col2485 bit null,"
                     _Var_ClsDB._StrSql += "Col2477 Numeric(18,0) null,"
                     _Var_ClsDB._StrSql += "Col2486 Numeric(18,0) null)"
-                    _Alter_ClsTbItemHokmFormAzKarOftadegiData = _Var_ClsDB._ExecuteDatabase()
+                    _Alter_ClsTbItemHokmFormAzKarOftadegiData = _Var_ClsDB._ExecuteDatabase(_Var_Type_DataBase, _strPath)
                     If _Alter_ClsTbItemHokmFormAzKarOftadegiData Then
-                        _Alter_ClsTbItemHokmFormAzKarOftadegiData = _Modify_Table("Tb123", "Col2478", dvRaiseB.Table, Nothing)
+                        _Alter_ClsTbItemHokmFormAzKarOftadegiData = _Modify_Table("Tb123", "Col2478", dvRaiseB.Table, Nothing, _Var_Type_DataBase, _strPath)
                     End If
                     ' Returns at once with the result of the migration, so the warning at the end
                     ' of the function is not shown on this path.
