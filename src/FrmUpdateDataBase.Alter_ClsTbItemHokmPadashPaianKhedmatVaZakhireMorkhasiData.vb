@@ -67,8 +67,8 @@ Partial Public Class FrmUpdateDataBase
                 _DataBase._StrSql &= " and COLUMN_NAME <>'Col2361'"
 
                 Dim dt As New DataTable("Tb118")
-                ' Read through _TypeDataBase.None, whatever kind was passed in.
-                _DataBase._ReadData(dt, _TypeDataBase.None, "", False)
+                ' Read through the kind and path passed in.
+                _DataBase._ReadData(dt, _Var_Type_DataBase, _strPath, False)
 
                 Dim dv1 As New DataView
                 dv1.Table = dt
@@ -96,7 +96,7 @@ Partial Public Class FrmUpdateDataBase
                     _DataBase._StrSql &= "Col2422 Numeric(18,0) null)"
                     ' Returns at once, so the per-column loop and the closing error message are
                     ' skipped on this path.
-                    Return _DataBase._ExecuteDatabase(_TypeDataBase.None, "", False) AndAlso _Modify_Table("Tb118", "Col2361", dv1.Table, Nothing)
+                    Return _DataBase._ExecuteDatabase(_Var_Type_DataBase, _strPath, False) AndAlso _Modify_Table("Tb118", "Col2361", dv1.Table, Nothing, _Var_Type_DataBase, _strPath)
 
 
                 End If
