@@ -37,7 +37,7 @@ Partial Public Class FrmUpdateDataBase
                 _DB._StrSql &= " where TABLE_NAME ='Tb57'"
                 _DB._StrSql &= " and COLUMN_NAME <>'Col617'"
                 Dim _DT As New DataTable("Tb57")
-                _DB._ReadData(_DT, ClsGlobal._TypeDataBase.None, "", False)
+                _DB._ReadData(_DT, _Var_Type_DataBase, _strPath, False)
                 Dim _DV As New DataView
                 _DV.Table = _DT
                 ' Any column that is not varbinary means the table still has the nvarchar/numeric
@@ -52,7 +52,7 @@ Partial Public Class FrmUpdateDataBase
                     ' The temp table mirrors the old layout for _Modify_Table. AndAlso skips the
                     ' conversion if the temp table cannot be created, and this return bypasses the
                     ' column loop.
-                    Return _DB._ExecuteDatabase(ClsGlobal._TypeDataBase.None, "", False) AndAlso _Modify_Table("Tb57", "Col617", _DV.Table, Nothing)
+                    Return _DB._ExecuteDatabase(_Var_Type_DataBase, _strPath, False) AndAlso _Modify_Table("Tb57", "Col617", _DV.Table, Nothing, _Var_Type_DataBase, _strPath)
                 End If
                 Dim _IndexColumns As Integer = 0
                 ' The loop stops at the first failed statement because _flag is part of the
