@@ -50,7 +50,7 @@ Partial Public Class FrmUpdateDataBase
                 _ClsDataBase._StrSql &= " where TABLE_NAME ='Tb40'"
                 _ClsDataBase._StrSql &= " and COLUMN_NAME <>'Col398'"
                 _TbCheck = New DataTable("Tb40")
-                _ClsDataBase._ReadData(_TbCheck, ClsGlobal._TypeDataBase.None, "", False)
+                _ClsDataBase._ReadData(_TbCheck, _Var_Type_DataBase, _strPath, False)
                 _mView = New DataView
                 _mView.Table = _TbCheck
                 ' Any data column that is not varbinary means the table still has the plain
@@ -65,7 +65,7 @@ Partial Public Class FrmUpdateDataBase
                     ' This returns straight away, so the column loop, duplicate removal and
                     ' letter normalization do not run in this call. AndAlso calls
                     ' _Modify_Table only if Temp_Tb40 was created.
-                    Return _ClsDataBase._ExecuteDatabase(ClsGlobal._TypeDataBase.None, "", False) AndAlso _Modify_Table("Tb40", "Col398", _mView.Table, Nothing)
+                    Return _ClsDataBase._ExecuteDatabase(_Var_Type_DataBase, _strPath, False) AndAlso _Modify_Table("Tb40", "Col398", _mView.Table, Nothing, _Var_Type_DataBase, _strPath)
                 End If
                 i = 0
                 ' The loop stops at the first failed statement. The message is shown for that
