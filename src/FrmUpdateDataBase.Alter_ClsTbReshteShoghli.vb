@@ -67,7 +67,7 @@ Partial Public Class FrmUpdateDataBase
                 DbI._StrSql &= " where TABLE_NAME ='Tb70'"
                 DbI._StrSql &= " and COLUMN_NAME <>'Col302'"
                 Dim DtTemp As DataTable = New DataTable("Tb70")
-                DbI._ReadData(DtTemp)
+                DbI._ReadData(DtTemp, _Var_Type_DataBase, _strPath)
                 Dim DvTemp As New DataView
                 DvTemp.Table = DtTemp
                 ' Any column that is not varbinary means the table still has the plain layout and
@@ -91,13 +91,13 @@ Partial Public Class FrmUpdateDataBase
                     DbI._StrSql &= "Col304 nvarchar(4000) null,"
                     DbI._StrSql &= "Col2123 nvarchar(4000) null   ) "
                     If _
-                        DbI._ExecuteDatabase() Then
-                        Return _Modify_Table("Tb70", "Col302", DvTemp.Table, list)
+                        DbI._ExecuteDatabase(_Var_Type_DataBase, _strPath) Then
+                        Return _Modify_Table("Tb70", "Col302", DvTemp.Table, list, _Var_Type_DataBase, _strPath)
                     Else
                         ' Both outcomes of the drop return Nothing. As a Boolean result that is
                         ' False.
                         DbI._StrSql = " Drop Table Temp_Tb70"
-                        If DbI._ExecuteDatabase() Then
+                        If DbI._ExecuteDatabase(_Var_Type_DataBase, _strPath) Then
                             Return Nothing
                         Else
                             Return Nothing
