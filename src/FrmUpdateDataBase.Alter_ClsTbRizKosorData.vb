@@ -70,7 +70,7 @@ Partial Public Class FrmUpdateDataBase
                 _clsDataBase._StrSql &= " where TABLE_NAME ='Tb75'"
                 _clsDataBase._StrSql &= " and COLUMN_NAME <>'Col1013'"
                 _dtColumns = New DataTable("Tb75")
-                _clsDataBase._ReadData(_dtColumns, _TypeDataBase.None, "", False)
+                _clsDataBase._ReadData(_dtColumns, _Var_Type_DaTabase, _strPath, False)
                 _dvColumns = New DataView
                 _dvColumns.Table = _dtColumns
                 ' Any remaining column that is not varbinary means the table still has the numeric
@@ -100,7 +100,7 @@ Partial Public Class FrmUpdateDataBase
                     _clsDataBase._StrSql &= "Col1028 numeric(18,0) not null ) "
                     ' This returns at once, so after a conversion the per-column loop does not run
                     ' in the same call.
-                    Return _clsDataBase._ExecuteDatabase(_TypeDataBase.None, "", False) AndAlso _Modify_Table("Tb75", "Col1013", _dvColumns.Table, Nothing)
+                    Return _clsDataBase._ExecuteDatabase(_Var_Type_DaTabase, _strPath, False) AndAlso _Modify_Table("Tb75", "Col1013", _dvColumns.Table, Nothing, _Var_Type_DaTabase, _strPath)
                 End If
                 Count_Col = 0
                 ' The loop stops at the first failed statement because _Res is part of the
