@@ -56,7 +56,7 @@ Partial Public Class FrmUpdateDataBase
 
 
                 Dim _DataTabel_Columns As New DataTable("Tb64")
-                _ClsDataBase._ReadData(_DataTabel_Columns, ClsGlobal._TypeDataBase.None, "", False)
+                _ClsDataBase._ReadData(_DataTabel_Columns, _Var_Type_DataBase, _strPath, False)
 
                 Dim _View As New DataView
                 _View.Table = _DataTabel_Columns
@@ -94,13 +94,13 @@ Partial Public Class FrmUpdateDataBase
 
                     ' If Temp_Tb64 cannot be created, the method returns False before Tb64 is
                     ' touched.
-                    If Not _ClsDataBase._ExecuteDatabase(ClsGlobal._TypeDataBase.None, "", False) Then
+                    If Not _ClsDataBase._ExecuteDatabase(_Var_Type_DataBase, _strPath, False) Then
                         Return False
                     End If
 
                     ' The rebuild's result becomes the method's result, and the per-column loop
                     ' below never runs for this table.
-                    Return _Modify_Table("Tb64", "Col715", _View.Table, ListColumns)
+                    Return _Modify_Table("Tb64", "Col715", _View.Table, ListColumns, _Var_Type_DataBase, _strPath)
                 End If
 
                 Dim _counter As Integer = 0
