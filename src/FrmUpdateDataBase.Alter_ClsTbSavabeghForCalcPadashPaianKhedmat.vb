@@ -57,13 +57,13 @@ Partial Public Class FrmUpdateDataBase
                 _Result = _Cls._ExecuteDatabase(IIf(_Var_Type_DataBase = ClsGlobal._TypeDataBase.None, ClsGlobal._Current_DataBase, _Var_Type_DataBase), _strPath, False)
             Else
 
-                ' Reads the schema of the database named from ClsGlobal._CurrentMantaghe rather
-                ' than the one chosen by _Var_Type_DataBase and _strPath.
+                ' Reads the schema of the database named from ClsGlobal._CurrentMantaghe, through
+                ' the connection chosen by _Var_Type_DataBase and _strPath.
                 _Cls._StrSql = "select COLUMN_NAME , DATA_TYPE from[misarele" & ClsGlobal._CurrentMantaghe & "].INFORMATION_SCHEMA.COLUMNS "
                 _Cls._StrSql &= " where TABLE_NAME ='Tb119'"
                 _Cls._StrSql &= " and COLUMN_NAME <>'Col2369'"
                 Dim _Dt As New DataTable("Tb119")
-                _Cls._ReadData(_Dt, ClsGlobal._TypeDataBase.None, "", False)
+                _Cls._ReadData(_Dt, _Var_Type_DataBase, _strPath, False)
 
                 Dim _View_Colum As New DataView
                 _View_Colum.Table = _Dt
@@ -91,7 +91,7 @@ Partial Public Class FrmUpdateDataBase
 
                     ' Returns at once. AndAlso skips _Modify_Table when the temp table cannot be
                     ' created, and the per-column loop below never runs on this path.
-                    Return _Cls._ExecuteDatabase(ClsGlobal._TypeDataBase.None, "", False) AndAlso _Modify_Table("Tb119", "Col2369", _View_Colum.Table, Nothing)
+                    Return _Cls._ExecuteDatabase(_Var_Type_DataBase, _strPath, False) AndAlso _Modify_Table("Tb119", "Col2369", _View_Colum.Table, Nothing, _Var_Type_DataBase, _strPath)
                 Else
 
                     '------- delete rows data are not numeric -----
