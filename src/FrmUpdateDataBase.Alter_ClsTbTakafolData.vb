@@ -69,7 +69,7 @@ Partial Public Class FrmUpdateDataBase
 
                 Dim ClsTable As New DataTable("Tb02")
 
-                _ClsDataBase._ReadData(ClsTable, ClsGlobal._TypeDataBase.None, "", False)
+                _ClsDataBase._ReadData(ClsTable, _Var_Type_DataBase, _strPath, False)
                 Dim ClsDataview = New DataView()
                 ClsDataview.Table = ClsTable
                 ' Any column that is not varbinary shows the table still has old typed columns, so
@@ -111,7 +111,7 @@ Partial Public Class FrmUpdateDataBase
 
                     ' AndAlso runs _Modify_Table only if Temp_Tb02 was created. Returning here
                     ' skips the column loop below.
-                    Return _ClsDataBase._ExecuteDatabase(ClsGlobal._TypeDataBase.None, "", False) AndAlso _Modify_Table("Tb02", "Col025", ClsDataview.Table, Nothing)
+                    Return _ClsDataBase._ExecuteDatabase(_Var_Type_DataBase, _strPath, False) AndAlso _Modify_Table("Tb02", "Col025", ClsDataview.Table, Nothing, _Var_Type_DataBase, _strPath)
 
                 End If
                 ' The loop stops at the first column whose step leaves the result False.
