@@ -52,7 +52,7 @@ Partial Public Class FrmUpdateDataBase
                 _Cls_DataBase._StrSql += " where TABLE_NAME ='Tb03'"
                 _Cls_DataBase._StrSql += " and COLUMN_NAME <>'Col031'"
                 Dim _Dt_Result As New DataTable("Tb03")
-                _Cls_DataBase._ReadData(_Dt_Result, ClsGlobal._TypeDataBase.None, "", False)
+                _Cls_DataBase._ReadData(_Dt_Result, _Var_Type_DataBase, _strPath, False)
                 Dim _Dv_Result As New DataView
                 _Dv_Result.Table = _Dt_Result
                 ' Any data column that is not varbinary marks the older numeric layout, which has
@@ -73,7 +73,7 @@ Partial Public Class FrmUpdateDataBase
                     ' Returns at once and skips the per-column loop below. AndAlso means
                     ' _Modify_Table runs only if the CREATE succeeded. It receives the whole
                     ' column table, not the filtered view.
-                    Return _Cls_DataBase._ExecuteDatabase(ClsGlobal._TypeDataBase.None, "", False) AndAlso _Modify_Table("Tb03", "Col031", _Dv_Result.Table, Nothing)
+                    Return _Cls_DataBase._ExecuteDatabase(_Var_Type_DataBase, _strPath, False) AndAlso _Modify_Table("Tb03", "Col031", _Dv_Result.Table, Nothing, _Var_Type_DataBase, _strPath)
                 End If
 
                 Dim _Int_Column As Integer = 0
