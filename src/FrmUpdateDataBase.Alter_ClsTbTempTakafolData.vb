@@ -63,13 +63,13 @@ Partial Public Class FrmUpdateDataBase
                 _Execut = _ClsDataBase._ExecuteDatabase(IIf(_Var_Type_DataBase = ClsGlobal._TypeDataBase.None, ClsGlobal._Current_DataBase, _Var_Type_DataBase), _strPath, False)
             Else
                 ' Lists the type of every Tb79 column except the key. The catalog database name is
-                ' built from ClsGlobal._CurrentMantaghe, so this reads the current database, not
-                ' _strPath.
+                ' built from ClsGlobal._CurrentMantaghe; the read goes through the type and path
+                ' passed.
                 _ClsDataBase._StrSql = "select COLUMN_NAME , DATA_TYPE from[misarele" & ClsGlobal._CurrentMantaghe & "].INFORMATION_SCHEMA.COLUMNS "
                 _ClsDataBase._StrSql += " where TABLE_NAME ='Tb79'"
                 _ClsDataBase._StrSql += " and COLUMN_NAME <>'Col025'"
                 Dim _Tb As New DataTable("Tb79")
-                _ClsDataBase._ReadData(_Tb, ClsGlobal._TypeDataBase.None, "", False)
+                _ClsDataBase._ReadData(_Tb, _Var_Type_DataBase, _strPath, False)
                 Dim _DatV As New DataView
                 _DatV.Table = _Tb
                 ' Any data column that is not varbinary means the table still has the typed
@@ -96,10 +96,10 @@ Partial Public Class FrmUpdateDataBase
                     _ClsDataBase._StrSql += "Col500 Numeric(" & _ClsTbTempTakafolData._GetMaxLength("Status_Taahol_TbTempTakafol") & ",1) NULL,"
                     _ClsDataBase._StrSql += "Col501 Numeric(" & _ClsTbTempTakafolData._GetMaxLength("OccupationState_TbTempTakafol") & ",1) NULL)"
 
-                    _Execut = _ClsDataBase._ExecuteDatabase(ClsGlobal._TypeDataBase.None, "", False)
+                    _Execut = _ClsDataBase._ExecuteDatabase(_Var_Type_DataBase, _strPath, False)
                     ' AndAlso skips _Modify_Table when the work table could not be created. The
                     ' method then returns here without reaching the final return.
-                    Return _Execut AndAlso _Modify_Table("Tb79", "Col025", _DatV.Table, Nothing)
+                    Return _Execut AndAlso _Modify_Table("Tb79", "Col025", _DatV.Table, Nothing, _Var_Type_DataBase, _strPath)
                 Else
                     Dim i As Integer = 0
                     ' The loop stops at the first failed step, so the columns after it are not
